@@ -1,0 +1,702 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class CGameEngine
+
+    Private gtq As Short  '// holds defensive player in a fast break situation
+    Private gtt As String '//fast break flag
+
+#Region " MISC GLOBAL FUNCTIONS "
+    ''' <summary>
+    ''' Resolves one drive by the ball handler: steal, offensive mistake, one-on-one, help rotation,
+    ''' then shot or pass. It leaves gvc.PlayFlag as CarryOutAction, FastBreak, ContinuePossession
+    ''' or ShootFreeThrow.
+    ''' </summary>
+    Private Sub gxi()
+
+        Dim CanMakeOffPass As Boolean       '// can the offense pass if the ball isn't stolen
+        Dim IsOffensiveTurnover As Boolean  '// turnover
+        Dim DidOffenseIsoX As Boolean       '// offense beats defense in isolation and X line is lane in vertical pass
+        Dim OffenseDistance As Short        '// final distance for the offense
+        Dim DefDistPenalty As Short         '// defense penalty to pass avoiding steal and interception
+        Dim Lane As Short                   '// line that X man is in on vertical pass
+        Dim Distance As Short               '// distance based on teammate speed and ball travel speed
+
+        ' Lane is never assigned until a helper moves, so it stays 0 when none does.
+        CanMakeOffPass = False
+        IsOffensiveTurnover = False
+
+        '//FIRST CHECK IF DRIVER TRIES A SHOT
+        '//THIS LIMITS THE ABILITY TO PASS UNLESS A FOUL LEADS TO A FREE THROW SHOT
+        If B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDrive + B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDunk > 0 Then
+            ' Drive preference as a whole-number percent of drive plus dunk preference. Example:
+            ' PrefDrive 30 and PrefDunk 70 give 30, so OffenseDistance is 70 and a won one-on-one
+            ' ends at spot 16 on 70 of 100 rolls.
+            DefDistPenalty = CShort(Int((B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDrive / (B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDrive + B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDunk)) * 100))
+        Else
+            ' With both preferences at zero the split is skipped so there is no division by zero.
+            ' OffenseDistance becomes 100 and every roll sends the driver to 16.
+            DefDistPenalty = 0
+        End If
+        ' OffenseDistance is the dunk share, 100 minus the drive share.
+        OffenseDistance = CShort(100 - DefDistPenalty)
+        ' Uniform from 1 to 100. It is compared with OffenseDistance only after a won one-on-one.
+        Distance = CShort(Int(100 * Rnd()) + 1)
+
+        '// CHECK FOR STOLEN DRIBBLE
+        DidOffenseIsoX = CheckForStolenDribble()
+
+        '//IF NOT STOLEN CHECK FOR OFFENSIVE MISTAKE
+        If DidOffenseIsoX = False And gva.FoulOnPlay = False Then
+            ' Runs only when the dribble was not stolen and no foul is flagged, so a steal or a
+            ' foul is never also counted as a mistake.
+            IsOffensiveTurnover = CheckForOffenseMistake()
+        End If
+
+        '// CHECK IF NO FOUL ON THE BALL HANDLER
+        If gva.FoulOnPlay = False And IsOffensiveTurnover = False Then
+
+            '// CHECK IF NO STEAL CAUGHT DRIBBLE OR INTERCEPT
+            If DidOffenseIsoX = False Then
+
+                '//CHECK IF BALL IS IN MIDDLE OF COURT OR ON DEFENCE SIDE OF LANE
+                If gva.BallPosition < 12 Or gva.BallPosition = 14 Then
+
+                    '//CHECK IF DEFENSE IS NOT ON INBOUND, IF SO, ISIX CAN'T BE DONE
+                    If gvc.DefenseSet <> 2 Then
+
+                        '//if Defense isn't on inbounds or time out ... then move on
+                        Dim TempStr As String = CheckOneonOne()
+                        ' The drive is counted against gtq only when it is above zero, and before
+                        ' the outcome is known.
+                        If gtq > 0 Then
+                            C6AA1(gva.Defenders, gtq).DrivesFaced = CShort(C6AA1(gva.Defenders, gtq).DrivesFaced + 1)
+                        End If
+                        ' Any result other than "Offense" counts as a stop by the defense.
+                        If TempStr = "Offense" Then
+
+                            '//Check if offense won the ISoX
+                            If gva.BallPosition Mod 2 = 1 Then
+                                '//if ball handler is on the left wing, then cover lane 13 or 15
+                                gva.OffenseLocation(gva.BallPosition) = 0
+                                ' Otherwise the handler takes the first empty spot among the
+                                ' fallbacks.
+                                If Distance <= OffenseDistance Then
+                                    'move to lane on ISOX position
+                                    gva.OffenseLocation(16) = gva.PlayerWithBall
+                                    gva.BallPosition = 16
+                                Else
+                                    ' The left-wing fallback order is 13, then 15. Spot 16 is the
+                                    ' last resort and is assigned without checking that it is
+                                    ' empty.
+                                    If gva.OffenseLocation(13) = 0 Then
+                                        gva.OffenseLocation(13) = gva.PlayerWithBall
+                                        gva.BallPosition = 13
+                                    ElseIf gva.OffenseLocation(15) = 0 Then
+                                        gva.OffenseLocation(15) = gva.PlayerWithBall
+                                        gva.BallPosition = 15
+                                    Else
+                                        gva.OffenseLocation(16) = gva.PlayerWithBall
+                                        gva.BallPosition = 16
+                                    End If
+                                End If
+                            Else
+                                '//if ball handler is on the right wing, then cover lane 12 or 15
+                                gva.OffenseLocation(gva.BallPosition) = 0
+                                If Distance <= OffenseDistance Then
+                                    'move to lane on ISOX position
+                                    gva.OffenseLocation(16) = gva.PlayerWithBall
+                                    gva.BallPosition = 16
+                                Else '// distance > OffenseDistance
+                                    ' Right-wing mirror: 12, then 15, then 16 without an emptiness
+                                    ' check.
+                                    If gva.OffenseLocation(12) = 0 Then
+                                        gva.OffenseLocation(12) = gva.PlayerWithBall
+                                        gva.BallPosition = 12
+                                    ElseIf gva.OffenseLocation(15) = 0 Then
+                                        gva.OffenseLocation(15) = gva.PlayerWithBall
+                                        gva.BallPosition = 15
+                                    Else
+                                        gva.OffenseLocation(16) = gva.PlayerWithBall
+                                        gva.BallPosition = 16
+                                    End If
+                                End If
+                            End If
+
+                            ' Help rotation happens only while no pass has come off a drive.
+                            If gvc.PassedOffDrive = False Then
+                                '//offense moves into low post
+                                If gva.BallPosition = 16 Then
+                                    '//Check if Anyone Can Block At Lane
+                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(16) = gva.DefenseLocation(15)
+                                        gva.DefenseLocation(15) = 0
+                                        ' Set only when a helper left a spot. Without it the
+                                        ' shot-or-pass step always shoots.
+                                        CanMakeOffPass = True
+                                        Lane = 15
+                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(16) = gva.DefenseLocation(12)
+                                        gva.DefenseLocation(12) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 12
+                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(16) = gva.DefenseLocation(13)
+                                        gva.DefenseLocation(13) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 13
+                                    End If
+                                ElseIf gva.BallPosition = 15 Then
+                                    ' With the ball at 15, the helper is sought at 16 first, then
+                                    ' 12, then 13.
+                                    If gva.DefenseLocation(16) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(16)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(16)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(15) = gva.DefenseLocation(16)
+                                        gva.DefenseLocation(16) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 16
+                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(15) = gva.DefenseLocation(12)
+                                        gva.DefenseLocation(12) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 12
+                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(15) = gva.DefenseLocation(13)
+                                        gva.DefenseLocation(13) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 13
+                                    End If
+                                ElseIf gva.BallPosition = 12 Then
+                                    ' Each ball spot has its own helper order. For 12 it is 15, 8,
+                                    ' 13; for 13 it is 15, 9, 12.
+                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(12) = gva.DefenseLocation(15)
+                                        gva.DefenseLocation(15) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 15
+                                    ElseIf gva.DefenseLocation(8) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(8)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(8)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(12) = gva.DefenseLocation(8)
+                                        gva.DefenseLocation(8) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 8
+                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(12) = gva.DefenseLocation(13)
+                                        gva.DefenseLocation(13) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 13
+                                    End If
+                                ElseIf gva.BallPosition = 13 Then
+                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(13) = gva.DefenseLocation(15)
+                                        gva.DefenseLocation(15) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 15
+                                    ElseIf gva.DefenseLocation(9) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(9)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(9)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(13) = gva.DefenseLocation(9)
+                                        gva.DefenseLocation(9) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 9
+                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation(13) = gva.DefenseLocation(12)
+                                        gva.DefenseLocation(12) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 12
+                                    End If
+                                End If
+                                If CanMakeOffPass = True Then
+                                    ' The offensive-foul check runs only when a helper stepped
+                                    ' over. Its result replaces FoulOnPlay, which was False on
+                                    ' entry to this branch.
+                                    gva.FoulOnPlay = CheckForOffFoul()
+                                End If
+                            End If
+                        Else
+                            ' Unlike DrivesFaced, this counter is updated without checking gtq.
+                            C6AA1(gva.Defenders, gtq).DrivesStopped = CShort(C6AA1(gva.Defenders, gtq).DrivesStopped + 1)
+                            ' A stopped drive always gets an offensive-foul check before the
+                            ' handler is pushed back out.
+                            gva.FoulOnPlay = CheckForOffFoul()
+                            Dim bVal As Boolean = False
+                            If gva.BallPosition Mod 2 = 1 Then
+                                '//if offense loses one on one , ball goes into middle
+                                gva.OffenseLocation(gva.BallPosition) = 0
+                                ' Both the handler and his defender leave the wing spot before the
+                                ' new spot is drawn.
+                                gva.DefenseLocation(gva.BallPosition) = 0
+                                ' Redraws until it lands on an empty spot among 7, 11, 9, 13 and
+                                ' 15, so at least one of them must be free for the loop to end.
+                                ' Each spot has a one-in-five chance per draw.
+                                While Not bVal
+                                    '//get random pass target
+                                    Dim BP As Short = CShort(Int(5 * Rnd()) + 1)
+                                    If BP = 1 Then
+                                        If gva.OffenseLocation(7) = 0 Then
+                                            gva.OffenseLocation(7) = gva.PlayerWithBall
+                                            ' The handler's own defender follows him to the new
+                                            ' spot.
+                                            gva.DefenseLocation(7) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 7
+                                            bVal = True
+                                        End If
+                                    ElseIf BP = 2 Then
+                                        If gva.OffenseLocation(11) = 0 Then
+                                            gva.OffenseLocation(11) = gva.PlayerWithBall
+                                            gva.DefenseLocation(11) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 11
+                                            bVal = True
+                                        End If
+                                    ElseIf BP = 3 Then
+                                        If gva.OffenseLocation(9) = 0 Then
+                                            gva.OffenseLocation(9) = gva.PlayerWithBall
+                                            gva.DefenseLocation(9) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 9
+                                            bVal = True
+                                        End If
+                                    ElseIf BP = 4 Then
+                                        If gva.OffenseLocation(13) = 0 Then
+                                            gva.OffenseLocation(13) = gva.PlayerWithBall
+                                            gva.DefenseLocation(13) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 13
+                                            bVal = True
+                                        End If
+                                    ElseIf BP = 5 Then
+                                        If gva.OffenseLocation(15) = 0 Then
+                                            gva.OffenseLocation(15) = gva.PlayerWithBall
+                                            gva.DefenseLocation(15) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 15
+                                            bVal = True
+                                        End If
+                                    End If
+                                End While
+
+                            Else
+                                '//if offense loses one on one , ball goes into middle
+                                gva.OffenseLocation(gva.BallPosition) = 0
+                                gva.DefenseLocation(gva.BallPosition) = 0
+                                ' Same retry over 6, 10, 8, 12 and 15. At least one must be empty
+                                ' for the loop to end.
+                                While Not bVal
+                                    '//get random pass target
+                                    Dim BP As Short = CShort(Int(5 * Rnd()) + 1)
+                                    If BP = 1 Then
+                                        If gva.OffenseLocation(6) = 0 Then
+                                            gva.OffenseLocation(6) = gva.PlayerWithBall
+                                            gva.DefenseLocation(6) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 6
+                                            bVal = True
+                                        End If
+                                    ElseIf BP = 2 Then
+                                        If gva.OffenseLocation(10) = 0 Then
+                                            gva.OffenseLocation(10) = gva.PlayerWithBall
+                                            gva.DefenseLocation(10) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 10
+                                            bVal = True
+                                        End If
+                                    ElseIf BP = 3 Then
+                                        If gva.OffenseLocation(8) = 0 Then
+                                            gva.OffenseLocation(8) = gva.PlayerWithBall
+                                            gva.DefenseLocation(8) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 8
+                                            bVal = True
+                                        End If
+                                    ElseIf BP = 4 Then
+                                        If gva.OffenseLocation(12) = 0 Then
+                                            gva.OffenseLocation(12) = gva.PlayerWithBall
+                                            gva.DefenseLocation(12) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 12
+                                            bVal = True
+                                        End If
+                                    ElseIf BP = 5 Then
+                                        If gva.OffenseLocation(15) = 0 Then
+                                            gva.OffenseLocation(15) = gva.PlayerWithBall
+                                            gva.DefenseLocation(15) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+                                            gva.BallPosition = 15
+                                            bVal = True
+                                        End If
+                                    End If
+                                End While
+                                ' This help step stores the helper in DefenseLocation2 while
+                                ' clearing his old spot in DefenseLocation.
+                                If gvc.PassedOffDrive = False Then
+                                    '//offense moves into low post
+                                    If gva.BallPosition = 16 Then
+                                        '//Check if Anyone Can Block At Lane
+                                        If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(16) = gva.DefenseLocation(15)
+                                            gva.DefenseLocation(15) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 15
+                                        ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(16) = gva.DefenseLocation(12)
+                                            gva.DefenseLocation(12) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 12
+                                        ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(16) = gva.DefenseLocation(13)
+                                            gva.DefenseLocation(13) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 13
+                                        End If
+                                    ElseIf gva.BallPosition = 15 Then
+                                        If gva.DefenseLocation(16) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(16)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(16)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(15) = gva.DefenseLocation(16)
+                                            gva.DefenseLocation(16) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 16
+                                        ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(15) = gva.DefenseLocation(12)
+                                            gva.DefenseLocation(12) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 12
+                                        ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(15) = gva.DefenseLocation(13)
+                                            gva.DefenseLocation(13) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 13
+                                        End If
+                                    ElseIf gva.BallPosition = 12 Then
+                                        If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(12) = gva.DefenseLocation(15)
+                                            gva.DefenseLocation(15) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 15
+                                        ElseIf gva.DefenseLocation(8) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(8)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(8)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(12) = gva.DefenseLocation(8)
+                                            gva.DefenseLocation(8) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 8
+                                        ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(12) = gva.DefenseLocation(13)
+                                            gva.DefenseLocation(13) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 13
+                                        End If
+                                    ElseIf gva.BallPosition = 13 Then
+                                        If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(13) = gva.DefenseLocation(15)
+                                            gva.DefenseLocation(15) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 15
+                                        ElseIf gva.DefenseLocation(9) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(9)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(9)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(13) = gva.DefenseLocation(9)
+                                            gva.DefenseLocation(9) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 9
+                                        ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                            gva.DefenseLocation2(13) = gva.DefenseLocation(12)
+                                            gva.DefenseLocation(12) = 0
+                                            CanMakeOffPass = True
+                                            Lane = 12
+                                        End If
+                                    End If
+                                End If
+                            End If
+                        End If '//CHECK IF DEFENSE IS SETTING UP FROM AN IN BOUNDS
+                    Else
+                        ' Inbound setup: the handler only relocates, with no one-on-one and no
+                        ' help. CanMakeOffPass stays False, so the play ends in a shot unless a
+                        ' foul is flagged. Defender spots are not changed.
+                        Dim bVal As Boolean = False
+                        If gva.BallPosition = 1 Then
+                            '//If IsInbounds in the pocket then pass to any other pocket spot
+                            gva.OffenseLocation(gva.BallPosition) = 0
+                            ' From pocket spot 1 the pick is among five spots, including 14. Each
+                            ' of these loops needs at least one of its spots empty to exit.
+                            While bVal = False
+                                Dim BP As Short = CShort(Int(5 * Rnd()) + 1)
+                                If BP = 1 Then
+                                    If gva.OffenseLocation(10) = 0 Then
+                                        gva.OffenseLocation(10) = gva.PlayerWithBall
+                                        gva.BallPosition = 10
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 2 Then
+                                    If gva.OffenseLocation(11) = 0 Then
+                                        gva.OffenseLocation(11) = gva.PlayerWithBall
+                                        gva.BallPosition = 11
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 3 Then
+                                    If gva.OffenseLocation(6) = 0 Then
+                                        gva.OffenseLocation(6) = gva.PlayerWithBall
+                                        gva.BallPosition = 6
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 4 Then
+                                    If gva.OffenseLocation(7) = 0 Then
+                                        gva.OffenseLocation(7) = gva.PlayerWithBall
+                                        gva.BallPosition = 7
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 5 Then
+                                    If gva.OffenseLocation(14) = 0 Then
+                                        gva.OffenseLocation(14) = gva.PlayerWithBall
+                                        gva.BallPosition = 14
+                                        bVal = True
+                                    End If
+                                End If
+                            End While
+                        ElseIf gva.BallPosition Mod 2 = 1 Then
+                            '//If IsInbounds to left side
+                            gva.OffenseLocation(gva.BallPosition) = 0
+                            ' An odd spot picks among four spots: 7, 11, 9 and 14.
+                            While bVal = False
+                                Dim BP As Short = CShort(Int(4 * Rnd()) + 1)
+                                If BP = 1 Then
+                                    If gva.OffenseLocation(7) = 0 Then
+                                        gva.OffenseLocation(7) = gva.PlayerWithBall
+                                        gva.BallPosition = 7
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 2 Then
+                                    If gva.OffenseLocation(11) = 0 Then
+                                        gva.OffenseLocation(11) = gva.PlayerWithBall
+                                        gva.BallPosition = 11
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 3 Then
+                                    If gva.OffenseLocation(9) = 0 Then
+                                        gva.OffenseLocation(9) = gva.PlayerWithBall
+                                        gva.BallPosition = 9
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 4 Then
+                                    If gva.OffenseLocation(14) = 0 Then
+                                        gva.OffenseLocation(14) = gva.PlayerWithBall
+                                        gva.BallPosition = 14
+                                        bVal = True
+                                    End If
+
+                                End If
+                            End While
+                        Else
+                            '//If IsInbounds to right side
+                            gva.OffenseLocation(gva.BallPosition) = 0
+                            ' An even spot picks among 6, 10, 8 and 14. An inbound at 14 lands
+                            ' here, and since its spot was just cleared it can be drawn again.
+                            While bVal = False
+                                Dim BP As Short = CShort(Int(4 * Rnd()) + 1)
+                                If BP = 1 Then
+                                    If gva.OffenseLocation(6) = 0 Then
+                                        gva.OffenseLocation(6) = gva.PlayerWithBall
+                                        gva.BallPosition = 6
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 2 Then
+                                    If gva.OffenseLocation(10) = 0 Then
+                                        gva.OffenseLocation(10) = gva.PlayerWithBall
+                                        gva.BallPosition = 10
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 3 Then
+                                    If gva.OffenseLocation(8) = 0 Then
+                                        gva.OffenseLocation(8) = gva.PlayerWithBall
+                                        gva.BallPosition = 8
+                                        bVal = True
+                                    End If
+                                ElseIf BP = 4 Then
+                                    If gva.OffenseLocation(14) = 0 Then
+                                        gva.OffenseLocation(14) = gva.PlayerWithBall
+                                        gva.BallPosition = 14
+                                        bVal = True
+                                    End If
+
+                                End If
+                            End While
+                        End If
+                    End If
+                Else
+                    '// BALL HANDLER IS ON OFFENCE SIDE OF THE LANE
+                    If gvc.DefenseSet <> 2 Then
+                        ' With no recovering defender recorded, nobody helps on this side and the
+                        ' handler goes straight to 16.
+                        If gtq > 0 Then
+                            '//if Defense isn't on inbounds or time out ... then move on
+                            '//if defense recovers in fast break, they check ISOX
+                            Dim R As Short = CShort(Int(Rnd() * 100) + 1)
+                            ' The recovering defender wins on a roll of at most Rating_Defender
+                            ' minus 10. Example: a rating of 75 wins on 1 to 65, or 65 percent. A
+                            ' rating of 10 or less never wins.
+                            If R <= B6AAA(gva.Defenders, gtq).Rating_Defender - 10 Then
+                                '//if on play covered by defense, if defense wins ISOX then covers lane 16
+                                gva.DefenseLocation(gva.BallPosition) = 0
+                                gva.DefenseLocation(16) = gtq
+                                If gvc.PassedOffDrive = False Then
+                                    ' The helper goes to DefenseLocation2 because
+                                    ' DefenseLocation(16) now holds gtq, and writing there would
+                                    ' overwrite him.
+                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation2(16) = gva.DefenseLocation(15)
+                                        gva.DefenseLocation(15) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 15
+                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation2(16) = gva.DefenseLocation(12)
+                                        gva.DefenseLocation(12) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 12
+                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        gva.DefenseLocation2(16) = gva.DefenseLocation(13)
+                                        gva.DefenseLocation(13) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 13
+                                    End If
+                                End If
+                            Else
+                                '//defense fast break recovery fails the ISOX roll and ball handler has beaten it
+                                If gvc.PassedOffDrive = False Then
+                                    ' A helper already standing on the ball's spot is skipped, so
+                                    ' the defender on the ball is never the one pulled to 16.
+                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) And gva.BallPosition <> 15 Then
+                                        gva.DefenseLocation(16) = gva.DefenseLocation(15)
+                                        gva.DefenseLocation(15) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 15
+                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) And gva.BallPosition <> 12 Then
+                                        gva.DefenseLocation(16) = gva.DefenseLocation(12)
+                                        gva.DefenseLocation(12) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 12
+                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) And gva.BallPosition <> 13 Then
+                                        gva.DefenseLocation(16) = gva.DefenseLocation(13)
+                                        gva.DefenseLocation(13) = 0
+                                        CanMakeOffPass = True
+                                        Lane = 13
+                                    End If
+                                End If
+                            End If
+                        End If
+                    End If
+                    '// offense moves into low post
+                    gva.OffenseLocation(gva.BallPosition) = 0
+                    gva.OffenseLocation(16) = gva.PlayerWithBall
+                    gva.BallPosition = 16
+                End If
+
+                If gva.FoulOnPlay = False Then
+                    ' VB's Or does not short-circuit, so OffenseLocation(Lane) is read even when
+                    ' no helper moved and Lane is still 0; index 0 must stay valid. Any one of the
+                    ' four conditions forces a shot, including fewer than five seconds on the shot
+                    ' clock.
+                    If CanMakeOffPass = False Or B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Passing < 85 Or gva.OffenseLocation(Lane) = 0 Or gva.ShotClock < 5 Then
+                        '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
+                        B2AAA(1)
+                        gvc.PlayerDecision = "Shot"
+                        gvc.PlayFlag = "CarryOutAction"
+                        gtt = "HC"
+                        frmGameScreen.MoveTimer.Enabled = True
+                    Else
+                        Dim R As Short = CShort(Int(100 * Rnd()) + 1)
+                        If R <= Int(B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Passing / (B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Passing + B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Scoring) * 100) Then
+                            ' On a later call with this still True, each help-defense step is
+                            ' skipped. CanMakeOffPass then stays False and the drive ends in a
+                            ' shot, not a second pass.
+                            gvc.PassedOffDrive = True
+                            ' The target is whoever stands on the spot the helper vacated. The
+                            ' shot-or-pass test already required that spot to hold a player.
+                            gvc.PassTarget = gva.OffenseLocation(Lane)
+                            gvc.PlayerDecision = "Pass"
+                            gvc.PlayFlag = "CarryOutAction"
+                            gtt = "HC"
+                            frmGameScreen.MoveTimer.Enabled = True
+                        Else
+                            '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
+                            B2AAA(1)
+                            gvc.PlayerDecision = "Shot"
+                            gvc.PlayFlag = "CarryOutAction"
+                            gtt = "HC"
+                            frmGameScreen.MoveTimer.Enabled = True
+                        End If
+                    End If
+                Else
+                    ' A foul flagged during the drive ends it here with no shot or pass, and the
+                    ' possession continues.
+                    gxr()
+                    B1AAA()
+                    CheckForSubs()
+                    gvc.PlayFlag = "ContinuePossession"
+                End If
+
+                '//IF THERE'S A STEAL OR IF INTERCEPT > STEAL DO THIS
+
+            Else
+                Dim x As Short
+                gxr()
+
+                If gva.Quarter <= 2 Then
+                    '// dealing with the basket on the left
+                    If gva.Possession = 0 Then
+                        ' The ball image is drawn 18 pixels left or 30 pixels right of the
+                        ' holder's sprite and 8 pixels below its top. Team 0 uses gvf and team 1
+                        ' uses B7AAA, and the sides swap after the second quarter.
+                        frmGameScreen.imgBall.Left = gvf(gva.PlayerWithBall).Left - 18
+                        frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
+                    Else
+                        frmGameScreen.imgBall.Left = B7AAA(gva.PlayerWithBall).Left + 30
+                        frmGameScreen.imgBall.Top = B7AAA(gva.PlayerWithBall).Top + 8
+                    End If
+                Else
+                    '// dealing with the basket on the right
+                    If gva.Possession = 1 Then
+                        frmGameScreen.imgBall.Left = B7AAA(gva.PlayerWithBall).Left - 18
+                        frmGameScreen.imgBall.Top = B7AAA(gva.PlayerWithBall).Top + 8
+                    Else
+                        frmGameScreen.imgBall.Left = gvf(gva.PlayerWithBall).Left + 30
+                        frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
+                    End If
+                End If
+                B1AAA()
+                '//create x number to determine if fast break will occur
+                x = CShort(Int(100 * Rnd()) + 1)
+                '//DETERMINE IF OFFENSE IS ON FAST BREAK
+                If x >= 20 And (gva.BallPosition <= 3 Or gva.BallPosition = 6 Or gva.BallPosition = 7) Then
+                    '//FAST BREAK
+                    gvc.PlayFlag = "FastBreak"
+                Else
+                    ' A fast break needs x of 20 or more (81 of 100 rolls) and the ball at 3 or
+                    ' below, 6 or 7. Any other steal restarts the ball at pocket spot 1.
+                    gva.BallPosition = 1
+                    '//CONTINUE POSSESSION IN 1 VS 1 SITUATION
+                    gvc.PlayFlag = "ContinuePossession"
+                End If
+            End If
+            '// OFFENSE AND DEFENSIVE FOUL
+        Else
+            ' On a turnover with no foul, the ball goes to spot 0 and IsInbounds is cleared. If
+            ' both a foul and a turnover were flagged, neither branch runs and PlayFlag keeps its
+            ' prior value.
+            If gva.FoulOnPlay <> True And IsOffensiveTurnover = True Then
+                gxr()
+                B1AAA()
+                gva.IsInbounds = False
+                gva.BallPosition = 0
+                CheckForSubs()
+                gvc.PlayFlag = "ContinuePossession"
+            ElseIf gva.FoulOnPlay = True And IsOffensiveTurnover = False Then
+                ' The dead ball and substitutions come before the bonus check.
+                gva.IsDeadball = True
+                CheckForSubs()
+                ' Defenders 0 is checked against home team fouls and Defenders 1 against away team
+                ' fouls. Five or more gives two free throws; fewer just continues the possession.
+                If gva.Defenders = 0 And gva.TeamFoulsHome >= 5 Then
+                    gvc.IsShootingFoul = True
+                    gvc.FoulShotsLeft = 2
+                    gvc.PlayFlag = "ShootFreeThrow"
+                ElseIf gva.Defenders = 0 And gva.TeamFoulsHome < 5 Then
+                    gvc.PlayFlag = "ContinuePossession"
+                End If
+                If gva.Defenders = 1 And gva.TeamFoulsAway >= 5 Then
+                    gvc.IsShootingFoul = True
+                    gvc.FoulShotsLeft = 2
+                    gvc.PlayFlag = "ShootFreeThrow"
+                ElseIf gva.Defenders = 1 And gva.TeamFoulsAway < 5 Then
+                    gvc.PlayFlag = "ContinuePossession"
+                End If
+            End If
+        End If
+
+    End Sub
+
+
+#End Region
+
+End Class

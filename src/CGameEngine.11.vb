@@ -1,0 +1,234 @@
+Option Strict Off
+Option Explicit On
+
+Imports VB = Microsoft.VisualBasic
+Partial Public Class CGameEngine
+	
+	''' <summary>
+	''' Defender credited on a Block2 result.
+	''' </summary>
+	Private gtr As Short
+	
+
+	Private Sub gxj()
+		
+		Dim fGoals As Boolean
+		Dim lFound As Boolean
+		Dim lAmount As Short
+		Dim lCounter As Short
+		Dim lCounter2 As Short
+		Dim lSecondsOffClock As Short
+		Dim player As String
+		
+		' Cleared before GetShotResult, which may set it; every later branch reads it.
+		gva.FoulOnPlay = False
+		
+		fGoals = CheckForOffenseMistake
+		If Not fGoals Then
+			
+			player = GetShotResult
+			
+			' Clock runs before any stat is recorded, so fouled shots also use time.
+			If (gva.BallPosition >= 12) And (gva.BallPosition <> 14) Then
+				lSecondsOffClock = GetTimeOffClock(1, 2)
+			ElseIf gva.BallPosition < 6 Then 
+				lSecondsOffClock = GetTimeOffClock(2, 3)
+			Else
+				lSecondsOffClock = GetTimeOffClock(1, 3)
+			End If
+			
+			Call TakeTimeOff(lSecondsOffClock)
+			
+			'If FoulOnPlay remains FALSE then there is a shot
+			If (Not gva.FoulOnPlay) Or (gva.FoulOnPlay And (player = "2 Points" Or player = "3 Points")) Then
+				' The attempt counts unless a foul was called; a fouled shot that still went in
+				' counts as an attempt, so a fouled miss goes to free throws with no FGA.
+				C6AA1(gva.Possession, gva.PlayerWithBall).FGA = C6AA1(gva.Possession, gva.PlayerWithBall).FGA + 1
+				' Positions 12, 13 and 15 and up count as inside shots and 6 to 11 and 14 as jump
+				' shots. Positions 0 to 5 count as neither.
+				If ((gva.BallPosition = 12) Or (gva.BallPosition = 13) Or (gva.BallPosition >= 15)) Then
+					C6AA1(gva.Possession, gva.PlayerWithBall).FGIA = C6AA1(gva.Possession, gva.PlayerWithBall).FGIA + 1
+				ElseIf (gva.BallPosition > 5) And (gva.BallPosition <> 16) Then 
+					C6AA1(gva.Possession, gva.PlayerWithBall).FGJA = C6AA1(gva.Possession, gva.PlayerWithBall).FGJA + 1
+				End If
+				If gtq > 0 Then
+					C6AA1(gva.Defenders, gtq).ShotsFaced = C6AA1(gva.Defenders, gtq).ShotsFaced + 1
+				End If
+			End If
+			
+			If player = "2 Points" Then
+				
+				C6AA1(gva.Possession, gva.PlayerWithBall).FGM = C6AA1(gva.Possession, gva.PlayerWithBall).FGM + 1
+				C6AA1(gva.Possession, gva.PlayerWithBall).Points = C6AA1(gva.Possession, gva.PlayerWithBall).Points + 2
+				C6AA1(gva.Possession, gva.PotentialAssistBy).Assists = C6AA1(gva.Possession, gva.PotentialAssistBy).Assists + 1
+				If gva.Possession = 0 Then
+					gva.ScoreHome = gva.ScoreHome + 2
+				ElseIf gva.Possession = 1 Then 
+					gva.ScoreAway = gva.ScoreAway + 2
+				End If
+				
+				' Makes with at least 19 SecondsOff count as fast-break points.
+				If gva.SecondsOff >= 19 Then
+					guw(gva.Possession).FastBreakPoints = guw(gva.Possession).FastBreakPoints + 2
+				End If
+				Call gww(2)
+				'ShowPopUpStats
+				frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGM) & "/" & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGA) & " FG"
+				' Image.FromFile throws if the combined logo path does not exist.
+				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Possession).LogoPath)
+				frmGameScreen.PopupTimer.Enabled = True
+				
+			ElseIf player = "3 Points" Then 
+				C6AA1(gva.Possession, gva.PlayerWithBall).FGM = C6AA1(gva.Possession, gva.PlayerWithBall).FGM + 1
+				C6AA1(gva.Possession, gva.PlayerWithBall).FGA3 = C6AA1(gva.Possession, gva.PlayerWithBall).FGA3 + 1
+				C6AA1(gva.Possession, gva.PlayerWithBall).FGM3 = C6AA1(gva.Possession, gva.PlayerWithBall).FGM3 + 1
+				C6AA1(gva.Possession, gva.PlayerWithBall).Points = C6AA1(gva.Possession, gva.PlayerWithBall).Points + 3
+				C6AA1(gva.Possession, gva.PotentialAssistBy).Assists = C6AA1(gva.Possession, gva.PotentialAssistBy).Assists + 1
+				If gva.Possession = 0 Then
+					gva.ScoreHome = gva.ScoreHome + 3
+				ElseIf gva.Possession = 1 Then 
+					gva.ScoreAway = gva.ScoreAway + 3
+				End If
+				
+				If gva.SecondsOff >= 19 Then
+					guw(gva.Possession).FastBreakPoints = guw(gva.Possession).FastBreakPoints + 3
+				End If
+				Call gww(3)
+				'ShowPopUpStats
+				frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGM3) & "/" & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGA3) & " 3P"
+				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Possession).LogoPath)
+				frmGameScreen.PopupTimer.Enabled = True
+				
+			ElseIf (player = "Miss" Or player = "Block") And (gva.BallPosition <= 5) And (Not gva.FoulOnPlay) Then 
+				' Made threes add FGA3 whatever the position, but a miss or block counts toward
+				' FGA3 only from positions 0 to 5 and only without a foul.
+				C6AA1(gva.Possession, gva.PlayerWithBall).FGA3 = C6AA1(gva.Possession, gva.PlayerWithBall).FGA3 + 1
+			End If
+			
+			'Assign points for made baskets
+			lAmount = 0
+			If (player = "2 Points") Or (player = "3 Points") Then
+				If player = "2 Points" Then
+					lAmount = 2
+				Else
+					lAmount = 3
+				End If
+				If (gva.BallPosition = 12) Or (gva.BallPosition = 13) Or (gva.BallPosition >= 15) Then
+					C6AA1(gva.Possession, gva.PlayerWithBall).FGIM = C6AA1(gva.Possession, gva.PlayerWithBall).FGIM + 1
+				ElseIf (gva.BallPosition > 5) And (gva.BallPosition <> 16) Then 
+					C6AA1(gva.Possession, gva.PlayerWithBall).FGJM = C6AA1(gva.Possession, gva.PlayerWithBall).FGJM + 1
+				End If
+				If gtq > 0 Then
+					C6AA1(gva.Defenders, gtq).PointsAllowed = C6AA1(gva.Defenders, gtq).PointsAllowed + lAmount
+				End If
+			End If
+			
+			' Plus/minus, e.g. a three adds 3 to each of the five scorers' OnFloor and takes 3
+			' from each of the five defenders.
+			If lAmount > 0 Then
+				'Add the points to the floor stat of all on floor for scoring team
+				For lCounter = 1 To 5
+					C6AA1(gva.Possession, lCounter).OnFloor = C6AA1(gva.Possession, lCounter).OnFloor + lAmount
+					'And take away [points,oncourt] for opp team
+					C6AA1(gva.Defenders, lCounter).OnFloor = C6AA1(gva.Defenders, lCounter).OnFloor - lAmount
+				Next 
+				
+				' Bench players whose PlayerID does not match any of the five on floor get the
+				' same amount in OffFloor. lFound must be reset before each team's search.
+				For lCounter = 1 To 12 'guPlayersPerBench
+					lFound = False
+					'Add the points to the off floor stat of the scoring team
+					For lCounter2 = 1 To 5
+						If gux(gva.Possession, lCounter).PlayerID = B6AAA(gva.Possession, lCounter2).PlayerID Then
+							lFound = True
+						End If
+					Next 
+					If Not lFound Then
+						gvb(gva.Possession, lCounter).OffFloor = gvb(gva.Possession, lCounter).OffFloor + lAmount
+					End If
+					
+					lFound = False
+					'Take away the points from the off floor stat of the opp team
+					For lCounter2 = 1 To 5
+						If gux(gva.Defenders, lCounter).PlayerID = B6AAA(gva.Defenders, lCounter2).PlayerID Then
+							lFound = True
+						End If
+					Next 
+					If Not lFound Then
+						gvb(gva.Defenders, lCounter).OffFloor = gvb(gva.Defenders, lCounter).OffFloor - lAmount
+					End If
+				Next 
+				
+			End If
+			
+			'add blocks
+			If (player = "Block") And (Not gva.FoulOnPlay) Then
+				C6AA1(gva.Defenders, gtq).Blocks = C6AA1(gva.Defenders, gtq).Blocks + 1
+				frmGameScreen.labPopUp1.Text = B6AAA(gva.Defenders, gtq).PlayerName & " (" & guw(gva.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(gva.Defenders, gtq).Blocks) & " BLKS"
+				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Defenders).LogoPath)
+				frmGameScreen.PopupTimer.Enabled = True
+			ElseIf (player = "Block2") And (Not gva.FoulOnPlay) Then 
+				C6AA1(gva.Defenders, gtr).Blocks = C6AA1(gva.Defenders, gtr).Blocks + 1
+				frmGameScreen.labPopUp1.Text = B6AAA(gva.Defenders, gtr).PlayerName & " (" & guw(gva.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(gva.Defenders, gtr).Blocks) & " BLKS"
+				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Defenders).LogoPath)
+				frmGameScreen.PopupTimer.Enabled = True
+			End If
+			
+			gvc.PlayResult = player
+			
+			If player = "2 Points" Then
+				Call gxs("Made2")
+			ElseIf player = "3 Points" Then 
+				Call gxs("Made3")
+			ElseIf player = "Miss" Then 
+				Call gxs("Missed")
+			ElseIf player = "Block" Then 
+				Call gxs("Blocked")
+			ElseIf player = "Block2" Then
+				Call gxs("Blocked2")
+			End If
+			
+			gvc.PlayStage = gvc.PlayStage + 1
+			' Only a plain Miss starts MoveTimer; blocked shots go to the rebound without setting
+			' gtt.
+			If ((player = "Block") Or (player = "Block2") Or (player = "Miss")) And (Not gva.FoulOnPlay) Then
+				gvc.PlayFlag = "ReboundBall"
+				If player = "Miss" Then
+					gtt = "ShotMiss"
+					frmGameScreen.MoveTimer.Enabled = True
+				End If
+			ElseIf gva.FoulOnPlay Then 
+				' Subs are checked before free throws are set up. A made fouled shot uses the
+				' ShotMake2 move.
+				CheckForSubs() '3-7-02
+				gvc.PlayFlag = "ShootFreeThrow"
+				If player = "Miss" Then
+					gtt = "ShotMiss"
+					frmGameScreen.MoveTimer.Enabled = True
+				ElseIf (player = "2 Points") Or (player = "3 Points") Then 
+					gtt = "ShotMake2"
+					frmGameScreen.MoveTimer.Enabled = True
+				End If
+			Else 'Scored basket, ContinuePossession
+				' BasketScored is set before B1AAA runs.
+				gva.BasketScored = True
+				Call B1AAA()
+				gvc.PlayFlag = "ContinuePossession"
+				gtt = "ShotMake"
+				frmGameScreen.MoveTimer.Enabled = True
+			End If
+			
+		Else 'Turnover because of offense mistake
+			
+			' Turnover path: the ball is reset to position 0 out of bounds, and no clock comes off
+			' here.
+			Call gxr()
+			Call B1AAA()
+			gva.IsInbounds = False
+			gva.BallPosition = 0
+			Call CheckForSubs()
+			gvc.PlayFlag = "ContinuePossession"
+		End If
+		
+	End Sub
+End Class

@@ -1,0 +1,517 @@
+Option Strict Off
+Option Explicit On
+
+Imports DAO
+Partial Public Class CGameEngine
+	
+	Dim gtw As String
+	
+	Dim gwa() As System.Windows.Forms.TextBox
+	Dim gwb() As System.Windows.Forms.TextBox
+
+    ''' <summary>
+    ''' Resolves a missed shot. Weights each player on the floor by rebounding rating and spot,
+    ''' draws the rebounding team, then the player. Then it credits the stat, runs the clock and
+    ''' sets the next play. Some misses end as a team rebound with a dead ball instead.
+    ''' </summary>
+    Private Sub gxk()
+        Dim pick As Short
+        Dim homeReb() As Short
+        Dim awayReb() As Short
+        Dim loc As Short
+        ' Index 0 is never used. Slots 1 to 5 hold each player's weight, and a player found at no
+        ' counted spot keeps 0.
+        ReDim homeReb(5)
+        ReDim awayReb(5)
+        Dim idx As Short
+        Dim homeTotal As Short
+        Dim roll As Short
+        Dim total As Short
+        Dim chance As Short
+        Dim awayTotal As Short
+        Dim teamRebound As Boolean
+        Dim shotRoll As Short
+        Dim timeOff As Short
+        homeTotal = 0
+        awayTotal = 0
+        For idx = 1 To 5
+            homeReb(idx) = 0
+            awayReb(idx) = 0
+        Next idx
+        total = 0
+        roll = 0
+        ' A rebound follows a miss, so no made basket or pending assist may carry into the next
+        ' play.
+        gva.BasketScored = False
+        gva.PotentialAssistBy = 0
+        Dim rebTeam As String
+        rebTeam = ""
+        Dim rebType As String
+        rebType = ""
+        Dim teamRebPlay As String
+        teamRebPlay = ""
+        For idx = 1 To 5
+            ' Home has the ball here. Home weights use offensive ratings and away weights use
+            ' defensive ratings. The Possession = 1 branch below mirrors this with the teams
+            ' swapped.
+            If gva.Possession = 0 Then
+                ' Ball at 12, 13, 15 or 16: only players at those spots count. Spot 14 is left out
+                ' on both sides.
+                If (gva.BallPosition >= 12) And (gva.BallPosition <> 14) Then
+                    For loc = 1 To 16
+                        If gva.OffenseLocation(loc) = idx Then
+                            If (loc = 12) Or (loc = 13) Or (loc > 14) Then
+                                ' Offensive ratings are divided by 2.5 and truncated, while
+                                ' defensive ratings are taken whole. OReb 50 gives weight 20
+                                ' against DReb 50 giving 50, so the defense is favoured.
+                                homeReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                            Else
+                                homeReb(idx) = 0
+                            End If
+                            ' Setting the loop variable to 16 ends the scan after this player's
+                            ' first listed spot. For defenders, a match in DefenseLocation or
+                            ' DefenseLocation2 ends it the same way.
+                            loc = 16
+                        End If
+                    Next loc
+                    For loc = 1 To 16
+                        If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                            If (loc = 12) Or (loc = 13) Or (loc > 14) Then
+                                awayReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                            Else
+                                awayReb(idx) = 0
+                            End If
+                            loc = 16
+                        End If
+                    Next loc
+                Else
+                    ' Ball at 10, 11 or 14: offense counts at 12 and up except 14, while defense
+                    ' counts at 12 and up including 14.
+                    If gva.BallPosition >= 10 Then
+                        For loc = 1 To 16
+                            If gva.OffenseLocation(loc) = idx Then
+                                If (loc >= 12) And (loc <> 14) Then
+                                    homeReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                Else
+                                    homeReb(idx) = 0
+                                End If
+                                loc = 16
+                            End If
+                        Next loc
+                        For loc = 1 To 16
+                            If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                                If loc >= 12 Then
+                                    awayReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                Else
+                                    awayReb(idx) = 0
+                                End If
+                                loc = 16
+                            End If
+                        Next loc
+                    Else
+                        ' Ball at 6 to 9: anyone beyond spot 5 counts.
+                        If gva.BallPosition > 5 Then
+                            For loc = 1 To 16
+                                If gva.OffenseLocation(loc) = idx Then
+                                    If loc > 5 Then
+                                        homeReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                    Else
+                                        homeReb(idx) = 0
+                                    End If
+                                    loc = 16
+                                End If
+                            Next loc
+                            For loc = 1 To 16
+                                If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                                    If loc > 5 Then
+                                        awayReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                    Else
+                                        awayReb(idx) = 0
+                                    End If
+                                    loc = 16
+                                End If
+                            Next loc
+                        Else
+                            ' Ball at 5 or below: offense still needs a spot beyond 5, but every
+                            ' defender counts wherever they stand.
+                            For loc = 1 To 16
+                                If gva.OffenseLocation(loc) = idx Then
+                                    If loc > 5 Then
+                                        homeReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                    Else
+                                        homeReb(idx) = 0
+                                    End If
+                                    loc = 16
+                                End If
+                            Next loc
+                            For loc = 1 To 16
+                                If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                                    awayReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                    loc = 16
+                                End If
+                            Next loc
+                        End If
+                    End If
+                End If
+            ElseIf gva.Possession = 1 Then
+                If (gva.BallPosition >= 12) And (gva.BallPosition <> 14) Then
+                    For loc = 1 To 16
+                        If gva.OffenseLocation(loc) = idx Then
+                            If (loc = 12) Or (loc = 13) Or (loc >= 14) Then
+                                awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                            Else
+                                awayReb(idx) = 0
+                            End If
+                            loc = 16
+                        End If
+                    Next loc
+                    For loc = 1 To 16
+                        If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                            If (loc = 12) Or (loc = 13) Or (loc >= 14) Then
+                                homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                            Else
+                                homeReb(idx) = 0
+                            End If
+                            loc = 16
+                        End If
+                    Next loc
+                Else
+                    If gva.BallPosition >= 10 Then
+                        For loc = 1 To 16
+                            If gva.OffenseLocation(loc) = idx Then
+                                If (loc >= 12) And (loc <> 14) Then
+                                    awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                Else
+                                    awayReb(idx) = 0
+                                End If
+                                loc = 16
+                            End If
+                        Next loc
+                        For loc = 1 To 16
+                            If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                                If loc >= 12 Then
+                                    homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                Else
+                                    homeReb(idx) = 0
+                                End If
+                                loc = 16
+                            End If
+                        Next loc
+                    Else
+                        If gva.BallPosition > 5 Then
+                            For loc = 1 To 16
+                                If gva.OffenseLocation(loc) = idx Then
+                                    If loc > 5 Then
+                                        awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                    Else
+                                        awayReb(idx) = 0
+                                    End If
+                                    loc = 16
+                                End If
+                            Next loc
+                            For loc = 1 To 16
+                                If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                                    If loc > 5 Then
+                                        homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                    Else
+                                        homeReb(idx) = 0
+                                    End If
+                                    loc = 16
+                                End If
+                            Next loc
+                        Else
+                            For loc = 1 To 16
+                                If gva.OffenseLocation(loc) = idx Then
+                                    If loc > 5 Then
+                                        awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                    Else
+                                        awayReb(idx) = 0
+                                    End If
+                                    loc = 16
+                                End If
+                            Next loc
+                            For loc = 1 To 16
+                                If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                                    homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                    loc = 16
+                                End If
+                            Next loc
+                        End If
+                    End If
+                End If
+            End If
+        Next idx
+        ' Totals are Short, so CShort throws OverflowException if a sum passes 32767.
+        For idx = 1 To 5
+            homeTotal = CShort(homeTotal + homeReb(idx))
+            awayTotal = CShort(awayTotal + awayReb(idx))
+        Next idx
+        ' Team text values from gwa and gwb tilt the totals. A defensive edge adds diff/100 of the
+        ' defense total, and an offensive edge adds diff/60 of the offense total. Defense total
+        ' 200 with edge 3 becomes 206; offense total 80 with edge 3 becomes 84. Non-numeric text
+        ' reads as 0 through Val.
+        If gva.Possession = 0 Then
+            If Val(gwb(1).Text) > Val(gwa(0).Text) Then
+                awayTotal = CShort(System.Math.Round(awayTotal + Int(awayTotal * ((Val(gwb(1).Text) - Val(gwa(0).Text)) / 100))))
+            ElseIf Val(gwa(0).Text) > Val(gwb(1).Text) Then
+                homeTotal = CShort(System.Math.Round(homeTotal + Int(homeTotal * ((Val(gwa(0).Text) - Val(gwb(1).Text)) / 60))))
+            End If
+        Else
+            If Val(gwb(0).Text) > Val(gwa(1).Text) Then
+                homeTotal = CShort(System.Math.Round(homeTotal + Int(homeTotal * ((Val(gwb(0).Text) - Val(gwa(1).Text)) / 100))))
+            ElseIf Val(gwa(1).Text) > Val(gwb(0).Text) Then
+                awayTotal = CShort(System.Math.Round(awayTotal + Int(awayTotal * ((Val(gwa(1).Text) - Val(gwb(0).Text)) / 60))))
+            End If
+        End If
+        total = CShort(homeTotal + awayTotal)
+        ' Rnd is in [0,1), so roll runs from 1 to total. Rolls up to homeTotal go to home and the
+        ' rest to away. If every weight is 0, roll is 1 and the ball goes to the away team.
+        roll = CShort(System.Math.Round(Int(total * Rnd()) + 1))
+        If roll <= homeTotal Then
+            rebTeam = "Home"
+            If gva.Possession = 0 Then
+                rebType = "Offensive"
+            Else
+                rebType = "Defensive"
+            End If
+        ElseIf roll > homeTotal Then
+            rebTeam = "Away"
+            If gva.Possession = 1 Then
+                rebType = "Offensive"
+            Else
+                rebType = "Defensive"
+            End If
+        End If
+        If rebTeam = "Home" Then
+            ' Cumulative draw: player 1 owns 1..homeReb(1), player 2 the next homeReb(2) values,
+            ' and so on. Anything past player 4's range goes to player 5.
+            pick = CShort(System.Math.Round(Int(homeTotal * Rnd()) + 1))
+            If pick <= homeReb(1) Then
+                gva.PlayerWithBall = 1
+            ElseIf (pick > homeReb(1)) And (pick <= homeReb(1) + homeReb(2)) Then
+                gva.PlayerWithBall = 2
+            ElseIf (pick > homeReb(1) + homeReb(2)) And (pick <= homeReb(1) + homeReb(2) + homeReb(3)) Then
+                gva.PlayerWithBall = 3
+            ElseIf (pick > homeReb(1) + homeReb(2) + homeReb(3)) And (pick <= homeReb(1) + homeReb(2) + homeReb(3) + homeReb(4)) Then
+                gva.PlayerWithBall = 4
+            Else
+                gva.PlayerWithBall = 5
+            End If
+        ElseIf rebTeam = "Away" Then
+            pick = CShort(System.Math.Round(Int(awayTotal * Rnd()) + 1))
+            If pick <= awayReb(1) Then
+                gva.PlayerWithBall = 1
+            ElseIf (pick > awayReb(1)) And (pick <= awayReb(1) + awayReb(2)) Then
+                gva.PlayerWithBall = 2
+            ElseIf (pick > awayReb(1) + awayReb(2)) And (pick <= awayReb(1) + awayReb(2) + awayReb(3)) Then
+                gva.PlayerWithBall = 3
+            ElseIf (pick > awayReb(1) + awayReb(2) + awayReb(3)) And (pick <= awayReb(1) + awayReb(2) + awayReb(3) + awayReb(4)) Then
+                gva.PlayerWithBall = 4
+            Else
+                gva.PlayerWithBall = 5
+            End If
+        End If
+        ' The ball moves to the rebounder's spot. If the rebounder appears at several spots the
+        ' last one wins, and if at none the position is left as it was.
+        For idx = 1 To 16
+            If rebType = "Offensive" Then
+                If gva.OffenseLocation(idx) = gva.PlayerWithBall Then gva.BallPosition = idx
+            Else
+                If (gva.DefenseLocation(idx) = gva.PlayerWithBall) Or (gva.DefenseLocation2(idx) = gva.PlayerWithBall) Then gva.BallPosition = idx
+            End If
+        Next idx
+        teamRebound = False
+        ' Team rebound odds: 15% near the basket (12, 13, 15, 16) and 2% elsewhere on a defensive
+        ' board. An offensive board gets 15% near the basket and none elsewhere. Each chance is a
+        ' roll of 1 to 100.
+        If rebType = "Defensive" And gva.BallPosition >= 12 And (gva.BallPosition <> 14) Then
+            chance = CShort(System.Math.Round(Int(Rnd() * 100) + 1))
+            If chance <= 15 Then
+                teamRebound = True
+                teamRebPlay = "TeamReb1"
+            End If
+        ElseIf rebType = "Defensive" Then
+            chance = CShort(System.Math.Round(Int(Rnd() * 100) + 1))
+            If chance <= 2 Then
+                teamRebound = True
+                teamRebPlay = "TeamReb2"
+            End If
+        ElseIf rebType = "Offensive" And gva.BallPosition >= 12 And (gva.BallPosition <> 14) Then
+            chance = CShort(System.Math.Round(Int(Rnd() * 100) + 1))
+            If chance <= 15 Then
+                teamRebound = True
+                teamRebPlay = "TeamReb3"
+            End If
+        End If
+        ' The clock runs for every outcome, including team rebounds, before any branch below.
+        timeOff = GetTimeOffClock(2, 3)
+        TakeTimeOff(timeOff)
+        If teamRebound = False Then
+            ' A player is credited only when no foul was on the play, or when the miss was a free
+            ' throw. Team rebounds never credit a player.
+            If gva.FoulOnPlay = False Or (gvc.PlayResult = "FT Miss" And gva.FoulOnPlay = True) Then
+                If rebTeam = "Home" And rebType = "Defensive" Then
+                    C6AA1(0, gva.PlayerWithBall).DRebs = CShort(C6AA1(0, gva.PlayerWithBall).DRebs + 1)
+                ElseIf rebTeam = "Home" And rebType = "Offensive" Then
+                    C6AA1(0, gva.PlayerWithBall).ORebs = CShort(C6AA1(0, gva.PlayerWithBall).ORebs + 1)
+                ElseIf rebTeam = "Away" And rebType = "Defensive" Then
+                    C6AA1(1, gva.PlayerWithBall).DRebs = CShort(C6AA1(1, gva.PlayerWithBall).DRebs + 1)
+                ElseIf rebTeam = "Away" And rebType = "Offensive" Then
+                    C6AA1(1, gva.PlayerWithBall).ORebs = CShort(C6AA1(1, gva.PlayerWithBall).ORebs + 1)
+                End If
+            End If
+            ' After a block ("Block" or "Block2"), C1AA1 runs only when the defense recovers.
+            ' Otherwise it runs on every player rebound.
+            If (gtw = "Block") Or (gtw = "Block2") Then
+                If rebType = "Defensive" Then
+                    C1AA1()
+                End If
+            Else
+                C1AA1()
+            End If
+            gva.FoulOnPlay = False
+            If rebType = "Defensive" Then
+                ' B1AAA runs before gxs and the popup, both of which read gva.Possession. Keep
+                ' this order.
+                B1AAA()
+                gvc.PlayFlag = "ContinuePossession"
+                gxs("DefRebound")
+                ' Only "Block" hides the popup, and "Block2" still shows it.
+                If gtw <> "Block" Then
+                    ' + binds tighter than &, so the popup shows the sum of DRebs and ORebs. For
+                    ' example, 4 defensive and 2 offensive show "6 REB".
+                    frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & C6AA1(gva.Possession, gva.PlayerWithBall).DRebs + C6AA1(gva.Possession, gva.PlayerWithBall).ORebs & " REB"
+                    ' Image.FromFile throws if the logo file is missing.
+                    frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(gva.Possession).LogoPath)
+                    frmGameScreen.PopupTimer.Enabled = True
+                End If
+                gtt = "DefReb"
+                ' gtt is set before MoveTimer is enabled so the move step sees the new state.
+                frmGameScreen.MoveTimer.Enabled = True
+            Else
+                ' With DefenseSet = 1, each defender is put back on the spot of the man they
+                ' guard. The second defense layer is then cleared.
+                If gvc.DefenseSet = 1 Then
+                    For idx = 1 To 16
+                        If gva.OffenseLocation(idx) > 0 Then
+                            gva.DefenseLocation(idx) = B6AAA(gva.Possession, gva.OffenseLocation(idx)).DefendedBy
+                        End If
+                    Next idx
+                    For idx = 1 To 16
+                        gva.DefenseLocation2(idx) = 0
+                    Next idx
+                    If gva.BallPosition >= 10 Then
+                        ' Runs from 9 down to 2 so a player pushed forward to idx+4 is not moved a
+                        ' second time in the same pass. Each occupied spot tries idx+4, then 15,
+                        ' then 14, taking the first free one. The move happens when a 1 to 10 roll
+                        ' is at or below the team's gwa (offense) or gwb (defense) value.
+                        For idx = 9 To 2 Step -1
+                            If gva.OffenseLocation(idx) > 0 Then
+                                If gva.OffenseLocation(idx + 4) = 0 Then
+                                    chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
+                                    If chance <= Val(gwa(gva.Possession).Text) Then
+                                        gva.OffenseLocation(idx + 4) = gva.OffenseLocation(idx)
+                                        gva.OffenseLocation(idx) = 0
+                                    End If
+                                Else
+                                    If gva.OffenseLocation(15) = 0 Then
+                                        chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
+                                        If chance <= Val(gwa(gva.Possession).Text) Then
+                                            gva.OffenseLocation(15) = gva.OffenseLocation(idx)
+                                            gva.OffenseLocation(idx) = 0
+                                        End If
+                                    Else
+                                        If gva.OffenseLocation(14) = 0 Then
+                                            chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
+                                            If chance <= Val(gwa(gva.Possession).Text) Then
+                                                gva.OffenseLocation(14) = gva.OffenseLocation(idx)
+                                                gva.OffenseLocation(idx) = 0
+                                            End If
+                                        End If
+                                    End If
+                                End If
+                            End If
+                            If gva.DefenseLocation(idx) > 0 Then
+                                If gva.DefenseLocation(idx + 4) = 0 Then
+                                    chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
+                                    If chance <= Val(gwb(gva.Defenders).Text) Then
+                                        gva.DefenseLocation(idx + 4) = gva.DefenseLocation(idx)
+                                        gva.DefenseLocation(idx) = 0
+                                    End If
+                                Else
+                                    If gva.DefenseLocation(15) = 0 Then
+                                        chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
+                                        If chance <= Val(gwb(gva.Defenders).Text) Then
+                                            gva.DefenseLocation(15) = gva.DefenseLocation(idx)
+                                            gva.DefenseLocation(idx) = 0
+                                        End If
+                                    Else
+                                        If gva.DefenseLocation(14) = 0 Then
+                                            chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
+                                            If chance <= Val(gwb(gva.Defenders).Text) Then
+                                                gva.DefenseLocation(14) = gva.DefenseLocation(idx)
+                                                gva.DefenseLocation(idx) = 0
+                                            End If
+                                        End If
+                                    End If
+                                End If
+                            End If
+                        Next idx
+                    End If
+                End If
+                ' Putback: at spots 12, 13, 15 or 16, a roll of 10 or more out of 100 (91%) turns
+                ' straight into a shot. Otherwise the possession is reset.
+                If gva.BallPosition = 12 Or gva.BallPosition = 13 Or gva.BallPosition >= 15 Then
+                    shotRoll = CShort(System.Math.Round(Int(100 * Rnd()) + 1))
+                    If shotRoll >= 10 Then
+                        gvc.PlayerDecision = "Shot"
+                        gvc.PlayFlag = "CarryOutAction"
+                    Else
+                        gvc.PlayFlag = "ContinuePossession"
+                    End If
+                Else
+                    gvc.PlayFlag = "ContinuePossession"
+                End If
+                ' Marks the possession as a second chance and counts a touch for the rebounder.
+                gvc.SecondChance = True
+                C6AA1(gva.Possession, gva.PlayerWithBall).Touches = CShort(C6AA1(gva.Possession, gva.PlayerWithBall).Touches + 1)
+                gxs("OffRebound")
+                If gtw <> "Block" Then
+                    frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & C6AA1(gva.Possession, gva.PlayerWithBall).DRebs + C6AA1(gva.Possession, gva.PlayerWithBall).ORebs & " REB"
+                    frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(gva.Possession).LogoPath)
+                    frmGameScreen.PopupTimer.Enabled = True
+                End If
+                gtt = "HC"
+                frmGameScreen.MoveTimer.Enabled = True
+            End If
+        Else
+            ' TeamReb3 is an offensive team rebound. The ball is restarted at spot 1 without C1AA1
+            ' or B1AAA.
+            If teamRebPlay = "TeamReb3" Then
+                gva.FoulOnPlay = False
+                gva.IsDeadball = True
+                gva.BallPosition = 1
+                gxs(teamRebPlay)
+                gva.IsInbounds = False
+                CheckForSubs()
+                gvc.PlayFlag = "ContinuePossession"
+                gtt = "ShotOB"
+                frmGameScreen.MoveTimer.Enabled = True
+            Else
+                ' Defensive team rebounds, from TeamReb1 or TeamReb2, run C1AA1 and B1AAA and
+                ' restart the ball at spot 0.
+                C1AA1()
+                gva.FoulOnPlay = False
+                gva.IsDeadball = True
+                B1AAA()
+                gva.BallPosition = 0
+                gxs(teamRebPlay)
+                gva.IsInbounds = False
+                CheckForSubs()
+                gvc.PlayFlag = "ContinuePossession"
+                gtt = "ShotOB"
+                frmGameScreen.MoveTimer.Enabled = True
+            End If
+        End If
+    End Sub
+End Class

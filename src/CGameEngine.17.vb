@@ -1,0 +1,572 @@
+Partial Public Class CGameEngine
+
+    ''' <summary>
+    ''' When the ball handler is marked Doubled = 1, moves one defender from a nearby
+    ''' DefenseLocation slot into DefenseLocation2 at the ball's position.
+    ''' </summary>
+    Private Sub ApplyDoubleTeam()
+        If B6AAA(gva.Possession, gva.PlayerWithBall).Doubled = 1 Then
+            ' Positions 1 and 16 or above never draw a double team.
+            If gva.BallPosition > 1 And gva.BallPosition < 16 Then
+                If gva.BallPosition = 2 Then
+                    If gva.DefenseLocation(1) > 0 Then
+                        ' A value above 0 marks an occupied slot; the source is zeroed so the
+                        ' defender is held only in DefenseLocation2.
+                        gva.DefenseLocation2(2) = gva.DefenseLocation(1)
+                        gva.DefenseLocation(1) = 0
+                    End If
+                ElseIf gva.BallPosition = 3 Then
+                    If gva.DefenseLocation(1) > 0 Then
+                        gva.DefenseLocation2(3) = gva.DefenseLocation(1)
+                        gva.DefenseLocation(1) = 0
+                    End If
+                ElseIf gva.BallPosition = 4 Then
+                    If gva.DefenseLocation(2) > 0 Then
+                        gva.DefenseLocation2(4) = gva.DefenseLocation(2)
+                        gva.DefenseLocation(2) = 0
+                    End If
+                ElseIf gva.BallPosition = 5 Then
+                    If gva.DefenseLocation(3) > 0 Then
+                        gva.DefenseLocation2(5) = gva.DefenseLocation(3)
+                        gva.DefenseLocation(3) = 0
+                    End If
+                ElseIf gva.BallPosition = 6 Then
+                    ' Where several source slots are listed, the first occupied one in this
+                    ' order is taken and the rest stay put. If none is occupied, nothing
+                    ' changes.
+                    If gva.DefenseLocation(10) > 0 Then
+                        gva.DefenseLocation2(6) = gva.DefenseLocation(10)
+                        gva.DefenseLocation(10) = 0
+                    ElseIf gva.DefenseLocation(2) > 0 Then
+                        gva.DefenseLocation2(6) = gva.DefenseLocation(2)
+                        gva.DefenseLocation(2) = 0
+                    End If
+                ElseIf gva.BallPosition = 7 Then
+                    If gva.DefenseLocation(11) > 0 Then
+                        gva.DefenseLocation2(7) = gva.DefenseLocation(11)
+                        gva.DefenseLocation(11) = 0
+                    ElseIf gva.DefenseLocation(3) > 0 Then
+                        gva.DefenseLocation2(7) = gva.DefenseLocation(3)
+                        gva.DefenseLocation(3) = 0
+                    End If
+                ElseIf gva.BallPosition = 8 Then
+                    If gva.DefenseLocation(4) > 0 Then
+                        gva.DefenseLocation2(8) = gva.DefenseLocation(4)
+                        gva.DefenseLocation(4) = 0
+                    ElseIf gva.DefenseLocation(6) > 0 Then
+                        gva.DefenseLocation2(8) = gva.DefenseLocation(6)
+                        gva.DefenseLocation(6) = 0
+                    End If
+                ElseIf gva.BallPosition = 9 Then
+                    If gva.DefenseLocation(5) > 0 Then
+                        gva.DefenseLocation2(9) = gva.DefenseLocation(5)
+                        gva.DefenseLocation(5) = 0
+                    ElseIf gva.DefenseLocation(7) > 0 Then
+                        gva.DefenseLocation2(9) = gva.DefenseLocation(7)
+                        gva.DefenseLocation(7) = 0
+                    End If
+                ElseIf gva.BallPosition = 10 Then
+                    If gva.DefenseLocation(14) > 0 Then
+                        gva.DefenseLocation2(10) = gva.DefenseLocation(14)
+                        gva.DefenseLocation(14) = 0
+                    ElseIf gva.DefenseLocation(6) > 0 Then
+                        gva.DefenseLocation2(10) = gva.DefenseLocation(6)
+                        gva.DefenseLocation(6) = 0
+                    End If
+                ElseIf gva.BallPosition = 11 Then
+                    If gva.DefenseLocation(14) > 0 Then
+                        gva.DefenseLocation2(11) = gva.DefenseLocation(14)
+                        gva.DefenseLocation(14) = 0
+                    ElseIf gva.DefenseLocation(7) > 0 Then
+                        gva.DefenseLocation2(11) = gva.DefenseLocation(7)
+                        gva.DefenseLocation(7) = 0
+                    End If
+                ElseIf gva.BallPosition = 12 Then
+                    If gva.DefenseLocation(6) > 0 Then
+                        gva.DefenseLocation2(12) = gva.DefenseLocation(6)
+                        gva.DefenseLocation(6) = 0
+                    ElseIf gva.DefenseLocation(8) > 0 Then
+                        gva.DefenseLocation2(12) = gva.DefenseLocation(8)
+                        gva.DefenseLocation(8) = 0
+                    ElseIf gva.DefenseLocation(15) > 0 Then
+                        gva.DefenseLocation2(12) = gva.DefenseLocation(15)
+                        gva.DefenseLocation(15) = 0
+                    End If
+                ElseIf gva.BallPosition = 13 Then
+                    If gva.DefenseLocation(7) > 0 Then
+                        gva.DefenseLocation2(13) = gva.DefenseLocation(7)
+                        gva.DefenseLocation(7) = 0
+                    ElseIf gva.DefenseLocation(9) > 0 Then
+                        gva.DefenseLocation2(13) = gva.DefenseLocation(9)
+                        gva.DefenseLocation(9) = 0
+                    ElseIf gva.DefenseLocation(15) > 0 Then
+                        gva.DefenseLocation2(13) = gva.DefenseLocation(15)
+                        gva.DefenseLocation(15) = 0
+                    End If
+                ElseIf gva.BallPosition = 14 Then
+                    If gva.DefenseLocation(11) > 0 Then
+                        gva.DefenseLocation2(14) = gva.DefenseLocation(11)
+                        gva.DefenseLocation(11) = 0
+                    ElseIf gva.DefenseLocation(10) > 0 Then
+                        gva.DefenseLocation2(14) = gva.DefenseLocation(10)
+                        gva.DefenseLocation(10) = 0
+                    ElseIf gva.DefenseLocation(1) > 0 Then
+                        gva.DefenseLocation2(14) = gva.DefenseLocation(1)
+                        gva.DefenseLocation(1) = 0
+                    End If
+                ElseIf gva.BallPosition = 15 Then
+                    If gva.DefenseLocation(11) > 0 Then
+                        gva.DefenseLocation2(15) = gva.DefenseLocation(11)
+                        gva.DefenseLocation(11) = 0
+                    ElseIf gva.DefenseLocation(10) > 0 Then
+                        gva.DefenseLocation2(15) = gva.DefenseLocation(10)
+                        gva.DefenseLocation(10) = 0
+                    ElseIf gva.DefenseLocation(14) > 0 Then
+                        gva.DefenseLocation2(15) = gva.DefenseLocation(14)
+                        gva.DefenseLocation(14) = 0
+                    End If
+                End If
+            End If
+        End If
+    End Sub
+
+    '*****************************
+    '****END POSSESSION ENERGY****
+    Private Sub EndPossessionEnergy()
+        Dim BBB1, AAA1 As Short
+
+        For BBB1 = 0 To 1
+            ' The team with the ball, and the defending team while DefensePressure is below 4,
+            ' use the low factors 1.1 and 1.15. A defense at pressure 4 or more falls to the
+            ' else branch and drains at 1.6 and 1.65.
+            If gva.Possession = BBB1 Or (gva.Defenders = BBB1 And gvc.DefensePressure < 4) Then
+                For AAA1 = 1 To 5
+                    ' Slot 5 drains a little faster than slots 1 to 4: 1.15 against 1.1 here,
+                    ' and 1.65 against 1.6 below.
+                    If AAA1 < 5 Then
+                        ' Drain is 9 * (0.075 - energy * endurance / 150000) * factor. With
+                        ' energy 80 and endurance 75 the product is 6000, giving 9 * 0.035 *
+                        ' 1.1 = 0.3465. Once energy * endurance passes 11250 the bracket turns
+                        ' negative and this line adds energy instead.
+                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((B6AAA(BBB1, AAA1).Rating_CurrentEnergy * B6AAA(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.1)
+                        If B6AAA(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                            B6AAA(BBB1, AAA1).Rating_CurrentEnergy = 0
+                        End If
+                    Else
+                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((B6AAA(BBB1, AAA1).Rating_CurrentEnergy * B6AAA(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.15)
+                        If B6AAA(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                            B6AAA(BBB1, AAA1).Rating_CurrentEnergy = 0
+                        End If
+                    End If
+                Next AAA1
+            Else
+                For AAA1 = 1 To 5
+                    If AAA1 < 5 Then
+                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((B6AAA(BBB1, AAA1).Rating_CurrentEnergy * B6AAA(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.6)
+                        If B6AAA(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                            B6AAA(BBB1, AAA1).Rating_CurrentEnergy = 0
+                        End If
+                    Else
+                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((B6AAA(BBB1, AAA1).Rating_CurrentEnergy * B6AAA(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.65)
+                        If B6AAA(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                            B6AAA(BBB1, AAA1).Rating_CurrentEnergy = 0
+                        End If
+                    End If
+                Next AAA1
+            End If
+        Next BBB1
+
+        For BBB1 = 0 To 1
+            For AAA1 = 1 To 12
+                ' Every roster player gains 1 minus the drain term at factor 2.5. Energy 80
+                ' and endurance 75 give 1 - 0.7875 = 0.2125. When energy * endurance is under
+                ' about 4583 the drain term exceeds 1, so the player loses energy instead.
+                gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_CurrentEnergy + (1 - (9 * (0.075 - ((gux(BBB1, AAA1).Rating_CurrentEnergy * gux(BBB1, AAA1).Rating_Endurance) / 150000)) * 2.5))
+                ' The MaxHealth cap comes before the 0 to 100 clamp, so a MaxHealth above 100
+                ' still ends at 100.
+                If gux(BBB1, AAA1).Rating_CurrentEnergy > gux(BBB1, AAA1).Rating_MaxHealth Then
+                    gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_MaxHealth
+                End If
+                If gux(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
+                    gux(BBB1, AAA1).Rating_CurrentEnergy = 100
+                ElseIf gux(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                    gux(BBB1, AAA1).Rating_CurrentEnergy = 0
+                End If
+            Next AAA1
+        Next BBB1
+
+        'check for injury health glitch
+        For BBB1 = 0 To 1
+            For AAA1 = 1 To 12
+                If gux(BBB1, AAA1).InjuryID > 0 Then
+                    If gux(BBB1, AAA1).Rating_CurrentEnergy > gux(BBB1, AAA1).Rating_MaxHealth Then
+                        gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_MaxHealth
+                    End If
+                End If
+                If gux(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
+                    gux(BBB1, AAA1).Rating_CurrentEnergy = 100
+                ElseIf gux(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                    gux(BBB1, AAA1).Rating_CurrentEnergy = 0
+                End If
+            Next AAA1
+        Next BBB1
+    End Sub
+    '******END POSSESSION ENERGY******
+    '*********************************
+
+    Public Sub TimeOut()
+        Dim BBB1, AAA1, CCC1, complej, PlayerChosen, basesum, PointGuard As Short
+        Dim PlayerWeight(5) As Short
+        Dim PlayerPct(5) As Short
+
+        Call gyj("whistle")
+        frmGameScreen.imgRef.Image = frmGameScreen.imgRef_timeout.Image
+        frmGameScreen.imgRef.Visible = True
+        gva.IsNewPossession = True
+        ' Only 0 and 1 charge a timeout, set a dead ball and log it. Any other value still
+        ' runs the energy steps below.
+        If TimeOutTeam = 0 Then
+            gva.HomeTimeOuts = gva.HomeTimeOuts - 1
+            gva.IsDeadball = True
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & "Timeout called by the " & guw(0).TeamName & "."
+
+            ' Moves the caret to the end so the new line scrolls into view.
+            frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+            frmGameScreenMod.txtPBP.ScrollToCaret()
+
+        ElseIf TimeOutTeam = 1 Then
+            gva.AwayTimeOuts = gva.AwayTimeOuts - 1
+            gva.IsDeadball = True
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & "Timeout called by the " & guw(1).TeamName & "."
+
+            frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+            frmGameScreenMod.txtPBP.ScrollToCaret()
+
+        End If
+        ' Play is re-enabled and both teams' timeout buttons are disabled, so the game resumes
+        ' through Play.
+        frmGameScreen.butPlay.Enabled = True
+        frmGameScreen.butTimeout0.Enabled = False
+        frmGameScreen.butTimeout1.Enabled = False
+
+
+        'useless timeout at end of game
+        If gva.Quarter >= 4 And gva.Minutes < 2 Then
+            ' Position 1 lies outside the 2 to 15 range where ApplyDoubleTeam moves defenders.
+            gva.BallPosition = 1
+        End If
+
+        'replace player box energies with lineup energies (keeps injured numbers in sync)
+        For BBB1 = 0 To 1
+            For AAA1 = 1 To 12
+                For CCC1 = 1 To 5
+                    ' Matching is by PlayerID, so each court record overwrites its roster
+                    ' entry wherever it sits; roster players not on court keep their own
+                    ' record. This runs before the recovery so both arrays start from the
+                    ' court values.
+                    If gux(BBB1, AAA1).PlayerID = B6AAA(BBB1, CCC1).PlayerID Then
+                        gux(BBB1, AAA1) = B6AAA(BBB1, CCC1)
+                        gvb(BBB1, AAA1) = C6AA1(BBB1, CCC1)
+                    End If
+                Next
+            Next
+        Next
+
+        '3% recovery during timeout, capped at max health
+        For BBB1 = 0 To 1
+            For AAA1 = 1 To 5
+                ' Int truncates after the 3% bump: 80 becomes 82 (from 82.4). Below about 34
+                ' the gain is under one point, so 20 stays 20 (from 20.6) and any fraction
+                ' left by EndPossessionEnergy is dropped.
+                B6AAA(BBB1, AAA1).Rating_CurrentEnergy = Int(B6AAA(BBB1, AAA1).Rating_CurrentEnergy * 1.03)
+                If B6AAA(BBB1, AAA1).Rating_CurrentEnergy > B6AAA(BBB1, AAA1).Rating_MaxHealth Then
+                    B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_MaxHealth
+                End If
+            Next AAA1
+        Next BBB1
+        For BBB1 = 0 To 1
+            For AAA1 = 1 To 12
+                gux(BBB1, AAA1).Rating_CurrentEnergy = Int(gux(BBB1, AAA1).Rating_CurrentEnergy * 1.03)
+                If gux(BBB1, AAA1).Rating_CurrentEnergy > gux(BBB1, AAA1).Rating_MaxHealth Then
+                    gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_MaxHealth
+                End If
+            Next AAA1
+        Next BBB1
+
+        'check for injury health glitch in B6AAA and gux     etc. --yes I know its redundant... 
+        'its just a patch, be greatful you're getting it!
+        For BBB1 = 0 To 1
+            For AAA1 = 1 To 5
+                If B6AAA(BBB1, AAA1).InjuryID > 0 Then
+                    If B6AAA(BBB1, AAA1).Rating_CurrentEnergy > B6AAA(BBB1, AAA1).Rating_MaxHealth Then
+                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_MaxHealth
+                    End If
+                End If
+                ' Clamps roster slots 1 to 5 of gux to 0..100, inside the same loop that caps
+                ' injured court players.
+                If gux(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
+                    gux(BBB1, AAA1).Rating_CurrentEnergy = 100
+                ElseIf gux(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                    gux(BBB1, AAA1).Rating_CurrentEnergy = 0
+                End If
+            Next
+        Next
+        For BBB1 = 0 To 1
+            For AAA1 = 1 To 12
+                If gux(BBB1, AAA1).InjuryID > 0 Then
+                    If gux(BBB1, AAA1).Rating_CurrentEnergy > gux(BBB1, AAA1).Rating_MaxHealth Then
+                        gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_MaxHealth
+                    End If
+                End If
+            Next
+        Next
+
+        '************OFFENSE START TIMEOUT SCRIPT****************
+
+        If TimeOutTeam >= 0 And gva.FoulOnPlay = False Then
+            PlayerChosen = Int(100 * Rnd()) + 1
+
+            ' Runs for the home team whenever HomeControl is 0, whichever team called the
+            ' timeout.
+            If HomeControl = 0 Then
+                ' The branch follows which team has the ball, not the home side. With
+                ' Possession 0 the late test is the away lead, and with Possession 1 it is the
+                ' home lead. So the check is always whether the team with the ball trails by
+                ' exactly 3 or 2.
+                If gva.Possession = 0 Then
+                    ' The late rule applies only with 0 minutes and under 30 seconds left; the
+                    ' quarter is not checked.
+                    If gva.Minutes = 0 And gva.Seconds < 30 Then
+                        ' This team's gvy checkbox also forces play 3, but only inside those
+                        ' final 30 seconds.
+                        If gva.ScoreAway - gva.ScoreHome = 3 Or gvy(0).CheckState = CheckState.Checked Then
+                            'HURRY UP IF DOWN BY 3
+                            guw(0).PlayCalled = 3
+                        ElseIf gva.ScoreAway - gva.ScoreHome = 2 Then
+                            ' Down by exactly 2, plays 1 and 2 are chosen at 50% each.
+                            If PlayerChosen > 50 Then
+                                guw(0).PlayCalled = 1
+                            Else
+                                guw(0).PlayCalled = 2
+                            End If
+                        ElseIf PlayerChosen > 60 Then
+                            guw(0).PlayCalled = 1
+                        ElseIf PlayerChosen > 20 Then
+                            guw(0).PlayCalled = 2
+                        Else
+                            guw(0).PlayCalled = 3
+                        End If
+                    Else
+                        ' Rolls 61-100 give play 1 (40%), 21-60 play 2 (40%) and 1-20 play 3
+                        ' (20%).
+                        If PlayerChosen > 60 Then
+                            guw(0).PlayCalled = 1
+                        ElseIf PlayerChosen > 20 Then
+                            guw(0).PlayCalled = 2
+                        Else
+                            guw(0).PlayCalled = 3
+                        End If
+                    End If
+                Else
+                    If gva.Minutes = 0 And gva.Seconds < 30 Then
+                        If gva.ScoreHome - gva.ScoreAway = 3 Or gvy(0).CheckState = CheckState.Checked Then
+                            'HURRY UP IF DOWN BY 3
+                            guw(0).PlayCalled = 3
+                        ElseIf gva.ScoreHome - gva.ScoreAway = 2 Then
+                            If PlayerChosen > 50 Then
+                                guw(0).PlayCalled = 1
+                            Else
+                                guw(0).PlayCalled = 2
+                            End If
+                        ElseIf PlayerChosen > 60 Then
+                            guw(0).PlayCalled = 1
+                        ElseIf PlayerChosen > 20 Then
+                            guw(0).PlayCalled = 2
+                        Else
+                            guw(0).PlayCalled = 3
+                        End If
+                    Else
+                        If PlayerChosen > 60 Then
+                            guw(0).PlayCalled = 1
+                        ElseIf PlayerChosen > 20 Then
+                            guw(0).PlayCalled = 2
+                        Else
+                            guw(0).PlayCalled = 3
+                        End If
+                    End If
+                End If
+                '*************CHOOSE PLAYER TO CALL TIMEOUT FOR
+                basesum = 0
+                ' New roll for the target; the visitor block below reuses this value for its
+                ' play choice instead of drawing again.
+                PlayerChosen = Int(100 * Rnd()) + 1
+                ' Weights come from the team with the ball, not from the team whose plan is
+                ' being set. Plays 1 and 2 use the scoring rating and play 3 uses perimeter
+                ' preference.
+                If guw(0).PlayCalled < 3 Then
+                    For AAA1 = 1 To 5
+                        PlayerWeight(AAA1) = B6AAA(gva.Possession, AAA1).Rating_Scoring
+                        basesum = basesum + PlayerWeight(AAA1)
+                    Next
+                Else
+                    For AAA1 = 1 To 5
+                        PlayerWeight(AAA1) = B6AAA(gva.Possession, AAA1).Rating_PrefPerim
+                        basesum = basesum + PlayerWeight(AAA1)
+                    Next
+                End If
+                ' Avoids dividing by zero; with all weights 0 every share is 0 and the target
+                ' falls to slot 5.
+                If basesum = 0 Then
+                    basesum = 1
+                End If
+                For AAA1 = 1 To 5
+                    ' Shares are truncated, so they can sum to less than 100 and the leftover
+                    ' rolls go to slot 5. Weights 60, 50, 40, 30, 20 (sum 200) give 30, 25,
+                    ' 20, 15, 10: rolls 1-30 pick slot 1, 31-55 slot 2, 56-75 slot 3, 76-90
+                    ' slot 4 and 91-100 slot 5.
+                    PlayerPct(AAA1) = Int((PlayerWeight(AAA1) / basesum) * 100)
+                Next
+                If PlayerChosen <= PlayerPct(1) Then
+                    guw(0).PlayerCalled(2) = 1
+                ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) Then
+                    guw(0).PlayerCalled(2) = 2
+                ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) + PlayerPct(3) Then
+                    guw(0).PlayerCalled(2) = 3
+                ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) + PlayerPct(3) + PlayerPct(4) Then
+                    guw(0).PlayerCalled(2) = 4
+                Else
+                    guw(0).PlayerCalled(2) = 5
+                End If
+
+                'SELECT POINT GUARD
+                complej = 0
+                PointGuard = 0
+                For AAA1 = 1 To 5
+                    ' PlayerCalled(2) still holds a slot index here, so the target is excluded
+                    ' by slot. Strict > keeps the earlier slot on ties.
+                    If B6AAA(gva.Possession, AAA1).Rating_Passing > complej And AAA1 <> guw(0).PlayerCalled(2) Then
+                        complej = B6AAA(gva.Possession, AAA1).Rating_Passing
+                        PointGuard = AAA1
+                    End If
+                Next
+                ' Both entries are converted from slot numbers to PlayerIDs. PlayerCalled(2)
+                ' must be converted only after the point guard loop, which compares it as a
+                ' slot.
+                guw(0).PlayerCalled(1) = B6AAA(gva.Possession, PointGuard).PlayerID
+                guw(0).PlayerCalled(2) = B6AAA(gva.Possession, guw(0).PlayerCalled(2)).PlayerID
+            End If
+
+            '**************VISITOR****************
+            If VisitorControl = 0 Then
+                ' Same rules as the home block, with gvy(1) as this team's checkbox.
+                If gva.Possession = 0 Then
+                    If gva.Minutes = 0 And gva.Seconds < 30 Then
+                        If gva.ScoreAway - gva.ScoreHome = 3 Or gvy(1).CheckState = CheckState.Checked Then
+                            'HURRY UP IF DOWN BY 3
+                            guw(1).PlayCalled = 3
+                        ElseIf gva.ScoreAway - gva.ScoreHome = 2 Then
+                            ' PlayerChosen here is the last roll drawn above: the home target
+                            ' roll if the home block ran, otherwise the play roll.
+                            If PlayerChosen > 50 Then
+                                guw(1).PlayCalled = 1
+                            Else
+                                guw(1).PlayCalled = 2
+                            End If
+                        ElseIf PlayerChosen > 60 Then
+                            guw(1).PlayCalled = 1
+                        ElseIf PlayerChosen > 20 Then
+                            guw(1).PlayCalled = 2
+                        Else
+                            guw(1).PlayCalled = 3
+                        End If
+                    Else
+                        If PlayerChosen > 60 Then
+                            guw(1).PlayCalled = 1
+                        ElseIf PlayerChosen > 20 Then
+                            guw(1).PlayCalled = 2
+                        Else
+                            guw(1).PlayCalled = 3
+                        End If
+                    End If
+                Else
+                    If gva.Minutes = 0 And gva.Seconds < 30 Then
+                        If gva.ScoreHome - gva.ScoreAway = 3 Or gvy(1).CheckState = CheckState.Checked Then
+                            'HURRY UP IF DOWN BY 3
+                            guw(1).PlayCalled = 3
+                        ElseIf gva.ScoreHome - gva.ScoreAway = 2 Then
+                            If PlayerChosen > 50 Then
+                                guw(1).PlayCalled = 1
+                            Else
+                                guw(1).PlayCalled = 2
+                            End If
+                        ElseIf PlayerChosen > 60 Then
+                            guw(1).PlayCalled = 1
+                        ElseIf PlayerChosen > 20 Then
+                            guw(1).PlayCalled = 2
+                        Else
+                            guw(1).PlayCalled = 3
+                        End If
+                    Else
+                        If PlayerChosen > 60 Then
+                            guw(1).PlayCalled = 1
+                        ElseIf PlayerChosen > 20 Then
+                            guw(1).PlayCalled = 2
+                        Else
+                            guw(1).PlayCalled = 3
+                        End If
+                    End If
+                End If
+
+                '*************CHOOSE PLAYER TO CALL TIMEOUT FOR
+                basesum = 0
+                PlayerChosen = Int(100 * Rnd()) + 1
+                If guw(1).PlayCalled < 3 Then
+                    For AAA1 = 1 To 5
+                        PlayerWeight(AAA1) = B6AAA(gva.Possession, AAA1).Rating_Scoring
+                        basesum = basesum + PlayerWeight(AAA1)
+                    Next
+                Else
+                    For AAA1 = 1 To 5
+                        PlayerWeight(AAA1) = B6AAA(gva.Possession, AAA1).Rating_PrefPerim
+                        basesum = basesum + PlayerWeight(AAA1)
+                    Next
+                End If
+                If basesum = 0 Then
+                    basesum = 1
+                End If
+                For AAA1 = 1 To 5
+                    PlayerPct(AAA1) = Int((PlayerWeight(AAA1) / basesum) * 100)
+                Next
+                If PlayerChosen <= PlayerPct(1) Then
+                    guw(1).PlayerCalled(2) = 1
+                ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) Then
+                    guw(1).PlayerCalled(2) = 2
+                ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) + PlayerPct(3) Then
+                    guw(1).PlayerCalled(2) = 3
+                ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) + PlayerPct(3) + PlayerPct(4) Then
+                    guw(1).PlayerCalled(2) = 4
+                Else
+                    guw(1).PlayerCalled(2) = 5
+                End If
+
+                'SELECT POINT GUARD
+                complej = 0
+                PointGuard = 0
+                For AAA1 = 1 To 5
+                    If B6AAA(gva.Possession, AAA1).Rating_Passing > complej And AAA1 <> guw(1).PlayerCalled(2) Then
+                        complej = B6AAA(gva.Possession, AAA1).Rating_Passing
+                        PointGuard = AAA1
+                    End If
+                Next
+                guw(1).PlayerCalled(1) = B6AAA(gva.Possession, PointGuard).PlayerID
+                guw(1).PlayerCalled(2) = B6AAA(gva.Possession, guw(1).PlayerCalled(2)).PlayerID
+            End If
+        End If
+        ' With the team cleared to -1, the offense script cannot run on a later call until a
+        ' new team is set.
+        TimeOutTeam = -1
+        TimeOutFlag = False
+
+    End Sub
+
+End Class

@@ -1,0 +1,441 @@
+Partial Public Class CGameEngine
+
+
+    '---value and counter variables
+    Private gty As Short
+    Private gtz As Short
+    Private gua As Short
+    Private gub As Short
+    Private B4AAA As Short
+    Private C4AA1 As Short
+    Private guc As Short
+    Private gud As Short
+    Private gue As Short
+    Private guf As Short
+    Private gug As Short
+    Private guh As Short
+    Private gui As Short
+    Private guj As Short
+    '---------------
+    Private guk As Short
+    Private gul As Short
+    Private B5AAA As Short
+    Private C5AA1 As Short
+    Private gum As Short
+    Private gun As Short
+    Private guo As Short
+    Private gup As Short
+    Private guq As Short
+    Private gur As Short
+    Private gus As Short
+    Private gut As Short
+    Private guu As Short
+    Private guv As Short
+    '---player arrays
+    '---a game object that summarizes the game 
+    '---box scores
+
+    '---public game variables
+
+
+    '---shortcuts to the picture boxes
+    Private gvh() As PictureBox
+    Private gvi() As PictureBox
+
+
+    Private BCAAA As DataTable
+    Private CCAA1 As DataTable
+
+    Private Sub UpdateScoreBoard()
+        Dim I As Short
+        Dim POTPlayer(2) As Short
+
+        Dim MaxGMSC As Short
+
+        Dim GMSC As Short
+
+        Dim BestPlayer As Short
+
+        With frmPostGame
+            .labArena.Text = guw(0).Arena
+            '---get the away logo and team name here
+            If GameType <> 6 Then
+                .labAwayTeam0.Text = UCase(TeamList(VisitorID).GetCityName())
+                .labAwayTeam1.Text = UCase(TeamList(VisitorID).GetCityName())
+                If modGlobal.fileExists(League.GetLogoPath & TeamList(VisitorID).GetLogoPath) = True Then
+                    ' Each control gets its own image loaded from the file.
+                    .imgAwayLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(VisitorID).GetLogoPath)
+                    .imgAwayLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(VisitorID).GetLogoPath)
+                    .imgAwayLogo2.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(VisitorID).GetLogoPath)
+
+                Else
+                    ' A missing logo file clears the picture, so no earlier image stays on screen.
+                    .imgAwayLogo0.Image = Nothing
+                    .imgAwayLogo1.Image = Nothing
+                    .imgAwayLogo2.Image = Nothing
+                End If
+                .labAwayMascot.Text = TeamList(VisitorID).GetTeamName
+
+            Else
+                .labAwayTeam0.Text = UCase(SummerTeamList(VisitorID).GetCityName())
+                .labAwayTeam1.Text = UCase(SummerTeamList(VisitorID).GetCityName())
+                If modGlobal.fileExists(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath) = True Then
+                    .imgAwayLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath)
+                    .imgAwayLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath)
+                    .imgAwayLogo2.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath)
+                Else
+                    .imgAwayLogo0.Image = Nothing
+                    .imgAwayLogo1.Image = Nothing
+                    .imgAwayLogo2.Image = Nothing
+                End If
+
+                .labAwayMascot.Text = SummerTeamList(VisitorID).GetTeamName
+            End If
+            '---get the final score of the away team
+            .labAwayScore.Text = CStr(gva.ScoreAway)
+
+            '---get the home logo and team name here
+            If GameType <> 6 Then
+                .labHomeTeam0.Text = UCase(TeamList(HomeID).GetCityName())
+                .labHomeTeam1.Text = UCase(TeamList(HomeID).GetCityName())
+                If modGlobal.fileExists(League.GetLogoPath & TeamList(HomeID).GetLogoPath) = True Then
+                    .imgHomeLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(HomeID).GetLogoPath)
+                    .imgHomeLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(HomeID).GetLogoPath)
+                    .imgHomeLogo2.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(HomeID).GetLogoPath)
+
+                Else
+                    .imgHomeLogo0.Image = Nothing
+                    .imgHomeLogo1.Image = Nothing
+                    .imgHomeLogo2.Image = Nothing
+                End If
+                .labHomeMascot.Text = TeamList(HomeID).GetTeamName
+            Else
+                .labHomeTeam0.Text = UCase(SummerTeamList(HomeID).GetCityName())
+                .labHomeTeam1.Text = UCase(SummerTeamList(HomeID).GetCityName())
+                If modGlobal.fileExists(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath) = True Then
+                    .imgHomeLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath)
+                    .imgHomeLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath)
+                    .imgHomeLogo2.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath)
+                Else
+                    .imgHomeLogo0.Image = Nothing
+                    .imgHomeLogo1.Image = Nothing
+                    .imgHomeLogo2.Image = Nothing
+                End If
+
+                .labHomeMascot.Text = SummerTeamList(HomeID).GetTeamName
+            End If
+            '---get the final score of the home team
+            .labHomeScore.Text = CStr(gva.ScoreHome)
+
+            UpdateToSubPage()
+
+            ' Labels 0 to 18 belong to the away side (guw(1), AwayTimeOuts). Labels 19 to 37
+            ' belong to the home side (guw(0), HomeTimeOuts).
+            .labTeamStat0.Text = CStr(guk)
+            .labTeamStat1.Text = CStr(guv)
+
+            .labTeamStat2.Text = CStr(gva.AwayTimeOuts)
+
+            .labTeamStat3.Text = CStr(guq)
+            .labTeamStat4.Text = CStr(guq + gur)
+
+            .labTeamStat5.Text = CStr(gut)
+            .labTeamStat6.Text = CStr(gus)
+            .labTeamStat7.Text = CStr(gup)
+            .labTeamStat8.Text = CStr(guu)
+            .labTeamStat9.Text = CStr(gul) & "-" & CStr(B5AAA)
+            ' Format ".000" gives three decimals, e.g. 7 of 20 shows ".350".
+            .labTeamStat10.Text = Format(gul / B5AAA, ".000")
+            .labTeamStat11.Text = CStr(C5AA1) & "-" & CStr(gum)
+
+            ' Zero attempts shows ".000" rather than dividing by zero.
+            If gum > 0 Then
+                .labTeamStat12.Text = Format(C5AA1 / gum, ".000")
+            Else
+                .labTeamStat12.Text = ".000"
+            End If
+            .labTeamStat13.Text = CStr(gun) & "-" & CStr(guo)
+            If guo > 0 Then
+                .labTeamStat14.Text = Format(gun / guo, ".000")
+            Else
+                .labTeamStat14.Text = ".000"
+            End If
+            .labTeamStat15.Text = CStr(guw(1).PointsInPaint)
+            .labTeamStat16.Text = CStr(guw(1).SecondChancePoints)
+            .labTeamStat17.Text = CStr(guw(1).FastBreakPoints)
+            .labTeamStat18.Text = CStr(guw(1).BiggestLead)
+
+            .labTeamStat19.Text = CStr(gty)
+            .labTeamStat20.Text = CStr(guj)
+
+            .labTeamStat21.Text = CStr(gva.HomeTimeOuts)
+
+            .labTeamStat22.Text = CStr(gue)
+            .labTeamStat23.Text = CStr(gue + guf)
+            .labTeamStat24.Text = CStr(guh)
+            .labTeamStat25.Text = CStr(gug)
+            .labTeamStat26.Text = CStr(gud)
+            .labTeamStat27.Text = CStr(gui)
+            .labTeamStat28.Text = CStr(gtz) & "-" & CStr(gua)
+            .labTeamStat29.Text = Format(gtz / gua, ".000")
+            .labTeamStat30.Text = CStr(gub) & "-" & CStr(B4AAA)
+
+            ' Zero attempts shows ".000" rather than dividing by zero.
+            If B4AAA > 0 Then
+                .labTeamStat31.Text = Format(gub / B4AAA, ".000")
+            Else
+                .labTeamStat31.Text = ".000"
+            End If
+
+            .labTeamStat32.Text = CStr(C4AA1) & "-" & CStr(guc)
+
+            If guc > 0 Then
+                .labTeamStat33.Text = Format(C4AA1 / guc, ".000")
+            Else
+                .labTeamStat33.Text = ".000"
+            End If
+            .labTeamStat34.Text = CStr(guw(0).PointsInPaint)
+            .labTeamStat35.Text = CStr(guw(0).SecondChancePoints)
+            .labTeamStat36.Text = CStr(guw(0).FastBreakPoints)
+            .labTeamStat37.Text = CStr(guw(0).BiggestLead)
+
+
+            .HomeSource.DataSource = BCAAA
+            .HomeStatsGrid.DataSource = .HomeSource
+
+            .AwaySource.DataSource = CCAA1
+            .AwayStatsGrid.DataSource = .AwaySource
+
+            Dim J As Short
+            ' Columns 0 to 24 are addressed, so both tables must supply at least 25 columns.
+            For J = 0 To 18
+                If J = 2 Then
+                    .HomeStatsGrid.Columns(J).Width = 127
+                ElseIf J = 6 Or J = 8 Or J = 10 Then
+                    .HomeStatsGrid.Columns(J).Width = 59
+                Else
+                    .HomeStatsGrid.Columns(J).Width = 35
+                End If
+
+            Next
+            .HomeStatsGrid.Columns(1).Width = 0
+            .HomeStatsGrid.Columns(1).Visible = False
+            ' Column 18 gets a width in the loop above and is then hidden here, so this loop must
+            ' run after it.
+            For J = 18 To 24
+                .HomeStatsGrid.Columns(J).Width = 0
+                .HomeStatsGrid.Columns(J).Visible = False
+            Next
+            .HomeStatsGrid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .HomeStatsGrid.Columns(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            ' Sorting is turned off so rows stay in the table's order.
+            For J = 0 To .HomeStatsGrid.Columns.Count - 1
+                .HomeStatsGrid.Columns(J).SortMode = DataGridViewColumnSortMode.NotSortable
+            Next
+            ' The away grid gets exactly the same layout as the home grid; keep the two in step.
+            For J = 0 To 18
+                If J = 2 Then
+                    .AwayStatsGrid.Columns(J).Width = 127
+                ElseIf J = 6 Or J = 8 Or J = 10 Then
+                    .AwayStatsGrid.Columns(J).Width = 59
+                Else
+                    .AwayStatsGrid.Columns(J).Width = 35
+                End If
+            Next
+            .AwayStatsGrid.Columns(1).Width = 0
+            .AwayStatsGrid.Columns(1).Visible = False
+            For J = 18 To 24
+                .AwayStatsGrid.Columns(J).Width = 0
+                .AwayStatsGrid.Columns(J).Visible = False
+            Next
+            .AwayStatsGrid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            .AwayStatsGrid.Columns(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
+            For J = 0 To .AwayStatsGrid.Columns.Count - 1
+                .AwayStatsGrid.Columns(J).SortMode = DataGridViewColumnSortMode.NotSortable
+            Next
+
+            '---determine the POTG
+            '---take whoever has the best game score
+            For I = 0 To 1
+                MaxGMSC = 0
+
+                ' Only slots 1 to 12 are scored, so slot 0 is never picked.
+                For J = 1 To 12
+                    'get the total game score
+                    'weight points, steals and blocks heavier
+                    GMSC = gvb(I, J).Points * 2 + gvb(I, J).ORebs + _
+                       gvb(I, J).DRebs + gvb(I, J).Assists + gvb(I, J).Steals * 2 + gvb(I, J).Blocks * 2
+
+                    ' The test is strictly greater, so on equal game scores the lower slot number
+                    ' keeps the award.
+                    If GMSC > MaxGMSC Then
+                        BestPlayer = J
+                        MaxGMSC = GMSC
+                    End If
+                Next J
+                POTPlayer(I) = BestPlayer
+
+            Next I
+
+            'determine POTG
+            If gva.ScoreHome > gva.ScoreAway Then
+                POTPlayer(2) = 0
+            Else
+                POTPlayer(2) = 1
+            End If
+
+
+            '---you can change how to determine who is player of the game here by using the box score
+            If gva.IsEndOfGame = False Then
+                .imgPOTHlogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(0).LogoPath)
+                .imgPlayer0.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(0, POTPlayer(0)).Photo)
+                .labPlayer0.Text = UCase(gux(0, POTPlayer(0)).PlayerName)
+                .labPoints0.Text = CStr(gvb(0, POTPlayer(0)).Points)
+                .labRebs0.Text = CStr(gvb(0, POTPlayer(0)).ORebs + gvb(0, POTPlayer(0)).DRebs)
+                .labBlocks0.Text = CStr(gvb(0, POTPlayer(0)).Blocks)
+                .labSteals0.Text = CStr(gvb(0, POTPlayer(0)).Steals)
+                .labAssists0.Text = CStr(gvb(0, POTPlayer(0)).Assists)
+
+                .imgPOTHlogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(1).LogoPath)
+                .imgPlayer1.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(1, POTPlayer(1)).Photo)
+                .labPlayer1.Text = UCase(gux(1, POTPlayer(1)).PlayerName)
+                .labPoints1.Text = CStr(gvb(1, POTPlayer(1)).Points)
+                .labRebs1.Text = CStr(gvb(1, POTPlayer(1)).ORebs + gvb(1, POTPlayer(1)).DRebs)
+                .labBlocks1.Text = CStr(gvb(1, POTPlayer(1)).Blocks)
+                .labSteals1.Text = CStr(gvb(1, POTPlayer(1)).Steals)
+                .labAssists1.Text = CStr(gvb(1, POTPlayer(1)).Assists)
+            Else
+                Dim POTWinner As Short = POTPlayer(2)
+                .imgPOTGlogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(POTWinner).LogoPath)
+                .imgPlayer2.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(POTWinner, POTPlayer(POTWinner)).Photo)
+                .labPlayer2.Text = UCase(gux(POTWinner, POTPlayer(POTWinner)).PlayerName)
+                .labPoints2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Points)
+                .labRebs2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).ORebs + _
+                                    gvb(POTWinner, POTPlayer(POTWinner)).DRebs)
+                .labBlocks2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Blocks)
+                .labSteals2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Steals)
+                .labAssists2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Assists)
+
+
+                .labAway.Text = guw(1).TeamAbbrev
+                ' VisitorScore is a running total, so each quarter is the difference of two
+                ' checkpoints. Example: 25 at index 4 and 52 at index 8 means 27 in the second
+                ' quarter.
+                .labA1.Text = CStr(gva.VisitorScore(4))
+                .labA2.Text = CStr(gva.VisitorScore(8) - gva.VisitorScore(4))
+                .labA3.Text = CStr(gva.VisitorScore(12) - gva.VisitorScore(8))
+                .labA4.Text = CStr(gva.VisitorScore(16) - gva.VisitorScore(12))
+                ' A game that ended in the fourth quarter shows "-". Otherwise the last positive
+                ' entry in 17 to 20 minus the regulation total at 16 gives all overtime points
+                ' combined.
+                If gva.Quarter = 4 Then
+                    .labAOT.Text = "-"
+                Else
+                    For I = 17 To 20
+                        If gva.VisitorScore(I) > 0 Then
+                            .labAOT.Text = CStr(gva.VisitorScore(I) - gva.VisitorScore(16))
+                        End If
+                    Next I
+                End If
+                .labAF.Text = CStr(gva.ScoreAway)
+
+                .labHome.Text = guw(0).TeamAbbrev
+                ' HomeScore uses the same running-total layout as VisitorScore.
+                .labH1.Text = CStr(gva.HomeScore(4))
+                .labH2.Text = CStr(gva.HomeScore(8) - gva.HomeScore(4))
+                .labH3.Text = CStr(gva.HomeScore(12) - gva.HomeScore(8))
+                .labH4.Text = CStr(gva.HomeScore(16) - gva.HomeScore(12))
+                If gva.Quarter = 4 Then
+                    .labHOT.Text = "-"
+                Else
+                    For I = 17 To 20
+                        If gva.HomeScore(I) > 0 Then
+                            .labHOT.Text = CStr(gva.HomeScore(I) - gva.HomeScore(16))
+                        End If
+                    Next I
+                End If
+                .labHF.Text = CStr(gva.ScoreHome)
+
+                .labLC.Text = CStr(gva.LeadChanges)
+                .labTie.Text = CStr(gva.Ties)
+            End If
+        End With
+        ' The pause box is cleared only when pausing on demand is enabled.
+        If gtv Then
+            frmGameScreen.chkPause.CheckState = CheckState.Unchecked
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Places each substitution picture 8 pixels right of and 68 pixels below its matching picture
+    ''' box. Only indices 1 to 5 are set, so index 0 is left where it is.
+    ''' </summary>
+    Private Sub setupsubs()
+        Dim Index As Short
+
+        'Visitors Subs
+        For Index = 1 To 5
+            gvh(Index).Left = gvf(Index).Left + 8
+            gvh(Index).Top = gvf(Index).Top + 68
+
+            gvi(Index).Left = B7AAA(Index).Left + 8
+            gvi(Index).Top = B7AAA(Index).Top + 68
+        Next Index
+
+
+    End Sub
+
+    ''' <summary>
+    ''' Decides whether the pending pass still counts as an assist. A better passer gets a smaller
+    ''' chance of losing it. PassType 1 uses the first table and any other value uses the second.
+    ''' For example, a rating of 85 gives 15 with PassType 1 and 16 otherwise. The highest threshold
+    ''' is tested first, so the order of these branches matters.
+    ''' </summary>
+    Private Sub CheckIfPass(ByRef PassType As Short)
+        Dim RateOnChance As Short
+        Dim RandomSpeed As Short
+
+        If PassType = 1 Then
+            If B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 90 Then
+                RateOnChance = 5
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 80 Then
+                RateOnChance = 15
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 70 Then
+                RateOnChance = 20
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 60 Then
+                RateOnChance = 25
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 50 Then
+                RateOnChance = 30
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 40 Then
+                RateOnChance = 35
+            Else
+                RateOnChance = 40
+            End If
+        Else
+            If B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 90 Then
+                RateOnChance = 10
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 80 Then
+                RateOnChance = 16
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 70 Then
+                RateOnChance = 20
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 60 Then
+                RateOnChance = 24
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 50 Then
+                RateOnChance = 27
+            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 40 Then
+                RateOnChance = 30
+            Else
+                RateOnChance = 32
+            End If
+
+        End If
+        ' Rnd returns a value from 0 up to but not including 1, so the roll is always 1 to 100. A
+        ' roll at or below RateOnChance hits with that many percent, e.g. 15 means 15%.
+        RandomSpeed = Int(Rnd() * 100) + 1
+        If RandomSpeed <= RateOnChance Then
+            ' Clearing the passer to 0 is what cancels the assist for this possession.
+            gva.PotentialAssistBy = 0
+        End If
+
+    End Sub
+End Class

@@ -1,0 +1,493 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class CGameEngine
+	
+	Dim gvx() As CheckBox
+	Dim gvy() As CheckBox
+	Dim gvz() As CheckBox
+	Dim B9AAA() As CheckBox
+	
+	Private Sub gwx()
+		
+		Dim TEMPRND As Short
+		Dim RN As Short
+		Dim RefCall As Boolean
+		Dim I As Short
+		Dim S As Short
+		Dim J As Short
+		
+		'ROLL FOR FOUL
+		TEMPRND = CInt(Int((500 * Rnd()) + 1))
+		' TEMPRND runs from 1 to 500. A 1 leads to the YellRef roll, and a 2 or 3 leads to the
+		' WorkRef roll.
+		If TEMPRND = 1 Then
+			S = 0
+			Do 
+				RN = CInt(Int((50 * Rnd()) + 1))
+				' Only tempers 9 and 10 can trigger this, at 1 in 50 and 2 in 50.
+				If (guy(S).Temper = 9 And RN = 1) Or (guy(S).Temper = 10 And RN <= 2) Then
+					' A team already at 2 technicals, or not under computer control, is skipped.
+					If S = 0 And gva.HomeTech < 2 And HomeControl = 0 Then
+						YellRef(0)
+					ElseIf S = 1 And gva.VisitorTech < 2 And VisitorControl = 0 Then 
+						YellRef(1)
+					End If
+				End If
+				S = S + 1
+			Loop Until S > 1
+		ElseIf TEMPRND <= 3 Then 
+			S = 0
+			Do 
+				RN = CInt(Int((15 * Rnd()) + 1))
+				' The chance is Temper in 15; for example, Temper 6 gives 6 in 15.
+				If RN <= guy(S).Temper Then
+					If S = 0 And gva.HomeTech < 2 And HomeControl = 0 Then
+						WorkRef(0)
+					ElseIf S = 1 And gva.VisitorTech < 2 And VisitorControl = 0 Then 
+						WorkRef(1)
+					End If
+				End If
+				S = S + 1
+			Loop Until S > 1
+		End If
+		
+		If gva.Quarter >= 4 Then
+			If gva.Minutes = 0 Then
+				' With Minutes at 0 from quarter 4 on, the computer calls a timeout while trailing
+				' by 1 to 9 with the ball. This needs no foul on the play, BallPosition 0,
+				' PlayCalled 0 and OffenseSet at most 1.
+				If HomeControl = 0 And gva.Possession = 0 And gva.FoulOnPlay = False Then
+					If gva.ScoreAway - gva.ScoreHome > 0 And gva.ScoreAway - gva.ScoreHome <= 9 Then
+						If gva.HomeTimeOuts > 0 And gva.BallPosition = 0 And guw(gva.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
+							TimeOutFlag = True
+							TimeOutTeam = 0
+						End If
+					End If
+				End If
+				If VisitorControl = 0 And gva.Possession = 1 And gva.FoulOnPlay = False Then
+					If gva.ScoreHome - gva.ScoreAway > 0 And gva.ScoreHome - gva.ScoreAway <= 9 Then
+						If gva.AwayTimeOuts > 0 And gva.BallPosition = 0 And guw(gva.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
+							TimeOutFlag = True
+							TimeOutTeam = 1
+						End If
+					End If
+				End If
+			End If
+		End If
+		
+		' Computer teams' boxes are cleared first, so a window that no longer applies leaves them
+		' off.
+		If HomeControl = 0 Then gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If VisitorControl = 0 Then gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+		' A trailing team fouls when down 1 to 6 inside 30 seconds, or down 4 to 9 with more
+		' seconds left while Minutes is 0. With Minutes at 1 and 30 seconds or fewer, it fouls
+		' when down 7 to 12.
+		If gva.Quarter >= 4 Then
+			If gva.Minutes = 0 Then
+				If gva.Seconds <= 30 Then
+					If HomeControl = 0 Then
+						If gva.ScoreAway - gva.ScoreHome > 0 And gva.ScoreAway - gva.ScoreHome <= 6 Then
+							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
+						Else
+							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+						End If
+					End If
+					If VisitorControl = 0 Then
+						If gva.ScoreHome - gva.ScoreAway > 0 And gva.ScoreHome - gva.ScoreAway <= 6 Then
+							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
+						Else
+							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+						End If
+					End If
+				Else
+					If HomeControl = 0 Then
+						If gva.ScoreAway - gva.ScoreHome > 3 And gva.ScoreAway - gva.ScoreHome < 10 Then
+							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
+						Else
+							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+						End If
+					End If
+					If VisitorControl = 0 Then
+						If gva.ScoreHome - gva.ScoreAway > 3 And gva.ScoreHome - gva.ScoreAway < 10 Then
+							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
+						Else
+							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+						End If
+					End If
+				End If
+			ElseIf gva.Minutes = 1 Then
+				If gva.Seconds <= 30 Then
+					If HomeControl = 0 Then
+						If gva.ScoreAway - gva.ScoreHome > 6 And gva.ScoreAway - gva.ScoreHome <= 12 Then
+							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
+						Else
+							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+						End If
+					End If
+					If VisitorControl = 0 Then
+						If gva.ScoreHome - gva.ScoreAway > 6 And gva.ScoreHome - gva.ScoreAway <= 12 Then
+							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
+						Else
+							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+						End If
+					End If
+				End If
+			End If
+		End If
+		
+		If HomeControl = 0 Then gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If VisitorControl = 0 Then gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If gva.Quarter >= 4 Then
+			' A team shoots threes when trailing by 3 or more inside 24 seconds, or by 8 or more
+			' with Seconds up to 75. In quarter 4 only, with Minutes at 6 or less, the margin is
+			' 15 or more. The first matching window decides.
+			If gva.Minutes = 0 And gva.Seconds <= 24 Then
+				If gva.ScoreAway - gva.ScoreHome <= -3 And VisitorControl = 0 Then
+					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
+				ElseIf gva.ScoreAway - gva.ScoreHome > -3 And VisitorControl = 0 Then 
+					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+				End If
+				If gva.ScoreHome - gva.ScoreAway <= -3 And HomeControl = 0 Then
+					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
+				ElseIf gva.ScoreHome - gva.ScoreAway > -3 And HomeControl = 0 Then 
+					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+				End If
+			ElseIf gva.Minutes = 0 And gva.Seconds <= 75 Then 
+				If gva.ScoreAway - gva.ScoreHome <= -8 And VisitorControl = 0 Then
+					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
+				ElseIf gva.ScoreAway - gva.ScoreHome > -8 And VisitorControl = 0 Then 
+					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+				End If
+				If gva.ScoreHome - gva.ScoreAway <= -8 And HomeControl = 0 Then
+					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
+				ElseIf gva.ScoreHome - gva.ScoreAway > -8 And HomeControl = 0 Then 
+					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+				End If
+			ElseIf gva.Quarter = 4 And gva.Minutes <= 6 Then 
+				If gva.ScoreAway - gva.ScoreHome <= -15 And VisitorControl = 0 Then
+					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
+				ElseIf gva.ScoreAway - gva.ScoreHome > -15 And VisitorControl = 0 Then 
+					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+				End If
+				If gva.ScoreHome - gva.ScoreAway <= -15 And HomeControl = 0 Then
+					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
+				ElseIf gva.ScoreHome - gva.ScoreAway > -15 And HomeControl = 0 Then 
+					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+				End If
+			End If
+		End If
+		
+		If HomeControl = 0 Then gvz(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If VisitorControl = 0 Then gvz(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+		' Two-for-one has no quarter check. It applies with 31 to 50 seconds left, and only to a
+		' team trailing by 4 or more.
+		If gva.Minutes = 0 And gva.Seconds > 30 And gva.Seconds <= 50 Then
+			If gva.ScoreAway - gva.ScoreHome < -3 And VisitorControl = 0 Then
+				gvz(1).CheckState = System.Windows.Forms.CheckState.Checked
+			ElseIf VisitorControl = 0 Then 
+				gvz(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+			End If
+			If gva.ScoreHome - gva.ScoreAway < -3 And HomeControl = 0 Then
+				gvz(0).CheckState = System.Windows.Forms.CheckState.Checked
+			ElseIf HomeControl = 0 Then 
+				gvz(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+			End If
+		End If
+		
+		If HomeControl = 0 Then B9AAA(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If VisitorControl = 0 Then B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+		' Last shot goes to the leading team inside 25 seconds of any quarter. Otherwise, with
+		' Minutes at 1 or less from quarter 4 on, it needs a lead of 10 or more.
+		If gva.Minutes = 0 And gva.Seconds <= 25 Then
+			If gva.ScoreAway - gva.ScoreHome > 0 And VisitorControl = 0 Then
+				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Checked
+			ElseIf VisitorControl = 0 Then 
+				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+			End If
+			If gva.ScoreHome - gva.ScoreAway > 0 And HomeControl = 0 Then
+				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Checked
+			ElseIf HomeControl = 0 Then 
+				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+			End If
+		ElseIf gva.Minutes <= 1 And gva.Quarter >= 4 Then
+			If gva.ScoreAway - gva.ScoreHome > 9 And VisitorControl = 0 Then
+				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Checked
+			ElseIf VisitorControl = 0 Then 
+				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+			End If
+			If gva.ScoreHome - gva.ScoreAway > 9 And HomeControl = 0 Then
+				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Checked
+			ElseIf HomeControl = 0 Then 
+				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+			End If
+		End If
+		
+		If HomeControl = 0 Then
+			For I = 1 To 5
+				' The home computer marks Doubled on visitor row 1, so each side flags the other
+				' side's scorers.
+				If B6AAA(1, I).Rating_Scoring >= 80 Then
+					RN = CInt(Int((100 * Rnd()) + 1))
+					' The chance is 20 in 100 when C6AA1(0, I) has under 5 fouls and 10 in 100 at
+					' exactly 5. Six or more fouls always clears Doubled.
+					If RN <= 20 And C6AA1(0, I).Fouls < 5 Then
+						B6AAA(1, I).Doubled = 1
+					ElseIf RN <= 10 And C6AA1(0, I).Fouls = 5 Then
+						B6AAA(1, I).Doubled = 1
+					Else
+						B6AAA(1, I).Doubled = 0
+					End If
+				Else
+					B6AAA(1, I).Doubled = 0
+				End If
+			Next 
+		End If
+		If VisitorControl = 0 Then
+			For I = 1 To 5
+				If B6AAA(0, I).Rating_Scoring >= 80 Then
+					RN = CInt(Int((100 * Rnd()) + 1))
+					If RN <= 20 And C6AA1(1, I).Fouls < 5 Then
+						B6AAA(0, I).Doubled = 1
+					ElseIf RN <= 10 And C6AA1(1, I).Fouls = 5 Then
+						B6AAA(0, I).Doubled = 1
+					Else
+						B6AAA(0, I).Doubled = 0
+					End If
+				Else
+					B6AAA(0, I).Doubled = 0
+				End If
+			Next 
+		End If
+		
+		If HomeControl = 0 Then
+			For I = 1 To 5
+				If B6AAA(1, I).Rating_Scoring >= 80 Then
+					If B6AAA(0, B6AAA(1, I).DefendedBy).Rating_Defender < 85 Then
+						RefCall = False
+						For S = 1 To 5
+							If B6AAA(0, S).Rating_Defender >= 85 And B6AAA(0, S).Rating_Scoring < 84 Then
+								For J = 1 To 5
+									If B6AAA(1, J).DefendedBy = S Then
+										' Swap only if I's current defender is at most 2 shorter
+										' and at most 20 heavier than S. For example, heights 78
+										' against 80 pass, but 77 against 80 do not. Exchanging
+										' the two values keeps every defender guarding exactly one
+										' opponent.
+										If (B6AAA(1, J).Rating_Scoring < 85) And (B6AAA(0, B6AAA(1, I).DefendedBy).Height - B6AAA(0, B6AAA(1, J).DefendedBy).Height >= -2) And (B6AAA(0, B6AAA(1, I).DefendedBy).Weight - B6AAA(0, B6AAA(1, J).DefendedBy).Weight <= 20) Then
+											TEMPRND = B6AAA(1, I).DefendedBy
+											B6AAA(1, I).DefendedBy = B6AAA(1, J).DefendedBy
+											B6AAA(1, J).DefendedBy = TEMPRND
+											' Setting the loop variable to 5 ends this loop after
+											' the current pass, so each scorer gets at most one
+											' swap.
+											J = 5
+											RefCall = True
+										End If
+									End If
+								Next 
+							End If
+							If RefCall = True Then S = 5
+						Next 
+					End If
+				End If
+			Next 
+		End If
+		
+		If VisitorControl = 0 Then
+			For I = 1 To 5
+				If B6AAA(0, I).Rating_Scoring >= 80 Then
+					If B6AAA(1, B6AAA(0, I).DefendedBy).Rating_Defender < 85 Then
+						RefCall = False
+						For S = 1 To 5
+							If B6AAA(1, S).Rating_Defender >= 85 And B6AAA(1, S).Rating_Scoring < 84 Then
+								For J = 1 To 5
+									If B6AAA(0, J).DefendedBy = S Then
+										If (B6AAA(0, J).Rating_Scoring < 85) And (B6AAA(1, B6AAA(0, I).DefendedBy).Height - B6AAA(1, B6AAA(0, J).DefendedBy).Height >= -2) And (B6AAA(1, B6AAA(0, I).DefendedBy).Weight - B6AAA(1, B6AAA(0, J).DefendedBy).Weight <= 20) Then
+											TEMPRND = B6AAA(0, I).DefendedBy
+											B6AAA(0, I).DefendedBy = B6AAA(0, J).DefendedBy
+											B6AAA(0, J).DefendedBy = TEMPRND
+											J = 5
+											RefCall = True
+										End If
+									End If
+								Next 
+							End If
+							If RefCall = True Then S = 5
+						Next 
+					End If
+				End If
+			Next 
+		End If
+		
+		If HomeControl = 0 Then
+			For I = 1 To 5
+				If B6AAA(1, I).Rating_Scoring >= 80 Then
+					If PlayerList.Item(B6AAA(0, B6AAA(1, I).DefendedBy).PlayerID).Credits >= 2000 Then
+						' Foul trouble means 2 or more fouls in quarter 1, 3 in quarter 2, 4 in
+						' quarter 3, or 5 from quarter 4 on while Minutes is still 5 or more.
+						If (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 2 And gva.Quarter = 1) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 3 And gva.Quarter = 2) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 4 And gva.Quarter = 3) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 5 And gva.Quarter >= 4 And gva.Minutes >= 5) Then
+							RefCall = False
+							For S = 1 To 5
+								If (B6AAA(0, S).Rating_Defender >= 65) Then
+									For J = 1 To 5
+										If B6AAA(1, J).DefendedBy = S Then ' 'IF SMALLER DOESNT WORK WITH SCORING, THEN WHOEVER HAS ATTACKERFOUL STAYS OPEN AND OTHER DEFENDS HIM WHERE
+											If (B6AAA(1, J).Rating_Scoring < B6AAA(1, I).Rating_Scoring) And (B6AAA(0, B6AAA(1, I).DefendedBy).Height - B6AAA(0, B6AAA(1, J).DefendedBy).Height >= -2) And (B6AAA(0, B6AAA(1, I).DefendedBy).Weight - B6AAA(0, B6AAA(1, J).DefendedBy).Weight <= 20) Then
+												TEMPRND = B6AAA(1, I).DefendedBy
+												B6AAA(1, I).DefendedBy = B6AAA(1, J).DefendedBy
+												B6AAA(1, J).DefendedBy = TEMPRND
+												J = 5
+												RefCall = True
+											End If
+										End If
+									Next 
+								End If
+								If RefCall = True Then S = 5
+							Next 
+						End If
+					End If
+				End If
+			Next 
+		End If
+		
+		If VisitorControl = 0 Then
+			For I = 1 To 5
+				If B6AAA(0, I).Rating_Scoring >= 80 Then
+					If PlayerList.Item(B6AAA(1, B6AAA(0, I).DefendedBy).PlayerID).Credits >= 2000 Then
+						If (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 2 And gva.Quarter = 1) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 3 And gva.Quarter = 2) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 4 And gva.Quarter = 3) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 5 And gva.Quarter >= 4 And gva.Minutes >= 5) Then
+							RefCall = False
+							For S = 1 To 5
+								If (B6AAA(1, S).Rating_Defender >= 65) Then
+									For J = 1 To 5
+										If B6AAA(0, J).DefendedBy = S Then
+											If (B6AAA(0, J).Rating_Scoring < B6AAA(0, I).Rating_Scoring) And (B6AAA(1, B6AAA(0, I).DefendedBy).Height - B6AAA(1, B6AAA(0, J).DefendedBy).Height >= -2) And (B6AAA(1, B6AAA(0, I).DefendedBy).Weight - B6AAA(1, B6AAA(0, J).DefendedBy).Weight <= 20) Then
+												TEMPRND = B6AAA(0, I).DefendedBy
+												B6AAA(0, I).DefendedBy = B6AAA(0, J).DefendedBy
+												B6AAA(0, J).DefendedBy = TEMPRND
+												J = 5
+												RefCall = True
+											End If
+										End If
+									Next 
+								End If
+								If RefCall = True Then S = 5
+							Next 
+						End If
+					End If
+				End If
+			Next 
+		End If
+		
+		With frmGameScreen
+			For S = 0 To 1
+				' CheckState converts to 0 for Unchecked and 1 for Checked. Boxes of
+				' human-controlled teams are copied as well.
+				guw(S).ShootThrees = CShort(gvy(S).CheckState)
+				guw(S).IntFoul = CShort(gvx(S).CheckState)
+				guw(S).TwoForOne = CShort(gvz(S).CheckState)
+				guw(S).LastShot = CShort(B9AAA(S).CheckState)
+			Next 
+		End With
+	End Sub
+	
+	Private Sub BAAAA()
+		
+		' The closing score is stored before Quarter advances. Quarter 2 goes to slot 8, quarter 4
+		' to slot 16 and Quarter 6 to slot 18, and every period after 7 shares slot 20.
+		If gva.Quarter <= 4 Then
+			gva.HomeScore(gva.Quarter * 4) = gva.ScoreHome
+			gva.VisitorScore(gva.Quarter * 4) = gva.ScoreAway
+		ElseIf gva.Quarter <= 7 Then
+			gva.HomeScore(gva.Quarter - 4 + 16) = gva.ScoreHome
+			gva.VisitorScore(gva.Quarter - 4 + 16) = gva.ScoreAway
+		Else
+			gva.HomeScore(20) = gva.ScoreHome
+			gva.VisitorScore(20) = gva.ScoreAway
+		End If
+		
+		gva.IsDeadball = True
+		gva.IsInbounds = False
+		gva.IsTimeout = False
+		gva.BallPosition = 1
+		gva.BonusHome = False
+		gva.BonusAway = False
+		gva.TeamFoulsHome = 0
+		gva.TeamFoulsAway = 0
+		gva.ShotClock = 24
+		
+		gva.Quarter = gva.Quarter + 1
+		If gva.Quarter < 5 Then
+			' A GameType under 7 plays 12-minute quarters of 720 seconds; otherwise quarters are
+			' 10 minutes, or 600 seconds.
+			If GameType < 7 Then
+				gva.Minutes = 12
+				gva.Seconds = 0
+				gva.QSeconds = 720
+			Else
+				gva.Minutes = 10
+				gva.Seconds = 0
+				gva.QSeconds = 600
+			End If
+		Else
+			' Every period from the fifth on lasts 5 minutes and resets both teams to 3 timeouts.
+			gva.Minutes = 5
+			gva.Seconds = 0
+			gva.QSeconds = 300
+			gva.HomeTimeOuts = 3
+			gva.AwayTimeOuts = 3
+		End If
+		
+		' The arrow team gets the ball, then the arrow flips. Defenders always ends up opposite
+		' Possession.
+		gva.Possession = gva.PossessionArrow
+		If gva.PossessionArrow = 0 Then
+			gva.PossessionArrow = 1
+			gva.Defenders = 1
+		Else
+			gva.PossessionArrow = 0
+			gva.Defenders = 0
+		End If
+		
+		Dim I As Short
+		Dim S As Short
+		For S = 0 To 1
+			' All four tactic boxes are cleared for both teams, human-controlled teams included.
+			gvy(S).CheckState = System.Windows.Forms.CheckState.Unchecked
+			gvz(S).CheckState = System.Windows.Forms.CheckState.Unchecked
+			gvx(S).CheckState = System.Windows.Forms.CheckState.Unchecked
+			B9AAA(S).CheckState = System.Windows.Forms.CheckState.Unchecked
+		Next 
+		
+		For S = 0 To 1
+			For I = 1 To 12
+				' Quarter has already advanced, so a player needs 6 minutes per finished quarter
+				' to lose 1 endurance. For example, entering quarter 3 the mark is 12 minutes.
+				If Int(gvb(S, I).SecondsPlayed / 60) >= 6 * (gva.Quarter - 1) Then
+					gux(S, I).Rating_Endurance = gux(S, I).Rating_Endurance - 1
+				End If
+			Next 
+		Next 
+		
+		' -1 matches neither team index, 0 or 1.
+		TimeOutTeam = -1
+		TimeOut()
+		
+		' Entering quarter 3 refills energy to MaxHealth in both gux and B6AAA.
+		If gva.Quarter = 3 Then
+			For S = 0 To 1
+				For I = 1 To 12
+					gux(S, I).Rating_CurrentEnergy = gux(S, I).Rating_MaxHealth
+				Next 
+			Next 
+			For S = 0 To 1
+				For I = 1 To 5
+					B6AAA(S, I).Rating_CurrentEnergy = B6AAA(S, I).Rating_MaxHealth
+				Next 
+			Next 
+		End If
+		
+		' Substitutions are checked only after endurance and energy are updated.
+		CheckForSubs()
+        
+	End Sub
+End Class

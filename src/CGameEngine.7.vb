@@ -1,0 +1,374 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class CGameEngine
+
+    Private gts As Short
+    Private gtx As Short
+
+    ''' <summary>
+    ''' Each call first settles a pending coach technical (home is checked before visitor, so only
+    ''' one per call), then rolls player tempers, then either handles a timeout or runs the play
+    ''' step named by PlayFlag.
+    ''' </summary>
+    Private Sub CAAA1()
+
+        Dim Random_Renamed As Short
+        Dim i, j, X As Short
+
+        If gva.HomeTech = True Then
+            gyj("whistle")
+            frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
+            frmGameScreen.imgRef.Visible = True
+            frmGameScreenMod.txtPBP.Text = "The ref has called a technical foul on " & guy(0).CoachName & "."
+            frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+            frmGameScreenMod.txtPBP.ScrollToCaret()
+            frmGameScreen.labPBP.Text = "Technical Foul - " & guy(0).CoachName
+            ' gts keeps the possession as it stood before the technical shot.
+            gts = gva.Possession
+            gva.Possession = 1 'Home team gets the ball shot.
+            gva.Defenders = 0
+            gva.IsDeadball = True
+            gva.IsInbounds = False
+            gva.IsTimeout = False
+            gva.BallPosition = 1
+            guz.HomeTechs = guz.HomeTechs + 1
+            ' Ejection fires only when the count reaches exactly 2; a later technical takes the
+            ' Else path.
+            If guz.HomeTechs = 2 Then
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & guz.RefName & " has ejected " & guy(0).CoachName & " from the game."
+                frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+                frmGameScreenMod.txtPBP.ScrollToCaret()
+                If HomeControl = 1 Then
+                    MsgBox("ATTENTION : You have been ejected from the game." & vbNewLine & "You no longer have control over your team for the remainder of this game.", , "Ejection")
+                End If
+                ' The coach from GetCoachID(2) takes over the name, temper, strategy and photo.
+                guy(0).CoachName = NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).GetLastName
+                ' Temper is the inverse of personality; for example, Personality 8 gives Temper 3.
+                guy(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).Personality
+                guy(0).Strategy = NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).GetStrategy(1)
+                ' 90 or higher gives a bonus of 2, 80 to 89 gives 1, and anything lower gives 0.
+                If guy(0).Strategy >= 90 Then
+                    guy(0).StrategyAddition = 2
+                ElseIf guy(0).Strategy >= 80 Then
+                    guy(0).StrategyAddition = 1
+                Else
+                    guy(0).StrategyAddition = 0
+                End If
+                guy(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto
+                ' Zero stops the user from controlling this team for the rest of the game.
+                HomeControl = 0
+                ' Favour is set back to -2, so WorkRef needs more complaints to reach the -8
+                ' technical threshold again.
+                guz.HomeFavor = -2
+            Else
+                ' After a third or later technical the favour is left unchanged.
+                If guz.HomeTechs < 2 Then
+                    guz.HomeFavor = -2
+                End If
+            End If
+            gtx = 1
+            gvc.PlayFlag = "ShootTech"
+        ElseIf gva.VisitorTech = True Then
+            gyj("whistle")
+            frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
+            frmGameScreen.imgRef.Visible = True
+            frmGameScreenMod.txtPBP.Text = "The ref has called a technical foul on " & guy(1).CoachName & "."
+            frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+            frmGameScreenMod.txtPBP.ScrollToCaret()
+            frmGameScreen.labPBP.Text = "Technical Foul - " & guy(1).CoachName
+            gts = gva.Possession
+            gva.Possession = 0 'Visitor team gets the ball shot.
+            gva.Defenders = 1
+            gva.IsDeadball = True
+            gva.IsInbounds = False
+            gva.IsTimeout = False
+            gva.BallPosition = 1
+            guz.VisitorTechs = guz.VisitorTechs + 1
+            If guz.VisitorTechs = 2 Then
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & guz.RefName & " has ejected " & guy(1).CoachName & " from the game."
+                frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+                frmGameScreenMod.txtPBP.ScrollToCaret()
+                If VisitorControl = 1 Then
+                    MsgBox("ATTENTION : You have been ejected from the game." & vbNewLine & "You no longer have control over your team for the remainder of this game.", , "Ejection")
+                End If
+                guy(1).CoachName = NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).GetLastName
+                guy(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).Personality
+                guy(1).Strategy = NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).GetStrategy(1)
+                If guy(1).Strategy >= 90 Then
+                    guy(1).StrategyAddition = 2
+                ElseIf guy(1).Strategy >= 80 Then
+                    guy(1).StrategyAddition = 1
+                Else
+                    guy(1).StrategyAddition = 0
+                End If
+                guy(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto
+                VisitorControl = 0
+                guz.VisitorFavor = -2
+            Else
+                If guz.VisitorTechs < 2 Then
+                    guz.VisitorFavor = -2
+                End If
+            End If
+            gtx = 1
+            gvc.PlayFlag = "ShootTech"
+        End If
+
+        ' The temper roll runs only when no coach technical was pending on entry to this call.
+        If Not gva.HomeTech And Not gva.VisitorTech Then
+            For i = 0 To 1
+                For X = 1 To 5
+                    ' Each player has a 1 in 60 chance per call to be tested.
+                    Random_Renamed = Int(60 * Rnd()) + 1
+                    ' Once a team's technical flag is set, that team's remaining players skip the
+                    ' test.
+                    If (i = 0 And gva.HomeTech) Or (i = 1 And gva.VisitorTech) Then
+                        Random_Renamed = 0
+                    End If
+                    If Random_Renamed = 1 Then
+                        ' j runs from 1 to 95, tested against 55% Attitude plus 45% Personality;
+                        ' for example, 60 and 80 give Int(33 + 36) = 69, so j from 69 to 95 passes
+                        ' (27 of 95).
+                        j = Int(95 * Rnd()) + 1
+                        If j >= Int((B6AAA(i, X).Attitude * 0.55) + (PlayerList.Item(B6AAA(i, X).PlayerID).Personality * 0.45)) Then
+                            gwy(i, X)
+                        End If
+                    End If
+                Next X
+            Next i
+            ' A technical raised during the loop is handled here in the same call; this path
+            ' neither adds to HomeTechs or VisitorTechs nor ejects anyone.
+            If gva.HomeTech Then
+                gts = gva.Possession
+                gva.Possession = 1 'Home team gets the ball shot.
+                gva.Defenders = 0
+                gva.IsDeadball = True
+                gva.IsInbounds = False
+                gva.IsTimeout = False
+                gva.BallPosition = 1
+                guz.HomeFavor = -2
+                gtx = 1
+                gvc.PlayFlag = "ShootTech"
+            ElseIf gva.VisitorTech Then
+                gts = gva.Possession
+                gva.Possession = 0 'Visitor team gets the ball shot.
+                gva.Defenders = 1
+                gva.IsDeadball = True
+                gva.IsInbounds = False
+                gva.IsTimeout = False
+                gva.BallPosition = 1
+                guz.VisitorFavor = -2
+                gtx = 1
+                gvc.PlayFlag = "ShootTech"
+            End If
+        End If
+
+        ' A timeout takes precedence over the play step; no play step runs in this call.
+        If TimeOutFlag = True Then
+            ' During free throws PlayFlag is kept so the shooting resumes after the timeout;
+            ' otherwise the possession restarts.
+            If gvc.PlayFlag = "ShootFreeThrow" Then
+                gva.IsTimeout = True
+            Else
+                gva.IsNewPossession = True
+                gva.IsInbounds = False
+                gva.IsDeadball = True
+                gva.IsTimeout = True
+                gva.BallPosition = 1
+                gvc.PlayFlag = "ContinuePossession"
+            End If
+            TimeOut()
+            Exit Sub
+        ElseIf gvc.PlayFlag = "JumpBall" Then
+            gwz()
+        ElseIf gvc.PlayFlag = "ContinuePossession" Then
+            gxa()
+        ElseIf gvc.PlayFlag = "InboundBall" Then
+            gxc()
+        ElseIf gvc.PlayFlag = "RunPress" Then
+            gxe()
+        ElseIf gvc.PlayFlag = "BringBallUp" Then
+            gxd()
+        ElseIf gvc.PlayFlag = "DetermineAction" Then
+            gxf()
+        ElseIf gvc.PlayFlag = "DetermineAction2" Then
+            gxg()
+        ElseIf gvc.PlayFlag = "CarryOutAction" Then
+            gxh()
+        ElseIf gvc.PlayFlag = "ReboundBall" Then
+            gxk()
+        ElseIf gvc.PlayFlag = "ReboundBallFT" Then
+            gxl()
+        ElseIf gvc.PlayFlag = "ShootFreeThrow" Then
+            gxm()
+        ElseIf gvc.PlayFlag = "ShootTech" Then
+            gxn()
+        ElseIf gvc.PlayFlag = "FastBreak" Then
+            gxo()
+        ElseIf gvc.PlayFlag = "FastBreakShot" Then
+            gxp()
+        ElseIf gvc.PlayFlag = "PassStealFastBreak" Then
+            gxq()
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Arguing with the referee has no effect when GameType is 6; intTeam 0 is home and any other
+    ''' value is visitor.
+    ''' </summary>
+    Sub WorkRef(ByRef intTeam As Short)
+        If GameType = 6 Then
+            Exit Sub
+        End If
+
+        Dim Random_Renamed As Short
+
+        If intTeam = 0 Then
+            guz.HomeTimesWorked = guz.HomeTimesWorked + 1
+            ' Each complaint adds 1, so every 20th complaint lowers the tolerance by 5.
+            If guz.HomeTimesWorked = 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+                guz.Tolerance = guz.Tolerance - 5
+                guz.HomeTimesWorked = 0
+            End If
+
+            ' Home rolls 1 to 100 and visitor rolls 1 to 130, so a visitor roll exceeds the
+            ' tolerance more often.
+            Random_Renamed = Int(100 * Rnd()) + 1
+
+            ' With Tolerance 70, a home roll of 71 to 100 warns (30%), 1 to 9 wins favour (under
+            ' Int(70 / 7) = 10), and the rest is ignored.
+            If Random_Renamed > guz.Tolerance Then
+                guz.HomeFavor = guz.HomeFavor - 1
+                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee warns the coach."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(0).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            ElseIf Random_Renamed < Int(guz.Tolerance / 7) Then
+                guz.HomeFavor = guz.HomeFavor + 1
+                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee considers the complaint."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(0).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            Else
+                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee ignores the coach."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(0).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            End If
+            ' At -8 or lower a technical is flagged, and CAAA1 calls it on its next run.
+            If guz.HomeFavor <= -8 And guz.HomeTechs <= 2 Then
+                gva.HomeTech = True
+            End If
+        Else
+            guz.VisitorTimesWorked = guz.VisitorTimesWorked + 1
+            If guz.VisitorTimesWorked = 20 Then
+                guz.Tolerance = guz.Tolerance - 5
+                guz.VisitorTimesWorked = 0
+            End If
+
+            Random_Renamed = Int(130 * Rnd()) + 1
+
+            If Random_Renamed > guz.Tolerance Then
+                guz.VisitorFavor = guz.VisitorFavor - 1
+                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee warns the coach."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(1).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            ElseIf Random_Renamed < Int(guz.Tolerance / 7) Then
+                guz.VisitorFavor = guz.VisitorFavor + 1
+                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee considers the complaint."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(1).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            Else
+                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee ignores the coach."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(1).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            End If
+            If guz.VisitorFavor <= -8 And guz.VisitorTechs <= 2 Then
+                gva.VisitorTech = True
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Shouting is riskier than WorkRef: most rolls flag a technical outright, whatever the favour.
+    ''' </summary>
+    Sub YellRef(ByRef intTeam As Short)
+        If GameType = 6 Then
+            Exit Sub
+        End If
+
+        Dim Random_Renamed As Short
+        Dim ReturnValue As Boolean
+
+        If intTeam = 0 Then
+            ' The check is for exactly 20, so with steps of 10 it fires only when the count was 0
+            ' or 10 before the shout.
+            guz.HomeTimesWorked = guz.HomeTimesWorked + 10
+            If guz.HomeTimesWorked = 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+                guz.Tolerance = guz.Tolerance - 5
+                guz.HomeTimesWorked = 0
+            End If
+
+            Random_Renamed = Int(100 * Rnd()) + 1
+
+            ' With Tolerance 70, a home roll of 1 to 34 gives a stern warning (-2 favour, no
+            ' technical), 35 to 98 is a threat, and 99 to 100 is ignored.
+            If Random_Renamed < Int(guz.Tolerance / 2) Then
+                guz.HomeFavor = guz.HomeFavor - 2
+                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee sternly warns the coach."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(0).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+                ReturnValue = False
+            ElseIf Random_Renamed < 99 Then
+                ' Int(Rnd() * 7) - 3 moves the favour by anywhere from -3 to +3.
+                guz.HomeFavor = guz.HomeFavor + Int(Rnd() * 7) - 3
+                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee threatens the coach!"
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(0).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+                ReturnValue = True
+            Else
+                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee ignores the coach."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(0).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+                ReturnValue = False
+            End If
+            ' A threat flags a technical whatever the favour is.
+            If ReturnValue = True And guz.HomeTechs <= 2 Then
+                gva.HomeTech = True
+            End If
+        Else
+            guz.VisitorTimesWorked = guz.VisitorTimesWorked + 10
+            If guz.VisitorTimesWorked = 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+                guz.Tolerance = guz.Tolerance - 5
+                guz.VisitorTimesWorked = 0
+            End If
+
+            ' A visitor roll from 99 to 130 lands in the ignore branch, so visitors are ignored
+            ' far more often than home coaches.
+            Random_Renamed = Int(130 * Rnd()) + 1
+
+            If Random_Renamed < Int(guz.Tolerance / 2) Then
+                guz.VisitorFavor = guz.VisitorFavor - 2
+                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee sternly warns the coach."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(1).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+                ReturnValue = False
+            ElseIf Random_Renamed < 99 Then
+                guz.VisitorFavor = guz.VisitorFavor + Int(Rnd() * 7) - 3
+                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee threatens the coach!"
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(1).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+                ReturnValue = True
+            Else
+                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee ignores the coach."
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(1).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+                ReturnValue = False
+            End If
+            If ReturnValue = True And guz.VisitorTechs <= 2 Then
+                gva.VisitorTech = True
+            End If
+        End If
+
+    End Sub
+
+End Class

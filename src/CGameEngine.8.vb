@@ -1,0 +1,486 @@
+Option Strict Off
+Option Explicit On
+
+Imports DAO
+
+Partial Public Class CGameEngine
+
+    Private gtt As String
+    Private B6AAA(,) As b
+    Private C6AA1(,) As g
+    Private guw() As d
+    Private guz As f
+    Private gva As a
+    Private gvc As h
+    Public HomeControl As Short
+    Public VisitorControl As Short
+    Public ShootingTeam As Short
+    Public ShootingPlayer As Short
+    Public TimeOutFlag As Boolean
+    Public TimeOutTeam As Short
+    Public GameType As Short
+    Private gvf() As PictureBox
+    Private B7AAA() As PictureBox
+
+    ''' <summary>
+    ''' Rolls the referee's response for player i of team e (0 = home, any other value = visitor),
+    ''' updates that team's favor count and may call a technical.
+    ''' </summary>
+    Private Sub gwy(ByRef e As Short, ByRef i As Short)
+
+        Dim k As Short
+        'CHANGE FOR 24 SECOND GAME
+        If GameType = 6 Then Exit Sub
+        'END CHANGE
+
+        'This function chooses whether the referee whistles the foul
+        'If the foul is not called then still call time off
+
+        'First increase number of Times referee has worked for the team
+        If e = 0 Then
+            guz.HomeTimesWorked = guz.HomeTimesWorked + 1
+            ' Tolerance is shared by both teams. Every 25th call for either side lowers it by 5,
+            ' which widens the warn band (k > Tolerance) for both teams.
+            If guz.HomeTimesWorked = 25 Then
+                guz.Tolerance = guz.Tolerance - 5
+                guz.HomeTimesWorked = 0
+            End If
+
+            'Identify how leanient the referee is for each team
+            k = Int(100 * Rnd()) + 1
+            ' k runs 1 to 100. With Tolerance 80, rolls 81-100 warn (20%), rolls 1-7 listen
+            ' because Int(80/10) = 8, and rolls 8-80 ignore.
+            If k > guz.Tolerance Then
+                'FOUL CALLED
+                guz.HomeFavor = guz.HomeFavor - 1
+                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee warns " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            ElseIf k < Int(guz.Tolerance / 10) Then
+                'NO FOUL CALLED EVEN FOUL IS DESERVED
+                guz.HomeFavor = guz.HomeFavor + 1
+                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee listens to " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            Else
+                'NO FOUL CALLED
+                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee ignores " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            End If
+
+            ' Favor is never reset here and this check runs on every call, so while it stays at
+            ' -10 or below, each call adds another technical to player i. Only a "listens" result
+            ' raises it.
+            If guz.HomeFavor <= -10 Then
+                'TECHNICAL FOUL
+                gva.HomeTech = True
+                C6AA1(e, i).Techs = C6AA1(e, i).Techs + 1
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The referee has called a technical foul on " & B6AAA(e, i).PlayerName & "!"
+                frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+                frmGameScreenMod.txtPBP.ScrollToCaret()
+                frmGameScreen.labPBP.Text = "Technical Foul - " & B6AAA(e, i).PlayerName
+                frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
+                frmGameScreen.imgRef.Visible = True
+            End If
+
+        Else
+            'SIMILARLY FOR VISITORS
+            guz.VisitorTimesWorked = guz.VisitorTimesWorked + 1
+            If guz.VisitorTimesWorked = 25 Then
+                guz.Tolerance = guz.Tolerance - 5
+                guz.VisitorTimesWorked = 0
+            End If
+
+            k = Int(100 * Rnd()) + 1
+
+            If k > guz.Tolerance Then
+                'FOUL CALLED
+                guz.VisitorFavor = guz.VisitorFavor - 1
+                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee warns " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            ElseIf k < Int(guz.Tolerance / 10) Then
+                'NO FOUL CALLED EVEN FOUL IS DESERVED
+                guz.VisitorFavor = guz.VisitorFavor + 1
+                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee listens to " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            Else
+                'NO FOUL CALLED
+                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee ignores " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
+                frmGameScreen.imgPopupLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                frmGameScreen.PopupTimer.Enabled = True
+            End If
+
+            ' Same rule as the home side, using the visitor counters.
+            If guz.VisitorFavor <= -10 Then
+                'TECHNICAL FOUL
+                gva.VisitorTech = True
+                C6AA1(e, i).Techs = C6AA1(e, i).Techs + 1
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The referee has called a technical foul on " & B6AAA(e, i).PlayerName & "!"
+                frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+                frmGameScreenMod.txtPBP.ScrollToCaret()
+                frmGameScreen.labPBP.Text = "Technical Foul - " & B6AAA(e, i).PlayerName
+                frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
+                frmGameScreen.imgRef.Visible = True
+            End If
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Sets up the opening tip. The jump-ball winner gets possession, and the arrow and Defenders
+    ''' go to the other team.
+    ''' </summary>
+    Private Sub gwz()
+
+        Dim ShortETime As Short
+        Dim JumpBall As Short
+        Dim Player As Short
+
+        gva.IsNewPossession = True
+        gva.BasketScored = False
+        gva.IsInbounds = True
+        gva.IsDeadball = False
+        gva.IsTimeout = False
+        gva.IsStartOfGame = False
+        JumpBall = GetJumpBall(0, 1)
+        gva.Possession = JumpBall
+        If JumpBall = 0 Then
+            gva.PossessionArrow = 1
+            gva.Defenders = 1
+        Else
+            gva.PossessionArrow = 0
+            gva.Defenders = 0
+        End If
+
+        ' First quarter only: slots 1 to 5 are credited as starters, and StartingPosition records
+        ' each player's slot.
+        If gva.Quarter = 1 Then
+            For ShortETime = 0 To 1
+                For Player = 1 To 5
+                    C6AA1(ShortETime, Player).GamesStarted = 1
+                    C6AA1(ShortETime, Player).StartingPosition = Player
+                Next
+            Next
+        End If
+
+        gva.PlayerWithBall = 1
+        gva.BallPosition = 1
+
+        ShortETime = GetTimeOffClock(1, 2)
+        TakeTimeOff(ShortETime)
+
+        gvc.PlayFlag = "ContinuePossession"
+        ' imgArrow1 is shown when team 0 has the ball, matching PossessionArrow = 1.
+        If gva.Possession = 0 Then
+            frmGameScreen.imgArrow1.Visible = True
+            frmGameScreen.imgArrow0.Visible = False
+        Else
+            frmGameScreen.imgArrow0.Visible = True
+            frmGameScreen.imgArrow1.Visible = False
+        End If
+
+        ' Only the tip winner can get an enabled timeout button, and only if that team is user
+        ' controlled (control = 1) with timeouts left. The other button is always disabled.
+        Select Case JumpBall
+            Case 0
+                If HomeControl = 1 Then
+                    If gva.HomeTimeOuts > 0 Then
+                        frmGameScreen.butTimeout0.Enabled = True
+                    Else
+                        frmGameScreen.butTimeout0.Enabled = False
+                    End If
+                Else
+                    frmGameScreen.butTimeout0.Enabled = False
+                End If
+                frmGameScreen.butTimeout1.Enabled = False
+            Case Else
+                If VisitorControl = 1 Then
+                    If gva.AwayTimeOuts > 0 Then
+                        frmGameScreen.butTimeout1.Enabled = True
+                    Else
+                        frmGameScreen.butTimeout1.Enabled = False
+                    End If
+                Else
+                    frmGameScreen.butTimeout1.Enabled = False
+                End If
+                frmGameScreen.butTimeout0.Enabled = False
+        End Select
+
+        gxs("JumpBall")
+
+        gtt = "JumpBall"
+
+        frmGameScreen.MoveTimer.Enabled = True
+
+    End Sub
+
+    ''' <summary>
+    ''' Clears per-play state before the next play. TimeOutTeam -1 means no team, since 0 and 1 are
+    ''' teams.
+    ''' </summary>
+    Private Sub gxa()
+
+        gvc.PlayerDecision = ""
+        gvc.DesiredLocation = ""
+        gvc.PlayResult = ""
+        gvc.PassTarget = 0
+        gvc.IsShootingFoul = False
+        gvc.FoulShotsLeft = 0
+        gvc.PassesNeeded = 0
+        gvc.NewPlayStarted = True
+        gvc.PassedOffDrive = False
+        gvc.PassedOffDouble = False
+        gvc.MadeRightPass = False
+        gva.FoulOnPlay = False
+        ShootingTeam = 0
+        ShootingPlayer = 0
+        TimeOutFlag = False
+        TimeOutTeam = -1
+
+
+        ' gxb runs first so a new possession is set up before PlayFlag is chosen from IsInbounds
+        ' and BallPosition.
+        If gva.IsNewPossession = True Then gxb()
+
+        If gva.IsInbounds = False Then
+            gvc.PlayFlag = "InboundBall"
+        ElseIf gva.BallPosition = 0 Then
+            gvc.PlayFlag = "BringBallUp"
+        Else
+            gvc.PlayFlag = "DetermineAction"
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Starts a possession. It picks the defense, logs a score line, sets pace and offense, and may
+    ''' run clock before play begins.
+    ''' </summary>
+    Private Sub gxb()
+
+        Dim ShortETime As Short
+
+        gvc.NewPlayStarted = True
+        gva.IsDeadball = False
+        gvc.DefenseSet = GetDefenseSet()   '0 = Press; 1 = 2-3; 2 = 3 Quarter; 3 = Man In the Back
+
+        If gva.Quarter = 1 Then
+            ' Seconds pad to two digits, so 3 minutes 5 seconds logs as 3:05.
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "1st Quarter"
+        ElseIf gva.Quarter = 2 Then
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "2nd Quarter"
+        ElseIf gva.Quarter = 3 Then
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "3rd Quarter"
+        ElseIf gva.Quarter = 4 Then
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "4th Quarter"
+        Else
+            ' Any quarter past 4 is logged as Overtime.
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "Overtime"
+        End If
+        frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
+        frmGameScreenMod.txtPBP.ScrollToCaret()
+
+        gvc.DefensePressure = GetDefensePressure()
+        gvc.OffensePace = GetOffensePace()
+        'Check for last possession of game
+        If gva.Minutes = 0 And gva.Seconds < 30 Then
+            ' This test looks only at the clock, so pace 4 is forced in the last 30 seconds of
+            ' every period, not only the last one.
+            gvc.OffensePace = 4
+        End If
+        gvc.OffenseSet = GetOffenseSet()    '0 = Motion; 1 = Dribble Drive; 2 = Shuffle
+
+        ' Cleared here so gxa does not rerun this setup on later plays of the same possession.
+        gva.IsNewPossession = False
+
+        ' Runoff happens only with 15 or more on the shot clock and at least a minute left.
+        ' Seconds by pace: 1 gives 4-7, 2 gives 4-6, 3 gives 3-6, 4 gives 3-4, any other gives
+        ' 2-4.
+        If gva.ShotClock >= 15 And gva.Minutes >= 1 Then
+            'TAKE TIME OFF CLOCK BASED ON OFFENSIVE PACE
+            If gvc.OffensePace = 1 Then
+                ShortETime = Int(Rnd() * 4) + 4
+            ElseIf gvc.OffensePace = 2 Then
+                ShortETime = Int(Rnd() * 3) + 4
+            ElseIf gvc.OffensePace = 3 Then
+                ShortETime = Int(Rnd() * 4) + 3
+            ElseIf gvc.OffensePace = 4 Then
+                ShortETime = Int(Rnd() * 2) + 3
+            Else
+                'VERY SLOW PACE
+                ShortETime = Int(Rnd() * 3) + 2
+            End If
+            TakeTimeOff(ShortETime)
+        End If
+
+        gxv()
+
+    End Sub
+    'COMPLETE - THIS IS COMPLETE
+    Private Sub gxc()
+
+        'THIS FUNCTION HANDLES THE INBOUND PLAY; IN ALL UN-TOUCH SITUATIONS THE PLAYER
+        'INBOUNDING IS RANDOMIZED; THE BALL POSITION IS SET TO 1 IF THE INBOUND IS FROM
+        'THE BACKCOURT; THE BALL POSITION IS SET = 0 IF THE INBOUND IS FROM THE
+        'FRONTCOURT
+
+        Dim MaxChoice(2) As Short
+        Dim TotalChoice As Short
+        Dim Player As Short
+        Dim Spot As Short
+        Dim C9 As Short
+        Dim C As Short
+
+        'TAKE TIME OFF THE CLOCK
+        gva.PlayerWithBall = 1
+#If True Then
+        C = GetTimeOffClock(1, 1)
+        TakeTimeOff(C)
+#End If
+        gva.IsInbounds = True
+        gva.IsDeadball = False
+
+#If True Then
+        ' For a called play, the slot whose PlayerID matches PlayerCalled(1) takes the ball. If
+        ' none of slots 1-5 match, slot 1 keeps it.
+        If gvc.SpecificPlay = True Then
+            For C9 = 1 To 5
+                If B6AAA(gva.Possession, C9).PlayerID = guw(gva.Possession).PlayerCalled(1) Then gva.PlayerWithBall = C9
+            Next C9
+        End If
+#End If
+
+        'DETERMINE WHICHEVER TEAM RECOVERES THE LOOSE BALL AFTER A MADE BASKET
+        C6AA1(gva.Possession, gva.PlayerWithBall).Touches = C6AA1(gva.Possession, gva.PlayerWithBall).Touches + 1
+        ' The touch above goes to the holder chosen so far, and a reassignment in the branch below
+        ' adds no touch. BallPosition 0 goes through gxw to BringBallUp. Any other value is set to
+        ' 1 and goes through gxx to DetermineAction.
+        If gva.BallPosition = 0 Then
+            'THUS THE PLAY STARTED WITH THE BALL IN THE FRONT COURT
+            If gvc.DefenseSet = 3 Then     'MAN IN THE BACK
+                'THE BALL GOAL TENDING DEFENSE
+                '1) REVERSE THE BASKET SCORED
+                '2) REPERFORM THE INBOUND
+                gva.BasketScored = True
+
+                'DETERMINE WHICHEVER PLAYER WILL INBOUND AFTER A GOAL TENDING/BASKET INTERFERENCE 
+                Spot = 0
+                ' Slot 1's handling counts double. With ratings 60 and 60 the weights are 120 and
+                ' 60, so slot 1 gets Int(120/180*100) = 66 and inbounds on rolls 1-66.
+                MaxChoice(1) = B6AAA(gva.Possession, 1).Rating_Handling * 2
+                MaxChoice(2) = B6AAA(gva.Possession, 2).Rating_Handling
+                Spot = MaxChoice(1) + MaxChoice(2)
+                ' This guards the division when both ratings are 0. Slot 1's share is then 0, so
+                ' slot 2 always inbounds.
+                If Spot <= 0 Then Spot = 1
+                MaxChoice(1) = Int(MaxChoice(1) / Spot * 100)
+                MaxChoice(2) = 100 - MaxChoice(1)
+
+                'DETERMINE WHICHEVER PLAYER WILL INBOUND
+                Player = Int(Rnd() * 100) + 1
+                If Player <= MaxChoice(1) Then
+                    gva.PlayerWithBall = 1
+                Else
+                    gva.PlayerWithBall = 2
+                End If
+
+            End If
+            gxw()
+            gvc.PlayFlag = "BringBallUp"
+        Else
+            'THUS THE PLAY STARTED WITH THE BALL IN THE BACK COURT
+            gva.BallPosition = 1
+            gxx()
+            gvc.PlayFlag = "DetermineAction"
+        End If
+
+        gxs("Inbound")
+
+        gtt = "Pass"
+
+        frmGameScreen.MoveTimer.Enabled = True
+
+    End Sub
+    'COMPLETE
+    Private Sub gxd()
+
+        Dim Outlet As Short
+        Dim C28 As Short
+        Dim C2 As Short
+
+        'decision to fast break handled here so actions do not concurrent
+        If gva.BasketScored = False Then
+            gva.BallPosition = 1
+
+            C28 = GetTimeOffClock(2, 4)   'FAST BREAK LAYUP;  MOTION
+            TakeTimeOff(C28)
+
+            Outlet = GetOutlet()
+            ' If GetOutlet picks the current holder, no pass is shown and no assist is pending.
+            If gva.PlayerWithBall = Outlet Then
+                gxs("BallUp")
+            Else
+                ' The passer is the potential assister only for the Outlet play. It is reset to 0
+                ' afterwards so it does not carry into later plays.
+                gva.PotentialAssistBy = gva.PlayerWithBall
+                gva.PlayerWithBall = Outlet
+                gxs("Outlet")
+                gva.PotentialAssistBy = 0
+                gvc.OffenseSet = GetOffenseSet() '0=Motion;1=Dribble Drive;2=Shuffle
+                ' Court sides switch after quarter 2. Each team's ball offset flips between -18
+                ' (left of the player image) and +30 (right of it).
+                If gva.Quarter <= 2 Then
+                    If gva.Possession = 1 Then
+                        frmGameScreen.imgBall.Left = B7AAA(gva.PlayerWithBall).Left - 18
+                        frmGameScreen.imgBall.Top = B7AAA(gva.PlayerWithBall).Top + 8
+                    Else
+                        frmGameScreen.imgBall.Left = gvf(gva.PlayerWithBall).Left + 30
+                        frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
+                    End If
+                Else
+                    If gva.Possession = 0 Then
+                        frmGameScreen.imgBall.Left = gvf(gva.PlayerWithBall).Left - 18
+                        frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
+                    Else
+                        frmGameScreen.imgBall.Left = B7AAA(gva.PlayerWithBall).Left + 30
+                        frmGameScreen.imgBall.Top = B7AAA(gva.PlayerWithBall).Top + 8
+                    End If
+                End If
+            End If
+            gvc.PlayFlag = "ContinuePossession"
+            ' The touch goes to the outlet receiver, after the reassignment above.
+            C6AA1(gva.Possession, gva.PlayerWithBall).Touches = C6AA1(gva.Possession, gva.PlayerWithBall).Touches + 1
+        Else
+            gva.BasketScored = False
+            ' After a made basket only BallPosition 0 is handled. Otherwise clearing BasketScored
+            ' is all that happens.
+            If gva.BallPosition = 0 Then
+                ' DefenseSet 3 (Man In the Back in the list in gxb) skips the runoff and ball-up
+                ' and hands over to gxe at PressStage 1.
+                If gvc.DefenseSet < 3 Then     'NOT MAN IN THE BACK
+                    gva.BallPosition = 1
+                    C2 = GetTimeOffClock(2, 5)
+                    TakeTimeOff(C2)
+                    gxs("BallUp")
+                    gvc.PlayFlag = "DetermineAction"
+
+                    gtt = "BallUp"
+                    frmGameScreen.MoveTimer.Enabled = True
+                Else
+                    gvc.PressStage = 1
+                    gxe()
+                End If
+            End If
+        End If
+
+    End Sub
+
+End Class

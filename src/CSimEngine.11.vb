@@ -1,0 +1,520 @@
+Partial Public Class CSimEngine
+
+    Private Sub HandleBasketScored()
+        Dim intPlayerTurn As Short
+        Dim intPlayerIndex As Short
+        Dim strResult As String
+        Dim rndNum As Short
+
+        Dim intFoulType As Short = GetTimeOffClock(3, 5)
+        TakeTimeOff(intFoulType)
+
+        'determine blocked shot condition
+        Dim blockreason As Short = Int(Rnd() * 10) + 1
+        ' The roll is 1 to 10, so 5 to 10 (six chances in ten), or hca above 1, leads to the
+        ' offensive-foul check. Otherwise no offensive foul is called.
+        If blockreason >= 5 Or hca > 1 Then
+            hdk.FoulOnPlay = CheckForOffFoul()
+        Else
+            hdk.FoulOnPlay = False
+        End If
+
+        Dim intSwingThePlayers As Short
+        intSwingThePlayers = 0
+        ' The offensive foul is booked before MoveToNewBasket. HandleTurnOver reads FoulOnPlay to
+        ' record a charge and credits Possession and Defenders, and MoveToNewBasket then swaps the
+        ' teams and clears FoulOnPlay.
+        If hdk.FoulOnPlay = True Then
+            HandleTurnOver()
+            MoveToNewBasket()
+            CheckForSubs()
+            C6AA1.PlayFlag = "ContinuePossession"
+        Else
+
+            rndNum = Int(100 * Rnd()) + 1
+            ' The draw-foul rating acts as a percent chance against a 1 to 100 roll. No foul is
+            ' drawn once the defender has five or more fouls in B6AAA.
+            If rndNum <= hde(hdk.Possession, hdk.PlayerWithBall).Rating_DrawFoul And B6AAA(hdk.Defenders, hca).Fouls < 5 Then
+
+                hdk.FoulOnPlay = True
+                RestartShotClock()
+                hdk.IsDeadball = True
+                hdk.IsInbounds = False
+                hdk.IsTimeout = False
+                hdk.IsNewPossession = True
+                C6AA1.NewPlayStarted = True
+                With hdf(hdk.Defenders, hca)
+                    .Fouls = .Fouls + 1
+                End With
+
+                If hdk.Defenders = 0 Then
+                    hdk.TeamFoulsHome = hdk.TeamFoulsHome + 1
+                    ' Team fouls are capped at 5, and from the fifth one on the other team is in
+                    ' the bonus.
+                    If hdk.TeamFoulsHome > 5 Then hdk.TeamFoulsHome = 5
+                    If hdk.TeamFoulsHome >= 5 Then
+                        hdk.BonusAway = True
+                        ShootingPlayer = hdk.PlayerWithBall
+                        ShootingTeam = hdk.Possession
+                    End If
+                Else
+                    hdk.TeamFoulsAway = hdk.TeamFoulsAway + 1
+                    If hdk.TeamFoulsAway > 5 Then hdk.TeamFoulsAway = 5
+                    If hdk.TeamFoulsAway >= 5 Then
+                        hdk.BonusHome = True
+                        ShootingPlayer = hdk.PlayerWithBall
+                        ShootingTeam = hdk.Possession
+                    End If
+                End If
+
+                rndNum = Int(100 * Rnd()) + 1
+                ' One drawn foul in four is an and-one: the basket counts and one free throw
+                ' follows.
+                If rndNum <= 25 Then          'make it and get foul shot
+
+                    hdk.BasketScored = True
+
+                    With hdf(hdk.Possession, hdk.PlayerWithBall)
+                        .FGA = .FGA + 1
+                        .FGM = .FGM + 1
+                        .FGIA = .FGIA + 1
+                        .FGIM = .FGIM + 1
+                        .Points = .Points + 2
+                        If hdk.Possession = 0 Then
+                            hdk.ScoreHome = hdk.ScoreHome + 2
+                        Else
+                            hdk.ScoreAway = hdk.ScoreAway + 2
+                        End If
+                    End With
+
+                    hdg(hdk.Possession).FastBreakPoints = hdg(hdk.Possession).FastBreakPoints + 2
+                    handleNewPosition(2)
+
+                    strResult = "FBMake"
+                    ' Only a made basket swings the floor tallies, by its 2 points.
+                    intSwingThePlayers = 2
+
+
+                Else                        'miss it and get foul shot
+
+                    With hdf(hdk.Possession, hdk.PlayerWithBall)
+                        .FGA = .FGA + 1
+                        .FGIA = .FGIA + 1
+                    End With
+
+                    hdk.BasketScored = False
+                    hdk.IsInbounds = False
+                    strResult = "FBMiss"
+
+                End If
+
+            Else
+                hdk.FoulOnPlay = False
+                rndNum = Int(100 * Rnd()) + 1
+                ' Block chance in percent is a tenth of the rating above 25, truncated. A rating
+                ' of 75 gives 5 and 100 gives 7. A rating of 25 or less gives zero or less, so no
+                ' block can happen.
+                Dim defenderBlock As Short = Int((hde(hdk.Defenders, hca).Rating_Block - 25) * 0.1)
+                Dim defenderBlockAttempt As Short = Int(Rnd() * 100) + 1
+                If defenderBlockAttempt <= defenderBlock Then
+                    ' 500 lies past both the make and miss ranges, so it forces the blocked-shot
+                    ' branch.
+                    rndNum = 500
+                End If
+                ' Without a block, rolls 1 to 95 make the shot and 96 to 100 miss it.
+                If rndNum <= 95 Then              'made the FB
+                    hdk.BasketScored = True
+                    hdk.IsInbounds = False
+                    With hdf(hdk.Possession, hdk.PlayerWithBall)
+                        .FGA = .FGA + 1
+                        .FGM = .FGM + 1
+                        .FGIA = .FGIA + 1
+                        .FGIM = .FGIM + 1
+                        .Points = .Points + 2
+                        If hdk.Possession = 0 Then
+                            hdk.ScoreHome = hdk.ScoreHome + 2
+                        Else
+                            hdk.ScoreAway = hdk.ScoreAway + 2
+                        End If
+                    End With
+
+                    hdg(hdk.Possession).FastBreakPoints = hdg(hdk.Possession).FastBreakPoints + 2
+                    handleNewPosition(2)
+
+                    strResult = "FBMake"
+                    intSwingThePlayers = 2
+                Else
+                    If rndNum <= 100 Then
+                        With hdf(hdk.Possession, hdk.PlayerWithBall)
+                            .FGA = .FGA + 1
+                            .FGIA = .FGIA + 1
+                        End With
+                        hdk.BasketScored = False
+                        ' The miss stays live in bounds so a rebound can be contested.
+                        hdk.IsInbounds = True
+                        strResult = "FBMiss"
+                    Else
+                        With hdf(hdk.Possession, hdk.PlayerWithBall)
+                            .FGA = .FGA + 1
+                            .FGIA = .FGIA + 1
+                        End With
+                        With hdf(hdk.Defenders, hca)
+                            .Blocks = .Blocks + 1
+                        End With
+                        hdk.BasketScored = False
+                        hdk.IsInbounds = True
+                        ' The blocker is stored in hby, the defender HandleTurnOver credits.
+                        hby = hca
+                        strResult = "Blocked"
+                    End If
+                End If
+            End If
+
+            ' An assist counts only when the basket was made, including an and-one.
+            If hdk.PotentialAssistBy > 0 Then           'there was a set screen
+                If hdk.BasketScored Then
+                    With hdf(hdk.Possession, hdk.PotentialAssistBy)
+                        .Assists = .Assists + 1
+                    End With
+                End If
+                If strResult = "FBMiss" Then
+                    strResult = "FBMisswPass"
+                ElseIf strResult = "FBMake" Then
+                    strResult = "FBMakewPass"
+                End If
+            End If          'potentialassistby check
+
+            WaitAFew(strResult)
+            If intSwingThePlayers > 0 Then
+                For intPlayerTurn = 1 To 5
+                    hdf(hdk.Possession, intPlayerTurn).OnFloor = hdf(hdk.Possession, intPlayerTurn).OnFloor + intSwingThePlayers
+                    hdf(hdk.Defenders, intPlayerTurn).OnFloor = hdf(hdk.Defenders, intPlayerTurn).OnFloor - intSwingThePlayers
+                Next intPlayerTurn
+
+                'Check if subs need to know about the possession
+                For intPlayerTurn = 1 To 12
+                    Dim blnSUB_FOUND As Boolean = False
+                    For intPlayerIndex = 1 To 5
+                        If hdh(hdk.Possession, intPlayerTurn).PlayerID = hde(hdk.Possession, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
+                    Next
+                    If blnSUB_FOUND = False Then
+                        B6AAA(hdk.Possession, intPlayerTurn).OffFloor = B6AAA(hdk.Possession, intPlayerTurn).OffFloor + intSwingThePlayers
+                    End If
+                    blnSUB_FOUND = False
+
+                    For intPlayerIndex = 1 To 5
+                        If hdh(hdk.Defenders, intPlayerTurn).PlayerID = hde(hdk.Defenders, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
+                    Next
+                    If blnSUB_FOUND = False Then
+                        B6AAA(hdk.Defenders, intPlayerTurn).OffFloor = B6AAA(hdk.Defenders, intPlayerTurn).OffFloor - intSwingThePlayers
+                    End If
+                Next intPlayerTurn
+
+
+            End If
+
+
+            ' Blocked shots also land here, since they leave both flags False.
+            If hdk.BasketScored = False And hdk.FoulOnPlay = False Then          'shot is missed, let a rebound be attempted
+                C6AA1.PlayFlag = "ReboundBall"
+            Else                            'not a missed shot     
+                If hdk.FoulOnPlay = True Then
+                    ShootingPlayer = hdk.PlayerWithBall
+                    ShootingTeam = hdk.Possession
+                    CheckForSubs()
+                    ' A made shot with a foul gives one free throw, and a missed one gives two.
+                    If hdk.BasketScored Then
+                        C6AA1.IsShootingFoul = True
+                        C6AA1.FoulShotsLeft = 1            'make 1
+                        C6AA1.PlayFlag = "ShootFreeThrow"
+                    Else
+                        C6AA1.IsShootingFoul = True
+                        C6AA1.FoulShotsLeft = 2            'get two shots 
+                        C6AA1.PlayFlag = "ShootFreeThrow"
+                    End If
+                Else
+                    C6AA1.PlayResult = "2 Points"
+                    ' A made basket with no foul hands the ball to the other team.
+                    MoveToNewBasket()
+                    C6AA1.PlayFlag = "ContinuePossession"
+                End If          'foul on play false check
+            End If              'foul on play check
+
+        End If
+
+    End Sub
+
+    Private Sub FastBreakShot()
+        Dim rndNum As Short
+        Dim shtPlayerIndex As Short
+        Dim shtPossessingPlayer As Short
+        Dim availDefToCover As Short
+        Dim shtTeam As Short
+        Dim offenders As Short
+        Dim sFB() As Short = New Short(4) {}
+        Dim arrBasket As Short() = New Short(4) {}
+        Dim assignedDefense As Boolean()
+        assignedDefense = New Boolean(5) {}
+        hdk.PotentialAssistBy = 0
+        hca = 0
+
+        ' hca becomes the first nonzero OffenseLocation value in slots 1 to 16, or 1 when all are
+        ' zero.
+        For shtPlayerIndex = 1 To 16
+            If hdk.OffenseLocation(shtPlayerIndex) > 0 Then
+                If hca = 0 Then
+                    hca = hdk.OffenseLocation(shtPlayerIndex)
+                End If
+            End If
+        Next
+
+        If hca = 0 Then hca = 1
+
+        hdk.BallPosition = 16
+        C6AA1.PlayFlag = "FastBreakShot"
+
+        rndNum = Int(100 * Rnd()) + 1
+        ' Rolls 1 to 84 hand the ball to another player before the shot, and the former ball
+        ' handler becomes PotentialAssistBy.
+        If rndNum < 85 Then                 'potential set screen
+            Dim bln_OK As Boolean = False
+            ' Rerolls until a player other than the ball handler comes up; only one value is
+            ' excluded, so the loop ends.
+            While Not bln_OK
+                shtPossessingPlayer = Int(5 * Rnd()) + 1
+                If shtPossessingPlayer <> hdk.PlayerWithBall Then
+                    bln_OK = True
+                End If
+            End While
+            hdk.PotentialAssistBy = hdk.PlayerWithBall
+            hdk.PlayerWithBall = shtPossessingPlayer
+            With hdf(hdk.Possession, hdk.PlayerWithBall)
+                .Touches = .Touches + 1
+            End With
+        End If
+
+        For shtPossessingPlayer = 1 To 4        'reset defender/offender positions
+            sFB(shtPossessingPlayer) = 0
+            arrBasket(shtPossessingPlayer) = 0
+        Next shtPossessingPlayer
+
+        ' Only one branch runs for each team. Distinct OffenseLocation values other than hca fill
+        ' arrBasket, and distinct DefenseLocation values other than the ball handler fill sFB.
+        ' Values must be 1 to 5 to index assignedDefense, and with one value excluded at most four
+        ' remain, which fits slots 1 to 4.
+        For shtTeam = 0 To 1
+            For offenders = 1 To 5
+                assignedDefense(offenders) = False
+            Next offenders
+            availDefToCover = 0
+            For shtPlayerIndex = 1 To 15
+                If hdk.Defenders = shtTeam Then
+
+                    If hdk.OffenseLocation(shtPlayerIndex) > 0 And hdk.OffenseLocation(shtPlayerIndex) <> hca Then
+                        If assignedDefense(hdk.OffenseLocation(shtPlayerIndex)) = False Then
+                            assignedDefense(hdk.OffenseLocation(shtPlayerIndex)) = True
+                            availDefToCover = availDefToCover + 1
+                            arrBasket(availDefToCover) = hdk.OffenseLocation(shtPlayerIndex)
+                        End If
+                    End If
+                Else            'attacking team
+                    If hdk.DefenseLocation(shtPlayerIndex) > 0 And hdk.DefenseLocation(shtPlayerIndex) <> hdk.PlayerWithBall Then
+                        If assignedDefense(hdk.DefenseLocation(shtPlayerIndex)) = False Then
+                            assignedDefense(hdk.DefenseLocation(shtPlayerIndex)) = True
+                            availDefToCover = availDefToCover + 1
+                            sFB(availDefToCover) = hdk.DefenseLocation(shtPlayerIndex)
+                        End If
+                    End If
+                End If
+            Next shtPlayerIndex
+
+        Next shtTeam
+
+        For shtPlayerIndex = 1 To 16
+            hdk.OffenseLocation(shtPlayerIndex) = 0
+            hdk.DefenseLocation(shtPlayerIndex) = 0
+            hdk.DefenseLocation2(shtPlayerIndex) = 0
+        Next shtPlayerIndex
+
+        ' The ball handler goes to slot 16, the same slot as BallPosition.
+        hdk.OffenseLocation(16) = hdk.PlayerWithBall
+
+        hdk.DefenseLocation(16) = hca
+        ' The gathered lists are written crosswise: values taken from DefenseLocation go to
+        ' OffenseLocation slots, and values from OffenseLocation go to DefenseLocation slots. A
+        ' zero left in a list leaves that slot empty.
+        hdk.OffenseLocation(15) = sFB(1)
+        hdk.OffenseLocation(6) = sFB(2)
+        hdk.OffenseLocation(11) = sFB(3)
+        hdk.OffenseLocation(1) = sFB(4)
+        hdk.DefenseLocation(15) = arrBasket(1)
+        hdk.DefenseLocation(6) = arrBasket(2)
+        hdk.DefenseLocation(11) = arrBasket(3)
+        hdk.DefenseLocation(1) = arrBasket(4)
+
+
+    End Sub
+
+    Private Sub HandleTurnOver()
+        ' Without a foul, a turnover after a pass is charged to PotentialAssistBy, and otherwise
+        ' to the ball handler. In both cases hby gets the forced turnover and a touch.
+        If hdk.FoulOnPlay = False Then                 'let a new possession start and give the D a touch
+            If C6AA1.PlayerDecision = "Pass" Then
+                With hdf(hdk.Possession, hdk.PotentialAssistBy)
+                    .Turnovers = .Turnovers + 1
+                End With
+                With hdf(hdk.Defenders, hby)
+                    .TOForced = .TOForced + 1
+                    .Touches = .Touches + 1
+                End With
+            Else
+                With hdf(hdk.Possession, hdk.PlayerWithBall)
+                    .Turnovers = .Turnovers + 1
+                End With
+                With hdf(hdk.Defenders, hby)
+                    .TOForced = .TOForced + 1
+                    .Touches = .Touches + 1
+                End With
+            End If
+            hdk.IsNewPossession = True
+        Else                                'charging foul on Offense
+            ' A charge costs the ball handler a turnover and credits hby with a forced turnover
+            ' and a charge.
+            With hdf(hdk.Possession, hdk.PlayerWithBall)
+                .Turnovers = .Turnovers + 1
+            End With
+            With hdf(hdk.Defenders, hby)
+                .TOForced = .TOForced + 1
+                .Charges = .Charges + 1
+            End With
+            hdk.IsNewPossession = True
+        End If
+
+    End Sub
+
+    Private Sub MoveToNewBasket()
+        Dim intTeam As Short
+
+        ClearAll_OffenseDefenseLocs()
+        hdk.BallPosition = 0
+        hdk.PotentialAssistBy = 0
+
+        RestartShotClock()
+
+        intTeam = hdk.Possession
+
+        hdk.Possession = hdk.Defenders
+        hdk.Defenders = intTeam
+        hdk.IsNewPossession = True
+        hdk.TimeOffClock = 0
+        ' After a made basket the ball must be inbounded; otherwise IsInbounds keeps its value.
+        If hdk.BasketScored Then hdk.IsInbounds = False
+
+        C6AA1.PlayerDecision = ""
+        C6AA1.DesiredLocation = ""
+        C6AA1.PlayResult = ""
+        C6AA1.PassTarget = 0
+        C6AA1.IsShootingFoul = False
+        C6AA1.FoulShotsLeft = 0
+        C6AA1.PassesNeeded = 0
+        C6AA1.NewPlayStarted = True
+        C6AA1.PassedOffDrive = False
+        C6AA1.PassedOffDouble = False
+        C6AA1.SecondChance = False
+        C6AA1.MadeRightPass = False
+        hdk.FoulOnPlay = False
+        ' Nothing assigned to a Short stores 0.
+        ShootingTeam = Nothing
+        ShootingPlayer = Nothing
+        TimeOutFlag = False
+        ' -1 means no team.
+        TimeOutTeam = -1
+    End Sub
+
+    Public Sub TakeTimeOff(ByRef intSecs As Short)
+        Dim shtPossessingPlayer As Short
+        Dim shtPlayerIndex As Short
+        With hdk
+            .QSeconds = .QSeconds - intSecs
+            .ShotClock = .ShotClock - intSecs
+            ' intSecs is ByRef, so the caller sees it trimmed to the time actually left. With 3
+            ' seconds left and 5 taken, QSeconds is -2, so intSecs becomes 3 and QSeconds 0. The
+            ' shot clock is not clamped.
+            If .QSeconds < 0 Then
+                intSecs = intSecs + .QSeconds
+                .QSeconds = 0
+            End If
+            .Seconds = .QSeconds Mod 60
+            ' / divides as floating point and Int floors the result: 125 seconds give 2 minutes
+            ' and 5 seconds.
+            .Minutes = Int(.QSeconds / 60)
+            If .Seconds <= 0 And .Minutes <= 0 Then
+                .Seconds = 0
+                .Minutes = 0
+            End If
+            .TimeOffClock = .TimeOffClock + intSecs
+            ' Only slots 1 to 5 of each team gain playing time.
+            For shtPossessingPlayer = 0 To 1
+                For shtPlayerIndex = 1 To 5
+                    hdf(shtPossessingPlayer, shtPlayerIndex).SecondsPlayed = hdf(shtPossessingPlayer, shtPlayerIndex).SecondsPlayed + intSecs
+                Next shtPlayerIndex
+            Next shtPossessingPlayer
+        End With
+    End Sub
+    Private Sub RestartShotClock()
+        With hdk
+            ' The shot clock never exceeds the game time left: with 0:17 remaining it is set to
+            ' 17. It reads Minutes and Seconds, so TakeTimeOff must have updated them first.
+            If .Minutes > 0 Then            'enough time left for 24 second clock
+                .ShotClock = 24
+            Else
+                If .Seconds >= 24 Then
+                    .ShotClock = 24
+                Else
+                    .ShotClock = .Seconds
+                End If
+            End If
+        End With
+    End Sub
+
+    Private Sub WaitAFew(ByRef strPlayResult As String)
+        Dim RandomNumber As Short
+
+        If strPlayResult = "Made2" Or strPlayResult = "Made3" Or strPlayResult = "Missed" Then
+            RandomNumber = Int(20 * Rnd()) + 1
+        Else
+            RandomNumber = Int(5 * Rnd()) + 1
+        End If
+
+
+        ' Every fast-break result pins the ball at slot 16.
+        If strPlayResult = "FBMake" Then
+            hdk.BallPosition = 16
+        ElseIf strPlayResult = "FBMiss" Then
+            hdk.BallPosition = 16
+
+        ElseIf strPlayResult = "FBMakewPass" Then
+            hdk.BallPosition = 16
+        ElseIf strPlayResult = "FBMisswPass" Then
+            hdk.BallPosition = 16
+
+        ElseIf strPlayResult = "PassStop" Then
+            ' A PassStop at these slots raises a shot clock below 14 to 14, but never above the
+            ' game time left.
+            If hdk.BallPosition = 1 Or hdk.BallPosition = 6 Or hdk.BallPosition = 7 Or hdk.BallPosition = 10 Or hdk.BallPosition = 11 Or hdk.BallPosition = 14 Or hdk.BallPosition = 15 Then
+                If hdk.ShotClock < 14 Then
+                    If hdk.Minutes > 0 Then            'enough time left for 24 second clock
+                        hdk.ShotClock = 14
+                    Else
+                        If hdk.Seconds >= 14 Then
+                            hdk.ShotClock = 14
+                        Else
+                            hdk.ShotClock = hdk.Seconds
+                        End If
+                    End If
+                End If
+            End If
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,632 @@
+Option Strict Off
+Option Explicit On
+
+Imports ESELLERATECONTROL365Lib
+Imports DAO
+Partial Public Class CSimEngine
+
+    ''' <summary>
+    ''' Runs the computer coach for each computer-controlled team. It handles random ref outbursts,
+    ''' late timeouts, intentional fouls, three-point and clock strategy flags, and defensive
+    ''' switches.
+    ''' </summary>
+    Private Sub hdm()
+
+        Dim ALOOP As Short
+        Dim CurrentPerson As Short
+        Dim Switch1 As Short
+        Dim Temper As Short
+        Dim Found As Boolean
+        Dim HomeSearch, VisitorSearch As Short
+        Dim Checked As Short
+
+        ' The roll is 1 to 500. A value of 1 (1/500) tries the bawl-out, and 2 or 3 (2/500) tries
+        ' working the refs.
+        CurrentPerson = Int(500 * Rnd()) + 1
+        If CurrentPerson = 1 Then ' Emotional player bawls out coach
+            For ALOOP = 0 To 1
+                Temper = Int(50 * Rnd()) + 1
+                ' VB binds And tighter than Or, so this reads as (temper 9 and a roll of 1) or
+                ' (temper 10 and a roll of 2 or less). The roll is 1 to 50, which gives a 1/50 or
+                ' 2/50 chance.
+                If hdi(ALOOP).Temper = 9 And Temper = 1 Or hdi(ALOOP).Temper = 10 And Temper <= 2 Then
+                    ' Only computer-coached teams with fewer than 2 technicals are eligible.
+                    If ALOOP = 0 And hdk.HomeTech < 2 And HomeControl = 0 Then
+                        Call YellRef(0)
+                    ElseIf ALOOP = 1 And hdk.VisitorTech < 2 And VisitorControl = 0 Then
+                        Call YellRef(1)
+                    End If
+                End If
+            Next ALOOP
+        ElseIf CurrentPerson <= 3 Then ' Workhorse player works the refs
+            For ALOOP = 0 To 1
+                Temper = Int(15 * Rnd()) + 1
+                ' The roll is 1 to 15, so a temper of 9 triggers on 9/15 of tries.
+                If Temper <= hdi(ALOOP).Temper Then
+                    If ALOOP = 0 And hdk.HomeTech < 2 And HomeControl = 0 Then
+                        Call WorkRef(0)
+                    ElseIf ALOOP = 1 And hdk.VisitorTech < 2 And VisitorControl = 0 Then
+                        Call WorkRef(1)
+                    End If
+                End If
+            Next ALOOP
+        End If
+
+        If hdk.Quarter >= 4 Then
+            If hdk.Minutes = 0 Then
+                If HomeControl = 0 And hdk.Possession = 0 And hdk.FoulOnPlay = False Then
+                    If hdk.ScoreAway - hdk.ScoreHome > 0 And hdk.ScoreAway - hdk.ScoreHome <= 9 Then
+                        ' Possession is 0 in this branch, so hdg(hdk.Possession) is the home
+                        ' entry. The timeout is only called before a play is called and with
+                        ' OffenseSet at 1 or less.
+                        If hdk.HomeTimeOuts > 0 And hdk.BallPosition = 0 And hdg(hdk.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
+                            TimeOutFlag = True
+                            TimeOutTeam = 0
+                        End If
+                    End If
+                End If
+                If VisitorControl = 0 And hdk.Possession = 1 And hdk.FoulOnPlay = False Then
+                    If hdk.ScoreHome - hdk.ScoreAway > 0 And hdk.ScoreHome - hdk.ScoreAway <= 9 Then
+                        If hdk.AwayTimeOuts > 0 And hdk.BallPosition = 0 And hdg(hdk.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
+                            TimeOutFlag = True
+                            TimeOutTeam = 1
+                        End If
+                    End If
+                End If
+            End If
+        End If
+
+        ' Flags are cleared on every call. In the single-line If below, Else belongs to the inner
+        ' If, so a user-controlled team keeps the cleared 0.
+        hdg(0).IntFoul = 0
+        hdg(1).IntFoul = 0
+        If hdk.Quarter >= 4 Then
+            If hdk.Minutes = 0 Then
+                If hdk.Seconds <= 30 Then
+                    ' Final 30 seconds: trailing by 1 to 6 sets the intentional-foul flag.
+                    If HomeControl = 0 Then If hdk.ScoreAway - hdk.ScoreHome > 0 And hdk.ScoreAway - hdk.ScoreHome <= 6 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
+                    If VisitorControl = 0 Then If hdk.ScoreHome - hdk.ScoreAway > 0 And hdk.ScoreHome - hdk.ScoreAway <= 6 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                Else
+                    ' From 31 to 59 seconds left: trailing by 4 to 9.
+                    If HomeControl = 0 Then If hdk.ScoreAway - hdk.ScoreHome > 3 And hdk.ScoreAway - hdk.ScoreHome < 10 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
+                    If VisitorControl = 0 Then If hdk.ScoreHome - hdk.ScoreAway > 3 And hdk.ScoreHome - hdk.ScoreAway < 10 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                End If
+            ElseIf hdk.Minutes = 1 Then
+                If hdk.Seconds <= 30 Then
+                    ' From 1:00 to 1:30 left: trailing by 7 to 12. With Minutes = 1 and more than
+                    ' 30 seconds left, no change is made.
+                    If HomeControl = 0 Then If hdk.ScoreAway - hdk.ScoreHome > 6 And hdk.ScoreAway - hdk.ScoreHome <= 12 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
+                    If VisitorControl = 0 Then If hdk.ScoreHome - hdk.ScoreAway > 6 And hdk.ScoreHome - hdk.ScoreAway <= 12 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                End If
+            End If
+        End If
+        hdg(0).ShootThrees = 0
+        hdg(1).ShootThrees = 0
+        If hdk.Quarter >= 4 Then
+            ' Checks run from closest to the end outward. Within 24 seconds a 3-point deficit sets
+            ' ShootThrees, later in the final minute 8 points, and with 6 minutes or less in Q4
+            ' only 15 points.
+            If hdk.Minutes = 0 And hdk.Seconds <= 24 Then
+                If hdk.ScoreAway - hdk.ScoreHome <= -3 And VisitorControl = 0 Then
+                    hdg(1).ShootThrees = 1
+                ElseIf hdk.ScoreAway - hdk.ScoreHome > -3 And VisitorControl = 0 Then
+                    hdg(1).ShootThrees = 0
+                End If
+                If hdk.ScoreHome - hdk.ScoreAway <= -3 And HomeControl = 0 Then
+                    hdg(0).ShootThrees = 1
+                ElseIf hdk.ScoreHome - hdk.ScoreAway > -3 And HomeControl = 0 Then
+                    hdg(0).ShootThrees = 0
+                End If
+            ElseIf hdk.Minutes = 0 And hdk.Seconds <= 75 Then
+                If hdk.ScoreAway - hdk.ScoreHome <= -8 And VisitorControl = 0 Then
+                    hdg(1).ShootThrees = 1
+                ElseIf hdk.ScoreAway - hdk.ScoreHome > -8 And VisitorControl = 0 Then
+                    hdg(1).ShootThrees = 0
+                End If
+                If hdk.ScoreHome - hdk.ScoreAway <= -8 And HomeControl = 0 Then
+                    hdg(0).ShootThrees = 1
+                ElseIf hdk.ScoreHome - hdk.ScoreAway > -8 And HomeControl = 0 Then
+                    hdg(0).ShootThrees = 0
+                End If
+            ElseIf hdk.Quarter = 4 And hdk.Minutes <= 6 Then
+                If hdk.ScoreAway - hdk.ScoreHome <= -15 And VisitorControl = 0 Then
+                    hdg(1).ShootThrees = 1
+                ElseIf hdk.ScoreAway - hdk.ScoreHome > -15 And VisitorControl = 0 Then
+                    hdg(1).ShootThrees = 0
+                End If
+                If hdk.ScoreHome - hdk.ScoreAway <= -15 And HomeControl = 0 Then
+                    hdg(0).ShootThrees = 1
+                ElseIf hdk.ScoreHome - hdk.ScoreAway > -15 And HomeControl = 0 Then
+                    hdg(0).ShootThrees = 0
+                End If
+            End If
+        End If
+        hdg(0).TwoForOne = 0
+        hdg(1).TwoForOne = 0
+        ' This has no quarter check, so it applies in the 31 to 50 second window of every quarter
+        ' when trailing by 4 or more.
+        If hdk.Minutes = 0 And hdk.Seconds > 30 And hdk.Seconds <= 50 Then
+            If hdk.ScoreAway - hdk.ScoreHome < -3 And VisitorControl = 0 Then
+                hdg(1).TwoForOne = 1
+            ElseIf VisitorControl = 0 Then
+                hdg(1).TwoForOne = 0
+            End If
+            If hdk.ScoreHome - hdk.ScoreAway < -3 And HomeControl = 0 Then
+                hdg(0).TwoForOne = 1
+            ElseIf HomeControl = 0 Then
+                hdg(0).TwoForOne = 0
+            End If
+        End If
+        hdg(0).LastShot = 0
+        hdg(1).LastShot = 0
+        ' The final 25 seconds of any quarter with any lead sets LastShot. In Q4 and later, with 1
+        ' minute or less, a lead of 10 or more also sets it.
+        If hdk.Minutes = 0 And hdk.Seconds <= 25 Then
+            If hdk.ScoreAway - hdk.ScoreHome > 0 And VisitorControl = 0 Then
+                hdg(1).LastShot = 1
+            ElseIf VisitorControl = 0 Then
+                hdg(1).LastShot = 0
+            End If
+            If hdk.ScoreHome - hdk.ScoreAway > 0 And HomeControl = 0 Then
+                hdg(0).LastShot = 1
+            ElseIf HomeControl = 0 Then
+                hdg(0).LastShot = 0
+            End If
+        ElseIf hdk.Minutes <= 1 And hdk.Quarter >= 4 Then
+            If hdk.ScoreAway - hdk.ScoreHome > 9 And VisitorControl = 0 Then
+                hdg(1).LastShot = 1
+            ElseIf VisitorControl = 0 Then
+                hdg(1).LastShot = 0
+            End If
+            If hdk.ScoreHome - hdk.ScoreAway > 9 And HomeControl = 0 Then
+                hdg(0).LastShot = 1
+            ElseIf HomeControl = 0 Then
+                hdg(0).LastShot = 0
+            End If
+        End If
+
+        'HARD DOUBLE TEAMING RULES FOR COMPUTER AND USER
+
+        If HomeControl = 0 Then
+            For ALOOP = 1 To 5
+                If hde(1, ALOOP).Rating_Scoring >= 80 Then 'Player is dominant
+                    Checked = Int(100 * Rnd()) + 1
+                    ' The roll is 1 to 100. The chance is 20% under 5 fouls, 10% at exactly 5, and
+                    ' never above 5. Fouls are read from the home slot with the same index.
+                    If Checked <= 20 And hdf(0, ALOOP).Fouls < 5 Then
+                        hde(1, ALOOP).Doubled = 1
+                    ElseIf Checked <= 10 And hdf(0, ALOOP).Fouls = 5 Then
+                        hde(1, ALOOP).Doubled = 1
+                    Else
+                        hde(1, ALOOP).Doubled = 0
+                    End If
+                Else
+                    hde(1, ALOOP).Doubled = 0
+                End If
+            Next ALOOP
+        End If
+
+        If VisitorControl = 0 Then
+            For ALOOP = 1 To 5
+                If hde(0, ALOOP).Rating_Scoring >= 80 Then 'Player is dominant
+                    Checked = Int(100 * Rnd()) + 1
+                    If Checked <= 20 And hdf(1, ALOOP).Fouls < 5 Then
+                        hde(0, ALOOP).Doubled = 1
+                    ElseIf Checked <= 10 And hdf(1, ALOOP).Fouls = 5 Then
+                        hde(0, ALOOP).Doubled = 1
+                    Else
+                        hde(0, ALOOP).Doubled = 0
+                    End If
+                Else
+                    hde(0, ALOOP).Doubled = 0
+                End If
+            Next ALOOP
+        End If
+
+        ' A scorer rated 80 or more whose defender is under 85 gets swapped onto a stopper
+        ' (defence 85 or more, scoring under 84) who guards someone scoring under 85. The two
+        ' defenders trade assignments.
+        If HomeControl = 0 Then
+            For ALOOP = 1 To 5
+                If hde(1, ALOOP).Rating_Scoring >= 80 Then
+                    If hde(0, hde(1, ALOOP).DefendedBy).Rating_Defender < 85 Then
+                        Found = False
+                        For HomeSearch = 1 To 5
+                            If hde(0, HomeSearch).Rating_Defender >= 85 And hde(0, HomeSearch).Rating_Scoring < 84 Then
+                                For VisitorSearch = 1 To 5
+                                    If hde(1, VisitorSearch).DefendedBy = HomeSearch Then
+                                        ' W is the star's current defender and S is the stopper. S
+                                        ' may be at most 2 height units taller than W, and W at
+                                        ' most 20 weight units heavier than S. Example: W 78 and
+                                        ' 230, S 80 and 215 passes the check.
+                                        If hde(1, VisitorSearch).Rating_Scoring < 85 And hde(0, hde(1, ALOOP).DefendedBy).Height - hde(0, hde(1, VisitorSearch).DefendedBy).Height >= -2 And hde(0, hde(1, ALOOP).DefendedBy).Weight - hde(0, hde(1, VisitorSearch).DefendedBy).Weight <= 20 Then
+                                            Switch1 = hde(1, ALOOP).DefendedBy
+                                            hde(1, ALOOP).DefendedBy = hde(1, VisitorSearch).DefendedBy
+                                            hde(1, VisitorSearch).DefendedBy = Switch1
+                                            ' Setting the loop variable to its upper bound makes
+                                            ' Next step past 5, which ends the inner search after
+                                            ' the first swap.
+                                            VisitorSearch = 5
+                                            Found = True
+                                        End If
+                                    End If
+                                Next VisitorSearch
+                            End If
+                            ' This stops the outer search once a swap is made. Found is reset for
+                            ' every star, so each star gets at most one swap.
+                            If Found = True Then HomeSearch = 5
+                        Next HomeSearch
+                    End If
+                End If
+            Next ALOOP
+        End If
+
+        If VisitorControl = 0 Then
+            For ALOOP = 1 To 5
+                If hde(0, ALOOP).Rating_Scoring >= 80 Then
+                    If hde(1, hde(0, ALOOP).DefendedBy).Rating_Defender < 85 Then
+                        Found = False
+                        For HomeSearch = 1 To 5
+                            If hde(1, HomeSearch).Rating_Defender >= 85 And hde(1, HomeSearch).Rating_Scoring < 84 Then
+                                For VisitorSearch = 1 To 5
+                                    If hde(0, VisitorSearch).DefendedBy = HomeSearch Then
+                                        If hde(0, VisitorSearch).Rating_Scoring < 85 And hde(1, hde(0, ALOOP).DefendedBy).Height - hde(1, hde(0, VisitorSearch).DefendedBy).Height >= -2 And hde(1, hde(0, ALOOP).DefendedBy).Weight - hde(1, hde(0, VisitorSearch).DefendedBy).Weight <= 20 Then
+                                            Switch1 = hde(0, ALOOP).DefendedBy
+                                            hde(0, ALOOP).DefendedBy = hde(0, VisitorSearch).DefendedBy
+                                            hde(0, VisitorSearch).DefendedBy = Switch1
+                                            VisitorSearch = 5
+                                            Found = True
+                                        End If
+                                    End If
+                                Next VisitorSearch
+                            End If
+                            If Found = True Then HomeSearch = 5
+                        Next HomeSearch
+                    End If
+                End If
+            Next ALOOP
+        End If
+
+        'USER DOUBLE TEAM RULES
+
+        If HomeControl = 0 Then
+            For ALOOP = 1 To 5
+                If hde(1, ALOOP).Rating_Scoring >= 80 Then
+                    ' Only defenders with 2000 or more credits are moved off a star when in foul
+                    ' trouble.
+                    If PlayerList.Item(hde(0, hde(1, ALOOP).DefendedBy).PlayerID).Credits >= 2000 Then
+                        ' VB And binds before Or, so each term pairs a foul count with a quarter:
+                        ' 2 fouls in Q1, 3 in Q2, 4 in Q3, or 5 in Q4 and later with 5 or more
+                        ' minutes left.
+                        If hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 2 And hdk.Quarter = 1 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 3 And hdk.Quarter = 2 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 4 And hdk.Quarter = 3 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 5 And hdk.Quarter >= 4 And hdk.Minutes >= 5 Then
+                            Found = False
+                            For HomeSearch = 1 To 5
+                                If hde(0, HomeSearch).Rating_Defender >= 65 Then
+                                    For VisitorSearch = 1 To 5
+                                        If hde(1, VisitorSearch).DefendedBy = HomeSearch Then
+                                            ' Any defender rated 65 or more is eligible if he
+                                            ' guards someone scoring less than the star. The same
+                                            ' size limits as the hard rule apply.
+                                            If hde(1, VisitorSearch).Rating_Scoring < hde(1, ALOOP).Rating_Scoring And hde(0, hde(1, ALOOP).DefendedBy).Height - hde(0, hde(1, VisitorSearch).DefendedBy).Height >= -2 And hde(0, hde(1, ALOOP).DefendedBy).Weight - hde(0, hde(1, VisitorSearch).DefendedBy).Weight <= 20 Then
+                                                Switch1 = hde(1, ALOOP).DefendedBy
+                                                hde(1, ALOOP).DefendedBy = hde(1, VisitorSearch).DefendedBy
+                                                hde(1, VisitorSearch).DefendedBy = Switch1
+                                                VisitorSearch = 5
+                                                Found = True
+                                            End If
+                                        End If
+                                    Next VisitorSearch
+                                End If
+                                If Found = True Then HomeSearch = 5
+                            Next HomeSearch
+                        End If
+                    End If
+                End If
+            Next ALOOP
+        End If
+
+        If VisitorControl = 0 Then
+            For ALOOP = 1 To 5
+                If hde(0, ALOOP).Rating_Scoring >= 80 Then
+                    If PlayerList.Item(hde(1, hde(0, ALOOP).DefendedBy).PlayerID).Credits >= 2000 Then
+                        If hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 2 And hdk.Quarter = 1 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 3 And hdk.Quarter = 2 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 4 And hdk.Quarter = 3 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 5 And hdk.Quarter >= 4 And hdk.Minutes >= 5 Then
+                            Found = False
+                            For HomeSearch = 1 To 5
+                                If hde(1, HomeSearch).Rating_Defender >= 65 Then
+                                    For VisitorSearch = 1 To 5
+                                        If hde(0, VisitorSearch).DefendedBy = HomeSearch Then
+                                            If hde(0, VisitorSearch).Rating_Scoring < hde(0, ALOOP).Rating_Scoring And hde(1, hde(0, ALOOP).DefendedBy).Height - hde(1, hde(0, VisitorSearch).DefendedBy).Height >= -2 And hde(1, hde(0, ALOOP).DefendedBy).Weight - hde(1, hde(0, VisitorSearch).DefendedBy).Weight <= 20 Then
+                                                Switch1 = hde(0, ALOOP).DefendedBy
+                                                hde(0, ALOOP).DefendedBy = hde(0, VisitorSearch).DefendedBy
+                                                hde(0, VisitorSearch).DefendedBy = Switch1
+                                                VisitorSearch = 5
+                                                Found = True
+                                            End If
+                                        End If
+                                    Next VisitorSearch
+                                End If
+                                If Found = True Then HomeSearch = 5
+                            Next HomeSearch
+                        End If
+                    End If
+                End If
+            Next ALOOP
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Ends the current period. It records the score, resets period state, starts the next period
+    ''' with the arrow team in possession, applies fatigue, and calls a break.
+    ''' </summary>
+    Private Sub BAAAA()
+
+        If hdk.Quarter <= 4 Then
+            ' The score snapshot must be taken before Quarter is incremented. Regulation quarters
+            ' go to slots 4, 8, 12 and 16. Overtimes 5 to 7 go to 17 to 19. Every later overtime
+            ' overwrites slot 20.
+            hdk.HomeScore(hdk.Quarter * 4) = hdk.ScoreHome
+            hdk.VisitorScore(hdk.Quarter * 4) = hdk.ScoreAway
+        ElseIf hdk.Quarter <= 7 Then
+            hdk.HomeScore(hdk.Quarter - 4 + 16) = hdk.ScoreHome
+            hdk.VisitorScore(hdk.Quarter - 4 + 16) = hdk.ScoreAway
+        Else
+            hdk.HomeScore(20) = hdk.ScoreHome
+            hdk.VisitorScore(20) = hdk.ScoreAway
+        End If
+
+        ' After the snapshot, the ball is dead, team fouls and bonus are cleared, and the shot
+        ' clock is reset for the new period.
+        hdk.IsDeadball = True
+        hdk.IsInbounds = False
+        hdk.IsTimeout = False
+        hdk.BallPosition = 1
+        hdk.BonusHome = False
+        hdk.BonusAway = False
+        hdk.TeamFoulsHome = 0
+        hdk.TeamFoulsAway = 0
+        hdk.ShotClock = 24
+        hdk.Quarter += 1
+        If hdk.Quarter < 5 Then
+            ' GameType below 7 uses 12-minute quarters (720 seconds). Otherwise quarters are 10
+            ' minutes (600 seconds). QSeconds must equal Minutes * 60 + Seconds.
+            If GameType < 7 Then
+                hdk.Minutes = 12
+                hdk.Seconds = 0
+                hdk.QSeconds = 720
+            Else
+                hdk.Minutes = 10
+                hdk.Seconds = 0
+                hdk.QSeconds = 600
+            End If
+        Else
+            ' Every overtime is 5 minutes, and each team's timeouts are set to 3 rather than
+            ' added.
+            hdk.Minutes = 5
+            hdk.Seconds = 0
+            hdk.QSeconds = 300
+            hdk.HomeTimeOuts = 3
+            hdk.AwayTimeOuts = 3
+        End If
+        ' The team on the arrow gets the ball. The arrow then flips, and Defenders is set to the
+        ' team without the ball.
+        hdk.Possession = hdk.PossessionArrow
+        If hdk.PossessionArrow = 0 Then
+            hdk.PossessionArrow = 1
+            hdk.Defenders = 1
+        Else
+            hdk.PossessionArrow = 0
+            hdk.Defenders = 0
+        End If
+
+        Dim ALOOP, BLOOP As Short
+
+        For ALOOP = 0 To 1
+            hdg(ALOOP).TwoForOne = 0
+            hdg(ALOOP).ShootThrees = 0
+            hdg(ALOOP).LastShot = 0
+            hdg(ALOOP).TwoForOne = 0
+        Next ALOOP
+
+        For ALOOP = 0 To 1
+            For BLOOP = 1 To 12
+                ' Quarter has already been incremented. Entering Q3, players with 12 or more whole
+                ' minutes (SecondsPlayed / 60) lose 1 endurance. Entering Q2 the threshold is 6.
+                If Int(B6AAA(ALOOP, BLOOP).SecondsPlayed / 60) >= 6 * (hdk.Quarter - 1) Then
+                    hdh(ALOOP, BLOOP).Rating_Endurance -= 1
+                End If
+            Next BLOOP
+        Next ALOOP
+
+        ' TimeOutTeam is -1 here, so TimeOut receives neither team index 0 nor 1.
+        TimeOutTeam = -1
+        Call TimeOut()
+
+        ' Quarter 3 follows halftime. Energy is refilled to MaxHealth in both hdh (1 to 12) and
+        ' hde (1 to 5), so the two stay equal before CheckForSubs runs.
+        If hdk.Quarter = 3 Then
+            For ALOOP = 0 To 1
+                For BLOOP = 1 To 12
+                    hdh(ALOOP, BLOOP).Rating_CurrentEnergy = hdh(ALOOP, BLOOP).Rating_MaxHealth
+                Next BLOOP
+            Next ALOOP
+            For ALOOP = 0 To 1
+                For BLOOP = 1 To 5
+                    hde(ALOOP, BLOOP).Rating_CurrentEnergy = hde(ALOOP, BLOOP).Rating_MaxHealth
+                Next BLOOP
+            Next ALOOP
+        End If
+
+        Call CheckForSubs()
+
+    End Sub
+
+    ''' <summary>
+    ''' Resolves a pending coach technical, then lets random players drift, honours a pending
+    ''' timeout, and finally runs the step named by PlayFlag.
+    ''' </summary>
+    Private Sub CAAA1()
+
+        Dim BLOOP, BLOOP2, Temper, DriftedPlayer As Short
+
+        ' HomeTech is tested as a Boolean, so any nonzero value counts. hcc keeps the prior
+        ' possession before the ball goes to the other team.
+        If hdk.HomeTech Then ' Generate a technical foul against the coach
+            hcc = hdk.Possession
+            hdk.Possession = 1
+            hdk.Defenders = 0
+            hdk.IsDeadball = True
+            hdk.IsInbounds = False
+            hdk.IsTimeout = False
+            hdk.BallPosition = 1
+            hdj.HomeTechs += 1
+            ' On the second technical, the coach is replaced by the team's coach ID 2 and the team
+            ' is handed to the computer.
+            If hdj.HomeTechs = 2 Then
+                hdi(0).CoachName = NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).GetLastName()
+                ' Personality 10 gives temper 1, and personality 1 gives temper 10.
+                hdi(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).Personality
+                hdi(0).Strategy = NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).GetStrategy(1)
+                ' Strategy of 90 or more adds 2, 80 to 89 adds 1, and anything lower adds 0.
+                If hdi(0).Strategy >= 90 Then
+                    hdi(0).StrategyAddition = 2
+                ElseIf hdi(0).Strategy >= 80 Then
+                    hdi(0).StrategyAddition = 1
+                Else
+                    hdi(0).StrategyAddition = 0
+                End If
+                hdi(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
+                HomeControl = 0
+                hdj.HomeFavor = -2
+            ElseIf hdj.HomeTechs < 2 Then
+                hdj.HomeFavor = -2
+            End If
+            B3AAA = 1
+            C6AA1.PlayFlag = "ShootTech"
+        ElseIf hdk.VisitorTech Then ' Generate a technical foul against the coach
+            hcc = hdk.Possession
+            hdk.Possession = 0
+            hdk.Defenders = 1
+            hdk.IsDeadball = True
+            hdk.IsInbounds = False
+            hdk.IsTimeout = False
+            hdk.BallPosition = 1
+            hdj.VisitorTechs += 1
+            If hdj.VisitorTechs = 2 Then
+                hdi(1).CoachName = NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetLastName()
+                hdi(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).Personality
+                hdi(1).Strategy = NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetStrategy(1)
+                If hdi(1).Strategy >= 90 Then
+                    hdi(1).StrategyAddition = 2
+                ElseIf hdi(1).Strategy >= 80 Then
+                    hdi(1).StrategyAddition = 1
+                Else
+                    hdi(1).StrategyAddition = 0
+                End If
+                hdi(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
+
+                VisitorControl = 0
+                hdj.VisitorFavor = -2
+            ElseIf hdj.VisitorTechs < 2 Then
+                hdj.VisitorFavor = -2
+            End If
+            B3AAA = 1
+            C6AA1.PlayFlag = "ShootTech"
+        End If
+
+        If hdk.HomeTech = 0 And hdk.VisitorTech = 0 Then
+            For BLOOP = 0 To 1
+                For BLOOP2 = 1 To 5
+                    ' Each of the 10 players has a 1/60 roll per call.
+                    DriftedPlayer = Int(60 * Rnd()) + 1
+                    ' This line only runs when neither team has a technical, so it never forces
+                    ' DriftedPlayer to 0 here.
+                    If BLOOP = 0 And hdk.HomeTech = True Or BLOOP = 1 And hdk.VisitorTech = True Then DriftedPlayer = 0
+                    If DriftedPlayer = 1 Then
+                        Temper = Int(95 * Rnd()) + 1
+                        ' Threshold is 55% attitude plus 45% personality. Example: attitude 80 and
+                        ' personality 60 give 44 + 27 = 71, so rolls 71 to 95 (25 of 95) call hdn.
+                        If Temper >= Int(hde(BLOOP, BLOOP2).Attitude * 0.55 + PlayerList.Item(hde(BLOOP, BLOOP2).PlayerID).Personality * 0.45) Then
+                            Call hdn(BLOOP, BLOOP2)
+                        End If
+                    End If
+                Next BLOOP2
+            Next BLOOP
+            If hdk.HomeTech Then
+                hcc = hdk.Possession
+                hdk.Possession = 1
+                hdk.Defenders = 0
+                hdk.IsDeadball = True
+                hdk.IsInbounds = False
+                hdk.IsTimeout = False
+                hdk.BallPosition = 1
+                hdj.HomeFavor = -2
+                B3AAA = 1
+                C6AA1.PlayFlag = "ShootTech"
+            ElseIf hdk.VisitorTech Then
+                hcc = hdk.Possession
+                hdk.Possession = 0
+                hdk.Defenders = 1
+                hdk.IsDeadball = True
+                hdk.IsInbounds = False
+                hdk.IsTimeout = False
+                hdk.BallPosition = 1
+                hdj.VisitorFavor = -2
+                B3AAA = 1
+                C6AA1.PlayFlag = "ShootTech"
+            End If
+        End If
+
+        If TimeOutFlag Then
+            ' A pending free throw keeps its flag and only marks the timeout. Otherwise the
+            ' possession restarts from a dead ball.
+            If C6AA1.PlayFlag = "ShootFreeThrow" Then
+                hdk.IsTimeout = True
+            Else
+                hdk.IsNewPossession = True
+                hdk.IsInbounds = False
+                hdk.IsDeadball = True
+                hdk.IsTimeout = True
+                hdk.BallPosition = 1
+                C6AA1.PlayFlag = "ContinuePossession"
+            End If
+            Call TimeOut()
+            ' No play step runs on a call that takes a timeout.
+            Exit Sub
+        End If
+
+        ' An unrecognised PlayFlag runs nothing.
+        If C6AA1.PlayFlag = "JumpBall" Then
+            Call hdo()
+        ElseIf C6AA1.PlayFlag = "ContinuePossession" Then
+            Call hdp()
+        ElseIf C6AA1.PlayFlag = "InboundBall" Then
+            Call hdr()
+        ElseIf C6AA1.PlayFlag = "RunPress" Then
+            Call hdt()
+        ElseIf C6AA1.PlayFlag = "BringBallUp" Then
+            Call hds()
+        ElseIf C6AA1.PlayFlag = "DetermineAction" Then
+            Call hdu()
+        ElseIf C6AA1.PlayFlag = "DetermineAction2" Then
+            Call hdv()
+        ElseIf C6AA1.PlayFlag = "CarryOutAction" Then
+            Call hdw()
+        ElseIf C6AA1.PlayFlag = "ReboundBall" Then
+            Call hdz()
+        ElseIf C6AA1.PlayFlag = "ReboundBallFT" Then
+            Call hea()
+        ElseIf C6AA1.PlayFlag = "ShootFreeThrow" Then
+            Call heb()
+        ElseIf C6AA1.PlayFlag = "ShootTech" Then
+            Call hec()
+        ElseIf C6AA1.PlayFlag = "FastBreak" Then
+            Call hed()
+        ElseIf C6AA1.PlayFlag = "FastBreakShot" Then
+            Call hee()
+        ElseIf C6AA1.PlayFlag = "PassStealFastBreak" Then
+            Call hef()
+        End If
+
+    End Sub
+End Class

@@ -1,0 +1,818 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.Math
+
+Partial Public Class CSimEngine
+
+    Public Sub WorkRef(ByRef intTeam As Short)
+
+        If GameType = 6 Then Exit Sub
+        'UPGRADED
+        'Used when no whistle is blown....Just allows for
+        'favorable calls to be made by ref
+        Dim intRoll As Short
+
+        If intTeam = 0 Then
+            hdj.HomeTimesWorked = hdj.HomeTimesWorked + 1
+            If hdj.HomeTimesWorked = 20 Then
+                hdj.Tolerance = hdj.Tolerance - 5
+                hdj.HomeTimesWorked = 0
+            End If
+
+            ' With Tolerance 70, rolls 71 to 100 cost a point of favor and rolls 1 to 9 (below
+            ' Int(70/7)=10) gain one. Each 20th call lowers Tolerance by 5, which widens the
+            ' losing band.
+            intRoll = Int(100 * Rnd()) + 1
+
+            If intRoll > hdj.Tolerance Then
+                hdj.HomeFavor = hdj.HomeFavor - 1
+            ElseIf intRoll < Int(hdj.Tolerance / 7) Then
+                hdj.HomeFavor = hdj.HomeFavor + 1
+            End If
+
+            ' The flag is set here but never cleared, and favor is not reset, so every later call
+            ' at -8 or below sets it again while HomeTechs is 2 or less.
+            If hdj.HomeFavor <= -8 And hdj.HomeTechs <= 2 Then
+                hdk.HomeTech = True
+            End If
+
+        Else
+
+            hdj.VisitorTimesWorked = hdj.VisitorTimesWorked + 1
+            If hdj.VisitorTimesWorked = 20 Then
+                hdj.Tolerance = hdj.Tolerance - 5
+                hdj.VisitorTimesWorked = 0
+            End If
+
+            ' The visitor roll runs 1 to 130 against the same Tolerance, so visitors lose favor
+            ' more often. With Tolerance 70, home loses on 30 of 100 rolls and visitors on 60 of
+            ' 130.
+            intRoll = Int(130 * Rnd()) + 1
+
+            If intRoll > hdj.Tolerance Then
+                hdj.VisitorFavor = hdj.VisitorFavor - 1
+            ElseIf intRoll < Int(hdj.Tolerance / 7) Then
+                hdj.VisitorFavor = hdj.VisitorFavor + 1
+            End If
+
+            If hdj.VisitorFavor <= -8 And hdj.VisitorTechs <= 2 Then
+                hdk.VisitorTech = True
+            End If
+
+        End If
+
+    End Sub
+
+    Public Sub YellRef(ByRef intTeam As Short)
+
+        If GameType = 6 Then Exit Sub
+
+        'UPGRADED
+        'Used when charge is taken and defensive foul was about
+        'to be called.  Takes option away to blow whistle and can
+        'be nasty if roll is in excused band!
+
+        Dim blnTech As Boolean
+        Dim intRoll As Short
+
+        If intTeam = 0 Then
+
+            ' Adds 10 toward the same limit of 20 that WorkRef counts by 1, so Tolerance drops 5
+            ' on every second yell.
+            hdj.HomeTimesWorked = hdj.HomeTimesWorked + 10
+            If hdj.HomeTimesWorked = 20 Then
+                hdj.Tolerance = hdj.Tolerance - 5
+                hdj.HomeTimesWorked = 0
+            End If
+
+            intRoll = Int(100 * Rnd()) + 1
+
+            If intRoll < Int(hdj.Tolerance / 2) Then
+                hdj.HomeFavor = hdj.HomeFavor - 2
+                blnTech = False
+            ElseIf intRoll < 99 Then
+                ' Rolls 1 to 98 outside the low band always draw a technical flag, and favor moves
+                ' by a random -3 to +3. Only 99 and up escape both.
+                hdj.HomeFavor = hdj.HomeFavor + (Int(Rnd() * 7) - 3)
+                blnTech = True
+            Else
+                blnTech = False
+            End If
+
+            If blnTech = True And hdj.HomeTechs <= 2 Then
+                hdk.HomeTech = True
+            End If
+
+        Else
+
+            hdj.VisitorTimesWorked = hdj.VisitorTimesWorked + 10
+            If hdj.VisitorTimesWorked = 20 Then
+                hdj.Tolerance = hdj.Tolerance - 5
+                hdj.VisitorTimesWorked = 0
+            End If
+
+            ' The visitor roll runs 1 to 130, so rolls 99 to 130 take no technical and no favor
+            ' change. That is about a quarter of visitor yells against 2 in 100 for home.
+            intRoll = Int(130 * Rnd()) + 1
+
+            If intRoll < Int(hdj.Tolerance / 2) Then
+                hdj.VisitorFavor = hdj.VisitorFavor - 2
+                blnTech = False
+            ElseIf intRoll < 99 Then
+                hdj.VisitorFavor = hdj.VisitorFavor + (Int(Rnd() * 7) - 3)
+                blnTech = True
+            Else
+                blnTech = False
+            End If
+
+            If blnTech = True And hdj.VisitorTechs <= 2 Then
+                hdk.VisitorTech = True
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub hdn(ByRef intTeam As Short, ByRef intPlayer As Short)
+
+        If GameType = 6 Then Exit Sub
+        'UPGRADED
+        'Used when no whistle is blown....Just allows for
+        'favorable calls to be made by ref
+        Dim intRoll As Short
+
+        If intTeam = 0 Then
+
+            hdj.HomeTimesWorked = hdj.HomeTimesWorked + 1
+            ' This counts to 25 and uses Tolerance/10, so it lowers Tolerance more slowly than
+            ' WorkRef and gives fewer favorable rolls.
+            If hdj.HomeTimesWorked = 25 Then
+                hdj.Tolerance = hdj.Tolerance - 5
+                hdj.HomeTimesWorked = 0
+            End If
+
+            intRoll = Int(100 * Rnd()) + 1
+
+            If intRoll > hdj.Tolerance Then
+                hdj.HomeFavor = hdj.HomeFavor - 1
+            ElseIf intRoll < Int(hdj.Tolerance / 10) Then
+                hdj.HomeFavor = hdj.HomeFavor + 1
+            End If
+
+            ' This has no cap on technicals, unlike WorkRef. While favor stays at -10 or below,
+            ' each call adds another technical to the player.
+            If hdj.HomeFavor <= -10 Then
+                hdk.HomeTech = True
+                hdf(intTeam, intPlayer).Techs = hdf(intTeam, intPlayer).Techs + 1
+            End If
+
+        Else
+
+            hdj.VisitorTimesWorked = hdj.VisitorTimesWorked + 1
+            If hdj.VisitorTimesWorked = 25 Then
+                hdj.Tolerance = hdj.Tolerance - 5
+                hdj.VisitorTimesWorked = 0
+            End If
+
+            intRoll = Int(100 * Rnd()) + 1
+
+            If intRoll > hdj.Tolerance Then
+                hdj.VisitorFavor = hdj.VisitorFavor - 1
+            ElseIf intRoll < Int(hdj.Tolerance / 10) Then
+                hdj.VisitorFavor = hdj.VisitorFavor + 1
+            End If
+
+            If hdj.VisitorFavor <= -10 Then
+                hdk.VisitorTech = True
+                hdf(intTeam, intPlayer).Techs = hdf(intTeam, intPlayer).Techs + 1
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub hdo()
+
+        Dim i As Short
+
+        ' IsInbounds is set True so hdp goes straight to play rather than to an inbound.
+        hdk.IsNewPossession = True
+        hdk.BasketScored = False
+        hdk.IsInbounds = True
+        hdk.IsDeadball = False
+        hdk.IsTimeout = False
+        hdk.IsStartOfGame = False
+
+        i = GetJumpBall(0, 1)
+        ' GetJumpBall's winner takes possession. The arrow and the defending side both go to the
+        ' other team.
+        hdk.Possession = i
+        If i = 0 Then
+            hdk.PossessionArrow = 1
+            hdk.Defenders = 1
+        Else
+            hdk.PossessionArrow = 0
+            hdk.Defenders = 0
+        End If
+
+        ' Only the first quarter's opening jump marks slots 1 to 5 as starters and records their
+        ' positions.
+        If hdk.Quarter = 1 Then
+            Dim intTeam As Short
+            Dim intPlayer As Short
+
+            For intTeam = 0 To 1
+                For intPlayer = 1 To 5
+                    hdf(intTeam, intPlayer).GamesStarted = 1
+                    hdf(intTeam, intPlayer).StartingPosition = intPlayer
+                Next
+            Next
+        End If
+
+        hdk.PlayerWithBall = 1
+        hdk.BallPosition = 1
+
+        Dim j As Short
+
+        j = Me.GetTimeOffClock(1, 2)
+        TakeTimeOff(j)
+        C6AA1.PlayFlag = "ContinuePossession"
+        Me.heh("JumpBall")
+
+    End Sub
+
+    Private Sub hdp()
+
+        C6AA1.PlayerDecision = ""
+        C6AA1.DesiredLocation = ""
+        C6AA1.PlayResult = ""
+        C6AA1.PassTarget = 0
+        C6AA1.IsShootingFoul = False
+        C6AA1.FoulShotsLeft = 0
+        C6AA1.PassesNeeded = 0
+        C6AA1.NewPlayStarted = True
+        C6AA1.PassedOffDrive = False
+        C6AA1.PassedOffDouble = False
+        C6AA1.MadeRightPass = False
+        hdk.FoulOnPlay = False
+        Me.ShootingTeam = 0
+        Me.ShootingPlayer = 0
+        Me.TimeOutFlag = False
+        Me.TimeOutTeam = -1
+
+        ' hdq runs before the routing below because it may use up clock and resets the defensive
+        ' and offensive sets for the new possession.
+        If hdk.IsNewPossession = True Then
+            hdq()
+        End If
+
+        ' Order matters. An inbound still pending comes first, then a ball in the backcourt
+        ' (position 0), then a half-court action.
+        If hdk.IsInbounds = False Then
+            C6AA1.PlayFlag = "InboundBall"
+        ElseIf hdk.BallPosition = 0 Then
+            C6AA1.PlayFlag = "BringBallUp"
+        Else
+            C6AA1.PlayFlag = "DetermineAction"
+        End If
+
+    End Sub
+
+    Private Sub hdq()
+
+        Dim intRoll As Short
+
+        C6AA1.NewPlayStarted = True
+
+        hdk.IsDeadball = False
+        C6AA1.DefenseSet = GetDefenseSet()
+        C6AA1.DefensePressure = GetDefensePressure()
+        C6AA1.OffensePace = GetOffensePace()
+        ' Pace 4 is forced in the last 30 seconds of a period, whatever GetOffensePace chose.
+        If hdk.Minutes = 0 And hdk.Seconds < 30 Then C6AA1.OffensePace = 4
+        C6AA1.OffenseSet = GetOffenseSet()
+
+        ' Cleared before any time is taken, so hdp does not start the same possession twice.
+        hdk.IsNewPossession = False
+
+        'UPGRADED
+        If hdk.ShotClock >= 15 And hdk.Minutes >= 1 Then
+
+            If C6AA1.OffensePace = 1 Then
+                ' Seconds taken by pace: 1 gives 4 to 7, 2 gives 4 to 6, 3 gives 3 to 6, 4 gives 3
+                ' or 4, any other gives 2 to 4. No time is taken under 15 on the shot clock or in
+                ' the last minute.
+                intRoll = Int(Rnd() * 4) + 4
+            ElseIf C6AA1.OffensePace = 2 Then
+                intRoll = Int(Rnd() * 3) + 4
+            ElseIf C6AA1.OffensePace = 3 Then
+                intRoll = Int(Rnd() * 4) + 3
+            ElseIf C6AA1.OffensePace = 4 Then
+                intRoll = Int(Rnd() * 2) + 3
+            Else
+                intRoll = Int(Rnd() * 3) + 2
+            End If
+
+            TakeTimeOff(intRoll)
+
+        End If
+
+        hek()
+
+    End Sub
+
+    Private Sub hdr()
+
+        Dim intPct(2) As Short
+        Dim intRoll As Short
+        Dim i As Short
+        Dim t As Short
+        Dim intTotal As Short
+        Dim f As Short
+
+        hdk.PlayerWithBall = 1
+        t = Me.GetTimeOffClock(1, 1)
+        TakeTimeOff(t)
+        hdk.IsInbounds = True
+        hdk.IsDeadball = False
+
+        If C6AA1.SpecificPlay = True Then
+            For i = 1 To 5
+                ' If no slot matches the called player, the ball stays with slot 1. If several
+                ' match, the last one wins.
+                If hde(hdk.Possession, i).PlayerID = hdg(hdk.Possession).PlayerCalled(1) Then
+                    hdk.PlayerWithBall = i
+                End If
+            Next i
+        End If
+
+        ' The touch is counted only after the inbounder is final.
+        hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+
+        If hdk.BallPosition = 0 Then
+            If C6AA1.DefenseSet = 3 Then
+                ' Setting BasketScored sends hds down the press path against this full-court
+                ' defense.
+                hdk.BasketScored = True
+                intTotal = 0
+                intPct(1) = hde(hdk.Possession, 1).Rating_Handling * 2
+                intPct(2) = hde(hdk.Possession, 2).Rating_Handling
+                intTotal = intPct(1) + intPct(2)
+                If intTotal <= 0 Then
+                    intTotal = 1
+                End If
+                ' Slot 1's handling counts double. Ratings 60 and 40 give 120 and 40, so slot 1
+                ' gets Int(120/160*100)=75 and a roll of 1 to 75 gives it the ball. The guard
+                ' above stops a divide by zero when both ratings are 0.
+                intPct(1) = Int(intPct(1) / intTotal * 100)
+                intPct(2) = 100 - intPct(1)
+                intRoll = Int(Rnd() * 100) + 1
+                If intRoll <= intPct(1) Then
+                    hdk.PlayerWithBall = 1
+                Else : hdk.PlayerWithBall = 2
+                End If
+            End If
+            C6AA1.PlayFlag = "BringBallUp"
+        Else
+            f = 1               'Reset ball position after inbounding ball after halfcourt
+            hdk.BallPosition = f   'shoot by defense
+            C6AA1.PlayFlag = "DetermineAction"
+        End If
+        Me.heh("Inbound")
+
+    End Sub
+
+    Private Sub hds()
+
+        Dim intOutlet As Short
+        Dim t As Short
+
+        If hdk.BasketScored = False Then
+            hdk.BallPosition = 1
+            t = Me.GetTimeOffClock(2, 4)
+            TakeTimeOff(t)
+            intOutlet = GetOutlet()
+            ' If the holder is already the outlet, nothing changes hands. Otherwise the passer is
+            ' a potential assister only for the heh call, and the set is re-picked for the new
+            ' handler.
+            If hdk.PlayerWithBall = intOutlet Then
+                Me.heh("BallUp")
+            Else
+                hdk.PotentialAssistBy = hdk.PlayerWithBall
+                hdk.PlayerWithBall = intOutlet
+                Me.heh("Outlet")
+                hdk.PotentialAssistBy = 0
+                C6AA1.OffenseSet = GetOffenseSet()
+            End If
+            C6AA1.PlayFlag = "ContinuePossession"
+            hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+        Else
+            hdk.BasketScored = False
+            ' After a score, a press is run only against DefenseSet 3 or higher, and only from the
+            ' backcourt.
+            If hdk.BallPosition = 0 Then
+                If C6AA1.DefenseSet < 3 Then
+                    hdk.BallPosition = 1
+                    t = Me.GetTimeOffClock(2, 5)
+                    TakeTimeOff(t)
+                    Me.heh("BallUp")
+                    C6AA1.PlayFlag = "DetermineAction"
+                Else
+                    C6AA1.PressStage = 1
+                    Call hdt()
+                End If
+            End If
+        End If
+
+    End Sub
+
+    Private Sub hdt()
+
+        Dim blnStolen As Boolean
+        Dim blnMistake As Boolean = False
+        Dim blnBallUp As Boolean = False
+        Dim blnEightSeconds As Boolean = False
+        Dim intRoll As Short
+        Dim t As Short
+        Dim strResult As String
+
+        ' Fouls are checked only for a defense whose IntFoul is 1.
+        If hdg(hdk.Defenders).IntFoul = 1 Then
+            hdk.FoulOnPlay = CheckForFoul()
+        Else
+            hdk.FoulOnPlay = False
+        End If
+
+        If hdk.FoulOnPlay = False Then
+
+            ' Stage 1 only hands control to RunPress and moves to stage 2. No clock runs and
+            ' nothing is resolved.
+            If C6AA1.PressStage = 1 Then
+                hdk.FoulOnPlay = False
+                blnStolen = False
+                blnMistake = False
+                C6AA1.PlayFlag = "RunPress"
+                C6AA1.PressStage = 2
+            Else
+                t = Me.GetTimeOffClock(5, 7)
+                TakeTimeOff(t)
+                ' Winning the one-on-one skips every turnover check.
+                strResult = CheckOneonOne()
+                If strResult = "Offense" Then
+                    hdk.BallPosition = 1
+                    C6AA1.PlayFlag = "DetermineAction"
+                    blnBallUp = True
+                    Me.heh("BallUp")
+                Else
+                    ' Each check runs only when the ones before it failed: a steal first, then a
+                    ' mistake, then eight seconds.
+                    blnStolen = CheckForStolenDribble()
+                    C6AA1.PlayerDecision = "Drive"
+                    If blnStolen = False And hdk.FoulOnPlay = False Then
+                        blnMistake = CheckForOffenseMistake()
+                        If blnMistake = False Then
+                            blnEightSeconds = CheckForEightSeconds()
+                        End If
+                    End If
+
+                    If blnStolen = True And hdk.FoulOnPlay = False Then
+                        heg()
+                        ' A steal becomes a fast break on rolls 11 to 100, so 90 in 100 times.
+                        intRoll = Int(100 * Rnd()) + 1
+                        If intRoll > 10 Then
+                            C6AA1.PlayFlag = "FastBreak"
+                        Else
+                            hdk.BallPosition = 1
+                            C6AA1.PlayFlag = "ContinuePossession"
+                        End If
+                        B1AAA()
+                    ElseIf blnStolen = False And blnMistake = True And hdk.FoulOnPlay = False Then
+                        heg()
+                        B1AAA()
+                        hdk.BallPosition = 1
+                        C6AA1.PlayFlag = "ContinuePossession"
+                    ElseIf blnStolen = False And blnEightSeconds = True And hdk.FoulOnPlay = False Then
+                        heg()
+                        B1AAA()
+                        hdk.BallPosition = 1
+                        C6AA1.PlayFlag = "ContinuePossession"
+                    ElseIf blnStolen = False And blnMistake = False And blnEightSeconds = False And hdk.FoulOnPlay = False Then
+                        hdk.BallPosition = 1
+                        C6AA1.PlayFlag = "DetermineAction"
+                        Me.heh("BallUp")
+                        blnBallUp = True
+                    ElseIf hdk.FoulOnPlay = True Then
+                        ' Two free throws are given when the defending team has 5 or more team
+                        ' fouls. Otherwise the offense keeps the ball with no shots.
+                        If hdk.Defenders = 0 And hdk.TeamFoulsHome >= 5 Then
+                            C6AA1.IsShootingFoul = True
+                            C6AA1.FoulShotsLeft = 2
+                            C6AA1.PlayFlag = "ShootFreeThrow"
+                        ElseIf hdk.Defenders = 0 And hdk.TeamFoulsHome < 5 Then
+                            C6AA1.PlayFlag = "ContinuePossession"
+                        End If
+                        If hdk.Defenders = 1 And hdk.TeamFoulsAway >= 5 Then
+                            C6AA1.IsShootingFoul = True
+                            C6AA1.FoulShotsLeft = 2
+                            C6AA1.PlayFlag = "ShootFreeThrow"
+                        ElseIf hdk.Defenders = 1 And hdk.TeamFoulsAway < 5 Then
+                            C6AA1.PlayFlag = "ContinuePossession"
+                        End If
+                    End If
+                End If
+            End If
+
+            If blnBallUp = True Then
+                C6AA1.DefenseSet = GetDefenseSet()
+                ' A ball brought up by someone other than slot 1 under set 0 or 1 resets the play
+                ' to set 0, stage 1.
+                If hdk.PlayerWithBall > 1 And C6AA1.OffenseSet <= 1 Then
+                    C6AA1.OffenseSet = 0
+                    C6AA1.PlayStage = 1
+                ElseIf C6AA1.DefenseSet > 1 Then
+                    C6AA1.OffenseSet = GetOffenseSet()
+                ElseIf C6AA1.OffenseSet = 1 And C6AA1.DefenseSet = 1 Then
+                    C6AA1.OffenseSet = GetOffenseSet()
+                End If
+            End If
+
+        Else
+
+            ' This is a foul before the press resolves. It takes 1 to 2 seconds of dead-ball
+            ' clock, and subs are checked before the free-throw decision.
+            t = Me.GetTimeOffClock(1, 2)
+            TakeTimeOff(t)
+            hdk.IsDeadball = True
+            CheckForSubs()
+            If hdk.Defenders = 0 And hdk.TeamFoulsHome >= 5 Then
+                C6AA1.IsShootingFoul = True
+                C6AA1.FoulShotsLeft = 2
+                C6AA1.PlayFlag = "ShootFreeThrow"
+            ElseIf hdk.Defenders = 0 And hdk.TeamFoulsHome < 5 Then
+                C6AA1.PlayFlag = "ContinuePossession"
+            End If
+            If hdk.Defenders = 1 And hdk.TeamFoulsAway >= 5 Then
+                C6AA1.IsShootingFoul = True
+                C6AA1.FoulShotsLeft = 2
+                C6AA1.PlayFlag = "ShootFreeThrow"
+            ElseIf hdk.Defenders = 1 And hdk.TeamFoulsAway < 5 Then
+                C6AA1.PlayFlag = "ContinuePossession"
+            End If
+
+        End If
+
+    End Sub
+
+    Private Sub hdu()
+
+        ' Position 0 is the backcourt, so hei is skipped until the ball is past it.
+        If hdk.BallPosition > 0 Then
+            hei()
+        End If
+        C6AA1.PlayFlag = "DetermineAction2"
+
+    End Sub
+
+    Private Sub hdv()
+
+        C6AA1.PlayerDecision = GetPlayerDecision()
+        ' Only a pass decision is checked for a foul here.
+        If C6AA1.PlayerDecision = "Pass" Then
+            hdk.FoulOnPlay = CheckForFoul()
+        End If
+
+        If hdk.FoulOnPlay = True Then
+            hdk.IsDeadball = True
+            CheckForSubs()
+            ' The bonus flags decide the shots here, not the team-foul counts that hdt uses.
+            If hdk.Defenders = 0 And hdk.BonusAway = True Then
+                C6AA1.IsShootingFoul = True
+                C6AA1.FoulShotsLeft = 2
+                C6AA1.PlayFlag = "ShootFreeThrow"
+                Exit Sub
+            ElseIf hdk.Defenders = 1 And hdk.BonusHome = True Then
+                C6AA1.IsShootingFoul = True
+                C6AA1.FoulShotsLeft = 2
+                C6AA1.PlayFlag = "ShootFreeThrow"
+                Exit Sub
+            Else
+                C6AA1.IsShootingFoul = False
+                C6AA1.FoulShotsLeft = 0
+                C6AA1.PlayFlag = "ContinuePossession"
+                C1AA1()
+                Exit Sub
+            End If
+        ElseIf hdk.ShotClock <= 0 And C6AA1.PlayerDecision <> "Shot" Then
+            ' hby is set to the handler's defender before heg and B1AAA run.
+            hby = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
+            C6AA1.PlayerDecision = "Dribble"
+            heg()
+            B1AAA()
+            hdk.BasketScored = False
+            hdk.IsDeadball = True
+            hdk.IsInbounds = False
+            hdk.IsTimeout = False
+            hdk.BallPosition = 0
+            C6AA1.PlayFlag = "ContinuePossession"
+            hdk.IsNewPossession = True
+            C6AA1.NewPlayStarted = True
+            CheckForSubs()
+            Exit Sub
+        End If
+
+        C6AA1.PlayFlag = "CarryOutAction"
+
+    End Sub
+
+    Private Sub hdw()
+
+        If C6AA1.PlayerDecision = "Pass" Then
+            B0AAA()
+        ElseIf C6AA1.PlayerDecision = "Drive" Then
+            hdx()
+        ElseIf C6AA1.PlayerDecision = "Dribble" Then
+            C0AA1()
+        ElseIf C6AA1.PlayerDecision = "Shot" Then
+            hdy()
+        End If
+
+    End Sub
+
+    Private Sub B0AAA()
+
+        Dim intRoll As Short
+        Dim intCheck As Short
+        Dim howThisPlayEnded As String
+        Dim i As Short
+        Dim t As Short
+
+        hdk.FoulOnPlay = False
+        Dim Stolen As Boolean = False
+        Dim Mistake As Boolean
+
+        Mistake = False
+        t = Me.GetTimeOffClock(1, 2)
+        TakeTimeOff(t)
+        ' The passer is kept as the potential assister before the ball moves.
+        hdk.PotentialAssistBy = hdk.PlayerWithBall
+        hdk.PlayerWithBall = C6AA1.PassTarget
+        ' This scans all 16 spots and the last match wins. If the receiver is in none,
+        ' BallPosition keeps its old value.
+        For i = 1 To 16
+            If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
+                hdk.BallPosition = i
+            End If
+        Next i
+
+        ' Passes out of a drive or a double team are never checked for a steal.
+        If C6AA1.PassedOffDrive = False And C6AA1.PassedOffDouble = False Then
+            Stolen = CheckForStolenPass()
+        End If
+
+        If Stolen = False Then Mistake = CheckForOffenseMistake()
+
+        If Stolen = True Then
+            heg()
+            B1AAA()
+            C6AA1.PlayResult = "PassStolen"
+            intRoll = Int(100 * Rnd()) + 1
+            ' A stolen pass becomes a fast break on rolls 55 to 100, so 46 in 100 times. Otherwise
+            ' the ball is placed at position 0.
+            If intRoll >= 55 Then
+                C6AA1.PlayFlag = "PassStealFastBreak"
+            Else
+                hdk.BallPosition = 0
+                C6AA1.PlayFlag = "ContinuePossession"
+            End If
+        ElseIf Stolen = False And Mistake = True Then
+            heg()
+            B1AAA()
+            ' A mistake leaves the ball dead with an inbound pending from the backcourt.
+            hdk.IsInbounds = False
+            hdk.BallPosition = 0
+            CheckForSubs()
+            C6AA1.PlayFlag = "ContinuePossession"
+        Else
+
+            If hdg(hdk.Defenders).IntFoul = 1 And Stolen = False Then
+                hdk.FoulOnPlay = CheckForFoul()
+                If hdk.FoulOnPlay = True Then
+                    hdk.IsDeadball = True
+                    CheckForSubs()
+                    If hdk.Defenders = 0 And hdk.BonusAway = True Then
+                        C6AA1.IsShootingFoul = True
+                        C6AA1.FoulShotsLeft = 2
+                        C6AA1.PlayFlag = "ShootFreeThrow"
+                    ElseIf hdk.Defenders = 1 And hdk.BonusHome = True Then
+                        C6AA1.IsShootingFoul = True
+                        C6AA1.FoulShotsLeft = 2
+                        C6AA1.PlayFlag = "ShootFreeThrow"
+                    Else
+                        C6AA1.IsShootingFoul = False
+                        C6AA1.FoulShotsLeft = 0
+                        C6AA1.PlayFlag = "ContinuePossession"
+                        C1AA1()
+                    End If
+                Else
+                    If C6AA1.PassedOffDrive = False And C6AA1.PassedOffDouble = False Then
+                        intCheck = Int(100 * Rnd()) + 1
+                        ' DefenseSet 2 forces 100, so that defense never stops a pass.
+                        If C6AA1.DefenseSet = 2 Then intCheck = 100
+                        ' Otherwise rolls 1 to 2 stop the pass, which is 2 in 100. On the
+                        ' no-foul-check path below the threshold is 3, which is 3 in 100.
+                        If intCheck > 2 Then
+                            C6AA1.PlayStage = C6AA1.PlayStage + 1
+                            howThisPlayEnded = "PassOK"
+                            Me.heh(howThisPlayEnded)
+                            C6AA1.PlayResult = "PassOK"
+                            C6AA1.PlayFlag = "DetermineAction"
+                            hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                            hei()
+                        Else
+                            ' A stopped pass makes the ball dead with an inbound pending and
+                            ' starts a new possession. Possession is not changed here.
+                            howThisPlayEnded = "PassStop"
+                            Me.heh(howThisPlayEnded)
+                            hdk.IsDeadball = True
+                            hdk.IsInbounds = False
+                            hdk.IsTimeout = False
+                            hdk.IsNewPossession = True
+                            C6AA1.NewPlayStarted = True
+                            CheckForSubs()
+                            C6AA1.PlayFlag = "ContinuePossession"
+                        End If
+                    ElseIf C6AA1.PassedOffDrive = True Then
+                        ' The position is found again after the receiver changed, and the pass off
+                        ' a drive is announced as PassHelp.
+                        For i = 1 To 16
+                            If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
+                                hdk.BallPosition = i
+                            End If
+                        Next i
+                        Me.heh("PassHelp")
+                        C6AA1.PlayResult = "PassOK"
+                        C6AA1.PlayFlag = "DetermineAction"
+                        hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                    ElseIf C6AA1.PassedOffDouble = True Then
+                        For i = 1 To 16
+                            If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
+                                hdk.BallPosition = i
+                            End If
+                        Next i
+                        Me.heh("PassOK")
+                        C6AA1.PlayResult = "PassOK"
+                        C6AA1.PlayFlag = "DetermineAction"
+                        hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                    End If
+                End If
+            Else
+                If C6AA1.PassedOffDrive = False And C6AA1.PassedOffDouble = False Then
+                    intCheck = Int(100 * Rnd()) + 1
+                    If C6AA1.DefenseSet = 2 Then intCheck = 100
+                    If intCheck > 3 Then
+                        C6AA1.PlayStage = C6AA1.PlayStage + 1
+                        howThisPlayEnded = "PassOK"
+                        Me.heh(howThisPlayEnded)
+                        C6AA1.PlayResult = "PassOK"
+                        C6AA1.PlayFlag = "DetermineAction"
+                        hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                        hei()
+                    Else
+                        howThisPlayEnded = "PassStop"
+                        Me.heh(howThisPlayEnded)
+                        hdk.IsDeadball = True
+                        hdk.IsInbounds = False
+                        hdk.IsTimeout = False
+                        hdk.IsNewPossession = True
+                        C6AA1.NewPlayStarted = True
+                        CheckForSubs()
+                        C6AA1.PlayFlag = "ContinuePossession"
+                    End If
+                ElseIf C6AA1.PassedOffDrive = True Then
+                    For i = 1 To 16
+                        If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
+                            hdk.BallPosition = i
+                        End If
+                    Next i
+                    Me.heh("PassHelp")
+                    C6AA1.PlayResult = "PassOK"
+                    C6AA1.PlayFlag = "DetermineAction"
+                    hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                ElseIf C6AA1.PassedOffDouble = True Then
+                    For i = 1 To 16
+                        If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
+                            hdk.BallPosition = i
+                        End If
+                    Next i
+                    Me.heh("PassOK")
+                    C6AA1.PlayResult = "PassOK"
+                    C6AA1.PlayFlag = "DetermineAction"
+                    hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                End If
+            End If
+        End If
+
+    End Sub
+
+End Class

@@ -1,0 +1,48 @@
+Option Explicit On
+
+Partial Public Class CSimEngine
+
+    Dim hby As Short
+    Dim hbz As Short
+    Dim hca As Short
+    ''' <summary>
+    ''' Bounds are inclusive upper bounds, so (1, 5) holds 2 x 6 = 12 elements, indexed 0-1 by 0-5.
+    ''' </summary>
+    Dim hcb(1, 5) As Short
+    Dim hcc As Short
+    Dim hcd As String
+    Dim hce As Boolean
+    Dim hcf As Boolean
+    Dim hcg As String
+    Dim B3AAA, C3AA1, hch, hci, hcj, hck, hcl, hcm, hcn, hco, hcp, hcq As Short
+    Dim B4AAA, C4AA1, hcr, hcs, hct, hcu, hcv, hcw, hcx, hcy, hcz, hda As Short
+    Dim B5AAA, C5AA1, hdb, hdc, hdd As Short
+    Dim hde(1, 5) As n
+    Dim hdf(1, 5) As s
+    Dim hdg(1) As q
+    Dim hdh(1, 12) As n
+    Dim hdi(1) As p
+    Dim hdj As r
+    Dim hdk As m
+    ''' <summary>
+    ''' Same 2 x 13 shape as hdh; writing 0 To changes nothing, since arrays start at zero.
+    ''' </summary>
+    Dim B6AAA(0 To 1, 0 To 12) As s
+    Dim C6AA1 As t
+    Public HomeID As Short
+    Public VisitorID As Short
+    Public HomeJersey As Short
+    Public VisitorJersey As Short
+    Public RefID As Short
+    Public HomeControl As Short
+    Public VisitorControl As Short
+    Public TeamSelected As Short
+    Public ShootingTeam As Short
+    Public ShootingPlayer As Short
+    Public TimeOutFlag As Boolean
+    Public TimeOutTeam As Short
+    Public IsPaused As Boolean
+    Public GameType As Short
+    Public GameSpeed As Short
+
+End Class

@@ -1,0 +1,22 @@
+Public Class clsAwardList
+    Private mCol As New Collection
+
+    Public Function Item(ByVal Index As Object) As clsAward
+        ' An unknown position returns Nothing rather than raising an error.
+        On Error GoTo L0
+        Item = mCol.Item(Index)
+        Exit Function
+L0:
+    End Function
+    Public Sub Add(ByVal oAward As clsAward)
+        ' Added without a key, so entries are reached by 1-based position.
+        mCol.Add(oAward)
+    End Sub
+    Public Function Count() As Short
+        Count = mCol.Count
+    End Function
+
+    Public Sub Delete(ByVal Index As Object)
+        mCol.Remove(Index)
+    End Sub
+End Class

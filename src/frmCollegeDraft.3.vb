@@ -1,0 +1,552 @@
+Partial Public Class frmCollegeDraft
+    Inherits System.Windows.Forms.Form
+    Dim ud As Short
+    Dim BA0AA As Short
+    Dim ui As Short
+    Dim ul As Short
+    Dim un As Short
+    Dim B00AA As Short
+    Dim C00A1 As Short
+    Dim uo As Short
+    Dim up As Short
+    Dim uq As Short
+    Dim ur As Short
+    Dim us As Short
+    Dim ut As Short
+    Dim uu As Short
+    Dim uw() As String
+    Dim ux(,) As Short
+    Dim B10AA(,) As String
+    Dim C10A1(,) As String
+    Dim uy(,) As String
+    Dim uz() As String
+    Dim va() As Boolean
+    Dim vb() As w
+    Dim vc() As v
+    Dim vd() As u
+    Dim ve() As String
+    Dim C20A1 As Boolean
+    Dim vi As Boolean
+    Dim vj As Boolean
+    Dim vk As Short
+    Dim vl As Boolean
+    Dim vn() As PictureBox
+    Dim vo() As Label
+    Dim vq() As System.Windows.Forms.CheckBox
+    Dim vr As DataTable
+#Region "Windows Designer Generated Code "
+#End Region
+    ''' <summary>
+    ''' Fills the draft grid with the undrafted players whose position box is checked, and rebuilds
+    ''' PlayerOrder from the grid's row order.
+    ''' </summary>
+    Private Sub wi()
+        Dim i As Short
+
+        vr.Clear()
+        up = 0
+        ' up is counted before any row is added. Only a nonzero count causes the grid to be
+        ' filled.
+        For i = 1 To uu
+            With vc(i)
+                If .PID > 0 And Not .Drafted And vq(.PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
+                    up = up + 1
+                End If
+            End With
+        Next i
+        If up > 0 Then
+            Dim j As Short
+
+            j = 0
+            For i = 1 To uu
+                With vc(i)
+                    If Not .Drafted And _
+                    Not (.FirstName = "") And _
+                    vq(.PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
+                        j = j + 1
+                        ' wm's value for this player and the team on the clock is the base. The
+                        ' defence and work-ethic factors below are applied in turn, and Int drops
+                        ' the fraction after each one. Example: base 100, DPressure 9, Defender 75
+                        ' gives Int(90) = 90; WorkEthic 85 then gives Int(94.5) = 94.
+                        .CoachCredits = wm(.PID, intOrder(uo))
+                        ' Higher DPressure raises the Defender rating needed to avoid the 10% cut:
+                        ' 80 at 9 and up, 70 at 7–8, 60 at 4–6. Below 4 there is no cut.
+                        If vd(intOrder(uo)).DPressure >= 9 Then
+                            If .Defender < 80 Then
+                                .CoachCredits = Int(.CoachCredits * 0.9)
+                            End If
+                        ElseIf vd(intOrder(uo)).DPressure >= 7 Then
+                            If .Defender < 70 Then
+                                .CoachCredits = Int(.CoachCredits * 0.9)
+                            End If
+                        ElseIf vd(intOrder(uo)).DPressure >= 4 Then
+                            If .Defender < 60 Then
+                                .CoachCredits = Int(.CoachCredits * 0.9)
+                            End If
+                        End If
+                        If .WorkEthic >= 80 Then
+                            .CoachCredits = Int(.CoachCredits * 1.05)
+                        ElseIf .WorkEthic >= 60 Then
+                            .CoachCredits = Int(.CoachCredits * 1.025)
+                        ElseIf .WorkEthic >= 40 Then
+                            .CoachCredits = Int(.CoachCredits * 1)
+                        ElseIf .WorkEthic >= 20 Then
+                            .CoachCredits = Int(.CoachCredits * 0.975)
+                        Else
+                            .CoachCredits = Int(.CoachCredits * 0.95)
+                        End If
+                        ' Column order matters. Column 13 holds the PID, which PlayerOrder is read
+                        ' from below. The raw numeric copies at the end sit beside the formatted
+                        ' text columns.
+                        vr.Rows.Add(New Object() { .Position, .FirstName & " " & .LastName, .College, _
+                            .Age, .DisplayHeight, .Weight, Format(.PPG, "0.0"), Format(.APG, "0.0"), _
+                            Format(.RPG, "0.0"), Format(.SPG, "0.0"), Format(.BPG, "0.0"), _
+                            .WSSNRank, .TeamRank, .PID, .PositionNumber, _
+                            .CoachCredits, .LastName, .Height, _
+                            .PPG, .APG, .RPG, _
+                            .SPG, .BPG})
+                    End If
+                End With
+            Next i
+        End If
+
+        For i = 1 To 1800
+            PlayerOrder(i) = 0
+        Next i
+
+        ' Copies PIDs in the grid's current row order, so PlayerOrder follows any sort applied to
+        ' the grid. It reads up rows, so the grid must hold at least that many.
+        For i = 0 To up - 1
+            PlayerOrder(i) = DraftGrid.Item(13, i).Value
+        Next i
+    End Sub
+    ''' <summary>
+    ''' Records the pick in vk for the team on the clock, then always moves on to the next pick.
+    ''' With vk at 0, or a roster already at 20, no player is recorded but the pick is still used
+    ''' up.
+    ''' </summary>
+    Private Sub wj()
+        Dim Db As DAO.Database
+        Dim j As Short
+        Dim k As Boolean
+        Dim l As Integer
+        Dim m As String
+        Dim n As Integer
+
+        CommentTimer.Enabled = False
+        imgExpertComment.Visible = False
+        labExpertComment.Visible = False
+        imgExPlayerComment.Visible = False
+        labExPlayerComment.Visible = False
+        imgHostComment.Visible = False
+        labHostComment.Visible = False
+
+        BA0AA = 0
+        ui = 1
+        If vi = False And vj = False Then
+            PlayNonLoopSound(True, "\audio\interface\chime.wav")
+            picCurrentCover.Visible = True
+            ud = 0
+            imgShowTeamLogo.Image = Nothing
+            CurrentPickTimer.Enabled = True
+            ' vo is zero-based and uo is one-based. In round 2 the slot is uo minus NumTeams, so
+            ' with 30 teams, overall pick 35 hides label 4.
+            If C00A1 = 1 Then
+                vo(uo - 1).Visible = False
+            ElseIf C00A1 = 2 Then
+                vo((uo - League.NumTeams) - 1).Visible = False
+            End If
+        End If
+        If vk Then
+            If TeamList.Item(intOrder(uo)).NumPlayers < 20 Then
+                For l = 1 To uu
+                    With vc(l)
+                        If .PID = vk Then
+                            m = Trim(Mid(.FirstName, 1, 1)) & ". " & .LastName
+                            ' Round-board arrays are indexed by the pick within the round, not the
+                            ' overall pick. Example with 30 teams: overall pick 35 is stored as
+                            ' round 2, slot 5.
+                            If C00A1 = 1 Then
+                                B10AA(uo, 1) = m
+                                uy(uo, 1) = .College
+                                C10A1(uo, 1) = .FirstName & " " & .LastName & " " & .Position
+                                ux(uo, 1) = .PID
+                            Else
+                                B10AA(uo - League.NumTeams, 2) = m
+                                uy(uo - League.NumTeams, 2) = .College
+                                C10A1(uo - League.NumTeams, 2) = .FirstName & " " & .LastName & " " & .Position
+                                ux(uo - League.NumTeams, 2) = .PID
+                            End If
+                            uz(uo) = .FirstName & " " & .LastName
+                            .Drafted = True
+                            .Team = intOrder(uo)
+                            TeamList.Item(intOrder(uo)).NumPlayers += 1
+                            TeamList.Item(intOrder(uo)).SetCurrentPlayers(.PID, TeamList.Item(intOrder(uo)).NumPlayers)
+                            n = wm(.PID, intOrder(uo))
+                            ' Raises the team's credit for this position only when the new
+                            ' player's wm value is higher than the current one.
+                            If n > vb(intOrder(uo)).OtherPosCred(.PositionNumber) Then
+                                vb(intOrder(uo)).OtherPosCred(.PositionNumber) = n
+                            End If
+                            vb(intOrder(uo)).NumAtPos(.PositionNumber) = vb(intOrder(uo)).NumAtPos(.PositionNumber) + 1
+                            PlayerList.Item(vk).TeamID = intOrder(uo)
+                            ' 500 is the LastTeamID written for every drafted player.
+                            PlayerList.Item(vk).LastTeamID = 500
+                            If C00A1 = 1 Then
+                                PlayerList.Item(vk).DraftPick = uo
+                            Else
+                                PlayerList.Item(vk).DraftPick = uo - League.NumTeams
+                            End If
+                            PlayerList.Item(vk).DraftRound = C00A1
+                            PlayerList.Item(vk).DraftYear = League.SeasonID
+                            ' vl is set True whenever wl enables the selection buttons.
+                            PlayerList.Item(vk).TradeBlock = vl
+                            ' A college value with no CollegeList entry is looked up as a country.
+                            ' If it is in neither list, no draft counts are kept.
+                            If CollegeList.Item(PlayerList.Item(vk).GetCollege) Is Nothing Then
+                                If CountryList.Item(PlayerList.Item(vk).GetCollege) IsNot Nothing Then
+                                    CountryList.Item(PlayerList.Item(vk).GetCollege).NumDrafted += 1
+                                    ' HighestDrafted and the top-five and first-pick counts use
+                                    ' the overall pick uo. So only round-one picks can reach the
+                                    ' top-five and first-pick counts, and a smaller number means a
+                                    ' higher pick.
+                                    If uo < CountryList.Item(PlayerList.Item(vk).GetCollege).HighestDrafted Then
+                                        CountryList.Item(PlayerList.Item(vk).GetCollege).HighestDrafted = uo
+                                    End If
+                                    If uo <= 5 Then
+                                        CountryList.Item(PlayerList.Item(vk).GetCollege).NumTopFivePicks += 1
+                                        If uo = 1 Then
+                                            CountryList.Item(PlayerList.Item(vk).GetCollege).NumFirstPicks += 1
+                                        End If
+                                    End If
+                                End If
+                            Else
+                                CollegeList.Item(PlayerList.Item(vk).GetCollege).NumDrafted += 1
+                                If uo < CollegeList.Item(PlayerList.Item(vk).GetCollege).HighestDrafted Then
+                                    CollegeList.Item(PlayerList.Item(vk).GetCollege).HighestDrafted = uo
+                                End If
+                                If uo <= 5 Then
+                                    CollegeList.Item(PlayerList.Item(vk).GetCollege).NumTopFivePicks += 1
+                                    If uo = 1 Then
+                                        CollegeList.Item(PlayerList.Item(vk).GetCollege).NumFirstPicks += 1
+                                    End If
+                                End If
+                            End If
+                            ' The lock limit is set before the save file is opened, so it applies
+                            ' to this session.
+                            DAODBEngine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
+                            ' Opened exclusive and writable. The file must not be held open
+                            ' elsewhere or the open fails.
+                            Db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, False)
+                            With Db
+                                Dim Rs As DAO.Recordset
+                                Rs = .OpenRecordset("Draft")
+                                Rs.AddNew()
+                                Rs.Fields("SeasonID").Value = League.SeasonID
+                                Rs.Fields("PlayerName").Value = PlayerList.Item(vk).GetFirstName & " " & PlayerList.Item(vk).GetLastName
+                                Rs.Fields("Team").Value = TeamList.Item(intOrder(uo)).GetCityName & " " & TeamList.Item(intOrder(uo)).GetTeamName
+                                Rs.Fields("Round").Value = C00A1
+                                If C00A1 = 1 Then
+                                    Rs.Fields("Pick").Value = uo
+
+                                Else
+                                    Rs.Fields("Pick").Value = uo - League.NumTeams
+                                End If
+                                Rs.Fields("College").Value = PlayerList.Item(vk).GetCollege
+                                If PlayerList.Item(vk).Position = 1 Then
+                                    Rs.Fields("Position").Value = "PG"
+                                ElseIf PlayerList.Item(vk).Position = 2 Then
+                                    Rs.Fields("Position").Value = "SG"
+                                ElseIf PlayerList.Item(vk).Position = 3 Then
+                                    Rs.Fields("Position").Value = "SF"
+                                ElseIf PlayerList.Item(vk).Position = 4 Then
+                                    Rs.Fields("Position").Value = "PF"
+                                ElseIf PlayerList.Item(vk).Position = 5 Then
+                                    Rs.Fields("Position").Value = "C"
+                                End If
+                                Rs.Fields("PlayerID").Value = PlayerList.Item(vk).UniqueID
+                                Rs.Fields("TeamID").Value = TeamList.Item(intOrder(uo)).TeamID
+                                Rs.Update()
+                                Rs.Close()
+                                ' Each recordset is closed and released before the next is opened,
+                                ' and the database is released last after Close.
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(Rs)
+
+                                Rs = .OpenRecordset("Transactions")
+                                Rs.AddNew()
+                                Rs.Fields("PlayerID").Value = PlayerList.Item(vk).UniqueID
+                                Rs.Fields("PlayerName").Value = PlayerList.Item(vk).GetFirstName & " " & PlayerList.Item(vk).GetLastName
+                                Rs.Fields("Day").Value = League.GameDate
+                                Rs.Fields("Season").Value = League.SeasonID
+                                If C00A1 = 1 Then
+                                    Rs.Fields("Transaction").Value = "Drafted by the " & TeamList.Item(intOrder(uo)).GetTeamName & " with pick #" & uo & " in round " & C00A1 & " of the " & League.SeasonID & " draft"
+                                Else
+                                    Rs.Fields("Transaction").Value = "Drafted by the " & TeamList.Item(intOrder(uo)).GetTeamName & " with pick #" & uo - League.NumTeams & " in round " & C00A1 & " of the " & League.SeasonID & " draft"
+                                End If
+                                Rs.Fields("TeamID").Value = TeamList.Item(intOrder(uo)).TeamID
+                                Rs.Update()
+                                Rs.Close()
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(Rs)
+                                .Close()
+                                System.Runtime.InteropServices.Marshal.ReleaseComObject(Db)
+                            End With
+                            ' Draws numbers until JerseyCheck accepts one for this team. Ranges:
+                            ' positions 1–2 get 1–25, 3 gets 15–44, 4 gets 30–54, 5 gets 40–54.
+                            ' For any other position j keeps its previous value.
+                            k = False
+                            Do Until k = True
+                                If PlayerList.Item(vk).Position = 1 Then
+                                    j = Int(25 * Rnd()) + 1
+                                ElseIf PlayerList.Item(vk).Position = 2 Then
+                                    j = Int(25 * Rnd()) + 1
+                                ElseIf PlayerList.Item(vk).Position = 3 Then
+                                    j = Int(30 * Rnd()) + 15
+                                ElseIf PlayerList.Item(vk).Position = 4 Then
+                                    j = Int(25 * Rnd()) + 30
+                                ElseIf PlayerList.Item(vk).Position = 5 Then
+                                    j = Int(15 * Rnd()) + 40
+                                End If
+                                k = JerseyCheck(intOrder(uo), j)
+                            Loop
+                            PlayerList.Item(vk).JerseyNum = j
+                            ' Ticker entries are stored one slot above the pick number.
+                            TickerList2(uo + 1) = uo & ". " & UCase(TeamList.Item(intOrder(uo)).GetCityName & " - " & .Position & " " & .FirstName & " " & .LastName & " - " & .College)
+                            ' Round one clears the pick whose original slot equals the overall
+                            ' pick. Round two matches DraftRank against the pick within the round.
+                            If C00A1 = 1 Then
+                                For j = 1 To League.NumTeams
+                                    If iOrigTeamPicks(j) = uo Then
+                                        TeamList.Item(j).SetDraftPicks(False, C00A1)
+                                    End If
+                                Next j
+                            Else
+                                For j = 1 To League.NumTeams
+                                    If TeamList.Item(j).DraftRank = uo - League.NumTeams Then
+                                        TeamList.Item(j).SetDraftPicks(False, C00A1)
+                                    End If
+                                Next j
+                            End If
+                            ' Setting the counter to uu ends the search once the chosen player has
+                            ' been handled.
+                            l = uu
+                        End If
+                    End With
+                Next l
+            End If
+            ' This runs even when no player was recorded, so the pick passes.
+            uo = uo + 1
+            ul = vk
+            vk = 0
+            txtLastColumn.Text = 0
+            ' The clock fields must agree: ur = ut × 60 + us, so 300 is 5:00 and 120 is 2:00.
+            If C00A1 = 1 Then
+                ur = 300
+                ut = 5
+                us = 0
+            Else
+                ur = 120
+                ut = 2
+                us = 0
+            End If
+            B3AAA()
+            wh()
+            wk()
+        End If
+    End Sub
+    ''' <summary>
+    ''' Redraws the round board, handles the move to the next round or the end of the draft, and
+    ''' shows the team on the clock and the next two teams.
+    ''' </summary>
+    Private Sub wk()
+        Dim j, k As Integer
+        Dim i(30) As Short
+
+        For k = 0 To League.NumTeams - 1
+            If C00A1 <= 2 Then
+                vo(k).Text = B10AA(k + 1, C00A1)
+                If C00A1 = 1 Then
+                    If fileExists(uw(intOrder(k + 1))) Then
+                        vn(k).Image = Image.FromFile(uw(intOrder(k + 1)))
+                    Else
+                        vn(k).Image = Nothing
+                    End If
+                Else
+                    If fileExists(uw(intOrder(k + 1 + League.NumTeams))) Then
+                        vn(k).Image = Image.FromFile(uw(intOrder(k + 1 + League.NumTeams)))
+                    Else
+                        vn(k).Image = Nothing
+                    End If
+                End If
+            End If
+        Next k
+        ' The board holds 32 slots, 0 to 31. Slots from NumTeams up are hidden.
+        For k = League.NumTeams To 31
+            vn(k).Visible = False
+            vo(k).Visible = False
+        Next k
+        ' uq + 1 starts round 2, and 2 × uq + 1 means both rounds are done. Round 3 stops the
+        ' draft, disables the draft controls and stops Timer1.
+        If (uo = uq + 1 Or uo = (uq * 2) + 1) Then
+            un = 0
+            B00AA = False
+            If uo = uq + 1 Then
+                C00A1 = 2
+            ElseIf uo = (uq * 2) + 1 Then
+                C00A1 = 3
+            End If
+            If C00A1 = 1 Then
+                ur = 300
+                ut = 5
+                us = 0
+            ElseIf C00A1 = 2 Then
+                ur = 120
+                ut = 2
+                us = 0
+            Else
+                ur = 0
+                ut = 0
+                us = 0
+                labClock.Text = ut & ":" & Format(us, "00")
+            End If
+            If C00A1 > 2 Then
+                DraftGrid.Enabled = False
+                butSelectPlayer.Enabled = False
+                butSuggest.Enabled = False
+                butCPUPick.Enabled = False
+                butSkipPick.Enabled = False
+                butCPUFinish.Enabled = False
+                butDraftControl.Enabled = True
+                vi = False
+                vj = False
+                Timer1.Enabled = False
+                C20A1 = False
+            End If
+        End If
+        ' This is skipped once the round is 3, so intOrder is not read past the last pick.
+        If C00A1 <= 2 Then
+            If fileExists(uw(intOrder(uo))) Then
+                imgCurrentLogo.Image = Image.FromFile(uw(intOrder(uo)))
+            Else
+                imgCurrentLogo.Image = Nothing
+            End If
+            labCurrentTeam.Text = UCase(TeamList.Item(intOrder(uo)).GetTeamAbbrev)
+            labCurrentRound.Text = "Round " & C00A1
+            labCurrentPick.Text = "Pick #" & uo
+        End If
+        ' The next-team labels read intOrder up to uo + 2. Near the end of round 2 they go blank,
+        ' leaving no entry past 2 × NumTeams.
+        If uo <= (League.NumTeams * 2) - 2 Then
+            labNext0.Text = TeamList.Item(intOrder(uo + 1)).GetTeamAbbrev
+            labNext1.Text = TeamList.Item(intOrder(uo + 2)).GetTeamAbbrev
+        ElseIf uo = (League.NumTeams * 2) - 1 Then
+            labNext0.Text = TeamList.Item(intOrder(uo + 1)).GetTeamAbbrev
+            labNext1.Text = ""
+        ElseIf uo = (League.NumTeams * 2) Then
+            labNext0.Text = ""
+            labNext1.Text = ""
+        End If
+        If C20A1 = True Then
+            wl()
+            wy()
+        End If
+    End Sub
+    ''' <summary>
+    ''' Sets the button state for the team on the clock. Skip is offered only in rounds 1–2 and only
+    ''' in the first branch, and round 3 always disables picking.
+    ''' </summary>
+    Private Sub wl()
+        Dim i As Short
+        If va(intOrder(uo)) = False And vi = False Then
+            butSelectPlayer.Enabled = False
+            butSuggest.Enabled = False
+            butCPUPick.Enabled = True
+            If C00A1 <= 2 Then
+                butSkipPick.Enabled = True
+            Else
+                butSkipPick.Enabled = False
+            End If
+            For i = 1 To 5
+                vq(i).Enabled = False
+            Next i
+        ElseIf va(intOrder(uo)) = False And vi = True Then
+            butSelectPlayer.Enabled = False
+            butSuggest.Enabled = False
+            butCPUPick.Enabled = False
+            butSkipPick.Enabled = False
+            For i = 1 To 5
+                vq(i).Enabled = False
+            Next i
+        Else
+            butSelectPlayer.Enabled = True
+            butSuggest.Enabled = True
+            butCPUPick.Enabled = True
+            butSkipPick.Enabled = False
+            For i = 1 To 5
+                vq(i).Enabled = True
+            Next i
+            vl = True
+        End If
+        If C00A1 > 2 Then
+            butCPUPick.Enabled = False
+            butSelectPlayer.Enabled = False
+            butSuggest.Enabled = False
+        End If
+    End Sub
+    ''' <summary>
+    ''' Builds ve: teams without a playoff seed first, then seeded teams, each group read from the
+    ''' end of its sorted list.
+    ''' </summary>
+    Sub SortTeams()
+        Dim i As Short
+        Dim j As Integer
+        Dim k As Short
+        Dim m As clsSortedList
+
+        m = New clsSortedList
+        Array.Clear(ve, 0, ve.Length)
+        m.Clear()
+        j = 1
+        For i = 1 To League.NumTeams
+            If TeamList.Item(i).PlayoffSeed = 0 Then
+                If TeamList.Item(i).Losses = 0 And TeamList.Item(i).Wins = 0 Then
+                    ' A team with no games is keyed as 99 losses.
+                    m.Add(TeamList.Item(i).TeamID, Format(99, "00"))
+                Else
+                    ' The loss key is zero-padded to two digits so text order matches numeric
+                    ' order. This holds only while losses stay below 100.
+                    m.Add(TeamList.Item(i).TeamID, Format(TeamList.Item(i).Losses, "00"))
+                End If
+                j = j + 1
+            End If
+        Next i
+        Application.DoEvents()
+        m.Sort()
+        Dim p As Integer
+        For p = 1 To League.NumTeams
+            ve(p) = 0
+        Next p
+        i = m.Count
+        ' k keeps the number of unseeded teams so the seeded teams are placed right after them.
+        k = m.Count
+        For p = 1 To m.Count
+            ve(p) = m.Item(i)
+            i = i - 1
+        Next p
+        m.Clear()
+
+        j = 1
+        For i = 1 To League.NumTeams
+            If TeamList.Item(i).PlayoffSeed > 0 Then
+                m.Add(TeamList.Item(i).TeamID, Format(TeamList.Item(i).Losses, "00"))
+                j = j + 1
+            End If
+        Next i
+        Application.DoEvents()
+        m.Sort()
+        i = m.Count
+        For p = 1 To m.Count
+            ve(k + p) = m.Item(i)
+            i = i - 1
+        Next p
+    End Sub
+End Class

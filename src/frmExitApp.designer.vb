@@ -1,0 +1,74 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmExitApp
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmExitApp))
+        Me.butExit = New System.Windows.Forms.Button()
+        Me.butCancel = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'butExit
+        '
+        Me.butExit.FlatAppearance.BorderSize = 0
+        Me.butExit.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.butExit.Font = New System.Drawing.Font("Arial", 7.0!, System.Drawing.FontStyle.Bold)
+        Me.butExit.Location = New System.Drawing.Point(297, 291)
+        Me.butExit.Name = "butExit"
+        Me.butExit.Size = New System.Drawing.Size(101, 21)
+        Me.butExit.TabIndex = 70
+        Me.butExit.Text = "Exit"
+        Me.butExit.UseVisualStyleBackColor = True
+        '
+        'butCancel
+        '
+        Me.butCancel.FlatAppearance.BorderSize = 0
+        Me.butCancel.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.butCancel.Font = New System.Drawing.Font("Arial", 7.0!, System.Drawing.FontStyle.Bold)
+        Me.butCancel.Location = New System.Drawing.Point(416, 291)
+        Me.butCancel.Name = "butCancel"
+        Me.butCancel.Size = New System.Drawing.Size(101, 21)
+        Me.butCancel.TabIndex = 71
+        Me.butCancel.Text = "Cancel"
+        Me.butCancel.UseVisualStyleBackColor = True
+        '
+        'frmExitApp
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.ClientSize = New System.Drawing.Size(553, 341)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.butCancel)
+        Me.Controls.Add(Me.butExit)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Location = New System.Drawing.Point(-1000, -1000)
+        Me.Name = "frmExitApp"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents butExit As System.Windows.Forms.Button
+    Friend WithEvents butCancel As System.Windows.Forms.Button
+
+End Class

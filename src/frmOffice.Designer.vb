@@ -1,0 +1,71 @@
+Partial Class frmOffice
+    Inherits System.Windows.Forms.Form
+
+#Region "Windows Form Designer generated code "
+    Friend WithEvents AnswerTimer As System.Windows.Forms.Timer
+    Friend WithEvents CallTimer As System.Windows.Forms.Timer
+    Friend WithEvents fraEmail As System.Windows.Forms.Panel
+    Friend WithEvents labNewEmail As System.Windows.Forms.Label
+    Friend WithEvents butCloseEmail As System.Windows.Forms.Button
+    Friend WithEvents labDate As System.Windows.Forms.Label
+    Friend WithEvents labSubject As System.Windows.Forms.Label
+    Friend WithEvents labFrom As System.Windows.Forms.Label
+    Friend WithEvents txtEmail As System.Windows.Forms.TextBox
+    Friend WithEvents butNext As System.Windows.Forms.Button
+    Friend WithEvents butLast As System.Windows.Forms.Button
+    Friend WithEvents butDelete As System.Windows.Forms.Button
+    Friend WithEvents butAction3 As System.Windows.Forms.Button
+    Friend WithEvents butAction2 As System.Windows.Forms.Button
+    Friend WithEvents butAction1 As System.Windows.Forms.Button
+    Friend WithEvents EmailGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents fraPhilosophy As System.Windows.Forms.Panel
+    Friend WithEvents butSaveChanges As System.Windows.Forms.Button
+    Friend WithEvents txtFullCtD As System.Windows.Forms.TextBox
+    Friend WithEvents txtZoneD As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefCrash As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffCrash As System.Windows.Forms.TextBox
+    Friend WithEvents txtOffPace As System.Windows.Forms.TextBox
+    Friend WithEvents txtDefIntensity As System.Windows.Forms.TextBox
+    Friend WithEvents txtPlayerPref As System.Windows.Forms.TextBox
+    Friend WithEvents txtRotation As System.Windows.Forms.TextBox
+    Friend WithEvents imgFullCtD As System.Windows.Forms.PictureBox
+    Friend WithEvents imgZoneD As System.Windows.Forms.PictureBox
+    Friend WithEvents imgDefCrash As System.Windows.Forms.PictureBox
+    Friend WithEvents imgOffCrash As System.Windows.Forms.PictureBox
+    Friend WithEvents imgOffPace As System.Windows.Forms.PictureBox
+    Friend WithEvents imgDefIntensity As System.Windows.Forms.PictureBox
+    Friend WithEvents imgPlayerPref As System.Windows.Forms.PictureBox
+    Friend WithEvents imgRotation As System.Windows.Forms.PictureBox
+    Friend WithEvents fraNews As System.Windows.Forms.Panel
+    Friend WithEvents butCloseNews As System.Windows.Forms.Button
+    Friend WithEvents butCloseNewsFra As System.Windows.Forms.Button
+    Friend WithEvents butLastDay As System.Windows.Forms.Button
+    Friend WithEvents butNextDay As System.Windows.Forms.Button
+    Friend WithEvents cmbNewsDay As System.Windows.Forms.ComboBox
+    Friend WithEvents fraNewsDisplay As System.Windows.Forms.Panel
+    Friend WithEvents txtStory As System.Windows.Forms.TextBox
+    Friend WithEvents labHeadline As System.Windows.Forms.Label
+    Friend WithEvents fraInjuries As System.Windows.Forms.Panel
+    Friend WithEvents InjuryGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents cmbInjuryLg As System.Windows.Forms.ComboBox
+    Friend WithEvents fraAwards As System.Windows.Forms.Panel
+    Friend WithEvents AwardsGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents cmbAwardsLg As System.Windows.Forms.ComboBox
+    Friend WithEvents labHeadlineL1 As System.Windows.Forms.Label
+    Friend WithEvents butNextD As System.Windows.Forms.Button
+    Friend WithEvents butLastD As System.Windows.Forms.Button
+    Friend WithEvents butNextL As System.Windows.Forms.Button
+    Friend WithEvents butLastL As System.Windows.Forms.Button
+    Friend WithEvents labHeadlineD21 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD20 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD19 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD18 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD17 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD16 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD15 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD14 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD13 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD12 As System.Windows.Forms.Label
+    Friend WithEvents labHeadlineD11 As System.Windows.Forms.Label
+#End Region
+End Class

@@ -1,0 +1,294 @@
+Partial Public Class frmOtherDraft
+    Inherits System.Windows.Forms.Form
+
+    Private doo() As Short
+
+    'positions 1-5 will be top five
+
+    Private Sub dpr()
+
+        Dim jersey As Integer
+        Dim newplayer As String = ""
+
+        If txtIsDraftGoing.Text = "No" Then Exit Sub
+
+        If dop = False Then
+            PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        End If
+
+        Dim DraftingPast As Boolean = False
+        ' When GameDate is 108, a team whose record at index +32 already holds 15 or more players
+        ' gets no player. The pick still counts and the turn still advances.
+        If League.GameDate = 108 AndAlso TeamList(doi(doe) + 32).NumPlayers >= 15 Then
+            DraftingPast = True
+        End If
+
+        ' A selected PID of 0 means nothing was chosen, so the pick passes. Both branches advance
+        ' doe and clear the selection before refreshing.
+        If txtSelectedPlayer.Text <> 0 Then
+            'assign player to place here
+            If DraftingPast = False Then
+                For j As Integer = 1 To doh
+                    If dom(j).PID = CDbl(txtSelectedPlayer.Text) Then
+
+                        newplayer = dom(j).FirstName & " " & dom(j).LastName
+
+                        ' Names longer than 16 characters in total are cut to an initial. For
+                        ' example, 11 + 10 letters gives "C. Washington".
+                        If Len(dom(j).FirstName) + Len(dom(j).LastName) > 16 Then
+                            newplayer = Trim(Mid$(dom(j).FirstName, 1, 1)) & ". " & dom(j).LastName
+                        End If
+
+                        BA0AA(doi(doe), dod) = dom(j).Position & " " & newplayer
+                        CA0A1(doi(doe), dod) = dom(j).College
+                        dom(j).Drafted = True
+                        dom(j).Team = doi(doe)
+
+                        ' At GameDate 0 the team is charged the prospect's own Contract. Otherwise
+                        ' the record at index +32 gets a fixed one-year 35000 deal, and its cap
+                        ' status is measured against 420000.
+                        If League.GameDate = 0 Then
+                            TeamList(doi(doe)).TeamSalary = TeamList(doi(doe)).TeamSalary + dom(j).Contract
+                            TeamList(doi(doe)).CapStatus = League.SalaryCap - TeamList(doi(doe)).TeamSalary
+                        Else
+                            TeamList(doi(doe) + 32).TeamSalary = TeamList(doi(doe) + 32).TeamSalary + 35000
+                            TeamList(doi(doe) + 32).CapStatus = 420000 - TeamList(doi(doe) + 32).TeamSalary
+                            PlayerList(dom(j).PID).SetContractYear(35000, 1)
+
+                            PlayerList(dom(j).PID).ContractYears = 1
+                            PlayerList(dom(j).PID).ContractYearsLeft = 1
+                            PlayerList(dom(j).PID).ContractValue = 35000
+
+                            PlayerList(dom(j).PID).TeamID = doi(doe) + 32
+                        End If
+
+                        'jersey
+                        Dim okay As Boolean = JerseyCheck(doi(doe) + doq, dom(j).JerseyNum)
+
+                        If okay = True Then
+                            jersey = dom(j).JerseyNum
+                        End If
+
+                        ' This retries until JerseyCheck accepts a number. The range depends on
+                        ' PositionNumber: 1 and 2 draw 1-25, 3 draws 15-44, 4 draws 30-54 and 5
+                        ' draws 40-54. For any other PositionNumber the same jersey is checked
+                        ' again on each pass.
+                        Do While okay = False
+                            If dom(j).PositionNumber = 1 Then
+                                jersey = CInt(Int(25 * Rnd()) + 1)
+                            ElseIf dom(j).PositionNumber = 2 Then
+                                jersey = CInt(Int(25 * Rnd()) + 1)
+                            ElseIf dom(j).PositionNumber = 3 Then
+                                jersey = CInt(Int(30 * Rnd()) + 15)
+                            ElseIf dom(j).PositionNumber = 4 Then
+                                jersey = CInt(Int(25 * Rnd()) + 30)
+                            ElseIf dom(j).PositionNumber = 5 Then
+                                jersey = CInt(Int(15 * Rnd()) + 40)
+                            End If
+
+                            okay = JerseyCheck(doi(doe) + doq, jersey)
+                        Loop
+
+                        dom(j).JerseyNum = jersey
+
+                        If League.GameDate = 0 Then
+                            ' In this branch the roster slot equals the round number dod, so
+                            ' NumPlayers is set to dod rather than incremented.
+                            TeamList(doi(doe)).NumPlayers = dod
+                            TeamList(doi(doe)).SetCurrentPlayers(dom(j).PID, dod)
+                            ' The ticker slot is NumTeams*(dod-1)+doe+1, and the label shows one
+                            ' less. For example, with 30 teams, round 2 and doe 4, the slot is 35
+                            ' and the text starts "34.".
+                            TickerList2(League.NumTeams * (dod - 1) + doe + 1) = CStr(League.NumTeams * (dod - 1) + doe) & ". " & UCase(TeamList(doi(doe)).GetCityName & " - " & dom(j).Position & " " & dom(j).FirstName & " " & dom(j).LastName & " - " & dom(j).College)
+                        Else
+                            TeamList(doi(doe) + 32).NumPlayers = TeamList(doi(doe) + 32).NumPlayers + 1
+                            TeamList(doi(doe) + 32).SetCurrentPlayers(dom(j).PID, TeamList(doi(doe) + 32).NumPlayers)
+                        End If
+
+                        ' Setting j to doh ends the loop after the first prospect whose PID
+                        ' matches.
+                        j = doh
+
+                    End If
+                Next j
+            End If
+
+            'player drafted, let's move on
+            doe = doe + 1
+            txtSelectedPlayer.Text = 0
+            txtLastColumn.Text = 0
+            dpj()
+            B0AAA()
+        Else
+            doe = doe + 1
+            txtSelectedPlayer.Text = 0
+            txtLastColumn.Text = 0
+            dpj()
+            B0AAA()
+        End If
+    End Sub
+
+    Private Sub dps(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DraftGrid.CellDoubleClick
+
+        If e.RowIndex <= -1 Then Exit Sub
+
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+
+        ' Column 22 holds the PID. Rows with a PID of 0 or less have no card.
+        If DraftGrid.Item(22, e.RowIndex).Value <= 0 Then Exit Sub
+
+        Dim j As Short
+        For j = 1 To 1800
+            PlayerOrder(j) = 0
+        Next j
+
+        For j = 0 To DraftGrid.RowCount - 1
+            PlayerOrder(j) = CShort(DraftGrid.Item(22, e.RowIndex).Value)
+        Next j
+
+        ' ShowCard takes a 1-based position, so the row index is shifted by one.
+        Dim ay As Short = e.RowIndex + 1
+        frmPlayerCard.txtPID.Text = DraftGrid.Item(22, e.RowIndex).Value
+        frmPlayerCard.Visible = False
+        frmPlayerCard.FormatCard()
+        frmPlayerCard.ShowCard(ay, True)
+
+
+    End Sub
+
+    Private Sub dpt(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DraftGrid.ColumnHeaderMouseClick
+        If e.ColumnIndex = 0 Then
+            DraftGrid.Sort(DraftGrid.Columns.Item("posid"), System.ComponentModel.ListSortDirection.Ascending)
+        ElseIf e.ColumnIndex = 1 Then
+            DraftGrid.Sort(DraftGrid.Columns.Item("lname"), System.ComponentModel.ListSortDirection.Ascending)
+        ElseIf e.ColumnIndex = 2 Then
+            DraftGrid.Sort(DraftGrid.Columns.Item("college"), System.ComponentModel.ListSortDirection.Ascending)
+        ElseIf e.ColumnIndex = 5 Then
+            ' Column 5 sorts on the "dht" column, not on its own values.
+            DraftGrid.Sort(DraftGrid.Columns.Item("dht"), System.ComponentModel.ListSortDirection.Descending)
+        Else
+            ' Columns without a named sort key sort descending on themselves.
+            DraftGrid.Sort(DraftGrid.Columns.Item(e.ColumnIndex), System.ComponentModel.ListSortDirection.Descending)
+        End If
+    End Sub
+
+    Private Sub dpu(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DraftGrid.CellClick
+        If e.RowIndex > -1 Then
+            ' Header clicks give a row index of -1 and are ignored.
+            txtSelectedPlayer.Text = DraftGrid.Item(22, e.RowIndex).Value
+        End If
+    End Sub
+
+    Private Sub dpv(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+
+        For j As Short = 1 To 5
+            If C00A1(j).Name = sender.Name Then
+
+                If doo(j) > 0 Then
+                    For jz As Short = 1 To 1800
+                        PlayerOrder(jz) = 0
+                    Next jz
+
+                    ' PlayerOrder is filled with the five top players so the card can step through
+                    ' them.
+                    For jz As Short = 1 To 5
+                        PlayerOrder(jz) = doo(jz)
+                    Next jz
+
+                    frmPlayerCard.txtPID.Text = CStr(doo(j))
+                    frmPlayerCard.Visible = False
+                    frmPlayerCard.FormatCard()
+                    frmPlayerCard.ShowCard(j, True)
+                End If
+            End If
+        Next j
+
+    End Sub
+
+    Private Sub dpw(ByVal sender As Object, ByVal e As System.EventArgs)
+        dpj()
+    End Sub
+
+    Private Sub dpx(ByVal sender As Object, ByVal e As System.EventArgs)
+
+        For j As Short = 1 To 32
+            If dou(j).Name = sender.Name Then
+                dou(j).ForeColor = Color.Orange
+                txtTeamsPicked.Text = Val(txtTeamsPicked.Text) + 1
+
+                If Val(txtTeamsPicked.Text) = 1 Then
+                    txtTeam1.Text = CStr(j)
+                Else
+                    txtTeam2.Text = CStr(j)
+
+                    ' The second click swaps the two teams' entries in the pick order. Choosing
+                    ' the same team twice leaves the order unchanged.
+                    Dim qr As Short = doi(CInt(Val(txtTeam1.Text)))
+                    doi(CInt(Val(txtTeam1.Text))) = doi(CInt(Val(txtTeam2.Text)))
+                    doi(CInt(Val(txtTeam2.Text))) = qr
+
+                    txtTeamsPicked.Text = 0
+                    txtTeam1.Text = 0
+                    txtTeam2.Text = 0
+
+                    'change colors back
+                    For k As Short = 1 To dog
+                        dou(k).ForeColor = Color.Gray
+                    Next k
+
+                    dpm()
+                End If
+            End If
+        Next j
+
+    End Sub
+
+    Private Structure ad
+        Public Patience As String
+        Public Spend As String
+        Public DPressure As Short
+    End Structure
+
+    Private Structure ae
+        Public PID As Short
+        Public FirstName As String
+        Public LastName As String
+        Public Position As String
+        Public PositionNumber As Short
+        Public DepthPG As Boolean
+        Public DepthSG As Boolean
+        Public DepthSF As Boolean
+        Public DepthPF As Boolean
+        Public DepthC As Boolean
+        Public Age As Short
+        Public Experience As Short
+        Public JerseyNum As Short
+        Public DisplayHeight As String
+        Public Height As Short
+        Public Weight As Short
+        Public College As String
+        Public FGI As Short
+        Public FGJ As Short
+        Public FT As Short
+        Public FG3 As Short
+        Public Scoring As Short
+        Public Passing As Short
+        Public Handling As Short
+        Public OReb As Short
+        Public DReb As Short
+        Public Block As Short
+        Public Steal As Short
+        Public Defender As Short
+        Public Discipline As Short
+        Public DrawFoul As Short
+        Public IQ As Short
+        Public Contract As Integer
+        Public Credits As Integer
+        Public CoachCredits As Integer
+        Public Drafted As Boolean
+        Public Team As Short
+    End Structure
+
+End Class

@@ -1,0 +1,89 @@
+Partial Class frmPlayerCard
+	Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+	Friend WithEvents txtPID As System.Windows.Forms.TextBox
+	Friend WithEvents labPosNum As System.Windows.Forms.Label
+	Friend WithEvents labPlayerName As System.Windows.Forms.Label
+	Friend WithEvents labTeamName As System.Windows.Forms.Label
+	Friend WithEvents imgPlayer As System.Windows.Forms.PictureBox
+	Friend WithEvents imgLogo0 As System.Windows.Forms.PictureBox
+	Friend WithEvents labHT As System.Windows.Forms.Label
+	Friend WithEvents labWT As System.Windows.Forms.Label
+	Friend WithEvents labAge As System.Windows.Forms.Label
+	Friend WithEvents labExperience As System.Windows.Forms.Label
+	Friend WithEvents labStatus As System.Windows.Forms.Label
+	Friend WithEvents labDraftPick As System.Windows.Forms.Label
+	Friend WithEvents labDraftRound As System.Windows.Forms.Label
+	Friend WithEvents labCollege As System.Windows.Forms.Label
+	Friend WithEvents imgRelationship0 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgRelationship1 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgRelationship2 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrent As System.Windows.Forms.PictureBox
+	Friend WithEvents imgPotential As System.Windows.Forms.PictureBox
+	Friend WithEvents labPPG As System.Windows.Forms.Label
+	Friend WithEvents labAPG As System.Windows.Forms.Label
+	Friend WithEvents labRPG As System.Windows.Forms.Label
+	Friend WithEvents labSPG As System.Windows.Forms.Label
+	Friend WithEvents labBPG As System.Windows.Forms.Label
+	Friend WithEvents imgCurrentRating0 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating1 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating2 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating3 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating4 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating5 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating6 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating7 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating14 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating13 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating12 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating11 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating10 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating9 As System.Windows.Forms.PictureBox
+	Friend WithEvents imgCurrentRating8 As System.Windows.Forms.PictureBox
+	Friend WithEvents labCurrentRating0 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating0 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating1 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating1 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating2 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating2 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating3 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating3 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating4 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating4 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating5 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating5 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating6 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating6 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating13 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating13 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating12 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating12 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating11 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating11 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating10 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating10 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating9 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating9 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating8 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating8 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating7 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating7 As System.Windows.Forms.Label
+	Friend WithEvents labPotentialRating14 As System.Windows.Forms.Label
+	Friend WithEvents labCurrentRating14 As System.Windows.Forms.Label
+	Friend WithEvents labHighStls As System.Windows.Forms.Label
+	Friend WithEvents labHighBlks As System.Windows.Forms.Label
+	Friend WithEvents labHighRebs As System.Windows.Forms.Label
+	Friend WithEvents labHighAsts As System.Windows.Forms.Label
+	Friend WithEvents labHighPts As System.Windows.Forms.Label
+	Friend WithEvents labPlayerofMonth As System.Windows.Forms.Label
+	Friend WithEvents labPlayerofWeek As System.Windows.Forms.Label
+	Friend WithEvents labPlayerofGame As System.Windows.Forms.Label
+	Friend WithEvents labTripleDoubles As System.Windows.Forms.Label
+	Friend WithEvents labDoubleDoubles As System.Windows.Forms.Label
+	Friend WithEvents txtTransactions As System.Windows.Forms.TextBox
+	Friend WithEvents txtAwards As System.Windows.Forms.TextBox
+#End Region
+
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Only designer settings define this form, and it has no handlers.
+''' </summary>
+Public Class frmReplay
+
+End Class

@@ -1,0 +1,128 @@
+Option Strict Off
+Option Explicit On
+
+Partial Public Class frmTrades
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Team2TradeGrid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team2TradeGrid.DragDrop
+
+        If ggv = "t2" Then
+
+            gho()
+
+        End If
+
+    End Sub
+    Private Sub Team2TradeBlock_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team2TradeBlock.DragOver
+        ' Without a Move effect here, the grid refuses the drop and its DragDrop handler never
+        ' runs.
+        e.Effect = DragDropEffects.Move
+    End Sub
+    Private Sub Team2TradeBlock_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team2TradeBlock.DragDrop
+
+        ' Dropping onto the trading block changes it only when a human owns the team in cmbTeam2
+        ' and the drag began at "t2".
+        If TeamList(cmbTeam2.SelectedValue).HumanOwned And ggv = "t2" Then
+
+            ghp()
+
+        End If
+
+    End Sub
+    Private Sub Team2Grid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team2Grid.SelectionChanged
+
+        If Team2Grid.RowCount > 0 Then
+
+            ggf = Team2Grid.CurrentRow.Index
+            If Team2Grid.CurrentRow.Index >= 0 Then
+
+                ' ggr holds the last selected row from whichever grid set it most recently.
+                ggr = Team2Grid.CurrentRow.Index
+                ghv(2)
+
+            End If
+
+        End If
+
+    End Sub
+    Private Sub Team2TradeGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team2TradeGrid.MouseDown
+
+        ggv = "trade2"
+
+        ' HitTest gives -1 outside a row, so ggh can hold -1 while no drag starts.
+        ggh = Team2TradeGrid.HitTest(e.X, e.Y).RowIndex
+        If Team2TradeGrid.HitTest(e.X, e.Y).RowIndex >= 0 Then
+
+            ggr = Team2TradeGrid.HitTest(e.X, e.Y).RowIndex
+            ' DoDragDrop runs until the drop finishes, so ggv must be set above first: the drop
+            ' handlers read it to tell where the drag began.
+            Team2TradeGrid.DoDragDrop(ggh, DragDropEffects.Move)
+
+        End If
+
+    End Sub
+    Private Sub Team2Grid_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team2Grid.DragOver
+        e.Effect = DragDropEffects.Move
+    End Sub
+    Private Sub Team2Grid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team2Grid.DragDrop
+
+        If ggv = "trade2" Then
+
+            ghq()
+
+        ElseIf ggv = "block2" Then
+
+            ' Moving a player off the trading block follows the same human-owner rule.
+            If TeamList(cmbTeam2.SelectedValue).HumanOwned Then
+
+                ghr()
+
+            End If
+
+        End If
+
+        ' Clearing the source tag means a later drop is not read as coming from the last list.
+        ggv = ""
+
+    End Sub
+    Private Sub Team2TradeGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team2TradeGrid.SelectionChanged
+
+        If Team2TradeGrid.RowCount > 0 Then
+
+            ggh = Team2TradeGrid.CurrentRow.Index
+            If Team2TradeGrid.CurrentRow.Index >= 0 Then
+
+                ggr = Team2TradeGrid.CurrentRow.Index
+
+            End If
+
+        End If
+
+    End Sub
+    Private Sub Team2TradeBlock_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team2TradeBlock.MouseDown
+
+        ggv = "block2"
+
+        If Team2TradeBlock.HitTest(e.X, e.Y).RowIndex >= 0 Then
+
+            ggr = Team2TradeBlock.HitTest(e.X, e.Y).RowIndex
+            Team2TradeBlock.DoDragDrop(Team2TradeBlock.HitTest(e.X, e.Y).RowIndex, DragDropEffects.Move)
+
+        End If
+
+    End Sub
+    Private Sub Team2TradeBlock_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team2TradeBlock.SelectionChanged
+
+        If Team2TradeBlock.RowCount > 0 Then
+
+            If Team2TradeBlock.CurrentRow.Index >= 0 Then
+
+                ggr = Team2TradeBlock.CurrentRow.Index
+
+            End If
+
+        End If
+
+    End Sub
+
+End Class
