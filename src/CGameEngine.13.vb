@@ -7,13 +7,41 @@ Partial Public Class CGameEngine
 	Private NextToBeScored As Short
 	Private CurrentPlayIs As String
 	Private EndGameFoulShots As Short
-	Private MyPlayers(,) As PlayerInfo
-	Private MyPlayerStats(,) As PlayerStats
-	Private MyTeams() As TeamInfo
-	Private MyCurrentStarPlayers(,) As PlayerInfo
-	Private MyState As GameState
-	Private MyCurrentStarStats(,) As PlayerStats
-	Private MyPlayType As PlayType
+	Private ReadOnly Property MyPlayers As g_UPlayerBox(,)
+	    Get
+	        Return B6AAA
+	    End Get
+	End Property
+	Private ReadOnly Property MyPlayerStats As g_UPlayerGameLog(,)
+	    Get
+	        Return C6AA1
+	    End Get
+	End Property
+	Private ReadOnly Property MyTeams As g_UTeamGameInfo()
+	    Get
+	        Return guw
+	    End Get
+	End Property
+	Private ReadOnly Property MyCurrentStarPlayers As g_UPlayerBox(,)
+	    Get
+	        Return B6AAA
+	    End Get
+	End Property
+	Private ReadOnly Property MyState As g_UGameStatus
+	    Get
+	        Return gva
+	    End Get
+	End Property
+	Private ReadOnly Property MyCurrentStarStats As g_UPlayerGameLog(,)
+	    Get
+	        Return C6AA1
+	    End Get
+	End Property
+	Private ReadOnly Property MyPlayType As g_UGame
+	    Get
+	        Return gvc
+	    End Get
+	End Property
 	
 	'Holds the stats for the important game variables
 	

@@ -3,12 +3,36 @@ Partial Public Class CGameEngine
     Private intBlockedBy As Int16
     Private intFastBreakDefender As Int16
     Private strMoveType As String
-    Private GamePlayers(,) As PlayerData
-    Private GameBoxScore(,) As BoxScoreData
-    Private gsmTeamList() As TeamData
-    Private TeamRoster(,) As PlayerData
-    Private RosterBoxScore(,) As BoxScoreData
-    Private CoachDecision As CoachDecisionData
+    Private ReadOnly Property GamePlayers As g_UPlayerBox(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property GameBoxScore As g_UPlayerGameLog(,)
+        Get
+            Return C6AA1
+        End Get
+    End Property
+    Private ReadOnly Property gsmTeamList As g_UTeamGameInfo()
+        Get
+            Return guw
+        End Get
+    End Property
+    Private ReadOnly Property TeamRoster As g_UPlayerBox(,)
+        Get
+            Return gux
+        End Get
+    End Property
+    Private ReadOnly Property RosterBoxScore As g_UPlayerGameLog(,)
+        Get
+            Return gvb
+        End Get
+    End Property
+    Private ReadOnly Property CoachDecision As g_UGame
+        Get
+            Return gvc
+        End Get
+    End Property
 
     '**************************************************************************
     'NAME: FastBreakResult()

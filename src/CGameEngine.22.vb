@@ -1,10 +1,26 @@
 Imports System.Runtime.InteropServices
 
 Partial Public Class CGameEngine
-    Dim DSeed() As TDefTeam
-    Dim MinDefID(,) As TMinutesDef
-    Dim GameStats As TStats
-    Dim MinPlayed(,) As TMinPlayed
+    Private ReadOnly Property DSeed As g_UTeamGameInfo()
+        Get
+            Return guw
+        End Get
+    End Property
+    Private ReadOnly Property MinDefID As g_UPlayerBox(,)
+        Get
+            Return gux
+        End Get
+    End Property
+    Private ReadOnly Property GameStats As g_UGameStatus
+        Get
+            Return gva
+        End Get
+    End Property
+    Private ReadOnly Property MinPlayed As g_UPlayerGameLog(,)
+        Get
+            Return gvb
+        End Get
+    End Property
     ''' <summary>
     ''' Runs after a game over both rosters (x = 0 home, x = 1 away, slots 1 to 12). Only players
     ''' with Credits &gt;= 930 get playing-time and result changes. All 24 players are then clamped

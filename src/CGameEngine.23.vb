@@ -3,11 +3,31 @@ Partial Public Class CGameEngine
     ''' TeamData and BoxScore are indexed by team first (0 home, 1 visitor), then by roster slot
     ''' starting at 1.
     ''' </summary>
-    Private TeamData(,) As CPlayer
-    Private TeamStrategy() As CTeamStrategy
-    Private GameSituation As CGameSituation
-    Private BoxScore(,) As CBoxScore
-    Private GameSets As CGameSets
+    Private ReadOnly Property TeamData As g_UPlayerBox(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property TeamStrategy As g_UCoach()
+        Get
+            Return guy
+        End Get
+    End Property
+    Private ReadOnly Property GameSituation As g_UGameStatus
+        Get
+            Return gva
+        End Get
+    End Property
+    Private ReadOnly Property BoxScore As g_UPlayerGameLog(,)
+        Get
+            Return gvb
+        End Get
+    End Property
+    Private ReadOnly Property GameSets As g_UGame
+        Get
+            Return gvc
+        End Get
+    End Property
 
     'Strategy Screen Items
     Private picTeamStats0() As PictureBox

@@ -3,7 +3,11 @@ Option Explicit On
 
 Partial Public Class CGameEngine
 
-    Dim GameRoster(,) As RosterPlayer
+    Private ReadOnly Property GameRoster As g_UPlayerBox(,)
+        Get
+            Return gux
+        End Get
+    End Property
 
     Private Sub DetermineInjury(ByRef TeamID As Short, ByRef PlayerID As Short)
 

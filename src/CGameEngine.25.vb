@@ -1,9 +1,25 @@
 Imports TORMETIX.modGlobal
 Partial Public Class CGameEngine
-    Private Players(,) As Common
-    Private Ratings(,) As Common
-    Private GameInfo As Game
-    Private Results(,) As Result
+    Private ReadOnly Property Players As g_UPlayerBox(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property Ratings As g_UPlayerBox(,)
+        Get
+            Return gux
+        End Get
+    End Property
+    Private ReadOnly Property GameInfo As g_UGameStatus
+        Get
+            Return gva
+        End Get
+    End Property
+    Private ReadOnly Property Results As g_UPlayerGameLog(,)
+        Get
+            Return gvb
+        End Get
+    End Property
     Private Sub RecordHighGameStats()
         Dim GlobalLeagueid As Short
 

@@ -1,14 +1,50 @@
 Partial Public Class CGameEngine
 
-    Dim _PlayersUsed(,) As clsGamePlayer1
-    Dim _PlayersOnFloor(,) As clsGamePlayer1
-    Dim _PlayerStatistics(,) As clsGamePlayer2
-    Dim _PlayerStatisticsBackup(,) As clsGamePlayer2
-    Dim _TeamInfo() As clsTeamInfo
-    Dim _CoachingSkills() As clsCoachingSkills
-    Dim _Officials As clsOfficials
-    Dim _GameState As clsGameState
-    Dim _CurrentAction As clsCurrentAction
+    Private ReadOnly Property _PlayersUsed As g_UPlayerBox(,)
+        Get
+            Return gux
+        End Get
+    End Property
+    Private ReadOnly Property _PlayersOnFloor As g_UPlayerBox(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property _PlayerStatistics As g_UPlayerGameLog(,)
+        Get
+            Return C6AA1
+        End Get
+    End Property
+    Private ReadOnly Property _PlayerStatisticsBackup As g_UPlayerGameLog(,)
+        Get
+            Return gvb
+        End Get
+    End Property
+    Private ReadOnly Property _TeamInfo As g_UTeamGameInfo()
+        Get
+            Return guw
+        End Get
+    End Property
+    Private ReadOnly Property _CoachingSkills As g_UCoach()
+        Get
+            Return guy
+        End Get
+    End Property
+    Private ReadOnly Property _Officials As g_UReferee
+        Get
+            Return guz
+        End Get
+    End Property
+    Private ReadOnly Property _GameState As g_UGameStatus
+        Get
+            Return gva
+        End Get
+    End Property
+    Private ReadOnly Property _CurrentAction As g_UGame
+        Get
+            Return gvc
+        End Get
+    End Property
 
     ''' <summary>
     ''' Floor slot of the defender in the last called foul, stored just before the play-by-play call

@@ -10,11 +10,31 @@ Partial Public Class CGameEngine
     ''' Indexed as (team, slot), with team 0 or 1 and slots 1..5 on the floor. PlayerRatings2 is
     ''' read only for the passer.
     ''' </summary>
-    Private PlayerRatings(,) As TPlayer
-    Private TeamRatings() As TeamTotals
-    Private PlayerRatings2(,) As TPlayer
-    Private Current As TCurrent
-    Private OnTheBoardWhat As TBoard
+    Private ReadOnly Property PlayerRatings As g_UPlayerBox(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property TeamRatings As g_UTeamGameInfo()
+        Get
+            Return guw
+        End Get
+    End Property
+    Private ReadOnly Property PlayerRatings2 As g_UPlayerBox(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property Current As g_UGameStatus
+        Get
+            Return gva
+        End Get
+    End Property
+    Private ReadOnly Property OnTheBoardWhat As g_UGame
+        Get
+            Return gvc
+        End Get
+    End Property
 
     ''' <summary>
     ''' Decides one shot. White is the make threshold and Green the roll; the shot goes in when

@@ -1,12 +1,12 @@
 Partial Public Class CGameEngine
-    Private B6AAA(,) As b
-    Private C6AA1(,) As g
-    Private guw() As d
-    Private gux(,) As b
-    Private guy() As c
-    Private guz As f
-    Private gva As a
-    Private gvb(,) As g
+    Private B6AAA(1, 5) As g_UPlayerBox
+    Private C6AA1(1, 5) As g_UPlayerGameLog
+    Private guw(1) As g_UTeamGameInfo
+    Private gux(1, 12) As g_UPlayerBox
+    Private guy(1) As g_UCoach
+    Private guz As g_UReferee
+    Private gva As New g_UGameStatus
+    Private gvb(1, 12) As g_UPlayerGameLog
 
     ''' <summary>
     ''' Rebuilds a recorded game from PlaybackFile so it replays exactly. State is reset, teams and

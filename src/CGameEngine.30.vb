@@ -8,48 +8,48 @@ Partial Public Class CGameEngine
 
 
 
-    Private Structure g_UGameStatus 'New structure to keeps track of game condition
-        Dim Quarter As Short
-        Dim Minutes As Short
-        Dim Seconds As Short
-        Dim QSeconds As Short
-        Dim ShotClock As Short
-        Dim SecondsOff As Short
-        Dim ScoreHome As Short
-        Dim ScoreAway As Short
-        Dim TeamFoulsHome As Short
-        Dim TeamFoulsAway As Short
-        Dim HomeTimeOuts As Short
-        Dim AwayTimeOuts As Short
-        Dim PossessionArrow As Short
-        Dim BonusHome As Boolean
-        Dim BonusAway As Boolean
-        Dim TimeOutsCalled As Short
-        Dim HomeScore() As Short
-        Dim VisitorScore() As Short
-        Dim Possession As Short
-        Dim Defenders As Short
-        Dim BallPosition As Short
-        Dim PlayerWithBall As Short
-        Dim PotentialAssistBy As Short
-        Dim BasketScored As Boolean
-        Dim IsEndOfGame As Boolean
-        Dim IsStartOfGame As Boolean
-        Dim IsInbounds As Boolean
-        Dim IsDeadball As Boolean
-        Dim IsTimeout As Boolean
-        Dim IsNewPossession As Boolean
-        Dim FoulOnPlay As Boolean
-        Dim EndGameCalled As Boolean
-        Dim TimeOffClock As Short
-        Dim OffenseLocation() As Short
-        Dim DefenseLocation() As Short
-        Dim DefenseLocation2() As Short
-        Dim HomeTech As Boolean
-        Dim VisitorTech As Boolean
-        Dim FastSim As Boolean
-        Dim LeadChanges As Short
-        Dim Ties As Short
+    Private Class g_UGameStatus 'New structure to keeps track of game condition
+        Public Quarter As Short
+        Public Minutes As Short
+        Public Seconds As Short
+        Public QSeconds As Short
+        Public ShotClock As Short
+        Public SecondsOff As Short
+        Public ScoreHome As Short
+        Public ScoreAway As Short
+        Public TeamFoulsHome As Short
+        Public TeamFoulsAway As Short
+        Public HomeTimeOuts As Short
+        Public AwayTimeOuts As Short
+        Public PossessionArrow As Short
+        Public BonusHome As Boolean
+        Public BonusAway As Boolean
+        Public TimeOutsCalled As Short
+        Public HomeScore() As Short
+        Public VisitorScore() As Short
+        Public Possession As Short
+        Public Defenders As Short
+        Public BallPosition As Short
+        Public PlayerWithBall As Short
+        Public PotentialAssistBy As Short
+        Public BasketScored As Boolean
+        Public IsEndOfGame As Boolean
+        Public IsStartOfGame As Boolean
+        Public IsInbounds As Boolean
+        Public IsDeadball As Boolean
+        Public IsTimeout As Boolean
+        Public IsNewPossession As Boolean
+        Public FoulOnPlay As Boolean
+        Public EndGameCalled As Boolean
+        Public TimeOffClock As Short
+        Public OffenseLocation() As Short
+        Public DefenseLocation() As Short
+        Public DefenseLocation2() As Short
+        Public HomeTech As Boolean
+        Public VisitorTech As Boolean
+        Public FastSim As Boolean
+        Public LeadChanges As Short
+        Public Ties As Short
 
         ''' <summary>
         ''' Array fields of a structure start as Nothing, so Initialize must run before any score or
@@ -67,7 +67,7 @@ Partial Public Class CGameEngine
             ReDim DefenseLocation2(16)
 
         End Sub
-    End Structure
+    End Class
 
     Private Structure g_UTeamGameInfo 'temp team information used to determine lineup
         Dim TeamID As Short
@@ -263,31 +263,31 @@ Partial Public Class CGameEngine
         Dim Techs As Short
     End Structure
 
-    Private Structure g_UGame 'KEEP TRACK OF THE PLAY AT A GAME ENGINE LEVEL PROBABLY REDUDANT WITH THE OTHER ONE, SHOULD COMBINE
-        Dim DefenseSet As Short 'current defense set from heckles #,
-        Dim DefensePressure As Short 'defensive pressure from heckles %
-        Dim OffensePace As Short 'offensive pace from heckles %
-        Dim OffenseSet As Short 'set on play being checked
-        Dim SpecificPlay As Boolean 'play attempting to hit
-        Dim MatchedPlay As Boolean 'defense matches up to play to hit
-        Dim PlayStage As Short 'current play stage that play is fired on
-        Dim PlayVersion As Short 'play given based on defenders
-        Dim PlayerDecision As String 'what a player is choosing to do
-        Dim DesiredLocation As String 'location of players given from playbooks neg distance = wing, pos distance = corner, ELSE TOP
-        Dim PlayResult As String 'indicates what the result of a decision was
-        Dim PassTarget As Short 'targeted location pos 1 = player 1, 11 = corner left high, 19 = post center high, 27 = corner right low
-        Dim IsShootingFoul As Boolean 'drawing fouls
-        Dim FoulShotsLeft As Short 'kept track of shooting fouls by using counter
-        Dim PassesNeeded As Short 'kept track of passes
-        Dim PressStage As Short
-        Dim PlayFlag As String '1 = shot clock running 0 not running, need to know when passes can be made
-        Dim NewPlayStarted As Boolean 'resets the formations, new play had to start
-        Dim PassedOffDrive As Boolean 'checks to see if the passes was off a driving lane or off a double team
-        Dim PassedOffDouble As Boolean 'checks to see if the passes was off a driving lane or off a double team
-        Dim SecondChance As Boolean 'checks to see if its a second chance
-        Dim MadeRightPass As Boolean 'keeps track of if they made the right pass or not
+    Private Class g_UGame 'KEEP TRACK OF THE PLAY AT A GAME ENGINE LEVEL PROBABLY REDUDANT WITH THE OTHER ONE, SHOULD COMBINE
+        Public DefenseSet As Short 'current defense set from heckles #,
+        Public DefensePressure As Short 'defensive pressure from heckles %
+        Public OffensePace As Short 'offensive pace from heckles %
+        Public OffenseSet As Short 'set on play being checked
+        Public SpecificPlay As Boolean 'play attempting to hit
+        Public MatchedPlay As Boolean 'defense matches up to play to hit
+        Public PlayStage As Short 'current play stage that play is fired on
+        Public PlayVersion As Short 'play given based on defenders
+        Public PlayerDecision As String 'what a player is choosing to do
+        Public DesiredLocation As String 'location of players given from playbooks neg distance = wing, pos distance = corner, ELSE TOP
+        Public PlayResult As String 'indicates what the result of a decision was
+        Public PassTarget As Short 'targeted location pos 1 = player 1, 11 = corner left high, 19 = post center high, 27 = corner right low
+        Public IsShootingFoul As Boolean 'drawing fouls
+        Public FoulShotsLeft As Short 'kept track of shooting fouls by using counter
+        Public PassesNeeded As Short 'kept track of passes
+        Public PressStage As Short
+        Public PlayFlag As String '1 = shot clock running 0 not running, need to know when passes can be made
+        Public NewPlayStarted As Boolean 'resets the formations, new play had to start
+        Public PassedOffDrive As Boolean 'checks to see if the passes was off a driving lane or off a double team
+        Public PassedOffDouble As Boolean 'checks to see if the passes was off a driving lane or off a double team
+        Public SecondChance As Boolean 'checks to see if its a second chance
+        Public MadeRightPass As Boolean 'keeps track of if they made the right pass or not
 
-    End Structure
+    End Class
     '********************************************
     'END REGION :  UDTS GLOBAL STRUCTURES AND TYPES
     '********************************************'
@@ -755,13 +755,15 @@ Public Class clsPlayList
     ''' play by its PlayID pass CStr of the ID. A missing key or an out-of-range position is trapped
     ''' and returns Nothing instead of raising.
     ''' </summary>
-    Public Function Item(ByVal Index As Object) As clsPlay
+    Default Public ReadOnly Property Item(ByVal Index As Object) As clsPlay
+        Get
         On Error GoTo Err_Trap
         Item = m_objItems.Item(Index)
-        Exit Function
+        Exit Property
 Err_Trap:
         Item = Nothing
-    End Function
+        End Get
+    End Property
     Public Sub Add(ByVal oPlay As clsPlay)
         ' Collection keys must be unique, so adding a second play with the same PlayID raises an
         ' error, and it is not trapped here.

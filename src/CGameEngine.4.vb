@@ -1,12 +1,40 @@
 Partial Public Class CGameEngine
 #Region "Private Variables"
-    Private PlayerControl(,) As CPlayerInfo
-    Private TeamStats(,) As CTmpStat
-    Private TeamTmpStats() As CTeamStat
-    Private PlayerStats(,) As CPlayerInfo
-    Private GameStatus As CGameStatus
-    Private PlayerStatsTot(,) As CTmpStat
-    Private RebTmp As CReboundStat
+    Private ReadOnly Property PlayerControl As g_UPlayerBox(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property TeamStats As g_UPlayerGameLog(,)
+        Get
+            Return C6AA1
+        End Get
+    End Property
+    Private ReadOnly Property TeamTmpStats As g_UTeamGameInfo()
+        Get
+            Return guw
+        End Get
+    End Property
+    Private ReadOnly Property PlayerStats As g_UPlayerBox(,)
+        Get
+            Return gux
+        End Get
+    End Property
+    Private ReadOnly Property GameStatus As g_UGameStatus
+        Get
+            Return gva
+        End Get
+    End Property
+    Private ReadOnly Property PlayerStatsTot As g_UPlayerGameLog(,)
+        Get
+            Return gvb
+        End Get
+    End Property
+    Private ReadOnly Property RebTmp As g_UGame
+        Get
+            Return gvc
+        End Get
+    End Property
 #End Region
 #Region "Public Variables"
     ' *************************************************************************************************************

@@ -5,9 +5,9 @@ Partial Public Class CGameEngine
     '=            variables local to this class module
     '=
     '================================================================================================================
-    Private C3AA1(,) As Short   ' [homevisitor, 1-5] = player index of lineup on the court
+    Private C3AA1(1, 5) As Short   ' [homevisitor, 1-5] = player index of lineup on the court
     Private gtv As Boolean        ' used to determine if live game is paused before a half time report or if pause playbutton was clicked
-    Private gvc As clsPBP
+    Private gvc As New g_UGame
 
     '================================================================================================================
     '=

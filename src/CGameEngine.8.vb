@@ -5,22 +5,6 @@ Imports DAO
 
 Partial Public Class CGameEngine
 
-    Private gtt As String
-    Private B6AAA(,) As b
-    Private C6AA1(,) As g
-    Private guw() As d
-    Private guz As f
-    Private gva As a
-    Private gvc As h
-    Public HomeControl As Short
-    Public VisitorControl As Short
-    Public ShootingTeam As Short
-    Public ShootingPlayer As Short
-    Public TimeOutFlag As Boolean
-    Public TimeOutTeam As Short
-    Public GameType As Short
-    Private gvf() As PictureBox
-    Private B7AAA() As PictureBox
 
     ''' <summary>
     ''' Rolls the referee's response for player i of team e (0 = home, any other value = visitor),

@@ -2,10 +2,26 @@ Partial Public Class CGameEngine
 
     Private TempString As Short
     Private tmAction As String
-    Private PlayerCard(,) As PlayerCardInfo
-    Private Teams() As TeamInfo
-    Private Game As GameInfo
-    Private Play As PlayInfo
+    Private ReadOnly Property PlayerCard As g_UPlayerBox(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property Teams As g_UTeamGameInfo()
+        Get
+            Return guw
+        End Get
+    End Property
+    Private ReadOnly Property Game As g_UGameStatus
+        Get
+            Return gva
+        End Get
+    End Property
+    Private ReadOnly Property Play As g_UGame
+        Get
+            Return gvc
+        End Get
+    End Property
     Private imgLabA() As PictureBox
     Private imgLabB() As PictureBox
     Private chkCheckFoul() As CheckBox

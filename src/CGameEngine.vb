@@ -45,23 +45,6 @@ Partial Public Class CGameEngine
     Dim m_nValue33 As Short
 
     ''' <summary>
-    ''' These have the same 2 x 6 shape as m_nLineup, and the two on-court arrays are declared with
-    ''' matching bounds.
-    ''' </summary>
-    Dim m_OnCourtRecs(1, 5) As PlayerRec
-    Dim m_OnCourtPos(1, 5) As PlayerPos
-    Dim m_TeamRecs(1) As TeamRec
-    ''' <summary>
-    ''' (1, 12) gives 2 x 13 slots, indices 0 to 12 per side, the same shape as m_RosterPos.
-    ''' </summary>
-    Dim m_RosterRecs(1, 12) As PlayerRec
-    Dim m_TeamStats(1) As TeamStatRec
-    Dim m_Ball As BallRec
-    Dim m_Clock As ClockRec
-    Dim m_RosterPos(1, 12) As PlayerPos
-    Dim m_Game As GameRec
-
-    ''' <summary>
     ''' Public fields with no range check. Short fields start at 0 and Boolean fields at False.
     ''' </summary>
     Public HomeID As Short

@@ -6,9 +6,21 @@ Imports System.Math
 Partial Public Class CSimEngine
 
 
-    Private GameRatings() As udtRatings
-    Private PlayerStats(,) As udtPlayerStats
-    Private RosterArray(,) As udtRoster
+    Private ReadOnly Property GameRatings As TeamBasic()
+        Get
+            Return hdg
+        End Get
+    End Property
+    Private ReadOnly Property PlayerStats As BoxscoreStats(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property RosterArray As PlayerInfo(,)
+        Get
+            Return hdh
+        End Get
+    End Property
     ''' <summary>
     ''' Adds this game's box score to the season totals. Each side's sums go into its own Team
     ''' fields and the other side's Opponent fields, so league Team and Opponent totals stay equal.

@@ -12,14 +12,46 @@ Partial Public Class CSimEngine
     ''' </summary>
     Private ActiveDefender As Short
 
-    Private HomePlayers(,) As PlayerData
-    Private PlayBook() As PlaybookData
-    Private TeamLineups(,) As PlayerData
-    Private Strategy() As StrategyData
-    Private Referees As RefereeData
-    Private HomeTeam As GameData
-    Private HomeTeamStats(,) As PlayerStats
-    Private GameAction As PlayData
+    Private ReadOnly Property HomePlayers As PlayerInfo(,)
+        Get
+            Return hde
+        End Get
+    End Property
+    Private ReadOnly Property PlayBook As TeamBasic()
+        Get
+            Return hdg
+        End Get
+    End Property
+    Private ReadOnly Property TeamLineups As PlayerInfo(,)
+        Get
+            Return hdh
+        End Get
+    End Property
+    Private ReadOnly Property Strategy As CoachBasic()
+        Get
+            Return hdi
+        End Get
+    End Property
+    Private ReadOnly Property Referees As Referee
+        Get
+            Return hdj
+        End Get
+    End Property
+    Private ReadOnly Property HomeTeam As CoreInfo
+        Get
+            Return hdk
+        End Get
+    End Property
+    Private ReadOnly Property HomeTeamStats As BoxscoreStats(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property GameAction As Controls
+        Get
+            Return C6AA1
+        End Get
+    End Property
 
     Public Function GetOffensePace() As Short
         Dim index As Short

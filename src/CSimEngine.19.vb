@@ -3,13 +3,41 @@ Option Explicit On
 
 Partial Public Class CSimEngine
     Private HoldOffenseLocation As Short
-    Private EnginePlayer(,) As EnginePlayerInfo
-    Private EnginePlayerStats(,) As EnginePlayerStatInfo
-    Private TeamPlaybook() As TeamPlaybookInfo
-    Private DOEOffensiveAdvanced() As OffensiveAdvancedInfo
-    Private GameRates As GameRateInfo
-    Private GameState As GameStateInfo
-    Private PlayState As PlayStateInfo
+    Private ReadOnly Property EnginePlayer As PlayerInfo(,)
+        Get
+            Return hde
+        End Get
+    End Property
+    Private ReadOnly Property EnginePlayerStats As BoxscoreStats(,)
+        Get
+            Return hdf
+        End Get
+    End Property
+    Private ReadOnly Property TeamPlaybook As TeamBasic()
+        Get
+            Return hdg
+        End Get
+    End Property
+    Private ReadOnly Property DOEOffensiveAdvanced As CoachBasic()
+        Get
+            Return hdi
+        End Get
+    End Property
+    Private ReadOnly Property GameRates As Referee
+        Get
+            Return hdj
+        End Get
+    End Property
+    Private ReadOnly Property GameState As CoreInfo
+        Get
+            Return hdk
+        End Get
+    End Property
+    Private ReadOnly Property PlayState As Controls
+        Get
+            Return C6AA1
+        End Get
+    End Property
 
 #Region "Public Procedure"
     Public Function CheckForOffFoul() As Boolean

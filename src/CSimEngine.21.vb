@@ -44,52 +44,52 @@ Partial Public Class CSimEngine
     ''' The arrays stay Nothing until Initialize is called. As a Structure, a copy shares these
     ''' arrays with the original but not its Short and Boolean fields.
     ''' </summary>
-    Private Structure CoreInfo 'type for run settings and details
-        Dim Quarter As Short
-        Dim Minutes As Short
-        Dim Seconds As Short
-        Dim QSeconds As Short
-        Dim ShotClock As Short
-        Dim SecondsOff As Short
-        Dim ScoreHome As Short
-        Dim ScoreAway As Short
-        Dim TeamFoulsHome As Short
-        Dim TeamFoulsAway As Short
-        Dim HomeTimeOuts As Short
-        Dim AwayTimeOuts As Short
-        Dim PossessionArrow As Short
-        Dim BonusHome As Boolean
-        Dim BonusAway As Boolean
-        Dim TimeOutsCalled As Short
-        Dim HomeScore() As Short
-        Dim VisitorScore() As Short
-        Dim Possession As Short
-        Dim Defenders As Short
-        Dim BallPosition As Short
+    Private Class CoreInfo 'type for run settings and details
+        Public Quarter As Short
+        Public Minutes As Short
+        Public Seconds As Short
+        Public QSeconds As Short
+        Public ShotClock As Short
+        Public SecondsOff As Short
+        Public ScoreHome As Short
+        Public ScoreAway As Short
+        Public TeamFoulsHome As Short
+        Public TeamFoulsAway As Short
+        Public HomeTimeOuts As Short
+        Public AwayTimeOuts As Short
+        Public PossessionArrow As Short
+        Public BonusHome As Boolean
+        Public BonusAway As Boolean
+        Public TimeOutsCalled As Short
+        Public HomeScore() As Short
+        Public VisitorScore() As Short
+        Public Possession As Short
+        Public Defenders As Short
+        Public BallPosition As Short
 
-        Dim PlayerWithBall As Short
-        Dim PotentialAssistBy As Short
-        Dim BasketScored As Boolean
+        Public PlayerWithBall As Short
+        Public PotentialAssistBy As Short
+        Public BasketScored As Boolean
 
-        Dim IsEndOfGame As Boolean
-        Dim IsStartOfGame As Boolean
-        Dim IsInbounds As Boolean
-        Dim IsDeadball As Boolean
-        Dim IsTimeout As Boolean
-        Dim IsNewPossession As Boolean
-        Dim FoulOnPlay As Boolean
-        Dim EndGameCalled As Boolean
+        Public IsEndOfGame As Boolean
+        Public IsStartOfGame As Boolean
+        Public IsInbounds As Boolean
+        Public IsDeadball As Boolean
+        Public IsTimeout As Boolean
+        Public IsNewPossession As Boolean
+        Public FoulOnPlay As Boolean
+        Public EndGameCalled As Boolean
 
-        Dim TimeOffClock As Short
-        Dim OffenseLocation() As Short
-        Dim DefenseLocation() As Short
-        Dim DefenseLocation2() As Short
-        Dim HomeTech As Boolean
-        Dim VisitorTech As Boolean
-        Dim FastSim As Boolean
+        Public TimeOffClock As Short
+        Public OffenseLocation() As Short
+        Public DefenseLocation() As Short
+        Public DefenseLocation2() As Short
+        Public HomeTech As Boolean
+        Public VisitorTech As Boolean
+        Public FastSim As Boolean
 
-        Dim LeadChanges As Short
-        Dim Ties As Short
+        Public LeadChanges As Short
+        Public Ties As Short
 
         Public Sub Initialize()
             ' ReDim (20) gives 21 elements, 0 to 20, and (16) gives 17. Calling Initialize again
@@ -101,7 +101,7 @@ Partial Public Class CSimEngine
             ReDim DefenseLocation(16)
             ReDim DefenseLocation2(16)
         End Sub
-    End Structure
+    End Class
 
     ''' <summary>
     ''' Same rule: call Initialize before touching PlayerCalled, PlayIDs, PlaybookUse, Depth_Bench
@@ -225,9 +225,9 @@ Partial Public Class CSimEngine
         Dim SubOut As Short
         Dim InjuryID As Short
         Dim DayInjured As Short
-        Dim Today As Short
         Dim TimeInjured As Short
         Dim TotalInjury As Short
+        Dim Today As Short
         Dim IsOutOfGame As Boolean
         Dim Ejected As Boolean
         Dim bBestOption As Boolean
@@ -316,29 +316,29 @@ Partial Public Class CSimEngine
         Dim Techs As Short
     End Structure
 
-    Private Structure Controls
-        Dim DefenseSet As Short
-        Dim DefensePressure As Short
-        Dim OffensePace As Short
-        Dim OffenseSet As Short
-        Dim SpecificPlay As Boolean
-        Dim MatchedPlay As Boolean
-        Dim PlayStage As Short
-        Dim PlayVersion As Short
-        Dim PlayerDecision As String
-        Dim DesiredLocation As String
-        Dim PlayResult As String
-        Dim PassTarget As Short
-        Dim IsShootingFoul As Boolean
-        Dim FoulShotsLeft As Short
-        Dim PassesNeeded As Short
-        Dim PressStage As Short
-        Dim PlayFlag As String
-        Dim NewPlayStarted As Boolean
-        Dim PassedOffDrive As Boolean
-        Dim PassedOffDouble As Boolean
-        Dim SecondChance As Boolean
-        Dim MadeRightPass As Boolean
-    End Structure
+    Private Class Controls
+        Public DefenseSet As Short
+        Public DefensePressure As Short
+        Public OffensePace As Short
+        Public OffenseSet As Short
+        Public SpecificPlay As Boolean
+        Public MatchedPlay As Boolean
+        Public PlayStage As Short
+        Public PlayVersion As Short
+        Public PlayerDecision As String
+        Public DesiredLocation As String
+        Public PlayResult As String
+        Public PassTarget As Short
+        Public IsShootingFoul As Boolean
+        Public FoulShotsLeft As Short
+        Public PassesNeeded As Short
+        Public PressStage As Short
+        Public PlayFlag As String
+        Public NewPlayStarted As Boolean
+        Public PassedOffDrive As Boolean
+        Public PassedOffDouble As Boolean
+        Public SecondChance As Boolean
+        Public MadeRightPass As Boolean
+    End Class
 
 End Class

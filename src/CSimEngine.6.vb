@@ -5,10 +5,22 @@ Imports VB = Microsoft.VisualBasic
 Imports System.Data.OleDb
 Partial Public Class CSimEngine
 
-    Dim TeamData() As q
-    Dim GameEngineObj As m
+    Private ReadOnly Property TeamData As TeamBasic()
+        Get
+            Return hdg
+        End Get
+    End Property
+    Private ReadOnly Property GameEngineObj As CoreInfo
+        Get
+            Return hdk
+        End Get
+    End Property
 
-    Dim GameSituationData As t
+    Private ReadOnly Property GameSituationData As Controls
+        Get
+            Return C6AA1
+        End Get
+    End Property
 
     Private Sub GiveTheBall()
 

@@ -2,14 +2,42 @@ Partial Public Class CSimEngine
 
     Private ShotDefender As Short
     Private HelpDefender As Short
-    Private Players(,) As n
-    Private Statistics(,) As s
-    Private Teams() As q
-    Private TeamPlayers(,) As n
-    Private GameInfo As m
+    Private ReadOnly Property Players As PlayerInfo(,)
+        Get
+            Return hde
+        End Get
+    End Property
+    Private ReadOnly Property Statistics As BoxscoreStats(,)
+        Get
+            Return hdf
+        End Get
+    End Property
+    Private ReadOnly Property Teams As TeamBasic()
+        Get
+            Return hdg
+        End Get
+    End Property
+    Private ReadOnly Property TeamPlayers As PlayerInfo(,)
+        Get
+            Return hdh
+        End Get
+    End Property
+    Private ReadOnly Property GameInfo As CoreInfo
+        Get
+            Return hdk
+        End Get
+    End Property
 
-    Private maybes(,) As s
-    Private potentials As t
+    Private ReadOnly Property maybes As BoxscoreStats(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property potentials As Controls
+        Get
+            Return C6AA1
+        End Get
+    End Property
 
 
     Private Sub Play24GB1()

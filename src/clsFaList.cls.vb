@@ -99,17 +99,19 @@ End Class
 Public Class clsFAList
     Private colFAs As New Collection
 
-    Public Function Item(ByVal Index As Object) As clsFA
+    Default Public ReadOnly Property Item(ByVal Index As Object) As clsFA
+        Get
         On Error GoTo ErrHandler
 
         Item = CType(colFAs.Item(Index), clsFA)
 
         On Error GoTo 0
-        Exit Function
+        Exit Property
 
 ErrHandler:
         Item = Nothing
-    End Function
+        End Get
+    End Property
 
     Public Sub Add(ByVal oFA As clsFA)
         ' Keyed by PlayerID as text, so a free agent can appear only once, and Item needs CStr(id)

@@ -7,14 +7,16 @@ Public Class clsPlayerList
 	''' A String index is treated as a key, while a numeric index is a 1-based position, not a
 	''' PlayerID. Any failed lookup returns Nothing.
 	''' </summary>
-	Public Function Item(ByVal Index As Object) As clsPlayer
+	Default Public ReadOnly Property Item(ByVal Index As Object) As clsPlayer
+	    Get
 		On Error GoTo RetNothing
 
 		Item = moPlayers.Item(Index)
-		Exit Function
+		Exit Property
 RetNothing:
 		Item = Nothing
-	End Function
+	    End Get
+	End Property
 	Public Sub Add(ByVal oPlayer As clsPlayer)
 		' Adding a second player with the same PlayerID throws, because Collection keys must be
 		' unique.

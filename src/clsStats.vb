@@ -9,12 +9,14 @@ Public Class clsStatsList
     ''' A string Index is used as a key and a number as a position. Pass CStr(playerID) to look up
     ''' by player. A missing key or position returns Nothing rather than raising.
     ''' </summary>
-    Public Function Item(Index) As clsStat
+    Default Public ReadOnly Property Item(Index) As clsStat
+        Get
 On Error GoTo Err_Sub
         Item = mcolStats(Index)
-        Exit Function
+        Exit Property
 Err_Sub:
-    End Function
+        End Get
+    End Property
 
     Public Sub Add(oStat As clsStat)
         ' A second stat with the same PlayerID raises ArgumentException.

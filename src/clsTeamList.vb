@@ -2,16 +2,18 @@ Public Class clsTeamList
 
     Private gmv As New Collection
 
-    Public Function Item(ByVal Index As Object) As clsTeam
+    Default Public ReadOnly Property Item(ByVal Index As Object) As clsTeam
+        Get
         ' Positions start at 1; an absent key or position yields Nothing, not an error.
         On Error GoTo L0
         Item = gmv.Item(Index)
 Fin:
-        Exit Function
+        Exit Property
 L0:
         Item = Nothing
         GoTo Fin
-    End Function
+        End Get
+    End Property
 
     Public Sub Add(ByVal oTeam As clsTeam)
 

@@ -8,14 +8,16 @@ Public Class clsTeamRecordList
 
     End Sub
 
-    Public Function Item(ByVal Index) As clsTeamRecord
+    Default Public ReadOnly Property Item(ByVal Index) As clsTeamRecord
+        Get
         On Error GoTo Err_Renamed
 
         Return Col.Item(Index)
 Err_Renamed:
         Item = Nothing
 
-    End Function
+        End Get
+    End Property
 
     Public Sub Add(ByVal oTeams As clsTeamRecord)
         ' Keyed by the team ID as text, so look up with CStr(TeamID), because a numeric index is

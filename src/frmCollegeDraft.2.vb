@@ -30,10 +30,10 @@ Partial Public Class frmCollegeDraft
     Dim strUnAssigned(,) As String
     Dim strTradeQuote() As String
     Dim bIsHuman() As Boolean 'is team human controlled?
-    Dim tmCredits() As TeamCredits 'credits given to each position
-    Dim FAList() As FreeAgentList 'array of free agents to be drafted
-    Dim tmStyles() As TeamStyles
-    Dim Trades() As TradeOffers
+    Dim tmCredits() As teNeed 'credits given to each position
+    Dim FAList() As teRookies 'array of free agents to be drafted
+    Dim tmStyles() As teValue
+    Dim Trades() As teTradePool
 
     Dim ImgPick() As PictureBox 'pick logo images array
     Dim labPick() As Label 'pick label array to refresh with each pick

@@ -21,9 +21,9 @@ Partial Public Class frmCollegeDraft
     Dim uy(,) As String
     Dim uz() As String
     Dim va() As Boolean
-    Dim vb() As w
-    Dim vc() As v
-    Dim vd() As u
+    Dim vb() As teNeed
+    Dim vc() As teRookies
+    Dim vd() As teValue
     Dim ve() As String
     Dim C20A1 As Boolean
     Dim vi As Boolean

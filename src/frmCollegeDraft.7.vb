@@ -7,7 +7,7 @@ Partial Public Class frmCollegeDraft
 	Dim CardStep As Short
 	Dim RookieID As Short
 	Dim DraftOrder As Short
-	Dim TMC() As TMCEntry
+	Dim TMC() As teRookies
 	Dim DP() As Short
 
 	''' <summary>

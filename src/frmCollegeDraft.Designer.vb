@@ -213,14 +213,13 @@ Partial Class frmCollegeDraft
     Private strTeamInfo3(33, 2) As String
     Private strPositions(64) As String
     Private blnUserTeams(33) As Boolean
-    Private Teams(33) As frmCollegeDraft.w
-    Private Players(1000) As frmCollegeDraft.v
-    Private DraftTeams(33) As frmCollegeDraft.u
+    Private Teams(33) As frmCollegeDraft.teNeed
+    Private Players(1000) As frmCollegeDraft.teRookies
+    Private DraftTeams(33) As frmCollegeDraft.teValue
     Private strTeamAbbr(32) As String
     Private intDraftOrder(1000) As Short
     Private intSpeeds(5) As Short
     Private blnDrafted(3500) As Boolean
-    Private Picks(100) As frmCollegeDraft.z
     Private blnDraftDone As Boolean
     Private blnPaused As Boolean
     Private blnLoading As Boolean

@@ -27,7 +27,7 @@ Partial Public Class frmCollegeDraft
     Dim RookieData(,) As String
     Dim DraftedNames() As String
     Dim Suggested() As Boolean
-    Dim SuggestedPlayerDetails() As SuggestedPlayerInfo
+    Dim SuggestedPlayerDetails() As teRookies
     Dim SuggestedPIDs() As Short
     Dim IsDraftFrom As Boolean
     Dim LoopDraft As Boolean

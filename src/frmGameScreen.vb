@@ -338,7 +338,7 @@ Partial Public Class frmGameScreen
     ''' </summary>
     Private B60AA As Short
     Private C60A1 As Short
-    Private cdz As ab
+    Private cdz As Star
     ''' <summary>
     ''' These control arrays have no size and stay Nothing until assigned. Indexing them, or calling
     ''' UBound on them, before that throws.

@@ -9,7 +9,7 @@ Partial Public Class frmOtherDraft
     Private DCount As Short
     Private PickList() As Short 'hold player number of pick
     Private PickDoneList() As Boolean ' flags if pick has been made
-    Private DraftList() As DraftEntry
+    Private DraftList() As ae
     Private LastOrder() As Short
     Private CPUControl As Boolean
     Private SelectLabels() As Label

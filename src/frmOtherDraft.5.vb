@@ -7,7 +7,7 @@ Partial Public Class frmOtherDraft
     Dim Team() As Short
     Dim TeamName(,) As String
     Dim SkipOwner() As Boolean
-    Dim PickArray() As DraftPlayer
+    Dim PickArray() As ae
     Dim DraftLabel() As Label
     Dim DraftCheck() As CheckBox
 

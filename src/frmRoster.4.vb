@@ -19,25 +19,6 @@ Partial Public Class frmRoster
     Dim intRaise As Short
     Dim blnNewRoster As Boolean
 
-    Friend WithEvents cmbExpense As System.Windows.Forms.ComboBox
-    Friend WithEvents cmbInstruction As System.Windows.Forms.ComboBox
-    Friend WithEvents cmbLength As System.Windows.Forms.ComboBox
-    Friend WithEvents cmbPlayer As System.Windows.Forms.ComboBox
-    Friend WithEvents fraCutWarning As System.Windows.Forms.Panel
-    Friend WithEvents fraExtension As System.Windows.Forms.Panel
-    Friend WithEvents butOfferExtension As System.Windows.Forms.Button
-    Friend WithEvents labReply As System.Windows.Forms.Label
-    Friend WithEvents labRaise As System.Windows.Forms.Label
-    Friend WithEvents labYears As System.Windows.Forms.Label
-    Friend WithEvents labContract As System.Windows.Forms.Label
-    Friend WithEvents txtRaise As System.Windows.Forms.TextBox
-    Friend WithEvents txtYears As System.Windows.Forms.TextBox
-    Friend WithEvents txtContract As System.Windows.Forms.TextBox
-    Friend WithEvents fraRenounce As System.Windows.Forms.Panel
-    Friend WithEvents butRenounceOK As System.Windows.Forms.Button
-    Friend WithEvents labRenounce As System.Windows.Forms.Label
-    Friend WithEvents fraInjuryReport As System.Windows.Forms.Panel
-    Friend WithEvents labInjuries As System.Windows.Forms.Label
 
     Private Sub butAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDoInstruction.Click
         Dim blnCheck As Boolean

@@ -310,13 +310,15 @@ Public Class clsNonPlayerList
     ''' 1-based position in insertion order. A missing key or out-of-range position returns Nothing
     ''' instead of raising, so callers must check for Nothing.
     ''' </summary>
-    Public Function Item(ByVal Index As Object) As clsNonPlayer
+    Default Public ReadOnly Property Item(ByVal Index As Object) As clsNonPlayer
+        Get
         On Error GoTo CatchError
         Item = colNonPlayers.Item(Index)
-        Exit Function
+        Exit Property
 CatchError:
         Item = Nothing
-    End Function
+        End Get
+    End Property
     Public Sub Add(ByVal oNonPlayer As clsNonPlayer)
         ' The key is CStr(NonPlayerID), so adding a second object with the same NonPlayerID raises
         ' an error.
