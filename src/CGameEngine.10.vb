@@ -579,7 +579,7 @@ Partial Public Class CGameEngine
                     ' clock.
                     If CanMakeOffPass = False Or B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Passing < 85 Or gva.OffenseLocation(Lane) = 0 Or gva.ShotClock < 5 Then
                         '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
-                        B2AAA(1)
+                        CheckIfPass(1)
                         gvc.PlayerDecision = "Shot"
                         gvc.PlayFlag = "CarryOutAction"
                         gtt = "HC"
@@ -600,7 +600,7 @@ Partial Public Class CGameEngine
                             frmGameScreen.MoveTimer.Enabled = True
                         Else
                             '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
-                            B2AAA(1)
+                            CheckIfPass(1)
                             gvc.PlayerDecision = "Shot"
                             gvc.PlayFlag = "CarryOutAction"
                             gtt = "HC"
@@ -610,8 +610,8 @@ Partial Public Class CGameEngine
                 Else
                     ' A foul flagged during the drive ends it here with no shot or pass, and the
                     ' possession continues.
-                    gxr()
-                    B1AAA()
+                    FastBreakVerdict()
+                    StatusEndPlay()
                     CheckForSubs()
                     gvc.PlayFlag = "ContinuePossession"
                 End If
@@ -620,7 +620,7 @@ Partial Public Class CGameEngine
 
             Else
                 Dim x As Short
-                gxr()
+                FastBreakVerdict()
 
                 If gva.Quarter <= 2 Then
                     '// dealing with the basket on the left
@@ -644,7 +644,7 @@ Partial Public Class CGameEngine
                         frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
                     End If
                 End If
-                B1AAA()
+                StatusEndPlay()
                 '//create x number to determine if fast break will occur
                 x = CShort(Int(100 * Rnd()) + 1)
                 '//DETERMINE IF OFFENSE IS ON FAST BREAK
@@ -665,8 +665,8 @@ Partial Public Class CGameEngine
             ' both a foul and a turnover were flagged, neither branch runs and PlayFlag keeps its
             ' prior value.
             If gva.FoulOnPlay <> True And IsOffensiveTurnover = True Then
-                gxr()
-                B1AAA()
+                FastBreakVerdict()
+                StatusEndPlay()
                 gva.IsInbounds = False
                 gva.BallPosition = 0
                 CheckForSubs()

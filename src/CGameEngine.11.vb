@@ -71,7 +71,7 @@ Partial Public Class CGameEngine
 				If gva.SecondsOff >= 19 Then
 					guw(gva.Possession).FastBreakPoints = guw(gva.Possession).FastBreakPoints + 2
 				End If
-				Call gww(2)
+				Call Increment_Score(2)
 				'ShowPopUpStats
 				frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGM) & "/" & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGA) & " FG"
 				' Image.FromFile throws if the combined logo path does not exist.
@@ -93,7 +93,7 @@ Partial Public Class CGameEngine
 				If gva.SecondsOff >= 19 Then
 					guw(gva.Possession).FastBreakPoints = guw(gva.Possession).FastBreakPoints + 3
 				End If
-				Call gww(3)
+				Call Increment_Score(3)
 				'ShowPopUpStats
 				frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGM3) & "/" & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGA3) & " 3P"
 				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Possession).LogoPath)
@@ -210,9 +210,9 @@ Partial Public Class CGameEngine
 					frmGameScreen.MoveTimer.Enabled = True
 				End If
 			Else 'Scored basket, ContinuePossession
-				' BasketScored is set before B1AAA runs.
+				' BasketScored is set before StatusEndPlay runs.
 				gva.BasketScored = True
-				Call B1AAA()
+				Call StatusEndPlay()
 				gvc.PlayFlag = "ContinuePossession"
 				gtt = "ShotMake"
 				frmGameScreen.MoveTimer.Enabled = True
@@ -222,8 +222,8 @@ Partial Public Class CGameEngine
 			
 			' Turnover path: the ball is reset to position 0 out of bounds, and no clock comes off
 			' here.
-			Call gxr()
-			Call B1AAA()
+			Call FastBreakVerdict()
+			Call StatusEndPlay()
 			gva.IsInbounds = False
 			gva.BallPosition = 0
 			Call CheckForSubs()

@@ -360,20 +360,20 @@ Partial Public Class CGameEngine
                     C6AA1(1, gva.PlayerWithBall).ORebs = CShort(C6AA1(1, gva.PlayerWithBall).ORebs + 1)
                 End If
             End If
-            ' After a block ("Block" or "Block2"), C1AA1 runs only when the defense recovers.
+            ' After a block ("Block" or "Block2"), ResetShotClock runs only when the defense recovers.
             ' Otherwise it runs on every player rebound.
             If (gtw = "Block") Or (gtw = "Block2") Then
                 If rebType = "Defensive" Then
-                    C1AA1()
+                    ResetShotClock()
                 End If
             Else
-                C1AA1()
+                ResetShotClock()
             End If
             gva.FoulOnPlay = False
             If rebType = "Defensive" Then
-                ' B1AAA runs before gxs and the popup, both of which read gva.Possession. Keep
+                ' StatusEndPlay runs before gxs and the popup, both of which read gva.Possession. Keep
                 ' this order.
-                B1AAA()
+                StatusEndPlay()
                 gvc.PlayFlag = "ContinuePossession"
                 gxs("DefRebound")
                 ' Only "Block" hides the popup, and "Block2" still shows it.
@@ -485,8 +485,8 @@ Partial Public Class CGameEngine
                 frmGameScreen.MoveTimer.Enabled = True
             End If
         Else
-            ' TeamReb3 is an offensive team rebound. The ball is restarted at spot 1 without C1AA1
-            ' or B1AAA.
+            ' TeamReb3 is an offensive team rebound. The ball is restarted at spot 1 without ResetShotClock
+            ' or StatusEndPlay.
             If teamRebPlay = "TeamReb3" Then
                 gva.FoulOnPlay = False
                 gva.IsDeadball = True
@@ -498,12 +498,12 @@ Partial Public Class CGameEngine
                 gtt = "ShotOB"
                 frmGameScreen.MoveTimer.Enabled = True
             Else
-                ' Defensive team rebounds, from TeamReb1 or TeamReb2, run C1AA1 and B1AAA and
+                ' Defensive team rebounds, from TeamReb1 or TeamReb2, run ResetShotClock and StatusEndPlay and
                 ' restart the ball at spot 0.
-                C1AA1()
+                ResetShotClock()
                 gva.FoulOnPlay = False
                 gva.IsDeadball = True
-                B1AAA()
+                StatusEndPlay()
                 gva.BallPosition = 0
                 gxs(teamRebPlay)
                 gva.IsInbounds = False

@@ -3,10 +3,38 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Public Class CGameEngine
 	
-	Private MyDefender As Short
-	Private NextToBeScored As Short
-	Private CurrentPlayIs As String
-	Private EndGameFoulShots As Short
+	Private Property MyDefender As Short
+	    Get
+	        Return intFastBreakDefender
+	    End Get
+	    Set(ByVal value As Short)
+	        intFastBreakDefender = value
+	    End Set
+	End Property
+	Private Property NextToBeScored As Short
+	    Get
+	        Return gts
+	    End Get
+	    Set(ByVal value As Short)
+	        gts = value
+	    End Set
+	End Property
+	Private Property CurrentPlayIs As String
+	    Get
+	        Return gtt
+	    End Get
+	    Set(ByVal value As String)
+	        gtt = value
+	    End Set
+	End Property
+	Private Property EndGameFoulShots As Short
+	    Get
+	        Return gtx
+	    End Get
+	    Set(ByVal value As Short)
+	        gtx = value
+	    End Set
+	End Property
 	Private ReadOnly Property MyPlayers As g_UPlayerBox(,)
 	    Get
 	        Return B6AAA
@@ -260,7 +288,7 @@ Partial Public Class CGameEngine
 		TimeOff = GetTimeOffClock(2, 3)
 		TakeTimeOff(TimeOff)
 		
-		UpdateFatigue()
+		ResetShotClock()
 		
 		'Reset Foul on play'
 		MyState.FoulOnPlay = False
@@ -269,13 +297,13 @@ Partial Public Class CGameEngine
 		If OffDef = "Defensive" Then
 			
 			'Set the next frame for animation'
-			SetBallandLocations()
+			StatusEndPlay()
 			
 			'Reset PlayType - Flag'
 			MyPlayType.PlayFlag = "ContinuePossession"
 			
 			'Move played based on the rebound (see RunPlayBallHandler for details)'
-			ShowPlay_RB("DefRebound")
+			gxs("DefRebound")
 			
 			'Set speed flag'
 			CurrentPlayIs = "DefReb"
@@ -313,7 +341,7 @@ Partial Public Class CGameEngine
 			MyPlayerStats(MyState.Possession, MyState.PlayerWithBall).Touches = MyPlayerStats(MyState.Possession, MyState.PlayerWithBall).Touches + 1
 			
 			'Move the played based on OR (See run play handler for details)'
-			ShowPlay_RB("OffRebound")
+			gxs("OffRebound")
 			
 			'Speed flag'
 			CurrentPlayIs = "HC"
@@ -345,7 +373,7 @@ Partial Public Class CGameEngine
 		ThePoints = 0
 		
 		'This sub holds all logic about Free Throw 1 execution'
-		CallFreeThrows()
+		gxy()
 		
 		'Determine ball position for return pass'
 		MyState.BallPosition = 14
@@ -392,7 +420,7 @@ Partial Public Class CGameEngine
 			End If
 			'Update teams on floor stats and the stars on the floor stats'
 			
-			UpdateTeams(1)
+			Increment_Score(1)
 			
 			'Report the play'
 			ThePoints = 1
@@ -414,9 +442,9 @@ Partial Public Class CGameEngine
 		
 		'Write PBP on the side of the page'
 		If MyPlayType.PlayResult = "1 Point" Then
-			MakeAPlay("make")
+			SetSoundFile("make")
 			If MyState.Possession = 0 Then
-				MakeAPlay("ftmake")
+				SetSoundFile("ftmake")
 			End If
 			If PBP = 1 Then
 				frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & MyPlayers(MyState.Possession, MyState.PlayerWithBall).LastName & " hits the free throw"
@@ -428,9 +456,9 @@ Partial Public Class CGameEngine
 			
 			frmGameScreen.labPBP.Text = MyPlayers(MyState.Possession, (MyState.PlayerWithBall)).LastName & " makes the free throw"
 		Else
-			MakeAPlay("miss")
+			SetSoundFile("miss")
 			If MyState.Possession = 1 Then
-				MakeAPlay("ftmiss")
+				SetSoundFile("ftmiss")
 			End If
 			If PBP = 1 Then
 				frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & MyPlayers(MyState.Possession, MyState.PlayerWithBall).LastName & " misses the free throw"
@@ -499,7 +527,7 @@ Partial Public Class CGameEngine
 			Else
 				CheckForSubs()
 				MyState.IsInbounds = False
-				SetBallandLocations()
+				StatusEndPlay()
 				MyPlayType.PlayFlag = "ContinuePossession"
 			End If
 		End If
@@ -558,7 +586,7 @@ Partial Public Class CGameEngine
 			End If
 		Next 
 		
-		AccessPotentialAssister()
+		gxz()
 		
 		'Determine ball position for return pass'
 		MyState.BallPosition = 14
@@ -603,7 +631,7 @@ Partial Public Class CGameEngine
 			End If
 			'Update teams on floor stats and the stars on the floor stats'
 			
-			UpdateTeams(1)
+			Increment_Score(1)
 			
 			'Report the play'
 			ThePoints = 1
@@ -611,9 +639,9 @@ Partial Public Class CGameEngine
 			frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & MyTeams(MyState.Possession).LogoPath)
 			
 			'Write PBP on the side of the page'
-			MakeAPlay("make")
+			SetSoundFile("make")
 			If MyState.Possession = 0 Then
-				MakeAPlay("ftmake")
+				SetSoundFile("ftmake")
 			End If
 			If PBP = 1 Then
 				frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & MyPlayers(MyState.Possession, MyState.PlayerWithBall).LastName & " hits the free throw"
@@ -625,9 +653,9 @@ Partial Public Class CGameEngine
 			
 			frmGameScreen.labPBP.Text = MyPlayers(MyState.Possession, (MyState.PlayerWithBall)).LastName & " makes the free throw"
 		Else
-			MakeAPlay("miss")
+			SetSoundFile("miss")
 			If MyState.Possession = 1 Then
-				MakeAPlay("ftmiss")
+				SetSoundFile("ftmiss")
 			End If
 			If PBP = 1 Then
 				frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & MyPlayers(MyState.Possession, MyState.PlayerWithBall).LastName & " misses the free throw"

@@ -1,8 +1,22 @@
 Partial Public Class CGameEngine
 
-    Private intBlockedBy As Int16
+    Private Property intBlockedBy As Short
+        Get
+            Return gtq
+        End Get
+        Set(ByVal value As Short)
+            gtq = value
+        End Set
+    End Property
     Private intFastBreakDefender As Int16
-    Private strMoveType As String
+    Private Property strMoveType As String
+        Get
+            Return gtt
+        End Get
+        Set(ByVal value As String)
+            gtt = value
+        End Set
+    End Property
     Private ReadOnly Property GamePlayers As g_UPlayerBox(,)
         Get
             Return B6AAA
@@ -132,7 +146,7 @@ Partial Public Class CGameEngine
                         GameStatus.ScoreAway = GameStatus.ScoreAway + 2
                     End If
                     gsmTeamList(GameStatus.Possession).FastBreakPoints = gsmTeamList(GameStatus.Possession).FastBreakPoints + 2
-                    Call UpdateScore(2)
+                    Call Increment_Score(2)
                     strPlayText = "FBMake"
                     intTimeOnFloor = 2
                     'Creates Popup
@@ -176,7 +190,7 @@ Partial Public Class CGameEngine
                         GameStatus.ScoreAway = GameStatus.ScoreAway + 2
                     End If
                     gsmTeamList(GameStatus.Possession).FastBreakPoints = gsmTeamList(GameStatus.Possession).FastBreakPoints + 2
-                    Call UpdateScore(2)
+                    Call Increment_Score(2)
                     strPlayText = "FBMake"
                     intTimeOnFloor = 2
                     'Creates Popup
@@ -216,7 +230,7 @@ Partial Public Class CGameEngine
                 End If
             End If
 
-            Call AddPlayByPlay(strPlayText)
+            Call gxs(strPlayText)
 
             'Adjust plus/minus for players on and off the floor
             If intTimeOnFloor > 0 Then
@@ -473,7 +487,7 @@ Partial Public Class CGameEngine
     '**************************************************************************
     Private Sub StatusEndPlay()
 
-        Call UpdateGameDisplay()
+        Call UpdateScoreboard()
 
         'Status - End of Play
         'Reset play status variables

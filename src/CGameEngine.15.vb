@@ -1,4 +1,9 @@
 Partial Public Class CGameEngine
+    Private ReadOnly Property B3AAA As Short
+        Get
+            Return intFastBreakDefender
+        End Get
+    End Property
 
     ''' <summary>
     ''' Writes one randomly chosen play-by-play line for the event named by mode. JumpBall replaces
@@ -41,7 +46,7 @@ Partial Public Class CGameEngine
             frmGameScreen.labPBP.Text = guw(gva.Possession).CityName & " wins the jump"
         ElseIf mode = "Inbound" Then
             ' The chant plays on every inbound, whatever line is picked.
-            gyj("chant")
+            SetSoundFile("chant")
             If sev = 1 Then
                 ' The receiver is read from PlayerWithBall, so it must already point at the player
                 ' who took the inbound.
@@ -59,7 +64,7 @@ Partial Public Class CGameEngine
         ElseIf mode = "BallUp" Then
             ' Sounds still playing are stopped before the chant starts.
             StopGameSounds()
-            gyj("chant")
+            SetSoundFile("chant")
             If sev = 1 Then
                 frmGameScreenMod.txtPBP.Text &= vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " brings the ball over half court"
             ElseIf sev = 2 Then
@@ -104,9 +109,9 @@ Partial Public Class CGameEngine
             ' The crowd sound depends on which side is defending: cheer when side 0 defends, ohh
             ' otherwise. The same test repeats for each turnover and block below.
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("ohh")
+                SetSoundFile("ohh")
             End If
             If sev = 1 Then
                 ' gtq must point at the defender who made the steal. The summary label below reads
@@ -124,9 +129,9 @@ Partial Public Class CGameEngine
             frmGameScreen.labPBP.Text = B6AAA(gva.Defenders, gtq).LastName & " steals the dribble"
         ElseIf mode = "PassStolen" Then
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("ohh")
+                SetSoundFile("ohh")
             End If
             If sev = 1 Then
                 ' The pass came from PotentialAssistBy, so it must still name the passer after the
@@ -148,9 +153,9 @@ Partial Public Class CGameEngine
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_8sec.Image
             frmGameScreen.imgRef.Visible = True
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("ohh")
+                SetSoundFile("ohh")
             End If
             If sev = 1 Then
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "The referee calls an eight second violation!"
@@ -170,9 +175,9 @@ Partial Public Class CGameEngine
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_dead.Image
             frmGameScreen.imgRef.Visible = True
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("ohh")
+                SetSoundFile("ohh")
             End If
             If sev = 1 Then
                 ' Variant 1 blames the receiver, but the summary label always names
@@ -192,9 +197,9 @@ Partial Public Class CGameEngine
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_travel.Image
             frmGameScreen.imgRef.Visible = True
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("ohh")
+                SetSoundFile("ohh")
             End If
             If sev = 1 Then
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " is whistled for traveling!"
@@ -212,9 +217,9 @@ Partial Public Class CGameEngine
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_travel.Image
             frmGameScreen.imgRef.Visible = True
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("ohh")
+                SetSoundFile("ohh")
             End If
             If sev = 1 Then
                 ' Some variants narrate a shot that went in or missed before the travel. Every one
@@ -236,9 +241,9 @@ Partial Public Class CGameEngine
             ' The sounds are reversed from the turnovers: a defensive foul by side 0 draws a boo
             ' and one by the other side a cheer.
             If gva.Defenders = 0 Then
-                gyj("boo")
+                SetSoundFile("boo")
             Else
-                gyj("cheer")
+                SetSoundFile("cheer")
             End If
             If sev = 1 Then
                 ' The foul count is printed as stored at call time. Whether it includes this foul
@@ -260,9 +265,9 @@ Partial Public Class CGameEngine
             ' An offensive foul uses the turnover order again: cheer when side 0 defends, boo
             ' otherwise.
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("boo")
+                SetSoundFile("boo")
             End If
             If sev = 1 Then
                 ' Offensive fouls read the count from the ball handler's entry in C6AA1, not from
@@ -483,7 +488,7 @@ Partial Public Class CGameEngine
             frmGameScreen.labPBP.Text = B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " gets a great pass"
         ElseIf mode = "Made3" Then
             ' The make sound plays before the text, for all 20 variants.
-            gyj("make")
+            SetSoundFile("make")
             If sev = 1 Then
                 frmGameScreenMod.txtPBP.Text &= vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " knocks it down for three!"
             ElseIf sev = 2 Then
@@ -540,22 +545,22 @@ Partial Public Class CGameEngine
                 ' monster dunk only on 2 (1/20). Values 3 to 20 give the plain SLAM DUNK line
                 ' (18/20).
                 If sev = 1 Then
-                    gyj("layup")
+                    SetSoundFile("layup")
                     frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " lays it in for an easy bucket"
                     frmGameScreen.labPBP.Text = B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " makes the layup"
                 ElseIf sev = 2 Then
-                    gyj("dunk")
+                    SetSoundFile("dunk")
                     frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " throws down a monster dunk!!!"
                     frmGameScreen.labPBP.Text = B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " with a slam dunk"
                 Else
-                    gyj("dunk")
+                    SetSoundFile("dunk")
                     frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "SLAM DUNK!!!"
                     frmGameScreen.labPBP.Text = B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " with a slam dunk"
                 End If
             Else
                 ' Away from position 16, a made two draws from a 20-line pool. Value 20 is caught
                 ' by the final Else.
-                gyj("make")
+                SetSoundFile("make")
                 If sev = 1 Then
                     frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " hits the shot"
                 ElseIf sev = 2 Then
@@ -601,7 +606,7 @@ Partial Public Class CGameEngine
             End If
         ElseIf mode = "Missed" Then
             ' The miss sound plays before the text, for all 20 variants.
-            gyj("miss")
+            SetSoundFile("miss")
             If sev = 1 Then
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " missed that one"
             ElseIf sev = 2 Then
@@ -646,9 +651,9 @@ Partial Public Class CGameEngine
             frmGameScreen.labPBP.Text = B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " misses the shot"
         ElseIf mode = "Blocked" Then
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("ohh")
+                SetSoundFile("ohh")
             End If
             If sev = 1 Then
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Defenders, gtq).PlayerName & " with the block!"
@@ -666,9 +671,9 @@ Partial Public Class CGameEngine
             ' Blocked2 names the defender in slot gtr instead of gtq. Otherwise it matches
             ' Blocked, including the crowd sound.
             If gva.Defenders = 0 Then
-                gyj("cheer")
+                SetSoundFile("cheer")
             Else
-                gyj("ohh")
+                SetSoundFile("ohh")
             End If
             If sev = 1 Then
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Defenders, gtr).PlayerName & " with the block!"
@@ -748,19 +753,19 @@ Partial Public Class CGameEngine
             ' Position 16 is the same value Made2 treats as the dunk or layup spot.
             gva.BallPosition = 16
             If sev = 1 Then
-                gyj("dunk")
+                SetSoundFile("dunk")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " slams it home on the fast break!"
             ElseIf sev = 2 Then
-                gyj("dunk")
+                SetSoundFile("dunk")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " with a thunderous dunk on the break!!"
             ElseIf sev = 3 Then
-                gyj("dunk")
+                SetSoundFile("dunk")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "WOW! What a jam on the break by " & B6AAA(gva.Possession, gva.PlayerWithBall).LastName
             ElseIf sev = 4 Then
-                gyj("layup")
+                SetSoundFile("layup")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " lays one in on the break"
             Else
-                gyj("layup")
+                SetSoundFile("layup")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " with an easy bucket on the fast break"
             End If
 
@@ -784,7 +789,7 @@ Partial Public Class CGameEngine
             End If
         ElseIf mode = "FBMiss" Then
             ' The miss sound plays before the remap. The remap below only picks the text.
-            gyj("miss")
+            SetSoundFile("miss")
             ' Same remap as the made fast break. Below 2 gives only layup misses (4 or 5),
             ' otherwise only dunk misses (1 to 3).
             If PlayerList.Item(B6AAA(gva.Possession, gva.PlayerWithBall).PlayerID).GetPrefDunk(2) < 2 Then
@@ -845,19 +850,19 @@ Partial Public Class CGameEngine
             ' Same position 16 as the other fast-break finishes.
             gva.BallPosition = 16
             If sev = 1 Then
-                gyj("dunk")
+                SetSoundFile("dunk")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PotentialAssistBy).LastName & " pushes it up to " & B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " who throws down a jam!"
             ElseIf sev = 2 Then
-                gyj("dunk")
+                SetSoundFile("dunk")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PotentialAssistBy).LastName & " passes to " & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " who slams it down on the break"
             ElseIf sev = 3 Then
-                gyj("dunk")
+                SetSoundFile("dunk")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "WOW!! A sweet alley-oop pass by " & B6AAA(gva.Possession, gva.PotentialAssistBy).LastName & " to " & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " for a jam on the break!"
             ElseIf sev = 4 Then
-                gyj("layup")
+                SetSoundFile("layup")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PlayerWithBall).LastName & " gets a great pass from " & B6AAA(gva.Possession, gva.PotentialAssistBy).PlayerName & " and lays it in on the break"
             Else
-                gyj("layup")
+                SetSoundFile("layup")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & B6AAA(gva.Possession, gva.PotentialAssistBy).LastName & " lobs it ahead to " & B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " who scores on the break"
             End If
 
@@ -875,7 +880,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.labPBP.Text = B6AAA(gva.Defenders, B3AAA).LastName & " is called for a foul (" & C6AA1(gva.Defenders, B3AAA).Fouls & ")"
             End If
         ElseIf mode = "FBMisswPass" Then
-            gyj("miss")
+            SetSoundFile("miss")
             ' Same remap as FBMiss. The passer comes from PotentialAssistBy.
             If PlayerList.Item(B6AAA(gva.Possession, gva.PlayerWithBall).PlayerID).GetPrefDunk(2) < 2 Then
                 If sev <= 2 Then
@@ -919,7 +924,7 @@ Partial Public Class CGameEngine
             End If
         ElseIf mode = "PassStop" Then
             ' The whistle plays for both outcomes, before the position is checked.
-            gyj("whistle")
+            SetSoundFile("whistle")
             ' Positions 1, 6, 7, 10, 11, 14 and 15 turn the stopped pass into a kicked ball, which
             ' raises the shot clock. Any other position is a deflection out of bounds and leaves
             ' the shot clock untouched.

@@ -1,4 +1,14 @@
 Partial Public Class CGameEngine
+    Private ReadOnly Property GameState As g_UGameStatus
+        Get
+            Return gva
+        End Get
+    End Property
+    Private ReadOnly Property DrawStyle As g_UGame
+        Get
+            Return gvc
+        End Get
+    End Property
     Private Sub SetPlayerLocations()
         Dim tmpLocationData(16) As Short
         ' BeenHere is indexed by court spot 1 to 16 and holds a lineup slot; index 0 is unused.
@@ -640,7 +650,7 @@ Partial Public Class CGameEngine
                     ' DefendedBy of the lineup slot standing there.
                     If GameState.OffenseLocation(x) > 0 Then GameState.DefenseLocation(x) = Players(GameState.Possession, GameState.OffenseLocation(x)).DefendedBy
                 Next
-                AdjustDefenseLocations()
+                ApplyDoubleTeam()
             End If
         ElseIf DrawStyle.DefenseSet = 2 Then
             ' The zone is laid out on cleared arrays, so DefenseLocation2 stays empty while in
@@ -698,7 +708,7 @@ Partial Public Class CGameEngine
             End If
         End If
 
-        cPlayBy = "HC"
+        gtt = "HC"
         ' The timer drives the on-screen movement, so it is enabled only after both sides have
         ' been placed.
         frmGameScreen.MoveTimer.Enabled = True

@@ -219,7 +219,7 @@ Partial Public Class CGameEngine
         Dim PlayerWeight(5) As Short
         Dim PlayerPct(5) As Short
 
-        Call gyj("whistle")
+        Call SetSoundFile("whistle")
         frmGameScreen.imgRef.Image = frmGameScreen.imgRef_timeout.Image
         frmGameScreen.imgRef.Visible = True
         gva.IsNewPossession = True

@@ -777,7 +777,7 @@ Partial Public Class CGameEngine
         End If
 
         'Show players and ball
-        gyb()
+        setupsubs()
 
         ' Every sprite is shown again on every frame, including the ones this gtt value never
         ' moved.

@@ -2,7 +2,7 @@ Partial Public Class CGameEngine
 
   ''' <summary>
   ''' Play 1 uses one fixed formation. Slots 1 to 5 always get the same spots, and PlayerWithBall is
-  ''' not read. Every path sets all positions and the ball before gyb runs once at the end.
+  ''' not read. Every path sets all positions and the ball before setupsubs runs once at the end.
   ''' </summary>
   Private Sub gxw()
 
@@ -215,7 +215,7 @@ Partial Public Class CGameEngine
       End If
     End If
     ' Update game screen
-    gyb()
+    setupsubs()
 
   End Sub
 
@@ -402,7 +402,7 @@ Partial Public Class CGameEngine
     End If
 
     ' Update game screen
-    gyb()
+    setupsubs()
   End Sub
 
   ''' <summary>
@@ -598,7 +598,7 @@ Partial Public Class CGameEngine
     End If
 
     ' Update game screen
-    gyb()
+    setupsubs()
   End Sub
 
   '   *****************************************************************
@@ -777,7 +777,7 @@ Partial Public Class CGameEngine
 
 
     ' Update game screen
-    gyb()
+    setupsubs()
   End Sub
 
   ''' <summary>

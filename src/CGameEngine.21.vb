@@ -526,15 +526,15 @@ Partial Public Class CGameEngine
                             updateattendance = False
 
                             ' Players at zero endurance with InjuryID below 51 who logged more
-                            ' than a minute go to gyf. Otherwise, only players with TimeInjured 0
-                            ' get a PostGameInjury roll, and gyg runs only when that roll returns
+                            ' than a minute go to DetermineInjury. Otherwise, only players with TimeInjured 0
+                            ' get a PostGameInjury roll, and DetermineGMInjury runs only when that roll returns
                             ' True.
                             If gux(ctr, ctr2).Rating_Endurance = 0 And gux(ctr, ctr2).InjuryID < 51 And gvb(ctr, ctr2).SecondsPlayed > 60 Then
-                                gyf(ctr, ctr2)
+                                DetermineInjury(ctr, ctr2)
                             ElseIf PlayerList.Item(gux(ctr, ctr2).PlayerID).TimeInjured = 0 Then
                                 updateattendance = PostGameInjury(ctr, ctr2)
                                 If updateattendance Then
-                                    gyg(ctr, ctr2)
+                                    DetermineGMInjury(ctr, ctr2)
                                 End If
                             End If
                         End If
@@ -548,7 +548,7 @@ Partial Public Class CGameEngine
                 If GameType <> 5 Then
                     PlayerList.Item(tempplayer).PlayerOfGame += 1
                     temptempscore = League.SeasonID
-                    gyc()
+                    ProcessAttitude()
                 End If
 
                 ' Type 5 games and home IDs 33 to 48 record into DLeagueStatsList; every other
@@ -774,8 +774,8 @@ Partial Public Class CGameEngine
                         End If
                     End If
 
-                    gyh()
-                    gye()
+                    RecordHighGameStats()
+                    UpdateGameStats()
 
                     'update team wins and losses
 
@@ -1006,8 +1006,8 @@ Partial Public Class CGameEngine
                                     PlayerList.Item(TeamList.Item(temp(1)).GetCurrentPlayers(ctr)).TitlesWon += 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(temp(1)).GMID).GMTitles += 1
-                                ' gyd takes the winner first and the loser second.
-                                gyd(temp(1), temp(2))
+                                ' SaveChampion takes the winner first and the loser second.
+                                SaveChampion(temp(1), temp(2))
                             ElseIf TeamList.Item(temp(2)).PlayoffWins = 4 Then
                                 TeamList.Item(temp(2)).TeamChampionships += 1
                                 If temp(1) <= 32 Then
@@ -1021,7 +1021,7 @@ Partial Public Class CGameEngine
                                     PlayerList.Item(TeamList.Item(temp(2)).GetCurrentPlayers(ctr)).TitlesWon += 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(temp(2)).GMID).GMTitles += 1
-                                gyd(temp(2), temp(1))
+                                SaveChampion(temp(2), temp(1))
                             End If
                         End If
                     ElseIf League.GetPlayoffType = "7-7-7" Then
@@ -1039,7 +1039,7 @@ Partial Public Class CGameEngine
                                     PlayerList.Item(TeamList.Item(temp(1)).GetCurrentPlayers(ctr)).TitlesWon += 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(temp(1)).GMID).GMTitles += 1
-                                gyd(temp(1), temp(2))
+                                SaveChampion(temp(1), temp(2))
                             ElseIf TeamList.Item(temp(2)).PlayoffWins = 4 Then
                                 TeamList.Item(temp(2)).TeamChampionships += 1
                                 If temp(1) <= 32 Then
@@ -1053,7 +1053,7 @@ Partial Public Class CGameEngine
                                     PlayerList.Item(TeamList.Item(temp(2)).GetCurrentPlayers(ctr)).TitlesWon += 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(temp(2)).GMID).GMTitles += 1
-                                gyd(temp(2), temp(1))
+                                SaveChampion(temp(2), temp(1))
                             End If
                         End If
                     ElseIf League.GetPlayoffType = "7-7-7-7" Then
@@ -1071,7 +1071,7 @@ Partial Public Class CGameEngine
                                     PlayerList.Item(TeamList.Item(temp(1)).GetCurrentPlayers(ctr)).TitlesWon += 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(temp(1)).GMID).GMTitles += 1
-                                gyd(temp(1), temp(2))
+                                SaveChampion(temp(1), temp(2))
                             ElseIf TeamList.Item(temp(2)).PlayoffWins = 4 Then
                                 TeamList.Item(temp(2)).TeamChampionships += 1
                                 If temp(1) <= 32 Then
@@ -1085,7 +1085,7 @@ Partial Public Class CGameEngine
                                     PlayerList.Item(TeamList.Item(temp(2)).GetCurrentPlayers(ctr)).TitlesWon += 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(temp(2)).GMID).GMTitles += 1
-                                gyd(temp(2), temp(1))
+                                SaveChampion(temp(2), temp(1))
                             End If
                         End If
                     End If
@@ -1099,7 +1099,7 @@ Partial Public Class CGameEngine
                                 PlayerList.Item(TeamList.Item(temp(1)).GetCurrentPlayers(ctr)).TitlesWon += 1
                             Next
                             NonPlayerList.Item(TeamList.Item(temp(1)).GMID).GMTitles += 1
-                            gyd(temp(1), temp(2))
+                            SaveChampion(temp(1), temp(2))
                         ElseIf TeamList.Item(temp(2)).PlayoffWins = 2 Then
                             TeamList.Item(temp(2)).TeamChampionships += 1
                             NonPlayerList.Item(TeamList.Item(temp(2)).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(temp(2)).GetCoachID(1)).GetTitles(2) + 1, 2)
@@ -1107,7 +1107,7 @@ Partial Public Class CGameEngine
                                 PlayerList.Item(TeamList.Item(temp(2)).GetCurrentPlayers(ctr)).TitlesWon += 1
                             Next
                             NonPlayerList.Item(TeamList.Item(temp(2)).GMID).GMTitles += 1
-                            gyd(temp(2), temp(1))
+                            SaveChampion(temp(2), temp(1))
                         End If
                     End If
                 Else
@@ -1120,7 +1120,7 @@ Partial Public Class CGameEngine
                                 PlayerList.Item(TeamList.Item(temp(1)).GetCurrentPlayers(ctr)).TitlesWon += 1
                             Next
                             NonPlayerList.Item(TeamList.Item(temp(1)).GMID).GMTitles += 1
-                            gyd(temp(1), temp(2))
+                            SaveChampion(temp(1), temp(2))
                         ElseIf TeamList.Item(temp(2)).PlayoffWins = 3 Then
                             TeamList.Item(temp(2)).TeamChampionships += 1
                             NonPlayerList.Item(TeamList.Item(temp(2)).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(temp(2)).GetCoachID(1)).GetTitles(3) + 1, 3)
@@ -1128,7 +1128,7 @@ Partial Public Class CGameEngine
                                 PlayerList.Item(TeamList.Item(temp(2)).GetCurrentPlayers(ctr)).TitlesWon += 1
                             Next
                             NonPlayerList.Item(TeamList.Item(temp(2)).GMID).GMTitles += 1
-                            gyd(temp(2), temp(1))
+                            SaveChampion(temp(2), temp(1))
                         End If
                     End If
                 End If

@@ -23,6 +23,11 @@ Partial Public Class CGameEngine
             Return gvb
         End Get
     End Property
+    Private ReadOnly Property TeamStats As g_UTeamGameInfo()
+        Get
+            Return guw
+        End Get
+    End Property
     Private ReadOnly Property GameSets As g_UGame
         Get
             Return gvc
@@ -61,16 +66,16 @@ Partial Public Class CGameEngine
     Private chkHomeInteriorDouble() As CheckBox
 
 
-    Dim cmbPlayer10Collection As ArrayList
-    Dim cmbPlayer20Collection As ArrayList
-    Dim cmbPlayer11Collection As ArrayList
-    Dim cmbPlayer21Collection As ArrayList
+    Dim cmbPlayer10Collection As New ArrayList
+    Dim cmbPlayer20Collection As New ArrayList
+    Dim cmbPlayer11Collection As New ArrayList
+    Dim cmbPlayer21Collection As New ArrayList
     ''' <summary>
     ''' cmbHomePerimDefCollection holds the home starters and cmbHomeInteriorDefCollection the
     ''' visitor starters, each in roster slot order.
     ''' </summary>
-    Dim cmbHomePerimDefCollection As ArrayList
-    Dim cmbHomeInteriorDefCollection As ArrayList
+    Dim cmbHomePerimDefCollection As New ArrayList
+    Dim cmbHomeInteriorDefCollection As New ArrayList
 
     ''' <summary>
     ''' Adds both teams' box-score totals to their season records in TeamStatsList, keyed by TeamID.

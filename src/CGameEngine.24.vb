@@ -129,7 +129,7 @@ Partial Public Class CGameEngine
         If rndinjury <= 5 Then
             ' A player on for 60 seconds or less is never injured after the game, whatever the
             ' roll.
-            If GameStats(InjuredTeam, InjuredPlayer).SecondsPlayed > 60 Then
+            If gvb(InjuredTeam, InjuredPlayer).SecondsPlayed > 60 Then
                 PostGameInjury = True
             Else
                 PostGameInjury = False

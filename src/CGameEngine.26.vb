@@ -561,11 +561,11 @@ Partial Public Class CGameEngine
 		tempchance = tempchance + tempenergy
 		If tempchance >= temproll Then
 			tempmistake = True
-			' The dead ball state is set before C1AA1 and gxs run.
+			' The dead ball state is set before ResetShotClock and gxs run.
 			gva.IsDeadball = True
 			gva.IsInbounds = False
 			gva.IsTimeout = False
-			C1AA1()
+			ResetShotClock()
 			If gvc.PlayerDecision = "Shot" Then
 				gxs("BadShotDribble")
 			ElseIf gvc.PlayerDecision = "Pass" Then

@@ -50,7 +50,14 @@ Partial Public Class CGameEngine
     ''' Floor slot of the defender in the last called foul, stored just before the play-by-play call
     ''' that follows.
     ''' </summary>
-    Dim _CheckingPlayer As Short
+    Private Property _CheckingPlayer As Short
+        Get
+            Return gtq
+        End Get
+        Set(ByVal value As Short)
+            gtq = value
+        End Set
+    End Property
 
 
     ''' <summary>
@@ -138,7 +145,7 @@ Partial Public Class CGameEngine
 
                     CheckForFoul = True
                     _GameState.FoulOnPlay = True
-                    AddToPlayerStatistics()
+                    ResetShotClock()
                     _GameState.IsDeadball = True
                     _GameState.IsInbounds = False
                     _GameState.IsTimeout = False
@@ -345,7 +352,7 @@ Partial Public Class CGameEngine
                     End If
 
                     _GameState.FoulOnPlay = True
-                    AddToPlayerStatistics()
+                    ResetShotClock()
                     _GameState.IsDeadball = True
                     _GameState.IsInbounds = False
                     _GameState.IsTimeout = False
@@ -405,7 +412,7 @@ Partial Public Class CGameEngine
             End If
 
             _CheckingPlayer = x
-            AddToPlayByPlay("Foul")
+            gxs("Foul")
 
         End If
 
@@ -468,7 +475,7 @@ Partial Public Class CGameEngine
 
             CheckForOffFoul = True
             _GameState.FoulOnPlay = True
-            AddToPlayerStatistics()
+            ResetShotClock()
             _GameState.IsDeadball = True
             _GameState.IsInbounds = False
             _GameState.IsTimeout = False
@@ -493,7 +500,7 @@ Partial Public Class CGameEngine
             End If
 
             _CheckingPlayer = DefGuy
-            AddToPlayByPlay("OffFoul")
+            gxs("OffFoul")
 
         End If
 
@@ -524,7 +531,7 @@ Partial Public Class CGameEngine
 
         If InjuryNumber = 1 Then
             CheckForInjury = True
-            AddToPlayByPlay("Injury")
+            gxs("Injury")
         Else
             CheckForInjury = False
         End If
@@ -732,7 +739,7 @@ Partial Public Class CGameEngine
 
         If _GameState.PotentialAssistBy > 0 Then
             If _CurrentAction.MadeRightPass = False Then
-                CheckForAssist(2)
+                CheckIfPass(2)
             Else
                 AssistBy = 0
             End If
@@ -755,45 +762,45 @@ Partial Public Class CGameEngine
         If PlayerDecision = "Pass" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            AddToPlayByPlay("PassNormal")
+            gxs("PassNormal")
         ElseIf PlayerDecision = "PassDef" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            AddToPlayByPlay("PassDef")
+            gxs("PassDef")
             PlayerDecision = "Pass"
         ElseIf PlayerDecision = "PassHt" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            AddToPlayByPlay("PassHt")
+            gxs("PassHt")
             PlayerDecision = "Pass"
         ElseIf PlayerDecision = "PassWt" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            AddToPlayByPlay("PassWt")
+            gxs("PassWt")
             PlayerDecision = "Pass"
         ElseIf PlayerDecision = "PassDoubled" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            AddToPlayByPlay("PassDoubled")
+            gxs("PassDoubled")
             PlayerDecision = "Pass"
         ElseIf PlayerDecision = "Shot" Then
-            AddToPlayByPlay("ShotNormal")
+            gxs("ShotNormal")
         ElseIf PlayerDecision = "ShotDef" Then
-            AddToPlayByPlay("ShotDef")
+            gxs("ShotDef")
             PlayerDecision = "Shot"
         ElseIf PlayerDecision = "ShotHt" Then
-            AddToPlayByPlay("ShotHt")
+            gxs("ShotHt")
             PlayerDecision = "Shot"
         ElseIf PlayerDecision = "ShotWt" Then
-            AddToPlayByPlay("ShotWt")
+            gxs("ShotWt")
             PlayerDecision = "Shot"
         ElseIf PlayerDecision = "ShotOpen" Then
-            AddToPlayByPlay("ShotOpen")
+            gxs("ShotOpen")
             PlayerDecision = "Shot"
         ElseIf PlayerDecision = "Drive" Then
-            AddToPlayByPlay("DriveNormal")
+            gxs("DriveNormal")
         ElseIf PlayerDecision = "Dribble" Then
-            AddToPlayByPlay("Dribble")
+            gxs("Dribble")
         End If
 
 

@@ -4,8 +4,22 @@ Partial Public Class CGameEngine
     ''' These hold the slot of the first and second defender at the ball spot for the last shot,
     ''' with 0 meaning none.
     ''' </summary>
-    Private CheckPlayerLocation As Short
-    Private CheckPlayerLocation2 As Short
+    Private Property CheckPlayerLocation As Short
+        Get
+            Return gtq
+        End Get
+        Set(ByVal value As Short)
+            gtq = value
+        End Set
+    End Property
+    Private Property CheckPlayerLocation2 As Short
+        Get
+            Return gtr
+        End Get
+        Set(ByVal value As Short)
+            gtr = value
+        End Set
+    End Property
     ''' <summary>
     ''' Indexed as (team, slot), with team 0 or 1 and slots 1..5 on the floor. PlayerRatings2 is
     ''' read only for the passer.
@@ -404,7 +418,7 @@ Partial Public Class CGameEngine
             ' A make leaves IsInbounds False, while a miss leaves the ball live with IsInbounds
             ' True.
             If Green <= White Then
-                ShotPercent()
+                ResetShotClock()
                 ShotResult = "3 Points"
                 Current.BasketScored = True
                 Current.IsInbounds = False
@@ -415,7 +429,7 @@ Partial Public Class CGameEngine
             End If
         Else
             If Green <= White Then
-                ShotPercent()
+                ResetShotClock()
                 ShotResult = "2 Points"
                 Current.BasketScored = True
                 Current.IsInbounds = False

@@ -15,14 +15,14 @@ Partial Public Class CGameEngine
     ''' </summary>
     Public Sub InitializePlayback()
         Dim dblPenalty As Double
-        Dim Depth As c
+        Dim Depth As g_UCoach
         Dim GameLog As GameLog_Input
-        Dim Player As b
-        Dim GameValues As f
+        Dim Player As g_UPlayerBox
+        Dim GameValues As g_UReferee
 
-        GameValues = New f : Depth = New c
-        Dim Team As d
-        Team = New d : Player = New b
+        GameValues = New g_UReferee : Depth = New g_UCoach
+        Dim Team As g_UTeamGameInfo
+        Team = New g_UTeamGameInfo : Player = New g_UPlayerBox
 
         ' File number 1 is fixed. The records must be read in the order they were written:
         ' GameLog, GameValues, two teams, two depth charts, then 12 players for home and 12 for

@@ -404,7 +404,7 @@ Partial Public Class CGameEngine
                         mVar = mVar + 1
                     Loop
                     If zVar Then
-                        Call PlaySoundWave("buzzer") ' play buzzer soundwave
+                        Call SetSoundFile("buzzer") ' play buzzer soundwave
                         ' The team name header is written once, before the first incoming
                         ' player.
                         If fVar = False Then
@@ -508,7 +508,7 @@ Partial Public Class CGameEngine
         ' modfiy the scoreboard array and display what quarter the game is
         Call UpdateScoreboard()
         ' see if a player has fouled out
-        Call CheckForFoulOuts()
+        Call gwx()
 
         Select Case gva.Minutes ' if minutes is below zero, we will still have 0 on the clock
             Case 12            ' start of a quarter; the first quarter opens with a jump ball
@@ -529,7 +529,7 @@ Partial Public Class CGameEngine
                 ' The period ends only when both minutes and seconds have run out.
                 If gva.Seconds <= 0 Then
                     gva.Seconds = 0     'don't let it go negative
-                    Call PlaySoundWave("horn") 'horn.wav sounds
+                    Call SetSoundFile("horn") 'horn.wav sounds
 
                     ' Determine end of game
                     If gva.Quarter >= 4 And gva.ScoreAway <> gva.ScoreHome Then
@@ -619,12 +619,12 @@ ScoringQuarterTime:
             Case "NewQ"
                 ' A new period rebuilds the lineups and flags the next run to continue. No
                 ' possession is played on this tick.
-                BuildBenchingAndSubstitutions()
+                BAAAA()
                 gvc.PlayFlag = "ContinuePossession"
             Case "EndGame"
-                EndGameRoutine()
+                C2AA1()
             Case Else
-                CheckoutPossession()
+                CAAA1()
         End Select
 
     End Sub

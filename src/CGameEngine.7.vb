@@ -17,7 +17,7 @@ Partial Public Class CGameEngine
         Dim i, j, X As Short
 
         If gva.HomeTech = True Then
-            gyj("whistle")
+            SetSoundFile("whistle")
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
             frmGameScreen.imgRef.Visible = True
             frmGameScreenMod.txtPBP.Text = "The ref has called a technical foul on " & guy(0).CoachName & "."
@@ -70,7 +70,7 @@ Partial Public Class CGameEngine
             gtx = 1
             gvc.PlayFlag = "ShootTech"
         ElseIf gva.VisitorTech = True Then
-            gyj("whistle")
+            SetSoundFile("whistle")
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
             frmGameScreen.imgRef.Visible = True
             frmGameScreenMod.txtPBP.Text = "The ref has called a technical foul on " & guy(1).CoachName & "."
@@ -186,29 +186,29 @@ Partial Public Class CGameEngine
         ElseIf gvc.PlayFlag = "InboundBall" Then
             gxc()
         ElseIf gvc.PlayFlag = "RunPress" Then
-            gxe()
+            CheckBasicPlayStarters()
         ElseIf gvc.PlayFlag = "BringBallUp" Then
             gxd()
         ElseIf gvc.PlayFlag = "DetermineAction" Then
-            gxf()
+            SetBallUpPlayers()
         ElseIf gvc.PlayFlag = "DetermineAction2" Then
-            gxg()
+            CheckForPlayCompletion()
         ElseIf gvc.PlayFlag = "CarryOutAction" Then
-            gxh()
+            CarryOutPlay()
         ElseIf gvc.PlayFlag = "ReboundBall" Then
             gxk()
         ElseIf gvc.PlayFlag = "ReboundBallFT" Then
-            gxl()
+            ReboundDefense()
         ElseIf gvc.PlayFlag = "ShootFreeThrow" Then
-            gxm()
+            FreeThrowOne()
         ElseIf gvc.PlayFlag = "ShootTech" Then
-            gxn()
+            FreeThrow2()
         ElseIf gvc.PlayFlag = "FastBreak" Then
-            gxo()
+            PassToPutback()
         ElseIf gvc.PlayFlag = "FastBreakShot" Then
-            gxp()
+            FastBreakResult()
         ElseIf gvc.PlayFlag = "PassStealFastBreak" Then
-            gxq()
+            FastBreakShot()
         End If
 
     End Sub

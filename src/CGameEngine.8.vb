@@ -305,7 +305,7 @@ Partial Public Class CGameEngine
             TakeTimeOff(ShortETime)
         End If
 
-        gxv()
+        EndPossessionEnergy()
 
     End Sub
     'COMPLETE - THIS IS COMPLETE
@@ -448,7 +448,7 @@ Partial Public Class CGameEngine
             ' is all that happens.
             If gva.BallPosition = 0 Then
                 ' DefenseSet 3 (Man In the Back in the list in gxb) skips the runoff and ball-up
-                ' and hands over to gxe at PressStage 1.
+                ' and hands over to CheckBasicPlayStarters at PressStage 1.
                 If gvc.DefenseSet < 3 Then     'NOT MAN IN THE BACK
                     gva.BallPosition = 1
                     C2 = GetTimeOffClock(2, 5)
@@ -460,7 +460,7 @@ Partial Public Class CGameEngine
                     frmGameScreen.MoveTimer.Enabled = True
                 Else
                     gvc.PressStage = 1
-                    gxe()
+                    CheckBasicPlayStarters()
                 End If
             End If
         End If

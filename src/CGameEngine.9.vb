@@ -1,7 +1,21 @@
 Partial Public Class CGameEngine
 
-    Private TempString As Short
-    Private tmAction As String
+    Private Property TempString As Short
+        Get
+            Return gtq
+        End Get
+        Set(ByVal value As Short)
+            gtq = value
+        End Set
+    End Property
+    Private Property tmAction As String
+        Get
+            Return gtt
+        End Get
+        Set(ByVal value As String)
+            gtt = value
+        End Set
+    End Property
     Private ReadOnly Property PlayerCard As g_UPlayerBox(,)
         Get
             Return B6AAA
@@ -61,7 +75,7 @@ Partial Public Class CGameEngine
                         Game.BallPosition = 1
                         Play.PlayFlag = "DetermineAction"
                         BallUp = True
-                        BallIsUp("BallUp")
+                        gxs("BallUp")
                         tmAction = "HalfUp"
                         frmGameScreen.MoveTimer.Enabled = True
 
@@ -78,7 +92,7 @@ Partial Public Class CGameEngine
                         End If
 
                         If Stolen = True And Game.FoulOnPlay = False Then
-                            PlayerWithBallMovement()
+                            FastBreakVerdict()
                             ' A roll of 1 to 10 (10%) sends the stealing side into a half-court
                             ' possession. Rolls of 11 to 100 (90%) start a fast break.
                             Select Case Int(100 * Rnd()) + 1
@@ -109,21 +123,21 @@ Partial Public Class CGameEngine
                                     frmGameScreen.imgBall.Top = imgLabA(Game.PlayerWithBall).Top + 8
                                 End If
                             End If
-                            FillBox()
+                            StatusEndPlay()
                         ElseIf Stolen = False And MadeMiss = True And Game.FoulOnPlay = False Then
-                            PlayerWithBallMovement()
-                            FillBox()
+                            FastBreakVerdict()
+                            StatusEndPlay()
                             Game.BallPosition = 1
                             Play.PlayFlag = "ContinuePossession"
                         ElseIf Stolen = False And EightSeconds = True And Game.FoulOnPlay = False Then
-                            PlayerWithBallMovement()
-                            FillBox()
+                            FastBreakVerdict()
+                            StatusEndPlay()
                             Game.BallPosition = 1
                             Play.PlayFlag = "ContinuePossession"
                         ElseIf Stolen = False And MadeMiss = False And EightSeconds = False And Game.FoulOnPlay = False Then
                             Game.BallPosition = 1
                             Play.PlayFlag = "DetermineAction"
-                            BallIsUp("BallUp")
+                            gxs("BallUp")
                             BallUp = True
                             tmAction = "BallUp"
                             frmGameScreen.MoveTimer.Enabled = True
@@ -189,7 +203,7 @@ Partial Public Class CGameEngine
     Private Sub SetBallUpPlayers()
         ' Player movement is skipped while BallPosition is 0, because no half-court spot is set
         ' yet.
-        If Game.BallPosition > 0 Then PlayerMovementWithBallUp()
+        If Game.BallPosition > 0 Then SetPlayerLocations()
 
         Play.PlayFlag = "DetermineAction2"
     End Sub
@@ -220,14 +234,14 @@ Partial Public Class CGameEngine
                 Play.IsShootingFoul = False
                 Play.FoulShotsLeft = 0
                 Play.PlayFlag = "ContinuePossession"
-                ' PlayPossession runs at once here rather than waiting on MoveTimer.
-                PlayPossession()
+                ' A foul with no free throws due restarts the shot clock.
+                ResetShotClock()
             End If
         Else
             ' A shot is still allowed at or below zero on the shot clock. Every other decision
             ' draws the violation.
             If Game.ShotClock <= 0 And Play.PlayerDecision <> "Shot" Then
-                PlayResultSound("horn")
+                SetSoundFile("horn")
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The ref blows the whistle...a shot-clock violation has been called!"
                 ' Moving the caret to the end and scrolling keeps the newest play-by-play line in
                 ' view.
@@ -236,8 +250,8 @@ Partial Public Class CGameEngine
                 frmGameScreen.labPBP.Text = "Shot Clock violation"
                 TempString = PlayerCard(Game.Possession, Game.PlayerWithBall).DefendedBy
                 Play.PlayerDecision = "Dribble"
-                PlayerWithBallMovement()
-                FillBox()
+                FastBreakVerdict()
+                StatusEndPlay()
                 Game.BasketScored = False
                 Game.IsDeadball = True
                 Game.IsInbounds = False
@@ -262,13 +276,13 @@ Partial Public Class CGameEngine
                 PassBall()
 
             Case "Drive"
-                Drive()
+                gxi()
 
             Case "Dribble"
                 DribbleForward()
 
             Case "Shot"
-                TakeShot()
+                gxj()
         End Select
     End Sub
 
@@ -303,8 +317,8 @@ Partial Public Class CGameEngine
 
         If PassStolen = True Then
             'PASS WAS STOLEN...DEADBALL BEFORE SO SET A FEW THINGS
-            PlayerWithBallMovement()
-            FillBox()
+            FastBreakVerdict()
+            StatusEndPlay()
             Play.PlayResult = "PassStolen"
 
             ' Rolls of 55 to 100 (46%) give a fast break off the stolen pass. Rolls of 1 to 54
@@ -323,8 +337,8 @@ Partial Public Class CGameEngine
         ElseIf PassStolen = False And Mistake = True Then
 
             'A MISTAKE WAS MADE...SET A FEW THINGS
-            PlayerWithBallMovement()
-            FillBox()
+            FastBreakVerdict()
+            StatusEndPlay()
             Game.IsInbounds = False
             Game.BallPosition = 0
             CheckForSubs()
@@ -351,9 +365,9 @@ Partial Public Class CGameEngine
                         Play.IsShootingFoul = False
                         Play.FoulShotsLeft = 0
                         Play.PlayFlag = "ContinuePossession"
-                        ' As in CheckForPlayCompletion, PlayPossession runs at once when no free
-                        ' throws are due.
-                        PlayPossession()
+                        ' As in CheckForPlayCompletion, the shot clock restarts when no free throws
+                        ' are due.
+                        ResetShotClock()
                     End If
                 ElseIf Play.PassedOffDrive = False And Play.PassedOffDouble = False Then
                     PassRoll = Int(100 * Rnd()) + 1
@@ -367,13 +381,13 @@ Partial Public Class CGameEngine
                             ' PlayStage advances only on ordinary passes. Passes off a drive or a
                             ' double leave the stage unchanged.
                             Play.PlayStage = Play.PlayStage + 1
-                            BallIsUp("PassOK")
+                            gxs("PassOK")
                             Play.PlayResult = "PassOK"
                             Play.PlayFlag = "DetermineAction"
-                            PlayerStats(Game.Possession, Game.PlayerWithBall).Touches = PlayerStats(Game.Possession, Game.PlayerWithBall).Touches + 1
-                            PlayerMovementWithBallUp()
+                            C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
+                            SetPlayerLocations()
                         Case Else
-                            BallIsUp("PassStop")
+                            gxs("PassStop")
                             Game.IsDeadball = True
                             Game.IsInbounds = False
                             Game.IsTimeout = False
@@ -388,20 +402,20 @@ Partial Public Class CGameEngine
                     For I As Short = 1 To 16
                         If Game.PlayerWithBall = Game.OffenseLocation(I) Then Game.BallPosition = I
                     Next I
-                    BallIsUp("PassHelp")
+                    gxs("PassHelp")
                     Play.PlayResult = "PassOK"
                     Play.PlayFlag = "DetermineAction"
-                    PlayerStats(Game.Possession, Game.PlayerWithBall).Touches = PlayerStats(Game.Possession, Game.PlayerWithBall).Touches + 1
+                    C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
                     tmAction = "Pass"
                     frmGameScreen.MoveTimer.Enabled = True
                 ElseIf Play.PassedOffDouble = True Then
                     For I As Short = 1 To 16
                         If Game.PlayerWithBall = Game.OffenseLocation(I) Then Game.BallPosition = I
                     Next I
-                    BallIsUp("PassOK")
+                    gxs("PassOK")
                     Play.PlayResult = "PassOK"
                     Play.PlayFlag = "DetermineAction"
-                    PlayerStats(Game.Possession, Game.PlayerWithBall).Touches = PlayerStats(Game.Possession, Game.PlayerWithBall).Touches + 1
+                    C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
                 End If
                 tmAction = "Pass"
                 frmGameScreen.MoveTimer.Enabled = True
@@ -418,14 +432,14 @@ Partial Public Class CGameEngine
                     Case Is > 3
                         'PASS WAS OK
                         Play.PlayStage = Play.PlayStage + 1
-                        BallIsUp("PassOK")
+                        gxs("PassOK")
                         Play.PlayResult = "PassOK"
                         Play.PlayFlag = "DetermineAction"
-                        PlayerStats(Game.Possession, Game.PlayerWithBall).Touches = PlayerStats(Game.Possession, Game.PlayerWithBall).Touches + 1
-                        PlayerMovementWithBallUp()
+                        C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
+                        SetPlayerLocations()
                     Case Else
                         'PASS WAS COMPLETED...IT RESULTED IN A TURNOVER... SET IT UP FOR A TURNOVER
-                        BallIsUp("PassStop")
+                        gxs("PassStop")
                         Game.IsDeadball = True
                         Game.IsInbounds = False
                         Game.IsTimeout = False
@@ -440,20 +454,20 @@ Partial Public Class CGameEngine
                 For I As Short = 1 To 16
                     If Game.PlayerWithBall = Game.OffenseLocation(I) Then Game.BallPosition = I
                 Next I
-                BallIsUp("PassHelp")
+                gxs("PassHelp")
                 Play.PlayResult = "PassOK"
                 Play.PlayFlag = "DetermineAction"
-                PlayerStats(Game.Possession, Game.PlayerWithBall).Touches = PlayerStats(Game.Possession, Game.PlayerWithBall).Touches + 1
+                C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
                 tmAction = "Pass"
                 frmGameScreen.MoveTimer.Enabled = True
             ElseIf Play.PassedOffDouble = True Then
                 For I As Short = 1 To 16
                     If Game.PlayerWithBall = Game.OffenseLocation(I) Then Game.BallPosition = I
                 Next I
-                BallIsUp("PassOK")
+                gxs("PassOK")
                 Play.PlayResult = "PassOK"
                 Play.PlayFlag = "DetermineAction"
-                PlayerStats(Game.Possession, Game.PlayerWithBall).Touches = PlayerStats(Game.Possession, Game.PlayerWithBall).Touches + 1
+                C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
                 tmAction = "Pass"
                 frmGameScreen.MoveTimer.Enabled = True
             End If

@@ -11,7 +11,7 @@ Partial Public Class CGameEngine
     Dim m_nLineup(1, 5) As Short
     Dim m_nValue4 As Short
     Dim m_strValue1 As String
-    Dim m_bFlag1 As Boolean
+    Dim gtu As Boolean
     Dim m_bFlag2 As Boolean
     Dim m_strValue2 As String
     Dim m_nValue5 As Short
