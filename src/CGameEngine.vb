@@ -111,10 +111,10 @@ Partial Public Class CGameEngine
     Dim m_cboGroup2() As ComboBox
     Dim m_chkGroup5() As CheckBox
     Dim m_chkGroup6() As CheckBox
-    Dim m_picGroup7() As PictureBox
-    Dim m_lblGroup20() As Label
-    Dim m_lblGroup21() As Label
-    Dim m_picGroup8() As PictureBox
+    Dim imgSubPlayer() As PictureBox
+    Dim labSubPlayerName() As Label
+    Dim labSubFouls() As Label
+    Dim imgSubEnergy() As PictureBox
 
     ''' <summary>
     ''' Created with New, so these lists and tables exist from construction and start empty.

@@ -40,27 +40,27 @@ Partial Public Class frmGameScreen
         fraStrategy1.Left = 7
         fraStrategy1.Top = 23
 
-        cmbAwayDefender = getControlArrayPanel(Me, fraStrategy1, "cmbAwayDefender", "")
-        cmbHomeDefender = getControlArrayPanel(Me, fraStrategy0, "cmbHomeDefender", "")
+        cea = getControlArrayPanel(Me, fraStrategy1, "cmbAwayDefender", "")
+        ceb = getControlArrayPanel(Me, fraStrategy0, "cmbHomeDefender", "")
 
-        imgHomePlayer = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "imgPlayer", "")
-        labHomePlayerName = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "labPlayerName", "")
+        cec = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "imgPlayer", "")
+        ced = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "labPlayerName", "")
 
-        imgAwayEN = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "imgEN", "")
-        labAwayPF = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "labPFs", "")
+        cef = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "imgEN", "")
+        cee = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "labPFs", "")
 
         ' The defender combo arrays are used from index 1 to 5, and the player image and name
         ' arrays from 1 to 10 across both strategy panels.
         For j As Integer = 1 To 5
 
-            AddHandler cmbAwayDefender(j).SelectedIndexChanged, AddressOf cmbAwayDefender_SelectedIndexChanged
-            AddHandler cmbHomeDefender(j).SelectedIndexChanged, AddressOf cmbHomeDefender_SelectedIndexChanged
+            AddHandler cea(j).SelectedIndexChanged, AddressOf Handles_cboAssign1a_SelectedIndexChanged
+            AddHandler ceb(j).SelectedIndexChanged, AddressOf Handles_cboAssign0a_SelectedIndexChanged
         Next j
 
         For h As Integer = 1 To 10
 
-            AddHandler imgHomePlayer(h).Click, AddressOf imgPlayer_Click
-            AddHandler labHomePlayerName(h).Click, AddressOf imgPlayer_Click
+            AddHandler cec(h).Click, AddressOf Handles_cboSub0Out_Click
+            AddHandler ced(h).Click, AddressOf Handles_cboSub0Out_Click
         Next h
 
         m_bEndGame = "No"

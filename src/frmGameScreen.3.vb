@@ -228,7 +228,7 @@ Partial Public Class frmGameScreen
 
         ' Clears the chosen player so a pick made on one team's panel does not carry over to the
         ' other.
-        strati.PlayerChosen = 0
+        cdz.PlayerChosen = 0
 
         fraStrategy0.Visible = False
         fraStrategy1.Visible = True
@@ -248,7 +248,7 @@ Partial Public Class frmGameScreen
             picStratCover0.Visible = False
         End If
 
-        strati.PlayerChosen = 0
+        cdz.PlayerChosen = 0
 
         fraStrategy1.Visible = False
         fraStrategy0.Visible = True
@@ -290,7 +290,7 @@ Partial Public Class frmGameScreen
         PlayGame.UpdateToStrategyPage()
         PlayGame.UpdateToSubPage()
 
-        strati.PlayerChosen = 0
+        cdz.PlayerChosen = 0
         fraStrategy0.Visible = True
     End Sub
 
@@ -325,7 +325,7 @@ Partial Public Class frmGameScreen
         PlayGame.UpdateToStrategyPage()
         PlayGame.UpdateToSubPage()
 
-        strati.PlayerChosen = 0
+        cdz.PlayerChosen = 0
         fraStrategy1.Visible = True
 
 
@@ -538,7 +538,7 @@ Partial Public Class frmGameScreen
         ' The box that raised the event is found by matching its Name. If nothing matches, Found
         ' stays 0 and nothing is changed.
         For N = 1 To 5
-            If cboAssign0a(N).Name = eventSender.name Then
+            If ceb(N).Name = eventSender.name Then
                 Found = N
             End If
         Next N
@@ -552,7 +552,7 @@ Partial Public Class frmGameScreen
             ' nothing. Index 0 of Good is never used.
             For N = 1 To 5
                 For J = 1 To 5
-                    If cboAssign0a(J).SelectedIndex = N - 1 Then
+                    If ceb(J).SelectedIndex = N - 1 Then
                         Good(N) = True
                     End If
                 Next J
@@ -571,8 +571,8 @@ Partial Public Class frmGameScreen
             ' again, but by then there are no duplicates, so nothing more changes.
             For N = 1 To 5
                 If N <> Found Then
-                    If cboAssign0a(N).SelectedIndex = cboAssign0a(Found).SelectedIndex Then
-                        cboAssign0a(N).SelectedIndex = NewPos
+                    If ceb(N).SelectedIndex = ceb(Found).SelectedIndex Then
+                        ceb(N).SelectedIndex = NewPos
                     End If
                 End If
             Next N
@@ -593,7 +593,7 @@ Partial Public Class frmGameScreen
 
         Found = 0
         For N = 1 To 5
-            If cboAssign1a(N).Name = eventSender.name Then
+            If cea(N).Name = eventSender.name Then
                 Found = N
             End If
         Next N
@@ -605,7 +605,7 @@ Partial Public Class frmGameScreen
 
             For N = 1 To 5
                 For J = 1 To 5
-                    If cboAssign1a(J).SelectedIndex = N - 1 Then
+                    If cea(J).SelectedIndex = N - 1 Then
                         Good(N) = True
                     End If
                 Next J
@@ -619,8 +619,8 @@ Partial Public Class frmGameScreen
 
             For N = 1 To 5
                 If N <> Found Then
-                    If cboAssign1a(N).SelectedIndex = cboAssign1a(Found).SelectedIndex Then
-                        cboAssign1a(N).SelectedIndex = NewPos
+                    If cea(N).SelectedIndex = cea(Found).SelectedIndex Then
+                        cea(N).SelectedIndex = NewPos
                     End If
                 End If
             Next N
@@ -631,31 +631,31 @@ Partial Public Class frmGameScreen
         ' Row -1 is the header row and is ignored. Column 1 of the clicked row supplies the chosen
         ' player value.
         If eventArgs.RowIndex > -1 Then
-            strati.PlayerChosen = HomeRosterGrid.Item(1, eventArgs.RowIndex).Value
+            cdz.PlayerChosen = HomeRosterGrid.Item(1, eventArgs.RowIndex).Value
         End If
     End Sub
 
     Private Sub Handles_HomeStatsGrid_CellClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DataGridViewCellEventArgs) Handles HomeStatsGrid.CellClick
         If eventArgs.RowIndex > -1 Then
-            strati.PlayerChosen = HomeStatsGrid.Item(1, eventArgs.RowIndex).Value
+            cdz.PlayerChosen = HomeStatsGrid.Item(1, eventArgs.RowIndex).Value
         End If
     End Sub
 
     Private Sub Handles_VisitorRosterGrid_CellClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DataGridViewCellEventArgs) Handles VisitorRosterGrid.CellClick
         If eventArgs.RowIndex > -1 Then
-            strati.PlayerChosen = VisitorRosterGrid.Item(1, eventArgs.RowIndex).Value
+            cdz.PlayerChosen = VisitorRosterGrid.Item(1, eventArgs.RowIndex).Value
         End If
     End Sub
 
     Private Sub Handles_VisitorStatsGrid_CellClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DataGridViewCellEventArgs) Handles VisitorStatsGrid.CellClick
         If eventArgs.RowIndex > -1 Then
-            strati.PlayerChosen = VisitorStatsGrid.Item(1, eventArgs.RowIndex).Value
+            cdz.PlayerChosen = VisitorStatsGrid.Item(1, eventArgs.RowIndex).Value
         End If
     End Sub
 
     ''' <summary>
-    ''' Finds which of the ten substitution slots was clicked, matching either its Out or In box. If
-    ''' nothing matches, Found stays 0.
+    ''' Finds which of the ten coach-board slots was clicked, matching either its photo or its name
+    ''' label, and moves the chosen player there. If nothing matches, Found stays 0.
     ''' </summary>
     Private Sub Handles_cboSub0Out_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim Found As Short
@@ -663,14 +663,14 @@ Partial Public Class frmGameScreen
 
         Found = 0
         For N = 1 To 10
-            If cboSub0Out(N).Name = eventSender.name Or cboSub0In(N).Name = eventSender.name Then
+            If cec(N).Name = eventSender.name Or ced(N).Name = eventSender.name Then
                 Found = N
             End If
         Next N
 
         ' The sub page is refreshed only after a player has been picked from one of the grids.
-        If strati.PlayerChosen > 0 Then
-            RefreshSubPage(Found)
+        If cdz.PlayerChosen > 0 Then
+            ReplacePlayer(Found)
         End If
     End Sub
 

@@ -310,29 +310,29 @@ Partial Public Class frmGameScreen
     ''' A String field starts as Nothing. In Visual Basic, Nothing compares equal to "" with =, but
     ''' calling a member such as Length on it throws.
     ''' </summary>
-    Private cdr As String
+    Private m_bEndGame As String
     ''' <summary>
     ''' Short holds -32768 to 32767. Arithmetic that leaves this range cannot be stored here, so
     ''' wider counters need a different type.
     ''' </summary>
-    Private cds As Short
+    Private m_iTickerCount As Short
     ''' <summary>
     ''' Both Boolean flags start as False when the form is created.
     ''' </summary>
     Private cdt As Boolean
-    Private cdu As Short
-    Private cdv As Short
-    Private cdw As Boolean
+    Private m_bWithinMS As Short
+    Private m_bWithinHalfSecs As Short
+    Private TempPaused As Boolean
     ''' <summary>
     ''' A bound of 5 gives six elements, indices 0 through 5, all starting at 0. A loop written as
     ''' For i = 0 To 5 covers every slot; UBound returns 5, not 6.
     ''' </summary>
-    Private cdx(5) As Short
+    Private HomeLineups(5) As Short
     ''' <summary>
     ''' This array has the same six-slot shape as cdx, indices 0 to 5, so the two can be walked with
     ''' the same index.
     ''' </summary>
-    Private cdy(5) As Short
+    Private AwayLineups(5) As Short
     ''' <summary>
     ''' Both start at 0 until assigned.
     ''' </summary>
@@ -353,19 +353,19 @@ Partial Public Class frmGameScreen
     ''' These lists are created with the form, so they start empty rather than Nothing. Count is 0
     ''' and For Each runs zero times.
     ''' </summary>
-    Private ceg As New System.Collections.ArrayList()
+    Private cmbAwayPossibilities As New System.Collections.ArrayList()
     ''' <summary>
     ''' ArrayList stores Object. Items must be cast back to their type on read, and a wrong cast
     ''' fails at run time, not at compile time.
     ''' </summary>
-    Private ceh As New System.Collections.ArrayList()
+    Private cmbHomePossibilities As New System.Collections.ArrayList()
     ''' <summary>
     ''' ArrayList accepts duplicates and Nothing. Any rule about unique or non-empty entries has to
     ''' be enforced by the code that adds items.
     ''' </summary>
-    Private cei As New System.Collections.ArrayList()
+    Private cmbOffSet0Possibilities As New System.Collections.ArrayList()
     ''' <summary>
     ''' Remove takes out only the first matching entry, so duplicates survive a single Remove call.
     ''' </summary>
-    Private B70AA As New System.Collections.ArrayList()
+    Private cmbOffSet1Possibilities As New System.Collections.ArrayList()
 End Class
