@@ -52,7 +52,7 @@ Partial Public Class CGameEngine
 	End Property
 	Private ReadOnly Property MyCurrentStarPlayers As g_UPlayerBox(,)
 	    Get
-	        Return B6AAA
+	        Return gux
 	    End Get
 	End Property
 	Private ReadOnly Property MyState As g_UGameStatus
@@ -62,7 +62,7 @@ Partial Public Class CGameEngine
 	End Property
 	Private ReadOnly Property MyCurrentStarStats As g_UPlayerGameLog(,)
 	    Get
-	        Return C6AA1
+	        Return gvb
 	    End Get
 	End Property
 	Private ReadOnly Property MyPlayType As g_UGame

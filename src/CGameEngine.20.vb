@@ -218,12 +218,10 @@ Partial Public Class CGameEngine
                 End If
 
             Next
-            .HomeStatsGrid.Columns(1).Width = 0
             .HomeStatsGrid.Columns(1).Visible = False
             ' Column 18 gets a width in the loop above and is then hidden here, so this loop must
             ' run after it.
             For J = 18 To 24
-                .HomeStatsGrid.Columns(J).Width = 0
                 .HomeStatsGrid.Columns(J).Visible = False
             Next
             .HomeStatsGrid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -242,10 +240,8 @@ Partial Public Class CGameEngine
                     .AwayStatsGrid.Columns(J).Width = 35
                 End If
             Next
-            .AwayStatsGrid.Columns(1).Width = 0
             .AwayStatsGrid.Columns(1).Visible = False
             For J = 18 To 24
-                .AwayStatsGrid.Columns(J).Width = 0
                 .AwayStatsGrid.Columns(J).Visible = False
             Next
             .AwayStatsGrid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
