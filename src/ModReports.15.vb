@@ -21,19 +21,19 @@ Partial Module modReports
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "  <tr>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
-		PrintLine(4, "    <td align=center bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " width=""200"" height=""12"">")
+		PrintLine(4, "    <td align=center bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " width=""200"" height=""12"">")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "      <div align=""left""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">Name</font></b></font></div>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "    </td>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
-		PrintLine(4, "    <td align=center height=""2"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " width=""185"">")
+		PrintLine(4, "    <td align=center height=""2"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " width=""185"">")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "      <div align=""left""><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">Injury</font></b></font></div>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "    </td>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
-		PrintLine(4, "    <td align=center height=""2"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " width=""60"">")
+		PrintLine(4, "    <td align=center height=""2"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " width=""60"">")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "      <div align=""left""><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">Duration</font></b></font></div>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
@@ -123,7 +123,7 @@ Partial Module modReports
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "  <tr>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
-		PrintLine(4, "    <td align=center bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " width=""100"">")
+		PrintLine(4, "    <td align=center bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " width=""100"">")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "      <div align=""center""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">Year")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
@@ -131,9 +131,9 @@ Partial Module modReports
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "    </td>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
-		PrintLine(4, "    <td align=center bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " width=""100""><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">Round</font></b></font></td>")
+		PrintLine(4, "    <td align=center bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " width=""100""><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">Round</font></b></font></td>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
-		PrintLine(4, "    <td align=center bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " width=""150"">")
+		PrintLine(4, "    <td align=center bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " width=""150"">")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'
 		PrintLine(4, "      <div align=""left""><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">Team</font></b></font></div>")
 		'UPGRADE_WARNING: VBRUN.FileSystem.PrintLine has a new behavior. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="C7B2F3D9-8854-476D-BFA2-31EC91BA58C9"'

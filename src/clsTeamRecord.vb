@@ -16,12 +16,12 @@ Public Class clsTeamRecord
     ''' directly. Every slot from 0 to 30 must therefore exist before they are called, or they throw
     ''' NullReferenceException.
     ''' </summary>
-    Default Public Property Records(ByVal iIndex As Short) As clsTeamRecordInd
+    Default Public Property Item(ByVal iIndex As Short) As clsTeamRecordInd
         Get
             If AllTimeRecord(iIndex) Is Nothing Then
                 AllTimeRecord(iIndex) = New clsTeamRecordInd
             End If
-            Records = AllTimeRecord(iIndex)
+            Item = AllTimeRecord(iIndex)
         End Get
         Set(ByVal Value As clsTeamRecordInd)
             AllTimeRecord(iIndex) = Value

@@ -67,7 +67,7 @@ Partial Module modReports
 		PrintLine(4, "          <td height=""35""><font size=""5""><b><font face=""Verdana"" color=""#000000"">" & TeamList.Item(iTeam).GetCityName & " " & TeamList.Item(iTeam).GetTeamName & " (" & TeamList.Item(iTeam).Wins & "-" & TeamList.Item(iTeam).Losses & ")</font></b></td>")
 		PrintLine(4, "        </tr>")
 		'UPGRADE_WARNING: String concatenation is non-performant Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="820424AF-7F1E-48C0-90A1-B235993A3C35"'
-		PrintLine(4, "        <tr bgcolor=" & ColorToHTMLHex(CInt(TeamList.Item(iTeam).PrimeColor)) & ">")
+		PrintLine(4, "        <tr bgcolor=" & ColorToHex(CInt(TeamList.Item(iTeam).PrimeColor)) & ">")
 		PrintLine(4, "          <td height=""15"">&nbsp;</td>")
 		PrintLine(4, "        </tr>")
 		PrintLine(4, "        <tr>")

@@ -113,10 +113,10 @@ Partial Module modReports
             PrintLine(4, "          <td height=""35""><font size=""5""><b><font face=""Verdana"" color=""#000000"">#" & PlayerList.Item(i).JerseyNum & " " & PlayerList.Item(i).GetFirstName & " " & PlayerList.Item(i).GetLastName & " - " & ConvertPosition(PlayerList.Item(i).Position) & "</font></b></td>")
             PrintLine(4, "        </tr>")
             ' Heading text on these coloured rows is always white, so a row without a team colour
-            ' gets black instead. HexIt's result goes into the attribute without quotes, so it
+            ' gets black instead. ColorToHex's result goes into the attribute without quotes, so it
             ' must contain no spaces.
             If x > 0 And x <= 48 Then
-                PrintLine(4, "        <tr bgcolor=" & HexIt(TeamList.Item(x).PrimeColor) & ">")
+                PrintLine(4, "        <tr bgcolor=" & ColorToHex(TeamList.Item(x).PrimeColor) & ">")
             Else 'This is for FAs, so they dont have a background color to it on their profile.
                 PrintLine(4, "        <tr bgcolor=""#000000"">")
             End If
@@ -210,7 +210,7 @@ Partial Module modReports
             'Start table with scouting report
             PrintLine(4, "<table border=0 style=""border-collapse: collapse"" bordercolor=""#111111"" cellpadding=""0"" cellspacing=""0"" width=675>")
             If x > 0 And x <= 48 Then
-                PrintLine(4, "  <tr bgcolor=" & HexIt(TeamList.Item(x).PrimeColor) & ">")
+                PrintLine(4, "  <tr bgcolor=" & ColorToHex(TeamList.Item(x).PrimeColor) & ">")
             Else
                 PrintLine(4, "  <tr bgcolor=""#000000"">")
             End If
@@ -269,7 +269,7 @@ Partial Module modReports
 
             PrintLine(4, "<table width=675 border=0 style=""border-collapse: collapse"" bordercolor=""#111111"" cellpadding=""0"" cellspacing=""0"">")
             If x > 0 And x <= 48 Then
-                PrintLine(4, "  <tr bgcolor=" & HexIt(TeamList.Item(x).PrimeColor) & ">")
+                PrintLine(4, "  <tr bgcolor=" & ColorToHex(TeamList.Item(x).PrimeColor) & ">")
             Else
                 PrintLine(4, "  <tr bgcolor=""#000000"">")
             End If
@@ -342,7 +342,7 @@ Partial Module modReports
             'Start table with awards
             PrintLine(4, "<table border=0 style=""border-collapse: collapse"" bordercolor=""#111111"" cellpadding=""0"" cellspacing=""0"" width=675>")
             If x > 0 And x <= 48 Then
-                PrintLine(4, "  <tr bgcolor=" & HexIt(TeamList.Item(x).PrimeColor) & ">")
+                PrintLine(4, "  <tr bgcolor=" & ColorToHex(TeamList.Item(x).PrimeColor) & ">")
             Else
                 PrintLine(4, "  <tr bgcolor=""#000000"">")
             End If
@@ -389,7 +389,7 @@ Partial Module modReports
             PrintLine(4, "<table width=""795"" border=""0"">")
 
             If x > 0 And x <= 48 Then
-                PrintLine(4, "  <tr bgcolor=" & HexIt(TeamList.Item(x).PrimeColor) & ">")
+                PrintLine(4, "  <tr bgcolor=" & ColorToHex(TeamList.Item(x).PrimeColor) & ">")
             Else 'This is for FAs, so they dont have a background color to it on their profile.
                 PrintLine(4, "  <tr bgcolor=""#000000"">")
             End If
@@ -711,7 +711,7 @@ Partial Module modReports
             'Start table with playoff career stats
             PrintLine(4, "<table width=""795"" border=""0"">")
             If x > 0 And x <= 48 Then
-                PrintLine(4, "  <tr bgcolor=" & HexIt(TeamList.Item(x).PrimeColor) & ">")
+                PrintLine(4, "  <tr bgcolor=" & ColorToHex(TeamList.Item(x).PrimeColor) & ">")
             Else
                 PrintLine(4, "  <tr bgcolor=""#000000"">")
             End If

@@ -14,9 +14,9 @@ Partial Module modReports
         'Start of Depth Chart
         PrintLine(4, "<table width=545 border=0 style=""border-collapse: collapse"" bordercolor=""#111111"" cellpadding=""0"" cellspacing=""0"" height=""68"">")
         PrintLine(4, "  <tr>")
-        ' colspan 7 spans all seven data columns. HTMLColor turns the team's primary colour into
+        ' colspan 7 spans all seven data columns. ColorToHex turns the team's primary colour into
         ' the value written for the bgcolor attribute, and the heading text is white over it.
-        PrintLine(4, "    <td align=center height=""20"" bgcolor=" & HTMLColor(TeamList.Item(iTeam).PrimeColor) & " colspan=""7"">")
+        PrintLine(4, "    <td align=center height=""20"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " colspan=""7"">")
         PrintLine(4, "      <div align=""left""><font size=""2""><b> <font face=""Verdana"" color=""#FFFFFF"">Starting Lineup</font></b></font></div>")
         PrintLine(4, "    </td>")
         PrintLine(4, "  </tr>")
@@ -111,7 +111,7 @@ Partial Module modReports
         PrintLine(4, "    <td align=center width=70 height=""25"">&nbsp;</td>")
         PrintLine(4, "    <td align=center width=70 height=""25"">&nbsp;</td>")
         PrintLine(4, "  </tr>")
-        PrintLine(4, "  <tr bgcolor=" & HTMLColor(TeamList.Item(iTeam).PrimeColor) & " >")
+        PrintLine(4, "  <tr bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " >")
         PrintLine(4, "    <td align=""left"" width=""545"" height=""20"" colspan=""7""> <font size=""2""><b><font face=""Verdana"" color=""#FFFFFF"">Bench Depth Chart</font></b></font></td>")
         PrintLine(4, "  </tr>")
         PrintLine(4, "  <tr>")

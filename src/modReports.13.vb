@@ -41,8 +41,8 @@ Partial Module modReports
         ' Print the team information title in a td with colspan 4
         PrintLine(4, "  <tr>")
         ' colspan 4 stretches the title across both label and value pairs. The background is the
-        ' team's primary colour, converted by hez.
-        PrintLine(4, "    <td align=center bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " colspan=""4"" width=""125"">")
+        ' team's primary colour, converted by ColorToHex.
+        PrintLine(4, "    <td align=center bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " colspan=""4"" width=""125"">")
         PrintLine(4, "      <div align=""left""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">Team Information </font></b></font></div>")
         PrintLine(4, "    </td>")
         PrintLine(4, "  </tr>")

@@ -45,7 +45,7 @@ Partial Module modReports
         PrintLine(iFile, "<table width=675 border=0 style=""border-collapse: collapse"" bordercolor=""#111111"" cellpadding=""0"" cellspacing=""0"" height=""68"">")
         ' Header rows use the team's primary colour as background with white text. The same header
         ' colour is written for all three tables on the page.
-        PrintLine(iFile, "  <tr bgcolor=" & GetHexColor(TeamList.Item(iTeam).PrimeColor) & ">")
+        PrintLine(iFile, "  <tr bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(iFile, "   <td align=center width=40 height=""1""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">Num</font></b></font></td>")
         PrintLine(iFile, "   <td align=""left"" width=""150"" height=""1""> <font face=""Verdana"" size=""1"" color=""#FFFFFF""><b>Player</b></font></td>")
         PrintLine(iFile, "    <td align=center width=25 height=""1""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">Pos</font></b></font></td>")
@@ -135,7 +135,7 @@ Partial Module modReports
         ' The coaching table is 675 wide, like the roster, and has twelve columns. Every row
         ' written under this header, including the empty one, must supply twelve cells.
         PrintLine(iFile, "<table width=675 border=0 style=""border-collapse: collapse"" bordercolor=""#111111"" cellpadding=""0"" cellspacing=""0"" height=""24"">")
-        PrintLine(iFile, "  <tr bgcolor=" & GetHexColor(TeamList.Item(iTeam).PrimeColor) & ">")
+        PrintLine(iFile, "  <tr bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(iFile, "    <td align=center width=150 height=""1"">")
         PrintLine(iFile, "      <div align=""left""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">Head Coach </font></b></font></div>")
         PrintLine(iFile, "    </td>")
@@ -286,7 +286,7 @@ Partial Module modReports
         ' The assistant table is narrower (560) and has no Record column, so each of its rows has
         ' eleven cells rather than twelve.
         PrintLine(iFile, "<table width=560 border=0 style=""border-collapse: collapse"" bordercolor=""#111111"" cellpadding=""0"" cellspacing=""0"" height=""24"">")
-        PrintLine(iFile, "  <tr bgcolor=" & GetHexColor(TeamList.Item(iTeam).PrimeColor) & ">")
+        PrintLine(iFile, "  <tr bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(iFile, "    <td align=center width=150 height=""2"">")
         PrintLine(iFile, "      <div align=""left""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">Assistant Coaches </font></b></font></div>")
         PrintLine(iFile, "    </td>")

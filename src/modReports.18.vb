@@ -19,34 +19,34 @@ Partial Module modReports
 		PrintLine(4, "  <tr>")
 		
 		' The header cells must stay in the same order as the data cells below, 16 columns in all.
-		' Every header cell uses the team's PrimeColor through hez as its background.
-		PrintLine(4, "    <td align=center height=""1"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " width=45><font size=""1""><b>")
+		' Every header cell uses the team's PrimeColor through ColorToHex as its background.
+		PrintLine(4, "    <td align=center height=""1"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " width=45><font size=""1""><b>")
 		PrintLine(4, "      <font face=""Verdana"" color=""#FFFFFF"">Pos</font></b></font></td>")
-		PrintLine(4, "    <td align=""left"" width=""160"" height=""1"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "> <font face=""Verdana"" size=""1"" color=""#FFFFFF""><b>Player</b></font></td>")
-		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
+		PrintLine(4, "    <td align=""left"" width=""160"" height=""1"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "> <font face=""Verdana"" size=""1"" color=""#FFFFFF""><b>Player</b></font></td>")
+		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
 		PrintLine(4, "      <font face=""Verdana"" color=""#FFFFFF"">GP</font></b></font></td>")
-		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
+		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
 		PrintLine(4, "      <font face=""Verdana"" color=""#FFFFFF"">GS</font></b></font></td>")
-		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
+		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
 		PrintLine(4, "      <font face=""Verdana"" color=""#FFFFFF"">MPG</font></b></font></td>")
-		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
+		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
 		PrintLine(4, "      <font face=""Verdana"" color=""#FFFFFF"">PPG</font></b></font></td>")
-		PrintLine(4, "    <td width=40 height=""1"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & ">")
+		PrintLine(4, "    <td width=40 height=""1"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
 		PrintLine(4, "      <div align=""center""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">APG</font></b></font></div>")
 		PrintLine(4, "    </td>")
 		
-		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
+		PrintLine(4, "    <td align=center width=40 height=""1"" bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b>")
 		PrintLine(4, "      <font face=""Verdana"" color=""#FFFFFF"">OR</font></b></font></td>")
-		PrintLine(4, "    <td align=center width=40 bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">RPG</font></b></font></td>")
+		PrintLine(4, "    <td align=center width=40 bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">RPG</font></b></font></td>")
 		
-		PrintLine(4, "    <td align=center width=40 bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">SPG</font></b></font></td>")
+		PrintLine(4, "    <td align=center width=40 bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">SPG</font></b></font></td>")
 		
-		PrintLine(4, "    <td align=center width=40 bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">BPG</font></b></font></td>")
-		PrintLine(4, "    <td align=center width=40 bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">TPG</font></b></font></td>")
-		PrintLine(4, "    <td align=center bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & " width=40><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">PF</font></b></font></td>")
-		PrintLine(4, "    <td align=center width=50 bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">FG%</font></b></font></td>")
-		PrintLine(4, "    <td align=center width=50 bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">FT%</font></b></font></td>")
-		PrintLine(4, "    <td align=center width=50 bgcolor=" & hez(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">3P%</font></b></font></td>")
+		PrintLine(4, "    <td align=center width=40 bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">BPG</font></b></font></td>")
+		PrintLine(4, "    <td align=center width=40 bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">TPG</font></b></font></td>")
+		PrintLine(4, "    <td align=center bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " width=40><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">PF</font></b></font></td>")
+		PrintLine(4, "    <td align=center width=50 bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">FG%</font></b></font></td>")
+		PrintLine(4, "    <td align=center width=50 bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">FT%</font></b></font></td>")
+		PrintLine(4, "    <td align=center width=50 bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & "><font size=""1""><b><font face=""Verdana"" color=""#FFFFFF"">3P%</font></b></font></td>")
 		
 		PrintLine(4, "  </tr>")
 		For e = 1 To TeamList.Item(iTeam).NumPlayers

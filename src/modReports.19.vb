@@ -9,7 +9,7 @@ Partial Module modReports
         PrintLine(4, "  <tr>")
         ' The header cell spans four columns because each data row below holds two label and value
         ' pairs side by side.
-        PrintLine(4, "    <td align=center bgcolor=" & hez(CInt(TeamList.Item(iTeam).PrimeColor)) & " colspan=""4"" width=""150"">")
+        PrintLine(4, "    <td align=center bgcolor=" & ColorToHex(CInt(TeamList.Item(iTeam).PrimeColor)) & " colspan=""4"" width=""150"">")
         PrintLine(4, "      <div align=""left""><font size=""1""><b> <font face=""Verdana"" color=""#FFFFFF"">Team Statistics </font></b></font></div>")
         PrintLine(4, "    </td>")
         PrintLine(4, "  </tr>")

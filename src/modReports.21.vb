@@ -67,7 +67,7 @@ Partial Module modReports
         ' page goes stale until it is written again.
         PrintLine(FileNumber, "          <td height=""35""><font size=""5""><b><font face=""Verdana"" color=""#000000"">" & TeamList.Item(iTeam).GetCityName() & " " & TeamList.Item(iTeam).GetTeamName() & " (" & TeamList.Item(iTeam).Wins & "-" & TeamList.Item(iTeam).Losses & ")" & "</font></b></td>")
         PrintLine(FileNumber, "        </tr>")
-        PrintLine(FileNumber, "        <tr bgcolor=" & Web(TeamList.Item(iTeam).PrimeColor) & ">")
+        PrintLine(FileNumber, "        <tr bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(FileNumber, "          <td height=""15"">&nbsp;</td>")
         PrintLine(FileNumber, "        </tr>")
         PrintLine(FileNumber, "        <tr>")

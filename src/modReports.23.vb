@@ -82,22 +82,22 @@ Partial Module modReports
         PrintLine(4, "        <TR>")
         ' The header cells use the team's primary color behind white text. The three leader
         ' headers span two columns each, one for the player name and one for the value.
-        PrintLine(4, "          <TD align=""left"" width=""74"" bgColor=" & mod_HexColor(TeamList.Item(iTeam).PrimeColor) & ">")
+        PrintLine(4, "          <TD align=""left"" width=""74"" bgColor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(4, "          <b><font face=""Verdana"" size=""1"" color=""#FFFFFF"">Date</font></b></TD>")
 
-        PrintLine(4, "          <TD align=""left"" width=""180"" bgColor=" & mod_HexColor(TeamList.Item(iTeam).PrimeColor) & ">")
+        PrintLine(4, "          <TD align=""left"" width=""180"" bgColor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(4, "          <b><font face=""Verdana"" size=""1"" color=""#FFFFFF"">Game</font></b></TD>")
 
-        PrintLine(4, "          <TD align=center width=""63"" bgColor=" & mod_HexColor(TeamList.Item(iTeam).PrimeColor) & ">")
+        PrintLine(4, "          <TD align=center width=""63"" bgColor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(4, "          <b><font face=""Verdana"" size=""1"" color=""#FFFFFF"">Result</font></b></TD>")
 
-        PrintLine(4, "          <TD align=center width=""153"" bgColor=" & mod_HexColor(TeamList.Item(iTeam).PrimeColor) & " colspan=""2"">")
+        PrintLine(4, "          <TD align=center width=""153"" bgColor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " colspan=""2"">")
         PrintLine(4, "          <p align=""left""><b><font face=""Verdana"" size=""1"" color=""#FFFFFF"">")
         PrintLine(4, "          High Points</font></b></TD>")
-        PrintLine(4, "          <TD align=center width=""176"" bgColor=" & mod_HexColor(TeamList.Item(iTeam).PrimeColor) & " colspan=""2"">")
+        PrintLine(4, "          <TD align=center width=""176"" bgColor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " colspan=""2"">")
         PrintLine(4, "          <p align=""left""><b><font face=""Verdana"" size=""1"" color=""#FFFFFF"">")
         PrintLine(4, "          High Rebounds</font></b></TD>")
-        PrintLine(4, "          <TD align=center width=""149"" bgColor=" & mod_HexColor(TeamList.Item(iTeam).PrimeColor) & " colspan=""2"">")
+        PrintLine(4, "          <TD align=center width=""149"" bgColor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & " colspan=""2"">")
         PrintLine(4, "          <p align=""left""><b><font face=""Verdana"" size=""1"" color=""#FFFFFF"">High")
         PrintLine(4, "          Assists</font></b></TD>")
         PrintLine(4, "          </TR>")

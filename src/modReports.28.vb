@@ -113,54 +113,54 @@ Partial Module modReports
 			' previous start plus the previous size, covering slots 1 to NumTeams with no gap or
 			' overlap. A team count not listed here leaves the teams in loading order.
 			If League.NumTeams = 32 Then
-				SortDivision(4, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(4, 5, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(4, 9, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(4, 13, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(4, 17, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(4, 21, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(4, 25, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(4, 29, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(4, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(4, 5, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(4, 9, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(4, 13, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(4, 17, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(4, 21, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(4, 25, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(4, 29, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			ElseIf League.NumTeams = 30 Then 
-				SortDivision(5, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(5, 6, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(5, 11, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(5, 16, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(5, 21, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(5, 26, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 6, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 11, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 16, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 21, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 26, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			ElseIf League.NumTeams = 29 Then 
 				' This layout is 7, 8, 7 and 7 teams, which adds up to 29.
-				SortDivision(7, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(8, 8, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(7, 16, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(7, 23, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(7, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(8, 8, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(7, 16, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(7, 23, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			ElseIf League.NumTeams = 27 Then 
 				' Here the third division has 6 teams, so the last one starts at slot 21, not 22.
-				SortDivision(7, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(7, 8, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 15, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(7, 21, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(7, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(7, 8, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 15, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(7, 21, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			ElseIf League.NumTeams = 25 Then 
-				SortDivision(6, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 7, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 13, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(7, 19, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 7, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 13, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(7, 19, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			ElseIf League.NumTeams = 23 Then 
-				SortDivision(5, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 6, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 12, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 18, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 6, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 12, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 18, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			ElseIf League.NumTeams = 22 Then 
-				SortDivision(5, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 6, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(5, 12, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 17, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 6, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(5, 12, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 17, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			ElseIf League.NumTeams = 16 Then 
-				SortDivision(8, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(8, 9, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(8, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(8, 9, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			ElseIf League.NumTeams = 12 Then 
-				SortDivision(6, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-				SortDivision(6, 7, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 1, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+				SortStandings(6, 7, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			End If
 			' Names and wins are read through intTeamID after sorting, so each row shows the team
 			' the sort put in that position.
@@ -177,8 +177,8 @@ Partial Module modReports
 				intWinPct(t) = TeamList.Item(t).WinPct
 			Next t
 			' Two divisions of 6 from slot 33 rank slots 33 to 44 only.
-			SortDivision(6, 33, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
-			SortDivision(6, 39, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+			SortStandings(6, 33, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+			SortStandings(6, 39, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			For t = 33 To 48
 				sCity(t) = TeamList.Item(intTeamID(t)).GetCityName
 				sTeam(t) = TeamList.Item(intTeamID(t)).GetTeamName()
@@ -200,7 +200,7 @@ Partial Module modReports
 					intWinPct(t) = 0
 				End If
 			Next t
-			SortDivision(8, 49 + (iLeague - 3) * 8, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
+			SortStandings(8, 49 + (iLeague - 3) * 8, sCity, sTeam, intTeamID, intWins, intLosses, intWinPct, sConfName, sDivisionName, varGB)
 			' The sort ranked by division record, but the wins shown are reloaded as overall wins
 			' through the sorted team IDs. Losses and percentage stay as the sort left them.
 			For t = 49 + (iLeague - 3) * 8 To 49 + (iLeague - 3) * 8 + 7

@@ -60,7 +60,7 @@ Partial Module modReports
         ' The record shows wins then losses, e.g. 9 wins and 7 losses gives "(9-7)".
         PrintLine(inum, "          <td height=""35""><font size=""5""><b><font face=""Verdana"" color=""#000000"">" & TeamList.Item((iTeam)).GetCityName & " " & TeamList.Item((iTeam)).GetTeamName() & " (" & TeamList.Item((iTeam)).Wins & "-" & TeamList.Item((iTeam)).Losses & ")</font></b></td>")
         PrintLine(inum, "        </tr>")
-        PrintLine(inum, "        <tr bgcolor=" & ColorToHtml(TeamList.Item((iTeam)).PrimeColor) & ">")
+        PrintLine(inum, "        <tr bgcolor=" & ColorToHex(TeamList.Item((iTeam)).PrimeColor) & ">")
         PrintLine(inum, "          <td height=""15"">&nbsp;</td>")
         PrintLine(inum, "        </tr>")
         PrintLine(inum, "        <tr>")

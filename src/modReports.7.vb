@@ -65,7 +65,7 @@ Partial Module modReports
         PrintLine(4, "          <td height=""35""><font size=""5""><b><font face=""Verdana"" color=""#000000"">" & TeamList.Item(iTeam).GetCityName & " " & TeamList.Item(iTeam).GetTeamName & " (" & CStr(TeamList.Item(iTeam).Wins) & "-" & CStr(TeamList.Item(iTeam).Losses) & ")</font></b></td>")
 		PrintLine(4, "        </tr>")
 		' The hex colour is written without quotes as the bgcolor attribute value.
-		PrintLine(4, "        <tr bgcolor=" & RGBtoHEX(TeamList.Item(iTeam).PrimeColor) & ">")
+		PrintLine(4, "        <tr bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
 		PrintLine(4, "          <td height=""15"">&nbsp;</td>")
 		PrintLine(4, "        </tr>")
 		PrintLine(4, "        <tr>")

@@ -68,8 +68,8 @@ Partial Module modReports
         PrintLine(4, "        <tr>")
         PrintLine(4, "          <td height=""35""><font size=""5""><b><font face=""Verdana"" color=""#000000"">" & TeamList.Item(iTeam).GetCityName & " " & TeamList.Item(iTeam).GetTeamName & " (" & TeamList.Item(iTeam).Wins & "-" & TeamList.Item(iTeam).Losses & ")</font></b></td>")
         PrintLine(4, "        </tr>")
-        ' Color2HEX's result is inserted without quotes around the attribute value.
-        PrintLine(4, "        <tr bgcolor=" & Color2HEX(TeamList.Item(iTeam).PrimeColor) & ">")
+        ' ColorToHex's result is inserted without quotes around the attribute value.
+        PrintLine(4, "        <tr bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(4, "          <td height=""15"">&nbsp;</td>")
         PrintLine(4, "        </tr>")
         PrintLine(4, "        <tr>")

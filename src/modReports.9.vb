@@ -57,7 +57,7 @@ Partial Module modReports
         ' Shows the record as wins-losses, e.g. 10 wins and 5 losses gives "(10-5)".
         PrintLine(4, "          <td height=""35""><font size=""5""><b><font face=""Verdana"" color=""#000000"">" & TeamList.Item(iTeam).GetCityName & " " & TeamList.Item(iTeam).GetTeamName & " (" & TeamList.Item(iTeam).Wins & "-" & TeamList.Item(iTeam).Losses & ")</font></b></td>")
         PrintLine(4, "        </tr>")
-        PrintLine(4, "        <tr bgcolor=" & GetColor(TeamList.Item(iTeam).PrimeColor) & ">")
+        PrintLine(4, "        <tr bgcolor=" & ColorToHex(TeamList.Item(iTeam).PrimeColor) & ">")
         PrintLine(4, "          <td height=""15"">&nbsp;</td>")
         PrintLine(4, "        </tr>")
         PrintLine(4, "        <tr>")
