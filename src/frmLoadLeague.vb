@@ -8,7 +8,7 @@ Public Class frmLoadLeague
     Private Sub butContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butContinue.Click
         ' The demo refuses multiplayer leagues and any league whose SeasonID is not 2010.
         If (IsDemo = True) Then
-            If League.IsMPLeague() Then
+            If League.IsMPLeague Then
                 MsgBox("Multiplayer Leagues cannot be loaded with the demo version")
                 Exit Sub
             ElseIf League.SeasonID <> 2010 Then
@@ -19,7 +19,7 @@ Public Class frmLoadLeague
         ' SelectedValue is a NonPlayerID above zero, or 0 for the Commissioner's Office; anything
         ' else is rejected. The ID is used directly as the NonPlayerList key.
         If (cmbUsers.SelectedValue > 0) Then
-            If (League.IsMPLeague() = False) Then
+            If (League.IsMPLeague = False) Then
                 ' A manager with no team (TeamID of zero or less) loads as TeamLoaded -1.
                 If (NonPlayerList.Item(cmbUsers.SelectedValue).TeamID > 0) Then
                     League.TeamLoaded = NonPlayerList.Item(cmbUsers.SelectedValue).TeamID
@@ -40,7 +40,7 @@ Public Class frmLoadLeague
                 MsgBox("The password entered is incorrect!")
             End If
         ElseIf (cmbUsers.SelectedValue = 0) Then
-            If (League.IsMPLeague() = False) Then
+            If (League.IsMPLeague = False) Then
                 ' TeamLoaded 0 marks the Commissioner's Office.
                 League.TeamLoaded = 0
                 frmTopBar.LoadUser()

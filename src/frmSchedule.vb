@@ -447,7 +447,7 @@ Public Class frmSchedule
 
                                 ' Before day 134, both records show (0-0) instead of Wins and
                                 ' Losses.
-                                If League.GameDate() < 134 Then labNextHomeRec.Text = "(0-0)" Else labNextHomeRec.Text = "(" & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Home).Wins & "-" & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Home).Losses & ")"
+                                If League.GameDate < 134 Then labNextHomeRec.Text = "(0-0)" Else labNextHomeRec.Text = "(" & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Home).Wins & "-" & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Home).Losses & ")"
 
                                 If fileExists(League.GetLogoPath & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Visitor).GetLogoPath) Then
                                     imgNextAway.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Visitor).GetLogoPath)
@@ -455,7 +455,7 @@ Public Class frmSchedule
                                     imgNextAway.Image = Nothing
                                 End If
                                 labNextAway.Text = TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Visitor).GetCityName
-                                If League.GameDate() < 134 Then labNextAwayRec.Text = "(0-0)" Else labNextAwayRec.Text = "(" & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Visitor).Wins & "-" & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Visitor).Losses & ")"
+                                If League.GameDate < 134 Then labNextAwayRec.Text = "(0-0)" Else labNextAwayRec.Text = "(" & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Visitor).Wins & "-" & TeamList.Item(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).Visitor).Losses & ")"
                                 labDate.Text = ConvertDate(ScheduleList(ScheduleGrid.Item(5, index - 1).Value).Item(x).GameDate)
                                 Found = True
                             End If
@@ -579,8 +579,8 @@ Public Class frmSchedule
 
         ' Only games dated before the current GameDate open a box score. Once GameDate reaches
         ' 134, games before day 134 are refused as summer league.
-        If League.GameDate() > lName Then
-            If League.GameDate() >= 134 And lName < 134 Then
+        If League.GameDate > lName Then
+            If League.GameDate >= 134 And lName < 134 Then
                 MsgBox("Box scores for the summer league games are no longer available")
             Else
                 ' The popup is shown and painted through DoEvents before ShowBox runs, so the

@@ -284,7 +284,7 @@ Partial Module modGlobal
                                             End If
                                         End If
                                     End If
-                                ElseIf CollegeList.Item(.GetCollege).Prestige() >= 70 Then 'IN COLLEGE AT A BIG NAME SCHOOL
+                                ElseIf CollegeList.Item(.GetCollege).Prestige >= 70 Then 'IN COLLEGE AT A BIG NAME SCHOOL
                                     If iInCred >= 2340 Then
                                         .SetScoutedCredits(5, 2)
                                     ElseIf iInCred < 2340 And iInCred >= 1950 Then
@@ -621,7 +621,7 @@ Partial Module modGlobal
                                             End If
                                         End If
                                     End If
-                                ElseIf CollegeList.Item(.GetCollege).Prestige() >= 70 Then 'IN COLLEGE AT A BIG NAME SCHOOL
+                                ElseIf CollegeList.Item(.GetCollege).Prestige >= 70 Then 'IN COLLEGE AT A BIG NAME SCHOOL
                                     If iInCred >= 2340 Then
                                         .SetScoutedCredits(5, 1)
                                     ElseIf iInCred < 2340 And iInCred >= 1950 Then

@@ -105,8 +105,8 @@ Partial Module modReports
         ' day starts with row 4 in gray.
         i = 1
         For g = Start To zMonth
-            For x = 1 To ScheduleList.Item(g).Count
-                cr = ScheduleList.Item(g).Item(x)
+            For x = 1 To ScheduleList(g).Count
+                cr = ScheduleList(g).Item(x)
                 ' A home score above zero is what marks a game as played. Unplayed games get no
                 ' leaders, no link and dash placeholders.
                 If cr.HomeScore > 0 Then

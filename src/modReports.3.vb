@@ -28,13 +28,13 @@ Partial Module modReports
         End If
         ' Dir with vbDirectory returns an empty string when the folder is missing. MkDir creates
         ' only the last folder, so <app>\saves\<save> must already exist.
-        Dim sTemp As String = Dir(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName & sPath, vbDirectory)
+        Dim sTemp As String = Dir(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & sPath, vbDirectory)
         If sTemp = "" Then
-            MkDir(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName & sPath)
+            MkDir(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & sPath)
         End If
 
         'open the html file
-        FileOpen(4, My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName & sPath & League.GetSaveName(iLeague) & "LeagueLeaders.html", OpenMode.Output)
+        FileOpen(4, My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & sPath & League.GetSaveName(iLeague) & "LeagueLeaders.html", OpenMode.Output)
 
         'now write it
 

@@ -383,7 +383,7 @@ Partial Module modReports
         PrintLine(5, "<br>")
 
         'START BOXSCORE
-        Call WriteBoxToHTML(GameDate, GameID, ii)
+        Call hex(GameDate, GameID, ii)
         'END BOXSCORE
 
         FileClose(5)
