@@ -6,11 +6,12 @@ Option Explicit On
 Module modEnums
 
     ''' <summary>
-    ''' League.FinanceModel: 1 is the limited finance model (frmCreate chkLimitedFinance), with no
-    ''' exceptions and no cap holds.
+    ''' League.FinanceModel: 0 (frmCreate chkFullFinance) is the model with Bird years and
+    ''' exceptions, where signings are not held to the cap (frmOtherDraft checks the cap only
+    ''' under model 1).
     ''' </summary>
     Public Enum enumFinanceModel As Short
-        Relaxed = 1
+        Relaxed = 0
     End Enum
 
     ''' <summary>

@@ -154,14 +154,14 @@ Partial Module modGlobal
         'clean up suggestions so that there are not too many outstanding suggestions
         For iCounter = 1 To SuggestionList.Count()
             ' TimeExpired counts up by iDays and is compared with Length for exact equality, so a
-            ' suggestion reaches gmw only when a step lands exactly on Length. With Length 10 and
+            ' suggestion reaches ApplySuggestion only when a step lands exactly on Length. With Length 10 and
             ' TimeExpired 8, a 2-day step reaches it. A 3-day step goes to 11, and from then on it
             ' never matches again.
             SuggestionList.Item(iCounter).TimeExpired = CShort(SuggestionList.Item(iCounter).TimeExpired + iDays)
             If SuggestionList.Item(iCounter).TimeExpired = SuggestionList.Item(iCounter).Length Then
-                ' gmw receives the suggestion's position in SuggestionList, not an ID. The loop's
+                ' ApplySuggestion receives the suggestion's position in SuggestionList, not an ID. The loop's
                 ' upper bound is read once, when the loop starts.
-                gmw(iCounter)
+                ApplySuggestion(iCounter)
             End If
         Next iCounter
 

@@ -144,7 +144,7 @@ Partial Module modProcesses
                                     CurTrans.SetAction(st)
                                     TransactionList.Add(CurTrans)
                                 Else
-                                    ' Dropping a year before FreeAgentCheck removes the option
+                                    ' Dropping a year before AIArchiveRelease removes the option
                                     ' year from the deal.
                                     .ContractYearsLeft = .ContractYearsLeft - 1
                                     .ContractYears = .ContractYears - 1
@@ -155,7 +155,7 @@ Partial Module modProcesses
                                     CurTrans.Season = League.SeasonID
                                     CurTrans.SetAction(st)
                                     TransactionList.Add(CurTrans)
-                                    FreeAgentCheck(.PlayerID)
+                                    AIArchiveRelease(.PlayerID)
                                 End If
                             Else
                                 .ContractYearsLeft = .ContractYearsLeft - 1
@@ -167,7 +167,7 @@ Partial Module modProcesses
                                 CurTrans.Season = League.SeasonID
                                 CurTrans.SetAction(st)
                                 TransactionList.Add(CurTrans)
-                                FreeAgentCheck(.PlayerID)
+                                AIArchiveRelease(.PlayerID)
                             End If
                         ElseIf .GetOptionType(1) = 1 Then
                             ' He opts in when salary meets his minimum and all three attitudes are
@@ -206,7 +206,7 @@ Partial Module modProcesses
                                         CurTrans.Season = League.SeasonID
                                         CurTrans.SetAction(st)
                                         TransactionList.Add(CurTrans)
-                                        FreeAgentCheck(.PlayerID)
+                                        AIArchiveRelease(.PlayerID)
                                     End If
                                 Else
                                     .ContractYearsLeft = .ContractYearsLeft - 1
@@ -218,7 +218,7 @@ Partial Module modProcesses
                                     CurTrans.Season = League.SeasonID
                                     CurTrans.SetAction(st)
                                     TransactionList.Add(CurTrans)
-                                    FreeAgentCheck(.PlayerID)
+                                    AIArchiveRelease(.PlayerID)
                                 End If
                             End If
                         ElseIf .GetOptionType(1) = 3 Then
@@ -233,7 +233,7 @@ Partial Module modProcesses
                                 CurTrans.Season = League.SeasonID
                                 CurTrans.SetAction(st)
                                 TransactionList.Add(CurTrans)
-                                FreeAgentCheck(.PlayerID)
+                                AIArchiveRelease(.PlayerID)
                             End If
                         End If
 
@@ -351,7 +351,7 @@ Partial Module modProcesses
                                     ' release, because the roster it indexes has just changed; the
                                     ' outer Do loop then re-scans, at most 20 times.
                                     v = TeamList.Item(u).NumPlayers
-                                    ReleasePlayer(.PlayerID)
+                                    ArchiveRelease(.PlayerID)
                                 End If
                             End With
                         Next
@@ -376,7 +376,7 @@ Partial Module modProcesses
                             End With
                         Next
 
-                        ReleasePlayer(t)
+                        ArchiveRelease(t)
                     Loop
                 End If
             Next

@@ -706,17 +706,17 @@ Partial Module modProcesses
 #End Region
 
     ''' <summary>
-    ''' Picks the offer routine by finance model. Model 0 uses the rookie-extension version and any
-    ''' other model uses the non-rookie one.
+    ''' Picks the offer routine by finance model. Model 0 uses hbk (Bird years and exceptions) and
+    ''' any other model uses CPUSignFreeAgents.
     ''' </summary>
     Public Sub AIFAOffers()
 
         'modified in v2040 to avoid repeating code
 
         If League.FinanceModel = 0 Then
-            AIFAOffersRookieExtension()
+            hbk()
         Else
-            AIFAOffersNonRookieExtension()
+            CPUSignFreeAgents()
         End If
 
 

@@ -203,10 +203,10 @@ Partial Module modProcesses
           ' highest-credit players are considered first.
           FAPlayer = PlayerList(FAList(faOrder(FA)).PlayerID)
 
-          ExTempBool = hbm(Team, FAPlayer.PlayerID)
+          ExTempBool = CanTeamAffordPlayer(Team, FAPlayer.PlayerID)
           ' And binds tighter than Or, so the first clause reads: (plays the weak position And
           ' outscores the current starter) Or has 1950+ credits. The remaining tests apply to both
-          ' cases: RFA period over, hbm True and no rights held. VB And and Or evaluate both
+          ' cases: RFA period over, CanTeamAffordPlayer True and no rights held. VB And and Or evaluate both
           ' sides, so GetScore runs for every player.
           If (FAPlayer.Position = weakPos(Team) And GetScore(FAPlayer.PlayerID) > weakScore(Team) Or FAPlayer.Credits >= 1950) And FAList(faOrder(FA)).RFADaysLeft = 0 And ExTempBool = True And FAPlayer.RightsHeld = 0 Then
 
@@ -219,7 +219,7 @@ Partial Module modProcesses
               FA = FAList.Count
             Else
               'Additional validation depending on credits and whether trying to retain
-              faRank = hbo(faOrder(FA), Team)
+              faRank = GetTeamRank(faOrder(FA), Team)
               ' The rank limit grows with GameDate. At GameDate 30 the limit is (30 - 25) * 2 =
               ' 10; at 25 or earlier it is 0 or below. Because And binds tighter than Or, a player
               ' whose last team is this one and who has 1950+ credits passes without the rank and
@@ -583,7 +583,7 @@ Partial Module modProcesses
         For FA = 1 To FAList.Count
           FAPlayer = PlayerList(FAList(faOrder(FA)).PlayerID)
 
-          ExTempBool = hbm(Team, FAPlayer.PlayerID)
+          ExTempBool = CanTeamAffordPlayer(Team, FAPlayer.PlayerID)
           ' Every player already holding an offer from this team, including one made in the first
           ' round, is counted toward the roster and his position.
           If FAList(faOrder(FA)).GetSalaryOffer(Team, 1) > 0 Then
@@ -591,7 +591,7 @@ Partial Module modProcesses
             rosterCount(Team) = rosterCount(Team) + 1
           ElseIf posCount(Team, FAPlayer.Position) < 2 And FAList(faOrder(FA)).RFADaysLeft = 0 And ExTempBool = True And FAPlayer.RightsHeld = 0 Then
             'Additional validation depending on credits and whether trying to retain
-            faRank = hbo(faOrder(FA), Team)
+            faRank = GetTeamRank(faOrder(FA), Team)
             ' This round uses a wider rank limit of (GameDate - 25) * 3 and a 630-credit floor,
             ' and looks only at positions with fewer than 2 players. Unlike the first round, a
             ' team may make several offers here.
@@ -908,7 +908,7 @@ Partial Module modProcesses
         For FA = 1 To FAList.Count
           FAPlayer = PlayerList(FAList(faOrder(FA)).PlayerID)
 
-          ExTempBool = hbm(Team, FAPlayer.PlayerID)
+          ExTempBool = CanTeamAffordPlayer(Team, FAPlayer.PlayerID)
           ' This round only re-signs a team's own free agents with at least minCredits; RightsHeld
           ' is not checked.
           If FAPlayer.LastTeamID = Team And FAPlayer.Credits >= minCredits And ExTempBool = True Then
@@ -920,7 +920,7 @@ Partial Module modProcesses
                    And FAList(faOrder(FA)).RFADaysLeft = 0 Then
 
               'Additional validation depending on credits and whether trying to retain
-              faRank = hbo(faOrder(FA), Team)
+              faRank = GetTeamRank(faOrder(FA), Team)
               ' The rank limit is (GameDate - 25) * 4. A restricted free agent still needs 1950+
               ' credits.
               If faRank <= (League.GameDate - 25) * 4 _
@@ -1204,13 +1204,13 @@ Partial Module modProcesses
         For FA = 1 To FAList.Count
           FAPlayer = PlayerList(FAList(faOrder(FA)).PlayerID)
 
-          ExTempBool = hbm(Team, FAPlayer.PlayerID)
+          ExTempBool = CanTeamAffordPlayer(Team, FAPlayer.PlayerID)
           If FAList(faOrder(FA)).GetSalaryOffer(Team, 1) > 0 Then
             posCount(Team, FAPlayer.Position) = posCount(Team, FAPlayer.Position) + 1
             rosterCount(Team) = rosterCount(Team) + 1
           ElseIf posCount(Team, FAPlayer.Position) < 3 And FAList(faOrder(FA)).RFADaysLeft = 0 And ExTempBool = True And FAPlayer.RightsHeld = 0 Then
             'Additional validation depending on credits and whether trying to retain
-            faRank = hbo(faOrder(FA), Team)
+            faRank = GetTeamRank(faOrder(FA), Team)
             ' The widest rank limit, (GameDate - 25) * 5, with a 370-credit floor and only
             ' positions with fewer than 3 players.
             If faRank <= (League.GameDate - 25) * 5 And FAPlayer.Credits >= 370 And (FAPlayer.IsRFA = False Or (FAPlayer.IsRFA = True And FAPlayer.LastTeamID <> Team) Or (FAPlayer.IsRFA = True And FAPlayer.LastTeamID = Team And FAPlayer.Credits >= 1950)) Then

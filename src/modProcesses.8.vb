@@ -218,8 +218,8 @@ Partial Module modProcesses
                     ThisPlayer = PlayerList.Item(FAList.Item(FAIDList(x)).PlayerID)
                     ' A player is a round-1 target when he plays the team's weakest position and
                     ' outscores that starter, or has at least 1950 Credits. In both cases he must
-                    ' also have RFADaysLeft of 0, CheckLastTeam True and RightsHeld of 0.
-                    GoodPlayer = CheckLastTeam(z, ThisPlayer.PlayerID)
+                    ' also have RFADaysLeft of 0, CanTeamAffordPlayer True and RightsHeld of 0.
+                    GoodPlayer = CanTeamAffordPlayer(z, ThisPlayer.PlayerID)
                     'we can use the held flag here 
                     If ((ThisPlayer.Position = BottomPlayerStars(z) And GetScore(ThisPlayer.PlayerID) > BottomPlayer(z)) Or ThisPlayer.Credits >= 1950) And FAList.Item(FAIDList(x)).RFADaysLeft = 0 And GoodPlayer = True And ThisPlayer.RightsHeld = 0 Then
 
@@ -233,11 +233,11 @@ Partial Module modProcesses
                             FreeAgentsFound(z) = FreeAgentsFound(z) + 1
                             x = FAList.Count
                         Else
-                            PlayerDayLeast = GetDaysToSecure(FAIDList(x), z)
+                            PlayerDayLeast = GetTeamRank(FAIDList(x), z)
                             ' The days allowance grows with GameDate and with each round:
                             ' (GameDate - 25) times 2, 3, 4 and 5 for rounds 1 to 4. At GameDate
                             ' 30 that is 10, 15, 20 and 25. At GameDate 25 or earlier it is 0 or
-                            ' negative. GetDaysToSecure is passed the FAList index, not the
+                            ' negative. GetTeamRank is passed the FAList index, not the
                             ' PlayerID. A team's own former player with Credits of at least 1950
                             ' skips the days test.
                             If (PlayerDayLeast <= (League.GameDate - 25) * 2 And ThisPlayer.Credits >= 930) Or (ThisPlayer.LastTeamID = z And ThisPlayer.Credits >= 1950) Then
@@ -459,10 +459,10 @@ Partial Module modProcesses
 
                     'set a flag on if this player is eligible for this team
                     ThisPlayer = PlayerList.Item(FAList.Item(FAIDList(y)).PlayerID)
-                    GoodPlayer = CheckLastTeam(x, ThisPlayer.PlayerID)
+                    GoodPlayer = CanTeamAffordPlayer(x, ThisPlayer.PlayerID)
                     ' Existing offers are counted at their position and the loop goes on. New
                     ' offers go only to players at positions with fewer than 2 counted, with
-                    ' RFADaysLeft of 0, CheckLastTeam True, RightsHeld of 0 and at least 630
+                    ' RFADaysLeft of 0, CanTeamAffordPlayer True, RightsHeld of 0 and at least 630
                     ' Credits. Unlike round 1, a team can make many offers here.
                     If FAList.Item(FAIDList(y)).GetSalaryOffer(x, 1) > 0 Then
                         PlayersAtPos(x, ThisPlayer.Position) = PlayersAtPos(x, ThisPlayer.Position) + 1
@@ -472,7 +472,7 @@ Partial Module modProcesses
                         'we can use the held flag here 
                         If PlayersAtPos(x, ThisPlayer.Position) < 2 And FAList.Item(FAIDList(y)).RFADaysLeft = 0 And GoodPlayer = True And ThisPlayer.RightsHeld = 0 Then
 
-                            PlayerDayLeast = GetDaysToSecure(FAIDList(y), x)
+                            PlayerDayLeast = GetTeamRank(FAIDList(y), x)
 
                             If PlayerDayLeast <= (League.GameDate - 25) * 3 And ThisPlayer.Credits >= 630 Then
                                 If TeamCapSpace(x) > League.GetLeagueMin(ThisPlayer.GetExperience(1)) Then
@@ -666,7 +666,7 @@ Partial Module modProcesses
 
                     'set a flag on if this player is eligible for this team
                     ThisPlayer = PlayerList.Item(FAList.Item(FAIDList(y)).PlayerID)
-                    GoodPlayer = CheckLastTeam(x, ThisPlayer.PlayerID)
+                    GoodPlayer = CanTeamAffordPlayer(x, ThisPlayer.PlayerID)
                     ' Round 3 only considers this team's own former players whose Credits reach
                     ' ContractExp. Unlike rounds 1 and 2, it does not check RFADaysLeft or
                     ' RightsHeld.
@@ -680,7 +680,7 @@ Partial Module modProcesses
                             'if you arent bring ur ass back
                             If PlayersAtPos(x, ThisPlayer.Position) < 3 Or ThisPlayer.Credits >= 1250 Then
                                 'make sure hes not a bannana peel
-                                PlayerDayLeast = GetDaysToSecure(FAIDList(y), x)
+                                PlayerDayLeast = GetTeamRank(FAIDList(y), x)
                                 ' Reached when the team has fewer than 3 counted at this position,
                                 ' or when the player has at least 1250 Credits, which skips the
                                 ' position limit.
@@ -859,10 +859,10 @@ Partial Module modProcesses
                     'set a flag on if this player is eligible for this team
 
                     ThisPlayer = PlayerList.Item(FAList.Item(FAIDList(y)).PlayerID)
-                    GoodPlayer = CheckLastTeam(x, ThisPlayer.PlayerID)
+                    GoodPlayer = CanTeamAffordPlayer(x, ThisPlayer.PlayerID)
 
                     ' New offers go only to players at positions with fewer than 3 counted, with
-                    ' CheckLastTeam True, RightsHeld of 0 and at least 370 Credits. RFADaysLeft is
+                    ' CanTeamAffordPlayer True, RightsHeld of 0 and at least 370 Credits. RFADaysLeft is
                     ' not checked in this round.
                     If FAList.Item(FAIDList(y)).GetSalaryOffer(x, 1) > 0 Then
                         PlayersAtPos(x, ThisPlayer.Position) = PlayersAtPos(x, ThisPlayer.Position) + 1
@@ -872,7 +872,7 @@ Partial Module modProcesses
                         'X is the team number, Y is the freeagent number
                         If PlayersAtPos(x, ThisPlayer.Position) < 3 And GoodPlayer = True And ThisPlayer.RightsHeld = 0 Then
 
-                            PlayerDayLeast = GetDaysToSecure(FAIDList(y), x)
+                            PlayerDayLeast = GetTeamRank(FAIDList(y), x)
                             If PlayerDayLeast <= (League.GameDate - 25) * 5 And ThisPlayer.Credits >= 370 Then
 
                                 'decide how much money band, salary,and years this guy can take

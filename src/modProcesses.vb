@@ -89,7 +89,7 @@ Partial Module modProcesses
 
 
                     For z As Short = 1 To NonPlayerList.Count
-                        Accept = hbp(z, y, TeamList.Item(x).TeamID)
+                        Accept = IsProperExperienced(z, y, TeamList.Item(x).TeamID)
 
                         If Accept Then
                             ' Asking price is the minimum plus 10-99% of the gap to current
