@@ -39,28 +39,28 @@ Public Class frmEditor
         Me.Close()
     End Sub
 
-    Private Sub txtFirstName_GotFocus()
+    Private Sub txtFirstName_GotFocus() Handles txtFirstName.GotFocus
         'Selects the text in the editbox
         With txtFirstName
             .SelectAll()
         End With
     End Sub
 
-    Private Sub txtFrom_GotFocus()
+    Private Sub txtFrom_GotFocus() Handles txtFrom.GotFocus
         'Selects the text in the editbox
         With txtFrom
             .SelectAll()
         End With
     End Sub
 
-    Private Sub txtLastName_GotFocus()
+    Private Sub txtLastName_GotFocus() Handles txtLastName.GotFocus
         'Selects the text in the editbox
         With txtLastName
             .SelectAll()
         End With
     End Sub
 
-    Private Sub txtJerseyNum_LostFocus()
+    Private Sub txtJerseyNum_LostFocus() Handles txtJerseyNum.LostFocus
         ' Clamps to 1..99: 0 becomes 1 and 150 becomes 99.
         If (txtJerseyNum.Text < 1) Then
             txtJerseyNum.Text = 1
@@ -69,7 +69,7 @@ Public Class frmEditor
         End If
     End Sub
 
-    Private Sub txtJerseyNum_GotFocus()
+    Private Sub txtJerseyNum_GotFocus() Handles txtJerseyNum.GotFocus
         With txtJerseyNum
             .SelectAll()
         End With

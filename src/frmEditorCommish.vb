@@ -79,7 +79,7 @@ Public Class frmEditorCommish
 
     End Sub
 
-    Private Sub txtFirstName_MouseClick()
+    Private Sub txtFirstName_MouseClick() Handles txtFirstName.MouseClick
 
         With Me.txtFirstName
             Call .SelectAll()
@@ -87,7 +87,7 @@ Public Class frmEditorCommish
 
     End Sub
 
-    Private Sub txtFrom_MouseClick()
+    Private Sub txtFrom_MouseClick() Handles txtFrom.MouseClick
 
         With Me.txtFrom
             Call .SelectAll()
@@ -95,7 +95,7 @@ Public Class frmEditorCommish
 
     End Sub
 
-    Private Sub txtLastName_MouseClick()
+    Private Sub txtLastName_MouseClick() Handles txtLastName.MouseClick
 
         With Me.txtLastName
             Call .SelectAll()
@@ -103,7 +103,7 @@ Public Class frmEditorCommish
 
     End Sub
 
-    Private Sub txtJerseyNum_LostFocus()
+    Private Sub txtJerseyNum_LostFocus() Handles txtJerseyNum.LostFocus
 
         If Me.txtJerseyNum.Text < 1 Then
             Me.txtJerseyNum.Text = 1
@@ -113,7 +113,7 @@ Public Class frmEditorCommish
 
     End Sub
 
-    Private Sub txtJerseyNum_MouseClick()
+    Private Sub txtJerseyNum_MouseClick() Handles txtJerseyNum.MouseClick
 
         With Me.txtJerseyNum
             Call .SelectAll()
