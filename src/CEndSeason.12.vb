@@ -117,34 +117,34 @@ Partial Public Class CEndSeason
                 ' Sums are indexed by position i, but the record is looked up by
                 ' TeamList.Item(i).TeamID. This assumes TeamList position i holds the team whose
                 ' SeasonStats TeamID is i. Every stat for a team reads the same Item(30) entry,
-                ' and only a value strictly greater than the stored one calls BAAAA.
+                ' and only a value strictly greater than the stored one calls EndPlayerSeasonRecord.
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FGM") Then
-                    Call BAAAA("FGM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FGM", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFGA(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FGA") Then
-                    Call BAAAA("FGA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FGA", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFTM(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FTM") Then
-                    Call BAAAA("FTM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FTM", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFTA(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FTA") Then
-                    Call BAAAA("FTA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FTA", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFG3PM(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3PM") Then
-                    Call BAAAA("3PM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("3PM", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFG3PA(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3PA") Then
-                    Call BAAAA("3PA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("3PA", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 ' A percentage only counts with more than 315 attempts; otherwise x is 0. For
@@ -157,7 +157,7 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FG%") Then
-                    Call BAAAA("FG%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FG%", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 ' Free throws need more than 175 attempts before the percentage counts. Below
@@ -168,7 +168,7 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FT%") Then
-                    Call BAAAA("FT%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FT%", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 ' Three-pointers use the same rule of more than 175 attempts, or x is 0.
@@ -178,49 +178,49 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3P%") Then
-                    Call BAAAA("3P%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("3P%", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamPoints(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Points") Then
-                    Call BAAAA("Points", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Points", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamAsts(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Assists") Then
-                    Call BAAAA("Assists", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Assists", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamReb(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Rebounds") Then
-                    Call BAAAA("Rebounds", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Rebounds", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamSteals(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Steals") Then
-                    Call BAAAA("Steals", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Steals", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamBlocks(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Blocks") Then
-                    Call BAAAA("Blocks", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Blocks", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamDblDbls(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("DoubleDoubles") Then
-                    Call BAAAA("DoubleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("DoubleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamTplDbls(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("TripleDoubles") Then
-                    Call BAAAA("TripleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("TripleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 ' Games is checked like the other counts. A tie with the stored value does not
                 ' count as a new record.
                 x = TeamGames(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Games") Then
-                    Call BAAAA("Games", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Games", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
             End If
         Next
@@ -230,32 +230,32 @@ Partial Public Class CEndSeason
         If TeamGames(0) > 0 Then
             x = TeamFGM(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("FGM") Then
-                Call BAAAA("FGM", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("FGM", e, 1, x, "career", "league")
             End If
 
             x = TeamFGA(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("FGA") Then
-                Call BAAAA("FGA", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("FGA", e, 1, x, "career", "league")
             End If
 
             x = TeamFTM(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("FTM") Then
-                Call BAAAA("FTM", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("FTM", e, 1, x, "career", "league")
             End If
 
             x = TeamFTA(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("FTA") Then
-                Call BAAAA("FTA", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("FTA", e, 1, x, "career", "league")
             End If
 
             x = TeamFG3PM(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("3PM") Then
-                Call BAAAA("3PM", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("3PM", e, 1, x, "career", "league")
             End If
 
             x = TeamFG3PA(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("3PA") Then
-                Call BAAAA("3PA", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("3PA", e, 1, x, "career", "league")
             End If
 
             ' The group percentage comes from the summed makes and attempts, not from averaging
@@ -268,7 +268,7 @@ Partial Public Class CEndSeason
                 x = 0
             End If
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("FG%") Then
-                Call BAAAA("FG%", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("FG%", e, 1, x, "career", "league")
             End If
 
             If TeamFTA(0) > 175 Then
@@ -277,7 +277,7 @@ Partial Public Class CEndSeason
                 x = 0
             End If
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("FT%") Then
-                Call BAAAA("FT%", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("FT%", e, 1, x, "career", "league")
             End If
 
             If TeamFG3PA(0) > 175 Then
@@ -286,47 +286,47 @@ Partial Public Class CEndSeason
                 x = 0
             End If
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("3P%") Then
-                Call BAAAA("3P%", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("3P%", e, 1, x, "career", "league")
             End If
 
             x = TeamPoints(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("Points") Then
-                Call BAAAA("Points", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("Points", e, 1, x, "career", "league")
             End If
 
             x = TeamAsts(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("Assists") Then
-                Call BAAAA("Assists", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("Assists", e, 1, x, "career", "league")
             End If
 
             x = TeamReb(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("Rebounds") Then
-                Call BAAAA("Rebounds", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("Rebounds", e, 1, x, "career", "league")
             End If
 
             x = TeamSteals(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("Steals") Then
-                Call BAAAA("Steals", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("Steals", e, 1, x, "career", "league")
             End If
 
             x = TeamBlocks(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("Blocks") Then
-                Call BAAAA("Blocks", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("Blocks", e, 1, x, "career", "league")
             End If
 
             x = TeamDblDbls(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("DoubleDoubles") Then
-                Call BAAAA("DoubleDoubles", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("DoubleDoubles", e, 1, x, "career", "league")
             End If
 
             x = TeamTplDbls(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("TripleDoubles") Then
-                Call BAAAA("TripleDoubles", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("TripleDoubles", e, 1, x, "career", "league")
             End If
 
             x = TeamGames(0)
             If x > LeagueCareerRecordList.Item(1).Item(30).GetRecordValue("Games") Then
-                Call BAAAA("Games", e, 1, x, "career", "league")
+                Call EndPlayerSeasonRecord("Games", e, 1, x, "career", "league")
             End If
         End If
         ' Slot 0 must be cleared here, or league 2's totals would also include everything summed
@@ -368,32 +368,32 @@ Partial Public Class CEndSeason
 
                 x = TeamFGM(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FGM") Then
-                    Call BAAAA("FGM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FGM", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFGA(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FGA") Then
-                    Call BAAAA("FGA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FGA", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFTM(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FTM") Then
-                    Call BAAAA("FTM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FTM", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFTA(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FTA") Then
-                    Call BAAAA("FTA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FTA", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFG3PM(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3PM") Then
-                    Call BAAAA("3PM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("3PM", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamFG3PA(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3PA") Then
-                    Call BAAAA("3PA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("3PA", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 ' These are the same minimums as for league 1 teams: 315 field goal attempts, 175
@@ -404,7 +404,7 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FG%") Then
-                    Call BAAAA("FG%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FG%", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 If TeamFTA(i) > 175 Then
@@ -413,7 +413,7 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FT%") Then
-                    Call BAAAA("FT%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("FT%", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 If TeamFG3PA(i) > 175 Then
@@ -422,47 +422,47 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3P%") Then
-                    Call BAAAA("3P%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("3P%", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamPoints(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Points") Then
-                    Call BAAAA("Points", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Points", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamAsts(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Assists") Then
-                    Call BAAAA("Assists", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Assists", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamReb(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Rebounds") Then
-                    Call BAAAA("Rebounds", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Rebounds", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamSteals(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Steals") Then
-                    Call BAAAA("Steals", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Steals", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamBlocks(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Blocks") Then
-                    Call BAAAA("Blocks", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Blocks", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamDblDbls(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("DoubleDoubles") Then
-                    Call BAAAA("DoubleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("DoubleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamTplDbls(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("TripleDoubles") Then
-                    Call BAAAA("TripleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("TripleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
 
                 x = TeamGames(i)
                 If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Games") Then
-                    Call BAAAA("Games", e, TeamList.Item(i).TeamID, x, "career", "team")
+                    Call EndPlayerSeasonRecord("Games", e, TeamList.Item(i).TeamID, x, "career", "team")
                 End If
             End If
         Next
@@ -472,32 +472,32 @@ Partial Public Class CEndSeason
         If TeamGames(0) > 0 Then
             x = TeamFGM(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("FGM") Then
-                Call BAAAA("FGM", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("FGM", e, 2, x, "career", "league")
             End If
 
             x = TeamFGA(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("FGA") Then
-                Call BAAAA("FGA", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("FGA", e, 2, x, "career", "league")
             End If
 
             x = TeamFTM(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("FTM") Then
-                Call BAAAA("FTM", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("FTM", e, 2, x, "career", "league")
             End If
 
             x = TeamFTA(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("FTA") Then
-                Call BAAAA("FTA", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("FTA", e, 2, x, "career", "league")
             End If
 
             x = TeamFG3PM(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("3PM") Then
-                Call BAAAA("3PM", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("3PM", e, 2, x, "career", "league")
             End If
 
             x = TeamFG3PA(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("3PA") Then
-                Call BAAAA("3PA", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("3PA", e, 2, x, "career", "league")
             End If
 
             If TeamFGA(0) > 315 Then
@@ -506,7 +506,7 @@ Partial Public Class CEndSeason
                 x = 0
             End If
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("FG%") Then
-                Call BAAAA("FG%", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("FG%", e, 2, x, "career", "league")
             End If
 
             If TeamFTA(0) > 175 Then
@@ -515,7 +515,7 @@ Partial Public Class CEndSeason
                 x = 0
             End If
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("FT%") Then
-                Call BAAAA("FT%", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("FT%", e, 2, x, "career", "league")
             End If
 
             If TeamFG3PA(0) > 175 Then
@@ -524,47 +524,47 @@ Partial Public Class CEndSeason
                 x = 0
             End If
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("3P%") Then
-                Call BAAAA("3P%", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("3P%", e, 2, x, "career", "league")
             End If
 
             x = TeamPoints(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("Points") Then
-                Call BAAAA("Points", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("Points", e, 2, x, "career", "league")
             End If
 
             x = TeamAsts(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("Assists") Then
-                Call BAAAA("Assists", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("Assists", e, 2, x, "career", "league")
             End If
 
             x = TeamReb(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("Rebounds") Then
-                Call BAAAA("Rebounds", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("Rebounds", e, 2, x, "career", "league")
             End If
 
             x = TeamSteals(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("Steals") Then
-                Call BAAAA("Steals", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("Steals", e, 2, x, "career", "league")
             End If
 
             x = TeamBlocks(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("Blocks") Then
-                Call BAAAA("Blocks", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("Blocks", e, 2, x, "career", "league")
             End If
 
             x = TeamDblDbls(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("DoubleDoubles") Then
-                Call BAAAA("DoubleDoubles", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("DoubleDoubles", e, 2, x, "career", "league")
             End If
 
             x = TeamTplDbls(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("TripleDoubles") Then
-                Call BAAAA("TripleDoubles", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("TripleDoubles", e, 2, x, "career", "league")
             End If
 
             x = TeamGames(0)
             If x > LeagueCareerRecordList.Item(2).Item(30).GetRecordValue("Games") Then
-                Call BAAAA("Games", e, 2, x, "career", "league")
+                Call EndPlayerSeasonRecord("Games", e, 2, x, "career", "league")
             End If
         End If
         ' Slot 0 is cleared again, so league 3 starts from zero rather than from league 2's
@@ -608,32 +608,32 @@ Partial Public Class CEndSeason
                     TeamFG3PM(0) = TeamFG3PM(0) + TeamFG3PM(i)
                     x = TeamFGM(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FGM") Then
-                        Call BAAAA("FGM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("FGM", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamFGA(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FGA") Then
-                        Call BAAAA("FGA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("FGA", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamFTM(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FTM") Then
-                        Call BAAAA("FTM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("FTM", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamFTA(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FTA") Then
-                        Call BAAAA("FTA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("FTA", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamFG3PM(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3PM") Then
-                        Call BAAAA("3PM", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("3PM", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamFG3PA(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3PA") Then
-                        Call BAAAA("3PA", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("3PA", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     ' These are the same minimums again: more than 315 field goal attempts, and
@@ -644,7 +644,7 @@ Partial Public Class CEndSeason
                         x = 0
                     End If
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FG%") Then
-                        Call BAAAA("FG%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("FG%", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     If TeamFTA(i) > 175 Then
@@ -653,7 +653,7 @@ Partial Public Class CEndSeason
                         x = 0
                     End If
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("FT%") Then
-                        Call BAAAA("FT%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("FT%", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     If TeamFG3PA(i) > 175 Then
@@ -662,47 +662,47 @@ Partial Public Class CEndSeason
                         x = 0
                     End If
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("3P%") Then
-                        Call BAAAA("3P%", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("3P%", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamPoints(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Points") Then
-                        Call BAAAA("Points", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("Points", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamAsts(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Assists") Then
-                        Call BAAAA("Assists", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("Assists", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamReb(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Rebounds") Then
-                        Call BAAAA("Rebounds", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("Rebounds", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamSteals(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Steals") Then
-                        Call BAAAA("Steals", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("Steals", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamBlocks(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Blocks") Then
-                        Call BAAAA("Blocks", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("Blocks", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamDblDbls(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("DoubleDoubles") Then
-                        Call BAAAA("DoubleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("DoubleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamTplDbls(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("TripleDoubles") Then
-                        Call BAAAA("TripleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("TripleDoubles", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
 
                     x = TeamGames(i)
                     If x > TeamCareerRecordList.Item(TeamList.Item(i).TeamID).Item(30).GetRecordValue("Games") Then
-                        Call BAAAA("Games", e, TeamList.Item(i).TeamID, x, "career", "team")
+                        Call EndPlayerSeasonRecord("Games", e, TeamList.Item(i).TeamID, x, "career", "team")
                     End If
                 End If
             Next
@@ -711,32 +711,32 @@ Partial Public Class CEndSeason
             If TeamGames(0) > 0 Then
                 x = TeamFGM(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("FGM") Then
-                    Call BAAAA("FGM", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("FGM", e, 3, x, "career", "league")
                 End If
 
                 x = TeamFGA(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("FGA") Then
-                    Call BAAAA("FGA", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("FGA", e, 3, x, "career", "league")
                 End If
 
                 x = TeamFTM(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("FTM") Then
-                    Call BAAAA("FTM", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("FTM", e, 3, x, "career", "league")
                 End If
 
                 x = TeamFTA(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("FTA") Then
-                    Call BAAAA("FTA", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("FTA", e, 3, x, "career", "league")
                 End If
 
                 x = TeamFG3PM(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("3PM") Then
-                    Call BAAAA("3PM", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("3PM", e, 3, x, "career", "league")
                 End If
 
                 x = TeamFG3PA(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("3PA") Then
-                    Call BAAAA("3PA", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("3PA", e, 3, x, "career", "league")
                 End If
 
                 If TeamFGA(0) > 315 Then
@@ -745,7 +745,7 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("FG%") Then
-                    Call BAAAA("FG%", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("FG%", e, 3, x, "career", "league")
                 End If
 
                 If TeamFTA(0) > 175 Then
@@ -754,7 +754,7 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("FT%") Then
-                    Call BAAAA("FT%", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("FT%", e, 3, x, "career", "league")
                 End If
 
                 If TeamFG3PA(0) > 175 Then
@@ -763,46 +763,46 @@ Partial Public Class CEndSeason
                     x = 0
                 End If
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("3P%") Then
-                    Call BAAAA("3P%", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("3P%", e, 3, x, "career", "league")
                 End If
                 x = TeamPoints(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("Points") Then
-                    Call BAAAA("Points", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("Points", e, 3, x, "career", "league")
                 End If
 
                 x = TeamAsts(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("Assists") Then
-                    Call BAAAA("Assists", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("Assists", e, 3, x, "career", "league")
                 End If
 
                 x = TeamReb(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("Rebounds") Then
-                    Call BAAAA("Rebounds", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("Rebounds", e, 3, x, "career", "league")
                 End If
 
                 x = TeamSteals(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("Steals") Then
-                    Call BAAAA("Steals", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("Steals", e, 3, x, "career", "league")
                 End If
 
                 x = TeamBlocks(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("Blocks") Then
-                    Call BAAAA("Blocks", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("Blocks", e, 3, x, "career", "league")
                 End If
 
                 x = TeamDblDbls(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("DoubleDoubles") Then
-                    Call BAAAA("DoubleDoubles", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("DoubleDoubles", e, 3, x, "career", "league")
                 End If
 
                 x = TeamTplDbls(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("TripleDoubles") Then
-                    Call BAAAA("TripleDoubles", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("TripleDoubles", e, 3, x, "career", "league")
                 End If
 
                 x = TeamGames(0)
                 If x > LeagueCareerRecordList.Item(3).Item(30).GetRecordValue("Games") Then
-                    Call BAAAA("Games", e, 3, x, "career", "league")
+                    Call EndPlayerSeasonRecord("Games", e, 3, x, "career", "league")
                 End If
             End If
         End If

@@ -6,9 +6,9 @@ Imports DAO
 Partial Public Class CEndSeason
 
     ''' <summary>
-    ''' All reads of this season's stats, schedule and Champions rows happen before the cleanup
-    ''' calls near the end. Moving those calls earlier would leave experience and histories without
-    ''' data.
+    ''' All reads of this season's stats, schedule and Champions rows happen before the year-end
+    ''' steps near the end. Those steps save records, stats and standings before the lists are
+    ''' reset, and retire players before the rookies fill the freed slots.
     ''' </summary>
     Public Sub Initialize()
 
@@ -564,18 +564,18 @@ Partial Public Class CEndSeason
             End If
         Next
 
-        'clean tables
-        gqp() 'NBA
-        ' One progress step follows each cleanup call.
+        'season records, stats, standings and aging
+        sbEndSeasonStats()
+        ' One progress step follows each year-end step.
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
-        gqh() 'ABA
+        SaveStats()
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
-        gqi() 'Euro
+        ISaveNewStandings()
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
-        gqj() 'CBA
+        IAdjustAgeBasedSkillSets()
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
         'reset TransactionList
@@ -589,19 +589,19 @@ Partial Public Class CEndSeason
         SuggestionList = Nothing
         SuggestionList = New clsSuggestionList
 
-        gql() 'NBA
+        CAA9()
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
-        gqm() 'IWBL
+        Mgr_Coach_moves()
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
-        gqn() 'Euro
+        ProcessRookies()
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
-        'now read those tables into the working db
-        If Not League.IgnoreForeign Then gqo()
+        'foreign cup places and budgets
+        If Not League.IgnoreForeign Then SetCupQualifiersAndBudgets()
 
-        ' This step counts even when the foreign tables are not read.
+        ' This step counts even when the foreign step does not run.
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
 

@@ -2,9 +2,6 @@ Option Strict Off
 Option Explicit On
 
 Partial Public Class CEndSeason
-    Private mCurrentExtenderID As Integer
-    Private mCurrentExtenderPlayerID As Short
-    Private mCurrentExtenderTeamID As Short
 
     Private Sub ISaveNewStandings()
         Dim SaveDB As DAO.Database
@@ -149,27 +146,27 @@ Partial Public Class CEndSeason
                         If .ContractYearsLeft = 1 And .CanBeExtended = True And .Credits >= 1250 Then
                             'Make The Offer
                             'Checks To See If AI Offer Is Enough; Upto Team if They Offer Enough Money.
-                            mCurrentExtenderPlayerID = .PlayerID
-                            ' Both fields are set before IComputeOffer, which takes no arguments.
-                            ' The check below then compares against mCurrentExtenderID.
-                            mCurrentExtenderTeamID = TeamList.Item(TeamIndex).TeamID
+                            PlayerNum = .PlayerID
+                            ' Both fields are set before DecideOnRookieContractReturningPlayer,
+                            ' which takes no arguments. The check below then compares against NewDemand.
+                            TeamNum = TeamList.Item(TeamIndex).TeamID
                             'Looks At Different Factors To Arrive At An Offer.
-                            IComputeOffer()
+                            DecideOnRookieContractReturningPlayer()
                             ' Stat-based value of the player, used only to decide whether to
                             ' extend. Example: 20 PPG, 8 RPG, 1 BPG, 3 APG, 1 SPG gives 7,000,000
                             ' + 1,600,000 + 200,000 + 405,000 + 135,000 = 9,340,000.
                             lngTotalOffer = (((CurrentStatsList.Item(.PlayerID).PPG * 350000) + (CurrentStatsList.Item(.PlayerID).RPG * 200000)) + (CurrentStatsList.Item(.PlayerID).BPG * 200000)) + (CurrentStatsList.Item(.PlayerID).APG * 135000) + (CurrentStatsList.Item(.PlayerID).SPG * 135000)
-                            NewContractMatch = IFindContractMatch(TeamIndex, .ContractYearsLeft + 1)
-                            If (lngTotalOffer >= mCurrentExtenderID) And (NewContractMatch = True) Then
+                            NewContractMatch = LegalToRetainOrSign(TeamIndex, .ContractYearsLeft + 1)
+                            If (lngTotalOffer >= NewDemand) And (NewContractMatch = True) Then
                                 'The Contract Match Is To 1. Make Sure The Team Has Enough Cap Room For The Player
                                 'And Make Sure The Team Has Enough To Account For The Variations In Salary Between Years
                                 'Or 2. The Team Is Using The Same Salary Values
 
                                 NewOffer = 0
 
-                                ' The yearly salary starts from mCurrentExtenderID, not from
+                                ' The yearly salary starts from NewDemand, not from
                                 ' lngTotalOffer, which only gates the deal above.
-                                lngYearAmount = mCurrentExtenderID
+                                lngYearAmount = NewDemand
                                 intNewYears = .YearsDemand - 1
 
                                 ' Keeps the contract from running past age 35. Example: age 33

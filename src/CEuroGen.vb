@@ -1,5 +1,5 @@
 Partial Public Class CEuroGen
-    Private mCount As Integer
+    Private gth As Integer
     Private mRating As Double
     Private mIndex As Short
 
@@ -50,13 +50,13 @@ Partial Public Class CEuroGen
 
         For pos As Short = 1 To p
             Dim Position As Short = Int(5 * Rnd()) + 1
-            CreateEuroRookie(Position, TeamList(iTeam).Overall, iTeam, TeamList(iTeam).Country, False)
+            GenerateEuroPlayer(Position, TeamList(iTeam).Overall, iTeam, TeamList(iTeam).Country, False)
         Next pos
 
         ' Make 1 Rookie Free Agent
         If IsOdd(iTeam) Then
             Dim Position As Short = Int(5 * Rnd()) + 1
-            CreateEuroRookie(Position, 10, 0, TeamList(iTeam).Country, False)
+            GenerateEuroPlayer(Position, 10, 0, TeamList(iTeam).Country, False)
         End If
     End Sub
 
@@ -321,7 +321,7 @@ Partial Public Class CEuroGen
             CGenerator(p)
         End If
         ' Get Skills and Ability Ratings
-        GetSkillsandAbilities(p)
+        gtm(p)
 
         ' Get Player Development if experienced
         If p.GetExperience(2) > 0 Then

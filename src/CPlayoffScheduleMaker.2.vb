@@ -1,9 +1,9 @@
 Partial Public Class CPlayoffScheduleMaker
 
     ''' <summary>
-    ''' Orders one group of tied teams that starts at position i. When e = 1 it works on MyP and
-    ''' MyT2; any other e uses JAY and HOK. j chooses the scope and the tiebreakers that follow. Any
-    ''' j other than 1, 2 or 3 changes nothing, not even a.
+    ''' Orders one group of tied teams that starts at position i. When e = 1 it works on
+    ''' TempAFCRank and TempAFCPodID; any other e uses TempNFCRank and TempNFCPodID. j chooses the
+    ''' scope and the tiebreakers that follow. Any j other than 1, 2 or 3 changes nothing, not even a.
     ''' </summary>
     Private Sub hat(ByVal e As Short, ByVal i As Short, ByVal j As Short)
 
@@ -43,7 +43,7 @@ Partial Public Class CPlayoffScheduleMaker
 
                 ' The scan covers entries 1 to NumTeams / 2. With 32 teams that is 1 to 16.
                 For b = 1 To (k / 2)
-                    If MyP(b) = MyP(i) And i <> b Then
+                    If TempAFCRank(b) = TempAFCRank(i) And i <> b Then
                         f = f + 1
                     End If
                 Next b
@@ -52,12 +52,12 @@ Partial Public Class CPlayoffScheduleMaker
                 ' other, with i as the first of them.
                 If f = 2 Then
 
-                    ' h counts wins of MyT2(i) over MyT2(i + 1), and g counts wins the other way.
+                    ' h counts wins of TempAFCPodID(i) over TempAFCPodID(i + 1), and g counts wins the other way.
                     ' Games are matched in both home and away directions over schedule entries 134
                     ' to 303.
                     For d = 134 To 303
                         For c = 1 To ScheduleList(d).Count
-                            If ScheduleList(d).Item(c).Home = MyT2(i) And ScheduleList(d).Item(c).Visitor = MyT2(i + 1) Then
+                            If ScheduleList(d).Item(c).Home = TempAFCPodID(i) And ScheduleList(d).Item(c).Visitor = TempAFCPodID(i + 1) Then
 
                                 ' Equal scores fail the > test, so a drawn game counts as a win
                                 ' for the visitor.
@@ -67,7 +67,7 @@ Partial Public Class CPlayoffScheduleMaker
                                     g = g + 1
                                 End If
 
-                            ElseIf ScheduleList(d).Item(c).Home = MyT2(i + 1) And ScheduleList(d).Item(c).Visitor = MyT2(i) Then
+                            ElseIf ScheduleList(d).Item(c).Home = TempAFCPodID(i + 1) And ScheduleList(d).Item(c).Visitor = TempAFCPodID(i) Then
                                 If ScheduleList(d).Item(c).HomeScore > ScheduleList(d).Item(c).VisitorScore Then
                                     g = g + 1
                                 Else
@@ -82,12 +82,12 @@ Partial Public Class CPlayoffScheduleMaker
                     If h > g Then
                         switch = True
                     ElseIf h < g Then
-                        ' MyT2(i + 1) won more meetings, so the two trade places.
+                        ' TempAFCPodID(i + 1) won more meetings, so the two trade places.
                         switch = True
                         Dim ts As Short
-                        ts = MyT2(i)
-                        MyT2(i) = MyT2(i + 1)
-                        MyT2(i + 1) = ts
+                        ts = TempAFCPodID(i)
+                        TempAFCPodID(i) = TempAFCPodID(i + 1)
+                        TempAFCPodID(i + 1) = ts
                     Else
                         ' An even record leaves the tie for conference wins. This covers one win
                         ' each in two meetings, or no meetings at all.
@@ -95,9 +95,9 @@ Partial Public Class CPlayoffScheduleMaker
                     End If
                 End If
             Else
-                ' Same count as above, using JAY to find the group.
+                ' Same count as above, using TempNFCRank to find the group.
                 For b = 1 To (k / 2)
-                    If JAY(b) = JAY(i) And i <> b Then
+                    If TempNFCRank(b) = TempNFCRank(i) And i <> b Then
                         f = f + 1
                     End If
                 Next b
@@ -105,7 +105,7 @@ Partial Public Class CPlayoffScheduleMaker
 
                     For d = 134 To 303
                         For c = 1 To ScheduleList(d).Count
-                            If ScheduleList(d).Item(c).Home = HOK(i) And ScheduleList(d).Item(c).Visitor = HOK(i + 1) Then
+                            If ScheduleList(d).Item(c).Home = TempNFCPodID(i) And ScheduleList(d).Item(c).Visitor = TempNFCPodID(i + 1) Then
 
                                 If ScheduleList(d).Item(c).HomeScore > ScheduleList(d).Item(c).VisitorScore Then
                                     h = h + 1
@@ -113,7 +113,7 @@ Partial Public Class CPlayoffScheduleMaker
                                     g = g + 1
                                 End If
 
-                            ElseIf ScheduleList(d).Item(c).Home = HOK(i + 1) And ScheduleList(d).Item(c).Visitor = HOK(i) Then
+                            ElseIf ScheduleList(d).Item(c).Home = TempNFCPodID(i + 1) And ScheduleList(d).Item(c).Visitor = TempNFCPodID(i) Then
                                 If ScheduleList(d).Item(c).HomeScore > ScheduleList(d).Item(c).VisitorScore Then
                                     g = g + 1
                                 Else
@@ -122,15 +122,15 @@ Partial Public Class CPlayoffScheduleMaker
                             End If
                         Next c
                     Next d
-                    ' Same head-to-head result handling as the e = 1 branch, applied to HOK.
+                    ' Same head-to-head result handling as the e = 1 branch, applied to TempNFCPodID.
                     If h > g Then
                         switch = True
                     ElseIf h < g Then
                         switch = True
                         Dim ts As Short
-                        ts = HOK(i)
-                        HOK(i) = HOK(i + 1)
-                        HOK(i + 1) = ts
+                        ts = TempNFCPodID(i)
+                        TempNFCPodID(i) = TempNFCPodID(i + 1)
+                        TempNFCPodID(i + 1) = ts
                     Else
                         switch = False
                     End If
@@ -146,7 +146,7 @@ Partial Public Class CPlayoffScheduleMaker
                     For b = 0 To f - 1
                         ' s(1) to s(f) hold the value compared at this stage, in the same order as
                         ' positions i to i + f - 1.
-                        s(b + 1) = TeamList.Item(MyT2(i + b)).ConfWins
+                        s(b + 1) = TeamList.Item(TempAFCPodID(i + b)).ConfWins
                     Next b
 
 
@@ -163,7 +163,7 @@ Partial Public Class CPlayoffScheduleMaker
 
                                     ' A team already placed in tt by an earlier pass cannot be
                                     ' picked again.
-                                    If MyT2(i + (y - 1)) = tt(b) Then
+                                    If TempAFCPodID(i + (y - 1)) = tt(b) Then
 
                                         tie = False
                                     End If
@@ -182,19 +182,19 @@ Partial Public Class CPlayoffScheduleMaker
                                 p = f
                             End If
                         Next y
-                        tt(p) = MyT2(i + (g - 1))
+                        tt(p) = TempAFCPodID(i + (g - 1))
                     Next p
 
                     If switch = True Then
                         For b = 0 To f - 1
-                            MyT2(i + b) = tt(b + 1)
+                            TempAFCPodID(i + b) = tt(b + 1)
                         Next b
                     Else
                         'This only happens if teams are still tied after conference wins
                         For b = 0 To f - 1
                             ' Division wins replace conference wins in s. The selection that
                             ' follows works the same way.
-                            s(b + 1) = TeamList.Item(MyT2(i + b)).DivWins
+                            s(b + 1) = TeamList.Item(TempAFCPodID(i + b)).DivWins
                         Next b
 
                         For p = 1 To f
@@ -204,7 +204,7 @@ Partial Public Class CPlayoffScheduleMaker
                                 Dim tie As Boolean = True
                                 If s(y) > h Then
                                     For b = 1 To 10
-                                        If MyT2(i + (y - 1)) = tt(b) Then
+                                        If TempAFCPodID(i + (y - 1)) = tt(b) Then
                                             tie = False
                                         End If
                                     Next b
@@ -218,11 +218,11 @@ Partial Public Class CPlayoffScheduleMaker
                                     p = f
                                 End If
                             Next y
-                            tt(p) = MyT2(i + (g - 1))
+                            tt(p) = TempAFCPodID(i + (g - 1))
                         Next p
                         If switch = True Then
                             For b = 0 To f - 1
-                                MyT2(i + b) = tt(b + 1)
+                                TempAFCPodID(i + b) = tt(b + 1)
                             Next b
                         Else
                             'This only happens if teams are still tied after conference and division wins
@@ -236,9 +236,9 @@ Partial Public Class CPlayoffScheduleMaker
 
                                 For d = 134 To 303
                                     For c = 1 To ScheduleList(d).Count
-                                        If ScheduleList(d).Item(c).Home = MyT2(i + b) Then
+                                        If ScheduleList(d).Item(c).Home = TempAFCPodID(i + b) Then
                                             s(b + 1) = s(b + 1) + ScheduleList(d).Item(c).HomeScore
-                                        ElseIf ScheduleList(d).Item(c).Visitor = MyT2(i + b) Then
+                                        ElseIf ScheduleList(d).Item(c).Visitor = TempAFCPodID(i + b) Then
                                             s(b + 1) = s(b + 1) + ScheduleList(d).Item(c).VisitorScore
                                         End If
                                     Next c
@@ -255,7 +255,7 @@ Partial Public Class CPlayoffScheduleMaker
                                     Dim tie As Boolean = True
                                     If s(y) > h Then
                                         For b = 1 To 10
-                                            If MyT2(i + (y - 1)) = tt(b) Then
+                                            If TempAFCPodID(i + (y - 1)) = tt(b) Then
                                                 tie = False
                                             End If
                                         Next b
@@ -269,12 +269,12 @@ Partial Public Class CPlayoffScheduleMaker
                                         p = f
                                     End If
                                 Next y
-                                tt(p) = MyT2(i + (g - 1))
+                                tt(p) = TempAFCPodID(i + (g - 1))
                             Next p
 
                             If switch = True Then
                                 For b = 0 To f - 1
-                                    MyT2(i + b) = tt(b + 1)
+                                    TempAFCPodID(i + b) = tt(b + 1)
                                 Next b
                             End If
 
@@ -285,10 +285,10 @@ Partial Public Class CPlayoffScheduleMaker
             Else
 
                 ' Same stages as the e = 1 branch (conference wins, then division wins, then
-                ' points), applied to HOK.
+                ' points), applied to TempNFCPodID.
                 If f > 2 Or switch = False Then
                     For b = 0 To f - 1
-                        s(b + 1) = TeamList.Item(HOK(i + b)).ConfWins
+                        s(b + 1) = TeamList.Item(TempNFCPodID(i + b)).ConfWins
                     Next b
 
 
@@ -300,7 +300,7 @@ Partial Public Class CPlayoffScheduleMaker
                             If s(y) > h Then
                                 For b = 1 To 10
 
-                                    If HOK(i + (y - 1)) = tt(b) Then
+                                    If TempNFCPodID(i + (y - 1)) = tt(b) Then
 
                                         tie = False
                                     End If
@@ -315,17 +315,17 @@ Partial Public Class CPlayoffScheduleMaker
                                 p = f
                             End If
                         Next y
-                        tt(p) = HOK(i + (g - 1))
+                        tt(p) = TempNFCPodID(i + (g - 1))
                     Next p
 
                     If switch = True Then
                         For b = 0 To f - 1
-                            HOK(i + b) = tt(b + 1)
+                            TempNFCPodID(i + b) = tt(b + 1)
                         Next b
                     Else
                         'This only happens if teams are still tied after conference wins
                         For b = 0 To f - 1
-                            s(b + 1) = TeamList.Item(HOK(i + b)).DivWins
+                            s(b + 1) = TeamList.Item(TempNFCPodID(i + b)).DivWins
                         Next b
 
                         For p = 1 To f
@@ -335,7 +335,7 @@ Partial Public Class CPlayoffScheduleMaker
                                 Dim tie As Boolean = True
                                 If s(y) > h Then
                                     For b = 1 To 10
-                                        If HOK(i + (y - 1)) = tt(b) Then
+                                        If TempNFCPodID(i + (y - 1)) = tt(b) Then
                                             tie = False
                                         End If
                                     Next b
@@ -349,11 +349,11 @@ Partial Public Class CPlayoffScheduleMaker
                                     p = f
                                 End If
                             Next y
-                            tt(p) = HOK(i + (g - 1))
+                            tt(p) = TempNFCPodID(i + (g - 1))
                         Next p
                         If switch = True Then
                             For b = 0 To f - 1
-                                HOK(i + b) = tt(b + 1)
+                                TempNFCPodID(i + b) = tt(b + 1)
                             Next b
                         Else
                             'This only happens if teams are still tied after conference and division wins
@@ -363,9 +363,9 @@ Partial Public Class CPlayoffScheduleMaker
 
                                 For d = 134 To 303
                                     For c = 1 To ScheduleList(d).Count
-                                        If ScheduleList(d).Item(c).Home = HOK(i + b) Then
+                                        If ScheduleList(d).Item(c).Home = TempNFCPodID(i + b) Then
                                             s(b + 1) = s(b + 1) + ScheduleList(d).Item(c).HomeScore
-                                        ElseIf ScheduleList(d).Item(c).Visitor = HOK(i + b) Then
+                                        ElseIf ScheduleList(d).Item(c).Visitor = TempNFCPodID(i + b) Then
                                             s(b + 1) = s(b + 1) + ScheduleList(d).Item(c).VisitorScore
                                         End If
                                     Next c
@@ -382,7 +382,7 @@ Partial Public Class CPlayoffScheduleMaker
                                     Dim tie As Boolean = True
                                     If s(y) > h Then
                                         For b = 1 To 10
-                                            If HOK(i + (y - 1)) = tt(b) Then
+                                            If TempNFCPodID(i + (y - 1)) = tt(b) Then
                                                 tie = False
                                             End If
                                         Next b
@@ -396,12 +396,12 @@ Partial Public Class CPlayoffScheduleMaker
                                         p = f
                                     End If
                                 Next y
-                                tt(p) = HOK(i + (g - 1))
+                                tt(p) = TempNFCPodID(i + (g - 1))
                             Next p
 
                             If switch = True Then
                                 For b = 0 To f - 1
-                                    HOK(i + b) = tt(b + 1)
+                                    TempNFCPodID(i + b) = tt(b + 1)
                                 Next b
                             End If
 
@@ -422,7 +422,7 @@ Partial Public Class CPlayoffScheduleMaker
             k = 16
             If e = 1 Then
                 For b = 1 To 16
-                    If MyP(b) = MyP(i) And i <> b Then
+                    If TempAFCRank(b) = TempAFCRank(i) And i <> b Then
                         f = f + 1
                     End If
                 Next b
@@ -431,7 +431,7 @@ Partial Public Class CPlayoffScheduleMaker
                     For d = 134 To 303
                         For c = 1 To ScheduleList(d).Count
 
-                            If ScheduleList(d).Item(c).Home = MyT2(i) And ScheduleList(d).Item(c).Visitor = MyT2(i + 1) Then
+                            If ScheduleList(d).Item(c).Home = TempAFCPodID(i) And ScheduleList(d).Item(c).Visitor = TempAFCPodID(i + 1) Then
 
                                 If ScheduleList(d).Item(c).HomeScore > ScheduleList(d).Item(c).VisitorScore Then
                                     h = h + 1
@@ -439,7 +439,7 @@ Partial Public Class CPlayoffScheduleMaker
                                     g = g + 1
                                 End If
 
-                            ElseIf ScheduleList(d).Item(c).Home = MyT2(i + 1) And ScheduleList(d).Item(c).Visitor = MyT2(i) Then
+                            ElseIf ScheduleList(d).Item(c).Home = TempAFCPodID(i + 1) And ScheduleList(d).Item(c).Visitor = TempAFCPodID(i) Then
                                 If ScheduleList(d).Item(c).HomeScore > ScheduleList(d).Item(c).VisitorScore Then
                                     g = g + 1
                                 Else
@@ -454,9 +454,9 @@ Partial Public Class CPlayoffScheduleMaker
                     ElseIf h < g Then
                         switch = True
                         Dim ts As Short
-                        ts = MyT2(i)
-                        MyT2(i) = MyT2(i + 1)
-                        MyT2(i + 1) = ts
+                        ts = TempAFCPodID(i)
+                        TempAFCPodID(i) = TempAFCPodID(i + 1)
+                        TempAFCPodID(i + 1) = ts
                     Else
                         switch = False
                     End If
@@ -469,7 +469,7 @@ Partial Public Class CPlayoffScheduleMaker
 
                     For b = 0 To f - 1
                         ' In this scope division wins are the first key after head-to-head.
-                        s(b + 1) = TeamList.Item(MyT2(i + b)).DivWins
+                        s(b + 1) = TeamList.Item(TempAFCPodID(i + b)).DivWins
                     Next b
                     For p = 1 To f
                         h = 0
@@ -478,7 +478,7 @@ Partial Public Class CPlayoffScheduleMaker
                             Dim tie As Boolean = True
                             If s(y) > h Then
                                 For b = 1 To 10
-                                    If MyT2(i + (y - 1)) = tt(b) Then
+                                    If TempAFCPodID(i + (y - 1)) = tt(b) Then
                                         tie = False
                                     End If
                                 Next b
@@ -492,12 +492,12 @@ Partial Public Class CPlayoffScheduleMaker
                                 p = f
                             End If
                         Next y
-                        tt(p) = MyT2(i + (g - 1))
+                        tt(p) = TempAFCPodID(i + (g - 1))
                     Next p
 
                     If switch = True Then
                         For b = 0 To f - 1
-                            MyT2(i + b) = tt(b + 1)
+                            TempAFCPodID(i + b) = tt(b + 1)
                         Next b
                     Else
                         For b = 0 To f - 1
@@ -508,9 +508,9 @@ Partial Public Class CPlayoffScheduleMaker
 
                             For d = 134 To 303
                                 For c = 1 To ScheduleList(d).Count
-                                    If ScheduleList(d).Item(c).Home = MyT2(i + b) Then
+                                    If ScheduleList(d).Item(c).Home = TempAFCPodID(i + b) Then
                                         s(b + 1) = s(b + 1) + ScheduleList(d).Item(c).HomeScore
-                                    ElseIf ScheduleList(d).Item(c).Visitor = MyT2(i + b) Then
+                                    ElseIf ScheduleList(d).Item(c).Visitor = TempAFCPodID(i + b) Then
                                         s(b + 1) = s(b + 1) + ScheduleList(d).Item(c).VisitorScore
                                     End If
                                 Next c
@@ -527,7 +527,7 @@ Partial Public Class CPlayoffScheduleMaker
                                 Dim tie As Boolean = True
                                 If s(y) > h Then
                                     For b = 1 To 10
-                                        If MyT2(i + (y - 1)) = tt(b) Then
+                                        If TempAFCPodID(i + (y - 1)) = tt(b) Then
                                             tie = False
                                         End If
                                     Next b
@@ -541,12 +541,12 @@ Partial Public Class CPlayoffScheduleMaker
                                     p = f
                                 End If
                             Next y
-                            tt(p) = MyT2(i + (g - 1))
+                            tt(p) = TempAFCPodID(i + (g - 1))
                         Next p
 
                         If switch = True Then
                             For b = 0 To f - 1
-                                MyT2(i + b) = tt(b + 1)
+                                TempAFCPodID(i + b) = tt(b + 1)
                             Next b
                         End If
 
@@ -561,7 +561,7 @@ Partial Public Class CPlayoffScheduleMaker
             k = 8
             If e = 1 Then
                 For b = 1 To 8
-                    If MyP(b) = MyP(i) And i <> b Then
+                    If TempAFCRank(b) = TempAFCRank(i) And i <> b Then
                         f = f + 1
                     End If
                 Next b
@@ -572,7 +572,7 @@ Partial Public Class CPlayoffScheduleMaker
                     For d = 134 To 328
                         For c = 1 To ScheduleList(d).Count
 
-                            If ScheduleList(d).Item(c).Home = MyT2(i) And ScheduleList(d).Item(c).Visitor = MyT2(i + 1) Then
+                            If ScheduleList(d).Item(c).Home = TempAFCPodID(i) And ScheduleList(d).Item(c).Visitor = TempAFCPodID(i + 1) Then
 
                                 If ScheduleList(d).Item(c).HomeScore > ScheduleList(d).Item(c).VisitorScore Then
                                     h = h + 1
@@ -580,7 +580,7 @@ Partial Public Class CPlayoffScheduleMaker
                                     g = g + 1
                                 End If
 
-                            ElseIf ScheduleList(d).Item(c).Home = MyT2(i + 1) And ScheduleList(d).Item(c).Visitor = MyT2(i) Then
+                            ElseIf ScheduleList(d).Item(c).Home = TempAFCPodID(i + 1) And ScheduleList(d).Item(c).Visitor = TempAFCPodID(i) Then
                                 If ScheduleList(d).Item(c).HomeScore > ScheduleList(d).Item(c).VisitorScore Then
                                     g = g + 1
                                 Else
@@ -595,9 +595,9 @@ Partial Public Class CPlayoffScheduleMaker
                     ElseIf h < g Then
                         switch = True
                         Dim ts As Short
-                        ts = MyT2(i)
-                        MyT2(i) = MyT2(i + 1)
-                        MyT2(i + 1) = ts
+                        ts = TempAFCPodID(i)
+                        TempAFCPodID(i) = TempAFCPodID(i + 1)
+                        TempAFCPodID(i + 1) = ts
                     Else
                         switch = False
                     End If
@@ -614,9 +614,9 @@ Partial Public Class CPlayoffScheduleMaker
 
                         For d = 134 To 303
                             For c = 1 To ScheduleList(d).Count
-                                If ScheduleList(d).Item(c).Home = MyT2(i + b) Then
+                                If ScheduleList(d).Item(c).Home = TempAFCPodID(i + b) Then
                                     s(b + 1) = s(b + 1) + ScheduleList(d).Item(c).HomeScore
-                                ElseIf ScheduleList(d).Item(c).Visitor = MyT2(i + b) Then
+                                ElseIf ScheduleList(d).Item(c).Visitor = TempAFCPodID(i + b) Then
                                     s(b + 1) = s(b + 1) + ScheduleList(d).Item(c).VisitorScore
                                 End If
                             Next c
@@ -633,7 +633,7 @@ Partial Public Class CPlayoffScheduleMaker
                             Dim tie As Boolean = True
                             If s(y) > h Then
                                 For b = 1 To 10
-                                    If MyT2(i + (y - 1)) = tt(b) Then
+                                    If TempAFCPodID(i + (y - 1)) = tt(b) Then
                                         tie = False
                                     End If
                                 Next b
@@ -647,12 +647,12 @@ Partial Public Class CPlayoffScheduleMaker
                                 p = f
                             End If
                         Next y
-                        tt(p) = MyT2(i + (g - 1))
+                        tt(p) = TempAFCPodID(i + (g - 1))
                     Next p
 
                     If switch = True Then
                         For b = 0 To f - 1
-                            MyT2(i + b) = tt(b + 1)
+                            TempAFCPodID(i + b) = tt(b + 1)
                         Next b
                     End If
 

@@ -1,8 +1,8 @@
 Partial Public Class CPlayoffScheduleMaker
     ''' <summary>
     ''' Removes the unplayed schedule entries between the two teams of every playoff series that has
-    ''' just been decided, so a finished series leaves no pending games. Round and CurrentYear pick
-    ''' which pairings are checked, and PlayoffStruct picks the bracket shape. A pair whose series
+    ''' just been decided, so a finished series leaves no pending games. Round and Cgd pick
+    ''' which pairings are checked, and PlayoffType picks the bracket shape. A pair whose series
     ''' is still open is left untouched.
     ''' </summary>
     Private Sub WhoPlaysWho(ByVal Round As Int16)
@@ -15,28 +15,28 @@ Partial Public Class CPlayoffScheduleMaker
         Dim VT As Int16
         Dim TempMatchup As Int16
 
-        ' TempMatchup selects the pairing layout from CurrentYear thresholds that differ by round.
+        ' TempMatchup selects the pairing layout from Cgd thresholds that differ by round.
         ' Round 1 can give 1 to 4, round 2 can give 1 to 3, and later rounds 1 or 2. For example,
-        ' Round 1 with CurrentYear 320 gives 2 (above 317, not above 329), and Round 2 with
-        ' CurrentYear 308 gives 2. Each PlayoffStruct branch below acts only on the TempMatchup
+        ' Round 1 with Cgd 320 gives 2 (above 317, not above 329), and Round 2 with
+        ' Cgd 308 gives 2. Each PlayoffType branch below acts only on the TempMatchup
         ' values it names. Any other value changes nothing.
         If Round = 1 Then
-            If CurrentYear <= 317 Then TempMatchup = 1 _
-            Else If CurrentYear <= 329 Then TempMatchup = 2 _
-            Else If CurrentYear <= 341 Then TempMatchup = 3 _
-            Else If CurrentYear > 341 Then TempMatchup = 4
+            If Cgd <= 317 Then TempMatchup = 1 _
+            Else If Cgd <= 329 Then TempMatchup = 2 _
+            Else If Cgd <= 341 Then TempMatchup = 3 _
+            Else If Cgd > 341 Then TempMatchup = 4
         ElseIf Round = 2 Then
-            If CurrentYear <= 307 Then TempMatchup = 1 _
-            Else If CurrentYear <= 309 Then TempMatchup = 2 _
-            Else If CurrentYear > 310 Then TempMatchup = 3
+            If Cgd <= 307 Then TempMatchup = 1 _
+            Else If Cgd <= 309 Then TempMatchup = 2 _
+            Else If Cgd > 310 Then TempMatchup = 3
         Else
-            If CurrentYear <= 340 Then TempMatchup = 1 _
-            Else If CurrentYear > 341 Then TempMatchup = 2
+            If Cgd <= 340 Then TempMatchup = 1 _
+            Else If Cgd > 341 Then TempMatchup = 2
         End If
 
         ' "7-7": TempMatchup 1 clears the seed 1 against seed 2 series inside each conference.
         ' TempMatchup 2 clears the series between the two conference survivors.
-        If PlayoffStruct = "7-7" Then
+        If PlayoffType = "7-7" Then
             If TempMatchup = 1 Then
 
                 ' Conference 1 pairing: seed 1 against seed 2. HT and VT are shared by every block
@@ -148,7 +148,7 @@ Partial Public Class CPlayoffScheduleMaker
 
             End If
 
-        ElseIf PlayoffStruct = "7-7-7" Then
+        ElseIf PlayoffType = "7-7-7" Then
             ' "7-7-7": TempMatchup 1 pairs seeds 1–4 and 2–3 inside each conference, where the
             ' paired seeds sum to 5. TempMatchup 2 pairs the surviving 1/4 with the surviving 2/3
             ' inside each conference. TempMatchup 3 pairs the two conference survivors.
@@ -343,7 +343,7 @@ Partial Public Class CPlayoffScheduleMaker
 
             End If
 
-        ElseIf PlayoffStruct = "7-7-7-7" Then
+        ElseIf PlayoffType = "7-7-7-7" Then
             ' "7-7-7-7": TempMatchup 1 pairs 1–8, 2–7, 3–6 and 4–5 in each conference, where the
             ' paired seeds sum to 9. TempMatchup 2 pairs the survivor of 1–8 with that of 4–5, and
             ' the survivor of 2–7 with that of 3–6. TempMatchup 3 pairs the survivor of seeds
@@ -741,7 +741,7 @@ Partial Public Class CPlayoffScheduleMaker
                 End If
 
             End If
-        ElseIf PlayoffStruct = "1-1-3" Then
+        ElseIf PlayoffType = "1-1-3" Then
             ' "1-1-3" acts only when TempMatchup is 3. All other values leave the schedule as it
             ' is.
             If TempMatchup = 3 Then
@@ -781,7 +781,7 @@ Partial Public Class CPlayoffScheduleMaker
                     Next y
                 End If
             End If
-        ElseIf PlayoffStruct = "3-5" Then
+        ElseIf PlayoffType = "3-5" Then
             ' "3-5": TempMatchup 1 pairs seeds 1–4 and 2–3 inside one group of eight positions,
             ' each decided at 2 wins or losses. TempMatchup 2 takes the two survivors of that same
             ' group and is decided at 3.

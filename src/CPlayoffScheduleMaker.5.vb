@@ -4,7 +4,7 @@ Partial Public Class CPlayoffScheduleMaker
 
 
     ''' <summary>
-    ''' Called after a round ends. It drops beaten teams, adds the next series for the stage hao
+    ''' Called after a round ends. It drops beaten teams, adds the next series for the stage Cgd
     ''' points to, then clears playoff win and loss counts.
     ''' </summary>
     Private Sub MakeRd345MN(ByVal Rd As Short)
@@ -15,31 +15,31 @@ Partial Public Class CPlayoffScheduleMaker
         Dim Playoffdate As Short
         Dim PickGame As New clsSchedule
 
-        ' Playoffdate picks the next stage from hao; no branch schedules anything when it is 1.
+        ' Playoffdate picks the next stage from Cgd; no branch schedules anything when it is 1.
         ' For Rd 1, the limits 328 and 340 equal the last dates of the series scheduled on 318 to
-        ' 328 and 330 to 340. Example: Rd 1 with hao 320 gives Playoffdate 2.
+        ' 328 and 330 to 340. Example: Rd 1 with Cgd 320 gives Playoffdate 2.
         If Rd = 1 Then
-            If hao <= 316 Then
+            If Cgd <= 316 Then
                 Playoffdate = 1
-            ElseIf hao <= 328 Then
+            ElseIf Cgd <= 328 Then
                 Playoffdate = 2
-            ElseIf hao <= 340 Then
+            ElseIf Cgd <= 340 Then
                 Playoffdate = 3
-            ElseIf hao > 340 Then
+            ElseIf Cgd > 340 Then
                 Playoffdate = 4
             End If
         ElseIf Rd = 2 Then
-            If hao <= 306 Then
+            If Cgd <= 306 Then
                 Playoffdate = 1
-            ElseIf hao <= 308 Then
+            ElseIf Cgd <= 308 Then
                 Playoffdate = 2
-            ElseIf hao > 308 Then
+            ElseIf Cgd > 308 Then
                 Playoffdate = 3
             End If
         Else
-            If hao <= 339 Then
+            If Cgd <= 339 Then
                 Playoffdate = 1
-            ElseIf hao > 339 Then
+            ElseIf Cgd > 339 Then
                 Playoffdate = 2
             End If
         End If
@@ -48,9 +48,9 @@ Partial Public Class CPlayoffScheduleMaker
         LossTeam = 0
         WinTeam = 0
 
-        ' ham picks the elimination rule and the pairing. Rd only picks the hao limits and which
+        ' PlayoffType picks the elimination rule and the pairing. Rd only picks the Cgd limits and which
         ' teams' counts are cleared.
-        If ham = "7-7" Then
+        If PlayoffType = "7-7" Then
 
             For I = 1 To League.NumTeams
                 ' Four losses end a best-of-seven series. PlayoffSeed > 0 leaves non-playoff teams
@@ -149,7 +149,7 @@ Partial Public Class CPlayoffScheduleMaker
                 PickGame.Visitor = WinTeam
                 ScheduleList(PickGame.GameDate).Add(PickGame)
             End If
-        ElseIf ham = "7-7-7" Then
+        ElseIf PlayoffType = "7-7-7" Then
             For I = 1 To League.NumTeams
                 If TeamList.Item(I).PlayoffLosses = 4 And TeamList.Item(I).PlayoffSeed > 0 Then
                     TeamList.Item(I).StillInPlayoffs = False
@@ -428,7 +428,7 @@ Partial Public Class CPlayoffScheduleMaker
                 PickGame.Visitor = WinTeam
                 ScheduleList(PickGame.GameDate).Add(PickGame)
             End If
-        ElseIf ham = "7-7-7-7" Then
+        ElseIf PlayoffType = "7-7-7-7" Then
             For I = 1 To League.NumTeams
                 If TeamList.Item(I).PlayoffLosses = 4 And TeamList.Item(I).PlayoffSeed > 0 Then
                     TeamList.Item(I).StillInPlayoffs = False
@@ -1079,7 +1079,7 @@ Partial Public Class CPlayoffScheduleMaker
                 PickGame.Visitor = WinTeam
                 ScheduleList(PickGame.GameDate).Add(PickGame)
             End If
-        ElseIf ham = "1-1-3" Then
+        ElseIf PlayoffType = "1-1-3" Then
             For I = 33 To 48
                 ' A single loss eliminates a team in the "1-1-3" group.
                 If TeamList.Item(I).PlayoffLosses = 1 And TeamList.Item(I).PlayoffSeed > 0 Then
@@ -1185,7 +1185,7 @@ Partial Public Class CPlayoffScheduleMaker
                 PickGame.Visitor = WinTeam
                 ScheduleList(PickGame.GameDate).Add(PickGame)
             End If
-        ElseIf ham = "3-5" Then
+        ElseIf PlayoffType = "3-5" Then
             ' Each Rd from 3 up covers its own block of eight teams: Rd 3 gives 49 to 56 and Rd 4
             ' gives 57 to 64. Two losses eliminate a team here.
             For I = 49 + (Rd - 3) * 8 To 48 + (Rd - 2) * 8

@@ -14,14 +14,14 @@ Partial Public Class CPlayoffScheduleMaker
     Private TempTeamID() As Short
 
     Private TempRank() As Short
-    Private TempDivPod() As Short
-    Private TempNFCDivPod() As Short
+    Private Top6() As Short
+    Private Bottom6() As Short
 
     Private PlayoffType As String
     Private NumDivs As Short
     Private Cgd As Short
     Private TempInt As Integer
-    Private Rnd As Short
+    Private a As Short
     Private iLeague As Short
 
     Public Sub New()
@@ -33,8 +33,8 @@ Partial Public Class CPlayoffScheduleMaker
         ReDim TempTeamID(16)
         ReDim TempRank(16)
         ' Index 0 is never used. Seeds run 1 to 16 and division pods 1 to 8.
-        ReDim TempDivPod(8)
-        ReDim TempNFCDivPod(8)
+        ReDim Top6(8)
+        ReDim Bottom6(8)
     End Sub
 
     Public Sub Initialize(ByRef iLg As Short)
@@ -45,15 +45,15 @@ Partial Public Class CPlayoffScheduleMaker
             PlayoffType = League.GetPlayoffType
             NumDivs = League.NumDivisions
             ' Cgd is the next game date. Only these exact dates select the knockout initializers,
-            ' and every other date falls through to InitializeWinLoss.
+            ' and every other date falls through to WhoPlaysWho.
             Cgd = League.GameDate + 1
 
             If Cgd = 306 Then
                 InitializeFullKO(iLeague)
             ElseIf Cgd = 318 Or Cgd = 330 Or Cgd = 342 Then
-                InitializePartialKO(iLeague)
+                MakeRd345MN(iLeague)
             Else
-                InitializeWinLoss(iLeague)
+                WhoPlaysWho(iLeague)
             End If
         ElseIf iLeague = 2 Then
 
@@ -66,9 +66,9 @@ Partial Public Class CPlayoffScheduleMaker
             If Cgd = 306 Then
                 InitializeFullKO(iLeague)
             ElseIf Cgd = 308 Or Cgd = 311 Then
-                InitializePartialKO(iLeague)
+                MakeRd345MN(iLeague)
             Else
-                InitializeWinLoss(iLeague)
+                WhoPlaysWho(iLeague)
             End If
         Else
 
@@ -82,9 +82,9 @@ Partial Public Class CPlayoffScheduleMaker
                 If Cgd = 335 Then
                     InitializeFullKO(i)
                 ElseIf Cgd = 342 Then
-                    InitializePartialKO(i)
+                    MakeRd345MN(i)
                 Else
-                    InitializeWinLoss(i)
+                    WhoPlaysWho(i)
                 End If
             Next
 
@@ -141,7 +141,7 @@ Partial Public Class CPlayoffScheduleMaker
                 max = -1
                 ' Starting at -1 lets a zero-win team still be picked, and taken entries are
                 ' marked -1 so they never win again. The strict comparison keeps the lower index
-                ' on equal wins, so TeamList order decides ties until AFLTieBreaker runs.
+                ' on equal wins, so TeamList order decides ties until hat runs.
                 For j = 1 To 16
                     If (TempRank(j) > max) Then
                         max = TempRank(j)
@@ -196,13 +196,13 @@ Partial Public Class CPlayoffScheduleMaker
                 ' ID 0 marks an empty slot, so no tie-break runs for it. Each check compares seed
                 ' i with seed i+1, so seed 8 is compared with seed 9.
                 If TempAFCPodID(i) <> 0 Then
-                    If TempAFCRank(i) = TempAFCRank(i + 1) Then Call AFLTieBreaker(1, i, iLg)
+                    If TempAFCRank(i) = TempAFCRank(i + 1) Then Call hat(1, i, iLg)
                 End If
             Next
 
             For i = 1 To 8
                 If TempNFCPodID(i) <> 0 Then
-                    If TempNFCRank(i) = TempNFCRank(i + 1) Then Call AFLTieBreaker(2, i, iLg)
+                    If TempNFCRank(i) = TempNFCRank(i + 1) Then Call hat(2, i, iLg)
                 End If
             Next
 
@@ -349,9 +349,9 @@ Partial Public Class CPlayoffScheduleMaker
                         ' switch places the divisions
                         curmin = True
                         ' store teams from 1 to j
-                        TempDivPod(2) = TempAFCPodID(j)
+                        Top6(2) = TempAFCPodID(j)
                         For i = 3 To j
-                            TempDivPod(i) = TempAFCPodID(i - 1)
+                            Top6(i) = TempAFCPodID(i - 1)
                         Next
                     End If
 
@@ -373,9 +373,9 @@ Partial Public Class CPlayoffScheduleMaker
                         ' switch places the divisions
                         curmin = True
                         ' store teams from 1 to j
-                        TempNFCDivPod(2) = TempNFCPodID(j)
+                        Bottom6(2) = TempNFCPodID(j)
                         For i = 3 To j
-                            TempNFCDivPod(i) = TempNFCPodID(i - 1)
+                            Bottom6(i) = TempNFCPodID(i - 1)
                         Next
                     End If
 
@@ -387,8 +387,8 @@ Partial Public Class CPlayoffScheduleMaker
             ' This copy runs after either division branch and replaces what both pod arrays held,
             ' leaving them with the top eight of each conference in final order.
             For i = 1 To 8
-                TempDivPod(i) = TempAFCPodID(i)
-                TempNFCDivPod(i) = TempNFCPodID(i)
+                Top6(i) = TempAFCPodID(i)
+                Bottom6(i) = TempNFCPodID(i)
             Next
 
 
@@ -424,7 +424,7 @@ Partial Public Class CPlayoffScheduleMaker
             ' check for ties in all byes/top-seeds
             For i = 1 To 6
                 If (TempAFCPodID(i) <> 0) Then
-                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call AFLTieBreaker(1, i, iLg)
+                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call hat(1, i, iLg)
                 End If
             Next
 
@@ -489,7 +489,7 @@ Partial Public Class CPlayoffScheduleMaker
             End If
 
             For i = 1 To 6
-                TempDivPod(i) = TempAFCPodID(i)
+                Top6(i) = TempAFCPodID(i)
             Next
 
         ElseIf iLg >= 3 Then
@@ -529,18 +529,18 @@ Partial Public Class CPlayoffScheduleMaker
             ' check for ties in all byes/top-seeds
             For i = 1 To 4
                 If (TempAFCPodID(i) <> 0) Then
-                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call AFLTieBreaker(1, i, iLg)
+                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call hat(1, i, iLg)
                 End If
             Next
 
             For i = 1 To 4
-                TempDivPod(i) = TempAFCPodID(i)
+                Top6(i) = TempAFCPodID(i)
             Next
 
         End If
 
         ' find intra-conference playoff schedule
-        FindPlayoffSchedule(iLg)
+        PickSeeds(iLg)
 
     End Sub
 

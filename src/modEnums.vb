@@ -1,0 +1,19 @@
+Option Strict Off
+Option Explicit On
+
+Module modEnums
+
+    ' League.FinanceModel: 0 is the full model (chkFullFinance), where Bird rights let a team keep
+    ' its own players over the cap.
+    Public Enum enumFinanceModel
+        Relaxed = 0
+    End Enum
+
+    ' Index of the two-slot player ratings and preferences: 1 and 2, as CRookieGen and the other
+    ' CEuroGen generators pass them.
+    Public Enum Enum_Side
+        iHome = 1
+        iAway = 2
+    End Enum
+
+End Module
