@@ -148,7 +148,8 @@ Partial Public Class CEndSeason
                             'Checks To See If AI Offer Is Enough; Upto Team if They Offer Enough Money.
                             PlayerNum = .PlayerID
                             ' Both fields are set before DecideOnRookieContractReturningPlayer,
-                            ' which takes no arguments. The check below then compares against NewDemand.
+                            ' which takes no arguments. The check below then compares against
+                            ' NewDemand.
                             TeamNum = TeamList.Item(TeamIndex).TeamID
                             'Looks At Different Factors To Arrive At An Offer.
                             DecideOnRookieContractReturningPlayer()
