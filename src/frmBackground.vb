@@ -4,13 +4,7 @@ Public Class frmBackground
     Private Declare Function GetTickCount Lib "kernel32" () As Integer
     Private Declare Function BitBlt Lib "gdi32" (ByVal hDestDC As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hSrcDC As Integer, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal dwRop As Integer) As Integer
 
-    Private Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hWnd As Integer, ByVal nIndex As Integer) As Integer
 
-       Private Declare Function SetWindowLong Lib "user32" _
-       Alias "SetWindowLongA" _
-       (ByVal hWnd As Integer, _
-       ByVal nIndex As Integer, _
-       ByVal dwNewLong As Integer) As Integer
 
     Private Declare Function ShellExecute Lib "shell32.dll" Alias _
  "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, _
@@ -76,7 +70,7 @@ Public Class frmBackground
         Dim prevStyle As Integer
         Dim iResult As Integer
 
-        prevStyle = modAppIcon.GetWindowLong(Me.Handle.ToInt32, GWL_STYLE)
+        prevStyle = GetWindowLong(Me.Handle.ToInt32, GWL_STYLE)
         prevStyle = prevStyle And Not &H10000  ' WS_MAXIMIZEBOX
         iResult = SetWindowLong(Me.Handle.ToInt32, GWL_STYLE, prevStyle)
 
@@ -97,7 +91,7 @@ Public Class frmBackground
         ' FormHandle stays 0 and the icon message below goes to handle 0.
         Do While (TempHandle <> 0)
             FormHandle = TempHandle
-            TempHandle = modAppIcon.GetWindowLong(FormHandle, -8)
+            TempHandle = GetWindowLong(FormHandle, -8)
         Loop
 
         ' The icon file must sit beside the executable, or the Icon constructor throws and Load
@@ -105,9 +99,9 @@ Public Class frmBackground
         Me.Icon = New System.Drawing.Icon(My.Application.Info.DirectoryPath & "/tormetix.ico")
 
         ' hand the form's big icon (WM_GETICON, ICON_BIG) to the owner window (WM_SETICON, ICON_BIG)
-        i = modAppIcon.SendMessage(Me.Handle.ToInt32, &H7F, 1, 0)
+        i = SendMessage(Me.Handle.ToInt32, &H7F, 1, 0)
 
-        modAppIcon.SendMessage(FormHandle, &H80, 1, i)
+        SendMessage(FormHandle, &H80, 1, i)
 
         LoadPhotoLimits()
 

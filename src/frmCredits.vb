@@ -1,5 +1,4 @@
 Public Class frmCredits
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 
     Private Sub frmCredits_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         MdiParent = frmBackground

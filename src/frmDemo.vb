@@ -6,9 +6,6 @@ Public Class frmDemo
     ''' <summary>
     ''' Uses the ANSI entry point, so the string arguments are passed as ANSI text.
     ''' </summary>
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, _
-    ByVal lpFile As String, ByVal lpParameters As String, ByVal _
-    lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 
     Private Sub frmDemo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -1,5 +1,4 @@
 Public Class frmResults
-    Private Declare Function HideCaret Lib "user32" (ByVal hWnd As Int32) As Int32
     ''' <summary>
     ''' Hidden again on every text change and on focus entry, as either can show the caret again.
     ''' </summary>

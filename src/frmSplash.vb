@@ -12,7 +12,6 @@ Partial Public Class frmSplash
     Private Const ActivationId As String = "YOUR_ACTIVATION_ID"
     Private Const ValidationKey As String = "YOUR_VALIDATION_KEY"
 
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 	
 	Private Sub Form_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Click
 		' Skips the rest of the splash delay: with start at 8, the next tick reaches 9 and runs

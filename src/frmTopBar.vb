@@ -138,7 +138,6 @@ Public Class frmTopBar
         frmCredits.Show()
     End Sub
 
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 
     Private Sub Web_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butWeb.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")

@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 Module modAudio
-    Public Declare Auto Function sndPlaySound Lib "WINMM.DLL" Alias "sndPlaySound" (ByVal FileName As String, ByVal Options As Integer) As Integer
 
     ''' <summary>
     ''' The option values fit in Integer, so with Option Strict Off these Long constants pass to
