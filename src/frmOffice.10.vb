@@ -5,15 +5,51 @@ Partial Public Class frmOffice
     Inherits System.Windows.Forms.Form
 
     Private currentlink As String
-    Private mintPresWeek As Short
-    Private mintFirstDay As Short
-    Private mintPresDay As Short
-    Private schday() As Short
+    Private Property mintPresWeek As Short
+        Get
+            Return dco
+        End Get
+        Set(ByVal value As Short)
+            dco = value
+        End Set
+    End Property
+    Private Property mintFirstDay As Short
+        Get
+            Return BE0AA
+        End Get
+        Set(ByVal value As Short)
+            BE0AA = value
+        End Set
+    End Property
+    Private Property mintPresDay As Short
+        Get
+            Return dcp
+        End Get
+        Set(ByVal value As Short)
+            dcp = value
+        End Set
+    End Property
+    Private ReadOnly Property schday As Short()
+        Get
+            Return dcq
+        End Get
+    End Property
     ''' <summary>
     ''' Day number of the news on show. The combo index is this value minus one.
     ''' </summary>
-    Private NewsCurrentDay As Short
-    Private CurrentLg As Short
+    Private Property NewsCurrentDay As Short
+        Get
+            Return dcr
+        End Get
+        Set(ByVal value As Short)
+            dcr = value
+        End Set
+    End Property
+    Private ReadOnly Property CurrentLg As Short
+        Get
+            Return CF0A1
+        End Get
+    End Property
     'For the dynamic news
     Private NewsStartPoint As Short
     Private NewsEndPoint As Short
@@ -24,17 +60,37 @@ Partial Public Class frmOffice
     ''' </summary>
     Private NewsSetLeft As Short
     Private NewsSetLeftD As Short
-    Private TableInjuries As DataTable
-    Private TableAwards As DataTable
+    Private ReadOnly Property TableInjuries As DataTable
+        Get
+            Return ddi
+        End Get
+    End Property
+    Private ReadOnly Property TableAwards As DataTable
+        Get
+            Return BG0AA
+        End Get
+    End Property
     ''' <summary>
     ''' Used from index 1 to 21, one label per story on a page.
     ''' </summary>
-    Private labNews() As System.Windows.Forms.Label
-    Private labNewsD() As System.Windows.Forms.Label
+    Private ReadOnly Property labNews As System.Windows.Forms.Label()
+        Get
+            Return CH0A1
+        End Get
+    End Property
+    Private ReadOnly Property labNewsD As System.Windows.Forms.Label()
+        Get
+            Return ddt
+        End Get
+    End Property
     ''' <summary>
     ''' Used from index 1 to 7, one picture per day of the shown week.
     ''' </summary>
-    Private imgCalendarGame() As System.Windows.Forms.PictureBox
+    Private ReadOnly Property imgCalendarGame As System.Windows.Forms.PictureBox()
+        Get
+            Return ddx
+        End Get
+    End Property
 
     Private Sub imgCalendarGame_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim Index As Short
@@ -421,7 +477,7 @@ Partial Public Class frmOffice
         fraAwards.Visible = False
         fraTransactions.Visible = False
         fraRankings.Visible = False
-        DisplayTransactions()
+        GetTransactions()
     End Sub
 
     Private Sub imgRankingsTabOff_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgRankingsTabOff.Click
@@ -434,7 +490,7 @@ Partial Public Class frmOffice
         fraAwards.Visible = False
         fraTransactions.Visible = False
         fraRankings.Visible = False
-        DisplayRankings()
+        CPUPowerRankings()
     End Sub
 
     Private Sub butCloseNewsFra_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butCloseNewsFra.Click
@@ -451,6 +507,10 @@ Partial Public Class frmOffice
     End Sub
 
 
+    Private Sub EmptyTransaction()
+        CG0A1.Clear()
+    End Sub
+
     Private Sub butNextWeek_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butNextWeek.Click
         mintPresDay = mintPresDay + 7
         ' The day is rounded down to its seven-day block. Day 13 gives week 3 with first day 13,
@@ -458,7 +518,7 @@ Partial Public Class frmOffice
         ' of 7.
         mintPresWeek = Int((mintPresDay + 1) / 7) + 1
         mintFirstDay = 7 * (mintPresWeek - 1) - 1
-        ShowCalendar()
+        SetupWeek()
         butPrevWeek.Visible = True
         butNextWeek.Visible = True
         If mintFirstDay = 7 Then
@@ -472,7 +532,7 @@ Partial Public Class frmOffice
         mintPresDay = mintPresDay - 7
         mintPresWeek = Int((mintPresDay + 1) / 7) + 1
         mintFirstDay = 7 * (mintPresWeek - 1) - 1
-        ShowCalendar()
+        SetupWeek()
         butPrevWeek.Visible = True
         butNextWeek.Visible = True
         If mintFirstDay = 7 Then
@@ -495,7 +555,7 @@ Partial Public Class frmOffice
 
     Public Sub ShowNews()
 
-        NewDaily()
+        CarouselLabels()
 
         ' Opens on the current game day. Setting the index fills both lists.
         cmbNewsDay.SelectedIndex = League.GameDate - 1
@@ -532,7 +592,7 @@ Partial Public Class frmOffice
         ReDim TeamList1(72)
         Dim TeamList2() As Short
         ReDim TeamList2(72)
-        Dim rssrc As InjuryicTypes
+        Dim rssrc As InjuredPlayer
         Dim blnShowInjuries As Boolean
         Dim curteam As String
         Dim a As Short

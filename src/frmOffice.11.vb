@@ -222,7 +222,7 @@ Partial Public Class frmOffice
 		' CF0A1 is shared by all four panels, so this choice also changes the scope of the others.
 		' Only a visible panel is refilled.
 		CF0A1 = cmbInjuryLg.SelectedValue
-		If fraInjuries.Visible Then FillInjuries()
+		If fraInjuries.Visible Then DisplayInjuries()
     End Sub
 	
 	Private Sub InjuryGrid_CellDoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DataGridViewCellEventArgs) Handles InjuryGrid.CellDoubleClick
@@ -249,7 +249,7 @@ Partial Public Class frmOffice
 	
 	Private Sub cmbAwardsLg_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAwardsLg.SelectedIndexChanged
 		CF0A1 = cmbAwardsLg.SelectedValue
-		If fraAwards.Visible Then FillAwards()
+		If fraAwards.Visible Then DisplayAwards()
     End Sub
 	
 	Private Sub AwardsGrid_CellDoubleClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DataGridViewCellEventArgs) Handles AwardsGrid.CellDoubleClick
@@ -536,7 +536,7 @@ Partial Public Class frmOffice
 			dck = 0
 			PlayNonLoopSound(True, "\audio\interface\tone.wav")
 			AnswerTimer.Enabled = True
-			PhoneFireListbox()
+			DialCall()
 		End If
 	End Sub
 	

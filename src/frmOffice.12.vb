@@ -3,9 +3,9 @@ Imports DAO
 Partial Public Class frmOffice
     Inherits System.Windows.Forms.Form
 
-    Private ddp As ArrayList
+    Private ddp As ArrayList = New ArrayList
 
-    Private ddq As ArrayList
+    Private ddq As ArrayList = New ArrayList
 
     Private Sub CheckPendingCall()
         ' "none" stays when the call is already taken, and the screen is then left untouched.

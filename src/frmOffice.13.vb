@@ -34,8 +34,8 @@ Partial Public Class frmOffice
         ' Leaves StartWin on the latest day of the year on which the loaded team plays. If the
         ' team never plays, it stays 0 and both flags below end False.
         For i = 1 To 365
-            For j = 1 To ScheduleList.Item(i).Count
-                If ScheduleList.Item(i).Item(j).Home = League.TeamLoaded Or ScheduleList.Item(i).Item(j).Visitor = League.TeamLoaded Then
+            For j = 1 To ScheduleList(i).Count
+                If ScheduleList(i).Item(j).Home = League.TeamLoaded Or ScheduleList(i).Item(j).Visitor = League.TeamLoaded Then
                     StartWin = i
                 End If
             Next j
@@ -94,10 +94,10 @@ Partial Public Class frmOffice
                 StartWin = i
             End If
         Next i
-        If ScheduleList.Item(StartWin).Item(1).HomeScore > ScheduleList.Item(StartWin).Item(1).VisitorScore Then
-            Team1 = ScheduleList.Item(StartWin).Item(1).Home
+        If ScheduleList(StartWin).Item(1).HomeScore > ScheduleList(StartWin).Item(1).VisitorScore Then
+            Team1 = ScheduleList(StartWin).Item(1).Home
         Else
-            Team1 = ScheduleList.Item(StartWin).Item(1).Visitor
+            Team1 = ScheduleList(StartWin).Item(1).Visitor
         End If
 
         TotalsFire = 0

@@ -3,6 +3,16 @@ Option Explicit On
 
 Partial Public Class frmOffice
 	Inherits System.Windows.Forms.Form
+	Private ReadOnly Property CallListPairs As ArrayList
+	    Get
+	        Return ddp
+	    End Get
+	End Property
+	Private ReadOnly Property SubjectPairs As ArrayList
+	    Get
+	        Return ddq
+	    End Get
+	End Property
 #Region "Free Agency"
 	''' <summary>
 	''' Gives the free agent at FAPlayerID to the team in BestOffer. With IsMatch, his last team
@@ -271,7 +281,7 @@ Partial Public Class frmOffice
 
 		' A waiting call is answered at once, and the dial lists are not built.
 		If CallLoaded > 0 Then
-			AnswerCall()
+			CheckPendingCall()
 			Exit Sub
 		End If
 		fraPhone.Visible = True
@@ -290,9 +300,9 @@ Partial Public Class frmOffice
 		labCaller.Text = " "
 		labCallerResponse.Text = " "
 		For tn = 0 To 5
-			labResponses(tn).Text = " "
-			butResponse(tn).Enabled = False
-			labResponses(tn).Visible = False
+			dea(tn).Text = " "
+			deb(tn).Enabled = False
+			dea(tn).Visible = False
 		Next tn
 
 		' During days 134-352, a GM who is not also coach in local mode can call only the head

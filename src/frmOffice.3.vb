@@ -6,18 +6,18 @@ Partial Public Class frmOffice
     Private BE0AA As Short
     Private CE0A1 As Short
     Private dcp As Short
-    Private dcq As Short() 'Stores mapping from DV-DL positions to position on schedule page
+    Private dcq(7) As Short 'Stores mapping from DV-DL positions to position on schedule page
     Private CF0A1 As Short
-    Private ddh As DataTable 'Email table
-    Private ddi As DataTable 'Injury table
-    Private BG0AA As DataTable 'Award table
-    Private CG0A1 As DataTable 'Transaction table
-    Private ddj As DataTable 'Rankings table
-    Private ddk As ArrayList 'List of dropdown choices for combobox Injury
-    Private ddl As ArrayList 'List of dropdown choices for combobox Awards
-    Private ddm As ArrayList 'List of dropdown choices for combobox Transactions
-    Private ddn As ArrayList 'List of dropdown choices for combobox Rankings
-    Private ddo As ArrayList 'List of dropdown choices for combobox Day Selection
+    Private ddh As DataTable = New DataTable 'Email table
+    Private ddi As DataTable = New DataTable 'Injury table
+    Private BG0AA As DataTable = New DataTable 'Award table
+    Private CG0A1 As DataTable = New DataTable 'Transaction table
+    Private ddj As DataTable = New DataTable 'Rankings table
+    Private ddk As ArrayList = New ArrayList 'List of dropdown choices for combobox Injury
+    Private ddl As ArrayList = New ArrayList 'List of dropdown choices for combobox Awards
+    Private ddm As ArrayList = New ArrayList 'List of dropdown choices for combobox Transactions
+    Private ddn As ArrayList = New ArrayList 'List of dropdown choices for combobox Rankings
+    Private ddo As ArrayList = New ArrayList 'List of dropdown choices for combobox Day Selection
     Private ddr() As Button 'Button for each button initially visible; used for handling the click event
     Private dds() As Label 'Label for each critique rating initially visible
     Private BH0AA() As PictureBox 'Used to draw stars for each critique rating initially visible; must be global because of the paint event
@@ -64,25 +64,25 @@ Partial Public Class frmOffice
         ' 1 to 3, phone buttons 0 to 5, magazines 1 to 5, calendar slots 1 to 7 and headlines 1 to
         ' 21.
         For ii As Short = 1 To 3
-            AddHandler ddr(ii).Click, AddressOf dez
+            AddHandler ddr(ii).Click, AddressOf ReplyToEmail
         Next
 
         For ii As Short = 0 To 5
-            AddHandler deb(ii).Click, AddressOf dfa
+            AddHandler deb(ii).Click, AddressOf lstSelection_Click
         Next
 
         For ii As Short = 1 To 5
-            AddHandler ddu(ii).Click, AddressOf dfc
+            AddHandler ddu(ii).Click, AddressOf Guide_Click
         Next
 
         ' The seven box-score pictures match the seven day slots filled by SetupWeek.
         For ii As Short = 1 To 7
-            AddHandler ddx(ii).Click, AddressOf dfe
+            AddHandler ddx(ii).Click, AddressOf imgCalendarGame_Click
         Next
 
         For ii As Short = 1 To 21
-            AddHandler ddt(ii).Click, AddressOf dgd
-            AddHandler CH0A1(ii).Click, AddressOf dgc
+            AddHandler ddt(ii).Click, AddressOf LoadNewsColumnItem
+            AddHandler CH0A1(ii).Click, AddressOf LoadNewsItem
         Next
 
         ' This centers the panel on frmBackground and lifts it 107 pixels. Example: a 1024-wide

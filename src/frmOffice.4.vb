@@ -378,6 +378,30 @@ Partial Public Class frmOffice
     End Sub
 
     ''' <summary>
+    ''' Marks every email of the loaded user as read.
+    ''' </summary>
+    Private Sub ReadAll()
+        Dim db As DAO.Database
+        Dim rs As DAO.Recordset
+
+        DAODBEngine_definst.SetOption(62, 15000)
+        db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(UserLoaded).GetFirstName & "_" & NonPlayerList.Item(UserLoaded).GetLastName & ".coa", True, False, ";pwd=YOUR_DB_PASSWORD")
+        rs = db.OpenRecordset("SELECT * FROM Emails")
+        Do Until rs.EOF
+            If rs.Fields("UserID").Value = UserLoaded And rs.Fields("Read").Value = 0 Then
+                rs.Edit()
+                rs.Fields("Read").Value = 1
+                rs.Update()
+            End If
+            rs.MoveNext()
+        Loop
+        rs.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
+        db.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
+    End Sub
+
+    ''' <summary>
     ''' Blanks the reader pane and disables answers and navigation until an email is opened.
     ''' </summary>
     Private Sub ClearEmail()
@@ -389,15 +413,15 @@ Partial Public Class frmOffice
         labDate.Text = ""
 
         For Loopc = 1 To 3
-            OptAnswer(Loopc).Text = ""
-            OptAnswer(Loopc).Enabled = False
+            ddr(Loopc).Text = ""
+            ddr(Loopc).Enabled = False
         Next Loopc
         butLast.Enabled = False
         butNext.Enabled = False
         butDelete.Enabled = False
     End Sub
     ''' <summary>
-    ''' Rebuilds EmailTable from the user's coach database. It also updates the unread count and the
+    ''' Rebuilds ddh from the user's coach database. It also updates the unread count and the
     ''' new-mail icon.
     ''' </summary>
     Public Sub CheckEmail()
@@ -429,7 +453,7 @@ Partial Public Class frmOffice
 
 
         ' The table is cleared before reloading, so repeat calls never duplicate rows.
-        EmailTable.Clear()
+        ddh.Clear()
 
         db = DAODBEngine_definst.OpenDatabase(CoachPath, True, True, ";pwd=YOUR_DB_PASSWORD")
 
@@ -440,7 +464,7 @@ Partial Public Class frmOffice
         Do Until rs.EOF
             If rs.Fields("UserID").Value = UserLoaded Then
                 ' Col counts only this user's rows. Row Col - 1 of EmailGrid must be the row just
-                ' added to EmailTable, so the grid has to list EmailTable in the same order.
+                ' added to ddh, so the grid has to list ddh in the same order.
                 Col = Col + 1
                 'check for required action.
                 If rs.Fields("ActionNeeded").Value = 1 And rs.Fields("ActionTaken").Value = 0 _
@@ -454,7 +478,7 @@ Partial Public Class frmOffice
                 Else
                     ActionToTake = " "
                 End If
-                With EmailTable.Rows
+                With ddh.Rows
 
 
                     ' The ID goes in column 4, which the next, previous and delete buttons read
@@ -517,23 +541,23 @@ Partial Public Class frmOffice
 
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        ' EmailID is a zero-based grid row index. The ID from column 4 of that row selects the
+        ' dcf is a zero-based grid row index. The ID from column 4 of that row selects the
         ' email to read.
-        EmailID = EmailID + 1
-        CurrentEmailID = CShort(EmailGrid.Item(4, EmailID).Value)
+        dcf = dcf + 1
+        dcg = CShort(EmailGrid.Item(4, dcf).Value)
 
-        ReadEmail()
+        dew()
     End Sub
     Private Sub butLast_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butLast.Click
 
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        EmailID = EmailID - 1
+        dcf = dcf - 1
 
-        CurrentEmailID = CShort(EmailGrid.Item(4, EmailID).Value)
+        dcg = CShort(EmailGrid.Item(4, dcf).Value)
 
 
-        ReadEmail()
+        dew()
 
     End Sub
 
@@ -542,31 +566,31 @@ Partial Public Class frmOffice
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         If chkDeleteAll.CheckState = CheckState.Unchecked Then
-            CurrentEmailID = CShort(EmailGrid.Item(4, EmailID).Value)
+            dcg = CShort(EmailGrid.Item(4, dcf).Value)
 
             ' And binds tighter than Or. Deletion is blocked when answer 1 is enabled with any
             ' text but "View Report", or when answer 2 or 3 is enabled. A lone "View Report"
             ' option does not block deletion.
-            If OptAnswer(1).Enabled = True And OptAnswer(1).Text <> "View Report" Or OptAnswer(2).Enabled = True Or OptAnswer(3).Enabled = True Then
+            If ddr(1).Enabled = True And ddr(1).Text <> "View Report" Or ddr(2).Enabled = True Or ddr(3).Enabled = True Then
                 MsgBox("You cannot delete this email until you perform an action!")
             Else
-                EmailDelete()
+                dev()
             End If
         Else
-            StopDeleting = False
-            ' Delete-all always takes row 0. The loop only ends when EmailDelete removes that row,
-            ' so RowCount reaches 0, or when an email that needs action sets StopDeleting.
-            Do Until EmailGrid.RowCount = 0 Or StopDeleting
+            dcx = False
+            ' Delete-all always takes row 0. The loop only ends when dev removes that row,
+            ' so RowCount reaches 0, or when an email that needs action sets dcx.
+            Do Until EmailGrid.RowCount = 0 Or dcx
 
-                EmailID = 0
+                dcf = 0
 
-                CurrentEmailID = CShort(EmailGrid.Item(4, EmailID).Value)
+                dcg = CShort(EmailGrid.Item(4, dcf).Value)
 
-                If OptAnswer(1).Enabled = True And OptAnswer(1).Text <> "View Report" Or OptAnswer(2).Enabled = True Or OptAnswer(3).Enabled = True Then
+                If ddr(1).Enabled = True And ddr(1).Text <> "View Report" Or ddr(2).Enabled = True Or ddr(3).Enabled = True Then
                     MsgBox("You cannot delete this email until you perform an action!")
-                    StopDeleting = True
+                    dcx = True
                 Else
-                    EmailDelete()
+                    dev()
                 End If
 
             Loop

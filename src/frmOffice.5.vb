@@ -9,8 +9,8 @@ Partial Public Class frmOffice
 	Dim dcj As String
 	Dim dcm As Short
 	Dim dcx As Boolean
-	Dim dcy() As Short
-	Dim BF0AA() As Short
+	Dim dcy(5) As Short
+	Dim BF0AA(5) As Short
 	''' <summary>
 	''' Deletes the selected email unless column 3 marks it as still needing an action. In that case
 	''' it warns and sets dcx instead. Either way the grid is rebuilt afterwards.
@@ -39,10 +39,10 @@ Partial Public Class frmOffice
 			System.Runtime.InteropServices.Marshal.ReleaseComObject(dcz)
 		End If
 
-		' No row counts as current until des and CheckEmail pick the next email.
+		' No row counts as current until ClearEmail and CheckEmail pick the next email.
 		dcf = -1
 		'This updates the grid and shows the first email
-		des()
+		ClearEmail()
 		' SelectionChanged only opens an email while the grid is visible, so hiding it here keeps
 		' dey from calling dew.
 		EmailGrid.Visible = False

@@ -1,4 +1,31 @@
 Partial Public Class frmOffice
+    Private ReadOnly Property labSelection As Label()
+        Get
+            Return dea
+        End Get
+    End Property
+    Private ReadOnly Property lstSelection As Button()
+        Get
+            Return deb
+        End Get
+    End Property
+    Private Property callerState As String
+        Get
+            Return CD0A1
+        End Get
+        Set(ByVal value As String)
+            CD0A1 = value
+        End Set
+    End Property
+    Private Property callerCounter As Short
+        Get
+            Return dcn
+        End Get
+        Set(ByVal value As Short)
+            dcn = value
+        End Set
+    End Property
+
     ''' <summary>
     ''' Handles a click on any of the six reply boxes. The conversation is a state machine keyed on
     ''' the callerState string. Each branch either sets the next state and refills the replies, or
@@ -941,9 +968,9 @@ Partial Public Class frmOffice
                 Next x
 
                 PlayNonLoopSound(True, "\audio\interface\hangup.wav")
-                ' The owner-meeting paths call CreateOwnerMeeting after the hang-up sound and
+                ' The owner-meeting paths call MarkCallTaken after the hang-up sound and
                 ' before the timer restarts.
-                CreateOwnerMeeting()
+                MarkCallTaken()
                 callerCounter = 0
                 CallTimer.Enabled = True
 
@@ -1078,7 +1105,7 @@ Partial Public Class frmOffice
             Next x
 
             PlayNonLoopSound(True, "\audio\interface\hangup.wav")
-            CreateOwnerMeeting()
+            MarkCallTaken()
             callerCounter = 0
             CallTimer.Enabled = True
 
@@ -1094,13 +1121,13 @@ Partial Public Class frmOffice
             'End of the year for GM
             callerState = "ownerendmeeting2"
             ' Reset to True so a value left from an earlier meeting cannot decide the reply set
-            ' below. The check runs after CreateEndOfSeason has produced the owner's text.
-            gmRetained = True
-            labCallerResponse.Text = CreateEndOfSeason()
+            ' below. The check runs after OwnerMeeting has produced the owner's text.
+            OwnerHappy = True
+            labCallerResponse.Text = OwnerMeeting()
 
             ' A retained GM gets two replies and a GM facing dismissal gets five. The unused slots
             ' are disabled, so clickedID stays within the replies shown.
-            If gmRetained = True Then
+            If OwnerHappy = True Then
                 'GM is resigning
                 labSelection(0).Text = "Thank you. Yes, I will"
                 labSelection(1).Text = "Thank you but no, I'd like to quit"
@@ -1139,7 +1166,7 @@ Partial Public Class frmOffice
 
         ElseIf callerState = "ownerendmeeting2" Then
 
-            If gmRetained = True Then
+            If OwnerHappy = True Then
                 If clickedID = 0 Then
                     'GM will be resigning
                     labCallerResponse.Text = "Good, I'll give you a call to discuss next season in a couple days."
@@ -1274,7 +1301,7 @@ Partial Public Class frmOffice
             Next x
 
             PlayNonLoopSound(True, "\audio\interface\hangup.wav")
-            CreateOwnerMeeting()
+            MarkCallTaken()
             callerCounter = 0
             CallTimer.Enabled = True
 

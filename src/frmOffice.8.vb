@@ -70,6 +70,26 @@ Partial Public Class frmOffice
 
     End Sub
 
+    Private Sub CloseAllPanels()
+        fraEmail.Visible = False
+        fraPhone.Visible = False
+        fraCalendar.Visible = False
+        fraMagazine.Visible = False
+        fraNews.Visible = False
+        fraDates.Visible = False
+        fraPhilosophy.Visible = False
+        fraNewsDisplay.Visible = False
+    End Sub
+
+    Private Sub InitializeTeamArrays()
+        ReDim dcq(7)
+    End Sub
+
+    Private Sub ResetEmailArrays()
+        ReDim dcy(5)
+        ReDim BF0AA(5)
+    End Sub
+
 #End Region
 
 #Region "Event Handlers"
@@ -243,7 +263,7 @@ Partial Public Class frmOffice
 
             ' Power rankings are calculated only when there is a team. Otherwise labPowerRank is
             ' cleared below.
-            CalculatePowerRankings()
+            LoadTeamStats()
 
         Else
 
