@@ -6,8 +6,8 @@ Partial Public Class frmTeamInfo
     'Jersey Variables
     Dim fxv As Short 'Number of retired jerseys for the team
     Dim fxw As Short 'Index of the first award or retired jersey shown
-    Dim fxx() As String 'Text shown for each award or retired jersey
-    Dim fxy() As Short 'Stores the jersey number for each retired jersey
+    Dim fxx(500) As String 'Text shown for each award or retired jersey
+    Dim fxy(500) As Short 'Stores the jersey number for each retired jersey
     ''' <summary>
     ''' When True, fzl reloads the retired jerseys and fzi reloads an award tab even when it is
     ''' already selected.
@@ -16,9 +16,21 @@ Partial Public Class frmTeamInfo
 
     Dim fya As Short 'Stores the index of the last award tab shown
     Dim fyb As Short 'Number of awards won for the team
+    Dim mState As Short
+    Dim mLoading As Boolean
+    Private Property mCurrentTrophy As Short
+        Get
+            Return fxw
+        End Get
+        Set(ByVal value As Short)
+            fxw = value
+        End Set
+    End Property
+    Dim cmbTeamsItems As System.Collections.ArrayList = New System.Collections.ArrayList
+    Dim cmbLeagueItems As System.Collections.ArrayList = New System.Collections.ArrayList
 
-    Dim fye As System.Collections.ArrayList
-    Dim fyf As System.Collections.ArrayList
+    Dim fye As System.Collections.ArrayList = New System.Collections.ArrayList
+    Dim fyf As System.Collections.ArrayList = New System.Collections.ArrayList
 
     Dim fyg() As Label 'Labels that list the affiliated teams
     Dim fyh() As Button 'Buttons that form the award tabs
@@ -31,7 +43,7 @@ Partial Public Class frmTeamInfo
 
     'MAIN TEAM INFO ROUTINE
     '***********************************************
-    Private Sub fzc()
+    Private Sub DisplayTeamInfo()
         Dim i As Short
         Dim num As Short
         Dim temp() As String
@@ -407,7 +419,7 @@ Partial Public Class frmTeamInfo
     End Sub
 
     'Shows the awards for that unit
-    Private Sub fzk()
+    Private Sub DisplayAwards()
         Dim num As Short
         Dim temp As String
 
@@ -520,7 +532,7 @@ Partial Public Class frmTeamInfo
     End Sub
 
     'Paints retired jerseys on screen
-    Private Sub fzm()
+    Private Sub DisplayJerseys()
         Dim num As Short
 
         For num = 0 To 4
@@ -584,7 +596,7 @@ Partial Public Class frmTeamInfo
                 labPopulation.Text = Format(CityList.Item(cTeam.CityID).CityPop, "0,000")
             Else
                 labCity.Text = cTeam.GetCityName
-                ' Without a city entry, the population shows "-" here, while fzc shows "N/A".
+                ' Without a city entry, the population shows "-" here, while DisplayTeamInfo shows "N/A".
                 labPopulation.Text = "-"
             End If
 
