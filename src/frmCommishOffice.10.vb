@@ -224,7 +224,7 @@ Partial Public Class frmCommishOffice
         Dim MyD As DAO.Database
         Dim x As DAO.Database
         Dim cell As String
-        With NewGM
+        With tmpNonPlayer
             .Age = Val(txtAge.Text)
             .Ambition = cmbAmbition.SelectedValue
             .Attitude = 100
@@ -359,7 +359,7 @@ Partial Public Class frmCommishOffice
         End With
         ' The file code below reads Item(Count) to get the manager just added, so it must run
         ' after this Add.
-        NonPlayerList.Add(NewGM)
+        NonPlayerList.Add(tmpNonPlayer)
 
         ' The save file is a copy of user.dat named First_Last.coa inside the league's save
         ' folder. FileCopy replaces an existing file, so a second manager with the same first and

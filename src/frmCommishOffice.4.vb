@@ -4,22 +4,23 @@ Imports DAO
 Partial Public Class frmCommishOffice
     Inherits System.Windows.Forms.Form
 
-    Private adf As String
-    Private adi As Short
+    Private CurrentEvent As String
     Private adm As Boolean
-    Private adn() As Button
-    Private B20AA As DataTable
-    Private C20A1 As ArrayList
-    Private ado As ArrayList
-    Private adt As ArrayList
-    Private adu As ArrayList
-    Private adv As ArrayList
-    Private adw As ArrayList
-    Private adx As ArrayList
-    Private B30AA As ArrayList
-    Private C30A1 As ArrayList
-    Private ady As ArrayList
-    Private adz As String()
+    Private C20A1 As ArrayList = New ArrayList
+    Private ado As ArrayList = New ArrayList
+    Private adp As ArrayList = New ArrayList
+    Private adq As ArrayList = New ArrayList
+    Private adr As ArrayList = New ArrayList
+    Private ads As ArrayList = New ArrayList
+    Private adt As ArrayList = New ArrayList
+    Private adu As ArrayList = New ArrayList
+    Private adv As ArrayList = New ArrayList
+    Private adw As ArrayList = New ArrayList
+    Private adx As ArrayList = New ArrayList
+    Private B30AA As ArrayList = New ArrayList
+    Private C30A1 As ArrayList = New ArrayList
+    Private ady As ArrayList = New ArrayList
+    Private aea(2) As Boolean
 
     Private Sub butNoExpand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butNoExpand.Click
         modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
@@ -49,11 +50,11 @@ Partial Public Class frmCommishOffice
         ' adm stays False while the controls below are being filled and is set True only as the
         ' last step of this method.
         adm = False
-        ' Only buttons 1 to 3 of the array get butAction_Click here; index 0 is left without this
+        ' Only buttons 1 to 3 of the array get EmailAction_Click here; index 0 is left without this
         ' handler.
-        adn = ControlArrayUtils.getControlArrayPanel(Me, fraEmail, "butAction", "")
+        actionButtons = ControlArrayUtils.getControlArrayPanel(Me, fraEmail, "butAction", "")
         For a = 1 To 3
-            AddHandler adn(a).Click, AddressOf butAction_Click
+            AddHandler actionButtons(a).Click, AddressOf EmailAction_Click
         Next a
 
         ' Centering the panels on the background form.
@@ -72,7 +73,7 @@ Partial Public Class frmCommishOffice
         fraHTML.Left = frmBackground.Width / 2 - fraHTML.Width / 2
         fraHTML.Top = frmBackground.Height / 2 - fraHTML.Height / 2 - 107
 
-        adi = 0
+        emailID = 0
 
         ' Loads all human GMs into the listbox
         i = 0
@@ -299,8 +300,8 @@ Partial Public Class frmCommishOffice
 
         ' Populates the countries from the setup database
         person = 0
-        ' Country values are a running count from 1 in ID order, not the table's ID column; adz
-        ' keeps each logo at the same index, so adz needs a slot for every row.
+        ' Country values are a running count from 1 in ID order, not the table's ID column;
+        ' tmpCountryCode keeps each logo at the same index, so it needs a slot for every row.
         adu.Clear()
         cmbCountry.DataSource = Nothing
         cmbCountry.Items.Clear()
@@ -311,7 +312,7 @@ Partial Public Class frmCommishOffice
         Do While Not Reloadset.EOF
             person = CShort(person + 1)
             adu.Add(New ValueDescriptionPair(person, CStr(Reloadset.Fields("Country").Value)))
-            adz(person) = CStr(Reloadset.Fields("logo").Value)
+            tmpCountryCode(person) = CStr(Reloadset.Fields("logo").Value)
             Reloadset.MoveNext()
         Loop
         ' The recordset is closed and released before its database so the COM objects do not keep
@@ -347,7 +348,7 @@ Partial Public Class frmCommishOffice
 
         ' Four text columns and a fifth Short column feed the mail grid; the widths below depend
         ' on this column order.
-        With B20AA
+        With emailTable
             .Columns.Add("", GetType(System.String))
             .Columns.Add("", GetType(System.String))
             .Columns.Add("", GetType(System.String))
@@ -356,7 +357,7 @@ Partial Public Class frmCommishOffice
         End With
 
         With EmailGridSource
-            .DataSource = B20AA
+            .DataSource = emailTable
         End With
 
         With EmailGrid
@@ -409,13 +410,13 @@ Partial Public Class frmCommishOffice
         End If
 
         ' Only DisplayMode 0 selects the ten-point scale; any other value selects the
-        ' hundred-point scale, and adf records which one.
+        ' hundred-point scale, and ratingScale records which one.
         If modGlobal.League.DisplayMode = 0 Then
-            adf = "ten"
+            ratingScale = "ten"
             chkRatings10.Checked = True
             chkRatings100.Checked = False
         Else
-            adf = "hundred"
+            ratingScale = "hundred"
             chkRatings10.Checked = False
             chkRatings100.Checked = True
         End If

@@ -12,7 +12,7 @@ Partial Public Class frmCommishOffice
     Private emailPlayer As Short
     Private matchPlayer As Short
     Private actionButtons As Button()
-    Private emailTable As DataTable
+    Private emailTable As DataTable = New DataTable
 
     Private Sub cmbTeam1GM_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTeam1GM.SelectedIndexChanged
         ' Index 0 is never counted as a pick. When both boxes name the same team, the other box is
@@ -22,7 +22,7 @@ Partial Public Class frmCommishOffice
         End If
     End Sub
 
-    Private Sub cmbTeam2GM_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTeam2GM_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTeam2GM.SelectedIndexChanged
         If cmbTeam1GM.SelectedIndex > 0 And cmbTeam2GM.SelectedIndex > 0 Then
             If cmbTeam1GM.SelectedValue = cmbTeam2GM.SelectedValue Then cmbTeam1GM.SelectedIndex = 0
         End If

@@ -10,7 +10,7 @@ Partial Public Class frmCommishOffice
     ''' <summary>
     ''' Holds flag file names, indexed by the country combo's SelectedValue.
     ''' </summary>
-    Private tmpCountryCode() As String
+    Private tmpCountryCode(50) As String
 
     Private Sub butImportDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butImportDB.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
