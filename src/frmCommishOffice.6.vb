@@ -285,7 +285,7 @@ Partial Public Class frmCommishOffice
         butDelete.Enabled = False
     End Sub
 
-    Private Sub EmailAction_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Friend Sub EmailAction_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim itemp As Short
         Dim clicked As Short
         Dim mg As CScheduleMaker = New CScheduleMaker

@@ -11,7 +11,7 @@ Partial Public Class frmOffice
 	
 	
 	
-	Private Sub ReplyToEmail(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Friend Sub ReplyToEmail(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		
 		
 		Dim WorldSeriesReplace As String
