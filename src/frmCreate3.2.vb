@@ -217,7 +217,7 @@ Partial Public Class frmCreate3
             ' The stored Value is the row's position in ID order, not the ID column itself. It
             ' equals the ID only when IDs run 1, 2, 3 without gaps.
             defaultids(intcounter) = intcounter
-            CountryLogo(intcounter) = rdoDefault.Fields("logo").Value
+            aoc(intcounter) = rdoDefault.Fields("logo").Value
 
             rdoDefault.MoveNext()
         Loop
@@ -241,9 +241,9 @@ Partial Public Class frmCreate3
                     ' CountryLogo is swapped with the names, so after sorting it is indexed by
                     ' alphabetical list position, not by the id kept in the combo Value. Look
                     ' logos up by position.
-                    j = CountryLogo(y1)
-                    CountryLogo(y1) = CountryLogo(y1 + 1)
-                    CountryLogo(1 + y1) = j
+                    j = aoc(y1)
+                    aoc(y1) = aoc(y1 + 1)
+                    aoc(1 + y1) = j
                 End If
 
             Next y1
@@ -283,7 +283,7 @@ Partial Public Class frmCreate3
     Private Sub SetDefaultValues()
         ' Each reset starts from a fresh clsNonPlayer, so nothing carries over from earlier
         ' entries.
-        GetNewNonPlayer = New clsNonPlayer
+        anw = New clsNonPlayer
         ClearForm()
     End Sub
     Private Sub ClearForm()
@@ -303,7 +303,7 @@ Partial Public Class frmCreate3
 
 
         txtAge.Text = "30"
-        GetNewNonPlayer.SetNonPlayerPhoto("default.jpg")
+        anw.SetNonPlayerPhoto("default.jpg")
         imgUser.Image = Nothing
         chkGM.CheckState = System.Windows.Forms.CheckState.Checked
         chkCoach.CheckState = System.Windows.Forms.CheckState.Unchecked

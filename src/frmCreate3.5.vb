@@ -2,7 +2,7 @@ Partial Public Class frmCreate3
     Inherits System.Windows.Forms.Form
 
     Private anw As clsNonPlayer
-    Private aoc() As String
+    Private aoc(50) As String
 
     Private Sub cmbCountry_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCountry.SelectedIndexChanged
         ' The flag names in aoc sit one slot after the matching combo entry. A missing file clears
@@ -242,7 +242,7 @@ Partial Public Class frmCreate3
         butSave.Enabled = True
 
         'add new player
-        aof()
+        SetDefaultValues()
     End Sub
 
     'cancel/back button mouse down and mouse up

@@ -136,7 +136,7 @@ Partial Public Class frmCreate3
         bdb.Execute("SELECT [RetiredJerseys].*INTO[RetiredJerseys]IN """ & SourceName & """" & " FROM [RetiredJerseys]")
         bdb.Execute("SELECT [Transactions].*INTO[Transactions]IN """ & SourceName & """" & " FROM [Transactions]")
         bdb.Close()
-        ReleaseComObject(bdb)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(bdb)
 
 
         'Roll up and delete the players not in the rs
@@ -161,7 +161,7 @@ Partial Public Class frmCreate3
             Loop
 
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
         ElseIf frmCreate.chkNewRoster.CheckState = CheckState.Checked Then
             'Clear the draft table
             rs = adb.OpenRecordset("Draft")
@@ -171,13 +171,13 @@ Partial Public Class frmCreate3
             Loop
 
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
         ElseIf frmCreate.chkImport.CheckState = CheckState.Checked Then
         End If
 
         'Close the adb
         adb.Close()
-        ReleaseComObject(adb)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
 
         'Open the working save one more time, back into the adb
         'Make changes to the League setting table
@@ -261,41 +261,41 @@ Partial Public Class frmCreate3
                 Else
                     .SetPlayoffType("7-7-7")
                 End If
-                .SetDivName(ann(1), 1)
-                .SetDivName(ann(5), 2)
+                .SetDivName(DivisionName(1), 1)
+                .SetDivName(DivisionName(5), 2)
             ElseIf .NumTeams < 30 Then
                 .NumDivisions = 4
                 .SetPlayoffType("7-7-7-7")
-                .SetDivName(ann(1), 1)
-                .SetDivName(ann(2), 2)
-                .SetDivName(ann(5), 3)
-                .SetDivName(ann(6), 4)
+                .SetDivName(DivisionName(1), 1)
+                .SetDivName(DivisionName(2), 2)
+                .SetDivName(DivisionName(5), 3)
+                .SetDivName(DivisionName(6), 4)
             ElseIf .NumTeams = 30 Then
                 .NumDivisions = 6
                 .SetPlayoffType("7-7-7-7")
-                .SetDivName(ann(1), 1)
-                .SetDivName(ann(2), 2)
-                .SetDivName(ann(3), 3)
-                .SetDivName(ann(5), 4)
-                .SetDivName(ann(6), 5)
-                .SetDivName(ann(7), 6)
+                .SetDivName(DivisionName(1), 1)
+                .SetDivName(DivisionName(2), 2)
+                .SetDivName(DivisionName(3), 3)
+                .SetDivName(DivisionName(5), 4)
+                .SetDivName(DivisionName(6), 5)
+                .SetDivName(DivisionName(7), 6)
             ElseIf .NumTeams = 32 Then
                 .NumDivisions = 8
                 .SetPlayoffType("7-7-7-7")
-                .SetDivName(ann(1), 1)
-                .SetDivName(ann(2), 2)
-                .SetDivName(ann(3), 3)
-                .SetDivName(ann(4), 4)
-                .SetDivName(ann(5), 5)
-                .SetDivName(ann(6), 6)
-                .SetDivName(ann(7), 7)
-                .SetDivName(ann(8), 8)
+                .SetDivName(DivisionName(1), 1)
+                .SetDivName(DivisionName(2), 2)
+                .SetDivName(DivisionName(3), 3)
+                .SetDivName(DivisionName(4), 4)
+                .SetDivName(DivisionName(5), 5)
+                .SetDivName(DivisionName(6), 6)
+                .SetDivName(DivisionName(7), 7)
+                .SetDivName(DivisionName(8), 8)
             End If
-            .SetDivName(ann(9), 9)
-            .SetDivName(ann(10), 10)
-            .SetDivName(ann(11), 11)
+            .SetDivName(DivisionName(9), 9)
+            .SetDivName(DivisionName(10), 10)
+            .SetDivName(DivisionName(11), 11)
             For i = 1 To 11
-                .SetConfName(anm(i), i)
+                .SetConfName(IGLeagueName(i), i)
             Next i
             .SetDDSCBPath(frmCreate2.txtDDSCB.Text)
             If frmCreate2.chkNoRatings.CheckState = CheckState.Checked Then
@@ -306,17 +306,17 @@ Partial Public Class frmCreate3
             .RookieGameDone = False
             .SalaryCap = Val(frmCreate.txtSalCap.Text)
             .SeasonID = Val(frmCreate.txtStartYear.Text)
-            .SetLeagueLogoPath(anl(1), 1)
-            .SetLeagueLogoPath(anl(2), 2)
-            .SetLeagueLogoPath(anl(3), 3)
-            .SetLeagueName(C7AA1(1), 1)
-            .SetLeagueName(C7AA1(2), 2)
-            .SetLeagueName(C7AA1(3), 3)
+            .SetLeagueLogoPath(LeagueFilename(1), 1)
+            .SetLeagueLogoPath(LeagueFilename(2), 2)
+            .SetLeagueLogoPath(LeagueFilename(3), 3)
+            .SetLeagueName(LeagueName(1), 1)
+            .SetLeagueName(LeagueName(2), 2)
+            .SetLeagueName(LeagueName(3), 3)
             .SetLeaguePassword(frmCreate.txtPassword.Text)
-            .SetSaveName(B7AAA(0), 0)
-            .SetSaveName(B7AAA(1), 1)
-            .SetSaveName(B7AAA(2), 2)
-            .SetSaveName(B7AAA(3), 3)
+            .SetSaveName(TeamNames(0), 0)
+            .SetSaveName(TeamNames(1), 1)
+            .SetSaveName(TeamNames(2), 2)
+            .SetSaveName(TeamNames(3), 3)
             ' League max is read by pro experience plus one in the demand code below. Indexes 0 to
             ' 6 share one amount, 7 to 9 a higher one, and 10 the highest.
             For i = 0 To 6
@@ -372,7 +372,7 @@ Partial Public Class frmCreate3
             .SetRookie(788000, 31)
             .SetRookie(780200, 32)
             For i = 1 To 4
-                .SetChampName(ano(i), i)
+                .SetChampName(ChampionshipName(i), i)
             Next i
             .SetFTPPassword("none")
             .SetFTPSite("none")
@@ -671,7 +671,7 @@ Partial Public Class frmCreate3
                     Loop
 
                     rs2.Close()
-                    ReleaseComObject(rs2)
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(rs2)
 
                     'If x is false, we need some clean up work
                     If x = False Then
@@ -758,7 +758,7 @@ Partial Public Class frmCreate3
         Loop
 
         rs.Close()
-        ReleaseComObject(rs)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
 
         'Setup the TotalPIDs
         League.TotalPIDs = PlayerList.Count
@@ -774,7 +774,7 @@ Partial Public Class frmCreate3
         'Close the ADB
         j = 0
         adb.Close()
-        ReleaseComObject(adb)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
 
         'Set the team finances
         If League.IgnoreForeign = False Then
@@ -823,14 +823,14 @@ Partial Public Class frmCreate3
             rs = adb.OpenRecordset("SELECT * FROM Countries WHERE Id = " & TeamList.Item(i).Country)
             Temp = rs.Fields("Country").Value
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
 
             'Setup the first name
             x = False
             rs = adb.OpenRecordset("NonUSFirstName")
             lowLimit = rs.RecordCount
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
             ' Random ids are drawn until one belongs to the team's country. Each country in use
             ' therefore needs at least one first name and one last name in these tables. Ids must
             ' also run from 1 to RecordCount without gaps, so that every draw finds a row.
@@ -842,7 +842,7 @@ Partial Public Class frmCreate3
                     x = True
                 End If
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
             Loop
 
             'Setup the last name
@@ -850,7 +850,7 @@ Partial Public Class frmCreate3
             rs = adb.OpenRecordset("NonUSLastName")
             lowLimit = rs.RecordCount
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
             Do While x = False
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
                 rs = adb.OpenRecordset("SELECT LastName, Country FROM NonUSLastName WHERE Id = " & MaxPlayers)
@@ -859,7 +859,7 @@ Partial Public Class frmCreate3
                     x = True
                 End If
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
             Loop
 
             'Set the owner's name
@@ -915,7 +915,7 @@ Partial Public Class frmCreate3
         Next i
 
         adb.Close()
-        ReleaseComObject(adb)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
 
         End If 'End of Foreign country stuff
 
@@ -1026,7 +1026,7 @@ Partial Public Class frmCreate3
                 rs.MoveNext()
             Loop
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
         End With
 
         iIncrements += 1
@@ -1053,7 +1053,7 @@ Partial Public Class frmCreate3
                 rs.MoveNext()
             Loop
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
 
             'Add in a "none Member"
             'Schoolless players will be loaded to this member of the database
@@ -1099,13 +1099,13 @@ Partial Public Class frmCreate3
                 rs.MoveNext()
             Loop
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
         End With
 
         iIncrements += 1
         frmPopup.MoveBar()
         adb.Close()
-        ReleaseComObject(adb)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
 
         'Give out the owner names here and do the default owners
         If frmCreate2.chkRandomOwner.CheckState = CheckState.Checked Then
@@ -1117,23 +1117,23 @@ Partial Public Class frmCreate3
                 rs = adb.OpenRecordset("USFirstName")
                 lowLimit = rs.RecordCount
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
                 rs = adb.OpenRecordset("SELECT FirstName FROM USFirstName WHERE Id = " & MaxPlayers)
                 TempFirst = rs.Fields("FirstName").Value
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 rs = adb.OpenRecordset("USLastName")
                 lowLimit = rs.RecordCount
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
                 rs = adb.OpenRecordset("SELECT LastName FROM USLastName WHERE Id = " & MaxPlayers)
                 TempLast = rs.Fields("LastName").Value
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 adb.Close()
-                ReleaseComObject(adb)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
 
                 'Set the owner's name
                 TeamList.Item(iCapsule).SetOwnerName(TempFirst & " " & TempLast)
@@ -1191,23 +1191,23 @@ Partial Public Class frmCreate3
                 rs = adb.OpenRecordset("USFirstName")
                 lowLimit = rs.RecordCount
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
                 rs = adb.OpenRecordset("SELECT FirstName FROM USFirstName WHERE Id = " & MaxPlayers)
                 TempFirst = rs.Fields("FirstName").Value
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 rs = adb.OpenRecordset("USLastName")
                 lowLimit = rs.RecordCount
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
                 rs = adb.OpenRecordset("SELECT LastName FROM USLastName WHERE Id = " & MaxPlayers)
                 TempLast = rs.Fields("LastName").Value
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 adb.Close()
-                ReleaseComObject(adb)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
 
                 'Set the owner's name
                 TeamList.Item(iCapsule).SetOwnerName(TempFirst & " " & TempLast)
@@ -1772,10 +1772,10 @@ Partial Public Class frmCreate3
                 rs.MoveNext()
             Loop
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
 
             dds.Close()
-            ReleaseComObject(dds)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(dds)
         Else
             For i = 1 To PlayerList.Count
                 If PlayerList.Item(i).TeamID = 500 Then
@@ -1831,7 +1831,7 @@ Partial Public Class frmCreate3
             PL.SetPlayName(rs.Fields("PlayName").Value)
             PL.TotalStages = rs.Fields("NumStages").Value
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
 
             ' Each .ply file holds one table per stage, named Stage1, Stage2 and so on up to
             ' NumStages. Play ids follow the order in which Dir returns the files.
@@ -1846,11 +1846,11 @@ Partial Public Class frmCreate3
                 PL.SetAction(rs.Fields("Action").Value, TeamC)
                 PL.SetTarget(rs.Fields("Receiver").Value, TeamC)
                 rs.Close()
-                ReleaseComObject(rs)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
             Next TeamC
 
             adb.Close()
-            ReleaseComObject(adb)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
             PlayList.Add(PL)
             z = Dir()
         Loop
@@ -1873,7 +1873,7 @@ Partial Public Class frmCreate3
             TeamR = New clsTeamRecord
             For TeamC = 1 To 30
                 TeamR.TeamID = i
-                With TeamR.GetTeamRecord(TeamC)
+                With TeamR.Records(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1894,7 +1894,7 @@ Partial Public Class frmCreate3
             CR2 = New clsTeamRecord
             For TeamC = 1 To 30
                 CR2.TeamID = i
-                With CR2.GetTeamRecord(TeamC)
+                With CR2.Records(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1914,7 +1914,7 @@ Partial Public Class frmCreate3
             TeamR = New clsTeamRecord
             For TeamC = 1 To 30
                 TeamR.TeamID = i
-                With TeamR.GetTeamRecord(TeamC)
+                With TeamR.Records(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1934,7 +1934,7 @@ Partial Public Class frmCreate3
             CR2 = New clsTeamRecord
             For TeamC = 1 To 30
                 CR2.TeamID = i
-                With CR2.GetTeamRecord(TeamC)
+                With CR2.Records(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1954,7 +1954,7 @@ Partial Public Class frmCreate3
             TeamR = New clsTeamRecord
             For TeamC = 1 To 30
                 TeamR.TeamID = i
-                With TeamR.GetTeamRecord(TeamC)
+                With TeamR.Records(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1974,7 +1974,7 @@ Partial Public Class frmCreate3
             CR2 = New clsTeamRecord
             For TeamC = 1 To 30
                 CR2.TeamID = i
-                With CR2.GetTeamRecord(TeamC)
+                With CR2.Records(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -2053,7 +2053,7 @@ Partial Public Class frmCreate3
 
         ' The league is stored once here, before the coach files are made and before the teardown
         ' and reload.
-        dx = StoreBinary(My.Application.Info.DirectoryPath & "\saves\" & fy & ".pbb")
+        StoreBinary(My.Application.Info.DirectoryPath & "\saves\" & fy & ".pbb")
 
         AddedPlayers = 0
         For i = 1 To NonPlayerList.Count
@@ -2073,9 +2073,9 @@ Partial Public Class frmCreate3
                 dds.Execute("SELECT [Ratings].*INTO[Ratings]IN """ & SaveName & """" & " FROM [Ratings]")
                 dds.Execute("SELECT [Scouted].*INTO[Scouted]IN """ & SaveName & """" & " FROM [Scouted]")
                 dds.Close()
-                ReleaseComObject(dds)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(dds)
                 adb.Close()
-                ReleaseComObject(adb)
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
             End If
         Next i
 
@@ -2101,9 +2101,9 @@ Partial Public Class frmCreate3
         dds.Execute("SELECT [Rookies].*INTO[Rookies]IN """ & SaveName & """" & " FROM [Rookies]")
         dds.Execute("SELECT [Rookies].*INTO[Players]IN """ & SaveName & """" & " FROM [Rookies]")
         dds.Close()
-        ReleaseComObject(dds)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(dds)
         adb.Close()
-        ReleaseComObject(adb)
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
 
         'Set up the emails and coach notes on each save file
         If League.IsMPLeague = True Then
@@ -2135,9 +2135,9 @@ Partial Public Class frmCreate3
             rs.Fields("Type").Value = "welcome"
             rs.Update(1)
             rs.Close()
-            ReleaseComObject(rs)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
             adb.Close()
-            ReleaseComObject(adb)
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
             For i = 1 To before
                 If NonPlayerList.Item(i).IsHuman = True Then
                     SaveName = My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\" & NonPlayerList.Item(i).GetFirstName & "_" & NonPlayerList.Item(i).GetLastName & ".coa"
@@ -2167,9 +2167,9 @@ Partial Public Class frmCreate3
                     rs.Fields("Type").Value = "welcome"
                     rs.Update(1)
                     rs.Close()
-                    ReleaseComObject(rs)
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                     adb.Close()
-                    ReleaseComObject(adb)
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
                 End If
             Next i
         Else
@@ -2225,9 +2225,9 @@ Partial Public Class frmCreate3
                     rs.Fields("Type").Value = "welcome"
                     rs.Update(1)
                     rs.Close()
-                    ReleaseComObject(rs)
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                     adb.Close()
-                    ReleaseComObject(adb)
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
                 End If
             Next i
         End If
@@ -2282,8 +2282,8 @@ Partial Public Class frmCreate3
         LeagueSeasonRecordList = Nothing
         LeagueCareerRecordList = Nothing
 
-        dx = CleanStructure()
-        dx = LoadGameBinary(My.Application.Info.DirectoryPath & "\saves\" & Temp & ".pbb")
+        CleanStructure()
+        LoadGameBinary(My.Application.Info.DirectoryPath & "\saves\" & Temp & ".pbb")
 
         'Recreate the CommentList
         InitializeComments()
@@ -2308,7 +2308,7 @@ Partial Public Class frmCreate3
                 Next j
             Next i
 
-            dx = StoreBinary(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & ".pbb")
+            StoreBinary(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & ".pbb")
         Else
             ' A pre-draft start sets day 365 and advances one day. Then every .coa file in the
             ' save folder is deleted, including the ones made above, and replaced by the .coa
@@ -2327,7 +2327,7 @@ Partial Public Class frmCreate3
                 z = Dir()
             Loop
 
-            dx = StoreBinary(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & ".pbb")
+            StoreBinary(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & ".pbb")
         End If
 
         frmLoadLeague.Show()

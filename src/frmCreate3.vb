@@ -81,31 +81,31 @@ Partial Public Class frmCreate3
     ''' <summary>
     ''' VB array bounds are upper indexes, so New String(3) {} holds four slots, 0 to 3.
     ''' </summary>
-    Private ConversationNum() As String = New String(3) {}
-    Private ConversationText() As String = New String(3) {}
-    Private ConversationAnswer1() As String = New String(3) {}
+    Private TeamNames() As String = New String(3) {}
+    Private LeagueName() As String = New String(3) {}
+    Private LeagueFilename() As String = New String(3) {}
     ''' <summary>
     ''' Twelve slots, 0 to 11, against four in the arrays above it. Index code must respect each
     ''' array's own bound.
     ''' </summary>
-    Private ConversationAnswer3() As String = New String(11) {}
-    Private ConversationAnswer1Number() As String = New String(11) {}
+    Private IGLeagueName() As String = New String(11) {}
+    Private DivisionName() As String = New String(11) {}
     ''' <summary>
     ''' Five slots, 0 to 4, unlike the four-slot arrays above.
     ''' </summary>
-    Private conversationTextID() As String = New String(4) {}
+    Private ChampionshipName() As String = New String(4) {}
     ''' <summary>
     ''' ArrayList is untyped, so items come back as Object and must be cast before use.
     ''' </summary>
-    Private ConList As New ArrayList
-    Private ConAnswer1NumList As New ArrayList
-    Private ConAnswer2NumList As New ArrayList
-    Private ConAnswer3NumList As New ArrayList
-    Private ConAnswer1List As New ArrayList
-    Private ConAnswer2List As New ArrayList
-    Private ConAnswer3List As New ArrayList
-    Private ConTextList As New ArrayList
-    Private ConTextIDList As New ArrayList
+    Private colValues As New ArrayList
+    Private colValues2 As New ArrayList
+    Private colValues3 As New ArrayList
+    Private colValues4 As New ArrayList
+    Private colValues5 As New ArrayList
+    Private colValues6 As New ArrayList
+    Private colValues7 As New ArrayList
+    Private colValues8 As New ArrayList
+    Private colValues9 As New ArrayList
 
     Private curData As New clsNonPlayer
 
@@ -113,12 +113,12 @@ Partial Public Class frmCreate3
     ''' These DAO objects are COM objects held for the life of the form. Dispose below does not
     ''' touch them.
     ''' </summary>
-    Private dbMuns As DAO.Database
-    Private dbNPC As DAO.Database
-    Private rs As DAO.Recordset
-    Private rs2 As DAO.Recordset
+    Private adb As DAO.Database
+    Private bdb As DAO.Database
+    Private rdoDefault As DAO.Recordset
+    Private rdsDefault As DAO.Database
 
-    Private SearchNameString As String
+    Private DefaultDbPath As String
 
     ''' <summary>
     ''' Upper bound 50 gives 51 entries, 0 to 50.
