@@ -34,7 +34,7 @@ Partial Public Class frmSeasonPreview
 
     Private currConf As Short
     Private currTeam As Short
-    Private confTeam() As Short
+    Private confTeam(2) As Short
     Private imgConf1Team() As PictureBox
     Private imgConf2Team() As PictureBox
     Private labPlayer() As Label
@@ -67,8 +67,8 @@ Partial Public Class frmSeasonPreview
         ' Both conferences are expected to have 16 logo controls, indexed 0 to 15.
         For i As Short = 0 To 15
 
-            AddHandler imgConf1Team(i).Click, AddressOf imgConf1Team_Click
-            AddHandler imgConf2Team(i).Click, AddressOf imgConf2Team_Click
+            AddHandler imgConf1Team(i).Click, AddressOf imgTeamChkBx_Click
+            AddHandler imgConf2Team(i).Click, AddressOf imgTeamConfChkBx_Click
 
         Next i
 
@@ -144,7 +144,7 @@ Partial Public Class frmSeasonPreview
         ' Restarts at the first team, since the old position belonged to the other conference.
         currTeam = 1
 
-        cycleTeam()
+        ShowTeamDetails()
 
     End Sub
 
@@ -154,10 +154,10 @@ Partial Public Class frmSeasonPreview
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
 
-        ' No range check is made here before cycleTeam runs.
+        ' No range check is made here before ShowTeamDetails runs.
         Me.currTeam = Me.currTeam + 1
 
-        cycleTeam()
+        ShowTeamDetails()
 
     End Sub
 
@@ -168,10 +168,10 @@ Partial Public Class frmSeasonPreview
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
 
-        ' No range check is made here before cycleTeam runs.
+        ' No range check is made here before ShowTeamDetails runs.
         Me.currTeam = Me.currTeam - 1
 
-        cycleTeam()
+        ShowTeamDetails()
 
     End Sub
 

@@ -5,7 +5,7 @@ Partial Public Class frmSeasonPreview
 
 #Region "Team Details"
     ''' <summary>
-    ''' Loads the SeasonPrev row for selectedConf and selectedRank and fills the team frame from it.
+    ''' Loads the SeasonPrev row for currConf and currTeam and fills the team frame from it.
     ''' A matching row must exist: DAO raises an error when Fields is read on an empty recordset,
     ''' and the frame is then left as it was.
     ''' </summary>
@@ -18,7 +18,7 @@ Partial Public Class frmSeasonPreview
 
         ' Both values are joined into the SQL as bare numbers. Only the first matching row is
         ' read, so the conference and rank pair is expected to identify one team.
-        Prev = SeasonPrev.OpenRecordset("SELECT * FROM SeasonPrev WHERE ConfID = " & selectedConf & " AND ConfRank = " & selectedRank)
+        Prev = SeasonPrev.OpenRecordset("SELECT * FROM SeasonPrev WHERE ConfID = " & currConf & " AND ConfRank = " & currTeam)
 
         ' Logo, coach, etc.
         imgTeamLogo.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(Prev.Fields("TeamID").Value).GetLogoPath)
@@ -36,125 +36,125 @@ Partial Public Class frmSeasonPreview
         ' Starter slots 1 to 5 come from PlayerID1 to PlayerID5. Their position labels are fixed
         ' by slot (PG, SG, SF, PF, C), not taken from the player's own Position as they are for
         ' the bench.
-        labStarterName(1).Text = PlayerList.Item(Prev.Fields("PlayerID1").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID1").Value).GetLastName
+        labPlayer(1).Text = PlayerList.Item(Prev.Fields("PlayerID1").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID1").Value).GetLastName
         ' GetExperience(1) = 0 marks the player as a rookie with " (R)".
         If PlayerList.Item(Prev.Fields("PlayerID1").Value).GetExperience(1) = 0 Then
-            labStarterName(1).Text = labStarterName(1).Text & " (R)"
+            labPlayer(1).Text = labPlayer(1).Text & " (R)"
         End If
-        labStarterPos(1).Text = "PG"
+        labPoS(1).Text = "PG"
         ' Only PPG is tested for null. A null there is taken to mean the player has no stats at
         ' all, and the other stat fields are not read in that case.
         If IsDBNull(Prev.Fields("PPG1").Value) Then
-            labStarterPPG(1).Text = "0.0"
-            labStarterRPG(1).Text = "0.0"
-            labStarterAPG(1).Text = "0.0"
-            labStarterBPG(1).Text = "0.0"
-            labStarterSPG(1).Text = "0.0"
-            labStarterFG(1).Text = "0.0"
-            labStarterFT(1).Text = "0.0"
+            labPPG(1).Text = "0.0"
+            labRPG(1).Text = "0.0"
+            labAPG(1).Text = "0.0"
+            labBPG(1).Text = "0.0"
+            labSPG(1).Text = "0.0"
+            labFG(1).Text = "0.0"
+            labFT(1).Text = "0.0"
         Else
             ' "0.0" rounds to one decimal, e.g. 12.35 -> "12.4" and 7 -> "7.0".
-            labStarterPPG(1).Text = Format(Prev.Fields("PPG1").Value, "0.0")
-            labStarterRPG(1).Text = Format(Prev.Fields("RPG1").Value, "0.0")
-            labStarterAPG(1).Text = Format(Prev.Fields("APG1").Value, "0.0")
-            labStarterBPG(1).Text = Format(Prev.Fields("BPG1").Value, "0.0")
-            labStarterSPG(1).Text = Format(Prev.Fields("SPG1").Value, "0.0")
+            labPPG(1).Text = Format(Prev.Fields("PPG1").Value, "0.0")
+            labRPG(1).Text = Format(Prev.Fields("RPG1").Value, "0.0")
+            labAPG(1).Text = Format(Prev.Fields("APG1").Value, "0.0")
+            labBPG(1).Text = Format(Prev.Fields("BPG1").Value, "0.0")
+            labSPG(1).Text = Format(Prev.Fields("SPG1").Value, "0.0")
             ' ".000" has no digit before the point, so 0.4567 shows as ".457". In the null branch
             ' these two labels show "0.0" instead.
-            labStarterFG(1).Text = Format(Prev.Fields("FG1").Value, ".000")
-            labStarterFT(1).Text = Format(Prev.Fields("FT1").Value, ".000")
+            labFG(1).Text = Format(Prev.Fields("FG1").Value, ".000")
+            labFT(1).Text = Format(Prev.Fields("FT1").Value, ".000")
         End If
 
-        labStarterName(2).Text = PlayerList.Item(Prev.Fields("PlayerID2").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID2").Value).GetLastName
+        labPlayer(2).Text = PlayerList.Item(Prev.Fields("PlayerID2").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID2").Value).GetLastName
         If PlayerList.Item(Prev.Fields("PlayerID2").Value).GetExperience(1) = 0 Then
-            labStarterName(2).Text = labStarterName(2).Text & " (R)"
+            labPlayer(2).Text = labPlayer(2).Text & " (R)"
         End If
-        labStarterPos(2).Text = "SG"
+        labPoS(2).Text = "SG"
         If IsDBNull(Prev.Fields("PPG2").Value) Then
-            labStarterPPG(2).Text = "0.0"
-            labStarterRPG(2).Text = "0.0"
-            labStarterAPG(2).Text = "0.0"
-            labStarterBPG(2).Text = "0.0"
-            labStarterSPG(2).Text = "0.0"
-            labStarterFG(2).Text = "0.0"
-            labStarterFT(2).Text = "0.0"
+            labPPG(2).Text = "0.0"
+            labRPG(2).Text = "0.0"
+            labAPG(2).Text = "0.0"
+            labBPG(2).Text = "0.0"
+            labSPG(2).Text = "0.0"
+            labFG(2).Text = "0.0"
+            labFT(2).Text = "0.0"
         Else
-            labStarterPPG(2).Text = Format(Prev.Fields("PPG2").Value, "0.0")
-            labStarterRPG(2).Text = Format(Prev.Fields("RPG2").Value, "0.0")
-            labStarterAPG(2).Text = Format(Prev.Fields("APG2").Value, "0.0")
-            labStarterBPG(2).Text = Format(Prev.Fields("BPG2").Value, "0.0")
-            labStarterSPG(2).Text = Format(Prev.Fields("SPG2").Value, "0.0")
-            labStarterFG(2).Text = Format(Prev.Fields("FG2").Value, ".000")
-            labStarterFT(2).Text = Format(Prev.Fields("FT2").Value, ".000")
+            labPPG(2).Text = Format(Prev.Fields("PPG2").Value, "0.0")
+            labRPG(2).Text = Format(Prev.Fields("RPG2").Value, "0.0")
+            labAPG(2).Text = Format(Prev.Fields("APG2").Value, "0.0")
+            labBPG(2).Text = Format(Prev.Fields("BPG2").Value, "0.0")
+            labSPG(2).Text = Format(Prev.Fields("SPG2").Value, "0.0")
+            labFG(2).Text = Format(Prev.Fields("FG2").Value, ".000")
+            labFT(2).Text = Format(Prev.Fields("FT2").Value, ".000")
         End If
 
-        labStarterName(3).Text = PlayerList.Item(Prev.Fields("PlayerID3").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID3").Value).GetLastName
+        labPlayer(3).Text = PlayerList.Item(Prev.Fields("PlayerID3").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID3").Value).GetLastName
         If PlayerList.Item(Prev.Fields("PlayerID3").Value).GetExperience(1) = 0 Then
-            labStarterName(3).Text = labStarterName(3).Text & " (R)"
+            labPlayer(3).Text = labPlayer(3).Text & " (R)"
         End If
-        labStarterPos(3).Text = "SF"
+        labPoS(3).Text = "SF"
         If IsDBNull(Prev.Fields("PPG3").Value) Then
-            labStarterPPG(3).Text = "0.0"
-            labStarterRPG(3).Text = "0.0"
-            labStarterAPG(3).Text = "0.0"
-            labStarterBPG(3).Text = "0.0"
-            labStarterSPG(3).Text = "0.0"
-            labStarterFG(3).Text = "0.0"
-            labStarterFT(3).Text = "0.0"
+            labPPG(3).Text = "0.0"
+            labRPG(3).Text = "0.0"
+            labAPG(3).Text = "0.0"
+            labBPG(3).Text = "0.0"
+            labSPG(3).Text = "0.0"
+            labFG(3).Text = "0.0"
+            labFT(3).Text = "0.0"
         Else
-            labStarterPPG(3).Text = Format(Prev.Fields("PPG3").Value, "0.0")
-            labStarterRPG(3).Text = Format(Prev.Fields("RPG3").Value, "0.0")
-            labStarterAPG(3).Text = Format(Prev.Fields("APG3").Value, "0.0")
-            labStarterBPG(3).Text = Format(Prev.Fields("BPG3").Value, "0.0")
-            labStarterSPG(3).Text = Format(Prev.Fields("SPG3").Value, "0.0")
-            labStarterFG(3).Text = Format(Prev.Fields("FG3").Value, ".000")
-            labStarterFT(3).Text = Format(Prev.Fields("FT3").Value, ".000")
+            labPPG(3).Text = Format(Prev.Fields("PPG3").Value, "0.0")
+            labRPG(3).Text = Format(Prev.Fields("RPG3").Value, "0.0")
+            labAPG(3).Text = Format(Prev.Fields("APG3").Value, "0.0")
+            labBPG(3).Text = Format(Prev.Fields("BPG3").Value, "0.0")
+            labSPG(3).Text = Format(Prev.Fields("SPG3").Value, "0.0")
+            labFG(3).Text = Format(Prev.Fields("FG3").Value, ".000")
+            labFT(3).Text = Format(Prev.Fields("FT3").Value, ".000")
         End If
 
-        labStarterName(4).Text = PlayerList.Item(Prev.Fields("PlayerID4").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID4").Value).GetLastName
+        labPlayer(4).Text = PlayerList.Item(Prev.Fields("PlayerID4").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID4").Value).GetLastName
         If PlayerList.Item(Prev.Fields("PlayerID4").Value).GetExperience(1) = 0 Then
-            labStarterName(4).Text = labStarterName(4).Text & " (R)"
+            labPlayer(4).Text = labPlayer(4).Text & " (R)"
         End If
-        labStarterPos(4).Text = "PF"
+        labPoS(4).Text = "PF"
         If IsDBNull(Prev.Fields("PPG4").Value) Then
-            labStarterPPG(4).Text = "0.0"
-            labStarterRPG(4).Text = "0.0"
-            labStarterAPG(4).Text = "0.0"
-            labStarterBPG(4).Text = "0.0"
-            labStarterSPG(4).Text = "0.0"
-            labStarterFG(4).Text = "0.0"
-            labStarterFT(4).Text = "0.0"
+            labPPG(4).Text = "0.0"
+            labRPG(4).Text = "0.0"
+            labAPG(4).Text = "0.0"
+            labBPG(4).Text = "0.0"
+            labSPG(4).Text = "0.0"
+            labFG(4).Text = "0.0"
+            labFT(4).Text = "0.0"
         Else
-            labStarterPPG(4).Text = Format(Prev.Fields("PPG4").Value, "0.0")
-            labStarterRPG(4).Text = Format(Prev.Fields("RPG4").Value, "0.0")
-            labStarterAPG(4).Text = Format(Prev.Fields("APG4").Value, "0.0")
-            labStarterBPG(4).Text = Format(Prev.Fields("BPG4").Value, "0.0")
-            labStarterSPG(4).Text = Format(Prev.Fields("SPG4").Value, "0.0")
-            labStarterFG(4).Text = Format(Prev.Fields("FG4").Value, ".000")
-            labStarterFT(4).Text = Format(Prev.Fields("FT4").Value, ".000")
+            labPPG(4).Text = Format(Prev.Fields("PPG4").Value, "0.0")
+            labRPG(4).Text = Format(Prev.Fields("RPG4").Value, "0.0")
+            labAPG(4).Text = Format(Prev.Fields("APG4").Value, "0.0")
+            labBPG(4).Text = Format(Prev.Fields("BPG4").Value, "0.0")
+            labSPG(4).Text = Format(Prev.Fields("SPG4").Value, "0.0")
+            labFG(4).Text = Format(Prev.Fields("FG4").Value, ".000")
+            labFT(4).Text = Format(Prev.Fields("FT4").Value, ".000")
         End If
 
-        labStarterName(5).Text = PlayerList.Item(Prev.Fields("PlayerID5").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID5").Value).GetLastName
+        labPlayer(5).Text = PlayerList.Item(Prev.Fields("PlayerID5").Value).GetFirstName & " " & PlayerList.Item(Prev.Fields("PlayerID5").Value).GetLastName
         If PlayerList.Item(Prev.Fields("PlayerID5").Value).GetExperience(1) = 0 Then
-            labStarterName(5).Text = labStarterName(5).Text & " (R)"
+            labPlayer(5).Text = labPlayer(5).Text & " (R)"
         End If
-        labStarterPos(5).Text = "C"
+        labPoS(5).Text = "C"
         If IsDBNull(Prev.Fields("PPG5").Value) Then
-            labStarterPPG(5).Text = "0.0"
-            labStarterRPG(5).Text = "0.0"
-            labStarterAPG(5).Text = "0.0"
-            labStarterBPG(5).Text = "0.0"
-            labStarterSPG(5).Text = "0.0"
-            labStarterFG(5).Text = "0.0"
-            labStarterFT(5).Text = "0.0"
+            labPPG(5).Text = "0.0"
+            labRPG(5).Text = "0.0"
+            labAPG(5).Text = "0.0"
+            labBPG(5).Text = "0.0"
+            labSPG(5).Text = "0.0"
+            labFG(5).Text = "0.0"
+            labFT(5).Text = "0.0"
         Else
-            labStarterPPG(5).Text = Format(Prev.Fields("PPG5").Value, "0.0")
-            labStarterRPG(5).Text = Format(Prev.Fields("RPG5").Value, "0.0")
-            labStarterAPG(5).Text = Format(Prev.Fields("APG5").Value, "0.0")
-            labStarterBPG(5).Text = Format(Prev.Fields("BPG5").Value, "0.0")
-            labStarterSPG(5).Text = Format(Prev.Fields("SPG5").Value, "0.0")
-            labStarterFG(5).Text = Format(Prev.Fields("FG5").Value, ".000")
-            labStarterFT(5).Text = Format(Prev.Fields("FT5").Value, ".000")
+            labPPG(5).Text = Format(Prev.Fields("PPG5").Value, "0.0")
+            labRPG(5).Text = Format(Prev.Fields("RPG5").Value, "0.0")
+            labAPG(5).Text = Format(Prev.Fields("APG5").Value, "0.0")
+            labBPG(5).Text = Format(Prev.Fields("BPG5").Value, "0.0")
+            labSPG(5).Text = Format(Prev.Fields("SPG5").Value, "0.0")
+            labFG(5).Text = Format(Prev.Fields("FG5").Value, ".000")
+            labFT(5).Text = Format(Prev.Fields("FT5").Value, ".000")
         End If
 
         ' All seven bench labels are cleared first. A team with fewer bench players then shows
@@ -271,15 +271,15 @@ Partial Public Class frmSeasonPreview
         ' Only the starter labels take the team colour. The bench labels keep whatever colour they
         ' already have.
         For x = 1 To 5
-            labStarterName(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
-            labStarterPos(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
-            labStarterPPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
-            labStarterRPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
-            labStarterAPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
-            labStarterBPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
-            labStarterSPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
-            labStarterFG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
-            labStarterFT(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labPlayer(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labPoS(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labPPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labRPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labAPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labBPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labSPG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labFG(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
+            labFT(x).ForeColor = ColorTranslator.FromOle(TeamList.Item(Prev.Fields("TeamID").Value).PrimeColor)
         Next x
 
         ' The recordset is closed before its database. ReleaseComObject then lets DAO go of the
@@ -289,14 +289,14 @@ Partial Public Class frmSeasonPreview
         SeasonPrev.Close()
         Marshal.ReleaseComObject(SeasonPrev)
 
-        ' Rank 1 is the first team in the conference, and confTeamCount(selectedConf) is the last.
+        ' Rank 1 is the first team in the conference, and confTeam(currConf) is the last.
         ' The buttons are disabled at those ends so navigation cannot step outside them.
-        If selectedRank = 1 Then
+        If currTeam = 1 Then
             butPrevTeam.Enabled = False
         Else
             butPrevTeam.Enabled = True
         End If
-        If selectedRank = confTeamCount(selectedConf) Then
+        If currTeam = confTeam(currConf) Then
             butNextTeam.Enabled = False
         Else
             butNextTeam.Enabled = True

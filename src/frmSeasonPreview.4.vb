@@ -3,23 +3,19 @@ Option Explicit On
 
 Partial Public Class frmSeasonPreview
 	Inherits System.Windows.Forms.Form
-    Dim nextScreen As Short
-    Dim curPage As Short
-    Dim chk() As System.Windows.Forms.PictureBox
-    Dim conf() As System.Windows.Forms.PictureBox
 
 	Private Sub imgConf1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgConf1.Click
-		' The first conference button opens the view used for the first conference, starting at
-		' its first page.
-		nextScreen = 1
-		curPage = 1
-		refreshScreen()
+		' The first conference button opens the first conference's team details, starting at
+		' its top-ranked team.
+		currConf = 1
+		currTeam = 1
+		ShowTeamDetails()
 	End Sub
 	
 	Private Sub imgConf2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgConf2.Click
-		nextScreen = 2
-		curPage = 1
-		refreshScreen()
+		currConf = 2
+		currTeam = 1
+		ShowTeamDetails()
 	End Sub
 	
 	Private Sub imgTeamChkBx_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -27,16 +23,16 @@ Partial Public Class frmSeasonPreview
         Dim Index As Short
         Dim i As Short
         For i = 0 To 15
-            ' Assumes chk holds at least 16 boxes. If no name matches, Index stays 0 and page 1
-            ' opens. For example, chk(4) opens page 5.
-            If chk(i).Name = eventSender.name Then
+            ' Assumes imgConf1Team holds at least 16 logos. If no name matches, Index stays 0 and rank 1
+            ' opens. For example, imgConf1Team(4) opens rank 5.
+            If imgConf1Team(i).Name = eventSender.name Then
                 Index = i
             End If
         Next i
 		
-		nextScreen = 1
-		curPage = Index + 1
-		refreshScreen()
+		currConf = 1
+		currTeam = Index + 1
+		ShowTeamDetails()
 	End Sub
 	
 	Private Sub imgTeamConfChkBx_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
@@ -44,15 +40,15 @@ Partial Public Class frmSeasonPreview
         Dim Index As Short
         Dim i As Short
         For i = 0 To 15
-            ' Same lookup over conf, feeding the second view.
-            If conf(i).Name = eventSender.name Then
+            ' Same lookup over imgConf2Team, for the second conference.
+            If imgConf2Team(i).Name = eventSender.name Then
                 Index = i
             End If
         Next i
 		
-		nextScreen = 2
-		curPage = Index + 1
-		refreshScreen()
+		currConf = 2
+		currTeam = Index + 1
+		ShowTeamDetails()
 	End Sub
 	
 	
