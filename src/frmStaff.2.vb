@@ -21,49 +21,52 @@ Partial Public Class frmStaff
     Friend WithEvents butClose As System.Windows.Forms.Button
     Friend WithEvents CoachGrid As System.Windows.Forms.DataGridView
 
+    Private DemoteSlot As Short
+    Private CantDemote As Short
+
     ''' <summary>
-    ''' m_bLoadingPhone stays False while the league combo is filled and its index set, and turns
+    ''' OKDir stays False while the league combo is filled and its index set, and turns
     ''' True only afterwards. Handlers that check this flag can tell setup apart from user changes.
     ''' </summary>
     Private Sub frmStaff_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim x As Integer
 
-        m_bLoadingPhone = False
+        OKDir = False
 
         MdiParent = frmBackground
         Me.BackgroundImage = System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath & "/graphics/resource/staff.res"))
         fraAvailable.Left = frmBackground.Width / 2 - fraAvailable.Width / 2
         fraAvailable.Top = (Me.Height - fraAvailable.Height) / 2
 
-        imgRating = ControlArrayUtils.getControlArray(Me, "imgRating", "")
-        butDemote = ControlArrayUtils.getControlArray(Me, "butDemote", "")
-        butPromote = ControlArrayUtils.getControlArray(Me, "butPromote", "")
+        RatingBars = ControlArrayUtils.getControlArray(Me, "imgRating", "")
+        butMoveDown = ControlArrayUtils.getControlArray(Me, "butDemote", "")
+        butMoveUp = ControlArrayUtils.getControlArray(Me, "butPromote", "")
         butFire = ControlArrayUtils.getControlArray(Me, "butFire", "")
-        butHireExtend = ControlArrayUtils.getControlArray(Me, "butHireExtend", "")
+        butHireCoach = ControlArrayUtils.getControlArray(Me, "butHireExtend", "")
 
-        chkPosition = ControlArrayUtils.getControlArrayPanel(Me, fraAvailable, "chkPosition", "")
+        chkCoachLevel = ControlArrayUtils.getControlArrayPanel(Me, fraAvailable, "chkPosition", "")
         imgStaff = ControlArrayUtils.getControlArray(Me, "imgStaff", "")
         labName = ControlArrayUtils.getControlArray(Me, "labName", "")
         labAge = ControlArrayUtils.getControlArray(Me, "labAge", "")
-        labContractYears = ControlArrayUtils.getControlArray(Me, "labContractYears", "")
-        labContract = ControlArrayUtils.getControlArray(Me, "labContract", "")
+        labContract = ControlArrayUtils.getControlArray(Me, "labContractYears", "")
+        labSalary = ControlArrayUtils.getControlArray(Me, "labContract", "")
 
         ' chkPosition is indexed from 1 to 4, while the coach buttons below use 0 to 3 and labName
         ' uses 0 to 4. Each loop must match the indices its control array actually has.
         For x = 1 To 4
-            AddHandler chkPosition(x).Click, AddressOf chkPosition_Click
+            AddHandler chkCoachLevel(x).Click, AddressOf chkPosition_Click
         Next x
 
         For x = 0 To 3
-            AddHandler butDemote(x).Click, AddressOf butDemote_Click
-            AddHandler butPromote(x).Click, AddressOf butPromote_Click
-            AddHandler butHireExtend(x).Click, AddressOf butHireExtend_Click
-            AddHandler butFire(x).Click, AddressOf butFire_Click
+            AddHandler butMoveDown(x).Click, AddressOf butDemote_Click
+            AddHandler butMoveUp(x).Click, AddressOf butPromoteCoach_Click
+            AddHandler butHireCoach(x).Click, AddressOf cmdHire_Click
+            AddHandler butFire(x).Click, AddressOf cmdFence_Click
 
         Next x
 
         For x = 0 To 4
-            AddHandler labName(x).DoubleClick, AddressOf labName_DoubleClick
+            AddHandler labName(x).DoubleClick, AddressOf seefile
 
         Next x
 
@@ -105,22 +108,22 @@ Partial Public Class frmStaff
             cmbLeague.SelectedIndex = GetEuroDivision(League.TeamLoaded) - 10
         End If
 
-        m_bLoadingPhone = True
+        OKDir = True
 
         ' Column order fixes the indices used for the widths below: 0 is Name, 1 to 6 are ratings,
         ' 7 is Strategy, and 8 and 9 are npid and lname.
-        CoachGridView.Columns.Add("Name", GetType(String))
-        CoachGridView.Columns.Add("Age", GetType(Short))
-        CoachGridView.Columns.Add("Exp", GetType(Short))
-        CoachGridView.Columns.Add("EvalOff", GetType(Short))
-        CoachGridView.Columns.Add("EvalDef", GetType(Short))
-        CoachGridView.Columns.Add("EvalPot", GetType(Short))
-        CoachGridView.Columns.Add("DevPlayer", GetType(Short))
-        CoachGridView.Columns.Add("Strategy", GetType(Short))
-        CoachGridView.Columns.Add("npid", GetType(Short))
-        CoachGridView.Columns.Add("lname", GetType(String))
+        CoachTable.Columns.Add("Name", GetType(String))
+        CoachTable.Columns.Add("Age", GetType(Short))
+        CoachTable.Columns.Add("Exp", GetType(Short))
+        CoachTable.Columns.Add("EvalOff", GetType(Short))
+        CoachTable.Columns.Add("EvalDef", GetType(Short))
+        CoachTable.Columns.Add("EvalPot", GetType(Short))
+        CoachTable.Columns.Add("DevPlayer", GetType(Short))
+        CoachTable.Columns.Add("Strategy", GetType(Short))
+        CoachTable.Columns.Add("npid", GetType(Short))
+        CoachTable.Columns.Add("lname", GetType(String))
 
-        CoachGridSource.DataSource = CoachGridView
+        CoachGridSource.DataSource = CoachTable
         CoachGrid.DataSource = CoachGridSource
 
         CoachGrid.Columns.Item(0).Width = 192
@@ -140,7 +143,7 @@ Partial Public Class frmStaff
         CoachGrid.Columns.Item(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         CoachGrid.Columns.Item(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-        ReDraw()
+        ShowGM()
 
         Left = 3
         Top = 133
@@ -156,9 +159,9 @@ Partial Public Class frmStaff
 
         bHuman = False
 
-        TeamGMID = TeamList.Item(League.TeamLoaded).GMID
-        If TeamGMID > 0 Then
-            If NonPlayerList.Item(TeamGMID).IsHuman = True Then
+        IDHire = TeamList.Item(League.TeamLoaded).GMID
+        If IDHire > 0 Then
+            If NonPlayerList.Item(IDHire).IsHuman = True Then
                 bHuman = True
             End If
         End If
@@ -223,7 +226,7 @@ Partial Public Class frmStaff
 
         ' Greed adds a premium on top of the offer: 15% at a greed of 70 or more, 8% otherwise. An
         ' offer of 1,000,000 becomes 1,080,000 or 1,150,000.
-        If NonPlayerList.Item(TeamGMID).Greed >= 70 Then
+        If NonPlayerList.Item(IDHire).Greed >= 70 Then
             GreedVal = 15
         Else
             GreedVal = 8
@@ -273,7 +276,7 @@ Partial Public Class frmStaff
 
         ' The clicked button is matched by Name to find its index. Index 0 is coach slot 1.
         For x As Short = 0 To 3
-            If butDemote(x).Name = Button.name Then
+            If butMoveDown(x).Name = Button.name Then
                 DemoteCoach = x
             End If
         Next
@@ -444,7 +447,7 @@ Partial Public Class frmStaff
             NonPlayerList.Item(SelectedCoachID).Attitude = 0
         End If
 
-        ReDraw()
+        ShowGM()
 
         fraDemote.Visible = False
     End Sub
@@ -487,7 +490,7 @@ Partial Public Class frmStaff
                 ' ends talks by setting chances to 0.
                 If NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) > 1 Then
                     If NewSalary < NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) Or ContractYears < NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) Then
-                        ShowCounterOffer()
+                        fnc()
                         AcceptOffer = False
                     Else
                         AcceptOffer = True
@@ -497,7 +500,7 @@ Partial Public Class frmStaff
                         AcceptOffer = False
                         NonPlayerList.Item(SelectedCoachID).SetChancesLeft(0, League.TeamLoaded)
                         labReply.Text = "Sorry, that offer just isn't acceptable."
-                        ShowOfferRefused()
+                        fnb()
                     Else
                         AcceptOffer = True
                     End If

@@ -10,41 +10,41 @@ Partial Public Class frmStaff
 		Dim clickedIndex As Short
 		Dim buttonIndex As Short = 0
 		Do
-			If fmh(buttonIndex).Name = eventSender.name Then
+			If butFire(buttonIndex).Name = eventSender.name Then
 				clickedIndex = buttonIndex
 			End If
 			buttonIndex = buttonIndex + 1
 		Loop Until buttonIndex > 3
 		
 		flx = clickedIndex + 1
-		flw = TeamList.Item((League.TeamLoaded)).GetCoachID((clickedIndex + 1))
+		SelectedCoachID = TeamList.Item((League.TeamLoaded)).GetCoachID((clickedIndex + 1))
 		
 		
-		fly = 0
+		ContractDemand = 0
 		If League.GameDate < 134 Then
-			fly = NonPlayerList.Item(flw).GetContractYear(1)
+			ContractDemand = NonPlayerList.Item(SelectedCoachID).GetContractYear(1)
 		ElseIf League.GameDate <= 305 Then 
 			' The first contract year is prorated between day 134 and day 305. At day 134 the
 			' factor is (173-1)/172 = 1, so the full amount is charged. At day 200 it is 106/172,
 			' so a $1,000,000 year costs $616,279. After day 305 the first year adds nothing.
-			fly = Int(((173 - (League.GameDate - 133)) / 172) * NonPlayerList.Item(flw).GetContractYear(1))
+			ContractDemand = Int(((173 - (League.GameDate - 133)) / 172) * NonPlayerList.Item(SelectedCoachID).GetContractYear(1))
 		End If
 		
 		Dim year As Integer
 		' Every remaining year after the first is charged in full.
-		If NonPlayerList.Item(flw).ContractYears > 1 Then
-			For year = 2 To NonPlayerList.Item(flw).ContractYears
-				fly = fly + NonPlayerList.Item(flw).GetContractYear(year)
+		If NonPlayerList.Item(SelectedCoachID).ContractYears > 1 Then
+			For year = 2 To NonPlayerList.Item(SelectedCoachID).ContractYears
+				ContractDemand = ContractDemand + NonPlayerList.Item(SelectedCoachID).GetContractYear(year)
 			Next year
 		End If
 		
 		' In a multiplayer league a loaded user cannot fire the coach directly, so the Fire button
 		' is disabled.
 		If League.IsMPLeague = False Or UserLoaded = 0 Then
-			labFire.Text = "You are about to fire " & NonPlayerList.Item(flw).GetFirstName & " " & NonPlayerList.Item(flw).GetLastName & ". This will cost your team $" & Format(fly, "0,000") & " to buy out his contract. If you wish to fire the coach, click 'Fire'. If you have changed your mind, click 'Cancel' and you will not be charged."
+			labFire.Text = "You are about to fire " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName & ". This will cost your team $" & Format(ContractDemand, "0,000") & " to buy out his contract. If you wish to fire the coach, click 'Fire'. If you have changed your mind, click 'Cancel' and you will not be charged."
 			butFireOK.Enabled = True
 		Else
-			labFire.Text = "You are about to fire " & NonPlayerList.Item(flw).GetFirstName & " " & NonPlayerList.Item(flw).GetLastName & ". This will cost your team $" & Format(fly, "0,000") & " to buy out his contract. If you wish to fire the coach, please email your commissioner."
+			labFire.Text = "You are about to fire " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName & ". This will cost your team $" & Format(ContractDemand, "0,000") & " to buy out his contract. If you wish to fire the coach, please email your commissioner."
 			butFireOK.Enabled = False
 		End If
 		
@@ -63,24 +63,24 @@ Partial Public Class frmStaff
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		
 		Dim action As String
-		action = "The " & TeamList.Item((League.TeamLoaded)).GetTeamName & " have fired " & NonPlayerList.Item(flw).GetFirstName & " " & NonPlayerList.Item(flw).GetLastName & " from their coaching staff!"
+		action = "The " & TeamList.Item((League.TeamLoaded)).GetTeamName & " have fired " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName & " from their coaching staff!"
 		
 		' When the coach is also the team's general manager, he keeps his contract and team and
 		' only loses coach status.
-		If TeamList.Item((League.TeamLoaded)).GMID <> NonPlayerList.Item(flw).NonPlayerID Then
-			NonPlayerList.Item(flw).TeamID = 0
-			NonPlayerList.Item(flw).FireRating = 0
-			NonPlayerList.Item(flw).ContractYears = 0
+		If TeamList.Item((League.TeamLoaded)).GMID <> NonPlayerList.Item(SelectedCoachID).NonPlayerID Then
+			NonPlayerList.Item(SelectedCoachID).TeamID = 0
+			NonPlayerList.Item(SelectedCoachID).FireRating = 0
+			NonPlayerList.Item(SelectedCoachID).ContractYears = 0
 			' Setting the count to -1 for this team leaves him below the "angry" level with this
 			' team.
-			NonPlayerList.Item(flw).SetChancesLeft(-1, League.TeamLoaded)
+			NonPlayerList.Item(SelectedCoachID).SetChancesLeft(-1, League.TeamLoaded)
 			
 			Dim i As Short
 			For i = 1 To 7
-				NonPlayerList.Item(flw).SetContractYear(0, (i))
+				NonPlayerList.Item(SelectedCoachID).SetContractYear(0, (i))
 			Next i
 		Else
-			NonPlayerList.Item(flw).IsCoach = False
+			NonPlayerList.Item(SelectedCoachID).IsCoach = False
 		End If
 		
 		TeamList.Item((League.TeamLoaded)).SetCoachID(0, flx)
@@ -89,7 +89,7 @@ Partial Public Class frmStaff
 		If flx = 1 Then
 			NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).FireRating = NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).FireRating - 1
 			
-			Dim story As String = TeamList.Item((League.TeamLoaded)).GetTeamName & " general manager " & NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).GetFirstName & " " & NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).GetLastName & " fired head coach " & NonPlayerList.Item(flw).GetFirstName & " " & NonPlayerList.Item(flw).GetLastName & " earlier today. He commented 'This was not an easy decision to make. " & NonPlayerList.Item(flw).GetFirstName & " worked very hard with this team and we appreciate the effort but we felt it was time to go in another direction'." & vbNewLine & vbNewLine
+			Dim story As String = TeamList.Item((League.TeamLoaded)).GetTeamName & " general manager " & NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).GetFirstName & " " & NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).GetLastName & " fired head coach " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName & " earlier today. He commented 'This was not an easy decision to make. " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " worked very hard with this team and we appreciate the effort but we felt it was time to go in another direction'." & vbNewLine & vbNewLine
 			Dim database As DAO.Database
 			Dim recordset As DAO.Recordset
 			DAODBEngine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
@@ -99,7 +99,7 @@ Partial Public Class frmStaff
 			recordset.Fields("Day").Value = League.GameDate
 			recordset.Fields("StoryType").Value = 0
 			recordset.Fields("StoryValue").Value = 6
-			recordset.Fields("Title").Value = TeamList.Item((League.TeamLoaded)).GetTeamName & " axe " & NonPlayerList.Item(flw).GetLastName
+			recordset.Fields("Title").Value = TeamList.Item((League.TeamLoaded)).GetTeamName & " axe " & NonPlayerList.Item(SelectedCoachID).GetLastName
 			recordset.Fields("Story").Value = story
 			recordset.Fields("RefID").Value = 0
 			recordset.Fields("MainTeam").Value = League.TeamLoaded
@@ -139,7 +139,7 @@ Partial Public Class frmStaff
 		TransactionList.Add(transaction)
 		
 		
-		fnp()
+		ShowGM()
 		
 		fraFire.Visible = False
 		
@@ -158,14 +158,14 @@ Partial Public Class frmStaff
 		
 		' With no coach selected nothing is hired, but the refresh and hiding of the panel still
 		' run.
-		If fmd > 0 Then
+		If SelectedCoachID > 0 Then
 			If League.IsMPLeague = False Or UserLoaded = 0 Then
 				
-				With NonPlayerList.Item(fmd)
-					For year = 1 To fmb
-						.SetContractYear(fly, (year))
+				With NonPlayerList.Item(SelectedCoachID)
+					For year = 1 To ContractYears
+						.SetContractYear(ContractDemand, (year))
 					Next year
-					.ContractYears = fmb
+					.ContractYears = ContractYears
 					.TeamID = League.TeamLoaded
 					' The same selected value sets both the coach level and the staff slot: 1 is
 					' head coach, and 2 to 4 are the assistants.
@@ -174,10 +174,10 @@ Partial Public Class frmStaff
 				End With
 				
 				
-				TeamList.Item((League.TeamLoaded)).SetCoachID(fmd, cmbPosition.SelectedValue)
+				TeamList.Item((League.TeamLoaded)).SetCoachID(SelectedCoachID, cmbPosition.SelectedValue)
 				
 				Dim totalCost As Integer
-				totalCost = fly * fmb
+				totalCost = ContractDemand * ContractYears
 				
 				If cmbPosition.SelectedValue = 1 Then
 					position = "head coach"
@@ -189,7 +189,7 @@ Partial Public Class frmStaff
 					position = "3rd assistant coach"
 				End If
 				
-				Dim action As String = "The " & TeamList.Item((League.TeamLoaded)).GetTeamName & " have hired " & NonPlayerList.Item(fmd).GetFirstName & " " & NonPlayerList.Item(fmd).GetLastName & " as their " & position
+				Dim action As String = "The " & TeamList.Item((League.TeamLoaded)).GetTeamName & " have hired " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName & " as their " & position
 				
 				
 				
@@ -206,7 +206,7 @@ Partial Public Class frmStaff
 			End If
 		End If
 		
-		fnp()
+		ShowGM()
 		
 		fraAvailable.Visible = False
 	End Sub
@@ -218,7 +218,7 @@ Partial Public Class frmStaff
 		Dim buttonIndex As Short
 		buttonIndex = 0
 		Do
-			If fmi(buttonIndex).Name = eventSender.name Then
+			If butHireCoach(buttonIndex).Name = eventSender.name Then
 				clickedIndex = buttonIndex
 			End If
 			buttonIndex = buttonIndex + 1
@@ -226,15 +226,15 @@ Partial Public Class frmStaff
 		
 		
 		' A slot tagged "Hire Coach" opens hiring, and any other tag opens extension talks.
-		If fmi(clickedIndex).Tag = "Hire Coach" Then
+		If butHireCoach(clickedIndex).Tag = "Hire Coach" Then
 			flx = clickedIndex + 1
 			
-			' The position is only preselected after day 8, by matching each fmp value against the
+			' The position is only preselected after day 8, by matching each position value against the
 			' slot number.
 			If League.GameDate > 8 Then
-				fnk(butViewCoaches, New System.EventArgs())
+				butViewCoaches_Click(butViewCoaches, New System.EventArgs())
 				For buttonIndex = 0 To cmbPosition.Items.Count - 1
-					If fmp(buttonIndex).value = flx Then
+					If ValueDescriptionListPosition(buttonIndex).value = flx Then
 						cmbPosition.SelectedIndex = buttonIndex
 					End If
 				Next buttonIndex
@@ -242,16 +242,16 @@ Partial Public Class frmStaff
 		Else
 			
 			PlayNonLoopSound(True, "\audio\interface\beep.wav")
-			flw = TeamList.Item((League.TeamLoaded)).GetCoachID((clickedIndex + 1))
+			SelectedCoachID = TeamList.Item((League.TeamLoaded)).GetCoachID((clickedIndex + 1))
 			flx = clickedIndex + 1
 			
 			
-			If NonPlayerList.Item(flw).IsHuman = True Then
+			If NonPlayerList.Item(SelectedCoachID).IsHuman = True Then
 				
 				salary = 0
 				' The net record term is capped at plus or minus 2,000,000, which is 200 net wins.
 				' A record of 120-80 adds 400,000.
-				salary = (NonPlayerList.Item(flw).GetWins(1) - NonPlayerList.Item(flw).GetLosses(1)) * 10000
+				salary = (NonPlayerList.Item(SelectedCoachID).GetWins(1) - NonPlayerList.Item(SelectedCoachID).GetLosses(1)) * 10000
 				
 				If salary > 2000000 Then
 					salary = 2000000
@@ -259,26 +259,26 @@ Partial Public Class frmStaff
 					salary = (-2000000)
 				End If
 				
-				salary = salary + (NonPlayerList.Item(flw).GetExperience(1) * 50000)
-				salary = salary + (NonPlayerList.Item(flw).GetTitles(1) * 250000)
-				salary = salary + (NonPlayerList.Item(flw).GetPlayoffs(1) * 10000)
+				salary = salary + (NonPlayerList.Item(SelectedCoachID).GetExperience(1) * 50000)
+				salary = salary + (NonPlayerList.Item(SelectedCoachID).GetTitles(1) * 250000)
+				salary = salary + (NonPlayerList.Item(SelectedCoachID).GetPlayoffs(1) * 10000)
 				' A rating term scales linearly with the rating divided by 100, so a strategy
 				' rating of 80 adds 600,000.
-				salary = salary + (NonPlayerList.Item(flw).GetStrategy(1) / 100 * 750000)
-				salary = salary + (NonPlayerList.Item(flw).GetEvalOff(1) / 100 * 400000)
-				salary = salary + (NonPlayerList.Item(flw).GetEvalDef(1) / 100 * 400000)
-				salary = salary + (NonPlayerList.Item(flw).GetEvalPot(1) / 100 * 400000)
-				salary = salary + (NonPlayerList.Item(flw).GetDevPlayer(1) / 100 * 400000)
+				salary = salary + (NonPlayerList.Item(SelectedCoachID).GetStrategy(1) / 100 * 750000)
+				salary = salary + (NonPlayerList.Item(SelectedCoachID).GetEvalOff(1) / 100 * 400000)
+				salary = salary + (NonPlayerList.Item(SelectedCoachID).GetEvalDef(1) / 100 * 400000)
+				salary = salary + (NonPlayerList.Item(SelectedCoachID).GetEvalPot(1) / 100 * 400000)
+				salary = salary + (NonPlayerList.Item(SelectedCoachID).GetDevPlayer(1) / 100 * 400000)
 				
 				' The pay scale by position is 100% for head coach, 50% for 1st assistant, 35% for
 				' 2nd assistant and 25% for 3rd assistant.
-				If NonPlayerList.Item(flw).CoachLevel = 1 Then
+				If NonPlayerList.Item(SelectedCoachID).CoachLevel = 1 Then
 					salary = salary * 1
-				ElseIf NonPlayerList.Item(flw).CoachLevel = 2 Then 
+				ElseIf NonPlayerList.Item(SelectedCoachID).CoachLevel = 2 Then 
 					salary = Int(salary * 0.5)
-				ElseIf NonPlayerList.Item(flw).CoachLevel = 3 Then 
+				ElseIf NonPlayerList.Item(SelectedCoachID).CoachLevel = 3 Then 
 					salary = Int(salary * 0.35)
-				ElseIf NonPlayerList.Item(flw).CoachLevel = 4 Then 
+				ElseIf NonPlayerList.Item(SelectedCoachID).CoachLevel = 4 Then 
 					salary = Int(salary * 0.25)
 				End If
 				
@@ -299,13 +299,13 @@ Partial Public Class frmStaff
 				End If
 				
 				Dim greedBonus As Short
-				If NonPlayerList.Item(flw).Greed >= 70 Then
+				If NonPlayerList.Item(SelectedCoachID).Greed >= 70 Then
 					greedBonus = 15
 				Else
 					greedBonus = 8
 				End If
 				
-				labCoachSign.Text = NonPlayerList.Item(flw).GetFirstName & " " & NonPlayerList.Item(flw).GetLastName
+				labCoachSign.Text = NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName
 				labReply.Text = " "
 				labMood.Text = " "
 				labDemand.Text = " "
@@ -314,15 +314,15 @@ Partial Public Class frmStaff
 				' A coach with greed of 70 or more asks 15% over the computed salary, otherwise
 				' 8%. For example, 1,000,000 becomes 1,150,000. The term is fixed at one year and
 				' the amount cannot be edited.
-				flz = Int(salary * (1 + (greedBonus / 100)))
-				fmb = 1
-				labOffer.Text = Format(flz, "$0,000")
+				NewSalary = Int(salary * (1 + (greedBonus / 100)))
+				ContractYears = 1
+				labOffer.Text = Format(NewSalary, "$0,000")
 				labYears.Text = "1 year"
 				txtContract.Enabled = False
 				butContract.Enabled = False
 				
 				' A contract that still has a third year cannot be extended.
-				If NonPlayerList.Item(flw).GetContractYear(3) > 0 Then
+				If NonPlayerList.Item(SelectedCoachID).GetContractYear(3) > 0 Then
 					butExtendOK.Enabled = False
 					labReply.Text = "You cannot extend this contract at this time"
 				Else
@@ -336,8 +336,8 @@ Partial Public Class frmStaff
 				txtYears.Text = " "
 				' Clearing fma lets the first offer pass the 10% raise check in fnc.
 				fma = 0
-				flz = 0
-				fmb = 0
+				NewSalary = 0
+				ContractYears = 0
 				labOffer.Text = "$0"
 				labYears.Text = "0 years"
 				txtContract.Enabled = True
@@ -353,31 +353,31 @@ Partial Public Class frmStaff
 	End Sub
 	
 	Private Sub fnb()
-		labCoachSign.Text = NonPlayerList.Item(flw).GetFirstName & " " & NonPlayerList.Item(flw).GetLastName
+		labCoachSign.Text = NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName
 		' A negative count, such as the -1 set on firing, matches no branch and leaves the mood
 		' label unchanged.
-		If NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) >= 4 Then
+		If NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) >= 4 Then
 			labMood.Text = "excellent"
-		ElseIf NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) >= 2 Then
+		ElseIf NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) >= 2 Then
 			labMood.Text = "fair"
-		ElseIf NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) = 1 Then
+		ElseIf NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) = 1 Then
 			labMood.Text = "impatient"
-		ElseIf NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) = 0 Then
+		ElseIf NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) = 0 Then
 			labMood.Text = "angry"
 		End If
-		If NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) > 0 Then
+		If NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) > 0 Then
 			' Talks are only open when two or fewer contract years remain and the coach's team ID
 			' is 32 or less.
-			If NonPlayerList.Item(flw).ContractYears <= 2 And NonPlayerList.Item(flw).TeamID <= 32 Then
+			If NonPlayerList.Item(SelectedCoachID).ContractYears <= 2 And NonPlayerList.Item(SelectedCoachID).TeamID <= 32 Then
 				Dim demand As Integer
-				demand = NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded)
+				demand = NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded)
 				' The demand never drops below 2.5% over the current first-year salary. A salary
 				' of 1,000,000 gives 1,025,000, and that value is stored back.
-				If demand < NonPlayerList.Item(flw).GetContractYear(1) Then
-					demand = Int(NonPlayerList.Item(flw).GetContractYear(1) * 1.025)
-					NonPlayerList.Item(flw).SetCurrentDemand(demand, League.TeamLoaded)
+				If demand < NonPlayerList.Item(SelectedCoachID).GetContractYear(1) Then
+					demand = Int(NonPlayerList.Item(SelectedCoachID).GetContractYear(1) * 1.025)
+					NonPlayerList.Item(SelectedCoachID).SetCurrentDemand(demand, League.TeamLoaded)
 				End If
-				labDemand.Text = "$" & Format(demand, "0,000") & " / " & NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) & " years"
+				labDemand.Text = "$" & Format(demand, "0,000") & " / " & NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) & " years"
 				butExtendOK.Enabled = True
 			Else
 				labDemand.Text = "I am not interested in an extension now."
@@ -394,80 +394,80 @@ Partial Public Class frmStaff
 	Private Sub fnc()
 		
 		Dim score As Short = 0
-		If flz < NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) Then
-			If flz >= NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) * 0.9 Then
+		If NewSalary < NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) Then
+			If NewSalary >= NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) * 0.9 Then
 				' An offer within 90% of the demand moves the demand halfway toward the minimum he
 				' accepts. With demand 1,000,000 and minimum 800,000 it drops to 900,000.
-				NonPlayerList.Item(flw).SetCurrentDemand(Int(NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) - ((NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) - NonPlayerList.Item(flw).GetMinimumAccepting(League.TeamLoaded)) * 0.5)), League.TeamLoaded)
+				NonPlayerList.Item(SelectedCoachID).SetCurrentDemand(Int(NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) - ((NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) - NonPlayerList.Item(SelectedCoachID).GetMinimumAccepting(League.TeamLoaded)) * 0.5)), League.TeamLoaded)
 				' If the concession falls below the offer, the demand is reset to 105% of the
 				' offer. An offer of 920,000 against a new demand of 900,000 gives a demand of
 				' 966,000.
-				If flz > NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) Then
-					NonPlayerList.Item(flw).SetCurrentDemand(Int(flz * 1.05), League.TeamLoaded)
+				If NewSalary > NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) Then
+					NonPlayerList.Item(SelectedCoachID).SetCurrentDemand(Int(NewSalary * 1.05), League.TeamLoaded)
 				End If
-			ElseIf flz >= NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) * 0.75 Then
+			ElseIf NewSalary >= NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) * 0.75 Then
 				score = 1
-				NonPlayerList.Item(flw).SetCurrentDemand(Int(NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) - ((NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) - NonPlayerList.Item(flw).GetMinimumAccepting(League.TeamLoaded)) * 0.25)), League.TeamLoaded)
-				If flz > NonPlayerList.Item(flw).GetCurrentDemand(League.TeamLoaded) Then
-					NonPlayerList.Item(flw).SetCurrentDemand(Int(flz * 1.05), League.TeamLoaded)
+				NonPlayerList.Item(SelectedCoachID).SetCurrentDemand(Int(NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) - ((NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) - NonPlayerList.Item(SelectedCoachID).GetMinimumAccepting(League.TeamLoaded)) * 0.25)), League.TeamLoaded)
+				If NewSalary > NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) Then
+					NonPlayerList.Item(SelectedCoachID).SetCurrentDemand(Int(NewSalary * 1.05), League.TeamLoaded)
 				End If
 			Else
 				score = 2
 			End If
 			' Any offer that is not at least 10% above the previous one counts as poor. On the
 			' first offer fma is 0, so this never triggers then.
-			If flz < (fma * 1.1) Then
+			If NewSalary < (fma * 1.1) Then
 				score = 2
 			End If
-			fma = flz
+			fma = NewSalary
 		Else
 			' An offer at or above the demand becomes the new demand, and the score of -1 can
 			' soften a penalty for too few years.
-			NonPlayerList.Item(flw).SetCurrentDemand(flz, League.TeamLoaded)
+			NonPlayerList.Item(SelectedCoachID).SetCurrentDemand(NewSalary, League.TeamLoaded)
 			score = (-1)
 		End If
 
 		' Being one year short only lowers the years demand, and only while it stays above the
 		' minimum. Being two short adds 1 to the score, and three or more short adds 2, so the
 		' score tops out at 4.
-		If fmb < NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) Then
-			If fmb - NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) = -1 Then
-				If NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) > NonPlayerList.Item(flw).GetMinimumYears(League.TeamLoaded) Then
-					NonPlayerList.Item(flw).SetYearsDemand((NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) - 1), League.TeamLoaded)
+		If ContractYears < NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) Then
+			If ContractYears - NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) = -1 Then
+				If NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) > NonPlayerList.Item(SelectedCoachID).GetMinimumYears(League.TeamLoaded) Then
+					NonPlayerList.Item(SelectedCoachID).SetYearsDemand((NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) - 1), League.TeamLoaded)
 				End If
-			ElseIf fmb - NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) = -2 Then
+			ElseIf ContractYears - NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) = -2 Then
 				score = score + 1
-				If NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) > NonPlayerList.Item(flw).GetMinimumYears(League.TeamLoaded) + 1 Then
-					NonPlayerList.Item(flw).SetYearsDemand((NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) - 1), League.TeamLoaded)
+				If NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) > NonPlayerList.Item(SelectedCoachID).GetMinimumYears(League.TeamLoaded) + 1 Then
+					NonPlayerList.Item(SelectedCoachID).SetYearsDemand((NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) - 1), League.TeamLoaded)
 				End If
-			ElseIf fmb - NonPlayerList.Item(flw).GetYearsDemand(League.TeamLoaded) <= -3 Then
+			ElseIf ContractYears - NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) <= -3 Then
 				score = score + 2
 			End If
 		End If
 
 		' At 4 or more chances every offer costs at least one chance. At exactly 2, only a score
 		' above 1 costs one. A count of 3, 1 or 0 falls to the last branch.
-		If NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) >= 4 Then
+		If NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) >= 4 Then
 			If score > 3 Then
-				NonPlayerList.Item(flw).SetChancesLeft(NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) - 2, League.TeamLoaded)
+				NonPlayerList.Item(SelectedCoachID).SetChancesLeft(NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) - 2, League.TeamLoaded)
 				labReply.Text = "That's a pathetic and insulting offer."
 			Else
-				NonPlayerList.Item(flw).SetChancesLeft(NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) - 1, League.TeamLoaded)
+				NonPlayerList.Item(SelectedCoachID).SetChancesLeft(NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) - 1, League.TeamLoaded)
 				labReply.Text = "Not bad for a start but how about this?"
 			End If
-		ElseIf NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) = 2 Then
+		ElseIf NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) = 2 Then
 			If score > 1 Then
-				NonPlayerList.Item(flw).SetChancesLeft(NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) - 1, League.TeamLoaded)
+				NonPlayerList.Item(SelectedCoachID).SetChancesLeft(NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) - 1, League.TeamLoaded)
 				labReply.Text = "No, that's no good, it's not what I'm looking for."
 			Else
 				labReply.Text = "Well, not bad but how about more like this?"
 			End If
 		Else
 			If score = 2 Or score = 3 Then
-				NonPlayerList.Item(flw).SetChancesLeft(NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) - 1, League.TeamLoaded)
+				NonPlayerList.Item(SelectedCoachID).SetChancesLeft(NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) - 1, League.TeamLoaded)
 				labReply.Text = "No, that's no good, it's not what I'm looking for."
 			ElseIf score > 3 Then
-				NonPlayerList.Item(flw).SetChancesLeft(NonPlayerList.Item(flw).GetChancesLeft(League.TeamLoaded) - 2, League.TeamLoaded)
+				NonPlayerList.Item(SelectedCoachID).SetChancesLeft(NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) - 2, League.TeamLoaded)
 				labReply.Text = "You're wasting time with that garbage offer."
 			Else
 				labReply.Text = "Well, not bad but how about more like this?"

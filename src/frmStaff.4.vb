@@ -8,15 +8,14 @@ Partial Public Class frmStaff
 	Private IDPromote As Short
 	Private PromoteKey As Short
 	Private ReqSalary As Integer
-	Private SessionSalary As Integer
-	Private SessionYears As Short
+	Private NewSalary As Integer
 	Private IDHire As Short
 	Private NewPosition As Short
 	Private OKSelection As Boolean
 	Private OKDir As Boolean
 	Private butControl() As Button
-	Private ValueDescription1 As ArrayList
-	Private ValueDescriptionListPosition As ArrayList
+	Private ValueDescription1 As New ArrayList
+	Private ValueDescriptionListPosition As New ArrayList
 	
 	Private Sub butHireSelf_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butHireSelf.Click
 		Dim TempTrans As New clsTransaction
@@ -33,15 +32,15 @@ Partial Public Class frmStaff
 		' Years are read again from the text box here, so the contract does not depend on the
 		' update button having been clicked. Non-numeric text gives 0, and the loop then writes no
 		' contract years.
-		SessionYears = Val(txtSelfYears.Text)
+		ContractYears = Val(txtSelfYears.Text)
 		r2 = 0
-		' Every contract year gets the same SessionSalary; three years at 500000 writes 500000
+		' Every contract year gets the same NewSalary; three years at 500000 writes 500000
 		' into years 1, 2 and 3.
-		For r = 1 To SessionYears
-			NonPlayerList.Item(IDHire).SetContractYear(SessionSalary, r)
-			r2 = r2 + SessionSalary
+		For r = 1 To ContractYears
+			NonPlayerList.Item(IDHire).SetContractYear(NewSalary, r)
+			r2 = r2 + NewSalary
 		Next
-		NonPlayerList.Item(IDHire).ContractYears = SessionYears
+		NonPlayerList.Item(IDHire).ContractYears = ContractYears
 		NonPlayerList.Item(IDHire).Attitude = 100
 		NonPlayerList.Item(IDHire).TeamID = League.TeamLoaded
 		NonPlayerList.Item(IDHire).IsCoach = True
@@ -109,7 +108,7 @@ Partial Public Class frmStaff
 		System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
 		
 		butHireSelf.Enabled = False
-		ReloadStaffManagement()
+		ShowGM()
 		fraHireSelf.Visible = False
 	End Sub
 	
@@ -117,14 +116,14 @@ Partial Public Class frmStaff
 		
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		' Each cancel handler reloads the staff view before hiding its own panel.
-		ReloadStaffManagement()
+		ShowGM()
 		fraDemote.Visible = False
 	End Sub
 	
 	Private Sub butNoExtend_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butNoExtend.Click
 		
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
-		ReloadStaffManagement()
+		ShowGM()
 		fraExtend.Visible = False
 	End Sub
 	
@@ -132,21 +131,21 @@ Partial Public Class frmStaff
 		
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		
-		ReloadStaffManagement()
+		ShowGM()
 		fraFire.Visible = False
 	End Sub
 	
 	Private Sub butNoHireSelf_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butNoHireSelf.Click
 		
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
-		ReloadStaffManagement()
+		ShowGM()
 		fraHireSelf.Visible = False
 	End Sub
 	
 	Private Sub butNoPromote_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butNoPromote.Click
 		
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
-		ReloadStaffManagement()
+		ShowGM()
 		fraPromote.Visible = False
 	End Sub
 	
@@ -157,7 +156,7 @@ Partial Public Class frmStaff
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		r = 0
 		For i = 0 To 3
-			If butControl(i).Name = eventSender.name Then r = i
+			If butMoveUp(i).Name = eventSender.name Then r = i
 		Next 
 		' The head coach button gives r = 0, the same value as no match, so it never opens the
 		' panel. PromoteKey is the slot being vacated, so button 2 moves the coach in slot 3 up to
@@ -221,7 +220,7 @@ Partial Public Class frmStaff
 		TransactionList.Add(TempTrans)
 		
 		
-		ReloadStaffManagement()
+		ShowGM()
 		fraPromote.Visible = False
 	End Sub
 	
@@ -229,7 +228,7 @@ Partial Public Class frmStaff
 		
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		labSelfYears.Text = txtSelfYears.Text & " years"
-		SessionYears = Val(txtSelfYears.Text)
+		ContractYears = Val(txtSelfYears.Text)
 	End Sub
 	
 	Private Sub butViewCoaches_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butViewCoaches.Click
@@ -290,7 +289,7 @@ Partial Public Class frmStaff
 			cmbPosition.Items.Clear()
 			cmbPosition.Enabled = False
 		End If
-		CheckCoachDeal()
+		findoutofwORK()
 		fraAvailable.Visible = True
 	End Sub
 	
@@ -298,11 +297,11 @@ Partial Public Class frmStaff
 		
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		labYears.Text = txtYears.Text & " years"
-		SessionYears = Val(txtYears.Text)
+		ContractYears = Val(txtYears.Text)
 	End Sub
 	
 	Private Sub txtSelfYears_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		CheckCoachDeal()
+		findoutofwORK()
 	End Sub
 	
 	Private Sub cmbLeague_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbLeague.SelectedIndexChanged
@@ -451,7 +450,7 @@ Partial Public Class frmStaff
 		' data source is unbound and the list is empty.
 		If OKDir And cmbTeams.SelectedValue <> Nothing Then
 			League.TeamLoaded = cmbTeams.SelectedValue
-			ReloadStaffManagement()
+			ShowGM()
 		End If
 	End Sub
 End Class

@@ -10,7 +10,7 @@ Partial Public Class frmStaff
     Dim butMoveDown() As Button, butMoveUp() As Button, butFire() As Button
     Dim butHireCoach() As Button, chkCoachLevel() As CheckBox, imgStaff() As PictureBox
     Dim labName() As Label, labAge() As Label, labContract() As Label, labSalary() As Label
-    Dim CoachTable As DataTable
+    Dim CoachTable As New DataTable
 
     Private Sub ShowGM()
         If fileExists(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath) Then
@@ -282,6 +282,10 @@ Partial Public Class frmStaff
             End If
         Next CoachCount
 
+    End Sub
+
+    Private Sub chkPosition_Click(ByVal Sender As Object, ByVal e As System.EventArgs)
+        findoutofwORK()
     End Sub
 
     Private Sub seefile(ByVal Sender As Object, ByVal e As System.EventArgs)

@@ -8,7 +8,7 @@ Partial Public Class frmStaff
     ''' Holds the components that Dispose releases. A component is released with the form only if it
     ''' is added here.
     ''' </summary>
-    Private B1AAA As System.ComponentModel.IContainer
+    Private components As System.ComponentModel.IContainer
     Private C1AA1 As System.Windows.Forms.Button
     Private fgl As System.Windows.Forms.ComboBox
     Private fgm As System.Windows.Forms.ComboBox
@@ -221,7 +221,7 @@ Partial Public Class frmStaff
     ''' ArrayList stores items as Object, so reading an item back needs a cast. A wrong cast fails
     ''' only at run time.
     ''' </summary>
-    Private BA0AA As New ArrayList()
+    Private LeagueList As New ArrayList()
     Private CA0A1 As New ArrayList()
     Private fmp As New ArrayList()
     ''' <summary>
@@ -237,7 +237,7 @@ Partial Public Class frmStaff
     ''' </summary>
     Public Sub New()
         ' Any control field or array that fmr does not assign stays Nothing after construction.
-        fmr()
+        InitializeComponent()
     End Sub
 
     ''' <summary>
@@ -252,10 +252,10 @@ Partial Public Class frmStaff
             ' The container is released only on an explicit Dispose, because it is managed state
             ' and may already be finalized on the finalizer path. The Nothing test covers a form
             ' whose container was never created, which happens when no component needed one.
-            If disposing AndAlso B1AAA IsNot Nothing Then
+            If disposing AndAlso components IsNot Nothing Then
                 ' Disposing the container also disposes every component that was added to it.
                 ' Those components must not be disposed again elsewhere.
-                B1AAA.Dispose()
+                components.Dispose()
             End If
         Finally
             ' This must stay last so the base class tears down the controls after the container's
