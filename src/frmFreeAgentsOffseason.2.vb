@@ -29,17 +29,17 @@ Partial Public Class frmFreeAgentsOffseason
 
     Private RaisedSalary As Double
     Private YearsAvailable As Short
-    Private CapTakenThisYear() As Integer
+    Private CapTakenThisYear(120) As Integer
     Private CurrentPlayer As Short
     Private CurrentException As Boolean
     Private TempTeamLoaded As Short
     Private AllFAsSigned As Boolean
     Private SalaryAvailable As Boolean
     Private TotalCapAvailable As Integer
-    Private NewSalary() As Integer
-    Private MaxSalary() As Integer
+    Private NewSalary(6) As Integer
+    Private MaxSalary(6) As Integer
     Private IsLoading As Boolean
-    Private Leagues As ArrayList
+    Private Leagues As New ArrayList
     Private chkPosition() As CheckBox
     Private chkItem() As CheckBox
     Private txtContract() As TextBox
@@ -149,7 +149,7 @@ Partial Public Class frmFreeAgentsOffseason
 
         End If
 
-        ShowCapSpace()
+        UpdateNetCap()
 
     End Sub
 
@@ -171,16 +171,16 @@ Partial Public Class frmFreeAgentsOffseason
         labHigh = ControlArrayUtils.getControlArrayPanel(Me, fraOffer, "labHigh", "")
 
         For i = 1 To 5
-            AddHandler chkPosition(i).Click, AddressOf chkPosition_Check
+            AddHandler chkPosition(i).Click, AddressOf buv
         Next i
 
         For i = 3 To 32
-            AddHandler chkItem(i).Click, AddressOf chkItem_Check
+            AddHandler chkItem(i).Click, AddressOf buw
         Next i
 
         For i = 1 To 6
-            AddHandler txtContract(i).TextChanged, AddressOf txtContract_TextChanged
-            AddHandler txtContract(i).LostFocus, AddressOf txtContract_LostFocus
+            AddHandler txtContract(i).TextChanged, AddressOf chkValue_Click
+            AddHandler txtContract(i).LostFocus, AddressOf txtSalary
         Next i
 
         AllFAsSigned = False
@@ -192,7 +192,7 @@ Partial Public Class frmFreeAgentsOffseason
             labSession.Text = "Session ends on August 19"
         End If
 
-        Call LoadPlayerLists()
+        Call C0AA1()
         UpdateCap()
 
         Leagues.Clear()
@@ -412,7 +412,7 @@ Partial Public Class frmFreeAgentsOffseason
             End If
         Next
 
-        ReadyToSubmit = GetFAReadyToSubmit()
+        ReadyToSubmit = ValidContract()
 
         If ReadyToSubmit = True Then
 
@@ -500,7 +500,7 @@ Partial Public Class frmFreeAgentsOffseason
                 labCap1.Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
             End If
 
-            ShowCapSpace()
+            UpdateNetCap()
 
             fraOffer.Visible = False
 
@@ -516,7 +516,7 @@ Partial Public Class frmFreeAgentsOffseason
         CurrentException = False
         SalaryAvailable = False
 
-        GetFreeAgentContractSettings()
+        SetOfferLimits()
 
         ' Boxes are filled in order and filling stops at the first disabled one.
         For i = 1 To 6
@@ -560,7 +560,7 @@ Partial Public Class frmFreeAgentsOffseason
         CurrentException = False
         SalaryAvailable = False
 
-        GetFreeAgentContractSettings()
+        SetOfferLimits()
 
         ' Only the first year is filled in, with the minimum from NewSalary.
         txtContract(1).Text = NewSalary(1)

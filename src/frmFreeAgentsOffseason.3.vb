@@ -4,18 +4,10 @@ Option Explicit On
 Partial Public Class frmFreeAgentsOffseason
     Inherits System.Windows.Forms.Form
 
-    Dim CBAA1() As Integer
-    Dim btp As Short
     Dim btq As Boolean
     Dim btr As Boolean
-    Dim bts As Short
-    Dim btu As Boolean
-    Dim BCAAA As Boolean
-    Dim CCAA1 As DataTable
-    Dim bty As DataTable
-    Dim bua As ArrayList
-    Dim bub() As CheckBox
-    Dim buc() As CheckBox
+    Dim CCAA1 As New DataTable
+    Dim bua As New ArrayList
 
 #Region "Load"
 
@@ -24,9 +16,9 @@ Partial Public Class frmFreeAgentsOffseason
     Private Sub bus(ByVal e As Object, ByVal i As System.EventArgs) Handles butOffer.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        ' Only acts when a player is selected; btp 0 means none is.
-        If btp > 0 Then
-            With PlayerList.Item(btp)
+        ' Only acts when a player is selected; CurrentPlayer 0 means none is.
+        If CurrentPlayer > 0 Then
+            With PlayerList.Item(CurrentPlayer)
                 labPlayer.Text = .GetFirstName & " " & .GetLastName
 
                 If .IsRFA = True Then
@@ -46,7 +38,7 @@ Partial Public Class frmFreeAgentsOffseason
                 ' dates, and teams outside the main league, get both exception buttons disabled
                 ' and btq and btr set to True.
                 If League.GameDate <= 46 Then
-                    If bts <= League.NumTeams Then
+                    If TempTeamLoaded <= League.NumTeams Then
                         labInfo0.Text = .Age
                         labInfo1.Text = .GetExperience(1)
                         labInfo2.Text = .BirdYears
@@ -55,13 +47,13 @@ Partial Public Class frmFreeAgentsOffseason
 
                         ' An exception button is enabled only if the team has neither used nor
                         ' offered that exception and the finance model is 0.
-                        If TeamList.Item(bts).UsedMidException = False And TeamList.Item(bts).OfferedMidException = False And League.FinanceModel = 0 Then
+                        If TeamList.Item(TempTeamLoaded).UsedMidException = False And TeamList.Item(TempTeamLoaded).OfferedMidException = False And League.FinanceModel = 0 Then
                             butMid.Enabled = True
                         Else
                             butMid.Enabled = False
                         End If
 
-                        If TeamList.Item(bts).UsedLowException = False And TeamList.Item(bts).OfferedLowException = False And League.FinanceModel = 0 Then
+                        If TeamList.Item(TempTeamLoaded).UsedLowException = False And TeamList.Item(TempTeamLoaded).OfferedLowException = False And League.FinanceModel = 0 Then
                             butLow.Enabled = True
                         Else
                             butLow.Enabled = False
@@ -78,7 +70,7 @@ Partial Public Class frmFreeAgentsOffseason
                 Else
                     ' This branch splits on team 48 instead of League.NumTeams, which matches
                     ' ShowTeam's choice of experience index.
-                    If bts <= 48 Then
+                    If TempTeamLoaded <= 48 Then
                         labInfo0.Text = .Age
                         labInfo1.Text = .GetExperience(1)
                         labInfo2.Text = ""
@@ -94,7 +86,7 @@ Partial Public Class frmFreeAgentsOffseason
                     btr = True
                 End If
 
-                bva()
+                ShowPlayer()
                 fraOffer.Visible = True
             End With
         End If
@@ -103,14 +95,14 @@ Partial Public Class frmFreeAgentsOffseason
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         Dim q As Short
         Dim Found As Boolean
-        If btp > 0 Then
+        If CurrentPlayer > 0 Then
             With TeamList.Item(League.TeamLoaded)
                 Found = False
                 q = 1
                 ' Setting q to 50 ends the loop after the first matching slot, so only the first
                 ' of any duplicate target entries is cleared.
                 Do While q <= 50
-                    If .GetTargets(q) = btp Then
+                    If .GetTargets(q) = CurrentPlayer Then
                         .SetTargets(0, q)
                         q = 50
                     End If
@@ -122,37 +114,37 @@ Partial Public Class frmFreeAgentsOffseason
         ShowPlayers()
     End Sub
     Private Sub buu(ByVal e As Object, ByVal i As System.EventArgs) Handles butSelectAll.Click
-        ' While btu is True, the checkbox handlers skip their refresh, so the grids are rebuilt
+        ' While AllFAsSigned is True, the checkbox handlers skip their refresh, so the grids are rebuilt
         ' once at the end and not once per checkbox.
-        btu = True
+        AllFAsSigned = True
         Dim q As Short
         For q = 3 To 32
             ' Disabled boxes, such as the rating columns when ratings are hidden, stay unchecked.
-            If buc(q).Enabled = True Then
-                buc(q).Checked = True
+            If chkItem(q).Enabled = True Then
+                chkItem(q).Checked = True
             End If
         Next q
         For q = 1 To 5
-            bub(q).Checked = True
+            chkPosition(q).Checked = True
         Next q
-        btu = False
+        AllFAsSigned = False
         ShowPlayers()
         ShowTeam()
     End Sub
     ''' <summary>
-    ''' Skips the refresh while a bulk checkbox change has btu set.
+    ''' Skips the refresh while a bulk checkbox change has AllFAsSigned set.
     ''' </summary>
     Private Sub buv(ByVal e As Object, ByVal i As System.EventArgs)
-        If btu = False Then
+        If AllFAsSigned = False Then
             ShowPlayers()
             ShowTeam()
         End If
     End Sub
     ''' <summary>
-    ''' Skips the refresh while a bulk checkbox change has btu set.
+    ''' Skips the refresh while a bulk checkbox change has AllFAsSigned set.
     ''' </summary>
     Private Sub buw(ByVal e As Object, ByVal i As System.EventArgs)
-        If btu = False Then
+        If AllFAsSigned = False Then
             ShowPlayers()
             ShowTeam()
         End If
@@ -297,10 +289,10 @@ Partial Public Class frmFreeAgentsOffseason
     End Sub
     Private Sub buy(ByVal e As Object, ByVal i As System.EventArgs) Handles cmbTeams.SelectedIndexChanged
         'shows what is needed for selecting a team
-        If BCAAA = True And cmbTeams.SelectedValue <> Nothing Then
+        If IsLoading = True And cmbTeams.SelectedValue <> Nothing Then
             ' The combo value is the team ID, not the list position, because the names were
             ' sorted.
-            bts = cmbTeams.SelectedValue
+            TempTeamLoaded = cmbTeams.SelectedValue
             ShowTeam()
         End If
     End Sub
@@ -314,71 +306,71 @@ Partial Public Class frmFreeAgentsOffseason
 #Region "Load Controls"
 
     ''' <summary>
-    ''' Builds both grid tables once. Later calls only reset the selected player, because bty
+    ''' Builds both grid tables once. Later calls only reset the selected player, because PlayerGrid
     ''' already has columns.
     ''' </summary>
     Private Sub C0AA1()
         Dim i As Short
 
         ' Cleared before the early exit so that no player stays selected across reloads.
-        btp = 0
+        CurrentPlayer = 0
 
-        If bty.Columns.Count > 0 Then Exit Sub
+        If PlayerGrid.Columns.Count > 0 Then Exit Sub
 
-        bty.Columns.Add("Pos", GetType(String))
-        bty.Columns.Add("Player", GetType(String))
-        bty.Columns.Add("HT", GetType(String))
-        bty.Columns.Add("WT", GetType(Short))
-        bty.Columns.Add("Age", GetType(Short))
-        bty.Columns.Add("Exp", GetType(Short))
-        bty.Columns.Add("FGI", GetType(Short))
-        bty.Columns.Add("FGJ", GetType(Short))
-        bty.Columns.Add("FT", GetType(Short))
-        bty.Columns.Add("SCR", GetType(Short))
-        bty.Columns.Add("PAS", GetType(Short))
-        bty.Columns.Add("HDL", GetType(Short))
-        bty.Columns.Add("ORB", GetType(Short))
-        bty.Columns.Add("DRB", GetType(Short))
-        bty.Columns.Add("DEF", GetType(Short))
-        bty.Columns.Add("BLK", GetType(Short))
-        bty.Columns.Add("STL", GetType(Short))
-        bty.Columns.Add("DRFL", GetType(Short))
-        bty.Columns.Add("DI", GetType(Short))
-        bty.Columns.Add("IQ", GetType(Short))
-        bty.Columns.Add("G", GetType(Short))
-        bty.Columns.Add("GS", GetType(Short))
-        bty.Columns.Add("MPG", GetType(String))
-        bty.Columns.Add("PPG", GetType(String))
-        bty.Columns.Add("APG", GetType(String))
-        bty.Columns.Add("RPG", GetType(String))
-        bty.Columns.Add("BPG", GetType(String))
-        bty.Columns.Add("SPG", GetType(String))
-        bty.Columns.Add("TOPG", GetType(String))
-        bty.Columns.Add("FG%", GetType(String))
-        bty.Columns.Add("3P%", GetType(String))
-        bty.Columns.Add("FT%", GetType(String))
-        bty.Columns.Add("LAST", GetType(String))
-        bty.Columns.Add("pid", GetType(Short))
-        bty.Columns.Add("dpos", GetType(Short))
-        bty.Columns.Add("dht", GetType(Short))
-        bty.Columns.Add("cred", GetType(Short))
-        bty.Columns.Add("lname", GetType(String))
-        bty.Columns.Add("dMPG", GetType(Double))
-        bty.Columns.Add("dPPG", GetType(Double))
-        bty.Columns.Add("dAPG", GetType(Double))
-        bty.Columns.Add("dRPG", GetType(Double))
-        bty.Columns.Add("dBPG", GetType(Double))
-        bty.Columns.Add("dSPG", GetType(Double))
-        bty.Columns.Add("dTOPG", GetType(Double))
-        bty.Columns.Add("dFG%", GetType(Double))
-        bty.Columns.Add("d3P%", GetType(Double))
-        bty.Columns.Add("dFT%", GetType(Double))
-        bty.Columns.Add("OVR", GetType(String))
-        bty.Columns.Add("rating", GetType(Short))
+        PlayerGrid.Columns.Add("Pos", GetType(String))
+        PlayerGrid.Columns.Add("Player", GetType(String))
+        PlayerGrid.Columns.Add("HT", GetType(String))
+        PlayerGrid.Columns.Add("WT", GetType(Short))
+        PlayerGrid.Columns.Add("Age", GetType(Short))
+        PlayerGrid.Columns.Add("Exp", GetType(Short))
+        PlayerGrid.Columns.Add("FGI", GetType(Short))
+        PlayerGrid.Columns.Add("FGJ", GetType(Short))
+        PlayerGrid.Columns.Add("FT", GetType(Short))
+        PlayerGrid.Columns.Add("SCR", GetType(Short))
+        PlayerGrid.Columns.Add("PAS", GetType(Short))
+        PlayerGrid.Columns.Add("HDL", GetType(Short))
+        PlayerGrid.Columns.Add("ORB", GetType(Short))
+        PlayerGrid.Columns.Add("DRB", GetType(Short))
+        PlayerGrid.Columns.Add("DEF", GetType(Short))
+        PlayerGrid.Columns.Add("BLK", GetType(Short))
+        PlayerGrid.Columns.Add("STL", GetType(Short))
+        PlayerGrid.Columns.Add("DRFL", GetType(Short))
+        PlayerGrid.Columns.Add("DI", GetType(Short))
+        PlayerGrid.Columns.Add("IQ", GetType(Short))
+        PlayerGrid.Columns.Add("G", GetType(Short))
+        PlayerGrid.Columns.Add("GS", GetType(Short))
+        PlayerGrid.Columns.Add("MPG", GetType(String))
+        PlayerGrid.Columns.Add("PPG", GetType(String))
+        PlayerGrid.Columns.Add("APG", GetType(String))
+        PlayerGrid.Columns.Add("RPG", GetType(String))
+        PlayerGrid.Columns.Add("BPG", GetType(String))
+        PlayerGrid.Columns.Add("SPG", GetType(String))
+        PlayerGrid.Columns.Add("TOPG", GetType(String))
+        PlayerGrid.Columns.Add("FG%", GetType(String))
+        PlayerGrid.Columns.Add("3P%", GetType(String))
+        PlayerGrid.Columns.Add("FT%", GetType(String))
+        PlayerGrid.Columns.Add("LAST", GetType(String))
+        PlayerGrid.Columns.Add("pid", GetType(Short))
+        PlayerGrid.Columns.Add("dpos", GetType(Short))
+        PlayerGrid.Columns.Add("dht", GetType(Short))
+        PlayerGrid.Columns.Add("cred", GetType(Short))
+        PlayerGrid.Columns.Add("lname", GetType(String))
+        PlayerGrid.Columns.Add("dMPG", GetType(Double))
+        PlayerGrid.Columns.Add("dPPG", GetType(Double))
+        PlayerGrid.Columns.Add("dAPG", GetType(Double))
+        PlayerGrid.Columns.Add("dRPG", GetType(Double))
+        PlayerGrid.Columns.Add("dBPG", GetType(Double))
+        PlayerGrid.Columns.Add("dSPG", GetType(Double))
+        PlayerGrid.Columns.Add("dTOPG", GetType(Double))
+        PlayerGrid.Columns.Add("dFG%", GetType(Double))
+        PlayerGrid.Columns.Add("d3P%", GetType(Double))
+        PlayerGrid.Columns.Add("dFT%", GetType(Double))
+        PlayerGrid.Columns.Add("OVR", GetType(String))
+        PlayerGrid.Columns.Add("rating", GetType(Short))
 
         ' Grid columns are addressed by index below, so the column order above fixes every width,
         ' visibility and alignment index.
-        PlayersGridSource.DataSource = bty
+        PlayersGridSource.DataSource = PlayerGrid
         PlayersGrid.DataSource = PlayersGridSource
 
         PlayersGrid.Columns(0).Width = 40
@@ -412,7 +404,7 @@ Partial Public Class frmFreeAgentsOffseason
         PlayersGrid.Columns(48).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         PlayersGrid.Columns(48).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-        ' These are added without a guard and rely on the bty check above, so both tables must
+        ' These are added without a guard and rely on the PlayerGrid check above, so both tables must
         ' always be built together.
         CCAA1.Columns.Add("Pos", GetType(String))
         CCAA1.Columns.Add("Player", GetType(String))
@@ -490,20 +482,20 @@ Partial Public Class frmFreeAgentsOffseason
 
         ' The refresh is suppressed while the rating checkboxes change. Boxes 7 to 20 map to
         ' roster columns 6 to 19, FGI through IQ.
-        btu = True
+        AllFAsSigned = True
         If League.NoRatings = False Then
             For i = 7 To 20
-                buc(i).Checked = True
-                buc(i).Enabled = True
+                chkItem(i).Checked = True
+                chkItem(i).Enabled = True
             Next i
         Else
             For i = 7 To 20
-                buc(i).Checked = False
-                buc(i).Enabled = False
+                chkItem(i).Checked = False
+                chkItem(i).Enabled = False
             Next i
         End If
 
-        btu = False
+        AllFAsSigned = False
 
         ' Each item's position is its SelectedIndex, so changing the order changes the index read
         ' for each option.
@@ -525,22 +517,22 @@ Partial Public Class frmFreeAgentsOffseason
         Dim stats(12) As String
         Dim cstats As clsStat
         ' With no logo file, the picture is cleared so the previous team's logo does not remain.
-        If fileExists(League.GetLogoPath & TeamList.Item(bts).GetLogoPath) Then
-            imgLogo.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(bts).GetLogoPath)
+        If fileExists(League.GetLogoPath & TeamList.Item(TempTeamLoaded).GetLogoPath) Then
+            imgLogo.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(TempTeamLoaded).GetLogoPath)
         Else
             imgLogo.Image = Nothing
         End If
 
         CCAA1.Clear()
 
-        For z = 1 To TeamList.Item(bts).NumPlayers
-            UsePlayer(z) = TeamList.Item(bts).GetCurrentPlayers(z)
+        For z = 1 To TeamList.Item(TempTeamLoaded).NumPlayers
+            UsePlayer(z) = TeamList.Item(TempTeamLoaded).GetCurrentPlayers(z)
             tempPos(z) = PlayerList.Item(UsePlayer(z)).Position
         Next
         ' The arrays hold 20 slots, so a roster over 20 players would overflow them. Empty slots
         ' get position 100 so that the sort pushes them behind every real player.
-        If TeamList.Item(bts).NumPlayers < 20 Then
-            For z = TeamList.Item(bts).NumPlayers + 1 To 20
+        If TeamList.Item(TempTeamLoaded).NumPlayers < 20 Then
+            For z = TeamList.Item(TempTeamLoaded).NumPlayers + 1 To 20
                 UsePlayer(z) = 0
                 tempPos(z) = 100
             Next
@@ -562,7 +554,7 @@ Partial Public Class frmFreeAgentsOffseason
         Next
 
         a = 0
-        For z = 1 To TeamList.Item(bts).NumPlayers
+        For z = 1 To TeamList.Item(TempTeamLoaded).NumPlayers
             a = a + 1
 
             cstats = CurrentStatsList.Item(UsePlayer(z))
@@ -598,7 +590,7 @@ Partial Public Class frmFreeAgentsOffseason
             With PlayerList.Item(UsePlayer(z))
                 ' Teams up to 48 read experience index 1 and later teams read index 2, as the
                 ' offer panel does.
-                If bts <= 48 Then
+                If TempTeamLoaded <= 48 Then
                     i = .GetExperience(1)
                 Else
                     i = .GetExperience(2)
@@ -617,10 +609,10 @@ Partial Public Class frmFreeAgentsOffseason
             End With
         Next z
 
-        ' Checkbox buc(i) drives roster column i - 1, so boxes 3 to 32 map to HT through FT%. Pos,
+        ' Checkbox chkItem(i) drives roster column i - 1, so boxes 3 to 32 map to HT through FT%. Pos,
         ' Player and LAST are never hidden by them.
         For i = 3 To 32
-            If buc(i).Checked = True Then
+            If chkItem(i).Checked = True Then
                 RosterGrid.Columns(i - 1).Visible = True
             Else
                 RosterGrid.Columns(i - 1).Visible = False
@@ -628,31 +620,31 @@ Partial Public Class frmFreeAgentsOffseason
         Next i
 
         ' Cap room is shown for teams 1 to 32 and 49 and above, and hidden for teams 33 to 48;
-        ' CBAA1 must have an entry for every team number shown here.
-        If bts <= 32 Then
-            If CBAA1(bts) = 0 Then
+        ' CapTakenThisYear must have an entry for every team number shown here.
+        If TempTeamLoaded <= 32 Then
+            If CapTakenThisYear(TempTeamLoaded) = 0 Then
                 labCap0.Text = "0"
                 labCap1.Text = "0"
             Else
                 ' Custom format "0,000" always shows at least four digits, so 1500 gives "1,500"
                 ' but 250 gives "0,250" and zero would give "0,000"; the zero case is therefore
                 ' written as a plain "0".
-                labCap0.Text = Format(CBAA1(bts), "0,000")
-                labCap1.Text = Format(CBAA1(bts), "0,000")
+                labCap0.Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
+                labCap1.Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
             End If
 
             labCap0.Visible = True
             labCap1.Visible = True
-        ElseIf bts <= 48 Then
+        ElseIf TempTeamLoaded <= 48 Then
             labCap0.Visible = False
             labCap1.Visible = False
         Else
-            If CBAA1(bts) = 0 Then
+            If CapTakenThisYear(TempTeamLoaded) = 0 Then
                 labCap0.Text = "0"
                 labCap1.Text = "0"
             Else
-                labCap0.Text = Format(CBAA1(bts), "0,000")
-                labCap1.Text = Format(CBAA1(bts), "0,000")
+                labCap0.Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
+                labCap1.Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
             End If
 
             labCap0.Visible = True
@@ -660,7 +652,7 @@ Partial Public Class frmFreeAgentsOffseason
         End If
 
         ' Offers can be made only for the user's own loaded team, and only when a user is loaded.
-        If bts = League.TeamLoaded And UserLoaded <> 0 Then
+        If TempTeamLoaded = League.TeamLoaded And UserLoaded <> 0 Then
             butOffer.Enabled = True
         Else
             butOffer.Enabled = False
@@ -668,8 +660,8 @@ Partial Public Class frmFreeAgentsOffseason
 
         ' Other teams' offers are hidden from a loaded user. With no user loaded, every team is
         ' shown.
-        If bts = League.TeamLoaded Or UserLoaded = 0 Then
-            buz()
+        If TempTeamLoaded = League.TeamLoaded Or UserLoaded = 0 Then
+            UpdateNetCap()
         Else
             txtTeamOffers.Text = ""
         End If

@@ -3,27 +3,15 @@ Partial Public Class frmFreeAgentsOffseason
 
     Dim CurrentSal As Double
     Dim CurrentOption As Short
-    Private SelectedPlayerID As Short   'current player clicked on in listbox
-    Private SelectedTeam As Short
     ''' <summary>
     ''' Index is the position in FAList, not a player ID; filled by UpdateCap.
     ''' </summary>
-    Private FAPlayerID() As Short
+    Private FAPlayerID(3000) As Short
     ''' <summary>
-    ''' Column passed to SortPlayers so a reload keeps the user's sort.
+    ''' Column passed to InitialSort so a reload keeps the user's sort.
     ''' </summary>
-    Dim CurrentGridCol As Integer
-    ''' <summary>
-    ''' Numbers behind the lblMrking labels, slots 1 to 6.
-    ''' </summary>
-    Private MrkValue() As Integer
-    Private Mrk2Value() As Integer
-    Dim PlayerGrid As System.Data.DataTable
-    Private chkColumn() As System.Windows.Forms.CheckBox
-    Private txtOffer() As System.Windows.Forms.TextBox
-    Private lblMrking() As System.Windows.Forms.Label
-    Private lblMrking2() As System.Windows.Forms.Label
-
+    Dim SortByCol As Integer
+    Dim PlayerGrid As New System.Data.DataTable
 
     Sub ShowPlayers()
         ' Populates the grid with the list of free agents.
@@ -53,7 +41,7 @@ Partial Public Class frmFreeAgentsOffseason
                 For x = 1 To FAList.Count
                     ' This pass decides rows by IsKnownFreeAgent alone; the count above only
                     ' decides whether the grid is filled at all.
-                    KnownAbout = IsKnownFreeAgent(x)
+                    KnownAbout = HasFAAvailable(x)
                     If KnownAbout Then
                         posQty = posQty + 1
                         CurrentPlayerStats = CurrentStatsList.Item(FAPlayerID(x))
@@ -101,7 +89,7 @@ Partial Public Class frmFreeAgentsOffseason
                         CurrentPlayerStats = Nothing
                         CurrentPlayer = PlayerList.Item(FAPlayerID(x))
 
-                        If SelectedTeam <= 48 Then
+                        If TempTeamLoaded <= 48 Then
                             ExpP = CurrentPlayer.GetExperience(1)
                         Else
                             ExpP = CurrentPlayer.GetExperience(2)
@@ -138,14 +126,14 @@ Partial Public Class frmFreeAgentsOffseason
 
                 'now show the visible columns depending on user's selection
                 For x = 3 To 32
-                    If chkColumn(x).Checked Then
+                    If chkItem(x).Checked Then
                         PlayersGrid.Columns(x - 1).Visible = True
                     Else
                         PlayersGrid.Columns(x - 1).Visible = False
                     End If
                 Next
 
-                SortPlayers(CurrentGridCol)
+                InitialSort(SortByCol)
             End If
         Else        'checking for targets only
             'getting targets
@@ -214,7 +202,7 @@ Partial Public Class frmFreeAgentsOffseason
                                 End If
                                 CurrentPlayerStats = Nothing
                                 CurrentPlayer = PlayerList.Item(FAPlayerID(cc))
-                                If SelectedTeam <= 48 Then
+                                If TempTeamLoaded <= 48 Then
                                     ExpP = CurrentPlayer.GetExperience(1)
                                 Else
                                     ExpP = CurrentPlayer.GetExperience(2)
@@ -247,14 +235,14 @@ Partial Public Class frmFreeAgentsOffseason
 
                 'now show the visible columns depending on user's selection
                 For x = 3 To 32
-                    If chkColumn(x).Checked Then
+                    If chkItem(x).Checked Then
                         PlayersGrid.Columns(x - 1).Visible = True
                     Else
                         PlayersGrid.Columns(x - 1).Visible = False
                     End If
                 Next
 
-                SortPlayers(CurrentGridCol)
+                InitialSort(SortByCol)
             End If
         End If
         ' posQty now holds the rows actually added, so scrolling to the top is skipped when
@@ -268,11 +256,11 @@ Partial Public Class frmFreeAgentsOffseason
         txtTeamOffers.Text = " "
         For m = 1 To FAList.Count
             ' Only offers with a positive first-year salary are listed.
-            If FAList.Item(m).GetSalaryOffer(SelectedTeam, 1) > 0 Then
+            If FAList.Item(m).GetSalaryOffer(TempTeamLoaded, 1) > 0 Then
                 txtTeamOffers.Text = txtTeamOffers.Text + vbCrLf + vbCrLf + _
                         PlayerList.Item(FAList.Item(m).PlayerID).GetFirstName() + " " + _
                         PlayerList.Item(FAList.Item(m).PlayerID).GetLastName() + vbCrLf + _
-                        "  " & FAList.Item(m).GetSalaryYears(SelectedTeam) & "yrs. / $" & Format(FAList.Item(m).GetTotalSalary(SelectedTeam), "0,000")
+                        "  " & FAList.Item(m).GetSalaryYears(TempTeamLoaded) & "yrs. / $" & Format(FAList.Item(m).GetTotalSalary(TempTeamLoaded), "0,000")
             End If
         Next
     End Sub
@@ -302,7 +290,7 @@ Partial Public Class frmFreeAgentsOffseason
         'preseason through roster cut
         If League.GameDate <= 46 Then
             For i = 1 To j
-                CBAA1(i) = TeamList.Item(i).CapStatus
+                CapTakenThisYear(i) = TeamList.Item(i).CapStatus
             Next
 
             For i = 1 To FAList.Count
@@ -314,13 +302,13 @@ Partial Public Class frmFreeAgentsOffseason
                                 ' contract year is charged, e.g. cap 5,000,000, offer 3,000,000,
                                 ' current 2,000,000 leaves 4,000,000; an offer at or below his
                                 ' current salary charges nothing and gives no credit.
-                                CBAA1(tm) = CBAA1(tm) - FAList.Item(i).GetSalaryOffer(tm, 1) + PlayerList.Item(FAList.Item(i).PlayerID).GetContractYear(1)
+                                CapTakenThisYear(tm) = CapTakenThisYear(tm) - FAList.Item(i).GetSalaryOffer(tm, 1) + PlayerList.Item(FAList.Item(i).PlayerID).GetContractYear(1)
                             End If
                         End If
                     Else
                         ' Every other team is charged its full first-year offer; a zero offer
                         ' leaves its room unchanged.
-                        CBAA1(tm) = CBAA1(tm) - FAList.Item(i).GetSalaryOffer(tm, 1)
+                        CapTakenThisYear(tm) = CapTakenThisYear(tm) - FAList.Item(i).GetSalaryOffer(tm, 1)
                     End If
                 Next
             Next
@@ -335,7 +323,7 @@ Partial Public Class frmFreeAgentsOffseason
         ' From the given list of players, add player offers
         'Added next few lines to avoid problem of selecting fa directly on player page & resulting crash
         For x = 1 To FAList.Count
-            If FAList.Item(x).PlayerID = SelectedPlayerID Then
+            If FAList.Item(x).PlayerID = CurrentPlayer Then
                 CPlayer = x
                 ' Setting the counter to the end stops the search at the first match.
                 x = FAList.Count
@@ -346,12 +334,12 @@ Partial Public Class frmFreeAgentsOffseason
         y = 0   'if y > 0 then found
         ' Teams split into three ranges: up to 32, 33 to 48, and above 48, each with its own offer
         ' layout.
-        If SelectedTeam <= 32 Then
+        If TempTeamLoaded <= 32 Then
             For x = 1 To 6
-                txtOffer(x).Enabled = True    'enable save offer boxes
+                txtContract(x).Enabled = True    'enable save offer boxes
                 ' Six boxes, one per contract year; y ends as the last year with a positive offer.
-                txtOffer(x).Text = Format(FAList.Item(CPlayer).GetSalaryOffer(SelectedTeam, x), "0")
-                If FAList.Item(CPlayer).GetSalaryOffer(SelectedTeam, x) > 0 Then
+                txtContract(x).Text = Format(FAList.Item(CPlayer).GetSalaryOffer(TempTeamLoaded, x), "0")
+                If FAList.Item(CPlayer).GetSalaryOffer(TempTeamLoaded, x) > 0 Then
                     y = x
                 End If
             Next
@@ -359,7 +347,7 @@ Partial Public Class frmFreeAgentsOffseason
             cmbOption.Enabled = True
             If y > 0 Then   'if player has pending offer for the current team, show the option selection
                 ' The option shown is the one stored for the last offered year.
-                cmbOption.SelectedIndex = FAList.Item(CPlayer).GetOptionOffer(SelectedTeam, y)
+                cmbOption.SelectedIndex = FAList.Item(CPlayer).GetOptionOffer(TempTeamLoaded, y)
 
             Else
                 cmbOption.SelectedIndex = 0
@@ -367,13 +355,13 @@ Partial Public Class frmFreeAgentsOffseason
 
             ' An exception stays locked once it has been used or offered, and under finance model
             ' 1.
-            If TeamList.Item(SelectedTeam).UsedLowException Or TeamList.Item(SelectedTeam).OfferedLowException Or League.FinanceModel = 1 Then
+            If TeamList.Item(TempTeamLoaded).UsedLowException Or TeamList.Item(TempTeamLoaded).OfferedLowException Or League.FinanceModel = 1 Then
                 butLow.Enabled = False
             Else
                 butLow.Enabled = True   'if low hasn't been given, then enable
             End If
 
-            If TeamList.Item(SelectedTeam).UsedMidException Or TeamList.Item(SelectedTeam).OfferedMidException Or League.FinanceModel = 1 Then
+            If TeamList.Item(TempTeamLoaded).UsedMidException Or TeamList.Item(TempTeamLoaded).OfferedMidException Or League.FinanceModel = 1 Then
                 butMid.Enabled = False
             Else
                 butMid.Enabled = True   'if mid hasn't been given, then enable
@@ -389,7 +377,7 @@ Partial Public Class frmFreeAgentsOffseason
                 cmbOption.Enabled = False
             End If
 
-            imgPhoto.Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(SelectedPlayerID).GetPhoto())
+            imgPhoto.Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CurrentPlayer).GetPhoto())
             labDemand.Text = "$" & Format(FAList.Item(CPlayer).SalaryDemand, "0,000") & " yr/" & FAList.Item(CPlayer).YearsDemand & " yrs"
 
             'need to find out which team offers the most compensation for players first choice and show this in 'labBestTeam'
@@ -409,32 +397,32 @@ Partial Public Class frmFreeAgentsOffseason
             End If
 
             'display the playing time player is demanding (take player.greed/2 divde by 50% and multiply by full width (75)
-            imgGreed.Width = Int(75 * ((PlayerList.Item(SelectedPlayerID).Greed) / 100))
+            imgGreed.Width = Int(75 * ((PlayerList.Item(CurrentPlayer).Greed) / 100))
             ' Bars scale 0 to 100 onto 75 pixels, e.g. Loyalty 60 gives 45.
-            imgLoyalty.Width = Int(75 * ((PlayerList.Item(SelectedPlayerID).Loyalty) / 100))
-            imgPlayForWinner.Width = Int(75 * ((PlayerList.Item(SelectedPlayerID).PlayForWinner) / 100))
-            imgPlayingTime.Width = Int(75 * ((PlayerList.Item(SelectedPlayerID).PlayingTime) / 100))
+            imgLoyalty.Width = Int(75 * ((PlayerList.Item(CurrentPlayer).Loyalty) / 100))
+            imgPlayForWinner.Width = Int(75 * ((PlayerList.Item(CurrentPlayer).PlayForWinner) / 100))
+            imgPlayingTime.Width = Int(75 * ((PlayerList.Item(CurrentPlayer).PlayingTime) / 100))
             ' Interest above 5 fills the bar; below that it scales, e.g. 3 gives 45 pixels.
-            If FAList.Item(CPlayer).GetWillPlayFor(SelectedTeam) > 5 Then
+            If FAList.Item(CPlayer).GetWillPlayFor(TempTeamLoaded) > 5 Then
                 imgInterest.Width = 75
             Else
-                imgInterest.Width = Int(75 * ((FAList.Item(CPlayer).GetWillPlayFor(SelectedTeam)) / 5))
+                imgInterest.Width = Int(75 * ((FAList.Item(CPlayer).GetWillPlayFor(TempTeamLoaded)) / 5))
             End If
 
-            UpdateBalances()
-        ElseIf SelectedTeam <= 48 Then
+            SetOfferLimits()
+        ElseIf TempTeamLoaded <= 48 Then
             'here display max for magic nos; all else good
-            txtOffer(1).Enabled = True    'enable save offer boxes
-            txtOffer(1).Text = Format(FAList.Item(CPlayer).GetSalaryOffer(SelectedTeam, 1), "0")
+            txtContract(1).Enabled = True    'enable save offer boxes
+            txtContract(1).Text = Format(FAList.Item(CPlayer).GetSalaryOffer(TempTeamLoaded, 1), "0")
             For x = 2 To 6
-                txtOffer(x).Enabled = False
-                txtOffer(x).Text = ""
+                txtContract(x).Enabled = False
+                txtContract(x).Text = ""
             Next
 
             cmbOption.SelectedIndex = 0
             cmbOption.Enabled = False
 
-            imgPhoto.Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(SelectedPlayerID).GetPhoto())
+            imgPhoto.Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CurrentPlayer).GetPhoto())
             labDemand.Text = ""
             labBestTeam.Text = " "
 
@@ -445,18 +433,18 @@ Partial Public Class frmFreeAgentsOffseason
             imgInterest = Nothing
 
             ' Market marks are fixed here: 35,000 for year one, blank and 0 for the rest.
-            lblMrking(1).Text = "35,000"
-            MrkValue(1) = 35000
+            labLow(1).Text = "35,000"
+            NewSalary(1) = 35000
             For x = 1 To 5
-                lblMrking(x + 1).Text = ""
-                MrkValue(x + 1) = 0
+                labLow(x + 1).Text = ""
+                NewSalary(x + 1) = 0
             Next
-            lblMrking2(1).Text = "35,000"
-            Mrk2Value(1) = 35000
+            labHigh(1).Text = "35,000"
+            MaxSalary(1) = 35000
 
             For x = 1 To 5
-                lblMrking2(x + 1).Text = ""
-                Mrk2Value(x + 1) = 0
+                labHigh(x + 1).Text = ""
+                MaxSalary(x + 1) = 0
             Next
 
             ' Resets the salary and option state used by later offer handling.
@@ -464,9 +452,9 @@ Partial Public Class frmFreeAgentsOffseason
             CurrentOption = 1
         Else
             For x = 1 To 6
-                txtOffer(x).Enabled = True    'enable save offer boxes
-                txtOffer(x).Text = Format(FAList.Item(CPlayer).GetSalaryOffer(SelectedTeam, x), "0")
-                If FAList.Item(CPlayer).GetSalaryOffer(SelectedTeam, x) > 0 Then
+                txtContract(x).Enabled = True    'enable save offer boxes
+                txtContract(x).Text = Format(FAList.Item(CPlayer).GetSalaryOffer(TempTeamLoaded, x), "0")
+                If FAList.Item(CPlayer).GetSalaryOffer(TempTeamLoaded, x) > 0 Then
                     y = x
                 End If
             Next
@@ -476,7 +464,7 @@ Partial Public Class frmFreeAgentsOffseason
             butMid.Enabled = False
             cmbOption.SelectedIndex = 0
             cmbOption.Enabled = False
-            imgPhoto.Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(SelectedPlayerID).GetPhoto())
+            imgPhoto.Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CurrentPlayer).GetPhoto())
             labDemand.Text = "$" & Format(FAList.Item(CPlayer).SalaryDemand, "0,000") & " yr/" & FAList.Item(CPlayer).YearsDemand & " yrs"
 
             'display the team that offers the highest salary to the player
@@ -486,21 +474,21 @@ Partial Public Class frmFreeAgentsOffseason
             End If
 
             'display the playing time player is demanding (take player.greed/2 divde by 50% and multiply by full width (75)
-            imgGreed.Width = Int(75 * ((PlayerList.Item(SelectedPlayerID).Greed) / 100))
-            imgLoyalty.Width = Int(75 * ((PlayerList.Item(SelectedPlayerID).Loyalty) / 100))
-            imgPlayForWinner.Width = Int(75 * ((PlayerList.Item(SelectedPlayerID).PlayForWinner) / 100))
-            imgPlayingTime.Width = Int(75 * ((PlayerList.Item(SelectedPlayerID).PlayingTime) / 100))
-            If FAList.Item(CPlayer).GetWillPlayFor(SelectedTeam) > 5 Then
+            imgGreed.Width = Int(75 * ((PlayerList.Item(CurrentPlayer).Greed) / 100))
+            imgLoyalty.Width = Int(75 * ((PlayerList.Item(CurrentPlayer).Loyalty) / 100))
+            imgPlayForWinner.Width = Int(75 * ((PlayerList.Item(CurrentPlayer).PlayForWinner) / 100))
+            imgPlayingTime.Width = Int(75 * ((PlayerList.Item(CurrentPlayer).PlayingTime) / 100))
+            If FAList.Item(CPlayer).GetWillPlayFor(TempTeamLoaded) > 5 Then
                 imgInterest.Width = 75
             Else
-                imgInterest.Width = Int(75 * ((FAList.Item(CPlayer).GetWillPlayFor(SelectedTeam)) / 5))
+                imgInterest.Width = Int(75 * ((FAList.Item(CPlayer).GetWillPlayFor(TempTeamLoaded)) / 5))
             End If
 
-            UpdateBalances()   'display balances
+            SetOfferLimits()   'display balances
         End If
 
         'here we need to disable the make offer button if the player is under contract
-        If SelectedTeam <= 48 And PlayerList.Item(FAList.Item(CPlayer).PlayerID).RightsHeld > 0 Then
+        If TempTeamLoaded <= 48 And PlayerList.Item(FAList.Item(CPlayer).PlayerID).RightsHeld > 0 Then
             butMakeOffer.Enabled = False  'disable; cant make offers when player is resigning
         Else
             butMakeOffer.Enabled = True
@@ -515,12 +503,12 @@ Partial Public Class frmFreeAgentsOffseason
         'this sub takes care of click events of the value texts
         Dim x As Short
         For x = 1 To 6
-            If txtOffer(x).Name = sender.name Then
+            If txtContract(x).Name = sender.name Then
                 ' Check bounds
-                If txtOffer(x).Text = "" Or txtOffer(x).Text = " " Then
-                    txtOffer(x).Text = CStr(0)
+                If txtContract(x).Text = "" Or txtContract(x).Text = " " Then
+                    txtContract(x).Text = CStr(0)
                 End If
-                UpdateBalances()
+                SetOfferLimits()
             End If
         Next
     End Sub

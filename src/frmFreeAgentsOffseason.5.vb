@@ -8,20 +8,6 @@ Imports System.ComponentModel
 Partial Public Class frmFreeAgentsOffseason
     Inherits System.Windows.Forms.Form
 
-    Private MaxPct As Double
-    Private MaxResign As Short
-    Private SalaryCap() As Integer
-    Private PlayerID As Short
-    Private Restricted As Boolean
-    Private Unrestricted As Boolean
-    Private TeamID As Short
-    Private SortByCol As Integer
-    Private MinAmount() As Integer
-    Private MaxAmount() As Integer
-    Private i_Salary() As System.Windows.Forms.TextBox
-    Private i_Lbl1() As System.Windows.Forms.Label
-    Private i_Lbl2() As System.Windows.Forms.Label
-
     ''' <summary>
     ''' Shared handler for the six salary boxes. It finds the box by Name, turns a blank into 0 and
     ''' rounds any positive amount to a whole number.
@@ -30,25 +16,25 @@ Partial Public Class frmFreeAgentsOffseason
         Dim i As Short
 
         For i = 1 To 6
-            If i_Salary(i).Name = sender.name Then
-                If i_Salary(i).Text = "" Or i_Salary(i).Text = " " Then
-                    i_Salary(i).Text = 0
+            If txtContract(i).Name = sender.name Then
+                If txtContract(i).Text = "" Or txtContract(i).Text = " " Then
+                    txtContract(i).Text = 0
                 End If
-                If CDbl(i_Salary(i).Text) > 0 Then
-                    i_Salary(i).Text = Format(Val(i_Salary(i).Text), "0")
+                If CDbl(txtContract(i).Text) > 0 Then
+                    txtContract(i).Text = Format(Val(txtContract(i).Text), "0")
                 Else
-                    i_Salary(i).Text = "0"
+                    txtContract(i).Text = "0"
                 End If
             End If
         Next i
     End Sub
 
-    Private Sub txtYears_Enter(sender As Object, e As EventArgs)
+    Private Sub txtYears_Enter(sender As Object, e As EventArgs) Handles txtYears.Enter
         ' With Option Strict Off, assigning 0 stores the text "0".
         If txtYears.Text = "" Or txtYears.Text = " " Then txtYears.Text = 0
     End Sub
 
-    Private Sub txtRaise_Enter(sender As Object, e As EventArgs)
+    Private Sub txtRaise_Enter(sender As Object, e As EventArgs) Handles txtRaise.Enter
         If txtRaise.Text = "" Or txtRaise.Text = " " Then txtRaise.Text = 0
     End Sub
 
@@ -63,21 +49,21 @@ Partial Public Class frmFreeAgentsOffseason
         Dim i As Integer
         IsValid = True
 
-        If Val(i_Salary(1).Text) = 0 Then
+        If Val(txtContract(1).Text) = 0 Then
             IsValid = False
         Else
             ' MoveLimit is set only when year 1 is non-zero. With an empty first year it stays 0
             ' and the contract is already invalid.
-            MoveLimit = Int(Val(i_Salary(1).Text) * (MaxPct / 100))
+            MoveLimit = Int(Val(txtContract(1).Text) * (RaisedSalary / 100))
         End If
 
         For i = 1 To 6
             If i > 1 Then
                 ' A zero salary means the year is not offered, so dropping to zero ends the
                 ' contract rather than counting as a decrease.
-                If Val(i_Salary(i).Text) < Val(i_Salary(i - 1).Text) And Val(i_Salary(i).Text) <> 0 Then
+                If Val(txtContract(i).Text) < Val(txtContract(i - 1).Text) And Val(txtContract(i).Text) <> 0 Then
                     MsgBox("You cannot decrease the value of a contract in future years.")
-                    i_Salary(i).Text = i_Salary(i - 1).Text
+                    txtContract(i).Text = txtContract(i - 1).Text
                     IsValid = False
                 End If
             End If
@@ -85,24 +71,24 @@ Partial Public Class frmFreeAgentsOffseason
             ' After one failed check, the minimum, maximum and raise checks stop for the remaining
             ' years. Only the decrease check keeps running and keeps correcting boxes.
             If IsValid Then
-                If Val(i_Salary(i).Text) < MinAmount(i) And Val(i_Salary(i).Text) > 0 Then
+                If Val(txtContract(i).Text) < NewSalary(i) And Val(txtContract(i).Text) > 0 Then
                     MsgBox("You cannot offer a salary below the minimum amount.")
-                    i_Salary(i).Text = MinAmount(i)
+                    txtContract(i).Text = NewSalary(i)
                     IsValid = False
                 End If
             End If
 
             If IsValid Then
-                If Not (Restricted Or Unrestricted) Then
-                    If Val(i_Salary(i).Text) > MaxAmount(i) Then
+                If Not (CurrentException Or SalaryAvailable) Then
+                    If Val(txtContract(i).Text) > MaxSalary(i) Then
                         MsgBox("You cannot offer a salary above the maximum amount.")
-                        i_Salary(i).Text = MaxAmount(i)
+                        txtContract(i).Text = MaxSalary(i)
                         IsValid = False
                     End If
                 Else
-                    If Val(i_Salary(1).Text) > MaxAmount(1) Then
+                    If Val(txtContract(1).Text) > MaxSalary(1) Then
                         MsgBox("You cannot offer a salary above the maximum amount.")
-                        i_Salary(i).Text = MaxAmount(i)
+                        txtContract(i).Text = MaxSalary(i)
                         IsValid = False
                     End If
                 End If
@@ -110,14 +96,14 @@ Partial Public Class frmFreeAgentsOffseason
 
             If IsValid = True And i > 1 Then
                 ' Raises are limited to a flat MoveLimit taken from year 1, not from the previous
-                ' year. For example, year 1 at 1,000,000 with MaxPct 8 allows at most 80,000 more
+                ' year. For example, year 1 at 1,000,000 with RaisedSalary 8 allows at most 80,000 more
                 ' per year. A year at or below its minimum is never held to this limit.
-                If (Val(i_Salary(i).Text) - Val(i_Salary(i - 1).Text)) > MoveLimit And Val(i_Salary(i).Text) > MinAmount(i) Then
+                If (Val(txtContract(i).Text) - Val(txtContract(i - 1).Text)) > MoveLimit And Val(txtContract(i).Text) > NewSalary(i) Then
                     MsgBox("Your offer is above the maximum increase allowed per year!")
                     ' The reset value compounds on the previous year (prior year times 1 +
-                    ' MaxPct/100) rather than adding MoveLimit. For example, a prior year of
+                    ' RaisedSalary/100) rather than adding MoveLimit. For example, a prior year of
                     ' 1,000,000 at 8 becomes 1,080,000.
-                    i_Salary(i).Text = Format(Int(Val(i_Salary(i - 1).Text) * (1 + (MaxPct / 100))), "0")
+                    txtContract(i).Text = Format(Int(Val(txtContract(i - 1).Text) * (1 + (RaisedSalary / 100))), "0")
                     IsValid = False
                 End If
             End If
@@ -126,8 +112,8 @@ Partial Public Class frmFreeAgentsOffseason
     End Function
 
     ''' <summary>
-    ''' Fills the min and max labels and the MinAmount/MaxAmount arrays for years 1 to 6, and sets
-    ''' MaxPct and MaxResign, which ValidContract reads. It disables year boxes beyond the allowed
+    ''' Fills the min and max labels and the NewSalary/MaxSalary arrays for years 1 to 6, and sets
+    ''' RaisedSalary and YearsAvailable, which ValidContract reads. It disables year boxes beyond the allowed
     ''' length but never re-enables them.
     ''' </summary>
     Private Sub SetOfferLimits()
@@ -136,231 +122,231 @@ Partial Public Class frmFreeAgentsOffseason
 
         ' Teams numbered above League.NumTeams always take the second branch, whatever the finance
         ' model.
-        If League.FinanceModel = 0 And TeamID <= League.NumTeams Then
-            If Not Restricted And Not Unrestricted Then
+        If League.FinanceModel = 0 And TempTeamLoaded <= League.NumTeams Then
+            If Not CurrentException And Not SalaryAvailable Then
                 For i = 0 To 5
                     ' Each later year uses the league minimum for one more year of experience.
-                    i_Lbl1(i + 1).Text = Format(League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1) + i)), "0,000")
-                    MinAmount(i + 1) = League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1) + i))
+                    labLow(i + 1).Text = Format(League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1) + i)), "0,000")
+                    NewSalary(i + 1) = League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1) + i))
                 Next i
                 ' Only the player's last team gets the Bird-year maximums. Other teams are limited
                 ' by cap room.
-                If PlayerList.Item(PlayerID).LastTeamID = TeamID Then
-                    If PlayerList.Item(PlayerID).BirdYears >= 3 Then
-                        i_Lbl2(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))), "0,000")
-                        MaxAmount(1) = League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1)))
+                If PlayerList.Item(CurrentPlayer).LastTeamID = TempTeamLoaded Then
+                    If PlayerList.Item(CurrentPlayer).BirdYears >= 3 Then
+                        labHigh(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))), "0,000")
+                        MaxSalary(1) = League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1)))
                         ' The raise is a flat amount taken from year 1 and added every year, not
                         ' compounded. It is read back from the formatted label text. For example,
                         ' 10,000,000 gives 1,050,000, so years run 10,000,000, 11,050,000,
                         ' 12,100,000 and so on.
-                        Raise = CInt(Int(CDbl(i_Lbl2(1).Text) * 0.105))
+                        Raise = CInt(Int(CDbl(labHigh(1).Text) * 0.105))
                         For i = 2 To 6
-                            i_Lbl2(i).Text = Format(Int(CDbl(i_Lbl2(i - 1).Text) + Raise), "0,000")
-                            MaxAmount(i) = Int(MaxAmount(i - 1) + Raise)
+                            labHigh(i).Text = Format(Int(CDbl(labHigh(i - 1).Text) + Raise), "0,000")
+                            MaxSalary(i) = Int(MaxSalary(i - 1) + Raise)
                         Next i
-                        MaxPct = 10.5
-                        MaxResign = 6
-                    ElseIf PlayerList.Item(PlayerID).BirdYears = 2 Then
+                        RaisedSalary = 10.5
+                        YearsAvailable = 6
+                    ElseIf PlayerList.Item(CurrentPlayer).BirdYears = 2 Then
                         ' Year-1 maximum is the current salary divided by 1.3 and multiplied by
                         ' 1.75, capped at the league max. For example, 4,000,000 gives 5,384,615.
-                        If Int(PlayerList.Item(PlayerID).GetContractYear(1) / 1.3 * 1.75) < League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))) Then
-                            i_Lbl2(1).Text = Format(Int(PlayerList.Item(PlayerID).GetContractYear(1) / 1.3 * 1.75), "0,000")
-                            MaxAmount(1) = CInt(Int(PlayerList.Item(PlayerID).GetContractYear(1) / 1.3 * 1.75))
+                        If Int(PlayerList.Item(CurrentPlayer).GetContractYear(1) / 1.3 * 1.75) < League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))) Then
+                            labHigh(1).Text = Format(Int(PlayerList.Item(CurrentPlayer).GetContractYear(1) / 1.3 * 1.75), "0,000")
+                            MaxSalary(1) = CInt(Int(PlayerList.Item(CurrentPlayer).GetContractYear(1) / 1.3 * 1.75))
                         Else
-                            i_Lbl2(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))), "0,000")
-                            MaxAmount(1) = League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1)))
+                            labHigh(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))), "0,000")
+                            MaxSalary(1) = League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1)))
                         End If
-                        Raise = CInt(Int(CDbl(i_Lbl2(1).Text) * 0.105))
+                        Raise = CInt(Int(CDbl(labHigh(1).Text) * 0.105))
                         For i = 2 To 6
-                            i_Lbl2(i).Text = Format(Int(CDbl(i_Lbl2(i - 1).Text) + Raise), "0,000")
-                            MaxAmount(i) = Int(MaxAmount(i - 1) + Raise)
+                            labHigh(i).Text = Format(Int(CDbl(labHigh(i - 1).Text) + Raise), "0,000")
+                            MaxSalary(i) = Int(MaxSalary(i - 1) + Raise)
                         Next i
-                        i_Salary(6).Enabled = False
-                        MaxPct = 10.5
-                        MaxResign = 5
+                        txtContract(6).Enabled = False
+                        RaisedSalary = 10.5
+                        YearsAvailable = 5
                     Else
                         ' With fewer Bird years, the year-1 maximum is the current salary itself,
                         ' capped at the league max.
-                        If Int(PlayerList.Item(PlayerID).GetContractYear(1)) < League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))) Then
-                            i_Lbl2(1).Text = Format(Int(PlayerList.Item(PlayerID).GetContractYear(1) * 1), "0,000")
-                            MaxAmount(1) = Int(PlayerList.Item(PlayerID).GetContractYear(1) * 1)
+                        If Int(PlayerList.Item(CurrentPlayer).GetContractYear(1)) < League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))) Then
+                            labHigh(1).Text = Format(Int(PlayerList.Item(CurrentPlayer).GetContractYear(1) * 1), "0,000")
+                            MaxSalary(1) = Int(PlayerList.Item(CurrentPlayer).GetContractYear(1) * 1)
                         Else
-                            i_Lbl2(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))), "0,000")
-                            MaxAmount(1) = League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1)))
+                            labHigh(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))), "0,000")
+                            MaxSalary(1) = League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1)))
                         End If
-                        Raise = CInt(Int(CDbl(i_Lbl2(1).Text) * 0.08))
+                        Raise = CInt(Int(CDbl(labHigh(1).Text) * 0.08))
                         For i = 2 To 6
-                            i_Lbl2(i).Text = Format(Int(CDbl(i_Lbl2(i - 1).Text) + Raise), "0,000")
-                            MaxAmount(i) = Int(MaxAmount(i - 1) + Raise)
+                            labHigh(i).Text = Format(Int(CDbl(labHigh(i - 1).Text) + Raise), "0,000")
+                            MaxSalary(i) = Int(MaxSalary(i - 1) + Raise)
                         Next i
-                        i_Salary(6).Enabled = False
-                        MaxPct = 8
-                        MaxResign = 5
+                        txtContract(6).Enabled = False
+                        RaisedSalary = 8
+                        YearsAvailable = 5
                     End If
                     ' Cap room larger than the rights-based maximum replaces it, up to the league
-                    ' max. The yearly maximums are then rebuilt with the MaxPct chosen above, so
-                    ' this block must run after the branch that sets MaxPct.
-                    If SalaryCap(TeamID) > MaxAmount(1) Then
-                        If SalaryCap(TeamID) > League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))) Then
-                            i_Lbl2(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))), "0,000")
-                            MaxAmount(1) = League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1)))
+                    ' max. The yearly maximums are then rebuilt with the RaisedSalary chosen above, so
+                    ' this block must run after the branch that sets RaisedSalary.
+                    If CapTakenThisYear(TempTeamLoaded) > MaxSalary(1) Then
+                        If CapTakenThisYear(TempTeamLoaded) > League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))) Then
+                            labHigh(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))), "0,000")
+                            MaxSalary(1) = League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1)))
                         Else
-                            i_Lbl2(1).Text = Format(SalaryCap(TeamID), "0,000")
-                            MaxAmount(1) = SalaryCap(TeamID)
+                            labHigh(1).Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
+                            MaxSalary(1) = CapTakenThisYear(TempTeamLoaded)
                         End If
-                        Raise = CInt(Int(CDbl(i_Lbl2(1).Text) * (MaxPct / 100)))
+                        Raise = CInt(Int(CDbl(labHigh(1).Text) * (RaisedSalary / 100)))
                         For i = 2 To 6
-                            i_Lbl2(i).Text = Format(Int(CDbl(i_Lbl2(i - 1).Text) + Raise), "0,000")
-                            MaxAmount(i) = Int(MaxAmount(i - 1) + Raise)
+                            labHigh(i).Text = Format(Int(CDbl(labHigh(i - 1).Text) + Raise), "0,000")
+                            MaxSalary(i) = Int(MaxSalary(i - 1) + Raise)
                         Next i
                     End If
-                ElseIf SalaryCap(TeamID) > League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1))) Then
-                    If SalaryCap(TeamID) > League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))) Then
-                        i_Lbl2(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))), "0,000")
-                        MaxAmount(1) = League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1)))
+                ElseIf CapTakenThisYear(TempTeamLoaded) > League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))) Then
+                    If CapTakenThisYear(TempTeamLoaded) > League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))) Then
+                        labHigh(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))), "0,000")
+                        MaxSalary(1) = League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1)))
                     Else
-                        i_Lbl2(1).Text = Format(SalaryCap(TeamID), "0,000")
-                        MaxAmount(1) = SalaryCap(TeamID)
+                        labHigh(1).Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
+                        MaxSalary(1) = CapTakenThisYear(TempTeamLoaded)
                     End If
-                    Raise = CInt(Int(CDbl(i_Lbl2(1).Text) * 0.08))
+                    Raise = CInt(Int(CDbl(labHigh(1).Text) * 0.08))
                     For i = 2 To 6
-                        i_Lbl2(i).Text = Format(Int(CDbl(i_Lbl2(i - 1).Text) + Raise), "0,000")
-                        MaxAmount(i) = Int(MaxAmount(i - 1) + Raise)
+                        labHigh(i).Text = Format(Int(CDbl(labHigh(i - 1).Text) + Raise), "0,000")
+                        MaxSalary(i) = Int(MaxSalary(i - 1) + Raise)
                     Next i
-                    i_Salary(6).Enabled = False
-                    MaxPct = 8
-                    MaxResign = 5
+                    txtContract(6).Enabled = False
+                    RaisedSalary = 8
+                    YearsAvailable = 5
                 Else
                     For i = 0 To 5
-                        i_Lbl2(i + 1).Text = Format(League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1) + i)), "0,000")
-                        MaxAmount(i + 1) = League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1) + i))
+                        labHigh(i + 1).Text = Format(League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1) + i)), "0,000")
+                        MaxSalary(i + 1) = League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1) + i))
                     Next i
-                    i_Salary(3).Enabled = False
-                    i_Salary(4).Enabled = False
-                    i_Salary(5).Enabled = False
-                    i_Salary(6).Enabled = False
-                    MaxPct = 8
-                    MaxResign = 2
+                    txtContract(3).Enabled = False
+                    txtContract(4).Enabled = False
+                    txtContract(5).Enabled = False
+                    txtContract(6).Enabled = False
+                    RaisedSalary = 8
+                    YearsAvailable = 2
                 End If
-            ElseIf Restricted Then
+            ElseIf CurrentException Then
                 ' Year 1 is fixed at the league cap times 0.1011, rounded down to a multiple of
                 ' 100,000. For example, a 50,000,000 cap gives 5,055,000, which becomes 5,000,000.
-                i_Lbl1(1).Text = Format(Int(League.SalaryCap * 0.1011 / 100000) * 100000, "0,000")
-                MinAmount(1) = CInt(Int(League.SalaryCap * 0.1011 / 100000) * 100000)
+                labLow(1).Text = Format(Int(League.SalaryCap * 0.1011 / 100000) * 100000, "0,000")
+                NewSalary(1) = CInt(Int(League.SalaryCap * 0.1011 / 100000) * 100000)
                 ' Minimums for years 2 to 5 follow the salary currently typed for the year before,
                 ' never below the year-1 amount. The limits therefore depend on the entries and
                 ' must be recomputed after the boxes change.
                 For i = 1 To 4
-                    i_Lbl1(i + 1).Text = Format(Val(i_Salary(i).Text), "0,000")
-                    MinAmount(i + 1) = CInt(Val(i_Salary(i).Text))
-                    If MinAmount(i + 1) < Int(League.SalaryCap * 0.1011 / 100000) * 100000 Then
-                        i_Lbl1(i + 1).Text = Format(Int(League.SalaryCap * 0.1011 / 100000) * 100000, "0,000")
-                        MinAmount(i + 1) = CInt(Int(League.SalaryCap * 0.1011 / 100000) * 100000)
+                    labLow(i + 1).Text = Format(Val(txtContract(i).Text), "0,000")
+                    NewSalary(i + 1) = CInt(Val(txtContract(i).Text))
+                    If NewSalary(i + 1) < Int(League.SalaryCap * 0.1011 / 100000) * 100000 Then
+                        labLow(i + 1).Text = Format(Int(League.SalaryCap * 0.1011 / 100000) * 100000, "0,000")
+                        NewSalary(i + 1) = CInt(Int(League.SalaryCap * 0.1011 / 100000) * 100000)
                     End If
                 Next i
-                i_Lbl2(1).Text = Format(Int(League.SalaryCap * 0.1011 / 100000) * 100000, "0,000")
-                MaxAmount(1) = CInt(Int(League.SalaryCap * 0.1011 / 100000) * 100000)
+                labHigh(1).Text = Format(Int(League.SalaryCap * 0.1011 / 100000) * 100000, "0,000")
+                MaxSalary(1) = CInt(Int(League.SalaryCap * 0.1011 / 100000) * 100000)
                 ' The raise comes from the year-1 minimum label. Each year's maximum is that
                 ' year's minimum plus this raise.
-                Raise = CInt(Int(CDbl(i_Lbl1(1).Text) * 0.08))
+                Raise = CInt(Int(CDbl(labLow(1).Text) * 0.08))
                 For i = 2 To 5
-                    i_Lbl2(i).Text = Format(Int(MinAmount(i) + Raise), "0,000")
-                    MaxAmount(i) = Int(MinAmount(i) + Raise)
-                    If MaxAmount(i) < Int(League.SalaryCap * 0.1011 / 100000) * 100000 Then
-                        i_Lbl2(i).Text = Format(Int(League.SalaryCap * 0.1011 / 100000) * 100000, "0,000")
-                        MaxAmount(i) = CInt(Int(League.SalaryCap * 0.1011 / 100000) * 100000)
+                    labHigh(i).Text = Format(Int(NewSalary(i) + Raise), "0,000")
+                    MaxSalary(i) = Int(NewSalary(i) + Raise)
+                    If MaxSalary(i) < Int(League.SalaryCap * 0.1011 / 100000) * 100000 Then
+                        labHigh(i).Text = Format(Int(League.SalaryCap * 0.1011 / 100000) * 100000, "0,000")
+                        MaxSalary(i) = CInt(Int(League.SalaryCap * 0.1011 / 100000) * 100000)
                     End If
                 Next i
                 ' Restricted offers run at most five years, so year 6 is forced to zero.
-                i_Lbl1(6).Text = "0"
-                MinAmount(6) = 0
-                i_Lbl2(6).Text = "0"
-                MaxAmount(6) = 0
-            ElseIf Unrestricted Then
+                labLow(6).Text = "0"
+                NewSalary(6) = 0
+                labHigh(6).Text = "0"
+                MaxSalary(6) = 0
+            ElseIf SalaryAvailable Then
                 For i = 0 To 1
                     ' Minimum is the league cap times 0.03374, rounded down to a multiple of
                     ' 10,000. For example, a 50,000,000 cap gives 1,687,000, which becomes
                     ' 1,680,000. Only two years are allowed, and years 3 to 6 are zeroed.
-                    i_Lbl1(i + 1).Text = Format(Int(League.SalaryCap * 0.03374 / 10000) * 10000, "0,000")
-                    MinAmount(i + 1) = CInt(Int(League.SalaryCap * 0.03374 / 10000) * 10000)
+                    labLow(i + 1).Text = Format(Int(League.SalaryCap * 0.03374 / 10000) * 10000, "0,000")
+                    NewSalary(i + 1) = CInt(Int(League.SalaryCap * 0.03374 / 10000) * 10000)
                 Next i
-                i_Lbl2(1).Text = Format(Int(League.SalaryCap * 0.03374 / 10000) * 10000, "0,000")
+                labHigh(1).Text = Format(Int(League.SalaryCap * 0.03374 / 10000) * 10000, "0,000")
                 ' After the For loop above, i is 2, so i - 1 reads the year-1 label just set.
-                i_Lbl2(2).Text = Format(Int(CDbl(i_Lbl2(i - 1).Text) * 1.08), "0,000")
-                MaxAmount(1) = CInt(Int(League.SalaryCap * 0.03374 / 10000) * 10000)
-                MaxAmount(2) = CInt(Int(CDbl(i_Lbl2(i - 1).Text) * 1.08))
+                labHigh(2).Text = Format(Int(CDbl(labHigh(i - 1).Text) * 1.08), "0,000")
+                MaxSalary(1) = CInt(Int(League.SalaryCap * 0.03374 / 10000) * 10000)
+                MaxSalary(2) = CInt(Int(CDbl(labHigh(i - 1).Text) * 1.08))
                 For i = 3 To 6
-                    i_Lbl1(i).Text = "0"
-                    i_Lbl2(i).Text = "0"
-                    MinAmount(i) = 0
-                    MaxAmount(i) = 0
+                    labLow(i).Text = "0"
+                    labHigh(i).Text = "0"
+                    NewSalary(i) = 0
+                    MaxSalary(i) = 0
                 Next i
             End If
-        ElseIf League.FinanceModel = 1 Or TeamID > League.NumTeams Then
-            If TeamID <= League.NumTeams Then
+        ElseIf League.FinanceModel = 1 Or TempTeamLoaded > League.NumTeams Then
+            If TempTeamLoaded <= League.NumTeams Then
                 For i = 0 To 5
-                    i_Lbl1(i + 1).Text = Format(League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1) + i)), "0,000")
-                    MinAmount(i + 1) = League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1) + i))
+                    labLow(i + 1).Text = Format(League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1) + i)), "0,000")
+                    NewSalary(i + 1) = League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1) + i))
                 Next i
-                If SalaryCap(TeamID) > League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1))) Then
-                    If SalaryCap(TeamID) > League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))) Then
-                        i_Lbl2(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1))), "0,000")
-                        MaxAmount(1) = League.GetLeagueMax(CShort(PlayerList.Item(PlayerID).GetExperience(1)))
+                If CapTakenThisYear(TempTeamLoaded) > League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))) Then
+                    If CapTakenThisYear(TempTeamLoaded) > League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))) Then
+                        labHigh(1).Text = Format(League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1))), "0,000")
+                        MaxSalary(1) = League.GetLeagueMax(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1)))
                     Else
-                        i_Lbl2(1).Text = Format(SalaryCap(TeamID), "0,000")
-                        MaxAmount(1) = SalaryCap(TeamID)
+                        labHigh(1).Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
+                        MaxSalary(1) = CapTakenThisYear(TempTeamLoaded)
                     End If
-                    Raise = CInt(Int(CDbl(i_Lbl2(1).Text) * 0.08))
+                    Raise = CInt(Int(CDbl(labHigh(1).Text) * 0.08))
                     For i = 2 To 6
-                        i_Lbl2(i).Text = Format(Int(CDbl(i_Lbl2(i - 1).Text) + Raise), "0,000")
-                        MaxAmount(i) = Int(MaxAmount(i - 1) + Raise)
+                        labHigh(i).Text = Format(Int(CDbl(labHigh(i - 1).Text) + Raise), "0,000")
+                        MaxSalary(i) = Int(MaxSalary(i - 1) + Raise)
                     Next i
-                    i_Salary(6).Enabled = False
-                    MaxPct = 8
-                    MaxResign = 5
+                    txtContract(6).Enabled = False
+                    RaisedSalary = 8
+                    YearsAvailable = 5
                 Else
                     For i = 0 To 5
-                        i_Lbl2(i + 1).Text = Format(League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1) + i)), "0,000")
-                        MaxAmount(i + 1) = League.GetLeagueMin(CShort(PlayerList.Item(PlayerID).GetExperience(1) + i))
+                        labHigh(i + 1).Text = Format(League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1) + i)), "0,000")
+                        MaxSalary(i + 1) = League.GetLeagueMin(CShort(PlayerList.Item(CurrentPlayer).GetExperience(1) + i))
                     Next i
-                    i_Salary(3).Enabled = False
-                    i_Salary(4).Enabled = False
-                    i_Salary(5).Enabled = False
-                    i_Salary(6).Enabled = False
-                    MaxPct = 8
-                    MaxResign = 2
+                    txtContract(3).Enabled = False
+                    txtContract(4).Enabled = False
+                    txtContract(5).Enabled = False
+                    txtContract(6).Enabled = False
+                    RaisedSalary = 8
+                    YearsAvailable = 2
                 End If
             Else
                 ' For teams above League.NumTeams, the limits are a flat 50,000 minimum. The
                 ' maximum is cap room with 8% raises.
                 For i = 0 To 5
-                    i_Lbl1(i + 1).Text = "50,000"
-                    MinAmount(i + 1) = 50000
+                    labLow(i + 1).Text = "50,000"
+                    NewSalary(i + 1) = 50000
                 Next i
-                If SalaryCap(TeamID) > 50000 Then
-                    i_Lbl2(1).Text = Format(SalaryCap(TeamID), "0,000")
-                    MaxAmount(1) = SalaryCap(TeamID)
-                    Raise = CInt(Int(CDbl(i_Lbl2(1).Text) * 0.08))
+                If CapTakenThisYear(TempTeamLoaded) > 50000 Then
+                    labHigh(1).Text = Format(CapTakenThisYear(TempTeamLoaded), "0,000")
+                    MaxSalary(1) = CapTakenThisYear(TempTeamLoaded)
+                    Raise = CInt(Int(CDbl(labHigh(1).Text) * 0.08))
                     For i = 2 To 6
-                        i_Lbl2(i).Text = Format(Int(CDbl(i_Lbl2(i - 1).Text) + Raise), "0,000")
-                        MaxAmount(i) = Int(MaxAmount(i - 1) + Raise)
+                        labHigh(i).Text = Format(Int(CDbl(labHigh(i - 1).Text) + Raise), "0,000")
+                        MaxSalary(i) = Int(MaxSalary(i - 1) + Raise)
                     Next i
-                    i_Salary(6).Enabled = False
-                    MaxPct = 8
-                    MaxResign = 5
+                    txtContract(6).Enabled = False
+                    RaisedSalary = 8
+                    YearsAvailable = 5
                 Else
                     For i = 0 To 5
-                        i_Lbl2(i + 1).Text = "50,000"
-                        MaxAmount(i + 1) = 50000
+                        labHigh(i + 1).Text = "50,000"
+                        MaxSalary(i + 1) = 50000
                     Next i
-                    i_Salary(1).Enabled = False
-                    i_Salary(2).Enabled = False
-                    i_Salary(3).Enabled = False
-                    i_Salary(4).Enabled = False
-                    i_Salary(5).Enabled = False
-                    i_Salary(6).Enabled = False
-                    MaxPct = 0
-                    MaxResign = 0
+                    txtContract(1).Enabled = False
+                    txtContract(2).Enabled = False
+                    txtContract(3).Enabled = False
+                    txtContract(4).Enabled = False
+                    txtContract(5).Enabled = False
+                    txtContract(6).Enabled = False
+                    RaisedSalary = 0
+                    YearsAvailable = 0
                 End If
             End If
         End If
@@ -395,7 +381,7 @@ Partial Public Class frmFreeAgentsOffseason
     ''' </summary>
     Private Sub DataGridView2_CellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PlayersGrid.CellClick
         If e.RowIndex >= 0 Then
-            PlayerID = CShort(PlayersGrid.Item(33, e.RowIndex).Value)
+            CurrentPlayer = CShort(PlayersGrid.Item(33, e.RowIndex).Value)
         End If
     End Sub
 
@@ -480,13 +466,13 @@ Partial Public Class frmFreeAgentsOffseason
     Private Sub cmbOption_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbOption.SelectedIndexChanged
         ' The early-termination check runs first, so its message wins when both rules fail.
         ' Resetting to index 0 raises this event again, and that call passes both checks.
-        If cmbOption.SelectedIndex = 3 And Val(i_Salary(5).Text) <= 0 Then
+        If cmbOption.SelectedIndex = 3 And Val(txtContract(5).Text) <= 0 Then
             MsgBox("You cannot offer an Early Termination Option on a contract less than 5 years!")
             cmbOption.SelectedIndex = 0
             Exit Sub
         End If
         ' Any option needs at least a second year with a salary.
-        If cmbOption.SelectedIndex > 0 And Val(i_Salary(2).Text) <= 0 Then
+        If cmbOption.SelectedIndex > 0 And Val(txtContract(2).Text) <= 0 Then
             MsgBox("You cannot offer an option on a one year contract!")
             cmbOption.SelectedIndex = 0
             Exit Sub
