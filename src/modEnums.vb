@@ -1,33 +1,19 @@
 Option Strict Off
 Option Explicit On
-''' <summary>
-''' Named values the code compares with League fields that are stored as Short.
-''' </summary>
+
 Module modEnums
 
-    ''' <summary>
-    ''' League.FinanceModel: 0 (frmCreate chkFullFinance) is the model with Bird years and
-    ''' exceptions, where signings are not held to the cap (frmOtherDraft checks the cap only
-    ''' under model 1).
-    ''' </summary>
-    Public Enum enumFinanceModel As Short
+    ' League.FinanceModel: 0 is the full model (chkFullFinance), where Bird rights let a team keep
+    ' its own players over the cap.
+    Public Enum enumFinanceModel
         Relaxed = 0
     End Enum
 
-    ''' <summary>
-    ''' League.DisplayMode: 0 shows ratings on the ten-point scale (frmCommishOffice chkRatings10).
-    ''' </summary>
-    Public Enum eDisplayType As Short
-        Simpleton = 0
-    End Enum
-
-    ''' <summary>
-    ''' League.LeagueLoaded as the league combos set it: position 0 is 1, 1 is 2, any other is 3.
-    ''' </summary>
-    Public Enum LeagueIndex As Short
-        LIDDSL = 1
-        LIMegaLeague = 2
-        LINBDL = 3
+    ' Index of the two-slot player ratings and preferences: 1 and 2, as CRookieGen and the other
+    ' CEuroGen generators pass them.
+    Public Enum Enum_Side
+        iHome = 1
+        iAway = 2
     End Enum
 
 End Module
