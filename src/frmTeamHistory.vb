@@ -614,7 +614,7 @@ Public Class frmTeamHistory
                     Else
                         NVAL = CStr(TeamCareerRecordList.Item(League.TeamLoaded).Item(I).GetRecordValue(ConvertSeasonRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)))
                     End If
-                    PlayerRecordsTable.Rows.Add("  " & CStr(I) & ".", (TeamCareerRecordList.Item(League.TeamLoaded).Item(I).GetRecordFullName(ConvertSeasonRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1))), TeamList.Item(TeamSeasonRecordList.Item(League.TeamLoaded).Item(I).GetRecordTeam(ConvertSeasonRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, NVAL, TeamCareerRecordList.Item(League.TeamLoaded).Item(I).GetRecordYear(ConvertSeasonRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", I)
+                    PlayerRecordsTable.Rows.Add("  " & CStr(I) & ".", (TeamCareerRecordList.Item(League.TeamLoaded).Item(I).GetRecordFullName(ConvertSeasonRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1))), TeamList.Item(TeamCareerRecordList.Item(League.TeamLoaded).Item(I).GetRecordTeam(ConvertSeasonRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, NVAL, TeamCareerRecordList.Item(League.TeamLoaded).Item(I).GetRecordYear(ConvertSeasonRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", I)
                 End If
             Next I
         End If
