@@ -1873,7 +1873,7 @@ Partial Public Class frmCreate3
             TeamR = New clsTeamRecord
             For TeamC = 1 To 30
                 TeamR.TeamID = i
-                With TeamR.Records(TeamC)
+                With TeamR.Item(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1894,7 +1894,7 @@ Partial Public Class frmCreate3
             CR2 = New clsTeamRecord
             For TeamC = 1 To 30
                 CR2.TeamID = i
-                With CR2.Records(TeamC)
+                With CR2.Item(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1914,7 +1914,7 @@ Partial Public Class frmCreate3
             TeamR = New clsTeamRecord
             For TeamC = 1 To 30
                 TeamR.TeamID = i
-                With TeamR.Records(TeamC)
+                With TeamR.Item(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1934,7 +1934,7 @@ Partial Public Class frmCreate3
             CR2 = New clsTeamRecord
             For TeamC = 1 To 30
                 CR2.TeamID = i
-                With CR2.Records(TeamC)
+                With CR2.Item(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1954,7 +1954,7 @@ Partial Public Class frmCreate3
             TeamR = New clsTeamRecord
             For TeamC = 1 To 30
                 TeamR.TeamID = i
-                With TeamR.Records(TeamC)
+                With TeamR.Item(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
@@ -1974,7 +1974,7 @@ Partial Public Class frmCreate3
             CR2 = New clsTeamRecord
             For TeamC = 1 To 30
                 CR2.TeamID = i
-                With CR2.Records(TeamC)
+                With CR2.Item(TeamC)
                     For TeamP = 1 To 17
                         .BinarySetFName(TeamP, " ")
                         .BinarySetLName(TeamP, " ")
