@@ -182,14 +182,14 @@ Partial Public Class CSimEngine
         Dim BallAttempt As Short
         TakeTimeOff(GetTimeOffClock(2, 3))
 
-        C1AA1()
+        RestartShotClock()
 
         ' Must stay after the rebound credit check above, which reads this flag.
         hdk.FoulOnPlay = False
         If LabelSide2 = "Defensive" Then
-            B1AAA()
+            MoveToNewBasket()
             C6AA1.PlayFlag = "ContinuePossession"
-            heh("DefRebound")
+            WaitAFew("DefRebound")
         Else
             ' An offensive rebound at a spot below 10 starts a new possession.
             If hdk.BallPosition < 10 Then
@@ -210,7 +210,7 @@ Partial Public Class CSimEngine
             End If
             C6AA1.SecondChance = True
             hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
-            heh("OffRebound")
+            WaitAFew("OffRebound")
         End If
 
 
@@ -303,7 +303,7 @@ Partial Public Class CSimEngine
             Else
                 CheckForSubs()
                 hdk.IsInbounds = False
-                B1AAA()
+                MoveToNewBasket()
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
         End If

@@ -88,7 +88,7 @@ Partial Public Class CSimEngine
                     End With
 
                     hdg(hdk.Possession).FastBreakPoints = hdg(hdk.Possession).FastBreakPoints + 2
-                    handleNewPosition(2)
+                    hdl(2)
 
                     strResult = "FBMake"
                     ' Only a made basket swings the floor tallies, by its 2 points.
@@ -139,7 +139,7 @@ Partial Public Class CSimEngine
                     End With
 
                     hdg(hdk.Possession).FastBreakPoints = hdg(hdk.Possession).FastBreakPoints + 2
-                    handleNewPosition(2)
+                    hdl(2)
 
                     strResult = "FBMake"
                     intSwingThePlayers = 2

@@ -718,8 +718,8 @@ Partial Public Class CSimEngine
 					End If
 				Next x
 				
-				' hej runs only after the man-to-man spots are filled.
-				hej()
+				' HandleTrap runs only after the man-to-man spots are filled.
+				HandleTrap()
 			End If
 			
 		ElseIf C6AA1.DefenseSet = 2 Then 

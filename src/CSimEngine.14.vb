@@ -1,5 +1,31 @@
 Partial Public Class CSimEngine
 
+    Private ReadOnly Property GameStats As BoxscoreStats(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property GameTeams As TeamBasic()
+        Get
+            Return hdg
+        End Get
+    End Property
+    Private ReadOnly Property GamePlayers As PlayerInfo(,)
+        Get
+            Return hdh
+        End Get
+    End Property
+    Private ReadOnly Property FSubs As PlayerInfo(,)
+        Get
+            Return hde
+        End Get
+    End Property
+    Private ReadOnly Property FSubsStats As BoxscoreStats(,)
+        Get
+            Return hdf
+        End Get
+    End Property
+
     Private Sub CompleteGame()
         Dim injured As Boolean
         Dim best As Short
@@ -487,14 +513,14 @@ Partial Public Class CSimEngine
                             ' already injured.
                             If GamePlayers(i, j).Rating_Endurance = 0 And GamePlayers(i, j).InjuryID < 51 And GameStats(i, j).SecondsPlayed > 60 Then
                                 'end of schedule injury
-                                GetEndOfScheduleInjury((i), (j))
+                                ApplyInjury((i), (j))
                             Else
                                 If PlayerList.Item(GamePlayers(i, j).PlayerID).TimeInjured = 0 Then
                                     injured = PostGameInjury(i, j)
                                     If injured = True Then
                                         ' The injured player is substituted in this same pass,
                                         ' before the next slot is checked.
-                                        SubIn((i), (j))
+                                        ApplyInjury2((i), (j))
                                     End If
                                 End If
                             End If
@@ -511,7 +537,7 @@ Partial Public Class CSimEngine
 
                 If GameType <> 5 Then
                     PlayerList.Item(potgID).PlayerOfGame += 1
-                    UpdateRecordsAllTime()
+                    Incident3()
                 End If
 
                 ' Season totals go to CurrentStatsList when HomeID is 32 or less or above 48. All
@@ -750,8 +776,8 @@ Partial Public Class CSimEngine
                         End If
                     End If
                     ' These two calls run before this game's wins and losses are added below.
-                    SetPlayerBreakUp()
-                    UpdateTeamRecords()
+                    C2AA1()
+                    MatchStats()
                     If GameState.ScoreHome > GameState.ScoreAway Then
                         TeamList.Item(GameTeams(0).TeamID).Wins = TeamList.Item(GameTeams(0).TeamID).Wins + 1
                         TeamList.Item(GameTeams(1).TeamID).Losses = TeamList.Item(GameTeams(1).TeamID).Losses + 1
@@ -982,7 +1008,7 @@ Partial Public Class CSimEngine
                                 Next
                                 NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
                                 ' The winner is passed first and the loser second.
-                                CompletePlayoffs(homeTeamID, visitorTeamID)
+                                USE_Champions(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
                                 TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                                 If visitorTeamID <= 32 Then
@@ -996,7 +1022,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                                CompletePlayoffs(visitorTeamID, homeTeamID)
+                                USE_Champions(visitorTeamID, homeTeamID)
                             End If
                         End If
                     ElseIf League.GetPlayoffType = "7-7-7" Then
@@ -1014,7 +1040,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
-                                CompletePlayoffs(homeTeamID, visitorTeamID)
+                                USE_Champions(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
                                 TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                                 If visitorTeamID <= 32 Then
@@ -1028,7 +1054,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                                CompletePlayoffs(visitorTeamID, homeTeamID)
+                                USE_Champions(visitorTeamID, homeTeamID)
                             End If
                         End If
                     ElseIf League.GetPlayoffType = "7-7-7-7" Then
@@ -1046,7 +1072,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
-                                CompletePlayoffs(homeTeamID, visitorTeamID)
+                                USE_Champions(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
                                 TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                                 If visitorTeamID <= 32 Then
@@ -1060,7 +1086,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                                CompletePlayoffs(visitorTeamID, homeTeamID)
+                                USE_Champions(visitorTeamID, homeTeamID)
                             End If
                         End If
                     End If
@@ -1073,7 +1099,7 @@ Partial Public Class CSimEngine
                                 PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
                             NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
-                            CompletePlayoffs(homeTeamID, visitorTeamID)
+                            USE_Champions(homeTeamID, visitorTeamID)
                         ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 2 Then
                             TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                             NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).GetTitles(2) + 1, 2)
@@ -1081,7 +1107,7 @@ Partial Public Class CSimEngine
                                 PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
                             NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                            CompletePlayoffs(visitorTeamID, homeTeamID)
+                            USE_Champions(visitorTeamID, homeTeamID)
                         End If
                     End If
                 Else
@@ -1094,7 +1120,7 @@ Partial Public Class CSimEngine
                                 PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
                             NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
-                            CompletePlayoffs(homeTeamID, visitorTeamID)
+                            USE_Champions(homeTeamID, visitorTeamID)
                         ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 3 Then
                             TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                             NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).GetTitles(2) + 1, 2)
@@ -1102,7 +1128,7 @@ Partial Public Class CSimEngine
                                 PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
                             NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                            CompletePlayoffs(visitorTeamID, homeTeamID)
+                            USE_Champions(visitorTeamID, homeTeamID)
                         End If
                     End If
                 End If

@@ -330,7 +330,7 @@ Partial Public Class CSimEngine
             HomeTeam.BasketScored = False
 
 
-            Call ShowResult("DribbleStolen")
+            Call WaitAFew("DribbleStolen")
         End If
 
     End Function
@@ -415,7 +415,7 @@ Partial Public Class CSimEngine
             ' The ball is handed to ActiveDefender's lineup slot. Possession is not switched here.
             HomeTeam.PlayerWithBall = ActiveDefender
 
-            Call ShowResult("PassStolen")
+            Call WaitAFew("PassStolen")
         End If
     End Function
 
@@ -435,7 +435,7 @@ Partial Public Class CSimEngine
         ' percent, because rolls from 90 to 100 then pass.
         If Number > 99 Then
             CheckForEightSeconds = True
-            Call ShowResult("EightSeconds")
+            Call WaitAFew("EightSeconds")
         Else
             CheckForEightSeconds = False
         End If
@@ -479,14 +479,14 @@ Partial Public Class CSimEngine
             HomeTeam.IsInbounds = False
             HomeTeam.IsTimeout = False
 
-            Call UpdatePlayerConsistencies()
+            Call RestartShotClock()
 
             If GameAction.PlayerDecision = "Shot" Then
-                Call ShowResult("BadShotDribble")
+                Call WaitAFew("BadShotDribble")
             ElseIf GameAction.PlayerDecision = "Pass" Then
-                Call ShowResult("BadPass")
+                Call WaitAFew("BadPass")
             Else
-                Call ShowResult("BadDribble")
+                Call WaitAFew("BadDribble")
             End If
 
             ActiveDefender = HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy
@@ -585,7 +585,7 @@ Partial Public Class CSimEngine
                 If i_Check <= NumberofFouls Then
                     v1 = True
                     HomeTeam.FoulOnPlay = True
-                    Call UpdatePlayerConsistencies()
+                    Call RestartShotClock()
                     HomeTeam.IsDeadball = True
                     HomeTeam.IsInbounds = False
                     HomeTeam.IsTimeout = False
@@ -781,7 +781,7 @@ Partial Public Class CSimEngine
                         HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Endurance = 0
                     End If
                     HomeTeam.FoulOnPlay = True
-                    Call UpdatePlayerConsistencies()
+                    Call RestartShotClock()
                     HomeTeam.IsDeadball = True
                     HomeTeam.IsInbounds = False
                     HomeTeam.IsTimeout = False
@@ -831,7 +831,7 @@ Partial Public Class CSimEngine
             End If
             ActiveDefender = DefenderNum
 
-            Call ShowResult("Foul")
+            Call WaitAFew("Foul")
         End If
 
         CheckForFoul = v1

@@ -106,7 +106,7 @@ Partial Public Class CSimEngine
             CheckForOffFoul = True
             GameState.FoulOnPlay = True
 
-            SetupFoulParametersOnCall()
+            RestartShotClock()
 
             GameState.IsDeadball = True
             GameState.IsInbounds = False
@@ -133,11 +133,11 @@ Partial Public Class CSimEngine
                 EnginePlayerStats(GameState.Possession, GameState.PlayerWithBall).Fouls = CShort(EnginePlayerStats(GameState.Possession, GameState.PlayerWithBall).Fouls + 1)
             End If
 
-            ' Stored before EngineCore runs, so it holds this play's location during that call.
+            ' Stored before WaitAFew runs, so it holds this play's location during that call.
             HoldOffenseLocation = OffensivePlayerID
 
 
-            EngineCore("OffFoul")
+            WaitAFew("OffFoul")
 
 
             Exit Function
@@ -172,7 +172,7 @@ Partial Public Class CSimEngine
 
         If InjuryRoll = 1 Then
             CheckForInjury = True
-            EngineCore("Injury")
+            WaitAFew("Injury")
             Exit Function
         Else : CheckForInjury = False
         End If
@@ -417,7 +417,7 @@ Partial Public Class CSimEngine
         'Block option
         If GameState.PotentialAssistBy > 0 Then
             If PlayState.MadeRightPass = False Then
-                EngineOption(2)
+                AddPotentialAssistEffect(2)
             Else
                 PassDesire = 0 'no block desired
             End If
@@ -442,18 +442,18 @@ Partial Public Class CSimEngine
         If GetPlayerDecision = "Pass" Then
             WinnerID = GetPassOption()
             PlayState.PassTarget = WinnerID
-            EngineCore("PassNormal")
+            WaitAFew("PassNormal")
         ElseIf GetPlayerDecision = "PassDef" Then
             WinnerID = GetPassOption()
             PlayState.PassTarget = WinnerID
-            EngineCore("PassDef")
+            WaitAFew("PassDef")
             GetPlayerDecision = "Pass"
 
 
         ElseIf GetPlayerDecision = "PassHt" Then
             WinnerID = GetPassOption()
             PlayState.PassTarget = WinnerID
-            EngineCore("PassHt")
+            WaitAFew("PassHt")
             GetPlayerDecision = "Pass"
 
 
@@ -461,43 +461,43 @@ Partial Public Class CSimEngine
             WinnerID = GetPassOption()
 
             PlayState.PassTarget = WinnerID
-            EngineCore("PassWt")
+            WaitAFew("PassWt")
             GetPlayerDecision = "Pass"
 
 
         ElseIf GetPlayerDecision = "PassDoubled" Then
             WinnerID = GetPassOption()
             PlayState.PassTarget = WinnerID
-            EngineCore("PassDoubled")
+            WaitAFew("PassDoubled")
             GetPlayerDecision = "Pass"
 
 
         ElseIf GetPlayerDecision = "Shot" Then
 
-            EngineCore("ShotNormal")
+            WaitAFew("ShotNormal")
 
         ElseIf GetPlayerDecision = "ShotDef" Then
 
-            EngineCore("ShotDef")
+            WaitAFew("ShotDef")
             GetPlayerDecision = "Shot"
         ElseIf GetPlayerDecision = "ShotHt" Then
 
-            EngineCore("ShotHt")
+            WaitAFew("ShotHt")
             GetPlayerDecision = "Shot"
         ElseIf GetPlayerDecision = "ShotWt" Then
 
-            EngineCore("ShotWt")
+            WaitAFew("ShotWt")
             GetPlayerDecision = "Shot"
         ElseIf GetPlayerDecision = "ShotOpen" Then
 
-            EngineCore("ShotOpen")
+            WaitAFew("ShotOpen")
             GetPlayerDecision = "Shot"
 
         ElseIf GetPlayerDecision = "Drive" Then
-            EngineCore("DriveNormal")
+            WaitAFew("DriveNormal")
 
         ElseIf GetPlayerDecision = "Dribble" Then
-            EngineCore("Dribble")
+            WaitAFew("Dribble")
 
 
         End If

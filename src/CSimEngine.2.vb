@@ -3,6 +3,42 @@ Option Explicit On
 
 Partial Public Class CSimEngine
 
+    Private ReadOnly Property game_scores As CoreInfo
+        Get
+            Return hdk
+        End Get
+    End Property
+    Private ReadOnly Property sim_teams As TeamBasic()
+        Get
+            Return hdg
+        End Get
+    End Property
+    Private ReadOnly Property sim_depth As PlayerInfo(,)
+        Get
+            Return hdh
+        End Get
+    End Property
+    Private ReadOnly Property clone_stats As BoxscoreStats(,)
+        Get
+            Return B6AAA
+        End Get
+    End Property
+    Private ReadOnly Property nba_coaches As CoachBasic()
+        Get
+            Return hdi
+        End Get
+    End Property
+    Private ReadOnly Property DefenseAB As PlayerInfo(,)
+        Get
+            Return hde
+        End Get
+    End Property
+    Private ReadOnly Property DefenseAB_Stats As BoxscoreStats(,)
+        Get
+            Return hdf
+        End Get
+    End Property
+
 	''' <summary>
 	''' Sets up one game in a fixed order: log folder and file, scoreboard, referee, both teams,
 	''' coaches, players with empty stat lines, and the game log. After that come the per-game
@@ -13,11 +49,11 @@ Partial Public Class CSimEngine
 
         Dim GoTarget As Boolean
         Dim nonlinear1 As Double
-        Dim GameData_Coach As SimCoach
+        Dim GameData_Coach As CoachBasic
         Dim Temp_GameLog As modUserTypes.GameLog_Input
-        Dim GameLogFile As SimPlayer
-        Dim Game_Ref As SimReferee
-        Dim Game_TeamData As SimTeam
+        Dim GameLogFile As PlayerInfo
+        Dim Game_Ref As Referee
+        Dim Game_TeamData As TeamBasic
         Dim randNum As Short
         Dim PrimeTeamTotal As Short
         Dim GatherTeamData As Short
@@ -113,25 +149,25 @@ Partial Public Class CSimEngine
         ShootingPlayer = 0 'Used in subsequent functions
 
         'Setup Referee
-        sim_referee.RefID = 0
-        sim_referee.RefName = "Referee"
+        hdj.RefID = 0
+        hdj.RefName = "Referee"
 
         ' A home team with a fan percentage of 90 or more gets a HomeFavor of 2 instead of 1. The
         ' visitor's favor is always 0.
         If modGlobal.TeamList.Item(HomeID).TeamFansPct >= 90 Then
-            sim_referee.HomeFavor = 2
+            hdj.HomeFavor = 2
         Else
-            sim_referee.HomeFavor = 1
+            hdj.HomeFavor = 1
         End If
-        sim_referee.VisitorFavor = 0
+        hdj.VisitorFavor = 0
         ' Tolerance is rolled fresh each game and lands between 70 and 89.
-        sim_referee.Tolerance = Int(Rnd() * 20) + 70
+        hdj.Tolerance = Int(Rnd() * 20) + 70
         ' FoulRate lands between 7 and 12.
-        sim_referee.FoulRate = Int(Rnd() * 6) + 7
-        sim_referee.HomeTimesWorked = 0
-        sim_referee.VisitorTimesWorked = 0
-        sim_referee.HomeTechs = 0
-        sim_referee.VisitorTechs = 0
+        hdj.FoulRate = Int(Rnd() * 6) + 7
+        hdj.HomeTimesWorked = 0
+        hdj.VisitorTimesWorked = 0
+        hdj.HomeTechs = 0
+        hdj.VisitorTechs = 0
 
         'setup team stats for updating to DB and ratings shifting
         sim_teams(0).TeamID = HomeID
@@ -672,7 +708,7 @@ Partial Public Class CSimEngine
         FilePut(1, Temp_GameLog)
 
         'Ref
-        Game_Ref = sim_referee
+        Game_Ref = hdj
         FilePut(1, Game_Ref)
 
         'Main Team Info

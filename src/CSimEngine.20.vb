@@ -614,9 +614,9 @@ Partial Public Class CSimEngine
         End If
 
         If hdk.BallPosition <= 5 Then
-            ' C1AA1 is called only on a make, before the result fields are set.
+            ' RestartShotClock is called only on a make, before the result fields are set.
             If MyNumber <= RunningTotal Then
-                Call C1AA1()
+                Call RestartShotClock()
                 ReturnVal = "3 Points"
                 hdk.BasketScored = True
                 hdk.IsInbounds = False
@@ -627,7 +627,7 @@ Partial Public Class CSimEngine
             End If
         Else
             If MyNumber <= RunningTotal Then
-                Call C1AA1()
+                Call RestartShotClock()
                 ReturnVal = "2 Points"
                 hdk.BasketScored = True
                 hdk.IsInbounds = False

@@ -6,7 +6,11 @@ Partial Public Class CSimEngine
     ''' <summary>
     ''' Indexed by (team, roster slot). CanPlayPosition reads slots 1 to 12.
     ''' </summary>
-    Private Player(,) As PlayerInfo
+    Private ReadOnly Property Player As PlayerInfo(,)
+        Get
+            Return hdh
+        End Get
+    End Property
 
     ''' <summary>
     ''' True when the player with this ID on the team has intPositionNeeded as Position, or has the

@@ -400,6 +400,7 @@ Partial Public Class CSimEngine
     End Sub
 
     Public Sub RunPossession()
+NextStep:
         UpdateScoreboard()
         hdm()
 
@@ -487,15 +488,15 @@ Partial Public Class CSimEngine
             ' Once the new quarter is set up, play goes on with a normal possession.
             C6AA1.PlayFlag = "ContinuePossession"
         ElseIf C6AA1.PlayFlag = "EndGame" Then
-            hem()
+            CompleteGame()
         Else
             CAAA1()
         End If
 
         '--- Master Loop CODE
         If hdk.IsEndOfGame = False Then
-            ' Recurses once per possession until IsEndOfGame is set.
-            RunPossession()
+            ' Runs again, one step at a time, until IsEndOfGame is set.
+            GoTo NextStep
         End If
     End Sub
 End Class

@@ -623,9 +623,9 @@ Partial Public Class CSimEngine
         ElseIf C6AA1.PlayFlag = "FastBreak" Then
             Call hed()
         ElseIf C6AA1.PlayFlag = "FastBreakShot" Then
-            Call hee()
+            Call HandleBasketScored()
         ElseIf C6AA1.PlayFlag = "PassStealFastBreak" Then
-            Call hef()
+            Call FastBreakShot()
         End If
 
     End Sub

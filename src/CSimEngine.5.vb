@@ -238,7 +238,7 @@ Partial Public Class CSimEngine
         j = Me.GetTimeOffClock(1, 2)
         TakeTimeOff(j)
         C6AA1.PlayFlag = "ContinuePossession"
-        Me.heh("JumpBall")
+        Me.WaitAFew("JumpBall")
 
     End Sub
 
@@ -318,7 +318,7 @@ Partial Public Class CSimEngine
 
         End If
 
-        hek()
+        AddEndurance()
 
     End Sub
 
@@ -379,7 +379,7 @@ Partial Public Class CSimEngine
             hdk.BallPosition = f   'shoot by defense
             C6AA1.PlayFlag = "DetermineAction"
         End If
-        Me.heh("Inbound")
+        Me.WaitAFew("Inbound")
 
     End Sub
 
@@ -394,14 +394,14 @@ Partial Public Class CSimEngine
             TakeTimeOff(t)
             intOutlet = GetOutlet()
             ' If the holder is already the outlet, nothing changes hands. Otherwise the passer is
-            ' a potential assister only for the heh call, and the set is re-picked for the new
+            ' a potential assister only for the WaitAFew call, and the set is re-picked for the new
             ' handler.
             If hdk.PlayerWithBall = intOutlet Then
-                Me.heh("BallUp")
+                Me.WaitAFew("BallUp")
             Else
                 hdk.PotentialAssistBy = hdk.PlayerWithBall
                 hdk.PlayerWithBall = intOutlet
-                Me.heh("Outlet")
+                Me.WaitAFew("Outlet")
                 hdk.PotentialAssistBy = 0
                 C6AA1.OffenseSet = GetOffenseSet()
             End If
@@ -416,7 +416,7 @@ Partial Public Class CSimEngine
                     hdk.BallPosition = 1
                     t = Me.GetTimeOffClock(2, 5)
                     TakeTimeOff(t)
-                    Me.heh("BallUp")
+                    Me.WaitAFew("BallUp")
                     C6AA1.PlayFlag = "DetermineAction"
                 Else
                     C6AA1.PressStage = 1
@@ -463,7 +463,7 @@ Partial Public Class CSimEngine
                     hdk.BallPosition = 1
                     C6AA1.PlayFlag = "DetermineAction"
                     blnBallUp = True
-                    Me.heh("BallUp")
+                    Me.WaitAFew("BallUp")
                 Else
                     ' Each check runs only when the ones before it failed: a steal first, then a
                     ' mistake, then eight seconds.
@@ -477,7 +477,7 @@ Partial Public Class CSimEngine
                     End If
 
                     If blnStolen = True And hdk.FoulOnPlay = False Then
-                        heg()
+                        HandleTurnOver()
                         ' A steal becomes a fast break on rolls 11 to 100, so 90 in 100 times.
                         intRoll = Int(100 * Rnd()) + 1
                         If intRoll > 10 Then
@@ -486,21 +486,21 @@ Partial Public Class CSimEngine
                             hdk.BallPosition = 1
                             C6AA1.PlayFlag = "ContinuePossession"
                         End If
-                        B1AAA()
+                        MoveToNewBasket()
                     ElseIf blnStolen = False And blnMistake = True And hdk.FoulOnPlay = False Then
-                        heg()
-                        B1AAA()
+                        HandleTurnOver()
+                        MoveToNewBasket()
                         hdk.BallPosition = 1
                         C6AA1.PlayFlag = "ContinuePossession"
                     ElseIf blnStolen = False And blnEightSeconds = True And hdk.FoulOnPlay = False Then
-                        heg()
-                        B1AAA()
+                        HandleTurnOver()
+                        MoveToNewBasket()
                         hdk.BallPosition = 1
                         C6AA1.PlayFlag = "ContinuePossession"
                     ElseIf blnStolen = False And blnMistake = False And blnEightSeconds = False And hdk.FoulOnPlay = False Then
                         hdk.BallPosition = 1
                         C6AA1.PlayFlag = "DetermineAction"
-                        Me.heh("BallUp")
+                        Me.WaitAFew("BallUp")
                         blnBallUp = True
                     ElseIf hdk.FoulOnPlay = True Then
                         ' Two free throws are given when the defending team has 5 or more team
@@ -600,15 +600,15 @@ Partial Public Class CSimEngine
                 C6AA1.IsShootingFoul = False
                 C6AA1.FoulShotsLeft = 0
                 C6AA1.PlayFlag = "ContinuePossession"
-                C1AA1()
+                RestartShotClock()
                 Exit Sub
             End If
         ElseIf hdk.ShotClock <= 0 And C6AA1.PlayerDecision <> "Shot" Then
-            ' hby is set to the handler's defender before heg and B1AAA run.
+            ' hby is set to the handler's defender before HandleTurnOver and MoveToNewBasket run.
             hby = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
             C6AA1.PlayerDecision = "Dribble"
-            heg()
-            B1AAA()
+            HandleTurnOver()
+            MoveToNewBasket()
             hdk.BasketScored = False
             hdk.IsDeadball = True
             hdk.IsInbounds = False
@@ -630,11 +630,11 @@ Partial Public Class CSimEngine
         If C6AA1.PlayerDecision = "Pass" Then
             B0AAA()
         ElseIf C6AA1.PlayerDecision = "Drive" Then
-            hdx()
+            ExecuteDrive()
         ElseIf C6AA1.PlayerDecision = "Dribble" Then
-            C0AA1()
+            GiveTheBall()
         ElseIf C6AA1.PlayerDecision = "Shot" Then
-            hdy()
+            Play24GB1()
         End If
 
     End Sub
@@ -673,8 +673,8 @@ Partial Public Class CSimEngine
         If Stolen = False Then Mistake = CheckForOffenseMistake()
 
         If Stolen = True Then
-            heg()
-            B1AAA()
+            HandleTurnOver()
+            MoveToNewBasket()
             C6AA1.PlayResult = "PassStolen"
             intRoll = Int(100 * Rnd()) + 1
             ' A stolen pass becomes a fast break on rolls 55 to 100, so 46 in 100 times. Otherwise
@@ -686,8 +686,8 @@ Partial Public Class CSimEngine
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
         ElseIf Stolen = False And Mistake = True Then
-            heg()
-            B1AAA()
+            HandleTurnOver()
+            MoveToNewBasket()
             ' A mistake leaves the ball dead with an inbound pending from the backcourt.
             hdk.IsInbounds = False
             hdk.BallPosition = 0
@@ -712,7 +712,7 @@ Partial Public Class CSimEngine
                         C6AA1.IsShootingFoul = False
                         C6AA1.FoulShotsLeft = 0
                         C6AA1.PlayFlag = "ContinuePossession"
-                        C1AA1()
+                        RestartShotClock()
                     End If
                 Else
                     If C6AA1.PassedOffDrive = False And C6AA1.PassedOffDouble = False Then
@@ -724,7 +724,7 @@ Partial Public Class CSimEngine
                         If intCheck > 2 Then
                             C6AA1.PlayStage = C6AA1.PlayStage + 1
                             howThisPlayEnded = "PassOK"
-                            Me.heh(howThisPlayEnded)
+                            Me.WaitAFew(howThisPlayEnded)
                             C6AA1.PlayResult = "PassOK"
                             C6AA1.PlayFlag = "DetermineAction"
                             hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
@@ -733,7 +733,7 @@ Partial Public Class CSimEngine
                             ' A stopped pass makes the ball dead with an inbound pending and
                             ' starts a new possession. Possession is not changed here.
                             howThisPlayEnded = "PassStop"
-                            Me.heh(howThisPlayEnded)
+                            Me.WaitAFew(howThisPlayEnded)
                             hdk.IsDeadball = True
                             hdk.IsInbounds = False
                             hdk.IsTimeout = False
@@ -750,7 +750,7 @@ Partial Public Class CSimEngine
                                 hdk.BallPosition = i
                             End If
                         Next i
-                        Me.heh("PassHelp")
+                        Me.WaitAFew("PassHelp")
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
                         hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
@@ -760,7 +760,7 @@ Partial Public Class CSimEngine
                                 hdk.BallPosition = i
                             End If
                         Next i
-                        Me.heh("PassOK")
+                        Me.WaitAFew("PassOK")
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
                         hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
@@ -773,14 +773,14 @@ Partial Public Class CSimEngine
                     If intCheck > 3 Then
                         C6AA1.PlayStage = C6AA1.PlayStage + 1
                         howThisPlayEnded = "PassOK"
-                        Me.heh(howThisPlayEnded)
+                        Me.WaitAFew(howThisPlayEnded)
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
                         hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
                         hei()
                     Else
                         howThisPlayEnded = "PassStop"
-                        Me.heh(howThisPlayEnded)
+                        Me.WaitAFew(howThisPlayEnded)
                         hdk.IsDeadball = True
                         hdk.IsInbounds = False
                         hdk.IsTimeout = False
@@ -795,7 +795,7 @@ Partial Public Class CSimEngine
                             hdk.BallPosition = i
                         End If
                     Next i
-                    Me.heh("PassHelp")
+                    Me.WaitAFew("PassHelp")
                     C6AA1.PlayResult = "PassOK"
                     C6AA1.PlayFlag = "DetermineAction"
                     hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
@@ -805,7 +805,7 @@ Partial Public Class CSimEngine
                             hdk.BallPosition = i
                         End If
                     Next i
-                    Me.heh("PassOK")
+                    Me.WaitAFew("PassOK")
                     C6AA1.PlayResult = "PassOK"
                     C6AA1.PlayFlag = "DetermineAction"
                     hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1

@@ -498,7 +498,7 @@ Partial Public Class CSimEngine
 					' at least 85, a teammate stands on the spot the helper left, and the shot
 					' clock is at 5 or more.
 					If Not bHelpDefense Or hde(hdk.Possession, hdk.PlayerWithBall).Rating_Passing < 85 Or hdk.OffenseLocation(HelpFrom) = 0 Or hdk.ShotClock < 5 Then
-						hel(1)
+						AddPotentialAssistEffect(1)
 						C6AA1.PlayerDecision = "Shot"
 						C6AA1.PlayFlag = "CarryOutAction"
 					Else
@@ -513,20 +513,20 @@ Partial Public Class CSimEngine
 							C6AA1.PlayerDecision = "Pass"
 							C6AA1.PlayFlag = "CarryOutAction"
 						Else
-							hel(1)
+							AddPotentialAssistEffect(1)
 							C6AA1.PlayerDecision = "Shot"
 							C6AA1.PlayFlag = "CarryOutAction"
 						End If
 					End If
 				Else
-					heg()
-					B1AAA()
+					HandleTurnOver()
+					MoveToNewBasket()
 					CheckForSubs()
 					C6AA1.PlayFlag = "ContinuePossession"
 				End If
 			Else
-				heg()
-				B1AAA()
+				HandleTurnOver()
+				MoveToNewBasket()
 				FastBreakRand = VB.Int(100 * VB.Rnd()) + 1
 				' Draws 20 to 100 give a fast break, an 81 percent chance, but only with the ball
 				' at 3 or below, 6 or 7. Otherwise the ball goes back to 1.
@@ -538,8 +538,8 @@ Partial Public Class CSimEngine
 				End If
 			End If
 		ElseIf Not hdk.FoulOnPlay And bMistake Then
-			heg()
-			B1AAA()
+			HandleTurnOver()
+			MoveToNewBasket()
 			' A mistake leaves the ball dead and out of bounds at position 0.
 			hdk.IsInbounds = False
 			hdk.BallPosition = 0

@@ -100,7 +100,7 @@ Partial Public Class CSimEngine
                 If GameInfo.SecondsOff >= 19 Then
                     Teams(GameInfo.Possession).FastBreakPoints += 2
                 End If
-                UpdatePlayersPoints(2)
+                hdl(2)
             ElseIf ar = "3 Points" Then
                 'Credit points and assist
                 Statistics(GameInfo.Possession, GameInfo.PlayerWithBall).FGM += 1
@@ -117,7 +117,7 @@ Partial Public Class CSimEngine
                     Teams(GameInfo.Possession).FastBreakPoints += 3
                 End If
 
-                UpdatePlayersPoints(3)
+                hdl(3)
             ElseIf (ar = "Miss" Or ar = "Block") And GameInfo.BallPosition <= 5 And GameInfo.FoulOnPlay = False Then
                 Statistics(GameInfo.Possession, GameInfo.PlayerWithBall).FGA3 += 1
             End If
@@ -188,19 +188,19 @@ Partial Public Class CSimEngine
                 Statistics(GameInfo.Defenders, HelpDefender).Blocks += 1
             End If
 
-            ' PlayResult is set before RecordPotentials so the recorded outcome matches this shot.
+            ' PlayResult is set before WaitAFew so the recorded outcome matches this shot.
             potentials.PlayResult = ar
 
             If ar = "2 Points" Then
-                RecordPotentials("Made2")
+                WaitAFew("Made2")
             ElseIf ar = "3 Points" Then
-                RecordPotentials("Made3")
+                WaitAFew("Made3")
             ElseIf ar = "Miss" Then
-                RecordPotentials("Missed")
+                WaitAFew("Missed")
             ElseIf ar = "Block" Then
-                RecordPotentials("Blocked")
+                WaitAFew("Blocked")
             ElseIf ar = "Block2" Then
-                RecordPotentials("Blocked2")
+                WaitAFew("Blocked2")
             End If
 
             'increment PlayStage
@@ -216,16 +216,16 @@ Partial Public Class CSimEngine
                     CheckForSubs()
                     potentials.PlayFlag = "ShootFreeThrow"
                 Else
-                    ' BasketScored is set before DistributeMinutes runs.
+                    ' BasketScored is set before MoveToNewBasket runs.
                     GameInfo.BasketScored = True
-                    Call DistributeMinutes()
+                    Call MoveToNewBasket()
                     potentials.PlayFlag = "ContinuePossession"
                 End If
             End If
         Else
             'a mistake occurred before the shot attempt
-            Play47()
-            DistributeMinutes()
+            HandleTurnOver()
+            MoveToNewBasket()
 
             ' After a mistake before the shot, the ball goes back to position 0 and is not
             ' inbounds.

@@ -408,21 +408,21 @@ Partial Public Class CSimEngine
                     hdf(1, hdk.PlayerWithBall).ORebs = hdf(1, hdk.PlayerWithBall).ORebs + 1
                 End If
             End If
-            ' After a block, C1AA1 runs only on a defensive rebound. Otherwise it runs on every
+            ' After a block, RestartShotClock runs only on a defensive rebound. Otherwise it runs on every
             ' player rebound.
             If (hcg = "Block" Or hcg = "Block2") Then
                 If WhoReb1 = "Defensive" Then
-                    C1AA1()
+                    RestartShotClock()
                 End If
             Else
-                C1AA1()
+                RestartShotClock()
             End If
             'Reset the foul flag.
             hdk.FoulOnPlay = False
             If WhoReb1 = "Defensive" Then
-                Call B1AAA()
+                Call MoveToNewBasket()
                 C6AA1.PlayFlag = "ContinuePossession"
-                Call heh("DefRebound")
+                Call WaitAFew("DefRebound")
             Else
                 'Switch the defenders.
                 If C6AA1.DefenseSet = 1 Then
@@ -524,29 +524,29 @@ Partial Public Class CSimEngine
                 ' Possession does not change on an offensive rebound, so the touch is credited to
                 ' the shooting team.
                 hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
-                Call heh("OffRebound")
+                Call WaitAFew("OffRebound")
             End If
         Else
-            ' The offensive team rebound puts the ball at spot 1 and calls neither C1AA1 nor
-            ' B1AAA. The defensive team rebounds below call both and put the ball at 0.
+            ' The offensive team rebound puts the ball at spot 1 and calls neither RestartShotClock nor
+            ' MoveToNewBasket. The defensive team rebounds below call both and put the ball at 0.
             If NewRebounderWho = "TeamReb3" Then
                 hdk.FoulOnPlay = False
                 hdk.IsDeadball = True
                 hdk.BallPosition = 1
-                heh(NewRebounderWho)
+                WaitAFew(NewRebounderWho)
                 hdk.IsInbounds = False
                 ' The dead ball comes before CheckForSubs, so substitutions can happen before the
                 ' inbound.
                 CheckForSubs()
                 C6AA1.PlayFlag = "ContinuePossession"
             Else
-                C1AA1()
+                RestartShotClock()
                 'Reset the foul flag.
                 hdk.FoulOnPlay = False
                 hdk.IsDeadball = True
-                Call B1AAA()
+                Call MoveToNewBasket()
                 hdk.BallPosition = 0
-                heh(NewRebounderWho)
+                WaitAFew(NewRebounderWho)
                 hdk.IsInbounds = False
                 CheckForSubs()
                 C6AA1.PlayFlag = "ContinuePossession"
