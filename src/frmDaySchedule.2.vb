@@ -35,11 +35,11 @@ Partial Public Class frmDaySchedule
     Dim curdate As Short
     Dim seldate As Short
     Dim cur_day As Short
-    Dim boxgame() As Short
+    Dim boxgame(16) As Short
 
-    Dim cmbLeagueItems As ArrayList
-    Dim cmbDateItems As ArrayList
-    Dim cmbDayItems As ArrayList
+    Dim cmbLeagueItems As New ArrayList
+    Dim cmbDateItems As New ArrayList
+    Dim cmbDayItems As New ArrayList
 
     Dim boxscorepic() As PictureBox
     Dim gamenum() As Label
@@ -196,9 +196,9 @@ Partial Public Class frmDaySchedule
         ' three-point shootout.
         If gamenum(1).Text = League.GetSaveName(1) & " Slam Dunk Contest" Then
             If Index = 1 Then
-                ShowDunkContest()
+                Show_DunkWinner()
             Else
-                ShowThreePointShootOut()
+                Show_ThreeWinner()
             End If
         Else
             Dim boxname As String

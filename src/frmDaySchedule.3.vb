@@ -3,24 +3,78 @@ Option Explicit On
 Partial Public Class frmDaySchedule
     Inherits System.Windows.Forms.Form
 
-    Private SelectedDay As Short
-    Private CurrentDay As Short
-    Private DoNotStopSim As Short
-    Private GameNumber() As Short
+    Private Property SelectedDay() As Short
+        Get
+            Return curdate
+        End Get
+        Set(ByVal Value As Short)
+            curdate = Value
+        End Set
+    End Property
+    Private ReadOnly Property CurrentDay() As Short
+        Get
+            Return seldate
+        End Get
+    End Property
+    Private Property DoNotStopSim() As Short
+        Get
+            Return cur_day
+        End Get
+        Set(ByVal Value As Short)
+            cur_day = Value
+        End Set
+    End Property
+    Private ReadOnly Property GameNumber() As Short()
+        Get
+            Return boxgame
+        End Get
+    End Property
     ''' <summary>
     ''' Holds 1, 2, 21, or a value compared against GetEuroDivision minus 9.
     ''' </summary>
     Private LeagueIsSelected As Short
     Private SimIsDone As Boolean
     Private TimeToStop As Boolean
-    Private imgGameInfo() As System.Windows.Forms.PictureBox
-    Private labGameInfo() As System.Windows.Forms.Label
-    Private chkPlayGame() As System.Windows.Forms.CheckBox
-    Private labLeagueLeadHeader() As System.Windows.Forms.Label
-    Private labLeagueLeadScoring() As System.Windows.Forms.Label
-    Private labLeagueLeadAssists() As System.Windows.Forms.Label
-    Private labLeagueLeadRebounds() As System.Windows.Forms.Label
-    Private labLeagueLeadSteals() As System.Windows.Forms.Label
+    Private ReadOnly Property imgGameInfo() As System.Windows.Forms.PictureBox()
+        Get
+            Return boxscorepic
+        End Get
+    End Property
+    Private ReadOnly Property labGameInfo() As System.Windows.Forms.Label()
+        Get
+            Return gamenum
+        End Get
+    End Property
+    Private ReadOnly Property chkPlayGame() As System.Windows.Forms.CheckBox()
+        Get
+            Return checkplay
+        End Get
+    End Property
+    Private ReadOnly Property labLeagueLeadHeader() As System.Windows.Forms.Label()
+        Get
+            Return labPPG
+        End Get
+    End Property
+    Private ReadOnly Property labLeagueLeadScoring() As System.Windows.Forms.Label()
+        Get
+            Return labRPG
+        End Get
+    End Property
+    Private ReadOnly Property labLeagueLeadAssists() As System.Windows.Forms.Label()
+        Get
+            Return labAPG
+        End Get
+    End Property
+    Private ReadOnly Property labLeagueLeadRebounds() As System.Windows.Forms.Label()
+        Get
+            Return labBPG
+        End Get
+    End Property
+    Private ReadOnly Property labLeagueLeadSteals() As System.Windows.Forms.Label()
+        Get
+            Return labSPG
+        End Get
+    End Property
 
     Public Sub DisplayDaysGames()
         Dim HasScores As Boolean
@@ -287,7 +341,7 @@ Partial Public Class frmDaySchedule
             butPlaySimButton.Enabled = False
         End If
 
-        If fraPlayoffs.Visible Then DisplayPlayoffTourney()
+        If fraPlayoffs.Visible Then Set1Arrays()
 
         'If no scores yet, clear the league leader labels
         If HasScores = False Then
@@ -303,7 +357,7 @@ Partial Public Class frmDaySchedule
                 labLeagueLeadSteals(index).Text = ""
             Next
         Else
-            DisplayLeagueLeaders()
+            LoadGameSwishLeaders()
         End If
     End Sub
 
@@ -335,7 +389,7 @@ Partial Public Class frmDaySchedule
 
         ' Changing league refilters the same SelectedDay.
         DisplayDaysGames()
-        If fraPlayoffs.Visible Then DisplayPlayoffTourney()
+        If fraPlayoffs.Visible Then Set1Arrays()
     End Sub
 
     Private Sub cmbPickDay_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPickDay.SelectedIndexChanged

@@ -6,7 +6,7 @@ Partial Public Class frmDaySchedule
     Inherits System.Windows.Forms.Form
 
     '9-23-05
-    Private Sub axc()
+    Private Sub PlaySimDay()
         ' The demo stops simming once day 242 is reached and shows the demo form instead.
         If IsDemo = True AndAlso League.GameDate >= 242 Then
             DaysToSim = 0
@@ -50,14 +50,14 @@ Partial Public Class frmDaySchedule
         cmbDaysToSim.Enabled = False
         For sLoop = 1 To ScheduleList(avs).Count()
             If ScheduleList(avs).Item(sLoop).PlayWatch = False And ScheduleList(avs).Item(sLoop).VisitorScore = 0 Then
-                bCheck = axp(sLoop)
+                bCheck = HasValidRosters(sLoop)
                 If bCheck = True Then
                     sGame = sLoop
                 Else
                     sGame = -1
                     MsgBox(avy)
                     ' Forcing sLoop to Count ends the loop after the message. With sGame = -1 on
-                    ' the last index, the branch below then calls awy.
+                    ' the last index, the branch below then calls NullDisplay.
                     sLoop = ScheduleList(avs).Count()
                 End If
             ElseIf ScheduleList(avs).Item(sLoop).PlayWatch Then
@@ -177,12 +177,12 @@ Partial Public Class frmDaySchedule
                     SimGame = Nothing
                 End If
             ElseIf sGame = -1 And sLoop = ScheduleList(avs).Count() Then
-                awy()
+                NullDisplay()
             End If
         Next
         For sLoop = 1 To ScheduleList(avs).Count()
             If ScheduleList(avs).Item(sLoop).PlayWatch And ScheduleList(avs).Item(sLoop).VisitorScore = 0 Then
-                bCheck = axp(sLoop)
+                bCheck = HasValidRosters(sLoop)
                 If bCheck = True Then
                     sGame = sLoop
                 Else
@@ -257,15 +257,15 @@ Partial Public Class frmDaySchedule
                     End While
                 End If
             ElseIf sGame = -1 And sLoop = ScheduleList(avs).Count() Then
-                awy()
+                NullDisplay()
             End If
         Next
         ' After the schedule of day 242 is played, two extra steps run, with messages pumped
         ' between them.
         If avs = 242 Then
-            B0AAA()
+            gotoDunkResults()
             PSDoevents()
-            C0AA1()
+            gotoThreesResults()
             PSDoevents()
         End If
         axd()
@@ -282,7 +282,7 @@ Partial Public Class frmDaySchedule
         Dim sSearch As String
         Dim avv As Double
         Dim avd(120) As Double
-        ' Keep the date from before any change. The later day checks, axh, and the day picker all
+        ' Keep the date from before any change. The later day checks, ProcessAging, and the day picker all
         ' rely on this value, not on the shifting GameDate.
         A0A1 = League.GameDate
         dSalaryCap = League.SalaryCap / 58680000.0#
@@ -312,11 +312,11 @@ Partial Public Class frmDaySchedule
                 x = CShort(League.GameDate - (7 * tt))
                 ' Weekday 5 (GameDate mod 7 = 5) up to day 299.
                 If x = 5 And League.GameDate <= 299 Then
-                    axj()
+                    SetPOY()
                 End If
-                If League.GameDate = 164 Or League.GameDate = 195 Or League.GameDate = 226 Or League.GameDate = 254 Or League.GameDate = 285 Or League.GameDate = 303 Then axk()
+                If League.GameDate = 164 Or League.GameDate = 195 Or League.GameDate = 226 Or League.GameDate = 254 Or League.GameDate = 285 Or League.GameDate = 303 Then SetROY()
                 If A0A1 <= 248 Then
-                    axg()
+                    DoTradeAI()
                 ElseIf A0A1 = 250 Then
                     For sLoop = 1 To PlayerList.Count()
                         PlayerList.Item(sLoop).TradeBlock = False
@@ -378,7 +378,7 @@ Partial Public Class frmDaySchedule
                 End If
             End If
             If A0A1 = 203 Or A0A1 = 273 Then
-                axh()
+                ProcessAging()
             End If
             Dim names As Short
             ' Teams 33 to 48 are always reordered here. Up to 120 are reordered when foreign
@@ -442,10 +442,10 @@ Partial Public Class frmDaySchedule
                 butStopSim.Visible = False
                 ' Resetting this makes the next run recompute its progress total.
                 g_iStartSim = 0 'its not running any more :(
-                awy()
+                NullDisplay()
                 cmbPickDay.SelectedIndex = A0A1 - 1
             Else
-                awy()
+                NullDisplay()
             End If
         Else
             CA0A1 = True

@@ -7,7 +7,11 @@ Partial Public Class frmDaySchedule
     ''' Indexed from 1. The team key at position n receives DraftRank n, so entries 1 to NumTeams
     ''' must be valid keys.
     ''' </summary>
-    Private astrPOYList() As String
+    Private ReadOnly Property astrPOYList() As String()
+        Get
+            Return BA0AA
+        End Get
+    End Property
 
     ''' <summary>
     ''' Weekly pass: rookie stat estimates and credits, form streaks for all players, then one
@@ -45,7 +49,7 @@ Partial Public Class frmDaySchedule
         ' From game day 193, UpdateDTM runs first. After that, each team's position in astrPOYList
         ' becomes its DraftRank.
         If League.GameDate >= 193 Then
-            UpdateDTM()
+            LoadTeamRankedByLosses()
 
             For lngCount = 1 To League.NumTeams
                 TeamList.Item(astrPOYList(lngCount)).DraftRank = lngCount

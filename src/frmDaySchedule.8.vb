@@ -3,10 +3,26 @@ Imports DAO
 Partial Public Class frmDaySchedule
     Inherits System.Windows.Forms.Form
 
-    Dim threelabels() As Label 'dunk and three contest
-    Dim threetext() As Label
-    Dim dunklabels() As Label 'dunk and three contest
-    Dim dunktext() As Label
+    Private ReadOnly Property threelabels() As Label()
+        Get
+            Return labShooter
+        End Get
+    End Property
+    Private ReadOnly Property threetext() As Label()
+        Get
+            Return labShooterScore
+        End Get
+    End Property
+    Private ReadOnly Property dunklabels() As Label()
+        Get
+            Return labDunkPlayer
+        End Get
+    End Property
+    Private ReadOnly Property dunktext() As Label()
+        Get
+            Return labDunkScore
+        End Get
+    End Property
 
     ''' <summary>
     ''' Runs both dunk rounds for exactly four entrants, saves the champion to the Awards table,

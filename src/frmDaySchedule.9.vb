@@ -482,7 +482,7 @@ Partial Public Class frmDaySchedule
 		HasValidRosters = CBool(llHasBothValid)
 		
 		'If we did a free team add-in we need to call this function again.
-		If llHasBothValid = False And llFreeAgentsAvailable = True Then HasValidRosters(vwGameIndex)
+		If llHasBothValid = False And llFreeAgentsAvailable = True Then HasValidRosters = HasValidRosters(vwGameIndex)
 		
 	End Function
 	
@@ -523,8 +523,8 @@ Partial Public Class frmDaySchedule
 		
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		
-		' B1AAA runs before the playoffs panel is made visible.
-		B1AAA()
+		' Set1Arrays runs before the playoffs panel is made visible.
+		Set1Arrays()
 		butShowGames.Visible = True
 		butShowPlayoffs.Visible = False
 		

@@ -6,7 +6,7 @@ Partial Public Class frmDaySchedule
 		' Base construction has to come first, so calls on this instance belong after this line.
 		MyBase.New()
 		'This call is required by the Windows Form Designer.
-		aws()
+		InitializeComponent()
 	End Sub
 	'Form overrides dispose to clean up the component list.
 	<System.Diagnostics.DebuggerNonUserCode()> _
@@ -220,7 +220,14 @@ Partial Public Class frmDaySchedule
 	''' Short holds -32,768 to 32,767. Going past that range raises OverflowException unless integer
 	''' overflow checks are switched off.
 	''' </summary>
-	Private avs As Short
+	Private Property avs() As Short
+	    Get
+	        Return curdate
+	    End Get
+	    Set(ByVal Value As Short)
+	        curdate = Value
+	    End Set
+	End Property
 	Private avt As Short
 	Private avu As Short
 	''' <summary>
@@ -228,7 +235,11 @@ Partial Public Class frmDaySchedule
 	''' all starting at 0.
 	''' </summary>
 	Private avv(16) As Short
-	Private avw As Short
+	Private ReadOnly Property avw() As Short
+	    Get
+	        Return LeagueIsSelected
+	    End Get
+	End Property
 	''' <summary>
 	''' This starts as False, and avy below starts as Nothing, until code assigns them.
 	''' </summary>
@@ -238,10 +249,17 @@ Partial Public Class frmDaySchedule
 	''' This holds 33 strings at indexes 0 to 32, and each starts as Nothing.
 	''' </summary>
 	Private BA0AA(32) As String
-	Private CA0A1 As Boolean
+	Private Property CA0A1() As Boolean
+	    Get
+	        Return TimeToStop
+	    End Get
+	    Set(ByVal Value As Boolean)
+	        TimeToStop = Value
+	    End Set
+	End Property
 	''' <summary>
 	''' Field initializers run right after MyBase.New and before the rest of the constructor, so
-	''' these lists already exist when aws() runs. They are never Nothing unless something reassigns
+	''' these lists already exist when InitializeComponent() runs. They are never Nothing unless something reassigns
 	''' them.
 	''' </summary>
 	Private avz As New System.Collections.ArrayList()
@@ -254,20 +272,64 @@ Partial Public Class frmDaySchedule
 	Private awc() As System.Windows.Forms.PictureBox
 	Private awd() As System.Windows.Forms.Label
 	Private awe() As System.Windows.Forms.CheckBox
-	Private awf() As System.Windows.Forms.Label
-	Private awg() As System.Windows.Forms.Label
-	Private awh() As System.Windows.Forms.Label
-	Private awi() As System.Windows.Forms.Label
-	Private B00AA() As System.Windows.Forms.Label
+	Private ReadOnly Property awf() As System.Windows.Forms.Label()
+	    Get
+	        Return labPPG
+	    End Get
+	End Property
+	Private ReadOnly Property awg() As System.Windows.Forms.Label()
+	    Get
+	        Return labRPG
+	    End Get
+	End Property
+	Private ReadOnly Property awh() As System.Windows.Forms.Label()
+	    Get
+	        Return labAPG
+	    End Get
+	End Property
+	Private ReadOnly Property awi() As System.Windows.Forms.Label()
+	    Get
+	        Return labBPG
+	    End Get
+	End Property
+	Private ReadOnly Property B00AA() As System.Windows.Forms.Label()
+	    Get
+	        Return labSPG
+	    End Get
+	End Property
 	Private C00A1() As System.Windows.Forms.Label
 	Private awj() As System.Windows.Forms.Label
 	Private awk() As System.Windows.Forms.Label
 	Private awl() As System.Windows.Forms.Label
-	Private awm() As System.Windows.Forms.Label
-	Private awn() As System.Windows.Forms.Label
-	Private awo() As System.Windows.Forms.Label
-	Private awp() As System.Windows.Forms.Label
-	Private awq() As System.Windows.Forms.Label
-	Private awr() As System.Windows.Forms.Label
+	Private ReadOnly Property awm() As System.Windows.Forms.Label()
+	    Get
+	        Return labEastR1
+	    End Get
+	End Property
+	Private ReadOnly Property awn() As System.Windows.Forms.Label()
+	    Get
+	        Return labEastR2
+	    End Get
+	End Property
+	Private ReadOnly Property awo() As System.Windows.Forms.Label()
+	    Get
+	        Return labEastR3
+	    End Get
+	End Property
+	Private ReadOnly Property awp() As System.Windows.Forms.Label()
+	    Get
+	        Return labWestR1
+	    End Get
+	End Property
+	Private ReadOnly Property awq() As System.Windows.Forms.Label()
+	    Get
+	        Return labWestR2
+	    End Get
+	End Property
+	Private ReadOnly Property awr() As System.Windows.Forms.Label()
+	    Get
+	        Return labWestR3
+	    End Get
+	End Property
 
 End Class
