@@ -374,14 +374,14 @@ Partial Public Class frmDaySchedule
         If LeagueIsSelected <= 2 Then
             ' Leagues 1 and 2 use their own logo entry, and every other league shares entry 3. A
             ' missing file clears the image.
-            If (fileExists(League.GetLogoPath() & "assn/" & League.GetLogoPath()(LeagueIsSelected))) Then
-                imgLeagueLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & "assn/" & League.GetLogoPath()(LeagueIsSelected))
+            If (fileExists(League.GetLogoPath() & "assn/" & League.GetLeagueLogoPath(LeagueIsSelected))) Then
+                imgLeagueLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & "assn/" & League.GetLeagueLogoPath(LeagueIsSelected))
             Else
                 imgLeagueLogo.Image = Nothing
             End If
         Else
-            If (fileExists(League.GetLogoPath() & "assn/" & League.GetLogoPath()(3))) Then
-                imgLeagueLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & "assn/" & League.GetLogoPath()(3))
+            If (fileExists(League.GetLogoPath() & "assn/" & League.GetLeagueLogoPath(3))) Then
+                imgLeagueLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & "assn/" & League.GetLeagueLogoPath(3))
             Else
                 imgLeagueLogo.Image = Nothing
             End If
