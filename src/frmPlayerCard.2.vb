@@ -6,8 +6,8 @@ Partial Public Class frmPlayerCard
 
     Dim intPID As Integer
     Dim bStatRefresh As Short '0=reg season, 1=post season
-    Dim rsSimStats As DataTable
-    Dim rsSimGameLog As DataTable
+    Dim rsSimStats As New DataTable
+    Dim rsSimGameLog As New DataTable
 
     Dim imgCurrentRating() As PictureBox
     Dim labCurrentRating() As Label
@@ -94,7 +94,7 @@ Partial Public Class frmPlayerCard
         ' A value of 1 selects post-season figures and must be set before RefreshStatsGrid runs.
         bStatRefresh = 1
 
-        Call RefreshStatsGrid()
+        Call dyn()
 
     End Sub
 
@@ -176,7 +176,7 @@ Partial Public Class frmPlayerCard
         ' A value of 0 selects regular-season figures and must be set before RefreshStatsGrid
         ' runs.
         bStatRefresh = 0
-        Call RefreshStatsGrid()
+        Call dyn()
     End Sub
 
     Private Sub frmPlayerCard_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -475,17 +475,16 @@ Partial Public Class frmPlayerCard
         End With
 
         'now, update the stats grid
-        FillSimStatsTables()
-        ' This runs after FillSimStatsTables so the grid shows the freshly filled tables.
-        RefreshStatsGrid()
+        dyn()
 
         'now, update the game log grid
-        RefreshGameLogGrid()
+        C0AA1()
 
-        RefreshCurrentRatings()
-        RefreshPotentialRatings()
-        RefreshProfile()
-        RefreshCardDetails()
+        UpdateRatLabel()
+        dyo()
+        dyp()
+        dyq()
+        B0AAA()
 
         ' The card is shown only after every label, image and grid has been filled.
         Me.Visible = True

@@ -6,10 +6,26 @@ Imports DAO
 Partial Public Class frmPlayerCard
 	Inherits System.Windows.Forms.Form
 
-	Private pbRat() As System.Windows.Forms.PictureBox
-	Private lblRat() As System.Windows.Forms.Label
-	Private pbRat2() As System.Windows.Forms.PictureBox
-	Private lblRat2() As System.Windows.Forms.Label
+	Private ReadOnly Property pbRat As System.Windows.Forms.PictureBox()
+		Get
+			Return imgCurrentRating
+		End Get
+	End Property
+	Private ReadOnly Property lblRat As System.Windows.Forms.Label()
+		Get
+			Return labCurrentRating
+		End Get
+	End Property
+	Private ReadOnly Property pbRat2 As System.Windows.Forms.PictureBox()
+		Get
+			Return imgPotentialRating
+		End Get
+	End Property
+	Private ReadOnly Property lblRat2 As System.Windows.Forms.Label()
+		Get
+			Return labPotentialRating
+		End Get
+	End Property
 
 	''' <summary>
 	''' Fills both sets of fifteen skill ratings for the player whose key is in txtPID. Every

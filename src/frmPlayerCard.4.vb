@@ -6,9 +6,9 @@ Partial Public Class frmPlayerCard
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills the grid dxr with one row per season for the player in txtPID. It then adds a PRO
-    ''' career row and, when there are games, a DL career row. dxq 0 reads regular-season data
-    ''' (CurrentStatsList, SeasonStats), dxq 1 reads playoff data (PlayoffStatsList, PlayoffStats),
+    ''' Fills the grid rsSimStats with one row per season for the player in txtPID. It then adds a PRO
+    ''' career row and, when there are games, a DL career row. bStatRefresh 0 reads regular-season data
+    ''' (CurrentStatsList, SeasonStats), bStatRefresh 1 reads playoff data (PlayoffStatsList, PlayoffStats),
     ''' and any other value leaves the grid empty.
     ''' </summary>
     Private Sub dyn()
@@ -31,10 +31,10 @@ Partial Public Class frmPlayerCard
         Next i
 
         ' Cleared first so a repeat call does not append to the previous rows.
-        dxr.Clear()
+        rsSimStats.Clear()
 
 
-        If dxq = 0 Then
+        If bStatRefresh = 0 Then
 
 
             ' The current season comes only from the in-memory lists, and only once GameDate
@@ -50,9 +50,9 @@ Partial Public Class frmPlayerCard
                     ' This only picks the label; these stats are always summed into the PRO
                     ' totals.
                     If PlayerList.Item(txtPID.Text).TeamID <= 48 Then
-                        dxr.Rows.Add(League.SeasonID, League.GetSaveName(1) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
+                        rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(1) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
                     Else
-                        dxr.Rows.Add(League.SeasonID, League.GetSaveName(3) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
+                        rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(3) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
                     End If
 
                     reg(2) += .G
@@ -77,7 +77,7 @@ Partial Public Class frmPlayerCard
                 ' The current development-league row is shown and counted only when it has games.
                 If DLeagueStatsList.Item(PlayerList.Item(txtPID.Text).PlayerID).G > 0 Then
                     With DLeagueStatsList.Item(PlayerList.Item(txtPID.Text).PlayerID)
-                        dxr.Rows.Add(League.SeasonID, League.GetSaveName(2) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
+                        rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(2) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
 
                         dleague(2) += .G
                         dleague(3) += .GS
@@ -110,7 +110,7 @@ Partial Public Class frmPlayerCard
             Do While dxl.EOF = False
                 ' Rows with team FA are neither shown nor summed.
                 If dxl.Fields!Team.Value <> "FA" Then
-                    dxr.Rows.Add(dxl.Fields!SeasonID.Value, dxl.Fields!Team.Value, dxl.Fields!G.Value, dxl.Fields!GS.Value, Format(dxl.Fields!MPG.Value, "0.0"), Format(dxl.Fields!PPG.Value, "0.0"), dxl.Fields!Points.Value, dxl.Fields!FGM.Value, dxl.Fields!FGA.Value, Format(dxl.Fields!FGPct.Value, ".000"), dxl.Fields!FTM.Value, dxl.Fields!FTA.Value, Format(dxl.Fields!FTPct.Value, ".000"), dxl.Fields!FG3PM.Value, dxl.Fields!FG3PA.Value, Format(dxl.Fields!FG3PPct.Value, ".000"), Format(dxl.Fields!APG.Value, "0.0"), dxl.Fields!Assists.Value, Format(dxl.Fields!RPG.Value, "0.0"), Format(dxl.Fields!DRPG.Value, "0.0"), dxl.Fields!DRebs.Value, Format(dxl.Fields!ORPG.Value, "0.0"), dxl.Fields!ORebs.Value, Format(dxl.Fields!SPG.Value, "0.0"), dxl.Fields!Steals.Value, Format(dxl.Fields!BPG.Value, "0.0"), dxl.Fields!Blocks.Value, Format(dxl.Fields!TOPG.Value, "0.0"), dxl.Fields!Turnovers.Value, dxl.Fields!DQ.Value)
+                    rsSimStats.Rows.Add(dxl.Fields!SeasonID.Value, dxl.Fields!Team.Value, dxl.Fields!G.Value, dxl.Fields!GS.Value, Format(dxl.Fields!MPG.Value, "0.0"), Format(dxl.Fields!PPG.Value, "0.0"), dxl.Fields!Points.Value, dxl.Fields!FGM.Value, dxl.Fields!FGA.Value, Format(dxl.Fields!FGPct.Value, ".000"), dxl.Fields!FTM.Value, dxl.Fields!FTA.Value, Format(dxl.Fields!FTPct.Value, ".000"), dxl.Fields!FG3PM.Value, dxl.Fields!FG3PA.Value, Format(dxl.Fields!FG3PPct.Value, ".000"), Format(dxl.Fields!APG.Value, "0.0"), dxl.Fields!Assists.Value, Format(dxl.Fields!RPG.Value, "0.0"), Format(dxl.Fields!DRPG.Value, "0.0"), dxl.Fields!DRebs.Value, Format(dxl.Fields!ORPG.Value, "0.0"), dxl.Fields!ORebs.Value, Format(dxl.Fields!SPG.Value, "0.0"), dxl.Fields!Steals.Value, Format(dxl.Fields!BPG.Value, "0.0"), dxl.Fields!Blocks.Value, Format(dxl.Fields!TOPG.Value, "0.0"), dxl.Fields!Turnovers.Value, dxl.Fields!DQ.Value)
 
                     ' Current-season rows are listed but left out of the totals, because the block
                     ' above already summed the in-memory figures for that season.
@@ -219,7 +219,7 @@ Partial Public Class frmPlayerCard
 
             ' Argument order follows the grid columns, which is why reg(8) (makes) comes before
             ' reg(7) (attempts), and car(4)/car(5) fill the slots whose reg values hold totals.
-            dxr.Rows.Add("CAREER", "PRO", reg(2), reg(3), car(4), car(5), reg(6), reg(8), reg(7), car(9), reg(11), reg(10), car(12), reg(14), reg(13), car(15), car(16), reg(17), car(18), car(19), reg(20), car(21), reg(22), car(23), reg(24), car(25), reg(26), car(27), reg(28), reg(29))
+            rsSimStats.Rows.Add("CAREER", "PRO", reg(2), reg(3), car(4), car(5), reg(6), reg(8), reg(7), car(9), reg(11), reg(10), car(12), reg(14), reg(13), car(15), car(16), reg(17), car(18), car(19), reg(20), car(21), reg(22), car(23), reg(24), car(25), reg(26), car(27), reg(28), reg(29))
 
             ' The DL career row appears only when the DL totals include games.
             If dleague(2) > 0 Then
@@ -264,10 +264,10 @@ Partial Public Class frmPlayerCard
                     car(27) = "0.0"
                 End If
 
-                dxr.Rows.Add("CAREER", "DL", dleague(2), dleague(3), car(4), car(5), dleague(6), dleague(8), dleague(7), car(9), dleague(11), dleague(10), car(12), dleague(14), dleague(13), car(15), car(16), dleague(17), car(18), car(19), dleague(20), car(21), dleague(22), car(23), dleague(24), car(25), dleague(26), car(27), dleague(28), dleague(29))
+                rsSimStats.Rows.Add("CAREER", "DL", dleague(2), dleague(3), car(4), car(5), dleague(6), dleague(8), dleague(7), car(9), dleague(11), dleague(10), car(12), dleague(14), dleague(13), car(15), car(16), dleague(17), car(18), car(19), dleague(20), car(21), dleague(22), car(23), dleague(24), car(25), dleague(26), car(27), dleague(28), dleague(29))
             End If
 
-        ElseIf dxq = 1 Then
+        ElseIf bStatRefresh = 1 Then
 
             ' Same structure as the regular-season branch, using the playoff list and the
             ' PlayoffStats table.
@@ -278,12 +278,12 @@ Partial Public Class frmPlayerCard
                     If PlayerList.Item(txtPID.Text).TeamID <= 48 Then
 
                         If PlayerList.Item(txtPID.Text).TeamID <= 32 And Not PlayerList.Item(txtPID.Text).Inactive Then
-                            dxr.Rows.Add(League.SeasonID, League.GetSaveName(1) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
+                            rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(1) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
                         Else
-                            dxr.Rows.Add(League.SeasonID, League.GetSaveName(2) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
+                            rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(2) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
                         End If
 
-                        dxr.Rows.Add(League.SeasonID, League.GetSaveName(3) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
+                        rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(3) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
                     End If
 
                     ' And binds tighter than Or, so this reads TeamID >= 49 Or (TeamID <= 32 And
@@ -335,7 +335,7 @@ Partial Public Class frmPlayerCard
             dxl = dxk.OpenRecordset("SELECT LeagueID, SeasonID, Team, G, GS, Minutes, MPG, PPG, Points, FGA, FGM, FGPct, FTA, FTM, FTPct, FG3PA, FG3PM, FG3PPCt, APG, Assists, RPG, DRPG, DRebs, ORPG, ORebs, SPG, Steals, BPG, Blocks, TOPG, Turnovers, DQ FROM PlayoffStats Where PlayerID = " & PlayerList.Item(txtPID.Text).UniqueID & " ORDER BY SeasonID Desc, Key Desc")
             Do While dxl.EOF = False
                 If dxl.Fields!Team.Value <> "FA" Then
-                    dxr.Rows.Add(dxl.Fields!SeasonID.Value, dxl.Fields!Team.Value, dxl.Fields!G.Value, dxl.Fields!GS.Value, Format(dxl.Fields!MPG.Value, "0.0"), Format(dxl.Fields!PPG.Value, "0.0"), dxl.Fields!Points.Value, dxl.Fields!FGM.Value, dxl.Fields!FGA.Value, Format(dxl.Fields!FGPct.Value, ".000"), dxl.Fields!FTM.Value, dxl.Fields!FTA.Value, Format(dxl.Fields!FTPct.Value, ".000"), dxl.Fields!FG3PM.Value, dxl.Fields!FG3PA.Value, Format(dxl.Fields!FG3PPct.Value, ".000"), Format(dxl.Fields!APG.Value, "0.0"), dxl.Fields!Assists.Value, Format(dxl.Fields!RPG.Value, "0.0"), Format(dxl.Fields!DRPG.Value, "0.0"), dxl.Fields!DRebs.Value, Format(dxl.Fields!ORPG.Value, "0.0"), dxl.Fields!ORebs.Value, Format(dxl.Fields!SPG.Value, "0.0"), dxl.Fields!Steals.Value, Format(dxl.Fields!BPG.Value, "0.0"), dxl.Fields!Blocks.Value, Format(dxl.Fields!TOPG.Value, "0.0"), dxl.Fields!Turnovers.Value, dxl.Fields!DQ.Value)
+                    rsSimStats.Rows.Add(dxl.Fields!SeasonID.Value, dxl.Fields!Team.Value, dxl.Fields!G.Value, dxl.Fields!GS.Value, Format(dxl.Fields!MPG.Value, "0.0"), Format(dxl.Fields!PPG.Value, "0.0"), dxl.Fields!Points.Value, dxl.Fields!FGM.Value, dxl.Fields!FGA.Value, Format(dxl.Fields!FGPct.Value, ".000"), dxl.Fields!FTM.Value, dxl.Fields!FTA.Value, Format(dxl.Fields!FTPct.Value, ".000"), dxl.Fields!FG3PM.Value, dxl.Fields!FG3PA.Value, Format(dxl.Fields!FG3PPct.Value, ".000"), Format(dxl.Fields!APG.Value, "0.0"), dxl.Fields!Assists.Value, Format(dxl.Fields!RPG.Value, "0.0"), Format(dxl.Fields!DRPG.Value, "0.0"), dxl.Fields!DRebs.Value, Format(dxl.Fields!ORPG.Value, "0.0"), dxl.Fields!ORebs.Value, Format(dxl.Fields!SPG.Value, "0.0"), dxl.Fields!Steals.Value, Format(dxl.Fields!BPG.Value, "0.0"), dxl.Fields!Blocks.Value, Format(dxl.Fields!TOPG.Value, "0.0"), dxl.Fields!Turnovers.Value, dxl.Fields!DQ.Value)
 
                     ' Same rule as the regular season: current-season database rows are shown but
                     ' not summed.
@@ -431,7 +431,7 @@ Partial Public Class frmPlayerCard
             End If
 
 
-            dxr.Rows.Add("CAREER", "PRO", reg(2), reg(3), car(4), car(5), reg(6), reg(8), reg(7), car(9), reg(11), reg(10), car(12), reg(14), reg(13), car(15), car(16), reg(17), car(18), car(19), reg(20), car(21), reg(22), car(23), reg(24), car(25), reg(26), car(27), reg(28), reg(29))
+            rsSimStats.Rows.Add("CAREER", "PRO", reg(2), reg(3), car(4), car(5), reg(6), reg(8), reg(7), car(9), reg(11), reg(10), car(12), reg(14), reg(13), car(15), car(16), reg(17), car(18), car(19), reg(20), car(21), reg(22), car(23), reg(24), car(25), reg(26), car(27), reg(28), reg(29))
 
             If dleague(2) > 0 Then
                 If dleague(2) > 0 Then
@@ -475,7 +475,7 @@ Partial Public Class frmPlayerCard
                     car(27) = "0.0"
                 End If
 
-                dxr.Rows.Add("CAREER", "DL", dleague(2), dleague(3), car(4), car(5), dleague(6), dleague(8), dleague(7), car(9), dleague(11), dleague(10), car(12), dleague(14), dleague(13), car(15), car(16), dleague(17), car(18), car(19), dleague(20), car(21), dleague(22), car(23), dleague(24), car(25), dleague(26), car(27), dleague(28), dleague(29))
+                rsSimStats.Rows.Add("CAREER", "DL", dleague(2), dleague(3), car(4), car(5), dleague(6), dleague(8), dleague(7), car(9), dleague(11), dleague(10), car(12), dleague(14), dleague(13), car(15), car(16), dleague(17), car(18), car(19), dleague(20), car(21), dleague(22), car(23), dleague(24), car(25), dleague(26), car(27), dleague(28), dleague(29))
             End If
         End If
     End Sub

@@ -25,15 +25,27 @@ Partial Public Class frmPlayerCard
     ''' <summary>
     ''' Player ID used to filter the Transactions query.
     ''' </summary>
-    Dim dxo As Integer
+    Private ReadOnly Property dxo As Integer
+        Get
+            Return intPID
+        End Get
+    End Property
     ''' <summary>
     ''' Rows must be added in the same column order as the game log grid's columns.
     ''' </summary>
-    Dim dxs As System.Data.DataTable
+    Private ReadOnly Property dxs As System.Data.DataTable
+        Get
+            Return rsSimGameLog
+        End Get
+    End Property
     ''' <summary>
     ''' Indexed 1 to 10 below, so the array needs at least 11 slots.
     ''' </summary>
-    Dim dxx() As PictureBox
+    Private ReadOnly Property dxx As PictureBox()
+        Get
+            Return imgProfile
+        End Get
+    End Property
 
     ' CODE TO OPEN PLAYER STATISTICS
     Private Sub dyo()
@@ -449,7 +461,7 @@ Partial Public Class frmPlayerCard
         fraStats.Visible = True
     End Sub
     Private Sub butGameLogs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butGameLogs.Click
-        dyb(sender, CType(e, System.Windows.Forms.MouseEventArgs))
+        butFullStats_MouseDown(sender, CType(e, System.Windows.Forms.MouseEventArgs))
     End Sub
 
 End Class

@@ -4,6 +4,12 @@ Imports System.Drawing.Text
 Partial Public Class frmPlayerCard
     Inherits System.Windows.Forms.Form
 
+    Private components As System.ComponentModel.IContainer
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     Friend WithEvents imgProfile1 As System.Windows.Forms.PictureBox
     Friend WithEvents imgProfile2 As System.Windows.Forms.PictureBox
     Friend WithEvents imgProfile3 As System.Windows.Forms.PictureBox
