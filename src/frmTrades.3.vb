@@ -26,18 +26,23 @@ Partial Public Class frmTrades
     Friend WithEvents butTeam2RemoveBlock As System.Windows.Forms.Button
 
     ''' <summary>
-    ''' InitLoad defaults to False. While it stays False, both team combo handlers skip
-    ''' ShowTradeTeams, so any selection change made during that time leaves the screen unchanged.
+    ''' InitLoad is ggu: False until FormatPage has filled both combos and built the grids. While it
+    ''' is False, both team combo handlers skip DoTeamSelected, so any selection change made during
+    ''' that time leaves the screen unchanged.
     ''' </summary>
-    Private InitLoad As Boolean
+    Private ReadOnly Property InitLoad As Boolean
+        Get
+            Return ggu
+        End Get
+    End Property
 
     ''' <summary>
     ''' This handler passes 1 and the second combo's handler passes 2, so the argument tells
-    ''' ShowTradeTeams which side's combo changed.
+    ''' DoTeamSelected which side's combo changed.
     ''' </summary>
     Private Sub cmbTeam1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTeam1.SelectedIndexChanged
         If InitLoad Then
-            ShowTradeTeams(1)
+            DoTeamSelected(1)
         End If
     End Sub
 
@@ -47,7 +52,7 @@ Partial Public Class frmTrades
     ''' </summary>
     Private Sub cmbTeam2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTeam2.SelectedIndexChanged
         If InitLoad Then
-            ShowTradeTeams(2)
+            DoTeamSelected(2)
         End If
     End Sub
 

@@ -80,9 +80,9 @@ Partial Public Class frmTrades
 				ggy.Rows.Add(New Object(){ConvertPosition(UserPlayer.Position), PlayerName, Format(UserPlayer.GetContractYear(1), "0,000"), UserPlayer.PlayerID, TradeBlock, modCPUTradeAI.GetScore(UserPlayer.PlayerID)})
 				If UserPlayer.TradeBlock = True Then
 					' k is the zero-based index of the row just added to ggy, so ggr points at
-					' this player when addTradeBlock runs.
+					' this player when BAAAA runs.
 					ggr = k
-					addTradeBlock()
+					BAAAA()
 				End If
 				
 				UserPlayer = Nothing
@@ -283,7 +283,7 @@ Partial Public Class frmTrades
 				
 				If UserPlayer.TradeBlock = True Then
 					ggr = k
-					addTradeBlock2()
+					butTeam2AddTradeBlock_Click()
 				End If
 				
 				UserPlayer = Nothing
@@ -446,7 +446,7 @@ Partial Public Class frmTrades
 		ggu = False
 		
 		If League.GameDate <> 9 Then
-			InitializeSimulation()
+			SortCPUWants()
 		End If
 		
 		
@@ -525,9 +525,9 @@ Partial Public Class frmTrades
 			butMakeTrade.Enabled = True
 		End If
 		
-		InitTradeLists()
+		GetGrids()
 		
-		' ggu is False while the lists are rebuilt and becomes True only after InitTradeLists
+		' ggu is False while the lists are rebuilt and becomes True only after GetGrids
 		' finishes.
 		ggu = True
 	End Sub

@@ -164,9 +164,9 @@ Partial Public Class frmTrades
             End If
         End If
 
-        ' ghf is called directly with cmbTeam1 as sender and empty EventArgs once the selection is
+        ' cmbTeam1_SelectedIndexChanged is called directly with cmbTeam1 as sender and empty EventArgs once the selection is
         ' set.
-        ghf(cmbTeam1, New EventArgs())
+        cmbTeam1_SelectedIndexChanged(cmbTeam1, New EventArgs())
 
 
     End Sub
@@ -218,7 +218,7 @@ Partial Public Class frmTrades
                     " power to execute this trade. Do you wish to process this trade?", _
                     MsgBoxStyle.OkCancel)
                     If Sure = DialogResult.OK Then
-                        ght()
+                        butTradePlayers_Click()
                         Exit Sub
                     Else
                         Exit Sub
@@ -230,7 +230,7 @@ Partial Public Class frmTrades
                     Sure = MsgBox("Both teams are human owned. Do both teams agree to this trade?", _
                             MsgBoxStyle.OkCancel)
                     If Sure = DialogResult.OK Then
-                        ght()
+                        butTradePlayers_Click()
                     End If
 
                     ' Can't offer trades for CPU owned teams
@@ -242,7 +242,7 @@ Partial Public Class frmTrades
                     Sure = MsgBox("Are you sure you want to propose this trade?", _
                             MsgBoxStyle.OkCancel)
                     If Sure = DialogResult.OK Then
-                        ghu()
+                        AcceptOffer()
                     End If
                 End If
 
@@ -260,7 +260,7 @@ Partial Public Class frmTrades
     ''' Adds row ggr of Team1Grid to the trade after the eligibility and draft-pick checks, then
     ''' updates the salary total.
     ''' </summary>
-    Private Sub AddToTrade()
+    Private Sub AddToTrade() Handles butTeam1AddTrade.Click
 
         Dim BAE As Boolean
         Dim BAF As Boolean
@@ -394,7 +394,7 @@ Partial Public Class frmTrades
     ''' Puts row ggr of Team1Grid on the trading block if it is an eligible player not already
     ''' listed.
     ''' </summary>
-    Private Sub BAAAA()
+    Private Sub BAAAA() Handles butTeam1AddBlock.Click
 
         Dim BAE As Boolean
         Dim BAD As Short
@@ -437,7 +437,7 @@ Partial Public Class frmTrades
     ''' <summary>
     ''' Removes row ggr from the Team 1 trade list and recalculates the salary.
     ''' </summary>
-    Private Sub CAAA1()
+    Private Sub CAAA1() Handles butTeam1RemoveTrade.Click
 
         Dim BAD As Short
         Dim BAE As Integer
@@ -470,7 +470,7 @@ Partial Public Class frmTrades
 
     End Sub
 
-    Private Sub RemoveFromTradeBlock()
+    Private Sub RemoveFromTradeBlock() Handles butTeam1RemoveBlock.Click
 
         ggg = ggr
         If ggg >= 0 Then

@@ -5,7 +5,7 @@ Imports ESELLERATECONTROL365Lib
 Partial Public Class frmTrades
     Inherits System.Windows.Forms.Form
 
-    Private Sub butTeam2AddTrade_Click()
+    Private Sub butTeam2AddTrade_Click() Handles butTeam2AddTrade.Click
         If butTeam2AddTrade.Enabled = False Then
             Exit Sub
         End If
@@ -140,7 +140,7 @@ Partial Public Class frmTrades
 
     End Sub
 
-    Private Sub butTeam2AddTradeBlock_Click()
+    Private Sub butTeam2AddTradeBlock_Click() Handles butTeam2AddBlock.Click
 
         ggf = ggr
         If Team2Grid(4, ggf).Value = "Y" Then
@@ -184,7 +184,7 @@ Partial Public Class frmTrades
 
     End Sub
 
-    Private Sub butTeam2RemoveTrade_Click()
+    Private Sub butTeam2RemoveTrade_Click() Handles butTeam2RemoveTrade.Click
 
         ggh = ggr
 
@@ -214,7 +214,7 @@ Partial Public Class frmTrades
 
     End Sub
 
-    Private Sub butTeam2RemoveTradeBlock_Click()
+    Private Sub butTeam2RemoveTradeBlock_Click() Handles butTeam2RemoveBlock.Click
 
         ggh = ggr
 
@@ -460,7 +460,7 @@ Partial Public Class frmTrades
         ' Setting SelectedValue to the value it already holds raises no SelectedIndexChanged, so
         ' both handlers are called directly to reload the grids after the trade.
         cmbTeam1_SelectedIndexChanged(cmbTeam1, New System.EventArgs())
-        cmbTeam2_SelectedIndexChanged_1(cmbTeam2, New System.EventArgs())
+        cmbTeam2_SelectedIndexChanged(cmbTeam2, New System.EventArgs())
 
     End Sub
 

@@ -359,4 +359,26 @@ Partial Public Class frmTrades
         End If
     End Sub
 
+    ''' <summary>
+    ''' Carries out the accepted trade; butTradePlayers_Click reloads both teams, which empties the
+    ''' trade grids.
+    ''' </summary>
+    Private Sub ResetTrade()
+        butTradePlayers_Click()
+    End Sub
+
+    ''' <summary>
+    ''' A contract the computer team refuses is still taken when the incoming salary fits in its
+    ''' unused mid-level exception (10.11% of the cap, rounded down to 100,000, as in free agency).
+    ''' The long-term finance model has no exceptions.
+    ''' </summary>
+    Private Function CheckMidLevelException() As Boolean
+        CheckMidLevelException = False
+        If League.FinanceModel = 0 And TeamList.Item(cmbTeam2.SelectedValue).UsedMidException = False Then
+            If CDbl(labTeam1Salary.Text) <= Int(League.SalaryCap * 0.1011 / 100000.0#) * 100000.0# Then
+                CheckMidLevelException = True
+            End If
+        End If
+    End Function
+
 End Class

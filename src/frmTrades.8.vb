@@ -10,9 +10,9 @@ Partial Public Class frmTrades
 		Dim PID As Short
 		
 		If Team = 1 Then
-			PID = Team1Grid.Item(3, CurrentRow).Value
+			PID = Team1Grid.Item(3, ggr).Value
 		Else
-			PID = Team2Grid.Item(3, CurrentRow).Value
+			PID = Team2Grid.Item(3, ggr).Value
 		End If
 		
 		' IDs of 10000 and above are not players. They get no card, and only the add-to-trade
@@ -305,7 +305,7 @@ Partial Public Class frmTrades
 		Dim Salary As Integer
 		
 		For Team = 0 To League.NumTeams - 1
-			If Team1Items(Team).value = Trade1(0) Then
+			If CDAA1(Team).value = Trade1(0) Then
 				cmbTeam1.SelectedIndex = Team
 				' Setting the counter to the last index makes Next step past it, ending the search
 				' at the first match.
@@ -313,7 +313,7 @@ Partial Public Class frmTrades
 			End If
 		Next 
 		
-		dtTeam1Trade.Clear()
+		gha.Clear()
 		
 		Salary = 0
 		For Team = 1 To 5
@@ -321,7 +321,7 @@ Partial Public Class frmTrades
 				For i = 0 To Team1Grid.RowCount - 1
 					If Team1Grid.Item(3, i).Value = Trade1(Team) Then
 						txtTeam1NumTrade.Text = Val(txtTeam1NumTrade.Text) + 1
-						dtTeam1Trade.ImportRow(dtTeam1.Rows.Item(i))
+						gha.ImportRow(ggy.Rows.Item(i))
 						' Ends the row search after the first matching row, so each ID is imported
 						' at most once.
 						i = Team1Grid.RowCount
@@ -342,13 +342,13 @@ Partial Public Class frmTrades
 		labTeam1Salary.Text = Format(Salary, "0,000")
 		
 		For Team = 0 To League.NumTeams - 1
-			If Team2Items(Team).value = Trade2(0) Then
+			If ggx(Team).value = Trade2(0) Then
 				cmbTeam2.SelectedIndex = Team
 				Team = League.NumTeams - 1
 			End If
 		Next 
 		
-		dtTeam2Trade.Clear()
+		ghd.Clear()
 		
 		Salary = 0
 		For Team = 1 To 5
@@ -356,7 +356,7 @@ Partial Public Class frmTrades
 				For i = 0 To Team2Grid.RowCount - 1
 					If Team2Grid.Item(3, i).Value = Trade2(Team) Then
 						txtTeam2NumTrade.Text = Val(txtTeam2NumTrade.Text) + 1
-						dtTeam2Trade.ImportRow(dtTeam2.Rows.Item(i))
+						ghd.ImportRow(ghb.Rows.Item(i))
 						i = Team2Grid.RowCount
 					End If
 				Next 
@@ -383,15 +383,15 @@ Partial Public Class frmTrades
 	End Function
 	
 	Private Sub Team1Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team1Grid.MouseDown
-		' DragFrom tags the drag source. Each drop target checks it, so it only accepts drags from
+		' ggv tags the drag source. Each drop target checks it, so it only accepts drags from
 		' the grid it pairs with.
-		DragFrom = "t1"
-		Team1SelRow = Team1Grid.HitTest(e.X, e.Y).RowIndex
+		ggv = "t1"
+		gge = Team1Grid.HitTest(e.X, e.Y).RowIndex
 		If Team1Grid.HitTest(e.X, e.Y).RowIndex >= 0 Then
 			' A second press at exactly the same point as the last recorded press acts as a
 			' double-click and opens a full card. Any other press records the point, fills the
 			' side card and starts a drag.
-			If LastMouseX = e.X And LastMouseY = e.Y Then
+			If ggw = e.X And BDAAA = e.Y Then
 				If Team1Grid.Item(3, Team1Grid.HitTest(e.X, e.Y).RowIndex).Value < 10000 Then
 					txtSelectedPlayer.Text = Team1Grid.Item(3, Team1Grid.HitTest(e.X, e.Y).RowIndex).Value
 					' The rookie card is used only on GameDate 9, and only for a player drafted
@@ -420,13 +420,13 @@ Partial Public Class frmTrades
 					End If
 				End If
 			Else
-				LastMouseX = e.X
-				LastMouseY = e.Y
-				CurrentRow = Team1Grid.HitTest(e.X, e.Y).RowIndex
+				ggw = e.X
+				BDAAA = e.Y
+				ggr = Team1Grid.HitTest(e.X, e.Y).RowIndex
 				PopulatePlayerCard(1)
 				' DoDragDrop blocks until the drop finishes. That is why the card is filled before
 				' it.
-				Team1Grid.DoDragDrop(Team1SelRow, DragDropEffects.Move)
+				Team1Grid.DoDragDrop(gge, DragDropEffects.Move)
 			End If
 		End If
 	End Sub
@@ -436,8 +436,8 @@ Partial Public Class frmTrades
 	End Sub
 	
 	Private Sub Team1TradeGrid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team1TradeGrid.DragDrop
-		If DragFrom = "t1" Then
-			AddTeam1Trade()
+		If ggv = "t1" Then
+			AddToTrade()
 		End If
 	End Sub
 	
@@ -447,27 +447,27 @@ Partial Public Class frmTrades
 	
 	Private Sub Team1TradeBlock_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team1TradeBlock.DragDrop
 		' Only a human-owned team can put players on its trading block.
-		If TeamList.Item(cmbTeam1.SelectedValue).HumanOwned And DragFrom = "t1" Then
-			AddTeam1Block()
+		If TeamList.Item(cmbTeam1.SelectedValue).HumanOwned And ggv = "t1" Then
+			BAAAA()
 		End If
 	End Sub
 	
 	Private Sub Team1Grid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team1Grid.SelectionChanged
 		If Team1Grid.RowCount > 0 Then
-			Team1SelRow = Team1Grid.CurrentRow.Index
+			gge = Team1Grid.CurrentRow.Index
 			If Team1Grid.CurrentRow.Index >= 0 Then
-				CurrentRow = Team1Grid.CurrentRow.Index
+				ggr = Team1Grid.CurrentRow.Index
 				PopulatePlayerCard(1)
 			End If
 		End If
 	End Sub
 	
 	Private Sub Team1TradeGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team1TradeGrid.MouseDown
-		DragFrom = "trade"
-		Team1TradeSelRow = Team1TradeGrid.HitTest(e.X, e.Y).RowIndex
+		ggv = "trade"
+		ggg = Team1TradeGrid.HitTest(e.X, e.Y).RowIndex
 		If Team1TradeGrid.HitTest(e.X, e.Y).RowIndex >= 0 Then
-			CurrentRow = Team1TradeGrid.HitTest(e.X, e.Y).RowIndex
-			Team1TradeGrid.DoDragDrop(Team1TradeSelRow, DragDropEffects.Move)
+			ggr = Team1TradeGrid.HitTest(e.X, e.Y).RowIndex
+			Team1TradeGrid.DoDragDrop(ggg, DragDropEffects.Move)
 		End If
 	End Sub
 	
@@ -476,44 +476,44 @@ Partial Public Class frmTrades
 	End Sub
 	
 	Private Sub Team1Grid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team1Grid.DragDrop
-		If DragFrom = "trade" Then
-			RemoveTeam1Trade()
-		ElseIf DragFrom = "block" AndAlso TeamList.Item(cmbTeam1.SelectedValue).HumanOwned Then
-			RemoveTeam1Block()
+		If ggv = "trade" Then
+			CAAA1()
+		ElseIf ggv = "block" AndAlso TeamList.Item(cmbTeam1.SelectedValue).HumanOwned Then
+			RemoveFromTradeBlock()
 		End If
-		' Only this target clears DragFrom. The other drop targets leave it set until the next
+		' Only this target clears ggv. The other drop targets leave it set until the next
 		' MouseDown.
-		DragFrom = ""
+		ggv = ""
 	End Sub
 	
 	Private Sub Team1TradeGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team1TradeGrid.SelectionChanged
 		If Team1TradeGrid.RowCount > 0 Then
-			Team1TradeSelRow = Team1TradeGrid.CurrentRow.Index
+			ggg = Team1TradeGrid.CurrentRow.Index
 			If Team1TradeGrid.CurrentRow.Index >= 0 Then
-				CurrentRow = Team1TradeGrid.CurrentRow.Index
+				ggr = Team1TradeGrid.CurrentRow.Index
 			End If
 		End If
 	End Sub
 	
 	Private Sub Team1TradeBlock_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team1TradeBlock.MouseDown
-		DragFrom = "block"
+		ggv = "block"
 		If Team1TradeBlock.HitTest(e.X, e.Y).RowIndex >= 0 Then
-			CurrentRow = Team1TradeBlock.HitTest(e.X, e.Y).RowIndex
+			ggr = Team1TradeBlock.HitTest(e.X, e.Y).RowIndex
 			Team1TradeBlock.DoDragDrop(Team1TradeBlock.HitTest(e.X, e.Y).RowIndex, DragDropEffects.Move)
 		End If
 	End Sub
 	
 	Private Sub Team1TradeBlock_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team1TradeBlock.SelectionChanged
 		If Team1TradeBlock.RowCount > 0 AndAlso Team1TradeBlock.CurrentRow.Index >= 0 Then
-			CurrentRow = Team1TradeBlock.CurrentRow.Index
+			ggr = Team1TradeBlock.CurrentRow.Index
 		End If
 	End Sub
 	
 	Private Sub Team2Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team2Grid.MouseDown
-		DragFrom = "t2"
-		Team2SelRow = Team2Grid.HitTest(e.X, e.Y).RowIndex
+		ggv = "t2"
+		ggf = Team2Grid.HitTest(e.X, e.Y).RowIndex
 		If Team2Grid.HitTest(e.X, e.Y).RowIndex >= 0 Then
-			If LastMouseX = e.X And LastMouseY = e.Y Then
+			If ggw = e.X And BDAAA = e.Y Then
 				If Team2Grid.Item(3, Team2Grid.HitTest(e.X, e.Y).RowIndex).Value < 10000 Then
 					txtSelectedPlayer.Text = Team2Grid.Item(3, Team2Grid.HitTest(e.X, e.Y).RowIndex).Value
 					If League.GameDate = 9 Then
@@ -539,11 +539,11 @@ Partial Public Class frmTrades
 					End If
 				End If
 			Else
-				LastMouseX = e.X
-				LastMouseY = e.Y
-				CurrentRow = Team2Grid.HitTest(e.X, e.Y).RowIndex
+				ggw = e.X
+				BDAAA = e.Y
+				ggr = Team2Grid.HitTest(e.X, e.Y).RowIndex
 				PopulatePlayerCard(2)
-				Team2Grid.DoDragDrop(Team2SelRow, DragDropEffects.Move)
+				Team2Grid.DoDragDrop(ggf, DragDropEffects.Move)
 			End If
 		End If
 	End Sub

@@ -8,7 +8,7 @@ Partial Public Class frmTrades
 
         If ggv = "t2" Then
 
-            gho()
+            butTeam2AddTrade_Click()
 
         End If
 
@@ -24,7 +24,7 @@ Partial Public Class frmTrades
         ' and the drag began at "t2".
         If TeamList(cmbTeam2.SelectedValue).HumanOwned And ggv = "t2" Then
 
-            ghp()
+            butTeam2AddTradeBlock_Click()
 
         End If
 
@@ -38,7 +38,7 @@ Partial Public Class frmTrades
 
                 ' ggr holds the last selected row from whichever grid set it most recently.
                 ggr = Team2Grid.CurrentRow.Index
-                ghv(2)
+                PopulatePlayerCard(2)
 
             End If
 
@@ -68,14 +68,14 @@ Partial Public Class frmTrades
 
         If ggv = "trade2" Then
 
-            ghq()
+            butTeam2RemoveTrade_Click()
 
         ElseIf ggv = "block2" Then
 
             ' Moving a player off the trading block follows the same human-owner rule.
             If TeamList(cmbTeam2.SelectedValue).HumanOwned Then
 
-                ghr()
+                butTeam2RemoveTradeBlock_Click()
 
             End If
 

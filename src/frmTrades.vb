@@ -5,7 +5,7 @@ Partial Public Class frmTrades
     Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
-    Private C2AA1 As System.ComponentModel.IContainer
+    Private components As System.ComponentModel.IContainer
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
@@ -17,9 +17,9 @@ Partial Public Class frmTrades
         Try
             ' Components are released only when disposing is true. A finalizer call passes False
             ' and must not touch other managed objects.
-            If disposing AndAlso C2AA1 IsNot Nothing Then
+            If disposing AndAlso components IsNot Nothing Then
                 ' Disposing the container also disposes every component that was added to it.
-                C2AA1.Dispose()
+                components.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)
@@ -162,7 +162,7 @@ Partial Public Class frmTrades
 
     ''' <summary>
     ''' These tables are created by field initializers. Those run before the constructor body, so
-    ''' the tables already exist when ghe() is called.
+    ''' the tables already exist when InitializeComponent() is called.
     ''' </summary>
     Private ggy As New DataTable
     Private ggz As New DataTable
@@ -172,10 +172,10 @@ Partial Public Class frmTrades
     Private ghd As New DataTable
 
     ''' <summary>
-    ''' The implicit MyBase.New and all field initializers run before ghe(). Code placed before the
-    ''' call cannot rely on anything that ghe() sets up.
+    ''' The implicit MyBase.New and all field initializers run before InitializeComponent(). Code placed
+    ''' before the call cannot rely on anything that InitializeComponent() sets up.
     ''' </summary>
     Public Sub New()
-        ghe()
+        InitializeComponent()
     End Sub
 End Class
