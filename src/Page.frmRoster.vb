@@ -5,14 +5,14 @@ Partial Public Class frmRoster
 #End Region
 
     Dim ery As Int16
-    Dim ess As System.Collections.ArrayList
+    Dim ess As New System.Collections.ArrayList
 
     Private Sub butRookieOption_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butRookieOption.Click
         modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         If eru > 0 Then
             If butRookieOption.Text = "Rookie Option" Then
-                ewa()
+                ComputeDemands()
                 ' Horizontal centring uses the background form's width but vertical centring uses
                 ' this form's height. With a width of 1024 and a panel of 400, Left becomes 312;
                 ' odd halves are rounded when converted to Integer.

@@ -6,7 +6,11 @@ Partial Public Class frmRoster
     ''' slot 0 is never written. All five Sorted handlers write here, so the most recent sort on any
     ''' of them wins.
     ''' </summary>
-    Private prevSortedcolumn As Short()
+    Private ReadOnly Property prevSortedcolumn As Short()
+        Get
+            Return esa
+        End Get
+    End Property
     ''' <summary>
     ''' Stays False while the form fills its controls, so the CheckedChanged raised during that fill
     ''' is not taken for a user choice.

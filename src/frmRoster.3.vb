@@ -8,7 +8,14 @@ Partial Public Class frmRoster
     ''' Index of the selected player in PlayerList; 0 means none is selected and the cut button does
     ''' nothing.
     ''' </summary>
-    Private tn As Short
+    Private Property tn As Short
+        Get
+            Return eru
+        End Get
+        Set(ByVal value As Short)
+            eru = value
+        End Set
+    End Property
     ''' <summary>
     ''' Holds the player chosen when the warning opened, so butCut_Click releases that player even
     ''' if tn changes meanwhile.
@@ -17,7 +24,11 @@ Partial Public Class frmRoster
     ''' <summary>
     ''' Filled at indexes 1 to 20 by butCut_Click with current-player IDs in position order.
     ''' </summary>
-    Private TempID() As Short
+    Private ReadOnly Property TempID As Short()
+        Get
+            Return esa
+        End Get
+    End Property
 
 	''' <summary>
 	''' Confirms a release: logs it, saves the partial season stats, frees the player from every

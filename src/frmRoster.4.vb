@@ -10,12 +10,40 @@ Partial Public Class frmRoster
     ''' <summary>
     ''' 0 means no player is selected, and the handlers below then do nothing.
     ''' </summary>
-    Dim intPlayer As Short
-    Dim intRenounced As Short
+    Private Property intPlayer As Short
+        Get
+            Return eru
+        End Get
+        Set(ByVal value As Short)
+            eru = value
+        End Set
+    End Property
+    Private Property intRenounced As Short
+        Get
+            Return MClickedRenounce
+        End Get
+        Set(ByVal value As Short)
+            MClickedRenounce = value
+        End Set
+    End Property
     Dim intOfferPlayer As Short
-    Dim lngOffer As Integer
+    Private Property lngOffer As Integer
+        Get
+            Return BH0AA
+        End Get
+        Set(ByVal value As Integer)
+            BH0AA = value
+        End Set
+    End Property
     Dim lngDemand As Integer
-    Dim intOffer As Short
+    Private Property intOffer As Short
+        Get
+            Return ery
+        End Get
+        Set(ByVal value As Short)
+            ery = value
+        End Set
+    End Property
     Dim intRaise As Short
     Dim blnNewRoster As Boolean
 
@@ -249,7 +277,7 @@ Partial Public Class frmRoster
                 ' 0) and costs 10 AttitudeO.
                 If PlayerList.Item(intPlayer).ChancesLeft > 1 Then
                     If lngOffer < PlayerList.Item(intPlayer).CurrentDemand Or intOffer < PlayerList.Item(intPlayer).YearsDemand Or intRaise < PlayerList.Item(intPlayer).RaiseDemand Then
-                        DisplayExtensionOption()
+                        ReplyExtension()
                         blnCheck = False
                     Else
                         blnCheck = True

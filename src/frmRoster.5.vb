@@ -1,13 +1,13 @@
 Partial Public Class frmRoster
     Inherits System.Windows.Forms.Form
 
-    Dim esx As DataTable
-    Dim esy As DataTable
-    Dim esz As DataTable
-    Dim eta As DataTable
-    Dim etb As DataTable
-    Dim B11AA As DataTable
-    Dim C11A1 As DataTable
+    Dim esx As New DataTable
+    Dim esy As New DataTable
+    Dim esz As New DataTable
+    Dim eta As New DataTable
+    Dim etb As New DataTable
+    Dim B11AA As New DataTable
+    Dim C11A1 As New DataTable
 
 
     Dim etc() As Label, etd() As Label, ete() As Label, etf() As Label, etg() As Label, eth() As Label, eti() As Label, etj() As Label, etk() As Label, etl() As Label
@@ -76,16 +76,16 @@ Partial Public Class frmRoster
         For i = 1 To 6
             ' Only the five "Num" label arrays receive drag handlers. Each position has its own
             ' DragOver and DragDrop handler, and all six slots of that position share them.
-            AddHandler etc(i).DragOver, AddressOf ewm
-            AddHandler ete(i).DragOver, AddressOf ewo
-            AddHandler etg(i).DragOver, AddressOf ewq
-            AddHandler eti(i).DragOver, AddressOf ews
-            AddHandler etk(i).DragOver, AddressOf C6AA1
-            AddHandler etc(i).DragDrop, AddressOf ewl
-            AddHandler ete(i).DragDrop, AddressOf ewn
-            AddHandler etg(i).DragDrop, AddressOf ewp
-            AddHandler eti(i).DragDrop, AddressOf ewr
-            AddHandler etk(i).DragDrop, AddressOf B6AAA
+            AddHandler etc(i).DragOver, AddressOf lblC1_DragOver
+            AddHandler ete(i).DragOver, AddressOf lblI1_DragOver
+            AddHandler etg(i).DragOver, AddressOf lblR1_DragOver
+            AddHandler eti(i).DragOver, AddressOf lblO1_DragOver
+            AddHandler etk(i).DragOver, AddressOf lblW1_DragOver
+            AddHandler etc(i).DragDrop, AddressOf lblC1_MouseDown
+            AddHandler ete(i).DragDrop, AddressOf lblI1_MouseDown
+            AddHandler etg(i).DragDrop, AddressOf lblR1_MouseDown
+            AddHandler eti(i).DragDrop, AddressOf lblO1_MouseDown
+            AddHandler etk(i).DragDrop, AddressOf lblW1_MouseDown
 
         Next
 

@@ -5,15 +5,15 @@ Partial Public Class frmRoster
     Inherits System.Windows.Forms.Form
 
     Private erv As Short
-    Private esa() As Short
-    Private esb() As Short
+    Private esa(20) As Short
+    Private esb(20) As Short
     Private esd As Boolean
-    Private esi() As Short
-    Private esm() As Double
+    Private esi(32) As Short
+    Private esm(32) As Double
     Private esn As Boolean
     Private eso As Boolean
     Private esp As Boolean
-    Private est As System.Collections.ArrayList
+    Private est As New System.Collections.ArrayList
 
     ''' <summary>
     ''' Sets eso and esn from ownership. With no user loaded (UserLoaded = 0) both are True. The GM
@@ -134,7 +134,7 @@ Partial Public Class frmRoster
 
             ' The count and the division are passed in, and esi/esm are read back for that many
             ' entries below.
-            SortTeams(DivisionID, .DivisionID)
+            GetSeriesScores(DivisionID, .DivisionID)
 
             For Temp = 1 To DivisionID
                 ' If no esi entry matches this TeamID, labDivision keeps whatever text it had
@@ -211,12 +211,12 @@ Partial Public Class frmRoster
                 txtRosterOption.Text = "1"
             End If
         End If
-        ' The option view is redrawn before RefreshRoster and ShowTeamInfo.
+        ' The option view is redrawn before the depth chart (C1AA1) and the sub matrix (euv).
         ShowRosterOption()
 
-        RefreshRoster()
+        C1AA1()
 
-        ShowTeamInfo()
+        euv()
 
     End Sub
     ''' <summary>
@@ -488,7 +488,7 @@ Partial Public Class frmRoster
                 TeamList.Item(League.TeamLoaded).SetSubMatrix(TeamList.Item(League.TeamLoaded).GetLockedMatrix(Temp, Temp2), Temp, Temp2)
             Next Temp2
         Next Temp
-        ShowTeamInfo()
+        euv()
     End Sub
 
     Public Sub ShowRosterOption()
@@ -514,7 +514,7 @@ Partial Public Class frmRoster
                 If chkSummer.CheckState = CheckState.Checked Then
                     RulesSummer()
                 Else
-                    RosterCheck()
+                    euw()
                 End If
 
             ElseIf txtRosterOption.Text = "2" Then  'Ratings option
@@ -548,7 +548,7 @@ Partial Public Class frmRoster
         ' the situation handler directly.
         If fraDepthChart.Visible = True Then
         ElseIf fraSubMatrix.Visible = True Then
-            cmbSituation_SelectedIndexChanged(cmbSituation, New System.EventArgs())
+            B1AAA(cmbSituation, New System.EventArgs())
         End If
 
     End Sub

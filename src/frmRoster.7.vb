@@ -18,12 +18,12 @@ Partial Public Class frmRoster
     ''' <summary>
     ''' Indexed as (column 1 to 5, row 1 to 6) and holding player IDs, with zero for an empty slot.
     ''' </summary>
-    Dim esf(,) As Short 'Submatrix IDs
+    Dim esf(5, 6) As Short 'Submatrix IDs
 
     ''' <summary>
     ''' The backing list bound to cmbSituation. It is rebuilt on every reset.
     ''' </summary>
-    Dim esu As ArrayList
+    Dim esu As New ArrayList
 
     Private Sub B1AAA(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbSituation.SelectedIndexChanged
         Dim i As Short

@@ -3,6 +3,65 @@ Option Explicit On
 Partial Public Class frmRoster
 	Inherits System.Windows.Forms.Form
 	
+    Private Property TeamRosterPlayer As Short
+        Get
+            Return eru
+        End Get
+        Set(ByVal value As Short)
+            eru = value
+        End Set
+    End Property
+    Private Property RightClickPlayer As Short
+        Get
+            Return eru
+        End Get
+        Set(ByVal value As Short)
+            eru = value
+        End Set
+    End Property
+    Private ReadOnly Property SchedulePlayer As Short()
+        Get
+            Return esa
+        End Get
+    End Property
+    Private Property statsTab As Short
+        Get
+            Return err
+        End Get
+        Set(ByVal value As Short)
+            err = value
+        End Set
+    End Property
+    Private Property statsTypeTab As Short
+        Get
+            Return ers
+        End Get
+        Set(ByVal value As Short)
+            ers = value
+        End Set
+    End Property
+    Private Property statsType As Short
+        Get
+            Return ert
+        End Get
+        Set(ByVal value As Short)
+            ert = value
+        End Set
+    End Property
+    Private ReadOnly Property TeamID As Short()
+        Get
+            Return esi
+        End Get
+    End Property
+    Private ReadOnly Property SeriesPoints As Double()
+        Get
+            Return esm
+        End Get
+    End Property
+    Private TeamWins(32) As Short
+    Private TeamLosses(32) As Short
+    Private WinPrcntg(32) As Short
+
 	''' <summary>
 	''' Fills the TeamID, TeamWins, TeamLosses, WinPrcntg and SeriesPoints arrays with the
 	''' division's teams and ranks them by games behind. NumGames is the number of entries sorted,

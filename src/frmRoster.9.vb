@@ -2,26 +2,62 @@ Option Explicit On
 Partial Public Class frmRoster
     Inherits System.Windows.Forms.Form
 
-    Dim MPlayerLoaded As Short
+    Private Property MPlayerLoaded As Short
+        Get
+            Return eru
+        End Get
+        Set(ByVal value As Short)
+            eru = value
+        End Set
+    End Property
     ''' <summary>
     ''' The player picked for renouncing, applied when butRenounceOK confirms.
     ''' </summary>
     Dim MClickedRenounce As Short
-    Dim MOfferAmt As Integer
+    Private Property MOfferAmt As Integer
+        Get
+            Return BH0AA
+        End Get
+        Set(ByVal value As Integer)
+            BH0AA = value
+        End Set
+    End Property
     ''' <summary>
     ''' The previous offer in extension talks, kept across replies for the 10% rise check.
     ''' </summary>
     Dim MOldOffer As Integer
-    Dim MOfferYears As Short
-    Dim MOfferRaise As Short
-    Dim TempPlayerOrder() As Short
+    Private Property MOfferYears As Short
+        Get
+            Return ery
+        End Get
+        Set(ByVal value As Short)
+            ery = value
+        End Set
+    End Property
+    Private Property MOfferRaise As Short
+        Get
+            Return intRaise
+        End Get
+        Set(ByVal value As Short)
+            intRaise = value
+        End Set
+    End Property
+    Private ReadOnly Property TempPlayerOrder As Short()
+        Get
+            Return esa
+        End Get
+    End Property
     ''' <summary>
     ''' Coordinates of the last press in any grid; an identical next press counts as a double click.
     ''' </summary>
     Dim MouseDownX As Short
     Dim MouseDownY As Short
-    Dim CDList As ArrayList
-    Dim ShopItem() As System.Windows.Forms.Label
+    Dim CDList As New ArrayList
+    Private ReadOnly Property ShopItem As System.Windows.Forms.Label()
+        Get
+            Return etr
+        End Get
+    End Property
 
     Private Sub StatsGrid2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles StatsGrid2.MouseDown
         Dim TempX As Short
@@ -57,7 +93,7 @@ Partial Public Class frmRoster
                 MouseDownX = e.X
                 MouseDownY = e.Y
                 MPlayerLoaded = StatsGrid2.Item(16, StatsGrid2.HitTest(e.X, e.Y).RowIndex).Value
-                ShowPage(MPlayerLoaded)
+                SetPlayerOptions(MPlayerLoaded)
 
                 ' The right button opens the commissioner editor when UserLoaded is 0 and the
                 ' normal editor otherwise. Any other button starts a move drag carrying the row
@@ -82,7 +118,7 @@ Partial Public Class frmRoster
         If e.RowIndex > -1 Then
             ' Keeps the page in step with keyboard navigation; RowIndex -1 is the header row.
             MPlayerLoaded = StatsGrid3.Item(14, e.RowIndex).Value
-            ShowPage(MPlayerLoaded)
+            SetPlayerOptions(MPlayerLoaded)
         End If
     End Sub
 
@@ -114,7 +150,7 @@ Partial Public Class frmRoster
                 MouseDownX = e.X
                 MouseDownY = e.Y
                 MPlayerLoaded = StatsGrid3.Item(14, StatsGrid3.HitTest(e.X, e.Y).RowIndex).Value
-                ShowPage(MPlayerLoaded)
+                SetPlayerOptions(MPlayerLoaded)
 
                 If e.Button = Windows.Forms.MouseButtons.Right Then
                     If UserLoaded = 0 Then
@@ -134,7 +170,7 @@ Partial Public Class frmRoster
     Private Sub ContractsGrid_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ContractsGrid.CellEnter
         If e.RowIndex > -1 Then
             MPlayerLoaded = ContractsGrid.Item(9, e.RowIndex).Value
-            ShowPage(MPlayerLoaded)
+            SetPlayerOptions(MPlayerLoaded)
         End If
     End Sub
 
@@ -166,7 +202,7 @@ Partial Public Class frmRoster
                 MouseDownX = e.X
                 MouseDownY = e.Y
                 MPlayerLoaded = ContractsGrid.Item(9, ContractsGrid.HitTest(e.X, e.Y).RowIndex).Value
-                ShowPage(MPlayerLoaded)
+                SetPlayerOptions(MPlayerLoaded)
 
                 If e.Button = Windows.Forms.MouseButtons.Right Then
                     If UserLoaded = 0 Then

@@ -20,8 +20,22 @@ Partial Public Class frmRoster
 	Friend WithEvents imgHelp As System.Windows.Forms.PictureBox
 	Friend WithEvents chkRights As System.Windows.Forms.CheckBox
 
-	Private Player_Renamed As Short
-	Private temp_contract As Integer
+	Private Property Player_Renamed As Short
+		Get
+			Return eru
+		End Get
+		Set(ByVal value As Short)
+			eru = value
+		End Set
+	End Property
+	Private Property temp_contract As Integer
+		Get
+			Return BH0AA
+		End Get
+		Set(ByVal value As Integer)
+			BH0AA = value
+		End Set
+	End Property
 	Private autoset As Boolean
 	
 	Private Sub butAISuggest_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butAISuggest.Click
@@ -38,7 +52,7 @@ Partial Public Class frmRoster
 		Else
 			CRosterSetup.UpdateSubMatrix(League.TeamLoaded)
 		End If
-		UpdateSubMatrix()
+		euv()
 	End Sub
 	
 	Private Sub butAssign_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butAssign.Click
@@ -77,10 +91,10 @@ Partial Public Class frmRoster
 							CRosterSummerSetup.Initialize((League.TeamLoaded), False)
 						End If
 						If fraDepthChart.Visible = True Then
-							UpdateDepthChart()
+							C1AA1()
 						End If
 						If fraSubMatrix.Visible = True Then
-							UpdateSubMatrix()
+							euv()
 						End If
 					End If
 				ElseIf TeamList.Item((TeamList.Item((League.TeamLoaded)).AffilID)).NumPlayers < 15 Then
@@ -170,7 +184,7 @@ Partial Public Class frmRoster
                                     PPosition = 15
                                 End If
                             Next PPosition
-                            UpdateDepthChart()
+                            C1AA1()
                         End If
                     End If
                 End If
