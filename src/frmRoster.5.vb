@@ -148,7 +148,6 @@ Partial Public Class frmRoster
 
         'AUTOMATICALLY MAKE THE STATS COLUMNS INVISIBLE BECAUSE THE SCREEN IS NARROW
         For i = 8 To 12
-            GeneralGrid.Columns(i).Width = 0
             GeneralGrid.Columns(i).Visible = False
         Next
 
@@ -196,11 +195,7 @@ Partial Public Class frmRoster
         Next
         ' Indexes 17, 18, 19 and 21 are pid, posid, lname and rating, which are hidden below.
         ' Index 20, OVR, stays visible at 93 wide.
-        RatingsGrid.Columns(17).Width = 0
-        RatingsGrid.Columns(18).Width = 0
-        RatingsGrid.Columns(19).Width = 0
         RatingsGrid.Columns(20).Width = 93
-        RatingsGrid.Columns(21).Width = 0
 
         RatingsGrid.Columns(17).Visible = False
         RatingsGrid.Columns(18).Visible = False
@@ -272,7 +267,6 @@ Partial Public Class frmRoster
 
         'AUTOMATICALLY MAKE THE HIDDEN COLUMNS INVISIBLE
         For i = 16 To 30
-            StatsGrid1.Columns(i).Width = 0
             StatsGrid1.Columns(i).Visible = False
         Next
 
@@ -345,7 +339,6 @@ Partial Public Class frmRoster
 
         'AUTOMATICALLY MAKE THE HIDDEN COLUMNS INVISIBLE
         For i = 16 To 32
-            StatsGrid2.Columns(i).Width = 0
             StatsGrid2.Columns(i).Visible = False
         Next
 
@@ -407,7 +400,6 @@ Partial Public Class frmRoster
 
         'AUTOMATICALLY MAKE THE HIDDEN COLUMNS INVISIBLE
         For i = 14 To 28
-            StatsGrid3.Columns(i).Width = 0
             StatsGrid3.Columns(i).Visible = False
         Next
 
@@ -455,9 +447,6 @@ Partial Public Class frmRoster
         ContractsGrid.Columns(7).Width = 88
         ContractsGrid.Columns(8).Width = 50
         ' Indexes 9 to 11 are pid, posid and lname.
-        ContractsGrid.Columns(9).Width = 0
-        ContractsGrid.Columns(10).Width = 0
-        ContractsGrid.Columns(11).Width = 0
 
         ContractsGrid.Columns(9).Visible = False
         ContractsGrid.Columns(10).Visible = False
@@ -536,7 +525,6 @@ Partial Public Class frmRoster
         TeamStatsGrid.Columns(16).Width = 70
         'AUTOMATICALLY MAKE THE HIDDEN COLUMNS INVISIBLE
         For i = 17 To 32
-            TeamStatsGrid.Columns(i).Width = 0
             TeamStatsGrid.Columns(i).Visible = False
         Next
 

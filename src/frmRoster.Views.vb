@@ -102,8 +102,10 @@ Partial Public Class frmRoster
         End If
 
         For i = 1 To 20
-            If esa(i) > 0 Then
-                stats = DummyStatsList.Item(esa(i))
+            ' The lists are keyed by CStr(PlayerID); a player with no line in the list (no
+            ' post-season games) gets no row.
+            If esa(i) > 0 Then stats = DummyStatsList.Item(CStr(esa(i))) Else stats = Nothing
+            If stats IsNot Nothing Then
                 ' Counting stats are divided by dFactor: games, 1 for totals, or minutes / 48.
                 If statsTypeTab = 2 Then
                     dFactor = 1
@@ -333,7 +335,7 @@ Partial Public Class frmRoster
 
         C11A1.Clear()
         For i = iFirst To iLast
-            With TeamStatsList.Item(i)
+            With TeamStatsList.Item(CStr(i))
                 g = .TeamG
                 If g = 0 Then g = 1
                 ' Possessions are estimated from shots, free throws and turnovers.

@@ -27,11 +27,11 @@ Partial Public Class frmTrades
         Team1Grid.Columns(0).Width = 35
         Team1Grid.Columns(1).Width = 110
         Team1Grid.Columns(2).Width = 90
-        ' pid, elig and score are hidden with width 0 but still hold the values the trade checks
+        ' pid, elig and score are hidden (a zero width throws) but still hold the values the trade checks
         ' use.
-        Team1Grid.Columns(3).Width = 0
-        Team1Grid.Columns(4).Width = 0
-        Team1Grid.Columns(5).Width = 0
+        Team1Grid.Columns(3).Visible = False
+        Team1Grid.Columns(4).Visible = False
+        Team1Grid.Columns(5).Visible = False
         Team1Grid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team1Grid.Columns(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team1Grid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -49,9 +49,9 @@ Partial Public Class frmTrades
         Team1TradeBlock.Columns(0).Width = 35
         Team1TradeBlock.Columns(1).Width = 110
         Team1TradeBlock.Columns(2).Width = 90
-        Team1TradeBlock.Columns(3).Width = 0
-        Team1TradeBlock.Columns(4).Width = 0
-        Team1TradeBlock.Columns(5).Width = 0
+        Team1TradeBlock.Columns(3).Visible = False
+        Team1TradeBlock.Columns(4).Visible = False
+        Team1TradeBlock.Columns(5).Visible = False
         Team1TradeBlock.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team1TradeBlock.Columns(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team1TradeBlock.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -68,9 +68,9 @@ Partial Public Class frmTrades
         Team1TradeGrid.Columns(0).Width = 35
         Team1TradeGrid.Columns(1).Width = 110
         Team1TradeGrid.Columns(2).Width = 90
-        Team1TradeGrid.Columns(3).Width = 0
-        Team1TradeGrid.Columns(4).Width = 0
-        Team1TradeGrid.Columns(5).Width = 0
+        Team1TradeGrid.Columns(3).Visible = False
+        Team1TradeGrid.Columns(4).Visible = False
+        Team1TradeGrid.Columns(5).Visible = False
         Team1TradeGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team1TradeGrid.Columns(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team1TradeGrid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -87,9 +87,9 @@ Partial Public Class frmTrades
         Team2Grid.Columns(0).Width = 35
         Team2Grid.Columns(1).Width = 110
         Team2Grid.Columns(2).Width = 90
-        Team2Grid.Columns(3).Width = 0
-        Team2Grid.Columns(4).Width = 0
-        Team2Grid.Columns(5).Width = 0
+        Team2Grid.Columns(3).Visible = False
+        Team2Grid.Columns(4).Visible = False
+        Team2Grid.Columns(5).Visible = False
         Team2Grid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team2Grid.Columns(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team2Grid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -106,9 +106,9 @@ Partial Public Class frmTrades
         Team2TradeBlock.Columns(0).Width = 35
         Team2TradeBlock.Columns(1).Width = 110
         Team2TradeBlock.Columns(2).Width = 90
-        Team2TradeBlock.Columns(3).Width = 0
-        Team2TradeBlock.Columns(4).Width = 0
-        Team2TradeBlock.Columns(5).Width = 0
+        Team2TradeBlock.Columns(3).Visible = False
+        Team2TradeBlock.Columns(4).Visible = False
+        Team2TradeBlock.Columns(5).Visible = False
         Team2TradeBlock.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team2TradeBlock.Columns(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team2TradeBlock.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -125,9 +125,9 @@ Partial Public Class frmTrades
         Team2TradeGrid.Columns(0).Width = 35
         Team2TradeGrid.Columns(1).Width = 110
         Team2TradeGrid.Columns(2).Width = 90
-        Team2TradeGrid.Columns(3).Width = 0
-        Team2TradeGrid.Columns(4).Width = 0
-        Team2TradeGrid.Columns(5).Width = 0
+        Team2TradeGrid.Columns(3).Visible = False
+        Team2TradeGrid.Columns(4).Visible = False
+        Team2TradeGrid.Columns(5).Visible = False
         Team2TradeGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team2TradeGrid.Columns(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team2TradeGrid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
