@@ -3172,8 +3172,7 @@ Partial Public Class frmRoster
         '
         'frmRoster
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.BackColor = System.Drawing.Color.Black
         Me.ClientSize = New System.Drawing.Size(1014, 591)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
