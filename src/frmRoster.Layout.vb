@@ -9,7 +9,7 @@ Partial Public Class frmRoster
     ''' with its controls. Handlers attach through their Handles clauses and the AddHandler calls
     ''' of SetupPage.
     ''' </summary>
-    <System.Diagnostics.DebuggerStepThrough()> _
+    <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
         Me.butTeamInfo = New System.Windows.Forms.Button()
@@ -313,2867 +313,673 @@ Partial Public Class frmRoster
         Me.fraHelp = New System.Windows.Forms.Panel()
         Me.imgHelp = New System.Windows.Forms.PictureBox()
         Me.chkRights = New System.Windows.Forms.CheckBox()
-        Me.fraSubMatrix.SuspendLayout()
-        Me.fraDepthChart.SuspendLayout()
-        Me.fraKey.SuspendLayout()
-        Me.fraTeamInfo.SuspendLayout()
-        Me.fraStrategies.SuspendLayout()
-        Me.fraCutWarning.SuspendLayout()
-        Me.fraExtension.SuspendLayout()
-        Me.fraRenounce.SuspendLayout()
-        Me.fraRookieOption.SuspendLayout()
-        Me.fraSignPick.SuspendLayout()
-        Me.fraInjuryReport.SuspendLayout()
-        Me.fraHelp.SuspendLayout()
-        CType(Me.GeneralGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.RatingsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.StatsGrid1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.StatsGrid2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.StatsGrid3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ContractsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.TeamStatsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GeneralGridSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.RatingsGridSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ContractsGridSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.StatsGrid1Source, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.StatsGrid2Source, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.StatsGrid3Source, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.TeamStatsGridSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.imgTeamLogo0, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.imgTeamLogo1, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.picCover, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.imgHelp, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
-        '
-        'cmbLeague
-        '
-        Me.cmbLeague.Location = New System.Drawing.Point(10, 8)
-        Me.cmbLeague.Name = "cmbLeague"
-        Me.cmbLeague.Size = New System.Drawing.Size(170, 21)
+        LayControl(Me.cmbLeague, "cmbLeague", Me, 10, 8, 170, 21)
+        Me.cmbLeague.ForeColor = System.Drawing.Color.Black
         Me.cmbLeague.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        '
-        'cmbTeams
-        '
-        Me.cmbTeams.Location = New System.Drawing.Point(190, 8)
-        Me.cmbTeams.Name = "cmbTeams"
-        Me.cmbTeams.Size = New System.Drawing.Size(220, 21)
+        LayControl(Me.cmbTeams, "cmbTeams", Me, 190, 8, 220, 21)
+        Me.cmbTeams.ForeColor = System.Drawing.Color.Black
         Me.cmbTeams.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        '
-        'imgTeamLogo0
-        '
-        Me.imgTeamLogo0.Location = New System.Drawing.Point(420, 2)
-        Me.imgTeamLogo0.Name = "imgTeamLogo0"
-        Me.imgTeamLogo0.Size = New System.Drawing.Size(40, 40)
+        LayControl(Me.imgTeamLogo0, "imgTeamLogo0", Me, 420, 2, 40, 40)
         Me.imgTeamLogo0.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        '
-        'chkSummer
-        '
-        Me.chkSummer.Location = New System.Drawing.Point(470, 10)
-        Me.chkSummer.Name = "chkSummer"
-        Me.chkSummer.Size = New System.Drawing.Size(120, 20)
-        Me.chkSummer.ForeColor = System.Drawing.Color.White
-        Me.chkSummer.Text = "Summer Roster"
-        '
-        'imgHelp
-        '
-        Me.imgHelp.Location = New System.Drawing.Point(600, 8)
-        Me.imgHelp.Name = "imgHelp"
-        Me.imgHelp.Size = New System.Drawing.Size(20, 20)
+        LayControl(Me.chkSummer, "chkSummer", Me, 470, 10, 120, 20, "Summer Roster")
+        LayControl(Me.imgHelp, "imgHelp", Me, 600, 8, 20, 20)
         Me.imgHelp.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        '
-        'txtRosterOption
-        '
-        Me.txtRosterOption.Location = New System.Drawing.Point(640, 8)
-        Me.txtRosterOption.Name = "txtRosterOption"
-        Me.txtRosterOption.Size = New System.Drawing.Size(30, 20)
+        LayControl(Me.txtRosterOption, "txtRosterOption", Me, 640, 8, 30, 20)
+        Me.txtRosterOption.ForeColor = System.Drawing.Color.Black
         Me.txtRosterOption.Visible = False
-        '
-        'butRoster
-        '
-        Me.butRoster.Location = New System.Drawing.Point(10, 45)
-        Me.butRoster.Name = "butRoster"
-        Me.butRoster.Size = New System.Drawing.Size(100, 25)
-        Me.butRoster.UseVisualStyleBackColor = False
-        Me.butRoster.BackColor = System.Drawing.Color.Silver
-        Me.butRoster.Text = "Roster"
-        '
-        'butRatings
-        '
-        Me.butRatings.Location = New System.Drawing.Point(115, 45)
-        Me.butRatings.Name = "butRatings"
-        Me.butRatings.Size = New System.Drawing.Size(100, 25)
-        Me.butRatings.UseVisualStyleBackColor = False
-        Me.butRatings.BackColor = System.Drawing.Color.Silver
-        Me.butRatings.Text = "Ratings"
-        '
-        'butStats
-        '
-        Me.butStats.Location = New System.Drawing.Point(220, 45)
-        Me.butStats.Name = "butStats"
-        Me.butStats.Size = New System.Drawing.Size(100, 25)
-        Me.butStats.UseVisualStyleBackColor = False
-        Me.butStats.BackColor = System.Drawing.Color.Silver
-        Me.butStats.Text = "Stats"
-        '
-        'butContracts
-        '
-        Me.butContracts.Location = New System.Drawing.Point(325, 45)
-        Me.butContracts.Name = "butContracts"
-        Me.butContracts.Size = New System.Drawing.Size(100, 25)
-        Me.butContracts.UseVisualStyleBackColor = False
-        Me.butContracts.BackColor = System.Drawing.Color.Silver
-        Me.butContracts.Text = "Contracts"
-        '
-        'butStrategy
-        '
-        Me.butStrategy.Location = New System.Drawing.Point(430, 45)
-        Me.butStrategy.Name = "butStrategy"
-        Me.butStrategy.Size = New System.Drawing.Size(100, 25)
-        Me.butStrategy.UseVisualStyleBackColor = False
-        Me.butStrategy.BackColor = System.Drawing.Color.Silver
-        Me.butStrategy.Text = "Strategy"
-        '
-        'butTeamStats
-        '
-        Me.butTeamStats.Location = New System.Drawing.Point(535, 45)
-        Me.butTeamStats.Name = "butTeamStats"
-        Me.butTeamStats.Size = New System.Drawing.Size(100, 25)
-        Me.butTeamStats.UseVisualStyleBackColor = False
-        Me.butTeamStats.BackColor = System.Drawing.Color.Silver
-        Me.butTeamStats.Text = "Team Stats"
-        '
-        'butRoster2
-        '
-        Me.butRoster2.Location = New System.Drawing.Point(10, 45)
-        Me.butRoster2.Name = "butRoster2"
-        Me.butRoster2.Size = New System.Drawing.Size(100, 25)
-        Me.butRoster2.UseVisualStyleBackColor = False
-        Me.butRoster2.BackColor = System.Drawing.Color.Silver
-        Me.butRoster2.Text = "Roster"
+        LayControl(Me.butRoster, "butRoster", Me, 10, 45, 100, 25, "Roster")
+        Me.butRoster.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butRatings, "butRatings", Me, 115, 45, 100, 25, "Ratings")
+        Me.butRatings.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butStats, "butStats", Me, 220, 45, 100, 25, "Stats")
+        Me.butStats.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butContracts, "butContracts", Me, 325, 45, 100, 25, "Contracts")
+        Me.butContracts.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butStrategy, "butStrategy", Me, 430, 45, 100, 25, "Strategy")
+        Me.butStrategy.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butTeamStats, "butTeamStats", Me, 535, 45, 100, 25, "Team Stats")
+        Me.butTeamStats.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butRoster2, "butRoster2", Me, 10, 45, 100, 25, "Roster")
+        Me.butRoster2.BackColor = System.Drawing.Color.DimGray
         Me.butRoster2.Enabled = False
-        '
-        'butRatings2
-        '
-        Me.butRatings2.Location = New System.Drawing.Point(115, 45)
-        Me.butRatings2.Name = "butRatings2"
-        Me.butRatings2.Size = New System.Drawing.Size(100, 25)
-        Me.butRatings2.UseVisualStyleBackColor = False
-        Me.butRatings2.BackColor = System.Drawing.Color.Silver
-        Me.butRatings2.Text = "Ratings"
+        LayControl(Me.butRatings2, "butRatings2", Me, 115, 45, 100, 25, "Ratings")
+        Me.butRatings2.BackColor = System.Drawing.Color.DimGray
         Me.butRatings2.Enabled = False
-        '
-        'butStats2
-        '
-        Me.butStats2.Location = New System.Drawing.Point(220, 45)
-        Me.butStats2.Name = "butStats2"
-        Me.butStats2.Size = New System.Drawing.Size(100, 25)
-        Me.butStats2.UseVisualStyleBackColor = False
-        Me.butStats2.BackColor = System.Drawing.Color.Silver
-        Me.butStats2.Text = "Stats"
+        LayControl(Me.butStats2, "butStats2", Me, 220, 45, 100, 25, "Stats")
+        Me.butStats2.BackColor = System.Drawing.Color.DimGray
         Me.butStats2.Enabled = False
-        '
-        'butContracts2
-        '
-        Me.butContracts2.Location = New System.Drawing.Point(325, 45)
-        Me.butContracts2.Name = "butContracts2"
-        Me.butContracts2.Size = New System.Drawing.Size(100, 25)
-        Me.butContracts2.UseVisualStyleBackColor = False
-        Me.butContracts2.BackColor = System.Drawing.Color.Silver
-        Me.butContracts2.Text = "Contracts"
+        LayControl(Me.butContracts2, "butContracts2", Me, 325, 45, 100, 25, "Contracts")
+        Me.butContracts2.BackColor = System.Drawing.Color.DimGray
         Me.butContracts2.Enabled = False
-        '
-        'butStrategy2
-        '
-        Me.butStrategy2.Location = New System.Drawing.Point(430, 45)
-        Me.butStrategy2.Name = "butStrategy2"
-        Me.butStrategy2.Size = New System.Drawing.Size(100, 25)
-        Me.butStrategy2.UseVisualStyleBackColor = False
-        Me.butStrategy2.BackColor = System.Drawing.Color.Silver
-        Me.butStrategy2.Text = "Strategy"
+        LayControl(Me.butStrategy2, "butStrategy2", Me, 430, 45, 100, 25, "Strategy")
+        Me.butStrategy2.BackColor = System.Drawing.Color.DimGray
         Me.butStrategy2.Enabled = False
-        '
-        'butTeamStats2
-        '
-        Me.butTeamStats2.Location = New System.Drawing.Point(535, 45)
-        Me.butTeamStats2.Name = "butTeamStats2"
-        Me.butTeamStats2.Size = New System.Drawing.Size(100, 25)
-        Me.butTeamStats2.UseVisualStyleBackColor = False
-        Me.butTeamStats2.BackColor = System.Drawing.Color.Silver
-        Me.butTeamStats2.Text = "Team Stats"
+        LayControl(Me.butTeamStats2, "butTeamStats2", Me, 535, 45, 100, 25, "Team Stats")
+        Me.butTeamStats2.BackColor = System.Drawing.Color.DimGray
         Me.butTeamStats2.Enabled = False
-        '
-        'butRatingsDIS
-        '
-        Me.butRatingsDIS.Location = New System.Drawing.Point(115, 45)
-        Me.butRatingsDIS.Name = "butRatingsDIS"
-        Me.butRatingsDIS.Size = New System.Drawing.Size(100, 25)
-        Me.butRatingsDIS.UseVisualStyleBackColor = False
-        Me.butRatingsDIS.BackColor = System.Drawing.Color.Silver
-        Me.butRatingsDIS.Text = "Ratings"
+        LayControl(Me.butRatingsDIS, "butRatingsDIS", Me, 115, 45, 100, 25, "Ratings")
+        Me.butRatingsDIS.BackColor = System.Drawing.Color.DimGray
         Me.butRatingsDIS.Enabled = False
         Me.butRatingsDIS.Visible = False
-        '
-        'butStrategyDIS
-        '
-        Me.butStrategyDIS.Location = New System.Drawing.Point(430, 45)
-        Me.butStrategyDIS.Name = "butStrategyDIS"
-        Me.butStrategyDIS.Size = New System.Drawing.Size(100, 25)
-        Me.butStrategyDIS.UseVisualStyleBackColor = False
-        Me.butStrategyDIS.BackColor = System.Drawing.Color.Silver
-        Me.butStrategyDIS.Text = "Strategy"
+        LayControl(Me.butStrategyDIS, "butStrategyDIS", Me, 430, 45, 100, 25, "Strategy")
+        Me.butStrategyDIS.BackColor = System.Drawing.Color.DimGray
         Me.butStrategyDIS.Enabled = False
         Me.butStrategyDIS.Visible = False
-        '
-        'imgStats1Tab1
-        '
-        Me.imgStats1Tab1.Location = New System.Drawing.Point(10, 76)
-        Me.imgStats1Tab1.Name = "imgStats1Tab1"
-        Me.imgStats1Tab1.Size = New System.Drawing.Size(84, 23)
-        Me.imgStats1Tab1.UseVisualStyleBackColor = False
-        Me.imgStats1Tab1.BackColor = System.Drawing.Color.Silver
-        Me.imgStats1Tab1.Text = "Game"
+        LayControl(Me.imgStats1Tab1, "imgStats1Tab1", Me, 10, 76, 84, 23, "Game")
+        Me.imgStats1Tab1.BackColor = System.Drawing.Color.DimGray
         Me.imgStats1Tab1.Visible = False
-        '
-        'imgStats1Tab2
-        '
-        Me.imgStats1Tab2.Location = New System.Drawing.Point(10, 76)
-        Me.imgStats1Tab2.Name = "imgStats1Tab2"
-        Me.imgStats1Tab2.Size = New System.Drawing.Size(84, 23)
-        Me.imgStats1Tab2.UseVisualStyleBackColor = False
-        Me.imgStats1Tab2.Text = "Game"
+        LayControl(Me.imgStats1Tab2, "imgStats1Tab2", Me, 10, 76, 84, 23, "Game")
         Me.imgStats1Tab2.Visible = False
         Me.imgStats1Tab2.BackColor = System.Drawing.Color.Goldenrod
-        '
-        'imgStats2Tab1
-        '
-        Me.imgStats2Tab1.Location = New System.Drawing.Point(96, 76)
-        Me.imgStats2Tab1.Name = "imgStats2Tab1"
-        Me.imgStats2Tab1.Size = New System.Drawing.Size(84, 23)
-        Me.imgStats2Tab1.UseVisualStyleBackColor = False
-        Me.imgStats2Tab1.BackColor = System.Drawing.Color.Silver
-        Me.imgStats2Tab1.Text = "Shooting"
+        LayControl(Me.imgStats2Tab1, "imgStats2Tab1", Me, 96, 76, 84, 23, "Shooting")
+        Me.imgStats2Tab1.BackColor = System.Drawing.Color.DimGray
         Me.imgStats2Tab1.Visible = False
-        '
-        'imgStats2Tab2
-        '
-        Me.imgStats2Tab2.Location = New System.Drawing.Point(96, 76)
-        Me.imgStats2Tab2.Name = "imgStats2Tab2"
-        Me.imgStats2Tab2.Size = New System.Drawing.Size(84, 23)
-        Me.imgStats2Tab2.UseVisualStyleBackColor = False
-        Me.imgStats2Tab2.Text = "Shooting"
+        LayControl(Me.imgStats2Tab2, "imgStats2Tab2", Me, 96, 76, 84, 23, "Shooting")
         Me.imgStats2Tab2.Visible = False
         Me.imgStats2Tab2.BackColor = System.Drawing.Color.Goldenrod
-        '
-        'imgStats3Tab1
-        '
-        Me.imgStats3Tab1.Location = New System.Drawing.Point(182, 76)
-        Me.imgStats3Tab1.Name = "imgStats3Tab1"
-        Me.imgStats3Tab1.Size = New System.Drawing.Size(84, 23)
-        Me.imgStats3Tab1.UseVisualStyleBackColor = False
-        Me.imgStats3Tab1.BackColor = System.Drawing.Color.Silver
-        Me.imgStats3Tab1.Text = "Advanced"
+        LayControl(Me.imgStats3Tab1, "imgStats3Tab1", Me, 182, 76, 84, 23, "Advanced")
+        Me.imgStats3Tab1.BackColor = System.Drawing.Color.DimGray
         Me.imgStats3Tab1.Visible = False
-        '
-        'imgStats3Tab2
-        '
-        Me.imgStats3Tab2.Location = New System.Drawing.Point(182, 76)
-        Me.imgStats3Tab2.Name = "imgStats3Tab2"
-        Me.imgStats3Tab2.Size = New System.Drawing.Size(84, 23)
-        Me.imgStats3Tab2.UseVisualStyleBackColor = False
-        Me.imgStats3Tab2.Text = "Advanced"
+        LayControl(Me.imgStats3Tab2, "imgStats3Tab2", Me, 182, 76, 84, 23, "Advanced")
         Me.imgStats3Tab2.Visible = False
         Me.imgStats3Tab2.BackColor = System.Drawing.Color.Goldenrod
-        '
-        'imgStatsType1Tab1
-        '
-        Me.imgStatsType1Tab1.Location = New System.Drawing.Point(268, 76)
-        Me.imgStatsType1Tab1.Name = "imgStatsType1Tab1"
-        Me.imgStatsType1Tab1.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsType1Tab1.UseVisualStyleBackColor = False
-        Me.imgStatsType1Tab1.BackColor = System.Drawing.Color.Silver
-        Me.imgStatsType1Tab1.Text = "Per Game"
+        LayControl(Me.imgStatsType1Tab1, "imgStatsType1Tab1", Me, 268, 76, 84, 23, "Per Game")
+        Me.imgStatsType1Tab1.BackColor = System.Drawing.Color.DimGray
         Me.imgStatsType1Tab1.Visible = False
-        '
-        'imgStatsType1Tab2
-        '
-        Me.imgStatsType1Tab2.Location = New System.Drawing.Point(268, 76)
-        Me.imgStatsType1Tab2.Name = "imgStatsType1Tab2"
-        Me.imgStatsType1Tab2.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsType1Tab2.UseVisualStyleBackColor = False
-        Me.imgStatsType1Tab2.Text = "Per Game"
+        LayControl(Me.imgStatsType1Tab2, "imgStatsType1Tab2", Me, 268, 76, 84, 23, "Per Game")
         Me.imgStatsType1Tab2.Visible = False
         Me.imgStatsType1Tab2.BackColor = System.Drawing.Color.Goldenrod
-        '
-        'imgStatsType2Tab1
-        '
-        Me.imgStatsType2Tab1.Location = New System.Drawing.Point(354, 76)
-        Me.imgStatsType2Tab1.Name = "imgStatsType2Tab1"
-        Me.imgStatsType2Tab1.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsType2Tab1.UseVisualStyleBackColor = False
-        Me.imgStatsType2Tab1.BackColor = System.Drawing.Color.Silver
-        Me.imgStatsType2Tab1.Text = "Totals"
+        LayControl(Me.imgStatsType2Tab1, "imgStatsType2Tab1", Me, 354, 76, 84, 23, "Totals")
+        Me.imgStatsType2Tab1.BackColor = System.Drawing.Color.DimGray
         Me.imgStatsType2Tab1.Visible = False
-        '
-        'imgStatsType2Tab2
-        '
-        Me.imgStatsType2Tab2.Location = New System.Drawing.Point(354, 76)
-        Me.imgStatsType2Tab2.Name = "imgStatsType2Tab2"
-        Me.imgStatsType2Tab2.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsType2Tab2.UseVisualStyleBackColor = False
-        Me.imgStatsType2Tab2.Text = "Totals"
+        LayControl(Me.imgStatsType2Tab2, "imgStatsType2Tab2", Me, 354, 76, 84, 23, "Totals")
         Me.imgStatsType2Tab2.Visible = False
         Me.imgStatsType2Tab2.BackColor = System.Drawing.Color.Goldenrod
-        '
-        'imgStatsType3Tab1
-        '
-        Me.imgStatsType3Tab1.Location = New System.Drawing.Point(440, 76)
-        Me.imgStatsType3Tab1.Name = "imgStatsType3Tab1"
-        Me.imgStatsType3Tab1.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsType3Tab1.UseVisualStyleBackColor = False
-        Me.imgStatsType3Tab1.BackColor = System.Drawing.Color.Silver
-        Me.imgStatsType3Tab1.Text = "Per 48"
+        LayControl(Me.imgStatsType3Tab1, "imgStatsType3Tab1", Me, 440, 76, 84, 23, "Per 48")
+        Me.imgStatsType3Tab1.BackColor = System.Drawing.Color.DimGray
         Me.imgStatsType3Tab1.Visible = False
-        '
-        'imgStatsType3Tab2
-        '
-        Me.imgStatsType3Tab2.Location = New System.Drawing.Point(440, 76)
-        Me.imgStatsType3Tab2.Name = "imgStatsType3Tab2"
-        Me.imgStatsType3Tab2.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsType3Tab2.UseVisualStyleBackColor = False
-        Me.imgStatsType3Tab2.Text = "Per 48"
+        LayControl(Me.imgStatsType3Tab2, "imgStatsType3Tab2", Me, 440, 76, 84, 23, "Per 48")
         Me.imgStatsType3Tab2.Visible = False
         Me.imgStatsType3Tab2.BackColor = System.Drawing.Color.Goldenrod
-        '
-        'imgStatsSeasonTab1
-        '
-        Me.imgStatsSeasonTab1.Location = New System.Drawing.Point(526, 76)
-        Me.imgStatsSeasonTab1.Name = "imgStatsSeasonTab1"
-        Me.imgStatsSeasonTab1.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsSeasonTab1.UseVisualStyleBackColor = False
-        Me.imgStatsSeasonTab1.BackColor = System.Drawing.Color.Silver
-        Me.imgStatsSeasonTab1.Text = "Season"
+        LayControl(Me.imgStatsSeasonTab1, "imgStatsSeasonTab1", Me, 526, 76, 84, 23, "Season")
+        Me.imgStatsSeasonTab1.BackColor = System.Drawing.Color.DimGray
         Me.imgStatsSeasonTab1.Visible = False
-        '
-        'imgStatsSeasonTab2
-        '
-        Me.imgStatsSeasonTab2.Location = New System.Drawing.Point(526, 76)
-        Me.imgStatsSeasonTab2.Name = "imgStatsSeasonTab2"
-        Me.imgStatsSeasonTab2.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsSeasonTab2.UseVisualStyleBackColor = False
-        Me.imgStatsSeasonTab2.Text = "Season"
+        LayControl(Me.imgStatsSeasonTab2, "imgStatsSeasonTab2", Me, 526, 76, 84, 23, "Season")
         Me.imgStatsSeasonTab2.Visible = False
         Me.imgStatsSeasonTab2.BackColor = System.Drawing.Color.Goldenrod
-        '
-        'imgStatsPostSeasonTab1
-        '
-        Me.imgStatsPostSeasonTab1.Location = New System.Drawing.Point(612, 76)
-        Me.imgStatsPostSeasonTab1.Name = "imgStatsPostSeasonTab1"
-        Me.imgStatsPostSeasonTab1.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsPostSeasonTab1.UseVisualStyleBackColor = False
-        Me.imgStatsPostSeasonTab1.BackColor = System.Drawing.Color.Silver
-        Me.imgStatsPostSeasonTab1.Text = "Playoffs"
+        LayControl(Me.imgStatsPostSeasonTab1, "imgStatsPostSeasonTab1", Me, 612, 76, 84, 23, "Playoffs")
+        Me.imgStatsPostSeasonTab1.BackColor = System.Drawing.Color.DimGray
         Me.imgStatsPostSeasonTab1.Visible = False
-        '
-        'imgStatsPostSeasonTab2
-        '
-        Me.imgStatsPostSeasonTab2.Location = New System.Drawing.Point(612, 76)
-        Me.imgStatsPostSeasonTab2.Name = "imgStatsPostSeasonTab2"
-        Me.imgStatsPostSeasonTab2.Size = New System.Drawing.Size(84, 23)
-        Me.imgStatsPostSeasonTab2.UseVisualStyleBackColor = False
-        Me.imgStatsPostSeasonTab2.Text = "Playoffs"
+        LayControl(Me.imgStatsPostSeasonTab2, "imgStatsPostSeasonTab2", Me, 612, 76, 84, 23, "Playoffs")
         Me.imgStatsPostSeasonTab2.Visible = False
         Me.imgStatsPostSeasonTab2.BackColor = System.Drawing.Color.Goldenrod
-        '
-        'butTeamInfo
-        '
-        Me.butTeamInfo.Location = New System.Drawing.Point(700, 76)
-        Me.butTeamInfo.Name = "butTeamInfo"
-        Me.butTeamInfo.Size = New System.Drawing.Size(75, 23)
-        Me.butTeamInfo.UseVisualStyleBackColor = False
-        Me.butTeamInfo.BackColor = System.Drawing.Color.Silver
-        Me.butTeamInfo.Text = "Team Info"
-        '
-        'butDepthChart
-        '
-        Me.butDepthChart.Location = New System.Drawing.Point(777, 76)
-        Me.butDepthChart.Name = "butDepthChart"
-        Me.butDepthChart.Size = New System.Drawing.Size(75, 23)
-        Me.butDepthChart.UseVisualStyleBackColor = False
-        Me.butDepthChart.BackColor = System.Drawing.Color.Silver
-        Me.butDepthChart.Text = "Depth Chart"
-        '
-        'butSubMatrix
-        '
-        Me.butSubMatrix.Location = New System.Drawing.Point(854, 76)
-        Me.butSubMatrix.Name = "butSubMatrix"
-        Me.butSubMatrix.Size = New System.Drawing.Size(75, 23)
-        Me.butSubMatrix.UseVisualStyleBackColor = False
-        Me.butSubMatrix.BackColor = System.Drawing.Color.Silver
-        Me.butSubMatrix.Text = "Sub Matrix"
-        '
-        'butKey
-        '
-        Me.butKey.Location = New System.Drawing.Point(931, 76)
-        Me.butKey.Name = "butKey"
-        Me.butKey.Size = New System.Drawing.Size(75, 23)
-        Me.butKey.UseVisualStyleBackColor = False
-        Me.butKey.BackColor = System.Drawing.Color.Silver
-        Me.butKey.Text = "Key"
-        '
-        'Button4
-        '
-        Me.Button4.Location = New System.Drawing.Point(700, 76)
-        Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(75, 23)
-        Me.Button4.UseVisualStyleBackColor = False
-        Me.Button4.BackColor = System.Drawing.Color.Silver
-        Me.Button4.Text = "Team Info"
+        LayControl(Me.butTeamInfo, "butTeamInfo", Me, 700, 76, 75, 23, "Team Info")
+        Me.butTeamInfo.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butDepthChart, "butDepthChart", Me, 777, 76, 75, 23, "Depth Chart")
+        Me.butDepthChart.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butSubMatrix, "butSubMatrix", Me, 854, 76, 75, 23, "Sub Matrix")
+        Me.butSubMatrix.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butKey, "butKey", Me, 931, 76, 75, 23, "Key")
+        Me.butKey.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.Button4, "Button4", Me, 700, 76, 75, 23, "Team Info")
+        Me.Button4.BackColor = System.Drawing.Color.DimGray
         Me.Button4.Enabled = False
-        '
-        'Button5
-        '
-        Me.Button5.Location = New System.Drawing.Point(777, 76)
-        Me.Button5.Name = "Button5"
-        Me.Button5.Size = New System.Drawing.Size(75, 23)
-        Me.Button5.UseVisualStyleBackColor = False
-        Me.Button5.BackColor = System.Drawing.Color.Silver
-        Me.Button5.Text = "Depth Chart"
+        LayControl(Me.Button5, "Button5", Me, 777, 76, 75, 23, "Depth Chart")
+        Me.Button5.BackColor = System.Drawing.Color.DimGray
         Me.Button5.Enabled = False
-        '
-        'Button6
-        '
-        Me.Button6.Location = New System.Drawing.Point(854, 76)
-        Me.Button6.Name = "Button6"
-        Me.Button6.Size = New System.Drawing.Size(75, 23)
-        Me.Button6.UseVisualStyleBackColor = False
-        Me.Button6.BackColor = System.Drawing.Color.Silver
-        Me.Button6.Text = "Sub Matrix"
+        LayControl(Me.Button6, "Button6", Me, 854, 76, 75, 23, "Sub Matrix")
+        Me.Button6.BackColor = System.Drawing.Color.DimGray
         Me.Button6.Enabled = False
-        '
-        'Button7
-        '
-        Me.Button7.Location = New System.Drawing.Point(931, 76)
-        Me.Button7.Name = "Button7"
-        Me.Button7.Size = New System.Drawing.Size(75, 23)
-        Me.Button7.UseVisualStyleBackColor = False
-        Me.Button7.BackColor = System.Drawing.Color.Silver
-        Me.Button7.Text = "Key"
+        LayControl(Me.Button7, "Button7", Me, 931, 76, 75, 23, "Key")
+        Me.Button7.BackColor = System.Drawing.Color.DimGray
         Me.Button7.Enabled = False
-        '
-        'fraCutWarning
-        '
-        Me.fraCutWarning.Location = New System.Drawing.Point(300, 150)
-        Me.fraCutWarning.Name = "fraCutWarning"
-        Me.fraCutWarning.Size = New System.Drawing.Size(420, 260)
+        LayControl(Me.fraCutWarning, "fraCutWarning", Me, 300, 150, 420, 260)
         Me.fraCutWarning.Visible = False
         Me.fraCutWarning.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraCutWarning.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'fraExtension
-        '
-        Me.fraExtension.Location = New System.Drawing.Point(300, 150)
-        Me.fraExtension.Name = "fraExtension"
-        Me.fraExtension.Size = New System.Drawing.Size(420, 260)
+        LayControl(Me.fraExtension, "fraExtension", Me, 300, 150, 420, 260)
         Me.fraExtension.Visible = False
         Me.fraExtension.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraExtension.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'fraRenounce
-        '
-        Me.fraRenounce.Location = New System.Drawing.Point(300, 150)
-        Me.fraRenounce.Name = "fraRenounce"
-        Me.fraRenounce.Size = New System.Drawing.Size(420, 260)
+        LayControl(Me.fraRenounce, "fraRenounce", Me, 300, 150, 420, 260)
         Me.fraRenounce.Visible = False
         Me.fraRenounce.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraRenounce.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'fraRookieOption
-        '
-        Me.fraRookieOption.Location = New System.Drawing.Point(300, 150)
-        Me.fraRookieOption.Name = "fraRookieOption"
-        Me.fraRookieOption.Size = New System.Drawing.Size(420, 260)
+        LayControl(Me.fraRookieOption, "fraRookieOption", Me, 300, 150, 420, 260)
         Me.fraRookieOption.Visible = False
         Me.fraRookieOption.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraRookieOption.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'fraSignPick
-        '
-        Me.fraSignPick.Location = New System.Drawing.Point(300, 150)
-        Me.fraSignPick.Name = "fraSignPick"
-        Me.fraSignPick.Size = New System.Drawing.Size(420, 260)
+        LayControl(Me.fraSignPick, "fraSignPick", Me, 300, 150, 420, 260)
         Me.fraSignPick.Visible = False
         Me.fraSignPick.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraSignPick.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'fraInjuryReport
-        '
-        Me.fraInjuryReport.Location = New System.Drawing.Point(300, 150)
-        Me.fraInjuryReport.Name = "fraInjuryReport"
-        Me.fraInjuryReport.Size = New System.Drawing.Size(420, 260)
+        LayControl(Me.fraInjuryReport, "fraInjuryReport", Me, 300, 150, 420, 260)
         Me.fraInjuryReport.Visible = False
         Me.fraInjuryReport.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraInjuryReport.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'fraHelp
-        '
-        Me.fraHelp.Location = New System.Drawing.Point(41, 319)
-        Me.fraHelp.Name = "fraHelp"
-        Me.fraHelp.Size = New System.Drawing.Size(260, 120)
+        LayControl(Me.fraHelp, "fraHelp", Me, 41, 319, 260, 120)
         Me.fraHelp.Visible = False
         Me.fraHelp.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraHelp.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'fraStrategies
-        '
-        Me.fraStrategies.Location = New System.Drawing.Point(305, 102)
-        Me.fraStrategies.Name = "fraStrategies"
-        Me.fraStrategies.Size = New System.Drawing.Size(390, 330)
+        LayControl(Me.fraStrategies, "fraStrategies", Me, 305, 102, 390, 330)
         Me.fraStrategies.Visible = False
         Me.fraStrategies.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraStrategies.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'RatingsGrid
-        '
-        Me.RatingsGrid.Location = New System.Drawing.Point(5, 102)
-        Me.RatingsGrid.Name = "RatingsGrid"
-        Me.RatingsGrid.Size = New System.Drawing.Size(690, 330)
+        LayControl(Me.RatingsGrid, "RatingsGrid", Me, 5, 102, 690, 330)
+        Me.RatingsGrid.ForeColor = System.Drawing.Color.Black
+        Me.RatingsGrid.Visible = False
         Me.RatingsGrid.AllowUserToAddRows = False
         Me.RatingsGrid.AllowUserToDeleteRows = False
         Me.RatingsGrid.AllowUserToResizeRows = False
-        Me.RatingsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.RatingsGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.RatingsGrid.MultiSelect = False
         Me.RatingsGrid.ReadOnly = True
         Me.RatingsGrid.RowHeadersVisible = False
         Me.RatingsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.RatingsGrid.Visible = False
-        '
-        'StatsGrid1
-        '
-        Me.StatsGrid1.Location = New System.Drawing.Point(5, 102)
-        Me.StatsGrid1.Name = "StatsGrid1"
-        Me.StatsGrid1.Size = New System.Drawing.Size(690, 330)
+        LayControl(Me.StatsGrid1, "StatsGrid1", Me, 5, 102, 690, 330)
+        Me.StatsGrid1.ForeColor = System.Drawing.Color.Black
+        Me.StatsGrid1.Visible = False
         Me.StatsGrid1.AllowUserToAddRows = False
         Me.StatsGrid1.AllowUserToDeleteRows = False
         Me.StatsGrid1.AllowUserToResizeRows = False
-        Me.StatsGrid1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.StatsGrid1.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.StatsGrid1.MultiSelect = False
         Me.StatsGrid1.ReadOnly = True
         Me.StatsGrid1.RowHeadersVisible = False
         Me.StatsGrid1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.StatsGrid1.Visible = False
-        '
-        'StatsGrid2
-        '
-        Me.StatsGrid2.Location = New System.Drawing.Point(5, 102)
-        Me.StatsGrid2.Name = "StatsGrid2"
-        Me.StatsGrid2.Size = New System.Drawing.Size(690, 330)
+        LayControl(Me.StatsGrid2, "StatsGrid2", Me, 5, 102, 690, 330)
+        Me.StatsGrid2.ForeColor = System.Drawing.Color.Black
+        Me.StatsGrid2.Visible = False
         Me.StatsGrid2.AllowUserToAddRows = False
         Me.StatsGrid2.AllowUserToDeleteRows = False
         Me.StatsGrid2.AllowUserToResizeRows = False
-        Me.StatsGrid2.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.StatsGrid2.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.StatsGrid2.MultiSelect = False
         Me.StatsGrid2.ReadOnly = True
         Me.StatsGrid2.RowHeadersVisible = False
         Me.StatsGrid2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.StatsGrid2.Visible = False
-        '
-        'StatsGrid3
-        '
-        Me.StatsGrid3.Location = New System.Drawing.Point(5, 102)
-        Me.StatsGrid3.Name = "StatsGrid3"
-        Me.StatsGrid3.Size = New System.Drawing.Size(690, 330)
+        LayControl(Me.StatsGrid3, "StatsGrid3", Me, 5, 102, 690, 330)
+        Me.StatsGrid3.ForeColor = System.Drawing.Color.Black
+        Me.StatsGrid3.Visible = False
         Me.StatsGrid3.AllowUserToAddRows = False
         Me.StatsGrid3.AllowUserToDeleteRows = False
         Me.StatsGrid3.AllowUserToResizeRows = False
-        Me.StatsGrid3.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.StatsGrid3.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.StatsGrid3.MultiSelect = False
         Me.StatsGrid3.ReadOnly = True
         Me.StatsGrid3.RowHeadersVisible = False
         Me.StatsGrid3.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.StatsGrid3.Visible = False
-        '
-        'ContractsGrid
-        '
-        Me.ContractsGrid.Location = New System.Drawing.Point(5, 102)
-        Me.ContractsGrid.Name = "ContractsGrid"
-        Me.ContractsGrid.Size = New System.Drawing.Size(690, 330)
+        LayControl(Me.ContractsGrid, "ContractsGrid", Me, 5, 102, 690, 330)
+        Me.ContractsGrid.ForeColor = System.Drawing.Color.Black
+        Me.ContractsGrid.Visible = False
         Me.ContractsGrid.AllowUserToAddRows = False
         Me.ContractsGrid.AllowUserToDeleteRows = False
         Me.ContractsGrid.AllowUserToResizeRows = False
-        Me.ContractsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.ContractsGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.ContractsGrid.MultiSelect = False
         Me.ContractsGrid.ReadOnly = True
         Me.ContractsGrid.RowHeadersVisible = False
         Me.ContractsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.ContractsGrid.Visible = False
-        '
-        'TeamStatsGrid
-        '
-        Me.TeamStatsGrid.Location = New System.Drawing.Point(5, 102)
-        Me.TeamStatsGrid.Name = "TeamStatsGrid"
-        Me.TeamStatsGrid.Size = New System.Drawing.Size(690, 330)
+        LayControl(Me.TeamStatsGrid, "TeamStatsGrid", Me, 5, 102, 690, 330)
+        Me.TeamStatsGrid.ForeColor = System.Drawing.Color.Black
+        Me.TeamStatsGrid.Visible = False
         Me.TeamStatsGrid.AllowUserToAddRows = False
         Me.TeamStatsGrid.AllowUserToDeleteRows = False
         Me.TeamStatsGrid.AllowUserToResizeRows = False
-        Me.TeamStatsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.TeamStatsGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.TeamStatsGrid.MultiSelect = False
         Me.TeamStatsGrid.ReadOnly = True
         Me.TeamStatsGrid.RowHeadersVisible = False
         Me.TeamStatsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.TeamStatsGrid.Visible = False
-        '
-        'GeneralGrid
-        '
-        Me.GeneralGrid.Location = New System.Drawing.Point(5, 102)
-        Me.GeneralGrid.Name = "GeneralGrid"
-        Me.GeneralGrid.Size = New System.Drawing.Size(690, 330)
+        LayControl(Me.GeneralGrid, "GeneralGrid", Me, 5, 102, 690, 330)
+        Me.GeneralGrid.ForeColor = System.Drawing.Color.Black
         Me.GeneralGrid.AllowUserToAddRows = False
         Me.GeneralGrid.AllowUserToDeleteRows = False
         Me.GeneralGrid.AllowUserToResizeRows = False
-        Me.GeneralGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.GeneralGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.GeneralGrid.MultiSelect = False
         Me.GeneralGrid.ReadOnly = True
         Me.GeneralGrid.RowHeadersVisible = False
         Me.GeneralGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        '
-        'fraTeamInfo
-        '
-        Me.fraTeamInfo.Location = New System.Drawing.Point(700, 102)
-        Me.fraTeamInfo.Name = "fraTeamInfo"
-        Me.fraTeamInfo.Size = New System.Drawing.Size(309, 360)
+        LayControl(Me.fraTeamInfo, "fraTeamInfo", Me, 700, 102, 309, 360)
         Me.fraTeamInfo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraTeamInfo.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'fraDepthChart
-        '
-        Me.fraDepthChart.Location = New System.Drawing.Point(700, 102)
-        Me.fraDepthChart.Name = "fraDepthChart"
-        Me.fraDepthChart.Size = New System.Drawing.Size(309, 360)
+        LayControl(Me.fraDepthChart, "fraDepthChart", Me, 700, 102, 309, 360)
         Me.fraDepthChart.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraDepthChart.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
         Me.fraDepthChart.Visible = False
-        '
-        'fraSubMatrix
-        '
-        Me.fraSubMatrix.Location = New System.Drawing.Point(700, 102)
-        Me.fraSubMatrix.Name = "fraSubMatrix"
-        Me.fraSubMatrix.Size = New System.Drawing.Size(309, 360)
+        LayControl(Me.fraSubMatrix, "fraSubMatrix", Me, 700, 102, 309, 360)
         Me.fraSubMatrix.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraSubMatrix.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
         Me.fraSubMatrix.Visible = False
-        '
-        'fraKey
-        '
-        Me.fraKey.Location = New System.Drawing.Point(700, 102)
-        Me.fraKey.Name = "fraKey"
-        Me.fraKey.Size = New System.Drawing.Size(309, 360)
+        LayControl(Me.fraKey, "fraKey", Me, 700, 102, 309, 360)
         Me.fraKey.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraKey.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
         Me.fraKey.Visible = False
-        '
-        'butSignFA
-        '
-        Me.butSignFA.Location = New System.Drawing.Point(5, 440)
-        Me.butSignFA.Name = "butSignFA"
-        Me.butSignFA.Size = New System.Drawing.Size(75, 40)
-        Me.butSignFA.UseVisualStyleBackColor = False
-        Me.butSignFA.BackColor = System.Drawing.Color.Silver
-        Me.butSignFA.Text = "Sign Free Agent"
-        '
-        'butTrade
-        '
-        Me.butTrade.Location = New System.Drawing.Point(82, 440)
-        Me.butTrade.Name = "butTrade"
-        Me.butTrade.Size = New System.Drawing.Size(75, 40)
-        Me.butTrade.UseVisualStyleBackColor = False
-        Me.butTrade.BackColor = System.Drawing.Color.Silver
-        Me.butTrade.Text = "Trade"
-        '
-        'butCutPlayer
-        '
-        Me.butCutPlayer.Location = New System.Drawing.Point(159, 440)
-        Me.butCutPlayer.Name = "butCutPlayer"
-        Me.butCutPlayer.Size = New System.Drawing.Size(75, 40)
-        Me.butCutPlayer.UseVisualStyleBackColor = False
-        Me.butCutPlayer.BackColor = System.Drawing.Color.Silver
-        Me.butCutPlayer.Text = "Release"
-        '
-        'butAssign
-        '
-        Me.butAssign.Location = New System.Drawing.Point(236, 440)
-        Me.butAssign.Name = "butAssign"
-        Me.butAssign.Size = New System.Drawing.Size(75, 40)
-        Me.butAssign.UseVisualStyleBackColor = False
-        Me.butAssign.BackColor = System.Drawing.Color.Silver
-        Me.butAssign.Text = "Assign to D-League"
-        '
-        'butRenounce
-        '
-        Me.butRenounce.Location = New System.Drawing.Point(313, 440)
-        Me.butRenounce.Name = "butRenounce"
-        Me.butRenounce.Size = New System.Drawing.Size(75, 40)
-        Me.butRenounce.UseVisualStyleBackColor = False
-        Me.butRenounce.BackColor = System.Drawing.Color.Silver
-        Me.butRenounce.Text = "Renounce"
-        '
-        'butRookieOption
-        '
-        Me.butRookieOption.Location = New System.Drawing.Point(390, 440)
-        Me.butRookieOption.Name = "butRookieOption"
-        Me.butRookieOption.Size = New System.Drawing.Size(75, 40)
-        Me.butRookieOption.UseVisualStyleBackColor = False
-        Me.butRookieOption.BackColor = System.Drawing.Color.Silver
-        Me.butRookieOption.Text = "Exercise Option"
-        '
-        'butSignDraftPick
-        '
-        Me.butSignDraftPick.Location = New System.Drawing.Point(467, 440)
-        Me.butSignDraftPick.Name = "butSignDraftPick"
-        Me.butSignDraftPick.Size = New System.Drawing.Size(75, 40)
-        Me.butSignDraftPick.UseVisualStyleBackColor = False
-        Me.butSignDraftPick.BackColor = System.Drawing.Color.Silver
-        Me.butSignDraftPick.Text = "Contract Offer"
-        '
-        'butExtension
-        '
-        Me.butExtension.Location = New System.Drawing.Point(544, 440)
-        Me.butExtension.Name = "butExtension"
-        Me.butExtension.Size = New System.Drawing.Size(75, 40)
-        Me.butExtension.UseVisualStyleBackColor = False
-        Me.butExtension.BackColor = System.Drawing.Color.Silver
-        Me.butExtension.Text = "Extension"
-        '
-        'butInjury
-        '
-        Me.butInjury.Location = New System.Drawing.Point(621, 440)
-        Me.butInjury.Name = "butInjury"
-        Me.butInjury.Size = New System.Drawing.Size(75, 40)
-        Me.butInjury.UseVisualStyleBackColor = False
-        Me.butInjury.BackColor = System.Drawing.Color.Silver
-        Me.butInjury.Text = "Injury Report"
-        '
-        'butRecall
-        '
-        Me.butRecall.Location = New System.Drawing.Point(236, 440)
-        Me.butRecall.Name = "butRecall"
-        Me.butRecall.Size = New System.Drawing.Size(75, 40)
-        Me.butRecall.UseVisualStyleBackColor = False
-        Me.butRecall.BackColor = System.Drawing.Color.Silver
-        Me.butRecall.Text = "Recall"
+        LayControl(Me.butSignFA, "butSignFA", Me, 5, 440, 75, 40, "Sign Free Agent")
+        Me.butSignFA.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butTrade, "butTrade", Me, 82, 440, 75, 40, "Trade")
+        Me.butTrade.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butCutPlayer, "butCutPlayer", Me, 159, 440, 75, 40, "Release")
+        Me.butCutPlayer.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butAssign, "butAssign", Me, 236, 440, 75, 40, "Assign to D-League")
+        Me.butAssign.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butRenounce, "butRenounce", Me, 313, 440, 75, 40, "Renounce")
+        Me.butRenounce.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butRookieOption, "butRookieOption", Me, 390, 440, 75, 40, "Exercise Option")
+        Me.butRookieOption.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butSignDraftPick, "butSignDraftPick", Me, 467, 440, 75, 40, "Contract Offer")
+        Me.butSignDraftPick.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butExtension, "butExtension", Me, 544, 440, 75, 40, "Extension")
+        Me.butExtension.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butInjury, "butInjury", Me, 621, 440, 75, 40, "Injury Report")
+        Me.butInjury.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butRecall, "butRecall", Me, 236, 440, 75, 40, "Recall")
+        Me.butRecall.BackColor = System.Drawing.Color.DimGray
         Me.butRecall.Visible = False
-        '
-        'imgTeamLogo1
-        '
-        Me.imgTeamLogo1.Location = New System.Drawing.Point(10, 10)
-        Me.imgTeamLogo1.Name = "imgTeamLogo1"
-        Me.imgTeamLogo1.Size = New System.Drawing.Size(80, 80)
+        LayControl(Me.imgTeamLogo1, "imgTeamLogo1", Me.fraTeamInfo, 10, 10, 80, 80)
         Me.imgTeamLogo1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        '
-        'labCityName
-        '
-        Me.labCityName.Location = New System.Drawing.Point(100, 10)
-        Me.labCityName.Name = "labCityName"
-        Me.labCityName.Size = New System.Drawing.Size(200, 20)
-        Me.labCityName.ForeColor = System.Drawing.Color.White
-        Me.labCityName.BackColor = System.Drawing.Color.Transparent
-        '
-        'labTeamName
-        '
-        Me.labTeamName.Location = New System.Drawing.Point(100, 34)
-        Me.labTeamName.Name = "labTeamName"
-        Me.labTeamName.Size = New System.Drawing.Size(200, 20)
-        Me.labTeamName.ForeColor = System.Drawing.Color.White
-        Me.labTeamName.BackColor = System.Drawing.Color.Transparent
-        '
-        'labRecord
-        '
-        Me.labRecord.Location = New System.Drawing.Point(100, 58)
-        Me.labRecord.Name = "labRecord"
-        Me.labRecord.Size = New System.Drawing.Size(200, 20)
-        Me.labRecord.ForeColor = System.Drawing.Color.White
-        Me.labRecord.BackColor = System.Drawing.Color.Transparent
-        '
-        'lab
-        '
-        Me.lab.Location = New System.Drawing.Point(100, 82)
-        Me.lab.Name = "lab"
-        Me.lab.Size = New System.Drawing.Size(200, 20)
-        Me.lab.ForeColor = System.Drawing.Color.White
-        Me.lab.BackColor = System.Drawing.Color.Transparent
-        '
-        'labAway
-        '
-        Me.labAway.Location = New System.Drawing.Point(100, 106)
-        Me.labAway.Name = "labAway"
-        Me.labAway.Size = New System.Drawing.Size(200, 20)
-        Me.labAway.ForeColor = System.Drawing.Color.White
-        Me.labAway.BackColor = System.Drawing.Color.Transparent
-        '
-        'labDivision
-        '
-        Me.labDivision.Location = New System.Drawing.Point(100, 130)
-        Me.labDivision.Name = "labDivision"
-        Me.labDivision.Size = New System.Drawing.Size(200, 20)
-        Me.labDivision.ForeColor = System.Drawing.Color.White
-        Me.labDivision.BackColor = System.Drawing.Color.Transparent
-        '
-        'labSalary
-        '
-        Me.labSalary.Location = New System.Drawing.Point(100, 154)
-        Me.labSalary.Name = "labSalary"
-        Me.labSalary.Size = New System.Drawing.Size(200, 20)
-        Me.labSalary.ForeColor = System.Drawing.Color.White
-        Me.labSalary.BackColor = System.Drawing.Color.Transparent
-        '
-        'labCapStatus
-        '
-        Me.labCapStatus.Location = New System.Drawing.Point(100, 178)
-        Me.labCapStatus.Name = "labCapStatus"
-        Me.labCapStatus.Size = New System.Drawing.Size(200, 20)
-        Me.labCapStatus.ForeColor = System.Drawing.Color.White
-        Me.labCapStatus.BackColor = System.Drawing.Color.Transparent
-        '
-        'labPlayer1
-        '
-        Me.labPlayer1.Location = New System.Drawing.Point(4, 8)
-        Me.labPlayer1.Name = "labPlayer1"
-        Me.labPlayer1.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer1.ForeColor = System.Drawing.Color.White
-        Me.labPlayer1.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labCityName, "labCityName", Me.fraTeamInfo, 100, 10, 200, 20)
+        LayControl(Me.labTeamName, "labTeamName", Me.fraTeamInfo, 100, 34, 200, 20)
+        LayControl(Me.labRecord, "labRecord", Me.fraTeamInfo, 100, 58, 200, 20)
+        LayControl(Me.lab, "lab", Me.fraTeamInfo, 100, 82, 200, 20)
+        LayControl(Me.labAway, "labAway", Me.fraTeamInfo, 100, 106, 200, 20)
+        LayControl(Me.labDivision, "labDivision", Me.fraTeamInfo, 100, 130, 200, 20)
+        LayControl(Me.labSalary, "labSalary", Me.fraTeamInfo, 100, 154, 200, 20)
+        LayControl(Me.labCapStatus, "labCapStatus", Me.fraTeamInfo, 100, 178, 200, 20)
+        LayControl(Me.labPlayer1, "labPlayer1", Me.fraDepthChart, 4, 8, 128, 20)
         Me.labPlayer1.AllowDrop = True
-        '
-        'chkPG1
-        '
-        Me.chkPG1.Location = New System.Drawing.Point(134, 8)
-        Me.chkPG1.Name = "chkPG1"
-        Me.chkPG1.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG1.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG1
-        '
-        Me.chkSG1.Location = New System.Drawing.Point(158, 8)
-        Me.chkSG1.Name = "chkSG1"
-        Me.chkSG1.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG1.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF1
-        '
-        Me.chkSF1.Location = New System.Drawing.Point(182, 8)
-        Me.chkSF1.Name = "chkSF1"
-        Me.chkSF1.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF1.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF1
-        '
-        Me.chkPF1.Location = New System.Drawing.Point(206, 8)
-        Me.chkPF1.Name = "chkPF1"
-        Me.chkPF1.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF1.ForeColor = System.Drawing.Color.White
-        '
-        'chkC1
-        '
-        Me.chkC1.Location = New System.Drawing.Point(230, 8)
-        Me.chkC1.Name = "chkC1"
-        Me.chkC1.Size = New System.Drawing.Size(20, 20)
-        Me.chkC1.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut1
-        '
-        Me.txtSubOut1.Location = New System.Drawing.Point(258, 8)
-        Me.txtSubOut1.Name = "txtSubOut1"
-        Me.txtSubOut1.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer2
-        '
-        Me.labPlayer2.Location = New System.Drawing.Point(4, 30)
-        Me.labPlayer2.Name = "labPlayer2"
-        Me.labPlayer2.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer2.ForeColor = System.Drawing.Color.White
-        Me.labPlayer2.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG1, "chkPG1", Me.fraDepthChart, 134, 8, 20, 20)
+        LayControl(Me.chkSG1, "chkSG1", Me.fraDepthChart, 158, 8, 20, 20)
+        LayControl(Me.chkSF1, "chkSF1", Me.fraDepthChart, 182, 8, 20, 20)
+        LayControl(Me.chkPF1, "chkPF1", Me.fraDepthChart, 206, 8, 20, 20)
+        LayControl(Me.chkC1, "chkC1", Me.fraDepthChart, 230, 8, 20, 20)
+        LayControl(Me.txtSubOut1, "txtSubOut1", Me.fraDepthChart, 258, 8, 44, 20)
+        Me.txtSubOut1.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer2, "labPlayer2", Me.fraDepthChart, 4, 30, 128, 20)
         Me.labPlayer2.AllowDrop = True
-        '
-        'chkPG2
-        '
-        Me.chkPG2.Location = New System.Drawing.Point(134, 30)
-        Me.chkPG2.Name = "chkPG2"
-        Me.chkPG2.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG2.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG2
-        '
-        Me.chkSG2.Location = New System.Drawing.Point(158, 30)
-        Me.chkSG2.Name = "chkSG2"
-        Me.chkSG2.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG2.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF2
-        '
-        Me.chkSF2.Location = New System.Drawing.Point(182, 30)
-        Me.chkSF2.Name = "chkSF2"
-        Me.chkSF2.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF2.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF2
-        '
-        Me.chkPF2.Location = New System.Drawing.Point(206, 30)
-        Me.chkPF2.Name = "chkPF2"
-        Me.chkPF2.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF2.ForeColor = System.Drawing.Color.White
-        '
-        'chkC2
-        '
-        Me.chkC2.Location = New System.Drawing.Point(230, 30)
-        Me.chkC2.Name = "chkC2"
-        Me.chkC2.Size = New System.Drawing.Size(20, 20)
-        Me.chkC2.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut2
-        '
-        Me.txtSubOut2.Location = New System.Drawing.Point(258, 30)
-        Me.txtSubOut2.Name = "txtSubOut2"
-        Me.txtSubOut2.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer3
-        '
-        Me.labPlayer3.Location = New System.Drawing.Point(4, 52)
-        Me.labPlayer3.Name = "labPlayer3"
-        Me.labPlayer3.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer3.ForeColor = System.Drawing.Color.White
-        Me.labPlayer3.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG2, "chkPG2", Me.fraDepthChart, 134, 30, 20, 20)
+        LayControl(Me.chkSG2, "chkSG2", Me.fraDepthChart, 158, 30, 20, 20)
+        LayControl(Me.chkSF2, "chkSF2", Me.fraDepthChart, 182, 30, 20, 20)
+        LayControl(Me.chkPF2, "chkPF2", Me.fraDepthChart, 206, 30, 20, 20)
+        LayControl(Me.chkC2, "chkC2", Me.fraDepthChart, 230, 30, 20, 20)
+        LayControl(Me.txtSubOut2, "txtSubOut2", Me.fraDepthChart, 258, 30, 44, 20)
+        Me.txtSubOut2.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer3, "labPlayer3", Me.fraDepthChart, 4, 52, 128, 20)
         Me.labPlayer3.AllowDrop = True
-        '
-        'chkPG3
-        '
-        Me.chkPG3.Location = New System.Drawing.Point(134, 52)
-        Me.chkPG3.Name = "chkPG3"
-        Me.chkPG3.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG3.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG3
-        '
-        Me.chkSG3.Location = New System.Drawing.Point(158, 52)
-        Me.chkSG3.Name = "chkSG3"
-        Me.chkSG3.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG3.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF3
-        '
-        Me.chkSF3.Location = New System.Drawing.Point(182, 52)
-        Me.chkSF3.Name = "chkSF3"
-        Me.chkSF3.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF3.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF3
-        '
-        Me.chkPF3.Location = New System.Drawing.Point(206, 52)
-        Me.chkPF3.Name = "chkPF3"
-        Me.chkPF3.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF3.ForeColor = System.Drawing.Color.White
-        '
-        'chkC3
-        '
-        Me.chkC3.Location = New System.Drawing.Point(230, 52)
-        Me.chkC3.Name = "chkC3"
-        Me.chkC3.Size = New System.Drawing.Size(20, 20)
-        Me.chkC3.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut3
-        '
-        Me.txtSubOut3.Location = New System.Drawing.Point(258, 52)
-        Me.txtSubOut3.Name = "txtSubOut3"
-        Me.txtSubOut3.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer4
-        '
-        Me.labPlayer4.Location = New System.Drawing.Point(4, 74)
-        Me.labPlayer4.Name = "labPlayer4"
-        Me.labPlayer4.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer4.ForeColor = System.Drawing.Color.White
-        Me.labPlayer4.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG3, "chkPG3", Me.fraDepthChart, 134, 52, 20, 20)
+        LayControl(Me.chkSG3, "chkSG3", Me.fraDepthChart, 158, 52, 20, 20)
+        LayControl(Me.chkSF3, "chkSF3", Me.fraDepthChart, 182, 52, 20, 20)
+        LayControl(Me.chkPF3, "chkPF3", Me.fraDepthChart, 206, 52, 20, 20)
+        LayControl(Me.chkC3, "chkC3", Me.fraDepthChart, 230, 52, 20, 20)
+        LayControl(Me.txtSubOut3, "txtSubOut3", Me.fraDepthChart, 258, 52, 44, 20)
+        Me.txtSubOut3.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer4, "labPlayer4", Me.fraDepthChart, 4, 74, 128, 20)
         Me.labPlayer4.AllowDrop = True
-        '
-        'chkPG4
-        '
-        Me.chkPG4.Location = New System.Drawing.Point(134, 74)
-        Me.chkPG4.Name = "chkPG4"
-        Me.chkPG4.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG4.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG4
-        '
-        Me.chkSG4.Location = New System.Drawing.Point(158, 74)
-        Me.chkSG4.Name = "chkSG4"
-        Me.chkSG4.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG4.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF4
-        '
-        Me.chkSF4.Location = New System.Drawing.Point(182, 74)
-        Me.chkSF4.Name = "chkSF4"
-        Me.chkSF4.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF4.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF4
-        '
-        Me.chkPF4.Location = New System.Drawing.Point(206, 74)
-        Me.chkPF4.Name = "chkPF4"
-        Me.chkPF4.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF4.ForeColor = System.Drawing.Color.White
-        '
-        'chkC4
-        '
-        Me.chkC4.Location = New System.Drawing.Point(230, 74)
-        Me.chkC4.Name = "chkC4"
-        Me.chkC4.Size = New System.Drawing.Size(20, 20)
-        Me.chkC4.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut4
-        '
-        Me.txtSubOut4.Location = New System.Drawing.Point(258, 74)
-        Me.txtSubOut4.Name = "txtSubOut4"
-        Me.txtSubOut4.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer5
-        '
-        Me.labPlayer5.Location = New System.Drawing.Point(4, 96)
-        Me.labPlayer5.Name = "labPlayer5"
-        Me.labPlayer5.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer5.ForeColor = System.Drawing.Color.White
-        Me.labPlayer5.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG4, "chkPG4", Me.fraDepthChart, 134, 74, 20, 20)
+        LayControl(Me.chkSG4, "chkSG4", Me.fraDepthChart, 158, 74, 20, 20)
+        LayControl(Me.chkSF4, "chkSF4", Me.fraDepthChart, 182, 74, 20, 20)
+        LayControl(Me.chkPF4, "chkPF4", Me.fraDepthChart, 206, 74, 20, 20)
+        LayControl(Me.chkC4, "chkC4", Me.fraDepthChart, 230, 74, 20, 20)
+        LayControl(Me.txtSubOut4, "txtSubOut4", Me.fraDepthChart, 258, 74, 44, 20)
+        Me.txtSubOut4.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer5, "labPlayer5", Me.fraDepthChart, 4, 96, 128, 20)
         Me.labPlayer5.AllowDrop = True
-        '
-        'chkPG5
-        '
-        Me.chkPG5.Location = New System.Drawing.Point(134, 96)
-        Me.chkPG5.Name = "chkPG5"
-        Me.chkPG5.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG5.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG5
-        '
-        Me.chkSG5.Location = New System.Drawing.Point(158, 96)
-        Me.chkSG5.Name = "chkSG5"
-        Me.chkSG5.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG5.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF5
-        '
-        Me.chkSF5.Location = New System.Drawing.Point(182, 96)
-        Me.chkSF5.Name = "chkSF5"
-        Me.chkSF5.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF5.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF5
-        '
-        Me.chkPF5.Location = New System.Drawing.Point(206, 96)
-        Me.chkPF5.Name = "chkPF5"
-        Me.chkPF5.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF5.ForeColor = System.Drawing.Color.White
-        '
-        'chkC5
-        '
-        Me.chkC5.Location = New System.Drawing.Point(230, 96)
-        Me.chkC5.Name = "chkC5"
-        Me.chkC5.Size = New System.Drawing.Size(20, 20)
-        Me.chkC5.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut5
-        '
-        Me.txtSubOut5.Location = New System.Drawing.Point(258, 96)
-        Me.txtSubOut5.Name = "txtSubOut5"
-        Me.txtSubOut5.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer6
-        '
-        Me.labPlayer6.Location = New System.Drawing.Point(4, 118)
-        Me.labPlayer6.Name = "labPlayer6"
-        Me.labPlayer6.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer6.ForeColor = System.Drawing.Color.White
-        Me.labPlayer6.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG5, "chkPG5", Me.fraDepthChart, 134, 96, 20, 20)
+        LayControl(Me.chkSG5, "chkSG5", Me.fraDepthChart, 158, 96, 20, 20)
+        LayControl(Me.chkSF5, "chkSF5", Me.fraDepthChart, 182, 96, 20, 20)
+        LayControl(Me.chkPF5, "chkPF5", Me.fraDepthChart, 206, 96, 20, 20)
+        LayControl(Me.chkC5, "chkC5", Me.fraDepthChart, 230, 96, 20, 20)
+        LayControl(Me.txtSubOut5, "txtSubOut5", Me.fraDepthChart, 258, 96, 44, 20)
+        Me.txtSubOut5.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer6, "labPlayer6", Me.fraDepthChart, 4, 118, 128, 20)
         Me.labPlayer6.AllowDrop = True
-        '
-        'chkPG6
-        '
-        Me.chkPG6.Location = New System.Drawing.Point(134, 118)
-        Me.chkPG6.Name = "chkPG6"
-        Me.chkPG6.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG6.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG6
-        '
-        Me.chkSG6.Location = New System.Drawing.Point(158, 118)
-        Me.chkSG6.Name = "chkSG6"
-        Me.chkSG6.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG6.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF6
-        '
-        Me.chkSF6.Location = New System.Drawing.Point(182, 118)
-        Me.chkSF6.Name = "chkSF6"
-        Me.chkSF6.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF6.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF6
-        '
-        Me.chkPF6.Location = New System.Drawing.Point(206, 118)
-        Me.chkPF6.Name = "chkPF6"
-        Me.chkPF6.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF6.ForeColor = System.Drawing.Color.White
-        '
-        'chkC6
-        '
-        Me.chkC6.Location = New System.Drawing.Point(230, 118)
-        Me.chkC6.Name = "chkC6"
-        Me.chkC6.Size = New System.Drawing.Size(20, 20)
-        Me.chkC6.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut6
-        '
-        Me.txtSubOut6.Location = New System.Drawing.Point(258, 118)
-        Me.txtSubOut6.Name = "txtSubOut6"
-        Me.txtSubOut6.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer7
-        '
-        Me.labPlayer7.Location = New System.Drawing.Point(4, 140)
-        Me.labPlayer7.Name = "labPlayer7"
-        Me.labPlayer7.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer7.ForeColor = System.Drawing.Color.White
-        Me.labPlayer7.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG6, "chkPG6", Me.fraDepthChart, 134, 118, 20, 20)
+        LayControl(Me.chkSG6, "chkSG6", Me.fraDepthChart, 158, 118, 20, 20)
+        LayControl(Me.chkSF6, "chkSF6", Me.fraDepthChart, 182, 118, 20, 20)
+        LayControl(Me.chkPF6, "chkPF6", Me.fraDepthChart, 206, 118, 20, 20)
+        LayControl(Me.chkC6, "chkC6", Me.fraDepthChart, 230, 118, 20, 20)
+        LayControl(Me.txtSubOut6, "txtSubOut6", Me.fraDepthChart, 258, 118, 44, 20)
+        Me.txtSubOut6.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer7, "labPlayer7", Me.fraDepthChart, 4, 140, 128, 20)
         Me.labPlayer7.AllowDrop = True
-        '
-        'chkPG7
-        '
-        Me.chkPG7.Location = New System.Drawing.Point(134, 140)
-        Me.chkPG7.Name = "chkPG7"
-        Me.chkPG7.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG7.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG7
-        '
-        Me.chkSG7.Location = New System.Drawing.Point(158, 140)
-        Me.chkSG7.Name = "chkSG7"
-        Me.chkSG7.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG7.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF7
-        '
-        Me.chkSF7.Location = New System.Drawing.Point(182, 140)
-        Me.chkSF7.Name = "chkSF7"
-        Me.chkSF7.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF7.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF7
-        '
-        Me.chkPF7.Location = New System.Drawing.Point(206, 140)
-        Me.chkPF7.Name = "chkPF7"
-        Me.chkPF7.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF7.ForeColor = System.Drawing.Color.White
-        '
-        'chkC7
-        '
-        Me.chkC7.Location = New System.Drawing.Point(230, 140)
-        Me.chkC7.Name = "chkC7"
-        Me.chkC7.Size = New System.Drawing.Size(20, 20)
-        Me.chkC7.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut7
-        '
-        Me.txtSubOut7.Location = New System.Drawing.Point(258, 140)
-        Me.txtSubOut7.Name = "txtSubOut7"
-        Me.txtSubOut7.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer8
-        '
-        Me.labPlayer8.Location = New System.Drawing.Point(4, 162)
-        Me.labPlayer8.Name = "labPlayer8"
-        Me.labPlayer8.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer8.ForeColor = System.Drawing.Color.White
-        Me.labPlayer8.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG7, "chkPG7", Me.fraDepthChart, 134, 140, 20, 20)
+        LayControl(Me.chkSG7, "chkSG7", Me.fraDepthChart, 158, 140, 20, 20)
+        LayControl(Me.chkSF7, "chkSF7", Me.fraDepthChart, 182, 140, 20, 20)
+        LayControl(Me.chkPF7, "chkPF7", Me.fraDepthChart, 206, 140, 20, 20)
+        LayControl(Me.chkC7, "chkC7", Me.fraDepthChart, 230, 140, 20, 20)
+        LayControl(Me.txtSubOut7, "txtSubOut7", Me.fraDepthChart, 258, 140, 44, 20)
+        Me.txtSubOut7.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer8, "labPlayer8", Me.fraDepthChart, 4, 162, 128, 20)
         Me.labPlayer8.AllowDrop = True
-        '
-        'chkPG8
-        '
-        Me.chkPG8.Location = New System.Drawing.Point(134, 162)
-        Me.chkPG8.Name = "chkPG8"
-        Me.chkPG8.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG8.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG8
-        '
-        Me.chkSG8.Location = New System.Drawing.Point(158, 162)
-        Me.chkSG8.Name = "chkSG8"
-        Me.chkSG8.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG8.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF8
-        '
-        Me.chkSF8.Location = New System.Drawing.Point(182, 162)
-        Me.chkSF8.Name = "chkSF8"
-        Me.chkSF8.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF8.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF8
-        '
-        Me.chkPF8.Location = New System.Drawing.Point(206, 162)
-        Me.chkPF8.Name = "chkPF8"
-        Me.chkPF8.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF8.ForeColor = System.Drawing.Color.White
-        '
-        'chkC8
-        '
-        Me.chkC8.Location = New System.Drawing.Point(230, 162)
-        Me.chkC8.Name = "chkC8"
-        Me.chkC8.Size = New System.Drawing.Size(20, 20)
-        Me.chkC8.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut8
-        '
-        Me.txtSubOut8.Location = New System.Drawing.Point(258, 162)
-        Me.txtSubOut8.Name = "txtSubOut8"
-        Me.txtSubOut8.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer9
-        '
-        Me.labPlayer9.Location = New System.Drawing.Point(4, 184)
-        Me.labPlayer9.Name = "labPlayer9"
-        Me.labPlayer9.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer9.ForeColor = System.Drawing.Color.White
-        Me.labPlayer9.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG8, "chkPG8", Me.fraDepthChart, 134, 162, 20, 20)
+        LayControl(Me.chkSG8, "chkSG8", Me.fraDepthChart, 158, 162, 20, 20)
+        LayControl(Me.chkSF8, "chkSF8", Me.fraDepthChart, 182, 162, 20, 20)
+        LayControl(Me.chkPF8, "chkPF8", Me.fraDepthChart, 206, 162, 20, 20)
+        LayControl(Me.chkC8, "chkC8", Me.fraDepthChart, 230, 162, 20, 20)
+        LayControl(Me.txtSubOut8, "txtSubOut8", Me.fraDepthChart, 258, 162, 44, 20)
+        Me.txtSubOut8.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer9, "labPlayer9", Me.fraDepthChart, 4, 184, 128, 20)
         Me.labPlayer9.AllowDrop = True
-        '
-        'chkPG9
-        '
-        Me.chkPG9.Location = New System.Drawing.Point(134, 184)
-        Me.chkPG9.Name = "chkPG9"
-        Me.chkPG9.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG9.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG9
-        '
-        Me.chkSG9.Location = New System.Drawing.Point(158, 184)
-        Me.chkSG9.Name = "chkSG9"
-        Me.chkSG9.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG9.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF9
-        '
-        Me.chkSF9.Location = New System.Drawing.Point(182, 184)
-        Me.chkSF9.Name = "chkSF9"
-        Me.chkSF9.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF9.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF9
-        '
-        Me.chkPF9.Location = New System.Drawing.Point(206, 184)
-        Me.chkPF9.Name = "chkPF9"
-        Me.chkPF9.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF9.ForeColor = System.Drawing.Color.White
-        '
-        'chkC9
-        '
-        Me.chkC9.Location = New System.Drawing.Point(230, 184)
-        Me.chkC9.Name = "chkC9"
-        Me.chkC9.Size = New System.Drawing.Size(20, 20)
-        Me.chkC9.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut9
-        '
-        Me.txtSubOut9.Location = New System.Drawing.Point(258, 184)
-        Me.txtSubOut9.Name = "txtSubOut9"
-        Me.txtSubOut9.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer10
-        '
-        Me.labPlayer10.Location = New System.Drawing.Point(4, 206)
-        Me.labPlayer10.Name = "labPlayer10"
-        Me.labPlayer10.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer10.ForeColor = System.Drawing.Color.White
-        Me.labPlayer10.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG9, "chkPG9", Me.fraDepthChart, 134, 184, 20, 20)
+        LayControl(Me.chkSG9, "chkSG9", Me.fraDepthChart, 158, 184, 20, 20)
+        LayControl(Me.chkSF9, "chkSF9", Me.fraDepthChart, 182, 184, 20, 20)
+        LayControl(Me.chkPF9, "chkPF9", Me.fraDepthChart, 206, 184, 20, 20)
+        LayControl(Me.chkC9, "chkC9", Me.fraDepthChart, 230, 184, 20, 20)
+        LayControl(Me.txtSubOut9, "txtSubOut9", Me.fraDepthChart, 258, 184, 44, 20)
+        Me.txtSubOut9.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer10, "labPlayer10", Me.fraDepthChart, 4, 206, 128, 20)
         Me.labPlayer10.AllowDrop = True
-        '
-        'chkPG10
-        '
-        Me.chkPG10.Location = New System.Drawing.Point(134, 206)
-        Me.chkPG10.Name = "chkPG10"
-        Me.chkPG10.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG10.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG10
-        '
-        Me.chkSG10.Location = New System.Drawing.Point(158, 206)
-        Me.chkSG10.Name = "chkSG10"
-        Me.chkSG10.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG10.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF10
-        '
-        Me.chkSF10.Location = New System.Drawing.Point(182, 206)
-        Me.chkSF10.Name = "chkSF10"
-        Me.chkSF10.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF10.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF10
-        '
-        Me.chkPF10.Location = New System.Drawing.Point(206, 206)
-        Me.chkPF10.Name = "chkPF10"
-        Me.chkPF10.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF10.ForeColor = System.Drawing.Color.White
-        '
-        'chkC10
-        '
-        Me.chkC10.Location = New System.Drawing.Point(230, 206)
-        Me.chkC10.Name = "chkC10"
-        Me.chkC10.Size = New System.Drawing.Size(20, 20)
-        Me.chkC10.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut10
-        '
-        Me.txtSubOut10.Location = New System.Drawing.Point(258, 206)
-        Me.txtSubOut10.Name = "txtSubOut10"
-        Me.txtSubOut10.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer11
-        '
-        Me.labPlayer11.Location = New System.Drawing.Point(4, 228)
-        Me.labPlayer11.Name = "labPlayer11"
-        Me.labPlayer11.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer11.ForeColor = System.Drawing.Color.White
-        Me.labPlayer11.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG10, "chkPG10", Me.fraDepthChart, 134, 206, 20, 20)
+        LayControl(Me.chkSG10, "chkSG10", Me.fraDepthChart, 158, 206, 20, 20)
+        LayControl(Me.chkSF10, "chkSF10", Me.fraDepthChart, 182, 206, 20, 20)
+        LayControl(Me.chkPF10, "chkPF10", Me.fraDepthChart, 206, 206, 20, 20)
+        LayControl(Me.chkC10, "chkC10", Me.fraDepthChart, 230, 206, 20, 20)
+        LayControl(Me.txtSubOut10, "txtSubOut10", Me.fraDepthChart, 258, 206, 44, 20)
+        Me.txtSubOut10.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer11, "labPlayer11", Me.fraDepthChart, 4, 228, 128, 20)
         Me.labPlayer11.AllowDrop = True
-        '
-        'chkPG11
-        '
-        Me.chkPG11.Location = New System.Drawing.Point(134, 228)
-        Me.chkPG11.Name = "chkPG11"
-        Me.chkPG11.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG11.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG11
-        '
-        Me.chkSG11.Location = New System.Drawing.Point(158, 228)
-        Me.chkSG11.Name = "chkSG11"
-        Me.chkSG11.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG11.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF11
-        '
-        Me.chkSF11.Location = New System.Drawing.Point(182, 228)
-        Me.chkSF11.Name = "chkSF11"
-        Me.chkSF11.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF11.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF11
-        '
-        Me.chkPF11.Location = New System.Drawing.Point(206, 228)
-        Me.chkPF11.Name = "chkPF11"
-        Me.chkPF11.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF11.ForeColor = System.Drawing.Color.White
-        '
-        'chkC11
-        '
-        Me.chkC11.Location = New System.Drawing.Point(230, 228)
-        Me.chkC11.Name = "chkC11"
-        Me.chkC11.Size = New System.Drawing.Size(20, 20)
-        Me.chkC11.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut11
-        '
-        Me.txtSubOut11.Location = New System.Drawing.Point(258, 228)
-        Me.txtSubOut11.Name = "txtSubOut11"
-        Me.txtSubOut11.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer12
-        '
-        Me.labPlayer12.Location = New System.Drawing.Point(4, 250)
-        Me.labPlayer12.Name = "labPlayer12"
-        Me.labPlayer12.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer12.ForeColor = System.Drawing.Color.White
-        Me.labPlayer12.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG11, "chkPG11", Me.fraDepthChart, 134, 228, 20, 20)
+        LayControl(Me.chkSG11, "chkSG11", Me.fraDepthChart, 158, 228, 20, 20)
+        LayControl(Me.chkSF11, "chkSF11", Me.fraDepthChart, 182, 228, 20, 20)
+        LayControl(Me.chkPF11, "chkPF11", Me.fraDepthChart, 206, 228, 20, 20)
+        LayControl(Me.chkC11, "chkC11", Me.fraDepthChart, 230, 228, 20, 20)
+        LayControl(Me.txtSubOut11, "txtSubOut11", Me.fraDepthChart, 258, 228, 44, 20)
+        Me.txtSubOut11.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer12, "labPlayer12", Me.fraDepthChart, 4, 250, 128, 20)
         Me.labPlayer12.AllowDrop = True
-        '
-        'chkPG12
-        '
-        Me.chkPG12.Location = New System.Drawing.Point(134, 250)
-        Me.chkPG12.Name = "chkPG12"
-        Me.chkPG12.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG12.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG12
-        '
-        Me.chkSG12.Location = New System.Drawing.Point(158, 250)
-        Me.chkSG12.Name = "chkSG12"
-        Me.chkSG12.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG12.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF12
-        '
-        Me.chkSF12.Location = New System.Drawing.Point(182, 250)
-        Me.chkSF12.Name = "chkSF12"
-        Me.chkSF12.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF12.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF12
-        '
-        Me.chkPF12.Location = New System.Drawing.Point(206, 250)
-        Me.chkPF12.Name = "chkPF12"
-        Me.chkPF12.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF12.ForeColor = System.Drawing.Color.White
-        '
-        'chkC12
-        '
-        Me.chkC12.Location = New System.Drawing.Point(230, 250)
-        Me.chkC12.Name = "chkC12"
-        Me.chkC12.Size = New System.Drawing.Size(20, 20)
-        Me.chkC12.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut12
-        '
-        Me.txtSubOut12.Location = New System.Drawing.Point(258, 250)
-        Me.txtSubOut12.Name = "txtSubOut12"
-        Me.txtSubOut12.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer13
-        '
-        Me.labPlayer13.Location = New System.Drawing.Point(4, 272)
-        Me.labPlayer13.Name = "labPlayer13"
-        Me.labPlayer13.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer13.ForeColor = System.Drawing.Color.White
-        Me.labPlayer13.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG12, "chkPG12", Me.fraDepthChart, 134, 250, 20, 20)
+        LayControl(Me.chkSG12, "chkSG12", Me.fraDepthChart, 158, 250, 20, 20)
+        LayControl(Me.chkSF12, "chkSF12", Me.fraDepthChart, 182, 250, 20, 20)
+        LayControl(Me.chkPF12, "chkPF12", Me.fraDepthChart, 206, 250, 20, 20)
+        LayControl(Me.chkC12, "chkC12", Me.fraDepthChart, 230, 250, 20, 20)
+        LayControl(Me.txtSubOut12, "txtSubOut12", Me.fraDepthChart, 258, 250, 44, 20)
+        Me.txtSubOut12.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer13, "labPlayer13", Me.fraDepthChart, 4, 272, 128, 20)
         Me.labPlayer13.AllowDrop = True
-        '
-        'chkPG13
-        '
-        Me.chkPG13.Location = New System.Drawing.Point(134, 272)
-        Me.chkPG13.Name = "chkPG13"
-        Me.chkPG13.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG13.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG13
-        '
-        Me.chkSG13.Location = New System.Drawing.Point(158, 272)
-        Me.chkSG13.Name = "chkSG13"
-        Me.chkSG13.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG13.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF13
-        '
-        Me.chkSF13.Location = New System.Drawing.Point(182, 272)
-        Me.chkSF13.Name = "chkSF13"
-        Me.chkSF13.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF13.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF13
-        '
-        Me.chkPF13.Location = New System.Drawing.Point(206, 272)
-        Me.chkPF13.Name = "chkPF13"
-        Me.chkPF13.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF13.ForeColor = System.Drawing.Color.White
-        '
-        'chkC13
-        '
-        Me.chkC13.Location = New System.Drawing.Point(230, 272)
-        Me.chkC13.Name = "chkC13"
-        Me.chkC13.Size = New System.Drawing.Size(20, 20)
-        Me.chkC13.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut13
-        '
-        Me.txtSubOut13.Location = New System.Drawing.Point(258, 272)
-        Me.txtSubOut13.Name = "txtSubOut13"
-        Me.txtSubOut13.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer14
-        '
-        Me.labPlayer14.Location = New System.Drawing.Point(4, 294)
-        Me.labPlayer14.Name = "labPlayer14"
-        Me.labPlayer14.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer14.ForeColor = System.Drawing.Color.White
-        Me.labPlayer14.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG13, "chkPG13", Me.fraDepthChart, 134, 272, 20, 20)
+        LayControl(Me.chkSG13, "chkSG13", Me.fraDepthChart, 158, 272, 20, 20)
+        LayControl(Me.chkSF13, "chkSF13", Me.fraDepthChart, 182, 272, 20, 20)
+        LayControl(Me.chkPF13, "chkPF13", Me.fraDepthChart, 206, 272, 20, 20)
+        LayControl(Me.chkC13, "chkC13", Me.fraDepthChart, 230, 272, 20, 20)
+        LayControl(Me.txtSubOut13, "txtSubOut13", Me.fraDepthChart, 258, 272, 44, 20)
+        Me.txtSubOut13.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer14, "labPlayer14", Me.fraDepthChart, 4, 294, 128, 20)
         Me.labPlayer14.AllowDrop = True
-        '
-        'chkPG14
-        '
-        Me.chkPG14.Location = New System.Drawing.Point(134, 294)
-        Me.chkPG14.Name = "chkPG14"
-        Me.chkPG14.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG14.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG14
-        '
-        Me.chkSG14.Location = New System.Drawing.Point(158, 294)
-        Me.chkSG14.Name = "chkSG14"
-        Me.chkSG14.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG14.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF14
-        '
-        Me.chkSF14.Location = New System.Drawing.Point(182, 294)
-        Me.chkSF14.Name = "chkSF14"
-        Me.chkSF14.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF14.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF14
-        '
-        Me.chkPF14.Location = New System.Drawing.Point(206, 294)
-        Me.chkPF14.Name = "chkPF14"
-        Me.chkPF14.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF14.ForeColor = System.Drawing.Color.White
-        '
-        'chkC14
-        '
-        Me.chkC14.Location = New System.Drawing.Point(230, 294)
-        Me.chkC14.Name = "chkC14"
-        Me.chkC14.Size = New System.Drawing.Size(20, 20)
-        Me.chkC14.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut14
-        '
-        Me.txtSubOut14.Location = New System.Drawing.Point(258, 294)
-        Me.txtSubOut14.Name = "txtSubOut14"
-        Me.txtSubOut14.Size = New System.Drawing.Size(44, 20)
-        '
-        'labPlayer15
-        '
-        Me.labPlayer15.Location = New System.Drawing.Point(4, 316)
-        Me.labPlayer15.Name = "labPlayer15"
-        Me.labPlayer15.Size = New System.Drawing.Size(128, 20)
-        Me.labPlayer15.ForeColor = System.Drawing.Color.White
-        Me.labPlayer15.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.chkPG14, "chkPG14", Me.fraDepthChart, 134, 294, 20, 20)
+        LayControl(Me.chkSG14, "chkSG14", Me.fraDepthChart, 158, 294, 20, 20)
+        LayControl(Me.chkSF14, "chkSF14", Me.fraDepthChart, 182, 294, 20, 20)
+        LayControl(Me.chkPF14, "chkPF14", Me.fraDepthChart, 206, 294, 20, 20)
+        LayControl(Me.chkC14, "chkC14", Me.fraDepthChart, 230, 294, 20, 20)
+        LayControl(Me.txtSubOut14, "txtSubOut14", Me.fraDepthChart, 258, 294, 44, 20)
+        Me.txtSubOut14.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.labPlayer15, "labPlayer15", Me.fraDepthChart, 4, 316, 128, 20)
         Me.labPlayer15.AllowDrop = True
-        '
-        'chkPG15
-        '
-        Me.chkPG15.Location = New System.Drawing.Point(134, 316)
-        Me.chkPG15.Name = "chkPG15"
-        Me.chkPG15.Size = New System.Drawing.Size(20, 20)
-        Me.chkPG15.ForeColor = System.Drawing.Color.White
-        '
-        'chkSG15
-        '
-        Me.chkSG15.Location = New System.Drawing.Point(158, 316)
-        Me.chkSG15.Name = "chkSG15"
-        Me.chkSG15.Size = New System.Drawing.Size(20, 20)
-        Me.chkSG15.ForeColor = System.Drawing.Color.White
-        '
-        'chkSF15
-        '
-        Me.chkSF15.Location = New System.Drawing.Point(182, 316)
-        Me.chkSF15.Name = "chkSF15"
-        Me.chkSF15.Size = New System.Drawing.Size(20, 20)
-        Me.chkSF15.ForeColor = System.Drawing.Color.White
-        '
-        'chkPF15
-        '
-        Me.chkPF15.Location = New System.Drawing.Point(206, 316)
-        Me.chkPF15.Name = "chkPF15"
-        Me.chkPF15.Size = New System.Drawing.Size(20, 20)
-        Me.chkPF15.ForeColor = System.Drawing.Color.White
-        '
-        'chkC15
-        '
-        Me.chkC15.Location = New System.Drawing.Point(230, 316)
-        Me.chkC15.Name = "chkC15"
-        Me.chkC15.Size = New System.Drawing.Size(20, 20)
-        Me.chkC15.ForeColor = System.Drawing.Color.White
-        '
-        'txtSubOut15
-        '
-        Me.txtSubOut15.Location = New System.Drawing.Point(258, 316)
-        Me.txtSubOut15.Name = "txtSubOut15"
-        Me.txtSubOut15.Size = New System.Drawing.Size(44, 20)
-        '
-        'cmbSituation
-        '
-        Me.cmbSituation.Location = New System.Drawing.Point(4, 4)
-        Me.cmbSituation.Name = "cmbSituation"
-        Me.cmbSituation.Size = New System.Drawing.Size(140, 21)
+        LayControl(Me.chkPG15, "chkPG15", Me.fraDepthChart, 134, 316, 20, 20)
+        LayControl(Me.chkSG15, "chkSG15", Me.fraDepthChart, 158, 316, 20, 20)
+        LayControl(Me.chkSF15, "chkSF15", Me.fraDepthChart, 182, 316, 20, 20)
+        LayControl(Me.chkPF15, "chkPF15", Me.fraDepthChart, 206, 316, 20, 20)
+        LayControl(Me.chkC15, "chkC15", Me.fraDepthChart, 230, 316, 20, 20)
+        LayControl(Me.txtSubOut15, "txtSubOut15", Me.fraDepthChart, 258, 316, 44, 20)
+        Me.txtSubOut15.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.cmbSituation, "cmbSituation", Me.fraSubMatrix, 4, 4, 140, 21)
+        Me.cmbSituation.ForeColor = System.Drawing.Color.Black
         Me.cmbSituation.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        '
-        'labMatrixPlayer
-        '
-        Me.labMatrixPlayer.Location = New System.Drawing.Point(150, 6)
-        Me.labMatrixPlayer.Name = "labMatrixPlayer"
-        Me.labMatrixPlayer.Size = New System.Drawing.Size(155, 20)
-        Me.labMatrixPlayer.ForeColor = System.Drawing.Color.White
-        Me.labMatrixPlayer.BackColor = System.Drawing.Color.Transparent
-        '
-        'labPGNum1
-        '
-        Me.labPGNum1.Location = New System.Drawing.Point(4, 32)
-        Me.labPGNum1.Name = "labPGNum1"
-        Me.labPGNum1.Size = New System.Drawing.Size(58, 16)
-        Me.labPGNum1.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labMatrixPlayer, "labMatrixPlayer", Me.fraSubMatrix, 150, 6, 155, 20)
+        LayControl(Me.labPGNum1, "labPGNum1", Me.fraSubMatrix, 4, 32, 58, 16)
         Me.labPGNum1.AllowDrop = True
         Me.labPGNum1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPGNum1.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPGName1
-        '
-        Me.labPGName1.Location = New System.Drawing.Point(4, 49)
-        Me.labPGName1.Name = "labPGName1"
-        Me.labPGName1.Size = New System.Drawing.Size(58, 16)
-        Me.labPGName1.ForeColor = System.Drawing.Color.White
-        Me.labPGName1.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPGName1, "labPGName1", Me.fraSubMatrix, 4, 49, 58, 16)
         Me.labPGName1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSGNum1
-        '
-        Me.labSGNum1.Location = New System.Drawing.Point(64, 32)
-        Me.labSGNum1.Name = "labSGNum1"
-        Me.labSGNum1.Size = New System.Drawing.Size(58, 16)
-        Me.labSGNum1.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSGNum1, "labSGNum1", Me.fraSubMatrix, 64, 32, 58, 16)
         Me.labSGNum1.AllowDrop = True
         Me.labSGNum1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSGNum1.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSGName1
-        '
-        Me.labSGName1.Location = New System.Drawing.Point(64, 49)
-        Me.labSGName1.Name = "labSGName1"
-        Me.labSGName1.Size = New System.Drawing.Size(58, 16)
-        Me.labSGName1.ForeColor = System.Drawing.Color.White
-        Me.labSGName1.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSGName1, "labSGName1", Me.fraSubMatrix, 64, 49, 58, 16)
         Me.labSGName1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSFNum1
-        '
-        Me.labSFNum1.Location = New System.Drawing.Point(124, 32)
-        Me.labSFNum1.Name = "labSFNum1"
-        Me.labSFNum1.Size = New System.Drawing.Size(58, 16)
-        Me.labSFNum1.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSFNum1, "labSFNum1", Me.fraSubMatrix, 124, 32, 58, 16)
         Me.labSFNum1.AllowDrop = True
         Me.labSFNum1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSFNum1.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSFName1
-        '
-        Me.labSFName1.Location = New System.Drawing.Point(124, 49)
-        Me.labSFName1.Name = "labSFName1"
-        Me.labSFName1.Size = New System.Drawing.Size(58, 16)
-        Me.labSFName1.ForeColor = System.Drawing.Color.White
-        Me.labSFName1.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSFName1, "labSFName1", Me.fraSubMatrix, 124, 49, 58, 16)
         Me.labSFName1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPFNum1
-        '
-        Me.labPFNum1.Location = New System.Drawing.Point(184, 32)
-        Me.labPFNum1.Name = "labPFNum1"
-        Me.labPFNum1.Size = New System.Drawing.Size(58, 16)
-        Me.labPFNum1.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPFNum1, "labPFNum1", Me.fraSubMatrix, 184, 32, 58, 16)
         Me.labPFNum1.AllowDrop = True
         Me.labPFNum1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPFNum1.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPFName1
-        '
-        Me.labPFName1.Location = New System.Drawing.Point(184, 49)
-        Me.labPFName1.Name = "labPFName1"
-        Me.labPFName1.Size = New System.Drawing.Size(58, 16)
-        Me.labPFName1.ForeColor = System.Drawing.Color.White
-        Me.labPFName1.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPFName1, "labPFName1", Me.fraSubMatrix, 184, 49, 58, 16)
         Me.labPFName1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labCNum1
-        '
-        Me.labCNum1.Location = New System.Drawing.Point(244, 32)
-        Me.labCNum1.Name = "labCNum1"
-        Me.labCNum1.Size = New System.Drawing.Size(58, 16)
-        Me.labCNum1.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labCNum1, "labCNum1", Me.fraSubMatrix, 244, 32, 58, 16)
         Me.labCNum1.AllowDrop = True
         Me.labCNum1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labCNum1.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labCName1
-        '
-        Me.labCName1.Location = New System.Drawing.Point(244, 49)
-        Me.labCName1.Name = "labCName1"
-        Me.labCName1.Size = New System.Drawing.Size(58, 16)
-        Me.labCName1.ForeColor = System.Drawing.Color.White
-        Me.labCName1.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labCName1, "labCName1", Me.fraSubMatrix, 244, 49, 58, 16)
         Me.labCName1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPGNum2
-        '
-        Me.labPGNum2.Location = New System.Drawing.Point(4, 72)
-        Me.labPGNum2.Name = "labPGNum2"
-        Me.labPGNum2.Size = New System.Drawing.Size(58, 16)
-        Me.labPGNum2.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPGNum2, "labPGNum2", Me.fraSubMatrix, 4, 72, 58, 16)
         Me.labPGNum2.AllowDrop = True
         Me.labPGNum2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPGNum2.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPGName2
-        '
-        Me.labPGName2.Location = New System.Drawing.Point(4, 89)
-        Me.labPGName2.Name = "labPGName2"
-        Me.labPGName2.Size = New System.Drawing.Size(58, 16)
-        Me.labPGName2.ForeColor = System.Drawing.Color.White
-        Me.labPGName2.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPGName2, "labPGName2", Me.fraSubMatrix, 4, 89, 58, 16)
         Me.labPGName2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSGNum2
-        '
-        Me.labSGNum2.Location = New System.Drawing.Point(64, 72)
-        Me.labSGNum2.Name = "labSGNum2"
-        Me.labSGNum2.Size = New System.Drawing.Size(58, 16)
-        Me.labSGNum2.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSGNum2, "labSGNum2", Me.fraSubMatrix, 64, 72, 58, 16)
         Me.labSGNum2.AllowDrop = True
         Me.labSGNum2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSGNum2.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSGName2
-        '
-        Me.labSGName2.Location = New System.Drawing.Point(64, 89)
-        Me.labSGName2.Name = "labSGName2"
-        Me.labSGName2.Size = New System.Drawing.Size(58, 16)
-        Me.labSGName2.ForeColor = System.Drawing.Color.White
-        Me.labSGName2.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSGName2, "labSGName2", Me.fraSubMatrix, 64, 89, 58, 16)
         Me.labSGName2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSFNum2
-        '
-        Me.labSFNum2.Location = New System.Drawing.Point(124, 72)
-        Me.labSFNum2.Name = "labSFNum2"
-        Me.labSFNum2.Size = New System.Drawing.Size(58, 16)
-        Me.labSFNum2.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSFNum2, "labSFNum2", Me.fraSubMatrix, 124, 72, 58, 16)
         Me.labSFNum2.AllowDrop = True
         Me.labSFNum2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSFNum2.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSFName2
-        '
-        Me.labSFName2.Location = New System.Drawing.Point(124, 89)
-        Me.labSFName2.Name = "labSFName2"
-        Me.labSFName2.Size = New System.Drawing.Size(58, 16)
-        Me.labSFName2.ForeColor = System.Drawing.Color.White
-        Me.labSFName2.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSFName2, "labSFName2", Me.fraSubMatrix, 124, 89, 58, 16)
         Me.labSFName2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPFNum2
-        '
-        Me.labPFNum2.Location = New System.Drawing.Point(184, 72)
-        Me.labPFNum2.Name = "labPFNum2"
-        Me.labPFNum2.Size = New System.Drawing.Size(58, 16)
-        Me.labPFNum2.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPFNum2, "labPFNum2", Me.fraSubMatrix, 184, 72, 58, 16)
         Me.labPFNum2.AllowDrop = True
         Me.labPFNum2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPFNum2.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPFName2
-        '
-        Me.labPFName2.Location = New System.Drawing.Point(184, 89)
-        Me.labPFName2.Name = "labPFName2"
-        Me.labPFName2.Size = New System.Drawing.Size(58, 16)
-        Me.labPFName2.ForeColor = System.Drawing.Color.White
-        Me.labPFName2.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPFName2, "labPFName2", Me.fraSubMatrix, 184, 89, 58, 16)
         Me.labPFName2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labCNum2
-        '
-        Me.labCNum2.Location = New System.Drawing.Point(244, 72)
-        Me.labCNum2.Name = "labCNum2"
-        Me.labCNum2.Size = New System.Drawing.Size(58, 16)
-        Me.labCNum2.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labCNum2, "labCNum2", Me.fraSubMatrix, 244, 72, 58, 16)
         Me.labCNum2.AllowDrop = True
         Me.labCNum2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labCNum2.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labCName2
-        '
-        Me.labCName2.Location = New System.Drawing.Point(244, 89)
-        Me.labCName2.Name = "labCName2"
-        Me.labCName2.Size = New System.Drawing.Size(58, 16)
-        Me.labCName2.ForeColor = System.Drawing.Color.White
-        Me.labCName2.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labCName2, "labCName2", Me.fraSubMatrix, 244, 89, 58, 16)
         Me.labCName2.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPGNum3
-        '
-        Me.labPGNum3.Location = New System.Drawing.Point(4, 112)
-        Me.labPGNum3.Name = "labPGNum3"
-        Me.labPGNum3.Size = New System.Drawing.Size(58, 16)
-        Me.labPGNum3.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPGNum3, "labPGNum3", Me.fraSubMatrix, 4, 112, 58, 16)
         Me.labPGNum3.AllowDrop = True
         Me.labPGNum3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPGNum3.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPGName3
-        '
-        Me.labPGName3.Location = New System.Drawing.Point(4, 129)
-        Me.labPGName3.Name = "labPGName3"
-        Me.labPGName3.Size = New System.Drawing.Size(58, 16)
-        Me.labPGName3.ForeColor = System.Drawing.Color.White
-        Me.labPGName3.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPGName3, "labPGName3", Me.fraSubMatrix, 4, 129, 58, 16)
         Me.labPGName3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSGNum3
-        '
-        Me.labSGNum3.Location = New System.Drawing.Point(64, 112)
-        Me.labSGNum3.Name = "labSGNum3"
-        Me.labSGNum3.Size = New System.Drawing.Size(58, 16)
-        Me.labSGNum3.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSGNum3, "labSGNum3", Me.fraSubMatrix, 64, 112, 58, 16)
         Me.labSGNum3.AllowDrop = True
         Me.labSGNum3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSGNum3.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSGName3
-        '
-        Me.labSGName3.Location = New System.Drawing.Point(64, 129)
-        Me.labSGName3.Name = "labSGName3"
-        Me.labSGName3.Size = New System.Drawing.Size(58, 16)
-        Me.labSGName3.ForeColor = System.Drawing.Color.White
-        Me.labSGName3.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSGName3, "labSGName3", Me.fraSubMatrix, 64, 129, 58, 16)
         Me.labSGName3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSFNum3
-        '
-        Me.labSFNum3.Location = New System.Drawing.Point(124, 112)
-        Me.labSFNum3.Name = "labSFNum3"
-        Me.labSFNum3.Size = New System.Drawing.Size(58, 16)
-        Me.labSFNum3.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSFNum3, "labSFNum3", Me.fraSubMatrix, 124, 112, 58, 16)
         Me.labSFNum3.AllowDrop = True
         Me.labSFNum3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSFNum3.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSFName3
-        '
-        Me.labSFName3.Location = New System.Drawing.Point(124, 129)
-        Me.labSFName3.Name = "labSFName3"
-        Me.labSFName3.Size = New System.Drawing.Size(58, 16)
-        Me.labSFName3.ForeColor = System.Drawing.Color.White
-        Me.labSFName3.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSFName3, "labSFName3", Me.fraSubMatrix, 124, 129, 58, 16)
         Me.labSFName3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPFNum3
-        '
-        Me.labPFNum3.Location = New System.Drawing.Point(184, 112)
-        Me.labPFNum3.Name = "labPFNum3"
-        Me.labPFNum3.Size = New System.Drawing.Size(58, 16)
-        Me.labPFNum3.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPFNum3, "labPFNum3", Me.fraSubMatrix, 184, 112, 58, 16)
         Me.labPFNum3.AllowDrop = True
         Me.labPFNum3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPFNum3.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPFName3
-        '
-        Me.labPFName3.Location = New System.Drawing.Point(184, 129)
-        Me.labPFName3.Name = "labPFName3"
-        Me.labPFName3.Size = New System.Drawing.Size(58, 16)
-        Me.labPFName3.ForeColor = System.Drawing.Color.White
-        Me.labPFName3.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPFName3, "labPFName3", Me.fraSubMatrix, 184, 129, 58, 16)
         Me.labPFName3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labCNum3
-        '
-        Me.labCNum3.Location = New System.Drawing.Point(244, 112)
-        Me.labCNum3.Name = "labCNum3"
-        Me.labCNum3.Size = New System.Drawing.Size(58, 16)
-        Me.labCNum3.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labCNum3, "labCNum3", Me.fraSubMatrix, 244, 112, 58, 16)
         Me.labCNum3.AllowDrop = True
         Me.labCNum3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labCNum3.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labCName3
-        '
-        Me.labCName3.Location = New System.Drawing.Point(244, 129)
-        Me.labCName3.Name = "labCName3"
-        Me.labCName3.Size = New System.Drawing.Size(58, 16)
-        Me.labCName3.ForeColor = System.Drawing.Color.White
-        Me.labCName3.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labCName3, "labCName3", Me.fraSubMatrix, 244, 129, 58, 16)
         Me.labCName3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPGNum4
-        '
-        Me.labPGNum4.Location = New System.Drawing.Point(4, 152)
-        Me.labPGNum4.Name = "labPGNum4"
-        Me.labPGNum4.Size = New System.Drawing.Size(58, 16)
-        Me.labPGNum4.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPGNum4, "labPGNum4", Me.fraSubMatrix, 4, 152, 58, 16)
         Me.labPGNum4.AllowDrop = True
         Me.labPGNum4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPGNum4.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPGName4
-        '
-        Me.labPGName4.Location = New System.Drawing.Point(4, 169)
-        Me.labPGName4.Name = "labPGName4"
-        Me.labPGName4.Size = New System.Drawing.Size(58, 16)
-        Me.labPGName4.ForeColor = System.Drawing.Color.White
-        Me.labPGName4.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPGName4, "labPGName4", Me.fraSubMatrix, 4, 169, 58, 16)
         Me.labPGName4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSGNum4
-        '
-        Me.labSGNum4.Location = New System.Drawing.Point(64, 152)
-        Me.labSGNum4.Name = "labSGNum4"
-        Me.labSGNum4.Size = New System.Drawing.Size(58, 16)
-        Me.labSGNum4.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSGNum4, "labSGNum4", Me.fraSubMatrix, 64, 152, 58, 16)
         Me.labSGNum4.AllowDrop = True
         Me.labSGNum4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSGNum4.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSGName4
-        '
-        Me.labSGName4.Location = New System.Drawing.Point(64, 169)
-        Me.labSGName4.Name = "labSGName4"
-        Me.labSGName4.Size = New System.Drawing.Size(58, 16)
-        Me.labSGName4.ForeColor = System.Drawing.Color.White
-        Me.labSGName4.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSGName4, "labSGName4", Me.fraSubMatrix, 64, 169, 58, 16)
         Me.labSGName4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSFNum4
-        '
-        Me.labSFNum4.Location = New System.Drawing.Point(124, 152)
-        Me.labSFNum4.Name = "labSFNum4"
-        Me.labSFNum4.Size = New System.Drawing.Size(58, 16)
-        Me.labSFNum4.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSFNum4, "labSFNum4", Me.fraSubMatrix, 124, 152, 58, 16)
         Me.labSFNum4.AllowDrop = True
         Me.labSFNum4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSFNum4.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSFName4
-        '
-        Me.labSFName4.Location = New System.Drawing.Point(124, 169)
-        Me.labSFName4.Name = "labSFName4"
-        Me.labSFName4.Size = New System.Drawing.Size(58, 16)
-        Me.labSFName4.ForeColor = System.Drawing.Color.White
-        Me.labSFName4.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSFName4, "labSFName4", Me.fraSubMatrix, 124, 169, 58, 16)
         Me.labSFName4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPFNum4
-        '
-        Me.labPFNum4.Location = New System.Drawing.Point(184, 152)
-        Me.labPFNum4.Name = "labPFNum4"
-        Me.labPFNum4.Size = New System.Drawing.Size(58, 16)
-        Me.labPFNum4.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPFNum4, "labPFNum4", Me.fraSubMatrix, 184, 152, 58, 16)
         Me.labPFNum4.AllowDrop = True
         Me.labPFNum4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPFNum4.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPFName4
-        '
-        Me.labPFName4.Location = New System.Drawing.Point(184, 169)
-        Me.labPFName4.Name = "labPFName4"
-        Me.labPFName4.Size = New System.Drawing.Size(58, 16)
-        Me.labPFName4.ForeColor = System.Drawing.Color.White
-        Me.labPFName4.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPFName4, "labPFName4", Me.fraSubMatrix, 184, 169, 58, 16)
         Me.labPFName4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labCNum4
-        '
-        Me.labCNum4.Location = New System.Drawing.Point(244, 152)
-        Me.labCNum4.Name = "labCNum4"
-        Me.labCNum4.Size = New System.Drawing.Size(58, 16)
-        Me.labCNum4.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labCNum4, "labCNum4", Me.fraSubMatrix, 244, 152, 58, 16)
         Me.labCNum4.AllowDrop = True
         Me.labCNum4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labCNum4.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labCName4
-        '
-        Me.labCName4.Location = New System.Drawing.Point(244, 169)
-        Me.labCName4.Name = "labCName4"
-        Me.labCName4.Size = New System.Drawing.Size(58, 16)
-        Me.labCName4.ForeColor = System.Drawing.Color.White
-        Me.labCName4.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labCName4, "labCName4", Me.fraSubMatrix, 244, 169, 58, 16)
         Me.labCName4.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPGNum5
-        '
-        Me.labPGNum5.Location = New System.Drawing.Point(4, 192)
-        Me.labPGNum5.Name = "labPGNum5"
-        Me.labPGNum5.Size = New System.Drawing.Size(58, 16)
-        Me.labPGNum5.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPGNum5, "labPGNum5", Me.fraSubMatrix, 4, 192, 58, 16)
         Me.labPGNum5.AllowDrop = True
         Me.labPGNum5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPGNum5.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPGName5
-        '
-        Me.labPGName5.Location = New System.Drawing.Point(4, 209)
-        Me.labPGName5.Name = "labPGName5"
-        Me.labPGName5.Size = New System.Drawing.Size(58, 16)
-        Me.labPGName5.ForeColor = System.Drawing.Color.White
-        Me.labPGName5.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPGName5, "labPGName5", Me.fraSubMatrix, 4, 209, 58, 16)
         Me.labPGName5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSGNum5
-        '
-        Me.labSGNum5.Location = New System.Drawing.Point(64, 192)
-        Me.labSGNum5.Name = "labSGNum5"
-        Me.labSGNum5.Size = New System.Drawing.Size(58, 16)
-        Me.labSGNum5.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSGNum5, "labSGNum5", Me.fraSubMatrix, 64, 192, 58, 16)
         Me.labSGNum5.AllowDrop = True
         Me.labSGNum5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSGNum5.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSGName5
-        '
-        Me.labSGName5.Location = New System.Drawing.Point(64, 209)
-        Me.labSGName5.Name = "labSGName5"
-        Me.labSGName5.Size = New System.Drawing.Size(58, 16)
-        Me.labSGName5.ForeColor = System.Drawing.Color.White
-        Me.labSGName5.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSGName5, "labSGName5", Me.fraSubMatrix, 64, 209, 58, 16)
         Me.labSGName5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSFNum5
-        '
-        Me.labSFNum5.Location = New System.Drawing.Point(124, 192)
-        Me.labSFNum5.Name = "labSFNum5"
-        Me.labSFNum5.Size = New System.Drawing.Size(58, 16)
-        Me.labSFNum5.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSFNum5, "labSFNum5", Me.fraSubMatrix, 124, 192, 58, 16)
         Me.labSFNum5.AllowDrop = True
         Me.labSFNum5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSFNum5.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSFName5
-        '
-        Me.labSFName5.Location = New System.Drawing.Point(124, 209)
-        Me.labSFName5.Name = "labSFName5"
-        Me.labSFName5.Size = New System.Drawing.Size(58, 16)
-        Me.labSFName5.ForeColor = System.Drawing.Color.White
-        Me.labSFName5.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSFName5, "labSFName5", Me.fraSubMatrix, 124, 209, 58, 16)
         Me.labSFName5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPFNum5
-        '
-        Me.labPFNum5.Location = New System.Drawing.Point(184, 192)
-        Me.labPFNum5.Name = "labPFNum5"
-        Me.labPFNum5.Size = New System.Drawing.Size(58, 16)
-        Me.labPFNum5.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPFNum5, "labPFNum5", Me.fraSubMatrix, 184, 192, 58, 16)
         Me.labPFNum5.AllowDrop = True
         Me.labPFNum5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPFNum5.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPFName5
-        '
-        Me.labPFName5.Location = New System.Drawing.Point(184, 209)
-        Me.labPFName5.Name = "labPFName5"
-        Me.labPFName5.Size = New System.Drawing.Size(58, 16)
-        Me.labPFName5.ForeColor = System.Drawing.Color.White
-        Me.labPFName5.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPFName5, "labPFName5", Me.fraSubMatrix, 184, 209, 58, 16)
         Me.labPFName5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labCNum5
-        '
-        Me.labCNum5.Location = New System.Drawing.Point(244, 192)
-        Me.labCNum5.Name = "labCNum5"
-        Me.labCNum5.Size = New System.Drawing.Size(58, 16)
-        Me.labCNum5.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labCNum5, "labCNum5", Me.fraSubMatrix, 244, 192, 58, 16)
         Me.labCNum5.AllowDrop = True
         Me.labCNum5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labCNum5.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labCName5
-        '
-        Me.labCName5.Location = New System.Drawing.Point(244, 209)
-        Me.labCName5.Name = "labCName5"
-        Me.labCName5.Size = New System.Drawing.Size(58, 16)
-        Me.labCName5.ForeColor = System.Drawing.Color.White
-        Me.labCName5.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labCName5, "labCName5", Me.fraSubMatrix, 244, 209, 58, 16)
         Me.labCName5.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPGNum6
-        '
-        Me.labPGNum6.Location = New System.Drawing.Point(4, 232)
-        Me.labPGNum6.Name = "labPGNum6"
-        Me.labPGNum6.Size = New System.Drawing.Size(58, 16)
-        Me.labPGNum6.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPGNum6, "labPGNum6", Me.fraSubMatrix, 4, 232, 58, 16)
         Me.labPGNum6.AllowDrop = True
         Me.labPGNum6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPGNum6.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPGName6
-        '
-        Me.labPGName6.Location = New System.Drawing.Point(4, 249)
-        Me.labPGName6.Name = "labPGName6"
-        Me.labPGName6.Size = New System.Drawing.Size(58, 16)
-        Me.labPGName6.ForeColor = System.Drawing.Color.White
-        Me.labPGName6.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPGName6, "labPGName6", Me.fraSubMatrix, 4, 249, 58, 16)
         Me.labPGName6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSGNum6
-        '
-        Me.labSGNum6.Location = New System.Drawing.Point(64, 232)
-        Me.labSGNum6.Name = "labSGNum6"
-        Me.labSGNum6.Size = New System.Drawing.Size(58, 16)
-        Me.labSGNum6.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSGNum6, "labSGNum6", Me.fraSubMatrix, 64, 232, 58, 16)
         Me.labSGNum6.AllowDrop = True
         Me.labSGNum6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSGNum6.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSGName6
-        '
-        Me.labSGName6.Location = New System.Drawing.Point(64, 249)
-        Me.labSGName6.Name = "labSGName6"
-        Me.labSGName6.Size = New System.Drawing.Size(58, 16)
-        Me.labSGName6.ForeColor = System.Drawing.Color.White
-        Me.labSGName6.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSGName6, "labSGName6", Me.fraSubMatrix, 64, 249, 58, 16)
         Me.labSGName6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labSFNum6
-        '
-        Me.labSFNum6.Location = New System.Drawing.Point(124, 232)
-        Me.labSFNum6.Name = "labSFNum6"
-        Me.labSFNum6.Size = New System.Drawing.Size(58, 16)
-        Me.labSFNum6.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labSFNum6, "labSFNum6", Me.fraSubMatrix, 124, 232, 58, 16)
         Me.labSFNum6.AllowDrop = True
         Me.labSFNum6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labSFNum6.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labSFName6
-        '
-        Me.labSFName6.Location = New System.Drawing.Point(124, 249)
-        Me.labSFName6.Name = "labSFName6"
-        Me.labSFName6.Size = New System.Drawing.Size(58, 16)
-        Me.labSFName6.ForeColor = System.Drawing.Color.White
-        Me.labSFName6.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labSFName6, "labSFName6", Me.fraSubMatrix, 124, 249, 58, 16)
         Me.labSFName6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labPFNum6
-        '
-        Me.labPFNum6.Location = New System.Drawing.Point(184, 232)
-        Me.labPFNum6.Name = "labPFNum6"
-        Me.labPFNum6.Size = New System.Drawing.Size(58, 16)
-        Me.labPFNum6.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labPFNum6, "labPFNum6", Me.fraSubMatrix, 184, 232, 58, 16)
         Me.labPFNum6.AllowDrop = True
         Me.labPFNum6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labPFNum6.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labPFName6
-        '
-        Me.labPFName6.Location = New System.Drawing.Point(184, 249)
-        Me.labPFName6.Name = "labPFName6"
-        Me.labPFName6.Size = New System.Drawing.Size(58, 16)
-        Me.labPFName6.ForeColor = System.Drawing.Color.White
-        Me.labPFName6.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labPFName6, "labPFName6", Me.fraSubMatrix, 184, 249, 58, 16)
         Me.labPFName6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'labCNum6
-        '
-        Me.labCNum6.Location = New System.Drawing.Point(244, 232)
-        Me.labCNum6.Name = "labCNum6"
-        Me.labCNum6.Size = New System.Drawing.Size(58, 16)
-        Me.labCNum6.ForeColor = System.Drawing.Color.White
+        LayControl(Me.labCNum6, "labCNum6", Me.fraSubMatrix, 244, 232, 58, 16)
         Me.labCNum6.AllowDrop = True
         Me.labCNum6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.labCNum6.BackColor = System.Drawing.Color.FromArgb(70, 70, 70)
-        '
-        'labCName6
-        '
-        Me.labCName6.Location = New System.Drawing.Point(244, 249)
-        Me.labCName6.Name = "labCName6"
-        Me.labCName6.Size = New System.Drawing.Size(58, 16)
-        Me.labCName6.ForeColor = System.Drawing.Color.White
-        Me.labCName6.BackColor = System.Drawing.Color.Transparent
+        LayControl(Me.labCName6, "labCName6", Me.fraSubMatrix, 244, 249, 58, 16)
         Me.labCName6.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-        '
-        'butAISuggest
-        '
-        Me.butAISuggest.Location = New System.Drawing.Point(4, 320)
-        Me.butAISuggest.Name = "butAISuggest"
-        Me.butAISuggest.Size = New System.Drawing.Size(95, 28)
-        Me.butAISuggest.UseVisualStyleBackColor = False
-        Me.butAISuggest.BackColor = System.Drawing.Color.Silver
-        Me.butAISuggest.Text = "AI Suggest"
-        '
-        'butLock
-        '
-        Me.butLock.Location = New System.Drawing.Point(105, 320)
-        Me.butLock.Name = "butLock"
-        Me.butLock.Size = New System.Drawing.Size(95, 28)
-        Me.butLock.UseVisualStyleBackColor = False
-        Me.butLock.BackColor = System.Drawing.Color.Silver
-        Me.butLock.Text = "Lock"
-        '
-        'butRestore
-        '
-        Me.butRestore.Location = New System.Drawing.Point(206, 320)
-        Me.butRestore.Name = "butRestore"
-        Me.butRestore.Size = New System.Drawing.Size(95, 28)
-        Me.butRestore.UseVisualStyleBackColor = False
-        Me.butRestore.BackColor = System.Drawing.Color.Silver
-        Me.butRestore.Text = "Restore"
-        '
-        'cmbPlayer
-        '
-        Me.cmbPlayer.Location = New System.Drawing.Point(10, 10)
-        Me.cmbPlayer.Name = "cmbPlayer"
-        Me.cmbPlayer.Size = New System.Drawing.Size(200, 21)
+        LayControl(Me.butAISuggest, "butAISuggest", Me.fraSubMatrix, 4, 320, 95, 28, "AI Suggest")
+        Me.butAISuggest.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butLock, "butLock", Me.fraSubMatrix, 105, 320, 95, 28, "Lock")
+        Me.butLock.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butRestore, "butRestore", Me.fraSubMatrix, 206, 320, 95, 28, "Restore")
+        Me.butRestore.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.cmbPlayer, "cmbPlayer", Me.fraStrategies, 10, 10, 200, 21)
+        Me.cmbPlayer.ForeColor = System.Drawing.Color.Black
         Me.cmbPlayer.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        '
-        'chkUseCoach
-        '
-        Me.chkUseCoach.Location = New System.Drawing.Point(220, 10)
-        Me.chkUseCoach.Name = "chkUseCoach"
-        Me.chkUseCoach.Size = New System.Drawing.Size(160, 20)
-        Me.chkUseCoach.ForeColor = System.Drawing.Color.White
-        Me.chkUseCoach.Text = "Use Coach Settings"
-        '
-        'cmbInstruction
-        '
-        Me.cmbInstruction.Location = New System.Drawing.Point(10, 40)
-        Me.cmbInstruction.Name = "cmbInstruction"
-        Me.cmbInstruction.Size = New System.Drawing.Size(200, 21)
+        LayControl(Me.chkUseCoach, "chkUseCoach", Me.fraStrategies, 220, 10, 160, 20, "Use Coach Settings")
+        LayControl(Me.cmbInstruction, "cmbInstruction", Me.fraStrategies, 10, 40, 200, 21)
+        Me.cmbInstruction.ForeColor = System.Drawing.Color.Black
         Me.cmbInstruction.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbInstruction.Items.AddRange(New Object() {"Shoot More Threes", "Shoot More Jumpers", "Post Up More", "Drive More", "Shoot More", "Pass More"})
-        '
-        'cmbExpense
-        '
-        Me.cmbExpense.Location = New System.Drawing.Point(220, 40)
-        Me.cmbExpense.Name = "cmbExpense"
-        Me.cmbExpense.Size = New System.Drawing.Size(160, 21)
+        LayControl(Me.cmbExpense, "cmbExpense", Me.fraStrategies, 220, 40, 160, 21)
+        Me.cmbExpense.ForeColor = System.Drawing.Color.Black
         Me.cmbExpense.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        '
-        'cmbLength
-        '
-        Me.cmbLength.Location = New System.Drawing.Point(10, 70)
-        Me.cmbLength.Name = "cmbLength"
-        Me.cmbLength.Size = New System.Drawing.Size(200, 21)
+        LayControl(Me.cmbLength, "cmbLength", Me.fraStrategies, 10, 70, 200, 21)
+        Me.cmbLength.ForeColor = System.Drawing.Color.Black
         Me.cmbLength.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbLength.Items.AddRange(New Object() {"1 Week", "2 Weeks", "3 Weeks"})
-        '
-        'butDoInstruction
-        '
-        Me.butDoInstruction.Location = New System.Drawing.Point(220, 68)
-        Me.butDoInstruction.Name = "butDoInstruction"
-        Me.butDoInstruction.Size = New System.Drawing.Size(160, 25)
-        Me.butDoInstruction.UseVisualStyleBackColor = False
-        Me.butDoInstruction.BackColor = System.Drawing.Color.Silver
-        Me.butDoInstruction.Text = "Give Instruction"
-        '
-        'labCurrentInstruction0
-        '
-        Me.labCurrentInstruction0.Location = New System.Drawing.Point(10, 110)
-        Me.labCurrentInstruction0.Name = "labCurrentInstruction0"
-        Me.labCurrentInstruction0.Size = New System.Drawing.Size(370, 20)
-        Me.labCurrentInstruction0.ForeColor = System.Drawing.Color.White
-        Me.labCurrentInstruction0.BackColor = System.Drawing.Color.Transparent
-        '
-        'labCurrentInstruction1
-        '
-        Me.labCurrentInstruction1.Location = New System.Drawing.Point(10, 134)
-        Me.labCurrentInstruction1.Name = "labCurrentInstruction1"
-        Me.labCurrentInstruction1.Size = New System.Drawing.Size(370, 20)
-        Me.labCurrentInstruction1.ForeColor = System.Drawing.Color.White
-        Me.labCurrentInstruction1.BackColor = System.Drawing.Color.Transparent
-        '
-        'labCurrentInstruction2
-        '
-        Me.labCurrentInstruction2.Location = New System.Drawing.Point(10, 158)
-        Me.labCurrentInstruction2.Name = "labCurrentInstruction2"
-        Me.labCurrentInstruction2.Size = New System.Drawing.Size(370, 20)
-        Me.labCurrentInstruction2.ForeColor = System.Drawing.Color.White
-        Me.labCurrentInstruction2.BackColor = System.Drawing.Color.Transparent
-        '
-        'labCurrentInstruction3
-        '
-        Me.labCurrentInstruction3.Location = New System.Drawing.Point(10, 182)
-        Me.labCurrentInstruction3.Name = "labCurrentInstruction3"
-        Me.labCurrentInstruction3.Size = New System.Drawing.Size(370, 20)
-        Me.labCurrentInstruction3.ForeColor = System.Drawing.Color.White
-        Me.labCurrentInstruction3.BackColor = System.Drawing.Color.Transparent
-        '
-        'labCut
-        '
-        Me.labCut.Location = New System.Drawing.Point(10, 10)
-        Me.labCut.Name = "labCut"
-        Me.labCut.Size = New System.Drawing.Size(398, 170)
-        Me.labCut.ForeColor = System.Drawing.Color.White
-        Me.labCut.BackColor = System.Drawing.Color.Transparent
-        '
-        'butCut
-        '
-        Me.butCut.Location = New System.Drawing.Point(110, 200)
-        Me.butCut.Name = "butCut"
-        Me.butCut.Size = New System.Drawing.Size(90, 30)
-        Me.butCut.UseVisualStyleBackColor = False
-        Me.butCut.BackColor = System.Drawing.Color.Silver
-        Me.butCut.Text = "Continue"
-        '
-        'butNoCut
-        '
-        Me.butNoCut.Location = New System.Drawing.Point(220, 200)
-        Me.butNoCut.Name = "butNoCut"
-        Me.butNoCut.Size = New System.Drawing.Size(90, 30)
-        Me.butNoCut.UseVisualStyleBackColor = False
-        Me.butNoCut.BackColor = System.Drawing.Color.Silver
-        Me.butNoCut.Text = "Cancel"
-        '
-        'labPlayerSign
-        '
-        Me.labPlayerSign.Location = New System.Drawing.Point(10, 8)
-        Me.labPlayerSign.Name = "labPlayerSign"
-        Me.labPlayerSign.Size = New System.Drawing.Size(398, 20)
-        Me.labPlayerSign.ForeColor = System.Drawing.Color.White
-        Me.labPlayerSign.BackColor = System.Drawing.Color.Transparent
-        '
-        'labMood
-        '
-        Me.labMood.Location = New System.Drawing.Point(10, 30)
-        Me.labMood.Name = "labMood"
-        Me.labMood.Size = New System.Drawing.Size(398, 20)
-        Me.labMood.ForeColor = System.Drawing.Color.White
-        Me.labMood.BackColor = System.Drawing.Color.Transparent
-        '
-        'labDemand
-        '
-        Me.labDemand.Location = New System.Drawing.Point(10, 52)
-        Me.labDemand.Name = "labDemand"
-        Me.labDemand.Size = New System.Drawing.Size(398, 20)
-        Me.labDemand.ForeColor = System.Drawing.Color.White
-        Me.labDemand.BackColor = System.Drawing.Color.Transparent
-        '
-        'labReply
-        '
-        Me.labReply.Location = New System.Drawing.Point(10, 74)
-        Me.labReply.Name = "labReply"
-        Me.labReply.Size = New System.Drawing.Size(398, 20)
-        Me.labReply.ForeColor = System.Drawing.Color.White
-        Me.labReply.BackColor = System.Drawing.Color.Transparent
-        '
-        'txtContract
-        '
-        Me.txtContract.Location = New System.Drawing.Point(10, 100)
-        Me.txtContract.Name = "txtContract"
-        Me.txtContract.Size = New System.Drawing.Size(120, 20)
-        '
-        'butContract
-        '
-        Me.butContract.Location = New System.Drawing.Point(140, 98)
-        Me.butContract.Name = "butContract"
-        Me.butContract.Size = New System.Drawing.Size(60, 24)
-        Me.butContract.UseVisualStyleBackColor = False
-        Me.butContract.BackColor = System.Drawing.Color.Silver
-        Me.butContract.Text = "Set"
-        '
-        'labContract
-        '
-        Me.labContract.Location = New System.Drawing.Point(210, 100)
-        Me.labContract.Name = "labContract"
-        Me.labContract.Size = New System.Drawing.Size(190, 20)
-        Me.labContract.ForeColor = System.Drawing.Color.White
-        Me.labContract.BackColor = System.Drawing.Color.Transparent
-        '
-        'txtYears
-        '
-        Me.txtYears.Location = New System.Drawing.Point(10, 130)
-        Me.txtYears.Name = "txtYears"
-        Me.txtYears.Size = New System.Drawing.Size(120, 20)
-        '
-        'butYears
-        '
-        Me.butYears.Location = New System.Drawing.Point(140, 128)
-        Me.butYears.Name = "butYears"
-        Me.butYears.Size = New System.Drawing.Size(60, 24)
-        Me.butYears.UseVisualStyleBackColor = False
-        Me.butYears.BackColor = System.Drawing.Color.Silver
-        Me.butYears.Text = "Set"
-        '
-        'labYears
-        '
-        Me.labYears.Location = New System.Drawing.Point(210, 130)
-        Me.labYears.Name = "labYears"
-        Me.labYears.Size = New System.Drawing.Size(190, 20)
-        Me.labYears.ForeColor = System.Drawing.Color.White
-        Me.labYears.BackColor = System.Drawing.Color.Transparent
-        '
-        'txtRaise
-        '
-        Me.txtRaise.Location = New System.Drawing.Point(10, 160)
-        Me.txtRaise.Name = "txtRaise"
-        Me.txtRaise.Size = New System.Drawing.Size(120, 20)
-        '
-        'butRaise
-        '
-        Me.butRaise.Location = New System.Drawing.Point(140, 158)
-        Me.butRaise.Name = "butRaise"
-        Me.butRaise.Size = New System.Drawing.Size(60, 24)
-        Me.butRaise.UseVisualStyleBackColor = False
-        Me.butRaise.BackColor = System.Drawing.Color.Silver
-        Me.butRaise.Text = "Set"
-        '
-        'labRaise
-        '
-        Me.labRaise.Location = New System.Drawing.Point(210, 160)
-        Me.labRaise.Name = "labRaise"
-        Me.labRaise.Size = New System.Drawing.Size(190, 20)
-        Me.labRaise.ForeColor = System.Drawing.Color.White
-        Me.labRaise.BackColor = System.Drawing.Color.Transparent
-        '
-        'butOfferExtension
-        '
-        Me.butOfferExtension.Location = New System.Drawing.Point(110, 200)
-        Me.butOfferExtension.Name = "butOfferExtension"
-        Me.butOfferExtension.Size = New System.Drawing.Size(90, 30)
-        Me.butOfferExtension.UseVisualStyleBackColor = False
-        Me.butOfferExtension.BackColor = System.Drawing.Color.Silver
-        Me.butOfferExtension.Text = "Offer"
-        '
-        'butNoExtension
-        '
-        Me.butNoExtension.Location = New System.Drawing.Point(220, 200)
-        Me.butNoExtension.Name = "butNoExtension"
-        Me.butNoExtension.Size = New System.Drawing.Size(90, 30)
-        Me.butNoExtension.UseVisualStyleBackColor = False
-        Me.butNoExtension.BackColor = System.Drawing.Color.Silver
-        Me.butNoExtension.Text = "Cancel"
-        '
-        'labRenounce
-        '
-        Me.labRenounce.Location = New System.Drawing.Point(10, 10)
-        Me.labRenounce.Name = "labRenounce"
-        Me.labRenounce.Size = New System.Drawing.Size(398, 170)
-        Me.labRenounce.ForeColor = System.Drawing.Color.White
-        Me.labRenounce.BackColor = System.Drawing.Color.Transparent
-        '
-        'butRenounceOK
-        '
-        Me.butRenounceOK.Location = New System.Drawing.Point(110, 200)
-        Me.butRenounceOK.Name = "butRenounceOK"
-        Me.butRenounceOK.Size = New System.Drawing.Size(90, 30)
-        Me.butRenounceOK.UseVisualStyleBackColor = False
-        Me.butRenounceOK.BackColor = System.Drawing.Color.Silver
-        Me.butRenounceOK.Text = "OK"
-        '
-        'butNoRenounce
-        '
-        Me.butNoRenounce.Location = New System.Drawing.Point(220, 200)
-        Me.butNoRenounce.Name = "butNoRenounce"
-        Me.butNoRenounce.Size = New System.Drawing.Size(90, 30)
-        Me.butNoRenounce.UseVisualStyleBackColor = False
-        Me.butNoRenounce.BackColor = System.Drawing.Color.Silver
-        Me.butNoRenounce.Text = "Cancel"
-        '
-        'labRookieOption
-        '
-        Me.labRookieOption.Location = New System.Drawing.Point(10, 10)
-        Me.labRookieOption.Name = "labRookieOption"
-        Me.labRookieOption.Size = New System.Drawing.Size(398, 170)
-        Me.labRookieOption.ForeColor = System.Drawing.Color.White
-        Me.labRookieOption.BackColor = System.Drawing.Color.Transparent
-        '
-        'butSignOption
-        '
-        Me.butSignOption.Location = New System.Drawing.Point(90, 200)
-        Me.butSignOption.Name = "butSignOption"
-        Me.butSignOption.Size = New System.Drawing.Size(110, 30)
-        Me.butSignOption.UseVisualStyleBackColor = False
-        Me.butSignOption.BackColor = System.Drawing.Color.Silver
-        Me.butSignOption.Text = "Exercise Option"
-        '
-        'butNoOption
-        '
-        Me.butNoOption.Location = New System.Drawing.Point(220, 200)
-        Me.butNoOption.Name = "butNoOption"
-        Me.butNoOption.Size = New System.Drawing.Size(90, 30)
-        Me.butNoOption.UseVisualStyleBackColor = False
-        Me.butNoOption.BackColor = System.Drawing.Color.Silver
-        Me.butNoOption.Text = "Cancel"
-        '
-        'labSignPick
-        '
-        Me.labSignPick.Location = New System.Drawing.Point(10, 10)
-        Me.labSignPick.Name = "labSignPick"
-        Me.labSignPick.Size = New System.Drawing.Size(398, 150)
-        Me.labSignPick.ForeColor = System.Drawing.Color.White
-        Me.labSignPick.BackColor = System.Drawing.Color.Transparent
-        '
-        'picCover
-        '
-        Me.picCover.Location = New System.Drawing.Point(10, 165)
-        Me.picCover.Name = "picCover"
-        Me.picCover.Size = New System.Drawing.Size(60, 20)
+        LayControl(Me.butDoInstruction, "butDoInstruction", Me.fraStrategies, 220, 68, 160, 25, "Give Instruction")
+        Me.butDoInstruction.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labCurrentInstruction0, "labCurrentInstruction0", Me.fraStrategies, 10, 110, 370, 20)
+        LayControl(Me.labCurrentInstruction1, "labCurrentInstruction1", Me.fraStrategies, 10, 134, 370, 20)
+        LayControl(Me.labCurrentInstruction2, "labCurrentInstruction2", Me.fraStrategies, 10, 158, 370, 20)
+        LayControl(Me.labCurrentInstruction3, "labCurrentInstruction3", Me.fraStrategies, 10, 182, 370, 20)
+        LayControl(Me.labCut, "labCut", Me.fraCutWarning, 10, 10, 398, 170)
+        LayControl(Me.butCut, "butCut", Me.fraCutWarning, 110, 200, 90, 30, "Continue")
+        Me.butCut.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butNoCut, "butNoCut", Me.fraCutWarning, 220, 200, 90, 30, "Cancel")
+        Me.butNoCut.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labPlayerSign, "labPlayerSign", Me.fraExtension, 10, 8, 398, 20)
+        LayControl(Me.labMood, "labMood", Me.fraExtension, 10, 30, 398, 20)
+        LayControl(Me.labDemand, "labDemand", Me.fraExtension, 10, 52, 398, 20)
+        LayControl(Me.labReply, "labReply", Me.fraExtension, 10, 74, 398, 20)
+        LayControl(Me.txtContract, "txtContract", Me.fraExtension, 10, 100, 120, 20)
+        Me.txtContract.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.butContract, "butContract", Me.fraExtension, 140, 98, 60, 24, "Set")
+        Me.butContract.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labContract, "labContract", Me.fraExtension, 210, 100, 190, 20)
+        LayControl(Me.txtYears, "txtYears", Me.fraExtension, 10, 130, 120, 20)
+        Me.txtYears.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.butYears, "butYears", Me.fraExtension, 140, 128, 60, 24, "Set")
+        Me.butYears.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labYears, "labYears", Me.fraExtension, 210, 130, 190, 20)
+        LayControl(Me.txtRaise, "txtRaise", Me.fraExtension, 10, 160, 120, 20)
+        Me.txtRaise.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.butRaise, "butRaise", Me.fraExtension, 140, 158, 60, 24, "Set")
+        Me.butRaise.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labRaise, "labRaise", Me.fraExtension, 210, 160, 190, 20)
+        LayControl(Me.butOfferExtension, "butOfferExtension", Me.fraExtension, 110, 200, 90, 30, "Offer")
+        Me.butOfferExtension.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butNoExtension, "butNoExtension", Me.fraExtension, 220, 200, 90, 30, "Cancel")
+        Me.butNoExtension.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labRenounce, "labRenounce", Me.fraRenounce, 10, 10, 398, 170)
+        LayControl(Me.butRenounceOK, "butRenounceOK", Me.fraRenounce, 110, 200, 90, 30, "OK")
+        Me.butRenounceOK.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butNoRenounce, "butNoRenounce", Me.fraRenounce, 220, 200, 90, 30, "Cancel")
+        Me.butNoRenounce.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labRookieOption, "labRookieOption", Me.fraRookieOption, 10, 10, 398, 170)
+        LayControl(Me.butSignOption, "butSignOption", Me.fraRookieOption, 90, 200, 110, 30, "Exercise Option")
+        Me.butSignOption.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butNoOption, "butNoOption", Me.fraRookieOption, 220, 200, 90, 30, "Cancel")
+        Me.butNoOption.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labSignPick, "labSignPick", Me.fraSignPick, 10, 10, 398, 150)
+        LayControl(Me.picCover, "picCover", Me.fraSignPick, 10, 165, 60, 20)
         Me.picCover.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
-        '
-        'txtDraftPickYears
-        '
-        Me.txtDraftPickYears.Location = New System.Drawing.Point(10, 165)
-        Me.txtDraftPickYears.Name = "txtDraftPickYears"
-        Me.txtDraftPickYears.Size = New System.Drawing.Size(60, 20)
-        Me.txtDraftPickYears.Text = "1"
-        '
-        'chkRights
-        '
-        Me.chkRights.Location = New System.Drawing.Point(80, 165)
-        Me.chkRights.Name = "chkRights"
-        Me.chkRights.Size = New System.Drawing.Size(200, 20)
-        Me.chkRights.ForeColor = System.Drawing.Color.White
-        Me.chkRights.Text = "Retain Rights"
-        '
-        'butSignPick
-        '
-        Me.butSignPick.Location = New System.Drawing.Point(110, 200)
-        Me.butSignPick.Name = "butSignPick"
-        Me.butSignPick.Size = New System.Drawing.Size(90, 30)
-        Me.butSignPick.UseVisualStyleBackColor = False
-        Me.butSignPick.BackColor = System.Drawing.Color.Silver
-        Me.butSignPick.Text = "Make Offer"
-        '
-        'butNoSignPick
-        '
-        Me.butNoSignPick.Location = New System.Drawing.Point(220, 200)
-        Me.butNoSignPick.Name = "butNoSignPick"
-        Me.butNoSignPick.Size = New System.Drawing.Size(90, 30)
-        Me.butNoSignPick.UseVisualStyleBackColor = False
-        Me.butNoSignPick.BackColor = System.Drawing.Color.Silver
-        Me.butNoSignPick.Text = "Cancel"
-        '
-        'labInjuries
-        '
-        Me.labInjuries.Location = New System.Drawing.Point(10, 10)
-        Me.labInjuries.Name = "labInjuries"
-        Me.labInjuries.Size = New System.Drawing.Size(398, 180)
-        Me.labInjuries.ForeColor = System.Drawing.Color.White
-        Me.labInjuries.BackColor = System.Drawing.Color.Transparent
-        '
-        'butClose
-        '
-        Me.butClose.Location = New System.Drawing.Point(160, 200)
-        Me.butClose.Name = "butClose"
-        Me.butClose.Size = New System.Drawing.Size(90, 30)
-        Me.butClose.UseVisualStyleBackColor = False
-        Me.butClose.BackColor = System.Drawing.Color.Silver
-        Me.butClose.Text = "Close"
-        '
-        'frmRoster children
-        '
-        Me.Controls.Add(Me.cmbLeague)
-        Me.Controls.Add(Me.cmbTeams)
-        Me.Controls.Add(Me.imgTeamLogo0)
-        Me.Controls.Add(Me.chkSummer)
-        Me.Controls.Add(Me.imgHelp)
-        Me.Controls.Add(Me.txtRosterOption)
-        Me.Controls.Add(Me.butRoster)
-        Me.Controls.Add(Me.butRatings)
-        Me.Controls.Add(Me.butStats)
-        Me.Controls.Add(Me.butContracts)
-        Me.Controls.Add(Me.butStrategy)
-        Me.Controls.Add(Me.butTeamStats)
-        Me.Controls.Add(Me.butRoster2)
-        Me.Controls.Add(Me.butRatings2)
-        Me.Controls.Add(Me.butStats2)
-        Me.Controls.Add(Me.butContracts2)
-        Me.Controls.Add(Me.butStrategy2)
-        Me.Controls.Add(Me.butTeamStats2)
-        Me.Controls.Add(Me.butRatingsDIS)
-        Me.Controls.Add(Me.butStrategyDIS)
-        Me.Controls.Add(Me.imgStats1Tab1)
-        Me.Controls.Add(Me.imgStats1Tab2)
-        Me.Controls.Add(Me.imgStats2Tab1)
-        Me.Controls.Add(Me.imgStats2Tab2)
-        Me.Controls.Add(Me.imgStats3Tab1)
-        Me.Controls.Add(Me.imgStats3Tab2)
-        Me.Controls.Add(Me.imgStatsType1Tab1)
-        Me.Controls.Add(Me.imgStatsType1Tab2)
-        Me.Controls.Add(Me.imgStatsType2Tab1)
-        Me.Controls.Add(Me.imgStatsType2Tab2)
-        Me.Controls.Add(Me.imgStatsType3Tab1)
-        Me.Controls.Add(Me.imgStatsType3Tab2)
-        Me.Controls.Add(Me.imgStatsSeasonTab1)
-        Me.Controls.Add(Me.imgStatsSeasonTab2)
-        Me.Controls.Add(Me.imgStatsPostSeasonTab1)
-        Me.Controls.Add(Me.imgStatsPostSeasonTab2)
-        Me.Controls.Add(Me.butTeamInfo)
-        Me.Controls.Add(Me.butDepthChart)
-        Me.Controls.Add(Me.butSubMatrix)
-        Me.Controls.Add(Me.butKey)
-        Me.Controls.Add(Me.Button4)
-        Me.Controls.Add(Me.Button5)
-        Me.Controls.Add(Me.Button6)
-        Me.Controls.Add(Me.Button7)
-        Me.Controls.Add(Me.fraCutWarning)
-        Me.Controls.Add(Me.fraExtension)
-        Me.Controls.Add(Me.fraRenounce)
-        Me.Controls.Add(Me.fraRookieOption)
-        Me.Controls.Add(Me.fraSignPick)
-        Me.Controls.Add(Me.fraInjuryReport)
-        Me.Controls.Add(Me.fraHelp)
-        Me.Controls.Add(Me.fraStrategies)
-        Me.Controls.Add(Me.RatingsGrid)
-        Me.Controls.Add(Me.StatsGrid1)
-        Me.Controls.Add(Me.StatsGrid2)
-        Me.Controls.Add(Me.StatsGrid3)
-        Me.Controls.Add(Me.ContractsGrid)
-        Me.Controls.Add(Me.TeamStatsGrid)
-        Me.Controls.Add(Me.GeneralGrid)
-        Me.Controls.Add(Me.fraTeamInfo)
-        Me.Controls.Add(Me.fraDepthChart)
-        Me.Controls.Add(Me.fraSubMatrix)
-        Me.Controls.Add(Me.fraKey)
-        Me.Controls.Add(Me.butSignFA)
-        Me.Controls.Add(Me.butTrade)
-        Me.Controls.Add(Me.butCutPlayer)
-        Me.Controls.Add(Me.butAssign)
-        Me.Controls.Add(Me.butRenounce)
-        Me.Controls.Add(Me.butRookieOption)
-        Me.Controls.Add(Me.butSignDraftPick)
-        Me.Controls.Add(Me.butExtension)
-        Me.Controls.Add(Me.butInjury)
-        Me.Controls.Add(Me.butRecall)
-        '
-        'fraSubMatrix children
-        '
-        Me.fraSubMatrix.Controls.Add(Me.cmbSituation)
-        Me.fraSubMatrix.Controls.Add(Me.labMatrixPlayer)
-        Me.fraSubMatrix.Controls.Add(Me.labPGNum1)
-        Me.fraSubMatrix.Controls.Add(Me.labPGName1)
-        Me.fraSubMatrix.Controls.Add(Me.labSGNum1)
-        Me.fraSubMatrix.Controls.Add(Me.labSGName1)
-        Me.fraSubMatrix.Controls.Add(Me.labSFNum1)
-        Me.fraSubMatrix.Controls.Add(Me.labSFName1)
-        Me.fraSubMatrix.Controls.Add(Me.labPFNum1)
-        Me.fraSubMatrix.Controls.Add(Me.labPFName1)
-        Me.fraSubMatrix.Controls.Add(Me.labCNum1)
-        Me.fraSubMatrix.Controls.Add(Me.labCName1)
-        Me.fraSubMatrix.Controls.Add(Me.labPGNum2)
-        Me.fraSubMatrix.Controls.Add(Me.labPGName2)
-        Me.fraSubMatrix.Controls.Add(Me.labSGNum2)
-        Me.fraSubMatrix.Controls.Add(Me.labSGName2)
-        Me.fraSubMatrix.Controls.Add(Me.labSFNum2)
-        Me.fraSubMatrix.Controls.Add(Me.labSFName2)
-        Me.fraSubMatrix.Controls.Add(Me.labPFNum2)
-        Me.fraSubMatrix.Controls.Add(Me.labPFName2)
-        Me.fraSubMatrix.Controls.Add(Me.labCNum2)
-        Me.fraSubMatrix.Controls.Add(Me.labCName2)
-        Me.fraSubMatrix.Controls.Add(Me.labPGNum3)
-        Me.fraSubMatrix.Controls.Add(Me.labPGName3)
-        Me.fraSubMatrix.Controls.Add(Me.labSGNum3)
-        Me.fraSubMatrix.Controls.Add(Me.labSGName3)
-        Me.fraSubMatrix.Controls.Add(Me.labSFNum3)
-        Me.fraSubMatrix.Controls.Add(Me.labSFName3)
-        Me.fraSubMatrix.Controls.Add(Me.labPFNum3)
-        Me.fraSubMatrix.Controls.Add(Me.labPFName3)
-        Me.fraSubMatrix.Controls.Add(Me.labCNum3)
-        Me.fraSubMatrix.Controls.Add(Me.labCName3)
-        Me.fraSubMatrix.Controls.Add(Me.labPGNum4)
-        Me.fraSubMatrix.Controls.Add(Me.labPGName4)
-        Me.fraSubMatrix.Controls.Add(Me.labSGNum4)
-        Me.fraSubMatrix.Controls.Add(Me.labSGName4)
-        Me.fraSubMatrix.Controls.Add(Me.labSFNum4)
-        Me.fraSubMatrix.Controls.Add(Me.labSFName4)
-        Me.fraSubMatrix.Controls.Add(Me.labPFNum4)
-        Me.fraSubMatrix.Controls.Add(Me.labPFName4)
-        Me.fraSubMatrix.Controls.Add(Me.labCNum4)
-        Me.fraSubMatrix.Controls.Add(Me.labCName4)
-        Me.fraSubMatrix.Controls.Add(Me.labPGNum5)
-        Me.fraSubMatrix.Controls.Add(Me.labPGName5)
-        Me.fraSubMatrix.Controls.Add(Me.labSGNum5)
-        Me.fraSubMatrix.Controls.Add(Me.labSGName5)
-        Me.fraSubMatrix.Controls.Add(Me.labSFNum5)
-        Me.fraSubMatrix.Controls.Add(Me.labSFName5)
-        Me.fraSubMatrix.Controls.Add(Me.labPFNum5)
-        Me.fraSubMatrix.Controls.Add(Me.labPFName5)
-        Me.fraSubMatrix.Controls.Add(Me.labCNum5)
-        Me.fraSubMatrix.Controls.Add(Me.labCName5)
-        Me.fraSubMatrix.Controls.Add(Me.labPGNum6)
-        Me.fraSubMatrix.Controls.Add(Me.labPGName6)
-        Me.fraSubMatrix.Controls.Add(Me.labSGNum6)
-        Me.fraSubMatrix.Controls.Add(Me.labSGName6)
-        Me.fraSubMatrix.Controls.Add(Me.labSFNum6)
-        Me.fraSubMatrix.Controls.Add(Me.labSFName6)
-        Me.fraSubMatrix.Controls.Add(Me.labPFNum6)
-        Me.fraSubMatrix.Controls.Add(Me.labPFName6)
-        Me.fraSubMatrix.Controls.Add(Me.labCNum6)
-        Me.fraSubMatrix.Controls.Add(Me.labCName6)
-        Me.fraSubMatrix.Controls.Add(Me.butAISuggest)
-        Me.fraSubMatrix.Controls.Add(Me.butLock)
-        Me.fraSubMatrix.Controls.Add(Me.butRestore)
-        '
-        'fraDepthChart children
-        '
-        Me.fraDepthChart.Controls.Add(Me.labPlayer1)
-        Me.fraDepthChart.Controls.Add(Me.chkPG1)
-        Me.fraDepthChart.Controls.Add(Me.chkSG1)
-        Me.fraDepthChart.Controls.Add(Me.chkSF1)
-        Me.fraDepthChart.Controls.Add(Me.chkPF1)
-        Me.fraDepthChart.Controls.Add(Me.chkC1)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut1)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer2)
-        Me.fraDepthChart.Controls.Add(Me.chkPG2)
-        Me.fraDepthChart.Controls.Add(Me.chkSG2)
-        Me.fraDepthChart.Controls.Add(Me.chkSF2)
-        Me.fraDepthChart.Controls.Add(Me.chkPF2)
-        Me.fraDepthChart.Controls.Add(Me.chkC2)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut2)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer3)
-        Me.fraDepthChart.Controls.Add(Me.chkPG3)
-        Me.fraDepthChart.Controls.Add(Me.chkSG3)
-        Me.fraDepthChart.Controls.Add(Me.chkSF3)
-        Me.fraDepthChart.Controls.Add(Me.chkPF3)
-        Me.fraDepthChart.Controls.Add(Me.chkC3)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut3)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer4)
-        Me.fraDepthChart.Controls.Add(Me.chkPG4)
-        Me.fraDepthChart.Controls.Add(Me.chkSG4)
-        Me.fraDepthChart.Controls.Add(Me.chkSF4)
-        Me.fraDepthChart.Controls.Add(Me.chkPF4)
-        Me.fraDepthChart.Controls.Add(Me.chkC4)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut4)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer5)
-        Me.fraDepthChart.Controls.Add(Me.chkPG5)
-        Me.fraDepthChart.Controls.Add(Me.chkSG5)
-        Me.fraDepthChart.Controls.Add(Me.chkSF5)
-        Me.fraDepthChart.Controls.Add(Me.chkPF5)
-        Me.fraDepthChart.Controls.Add(Me.chkC5)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut5)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer6)
-        Me.fraDepthChart.Controls.Add(Me.chkPG6)
-        Me.fraDepthChart.Controls.Add(Me.chkSG6)
-        Me.fraDepthChart.Controls.Add(Me.chkSF6)
-        Me.fraDepthChart.Controls.Add(Me.chkPF6)
-        Me.fraDepthChart.Controls.Add(Me.chkC6)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut6)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer7)
-        Me.fraDepthChart.Controls.Add(Me.chkPG7)
-        Me.fraDepthChart.Controls.Add(Me.chkSG7)
-        Me.fraDepthChart.Controls.Add(Me.chkSF7)
-        Me.fraDepthChart.Controls.Add(Me.chkPF7)
-        Me.fraDepthChart.Controls.Add(Me.chkC7)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut7)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer8)
-        Me.fraDepthChart.Controls.Add(Me.chkPG8)
-        Me.fraDepthChart.Controls.Add(Me.chkSG8)
-        Me.fraDepthChart.Controls.Add(Me.chkSF8)
-        Me.fraDepthChart.Controls.Add(Me.chkPF8)
-        Me.fraDepthChart.Controls.Add(Me.chkC8)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut8)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer9)
-        Me.fraDepthChart.Controls.Add(Me.chkPG9)
-        Me.fraDepthChart.Controls.Add(Me.chkSG9)
-        Me.fraDepthChart.Controls.Add(Me.chkSF9)
-        Me.fraDepthChart.Controls.Add(Me.chkPF9)
-        Me.fraDepthChart.Controls.Add(Me.chkC9)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut9)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer10)
-        Me.fraDepthChart.Controls.Add(Me.chkPG10)
-        Me.fraDepthChart.Controls.Add(Me.chkSG10)
-        Me.fraDepthChart.Controls.Add(Me.chkSF10)
-        Me.fraDepthChart.Controls.Add(Me.chkPF10)
-        Me.fraDepthChart.Controls.Add(Me.chkC10)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut10)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer11)
-        Me.fraDepthChart.Controls.Add(Me.chkPG11)
-        Me.fraDepthChart.Controls.Add(Me.chkSG11)
-        Me.fraDepthChart.Controls.Add(Me.chkSF11)
-        Me.fraDepthChart.Controls.Add(Me.chkPF11)
-        Me.fraDepthChart.Controls.Add(Me.chkC11)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut11)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer12)
-        Me.fraDepthChart.Controls.Add(Me.chkPG12)
-        Me.fraDepthChart.Controls.Add(Me.chkSG12)
-        Me.fraDepthChart.Controls.Add(Me.chkSF12)
-        Me.fraDepthChart.Controls.Add(Me.chkPF12)
-        Me.fraDepthChart.Controls.Add(Me.chkC12)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut12)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer13)
-        Me.fraDepthChart.Controls.Add(Me.chkPG13)
-        Me.fraDepthChart.Controls.Add(Me.chkSG13)
-        Me.fraDepthChart.Controls.Add(Me.chkSF13)
-        Me.fraDepthChart.Controls.Add(Me.chkPF13)
-        Me.fraDepthChart.Controls.Add(Me.chkC13)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut13)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer14)
-        Me.fraDepthChart.Controls.Add(Me.chkPG14)
-        Me.fraDepthChart.Controls.Add(Me.chkSG14)
-        Me.fraDepthChart.Controls.Add(Me.chkSF14)
-        Me.fraDepthChart.Controls.Add(Me.chkPF14)
-        Me.fraDepthChart.Controls.Add(Me.chkC14)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut14)
-        Me.fraDepthChart.Controls.Add(Me.labPlayer15)
-        Me.fraDepthChart.Controls.Add(Me.chkPG15)
-        Me.fraDepthChart.Controls.Add(Me.chkSG15)
-        Me.fraDepthChart.Controls.Add(Me.chkSF15)
-        Me.fraDepthChart.Controls.Add(Me.chkPF15)
-        Me.fraDepthChart.Controls.Add(Me.chkC15)
-        Me.fraDepthChart.Controls.Add(Me.txtSubOut15)
-        '
-        'fraTeamInfo children
-        '
-        Me.fraTeamInfo.Controls.Add(Me.imgTeamLogo1)
-        Me.fraTeamInfo.Controls.Add(Me.labCityName)
-        Me.fraTeamInfo.Controls.Add(Me.labTeamName)
-        Me.fraTeamInfo.Controls.Add(Me.labRecord)
-        Me.fraTeamInfo.Controls.Add(Me.lab)
-        Me.fraTeamInfo.Controls.Add(Me.labAway)
-        Me.fraTeamInfo.Controls.Add(Me.labDivision)
-        Me.fraTeamInfo.Controls.Add(Me.labSalary)
-        Me.fraTeamInfo.Controls.Add(Me.labCapStatus)
-        '
-        'fraStrategies children
-        '
-        Me.fraStrategies.Controls.Add(Me.cmbPlayer)
-        Me.fraStrategies.Controls.Add(Me.chkUseCoach)
-        Me.fraStrategies.Controls.Add(Me.cmbInstruction)
-        Me.fraStrategies.Controls.Add(Me.cmbExpense)
-        Me.fraStrategies.Controls.Add(Me.cmbLength)
-        Me.fraStrategies.Controls.Add(Me.butDoInstruction)
-        Me.fraStrategies.Controls.Add(Me.labCurrentInstruction0)
-        Me.fraStrategies.Controls.Add(Me.labCurrentInstruction1)
-        Me.fraStrategies.Controls.Add(Me.labCurrentInstruction2)
-        Me.fraStrategies.Controls.Add(Me.labCurrentInstruction3)
-        '
-        'fraCutWarning children
-        '
-        Me.fraCutWarning.Controls.Add(Me.labCut)
-        Me.fraCutWarning.Controls.Add(Me.butCut)
-        Me.fraCutWarning.Controls.Add(Me.butNoCut)
-        '
-        'fraExtension children
-        '
-        Me.fraExtension.Controls.Add(Me.labPlayerSign)
-        Me.fraExtension.Controls.Add(Me.labMood)
-        Me.fraExtension.Controls.Add(Me.labDemand)
-        Me.fraExtension.Controls.Add(Me.labReply)
-        Me.fraExtension.Controls.Add(Me.txtContract)
-        Me.fraExtension.Controls.Add(Me.butContract)
-        Me.fraExtension.Controls.Add(Me.labContract)
-        Me.fraExtension.Controls.Add(Me.txtYears)
-        Me.fraExtension.Controls.Add(Me.butYears)
-        Me.fraExtension.Controls.Add(Me.labYears)
-        Me.fraExtension.Controls.Add(Me.txtRaise)
-        Me.fraExtension.Controls.Add(Me.butRaise)
-        Me.fraExtension.Controls.Add(Me.labRaise)
-        Me.fraExtension.Controls.Add(Me.butOfferExtension)
-        Me.fraExtension.Controls.Add(Me.butNoExtension)
-        '
-        'fraRenounce children
-        '
-        Me.fraRenounce.Controls.Add(Me.labRenounce)
-        Me.fraRenounce.Controls.Add(Me.butRenounceOK)
-        Me.fraRenounce.Controls.Add(Me.butNoRenounce)
-        '
-        'fraRookieOption children
-        '
-        Me.fraRookieOption.Controls.Add(Me.labRookieOption)
-        Me.fraRookieOption.Controls.Add(Me.butSignOption)
-        Me.fraRookieOption.Controls.Add(Me.butNoOption)
-        '
-        'fraSignPick children
-        '
-        Me.fraSignPick.Controls.Add(Me.labSignPick)
-        Me.fraSignPick.Controls.Add(Me.picCover)
-        Me.fraSignPick.Controls.Add(Me.txtDraftPickYears)
-        Me.fraSignPick.Controls.Add(Me.chkRights)
-        Me.fraSignPick.Controls.Add(Me.butSignPick)
-        Me.fraSignPick.Controls.Add(Me.butNoSignPick)
-        '
-        'fraInjuryReport children
-        '
-        Me.fraInjuryReport.Controls.Add(Me.labInjuries)
-        Me.fraInjuryReport.Controls.Add(Me.butClose)
-        '
-        'frmRoster
-        '
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        LayControl(Me.txtDraftPickYears, "txtDraftPickYears", Me.fraSignPick, 10, 165, 60, 20, "1")
+        Me.txtDraftPickYears.ForeColor = System.Drawing.Color.Black
+        LayControl(Me.chkRights, "chkRights", Me.fraSignPick, 80, 165, 200, 20, "Retain Rights")
+        LayControl(Me.butSignPick, "butSignPick", Me.fraSignPick, 110, 200, 90, 30, "Make Offer")
+        Me.butSignPick.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.butNoSignPick, "butNoSignPick", Me.fraSignPick, 220, 200, 90, 30, "Cancel")
+        Me.butNoSignPick.BackColor = System.Drawing.Color.DimGray
+        LayControl(Me.labInjuries, "labInjuries", Me.fraInjuryReport, 10, 10, 398, 180)
+        LayControl(Me.butClose, "butClose", Me.fraInjuryReport, 160, 200, 90, 30, "Close")
+        Me.butClose.BackColor = System.Drawing.Color.DimGray
         Me.BackColor = System.Drawing.Color.Black
+        Me.ForeColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(1014, 591)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.MaximizeBox = False
@@ -3181,37 +987,14 @@ Partial Public Class frmRoster
         Me.Name = "frmRoster"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Roster"
-        CType(Me.GeneralGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.RatingsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.StatsGrid1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.StatsGrid2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.StatsGrid3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ContractsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.TeamStatsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GeneralGridSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.RatingsGridSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ContractsGridSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.StatsGrid1Source, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.StatsGrid2Source, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.StatsGrid3Source, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.TeamStatsGridSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.imgTeamLogo0, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.imgTeamLogo1, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.picCover, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.imgHelp, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.fraSubMatrix.ResumeLayout(False)
-        Me.fraDepthChart.ResumeLayout(False)
-        Me.fraKey.ResumeLayout(False)
-        Me.fraTeamInfo.ResumeLayout(False)
-        Me.fraStrategies.ResumeLayout(False)
-        Me.fraCutWarning.ResumeLayout(False)
-        Me.fraExtension.ResumeLayout(False)
-        Me.fraRenounce.ResumeLayout(False)
-        Me.fraRookieOption.ResumeLayout(False)
-        Me.fraSignPick.ResumeLayout(False)
-        Me.fraInjuryReport.ResumeLayout(False)
-        Me.fraHelp.ResumeLayout(False)
         Me.ResumeLayout(False)
-        Me.PerformLayout()
+    End Sub
+
+    Private Sub LayControl(ByVal oControl As System.Windows.Forms.Control, ByVal sName As String, ByVal oParent As System.Windows.Forms.Control, ByVal iLeft As Integer, ByVal iTop As Integer, ByVal iWidth As Integer, ByVal iHeight As Integer, Optional ByVal sText As String = "")
+        oControl.Name = sName
+        oControl.Location = New System.Drawing.Point(iLeft, iTop)
+        oControl.Size = New System.Drawing.Size(iWidth, iHeight)
+        oControl.Text = sText
+        oParent.Controls.Add(oControl)
     End Sub
 End Class
