@@ -35,6 +35,9 @@ Partial Public Class frmRoster
         ShowStatsTabs(False)
     End Sub
 
+    ''' <summary>
+    ''' Ratings view of the regular roster.
+    ''' </summary>
     Private Sub RatingsCheck()
         DisplayRatings()
     End Sub
@@ -73,6 +76,9 @@ Partial Public Class frmRoster
         RatingsGrid.BringToFront()
     End Sub
 
+    ''' <summary>
+    ''' Stats view of the regular roster.
+    ''' </summary>
     Private Sub StatCheck()
         DisplayStats()
     End Sub
@@ -102,10 +108,11 @@ Partial Public Class frmRoster
         End If
 
         For i = 1 To 20
-            ' The lists are keyed by CStr(PlayerID); a player with no line in the list (no
-            ' post-season games) gets no row.
-            If esa(i) > 0 Then stats = DummyStatsList.Item(CStr(esa(i))) Else stats = Nothing
-            If stats IsNot Nothing Then
+            If esa(i) > 0 Then
+                ' The lists are keyed by CStr(PlayerID); a player with no line in the list (no
+                ' post-season games) shows zeros, so every grid lists the whole roster.
+                stats = DummyStatsList.Item(CStr(esa(i)))
+                If stats Is Nothing Then stats = New clsStat
                 ' Counting stats are divided by dFactor: games, 1 for totals, or minutes / 48.
                 If statsTypeTab = 2 Then
                     dFactor = 1
