@@ -181,8 +181,8 @@ Public Class frmSearch
         Me.SearchGrid.Columns.Item(0).Width = 265
 
         ' Hide the Extra Columns of Data 
-        Me.SearchGrid.Columns.Item(1).Width = 0
-        Me.SearchGrid.Columns.Item(2).Width = 0
+        Me.SearchGrid.Columns.Item(1).Visible = False
+        Me.SearchGrid.Columns.Item(2).Visible = False
 
         ' Hide the Player ID and Lname Columns
         Me.SearchGrid.Columns(1).Visible = False

@@ -372,7 +372,7 @@ Public Class frmCoachHireFA
         ' Columns 15 to 24 (id, the numeric ratings, lname and dpct) stay bound but hidden. The
         ' click handlers read the ID from them, and the header click sorts on them.
         For c = 15 To 24
-            CoachGrid.Columns.Item(c).Width = 0
+            CoachGrid.Columns.Item(c).Visible = False
             CoachGrid.Columns.Item(c).Visible = False
         Next
 

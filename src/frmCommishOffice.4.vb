@@ -367,7 +367,7 @@ Partial Public Class frmCommishOffice
             .Columns(2).Width = 325
             .Columns(3).Width = 30
             ' The Short column is given width 0.
-            .Columns(4).Width = 0
+            .Columns(4).Visible = False
         End With
 
 

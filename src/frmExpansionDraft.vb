@@ -141,7 +141,7 @@ Public Class frmExpansionDraft
         ' Columns 21 to 25 are hidden helpers that hold posid, id, cred, lname and dht for the
         ' code rather than the user.
         For k = 21 To 25
-            DraftGrid.Columns(k).Width = 0
+            DraftGrid.Columns(k).Visible = False
         Next
 
         DraftGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft

@@ -898,7 +898,7 @@ Public Class frmFreeAgents
         'formatting the hidden columns
         For J = 33 To 47
 
-            PlayersGrid.Columns.Item(J).Width = 0
+            PlayersGrid.Columns.Item(J).Visible = False
             PlayersGrid.Columns.Item(J).Visible = False
 
         Next J

@@ -387,12 +387,12 @@ Partial Public Class frmFreeAgentsOffseason
         ' Columns 33 to 47 are hidden keys: pid, dpos, dht, cred, lname and the numeric stat
         ' copies. Column 48 is OVR and column 49 is rating.
         For i = 33 To 47
-            PlayersGrid.Columns(i).Width = 0
+            PlayersGrid.Columns(i).Visible = False
             PlayersGrid.Columns(i).Visible = False
         Next
 
         PlayersGrid.Columns(48).Width = 93
-        PlayersGrid.Columns(49).Width = 0
+        PlayersGrid.Columns(49).Visible = False
         PlayersGrid.Columns(49).Visible = False
 
         PlayersGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -463,12 +463,12 @@ Partial Public Class frmFreeAgentsOffseason
         ' Roster columns 33 to 36 are pid, dpos, dht and cred. Column 37 is OVR and column 38 is
         ' rating.
         For i = 33 To 36
-            RosterGrid.Columns(i).Width = 0
+            RosterGrid.Columns(i).Visible = False
             RosterGrid.Columns(i).Visible = False
         Next
 
         RosterGrid.Columns(37).Width = 93
-        RosterGrid.Columns(38).Width = 0
+        RosterGrid.Columns(38).Visible = False
         RosterGrid.Columns(38).Visible = False
 
         RosterGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft

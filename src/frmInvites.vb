@@ -151,7 +151,7 @@ Public Class frmInvites
         Next i
 
         For i = 18 To 21
-            RatingsGrid.Columns(i).Width = 0
+            RatingsGrid.Columns(i).Visible = False
             RatingsGrid.Columns(i).Visible = False
         Next i
 

@@ -40,10 +40,10 @@ Public Class frmLeagueFinances
         FinanceGrid.Columns(7).Width = 95
         FinanceGrid.Columns(8).Width = 95
         FinanceGrid.Columns(9).Width = 85
-        FinanceGrid.Columns(10).Width = 0
-        FinanceGrid.Columns(11).Width = 0
-        FinanceGrid.Columns(12).Width = 0
-        FinanceGrid.Columns(13).Width = 0
+        FinanceGrid.Columns(10).Visible = False
+        FinanceGrid.Columns(11).Visible = False
+        FinanceGrid.Columns(12).Visible = False
+        FinanceGrid.Columns(13).Visible = False
 
         FinanceGrid.Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         FinanceGrid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft

@@ -177,7 +177,7 @@ Public Class frmLeagueLeaders
         StatGrid.Columns(0).Width = 35
         StatGrid.Columns(1).Width = 175
         StatGrid.Columns(2).Width = 60
-        StatGrid.Columns(3).Width = 0
+        StatGrid.Columns(3).Visible = False
 
         StatGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         ' The CellTemplate style only affects cells created after this point.

@@ -129,7 +129,7 @@ Partial Public Class frmOffice
         EmailGrid.Columns(3).Width = 30
         ' The Int16 column is kept in the table but hidden, so each row carries a number that is
         ' not shown in the grid.
-        EmailGrid.Columns(4).Width = 0
+        EmailGrid.Columns(4).Visible = False
         EmailGrid.Columns(4).Visible = False
 
         ddi.Columns.Add("", GetType(System.String))
@@ -137,7 +137,7 @@ Partial Public Class frmOffice
         InjuryGridSource.DataSource = ddi
         InjuryGrid.DataSource = InjuryGridSource
         InjuryGrid.Columns(0).Width = 815
-        InjuryGrid.Columns(1).Width = 0
+        InjuryGrid.Columns(1).Visible = False
         InjuryGrid.Columns(1).Visible = False
 
         BG0AA.Columns.Add("", GetType(System.String))
@@ -145,7 +145,7 @@ Partial Public Class frmOffice
         AwardGridSource.DataSource = BG0AA
         AwardsGrid.DataSource = AwardGridSource
         AwardsGrid.Columns(0).Width = 815
-        AwardsGrid.Columns(1).Width = 0
+        AwardsGrid.Columns(1).Visible = False
         AwardsGrid.Columns(1).Visible = False
 
         CG0A1.Columns.Add("", GetType(System.String))
@@ -153,7 +153,7 @@ Partial Public Class frmOffice
         TransactionsGridSource.DataSource = CG0A1
         TransactionsGrid.DataSource = TransactionsGridSource
         TransactionsGrid.Columns(0).Width = 815
-        TransactionsGrid.Columns(1).Width = 0
+        TransactionsGrid.Columns(1).Visible = False
         TransactionsGrid.Columns(1).Visible = False
 
         ddj.Columns.Add("", GetType(System.String))
@@ -161,7 +161,7 @@ Partial Public Class frmOffice
         RankingsGridSource.DataSource = ddj
         RankingsGrid.DataSource = RankingsGridSource
         RankingsGrid.Columns(0).Width = 815
-        RankingsGrid.Columns(1).Width = 0
+        RankingsGrid.Columns(1).Visible = False
         RankingsGrid.Columns(1).Visible = False
 
         'Dropdowns to choose which league we want to do stuff on

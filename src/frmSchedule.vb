@@ -41,9 +41,9 @@ Public Class frmSchedule
         ScheduleGrid.Columns(1).Width = 118
         ScheduleGrid.Columns(2).Width = 74
         ScheduleGrid.Columns(3).Width = 74
-        ScheduleGrid.Columns(4).Width = 0
-        ScheduleGrid.Columns(5).Width = 0
-        ScheduleGrid.Columns(6).Width = 0
+        ScheduleGrid.Columns(4).Visible = False
+        ScheduleGrid.Columns(5).Visible = False
+        ScheduleGrid.Columns(6).Visible = False
 
         ScheduleGrid.Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         ScheduleGrid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft

@@ -134,10 +134,10 @@ Partial Public Class frmStaff
         CoachGrid.Columns.Item(7).Width = 51
 
         ' npid and lname stay in the bound data but are never shown.
-        CoachGrid.Columns.Item(8).Width = 0
+        CoachGrid.Columns.Item(8).Visible = False
         CoachGrid.Columns.Item(8).Visible = False
 
-        CoachGrid.Columns.Item(9).Width = 0
+        CoachGrid.Columns.Item(9).Visible = False
         CoachGrid.Columns.Item(9).Visible = False
 
         CoachGrid.Columns.Item(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft

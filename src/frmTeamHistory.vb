@@ -110,7 +110,7 @@ Public Class frmTeamHistory
         PlayerRecordsGrid.Columns(3).Width = 72
         PlayerRecordsGrid.Columns(4).Width = 70
         PlayerRecordsGrid.Columns(5).Width = 175
-        PlayerRecordsGrid.Columns(6).Width = 0
+        PlayerRecordsGrid.Columns(6).Visible = False
         PlayerRecordsGrid.Columns(6).Visible = False
         PlayerRecordsGrid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         PlayerRecordsGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -192,7 +192,7 @@ Public Class frmTeamHistory
         RecapGrid.Columns(1).Width = 242
         RecapGrid.Columns(2).Width = 284
         RecapGrid.Columns(3).Width = 200
-        RecapGrid.Columns(4).Width = 0
+        RecapGrid.Columns(4).Visible = False
         RecapGrid.Columns(4).Visible = False
         RecapGrid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         RecapGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -210,7 +210,7 @@ Public Class frmTeamHistory
         AwardGrid.Columns(0).Width = 75
         AwardGrid.Columns(1).Width = 300
         AwardGrid.Columns(2).Width = 426
-        AwardGrid.Columns(3).Width = 0
+        AwardGrid.Columns(3).Visible = False
         AwardGrid.Columns(3).Visible = False
         AwardGrid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         AwardGrid.Columns(1).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -228,7 +228,7 @@ Public Class frmTeamHistory
         DraftGrid.Columns(1).Width = 100
         DraftGrid.Columns(2).Width = 326
         DraftGrid.Columns(3).Width = 300
-        DraftGrid.Columns(4).Width = 0
+        DraftGrid.Columns(4).Visible = False
         DraftGrid.Columns(4).Visible = False
         DraftGrid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         DraftGrid.Columns(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -241,7 +241,7 @@ Public Class frmTeamHistory
         TransactionsGridSource.DataSource = TransactionsTable : TransactionsGrid.DataSource = TransactionsGridSource
         TransactionsGrid.Columns(0).Width = 300
         TransactionsGrid.Columns(1).Width = 501
-        TransactionsGrid.Columns(2).Width = 0
+        TransactionsGrid.Columns(2).Visible = False
         TransactionsGrid.Columns(2).Visible = False
         TransactionsGrid.Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         TransactionsGrid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft

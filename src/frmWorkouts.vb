@@ -325,7 +325,7 @@ Public Class frmWorkouts
             ' the invitation marker.
             For ctr = 18 To 30
                 If ctr <> 20 Then
-                    DraftGrid.Columns(ctr).Width = 0
+                    DraftGrid.Columns(ctr).Visible = False
                     DraftGrid.Columns(ctr).Visible = False
                 End If
             Next ctr
