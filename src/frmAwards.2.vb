@@ -1,7 +1,7 @@
 Partial Public Class frmAwards
     Inherits System.Windows.Forms.Form
 
-    Dim PlayerListSorted() As String
+    Dim PlayerListSorted(1000) As String
     ''' <summary>
     ''' Scores every candidate for award sType at league level iLg, sorts the scores and fills
     ''' PlayerListSorted from slot 1 onward, reading ps from its last item backward.
@@ -34,8 +34,8 @@ Partial Public Class frmAwards
         ' from their season statistics.
         If sType <> "Coach" Then
             For i = 1 To PlayerList.Count
-                ' Only players for which BAAAA returns True at this level are scored.
-                bIsAparr = BAAAA(iLg, PlayerList.Item(i).PlayerID)
+                ' Only players for which InSeason returns True at this level are scored.
+                bIsAparr = InSeason(iLg, PlayerList.Item(i).PlayerID)
 
                 If bIsAparr = True Then
 

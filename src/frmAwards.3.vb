@@ -5,9 +5,9 @@ Partial Public Class frmAwards
 	Inherits System.Windows.Forms.Form
 	
 	''' <summary>
-	''' Fills and shows one award card chosen by iw. Values 1 to 4 use fraAward1 for a single
+	''' Fills and shows one award card chosen by mlAward. Values 1 to 4 use fraAward1 for a single
 	''' player, and 5 uses fraAward3 for the coach. Values 6 to 12 fill the five slots of fraAward2.
-	''' An iw of 0 or less, or above 12, matches no branch, so every frame stays hidden and
+	''' An mlAward of 0 or less, or above 12, matches no branch, so every frame stays hidden and
 	''' AwardTimer stays off.
 	''' </summary>
 	Private Sub js()
@@ -16,10 +16,10 @@ Partial Public Class frmAwards
 		'this block necessary for phase 2 of dleague
 		modGlobal.DummyStatsList = Nothing
 		' DummyStatsList must be chosen before any branch runs, because every stat label on every
-		' player card reads from it. Only an iv of exactly 2 takes DLeagueStatsList. Every other
-		' iv takes CurrentStatsList, including the iv values above 2 that also switch the team
+		' player card reads from it. Only an mlLeague of exactly 2 takes DLeagueStatsList. Every other
+		' mlLeague takes CurrentStatsList, including the mlLeague values above 2 that also switch the team
 		' label to the city name.
-		If iv <> 2 Then
+		If mlLeague <> 2 Then
 			modGlobal.DummyStatsList = modGlobal.CurrentStatsList
 		Else
 			modGlobal.DummyStatsList = modGlobal.DLeagueStatsList
@@ -45,21 +45,21 @@ Partial Public Class frmAwards
 		imgPlayer2_5.Image = Nothing
 		imgTeamLogo2_5.Image = Nothing
 		
-		' All three frames are hidden first, and only the frame that matches iw is made visible at
+		' All three frames are hidden first, and only the frame that matches mlAward is made visible at
 		' the end of its branch, so two cards never show at once.
 		fraAward1.Visible = False
 		fraAward2.Visible = False
 		fraAward3.Visible = False
 		
-		If iw > 0 Then
+		If mlAward > 0 Then
 			' i is a Short, so every key read from the award arrays below must lie between -32768
 			' and 32767. With Option Strict Off a wider value is converted without a cast and
 			' throws OverflowException at the assignment if it falls outside that range.
 			Dim i As Short
-			If iw = 1 Then 'mvp
-				' The MVP key is read from ix by iv. DPOY, sixth man and coach also index their
-				' arrays by iv, while the rookie award reads iz with no index.
-				i = ix(iv)
+			If mlAward = 1 Then 'mvp
+				' The MVP key is read from mlMVP by mlLeague. DPOY, sixth man and coach also index their
+				' arrays by mlLeague, while the rookie award reads mlROY with no index.
+				i = mlMVP(mlLeague)
 				' Image.FromFile picks the decoder from the file's contents, not its extension, so
 				' the .res file must hold an image format GDI+ can read. It throws if the file is
 				' missing. The path uses forward slashes, which Windows accepts.
@@ -79,9 +79,9 @@ Partial Public Class frmAwards
 				' Image.FromFile throws. The frame then stays hidden, because Visible is set only
 				' at the end of the branch.
 				imgPlayer.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				' An iv of 2 or less shows the team name, and any larger iv shows the city name.
+				' An mlLeague of 2 or less shows the team name, and any larger mlLeague shows the city name.
 				' The same rule repeats for every winner on every card.
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -102,10 +102,10 @@ Partial Public Class frmAwards
 				' half-filled.
 				fraAward1.Visible = True
 				
-			ElseIf iw = 2 Then 'dpoy
-				' This is the same layout as the MVP card on fraAward1, with the key taken from iy
-				' by iv and the DPOY background.
-				i = iy(iv)
+			ElseIf mlAward = 2 Then 'dpoy
+				' This is the same layout as the MVP card on fraAward1, with the key taken from mlDPOY
+				' by mlLeague and the DPOY background.
+				i = mlDPOY(mlLeague)
 				fraAward1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_dpoy.res")
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
@@ -113,7 +113,7 @@ Partial Public Class frmAwards
 					imgTeamLogo.Image = Nothing
 				End If
 				imgPlayer.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -127,10 +127,10 @@ Partial Public Class frmAwards
                 labBPG.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				fraAward1.Visible = True
 				
-			ElseIf iw = 3 Then 'sixthman
-				' This is the same layout on fraAward1, with the key taken from ja by iv and the
+			ElseIf mlAward = 3 Then 'sixthman
+				' This is the same layout on fraAward1, with the key taken from mlSmanOY by mlLeague and the
 				' sixth-man background.
-				i = ja(iv)
+				i = mlSmanOY(mlLeague)
 				fraAward1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_sixthman.res")
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
@@ -138,7 +138,7 @@ Partial Public Class frmAwards
 					imgTeamLogo.Image = Nothing
 				End If
 				imgPlayer.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -152,10 +152,10 @@ Partial Public Class frmAwards
                 labBPG.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				fraAward1.Visible = True
 				
-			ElseIf iw = 4 Then 'roy
-				' iz is read with no index, so this winner does not depend on iv. The team label
+			ElseIf mlAward = 4 Then 'roy
+				' mlROY is read with no index, so this winner does not depend on mlLeague. The team label
 				' rule and the stats list still do.
-				i = iz
+				i = mlROY
 				fraAward1.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_roy.res")
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
@@ -163,7 +163,7 @@ Partial Public Class frmAwards
 					imgTeamLogo.Image = Nothing
 				End If
 				imgPlayer.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -177,10 +177,10 @@ Partial Public Class frmAwards
                 labBPG.Text = Format(DummyStatsList.Item(i).BPG, "0.0")
 				fraAward1.Visible = True
 				
-			ElseIf iw = 5 Then 'coach
-				' Here the key from jb is a TeamList key, not a player key. The coach card takes
+			ElseIf mlAward = 5 Then 'coach
+				' Here the key from mlCoY is a TeamList key, not a player key. The coach card takes
 				' the team's logo, name and record and never reads PlayerList or DummyStatsList.
-				i = jb(iv)
+				i = mlCoY(mlLeague)
 				fraAward3.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_coach.res")
 				' The coach logo is looked up on TeamList.Item(i) directly, since i is already the
 				' team key. A missing file clears the box.
@@ -193,7 +193,7 @@ Partial Public Class frmAwards
 				' path is GetNonPlayerPhotoPath joined with no separator. It is loaded without an
 				' existence check, so that file must exist.
 				imgCoach.Image = Image.FromFile(modGlobal.League.GetNonPlayerPhotoPath & modGlobal.NonPlayerList.Item(modGlobal.TeamList.Item(i).GetCoachID(1)).GetNonPlayerPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName3.Text = modGlobal.TeamList.Item(i).GetTeamName
 				Else
 					labTeamName3.Text = modGlobal.TeamList.Item(i).GetCityName
@@ -211,15 +211,15 @@ Partial Public Class frmAwards
 				' Only fraAward3 is shown for the coach, and AwardTimer stays off.
 				fraAward3.Visible = True
 				
-			ElseIf iw = 6 Then 'allleague1
+			ElseIf mlAward = 6 Then 'allleague1
 				' Team cards load the background first, then fill the slots in the order pg, sg,
 				' sf, pf, c. The first index of each key array runs 1 to 5 and maps to the control
-				' suffix one lower, so jc(1, iv) fills the _0 controls and jc(5, iv) fills the _4
+				' suffix one lower, so mlAllLeague1(1, mlLeague) fills the _0 controls and mlAllLeague1(5, mlLeague) fills the _4
 				' controls.
 				fraAward2.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_allleague1.res")
 				
-				' jc is indexed by slot and iv, so this card's winners change with iv.
-				i = jc(1, iv) 'pg
+				' mlAllLeague1 is indexed by slot and mlLeague, so this card's winners change with mlLeague.
+				i = mlAllLeague1(1, mlLeague) 'pg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_0.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
@@ -229,7 +229,7 @@ Partial Public Class frmAwards
 				' earlier slots already hold this card's data, but fraAward2 stays hidden and
 				' AwardTimer stays off.
 				imgPlayer2_0.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -242,14 +242,14 @@ Partial Public Class frmAwards
                 labSPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jc(2, iv) 'sg
+				i = mlAllLeague1(2, mlLeague) 'sg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_1.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_1.Image = Nothing
 				End If
 				imgPlayer2_1.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -262,14 +262,14 @@ Partial Public Class frmAwards
                 labSPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jc(3, iv) 'sf
+				i = mlAllLeague1(3, mlLeague) 'sf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_2.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_2.Image = Nothing
 				End If
 				imgPlayer2_2.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -282,14 +282,14 @@ Partial Public Class frmAwards
                 labSPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jc(4, iv) 'pf
+				i = mlAllLeague1(4, mlLeague) 'pf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_3.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_3.Image = Nothing
 				End If
 				imgPlayer2_3.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -302,14 +302,14 @@ Partial Public Class frmAwards
                 labSPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jc(5, iv) 'c
+				i = mlAllLeague1(5, mlLeague) 'c
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_4.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_4.Image = Nothing
 				End If
 				imgPlayer2_4.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -327,19 +327,19 @@ Partial Public Class frmAwards
 				AwardTimer.Enabled = True
 				fraAward2.Visible = True
 				
-			ElseIf iw = 7 Then 'allleague2
+			ElseIf mlAward = 7 Then 'allleague2
 				fraAward2.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_allleague2.res")
 				
-				' B7AAA is indexed like jc, by slot and iv. It writes the same controls,
+				' mlAllLeague2 is indexed like mlAllLeague1, by slot and mlLeague. It writes the same controls,
 				' overwriting whatever the previous team card left there.
-				i = B7AAA(1, iv) 'pg
+				i = mlAllLeague2(1, mlLeague) 'pg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_0.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_0.Image = Nothing
 				End If
 				imgPlayer2_0.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -352,14 +352,14 @@ Partial Public Class frmAwards
                 labSPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = B7AAA(2, iv) 'sg
+				i = mlAllLeague2(2, mlLeague) 'sg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_1.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_1.Image = Nothing
 				End If
 				imgPlayer2_1.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -372,14 +372,14 @@ Partial Public Class frmAwards
                 labSPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = B7AAA(3, iv) 'sf
+				i = mlAllLeague2(3, mlLeague) 'sf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_2.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_2.Image = Nothing
 				End If
 				imgPlayer2_2.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -392,14 +392,14 @@ Partial Public Class frmAwards
                 labSPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = B7AAA(4, iv) 'pf
+				i = mlAllLeague2(4, mlLeague) 'pf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_3.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_3.Image = Nothing
 				End If
 				imgPlayer2_3.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -412,14 +412,14 @@ Partial Public Class frmAwards
                 labSPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = B7AAA(5, iv) 'c
+				i = mlAllLeague2(5, mlLeague) 'c
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_4.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_4.Image = Nothing
 				End If
 				imgPlayer2_4.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -435,19 +435,19 @@ Partial Public Class frmAwards
 				AwardTimer.Enabled = True
 				fraAward2.Visible = True
 				
-			ElseIf iw = 8 Then 'allleague3
+			ElseIf mlAward = 8 Then 'allleague3
 				fraAward2.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_allleague3.res")
 				
-				' C7AA1 takes only the slot index, so this card's winners are the same for every
-				' iv. Only the team label choice and the stats list still follow iv.
-				i = C7AA1(1) 'pg
+				' mlAllLeague3 takes only the slot index, so this card's winners are the same for every
+				' mlLeague. Only the team label choice and the stats list still follow mlLeague.
+				i = mlAllLeague3(1) 'pg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_0.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_0.Image = Nothing
 				End If
 				imgPlayer2_0.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -460,14 +460,14 @@ Partial Public Class frmAwards
                 labSPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = C7AA1(2) 'sg
+				i = mlAllLeague3(2) 'sg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_1.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_1.Image = Nothing
 				End If
 				imgPlayer2_1.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -480,14 +480,14 @@ Partial Public Class frmAwards
                 labSPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = C7AA1(3) 'sf
+				i = mlAllLeague3(3) 'sf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_2.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_2.Image = Nothing
 				End If
 				imgPlayer2_2.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -500,14 +500,14 @@ Partial Public Class frmAwards
                 labSPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = C7AA1(4) 'pf
+				i = mlAllLeague3(4) 'pf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_3.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_3.Image = Nothing
 				End If
 				imgPlayer2_3.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -520,14 +520,14 @@ Partial Public Class frmAwards
                 labSPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = C7AA1(5) 'c
+				i = mlAllLeague3(5) 'c
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_4.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_4.Image = Nothing
 				End If
 				imgPlayer2_4.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -543,18 +543,18 @@ Partial Public Class frmAwards
 				AwardTimer.Enabled = True
 				fraAward2.Visible = True
 				
-			ElseIf iw = 9 Then 'alldefense1
+			ElseIf mlAward = 9 Then 'alldefense1
 				fraAward2.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_alldefense1.res")
 				
-				' jd is indexed by slot and iv, like jc.
-				i = jd(1, iv) 'pg
+				' mlAllDefense1 is indexed by slot and mlLeague, like mlAllLeague1.
+				i = mlAllDefense1(1, mlLeague) 'pg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_0.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_0.Image = Nothing
 				End If
 				imgPlayer2_0.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -567,14 +567,14 @@ Partial Public Class frmAwards
                 labSPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jd(2, iv) 'sg
+				i = mlAllDefense1(2, mlLeague) 'sg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_1.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_1.Image = Nothing
 				End If
 				imgPlayer2_1.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -587,14 +587,14 @@ Partial Public Class frmAwards
                 labSPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jd(3, iv) 'sf
+				i = mlAllDefense1(3, mlLeague) 'sf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_2.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_2.Image = Nothing
 				End If
 				imgPlayer2_2.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -607,14 +607,14 @@ Partial Public Class frmAwards
                 labSPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jd(4, iv) 'pf
+				i = mlAllDefense1(4, mlLeague) 'pf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_3.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_3.Image = Nothing
 				End If
 				imgPlayer2_3.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -627,14 +627,14 @@ Partial Public Class frmAwards
                 labSPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jd(5, iv) 'c
+				i = mlAllDefense1(5, mlLeague) 'c
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_4.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_4.Image = Nothing
 				End If
 				imgPlayer2_4.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -650,18 +650,18 @@ Partial Public Class frmAwards
 				AwardTimer.Enabled = True
 				fraAward2.Visible = True
 				
-			ElseIf iw = 10 Then 'alldefense2
+			ElseIf mlAward = 10 Then 'alldefense2
 				fraAward2.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_alldefense2.res")
 				
-				' je is indexed by slot and iv, like jc.
-				i = je(1, iv) 'pg
+				' mlAllDefense2 is indexed by slot and mlLeague, like mlAllLeague1.
+				i = mlAllDefense2(1, mlLeague) 'pg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_0.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_0.Image = Nothing
 				End If
 				imgPlayer2_0.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -674,14 +674,14 @@ Partial Public Class frmAwards
                 labSPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = je(2, iv) 'sg
+				i = mlAllDefense2(2, mlLeague) 'sg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_1.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_1.Image = Nothing
 				End If
 				imgPlayer2_1.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -694,14 +694,14 @@ Partial Public Class frmAwards
                 labSPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = je(3, iv) 'sf
+				i = mlAllDefense2(3, mlLeague) 'sf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_2.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_2.Image = Nothing
 				End If
 				imgPlayer2_2.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -714,14 +714,14 @@ Partial Public Class frmAwards
                 labSPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = je(4, iv) 'pf
+				i = mlAllDefense2(4, mlLeague) 'pf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_3.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_3.Image = Nothing
 				End If
 				imgPlayer2_3.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -734,14 +734,14 @@ Partial Public Class frmAwards
                 labSPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = je(5, iv) 'c
+				i = mlAllDefense2(5, mlLeague) 'c
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_4.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_4.Image = Nothing
 				End If
 				imgPlayer2_4.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -757,19 +757,19 @@ Partial Public Class frmAwards
 				AwardTimer.Enabled = True
 				fraAward2.Visible = True
 				
-			ElseIf iw = 11 Then 'allrookie1
+			ElseIf mlAward = 11 Then 'allrookie1
 				fraAward2.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_allrookie1.res")
 				
-				' jf takes only the slot index, like C7AA1, so these winners do not change with
-				' iv.
-				i = jf(1) 'pg
+				' mlAllRookie1 takes only the slot index, like mlAllLeague3, so these winners do not change with
+				' mlLeague.
+				i = mlAllRookie1(1) 'pg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_0.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_0.Image = Nothing
 				End If
 				imgPlayer2_0.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -782,14 +782,14 @@ Partial Public Class frmAwards
                 labSPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jf(2) 'sg
+				i = mlAllRookie1(2) 'sg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_1.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_1.Image = Nothing
 				End If
 				imgPlayer2_1.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -802,14 +802,14 @@ Partial Public Class frmAwards
                 labSPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jf(3) 'sf
+				i = mlAllRookie1(3) 'sf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_2.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_2.Image = Nothing
 				End If
 				imgPlayer2_2.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -822,14 +822,14 @@ Partial Public Class frmAwards
                 labSPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jf(4) 'pf
+				i = mlAllRookie1(4) 'pf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_3.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_3.Image = Nothing
 				End If
 				imgPlayer2_3.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -842,14 +842,14 @@ Partial Public Class frmAwards
                 labSPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jf(5) 'c
+				i = mlAllRookie1(5) 'c
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_4.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_4.Image = Nothing
 				End If
 				imgPlayer2_4.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -865,18 +865,18 @@ Partial Public Class frmAwards
 				AwardTimer.Enabled = True
 				fraAward2.Visible = True
 				
-			ElseIf iw = 12 Then 'allrookie2
+			ElseIf mlAward = 12 Then 'allrookie2
 				fraAward2.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/yearawards_allrookie2.res")
 				
-				' jg also takes only the slot index, so the winners are the same for every iv.
-				i = jg(1) 'pg
+				' mlAllRookie2 also takes only the slot index, so the winners are the same for every mlLeague.
+				i = mlAllRookie2(1) 'pg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_0.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_0.Image = Nothing
 				End If
 				imgPlayer2_0.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_0.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -889,14 +889,14 @@ Partial Public Class frmAwards
                 labSPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_0.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jg(2) 'sg
+				i = mlAllRookie2(2) 'sg
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_1.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_1.Image = Nothing
 				End If
 				imgPlayer2_1.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_1.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -909,14 +909,14 @@ Partial Public Class frmAwards
                 labSPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_1.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jg(3) 'sf
+				i = mlAllRookie2(3) 'sf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_2.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_2.Image = Nothing
 				End If
 				imgPlayer2_2.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_2.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -929,14 +929,14 @@ Partial Public Class frmAwards
                 labSPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_2.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jg(4) 'pf
+				i = mlAllRookie2(4) 'pf
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_3.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_3.Image = Nothing
 				End If
 				imgPlayer2_3.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_3.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName
@@ -949,14 +949,14 @@ Partial Public Class frmAwards
                 labSPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).SPG, "0.0")
                 labBPG2_3.Text = Format(modGlobal.DummyStatsList.Item(i).BPG, "0.0")
 				
-				i = jg(5) 'c
+				i = mlAllRookie2(5) 'c
 				If modGlobal.fileExists(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath) Then
 					imgTeamLogo2_4.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetLogoPath)
 				Else
 					imgTeamLogo2_4.Image = Nothing
 				End If
 				imgPlayer2_4.Image = Image.FromFile(modGlobal.League.GetPhotoPath & modGlobal.PlayerList.Item(i).GetPhoto)
-				If iv <= 2 Then
+				If mlLeague <= 2 Then
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetTeamName
 				Else
 					labTeamName2_4.Text = modGlobal.TeamList.Item(modGlobal.PlayerList.Item(i).TeamID).GetCityName

@@ -9,21 +9,21 @@ Partial Public Class frmAwards
     ''' <summary>
     ''' Arrays are indexed by league level, 1 up to 11. Two-dimensional ones are (slot 1-5, level).
     ''' </summary>
-    Private mlMVP() As Short
-    Private mlDPOY() As Short
+    Private mlMVP(11) As Short
+    Private mlDPOY(11) As Short
     Private mlROY As Short
-    Private mlSmanOY() As Short
-    Private mlCoY() As Short
-    Private mlAllLeague1(,) As Short
-    Private mlAllLeague2(,) As Short
-    Private mlAllLeague3() As Short
-    Private mlAllDefense1(,) As Short
-    Private mlAllDefense2(,) As Short
-    Private mlAllRookie1() As Short
-    Private mlAllRookie2() As Short
+    Private mlSmanOY(11) As Short
+    Private mlCoY(11) As Short
+    Private mlAllLeague1(5, 11) As Short
+    Private mlAllLeague2(5, 11) As Short
+    Private mlAllLeague3(5) As Short
+    Private mlAllDefense1(5, 11) As Short
+    Private mlAllDefense2(5, 11) As Short
+    Private mlAllRookie1(5) As Short
+    Private mlAllRookie2(5) As Short
     Private dbPre As DAO.Database
     Private rsPre As DAO.Recordset
-    Private altList As ArrayList
+    Private altList As New ArrayList
 
 	Private Sub SaveData()
         Dim lastLeague As Short
@@ -191,7 +191,7 @@ Partial Public Class frmAwards
 	Private Sub cmbAward_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAward.SelectedIndexChanged
 		' This is the pair's Value code, not the list position.
 		mlAward = CShort(Me.cmbAward.SelectedValue)
-		DisplayData()
+		js()
 	End Sub
 
 	Private Sub cmbLeague_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbLeague.SelectedIndexChanged

@@ -2,65 +2,13 @@ Partial Public Class frmAwards
 #Region "Variables"
     Inherits System.Windows.Forms.Form
     ''' <summary>
-    ''' MVP per league index, 1 to d.
-    ''' </summary>
-    Dim ix() As Short
-    ''' <summary>
-    ''' Defensive player per league index, 1 to d.
-    ''' </summary>
-    Dim iy() As Short
-    ''' <summary>
-    ''' Rookie of the Year, for index 1 only.
-    ''' </summary>
-    Dim iz As Short
-    ''' <summary>
-    ''' Sixth man per league index.
-    ''' </summary>
-    Dim ja() As Short
-    ''' <summary>
-    ''' Coach award per league index.
-    ''' </summary>
-    Dim jb() As Short
-    ''' <summary>
-    ''' First All-League team, indexed by (position 1 to 5, league index).
-    ''' </summary>
-    Dim jc(,) As Short
-    ''' <summary>
-    ''' Second All-League team, indexed the same way as jc.
-    ''' </summary>
-    Dim B7AAA(,) As Short
-    ''' <summary>
-    ''' Third All-League team by position, filled for league index 1 only.
-    ''' </summary>
-    Dim C7AA1() As Short
-    ''' <summary>
-    ''' First defensive team, indexed by (position 1 to 5, league index).
-    ''' </summary>
-    Dim jd(,) As Short
-    ''' <summary>
-    ''' Second defensive team, indexed the same way as jd.
-    ''' </summary>
-    Dim je(,) As Short
-    ''' <summary>
-    ''' First rookie team by position 1 to 5. A 0 entry means no player yet.
-    ''' </summary>
-    Dim jf() As Short
-    ''' <summary>
-    ''' Second rookie team by position, with 0 meaning no player, as in jf.
-    ''' </summary>
-    Dim jg() As Short
-    ''' <summary>
-    ''' Ranked results of the last SortPlayerLeaders call. Entries 1 to 3 are read.
-    ''' </summary>
-    Dim jh() As String
-    ''' <summary>
     ''' Featured-panel step, from 0 to 5.
     ''' </summary>
     Dim jl As Short
     ''' <summary>
     ''' Value and description pairs bound to cmbLeague.
     ''' </summary>
-    Dim jm As ArrayList
+    Dim jm As New ArrayList
 #End Region
 #Region "Auto-Developed Code"
     Friend WithEvents labAPG2_0 As System.Windows.Forms.Label
@@ -173,8 +121,8 @@ Partial Public Class frmAwards
     End Sub
     Private Sub butContinue_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles butContinue.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        ' Awards are torn down before the date advances and the form closes.
-        DestroyAwards()
+        ' Awards are saved before the date advances and the form closes.
+        SaveData()
         Call AdvanceDate(1)
         Me.Close()
     End Sub
@@ -201,100 +149,100 @@ Partial Public Class frmAwards
         frmPopup.labMessage.Text = "Preparing Awards..."
         For x = 1 To d
             SortPlayerLeaders("MVP", x)
-            ix(x) = jh(1)
+            mlMVP(x) = PlayerListSorted(1)
             iIncrements = iIncrements + 1
             frmPopup.MoveBar()
         Next x
         For x = 1 To d
             SortPlayerLeaders("DPOY", x)
-            iy(x) = jh(1)
+            mlDPOY(x) = PlayerListSorted(1)
             iIncrements = iIncrements + 1
             frmPopup.MoveBar()
         Next x
         ' Rookie of the Year is worked out for index 1 only.
         SortPlayerLeaders("ROY", 1)
-        iz = jh(1)
+        mlROY = PlayerListSorted(1)
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
         For x = 1 To d
             SortPlayerLeaders("SixthMan", x)
-            ja(x) = jh(1)
+            mlSmanOY(x) = PlayerListSorted(1)
             iIncrements = iIncrements + 1
             frmPopup.MoveBar()
         Next
         For x = 1 To d
             SortPlayerLeaders("Coach", x)
-            jb(x) = jh(1)
+            mlCoY(x) = PlayerListSorted(1)
             iIncrements = iIncrements + 1
             frmPopup.MoveBar()
         Next
         For x = 1 To d
             SortPlayerLeaders("AllLeaguePG", x)
-            jc(1, x) = jh(1)
-            B7AAA(1, x) = jh(2)
+            mlAllLeague1(1, x) = PlayerListSorted(1)
+            mlAllLeague2(1, x) = PlayerListSorted(2)
             ' The third All-League team is kept for index 1 only.
-            If x = 1 Then C7AA1(1) = jh(3)
+            If x = 1 Then mlAllLeague3(1) = PlayerListSorted(3)
             SortPlayerLeaders("AllLeagueSG", x)
-            jc(2, x) = jh(1)
-            B7AAA(2, x) = jh(2)
-            If x = 1 Then C7AA1(2) = jh(3)
+            mlAllLeague1(2, x) = PlayerListSorted(1)
+            mlAllLeague2(2, x) = PlayerListSorted(2)
+            If x = 1 Then mlAllLeague3(2) = PlayerListSorted(3)
             SortPlayerLeaders("AllLeagueSF", x)
-            jc(3, x) = jh(1)
-            B7AAA(3, x) = jh(2)
-            If x = 1 Then C7AA1(3) = jh(3)
+            mlAllLeague1(3, x) = PlayerListSorted(1)
+            mlAllLeague2(3, x) = PlayerListSorted(2)
+            If x = 1 Then mlAllLeague3(3) = PlayerListSorted(3)
             SortPlayerLeaders("AllLeaguePF", x)
-            jc(4, x) = jh(1)
-            B7AAA(4, x) = jh(2)
-            If x = 1 Then C7AA1(4) = jh(3)
+            mlAllLeague1(4, x) = PlayerListSorted(1)
+            mlAllLeague2(4, x) = PlayerListSorted(2)
+            If x = 1 Then mlAllLeague3(4) = PlayerListSorted(3)
             SortPlayerLeaders("AllLeagueC", x)
-            jc(5, x) = jh(1)
-            B7AAA(5, x) = jh(2)
-            If x = 1 Then C7AA1(5) = jh(3)
+            mlAllLeague1(5, x) = PlayerListSorted(1)
+            mlAllLeague2(5, x) = PlayerListSorted(2)
+            If x = 1 Then mlAllLeague3(5) = PlayerListSorted(3)
             iIncrements = iIncrements + 1
             frmPopup.MoveBar()
         Next
         For x = 1 To d
             SortPlayerLeaders("DefLeaguePG", x)
-            jd(1, x) = jh(1)
-            je(1, x) = jh(2)
+            mlAllDefense1(1, x) = PlayerListSorted(1)
+            mlAllDefense2(1, x) = PlayerListSorted(2)
             SortPlayerLeaders("DefLeagueSG", x)
-            jd(2, x) = jh(1)
-            je(2, x) = jh(2)
+            mlAllDefense1(2, x) = PlayerListSorted(1)
+            mlAllDefense2(2, x) = PlayerListSorted(2)
             SortPlayerLeaders("DefLeagueSF", x)
-            jd(3, x) = jh(1)
-            je(3, x) = jh(2)
+            mlAllDefense1(3, x) = PlayerListSorted(1)
+            mlAllDefense2(3, x) = PlayerListSorted(2)
             SortPlayerLeaders("DefLeaguePF", x)
-            jd(4, x) = jh(1)
-            je(4, x) = jh(2)
+            mlAllDefense1(4, x) = PlayerListSorted(1)
+            mlAllDefense2(4, x) = PlayerListSorted(2)
             SortPlayerLeaders("DefLeagueC", x)
-            jd(5, x) = jh(1)
-            je(5, x) = jh(2)
+            mlAllDefense1(5, x) = PlayerListSorted(1)
+            mlAllDefense2(5, x) = PlayerListSorted(2)
             iIncrements = iIncrements + 1
             frmPopup.MoveBar()
         Next
         ' Both rookie teams are worked out for index 1 only.
         SortPlayerLeaders("RookieLeaguePG", 1)
-        jf(1) = jh(1)
-        jg(1) = jh(2)
+        mlAllRookie1(1) = PlayerListSorted(1)
+        mlAllRookie2(1) = PlayerListSorted(2)
         SortPlayerLeaders("RookieLeagueSG", 1)
-        jf(2) = jh(1)
-        jg(2) = jh(2)
+        mlAllRookie1(2) = PlayerListSorted(1)
+        mlAllRookie2(2) = PlayerListSorted(2)
         SortPlayerLeaders("RookieLeagueSF", 1)
-        jf(3) = jh(1)
-        jg(3) = jh(2)
+        mlAllRookie1(3) = PlayerListSorted(1)
+        mlAllRookie2(3) = PlayerListSorted(2)
         SortPlayerLeaders("RookieLeaguePF", 1)
-        jf(4) = jh(1)
-        jg(4) = jh(2)
+        mlAllRookie1(4) = PlayerListSorted(1)
+        mlAllRookie2(4) = PlayerListSorted(2)
         SortPlayerLeaders("RookieLeagueC", 1)
-        jf(5) = jh(1)
-        jg(5) = jh(2)
+        mlAllRookie1(5) = PlayerListSorted(1)
+        mlAllRookie2(5) = PlayerListSorted(2)
         Dim y As Boolean, z As Boolean, f As Short, g As Short
         For x = 1 To 5
             ' A rookie first-team slot the sort left at 0 is filled with the first player who has
             ' no experience, plays position x by Position or the matching depth flag, is on
             ' neither rookie team yet, and has a TeamID from 1 to League.NumTeams. If nobody
             ' qualifies, the slot stays 0.
-            If jf(x) = 0 Then
+            If mlAllRookie1(x) = 0 Then
                 For f = 1 To PlayerList.Count
                     y = False
                     If x = 1 And PlayerList.Item(f).DepthPG = True Then : y = True
@@ -307,21 +255,21 @@ Partial Public Class frmAwards
                     ' z marks a player already on either rookie team, so one player never fills
                     ' two slots.
                     For g = 1 To 5
-                        If jf(g) = PlayerList.Item(f).PlayerID Then : z = True
-                        ElseIf jg(g) = PlayerList.Item(f).PlayerID Then : z = True
+                        If mlAllRookie1(g) = PlayerList.Item(f).PlayerID Then : z = True
+                        ElseIf mlAllRookie2(g) = PlayerList.Item(f).PlayerID Then : z = True
                         End If
                     Next g
                     If PlayerList.Item(f).GetExperience(1) = 0 And (PlayerList.Item(f).Position = x Or y = True) And z = False And PlayerList.Item(f).TeamID > 0 And PlayerList.Item(f).TeamID <= League.NumTeams Then
-                        jf(x) = PlayerList.Item(f).PlayerID
+                        mlAllRookie1(x) = PlayerList.Item(f).PlayerID
                         ' Setting f to the count ends the For after this pass, so the first
                         ' qualifying player in PlayerList order takes the slot.
                         f = PlayerList.Count
                     End If
                 Next f
             End If
-            ' This runs after the first-team fill for the same x, so that pick is already in jf
+            ' This runs after the first-team fill for the same x, so that pick is already in mlAllRookie1
             ' and is skipped here.
-            If jg(x) = 0 Then
+            If mlAllRookie2(x) = 0 Then
                 For f = 1 To PlayerList.Count
                     y = False
                     If x = 1 And PlayerList.Item(f).DepthPG = True Then : y = True
@@ -332,12 +280,12 @@ Partial Public Class frmAwards
                     End If
                     z = False
                     For g = 1 To 5
-                        If jf(g) = PlayerList.Item(f).PlayerID Then : z = True
-                        ElseIf jg(g) = PlayerList.Item(f).PlayerID Then : z = True
+                        If mlAllRookie1(g) = PlayerList.Item(f).PlayerID Then : z = True
+                        ElseIf mlAllRookie2(g) = PlayerList.Item(f).PlayerID Then : z = True
                         End If
                     Next g
                     If PlayerList.Item(f).GetExperience(1) = 0 And (PlayerList.Item(f).Position = x Or y = True) And z = False And PlayerList.Item(f).TeamID > 0 And PlayerList.Item(f).TeamID <= League.NumTeams Then
-                        jg(x) = PlayerList.Item(f).PlayerID
+                        mlAllRookie2(x) = PlayerList.Item(f).PlayerID
                         ' Ends the scan on the first match, as in the first-team fill.
                         f = PlayerList.Count
                     End If
