@@ -3,7 +3,7 @@ Partial Public Class frmAlmanac
 
     Private C7AA1 As Boolean
 
-    Private C8AA1 As DataTable
+    Private C8AA1 As New DataTable
 
     ''' <summary>
     ''' Every navigation handler follows the same pattern: it plays the beep, hides its own button,
@@ -252,47 +252,47 @@ Partial Public Class frmAlmanac
                 ' Only ranks 1 to 30 are read, and a record with a value of zero or less is
                 ' skipped. The grid can therefore hold fewer than 30 rows, and the rank labels can
                 ' jump.
-                If LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)) > 0 Then
+                If LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)) > 0 Then
                     ' Categories are 1-based here (SelectedIndex + 1). Categories 7 to 9 are Field
                     ' Goal Pct., Free Throw Pct. and 3 Point Pct., and they are shown with three
                     ' decimals and no leading zero, e.g. 0.4567 becomes ".457".
                     If (cmbPlayerRecordsCategory.SelectedIndex + 1) > 6 And (cmbPlayerRecordsCategory.SelectedIndex + 1) < 10 Then 'percent
-                        strTest = Format(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), ".000")
+                        strTest = Format(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), ".000")
                     Else 'not percent
-                        strTest = CStr(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)))
+                        strTest = CStr(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)))
                     End If
 
                     ' Column order is rank label, player name, team name, value, year, opponent
                     ' name, rank number. Game records are the only type that fills the opponent
                     ' column.
-                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordTeam(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, strTest, LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordOpp(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, intTempcount})
+                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordTeam(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, strTest, LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordOpp(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, intTempcount})
                 End If
             Next intTempcount
         ElseIf cmbPlayerRecordsType.SelectedIndex = 1 Then 'display season leaders
             For intTempcount = 1 To 30
-                If LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)) > 0 Then
+                If LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)) > 0 Then
                     If (cmbPlayerRecordsCategory.SelectedIndex + 1) > 6 And (cmbPlayerRecordsCategory.SelectedIndex + 1) < 10 Then 'percent
-                        strTest = Format(LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), ".000")
+                        strTest = Format(LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), ".000")
                     Else 'not percent
-                        strTest = CStr(LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)))
+                        strTest = CStr(LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)))
                     End If
 
                     ' Season records have no opponent, so that column gets a single space.
-                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordTeam(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, strTest, LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", intTempcount})
+                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordTeam(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, strTest, LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", intTempcount})
                 End If
             Next intTempcount
         ElseIf cmbPlayerRecordsType.SelectedIndex = 2 Then 'display career leaders
             For intTempcount = 1 To 30
-                If LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)) > 0 Then
+                If LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)) > 0 Then
                     If (cmbPlayerRecordsCategory.SelectedIndex + 1) > 6 And (cmbPlayerRecordsCategory.SelectedIndex + 1) < 10 Then 'percent
-                        strTest = Format(LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), ".000")
+                        strTest = Format(LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), ".000")
                     Else 'not percent
-                        strTest = CStr(LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)))
+                        strTest = CStr(LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordValue(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)))
                     End If
 
                     ' Career records have no team or opponent. Team is left empty and opponent
                     ' gets a single space.
-                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), "", strTest, LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(ConvertCategoryToRecordIndex(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", intTempcount})
+                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), "", strTest, LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", intTempcount})
                 End If
             Next intTempcount
         End If
@@ -322,11 +322,11 @@ Partial Public Class frmAlmanac
 
         ' A league change refills the coach grid only while C7AA1 is True.
         If C7AA1 = True Then
-            fillCoachRecordsGrid()
+            ChangeCoachRecordsCategory()
         End If
     End Sub
 
     Private Sub cmbCoachRecordsCategory_SelectedIndexChanged(ByVal Sender As Object, ByVal e As System.EventArgs) Handles cmbCoachRecordsCategory.SelectedIndexChanged
-        fillCoachRecordsGrid()
+        ChangeCoachRecordsCategory()
     End Sub
 End Class

@@ -6,8 +6,8 @@ Partial Public Class frmAlmanac
 	
 	Dim cnHOFPlayers As DAO.Database
 	Dim HOFPlayersSet As DAO.Recordset
-	Dim CoachDataTable1 As DataTable
-	Dim HOFDataTable1 As DataTable
+	Dim CoachDataTable1 As New DataTable
+	Dim HOFDataTable1 As New DataTable
 
 	''' <summary>
 	''' Rebuilds the coach records table for the selected category and the loaded league. It lists
@@ -266,7 +266,7 @@ Partial Public Class frmAlmanac
 	Private Sub cmbStandingsLeagues_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbStandingsLeagues.SelectedIndexChanged
 
 		If cmbStandingsLeagues.SelectedIndex = 0 Then
-			' LeagueLoaded is global state. It is set before the logo lookup and ChangeStandings
+			' LeagueLoaded is global state. It is set before the logo lookup and showStandings
 			' because both read it.
 			modGlobal.League.LeagueLoaded = 1
 		ElseIf cmbStandingsLeagues.SelectedIndex = 1 Then 
@@ -281,14 +281,14 @@ Partial Public Class frmAlmanac
 			imgLeagueLogo4.Image = Nothing
 		End If
 		
-		ChangeStandings()
+		showStandings()
 		
 	End Sub
 	Private Sub cmbStandingsYear_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbStandingsYear.SelectedIndexChanged
 		' Standings are rebuilt only for a positive year value, so a non-positive selection leaves
 		' them unchanged.
 		If cmbStandingsYear.SelectedValue > 0 Then
-			ChangeStandings()
+			showStandings()
 		End If
 		
 	End Sub

@@ -12,10 +12,10 @@ Partial Public Class frmAlmanac
     Private PBBrs As DAO.Recordset
 
 #Region "Tables (DataTable)"
-    Private tableStandings1 As DataTable
-    Private tableStandings2 As DataTable
-    Private tableChamps As DataTable
-    Private tableAwards As DataTable
+    Private tableStandings1 As New DataTable
+    Private tableStandings2 As New DataTable
+    Private tableChamps As New DataTable
+    Private tableAwards As New DataTable
 #End Region
 
 #End Region
@@ -417,7 +417,7 @@ Partial Public Class frmAlmanac
 
         ' display award
         If Me.cmbAwardsYear.SelectedIndex >= 0 And Me.AwardNum > 0 Then
-            showSelectedAward()
+            showAwards()
         End If
 
 
@@ -475,7 +475,7 @@ Partial Public Class frmAlmanac
 
             ' If year has already been selected and award is greater than 0, display it
             If (Me.cmbAwardsYear.SelectedIndex >= 0) And (AwardNum > 0) Then
-                showSelectedAward()
+                showAwards()
             End If
         End If
 
@@ -530,7 +530,7 @@ Partial Public Class frmAlmanac
 
                 ' If year has already been selected and award is greater than 0, display it
                 If (Me.cmbAwardsYear.SelectedIndex >= 0) And (AwardNum > 0) Then
-                    showSelectedAward()
+                    showAwards()
                 End If
             End If
         End If
@@ -542,9 +542,9 @@ Partial Public Class frmAlmanac
     ''' <summary>
     ''' Shows nothing until a category has been picked, since AwardNum stays 0 until then.
     ''' </summary>
-    Private Sub showSelectedYear(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub showSelectedYear(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAwardsYear.SelectedIndexChanged
         If (AwardNum > 0) Then
-            showSelectedAward()
+            showAwards()
         End If
     End Sub
 

@@ -5,12 +5,10 @@ Partial Public Class frmAlmanac
     Inherits System.Windows.Forms.Form
 
     Private loadedaward As Boolean
-    Private awardType As Short
-    Private awardPage As Short
-    Private PlayerList As ArrayList
+    Private PlayerList As New ArrayList
     Private rs As Recordset
-    Private DraftHistory As DataTable
-    Private PlayerRecordsHistory As DataTable
+    Private DraftHistory As New DataTable
+    Private PlayerRecordsHistory As New DataTable
 
     Private Sub showAwards()
         '1=mvp
@@ -25,40 +23,40 @@ Partial Public Class frmAlmanac
         Dim awardname As String = ""
         ' Only types 1 to 12 are handled. Any other value leaves awardname empty and keeps the
         ' previous background image.
-        If awardType = 1 Then
+        If AwardNum = 1 Then
             awardname = "Most Valuable Player"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacmvp.res")
-        ElseIf awardType = 2 Then
+        ElseIf AwardNum = 2 Then
             awardname = "Defensive Player of the Year"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacdpoy.res")
-        ElseIf awardType = 3 Then
+        ElseIf AwardNum = 3 Then
             awardname = "Rookie of the Year"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacroy.res")
-        ElseIf awardType = 4 Then
+        ElseIf AwardNum = 4 Then
             awardname = "Sixth Man of the Year"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacsixth.res")
-        ElseIf awardType = 5 Then
+        ElseIf AwardNum = 5 Then
             awardname = "Coach of the Year"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanaccoy.res")
-        ElseIf awardType = 6 Then
+        ElseIf AwardNum = 6 Then
             awardname = "All-League 1st Team"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacallleague1.res")
-        ElseIf awardType = 7 Then
+        ElseIf AwardNum = 7 Then
             awardname = "All-League 2nd Team"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacallleague2.res")
-        ElseIf awardType = 8 Then
+        ElseIf AwardNum = 8 Then
             awardname = "All-League 3rd Team"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacallleague3.res")
-        ElseIf awardType = 9 Then
+        ElseIf AwardNum = 9 Then
             awardname = "All-Defense 1st Team"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacalldefense1.res")
-        ElseIf awardType = 10 Then
+        ElseIf AwardNum = 10 Then
             awardname = "All-Defense 2nd Team"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacalldefense2.res")
-        ElseIf awardType = 11 Then
+        ElseIf AwardNum = 11 Then
             awardname = "All-Rookie 1st Team"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacallrookie1.res")
-        ElseIf awardType = 12 Then
+        ElseIf AwardNum = 12 Then
             awardname = "All-Rookie 2nd Team"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacallrookie2.res")
         End If
@@ -68,16 +66,16 @@ Partial Public Class frmAlmanac
             prefix = League.GetConfName(League.LeagueLoaded) & " "
         End If
 
-        ' Award rows store the save name, a space and the title, such as "<save name> Rookie of
-        ' the Year", so the lookup must build the same string.
-        awardname = League.GetSaveName(League.LeagueLoaded) & " " & awardname
+        ' Award rows store the save name (the conference name above level 2), a space and the
+        ' title, such as "<save name> Rookie of the Year", so the lookup must build the same string.
+        awardname = prefix & awardname
         imgAwardBG.Visible = True
         ' Opened with exclusive and read-only set, and closed at the end of this method, so no
         ' handle stays open between refreshes.
         db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
         ' With page 0 the first matching row is shown. Team awards use pages 1 and up as a 1-based
         ' position among the matching rows.
-        If awardPage = 0 Then
+        If AwardIndex = 0 Then
             ' Quotes in the name are doubled so the SQL string literal stays intact.
             rs = db.OpenRecordset("SELECT * FROM Awards Where Season = " & saveyear & " AND AwardName = '" & awardname.Replace("'", "''") & "'")
             ' In DAO, a nonzero RecordCount before MoveLast still means at least one row is
@@ -105,7 +103,7 @@ Partial Public Class frmAlmanac
             rs = db.OpenRecordset("SELECT * FROM Awards Where Season = " & saveyear & " AND AwardName = '" & awardname.Replace("'", "''") & "'")
             Do While Not rs.EOF
                 x += 1
-                If x = awardPage Then
+                If x = AwardIndex Then
                     labAwardPlayer.Text = rs.Fields("PlayerName").Value
                     labAwardTeam.Text = TeamList.Item(rs.Fields("TeamID").Value).GetTeamName
                     If fileExists(League.GetLogoPath() & TeamList.Item(rs.Fields("TeamID").Value).GetLogoPath()) Then
