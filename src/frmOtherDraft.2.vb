@@ -7,14 +7,14 @@ Partial Public Class frmOtherDraft
     Private doe As Short
     Private dog As Short
     Private doh As Short
-    Private doi() As Short
-    Private doj() As String
-    Private dok() As String
-    Private BA0AA(,) As String
-    Private CA0A1(,) As String
-    Dim dol() As Boolean
-    Dim dom() As ae
-    Dim don() As ad
+    Private doi(33) As Short
+    Private doj(33) As String
+    Private dok(33) As String
+    Private BA0AA(33, 12) As String
+    Private CA0A1(33, 12) As String
+    Dim dol(33) As Boolean
+    Dim dom(1500) As ae
+    Dim don(33) As ad
     Dim dop As Boolean
     Private doq As Short
     Dim dor() As PictureBox
@@ -24,7 +24,7 @@ Partial Public Class frmOtherDraft
     Dim B00AA() As Label
     Dim C00A1() As Label
     Dim dov() As CheckBox
-    Dim dow As DataTable
+    Dim dow As New DataTable
 
 
     ''' <summary>
@@ -399,7 +399,7 @@ Partial Public Class frmOtherDraft
 
 
         ' These counters and the doi table are reset only after the players, teams and grid are
-        ' fully set up, just before dpl and dpj run.
+        ' fully set up, just before dpl and DraftListMake run.
         dod = 1
         doe = 0
         Dim pickTeamIndex As Integer
@@ -418,9 +418,9 @@ Partial Public Class frmOtherDraft
             B00AA(rosterIndex).Text = rosterIndex & "."
         Next rosterIndex
 
-        ' dpl and dpj are called last, after the player list is sorted and the grid columns exist.
+        ' dpl and DraftListMake are called last, after the player list is sorted and the grid columns exist.
         dpl()
-        dpj()
+        DraftListMake()
 
         ' The form is positioned only once loading has finished.
         Me.Top = 26

@@ -4,17 +4,61 @@ Partial Public Class frmOtherDraft
     'to run prior years and other leagues draft to fill in the rosters, so that
     'your players won't have to roster dump as many players
 
-    Private DPick As Short
-    Private DTeams As Short
-    Private DCount As Short
-    Private PickList() As Short 'hold player number of pick
-    Private PickDoneList() As Boolean ' flags if pick has been made
-    Private DraftList() As ae
-    Private LastOrder() As Short
+    ' The readable names of the draft state that Load (frmOtherDraft.2.vb) fills.
+    Private Property DPick As Short
+        Get
+            Return doe
+        End Get
+        Set(ByVal value As Short)
+            doe = value
+        End Set
+    End Property
+    Private ReadOnly Property DTeams As Short
+        Get
+            Return dog
+        End Get
+    End Property
+    Private ReadOnly Property DCount As Short
+        Get
+            Return doh
+        End Get
+    End Property
+    Private ReadOnly Property PickList As Short() 'hold player number of pick
+        Get
+            Return doi
+        End Get
+    End Property
+    Private ReadOnly Property PickDoneList As Boolean() ' flags if the team's picks are made by hand
+        Get
+            Return dol
+        End Get
+    End Property
+    Private ReadOnly Property DraftList As ae()
+        Get
+            Return dom
+        End Get
+    End Property
+    Private ReadOnly Property LastOrder As Short()
+        Get
+            Return doo
+        End Get
+    End Property
     Private CPUControl As Boolean
-    Private SelectLabels() As Label
-    Private LabelCont() As Label
-    Private Draftee As DataTable
+    Private ReadOnly Property SelectLabels As Label()
+        Get
+            Return dou
+        End Get
+    End Property
+    Private ReadOnly Property LabelCont As Label()
+        Get
+            Return C00A1
+        End Get
+    End Property
+    Private ReadOnly Property Draftee As DataTable
+        Get
+            Return dow
+        End Get
+    End Property
 
     Private Sub butDraftControl_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles butDraftControl.Click
         Call modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
@@ -45,7 +89,7 @@ Partial Public Class frmOtherDraft
             butSelectPlayer.Enabled = True
             butSuggest.Enabled = True
             butSkipPick.Enabled = True
-            PlaceInOrder()
+            dpm()
             DraftListMake()
             DraftSetup()
         Else
@@ -255,18 +299,18 @@ Partial Public Class frmOtherDraft
         For DoPos = 1 To 33
             PickList(DoPos) = 0
         Next
-        Call MakeRandomOrder()
+        Call dpl()
     End Sub
     Private Sub butSelectPlayer_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles butSelectPlayer.Click
-        Call MakePick()
+        Call dpr()
     End Sub
 
     Private Sub butSkipPick_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles butSkipPick.Click
         Call modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
         CPUControl = True
-        ' Picks are made in a loop until the current pick's PickDoneList entry is True. If it is
-        ' already True on entry, the loop only re-enables the buttons.
-        Do While CPUControl = True
+        ' Picks are made in a loop until the current pick's PickDoneList entry is True or the
+        ' draft is over. If it is already True on entry, the loop only re-enables the buttons.
+        Do While CPUControl = True And txtIsDraftGoing.Text = "Yes"
             ' DoEvents lets clicks through between picks, so these buttons stay off to keep a
             ' second loop from starting.
             butCPUFinish.Enabled = False
@@ -274,7 +318,7 @@ Partial Public Class frmOtherDraft
             butSkipPick.Enabled = False
             If PickDoneList(PickList(DPick)) = False Then
                 txtCPUFinish.Text = "Yes"
-                Call MakePick()
+                Call dpr()
                 System.Windows.Forms.Application.DoEvents()
             Else
                 CPUControl = False
@@ -345,7 +389,16 @@ Partial Public Class frmOtherDraft
     Private Sub DraftListMake()
         'automatically set draft order based in numdrafted
         Draftee.Clear()
-        DraftListSort()
+        dpk()
 
+    End Sub
+
+    ''' <summary>
+    ''' Shows the first team on the clock: the round's ticker entries (dpn), then the pick slots,
+    ''' the team, its roster and the suggested pick (B0AAA).
+    ''' </summary>
+    Private Sub DraftSetup()
+        dpn()
+        B0AAA()
     End Sub
 End Class

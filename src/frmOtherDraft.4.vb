@@ -8,7 +8,7 @@ Partial Public Class frmOtherDraft
     ''' dpk: Rebuilds the list of available players for the team on the clock, doi(doe). It scores
     ''' each player into CoachCredits and refills PlayerOrder from the grid. When dol is set for
     ''' that team, only players whose position checkbox is checked are listed, and the score is the
-    ''' plain dpq value. Otherwise the round, patience, defense, spend and cap rules below adjust
+    ''' plain SCOUTPlayer value. Otherwise the round, patience, defense, spend and cap rules below adjust
     ''' it.
     ''' </summary>
     Private Sub dpk()
@@ -44,11 +44,11 @@ Partial Public Class frmOtherDraft
                     If dom(j).Drafted = False And dom(j).FirstName <> "" And dov(dom(j).PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
 
                         TempInt = TempInt + 1
-                        ' When GameDate is nonzero, the team id passed to dpq is offset by doq.
+                        ' When GameDate is nonzero, the team id passed to SCOUTPlayer is offset by doq.
                         If League.GameDate = 0 Then
-                            dom(j).CoachCredits = dpq(dom(j).PID, doi(doe))
+                            dom(j).CoachCredits = SCOUTPlayer(dom(j).PID, doi(doe))
                         Else
-                            dom(j).CoachCredits = dpq(dom(j).PID, CShort(doi(doe) + doq))
+                            dom(j).CoachCredits = SCOUTPlayer(dom(j).PID, CShort(doi(doe) + doq))
                         End If
 
                         dow.Rows.Add(dom(j).Position, dom(j).FirstName & " " & dom(j).LastName, dom(j).College, dom(j).Age, dom(j).Experience, dom(j).DisplayHeight, dom(j).Weight, dom(j).FGI, dom(j).FGJ, dom(j).FT, dom(j).Scoring, dom(j).Passing, dom(j).Handling, dom(j).OReb, dom(j).DReb, dom(j).Defender, dom(j).Block, dom(j).Steal, dom(j).DrawFoul, dom(j).Discipline, dom(j).IQ, dom(j).PositionNumber, dom(j).PID, dom(j).CoachCredits, dom(j).LastName, dom(j).Height)
@@ -64,14 +64,14 @@ Partial Public Class frmOtherDraft
 
                         TempInt = TempInt + 1
                         If League.GameDate = 0 Then
-                            dom(k).CoachCredits = dpq(dom(k).PID, doi(doe))
+                            dom(k).CoachCredits = SCOUTPlayer(dom(k).PID, doi(doe))
                         Else
-                            dom(k).CoachCredits = dpq(dom(k).PID, CShort(doi(doe) + doq))
+                            dom(k).CoachCredits = SCOUTPlayer(dom(k).PID, CShort(doi(doe) + doq))
                         End If
 
                         ' Patience tiers are rounds 1-4, 5-8, and 9 and later, and only players
                         ' aged 25 or under are affected. A branch that fires sets the score from
-                        ' Credits plus or minus the bonus, so the dpq value above is replaced for
+                        ' Credits plus or minus the bonus, so the SCOUTPlayer value above is replaced for
                         ' that player. For example, Credits 300 with "very high" patience in round
                         ' 6 gives 400. "normal" patience changes nothing before round 9.
                         If dod <= 4 Then
@@ -459,7 +459,7 @@ Partial Public Class frmOtherDraft
 
     ''' <summary>
     ''' B0AAA: Refreshes the pick slots. Once doe has passed the last team, it starts the next round
-    ''' or ends the draft. It then shows the team on the clock and calls C0AA1.
+    ''' or ends the draft. It then shows the team on the clock and calls SortPlayers.
     ''' </summary>
     Private Sub B0AAA()
 
@@ -540,7 +540,7 @@ Partial Public Class frmOtherDraft
             End If
             labCurrPickLabel.Text = "Round #" & dod & " - Pick #" & doe
         End If
-        C0AA1()
+        SortPlayers()
 
     End Sub
 

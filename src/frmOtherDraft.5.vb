@@ -1,15 +1,52 @@
 Partial Public Class frmOtherDraft
     Inherits Form
 
-    Dim Pick As Short
-    Dim PickInRound As Short
-    Dim PicksMade As Short
-    Dim Team() As Short
-    Dim TeamName(,) As String
-    Dim SkipOwner() As Boolean
-    Dim PickArray() As ae
-    Dim DraftLabel() As Label
-    Dim DraftCheck() As CheckBox
+    ' The readable names of the draft state that Load (frmOtherDraft.2.vb) fills.
+    Private ReadOnly Property Pick As Short
+        Get
+            Return dod
+        End Get
+    End Property
+    Private ReadOnly Property PickInRound As Short
+        Get
+            Return doe
+        End Get
+    End Property
+    Private ReadOnly Property PicksMade As Short
+        Get
+            Return doh
+        End Get
+    End Property
+    Private ReadOnly Property Team As Short()
+        Get
+            Return doi
+        End Get
+    End Property
+    Private ReadOnly Property TeamName As String(,)
+        Get
+            Return BA0AA
+        End Get
+    End Property
+    Private ReadOnly Property SkipOwner As Boolean()
+        Get
+            Return dol
+        End Get
+    End Property
+    Private ReadOnly Property PickArray As ae()
+        Get
+            Return dom
+        End Get
+    End Property
+    Private ReadOnly Property DraftLabel As Label()
+        Get
+            Return B00AA
+        End Get
+    End Property
+    Private ReadOnly Property DraftCheck As CheckBox()
+        Get
+            Return dov
+        End Get
+    End Property
 
 #Region "SortPlayers Details"
     Private Sub SortPlayers()

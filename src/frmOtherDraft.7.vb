@@ -1,7 +1,7 @@
 Partial Public Class frmOtherDraft
     Inherits System.Windows.Forms.Form
 
-    Private doo() As Short
+    Private doo(5) As Short
 
     'positions 1-5 will be top five
 
@@ -117,13 +117,13 @@ Partial Public Class frmOtherDraft
             doe = doe + 1
             txtSelectedPlayer.Text = 0
             txtLastColumn.Text = 0
-            dpj()
+            DraftListMake()
             B0AAA()
         Else
             doe = doe + 1
             txtSelectedPlayer.Text = 0
             txtLastColumn.Text = 0
-            dpj()
+            DraftListMake()
             B0AAA()
         End If
     End Sub
@@ -208,7 +208,7 @@ Partial Public Class frmOtherDraft
     End Sub
 
     Private Sub dpw(ByVal sender As Object, ByVal e As System.EventArgs)
-        dpj()
+        DraftListMake()
     End Sub
 
     Private Sub dpx(ByVal sender As Object, ByVal e As System.EventArgs)
