@@ -7,42 +7,179 @@ Partial Public Class frmCollegeDraft
     Inherits System.Windows.Forms.Form
 
     Dim TickerTimer As System.Windows.Forms.Timer
-    Dim CurPlayer As Int16
-    Dim CurTeam As Int16
+    Private Property CurPlayer As Int16
+        Get
+            Return ub
+        End Get
+        Set(ByVal value As Int16)
+            ub = value
+        End Set
+    End Property
+    Private Property CurTeam As Int16
+        Get
+            Return uc
+        End Get
+        Set(ByVal value As Int16)
+            uc = value
+        End Set
+    End Property
 
     Dim strHoldString As String
     Dim intHoldNum As Int16
 
     'ChangeVersion 2.16.03
-    Dim currRound As Int16
+    ' The Load names of the draft state kept in the fields of frmCollegeDraft.3.vb/.5.vb/.9.vb.
+    Private Property currRound As Int16
+        Get
+            Return C00A1
+        End Get
+        Set(ByVal value As Int16)
+            C00A1 = value
+        End Set
+    End Property
     Dim currPick As Int16
-    Dim numRounds As Int16
-    Dim intTimeLeft As Int16
-    Dim overallPick As Int16
-    Dim intTimeStep As Int16
-    Dim OpenPicks As Int16
+    Private Property numRounds As Int16
+        Get
+            Return uq
+        End Get
+        Set(ByVal value As Int16)
+            uq = value
+        End Set
+    End Property
+    Private Property intTimeLeft As Int16
+        Get
+            Return ur
+        End Get
+        Set(ByVal value As Int16)
+            ur = value
+        End Set
+    End Property
+    Private Property overallPick As Int16
+        Get
+            Return uo
+        End Get
+        Set(ByVal value As Int16)
+            uo = value
+        End Set
+    End Property
+    Private Property intTimeStep As Int16
+        Get
+            Return ut
+        End Get
+        Set(ByVal value As Int16)
+            ut = value
+        End Set
+    End Property
+    Private Property OpenPicks As Int16
+        Get
+            Return uu
+        End Get
+        Set(ByVal value As Int16)
+            uu = value
+        End Set
+    End Property
 
-    Dim strEmptyArray() As Object
-    Dim strTeamLogos() As String
+    Dim strEmptyArray(33) As Object
+    Private ReadOnly Property strTeamLogos As String()
+        Get
+            Return uw
+        End Get
+    End Property
 
-    Dim intAges(,) As Short
-    Dim strNames(,) As String
-    Dim strUnAssigned(,) As String
-    Dim strTradeQuote() As String
-    Dim bIsHuman() As Boolean 'is team human controlled?
-    Dim tmCredits() As teNeed 'credits given to each position
-    Dim FAList() As teRookies 'array of free agents to be drafted
-    Dim tmStyles() As teValue
-    Dim Trades() As teTradePool
+    Private ReadOnly Property intAges As Short(,)
+        Get
+            Return ux
+        End Get
+    End Property
+    Private ReadOnly Property strNames As String(,)
+        Get
+            Return B10AA
+        End Get
+    End Property
+    Private ReadOnly Property strUnAssigned As String(,)
+        Get
+            Return C10A1
+        End Get
+    End Property
+    Private ReadOnly Property strTradeQuote As String()
+        Get
+            Return uz
+        End Get
+    End Property
+    Private ReadOnly Property bIsHuman As Boolean() 'is team human controlled?
+        Get
+            Return va
+        End Get
+    End Property
+    Private ReadOnly Property tmCredits As teNeed() 'credits given to each position
+        Get
+            Return vb
+        End Get
+    End Property
+    Private ReadOnly Property FAList As teRookies() 'array of free agents to be drafted
+        Get
+            Return vc
+        End Get
+    End Property
+    Private ReadOnly Property tmStyles As teValue()
+        Get
+            Return vd
+        End Get
+    End Property
+    Private ReadOnly Property Trades As teTradePool()
+        Get
+            Return PickTrade
+        End Get
+    End Property
 
-    Dim ImgPick() As PictureBox 'pick logo images array
-    Dim labPick() As Label 'pick label array to refresh with each pick
-    Dim SugLabel() As Label 'suggested label array
-    Dim PosChk() As CheckBox 'position checkbox array
+    Private Property ImgPick As PictureBox() 'pick logo images array
+        Get
+            Return vn
+        End Get
+        Set(ByVal value As PictureBox())
+            vn = value
+        End Set
+    End Property
+    Private Property labPick As Label() 'pick label array to refresh with each pick
+        Get
+            Return vo
+        End Get
+        Set(ByVal value As Label())
+            vo = value
+        End Set
+    End Property
+    Private Property SugLabel As Label() 'suggested label array
+        Get
+            Return vp
+        End Get
+        Set(ByVal value As Label())
+            vp = value
+        End Set
+    End Property
+    Private Property PosChk As CheckBox() 'position checkbox array
+        Get
+            Return vq
+        End Get
+        Set(ByVal value As CheckBox())
+            vq = value
+        End Set
+    End Property
 
-    Dim vwFA As DataTable
-    Dim vwRoster As DataTable
-    Dim vwTradeOffer As DataTable
+    Private ReadOnly Property vwFA As DataTable
+        Get
+            Return vr
+        End Get
+    End Property
+    Private ReadOnly Property vwRoster As DataTable
+        Get
+            Return B30AA
+        End Get
+    End Property
+    Private ReadOnly Property vwTradeOffer As DataTable
+        Get
+            Return TradeOfferDT
+        End Get
+    End Property
 
     Private Sub frmCollegeDraft_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim teamcnt As Int16
@@ -51,7 +188,7 @@ Partial Public Class frmCollegeDraft
         Dim counter As Int16
         Dim temp As Integer
         Dim temp2 As Int16
-        Dim tempSrt As FreeAgentList
+        Dim tempSrt As teRookies
 
 
         Me.MdiParent = frmBackground
@@ -94,8 +231,8 @@ Partial Public Class frmCollegeDraft
         ' Indices 1 to 5 are used, so both control arrays must reach index 5 and need one control
         ' per position.
         For counter = 1 To 5
-            AddHandler SugLabel(counter).Click, AddressOf labSuggest_Click
-            AddHandler PosChk(counter).Click, AddressOf chkPosition_Click
+            AddHandler SugLabel(counter).Click, AddressOf wt
+            AddHandler PosChk(counter).Click, AddressOf ws
         Next
 
 
@@ -178,7 +315,7 @@ Partial Public Class frmCollegeDraft
             For counter = 1 To TeamList.Item(teamcnt).NumPlayers
                 ' Credits are taken relative to this team's TeamID. The prospect list below passes
                 ' 0 instead.
-                temp = getPlayerCredits(PlayerList.Item(TeamList.Item(teamcnt).GetCurrentPlayers(counter)).PlayerID, TeamList.Item(teamcnt).TeamID)
+                temp = CreateCHARACTERN(PlayerList.Item(TeamList.Item(teamcnt).GetCurrentPlayers(counter)).PlayerID, TeamList.Item(teamcnt).TeamID)
                 If PlayerList.Item(TeamList.Item(teamcnt).GetCurrentPlayers(counter)).Position = 1 Then
                     tmCredits(teamcnt).NumAtPos(1) = tmCredits(teamcnt).NumAtPos(1) + 1
                     If temp > tmCredits(teamcnt).OtherPosCred(1) Then tmCredits(teamcnt).OtherPosCred(1) = temp
@@ -206,7 +343,7 @@ Partial Public Class frmCollegeDraft
                     ' Position is used directly as an index, so it must be 1 to 5 for these
                     ' arrays.
                     tmCredits(teamcnt).NumAtPos(PlayerList.Item(counter).Position) = tmCredits(teamcnt).NumAtPos(PlayerList.Item(counter).Position) + 1
-                    temp = getPlayerCredits(PlayerList.Item(counter).PlayerID, TeamList.Item(teamcnt).TeamID)
+                    temp = CreateCHARACTERN(PlayerList.Item(counter).PlayerID, TeamList.Item(teamcnt).TeamID)
                     If temp > tmCredits(teamcnt).OtherPosCred(PlayerList.Item(counter).Position) Then tmCredits(teamcnt).OtherPosCred(PlayerList.Item(counter).Position) = temp
                 End If
             Next
@@ -250,7 +387,7 @@ Partial Public Class frmCollegeDraft
                 FAList(temp2).Credits = PlayerList.Item(pickcnt).Credits
                 ' Credits are floored at 1, so zero or negative stored credits become 1.
                 If FAList(temp2).Credits < 1 Then FAList(temp2).Credits = 1
-                FAList(temp2).CoachCredits = getPlayerCredits(PlayerList.Item(pickcnt).PlayerID, 0)
+                FAList(temp2).CoachCredits = CreateCHARACTERN(PlayerList.Item(pickcnt).PlayerID, 0)
                 FAList(temp2).Drafted = False
                 FAList(temp2).Team = 0
                 ' Stats are looked up with the PlayerList index, so CurrentStatsList must keep the
@@ -260,8 +397,8 @@ Partial Public Class frmCollegeDraft
                 FAList(temp2).RPG = CurrentStatsList.Item(pickcnt).RPG
                 FAList(temp2).SPG = CurrentStatsList.Item(pickcnt).SPG
                 FAList(temp2).BPG = CurrentStatsList.Item(pickcnt).BPG
-                FAList(temp2).WSSNRank = getRanks(PlayerList.Item(pickcnt).PlayerID, 1)
-                FAList(temp2).TeamRank = getRanks(PlayerList.Item(pickcnt).PlayerID, 2)
+                FAList(temp2).WSSNRank = GetDraftCredit(PlayerList.Item(pickcnt).PlayerID, 1)
+                FAList(temp2).TeamRank = GetDraftCredit(PlayerList.Item(pickcnt).PlayerID, 2)
                 temp2 = temp2 + 1
             End If
         Next pickcnt
@@ -269,8 +406,8 @@ Partial Public Class frmCollegeDraft
         setupGrids()
         ' temp2 is one past the last filled FAList slot, so this passes the prospect count. With
         ' no prospects it passes 0.
-        gridHandler(temp2 - 1)
-        getSort()
+        B2AAA(temp2 - 1)
+        FillBestAvailable()
 
         'bubble sort by lastname
         For playercnt = 1 To temp2 - 1
@@ -496,10 +633,10 @@ Partial Public Class frmCollegeDraft
 
         SortTeams() 'sort teams by draft position (DraftRank)
 
-        ' Renumbers DraftRank 1 to NumTeams in strTeamNames order. Round 1 was filled above with
+        ' Renumbers DraftRank 1 to NumTeams in ve order. Round 1 was filled above with
         ' the old ranks, and round 2 below uses the new ones.
         For teamcnt = 1 To League.NumTeams
-            TeamList.Item(strTeamNames(teamcnt)).DraftRank = teamcnt
+            TeamList.Item(ve(teamcnt)).DraftRank = teamcnt
         Next teamcnt
 
         For teamcnt = 1 To League.NumTeams

@@ -3,7 +3,9 @@ Partial Public Class frmCollegeDraft
     Dim ud As Short
     Dim BA0AA As Short
     Dim ui As Short
+    Dim uj As Short
     Dim ul As Short
+    Dim um As Short
     Dim un As Short
     Dim B00AA As Short
     Dim C00A1 As Short
@@ -14,17 +16,17 @@ Partial Public Class frmCollegeDraft
     Dim us As Short
     Dim ut As Short
     Dim uu As Short
-    Dim uw() As String
-    Dim ux(,) As Short
-    Dim B10AA(,) As String
-    Dim C10A1(,) As String
-    Dim uy(,) As String
-    Dim uz() As String
-    Dim va() As Boolean
-    Dim vb() As teNeed
-    Dim vc() As teRookies
-    Dim vd() As teValue
-    Dim ve() As String
+    Dim uw(33) As String
+    Dim ux(33, 2) As Short
+    Dim B10AA(33, 2) As String
+    Dim C10A1(33, 2) As String
+    Dim uy(33, 2) As String
+    Dim uz(64) As String
+    Dim va(33) As Boolean
+    Dim vb(33) As teNeed
+    Dim vc(1000) As teRookies
+    Dim vd(33) As teValue
+    Dim ve(32) As String
     Dim C20A1 As Boolean
     Dim vi As Boolean
     Dim vj As Boolean
@@ -64,11 +66,11 @@ Partial Public Class frmCollegeDraft
                     Not (.FirstName = "") And _
                     vq(.PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
                         j = j + 1
-                        ' wm's value for this player and the team on the clock is the base. The
+                        ' CreateCHARACTERN's value for this player and the team on the clock is the base. The
                         ' defence and work-ethic factors below are applied in turn, and Int drops
                         ' the fraction after each one. Example: base 100, DPressure 9, Defender 75
                         ' gives Int(90) = 90; WorkEthic 85 then gives Int(94.5) = 94.
-                        .CoachCredits = wm(.PID, intOrder(uo))
+                        .CoachCredits = CreateCHARACTERN(.PID, intOrder(uo))
                         ' Higher DPressure raises the Defender rating needed to avoid the 10% cut:
                         ' 80 at 9 and up, 70 at 7–8, 60 at 4–6. Below 4 there is no cut.
                         If vd(intOrder(uo)).DPressure >= 9 Then
@@ -182,9 +184,9 @@ Partial Public Class frmCollegeDraft
                             .Team = intOrder(uo)
                             TeamList.Item(intOrder(uo)).NumPlayers += 1
                             TeamList.Item(intOrder(uo)).SetCurrentPlayers(.PID, TeamList.Item(intOrder(uo)).NumPlayers)
-                            n = wm(.PID, intOrder(uo))
+                            n = CreateCHARACTERN(.PID, intOrder(uo))
                             ' Raises the team's credit for this position only when the new
-                            ' player's wm value is higher than the current one.
+                            ' player's CreateCHARACTERN value is higher than the current one.
                             If n > vb(intOrder(uo)).OtherPosCred(.PositionNumber) Then
                                 vb(intOrder(uo)).OtherPosCred(.PositionNumber) = n
                             End If
@@ -348,8 +350,8 @@ Partial Public Class frmCollegeDraft
                 ut = 2
                 us = 0
             End If
-            B3AAA()
-            wh()
+            wi()
+            runTickerTape()
             wk()
         End If
     End Sub

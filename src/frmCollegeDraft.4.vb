@@ -1,7 +1,7 @@
 Partial Public Class frmCollegeDraft
 	Inherits System.Windows.Forms.Form
 
-	Private vm() As Short
+	Private vm(20) As Short
 
 	''' <summary>
 	''' Fills rating slots 3 and 4 of PlayerList item CHARACTERN_Renamed with the team's scouted

@@ -6,7 +6,7 @@ Partial Public Class frmCollegeDraft
     Private ub As Short
     Private uc As Short
     'Timer used for time between picks if desired
-    Private vg() As Short
+    Private vg(5) As Short
     Private vp() As System.Windows.Forms.Label
     Private B30AA As System.Data.DataTable
 
@@ -324,7 +324,7 @@ Partial Public Class frmCollegeDraft
                 If vc(X).PID > 0 And vc(X).Drafted = False And vc(X).PositionNumber = Z Then
                     ' CoachCredits is stored on the shared vc entry and recomputed for whichever
                     ' team is picking, so it only reflects the last team evaluated.
-                    vc(X).CoachCredits = wm(vc(X).PID, intOrder(uo))
+                    vc(X).CoachCredits = CreateCHARACTERN(vc(X).PID, intOrder(uo))
                     'Then make some slight adjustments to restore the luster of the game.
                     If vd((intOrder(uo))).DPressure >= 9 Then  'If the coach employs a defensive intense style
                         If vc(X).Defender < 80 Then '  But the player is not a great defender reduce their appeal to the coach

@@ -4,10 +4,10 @@ Partial Public Class frmCollegeDraft
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Builds one commentary line for the stage named in uh ("start", "prepick", "postpick",
+    ''' Builds one commentary line for the stage named in CurrentMovement ("start", "prepick", "postpick",
     ''' "secondpost" or "end") and the speaker in ui, where 1 writes the host's label, 2 the
     ''' former player's and 3 the expert's. It then shows only that speaker's bubble. Each
-    ''' branch that writes a label also stores a follow-up number in uk (2, 3 or 4), resets
+    ''' branch that writes a label also stores a follow-up number in PickStage (2, 3 or 4), resets
     ''' BA0AA and starts CommentTimer. A ui value outside 1 to 3 writes nothing and leaves the
     ''' labels and their visibility as they were.
     ''' </summary>
@@ -82,7 +82,7 @@ Partial Public Class frmCollegeDraft
         ' The path is built on every call, but only the ui = 3 step of "start" opens it.
         dbPath = My.Application.Info.DirectoryPath & "/saves/commish.coa"
 
-        If uh = "start" Then
+        If CurrentMovement = "start" Then
             If ui = 1 Then
                 labHostComment.Text = "Hello everyone, I'm Keith Patrick and welcome to the " & League.SeasonID & " " & League.GetSaveName(1) & " Draft. Alongside me tonight are former " & League.GetSaveName(1) & " player Chris Jones and our resident draft expert J.P. Gorski. Gentlemen, welcome to the draft."
                 BA0AA = 0
@@ -108,30 +108,30 @@ Partial Public Class frmCollegeDraft
                 ' Opens the database with exclusive set to True and read-only set to True. The
                 ' exclusive open fails while the file is held open elsewhere.
                 db = DAODBEngine_definst.OpenDatabase(dbPath, True, True, ";pwd=YOUR_PASSWORD")
-                ' The vf value is joined into the SQL unquoted, so it must be numeric. If no
+                ' The DP value is joined into the SQL unquoted, so it must be numeric. If no
                 ' Rookies row has that RookieID, reading Credits from the empty DAO recordset
-                ' raises an error. vf(1), vf(5) and vf(10) must therefore name stored rookies.
-                rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & vf(1))
+                ' raises an error. DP(1), DP(5) and DP(10) must therefore name stored rookies.
+                rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & DP(1))
                 ' The tiers run from strictest to loosest, and found stops the later probes,
-                ' so the first match sets the expert's line. vf(1) is tested at 2340 and then
-                ' 2140, vf(5) at 1950, and vf(10) at 1250.
+                ' so the first match sets the expert's line. DP(1) is tested at 2340 and then
+                ' 2140, DP(5) at 1950, and DP(10) at 1250.
                 If rs.Fields("Credits").Value >= 2340 Then
                     found = True
-                    labExpertComment.Text = "That's right Chris and of course all eyes are on the phenom " & PlayerList.Item(vf(1)).GetFirstName() & " " & PlayerList.Item(vf(1)).GetLastName() & ". He's the undisputed top choice in this and pretty much any other draft. This kid is one of those special talents that don't come along that often."
+                    labExpertComment.Text = "That's right Chris and of course all eyes are on the phenom " & PlayerList.Item(DP(1)).GetFirstName() & " " & PlayerList.Item(DP(1)).GetLastName() & ". He's the undisputed top choice in this and pretty much any other draft. This kid is one of those special talents that don't come along that often."
                 End If
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 If Not found Then
-                    rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & vf(1))
+                    rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & DP(1))
                     If rs.Fields("Credits").Value >= 2140 Then
                         found = True
-                        labExpertComment.Text = "That's right Chris and the talk of the days leading up to the draft has been the standout " & PlayerList.Item(vf(1)).GetFirstName() & " " & PlayerList.Item(vf(1)).GetLastName() & ". I think he's the best player available in the draft and that you're going to see his name on many an all-star ballot before his career is done."
+                        labExpertComment.Text = "That's right Chris and the talk of the days leading up to the draft has been the standout " & PlayerList.Item(DP(1)).GetFirstName() & " " & PlayerList.Item(DP(1)).GetLastName() & ". I think he's the best player available in the draft and that you're going to see his name on many an all-star ballot before his career is done."
                     End If
                     rs.Close()
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 End If
                 If Not found Then
-                    rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & vf(5))
+                    rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & DP(5))
                     If rs.Fields("Credits").Value >= 1950 Then
                         found = True
                         labExpertComment.Text = "That's right Chris. Tonight should be a good night for a couple of teams at least. This draft is pretty well loaded up front and there should be a couple of guys who come out of this draft who will be solid contributors early on."
@@ -140,7 +140,7 @@ Partial Public Class frmCollegeDraft
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 End If
                 If Not found Then
-                    rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & vf(10))
+                    rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & DP(10))
                     If rs.Fields("Credits").Value >= 1250 Then
                         found = True
                         labExpertComment.Text = "That's right Chris. We're looking at a draft with a lot of players who could be contributors to their teams in the not too distant future."
@@ -148,11 +148,11 @@ Partial Public Class frmCollegeDraft
                     rs.Close()
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 End If
-                ' This tests the same vf(10) row as the probe above, with the opposite
+                ' This tests the same DP(10) row as the probe above, with the opposite
                 ' comparison. Whenever this probe is reached with a non-null Credits value, it
                 ' matches, so some expert line is always set.
                 If Not found Then
-                    rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & vf(10))
+                    rs = db.OpenRecordset("SELECT Credits FROM Rookies Where RookieID = " & DP(10))
                     If rs.Fields("Credits").Value < 1250 Then
                         found = True
                         labExpertComment.Text = "That's right Chris. The draft is the biggest night of the year for some teams in the league however this year's pool isn't very deep so some of those teams are going to be waiting at least another year for some improvement."
@@ -166,9 +166,9 @@ Partial Public Class frmCollegeDraft
                 CommentTimer.Enabled = True
             End If
             ' ui steps from 1 to 3: host welcome, then the former player, then the expert.
-            ' After ui 3, uk is 4, the same value every answer branch leaves behind.
-            uk = ui + 1
-        ElseIf uh = "prepick" Then
+            ' After ui 3, PickStage is 4, the same value every answer branch leaves behind.
+            PickStage = ui + 1
+        ElseIf CurrentMovement = "prepick" Then
             um = bestPID(0)
             If ui = 1 Then
                 ' The roll is kept in uj so the analyst who answers can pick the reply that
@@ -206,15 +206,15 @@ Partial Public Class frmCollegeDraft
                 ElseIf roll = 15 Then
                     labHostComment.Text = "The " & TeamList.Item(intOrder(uo)).GetTeamName() & " are on the clock with pick number " & uo & ". Chris, you told me earlier that you heard a little something about this pick?"
                 End If
-                ' Rolls 1 to 10 address the expert and set uk to 3. Rolls 11 to 15 address the
-                ' former player and set uk to 2. These are the numbers of the ui branches that
+                ' Rolls 1 to 10 address the expert and set PickStage to 3. Rolls 11 to 15 address the
+                ' former player and set PickStage to 2. These are the numbers of the ui branches that
                 ' answer them. The ui = 3 branch handles only uj 1 to 10 and the ui = 2 branch
                 ' only uj 11 to 15, so adding or renumbering a question means keeping all
                 ' three lists in step.
                 If roll <= 10 Then
-                    uk = 3
+                    PickStage = 3
                 Else
-                    uk = 2
+                    PickStage = 2
                 End If
                 BA0AA = 0
                 CommentTimer.Enabled = True
@@ -268,9 +268,9 @@ Partial Public Class frmCollegeDraft
                         labExPlayerComment.Text = "Yes, a source close to the team told me that the last thing he heard was that " & PlayerList.Item(bestPID(0)).GetFirstName() & " " & PlayerList.Item(bestPID(0)).GetLastName() & " was on the top of their draft board."
                     End If
                 End If
-                ' After an analyst answers, uk becomes 4 and uj is cleared to 0. A leftover
+                ' After an analyst answers, PickStage becomes 4 and uj is cleared to 0. A leftover
                 ' question number can then match no reply on a later call.
-                uk = 4
+                PickStage = 4
                 BA0AA = 0
                 uj = 0
                 CommentTimer.Enabled = True
@@ -332,19 +332,19 @@ Partial Public Class frmCollegeDraft
                 ElseIf uj = 9 Then
                     labExpertComment.Text = "Coach " & NonPlayerList.Item(TeamList.Item(intOrder(uo)).GetCoachID(1)).GetLastName() & " told me he would like to get some help at " & needName & ". If they're going to go that route I think they'll pick " & PlayerList.Item(bestPID(needPos)).GetFirstName() & " " & PlayerList.Item(bestPID(needPos)).GetLastName() & "."
                 End If
-                uk = 4
+                PickStage = 4
                 BA0AA = 0
                 uj = 0
                 CommentTimer.Enabled = True
             End If
-        ElseIf uh = "postpick" Then
-            ' Finds the index n at which the drafted player ul appears in vf, then compares it
-            ' with uo - 1, the pick number announced in the postpick text. vf must be
+        ElseIf CurrentMovement = "postpick" Then
+            ' Finds the index n at which the drafted player ul appears in DP, then compares it
+            ' with uo - 1, the pick number announced in the postpick text. DP must be
             ' indexable up to 1000. If ul is not found, pickRating stays empty. Every reply in
             ' the ui = 2 and ui = 3 branches is keyed on a rating, so neither analyst label is
             ' rewritten and the previous text stays on screen.
             For n = 1 To 1000
-                If ul = vf(n) Then
+                If ul = DP(n) Then
                     If uo - 1 = n Then
                         pickRating = "exact"
                     ElseIf uo - 1 < n Then
@@ -402,10 +402,10 @@ Partial Public Class frmCollegeDraft
                 Else
                     labHostComment.Text = TeamList.Item(intOrder(uo - 1)).GetCityName() & " takes " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " here at number " & (uo - 1) & ". J.P. are you surprised at all by that pick?"
                 End If
-                ' After a pick, the host always puts the question to the expert, so uk is
+                ' After a pick, the host always puts the question to the expert, so PickStage is
                 ' always 3 here. The roll saved in uj only chooses the host's wording. It is
                 ' overwritten at the end of the expert branch before any reply reads it.
-                uk = 3
+                PickStage = 3
                 BA0AA = 0
                 CommentTimer.Enabled = True
             ElseIf ui = 2 Then
@@ -523,7 +523,7 @@ Partial Public Class frmCollegeDraft
                         labExPlayerComment.Text = "You never know what the reason is for a player falling in the draft. All I know is that " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is relieved to finally hear his name called."
                     End If
                 End If
-                uk = 4
+                PickStage = 4
                 BA0AA = 0
                 uj = 0
                 CommentTimer.Enabled = True
@@ -639,10 +639,10 @@ Partial Public Class frmCollegeDraft
                         labExpertComment.Text = "In my book, this is the steal of the draft. Of course there could be circumstances I don't know about that made him slip this far."
                     End If
                 End If
-                uk = 2
+                PickStage = 2
                 BA0AA = 0
                 ' After the expert speaks, uj is overwritten with the expert's own roll of 1
-                ' to 5 and uk is set to 2. The former player's reply in the ui = 2 branch
+                ' to 5 and PickStage is set to 2. The former player's reply in the ui = 2 branch
                 ' above is therefore chosen by the expert's roll, not the host's. Within each
                 ' pick rating, the five expert lines and the five former-player lines are
                 ' paired by this number, so reordering one list without the other breaks the
@@ -650,18 +650,18 @@ Partial Public Class frmCollegeDraft
                 uj = roll
                 CommentTimer.Enabled = True
             End If
-        ElseIf uh = "secondpost" Then
+        ElseIf CurrentMovement = "secondpost" Then
             If ui = 1 Then
                 asked = False
                 ' The question goes to the expert on 1 to 5 and to the former player on 6 to
-                ' 10, each half the time. The name placed in analyst always matches the uk
+                ' 10, each half the time. The name placed in analyst always matches the PickStage
                 ' value set beside it, so the question and the answering label agree.
                 roll = CShort(Int(Rnd() * 10) + 1)
                 If roll <= 5 Then
-                    uk = 3
+                    PickStage = 3
                     analyst = "J.P."
                 Else
-                    uk = 2
+                    PickStage = 2
                     analyst = "Chris"
                 End If
                 ' Keeps redrawing until a question's condition holds for this player. Rolls 21
@@ -1081,17 +1081,17 @@ Partial Public Class frmCollegeDraft
                 ElseIf ui = 3 Then
                     labExpertComment.Text = comment
                 End If
-                uk = 4
+                PickStage = 4
                 BA0AA = 0
                 uj = 0
                 CommentTimer.Enabled = True
             End If
-        ElseIf uh = "end" Then
-            ' Ends the broadcast with uk set to 4, the same value every answer leaves.
+        ElseIf CurrentMovement = "end" Then
+            ' Ends the broadcast with PickStage set to 4, the same value every answer leaves.
             labHostComment.Text = "Well that will do it for the " & League.SeasonID & " " & League.GetSaveName(1) & " draft. On behalf of Northgate Games, Chris, J.P. and myself, good night everyone and see you next year."
             BA0AA = 0
             CommentTimer.Enabled = True
-            uk = 4
+            PickStage = 4
         End If
 
         ' Only the current speaker's bubble image and label are made visible, and the other

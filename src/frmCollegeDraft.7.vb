@@ -4,11 +4,36 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Public Class frmCollegeDraft
 	Inherits System.Windows.Forms.Form
-	Dim CardStep As Short
-	Dim RookieID As Short
-	Dim DraftOrder As Short
-	Dim TMC() As teRookies
-	Dim DP() As Short
+	Private Property CardStep As Short
+		Get
+			Return CurrentCard
+		End Get
+		Set(ByVal value As Short)
+			CurrentCard = value
+		End Set
+	End Property
+	Private Property RookieID As Short
+		Get
+			Return ul
+		End Get
+		Set(ByVal value As Short)
+			ul = value
+		End Set
+	End Property
+	Private Property DraftOrder As Short
+		Get
+			Return uo
+		End Get
+		Set(ByVal value As Short)
+			uo = value
+		End Set
+	End Property
+	Private ReadOnly Property TMC As teRookies()
+		Get
+			Return vc
+		End Get
+	End Property
+	Dim DP(1000) As Short
 
 	''' <summary>
 	''' Fills the draft card for RookieID, who must exist in PlayerList, CurrentStatsList and the
@@ -45,7 +70,7 @@ Partial Public Class frmCollegeDraft
 		labStrengths.Text = RS.Fields("Strengths").Value
 		labWeaknesses.Text = RS.Fields("Weaknesses").Value
 		' Each average is shown with one decimal, e.g. 12.35 is shown as 12.4.
-		labRookieStat.Text = VB.Format(CurrentStatsList.Item(RookieID).PPG, "0.0") & " PPG   " & VB.Format(CurrentStatsList.Item(RookieID).APG, "0.0") & " APG   " & VB.Format(CurrentStatsList.Item(RookieID).RPG, "0.0") & " RPG   " & VB.Format(CurrentStatsList.Item(RookieID).SPG, "0.0") & " SPG   " & VB.Format(CurrentStatsList.Item(RookieID).BPG, "0.0") & " BPG   "
+		labRookieStat.Text = Format(CurrentStatsList.Item(RookieID).PPG, "0.0") & " PPG   " & Format(CurrentStatsList.Item(RookieID).APG, "0.0") & " APG   " & Format(CurrentStatsList.Item(RookieID).RPG, "0.0") & " RPG   " & Format(CurrentStatsList.Item(RookieID).SPG, "0.0") & " SPG   " & Format(CurrentStatsList.Item(RookieID).BPG, "0.0") & " BPG   "
 		
 		TestPlayer = Nothing
 		
@@ -94,7 +119,7 @@ Partial Public Class frmCollegeDraft
             RS = db.OpenRecordset("SELECT Credits FROM Rookies WHERE RookieID = " & TMC(J).PID)
             ' Credits are padded to four digits so text ordering matches number ordering, e.g.
             ' "0630" sorts before "1020". This holds only for values from 0 to 9999.
-            SL.Add(TMC(J).PID, VB.Format(RS.Fields("Credits").Value, "0000"))
+            SL.Add(TMC(J).PID, Format(RS.Fields("Credits").Value, "0000"))
             I = I + 1
             RS.Close()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(RS)
@@ -362,7 +387,7 @@ Partial Public Class frmCollegeDraft
                             ' TR.Initialize runs only when coach 1 exists and either AutoDepth is
                             ' on or the team is not run by a human. In local mode that means the
                             ' head coach; otherwise it means the GM.
-                            If TeamList.Item((.TeamID)).GetCoachID(1) > 0 AndAlso ((League.LocalMode = False And NonPlayerList.Item(TeamList.Item((.TeamID)).GMID).IsHuman = False) Or (League.LocalMode = True And NonPlayerList.Item(TeamList.Item((.TeamID)).GetCoachID(1)).IsHuman = False) Or League.AutoDepth = True) Then TR.Initialize(.TeamID)
+                            If TeamList.Item((.TeamID)).GetCoachID(1) > 0 AndAlso ((League.LocalMode = False And NonPlayerList.Item(TeamList.Item((.TeamID)).GMID).IsHuman = False) Or (League.LocalMode = True And NonPlayerList.Item(TeamList.Item((.TeamID)).GetCoachID(1)).IsHuman = False) Or League.AutoDepth = True) Then TR.Initialize(.TeamID, False)
                         End With 'PlayerList.item(I)
                     End If
                 End If

@@ -153,8 +153,8 @@ Partial Public Class frmCollegeDraft
 
             ElseIf ss > 23 And ss <= 35 Then
                 DoOn = True
-                ' ss - 23 passes 1 to 12 to xd.
-                NewStatStr = xd(e, ss - 23)
+                ' ss - 23 passes 1 to 12 to GetS2.
+                NewStatStr = GetS2(e, ss - 23)
 
             ElseIf ss <= 37 Then
                 ' Look for same draft pick by this team in an earlier season

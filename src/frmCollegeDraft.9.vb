@@ -3,7 +3,14 @@ Option Explicit On
 Partial Public Class frmCollegeDraft
 	Inherits System.Windows.Forms.Form
 
-	Dim iOnPick As Short
+	Private Property iOnPick As Short
+		Get
+			Return uo
+		End Get
+		Set(ByVal value As Short)
+			uo = value
+		End Set
+	End Property
 	Dim NBADraftType As Short
 	Dim ScreenType As String
 	Dim ScreenDestination As Short
@@ -25,7 +32,11 @@ Partial Public Class frmCollegeDraft
 		End Sub
 	End Structure
 	
-	Dim CPUNeed() As teNeed
+	Private ReadOnly Property CPUNeed As teNeed()
+		Get
+			Return vb
+		End Get
+	End Property
 	
 	Private Structure teRookies
 		Dim PID As Short
@@ -64,7 +75,7 @@ Partial Public Class frmCollegeDraft
 	''' <summary>
 	''' Slots 1 to 100 are used; iTeam = 0 marks an empty slot.
 	''' </summary>
-	Private PickTrade() As teTradePool
+	Private PickTrade(100) As teTradePool
 	Private Structure teTradePool
 		Dim iTeam As Short
 		Dim sTrade As String
@@ -78,7 +89,11 @@ Partial Public Class frmCollegeDraft
 	Dim aTradeBlock() As Boolean
 	Dim bTradeBlockScreen As Boolean
 	
-	Private RoundLabel() As System.Windows.Forms.Label
+	Private ReadOnly Property RoundLabel As System.Windows.Forms.Label()
+		Get
+			Return vo
+		End Get
+	End Property
 
 	Private TradeOfferDT As DataTable
 
@@ -190,7 +205,7 @@ Partial Public Class frmCollegeDraft
 			Next i
 		End If
 		
-		Call BuildDraftRoundBoxes()
+		Call DisplayDraftPicks()
 		
 	End Sub
 	
@@ -362,7 +377,7 @@ Partial Public Class frmCollegeDraft
 							' Players with no experience in slot 1 are left with TradeBlock False
 							' and are never scored.
 							ElseIf .GetExperience(1) > 0 Then 
-								iScore = GetScore(.PlayerID, TeamList.Item(iOnTeam).TeamID)
+								iScore = CreateCHARACTERN(.PlayerID, TeamList.Item(iOnTeam).TeamID)
 								bFreeze = True
 								' bFreeze ends True unless iScore reaches at least one of the
 								' team's five OtherPosCred values.
@@ -487,7 +502,7 @@ Partial Public Class frmCollegeDraft
 			ScreenDestination = 1
 			ScreenType = "trade"
 			If bTradeBlockScreen = True Then
-				Call BuildWarRoom()
+				Call butWarRoom_Click(butWarRoom, New System.EventArgs)
 			End If
 		End If
 		

@@ -268,7 +268,7 @@ Partial Public Class frmCollegeDraft
 
                         ' A new clsFA is built for each player before this, so every FAList entry
                         ' is its own object and later players do not overwrite earlier ones.
-                        FAList.Add(x)
+                        modGlobal.FAList.Add(x)
 
                     End With
 

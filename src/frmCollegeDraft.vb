@@ -10,31 +10,162 @@ Partial Public Class frmCollegeDraft
     Friend WithEvents butClose As System.Windows.Forms.Button
     Friend WithEvents DraftGrid As System.Windows.Forms.DataGridView
     Friend WithEvents GeneralGrid As System.Windows.Forms.DataGridView
-    Dim CardCount As Short
-    Dim ShowCount As Short
-    Dim CommentCount As Short
+    ' The handlers' names of the draft state kept in the fields of frmCollegeDraft.3.vb/.5.vb.
+    Private Property CardCount As Short
+        Get
+            Return uc
+        End Get
+        Set(ByVal value As Short)
+            uc = value
+        End Set
+    End Property
+    Private Property ShowCount As Short
+        Get
+            Return ud
+        End Get
+        Set(ByVal value As Short)
+            ud = value
+        End Set
+    End Property
+    Private Property CommentCount As Short
+        Get
+            Return BA0AA
+        End Get
+        Set(ByVal value As Short)
+            BA0AA = value
+        End Set
+    End Property
     Dim CurrentCard As Short
     Dim CurrentMovement As String
-    Dim DraftStage As Short
+    Private Property DraftStage As Short
+        Get
+            Return ui
+        End Get
+        Set(ByVal value As Short)
+            ui = value
+        End Set
+    End Property
     Dim PickStage As Short
-    Dim DefaultPlayerID As Short
-    Dim CurrentRound As Short
-    Dim CurrentPickIndex As Short
-    Dim DraftedCount As Short
-    Dim NumPlayers As Short
-    Dim SuggestedCount As Short
-    Dim Names(,) As String
-    Dim RookieData(,) As String
-    Dim DraftedNames() As String
-    Dim Suggested() As Boolean
-    Dim SuggestedPlayerDetails() As teRookies
-    Dim SuggestedPIDs() As Short
-    Dim IsDraftFrom As Boolean
-    Dim LoopDraft As Boolean
-    Dim SkipToUserPick As Boolean
-    Dim CurrentPlayerID As Short
-    Dim PositionList() As Label
-    Dim PositionNameList() As Label
+    Private Property DefaultPlayerID As Short
+        Get
+            Return B00AA
+        End Get
+        Set(ByVal value As Short)
+            B00AA = value
+        End Set
+    End Property
+    Private Property CurrentRound As Short
+        Get
+            Return C00A1
+        End Get
+        Set(ByVal value As Short)
+            C00A1 = value
+        End Set
+    End Property
+    Private Property CurrentPickIndex As Short
+        Get
+            Return uo
+        End Get
+        Set(ByVal value As Short)
+            uo = value
+        End Set
+    End Property
+    Private Property DraftedCount As Short
+        Get
+            Return up
+        End Get
+        Set(ByVal value As Short)
+            up = value
+        End Set
+    End Property
+    Private Property NumPlayers As Short
+        Get
+            Return uq
+        End Get
+        Set(ByVal value As Short)
+            uq = value
+        End Set
+    End Property
+    Private Property SuggestedCount As Short
+        Get
+            Return uu
+        End Get
+        Set(ByVal value As Short)
+            uu = value
+        End Set
+    End Property
+    Private ReadOnly Property Names As String(,)
+        Get
+            Return C10A1
+        End Get
+    End Property
+    Private ReadOnly Property RookieData As String(,)
+        Get
+            Return uy
+        End Get
+    End Property
+    Private ReadOnly Property DraftedNames As String()
+        Get
+            Return uz
+        End Get
+    End Property
+    Private ReadOnly Property Suggested As Boolean()
+        Get
+            Return va
+        End Get
+    End Property
+    Private ReadOnly Property SuggestedPlayerDetails As teRookies()
+        Get
+            Return vc
+        End Get
+    End Property
+    Private ReadOnly Property SuggestedPIDs As Short()
+        Get
+            Return vg
+        End Get
+    End Property
+    Private Property IsDraftFrom As Boolean
+        Get
+            Return C20A1
+        End Get
+        Set(ByVal value As Boolean)
+            C20A1 = value
+        End Set
+    End Property
+    Private Property LoopDraft As Boolean
+        Get
+            Return vi
+        End Get
+        Set(ByVal value As Boolean)
+            vi = value
+        End Set
+    End Property
+    Private Property SkipToUserPick As Boolean
+        Get
+            Return vj
+        End Get
+        Set(ByVal value As Boolean)
+            vj = value
+        End Set
+    End Property
+    Private Property CurrentPlayerID As Short
+        Get
+            Return vk
+        End Get
+        Set(ByVal value As Short)
+            vk = value
+        End Set
+    End Property
+    Private ReadOnly Property PositionList As Label()
+        Get
+            Return vo
+        End Get
+    End Property
+    Private ReadOnly Property PositionNameList As Label()
+        Get
+            Return vp
+        End Get
+    End Property
 #End Region
     Private Sub butClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butClose.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
@@ -59,7 +190,7 @@ Partial Public Class frmCollegeDraft
         ' Each pass makes one pick with the default player.
         For A = CurrentPickIndex To (League.NumTeams * 2)
             CurrentPlayerID = DefaultPlayerID
-            Call MakePick()
+            Call wj()
             ' Lets the timers and the screen update between picks.
             Application.DoEvents()
         Next A
@@ -67,8 +198,8 @@ Partial Public Class frmCollegeDraft
     Private Sub butCPUPick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCPUPick.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         CurrentPlayerID = DefaultPlayerID
-        Call MakePick()
-        Call SortDraftGrid()
+        Call wj()
+        Call wi()
     End Sub
     Private Sub butDraftControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDraftControl.Click
         Dim DrafterGroup As CRosterSetup = New CRosterSetup
@@ -86,7 +217,7 @@ Partial Public Class frmCollegeDraft
             DraftStage = 1
             CurrentMovement = "start"
             CurrentPickIndex = 1
-            Call SetupCurrentOrder()
+            Call wz()
             butDraftControl.Text = "Exit Draft"
             butDraftControl.Enabled = False
             butCPUPick.Enabled = True
@@ -95,8 +226,8 @@ Partial Public Class frmCollegeDraft
             butSuggest.Enabled = True
             butSkipPick.Enabled = True
             butOfferTrade.Enabled = True
-            Call SetupPickOrder()
-            Call InitializeDraftGrid()
+            Call wk()
+            Call wi()
             Timer1.Enabled = True
             ShowTimer.Enabled = True
         Else
@@ -134,9 +265,9 @@ Partial Public Class frmCollegeDraft
                 UpdateDB.Close()
                 Marshal.ReleaseComObject(UpdateDB)
             End If
-            CPUDraft()
+            xb()
             RosterSetup()
-            FinalizeDraft()
+            C2AA1()
             For i2 = 1 To NumPlayers
                 Call DrafterGroup.Initialize(i2, False)
             Next i2
@@ -195,7 +326,7 @@ Partial Public Class frmCollegeDraft
     End Sub
     Private Sub butSelectPlayer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSelectPlayer.Click
         ' Makes the pick, then closes the war room through the stage button's handler.
-        Call MakePick()
+        Call wj()
         Call butStage_Click(butStage, New System.EventArgs)
     End Sub
     Private Sub butSkipPick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSkipPick.Click
@@ -211,7 +342,7 @@ Partial Public Class frmCollegeDraft
             ' CurrentPickIndex.
             If Suggested(intOrder(CurrentPickIndex)) = False And fraTradeOffer.Visible = False Then
                 CurrentPlayerID = DefaultPlayerID
-                Call MakePick()
+                Call wj()
                 Application.DoEvents()
             Else
                 butCPUFinish.Enabled = True
@@ -316,7 +447,7 @@ Partial Public Class frmCollegeDraft
             CardTimer.Enabled = False
             DraftStage = 1
             CurrentMovement = "postpick"
-            Call SetupCurrentOrder()
+            Call wz()
         End If
     End Sub
     Private Sub CommentTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommentTimer.Tick
@@ -338,20 +469,20 @@ Partial Public Class frmCollegeDraft
                 labHostComment.Visible = False
                 If CurrentMovement = "start" Then
                     CurrentMovement = "prepick"
-                    Call SetupCurrentOrder()
+                    Call wz()
                 ElseIf CurrentMovement = "postpick" Then
                     CurrentMovement = "secondpost"
-                    Call SetupCurrentOrder()
+                    Call wz()
                 ElseIf CurrentMovement = "secondpost" Then
                     If CurrentRound <= 2 Then
                         CurrentMovement = "prepick"
                     Else
                         CurrentMovement = "end"
                     End If
-                    Call SetupCurrentOrder()
+                    Call wz()
                 End If
             Else
-                Call SetupCurrentOrder()
+                Call wz()
             End If
         End If
     End Sub
@@ -412,7 +543,7 @@ Partial Public Class frmCollegeDraft
             ShowTimer.Enabled = True
             CurrentPickTimer.Enabled = False
             imgCommishCover.Visible = True
-            Call StartPickTimer()
+            Call CARDSHOWING()
         End If
     End Sub
     Private Sub DraftGrid_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DraftGrid.CellClick
