@@ -1,0 +1,108 @@
+-- plays/HighPick.ply: a play shipped with the program.
+BEGIN;
+CREATE TABLE [PlayInfo] (
+  [PlayName] TEXT COLLATE NOCASE,
+  [NumStages] INT DEFAULT 0
+);
+CREATE TABLE [Stage1] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage2] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage3] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage4] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage5] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage6] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage7] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage8] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage9] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+CREATE TABLE [Stage10] (
+  [PGLoc] INT DEFAULT 0,
+  [SGLoc] INT DEFAULT 0,
+  [SFLoc] INT DEFAULT 0,
+  [PFLoc] INT DEFAULT 0,
+  [CLoc] INT DEFAULT 0,
+  [Action] INT DEFAULT 0,
+  [Receiver] INT DEFAULT 0
+);
+INSERT INTO [PlayInfo] VALUES ('HighPick',3);
+INSERT INTO [Stage1] VALUES (1,4,5,14,12,1,11);
+INSERT INTO [Stage2] VALUES (11,4,5,10,13,0,4);
+INSERT INTO [Stage3] VALUES (7,4,5,15,13,1,12);
+INSERT INTO [Stage4] VALUES (0,0,0,0,0,0,0);
+INSERT INTO [Stage5] VALUES (0,0,0,0,0,0,0);
+INSERT INTO [Stage6] VALUES (0,0,0,0,0,0,0);
+INSERT INTO [Stage7] VALUES (0,0,0,0,0,0,0);
+INSERT INTO [Stage8] VALUES (0,0,0,0,0,0,0);
+INSERT INTO [Stage9] VALUES (0,0,0,0,0,0,0);
+INSERT INTO [Stage10] VALUES (0,0,0,0,0,0,0);
+COMMIT;
