@@ -135,13 +135,13 @@ Public Class frmCreate
 
         txtLeagueLogo1.Text = "DDSPB.gif"
         ' These logo files must exist under graphics\logos or Load and Reset throw.
-        imgLeagueLogo1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLeagueLogo1.Text)
+        imgLeagueLogo1.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & txtLeagueLogo1.Text)
 
         txtLeagueLogo2.Text = "DDSPBD.gif"
-        imgLeagueLogo2.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLeagueLogo2.Text)
+        imgLeagueLogo2.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & txtLeagueLogo2.Text)
 
         txtLeagueLogo3.Text = "DDSPBE.gif"
-        imgLeagueLogo3.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLeagueLogo3.Text)
+        imgLeagueLogo3.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & txtLeagueLogo3.Text)
 
         chkDefault.CheckState = System.Windows.Forms.CheckState.Checked
         txtRosterSource.Text = My.Application.Info.DirectoryPath & "\setup\default.dat"

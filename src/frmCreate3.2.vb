@@ -497,7 +497,7 @@ gthsajd3:
             ' The existence check keeps a missing logo file from making Image.FromFile throw. In
             ' that case the logo is left blank.
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & TeamList.Item(cmbTeams.SelectedValue).GetLogoPath) Then
-                imgLogo.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & TeamList.Item(cmbTeams.SelectedValue).GetLogoPath)
+                imgLogo.Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & TeamList.Item(cmbTeams.SelectedValue).GetLogoPath)
             Else
                 imgLogo.Image = Nothing
             End If

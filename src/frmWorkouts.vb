@@ -471,7 +471,7 @@ Public Class frmWorkouts
             End If
         End If
 
-        imgLeagueLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & League.GetLeagueLogoPath(1))
+        imgLeagueLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & League.GetLeagueLogoPath(1))
 
         labPlayerName.Text = PlayerList.Item(PlayerID).GetFirstName & " " & PlayerList.Item(PlayerID).GetLastName
 
