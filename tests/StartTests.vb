@@ -7,20 +7,14 @@ Public Class StartTests
 
     <Fact>
     Public Sub LicenceIsRefusedAndTheDemoReachesTheMainMenu()
-        Using oUI As New UiDriver
-            TORMETIX.My.MyProject.Forms.frmBackground.Show()
-            Dim oSplash = TORMETIX.My.MyProject.Forms.frmSplash
-            oUI.WaitFor(Function() oSplash.Visible)
-            oUI.WaitFor(Function() oSplash.fraLicense.Visible)
-            Assert.False(TORMETIX.modGlobal.IsDemo)
-
-            oSplash.butDemo.PerformClick()
-            Dim oMenu = TORMETIX.My.MyProject.Forms.frmMainMenu
-            oUI.WaitFor(Function() oMenu.Visible)
-            Assert.True(TORMETIX.modGlobal.IsDemo)
-            Assert.Equal("DEMO VERSION", oMenu.labLicense.Text)
-            Assert.True(TORMETIX.My.MyProject.Forms.frmTopBar.Visible)
-        End Using
+        UiDriver.Run(Sub(oUI)
+                         oUI.StartDemo()
+                         Assert.True(UiDriver.LicencePanelShown)
+                         Assert.Contains(UiDriver.StartMessages, Function(m) m.Contains("not a valid serial number"))
+                         Assert.True(TORMETIX.modGlobal.IsDemo)
+                         Assert.Equal("DEMO VERSION", TORMETIX.My.MyProject.Forms.frmMainMenu.labLicense.Text)
+                         Assert.True(TORMETIX.My.MyProject.Forms.frmTopBar.Visible)
+                     End Sub)
     End Sub
 
 End Class
