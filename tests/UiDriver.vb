@@ -4,7 +4,7 @@ Option Explicit On
 ' Runs the program's forms in the tests, as its user would: on one thread for the whole test run (the
 ' program's forms and state are shared), pumping their messages while waiting, pressing their
 ' buttons, and answering the message boxes the program shows (as a user clicking OK).
-Public Class UiDriver
+Partial Public Class UiDriver
 
     Private Shared oThread As Threading.Thread
     Private Shared ReadOnly oJobs As New Concurrent.BlockingCollection(Of Action)
