@@ -23,7 +23,21 @@ Public Class CreateTests
                                  Assert.Equal(t, TORMETIX.modGlobal.NonPlayerList.Item(oTeam.GetCoachID(c)).TeamID)
                              Next
                          Next
-                         Assert.True(IO.File.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves/working.pbb")))
+                         ' The history tables were copied into the league's database, and the pre-draft
+                         ' start dropped the draft rows of its own season.
+                         Dim oDb = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
+                         Dim oRows = oDb.OpenRecordset("SELECT * FROM Draft ORDER BY SeasonID DESC")
+                         Assert.False(oRows.EOF)
+                         Assert.True(oRows.Fields("SeasonID").Value < League.SeasonID)
+                         oDb.Close()
+                         ' The commissioner's file got the e-mail table with its autonumber.
+                         oDb = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\commish.coa", True, False)
+                         oRows = oDb.OpenRecordset("Emails")
+                         oRows.AddNew()
+                         oRows.Fields("Subject").Value = "test"
+                         oRows.Update()
+                         Assert.True(oDb.OpenRecordset("SELECT * FROM Emails WHERE Subject = 'TEST'").Fields("ID").Value > 0)
+                         oDb.Close()
                      End Sub)
     End Sub
 
