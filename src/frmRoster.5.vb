@@ -1,13 +1,13 @@
 Partial Public Class frmRoster
     Inherits System.Windows.Forms.Form
 
-    Dim esx As DataTable
-    Dim esy As DataTable
-    Dim esz As DataTable
-    Dim eta As DataTable
-    Dim etb As DataTable
-    Dim B11AA As DataTable
-    Dim C11A1 As DataTable
+    Dim esx As New DataTable
+    Dim esy As New DataTable
+    Dim esz As New DataTable
+    Dim eta As New DataTable
+    Dim etb As New DataTable
+    Dim B11AA As New DataTable
+    Dim C11A1 As New DataTable
 
 
     Dim etc() As Label, etd() As Label, ete() As Label, etf() As Label, etg() As Label, eth() As Label, eti() As Label, etj() As Label, etk() As Label, etl() As Label
@@ -76,16 +76,16 @@ Partial Public Class frmRoster
         For i = 1 To 6
             ' Only the five "Num" label arrays receive drag handlers. Each position has its own
             ' DragOver and DragDrop handler, and all six slots of that position share them.
-            AddHandler etc(i).DragOver, AddressOf ewm
-            AddHandler ete(i).DragOver, AddressOf ewo
-            AddHandler etg(i).DragOver, AddressOf ewq
-            AddHandler eti(i).DragOver, AddressOf ews
-            AddHandler etk(i).DragOver, AddressOf C6AA1
-            AddHandler etc(i).DragDrop, AddressOf ewl
-            AddHandler ete(i).DragDrop, AddressOf ewn
-            AddHandler etg(i).DragDrop, AddressOf ewp
-            AddHandler eti(i).DragDrop, AddressOf ewr
-            AddHandler etk(i).DragDrop, AddressOf B6AAA
+            AddHandler etc(i).DragOver, AddressOf lblC1_DragOver
+            AddHandler ete(i).DragOver, AddressOf lblI1_DragOver
+            AddHandler etg(i).DragOver, AddressOf lblR1_DragOver
+            AddHandler eti(i).DragOver, AddressOf lblO1_DragOver
+            AddHandler etk(i).DragOver, AddressOf lblW1_DragOver
+            AddHandler etc(i).DragDrop, AddressOf lblC1_MouseDown
+            AddHandler ete(i).DragDrop, AddressOf lblI1_MouseDown
+            AddHandler etg(i).DragDrop, AddressOf lblR1_MouseDown
+            AddHandler eti(i).DragDrop, AddressOf lblO1_MouseDown
+            AddHandler etk(i).DragDrop, AddressOf lblW1_MouseDown
 
         Next
 
@@ -148,7 +148,6 @@ Partial Public Class frmRoster
 
         'AUTOMATICALLY MAKE THE STATS COLUMNS INVISIBLE BECAUSE THE SCREEN IS NARROW
         For i = 8 To 12
-            GeneralGrid.Columns(i).Width = 0
             GeneralGrid.Columns(i).Visible = False
         Next
 
@@ -196,11 +195,7 @@ Partial Public Class frmRoster
         Next
         ' Indexes 17, 18, 19 and 21 are pid, posid, lname and rating, which are hidden below.
         ' Index 20, OVR, stays visible at 93 wide.
-        RatingsGrid.Columns(17).Width = 0
-        RatingsGrid.Columns(18).Width = 0
-        RatingsGrid.Columns(19).Width = 0
         RatingsGrid.Columns(20).Width = 93
-        RatingsGrid.Columns(21).Width = 0
 
         RatingsGrid.Columns(17).Visible = False
         RatingsGrid.Columns(18).Visible = False
@@ -272,7 +267,6 @@ Partial Public Class frmRoster
 
         'AUTOMATICALLY MAKE THE HIDDEN COLUMNS INVISIBLE
         For i = 16 To 30
-            StatsGrid1.Columns(i).Width = 0
             StatsGrid1.Columns(i).Visible = False
         Next
 
@@ -345,7 +339,6 @@ Partial Public Class frmRoster
 
         'AUTOMATICALLY MAKE THE HIDDEN COLUMNS INVISIBLE
         For i = 16 To 32
-            StatsGrid2.Columns(i).Width = 0
             StatsGrid2.Columns(i).Visible = False
         Next
 
@@ -407,7 +400,6 @@ Partial Public Class frmRoster
 
         'AUTOMATICALLY MAKE THE HIDDEN COLUMNS INVISIBLE
         For i = 14 To 28
-            StatsGrid3.Columns(i).Width = 0
             StatsGrid3.Columns(i).Visible = False
         Next
 
@@ -455,9 +447,6 @@ Partial Public Class frmRoster
         ContractsGrid.Columns(7).Width = 88
         ContractsGrid.Columns(8).Width = 50
         ' Indexes 9 to 11 are pid, posid and lname.
-        ContractsGrid.Columns(9).Width = 0
-        ContractsGrid.Columns(10).Width = 0
-        ContractsGrid.Columns(11).Width = 0
 
         ContractsGrid.Columns(9).Visible = False
         ContractsGrid.Columns(10).Visible = False
@@ -536,7 +525,6 @@ Partial Public Class frmRoster
         TeamStatsGrid.Columns(16).Width = 70
         'AUTOMATICALLY MAKE THE HIDDEN COLUMNS INVISIBLE
         For i = 17 To 32
-            TeamStatsGrid.Columns(i).Width = 0
             TeamStatsGrid.Columns(i).Visible = False
         Next
 

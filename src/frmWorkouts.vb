@@ -325,7 +325,7 @@ Public Class frmWorkouts
             ' the invitation marker.
             For ctr = 18 To 30
                 If ctr <> 20 Then
-                    DraftGrid.Columns(ctr).Width = 0
+                    DraftGrid.Columns(ctr).Visible = False
                     DraftGrid.Columns(ctr).Visible = False
                 End If
             Next ctr
@@ -471,7 +471,7 @@ Public Class frmWorkouts
             End If
         End If
 
-        imgLeagueLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & League.GetLeagueLogoPath(1))
+        imgLeagueLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & League.GetLeagueLogoPath(1))
 
         labPlayerName.Text = PlayerList.Item(PlayerID).GetFirstName & " " & PlayerList.Item(PlayerID).GetLastName
 
