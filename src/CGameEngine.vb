@@ -11,7 +11,7 @@ Partial Public Class CGameEngine
     Dim m_nLineup(1, 5) As Short
     Dim m_nValue4 As Short
     Dim m_strValue1 As String
-    Dim m_bFlag1 As Boolean
+    Dim gtu As Boolean
     Dim m_bFlag2 As Boolean
     Dim m_strValue2 As String
     Dim m_nValue5 As Short
@@ -111,10 +111,10 @@ Partial Public Class CGameEngine
     Dim m_cboGroup2() As ComboBox
     Dim m_chkGroup5() As CheckBox
     Dim m_chkGroup6() As CheckBox
-    Dim m_picGroup7() As PictureBox
-    Dim m_lblGroup20() As Label
-    Dim m_lblGroup21() As Label
-    Dim m_picGroup8() As PictureBox
+    Dim imgSubPlayer() As PictureBox
+    Dim labSubPlayerName() As Label
+    Dim labSubFouls() As Label
+    Dim imgSubEnergy() As PictureBox
 
     ''' <summary>
     ''' Created with New, so these lists and tables exist from construction and start empty.
