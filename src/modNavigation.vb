@@ -41,8 +41,8 @@ Module modNavigation
     End Sub
 
     ''' <summary>
-    ''' When sName is frmMainMenu, frmOffice is closed too. Otherwise it stays open with the other
-    ''' fixed frames and sName.
+    ''' When sName is frmMainMenu, frmOffice and frmCommishOffice are closed too. Otherwise they stay
+    ''' open with the other fixed frames and sName (the screens that close call their CheckEmail).
     ''' </summary>
     Public Sub UnloadActiveForms(Optional ByRef sName As String = "")
 
@@ -54,7 +54,7 @@ Module modNavigation
             ' Counts down because closing a form removes it from OpenForms. iForm - 1 gives the
             ' zero-based index.
             For iForm = My.Application.OpenForms.Count To 1 Step -1
-                If (My.Application.OpenForms(iForm - 1).Name <> "frmBackground") And (My.Application.OpenForms(iForm - 1).Name <> "frmTopBar") And (My.Application.OpenForms(iForm - 1).Name <> "frmMainMenu") And (My.Application.OpenForms(iForm - 1).Name <> "frmPowerBar") And (My.Application.OpenForms(iForm - 1).Name <> "frmOffice") And (My.Application.OpenForms(iForm - 1).Name <> sName) Then
+                If (My.Application.OpenForms(iForm - 1).Name <> "frmBackground") And (My.Application.OpenForms(iForm - 1).Name <> "frmTopBar") And (My.Application.OpenForms(iForm - 1).Name <> "frmMainMenu") And (My.Application.OpenForms(iForm - 1).Name <> "frmPowerBar") And (My.Application.OpenForms(iForm - 1).Name <> "frmOffice") And (My.Application.OpenForms(iForm - 1).Name <> "frmCommishOffice") And (My.Application.OpenForms(iForm - 1).Name <> sName) Then
                     My.Application.OpenForms(iForm - 1).Close()
 
                 End If
