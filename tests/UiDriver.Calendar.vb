@@ -1,0 +1,118 @@
+Option Strict Off
+Option Explicit On
+
+' The calendar and the top bar's league steps, as the user takes them: choosing who to play as in
+' frmLoadLeague, and pressing Advance (or the day's action) until the league reaches a day.
+Partial Public Class UiDriver
+
+    ' Chooses the user in frmLoadLeague (a manager's name, or "Commissioner's Office") and continues
+    ' into the league; ends with the user's office open.
+    Public Sub LoadUser(Optional ByVal sUser As String = "Commissioner's Office")
+        Dim F = TORMETIX.My.MyProject.Forms
+        WaitFor(Function() F.frmLoadLeague.Visible)
+        F.frmLoadLeague.cmbUsers.SelectedIndex = F.frmLoadLeague.cmbUsers.FindStringExact(sUser)
+        Press(F.frmLoadLeague.butContinue)
+        WaitFor(Function() F.frmTopBar.cmbUser.Visible AndAlso Not F.frmLoadLeague.Visible)
+    End Sub
+
+    ' Takes the loaded league to calendar day iDay the program's way: Advance on the days it is
+    ' open, and on the days that wait for something, the step the day waits for (the college draft
+    ' made by the computer, the commissioner's e-mails answered with their default, ...).
+    Public Sub AdvanceTo(ByVal iDay As Integer)
+        Dim F = TORMETIX.My.MyProject.Forms
+        Dim League = TORMETIX.modGlobal.League
+        Do While League.GameDate < iDay
+            Dim iFrom As Integer = League.GameDate
+            If F.frmTopBar.butAdvance.Enabled Then
+                Press(F.frmTopBar.butAdvance)
+            ElseIf iFrom = 9 Then
+                CollegeDraftByComputer()
+            ElseIf iFrom = 108 Or iFrom = 0 Then
+                OtherDraftByComputer()
+            ElseIf iFrom = 12 Or iFrom = 133 Then
+                AnswerCommissionerEmail("default")
+            ElseIf iFrom >= 14 And iFrom <= 26 Then
+                PlaySim("Sim Summer League")
+            Else
+                Throw New InvalidOperationException("The calendar stops on day " & iFrom & " ('" & F.frmTopBar.butAction.Text & "'). Messages: " & String.Join(" | ", Messages))
+            End If
+            If League.GameDate = iFrom Then Throw New InvalidOperationException("The calendar did not move from day " & iFrom & ". Messages: " & String.Join(" | ", Messages))
+        Loop
+    End Sub
+
+    ' Day 9: the top bar's "start draft" opens the college draft; the computer makes every pick and
+    ' the draft is left with its exit button, which moves the date on.
+    Public Sub CollegeDraftByComputer()
+        Dim F = TORMETIX.My.MyProject.Forms
+        PressAction()
+        WaitFor(Function() F.frmCollegeDraft.Visible)
+        Dim oDraft = F.frmCollegeDraft
+        Press(oDraft.butDraftControl)
+        WaitFor(Function() oDraft.butCPUFinish.Enabled)
+        Press(oDraft.butCPUFinish)
+        WaitFor(Function() oDraft.butDraftControl.Enabled AndAlso oDraft.butDraftControl.Text = "Exit Draft", 300)
+        Press(oDraft.butDraftControl)
+        WaitFor(Function() oDraft.IsDisposed OrElse Not oDraft.Visible)
+    End Sub
+
+    ' Days 108 (and 0 of a league that starts with a draft): the top bar's "d-league draft" (or
+    ' "fantasy draft") opens the draft of frmOtherDraft; the computer makes every pick and the exit
+    ' button moves the date on.
+    Public Sub OtherDraftByComputer()
+        Dim F = TORMETIX.My.MyProject.Forms
+        PressAction()
+        WaitFor(Function() F.frmOtherDraft.Visible)
+        Dim oDraft = F.frmOtherDraft
+        Press(oDraft.butDraftControl)
+        WaitFor(Function() oDraft.butCPUFinish.Enabled)
+        Press(oDraft.butCPUFinish)
+        WaitFor(Function() oDraft.butDraftControl.Enabled AndAlso oDraft.butDraftControl.Text = "Exit Draft", 300)
+        Press(oDraft.butDraftControl)
+        WaitFor(Function() oDraft.IsDisposed OrElse Not oDraft.Visible)
+    End Sub
+
+    ' The top bar's action button of the day, which the user can press only while it is enabled.
+    Public Sub PressAction()
+        Dim F = TORMETIX.My.MyProject.Forms
+        If Not F.frmTopBar.butAction.Enabled Then Throw New InvalidOperationException("The action '" & F.frmTopBar.butAction.Text & "' of day " & TORMETIX.modGlobal.League.GameDate & " is not open to this user")
+        Press(F.frmTopBar.butAction)
+    End Sub
+
+    ' Days 12 and 133: the commissioner's office shows its e-mail, the e-mail waiting for an
+    ' action is opened, and its action button with the given text is pressed.
+    Public Sub AnswerCommissionerEmail(ByVal sAction As String)
+        Dim F = TORMETIX.My.MyProject.Forms
+        Press(F.frmTopBar.butOffice)
+        Dim oOffice = F.frmCommishOffice
+        WaitFor(Function() oOffice.Visible)
+        Press(oOffice.butEmail)
+        WaitFor(Function() oOffice.fraEmail.Visible)
+        Dim oGrid As DataGridView = oOffice.EmailGrid
+        Dim iRow As Integer = -1
+        For r As Integer = 0 To oGrid.RowCount - 1
+            If CStr(oGrid.Item(3, r).Value) = "Y" Then iRow = r : Exit For
+        Next
+        If iRow < 0 Then Throw New InvalidOperationException("No e-mail waits for an action on day " & TORMETIX.modGlobal.League.GameDate)
+        oGrid.CurrentCell = oGrid.Item(1, iRow)
+        Dim oButton As Button = Nothing
+        For Each oControl As Control In oOffice.fraEmail.Controls
+            If oControl.Name.StartsWith("butAction") AndAlso oControl.Text = sAction AndAlso oControl.Enabled Then oButton = oControl
+        Next
+        If oButton Is Nothing Then Throw New InvalidOperationException("The e-mail '" & CStr(oGrid.Item(1, iRow).Value) & "' offers no '" & sAction & "'")
+        Press(oButton)
+    End Sub
+
+    ' The top bar's Play/Sim screen simulates with the chosen length ("Sim Day", "Sim Summer League",
+    ' "Sim Entire Season", ...).
+    Public Sub PlaySim(ByVal sLength As String)
+        Dim F = TORMETIX.My.MyProject.Forms
+        If Not F.frmDaySchedule.Visible Then Press(F.frmTopBar.butPlaySim)
+        Dim oSchedule = F.frmDaySchedule
+        WaitFor(Function() oSchedule.Visible)
+        Dim oLength As ComboBox = oSchedule.cmbDaysToSim
+        oLength.SelectedIndex = oLength.FindStringExact(sLength)
+        If oLength.SelectedIndex < 0 Then Throw New InvalidOperationException("Play/Sim offers no '" & sLength & "' on day " & TORMETIX.modGlobal.League.GameDate)
+        Press(oSchedule.butPlaySimButton)
+    End Sub
+
+End Class
