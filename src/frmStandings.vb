@@ -51,6 +51,8 @@ Public Class frmStandings
     Dim playoff2Table As New DataTable
 
     Private Sub frmStandings_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
+        If MdiParent IsNot Nothing Then Exit Sub
         MdiParent = frmBackground
 
         ' Read from the application folder on every load; Image.FromFile throws if the file is
@@ -81,14 +83,13 @@ Public Class frmStandings
         Conf1Grid.Columns(2).Width() = 40
         Conf1Grid.Columns(3).Width() = 70
         Conf1Grid.Columns(4).Width() = 40
-        ' A width of 0 plus Visible = False keeps onoff and tid out of sight while the rows still
-        ' carry them.
-        Conf1Grid.Columns(5).Width() = 0
+        ' Visible = False keeps onoff and tid out of sight while the rows still carry them.
+        Conf1Grid.Columns(5).Visible = False
         Conf1Grid.Columns(6).Width() = 76
         Conf1Grid.Columns(7).Width() = 76
         Conf1Grid.Columns(8).Width() = 76
         Conf1Grid.Columns(9).Width() = 76
-        Conf1Grid.Columns(10).Width() = 0
+        Conf1Grid.Columns(10).Visible = False
         Conf1Grid.Columns(5).Visible = False
         Conf1Grid.Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Conf1Grid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -115,12 +116,12 @@ Public Class frmStandings
         Conf2Grid.Columns(2).Width() = 40
         Conf2Grid.Columns(3).Width() = 70
         Conf2Grid.Columns(4).Width() = 40
-        Conf2Grid.Columns(5).Width() = 0
+        Conf2Grid.Columns(5).Visible = False
         Conf2Grid.Columns(6).Width() = 76
         Conf2Grid.Columns(7).Width() = 76
         Conf2Grid.Columns(8).Width() = 76
         Conf2Grid.Columns(9).Width() = 76
-        Conf2Grid.Columns(10).Width() = 0
+        Conf2Grid.Columns(10).Visible = False
         Conf2Grid.Columns(5).Visible = False
         Conf2Grid.Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Conf2Grid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -147,12 +148,12 @@ Public Class frmStandings
         Playoff1Grid.Columns(2).Width() = 40
         Playoff1Grid.Columns(3).Width() = 70
         Playoff1Grid.Columns(4).Width() = 40
-        Playoff1Grid.Columns(5).Width() = 0
+        Playoff1Grid.Columns(5).Visible = False
         Playoff1Grid.Columns(6).Width() = 76
         Playoff1Grid.Columns(7).Width() = 76
         Playoff1Grid.Columns(8).Width() = 76
         Playoff1Grid.Columns(9).Width() = 76
-        Playoff1Grid.Columns(10).Width() = 0
+        Playoff1Grid.Columns(10).Visible = False
         Playoff1Grid.Columns(5).Visible = False
         Playoff1Grid.Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Playoff1Grid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
@@ -179,12 +180,12 @@ Public Class frmStandings
         Playoff2Grid.Columns(2).Width() = 40
         Playoff2Grid.Columns(3).Width() = 70
         Playoff2Grid.Columns(4).Width() = 40
-        Playoff2Grid.Columns(5).Width() = 0
+        Playoff2Grid.Columns(5).Visible = False
         Playoff2Grid.Columns(6).Width() = 76
         Playoff2Grid.Columns(7).Width() = 76
         Playoff2Grid.Columns(8).Width() = 76
         Playoff2Grid.Columns(9).Width() = 76
-        Playoff2Grid.Columns(10).Width() = 0
+        Playoff2Grid.Columns(10).Visible = False
         Playoff2Grid.Columns(5).Visible = False
         Playoff2Grid.Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Playoff2Grid.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
