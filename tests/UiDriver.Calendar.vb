@@ -115,4 +115,38 @@ Partial Public Class UiDriver
         Press(oSchedule.butPlaySimButton)
     End Sub
 
+    ' Presses a control that opens a file dialog (Save, Load) and answers the dialog with sFile, as
+    ' the user typing the name and pressing its Open/Save button. Replacing an existing file is
+    ' answered yes.
+    Public Sub PressAndChooseFile(ByVal oControl As Control, ByVal sFile As String)
+        Dim oTimer As New Timer With {.Interval = 100}
+        Dim bAnswered As Boolean = False
+        AddHandler oTimer.Tick, Sub()
+                                    For Each oForm As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+                                        Dim oOwner = oForm.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                        If oOwner IsNot Nothing AndAlso TypeOf oOwner.GetValue(oForm) Is FileDialog AndAlso oForm.Visible Then
+                                            oTimer.Stop()
+                                            Dim oDialog As FileDialog = oOwner.GetValue(oForm)
+                                            If TypeOf oDialog Is SaveFileDialog Then CType(oDialog, SaveFileDialog).OverwritePrompt = False
+                                            Dim oFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                                            CType(GetType(FileDialog).GetField("fileNameComboBox", oFlags).GetValue(oDialog), ComboBox).Text = sFile
+                                            CType(GetType(FileDialog).GetField("openSaveButton", oFlags).GetValue(oDialog), Button).PerformClick()
+                                            bAnswered = True
+                                        End If
+                                    Next
+                                End Sub
+        oTimer.Start()
+        Try
+            Press(oControl)
+        Finally
+            oTimer.Stop()
+        End Try
+        If Not bAnswered Then Throw New InvalidOperationException(oControl.Name & " showed no file dialog")
+    End Sub
+
+    ' The league's save folder, as the program names it (beside the exe).
+    Public Shared Function SavesPath(ByVal sName As String) As String
+        Return IO.Path.Combine(My.Application.Info.DirectoryPath, "saves", sName)
+    End Function
+
 End Class
