@@ -1,0 +1,220 @@
+Option Strict Off
+Option Explicit On
+
+' The top bar with a league loaded (demo, commissioner's office of a default league): saving and
+' loading the league, leaving it for the main menu and loading it there, deleting it, and the
+' screens its buttons open.
+Public Class TopBarTests
+
+    ' The league in memory, field by field: the league, players, staff, teams and the lists the
+    ' save file holds. Values of primitive fields, strings and arrays (references to other objects
+    ' are left out).
+    Private Shared Function LeagueState() As Dictionary(Of String, String)
+        Dim oState As New Dictionary(Of String, String)
+        Describe("League", TORMETIX.modGlobal.League, oState)
+        Describe("Config", TORMETIX.modGlobal.Config, oState)
+        For Each sList As String In New String() {"PlayerList", "NonPlayerList", "TeamList", "SummerTeamList", "RookieList", "FAList", "CurrentStatsList", "TeamStatsList", "TransactionList", "SuggestionList", "InjuryList", "AwardList", "CityList", "CollegeList", "CountryList", "TeamSeasonRecordList", "LeagueSeasonRecordList"}
+            Dim oList As Object = GetType(TORMETIX.modGlobal).GetField(sList).GetValue(Nothing)
+            For i As Integer = 1 To oList.Count
+                Describe(sList & "(" & i & ")", oList.Item(i), oState)
+            Next
+        Next
+        For iDay As Integer = 1 To 365
+            For i As Integer = 1 To TORMETIX.modGlobal.ScheduleList(iDay).Count
+                Describe("ScheduleList(" & iDay & ")(" & i & ")", TORMETIX.modGlobal.ScheduleList(iDay).Item(i), oState)
+            Next
+        Next
+        Return oState
+    End Function
+
+    Private Shared Sub Describe(ByVal sName As String, ByVal oItem As Object, ByVal oState As Dictionary(Of String, String))
+        For Each oField In oItem.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim oType As Type = oField.FieldType
+            Dim oValue As Object = oField.GetValue(oItem)
+            If oType.IsArray AndAlso oValue IsNot Nothing Then
+                oState(sName & "." & oField.Name) = String.Join(",", CType(oValue, Array).Cast(Of Object)().Select(Function(o) If(o, "").ToString()))
+            ElseIf oType.IsPrimitive OrElse oType Is GetType(String) OrElse oType Is GetType(Date) OrElse oType Is GetType(Decimal) Then
+                oState(sName & "." & oField.Name) = If(oValue, "").ToString()
+            End If
+        Next
+    End Sub
+
+    Private Shared Sub AssertSameState(ByVal oExpected As Dictionary(Of String, String), ByVal oActual As Dictionary(Of String, String))
+        Dim oDiffs As New List(Of String)
+        For Each sKey As String In oExpected.Keys
+            If Not oActual.ContainsKey(sKey) Then
+                oDiffs.Add(sKey & " is missing")
+            ElseIf oActual(sKey) <> oExpected(sKey) Then
+                oDiffs.Add(sKey & ": " & oExpected(sKey) & " -> " & oActual(sKey))
+            End If
+        Next
+        oDiffs.AddRange(oActual.Keys.Where(Function(k) Not oExpected.ContainsKey(k)).Select(Function(k) k & " is new"))
+        Assert.True(oDiffs.Count = 0, oDiffs.Count & " differences, e.g. " & String.Join(" | ", oDiffs.Take(10)))
+    End Sub
+
+    Private Shared Function SameFile(ByVal sFile1 As String, ByVal sFile2 As String) As Boolean
+        Return IO.File.ReadAllBytes(UiDriver.SavesPath(sFile1)).SequenceEqual(IO.File.ReadAllBytes(UiDriver.SavesPath(sFile2)))
+    End Function
+
+    ' Save writes the league under its name; after the league moves on, Load brings back what was
+    ' saved: the same league, players, staff, teams, schedule and date, and the office's e-mail.
+    <Fact>
+    Public Sub SavedLeagueComesBackWhenLoaded()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         oUI.AdvanceTo(3)
+                         Dim sName As String = TORMETIX.modGlobal.League.GetSaveName(0)
+
+                         oUI.PressAndChooseFile(F.frmTopBar.butSave, UiDriver.SavesPath(sName & ".pbb"))
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("Your league was successfully saved!"))
+                         ' The league's folder gets the working database and the office files.
+                         Assert.True(SameFile(sName & "/career.pbb", "working.pbb"))
+                         Assert.True(SameFile(sName & "/commish.coa", "commish.coa"))
+                         Dim oSaved = LeagueState()
+
+                         oUI.AdvanceTo(4)
+                         oUI.PressAndChooseFile(F.frmTopBar.butLoad, UiDriver.SavesPath(sName & ".pbb"))
+                         oUI.LoadUser()
+                         Assert.Equal(3, CInt(TORMETIX.modGlobal.League.GameDate))
+                         AssertSameState(oSaved, LeagueState())
+                         Assert.True(SameFile(sName & "/career.pbb", "working.pbb"))
+                         Assert.True(SameFile(sName & "/commish.coa", "commish.coa"))
+                         Assert.Equal("Commissioner's Office", F.frmTopBar.cmbUser.Text)
+                     End Sub)
+    End Sub
+
+    ' Main Menu closes the league (its working files go, the top bar loses the league's buttons);
+    ' the main menu's Load lists the saved league's users in frmLoadLeague and brings it back.
+    <Fact>
+    Public Sub MainMenuLoadsTheLeagueLeftForIt()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         Dim sName As String = TORMETIX.modGlobal.League.GetSaveName(0)
+                         Dim iPlayers As Integer = TORMETIX.modGlobal.PlayerList.Count
+
+                         oUI.Press(F.frmTopBar.butMain)
+                         oUI.WaitFor(Function() F.frmExitLeague.Visible)
+                         oUI.Press(F.frmExitLeague.butContinue)
+                         oUI.WaitFor(Function() F.frmMainMenu.Visible)
+                         Assert.False(F.frmCommishOffice.Visible)
+                         Assert.False(F.frmTopBar.butAdvance.Visible)
+                         Assert.False(F.frmTopBar.butSave.Enabled)
+                         Assert.False(IO.File.Exists(UiDriver.SavesPath("working.pbb")))
+                         Assert.False(IO.File.Exists(UiDriver.SavesPath("commish.coa")))
+
+                         oUI.PressAndChooseFile(F.frmMainMenu.butLoad, UiDriver.SavesPath(sName & ".pbb"))
+                         oUI.WaitFor(Function() F.frmLoadLeague.Visible)
+                         Assert.Equal(New String() {"Commissioner's Office"}, F.frmLoadLeague.cmbUsers.Items.Cast(Of Object)().Select(Function(o) F.frmLoadLeague.cmbUsers.GetItemText(o)).ToArray())
+                         oUI.LoadUser()
+                         Assert.Equal(sName, TORMETIX.modGlobal.League.GetSaveName(0))
+                         Assert.Equal(1, CInt(TORMETIX.modGlobal.League.GameDate))
+                         Assert.Equal(iPlayers, TORMETIX.modGlobal.PlayerList.Count)
+                         Assert.True(F.frmCommishOffice.Visible)
+                         Assert.True(F.frmTopBar.butSave.Enabled)
+                         Assert.True(IO.File.Exists(UiDriver.SavesPath("working.pbb")))
+                     End Sub)
+    End Sub
+
+    ' The demo loads only leagues of its own season: a league saved in another season is refused
+    ' in frmLoadLeague. Saving over the working database is refused too.
+    <Fact>
+    Public Sub DemoRefusesALeagueOfAnotherSeason()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         Dim sName As String = TORMETIX.modGlobal.League.GetSaveName(0)
+
+                         oUI.PressAndChooseFile(F.frmTopBar.butSave, UiDriver.SavesPath("working.pbb"))
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("You cannot overwrite the working.pbb file!"))
+
+                         TORMETIX.modGlobal.League.SeasonID = 2011
+                         oUI.PressAndChooseFile(F.frmTopBar.butSave, UiDriver.SavesPath(sName & ".pbb"))
+                         oUI.PressAndChooseFile(F.frmTopBar.butLoad, UiDriver.SavesPath(sName & ".pbb"))
+                         oUI.WaitFor(Function() F.frmLoadLeague.Visible)
+                         oUI.Press(F.frmLoadLeague.butContinue)
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("You cannot load a non-demo league with the demo"))
+                         Assert.True(F.frmLoadLeague.Visible)
+                         F.frmLoadLeague.Close() ' no login screen left for the next test
+                     End Sub)
+    End Sub
+
+    ' Delete removes the league's save and closes the league for the main menu.
+    <Fact>
+    Public Sub DeleteRemovesTheLeaguesSave()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         Dim sName As String = TORMETIX.modGlobal.League.GetSaveName(0)
+                         Assert.True(IO.File.Exists(UiDriver.SavesPath(sName & ".pbb")))
+
+                         oUI.Press(F.frmTopBar.butDelete)
+                         oUI.WaitFor(Function() F.frmDeleteLeague.Visible)
+                         oUI.Press(F.frmDeleteLeague.butContinue)
+                         oUI.WaitFor(Function() F.frmMainMenu.Visible AndAlso Not F.frmDeleteLeague.Visible)
+                         Assert.False(IO.File.Exists(UiDriver.SavesPath(sName & ".pbb")))
+                         Assert.False(IO.File.Exists(UiDriver.SavesPath("working.pbb")))
+                         Assert.False(F.frmTopBar.butAdvance.Visible)
+                     End Sub)
+    End Sub
+
+    ' The top bar's screens open from their buttons and close back: the league screens when the user
+    ' goes back to the office, the small ones with their own close button; the exit screen's Cancel
+    ' keeps the program and the league.
+    <Fact>
+    Public Sub TopBarScreensOpenAndCloseBack()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         Dim oTop = F.frmTopBar
+                         Dim oScreens As New List(Of KeyValuePair(Of Button, Func(Of Form))) From {
+                             New KeyValuePair(Of Button, Func(Of Form))(oTop.butStandings, Function() F.frmStandings),
+                             New KeyValuePair(Of Button, Func(Of Form))(oTop.butSchedule, Function() F.frmSchedule),
+                             New KeyValuePair(Of Button, Func(Of Form))(oTop.butLeaders, Function() F.frmLeagueLeaders),
+                             New KeyValuePair(Of Button, Func(Of Form))(oTop.butLeagueFinances, Function() F.frmLeagueFinances),
+                             New KeyValuePair(Of Button, Func(Of Form))(oTop.butAlmanac, Function() F.frmAlmanac)}
+                         For Each oScreen In oScreens
+                             oUI.Press(oScreen.Key)
+                             Dim oForm As Form = oScreen.Value.Invoke()
+                             oUI.WaitFor(Function() oForm.Visible, 10)
+                             oUI.Press(oTop.butOffice)
+                             oUI.WaitFor(Function() oForm.IsDisposed AndAlso F.frmCommishOffice.Visible, 10)
+                         Next
+
+                         oUI.Press(oTop.butSearch)
+                         Dim oSearch = F.frmSearch
+                         oUI.WaitFor(Function() oSearch.Visible, 10)
+                         oUI.Press(oSearch.butClose)
+                         Assert.True(oSearch.IsDisposed)
+                         oUI.Press(oTop.butOptions)
+                         Dim oOptions = F.frmOptions
+                         oUI.WaitFor(Function() oOptions.Visible, 10)
+                         oUI.Press(oOptions.butClose)
+                         Assert.True(oOptions.IsDisposed)
+                         oUI.Press(oTop.butCredits)
+                         Dim oCredits = F.frmCredits
+                         oUI.WaitFor(Function() oCredits.Visible, 10)
+                         oUI.Press(oCredits.butClose)
+                         Assert.True(oCredits.IsDisposed)
+
+                         oUI.Press(F.frmBackground.butExit)
+                         Dim oExit = F.frmExitApp
+                         oUI.WaitFor(Function() oExit.Visible, 10)
+                         oUI.Press(oExit.butCancel)
+                         Assert.True(oExit.IsDisposed)
+
+                         oUI.WaitFor(Function() True)
+                         Assert.True(F.frmBackground.Visible)
+                         Assert.True(oTop.Visible)
+                         Assert.True(F.frmCommishOffice.Visible)
+                         Assert.True(IO.File.Exists(UiDriver.SavesPath("working.pbb")))
+                     End Sub)
+    End Sub
+
+End Class
