@@ -217,4 +217,23 @@ Public Class TopBarTests
                      End Sub)
     End Sub
 
+    ' The main menu's Exhibition loads a saved league and opens the exhibition screen with its teams.
+    <Fact(Skip:="needs the placeholder art graphics/resource/exhibition.res (not yet in src/Placeholders.props)")>
+    Public Sub MainMenuExhibitionOpensWithASavedLeague()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         Dim sName As String = TORMETIX.modGlobal.League.GetSaveName(0)
+                         oUI.Press(F.frmTopBar.butMain)
+                         oUI.WaitFor(Function() F.frmExitLeague.Visible)
+                         oUI.Press(F.frmExitLeague.butContinue)
+                         oUI.WaitFor(Function() F.frmMainMenu.Visible)
+
+                         oUI.PressAndChooseFile(F.frmMainMenu.butExhibition, UiDriver.SavesPath(sName & ".pbb"))
+                         oUI.WaitFor(Function() F.frmExhibitionGame.Visible, 20)
+                         Assert.True(F.frmExhibitionGame.cmbHomeTeam.Items.Count >= TORMETIX.modGlobal.League.NumTeams)
+                     End Sub)
+    End Sub
+
 End Class
