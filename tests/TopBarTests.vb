@@ -165,7 +165,7 @@ Public Class TopBarTests
 
     ' The top bar's screens open from their buttons and close back: the league screens when the user
     ' goes back to the office, the small ones with their own close button; the exit screen's Cancel
-    ' keeps the program and the league.
+    ' keeps the program and the league. New closes the league for a new one.
     <Fact>
     Public Sub TopBarScreensOpenAndCloseBack()
         UiDriver.Run(Sub(oUI)
@@ -214,6 +214,16 @@ Public Class TopBarTests
                          Assert.True(oTop.Visible)
                          Assert.True(F.frmCommishOffice.Visible)
                          Assert.True(IO.File.Exists(UiDriver.SavesPath("working.pbb")))
+
+                         ' New leaves the league (its working files go) for the creation's first step.
+                         oUI.Press(oTop.butCreate)
+                         oUI.WaitFor(Function() F.frmCreateNew.Visible, 10)
+                         oUI.Press(F.frmCreateNew.butContinue)
+                         oUI.WaitFor(Function() F.frmCreate.Visible, 10)
+                         Assert.False(F.frmCommishOffice.Visible)
+                         Assert.False(IO.File.Exists(UiDriver.SavesPath("working.pbb")))
+                         oUI.Press(F.frmCreate.butCancel)
+                         Assert.True(F.frmMainMenu.Visible)
                      End Sub)
     End Sub
 
