@@ -24,6 +24,13 @@ Public Class CalendarTests
                              Assert.Equal(0, TORMETIX.modGlobal.ScheduleList(iDay).Count)
                          Next
 
+                         ' The free-agency days end on day 47, which jumps to 103; 103 moves straight to 106.
+                         oUI.AdvanceTo(46)
+                         oUI.Press(F.frmTopBar.butAdvance)
+                         Assert.Equal(103, CInt(League.GameDate))
+                         oUI.Press(F.frmTopBar.butAdvance)
+                         Assert.Equal(106, CInt(League.GameDate))
+
                          oUI.AdvanceTo(134)
                          Assert.Equal(134, CInt(League.GameDate))
                          Assert.True(F.frmTopBar.butPlaySim.Enabled)
@@ -42,6 +49,29 @@ Public Class CalendarTests
                          For t As Integer = 2 To League.NumTeams
                              Assert.True(iGames(t) = iGames(1), TORMETIX.modGlobal.TeamList.Item(t).GetTeamName & " has " & iGames(t) & " games, " & TORMETIX.modGlobal.TeamList.Item(1).GetTeamName & " " & iGames(1))
                          Next
+                     End Sub)
+    End Sub
+
+    ' Day 9's draft opens only when every team has its four coaches.
+    <Fact>
+    Public Sub DraftWaitsForEveryTeamsCoachingStaff()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         oUI.AdvanceTo(9)
+                         Assert.Equal("start draft", F.frmTopBar.butAction.Text)
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(5)
+                         Dim iCoach As Short = oTeam.GetCoachID(3)
+                         oTeam.SetCoachID(0, 3)
+                         oUI.PressAction()
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("does not have a full coaching staff"))
+                         Assert.False(F.frmCollegeDraft.Visible)
+
+                         oTeam.SetCoachID(iCoach, 3)
+                         oUI.PressAction()
+                         oUI.WaitFor(Function() F.frmCollegeDraft.Visible)
+                         F.frmCollegeDraft.Close()
                      End Sub)
     End Sub
 
