@@ -228,7 +228,7 @@ Public Class TopBarTests
     End Sub
 
     ' The main menu's Exhibition loads a saved league and opens the exhibition screen with its teams.
-    <Fact(Skip:="needs the placeholder art graphics/resource/exhibition.res (not yet in src/Placeholders.props)")>
+    <Fact>
     Public Sub MainMenuExhibitionOpensWithASavedLeague()
         UiDriver.Run(Sub(oUI)
                          Dim F = TORMETIX.My.MyProject.Forms
