@@ -56,6 +56,8 @@ Partial Public Class frmStaff
         For x = 1 To 4
             AddHandler chkCoachLevel(x).Click, AddressOf chkPosition_Click
         Next x
+        ' Joined here, once the arrays it reads exist (InitializeComponent sets the box's text).
+        AddHandler txtSelfYears.TextChanged, AddressOf txtSelfYears_TextChanged
 
         For x = 0 To 3
             AddHandler butMoveDown(x).Click, AddressOf butDemote_Click

@@ -2484,6 +2484,8 @@ Partial Class frmStaff
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmStaff"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         CType(Me.imgStaff0, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgStaff1, System.ComponentModel.ISupportInitialize).EndInit()

@@ -1,0 +1,99 @@
+Option Strict Off
+Option Explicit On
+
+' Steps of the season's jobs: league creation with its options, a human manager, and the screens
+' a manager opens from the top bar and the calendar.
+Partial Public Class UiDriver
+
+    ' A new league made through the three creation steps, with the options the first step offers:
+    ' the number of teams (one of the sizes the list offers), the New Roster source (fictional
+    ' players), the post-draft start, and a human manager ("First Last", GM of team iTeam) added
+    ' in step 3. Ends at frmLoadLeague.
+    Public Sub CreateLeague(ByVal sTeams As String, Optional ByVal bNewRoster As Boolean = False, Optional ByVal bPostDraft As Boolean = False, Optional ByVal sManager As String = "", Optional ByVal iTeam As Short = 1)
+        Dim F = TORMETIX.My.MyProject.Forms
+        StartDemo()
+        LeaveLeague()
+        If IO.Directory.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves")) Then IO.Directory.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"), True)
+        IO.Directory.CreateDirectory(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"))
+        Press(F.frmMainMenu.butCreateNew)
+        WaitFor(Function() F.frmCreate.Visible)
+        F.frmCreate.cmbNumTeams.SelectedItem = sTeams
+        If bNewRoster Then F.frmCreate.chkNewRoster.Checked = True
+        If bPostDraft Then F.frmCreate.chkPostDraft.Checked = True
+        Press(F.frmCreate.butNext)
+        WaitFor(Function() F.frmCreate2.Visible)
+        Press(F.frmCreate2.butNext)
+        WaitFor(Function() F.frmCreate3.Visible)
+        If sManager <> "" Then
+            Press(F.frmCreate3.butSave)
+            F.frmCreate3.txtFirstName.Text = sManager.Split(" "c)(0)
+            F.frmCreate3.txtLastName.Text = sManager.Split(" "c)(1)
+            F.frmCreate3.cmbTeams.SelectedValue = iTeam
+            Press(F.frmCreate3.butAccept)
+        End If
+        Press(F.frmCreate3.butNext)
+        WaitFor(Function() F.frmLoadLeague.Visible, 600)
+    End Sub
+
+    ' Continues from frmLoadLeague as sUser (a manager's "First Last" or "Commissioner's Office").
+    Public Sub EnterLeague(Optional ByVal sUser As String = "Commissioner's Office")
+        Dim F = TORMETIX.My.MyProject.Forms
+        With F.frmLoadLeague.cmbUsers
+            For i As Integer = 0 To .Items.Count - 1
+                If .GetItemText(.Items(i)) = sUser Then .SelectedIndex = i
+            Next
+        End With
+        Press(F.frmLoadLeague.butContinue)
+        WaitFor(Function() Not F.frmLoadLeague.Visible)
+    End Sub
+
+    ' Back to the main menu from a league another step left open: frmLoadLeague is continued, and
+    ' the top bar's main-menu button closes the league.
+    Public Sub LeaveLeague()
+        Dim F = TORMETIX.My.MyProject.Forms
+        If F.frmLoadLeague.Visible Then EnterLeague()
+        If Not F.frmTopBar.butStaff.Visible Then Exit Sub
+        Press(F.frmTopBar.butMain)
+        WaitFor(Function() F.frmExitLeague.Visible)
+        Press(F.frmExitLeague.butContinue)
+        WaitFor(Function() F.frmMainMenu.Visible)
+    End Sub
+
+    ' A new league (post-draft start, day 107) with the human GM sManager of team 1, entered as him;
+    ' ends in his office.
+    Public Sub ManagerLeague(Optional ByVal sManager As String = "Pat Season", Optional ByVal sTeams As String = "30")
+        CreateLeague(sTeams, False, True, sManager, 1)
+        EnterLeague(sManager)
+    End Sub
+
+    ' The top bar's Staff button: the staff screen of the loaded team.
+    Public Sub OpenStaff()
+        Dim F = TORMETIX.My.MyProject.Forms
+        Press(F.frmTopBar.butStaff)
+        WaitFor(Function() F.frmStaff.Visible)
+    End Sub
+
+    ' The rows of a table of the league's working database (saves/working.pbb) that meet sWhere.
+    Public Shared Function CountRows(ByVal sTable As String, ByVal sWhere As String) As Integer
+        Dim oDB As DAO.Database = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", False, True)
+        Dim oRS As DAO.Recordset = oDB.OpenRecordset("SELECT * FROM " & sTable & " WHERE " & sWhere)
+        Dim iRows As Integer = 0
+        Do Until oRS.EOF
+            iRows += 1
+            oRS.MoveNext()
+        Loop
+        oRS.Close()
+        oDB.Close()
+        Return iRows
+    End Function
+
+    ' The players on a team's roster (in the program's player list).
+    Public Shared Function RosterCount(ByVal iTeam As Integer) As Integer
+        Dim iPlayers As Integer = 0
+        For p As Integer = 1 To TORMETIX.modGlobal.PlayerList.Count
+            If TORMETIX.modGlobal.PlayerList.Item(p).TeamID = iTeam Then iPlayers += 1
+        Next
+        Return iPlayers
+    End Function
+
+End Class
