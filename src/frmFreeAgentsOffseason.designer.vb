@@ -1450,6 +1450,8 @@ Partial Class frmFreeAgentsOffseason
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmFreeAgentsOffseason"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         CType(Me.PlayersGridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RosterGridSource, System.ComponentModel.ISupportInitialize).EndInit()

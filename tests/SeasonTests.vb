@@ -117,4 +117,132 @@ Public Class SeasonTests
                      End Sub)
     End Sub
 
+    ' Contract extension talks (a coach with two years or less left): offers below the coach's demand
+    ' bring counter-offers and use up his chances, and the last one below his minimum ends the talks
+    ' with no extension; an offer of his demand is taken and adds its years to his contract.
+    <Fact>
+    Public Sub ExtensionOffersAreRefusedOrTakenByTheCoachsDemands()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague("30", False, True, "Pat Season", 5)
+                         oUI.EnterLeague("Pat Season")
+                         oUI.OpenStaff()
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(5)
+
+                         ' Coach 2: a low offer, again and again, until he walks away.
+                         Dim oCoach = TORMETIX.modGlobal.NonPlayerList.Item(oTeam.GetCoachID(2))
+                         Dim iYears As Short = oCoach.ContractYears
+                         Dim iSalary As Integer = oCoach.GetContractYear(1)
+                         oUI.Press(F.frmStaff.butHireExtend1)
+                         Assert.True(F.frmStaff.fraExtend.Visible)
+                         Assert.True(F.frmStaff.butExtendOK.Enabled)
+                         For iOffer As Integer = 1 To 10
+                             If Not F.frmStaff.butExtendOK.Enabled Then Exit For
+                             F.frmStaff.txtContract.Text = "100000"
+                             oUI.Press(F.frmStaff.butContract)
+                             F.frmStaff.txtYears.Text = "1"
+                             oUI.Press(F.frmStaff.butYears)
+                             oUI.Press(F.frmStaff.butExtendOK)
+                         Next
+                         Assert.False(F.frmStaff.butExtendOK.Enabled)
+                         Assert.Equal(0, CInt(oCoach.GetChancesLeft(5)))
+                         Assert.Equal("angry", F.frmStaff.labMood.Text)
+                         Assert.Equal(iYears, oCoach.ContractYears)
+                         Assert.Equal(iSalary, oCoach.GetContractYear(1))
+                         Assert.Equal(0, CInt(oCoach.GetContractYear(iYears + 1)))
+                         oUI.Press(F.frmStaff.butNoExtend)
+
+                         ' Coach 4: his demand, for the years he asks.
+                         oCoach = TORMETIX.modGlobal.NonPlayerList.Item(oTeam.GetCoachID(4))
+                         iYears = oCoach.ContractYears
+                         oUI.Press(F.frmStaff.butHireExtend3)
+                         Dim iDemand As Integer = oCoach.GetCurrentDemand(5)
+                         Dim iDemandYears As Short = oCoach.GetYearsDemand(5)
+                         F.frmStaff.txtContract.Text = CStr(iDemand)
+                         oUI.Press(F.frmStaff.butContract)
+                         F.frmStaff.txtYears.Text = CStr(iDemandYears)
+                         oUI.Press(F.frmStaff.butYears)
+                         oUI.Press(F.frmStaff.butExtendOK)
+                         Assert.Equal("I accept your offer!", F.frmStaff.labReply.Text)
+                         Assert.Equal(iYears + iDemandYears, CInt(oCoach.ContractYears))
+                         Assert.Equal(iDemand, oCoach.GetContractYear(iYears + 1))
+                         Assert.Equal(iDemand, oCoach.GetContractYear(iYears + iDemandYears))
+                         Assert.False(F.frmStaff.butExtendOK.Enabled)
+                     End Sub)
+    End Sub
+
+    ' Off-season free agency on day 27, for a team over the cap: the screen refuses an offer above the
+    ' minimum; a mid-level exception offer meeting the demand of a player who wants the team most is
+    ' taken when the day is advanced (he signs for the offered years and salary); a minimum offer far
+    ' below a greedy player's demand is dropped by his rules and he does not sign with the team.
+    <Fact>
+    Public Sub FreeAgentsTakeOrRefuseOffersByTheRules()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.FreeAgencyLeague()
+                         Dim FAs = TORMETIX.modGlobal.FAList
+                         Dim Players = TORMETIX.modGlobal.PlayerList
+                         Dim iMid As Integer = Int(TORMETIX.modGlobal.League.SalaryCap * 0.1011 / 100000) * 100000
+                         Assert.True(TORMETIX.modGlobal.TeamList.Item(1).CapStatus < 0)
+                         ' The taker wants team 1 most and is a bench player (sure to sign on day 27);
+                         ' the refuser is greedy and asks many times the minimum.
+                         Dim oTaker As TORMETIX.clsFA = Nothing, oRefuser As TORMETIX.clsFA = Nothing
+                         For i As Integer = 1 To FAs.Count
+                             Dim oFA = FAs.Item(i)
+                             Dim bBest As Boolean = True
+                             For t As Short = 2 To 120
+                                 If oFA.GetWillPlayFor(t) >= oFA.GetWillPlayFor(1) Then bBest = False
+                             Next
+                             If oTaker Is Nothing And bBest And Players.Item(oFA.PlayerID).Credits <= 930 And oFA.SalaryDemand > 1000000 And oFA.SalaryDemand <= iMid Then oTaker = oFA
+                             If oRefuser Is Nothing And Players.Item(oFA.PlayerID).Greed >= 60 And oFA.SalaryDemand >= 4000000 Then oRefuser = oFA
+                         Next
+                         Assert.NotNull(oTaker)
+                         Assert.NotNull(oRefuser)
+
+                         ' His demand as a plain offer: over the cap, above the maximum the screen allows.
+                         MakeOffer(oUI, oTaker.PlayerID, "typed", oTaker.SalaryDemand, oTaker.YearsDemand)
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("You cannot offer a salary above the maximum amount."))
+                         Assert.True(F.frmFreeAgentsOffseason.fraOffer.Visible)
+                         Assert.Equal(0, oTaker.GetSalaryOffer(1, 1))
+                         oUI.Press(F.frmFreeAgentsOffseason.butCancel)
+                         ' The mid-level exception for the years he asks.
+                         MakeOffer(oUI, oTaker.PlayerID, "mid", iMid, oTaker.YearsDemand)
+                         Assert.False(F.frmFreeAgentsOffseason.fraOffer.Visible)
+                         Assert.Equal(iMid, oTaker.GetSalaryOffer(1, 1))
+                         Assert.True(TORMETIX.modGlobal.TeamList.Item(1).OfferedMidException)
+                         MakeOffer(oUI, oRefuser.PlayerID, "min", 0, 1)
+                         Assert.True(oRefuser.GetSalaryOffer(1, 1) > 0)
+
+                         oUI.Press(F.frmTopBar.butAdvance)
+                         oUI.WaitFor(Function() TORMETIX.modGlobal.League.GameDate = 28)
+                         With Players.Item(oTaker.PlayerID)
+                             Assert.Equal(1, CInt(.TeamID))
+                             Assert.Equal(CInt(oTaker.YearsDemand), CInt(.ContractYears))
+                             Assert.Equal(iMid, .GetContractYear(1))
+                         End With
+                         Assert.True(TORMETIX.modGlobal.TeamList.Item(1).UsedMidException)
+                         Assert.NotEqual(1, CInt(Players.Item(oRefuser.PlayerID).TeamID))
+                         Assert.Equal(0, oRefuser.GetSalaryOffer(1, 1))
+                     End Sub)
+    End Sub
+
+    ' The player's row picked in the free-agent grid, the offer panel opened, and an offer made: the
+    ' minimum button's figure ("min"), the mid-level exception ("mid") or iSalary typed ("typed"), for
+    ' iYears (the later years typed at iSalary).
+    Private Shared Sub MakeOffer(ByVal oUI As UiDriver, ByVal iPlayer As Short, ByVal sKind As String, ByVal iSalary As Integer, ByVal iYears As Short)
+        Dim F = TORMETIX.My.MyProject.Forms
+        With F.frmFreeAgentsOffseason
+            For r As Integer = 0 To .PlayersGrid.RowCount - 1
+                If CShort(.PlayersGrid.Item(33, r).Value) = iPlayer Then oUI.ClickRow(.PlayersGrid, r)
+            Next
+            oUI.Press(.butOffer)
+            Assert.True(.fraOffer.Visible)
+            oUI.Press(If(sKind = "mid", .butMid, .butMin))
+            For y As Integer = If(sKind = "typed", 1, 2) To iYears
+                .Controls.Find("txtContract" & y, True)(0).Text = CStr(iSalary)
+            Next
+            oUI.Press(.butMakeOffer)
+        End With
+    End Sub
+
 End Class

@@ -73,6 +73,27 @@ Partial Public Class UiDriver
         WaitFor(Function() F.frmStaff.Visible)
     End Sub
 
+    ' A pre-draft league with the human GM sManager of team 1, entered as him and brought to the first
+    ' day of off-season free agency: the free-agent list the college draft's end makes (frmCollegeDraft
+    ' xb, as its finish runs it), then the calendar's arrival on day 27 (its demands and interest).
+    ' Ends with the top bar's action button open on frmFreeAgentsOffseason.
+    Public Sub FreeAgencyLeague(Optional ByVal sManager As String = "Pat Season")
+        Dim F = TORMETIX.My.MyProject.Forms
+        CreateLeague("30", False, False, sManager, 1)
+        EnterLeague(sManager)
+        TORMETIX.modGlobal.League.GameDate = 26
+        GetType(TORMETIX.frmCollegeDraft).GetMethod("xb", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.frmCollegeDraft, Nothing)
+        TORMETIX.modGlobal.AdvanceDate(1)
+        Press(F.frmTopBar.butAction)
+        WaitFor(Function() F.frmFreeAgentsOffseason.Visible)
+    End Sub
+
+    ' A click on a grid's row (the cell-click handlers read the row from the event).
+    Public Sub ClickRow(ByVal oGrid As DataGridView, ByVal iRow As Integer)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oGrid, New Object() {New DataGridViewCellEventArgs(0, iRow)})
+        Application.DoEvents()
+    End Sub
+
     ' The rows of a table of the league's working database (saves/working.pbb) that meet sWhere.
     Public Shared Function CountRows(ByVal sTable As String, ByVal sWhere As String) As Integer
         Dim oDB As DAO.Database = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", False, True)
