@@ -1219,6 +1219,8 @@ Partial Class frmAwards
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmAwards"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         CType(Me.imgLogo, System.ComponentModel.ISupportInitialize).EndInit()

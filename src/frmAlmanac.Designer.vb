@@ -1301,6 +1301,8 @@ Partial Class frmAlmanac
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmAlmanac"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.fraPlayerRecords.ResumeLayout(False)
         CType(Me.PlayerRecordsGrid, System.ComponentModel.ISupportInitialize).EndInit()

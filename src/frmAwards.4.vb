@@ -226,7 +226,9 @@ Partial Public Class frmAwards
 			End If
 		End If
 
-        altList.Clear()
+        ' A new list, not the emptied one: Mono's binding keeps the old list's position (past the end
+        ' of the shorter list) and throws when the award is selected.
+        altList = New ArrayList
 		' Items cannot be cleared while a DataSource is set. Unbinding also makes the reassignment
 		' below rebind the refilled list.
 		Me.cmbAward.DataSource = Nothing

@@ -552,6 +552,8 @@ Partial Class frmCreate
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmCreate"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         CType(Me.butReset, System.ComponentModel.ISupportInitialize).EndInit()

@@ -660,6 +660,8 @@ Partial Class frmCreate2
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmCreate2"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.fraEdit.ResumeLayout(False)
         Me.fraEdit.PerformLayout()

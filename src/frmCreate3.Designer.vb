@@ -826,6 +826,8 @@ Partial Class frmCreate3
         Me.Location = New System.Drawing.Point(-1000, -1000)
         Me.MaximizeBox = False
         Me.Name = "frmCreate3"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         CType(Me.imgUser, System.ComponentModel.ISupportInitialize).EndInit()

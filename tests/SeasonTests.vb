@@ -184,7 +184,8 @@ Public Class SeasonTests
                          Dim Players = TORMETIX.modGlobal.PlayerList
                          Dim iMid As Integer = Int(TORMETIX.modGlobal.League.SalaryCap * 0.1011 / 100000) * 100000
                          Assert.True(TORMETIX.modGlobal.TeamList.Item(1).CapStatus < 0)
-                         ' The taker wants team 1 most and is a bench player (sure to sign on day 27);
+                         ' The taker wants team 1 most, is a bench player (sure to sign on day 27) and
+                         ' was not team 1's (whose rights would lift the team's maximum);
                          ' the refuser is greedy and asks many times the minimum.
                          Dim oTaker As TORMETIX.clsFA = Nothing, oRefuser As TORMETIX.clsFA = Nothing
                          For i As Integer = 1 To FAs.Count
@@ -193,13 +194,14 @@ Public Class SeasonTests
                              For t As Short = 2 To 120
                                  If oFA.GetWillPlayFor(t) >= oFA.GetWillPlayFor(1) Then bBest = False
                              Next
-                             If oTaker Is Nothing And bBest And Players.Item(oFA.PlayerID).Credits <= 930 And oFA.SalaryDemand > 1000000 And oFA.SalaryDemand <= iMid Then oTaker = oFA
+                             If oTaker Is Nothing And bBest And Players.Item(oFA.PlayerID).LastTeamID <> 1 And Players.Item(oFA.PlayerID).Credits <= 930 And oFA.SalaryDemand > 1000000 And oFA.SalaryDemand <= iMid Then oTaker = oFA
                              If oRefuser Is Nothing And Players.Item(oFA.PlayerID).Greed >= 60 And oFA.SalaryDemand >= 4000000 Then oRefuser = oFA
                          Next
                          Assert.NotNull(oTaker)
                          Assert.NotNull(oRefuser)
 
                          ' His demand as a plain offer: over the cap, above the maximum the screen allows.
+                         Console.WriteLine("taker " & oTaker.PlayerID & " dem " & oTaker.SalaryDemand & "/" & oTaker.YearsDemand & " cap " & TORMETIX.modGlobal.TeamList.Item(1).CapStatus & " exp " & Players.Item(oTaker.PlayerID).GetExperience(1) & " last " & Players.Item(oTaker.PlayerID).LastTeamID & " bird " & Players.Item(oTaker.PlayerID).BirdYears)
                          MakeOffer(oUI, oTaker.PlayerID, "typed", oTaker.SalaryDemand, oTaker.YearsDemand)
                          Assert.Contains(oUI.Messages, Function(m) m.Contains("You cannot offer a salary above the maximum amount."))
                          Assert.True(F.frmFreeAgentsOffseason.fraOffer.Visible)
@@ -241,6 +243,7 @@ Public Class SeasonTests
             For y As Integer = If(sKind = "typed", 1, 2) To iYears
                 .Controls.Find("txtContract" & y, True)(0).Text = CStr(iSalary)
             Next
+            Console.WriteLine("offer " & sKind & " t1 " & .txtContract1.Text & " high " & .Controls.Find("labHigh1", True)(0).Text)
             oUI.Press(.butMakeOffer)
         End With
     End Sub
