@@ -248,4 +248,121 @@ Public Class SeasonTests
         End With
     End Sub
 
+    ' Day 363 of a played season: the calendar's "view awards" opens the awards, and every award of
+    ' both leagues shows its winner; the pro league's MVP is the player with the best season line by
+    ' the award's rule. Continue stores the season's awards and moves to day 364.
+    <Fact>
+    Public Sub AwardsOfAPlayedSeasonShowAWinnerOfEveryAward()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         ' A post-draft league: both leagues' rosters are made (the development league's too).
+                         oUI.CreateLeague("30", False, True)
+                         oUI.EnterLeague()
+                         Dim League = TORMETIX.modGlobal.League
+                         UiDriver.PlaySeasonStats()
+                         League.GameDate = 362
+                         TORMETIX.modGlobal.AdvanceDate(1)
+                         Assert.Equal("view awards", F.frmTopBar.butAction.Text)
+                         oUI.Press(F.frmTopBar.butAction)
+                         oUI.WaitFor(Function() F.frmAwards.Visible)
+
+                         Dim sNames As New List(Of String)
+                         For p As Integer = 1 To TORMETIX.modGlobal.PlayerList.Count
+                             sNames.Add(TORMETIX.modGlobal.PlayerList.Item(p).GetFirstName & " " & TORMETIX.modGlobal.PlayerList.Item(p).GetLastName)
+                         Next
+                         Dim sMVP As String = ""
+                         With F.frmAwards
+                             For iLeague As Integer = 0 To .cmbLeague.Items.Count - 1
+                                 .cmbLeague.SelectedIndex = iLeague
+                                 Assert.True(.cmbAward.Items.Count >= 9)
+                                 For iAward As Integer = 1 To .cmbAward.Items.Count - 1
+                                     .cmbAward.SelectedIndex = iAward
+                                     Dim sAward As String = .cmbLeague.Text & " " & .cmbAward.Text
+                                     If .fraAward1.Visible Then
+                                         Assert.True(sNames.Contains(.labPlayerName.Text), sAward & ": " & .labPlayerName.Text)
+                                     ElseIf .fraAward3.Visible Then
+                                         Assert.False(String.IsNullOrWhiteSpace(.labCoachName.Text), sAward)
+                                     Else
+                                         Assert.True(.fraAward2.Visible, sAward & " shows no card")
+                                         For Each oName As Label In New Label() {.labPlayerName2_0, .labPlayerName2_1, .labPlayerName2_2, .labPlayerName2_3, .labPlayerName2_4}
+                                             Assert.True(sNames.Contains(oName.Text), sAward & ": " & oName.Text)
+                                         Next
+                                     End If
+                                 Next
+                             Next
+
+                             ' The MVP rule: points, rebounds, assists, blocks and steals less turnovers and misses.
+                             Dim iBest As Integer = 0
+                             Dim sBest As New List(Of String)
+                             For t As Short = 1 To League.NumTeams
+                                 For j As Short = 1 To TORMETIX.modGlobal.TeamList.Item(t).NumPlayers
+                                     Dim iPlayer As Short = TORMETIX.modGlobal.TeamList.Item(t).GetCurrentPlayers(j)
+                                     Dim iScore As Integer
+                                     With TORMETIX.modGlobal.CurrentStatsList.Item(iPlayer)
+                                         iScore = .Points + .ORebs + .DRebs + .Assists + .Blocks + .Steals - .Turnovers - (.FGA - .FGM) - (.FTA - .FTM)
+                                     End With
+                                     If iScore > iBest Then sBest.Clear()
+                                     If iScore >= iBest Then
+                                         iBest = iScore
+                                         sBest.Add(sNames(iPlayer - 1))
+                                     End If
+                                 Next
+                             Next
+                             .cmbLeague.SelectedIndex = 0
+                             .cmbAward.SelectedIndex = 1
+                             sMVP = .labPlayerName.Text
+                             Assert.Contains(sMVP, sBest)
+
+                             oUI.Press(.butContinue)
+                         End With
+                         Assert.Equal(364, CInt(League.GameDate))
+                         Assert.Equal(1, UiDriver.CountRows("Awards", "Season = " & League.SeasonID & " AND AwardName = '" & League.GetSaveName(1) & " Most Valuable Player' AND PlayerName = '" & sMVP.Replace("'", "''") & "'"))
+                     End Sub)
+    End Sub
+
+    ' After a season (day 364), its standings as the season's end stores them (CEndSeason's standings
+    ' step; the demo's end of season skips it) are listed by the almanac: the season in the year list,
+    ' each division under its header with its teams by winning percentage, every pro team once.
+    <Fact>
+    Public Sub AlmanacListsAPastSeasonsStandings()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.EnterLeague()
+                         Dim League = TORMETIX.modGlobal.League
+                         UiDriver.PlaySeasonStats()
+                         League.GameDate = 363
+                         TORMETIX.modGlobal.AdvanceDate(1)
+                         GetType(TORMETIX.CEndSeason).GetMethod("ISaveNewStandings", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New TORMETIX.CEndSeason, Nothing)
+
+                         oUI.Press(F.frmTopBar.butAlmanac)
+                         oUI.WaitFor(Function() F.frmAlmanac.Visible)
+                         With F.frmAlmanac
+                             oUI.Press(.butHistStand)
+                             Assert.True(.fraStandings.Visible)
+                             Assert.Equal(CInt(League.SeasonID), CInt(.cmbStandingsYear.SelectedValue))
+                             Dim sTeams As New List(Of String)
+                             For Each oGrid As DataGridView In New DataGridView() {.Conf1Grid, .Conf2Grid}
+                                 Dim dLast As Double = 2
+                                 For r As Integer = 0 To oGrid.RowCount - 1
+                                     Dim sTeam As String = CStr(oGrid.Item(0, r).Value)
+                                     If sTeam.EndsWith(" DIVISION") Then
+                                         dLast = 2
+                                     ElseIf sTeam.Trim() <> "" Then
+                                         Assert.True(CDbl(oGrid.Item(3, r).Value) <= dLast, sTeam & " is out of order")
+                                         dLast = CDbl(oGrid.Item(3, r).Value)
+                                         sTeams.Add(sTeam)
+                                     End If
+                                 Next
+                             Next
+                             Assert.Equal(CInt(League.NumTeams), sTeams.Count)
+                             For t As Short = 1 To League.NumTeams
+                                 Dim oTeam = TORMETIX.modGlobal.TeamList.Item(t)
+                                 Assert.Contains(oTeam.GetCityName & " " & oTeam.GetTeamName, sTeams)
+                             Next
+                             Assert.Equal(League.GetDivName(1).ToUpper() & " DIVISION", CStr(.Conf1Grid.Item(0, 0).Value))
+                         End With
+                     End Sub)
+    End Sub
+
 End Class

@@ -88,6 +88,54 @@ Partial Public Class UiDriver
         WaitFor(Function() F.frmFreeAgentsOffseason.Visible)
     End Sub
 
+    ' A played season as the game engines leave it: every rostered player of the pro league (teams 1 to
+    ' NumTeams) and of the development league (33 to 48) has his season line (games, starts, minutes,
+    ' shots, points, rebounds, assists, steals, blocks, turnovers, defence, per-game averages) in the
+    ' league's stats list, from his ratings; each team has its record and win percentage.
+    Public Shared Sub PlaySeasonStats()
+        Dim League = TORMETIX.modGlobal.League
+        For t As Short = 1 To 48
+            If t > League.NumTeams And t < 33 Then Continue For
+            Dim oTeam = TORMETIX.modGlobal.TeamList.Item(t)
+            oTeam.Wins = 20 + (t * 7) Mod 43
+            oTeam.Losses = 82 - oTeam.Wins
+            oTeam.WinPct = (oTeam.Wins / (oTeam.Wins + oTeam.Losses)) * 1000
+            For j As Short = 1 To oTeam.NumPlayers
+                Dim iPlayer As Short = oTeam.GetCurrentPlayers(j)
+                Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(iPlayer)
+                Dim oLine = If(t <= 32, TORMETIX.modGlobal.CurrentStatsList.Item(iPlayer), TORMETIX.modGlobal.DLeagueStatsList.Item(iPlayer))
+                With oLine
+                    .G = 82
+                    .GS = If(j <= 5, 82, 0)
+                    .Minutes = 82 * (36 - j * 2)
+                    .FGA = 82 * (6 + oPlayer.GetScoring(1) \ 8)
+                    .FGM = .FGA * (40 + oPlayer.GetFGJ(1) \ 10) \ 100
+                    .FTA = 82 * 3
+                    .FTM = .FTA * (60 + oPlayer.GetFT(1) \ 5) \ 100
+                    .Points = .FGM * 2 + .FTM
+                    .Assists = 82 * (1 + oPlayer.GetPassing(1) \ 15)
+                    .ORebs = 82 * (oPlayer.GetOReb(1) \ 30)
+                    .DRebs = 82 * (1 + oPlayer.GetDReb(1) \ 15)
+                    .Steals = 41 * (1 + oPlayer.GetSteal(1) \ 30)
+                    .Blocks = 41 * (oPlayer.GetBlock(1) \ 25)
+                    .Turnovers = 82 * 2
+                    .ShotsFaced = 600
+                    .PointsAllowed = 500 + j * 10
+                    .TOForced = 40 + oPlayer.GetDefender(1)
+                    .MPG = .Minutes / .G
+                    .PPG = .Points / .G
+                    .APG = .Assists / .G
+                    .ORPG = .ORebs / .G
+                    .dRPG = .DRebs / .G
+                    .RPG = (.ORebs + .DRebs) / .G
+                    .SPG = .Steals / .G
+                    .BPG = .Blocks / .G
+                    .TOPG = .Turnovers / .G
+                End With
+            Next
+        Next
+    End Sub
+
     ' A click on a grid's row (the cell-click handlers read the row from the event).
     Public Sub ClickRow(ByVal oGrid As DataGridView, ByVal iRow As Integer)
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oGrid, New Object() {New DataGridViewCellEventArgs(0, iRow)})
