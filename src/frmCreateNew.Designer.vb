@@ -63,8 +63,6 @@ Partial Class frmCreateNew
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Location = New System.Drawing.Point(-1000, -1000)
         Me.Name = "frmCreateNew"
-        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
-        Me.MdiParent = frmBackground
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.ResumeLayout(False)
 
