@@ -58,7 +58,9 @@ Public Class frmTopBar
             Next k
         Next i
 
-        userItems.Clear()
+        ' A new list, not the emptied one: Mono's binding keeps the old list's position (past the end
+        ' of a shorter list) and throws when the user is selected.
+        userItems = New ArrayList
 
         ' The DataSource must be cleared before Items.Clear, because a bound ComboBox does not
         ' allow direct item changes.

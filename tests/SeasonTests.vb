@@ -5,14 +5,15 @@ Option Explicit On
 ' awards, almanac and off-season free agency.
 Public Class SeasonTests
 
-    ' Every team of the league has a roster, a GM and its four coaches.
-    Private Shared Sub AssertTeamsFilled(ByVal iTeams As Integer)
+    ' Every team of the league has a roster (at least iMinPlayers), a GM and its four coaches.
+    Private Shared Sub AssertTeamsFilled(ByVal iTeams As Integer, Optional ByVal iMinPlayers As Integer = 8)
         Dim League = TORMETIX.modGlobal.League
         Assert.Equal(iTeams, CInt(League.NumTeams))
         For t As Short = 1 To League.NumTeams
             Dim oTeam = TORMETIX.modGlobal.TeamList.Item(t)
             Dim iPlayers As Integer = UiDriver.RosterCount(t)
-            Assert.True(iPlayers >= 8, oTeam.GetTeamName & " has " & iPlayers & " players")
+            Assert.True(iPlayers >= iMinPlayers, oTeam.GetTeamName & " has " & iPlayers & " players")
+            Assert.Equal(iPlayers, CInt(oTeam.NumPlayers))
             Assert.Equal(t, TORMETIX.modGlobal.NonPlayerList.Item(oTeam.GMID).TeamID)
             For c As Short = 1 To 4
                 Assert.True(oTeam.GetCoachID(c) > 0, oTeam.GetTeamName & " has no coach " & c)
@@ -21,12 +22,15 @@ Public Class SeasonTests
         Next
     End Sub
 
+    ' Each team count the first creation step offers makes a league of that many teams, every one
+    ' with its roster and staff, in the divisions the count calls for.
     <Fact>
     Public Sub EveryOfferedSizeMakesALeagueWithFullTeams()
         UiDriver.Run(Sub(oUI)
                          For Each sSize As String In New String() {"30", "29", "27", "25", "23", "22", "16", "12"}
                              oUI.CreateLeague(sSize)
                              AssertTeamsFilled(CInt(sSize))
+                             Assert.Equal(If(CInt(sSize) <= 16, 2, If(CInt(sSize) < 30, 4, 6)), CInt(TORMETIX.modGlobal.League.NumDivisions))
                          Next
                      End Sub)
     End Sub
@@ -201,7 +205,6 @@ Public Class SeasonTests
                          Assert.NotNull(oRefuser)
 
                          ' His demand as a plain offer: over the cap, above the maximum the screen allows.
-                         Console.WriteLine("taker " & oTaker.PlayerID & " dem " & oTaker.SalaryDemand & "/" & oTaker.YearsDemand & " cap " & TORMETIX.modGlobal.TeamList.Item(1).CapStatus & " exp " & Players.Item(oTaker.PlayerID).GetExperience(1) & " last " & Players.Item(oTaker.PlayerID).LastTeamID & " bird " & Players.Item(oTaker.PlayerID).BirdYears)
                          MakeOffer(oUI, oTaker.PlayerID, "typed", oTaker.SalaryDemand, oTaker.YearsDemand)
                          Assert.Contains(oUI.Messages, Function(m) m.Contains("You cannot offer a salary above the maximum amount."))
                          Assert.True(F.frmFreeAgentsOffseason.fraOffer.Visible)
@@ -243,7 +246,6 @@ Public Class SeasonTests
             For y As Integer = If(sKind = "typed", 1, 2) To iYears
                 .Controls.Find("txtContract" & y, True)(0).Text = CStr(iSalary)
             Next
-            Console.WriteLine("offer " & sKind & " t1 " & .txtContract1.Text & " high " & .Controls.Find("labHigh1", True)(0).Text)
             oUI.Press(.butMakeOffer)
         End With
     End Sub
@@ -362,6 +364,80 @@ Public Class SeasonTests
                              Next
                              Assert.Equal(League.GetDivName(1).ToUpper() & " DIVISION", CStr(.Conf1Grid.Item(0, 0).Value))
                          End With
+                     End Sub)
+    End Sub
+
+    ' The season preview the draft-class step makes (day 133), opened from the office's magazine on
+    ' the first day of the season: each conference's page starts at the team ranked first in it, with
+    ' its starters, and Switch Conference shows the other conference's first team.
+    <Fact>
+    Public Sub SeasonPreviewFromTheMagazineShowsEachConferencesFirstTeam()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.ManagerLeague()
+                         TORMETIX.modGlobal.League.GameDate = 133
+                         TORMETIX.modProcesses.SeasonPreview()
+                         TORMETIX.modGlobal.AdvanceDate(1)
+                         oUI.Press(F.frmTopBar.butOffice)
+                         oUI.WaitFor(Function() F.frmOffice.Visible)
+                         oUI.Press(F.frmOffice.butMagazine)
+                         Assert.True(F.frmOffice.imgMag3.Visible)
+                         oUI.Press(F.frmOffice.imgMag3)
+                         oUI.WaitFor(Function() F.frmSeasonPreview.Visible)
+                         For iConf As Short = 1 To 2
+                             If iConf = 1 Then oUI.Press(F.frmSeasonPreview.imgConf1) Else oUI.Press(F.frmSeasonPreview.butSwitch)
+                             Assert.True(F.frmSeasonPreview.fraTeam.Visible)
+                             Dim oTeam As TORMETIX.clsTeam = Nothing
+                             Dim iBest As Integer = -1
+                             For t As Short = 1 To TORMETIX.modGlobal.League.NumTeams
+                                 Dim oCandidate = TORMETIX.modGlobal.TeamList.Item(t)
+                                 If oCandidate.ConferenceID = iConf AndAlso TORMETIX.modGlobal.PowerRankTeam(t) > iBest Then
+                                     iBest = TORMETIX.modGlobal.PowerRankTeam(t)
+                                     oTeam = oCandidate
+                                 End If
+                             Next
+                             Assert.Equal(oTeam.GetCityName & " " & oTeam.GetTeamName, F.frmSeasonPreview.labTeam.Text)
+                             Dim oPG = TORMETIX.modGlobal.PlayerList.Item(oTeam.GetDepthChart(1))
+                             Assert.StartsWith(oPG.GetFirstName & " " & oPG.GetLastName, F.frmSeasonPreview.labPlayer1.Text)
+                         Next
+                     End Sub)
+    End Sub
+
+    ' The creation options: the New Roster source makes fictional players (new names, teams dealt
+    ' anew) and a human manager added in step 3 becomes his team's GM and a user of the league; the
+    ' post-draft start opens on day 107. Both leagues have every team's roster and staff.
+    <Fact>
+    Public Sub NewRosterWithAManagerAndPostDraftLeaguesHaveFullTeams()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague("30", True, False, "Pat Season", 3)
+                         ' Players are dealt to teams at random and the expiring contracts then leave.
+                         AssertTeamsFilled(30, 5)
+                         Dim oGM = TORMETIX.modGlobal.NonPlayerList.Item(TORMETIX.modGlobal.TeamList.Item(3).GMID)
+                         Assert.Equal("Pat Season", oGM.GetFirstName & " " & oGM.GetLastName)
+                         Assert.True(oGM.IsHuman)
+                         Assert.True(TORMETIX.modGlobal.TeamList.Item(3).HumanOwned)
+                         Assert.Contains("Pat Season", Enumerable.Range(0, F.frmLoadLeague.cmbUsers.Items.Count).Select(Function(i) F.frmLoadLeague.cmbUsers.GetItemText(F.frmLoadLeague.cmbUsers.Items(i))))
+                         ' Fictional players: few rostered players keep the name the roster file gives them.
+                         Dim oSource As DAO.Database = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", False, True)
+                         Dim oRS As DAO.Recordset = oSource.OpenRecordset("SELECT PlayerID, FirstName, LastName FROM Players_Pre")
+                         Dim iSame As Integer = 0, iRostered As Integer = 0
+                         Do Until oRS.EOF
+                             With TORMETIX.modGlobal.PlayerList.Item(CShort(oRS.Fields("PlayerID").Value))
+                                 If .TeamID > 0 And .TeamID <= 30 Then
+                                     iRostered += 1
+                                     If .GetFirstName = oRS.Fields("FirstName").Value And .GetLastName = oRS.Fields("LastName").Value Then iSame += 1
+                                 End If
+                             End With
+                             oRS.MoveNext()
+                         Loop
+                         oRS.Close()
+                         oSource.Close()
+                         Assert.True(iSame * 10 < iRostered, iSame & " of " & iRostered & " kept their names")
+
+                         oUI.CreateLeague("30", False, True)
+                         AssertTeamsFilled(30)
+                         Assert.Equal(107, CInt(TORMETIX.modGlobal.League.GameDate))
                      End Sub)
     End Sub
 

@@ -143,8 +143,8 @@ Partial Public Class UiDriver
     End Sub
 
     ' The rows of a table of the league's working database (saves/working.pbb) that meet sWhere.
-    Public Shared Function CountRows(ByVal sTable As String, ByVal sWhere As String) As Integer
-        Dim oDB As DAO.Database = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", False, True)
+    Public Shared Function CountRows(ByVal sTable As String, ByVal sWhere As String, Optional ByVal sFile As String = "working.pbb") As Integer
+        Dim oDB As DAO.Database = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & sFile, False, True)
         Dim oRS As DAO.Recordset = oDB.OpenRecordset("SELECT * FROM " & sTable & " WHERE " & sWhere)
         Dim iRows As Integer = 0
         Do Until oRS.EOF
