@@ -59,10 +59,10 @@ Partial Public Class UiDriver
         WaitFor(Function() F.frmMainMenu.Visible)
     End Sub
 
-    ' A new league (post-draft start, day 107) with the human GM sManager of team 1, entered as him;
+    ' A new 30-team league (post-draft start, day 107) with the human GM sManager of team 1, entered as him;
     ' ends in his office.
-    Public Sub ManagerLeague(Optional ByVal sManager As String = "Pat Season", Optional ByVal sTeams As String = "30")
-        CreateLeague(sTeams, False, True, sManager, 1)
+    Public Sub ManagerLeague(Optional ByVal sManager As String = "Pat Season")
+        CreateLeague("30", False, True, sManager, 1)
         EnterLeague(sManager)
     End Sub
 
@@ -143,8 +143,8 @@ Partial Public Class UiDriver
     End Sub
 
     ' The rows of a table of the league's working database (saves/working.pbb) that meet sWhere.
-    Public Shared Function CountRows(ByVal sTable As String, ByVal sWhere As String, Optional ByVal sFile As String = "working.pbb") As Integer
-        Dim oDB As DAO.Database = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & sFile, False, True)
+    Public Shared Function SeasonRows(ByVal sTable As String, ByVal sWhere As String) As Integer
+        Dim oDB As DAO.Database = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", False, True)
         Dim oRS As DAO.Recordset = oDB.OpenRecordset("SELECT * FROM " & sTable & " WHERE " & sWhere)
         Dim iRows As Integer = 0
         Do Until oRS.EOF
