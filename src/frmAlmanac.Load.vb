@@ -10,8 +10,6 @@ Partial Public Class frmAlmanac
         Dim AwardsYears As New ArrayList
         Dim DraftYears As New ArrayList
 
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmBackground
         C7AA1 = False
         firstLoad_awards = False

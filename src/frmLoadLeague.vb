@@ -98,8 +98,6 @@ Public Class frmLoadLeague
         Dim HVal(NonPlayerList.Count) As String
         Dim IVal(NonPlayerList.Count) As Int16
 
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmBackground
         Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/login.res")
 
