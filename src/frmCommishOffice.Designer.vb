@@ -2308,6 +2308,8 @@ CType(Me.imgEvalPot, System.ComponentModel.ISupportInitialize).EndInit()
 CType(Me.imgEvalDef, System.ComponentModel.ISupportInitialize).EndInit()
 CType(Me.imgEvalOff, System.ComponentModel.ISupportInitialize).EndInit()
 CType(Me.imgUser, System.ComponentModel.ISupportInitialize).EndInit()
+' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+Me.MdiParent = frmBackground
 Me.ResumeLayout(False)
 Me.PerformLayout()
 

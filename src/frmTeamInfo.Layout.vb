@@ -229,6 +229,8 @@ Partial Class frmTeamInfo
         Me.ClientSize = New System.Drawing.Size(1014, 591)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "frmTeamInfo"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
     End Sub
 
     Private Sub LayControl(ByVal oControl As System.Windows.Forms.Control, ByVal sName As String, ByVal oParent As System.Windows.Forms.Control, ByVal iLeft As Integer, ByVal iTop As Integer, ByVal iWidth As Integer, ByVal iHeight As Integer, Optional ByVal sText As String = "")
