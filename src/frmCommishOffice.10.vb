@@ -384,6 +384,9 @@ Partial Public Class frmCommishOffice
         System.Runtime.InteropServices.Marshal.ReleaseComObject(x)
         MyD.Close()
         System.Runtime.InteropServices.Marshal.ReleaseComObject(MyD)
+        ' The day events and the office open the working copy in saves\, and Save replaces the
+        ' league folder's .coa files with the working ones, so the new file is copied to saves\ too.
+        FileCopy(cell, My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(NonPlayerList.Count).GetFirstName & "_" & NonPlayerList.Item(NonPlayerList.Count).GetLastName & ".coa")
         fraNewGM.Visible = False
 
     End Sub
