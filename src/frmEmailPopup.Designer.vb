@@ -56,6 +56,8 @@ Partial Class frmEmailPopup
         Me.MinimizeBox = False
         Me.Name = "frmEmailPopup"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

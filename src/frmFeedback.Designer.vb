@@ -117,6 +117,8 @@ Partial Class frmFeedback
         CType(Me.imgFlag, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgLogo0, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgPlayer, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
