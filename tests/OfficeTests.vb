@@ -1,0 +1,217 @@
+Option Strict Off
+Option Explicit On
+
+' The manager's office and the team info screen, from a league created with a human GM: the office
+' shows his team, e-mail is read, answered and deleted, the owner's call is answered.
+Public Class OfficeTests
+
+    Private Const Manager As String = "Pat Office"
+    Private Const ManagerCoa As String = "Pat_Office.coa"
+    Private Const Scheduling As String = "Scheduling For The Season"
+
+    ' The league's day-12 events (the scheduling e-mail), posted by the program's own day change.
+    Private Shared Sub PostDay12()
+        TORMETIX.modGlobal.League.GameDate = 11
+        TORMETIX.modGlobal.AdvanceDate(1)
+    End Sub
+
+    <Fact>
+    Public Sub OfficeShowsTheManagersTeamAndItsRoomUnderTheCap()
+        UiDriver.Run(Sub(oUI)
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Manager)
+                         Dim O = TORMETIX.My.MyProject.Forms.frmOffice
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(iTeam)
+                         ' The payroll is this year's pay of the team's players, of its own free agents (held
+                         ' against the cap) and of the players it cut.
+                         Dim lPayroll As Long = oTeam.GetCutSalary(1)
+                         For p As Integer = 1 To TORMETIX.modGlobal.PlayerList.Count
+                             With TORMETIX.modGlobal.PlayerList.Item(p)
+                                 If .TeamID = iTeam Or (.TeamID = 0 And .LastTeamID = iTeam) Then lPayroll += .GetContractYear(1)
+                             End With
+                         Next
+                         Assert.Equal(oTeam.GetCityName & " " & oTeam.GetTeamName, O.labTeamName.Text)
+                         Assert.Equal(Format(lPayroll, "0,000"), O.labTeamSalary.Text)
+                         Assert.Equal(Format(TORMETIX.modGlobal.League.SalaryCap - lPayroll, "0,000"), O.labCapStatus.Text)
+                         Assert.Equal("General Manager", O.labJobTitle.Text)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningAnEmailMarksThatEmailRead()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager()
+                         PostDay12()
+                         oUI.ContinueAs(Manager)
+                         Dim O = TORMETIX.My.MyProject.Forms.frmOffice
+                         Dim sWelcome As String = UiDriver.ReadRows(UiDriver.SavesFile(ManagerCoa), "SELECT * FROM Emails WHERE Day < 12", "Subject").Single()("Subject")
+                         ' Both are unread, so the office shows the new-mail icon with their count.
+                         Assert.True(O.imgNewMail.Visible)
+                         Assert.Equal("2", O.labNewEmail.Text)
+                         oUI.Press(O.imgNewMail)
+                         Assert.Equal(0, CInt(UiDriver.CoaEmails(ManagerCoa, sWelcome).Single()("Read")))
+                         oUI.SelectEmail(sWelcome)
+                         Assert.Equal(sWelcome, O.labSubject.Text)
+                         Assert.NotEqual("", O.txtEmail.Text)
+                         Assert.Equal(1, CInt(UiDriver.CoaEmails(ManagerCoa, sWelcome).Single()("Read")))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeletingAnEmailRemovesItButOneAwaitingAnAnswerStays()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager()
+                         PostDay12()
+                         oUI.ContinueAs(Manager)
+                         Dim O = TORMETIX.My.MyProject.Forms.frmOffice
+                         Dim sWelcome As String = UiDriver.ReadRows(UiDriver.SavesFile(ManagerCoa), "SELECT * FROM Emails WHERE Day < 12", "Subject").Single()("Subject")
+                         oUI.OpenEmail(sWelcome)
+                         oUI.Press(O.butDelete)
+                         Assert.DoesNotContain(sWelcome, oUI.EmailSubjects())
+                         Assert.Empty(UiDriver.CoaEmails(ManagerCoa, sWelcome))
+
+                         oUI.SelectEmail(Scheduling)
+                         oUI.Press(O.butDelete)
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("You cannot delete this email until you perform an action!"))
+                         Assert.Contains(Scheduling, oUI.EmailSubjects())
+                         Assert.Single(UiDriver.CoaEmails(ManagerCoa, Scheduling))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DefaultAnswerToTheScheduleEmailGivesEveryTeamTheSameNumberOfGames()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager()
+                         PostDay12()
+                         oUI.ContinueAs(Manager)
+                         Dim O = TORMETIX.My.MyProject.Forms.frmOffice
+                         oUI.OpenEmail(Scheduling)
+                         Assert.Equal("default", O.butAction1.Text)
+                         Assert.True(O.butAction1.Enabled)
+                         oUI.Press(O.butAction1)
+
+                         ' The schedule is made and the league moves on to day 13.
+                         Assert.Equal(13, CInt(TORMETIX.modGlobal.League.GameDate))
+                         Dim dGames As New Dictionary(Of Integer, Integer)
+                         For d As Integer = 1 To 365
+                             For g As Integer = 1 To TORMETIX.modGlobal.ScheduleList(d).Count
+                                 Dim oGame = TORMETIX.modGlobal.ScheduleList(d).Item(g)
+                                 Assert.NotEqual(oGame.Home, oGame.Visitor)
+                                 For Each t As Integer In New Integer() {oGame.Home, oGame.Visitor}
+                                     dGames(t) = If(dGames.ContainsKey(t), dGames(t), 0) + 1
+                                 Next
+                             Next
+                         Next
+                         Dim iGames As Integer = dGames(1)
+                         Assert.True(iGames >= 82, "team 1 plays " & iGames)
+                         For t As Integer = 1 To TORMETIX.modGlobal.League.NumTeams
+                             Assert.Equal(iGames, dGames(t))
+                         Next
+
+                         ' The answer is recorded: the e-mail no longer waits for one and can go.
+                         Assert.Equal(1, CInt(UiDriver.CoaEmails(ManagerCoa, Scheduling).Single()("ActionTaken")))
+                         oUI.OpenEmail(Scheduling)
+                         Assert.False(O.butAction1.Enabled)
+                         oUI.Press(O.butDelete)
+                         Assert.Empty(UiDriver.CoaEmails(ManagerCoa, Scheduling))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PraisingAPlayerToTheMediaRaisesHisAttitudeAndFilesTheStory()
+        UiDriver.Run(Sub(oUI)
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Manager)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         Dim iPlayer As Short = TORMETIX.modGlobal.TeamList.Item(iTeam).GetCurrentPlayers(1)
+                         Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(iPlayer)
+                         ' A hot streak during the season: the paper asks his GM for a comment the next day.
+                         TORMETIX.modGlobal.League.GameDate = 150
+                         TORMETIX.modMedia.GenMedia(iPlayer, 4)
+                         TORMETIX.modGlobal.League.GameDate = 151
+                         Dim sSubject As String = "Comment wanted RE: " & oPlayer.GetFirstName & " " & oPlayer.GetLastName
+                         Dim dAttitude As Double = oPlayer.AttitudeO
+                         Dim iRhythm As Integer = oPlayer.Rhythm
+                         oUI.OpenEmail(sSubject)
+                         Assert.Equal("praise player", F.frmOffice.butAction3.Text)
+                         oUI.Press(F.frmOffice.butAction3)
+
+                         Assert.Equal(dAttitude + 1, oPlayer.AttitudeO)
+                         Assert.InRange(CInt(oPlayer.Rhythm), iRhythm - 3, iRhythm - 1)
+                         Assert.True(F.frmFeedback.Visible)
+                         Assert.Contains("appreciated your comments", F.frmFeedback.labFeedback.Text)
+                         Dim oStory = UiDriver.ReadRows(UiDriver.SavesFile("working.pbb"), "SELECT * FROM MediaNews WHERE RefID = " & iPlayer, "Title", "StoryValue", "Day", "MainTeam").Single()
+                         Assert.Contains("offers high praise for " & oPlayer.GetLastName, CStr(oStory("Title")))
+                         Assert.Equal(8, CInt(oStory("StoryValue")))
+                         Assert.Equal(152, CInt(oStory("Day")))
+                         Assert.Equal(CInt(iTeam), CInt(oStory("MainTeam")))
+                         Assert.Equal(1, CInt(UiDriver.CoaEmails(ManagerCoa, sSubject).Single()("ActionTaken")))
+
+                         oUI.Press(F.frmFeedback.butClose)
+                         oUI.WaitFor(Function() Not F.frmFeedback.Visible, 5)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OwnersCallIsAnsweredAndSetsTheTeamsPlans()
+        UiDriver.Run(Sub(oUI)
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Manager)
+                         Dim O = TORMETIX.My.MyProject.Forms.frmOffice
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(iTeam)
+                         ' Day 1: the owner is on the line.
+                         Dim iCall As Short = TORMETIX.modGlobal.CallLoaded
+                         Assert.True(iCall > 0)
+                         Assert.True(O.RingerTimer.Enabled)
+                         oUI.Press(O.butPhone)
+                         Assert.True(O.fraPhone.Visible)
+                         Assert.Equal(oTeam.GetOwnerName, O.labCaller.Text)
+                         Assert.Equal("We'll make a good playoff run", O.labResponse1.Text)
+                         oUI.Press(O.butResponse1)
+                         Assert.Equal(4, CInt(oTeam.PlanWin))
+                         Assert.Equal("At least $5 mil under the cap", O.labResponse0.Text)
+                         oUI.Press(O.butResponse0)
+                         Assert.Equal(0, CInt(oTeam.PlanSpend))
+
+                         ' The call is over: it is marked taken and no other call waits.
+                         Assert.True(CBool(UiDriver.ReadRows(UiDriver.SavesFile(ManagerCoa), "SELECT * FROM Calls WHERE Id = " & iCall, "Taken").Single()("Taken")))
+                         TORMETIX.modGlobal.CheckPhone()
+                         Assert.Equal(0, CInt(TORMETIX.modGlobal.CallLoaded))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TeamInfoShowsTheChosenTeamAndKeepsItsArenaEdit()
+        UiDriver.Run(Sub(oUI)
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Manager)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.Press(F.frmTopBar.butTeamInfo)
+                         oUI.WaitFor(Function() F.frmTeamInfo.Visible, 10)
+                         Dim T = F.frmTeamInfo
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(iTeam)
+                         Assert.Equal(iTeam, CShort(T.cmbTeams.SelectedValue))
+                         Assert.Equal(oTeam.GetArena, T.labArenaName.Text)
+                         Assert.Equal(Format(oTeam.Capacity, "0,000"), T.labCapacity.Text)
+
+                         ' Another team of the list shows that team's numbers.
+                         T.cmbTeams.SelectedIndex = If(T.cmbTeams.SelectedIndex = 0, 1, 0)
+                         Dim oOther = TORMETIX.modGlobal.TeamList.Item(CShort(T.cmbTeams.SelectedValue))
+                         Assert.NotEqual(iTeam, oOther.TeamID)
+                         Assert.Equal(oOther.GetArena, T.labArenaName.Text)
+                         Assert.Equal(oOther.TeamWins & "-" & oOther.TeamLosses, T.labWLRecord.Text)
+
+                         ' Edit opens the boxes, the second press keeps what was typed.
+                         oUI.Press(T.butEdit)
+                         Assert.True(T.txtCapacity.Visible)
+                         T.txtArenaName.Text = "Harbour Hall"
+                         T.txtCapacity.Text = "21000"
+                         oUI.Press(T.butEdit)
+                         Assert.False(T.txtCapacity.Visible)
+                         Assert.Equal("Harbour Hall", oOther.GetArena)
+                         Assert.Equal(21000, CInt(oOther.Capacity))
+                         Assert.Equal("21,000", T.labCapacity.Text)
+                     End Sub)
+    End Sub
+
+End Class
