@@ -1,0 +1,140 @@
+Option Strict Off
+Option Explicit On
+
+' The commissioner's office, the user of a league created with no manager: its e-mail action, a new
+' human GM, the editor database and the league settings.
+Public Class CommishOfficeTests
+
+    Private Const Commissioner As String = "Commissioner's Office"
+    Private Const Scheduling As String = "Scheduling For The Season"
+
+    <Fact>
+    Public Sub DefaultAnswerToTheScheduleEmailBuildsTheScheduleAndIsRecorded()
+        UiDriver.Run(Sub(oUI)
+                         oUI.NewLeague()
+                         TORMETIX.modGlobal.League.GameDate = 11
+                         TORMETIX.modGlobal.AdvanceDate(1)
+                         oUI.ContinueAs(Commissioner)
+                         Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
+                         oUI.OpenEmail(Scheduling)
+                         Assert.Equal("default", C.butAction1.Text)
+                         oUI.Press(C.butAction1)
+
+                         Assert.Equal(13, CInt(TORMETIX.modGlobal.League.GameDate))
+                         Dim dGames As New Dictionary(Of Integer, Integer)
+                         For d As Integer = 1 To 365
+                             For g As Integer = 1 To TORMETIX.modGlobal.ScheduleList(d).Count
+                                 For Each t As Integer In New Integer() {TORMETIX.modGlobal.ScheduleList(d).Item(g).Home, TORMETIX.modGlobal.ScheduleList(d).Item(g).Visitor}
+                                     dGames(t) = If(dGames.ContainsKey(t), dGames(t), 0) + 1
+                                 Next
+                             Next
+                         Next
+                         For t As Integer = 1 To TORMETIX.modGlobal.League.NumTeams
+                             Assert.Equal(dGames(1), dGames(t))
+                         Next
+                         Assert.Equal(1, CInt(UiDriver.CoaEmails("commish.coa", Scheduling).Single()("ActionTaken")))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewGMTakesHisTeamAndGetsTheLeaguesMail()
+        UiDriver.Run(Sub(oUI)
+                         oUI.NewLeague()
+                         oUI.ContinueAs(Commissioner)
+                         Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
+                         oUI.Press(C.butNewGM)
+                         Assert.True(C.fraNewGM.Visible)
+                         C.txtFirstName.Text = "Nora"
+                         C.txtLastName.Text = "Newgm"
+                         C.cmbTeams.SelectedIndex = 1
+                         Dim iTeam As Short = C.cmbTeams.SelectedValue
+                         Dim iOldGM As Short = TORMETIX.modGlobal.TeamList.Item(iTeam).GMID
+                         oUI.Press(C.butSaveGM)
+
+                         Dim oGM = TORMETIX.modGlobal.NonPlayerList.Item(TORMETIX.modGlobal.NonPlayerList.Count)
+                         Assert.Equal("Nora", oGM.GetFirstName)
+                         Assert.True(oGM.IsHuman And oGM.IsGM)
+                         Assert.Equal(CInt(iTeam), CInt(oGM.TeamID))
+                         Assert.Equal(CInt(oGM.NonPlayerID), CInt(TORMETIX.modGlobal.TeamList.Item(iTeam).GMID))
+                         Assert.True(TORMETIX.modGlobal.TeamList.Item(iTeam).HumanOwned)
+                         Assert.Equal(0, CInt(TORMETIX.modGlobal.NonPlayerList.Item(iOldGM).TeamID))
+                         Assert.False(C.fraNewGM.Visible)
+                         ' His mailbox is made in the league's folder and in the working saves folder.
+                         Assert.True(IO.File.Exists(UiDriver.SavesFile(IO.Path.Combine(TORMETIX.modGlobal.League.GetSaveName(0), "Nora_Newgm.coa"))))
+                         Assert.True(IO.File.Exists(UiDriver.SavesFile("Nora_Newgm.coa")))
+
+                         ' The league's next mail to every manager reaches him.
+                         TORMETIX.modGlobal.League.GameDate = 11
+                         TORMETIX.modGlobal.AdvanceDate(1)
+                         Assert.Single(UiDriver.CoaEmails("Nora_Newgm.coa", Scheduling))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EditorDatabaseExportThenImportKeepsAChangedPlayerValueAndAllOthers()
+        UiDriver.Run(Sub(oUI)
+                         oUI.NewLeague()
+                         oUI.ContinueAs(Commissioner)
+                         Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
+                         Dim Players = TORMETIX.modGlobal.PlayerList
+                         Dim fKey As Func(Of Integer, String) = Function(p) String.Join(",", Players.Item(p).TeamID, Players.Item(p).GetLastName, Players.Item(p).Height, Players.Item(p).DepthPG, Players.Item(p).AttitudeO, Players.Item(p).GetScoring(1), Players.Item(p).GetScoring(2), Players.Item(p).GetFG3(2), Players.Item(p).GetContractYear(1), Players.Item(p).GetContractYear(7), Players.Item(p).GetOptionType(2), Players.Item(p).Exception, Players.Item(p).BirdYears)
+                         Dim sBefore As New List(Of String)
+                         For p As Integer = 1 To Players.Count
+                             sBefore.Add(fKey(p))
+                         Next
+
+                         oUI.Press(C.butExportDB)
+                         Dim sSave As String = TORMETIX.modGlobal.League.GetSaveName(0)
+                         Dim sFile As String = UiDriver.SavesFile(IO.Path.Combine(sSave, "DB", sSave & "edit.mdb"))
+                         Assert.True(IO.File.Exists(sFile))
+                         Assert.Equal(Players.Count, UiDriver.ReadRows(sFile, "SELECT * FROM Players", "PlayerID").Count)
+
+                         ' An editor changes one player's scoring.
+                         Dim iPlayer As Short = 5
+                         Dim iScoring As Short = If(Players.Item(iPlayer).GetScoring(1) = 77, 78, 77)
+                         Dim oDb = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(sFile, True, False)
+                         oDb.Execute("UPDATE Players SET Scoring = " & iScoring & " WHERE PlayerID = " & iPlayer)
+                         oDb.Close()
+
+                         oUI.Press(C.butImportDB)
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("League data imported!"))
+                         Assert.Equal(CInt(iScoring), CInt(Players.Item(iPlayer).GetScoring(1)))
+                         For p As Integer = 1 To Players.Count
+                             If p <> iPlayer Then Assert.Equal(sBefore(p - 1), fKey(p))
+                         Next
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeagueSettingsSetTheCapAndKeepOneRatingScale()
+        UiDriver.Run(Sub(oUI)
+                         oUI.NewLeague()
+                         oUI.ContinueAs(Commissioner)
+                         Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
+                         Dim League = TORMETIX.modGlobal.League
+                         C.txtSalCap.Text = "70000000"
+                         oUI.Press(C.butUpdateCap)
+                         Assert.Equal(70000000, CInt(League.SalaryCap))
+                         For t As Short = 1 To League.NumTeams
+                             Assert.Equal(CLng(70000000 - TORMETIX.modGlobal.TeamList.Item(t).TeamSalary), CLng(TORMETIX.modGlobal.TeamList.Item(t).CapStatus))
+                         Next
+                         ' Text that is no number goes back to the default cap.
+                         C.txtSalCap.Text = "seventy"
+                         Assert.Equal("58680000", C.txtSalCap.Text)
+
+                         ' The two rating scales: checking one clears the other; the checked one can't be cleared.
+                         Dim bTen As Boolean = C.chkRatings10.Checked
+                         Dim oOther As CheckBox = If(bTen, C.chkRatings100, C.chkRatings10)
+                         Dim oCurrent As CheckBox = If(bTen, C.chkRatings10, C.chkRatings100)
+                         Assert.NotEqual(C.chkRatings10.Checked, C.chkRatings100.Checked)
+                         oOther.Checked = True
+                         Assert.False(oCurrent.Checked)
+                         Assert.Equal(If(bTen, 1, 0), CInt(League.DisplayMode))
+                         oOther.Checked = False
+                         Assert.True(oOther.Checked)
+                         Assert.False(oCurrent.Checked)
+                         Assert.Equal(If(bTen, 1, 0), CInt(League.DisplayMode))
+                     End Sub)
+    End Sub
+
+End Class
