@@ -70,13 +70,15 @@ Partial Public Class frmOffice
 			SignFreeAgent(False, StatusUpdate)
 			defaultresult = True
 		ElseIf (ddr(replyidx).Text = "exercise rights") Then 
-			' Exercising, ignoring or giving up rights leaves defaultresult False, so the email is
-			' not marked handled.
+			' The answer is recorded like the others, so the rights e-mail is answered only once (a
+			' second "exercise" found no rights left) and can then be deleted.
 			ExerciseDraftRights(StatusUpdate)
+			defaultresult = True
 		ElseIf (ddr(replyidx).Text = "ignore rights") Then 
-			
+			defaultresult = True
 		ElseIf (ddr(replyidx).Text = "give up rights") Then 
 			PlayerList.Item(StatusUpdate).RightsHeld = 0
+			defaultresult = True
 		ElseIf (ddr(replyidx).Text = "make peace") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " tries to mend fence with " & PlayerList.Item(StatusUpdate).GetLastName & " despite his trade demand"
 			

@@ -153,6 +153,44 @@ Public Class OfficeTests
     End Sub
 
     <Fact>
+    Public Sub ExercisingDraftRightsSignsThePlayerToTheTeam()
+        UiDriver.Run(Sub(oUI)
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         Dim Players = TORMETIX.modGlobal.PlayerList
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(iTeam)
+                         ' A free agent whose rights the team holds: on day 9 the league asks its GM.
+                         Dim iPlayer As Short = 0
+                         For p As Short = 1 To Players.Count
+                             If Players.Item(p).TeamID = 0 And Players.Item(p).LastTeamID <> iTeam Then iPlayer = p : Exit For
+                         Next
+                         Dim oPlayer = Players.Item(iPlayer)
+                         oPlayer.RightsHeld = iTeam
+                         TORMETIX.modGlobal.League.GameDate = 8
+                         TORMETIX.modGlobal.AdvanceDate(1)
+                         oUI.ContinueAs(Manager)
+                         Dim O = TORMETIX.My.MyProject.Forms.frmOffice
+                         Dim iPlayers As Short = oTeam.NumPlayers
+                         Dim lSalary As Long = oTeam.TeamSalary
+                         oUI.OpenEmail(oPlayer.GetFirstName & " " & oPlayer.GetLastName & " Draft Rights")
+                         Assert.Equal("exercise rights", O.butAction1.Text)
+                         oUI.Press(O.butAction1)
+
+                         Assert.Equal(CInt(iTeam), CInt(oPlayer.TeamID))
+                         Assert.Equal(0, CInt(oPlayer.RightsHeld))
+                         Assert.Equal(iPlayers + 1, CInt(oTeam.NumPlayers))
+                         Assert.Equal(CInt(oPlayer.PlayerID), CInt(oTeam.GetCurrentPlayers(oTeam.NumPlayers)))
+                         Assert.Equal(2, CInt(oPlayer.ContractYears))
+                         Assert.Equal(lSalary + oPlayer.GetContractYear(1), CLng(oTeam.TeamSalary))
+                         Assert.Contains(UiDriver.ReadRows(UiDriver.SavesFile("working.pbb"), "SELECT * FROM Transactions", "Transaction", "TeamID"), Function(r) CStr(r("Transaction")).StartsWith("Draft rights exercised by the " & oTeam.GetTeamName) And CInt(r("TeamID")) = iTeam)
+                         ' The answer is recorded: opened again, the e-mail offers nothing more to do.
+                         Dim sSubject As String = oPlayer.GetFirstName & " " & oPlayer.GetLastName & " Draft Rights"
+                         Assert.Equal(1, CInt(UiDriver.CoaEmails(ManagerCoa, sSubject).Single()("ActionTaken")))
+                         oUI.OpenEmail(sSubject)
+                         Assert.False(O.butAction1.Enabled)
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OwnersCallIsAnsweredAndSetsTheTeamsPlans()
         UiDriver.Run(Sub(oUI)
                          Dim iTeam As Short = oUI.CreateLeagueWithManager()
