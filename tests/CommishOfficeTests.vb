@@ -71,6 +71,23 @@ Public Class CommishOfficeTests
     End Sub
 
     <Fact>
+    Public Sub EditingAManagerCanTakeHimOffTheLeague()
+        UiDriver.Run(Sub(oUI)
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Commissioner)
+                         Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
+                         Dim oGM = TORMETIX.modGlobal.NonPlayerList.Item(TORMETIX.modGlobal.TeamList.Item(iTeam).GMID)
+                         Assert.True(oGM.IsHuman And TORMETIX.modGlobal.TeamList.Item(iTeam).HumanOwned)
+                         C.cmbGMs.SelectedIndex = C.cmbGMs.FindStringExact("Pat Office")
+                         C.chkRemove.Checked = True
+                         oUI.Press(C.butSave)
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("Your changes have been made"))
+                         Assert.False(oGM.IsHuman)
+                         Assert.False(TORMETIX.modGlobal.TeamList.Item(iTeam).HumanOwned)
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub EditorDatabaseExportThenImportKeepsAChangedPlayerValueAndAllOthers()
         UiDriver.Run(Sub(oUI)
                          oUI.NewLeague()
