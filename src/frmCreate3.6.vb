@@ -88,6 +88,9 @@ Partial Public Class frmCreate3
         TempFirst = ""
         TempLast = ""
         y = False
+        ' No user is loaded while the league is built: the day events run below (AdvanceDate,
+        ' ShowDate) would otherwise look up the last league's user in the new league's list.
+        UserLoaded = 0
 
         'Create the save name before pulling everything from the BDB into it..
         RosterName = frmCreate.txtRosterSource.Text
