@@ -58,7 +58,10 @@ Public Class frmTopBar
             Next k
         Next i
 
-        userItems.Clear()
+        ' A new list each time: the binding keeps its place per list, and with the last user's place
+        ' kept, clearing the selection below moved it to the first entry (Mono), so selecting
+        ' that entry raised no change and opened no office.
+        userItems = New ArrayList
 
         ' The DataSource must be cleared before Items.Clear, because a bound ComboBox does not
         ' allow direct item changes.
