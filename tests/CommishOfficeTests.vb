@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-' The commissioner's office, the user of a league created with no manager: its e-mail action, a new
+' The commissioner's office (a league's other user beside its human GM): its e-mail action, a new
 ' human GM, the editor database and the league settings.
 Public Class CommishOfficeTests
 
@@ -11,7 +11,7 @@ Public Class CommishOfficeTests
     <Fact>
     Public Sub DefaultAnswerToTheScheduleEmailBuildsTheScheduleAndIsRecorded()
         UiDriver.Run(Sub(oUI)
-                         oUI.NewLeague()
+                         oUI.CreateLeagueWithManager()
                          TORMETIX.modGlobal.League.GameDate = 11
                          TORMETIX.modGlobal.AdvanceDate(1)
                          oUI.ContinueAs(Commissioner)
@@ -39,7 +39,7 @@ Public Class CommishOfficeTests
     <Fact>
     Public Sub NewGMTakesHisTeamAndGetsTheLeaguesMail()
         UiDriver.Run(Sub(oUI)
-                         oUI.NewLeague()
+                         oUI.CreateLeagueWithManager()
                          oUI.ContinueAs(Commissioner)
                          Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
                          oUI.Press(C.butNewGM)
@@ -90,7 +90,7 @@ Public Class CommishOfficeTests
     <Fact>
     Public Sub EditorDatabaseExportThenImportKeepsAChangedPlayerValueAndAllOthers()
         UiDriver.Run(Sub(oUI)
-                         oUI.NewLeague()
+                         oUI.CreateLeagueWithManager()
                          oUI.ContinueAs(Commissioner)
                          Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
                          Dim Players = TORMETIX.modGlobal.PlayerList
@@ -125,7 +125,7 @@ Public Class CommishOfficeTests
     <Fact>
     Public Sub LeagueSettingsSetTheCapAndKeepOneRatingScale()
         UiDriver.Run(Sub(oUI)
-                         oUI.NewLeague()
+                         oUI.CreateLeagueWithManager()
                          oUI.ContinueAs(Commissioner)
                          Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
                          Dim League = TORMETIX.modGlobal.League

@@ -7,12 +7,13 @@ Option Explicit On
 Partial Public Class UiDriver
 
     ' A new league of the default settings, made through the three creation steps; ends at
-    ' frmLoadLeague. With a name, a human GM (sFirst sLast) is added on the third step, through
-    ' its own controls, for the first team of the pro-league list; his team is returned (else 0).
-    ' A league already loaded is left as its user leaves it: the top bar's New, then Continue.
-    Public Function NewLeague(Optional ByVal sFirst As String = Nothing, Optional ByVal sLast As String = Nothing) As Short
+    ' frmLoadLeague. The third step's Next waits for a person: the human GM sFirst sLast is added
+    ' through its own controls (Save Player, the first team of the pro-league list, Accept); his
+    ' team is returned. A league already loaded is left as its user leaves it: the top bar's New,
+    ' then Continue.
+    Public Function NewLeague(ByVal sFirst As String, ByVal sLast As String) As Short
         Dim F = TORMETIX.My.MyProject.Forms
-        Dim iTeam As Short = 0
+        Dim iTeam As Short
         StartDemo()
         ' A league left at the user list by another test: that screen is closed.
         If F.frmLoadLeague.Visible Then F.frmLoadLeague.Close()
@@ -31,20 +32,20 @@ Partial Public Class UiDriver
         WaitFor(Function() F.frmCreate2.Visible)
         Press(F.frmCreate2.butNext)
         WaitFor(Function() F.frmCreate3.Visible)
-        If sFirst IsNot Nothing Then
-            With F.frmCreate3
-                .txtFirstName.Text = sFirst
-                .txtLastName.Text = sLast
-                ' The team list is sorted by name with "-NONE-" (value 0) among the teams.
-                .cmbTeams.SelectedIndex = 0
-                If .cmbTeams.SelectedValue = 0 Then .cmbTeams.SelectedIndex = 1
-                iTeam = .cmbTeams.SelectedValue
-                .chkGM.Checked = True
-                .chkCoach.Checked = False
-                Press(.butAccept)
-            End With
-        End If
-        Press(F.frmCreate3.butNext)
+        With F.frmCreate3
+            .txtFirstName.Text = sFirst
+            .txtLastName.Text = sLast
+            Press(.butSave)
+            ' The team list is sorted by name with "-NONE-" (value 0) among the teams.
+            .cmbTeams.SelectedIndex = 0
+            If .cmbTeams.SelectedValue = 0 Then .cmbTeams.SelectedIndex = 1
+            iTeam = .cmbTeams.SelectedValue
+            .chkGM.Checked = True
+            .chkCoach.Checked = False
+            Press(.butAccept)
+            Assert.True(.butNext.Enabled)
+            Press(.butNext)
+        End With
         WaitFor(Function() F.frmLoadLeague.Visible, 600)
         Return iTeam
     End Function
