@@ -6,6 +6,7 @@ Public Class frmMetrics
 
     Public Sub ShowGuide()
         MdiParent = frmBackground
+        StartPosition = FormStartPosition.Manual
         Left = 3
         Top = 133
         Show()
