@@ -539,7 +539,8 @@ Partial Public Class frmCommishOffice
         ' Selection events also fire while the grid is being filled or cleared. Loading is skipped
         ' unless the inbox panel and grid are visible.
         If fraEmail.Visible = True And EmailGrid.Visible = True Then
-            If EmailGrid.RowCount > 0 Then
+            ' Mono raises this while CheckEmail refills the shown grid, before any row is current.
+            If EmailGrid.RowCount > 0 And EmailGrid.CurrentRow IsNot Nothing Then
                 emailIndex = CShort(EmailGrid.CurrentRow.Index)
                 emailID = CShort(EmailGrid.Item(4, emailIndex).Value)
                 LoadEmail()

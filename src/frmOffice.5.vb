@@ -217,7 +217,8 @@ Partial Public Class frmOffice
 
 		' Unlike a cell click, this also requires a visible grid, so changes made while the grid
 		' is rebuilt are ignored.
-		If fraEmail.Visible And EmailGrid.Visible And EmailGrid.RowCount > 0 Then
+		' Mono raises this while CheckEmail refills the shown grid, before any row is current.
+		If fraEmail.Visible And EmailGrid.Visible And EmailGrid.RowCount > 0 And EmailGrid.CurrentRow IsNot Nothing Then
 			dcf = CShort(EmailGrid.CurrentRow.Index)
 			dcg = CShort(EmailGrid.Item(4, dcf).Value)
 			dew()

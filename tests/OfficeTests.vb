@@ -75,6 +75,13 @@ Public Class OfficeTests
                          Assert.Contains(oUI.Messages, Function(m) m.Contains("You cannot delete this email until you perform an action!"))
                          Assert.Contains(Scheduling, oUI.EmailSubjects())
                          Assert.Single(UiDriver.CoaEmails(ManagerCoa, Scheduling))
+
+                         ' An answer is wanted only on the e-mail's day and the next: two days on, it can go.
+                         TORMETIX.modGlobal.League.GameDate = 14
+                         oUI.OpenEmail(Scheduling)
+                         Assert.False(O.butAction1.Enabled)
+                         oUI.Press(O.butDelete)
+                         Assert.Empty(UiDriver.CoaEmails(ManagerCoa, Scheduling))
                      End Sub)
     End Sub
 
