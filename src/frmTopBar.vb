@@ -58,8 +58,9 @@ Public Class frmTopBar
             Next k
         Next i
 
-        ' A new list, not the emptied one: Mono's binding keeps the old list's position (past the end
-        ' of a shorter list) and throws when the user is selected.
+        ' A new list each time: the binding keeps its place per list, and with the last user's place
+        ' kept, clearing the selection below moved it to the first entry (Mono), so selecting
+        ' that entry raised no change and opened no office.
         userItems = New ArrayList
 
         ' The DataSource must be cleared before Items.Clear, because a bound ComboBox does not
