@@ -468,7 +468,6 @@ Partial Public Class frmRoster
         Me.fraStrategies.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
         LayControl(Me.RatingsGrid, "RatingsGrid", Me, 5, 102, 690, 330)
         Me.RatingsGrid.ForeColor = System.Drawing.Color.Black
-        Me.RatingsGrid.Visible = False
         Me.RatingsGrid.AllowUserToAddRows = False
         Me.RatingsGrid.AllowUserToDeleteRows = False
         Me.RatingsGrid.AllowUserToResizeRows = False
@@ -478,7 +477,6 @@ Partial Public Class frmRoster
         Me.RatingsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.StatsGrid1, "StatsGrid1", Me, 5, 102, 690, 330)
         Me.StatsGrid1.ForeColor = System.Drawing.Color.Black
-        Me.StatsGrid1.Visible = False
         Me.StatsGrid1.AllowUserToAddRows = False
         Me.StatsGrid1.AllowUserToDeleteRows = False
         Me.StatsGrid1.AllowUserToResizeRows = False
@@ -488,7 +486,6 @@ Partial Public Class frmRoster
         Me.StatsGrid1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.StatsGrid2, "StatsGrid2", Me, 5, 102, 690, 330)
         Me.StatsGrid2.ForeColor = System.Drawing.Color.Black
-        Me.StatsGrid2.Visible = False
         Me.StatsGrid2.AllowUserToAddRows = False
         Me.StatsGrid2.AllowUserToDeleteRows = False
         Me.StatsGrid2.AllowUserToResizeRows = False
@@ -498,7 +495,6 @@ Partial Public Class frmRoster
         Me.StatsGrid2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.StatsGrid3, "StatsGrid3", Me, 5, 102, 690, 330)
         Me.StatsGrid3.ForeColor = System.Drawing.Color.Black
-        Me.StatsGrid3.Visible = False
         Me.StatsGrid3.AllowUserToAddRows = False
         Me.StatsGrid3.AllowUserToDeleteRows = False
         Me.StatsGrid3.AllowUserToResizeRows = False
@@ -508,7 +504,6 @@ Partial Public Class frmRoster
         Me.StatsGrid3.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.ContractsGrid, "ContractsGrid", Me, 5, 102, 690, 330)
         Me.ContractsGrid.ForeColor = System.Drawing.Color.Black
-        Me.ContractsGrid.Visible = False
         Me.ContractsGrid.AllowUserToAddRows = False
         Me.ContractsGrid.AllowUserToDeleteRows = False
         Me.ContractsGrid.AllowUserToResizeRows = False
@@ -518,7 +513,6 @@ Partial Public Class frmRoster
         Me.ContractsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.TeamStatsGrid, "TeamStatsGrid", Me, 5, 102, 690, 330)
         Me.TeamStatsGrid.ForeColor = System.Drawing.Color.Black
-        Me.TeamStatsGrid.Visible = False
         Me.TeamStatsGrid.AllowUserToAddRows = False
         Me.TeamStatsGrid.AllowUserToDeleteRows = False
         Me.TeamStatsGrid.AllowUserToResizeRows = False
