@@ -453,7 +453,9 @@ Partial Public Class frmTrades
 	End Sub
 	
 	Private Sub Team1Grid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team1Grid.SelectionChanged
-		If Team1Grid.RowCount > 0 Then
+		' Mono raises SelectionChanged while a cleared table's rows are still listed but no row is
+		' current, so the handlers here test for a current row.
+		If Team1Grid.CurrentRow IsNot Nothing Then
 			gge = Team1Grid.CurrentRow.Index
 			If Team1Grid.CurrentRow.Index >= 0 Then
 				ggr = Team1Grid.CurrentRow.Index
@@ -487,7 +489,7 @@ Partial Public Class frmTrades
 	End Sub
 	
 	Private Sub Team1TradeGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team1TradeGrid.SelectionChanged
-		If Team1TradeGrid.RowCount > 0 Then
+		If Team1TradeGrid.CurrentRow IsNot Nothing Then
 			ggg = Team1TradeGrid.CurrentRow.Index
 			If Team1TradeGrid.CurrentRow.Index >= 0 Then
 				ggr = Team1TradeGrid.CurrentRow.Index
@@ -504,7 +506,7 @@ Partial Public Class frmTrades
 	End Sub
 	
 	Private Sub Team1TradeBlock_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team1TradeBlock.SelectionChanged
-		If Team1TradeBlock.RowCount > 0 AndAlso Team1TradeBlock.CurrentRow.Index >= 0 Then
+		If Team1TradeBlock.CurrentRow IsNot Nothing AndAlso Team1TradeBlock.CurrentRow.Index >= 0 Then
 			ggr = Team1TradeBlock.CurrentRow.Index
 		End If
 	End Sub

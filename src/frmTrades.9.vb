@@ -31,7 +31,9 @@ Partial Public Class frmTrades
     End Sub
     Private Sub Team2Grid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team2Grid.SelectionChanged
 
-        If Team2Grid.RowCount > 0 Then
+        ' Mono raises SelectionChanged while a cleared table's rows are still listed but no row is
+        ' current, so the handlers here test for a current row.
+        If Team2Grid.CurrentRow IsNot Nothing Then
 
             ggf = Team2Grid.CurrentRow.Index
             If Team2Grid.CurrentRow.Index >= 0 Then
@@ -87,7 +89,7 @@ Partial Public Class frmTrades
     End Sub
     Private Sub Team2TradeGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team2TradeGrid.SelectionChanged
 
-        If Team2TradeGrid.RowCount > 0 Then
+        If Team2TradeGrid.CurrentRow IsNot Nothing Then
 
             ggh = Team2TradeGrid.CurrentRow.Index
             If Team2TradeGrid.CurrentRow.Index >= 0 Then
@@ -113,7 +115,7 @@ Partial Public Class frmTrades
     End Sub
     Private Sub Team2TradeBlock_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team2TradeBlock.SelectionChanged
 
-        If Team2TradeBlock.RowCount > 0 Then
+        If Team2TradeBlock.CurrentRow IsNot Nothing Then
 
             If Team2TradeBlock.CurrentRow.Index >= 0 Then
 

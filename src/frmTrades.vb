@@ -177,5 +177,11 @@ Partial Public Class frmTrades
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' Under Mono a bound grid remakes its columns when its window is made, and making the form
+        ' an MDI child remakes the windows; both happen here, before FormatPage sets up the grids.
+        MdiParent = frmBackground
+        For Each oGrid As DataGridView In New DataGridView() {Team1Grid, Team2Grid, Team1TradeGrid, Team2TradeGrid, Team1TradeBlock, Team2TradeBlock}
+            Dim hWnd As IntPtr = oGrid.Handle
+        Next
     End Sub
 End Class

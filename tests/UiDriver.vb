@@ -51,7 +51,8 @@ Partial Public Class UiDriver
         For Each oForm As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
             If oForm.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(oForm.Text & ": " & CStr(oForm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oForm)))
-                oForm.Close()
+                ' The box's accept button (OK, or Yes) is pressed, so OK/Cancel boxes read OK.
+                If oForm.AcceptButton IsNot Nothing Then oForm.AcceptButton.PerformClick() Else oForm.Close()
             End If
         Next
     End Sub
