@@ -115,6 +115,8 @@ Partial Class frmSplash
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.fraLicense.ResumeLayout(False)
         Me.fraLicense.PerformLayout()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub
