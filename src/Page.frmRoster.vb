@@ -170,9 +170,6 @@ Partial Public Class frmRoster
 
     Private Sub frmRoster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         esd = False : esp = False
-        ' Under Mono, making the form an MDI child here recreates its window and raises Load again
-        ' inside; that inner Load leaves the set-up to this one, which runs on the final window.
-        If MdiParent IsNot Nothing Then Exit Sub
         MdiParent = frmBackground
         ' Image.FromFile throws if the file is missing, and it keeps the file open while the image
         ' is in use.

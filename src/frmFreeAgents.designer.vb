@@ -776,6 +776,9 @@ Partial Class frmFreeAgents
         CType(Me.PlayersGridSource, System.ComponentModel.ISupportInitialize).EndInit()
         Me.fraSignFA.ResumeLayout(False)
         CType(Me.PlayersGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load remakes the windows (a bound grid then remakes its
+        ' columns) and raises Load a second time.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -720,9 +720,6 @@ Public Class frmFreeAgents
 
         Loaded = False
 
-        ' Under Mono, making the form an MDI child here recreates its window and raises Load again
-        ' inside; that inner Load leaves the set-up to this one, which runs on the final window.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmBackground
         Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/freeagents.res")
         ' Centred horizontally on frmBackground but vertically on this form.

@@ -8,6 +8,12 @@ Partial Public Class frmPlayerCard
 
     Public Sub New()
         InitializeComponent()
+        ' Under Mono a bound grid remakes its columns when its window is made, and making the form
+        ' an MDI child remakes the windows; both happen here, before FormatCard sets up the grids.
+        MdiParent = frmBackground
+        For Each oGrid As DataGridView In New DataGridView() {StatsGrid, GameLogGrid}
+            Dim hWnd As IntPtr = oGrid.Handle
+        Next
     End Sub
 
     Friend WithEvents imgProfile1 As System.Windows.Forms.PictureBox

@@ -981,6 +981,9 @@ Partial Public Class frmRoster
         Me.Name = "frmRoster"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Roster"
+        ' Mono: an MdiParent first set in Load remakes the windows (a bound grid then remakes its
+        ' columns) and raises Load a second time.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
     End Sub
 

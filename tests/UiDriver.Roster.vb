@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 ' Steps for the roster, trade and player-card screens: a league with a human manager, logged in as him,
-' and the roster opened from the top bar.
+' the roster opened from the top bar, and the grid and drag-and-drop gestures those screens take.
 Partial Public Class UiDriver
 
     ' A league of the default settings with one human general manager of the given team, made through the
@@ -46,5 +46,63 @@ Partial Public Class UiDriver
         Press(F.frmTopBar.butRoster)
         WaitFor(Function() F.frmRoster.Visible)
     End Sub
+
+    ' Back to the office by the top bar (which closes the roster and the screens opened from it).
+    Public Sub OpenOffice()
+        Dim F = TORMETIX.My.MyProject.Forms
+        Press(F.frmTopBar.butOffice)
+        WaitFor(Function() F.frmOffice.Visible AndAlso Not F.frmRoster.Visible)
+    End Sub
+
+    ' A row chosen in a grid as the keyboard or a click chooses it: it becomes the current row, which
+    ' raises the grid's CellEnter/SelectionChanged. (A press on these grids also starts a drag, which
+    ' under Mono waits for a real mouse button to be let go.)
+    Public Sub SelectRow(ByVal oGrid As DataGridView, ByVal iRow As Integer)
+        oGrid.CurrentCell = oGrid.Rows(iRow).Cells(0)
+        Application.DoEvents()
+    End Sub
+
+    ' The row of a grid whose cell in the given column holds the value.
+    Public Function RowOf(ByVal oGrid As DataGridView, ByVal iColumn As Integer, ByVal oValue As Object) As Integer
+        For Each oRow As DataGridViewRow In oGrid.Rows
+            If CStr(oRow.Cells(iColumn).Value) = CStr(oValue) Then Return oRow.Index
+        Next
+        Return -1
+    End Function
+
+    ' A cell clicked (the grid's CellClick), as a user picking a row in a grid that reads its choice there.
+    Public Sub ClickCell(ByVal oGrid As DataGridView, ByVal iRow As Integer)
+        SelectRow(oGrid, iRow)
+        Raise(oGrid, "OnCellClick", New DataGridViewCellEventArgs(0, iRow))
+    End Sub
+
+    ' What was dragged lands on the control: its DragDrop handlers run, as at the end of a drag.
+    Public Sub Drop(ByVal oTarget As Control, ByVal oData As Object)
+        Raise(oTarget, "OnDragDrop", New DragEventArgs(New DataObject(oData), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+    End Sub
+
+    ' A double click on the control.
+    Public Sub DoubleClick(ByVal oControl As Control)
+        Raise(oControl, "OnDoubleClick", EventArgs.Empty)
+    End Sub
+
+    Private Sub Raise(ByVal oControl As Control, ByVal sEvent As String, ByVal oArgs As EventArgs)
+        oControl.GetType().GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, New Object() {oArgs})
+        Application.DoEvents()
+    End Sub
+
+    ' The rows of a table in the league's working database that match the condition (DAO stand-in).
+    Public Function CountRows(ByVal sSql As String) As Integer
+        Dim db = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves/working.pbb"), False, True)
+        Dim rs = db.OpenRecordset(sSql)
+        Dim n As Integer = 0
+        Do Until rs.EOF
+            n += 1
+            rs.MoveNext()
+        Loop
+        rs.Close()
+        db.Close()
+        Return n
+    End Function
 
 End Class

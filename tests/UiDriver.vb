@@ -66,13 +66,14 @@ Partial Public Class UiDriver
         Loop
     End Sub
 
-    ' A click as the program's mouse handlers see it: the left button goes down and up on the control.
+    ' A click as the program's mouse handlers see it: the left button goes down and up on the control
+    ' (a mouse click's Click carries the mouse's event data, as under Mono and Windows).
     Public Sub Press(ByVal oControl As Control)
         Dim oArgs As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
         For Each sEvent As String In New String() {"OnMouseDown", "OnMouseUp", "OnClick"}
             ' A form that closed under the button's press gets no more of the click.
             If oControl.IsDisposed OrElse oControl.FindForm() Is Nothing OrElse oControl.FindForm().IsDisposed OrElse Not oControl.FindForm().Visible Then Exit For
-            GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, New Object() {If(sEvent = "OnClick", EventArgs.Empty, oArgs)})
+            GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, New Object() {oArgs})
         Next
         Application.DoEvents()
     End Sub

@@ -1,0 +1,170 @@
+Option Strict Off
+Option Explicit On
+
+' The roster screen of a human general manager, and what it leads to: cutting a player, signing a free
+' agent, the depth chart, trades with a computer-run team, and the player card. Each test makes its own
+' league with the manager on team 1 and opens the roster from the top bar.
+Public Class RosterTests
+
+    Private Shared ReadOnly Property F As TORMETIX.My.MyProject.MyForms
+        Get
+            Return TORMETIX.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private Shared Function OnRoster(ByVal iTeam As Short, ByVal iPlayer As Short) As Boolean
+        For i As Short = 1 To 20
+            If TORMETIX.modGlobal.TeamList.Item(iTeam).GetCurrentPlayers(i) = iPlayer Then Return True
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub RosterShowsTheManagersPlayersWithTheirRatingsStatsAndContracts()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         oUI.OpenRoster()
+                         Dim R = F.frmRoster
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(1)
+                         Assert.Equal(CInt(oTeam.NumPlayers), R.GeneralGrid.Rows.Count)
+                         For i As Short = 1 To oTeam.NumPlayers
+                             Assert.True(oUI.RowOf(R.GeneralGrid, 8, oTeam.GetCurrentPlayers(i)) >= 0)
+                         Next
+                         ' The grids keep the columns their set-up hides (player ids) hidden.
+                         Assert.False(R.GeneralGrid.Columns("id").Visible)
+
+                         Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(oTeam.GetCurrentPlayers(1))
+                         oUI.Press(R.butRatings)
+                         Assert.True(R.RatingsGrid.Visible)
+                         Dim iRow As Integer = oUI.RowOf(R.RatingsGrid, 17, oPlayer.PlayerID)
+                         Assert.Equal(CStr(oPlayer.GetFGI(3)), CStr(R.RatingsGrid.Item("FGI", iRow).Value))
+                         Assert.Equal(CStr(oPlayer.GetBballIQ(3)), CStr(R.RatingsGrid.Item("IQ", iRow).Value))
+
+                         oUI.Press(R.butStats)
+                         Assert.True(R.StatsGrid1.Visible)
+                         Assert.Equal(CInt(oTeam.NumPlayers), R.StatsGrid1.Rows.Count)
+
+                         oUI.Press(R.butContracts)
+                         Assert.True(R.ContractsGrid.Visible)
+                         iRow = oUI.RowOf(R.ContractsGrid, 9, oPlayer.PlayerID)
+                         Assert.Equal("$" & Format(oPlayer.GetContractYear(1), "0,000"), CStr(R.ContractsGrid.Item(3, iRow).Value).Split(" "c)(0))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ACutPlayerLeavesTheRosterAndTheReleaseIsRecorded()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         ' The first day of the season: releases are open from day 9 to day 304.
+                         TORMETIX.modGlobal.League.GameDate = 134
+                         oUI.OpenRoster()
+                         Dim R = F.frmRoster
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(1)
+                         Dim iPlayers As Short = oTeam.NumPlayers
+                         Dim iPlayer As Short = oTeam.GetCurrentPlayers(3)
+                         Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(iPlayer)
+                         Dim lContract As Long = 0
+                         For y As Short = 1 To 7
+                             lContract += oPlayer.GetContractYear(y)
+                         Next
+                         Dim lCutBefore As Long = oTeam.TotalCutSalary
+                         Dim iTransactions As Integer = TORMETIX.modGlobal.TransactionList.Count
+
+                         oUI.SelectRow(R.GeneralGrid, oUI.RowOf(R.GeneralGrid, 8, iPlayer))
+                         Assert.True(R.butCutPlayer.Enabled)
+                         oUI.Press(R.butCutPlayer)
+                         Assert.True(R.fraCutWarning.Visible)
+                         oUI.Press(R.butCut)
+
+                         Assert.False(OnRoster(1, iPlayer))
+                         Assert.Equal(iPlayers - 1, CInt(oTeam.NumPlayers))
+                         Assert.Equal(0, CInt(oPlayer.TeamID))
+                         Assert.Equal(-1, oUI.RowOf(R.GeneralGrid, 8, iPlayer))
+                         Assert.Equal(iTransactions + 1, TORMETIX.modGlobal.TransactionList.Count)
+                         Assert.Equal(1, oUI.CountRows("SELECT * FROM Transactions WHERE PlayerID = " & oPlayer.UniqueID & " AND [Transaction] LIKE 'Released by%'"))
+                         ' The default finance model keeps the whole contract on the team's books as cut salary.
+                         Assert.Equal(0, CInt(TORMETIX.modGlobal.League.FinanceModel))
+                         Assert.Equal(lCutBefore + lContract, CLng(oTeam.TotalCutSalary))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SigningAFreeAgentPutsHimOnTheRoster()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         ' Free agents can be signed in the season (days 134 to 304).
+                         TORMETIX.modGlobal.League.GameDate = 134
+                         oUI.OpenRoster()
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(1)
+                         Dim iPlayers As Short = oTeam.NumPlayers
+                         oUI.Press(F.frmRoster.butSignFA)
+                         oUI.WaitFor(Function() F.frmFreeAgents.Visible, 20)
+                         Dim FA = F.frmFreeAgents
+                         Dim iPlayer As Short = FA.PlayersGrid.Item("pid", 0).Value
+                         Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(iPlayer)
+                         Assert.Equal(0, CInt(oPlayer.TeamID))
+
+                         oUI.ClickCell(FA.PlayersGrid, 0)
+                         oUI.Press(FA.butSignPlayer)
+                         Assert.True(FA.fraSignFA.Visible)
+                         oUI.Press(FA.butSignFA)
+
+                         Assert.Equal(1, CInt(oPlayer.TeamID))
+                         Assert.True(OnRoster(1, iPlayer))
+                         Assert.Equal(iPlayers + 1, CInt(oTeam.NumPlayers))
+                         Assert.Equal(TORMETIX.modGlobal.League.GetLeagueMin(oPlayer.GetExperience(1)), oPlayer.GetContractYear(1))
+                         Assert.True(oUI.RowOf(F.frmRoster.GeneralGrid, 8, iPlayer) >= 0)
+                         Assert.Equal(1, oUI.CountRows("SELECT * FROM Transactions WHERE PlayerID = " & oPlayer.UniqueID & " AND [Transaction] LIKE 'Signed by%'"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADepthChartChangeSticks()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         oUI.OpenRoster()
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(1)
+                         Dim iStarter As Short = oTeam.GetDepthChart(1)
+                         Dim iBench As Short = oTeam.GetDepthChart(8)
+                         Assert.True(iStarter > 0 And iBench > 0)
+                         oUI.Press(F.frmRoster.butDepthChart)
+                         Assert.True(F.frmRoster.fraDepthChart.Visible)
+
+                         ' The bench player is dragged from the roster onto the first slot of the depth chart.
+                         Dim iRow As Integer = oUI.RowOf(F.frmRoster.GeneralGrid, 8, iBench)
+                         oUI.SelectRow(F.frmRoster.GeneralGrid, iRow)
+                         oUI.Drop(F.frmRoster.fraDepthChart.Controls("labPlayer1"), iRow)
+
+                         Assert.Equal(iBench, oTeam.GetDepthChart(1))
+                         Assert.Equal(iStarter, oTeam.GetDepthChart(8))
+                         Dim sBench As String = TORMETIX.modGlobal.PlayerList.Item(iBench).GetFirstName & " " & TORMETIX.modGlobal.PlayerList.Item(iBench).GetLastName
+                         Assert.Equal(sBench, F.frmRoster.fraDepthChart.Controls("labPlayer1").Text)
+
+                         ' Away to the office and back: the roster shows the changed chart.
+                         oUI.OpenOffice()
+                         oUI.OpenRoster()
+                         oUI.Press(F.frmRoster.butDepthChart)
+                         Assert.Equal(sBench, F.frmRoster.fraDepthChart.Controls("labPlayer1").Text)
+                         Assert.Equal(iBench, oTeam.GetDepthChart(1))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DoubleClickingAPlayerOpensHisCardWithHisRatings()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         oUI.OpenRoster()
+                         Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(TORMETIX.modGlobal.TeamList.Item(1).GetDepthChart(1))
+                         oUI.Press(F.frmRoster.butDepthChart)
+                         oUI.DoubleClick(F.frmRoster.fraDepthChart.Controls("labPlayer1"))
+                         oUI.WaitFor(Function() F.frmPlayerCard.Visible, 10)
+                         Dim C = F.frmPlayerCard
+                         Assert.Equal(oPlayer.GetFirstName & " " & oPlayer.GetLastName, C.labPlayerName.Text)
+                         Dim iRatings As Short() = {oPlayer.GetFGI(3), oPlayer.GetFGJ(3), oPlayer.GetFT(3), oPlayer.GetScoring(3), oPlayer.GetPassing(3), oPlayer.GetHandling(3), oPlayer.GetOReb(3), oPlayer.GetDReb(3), oPlayer.GetDefender(3), oPlayer.GetBlock(3), oPlayer.GetSteal(3), oPlayer.GetDrawFoul(3), oPlayer.GetDiscipline(3), oPlayer.GetBballIQ(3)}
+                         For i As Integer = 0 To iRatings.Length - 1
+                             Assert.Equal(CStr(iRatings(i)), C.Controls.Find("labCurrentRating" & i, True)(0).Text)
+                         Next
+                     End Sub)
+    End Sub
+
+End Class
