@@ -91,6 +91,46 @@ Partial Public Class UiDriver
         Application.DoEvents()
     End Sub
 
+    ' The trade screen, opened by the roster's trade button, with the user's team on the left.
+    Public Sub OpenTrades()
+        Dim F = TORMETIX.My.MyProject.Forms
+        Press(F.frmRoster.butTrade)
+        WaitFor(Function() F.frmTrades.Visible)
+    End Sub
+
+    ' One player of each side put into the trade (chosen in its team's grid, then "Add To Trade"); gives
+    ' the screen's salary verdict ("YES" when the salaries fit the league's rules).
+    Public Function PutInTrade(ByVal iOurPlayer As Short, ByVal iTheirPlayer As Short) As String
+        Dim T = TORMETIX.My.MyProject.Forms.frmTrades
+        SelectRow(T.Team1Grid, RowOf(T.Team1Grid, 3, iOurPlayer))
+        Press(T.butTeam1AddTrade)
+        SelectRow(T.Team2Grid, RowOf(T.Team2Grid, 3, iTheirPlayer))
+        Press(T.butTeam2AddTrade)
+        Return T.labSalaryCheck.Text
+    End Function
+
+    ' Every player taken back out of the trade ("Remove From Trade" on each row of both trade lists).
+    Public Sub ClearTrade()
+        Dim T = TORMETIX.My.MyProject.Forms.frmTrades
+        Do While T.Team1TradeGrid.Rows.Count > 0
+            SelectRow(T.Team1TradeGrid, 0)
+            Press(T.butTeam1RemoveTrade)
+        Loop
+        Do While T.Team2TradeGrid.Rows.Count > 0
+            SelectRow(T.Team2TradeGrid, 0)
+            Press(T.butTeam2RemoveTrade)
+        Loop
+    End Sub
+
+    ' The players (not picks) a trade grid lists, as (player id, trade score).
+    Public Function TradePlayers(ByVal oGrid As DataGridView) As List(Of KeyValuePair(Of Short, Short))
+        Dim oList As New List(Of KeyValuePair(Of Short, Short))
+        For Each oRow As DataGridViewRow In oGrid.Rows
+            If CInt(oRow.Cells(3).Value) < 10000 Then oList.Add(New KeyValuePair(Of Short, Short)(oRow.Cells(3).Value, oRow.Cells(5).Value))
+        Next
+        Return oList
+    End Function
+
     ' The rows of a table in the league's working database that match the condition (DAO stand-in).
     Public Function CountRows(ByVal sSql As String) As Integer
         Dim db = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves/working.pbb"), False, True)
