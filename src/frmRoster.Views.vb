@@ -232,40 +232,47 @@ Partial Public Class frmRoster
     ''' <summary>
     ''' Fills B11AA (ContractsGrid) with the contracts of the players in esa: free-agent year, the
     ''' four seasons from SeasonID on (option years marked as on the player card), total value and
-    ''' Bird years.
+    ''' Bird years. The players whose rights the team holds (no team, last with this one) follow, so
+    ''' their qualifying offer or renouncing can be chosen (SetPlayerOptions).
     ''' </summary>
     Private Sub ContractCheck()
         Dim i As Short
         Dim j As Short
         Dim yr(4) As String
         Dim lTotal As Integer
+        Dim oIDs As New List(Of Short)
+
+        For i = 1 To 20
+            If esa(i) > 0 Then oIDs.Add(esa(i))
+        Next i
+        For i = 1 To PlayerList.Count
+            If PlayerList.Item(i).TeamID = 0 And PlayerList.Item(i).LastTeamID = League.TeamLoaded Then oIDs.Add(i)
+        Next i
 
         B11AA.Clear()
-        For i = 1 To 20
-            If esa(i) > 0 Then
-                With PlayerList.Item(esa(i))
-                    lTotal = 0
-                    For j = 1 To 7
-                        lTotal = lTotal + .GetContractYear(j)
-                    Next j
-                    For j = 1 To 4
-                        If .GetContractYear(j) > 0 Then
-                            yr(j) = "$" & Format(.GetContractYear(j), "0,000")
-                            If .GetOptionType(j) = 1 Then
-                                yr(j) = yr(j) & " (p)"
-                            ElseIf .GetOptionType(j) = 2 Then
-                                yr(j) = yr(j) & " (t)"
-                            ElseIf .GetOptionType(j) = 3 Then
-                                yr(j) = yr(j) & " (x)"
-                            End If
-                        Else
-                            yr(j) = ""
+        For Each iPlayer As Short In oIDs
+            With PlayerList.Item(iPlayer)
+                lTotal = 0
+                For j = 1 To 7
+                    lTotal = lTotal + .GetContractYear(j)
+                Next j
+                For j = 1 To 4
+                    If .GetContractYear(j) > 0 Then
+                        yr(j) = "$" & Format(.GetContractYear(j), "0,000")
+                        If .GetOptionType(j) = 1 Then
+                            yr(j) = yr(j) & " (p)"
+                        ElseIf .GetOptionType(j) = 2 Then
+                            yr(j) = yr(j) & " (t)"
+                        ElseIf .GetOptionType(j) = 3 Then
+                            yr(j) = yr(j) & " (x)"
                         End If
-                    Next j
-                    B11AA.Rows.Add(ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, CStr(League.SeasonID + .ContractYearsLeft), yr(1), yr(2), yr(3), yr(4), "$" & Format(lTotal, "0,000"), CStr(.BirdYears), .PlayerID, .Position, .GetLastName)
-                End With
-            End If
-        Next i
+                    Else
+                        yr(j) = ""
+                    End If
+                Next j
+                B11AA.Rows.Add(ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, CStr(League.SeasonID + .ContractYearsLeft), yr(1), yr(2), yr(3), yr(4), "$" & Format(lTotal, "0,000"), CStr(.BirdYears), .PlayerID, .Position, .GetLastName)
+            End With
+        Next
 
         RatingsGrid.Visible = False
         StatsGrid1.Visible = False

@@ -167,4 +167,66 @@ Public Class RosterTests
                      End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RightsToAReleasedPlayerCanBeRenouncedFromTheContractsView()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         ' Day 11, contract decisions: the team decides on the players whose rights it holds.
+                         TORMETIX.modGlobal.League.GameDate = 11
+                         oUI.OpenRoster()
+                         Dim R = F.frmRoster
+                         Dim iPlayer As Short = TORMETIX.modGlobal.TeamList.Item(1).GetCurrentPlayers(3)
+                         Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(iPlayer)
+                         oUI.SelectRow(R.GeneralGrid, oUI.RowOf(R.GeneralGrid, 8, iPlayer))
+                         oUI.Press(R.butCutPlayer)
+                         oUI.Press(R.butCut)
+                         Assert.Equal(1, CInt(oPlayer.LastTeamID))
+
+                         ' The contracts view lists him after the roster, and renouncing him gives up his rights.
+                         oUI.Press(R.butContracts)
+                         Dim iRow As Integer = oUI.RowOf(R.ContractsGrid, 9, iPlayer)
+                         Assert.True(iRow >= 0)
+                         oUI.SelectRow(R.ContractsGrid, iRow)
+                         Assert.True(R.butRenounce.Enabled)
+                         oUI.Press(R.butRenounce)
+                         Assert.True(R.fraRenounce.Visible)
+                         oUI.Press(R.butRenounceOK)
+                         Assert.Equal(0, CInt(oPlayer.LastTeamID))
+                         Assert.Equal(0, CInt(oPlayer.BirdYears))
+                         Assert.Equal(-1, oUI.RowOf(R.ContractsGrid, 9, iPlayer))
+                         Assert.EndsWith("renounced their rights to " & oPlayer.GetFirstName & " " & oPlayer.GetLastName, TORMETIX.modGlobal.TransactionList.Item(TORMETIX.modGlobal.TransactionList.Count).GetAction())
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NoFreeAgentIsSignedOnceTheRosterHoldsFifteen()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         TORMETIX.modGlobal.League.GameDate = 134
+                         oUI.OpenRoster()
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(1)
+                         Dim iPlayer As Short
+                         Do
+                             oUI.Press(F.frmRoster.butSignFA)
+                             oUI.WaitFor(Function() F.frmFreeAgents.Visible, 20)
+                             iPlayer = F.frmFreeAgents.PlayersGrid.Item("pid", 0).Value
+                             oUI.ClickCell(F.frmFreeAgents.PlayersGrid, 0)
+                             oUI.Press(F.frmFreeAgents.butSignPlayer)
+                             oUI.Press(F.frmFreeAgents.butSignFA)
+                         Loop While oTeam.NumPlayers < 15 And TORMETIX.modGlobal.PlayerList.Item(iPlayer).TeamID = 1
+                         Assert.Equal(15, CInt(oTeam.NumPlayers))
+
+                         oUI.Messages.Clear()
+                         oUI.Press(F.frmRoster.butSignFA)
+                         oUI.WaitFor(Function() F.frmFreeAgents.Visible, 20)
+                         iPlayer = F.frmFreeAgents.PlayersGrid.Item("pid", 0).Value
+                         oUI.ClickCell(F.frmFreeAgents.PlayersGrid, 0)
+                         oUI.Press(F.frmFreeAgents.butSignPlayer)
+                         oUI.Press(F.frmFreeAgents.butSignFA)
+                         Assert.Contains(oUI.Messages, Function(m) m.EndsWith("Your cannot have more than 15 players on your roster!"))
+                         Assert.Equal(15, CInt(oTeam.NumPlayers))
+                         Assert.Equal(0, CInt(TORMETIX.modGlobal.PlayerList.Item(iPlayer).TeamID))
+                     End Sub)
+    End Sub
+
 End Class

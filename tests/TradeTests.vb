@@ -84,4 +84,29 @@ Public Class TradeTests
                      End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AnOfferWhoseSalariesBreakTheRulesIsNotMade()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         TORMETIX.modGlobal.League.GameDate = 134
+                         oUI.OpenRoster()
+                         oUI.OpenTrades()
+                         Dim T = TORMETIX.My.MyProject.Forms.frmTrades
+                         Dim iTheirTeam As Short = T.cmbTeam2.SelectedValue
+                         ' Our cheapest player for their dearest: a team over the cap may take in at most
+                         ' 125% of what it sends out (plus 100,000).
+                         Dim oOurs = oUI.TradePlayers(T.Team1Grid).OrderBy(Function(p) TORMETIX.modGlobal.PlayerList.Item(p.Key).GetContractYear(1)).First()
+                         Dim oTheirs = oUI.TradePlayers(T.Team2Grid).OrderBy(Function(p) -TORMETIX.modGlobal.PlayerList.Item(p.Key).GetContractYear(1)).First()
+                         Assert.True(TORMETIX.modGlobal.TeamList.Item(1).CapStatus <= 0)
+                         Assert.Equal("NO", oUI.PutInTrade(oOurs.Key, oTheirs.Key))
+                         oUI.Messages.Clear()
+                         oUI.Press(T.butMakeTrade)
+
+                         Assert.Contains(oUI.Messages, Function(m) m.EndsWith("The salaries in this trade are not in accordance with league rules."))
+                         Assert.DoesNotContain(oUI.Messages, Function(m) m.Contains("Reply :") Or m.Contains("accepted"))
+                         Assert.Equal(1, CInt(TORMETIX.modGlobal.PlayerList.Item(oOurs.Key).TeamID))
+                         Assert.Equal(iTheirTeam, TORMETIX.modGlobal.PlayerList.Item(oTheirs.Key).TeamID)
+                     End Sub)
+    End Sub
+
 End Class
