@@ -369,12 +369,12 @@ Partial Public Class frmTrades
 
     ''' <summary>
     ''' A contract the computer team refuses is still taken when the incoming salary fits in its
-    ''' unused mid-level exception (10.11% of the cap, rounded down to 100,000, as in free agency).
-    ''' The long-term finance model has no exceptions.
+    ''' mid-level exception, on free agency's terms: neither used nor offered, the finance model 0,
+    ''' and 10.11% of the cap rounded down to 100,000.
     ''' </summary>
     Private Function CheckMidLevelException() As Boolean
         CheckMidLevelException = False
-        If League.FinanceModel = 0 And TeamList.Item(cmbTeam2.SelectedValue).UsedMidException = False Then
+        If League.FinanceModel = 0 And TeamList.Item(cmbTeam2.SelectedValue).UsedMidException = False And TeamList.Item(cmbTeam2.SelectedValue).OfferedMidException = False Then
             If CDbl(labTeam1Salary.Text) <= Int(League.SalaryCap * 0.1011 / 100000.0#) * 100000.0# Then
                 CheckMidLevelException = True
             End If
