@@ -10,10 +10,7 @@ Partial Public Class UiDriver
     Public Sub CreateLeagueWithManager(Optional ByVal iTeam As Short = 1)
         Dim F = TORMETIX.My.MyProject.Forms
         StartDemo()
-        If IO.Directory.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves")) Then IO.Directory.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"), True)
-        IO.Directory.CreateDirectory(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"))
-        Press(F.frmMainMenu.butCreateNew)
-        WaitFor(Function() F.frmCreate.Visible)
+        OpenCreation()
         Press(F.frmCreate.butNext)
         WaitFor(Function() F.frmCreate2.Visible)
         Press(F.frmCreate2.butNext)
@@ -38,6 +35,23 @@ Partial Public Class UiDriver
             Press(.butContinue)
         End With
         WaitFor(Function() F.frmOffice.Visible)
+    End Sub
+
+    ' The first creation step, from the main menu; a league already loaded is left as its user leaves
+    ' it for a new one (the top bar's New, then Continue). The saves folder starts empty.
+    Public Sub OpenCreation()
+        Dim F = TORMETIX.My.MyProject.Forms
+        If F.frmLoadLeague.Visible Then F.frmLoadLeague.Close()
+        If F.frmTopBar.cmbUser.Visible Then
+            Press(F.frmTopBar.butCreate)
+            WaitFor(Function() F.frmCreateNew.Visible)
+            Press(F.frmCreateNew.butContinue)
+        Else
+            Press(F.frmMainMenu.butCreateNew)
+        End If
+        WaitFor(Function() F.frmCreate.Visible)
+        If IO.Directory.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves")) Then IO.Directory.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"), True)
+        IO.Directory.CreateDirectory(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"))
     End Sub
 
     ' The user's roster, opened by the top bar's roster button.

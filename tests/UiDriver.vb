@@ -94,14 +94,12 @@ Partial Public Class UiDriver
         WaitFor(Function() F.frmMainMenu.Visible)
     End Sub
 
-    ' A new league of the default settings, made through the three creation steps from the main menu.
+    ' A new league of the default settings, made through the three creation steps from the main menu
+    ' (a league already loaded is left first, OpenCreation).
     Public Sub CreateLeague()
         Dim F = TORMETIX.My.MyProject.Forms
         StartDemo()
-        If IO.Directory.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves")) Then IO.Directory.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"), True)
-        IO.Directory.CreateDirectory(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"))
-        Press(F.frmMainMenu.butCreateNew)
-        WaitFor(Function() F.frmCreate.Visible)
+        OpenCreation()
         Press(F.frmCreate.butNext)
         WaitFor(Function() F.frmCreate2.Visible)
         Press(F.frmCreate2.butNext)
