@@ -83,6 +83,7 @@ Public Class frmBackground
         Dim prevStyle As Integer
 
         bMouseDown = False
+        Application.AddMessageFilter(New ClosedFormMessageFilter)
 
         'find the top-level owner window of the form
         '(GWL_HWNDPARENT = -8)
