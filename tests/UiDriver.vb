@@ -51,7 +51,8 @@ Partial Public Class UiDriver
         For Each oForm As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
             If oForm.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(oForm.Text & ": " & CStr(oForm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oForm)))
-                oForm.Close()
+                ' The box's accept button (OK, or Yes) is pressed, so OK/Cancel boxes read OK.
+                If oForm.AcceptButton IsNot Nothing Then oForm.AcceptButton.PerformClick() Else oForm.Close()
             End If
         Next
     End Sub
@@ -65,13 +66,14 @@ Partial Public Class UiDriver
         Loop
     End Sub
 
-    ' A click as the program's mouse handlers see it: the left button goes down and up on the control.
+    ' A click as the program's mouse handlers see it: the left button goes down and up on the control
+    ' (a mouse click's Click carries the mouse's event data, as under Mono and Windows).
     Public Sub Press(ByVal oControl As Control)
         Dim oArgs As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
         For Each sEvent As String In New String() {"OnMouseDown", "OnMouseUp", "OnClick"}
             ' A form that closed under the button's press gets no more of the click.
             If oControl.IsDisposed OrElse oControl.FindForm() Is Nothing OrElse oControl.FindForm().IsDisposed OrElse Not oControl.FindForm().Visible Then Exit For
-            GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, New Object() {If(sEvent = "OnClick", EventArgs.Empty, oArgs)})
+            GetType(Control).GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, New Object() {oArgs})
         Next
         Application.DoEvents()
     End Sub
@@ -92,14 +94,12 @@ Partial Public Class UiDriver
         WaitFor(Function() F.frmMainMenu.Visible)
     End Sub
 
-    ' A new league of the default settings, made through the three creation steps from the main menu.
+    ' A new league of the default settings, made through the three creation steps from the main menu
+    ' (a league already loaded is left first, OpenCreation).
     Public Sub CreateLeague()
         Dim F = TORMETIX.My.MyProject.Forms
         StartDemo()
-        If IO.Directory.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves")) Then IO.Directory.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"), True)
-        IO.Directory.CreateDirectory(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"))
-        Press(F.frmMainMenu.butCreateNew)
-        WaitFor(Function() F.frmCreate.Visible)
+        OpenCreation()
         Press(F.frmCreate.butNext)
         WaitFor(Function() F.frmCreate2.Visible)
         Press(F.frmCreate2.butNext)
