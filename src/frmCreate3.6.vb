@@ -2284,8 +2284,6 @@ Partial Public Class frmCreate3
         LeagueGameRecordList = Nothing
         LeagueSeasonRecordList = Nothing
         LeagueCareerRecordList = Nothing
-        ' No user is loaded until frmLoadLeague picks one (a league closed before leaves its user's id).
-        UserLoaded = 0
 
         CleanStructure()
         LoadGameBinary(My.Application.Info.DirectoryPath & "\saves\" & Temp & ".pbb")
