@@ -253,6 +253,10 @@ Partial Public Class frmOtherDraft
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        ' Under Mono, MdiParent set in Load (after the handle exists) re-creates the handle: Load runs again
+        ' from inside that line and the old window keeps getting messages after the form is closed. Set
+        ' here, before the handle exists, Load's own assignment finds it set.
+        MdiParent = frmBackground
     End Sub
 
     'Form overrides dispose to clean up the component list.

@@ -1,5 +1,13 @@
 Public Class frmPopup
 
+    Public Sub New()
+        InitializeComponent()
+        ' Under Mono, MdiParent set in Load (after the handle exists) re-creates the handle: Load runs again
+        ' from inside that line and the old window keeps getting messages after the form is closed. Set
+        ' here, before the handle exists, Load's own assignment finds it set.
+        MdiParent = frmBackground
+    End Sub
+
     Private Sub frmPopup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.MdiParent = frmBackground
