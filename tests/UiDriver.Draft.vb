@@ -57,6 +57,24 @@ Partial Public Class UiDriver
         Loop
     End Sub
 
+    ' The rows of a table in the league's working file saves/working.pbb, read through the program's DAO.
+    Public Function WorkingRows(ByVal sSql As String) As List(Of Dictionary(Of String, Object))
+        Dim oRows As New List(Of Dictionary(Of String, Object))
+        Dim oDb = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", False, True)
+        Dim oRs = oDb.OpenRecordset(sSql)
+        Do Until oRs.EOF
+            Dim oRow As New Dictionary(Of String, Object)
+            For Each sName As String In New String() {"SeasonID", "PlayerID", "TeamID", "Round", "Pick"}
+                oRow(sName) = oRs.Fields(sName).Value
+            Next
+            oRows.Add(oRow)
+            oRs.MoveNext()
+        Loop
+        oRs.Close()
+        oDb.Close()
+        Return oRows
+    End Function
+
     ' What the message loop threw (Application.ThreadException) while these steps ran; with no handler the
     ' non-interactive runner ends the application. Under Mono a message can still reach a form closed
     ' after its MdiParent was set in its Load (the old window of the re-created handle, e.g. frmSplash):
