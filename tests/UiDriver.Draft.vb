@@ -11,6 +11,9 @@ Partial Public Class UiDriver
         Dim F = TORMETIX.My.MyProject.Forms
         CatchPaintFaults()
         StartDemo()
+        ' What an earlier test left open (its league's forms, a draft, frmLoadLeague) is closed, as
+        ' frmCreateNew does before a new league.
+        TORMETIX.modNavigation.UnloadActiveForms("frmMainMenu")
         If IO.Directory.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves")) Then IO.Directory.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"), True)
         IO.Directory.CreateDirectory(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"))
         Press(F.frmMainMenu.butCreateNew)
@@ -52,7 +55,7 @@ Partial Public Class UiDriver
                     Press(oReply)
                 Next
             End If
-            If Not F.frmTopBar.butAdvance.Enabled Then Throw New InvalidOperationException("Advance is disabled on day " & TORMETIX.modGlobal.League.GameDate)
+            If Not F.frmTopBar.butAdvance.Enabled Then Throw New InvalidOperationException("Advance is disabled on day " & TORMETIX.modGlobal.League.GameDate & " call " & TORMETIX.modGlobal.CallLoaded & " ringer " & F.frmOffice.RingerTimer.Enabled & " calltimer " & F.frmOffice.CallTimer.Enabled & " phone " & F.frmOffice.fraPhone.Visible)
             Press(F.frmTopBar.butAdvance)
         Loop
     End Sub
@@ -132,3 +135,4 @@ Partial Public Class UiDriver
         Return oIds
     End Function
 End Class
+
