@@ -13,7 +13,7 @@ Public Class DraftTests
     Public Sub FantasyDraftFillsEveryRosterInOneOrder()
         UiDriver.Run(Sub(oUI)
                          Dim F = TORMETIX.My.MyProject.Forms
-                         oUI.CreateLeagueWithManager(True)
+                         oUI.CreateDraftLeague(True)
                          Dim League = TORMETIX.modGlobal.League
                          Dim PL = TORMETIX.modGlobal.PlayerList
                          Dim TL = TORMETIX.modGlobal.TeamList
@@ -46,16 +46,16 @@ Public Class DraftTests
                          oUI.Press(F.frmOtherDraft.butDraftControl)
                          oUI.WaitFor(Function() Not F.frmOtherDraft.Visible)
                          For t As Short = 1 To League.NumTeams
-                             Dim oRoster = oUI.RosterOf(t)
+                             Dim oRoster = oUI.DraftTeamPlayers(t)
                              Assert.Equal(12, oRoster.Count)
                              Assert.Equal(12, CInt(TL.Item(t).NumPlayers))
                              Assert.Equal(oRoster.OrderBy(Function(x) x), Enumerable.Range(1, 12).Select(Function(s) CInt(TL.Item(t).GetCurrentPlayers(s))).OrderBy(Function(x) x))
                              Assert.All(oRoster, Sub(x) Assert.True(PL.Item(x).GetContractYear(1) > 0))
                          Next
-                         Assert.Equal(oUI.ManagerTeam, PL.Item(iPicked).TeamID)
+                         Assert.Equal(oUI.DraftManagerTeam, PL.Item(iPicked).TeamID)
                          Assert.Equal(12 * League.NumTeams, oPool.Where(Function(x) PL.Item(x).TeamID > 0).Count())
                          Assert.All(oPool.Where(Function(x) PL.Item(x).TeamID > 0), Sub(x) Assert.InRange(CInt(PL.Item(x).TeamID), 1, CInt(League.NumTeams)))
-                         Assert.Empty(oUI.OtherLoopFaults)
+                         Assert.Empty(oUI.DraftOtherLoopFaults)
                      End Sub)
     End Sub
 
@@ -70,7 +70,7 @@ Public Class DLeagueDraftTests
     Public Sub DLeagueDraftFillsTheDLeagueRostersFromTheFreeAgents()
         UiDriver.Run(Sub(oUI)
                          Dim F = TORMETIX.My.MyProject.Forms
-                         oUI.CreateLeagueWithManager(True)
+                         oUI.CreateDraftLeague(True)
                          oUI.RunFantasyDraft()
                          oUI.Press(F.frmOtherDraft.butDraftControl)
                          oUI.WaitFor(Function() Not F.frmOtherDraft.Visible)
@@ -81,7 +81,7 @@ Public Class DLeagueDraftTests
                          Assert.Equal("d-league draft", F.frmTopBar.butAction.Text)
                          Dim oBefore As New Dictionary(Of Integer, List(Of Integer))
                          For t As Integer = 33 To 48
-                             oBefore(t) = oUI.RosterOf(t)
+                             oBefore(t) = oUI.DraftTeamPlayers(t)
                          Next
                          Dim oFree As New List(Of Integer)
                          For i As Integer = 1 To TORMETIX.modGlobal.FAList.Count
@@ -99,7 +99,7 @@ Public Class DLeagueDraftTests
 
                          Assert.Equal(133, CInt(League.GameDate))
                          For t As Integer = 33 To 48
-                             Dim oRoster = oUI.RosterOf(t)
+                             Dim oRoster = oUI.DraftTeamPlayers(t)
                              Assert.Equal(Math.Min(15, oBefore(t).Count + 10), oRoster.Count)
                              Assert.Equal(oRoster.Count, CInt(TL.Item(t).NumPlayers))
                              Dim oTeam = TL.Item(t)
@@ -110,7 +110,7 @@ Public Class DLeagueDraftTests
                                  Assert.Equal(1, CInt(PL.Item(x).ContractYears))
                              Next
                          Next
-                         Assert.Empty(oUI.OtherLoopFaults)
+                         Assert.Empty(oUI.DraftOtherLoopFaults)
                      End Sub)
     End Sub
 
@@ -126,12 +126,12 @@ Public Class CollegeDraftTests
     Public Sub CollegeDraftPutsTheRookiesOnThePickingTeams()
         UiDriver.Run(Sub(oUI)
                          Dim F = TORMETIX.My.MyProject.Forms
-                         oUI.CreateLeagueWithManager(False)
-                         oUI.AdvanceTo(9)
+                         oUI.CreateDraftLeague(False)
+                         oUI.AdvanceToDraftDay(9)
                          Dim League = TORMETIX.modGlobal.League
                          Dim PL = TORMETIX.modGlobal.PlayerList
                          Dim TL = TORMETIX.modGlobal.TeamList
-                         Dim oPool = oUI.RosterOf(500)
+                         Dim oPool = oUI.DraftTeamPlayers(500)
                          Assert.True(oPool.Count >= 2 * League.NumTeams)
                          Assert.Equal("start draft", F.frmTopBar.butAction.Text)
                          oUI.Press(F.frmTopBar.butAction)
@@ -141,7 +141,7 @@ Public Class CollegeDraftTests
                          oUI.Press(D.butCPUPick)
                          Assert.Equal("Pick #2", D.labCurrentPick.Text)
                          oUI.Press(D.butSkipPick)
-                         Assert.Equal(UCase(TL.Item(oUI.ManagerTeam).GetTeamAbbrev), D.labCurrentTeam.Text)
+                         Assert.Equal(UCase(TL.Item(oUI.DraftManagerTeam).GetTeamAbbrev), D.labCurrentTeam.Text)
                          oUI.Press(D.butWarRoom)
                          Assert.True(D.fraWarRoom.Visible)
                          ' The war room's position boxes filter the list: without PG no PG is listed.
@@ -151,7 +151,7 @@ Public Class CollegeDraftTests
                          Assert.DoesNotContain("PG", Enumerable.Range(0, D.DraftGrid.RowCount).Select(Function(r) CStr(D.DraftGrid.Item(0, r).Value)))
                          oUI.Press(oPG)
                          Assert.Contains("PG", Enumerable.Range(0, D.DraftGrid.RowCount).Select(Function(r) CStr(D.DraftGrid.Item(0, r).Value)))
-                         oUI.ClickCell(D.DraftGrid, 1, 0)
+                         oUI.ClickDraftGridCell(D.DraftGrid, 1, 0)
                          Dim iPicked As Integer = CInt(D.DraftGrid.Item(13, 0).Value)
                          oUI.Press(D.butSelectPlayer)
                          Assert.False(D.fraWarRoom.Visible)
@@ -161,13 +161,13 @@ Public Class CollegeDraftTests
                          oUI.WaitFor(Function() Not D.Visible)
 
                          Assert.Equal(11, CInt(League.GameDate))
-                         Assert.Empty(oUI.RosterOf(500))
+                         Assert.Empty(oUI.DraftTeamPlayers(500))
                          Dim oDrafted = oPool.Where(Function(x) PL.Item(x).DraftYear = League.SeasonID).ToList()
                          Assert.Equal(2 * League.NumTeams, oDrafted.Count)
                          Assert.All(oPool.Except(oDrafted), Sub(x) Assert.Equal(0, CInt(PL.Item(x).TeamID)))
-                         Assert.Equal(oUI.ManagerTeam, PL.Item(iPicked).TeamID)
+                         Assert.Equal(oUI.DraftManagerTeam, PL.Item(iPicked).TeamID)
                          Assert.Contains(iPicked, oDrafted)
-                         Dim oRows = oUI.WorkingRows("SELECT * FROM Draft WHERE SeasonID = " & League.SeasonID)
+                         Dim oRows = oUI.DraftWorkingRows("SELECT * FROM Draft WHERE SeasonID = " & League.SeasonID)
                          Assert.Equal(2 * League.NumTeams, oRows.Count)
                          For Each x As Integer In oDrafted
                              Dim oPlayer = PL.Item(x)
@@ -175,7 +175,7 @@ Public Class CollegeDraftTests
                              Assert.Contains(CShort(x), Enumerable.Range(1, oTeam.NumPlayers).Select(Function(s) oTeam.GetCurrentPlayers(s)))
                              Assert.Single(oRows.Where(Function(r) CInt(r("PlayerID")) = oPlayer.UniqueID AndAlso CInt(r("TeamID")) = oPlayer.TeamID AndAlso CInt(r("Round")) = oPlayer.DraftRound AndAlso CInt(r("Pick")) = oPlayer.DraftPick))
                          Next
-                         Assert.Empty(oUI.OtherLoopFaults)
+                         Assert.Empty(oUI.DraftOtherLoopFaults)
                      End Sub)
     End Sub
 
@@ -186,8 +186,8 @@ Public Class CollegeDraftTests
     Public Sub PickOrderFollowsDraftRankThenReverseStandings()
         UiDriver.Run(Sub(oUI)
                          Dim F = TORMETIX.My.MyProject.Forms
-                         oUI.CreateLeagueWithManager(False)
-                         oUI.AdvanceTo(9)
+                         oUI.CreateDraftLeague(False)
+                         oUI.AdvanceToDraftDay(9)
                          Dim League = TORMETIX.modGlobal.League
                          Dim PL = TORMETIX.modGlobal.PlayerList
                          Dim TL = TORMETIX.modGlobal.TeamList
@@ -198,7 +198,7 @@ Public Class CollegeDraftTests
                          Assert.Equal(Enumerable.Range(1, League.NumTeams), oRank.Keys.OrderBy(Function(x) x))
                          ' The first pick's team traded its first-rounder to the last pick's team.
                          TL.Item(oRank(1)).SetDraftPicks(oRank(League.NumTeams), 1)
-                         Dim oPool = oUI.RosterOf(500)
+                         Dim oPool = oUI.DraftTeamPlayers(500)
                          oUI.Press(F.frmTopBar.butAction)
                          oUI.WaitFor(Function() F.frmCollegeDraft.Visible)
                          oUI.Press(F.frmCollegeDraft.butDraftControl)
@@ -219,7 +219,7 @@ Public Class CollegeDraftTests
                              Dim oNext = TL.Item(oRound2(k + 1))
                              Assert.True((oThis.PlayoffSeed = 0 And oNext.PlayoffSeed > 0) OrElse ((oThis.PlayoffSeed = 0) = (oNext.PlayoffSeed = 0) And oThis.Losses >= oNext.Losses), "round 2 pick " & k & ": " & oThis.GetTeamName & " (seed " & oThis.PlayoffSeed & ", " & oThis.Losses & " losses) before " & oNext.GetTeamName & " (seed " & oNext.PlayoffSeed & ", " & oNext.Losses & " losses)")
                          Next
-                         Assert.Empty(oUI.OtherLoopFaults)
+                         Assert.Empty(oUI.DraftOtherLoopFaults)
                      End Sub)
     End Sub
 

@@ -7,9 +7,9 @@ Partial Public Class UiDriver
 
     ' A new league through the three creation steps, with frmCreate2's initial-draft box as given and one
     ' human general manager (Test Manager) of the first team listed in frmCreate3; loaded as that manager.
-    Public Sub CreateLeagueWithManager(ByVal bInitialDraft As Boolean)
+    Public Sub CreateDraftLeague(ByVal bInitialDraft As Boolean)
         Dim F = TORMETIX.My.MyProject.Forms
-        CatchPaintFaults()
+        CatchDraftLoopFaults()
         StartDemo()
         ' What an earlier test left open (its league's forms, a draft, frmLoadLeague) is closed, as
         ' frmCreateNew does before a new league.
@@ -42,9 +42,10 @@ Partial Public Class UiDriver
         WaitFor(Function() F.frmTopBar.butAction.Visible)
     End Sub
 
-    ' Advances the calendar with the top bar's Advance until the given day. The owner's day-1 call is taken
-    ' at the office phone (Advance waits for it), answering its questions with the first reply offered.
-    Public Sub AdvanceTo(ByVal iDay As Integer)
+    ' Advances the calendar with the top bar's Advance until the given day (days 1 to 9 here; the calendar's
+    ' own helper covers the rest of the year). The owner's day-1 call is taken at the office phone (Advance
+    ' waits for it), answering its questions with the first reply offered.
+    Public Sub AdvanceToDraftDay(ByVal iDay As Integer)
         Dim F = TORMETIX.My.MyProject.Forms
         Do Until TORMETIX.modGlobal.League.GameDate = iDay
             If Not F.frmTopBar.butAdvance.Enabled AndAlso TORMETIX.modGlobal.CallLoaded > 0 Then
@@ -55,13 +56,13 @@ Partial Public Class UiDriver
                     Press(oReply)
                 Next
             End If
-            If Not F.frmTopBar.butAdvance.Enabled Then Throw New InvalidOperationException("Advance is disabled on day " & TORMETIX.modGlobal.League.GameDate & " call " & TORMETIX.modGlobal.CallLoaded & " ringer " & F.frmOffice.RingerTimer.Enabled & " calltimer " & F.frmOffice.CallTimer.Enabled & " phone " & F.frmOffice.fraPhone.Visible)
+            If Not F.frmTopBar.butAdvance.Enabled Then Throw New InvalidOperationException("Advance is disabled on day " & TORMETIX.modGlobal.League.GameDate)
             Press(F.frmTopBar.butAdvance)
         Loop
     End Sub
 
     ' The rows of a table in the league's working file saves/working.pbb, read through the program's DAO.
-    Public Function WorkingRows(ByVal sSql As String) As List(Of Dictionary(Of String, Object))
+    Public Function DraftWorkingRows(ByVal sSql As String) As List(Of Dictionary(Of String, Object))
         Dim oRows As New List(Of Dictionary(Of String, Object))
         Dim oDb = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", False, True)
         Dim oRs = oDb.OpenRecordset(sSql)
@@ -82,26 +83,26 @@ Partial Public Class UiDriver
     ' non-interactive runner ends the application. Under Mono a message can still reach a form closed
     ' after its MdiParent was set in its Load (the old window of the re-created handle, e.g. frmSplash):
     ' the form is disposed and the message throws ObjectDisposedException.
-    Public ReadOnly LoopFaults As New List(Of Exception)
-    Private Shared oFaultsTo As UiDriver
-    Private Sub CatchPaintFaults()
-        If oFaultsTo Is Nothing Then AddHandler Application.ThreadException, Sub(o, e) oFaultsTo.LoopFaults.Add(e.Exception)
-        oFaultsTo = Me
+    Public ReadOnly DraftLoopFaults As New List(Of Exception)
+    Private Shared oDraftFaultsTo As UiDriver
+    Private Sub CatchDraftLoopFaults()
+        If oDraftFaultsTo Is Nothing Then AddHandler Application.ThreadException, Sub(o, e) oDraftFaultsTo.DraftLoopFaults.Add(e.Exception)
+        oDraftFaultsTo = Me
     End Sub
 
     ' The faults other than a message reaching a closed form.
-    Public Function OtherLoopFaults() As List(Of Exception)
-        Return LoopFaults.Where(Function(x) Not (TypeOf x Is ObjectDisposedException AndAlso x.StackTrace.Contains("Control.WndProc"))).ToList()
+    Public Function DraftOtherLoopFaults() As List(Of Exception)
+        Return DraftLoopFaults.Where(Function(x) Not (TypeOf x Is ObjectDisposedException AndAlso x.StackTrace.Contains("Control.WndProc"))).ToList()
     End Function
 
     ' A click on a grid cell as the program's CellClick handlers see it.
-    Public Sub ClickCell(ByVal oGrid As DataGridView, ByVal iColumn As Integer, ByVal iRow As Integer)
+    Public Sub ClickDraftGridCell(ByVal oGrid As DataGridView, ByVal iColumn As Integer, ByVal iRow As Integer)
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oGrid, New Object() {New DataGridViewCellEventArgs(iColumn, iRow)})
         Application.DoEvents()
     End Sub
 
     ' The human manager's team.
-    Public ReadOnly Property ManagerTeam As Short
+    Public ReadOnly Property DraftManagerTeam As Short
         Get
             Return TORMETIX.modGlobal.NonPlayerList.Item(TORMETIX.modGlobal.UserLoaded).TeamID
         End Get
@@ -119,7 +120,7 @@ Partial Public Class UiDriver
         Press(D.butCPUPick)
         Press(D.butSkipPick)
         If Not D.butSelectPlayer.Enabled Then Throw New InvalidOperationException("Skip did not stop at the manager's pick: " & D.labCurrPickLabel.Text)
-        ClickCell(D.DraftGrid, 1, 0)
+        ClickDraftGridCell(D.DraftGrid, 1, 0)
         Dim iPicked As Integer = CInt(D.txtSelectedPlayer.Text)
         Press(D.butSelectPlayer)
         Press(D.butCPUFinish)
@@ -127,7 +128,7 @@ Partial Public Class UiDriver
     End Function
 
     ' The player ids on a team's roster (PlayerList TeamID).
-    Public Function RosterOf(ByVal iTeam As Integer) As List(Of Integer)
+    Public Function DraftTeamPlayers(ByVal iTeam As Integer) As List(Of Integer)
         Dim oIds As New List(Of Integer)
         For p As Integer = 1 To TORMETIX.modGlobal.PlayerList.Count
             If TORMETIX.modGlobal.PlayerList.Item(p).TeamID = iTeam Then oIds.Add(TORMETIX.modGlobal.PlayerList.Item(p).PlayerID)
