@@ -113,8 +113,6 @@ Public Class frmCreateNew
 
         'create a new league
         League = New clsLeague
-        ' A new league has no user yet; the last league's manager (read by ShowDate during creation) is let go.
-        UserLoaded = 0
 
 
         'show the create a league form

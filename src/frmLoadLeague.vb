@@ -5,14 +5,6 @@
 Public Class frmLoadLeague
     Private ValuePairList As New ArrayList
 
-    Public Sub New()
-        InitializeComponent()
-        ' Under Mono, MdiParent set in Load (after the handle exists) re-creates the handle: Load runs again
-        ' from inside that line and the old window keeps getting messages after the form is closed. Set
-        ' here, before the handle exists, Load's own assignment finds it set.
-        MdiParent = frmBackground
-    End Sub
-
     Private Sub butContinue_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butContinue.Click
         ' The demo refuses multiplayer leagues and any league whose SeasonID is not 2010.
         If (IsDemo = True) Then

@@ -73,8 +73,6 @@ Public Class frmMainMenu
 
         Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
         League = New clsLeague
-        ' A new league has no user yet; the last league's manager (read by ShowDate during creation) is let go.
-        UserLoaded = 0
         frmCreate.Show()
 
     End Sub

@@ -12,14 +12,6 @@ Partial Public Class frmSplash
     Private Const ActivationId As String = "YOUR_ACTIVATION_ID"
     Private Const ValidationKey As String = "YOUR_VALIDATION_KEY"
 
-    Public Sub New()
-        InitializeComponent()
-        ' Under Mono, MdiParent set in Load (after the handle exists) re-creates the handle: Load runs again
-        ' from inside that line and the old window keeps getting messages after the form is closed. Set
-        ' here, before the handle exists, Load's own assignment finds it set.
-        MdiParent = TORMETIX.frmBackground
-    End Sub
-
 	
 	Private Sub Form_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Click
 		' Skips the rest of the splash delay: with start at 8, the next tick reaches 9 and runs
