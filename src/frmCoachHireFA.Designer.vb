@@ -711,6 +711,8 @@ Partial Class frmCoachHireFA
         CType(Me.CoachGridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.CoachGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgFlag, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

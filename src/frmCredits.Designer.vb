@@ -72,6 +72,8 @@ Partial Class frmCredits
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "frmCredits"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

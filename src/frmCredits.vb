@@ -1,8 +1,6 @@
 Public Class frmCredits
 
     Private Sub frmCredits_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If MdiParent IsNot Nothing Then Exit Sub
         MdiParent = frmBackground
         BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/credits.res")
 

@@ -63,6 +63,8 @@ Partial Class frmDeleteLeague
         Me.Location = New System.Drawing.Point(-1000, -1000)
         Me.Name = "frmDeleteLeague"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

@@ -7,8 +7,6 @@ Public Class frmDeleteLeague
     Private Sub frmDeleteLeague_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Associates the current window with the background form
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmBackground
 
         'Makes the window temporarily invisible until it is properly  positioned

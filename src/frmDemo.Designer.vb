@@ -64,6 +64,8 @@ Partial Class frmDemo
         Me.Name = "frmDemo"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "frmDemo"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

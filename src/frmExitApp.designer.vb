@@ -65,6 +65,8 @@ Partial Class frmExitApp
         Me.Name = "frmExitApp"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

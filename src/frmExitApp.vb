@@ -8,8 +8,6 @@ Public Class frmExitApp
         '***************************************************
 
         'SKIN FORM AND POSITION IN CENTER OF SCREEN
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmBackground
         ' Hidden while it is moved so the form does not show at its starting position first.
         Me.Visible = False

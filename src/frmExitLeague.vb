@@ -8,8 +8,6 @@ Public Class frmExitLeague
         '***************************************************
 
         'SKIN FORM AND POSITION IN CENTER OF SCREEN
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmBackground
         ' Same centering as frmExitApp: hidden while moved so it is not seen at its starting
         ' position.

@@ -106,6 +106,8 @@ Partial Class frmFuture
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         CType(Me.RookieGridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RookieGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

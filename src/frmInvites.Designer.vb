@@ -214,6 +214,8 @@ Partial Class frmInvites
         CType(Me.imgLogo, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RosterGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RosterGridSource, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

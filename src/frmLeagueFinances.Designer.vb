@@ -122,6 +122,8 @@ Partial Class frmLeagueFinances
         Me.Text = "frmLeagueFinances"
         CType(Me.FinanceGridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.FinanceGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

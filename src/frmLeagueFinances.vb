@@ -5,8 +5,6 @@ Public Class frmLeagueFinances
 
     Private Sub frmLeagueFinances_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If MdiParent IsNot Nothing Then Exit Sub
         MdiParent = frmBackground
 
         Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/finances.res")

@@ -526,6 +526,8 @@ Partial Class frmLeagueLeaders
         CType(Me.imgTeamLogo2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.StatGridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.fraPlayer, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -122,8 +122,6 @@ Public Class frmLeagueLeaders
     Private Sub frmLeagueLeaders_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim intIndex As Integer
 
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmBackground
         ' Image.FromFile throws if the file is missing, and the form fails to load.
         Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/leaders.res")

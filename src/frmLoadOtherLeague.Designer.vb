@@ -65,6 +65,8 @@ Partial Class frmLoadOtherLeague
         Me.Name = "frmLoadOtherLeague"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "frmLoadOtherLeague"
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
 
     End Sub

@@ -627,6 +627,8 @@ Partial Class frmLottery
         CType(Me.imgPic5, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgPic6, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgPic7, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

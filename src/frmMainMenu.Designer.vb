@@ -310,6 +310,8 @@ Partial Class frmMainMenu
         CType(Me.imgC1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.fraLicense.ResumeLayout(False)
         Me.fraLicense.PerformLayout()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -955,6 +955,8 @@ Partial Class frmNonPlayerCard
         CType(Me.butNextPlayer, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.butPrevPlayer, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgFlag, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -3,8 +3,6 @@ Public Class frmOptions
     Private Sub frmOptions_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         ' As an MDI child of frmBackground, the form's Top and Left set below are measured within
         ' that parent's client area.
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If Me.MdiParent IsNot Nothing Then Exit Sub
         Me.MdiParent = frmBackground
         ' The image file is read on every load. Image.FromFile throws if the file is missing and
         ' keeps the file locked while the image is in use.

@@ -32,9 +32,6 @@ Partial Public Class frmOtherDraft
     ''' 1-32, anything else drafts free agents among teams 33-48.
     ''' </summary>
     Private Sub doy(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Mono re-creates the handle when MdiParent is set here and raises Load again from inside this line;
-        ' that inner Load stops, and this one does the work once.
-        If Me.MdiParent Is frmBackground Then Exit Sub
         Me.MdiParent = frmBackground
         Me.BackgroundImage = Bitmap.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/otherdraft.res")
         ' Panels are centred horizontally on frmBackground's width but vertically on this form's

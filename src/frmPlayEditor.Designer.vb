@@ -762,6 +762,8 @@ Partial Class frmPlayEditor
         CType(Me.picPlayer2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picPlayer1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picCourt, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -536,6 +536,8 @@ Partial Class frmRookieCard
         CType(Me.imgShot0, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.butNextPlayer, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.butPrevPlayer, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

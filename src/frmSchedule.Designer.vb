@@ -370,6 +370,8 @@ Partial Class frmSchedule
         CType(Me.ScheduleGridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ScheduleGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgNextHome, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

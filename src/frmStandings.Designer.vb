@@ -387,6 +387,8 @@ Partial Class frmStandings
         CType(Me.Playoff1GridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Playoff2GridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.Playoff2Grid, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -51,8 +51,6 @@ Public Class frmStandings
     Dim playoff2Table As New DataTable
 
     Private Sub frmStandings_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If MdiParent IsNot Nothing Then Exit Sub
         MdiParent = frmBackground
 
         ' Read from the application folder on every load; Image.FromFile throws if the file is

@@ -952,6 +952,8 @@ Partial Class frmTeamHistory
     Me.fraTransactions.ResumeLayout(False)
     CType(Me.TransactionsGrid, System.ComponentModel.ISupportInitialize).EndInit()
     CType(Me.TransactionsGridSource, System.ComponentModel.ISupportInitialize).EndInit()
+    ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+    Me.MdiParent = frmBackground
     Me.ResumeLayout(False)
 
   End Sub

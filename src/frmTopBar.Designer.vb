@@ -697,6 +697,8 @@ Partial Class frmTopBar
         CType(Me.imgBox, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgAdvanceDisabled, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgPlaySimDisabled, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

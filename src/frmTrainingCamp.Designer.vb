@@ -434,6 +434,8 @@ Partial Class frmTrainingCamp
         Me.Name = "frmTrainingCamp"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         CType(Me.imgLogo, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -605,6 +605,8 @@ Partial Class frmWorkouts
         CType(Me.imgLeagueLogo, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MockGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DraftGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
