@@ -334,7 +334,8 @@ Partial Public Class frmDaySchedule
         ' The sim-length list is rebuilt only while DaysToSim is 0. Load resets it to 0 first, so
         ' the first display always builds the list.
         If DaysToSim = 0 Then
-            cmbDayItems.Clear()        'you can't put items in the combobox directly
+            ' A new list each time: Mono's binding keeps the old list's position, past the end of a shorter list.
+            cmbDayItems = New ArrayList        'you can't put items in the combobox directly
             With cmbDaysToSim         'so use an arraylist container object
                 .DataSource = Nothing
                 .Items.Clear()

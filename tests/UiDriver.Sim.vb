@@ -1,46 +1,44 @@
 Option Strict Off
 Option Explicit On
 
-' Steps for Play/Sim: a created league brought onto a season day with its schedule, and the day
-' schedule screen opened from the top bar.
+' Steps for Play/Sim and the season's end: a league on the first day of the season (made once per test
+' run the calendar's way and saved; later tests load that save), and the day schedule's sim.
 Partial Public Class UiDriver
 
-    ' What the message loop threw while the sim steps ran. Under Mono a paint or mouse move can reach a
-    ' form the program has just closed (UnloadActiveForms closes the office while Play/Sim's click
-    ' runs); an interactive program shows that in a dialog and goes on, the non-interactive runner
-    ' would end the application.
-    Public ReadOnly SimLoopFaults As New List(Of Exception)
-    Private Shared oSimFaultsTo As UiDriver
-    Private Sub CatchSimLoopFaults()
-        If oSimFaultsTo Is Nothing Then AddHandler Application.ThreadException, Sub(o, e) If oSimFaultsTo IsNot Nothing Then oSimFaultsTo.SimLoopFaults.Add(e.Exception)
-        oSimFaultsTo = Me
-    End Sub
+    ' The saves folder of the league that reached day 134, kept aside for the later tests.
+    Private Shared sSeasonSaves As String
+    Private Shared sSeasonName As String
 
-    ' The loop faults other than a message reaching a closed form.
-    Public Function OtherSimLoopFaults() As List(Of Exception)
-        Return SimLoopFaults.Where(Function(x) Not TypeOf x Is ObjectDisposedException).ToList()
-    End Function
-
-    ' A new league of the default settings, loaded as the commissioner, with the season schedule made
-    ' as the day-12 e-mail makes it, then moved to day iDay (134 opens the season).
-    Public Sub SeasonLeague(Optional ByVal iDay As Short = 134)
+    ' A default league, loaded as the commissioner, on day 134 (the season's first day) with its
+    ' schedule: the first call takes a new league there through the calendar and saves it; the next
+    ' calls load that save through the Load button, as a user would.
+    Public Sub SeasonLeague()
         Dim F = TORMETIX.My.MyProject.Forms
-        CatchSimLoopFaults()
-        CreateLeague()
-        ' What frmLoadLeague's Continue does for the Commissioner's Office.
-        TORMETIX.modGlobal.UserLoaded = 0
-        TORMETIX.modGlobal.League.TeamLoaded = 0
-        F.frmTopBar.LoadUser()
-        F.frmTopBar.butPlaySim.Visible = True
-        WaitFor(Function() F.frmCommishOffice.Visible)
-        TORMETIX.modGlobal.League.GameDate = 12
-        Call New TORMETIX.CScheduleMaker().Initialize(False, False)
-        TORMETIX.modGlobal.League.GameDate = iDay - 1
-        TORMETIX.modGlobal.AdvanceDate(1)
+        Dim sSaves As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "saves")
+        If sSeasonSaves Is Nothing Then
+            CreateLeague()
+            LoadUser()
+            AdvanceTo(134)
+            sSeasonName = TORMETIX.modGlobal.League.GetSaveName(0)
+            PressAndChooseFile(F.frmTopBar.butSave, SavesPath(sSeasonName & ".pbb"))
+            sSeasonSaves = IO.Path.Combine(IO.Path.GetTempPath(), "season-saves-" & Process.GetCurrentProcess().Id)
+            CopyFolder(sSaves, sSeasonSaves)
+        Else
+            StartDemo()
+            If F.frmLoadLeague.Visible Then LoadUser()
+            If IO.Directory.Exists(SavesPath(sSeasonName)) Then IO.Directory.Delete(SavesPath(sSeasonName), True)
+            CopyFolder(IO.Path.Combine(sSeasonSaves, sSeasonName), SavesPath(sSeasonName))
+            IO.File.Copy(IO.Path.Combine(sSeasonSaves, sSeasonName & ".pbb"), SavesPath(sSeasonName & ".pbb"), True)
+            If F.frmTopBar.butLoad.Enabled Then
+                PressAndChooseFile(F.frmTopBar.butLoad, SavesPath(sSeasonName & ".pbb"))
+            Else
+                PressAndChooseFile(F.frmMainMenu.butLoad, SavesPath(sSeasonName & ".pbb"))
+            End If
+            LoadUser()
+        End If
     End Sub
 
-    ' The pause a user makes before the next click: the shown forms finish painting (Mono keeps
-    ' repainting a form closed with a paint still pending, and each repaint throws).
+    ' The pause a user makes before looking: the shown forms finish painting.
     Public Sub Settle()
         For i As Integer = 1 To 25
             Application.DoEvents()
@@ -48,12 +46,25 @@ Partial Public Class UiDriver
         Next
     End Sub
 
-    ' The Play/Sim button of the top bar: the day schedule of the league's date.
-    Public Sub OpenPlaySim()
-        Dim F = TORMETIX.My.MyProject.Forms
-        Settle()
-        Press(F.frmTopBar.butPlaySim)
-        WaitFor(Function() F.frmDaySchedule.Visible)
+    Private Shared Sub CopyFolder(ByVal sFrom As String, ByVal sTo As String)
+        IO.Directory.CreateDirectory(sTo)
+        For Each sFile As String In IO.Directory.GetFiles(sFrom)
+            IO.File.Copy(sFile, IO.Path.Combine(sTo, IO.Path.GetFileName(sFile)), True)
+        Next
+        For Each sDir As String In IO.Directory.GetDirectories(sFrom)
+            CopyFolder(sDir, IO.Path.Combine(sTo, IO.Path.GetFileName(sDir)))
+        Next
     End Sub
+
+    ' The games of a day as (visitor, visitor's score, home, home's score).
+    Public Shared Function GamesOf(ByVal iDay As Integer) As List(Of Integer())
+        Dim oGames As New List(Of Integer())
+        For i As Integer = 1 To TORMETIX.modGlobal.ScheduleList(iDay).Count
+            With TORMETIX.modGlobal.ScheduleList(iDay).Item(i)
+                oGames.Add(New Integer() {.Visitor, .VisitorScore, .Home, .HomeScore})
+            End With
+        Next
+        Return oGames
+    End Function
 
 End Class
