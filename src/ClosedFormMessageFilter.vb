@@ -11,6 +11,10 @@ Friend Class ClosedFormMessageFilter
 
     Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
         Dim oControl As Control = Control.FromHandle(m.HWnd)
-        Return oControl IsNot Nothing AndAlso oControl.IsDisposed
+        If oControl Is Nothing OrElse Not oControl.IsDisposed Then Return False
+        ' The default handling takes the message: a paint left unhandled stays pending and comes back at
+        ' once, so Application.DoEvents would never return.
+        Call New NativeWindow().DefWndProc(m)
+        Return True
     End Function
 End Class
