@@ -23,6 +23,7 @@ Partial Public Class UiDriver
             PressAndChooseFile(F.frmTopBar.butSave, SavesPath(sSeasonName & ".pbb"))
             sSeasonSaves = IO.Path.Combine(IO.Path.GetTempPath(), "season-saves-" & Process.GetCurrentProcess().Id)
             CopyFolder(sSaves, sSeasonSaves)
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() IO.Directory.Delete(sSeasonSaves, True)
         Else
             StartDemo()
             If F.frmLoadLeague.Visible Then LoadUser()
