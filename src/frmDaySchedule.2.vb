@@ -61,6 +61,8 @@ Partial Public Class frmDaySchedule
     Dim labWestR3() As Label
 
     Private Sub frmDailySchedule_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
+        If MdiParent IsNot Nothing Then Exit Sub
         MdiParent = frmBackground
         BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/dayschedule.res")
 
@@ -332,7 +334,8 @@ Partial Public Class frmDaySchedule
         ' The sim-length list is rebuilt only while DaysToSim is 0. Load resets it to 0 first, so
         ' the first display always builds the list.
         If DaysToSim = 0 Then
-            cmbDayItems.Clear()        'you can't put items in the combobox directly
+            ' A new list each time: Mono's binding keeps the old list's position, past the end of a shorter list.
+            cmbDayItems = New ArrayList        'you can't put items in the combobox directly
             With cmbDaysToSim         'so use an arraylist container object
                 .DataSource = Nothing
                 .Items.Clear()
