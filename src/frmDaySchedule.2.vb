@@ -61,8 +61,6 @@ Partial Public Class frmDaySchedule
     Dim labWestR3() As Label
 
     Private Sub frmDailySchedule_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        ' Mono loads the form again inside the MdiParent set below; that inner Load is skipped.
-        If MdiParent IsNot Nothing Then Exit Sub
         MdiParent = frmBackground
         BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/dayschedule.res")
 

@@ -2642,6 +2642,8 @@ Partial Class frmDaySchedule
         CType(Me.butShowGames, System.ComponentModel.ISupportInitialize).EndInit()
         Me.fraPlayoffs.ResumeLayout(False)
         CType(Me.PictureBox6, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
