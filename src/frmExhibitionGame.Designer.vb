@@ -363,6 +363,8 @@ Partial Class frmExhibitionGame
         CType(Me.imgHome, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgHomeD, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgAwayD, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

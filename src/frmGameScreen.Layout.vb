@@ -484,6 +484,8 @@ Partial Public Class frmGameScreen
         imgRef_travel.Visible = False
         imgCourt = PlaceControl(New System.Windows.Forms.PictureBox, "imgCourt", 0, 0, 1000, 560, Me)
         imgCourt.BackColor = System.Drawing.Color.Peru
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
     End Sub
 

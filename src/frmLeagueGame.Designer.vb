@@ -387,6 +387,8 @@ Partial Class frmLeagueGame
         CType(Me.imgHome, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgAwayD, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgHomeD, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -1749,6 +1749,8 @@ Partial Class frmPostGame
         CType(Me.AwaySource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.AwayStatsGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.HomeStatsGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

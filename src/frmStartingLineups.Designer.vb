@@ -861,6 +861,8 @@ Partial Class frmStartingLineups
         CType(Me.imgHomePlayer3, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgHomePlayer2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgHomePlayer1, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
