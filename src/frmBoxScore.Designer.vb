@@ -941,6 +941,8 @@ Partial Class frmBoxScore
         CType(Me.HomeStatsGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.AwayGridSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.HomeGridSource, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set after the window exists makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
