@@ -232,12 +232,4 @@ Partial Class frmTeamInfo
         ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
         Me.MdiParent = frmBackground
     End Sub
-
-    Private Sub LayControl(ByVal oControl As System.Windows.Forms.Control, ByVal sName As String, ByVal oParent As System.Windows.Forms.Control, ByVal iLeft As Integer, ByVal iTop As Integer, ByVal iWidth As Integer, ByVal iHeight As Integer, Optional ByVal sText As String = "")
-        oControl.Name = sName
-        oControl.Location = New System.Drawing.Point(iLeft, iTop)
-        oControl.Size = New System.Drawing.Size(iWidth, iHeight)
-        oControl.Text = sText
-        oParent.Controls.Add(oControl)
-    End Sub
 End Class

@@ -64,7 +64,9 @@ Public Class TopBarTests
                          Dim F = TORMETIX.My.MyProject.Forms
                          oUI.CreateLeague()
                          oUI.LoadUser()
+                         ' The commissioner's Advance on days 2-5 may skip the coaching stage (to day 6).
                          oUI.AdvanceTo(3)
+                         Dim iSaved As Integer = TORMETIX.modGlobal.League.GameDate
                          Dim sName As String = TORMETIX.modGlobal.League.GetSaveName(0)
 
                          oUI.PressAndChooseFile(F.frmTopBar.butSave, UiDriver.SavesPath(sName & ".pbb"))
@@ -74,10 +76,10 @@ Public Class TopBarTests
                          Assert.True(SameFile(sName & "/commish.coa", "commish.coa"))
                          Dim oSaved = LeagueState()
 
-                         oUI.AdvanceTo(4)
+                         oUI.AdvanceTo(iSaved + 1)
                          oUI.PressAndChooseFile(F.frmTopBar.butLoad, UiDriver.SavesPath(sName & ".pbb"))
                          oUI.LoadUser()
-                         Assert.Equal(3, CInt(TORMETIX.modGlobal.League.GameDate))
+                         Assert.Equal(iSaved, CInt(TORMETIX.modGlobal.League.GameDate))
                          AssertSameState(oSaved, LeagueState())
                          Assert.True(SameFile(sName & "/career.pbb", "working.pbb"))
                          Assert.True(SameFile(sName & "/commish.coa", "commish.coa"))
