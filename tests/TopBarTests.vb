@@ -229,6 +229,28 @@ Public Class TopBarTests
                      End Sub)
     End Sub
 
+    ' A manager's notes: what he writes is stored in his office file when the notes close, and the
+    ' notes show it again when opened from the top bar.
+    <Fact>
+    Public Sub ManagersNotesAreKeptWhenClosedAndOpenedAgain()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeagueWithManager()
+                         oUI.Press(F.frmTopBar.butClipboard)
+                         oUI.WaitFor(Function() F.frmNotes.Visible)
+                         Assert.Equal("none", F.frmNotes.txtNotes.Text)
+                         Dim oNotes = F.frmNotes
+                         oNotes.txtNotes.Text = "Trade for a center"
+                         oNotes.Close()
+                         Assert.True(oNotes.IsDisposed)
+
+                         oUI.Press(F.frmTopBar.butClipboard)
+                         oUI.WaitFor(Function() F.frmNotes.Visible)
+                         Assert.Equal("Trade for a center", F.frmNotes.txtNotes.Text)
+                         F.frmNotes.Close()
+                     End Sub)
+    End Sub
+
     ' The main menu's Exhibition loads a saved league and opens the exhibition screen with its teams.
     <Fact>
     Public Sub MainMenuExhibitionOpensWithASavedLeague()
