@@ -57,13 +57,15 @@ Module ControlArrayUtils
         Next
     End Sub
 
-    ' Lays a control out as the forms' designers do: named, placed, sized, captioned and added to its container.
-    Public Sub LayControl(ByVal oControl As System.Windows.Forms.Control, ByVal sName As String, ByVal oParent As System.Windows.Forms.Control, ByVal iLeft As Integer, ByVal iTop As Integer, ByVal iWidth As Integer, ByVal iHeight As Integer, Optional ByVal sText As String = "")
+    ' Lays a control out as the forms' designers do: named, placed, sized, captioned and added to its
+    ' container; returns the control.
+    Public Function LayControl(ByVal oControl As System.Windows.Forms.Control, ByVal sName As String, ByVal oParent As System.Windows.Forms.Control, ByVal iLeft As Integer, ByVal iTop As Integer, ByVal iWidth As Integer, ByVal iHeight As Integer, Optional ByVal sText As String = "") As System.Windows.Forms.Control
         oControl.Name = sName
         oControl.Location = New System.Drawing.Point(iLeft, iTop)
         oControl.Size = New System.Drawing.Size(iWidth, iHeight)
         oControl.Text = sText
         oParent.Controls.Add(oControl)
-    End Sub
+        Return oControl
+    End Function
 
 End Module

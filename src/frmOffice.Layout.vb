@@ -294,13 +294,6 @@ Partial Class frmOffice
         Me.fraDates.Visible = False
         LayControl(Me.butCloseEmail, "butCloseEmail", Me.fraEmail, 902, 13, 30, 30, "X")
         LayControl(Me.EmailGrid, "EmailGrid", Me.fraEmail, 46, 131, 855, 80)
-        Me.EmailGrid.AllowUserToAddRows = False
-        Me.EmailGrid.AllowUserToDeleteRows = False
-        Me.EmailGrid.ReadOnly = True
-        Me.EmailGrid.RowHeadersVisible = False
-        Me.EmailGrid.ColumnHeadersVisible = False
-        Me.EmailGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.EmailGrid.MultiSelect = False
         LayControl(Me.labFrom, "labFrom", Me.fraEmail, 100, 255, 400, 14)
         LayControl(Me.labDate, "labDate", Me.fraEmail, 589, 255, 200, 14)
         LayControl(Me.labSubject, "labSubject", Me.fraEmail, 103, 276, 450, 14)
@@ -334,43 +327,25 @@ Partial Class frmOffice
         LayControl(Me.cmbInjuryLg, "cmbInjuryLg", Me.fraInjuries, 20, 5, 250, 21)
         Me.cmbInjuryLg.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         LayControl(Me.InjuryGrid, "InjuryGrid", Me.fraInjuries, 20, 35, 815, 395)
-        Me.InjuryGrid.AllowUserToAddRows = False
-        Me.InjuryGrid.AllowUserToDeleteRows = False
-        Me.InjuryGrid.ReadOnly = True
-        Me.InjuryGrid.RowHeadersVisible = False
-        Me.InjuryGrid.ColumnHeadersVisible = False
-        Me.InjuryGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.InjuryGrid.MultiSelect = False
         LayControl(Me.cmbAwardsLg, "cmbAwardsLg", Me.fraAwards, 20, 5, 250, 21)
         Me.cmbAwardsLg.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         LayControl(Me.AwardsGrid, "AwardsGrid", Me.fraAwards, 20, 35, 815, 395)
-        Me.AwardsGrid.AllowUserToAddRows = False
-        Me.AwardsGrid.AllowUserToDeleteRows = False
-        Me.AwardsGrid.ReadOnly = True
-        Me.AwardsGrid.RowHeadersVisible = False
-        Me.AwardsGrid.ColumnHeadersVisible = False
-        Me.AwardsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.AwardsGrid.MultiSelect = False
         LayControl(Me.cmbTransactionsLg, "cmbTransactionsLg", Me.fraTransactions, 20, 5, 250, 21)
         Me.cmbTransactionsLg.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         LayControl(Me.TransactionsGrid, "TransactionsGrid", Me.fraTransactions, 20, 35, 815, 395)
-        Me.TransactionsGrid.AllowUserToAddRows = False
-        Me.TransactionsGrid.AllowUserToDeleteRows = False
-        Me.TransactionsGrid.ReadOnly = True
-        Me.TransactionsGrid.RowHeadersVisible = False
-        Me.TransactionsGrid.ColumnHeadersVisible = False
-        Me.TransactionsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.TransactionsGrid.MultiSelect = False
         LayControl(Me.cmbRankingsLg, "cmbRankingsLg", Me.fraRankings, 20, 5, 250, 21)
         Me.cmbRankingsLg.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         LayControl(Me.RankingsGrid, "RankingsGrid", Me.fraRankings, 20, 35, 815, 395)
-        Me.RankingsGrid.AllowUserToAddRows = False
-        Me.RankingsGrid.AllowUserToDeleteRows = False
-        Me.RankingsGrid.ReadOnly = True
-        Me.RankingsGrid.RowHeadersVisible = False
-        Me.RankingsGrid.ColumnHeadersVisible = False
-        Me.RankingsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.RankingsGrid.MultiSelect = False
+        ' The office's lists share one grid look: read-only, whole rows selected.
+        For Each oGrid As System.Windows.Forms.DataGridView In New System.Windows.Forms.DataGridView() {Me.EmailGrid, Me.InjuryGrid, Me.AwardsGrid, Me.TransactionsGrid, Me.RankingsGrid}
+            oGrid.AllowUserToAddRows = False
+            oGrid.AllowUserToDeleteRows = False
+            oGrid.ReadOnly = True
+            oGrid.RowHeadersVisible = False
+            oGrid.ColumnHeadersVisible = False
+            oGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+            oGrid.MultiSelect = False
+        Next
         LayControl(Me.butCloseNewsFra, "butCloseNewsFra", Me.fraNews, 820, 5, 30, 30, "X")
         LayControl(Me.imgNewsTabOff, "imgNewsTabOff", Me.fraNews, 10, 10, 110, 24)
         Me.imgNewsTabOff.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle

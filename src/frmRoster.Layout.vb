@@ -467,68 +467,23 @@ Partial Public Class frmRoster
         Me.fraStrategies.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraStrategies.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
         LayControl(Me.RatingsGrid, "RatingsGrid", Me, 5, 102, 690, 330)
-        Me.RatingsGrid.ForeColor = System.Drawing.Color.Black
-        Me.RatingsGrid.AllowUserToAddRows = False
-        Me.RatingsGrid.AllowUserToDeleteRows = False
-        Me.RatingsGrid.AllowUserToResizeRows = False
-        Me.RatingsGrid.MultiSelect = False
-        Me.RatingsGrid.ReadOnly = True
-        Me.RatingsGrid.RowHeadersVisible = False
-        Me.RatingsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.StatsGrid1, "StatsGrid1", Me, 5, 102, 690, 330)
-        Me.StatsGrid1.ForeColor = System.Drawing.Color.Black
-        Me.StatsGrid1.AllowUserToAddRows = False
-        Me.StatsGrid1.AllowUserToDeleteRows = False
-        Me.StatsGrid1.AllowUserToResizeRows = False
-        Me.StatsGrid1.MultiSelect = False
-        Me.StatsGrid1.ReadOnly = True
-        Me.StatsGrid1.RowHeadersVisible = False
-        Me.StatsGrid1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.StatsGrid2, "StatsGrid2", Me, 5, 102, 690, 330)
-        Me.StatsGrid2.ForeColor = System.Drawing.Color.Black
-        Me.StatsGrid2.AllowUserToAddRows = False
-        Me.StatsGrid2.AllowUserToDeleteRows = False
-        Me.StatsGrid2.AllowUserToResizeRows = False
-        Me.StatsGrid2.MultiSelect = False
-        Me.StatsGrid2.ReadOnly = True
-        Me.StatsGrid2.RowHeadersVisible = False
-        Me.StatsGrid2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.StatsGrid3, "StatsGrid3", Me, 5, 102, 690, 330)
-        Me.StatsGrid3.ForeColor = System.Drawing.Color.Black
-        Me.StatsGrid3.AllowUserToAddRows = False
-        Me.StatsGrid3.AllowUserToDeleteRows = False
-        Me.StatsGrid3.AllowUserToResizeRows = False
-        Me.StatsGrid3.MultiSelect = False
-        Me.StatsGrid3.ReadOnly = True
-        Me.StatsGrid3.RowHeadersVisible = False
-        Me.StatsGrid3.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.ContractsGrid, "ContractsGrid", Me, 5, 102, 690, 330)
-        Me.ContractsGrid.ForeColor = System.Drawing.Color.Black
-        Me.ContractsGrid.AllowUserToAddRows = False
-        Me.ContractsGrid.AllowUserToDeleteRows = False
-        Me.ContractsGrid.AllowUserToResizeRows = False
-        Me.ContractsGrid.MultiSelect = False
-        Me.ContractsGrid.ReadOnly = True
-        Me.ContractsGrid.RowHeadersVisible = False
-        Me.ContractsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.TeamStatsGrid, "TeamStatsGrid", Me, 5, 102, 690, 330)
-        Me.TeamStatsGrid.ForeColor = System.Drawing.Color.Black
-        Me.TeamStatsGrid.AllowUserToAddRows = False
-        Me.TeamStatsGrid.AllowUserToDeleteRows = False
-        Me.TeamStatsGrid.AllowUserToResizeRows = False
-        Me.TeamStatsGrid.MultiSelect = False
-        Me.TeamStatsGrid.ReadOnly = True
-        Me.TeamStatsGrid.RowHeadersVisible = False
-        Me.TeamStatsGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         LayControl(Me.GeneralGrid, "GeneralGrid", Me, 5, 102, 690, 330)
-        Me.GeneralGrid.ForeColor = System.Drawing.Color.Black
-        Me.GeneralGrid.AllowUserToAddRows = False
-        Me.GeneralGrid.AllowUserToDeleteRows = False
-        Me.GeneralGrid.AllowUserToResizeRows = False
-        Me.GeneralGrid.MultiSelect = False
-        Me.GeneralGrid.ReadOnly = True
-        Me.GeneralGrid.RowHeadersVisible = False
-        Me.GeneralGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        ' The roster's views share one grid look: read-only, whole rows selected.
+        For Each oGrid As System.Windows.Forms.DataGridView In New System.Windows.Forms.DataGridView() {Me.RatingsGrid, Me.StatsGrid1, Me.StatsGrid2, Me.StatsGrid3, Me.ContractsGrid, Me.TeamStatsGrid, Me.GeneralGrid}
+            oGrid.ForeColor = System.Drawing.Color.Black
+            oGrid.AllowUserToAddRows = False
+            oGrid.AllowUserToDeleteRows = False
+            oGrid.AllowUserToResizeRows = False
+            oGrid.MultiSelect = False
+            oGrid.ReadOnly = True
+            oGrid.RowHeadersVisible = False
+            oGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Next
         LayControl(Me.fraTeamInfo, "fraTeamInfo", Me, 700, 102, 309, 360)
         Me.fraTeamInfo.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.fraTeamInfo.BackColor = System.Drawing.Color.FromArgb(40, 40, 40)
