@@ -129,7 +129,7 @@ Public Class SeasonTests
         UiDriver.Run(Sub(oUI)
                          Dim F = TORMETIX.My.MyProject.Forms
                          oUI.CreateLeague("30", False, True, "Pat Season", 5)
-                         oUI.EnterLeague("Pat Season")
+                         oUI.LoadUser("Pat Season")
                          oUI.OpenStaff()
                          Dim oTeam = TORMETIX.modGlobal.TeamList.Item(5)
 
@@ -259,7 +259,7 @@ Public Class SeasonTests
                          Dim F = TORMETIX.My.MyProject.Forms
                          ' A post-draft league: both leagues' rosters are made (the development league's too).
                          oUI.CreateLeague("30", False, True)
-                         oUI.EnterLeague()
+                         oUI.LoadUser()
                          Dim League = TORMETIX.modGlobal.League
                          UiDriver.PlaySeasonStats()
                          League.GameDate = 362
@@ -330,7 +330,7 @@ Public Class SeasonTests
         UiDriver.Run(Sub(oUI)
                          Dim F = TORMETIX.My.MyProject.Forms
                          oUI.CreateLeague()
-                         oUI.EnterLeague()
+                         oUI.LoadUser()
                          Dim League = TORMETIX.modGlobal.League
                          UiDriver.PlaySeasonStats()
                          League.GameDate = 363

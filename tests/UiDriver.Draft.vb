@@ -63,20 +63,7 @@ Partial Public Class UiDriver
 
     ' The rows of a table in the league's working file saves/working.pbb, read through the program's DAO.
     Public Function DraftWorkingRows(ByVal sSql As String) As List(Of Dictionary(Of String, Object))
-        Dim oRows As New List(Of Dictionary(Of String, Object))
-        Dim oDb = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", False, True)
-        Dim oRs = oDb.OpenRecordset(sSql)
-        Do Until oRs.EOF
-            Dim oRow As New Dictionary(Of String, Object)
-            For Each sName As String In New String() {"SeasonID", "PlayerID", "TeamID", "Round", "Pick"}
-                oRow(sName) = oRs.Fields(sName).Value
-            Next
-            oRows.Add(oRow)
-            oRs.MoveNext()
-        Loop
-        oRs.Close()
-        oDb.Close()
-        Return oRows
+        Return ReadRows(SavesFile("working.pbb"), sSql, "SeasonID", "PlayerID", "TeamID", "Round", "Pick")
     End Function
 
     ' What the message loop threw (Application.ThreadException) while these steps ran; with no handler the

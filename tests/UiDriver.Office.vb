@@ -8,26 +8,13 @@ Partial Public Class UiDriver
 
     ' A new league of the default settings, made through the three creation steps; ends at
     ' frmLoadLeague. The third step's Next waits for a person: the human GM sFirst sLast is added
-    ' through its own controls (Save Player, the first team of the pro-league list, Accept); his
-    ' team is returned. A league already loaded is left as its user leaves it: the top bar's New,
+    ' through its own controls (Save Player, team iTeam or the first of the pro-league list, Accept);
+    ' his team is returned. A league already loaded is left as its user leaves it: the top bar's New,
     ' then Continue.
-    Public Function NewLeague(ByVal sFirst As String, ByVal sLast As String) As Short
+    Public Function NewLeague(ByVal sFirst As String, ByVal sLast As String, Optional ByVal iTeam As Short = 0) As Short
         Dim F = TORMETIX.My.MyProject.Forms
-        Dim iTeam As Short
         StartDemo()
-        ' A league left at the user list by another test: that screen is closed.
-        If F.frmLoadLeague.Visible Then F.frmLoadLeague.Close()
-        If F.frmTopBar.cmbUser.Visible Then
-            Press(F.frmTopBar.butCreate)
-            WaitFor(Function() F.frmCreateNew.Visible)
-            Press(F.frmCreateNew.butContinue)
-        Else
-            Press(F.frmMainMenu.butCreateNew)
-        End If
-        WaitFor(Function() F.frmCreate.Visible)
-        ' Nothing of an earlier league stays in the saves folder.
-        If IO.Directory.Exists(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves")) Then IO.Directory.Delete(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"), True)
-        IO.Directory.CreateDirectory(IO.Path.Combine(My.Application.Info.DirectoryPath, "saves"))
+        OpenCreation()
         Press(F.frmCreate.butNext)
         WaitFor(Function() F.frmCreate2.Visible)
         Press(F.frmCreate2.butNext)
@@ -39,6 +26,7 @@ Partial Public Class UiDriver
             ' The team list is sorted by name with "-NONE-" (value 0) among the teams.
             .cmbTeams.SelectedIndex = 0
             If .cmbTeams.SelectedValue = 0 Then .cmbTeams.SelectedIndex = 1
+            If iTeam > 0 Then .cmbTeams.SelectedValue = iTeam
             iTeam = .cmbTeams.SelectedValue
             .chkGM.Checked = True
             .chkCoach.Checked = False
@@ -59,10 +47,7 @@ Partial Public Class UiDriver
     ' and waits for the office the top bar opens for him.
     Public Sub ContinueAs(ByVal sUser As String)
         Dim F = TORMETIX.My.MyProject.Forms
-        With F.frmLoadLeague.cmbUsers
-            .SelectedIndex = .FindStringExact(sUser)
-        End With
-        Press(F.frmLoadLeague.butContinue)
+        LoadUser(sUser)
         If sUser = "Commissioner's Office" Then
             WaitFor(Function() F.frmCommishOffice.Visible)
         Else

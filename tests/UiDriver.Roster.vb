@@ -5,36 +5,12 @@ Option Explicit On
 ' the roster opened from the top bar, and the grid and drag-and-drop gestures those screens take.
 Partial Public Class UiDriver
 
-    ' A league of the default settings with one human general manager of the given team, made through the
-    ' creation steps and the manager editor of the third step; ends logged in as him, in his office.
-    Public Sub CreateLeagueWithManager(Optional ByVal iTeam As Short = 1)
-        Dim F = TORMETIX.My.MyProject.Forms
-        StartDemo()
-        OpenCreation()
-        Press(F.frmCreate.butNext)
-        WaitFor(Function() F.frmCreate2.Visible)
-        Press(F.frmCreate2.butNext)
-        WaitFor(Function() F.frmCreate3.Visible)
-        With F.frmCreate3
-            Press(.butSave)
-            .txtFirstName.Text = "Test"
-            .txtLastName.Text = "Manager"
-            For i As Integer = 0 To .cmbTeams.Items.Count - 1
-                If .cmbTeams.Items(i).Value = iTeam Then .cmbTeams.SelectedIndex = i
-            Next
-            .chkGM.CheckState = CheckState.Checked
-            .chkCoach.CheckState = CheckState.Unchecked
-            Press(.butAccept)
-            Press(.butNext)
-        End With
-        WaitFor(Function() F.frmLoadLeague.Visible, 600)
-        With F.frmLoadLeague
-            For i As Integer = 0 To .cmbUsers.Items.Count - 1
-                If .cmbUsers.Items(i).Description = "Test Manager" Then .cmbUsers.SelectedIndex = i
-            Next
-            Press(.butContinue)
-        End With
-        WaitFor(Function() F.frmOffice.Visible)
+    ' A league of the default settings with one human general manager (Test Manager) of the given team,
+    ' made through the creation steps and the manager editor of the third step; ends logged in as him,
+    ' in his office.
+    Public Sub CreateLeagueWithManager(ByVal iTeam As Short)
+        NewLeague("Test", "Manager", iTeam)
+        ContinueAs("Test Manager")
     End Sub
 
     ' The first creation step, from the main menu; a league already loaded is left as its user leaves

@@ -35,23 +35,11 @@ Partial Public Class UiDriver
         WaitFor(Function() F.frmLoadLeague.Visible, 600)
     End Sub
 
-    ' Continues from frmLoadLeague as sUser (a manager's "First Last" or "Commissioner's Office").
-    Public Sub EnterLeague(Optional ByVal sUser As String = "Commissioner's Office")
-        Dim F = TORMETIX.My.MyProject.Forms
-        With F.frmLoadLeague.cmbUsers
-            For i As Integer = 0 To .Items.Count - 1
-                If .GetItemText(.Items(i)) = sUser Then .SelectedIndex = i
-            Next
-        End With
-        Press(F.frmLoadLeague.butContinue)
-        WaitFor(Function() Not F.frmLoadLeague.Visible)
-    End Sub
-
     ' Back to the main menu from a league another step left open: frmLoadLeague is continued, and
     ' the top bar's main-menu button closes the league.
     Public Sub LeaveLeague()
         Dim F = TORMETIX.My.MyProject.Forms
-        If F.frmLoadLeague.Visible Then EnterLeague()
+        If F.frmLoadLeague.Visible Then LoadUser()
         If Not F.frmTopBar.butStaff.Visible Then Exit Sub
         Press(F.frmTopBar.butMain)
         WaitFor(Function() F.frmExitLeague.Visible)
@@ -63,7 +51,7 @@ Partial Public Class UiDriver
     ' ends in his office.
     Public Sub ManagerLeague(Optional ByVal sManager As String = "Pat Season")
         CreateLeague("30", False, True, sManager, 1)
-        EnterLeague(sManager)
+        LoadUser(sManager)
     End Sub
 
     ' The top bar's Staff button: the staff screen of the loaded team.
@@ -80,7 +68,7 @@ Partial Public Class UiDriver
     Public Sub FreeAgencyLeague(Optional ByVal sManager As String = "Pat Season")
         Dim F = TORMETIX.My.MyProject.Forms
         CreateLeague("30", False, False, sManager, 1)
-        EnterLeague(sManager)
+        LoadUser(sManager)
         TORMETIX.modGlobal.League.GameDate = 26
         GetType(TORMETIX.frmCollegeDraft).GetMethod("xb", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.frmCollegeDraft, Nothing)
         TORMETIX.modGlobal.AdvanceDate(1)
