@@ -1302,6 +1302,8 @@ Partial Class frmExpansionDraft
         CType(Me.imgTeamLogo2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.imgOnTheClock, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DraftGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        ' Mono: an MdiParent first set in Load makes a second window that is painted after Close.
+        Me.MdiParent = frmBackground
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -74,7 +74,6 @@ Public Class frmExpansionDraft
 
     'PURPOSE: Set up form load event
     Private Sub frmExpansionDraft_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.MdiParent = My.Forms.frmBackground
         ' The background comes from the graphics folder under the application directory, and
         ' loading fails if the file is missing.
         Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/expansiondraft.res")
@@ -1054,7 +1053,7 @@ Public Class frmExpansionDraft
                             End If
                             bJerseyOK = JerseyCheck(DraftingOrder(CurrentPick), CShort(iJersey))
                         Loop
-                        myBoard(i).JerseyNum = CShort(iJersey)
+                        PlayerList.Item(myBoard(i).PID).JerseyNum = CShort(iJersey)
 
                         i = NumOnBoard
                     End If

@@ -154,4 +154,59 @@ Public Class CommishOfficeTests
                      End Sub)
     End Sub
 
+    ' Expansion on day 1: Finalize Team(s) makes the new teams and opens their draft; the manager
+    ' protects his players, the computer protects for the others and picks for the new teams, which
+    ' end with players and stand in the standings.
+    <Fact>
+    Public Sub ExpansionDraftGivesTheNewTeamsPlayersAndAPlaceInTheStandings()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Commissioner)
+                         Dim Teams = TORMETIX.modGlobal.TeamList
+                         Dim iOldTeams As Short = TORMETIX.modGlobal.League.NumTeams
+                         Dim iKept As Short = Teams.Item(iTeam).GetCurrentPlayers(1)
+                         oUI.Press(F.frmCommishOffice.butExpansion)
+                         oUI.Press(F.frmCommishOffice.butAddTeams)
+                         Dim X = F.frmExpansionDraft
+                         oUI.WaitFor(Function() X.Visible)
+                         Assert.Equal(CInt(iTeam), CInt(X.cmbProtectTeam.SelectedValue))
+                         X.chkPlayer1.Checked = True
+                         oUI.Press(X.butFinalize)
+                         Assert.False(X.fraProtect.Visible)
+                         oUI.Press(X.butDraftControl)
+                         oUI.WaitFor(Function() X.labRoundsToGo.Text = "Draft Complete", 120)
+                         oUI.Press(X.butDraftControl)
+                         Assert.True(X.IsDisposed)
+
+                         Assert.Equal(CInt(iTeam), CInt(TORMETIX.modGlobal.PlayerList.Item(iKept).TeamID))
+                         Dim sNew As New List(Of String)
+                         For t As Short = iOldTeams + 1 To TORMETIX.modGlobal.League.NumTeams
+                             Assert.True(Teams.Item(t).NumPlayers > 0)
+                             Dim iNumbers As New HashSet(Of Short)
+                             For p As Short = 1 To Teams.Item(t).NumPlayers
+                                 Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(Teams.Item(t).GetCurrentPlayers(p))
+                                 Assert.Equal(CInt(t), CInt(oPlayer.TeamID))
+                                 Assert.True(iNumbers.Add(oPlayer.JerseyNum))
+                             Next
+                             sNew.Add(Teams.Item(t).GetCityName() & " " & Teams.Item(t).GetTeamName())
+                         Next
+                         Assert.NotEmpty(sNew)
+                         oUI.Press(F.frmTopBar.butStandings)
+                         Dim S = F.frmStandings
+                         oUI.WaitFor(Function() S.Visible)
+                         Dim sShown As New List(Of String)
+                         For Each oGrid As DataGridView In New DataGridView() {S.Conf1Grid, S.Conf2Grid}
+                             For r As Integer = 0 To oGrid.RowCount - 1
+                                 sShown.Add(CStr(oGrid.Item(0, r).Value))
+                             Next
+                         Next
+                         For Each sName As String In sNew
+                             Assert.Contains(sName, sShown)
+                         Next
+                         oUI.Press(F.frmTopBar.butOffice)
+                         oUI.WaitFor(Function() S.IsDisposed)
+                     End Sub)
+    End Sub
+
 End Class
