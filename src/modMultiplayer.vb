@@ -558,7 +558,9 @@ Module modMultiplayer
 
         Dim NetworkCredential As ICredentials
 
-        strCheck = My.Application.Info.DirectoryPath & "\Multiplayer\" & League.GetSaveName(0) & sFile
+        ' The league's folder, where ReadMPBinary reads the team files, is made if no team file was made here yet.
+        Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\Multiplayer\" & League.GetSaveName(0))
+        strCheck = My.Application.Info.DirectoryPath & "\Multiplayer\" & League.GetSaveName(0) & "\" & sFile
         Dim NewFile As String = sFile
         sLocation = League.GetFTPSite()
         sUserName = League.GetFTPUser()

@@ -122,6 +122,82 @@ Public Class CommishOfficeTests
                      End Sub)
     End Sub
 
+    ' A multiplayer league (behind the demo check) whose FTP site is a local server: two managers, each
+    ' in his copy of the saved league, upload their team files (a depth chart, a philosophy); the
+    ' commissioner, in his copy with no team file folder, downloads and imports them.
+    <Fact>
+    Public Sub TeamFilesOfTwoManagersAreDownloadedAndImported()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         Dim sServer As String = IO.Path.Combine(IO.Path.GetTempPath(), "ftp-" & Guid.NewGuid().ToString("N"))
+                         IO.Directory.CreateDirectory(sServer)
+                         Dim oServer As Process = Nothing
+                         Dim sSite As String = oUI.StartFtpServer(sServer, oServer)
+                         oUI.StartDemo()
+                         TORMETIX.modGlobal.IsDemo = False
+                         Try
+                             Dim iTeamA As Short = oUI.NewLeague("Pat", "Office", 0, "pw")
+                             oUI.ContinueAs(Commissioner, "pw")
+                             Dim C = F.frmCommishOffice
+                             oUI.Press(C.butNewGM)
+                             C.txtFirstName.Text = "Nora"
+                             C.txtLastName.Text = "Newgm"
+                             C.cmbTeams.SelectedIndex = 1
+                             If C.cmbTeams.SelectedValue = iTeamA Then C.cmbTeams.SelectedIndex = 2
+                             oUI.Press(C.butSaveGM)
+                             Dim iNora As Short = TORMETIX.modGlobal.NonPlayerList.Count
+                             C.txtFTPSite.Text = sSite
+                             C.txtFTPUser.Text = "mp"
+                             C.txtFTPPassword.Text = "mp"
+                             oUI.Press(C.butUpdateFTP)
+                             Dim sLeague As String = UiDriver.SavesPath(TORMETIX.modGlobal.League.GetSaveName(0) & ".pbb")
+                             oUI.PressAndChooseFile(F.frmTopBar.butSave, sLeague)
+
+                             ' Pat, in his copy, puts his bench player first on the depth chart.
+                             oUI.PressAndChooseFile(F.frmTopBar.butLoad, sLeague)
+                             oUI.ContinueAs("Pat Office", "pw")
+                             Dim iStarter As Short = TORMETIX.modGlobal.TeamList.Item(iTeamA).GetDepthChart(1)
+                             Dim iBench As Short = TORMETIX.modGlobal.TeamList.Item(iTeamA).GetDepthChart(8)
+                             oUI.OpenRoster()
+                             oUI.Press(F.frmRoster.butDepthChart)
+                             Dim iRow As Integer = oUI.RowOf(F.frmRoster.GeneralGrid, 8, iBench)
+                             oUI.SelectRow(F.frmRoster.GeneralGrid, iRow)
+                             oUI.Drop(F.frmRoster.fraDepthChart.Controls("labPlayer1"), iRow)
+                             oUI.OpenOffice()
+                             oUI.Press(F.frmOffice.butUpload)
+
+                             ' Nora, in hers, changes her rotation.
+                             oUI.PressAndChooseFile(F.frmTopBar.butLoad, sLeague)
+                             oUI.ContinueAs("Nora Newgm", "password")
+                             Dim iRotation As Short = If(TORMETIX.modGlobal.NonPlayerList.Item(iNora).Rotation = 9, 3, 9)
+                             oUI.Press(F.frmOffice.butChangePhilosophy)
+                             F.frmOffice.txtRotation.Text = CStr(iRotation)
+                             oUI.Press(F.frmOffice.butSaveChanges)
+                             oUI.Press(F.frmOffice.butUpload)
+                             Assert.Equal(2, IO.Directory.GetFiles(sServer).Length)
+
+                             ' The commissioner's copy.
+                             oUI.PressAndChooseFile(F.frmTopBar.butLoad, sLeague)
+                             oUI.ContinueAs(Commissioner, "pw")
+                             Dim sFolder As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "Multiplayer")
+                             If IO.Directory.Exists(sFolder) Then IO.Directory.Delete(sFolder, True)
+                             Assert.Equal(iStarter, TORMETIX.modGlobal.TeamList.Item(iTeamA).GetDepthChart(1))
+                             oUI.Press(F.frmCommishOffice.butDownload)
+                             Assert.Contains(oUI.Messages, Function(m) m.Contains("Downloads Complete!"))
+                             Assert.Empty(IO.Directory.GetFiles(sServer))
+                             oUI.Press(F.frmCommishOffice.butTeams)
+                             Assert.Contains(oUI.Messages, Function(m) m.Contains("Team files have been imported"))
+                             Assert.Equal(iBench, TORMETIX.modGlobal.TeamList.Item(iTeamA).GetDepthChart(1))
+                             Assert.Equal(iStarter, TORMETIX.modGlobal.TeamList.Item(iTeamA).GetDepthChart(8))
+                             Assert.Equal(iRotation, TORMETIX.modGlobal.NonPlayerList.Item(iNora).Rotation)
+                         Finally
+                             TORMETIX.modGlobal.IsDemo = True
+                             oServer.Kill()
+                             IO.Directory.Delete(sServer, True)
+                         End Try
+                     End Sub)
+    End Sub
+
     <Fact>
     Public Sub LeagueSettingsSetTheCapAndKeepOneRatingScale()
         UiDriver.Run(Sub(oUI)

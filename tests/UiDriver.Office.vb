@@ -10,11 +10,16 @@ Partial Public Class UiDriver
     ' frmLoadLeague. The third step's Next waits for a person: the human GM sFirst sLast is added
     ' through its own controls (Save Player, team iTeam or the first of the pro-league list, Accept);
     ' his team is returned. A league already loaded is left as its user leaves it: the top bar's New,
-    ' then Continue.
-    Public Function NewLeague(ByVal sFirst As String, ByVal sLast As String, Optional ByVal iTeam As Short = 0) As Short
+    ' then Continue. With a password the league is multiplayer (behind the demo check): the password
+    ' is the commissioner's and the manager's.
+    Public Function NewLeague(ByVal sFirst As String, ByVal sLast As String, Optional ByVal iTeam As Short = 0, Optional ByVal sPassword As String = "") As Short
         Dim F = TORMETIX.My.MyProject.Forms
         StartDemo()
         OpenCreation()
+        If sPassword <> "" Then
+            F.frmCreate.chkMP.Checked = True
+            F.frmCreate.txtPassword.Text = sPassword
+        End If
         Press(F.frmCreate.butNext)
         WaitFor(Function() F.frmCreate2.Visible)
         Press(F.frmCreate2.butNext)
@@ -22,6 +27,7 @@ Partial Public Class UiDriver
         With F.frmCreate3
             .txtFirstName.Text = sFirst
             .txtLastName.Text = sLast
+            If sPassword <> "" Then .txtPassword.Text = sPassword
             Press(.butSave)
             ' The team list is sorted by name with "-NONE-" (value 0) among the teams.
             .cmbTeams.SelectedIndex = 0
@@ -43,10 +49,12 @@ Partial Public Class UiDriver
         Return NewLeague("Pat", "Office")
     End Function
 
-    ' Continues from frmLoadLeague as sUser ("Commissioner's Office" or a manager's "First Last")
-    ' and waits for the office the top bar opens for him.
-    Public Sub ContinueAs(ByVal sUser As String)
+    ' Continues from frmLoadLeague as sUser ("Commissioner's Office" or a manager's "First Last"),
+    ' with his password in a multiplayer league, and waits for the office the top bar opens for him.
+    Public Sub ContinueAs(ByVal sUser As String, Optional ByVal sPassword As String = "")
         Dim F = TORMETIX.My.MyProject.Forms
+        WaitFor(Function() F.frmLoadLeague.Visible)
+        F.frmLoadLeague.txtPassword.Text = sPassword
         LoadUser(sUser)
         If sUser = "Commissioner's Office" Then
             WaitFor(Function() F.frmCommishOffice.Visible)
@@ -93,6 +101,26 @@ Partial Public Class UiDriver
             oList.Add(CStr(oGrid.Item(1, r).Value))
         Next
         Return oList
+    End Function
+
+    ' A local FTP server (Debian's pyftpdlib) on a free port of 127.0.0.1, sharing sFolder with the
+    ' user "mp", password "mp"; gives its address. The caller ends it.
+    Public Function StartFtpServer(ByVal sFolder As String, ByRef oServer As Process) As String
+        Dim oFree As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        oFree.Start()
+        Dim iPort As Integer = CType(oFree.LocalEndpoint, Net.IPEndPoint).Port
+        oFree.Stop()
+        oServer = Process.Start(New ProcessStartInfo("/bin/sh", "-c ""exec /usr/bin/python3 -m pyftpdlib -i 127.0.0.1 -p " & iPort & " -w -u mp -P mp -d '" & sFolder & "' >/dev/null 2>&1""") With {.UseShellExecute = False})
+        WaitFor(Function()
+                    Try
+                        Using oClient As New Net.Sockets.TcpClient("127.0.0.1", iPort)
+                            Return True
+                        End Using
+                    Catch ex As Net.Sockets.SocketException
+                        Return False
+                    End Try
+                End Function, 20)
+        Return "ftp://127.0.0.1:" & iPort & "/"
     End Function
 
     ' A working file of the saves folder ("commish.coa", "Pat_Office.coa", "working.pbb").
