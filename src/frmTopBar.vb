@@ -414,6 +414,10 @@ Public Class frmTopBar
             League.LeagueLoaded = 1
         End If
 
+        ' Both offices close first, as when the main menu loads a league, so the office shown is
+        ' loaded anew for this user and sits on top.
+        UnloadActiveForms("frmMainMenu")
+
         ' The choice of screen depends on UserLoaded, not on the combo value.
         If UserLoaded = 0 Then
             Me.labPlace.Text = ""
