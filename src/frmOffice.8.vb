@@ -303,6 +303,8 @@ Partial Public Class frmOffice
 
         End If
 
+        LoadNextGame()
+
     End Sub
 
 #End Region
