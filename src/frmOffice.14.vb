@@ -472,6 +472,20 @@ Partial Public Class frmOffice
 		fraNews.Visible = False
 		fraDates.Visible = True
 
+		' The season's key dates: the days the calendar acts on (AdvanceDate, ShowDate), each
+		' dated for the league's season.
+		Dim KeyDays() As Short = {1, 2, 6, 7, 9, 11, 12, 13, 14, 27, 103, 106, 107, 108, 133, 134, 242, 353, 363, 364, 365}
+		Dim KeyNames() As String = {"Owner Meetings", "Coach Hiring Stage", "Coach Hiring Stage (other leagues)", "Rookie Workouts", _
+			League.GetSaveName(1) & " Draft", "Contract Decisions", "Scheduling For The Season", "Summer League Preparation", _
+			"Summer League Play", "Free Agency Begins", "Rookie Option Deadline", "Training Camp Opens", _
+			"Assigning Players To D-League", League.GetSaveName(2) & " Draft", CStr(League.SeasonID + 1) & " Rookie Class", _
+			"Regular Season Begins", "All-Star Break", League.GetSaveName(1) & " Lottery", CStr(League.SeasonID) & " Awards", _
+			"End Of Season Meeting", "General Manager Jobs"}
+		labDates.Text = ""
+		For ii As Short = 0 To UBound(KeyDays)
+			labDates.Text = labDates.Text & ConvertFullDate(KeyDays(ii)) & " - " & KeyNames(ii) & vbNewLine
+		Next
+
 	End Sub
 #End Region
 End Class

@@ -59,6 +59,7 @@ Partial Public Class frmOffice
     Friend WithEvents labNews3 As System.Windows.Forms.Label
     Friend WithEvents fraDates As System.Windows.Forms.Panel
     Friend WithEvents butCloseDates As System.Windows.Forms.Button
+    Friend WithEvents labDates As System.Windows.Forms.Label
     Friend WithEvents imgNavBar As System.Windows.Forms.PictureBox
     Friend WithEvents imgBox As System.Windows.Forms.PictureBox
     Friend WithEvents RankingsGrid As System.Windows.Forms.DataGridView

@@ -193,6 +193,7 @@ Partial Class frmOffice
         Me.labMagName5 = New System.Windows.Forms.Label()
         Me.labMagDesc5 = New System.Windows.Forms.Label()
         Me.butCloseDates = New System.Windows.Forms.Button()
+        Me.labDates = New System.Windows.Forms.Label()
         Me.fraBasic = New System.Windows.Forms.Panel()
         Me.imgCoachPhoto = New System.Windows.Forms.PictureBox()
         Me.labName = New System.Windows.Forms.Label()
@@ -290,7 +291,7 @@ Partial Class frmOffice
         Me.fraCalendar.Visible = False
         LayControl(Me.fraMagazine, "fraMagazine", Me, 0, 0, 1014, 540)
         Me.fraMagazine.Visible = False
-        LayControl(Me.fraDates, "fraDates", Me, 307, 120, 400, 300)
+        LayControl(Me.fraDates, "fraDates", Me, 307, 120, 400, 380)
         Me.fraDates.Visible = False
         LayControl(Me.butCloseEmail, "butCloseEmail", Me.fraEmail, 902, 13, 30, 30, "X")
         LayControl(Me.EmailGrid, "EmailGrid", Me.fraEmail, 46, 131, 855, 80)
@@ -520,6 +521,7 @@ Partial Class frmOffice
         LayControl(Me.labMagName5, "labMagName5", Me.fraMagazine, 800, 300, 180, 20, "Euro Guide")
         LayControl(Me.labMagDesc5, "labMagDesc5", Me.fraMagazine, 800, 325, 180, 60)
         LayControl(Me.butCloseDates, "butCloseDates", Me.fraDates, 360, 5, 30, 30, "X")
+        LayControl(Me.labDates, "labDates", Me.fraDates, 10, 40, 380, 330)
         LayControl(Me.fraBasic, "fraBasic", Me, 10, 10, 320, 470)
         LayControl(Me.imgCoachPhoto, "imgCoachPhoto", Me.fraBasic, 10, 10, 100, 120)
         LayControl(Me.labName, "labName", Me.fraBasic, 120, 10, 190, 32)
