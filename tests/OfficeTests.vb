@@ -259,4 +259,89 @@ Public Class OfficeTests
                      End Sub)
     End Sub
 
+    ' The office in front is the chosen user's: the top bar's user list to the commissioner and
+    ' back, and the top bar's Load of the league entered as its other manager.
+    <Fact>
+    Public Sub OfficeInFrontIsTheChosenUsers()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Manager)
+                         oUI.SwitchUser("Commissioner's Office")
+                         Assert.Same(F.frmCommishOffice, oUI.FrontOffice())
+                         ' The commissioner gives the league a second manager.
+                         Dim C = F.frmCommishOffice
+                         oUI.Press(C.butNewGM)
+                         C.txtFirstName.Text = "Nora"
+                         C.txtLastName.Text = "Newgm"
+                         C.txtAge.Text = "52"
+                         C.cmbTeams.SelectedValue = CShort(If(iTeam = 2, 3, 2))
+                         Dim oNora = TORMETIX.modGlobal.TeamList.Item(CShort(C.cmbTeams.SelectedValue))
+                         oUI.Press(C.butSaveGM)
+                         oUI.SwitchUser(Manager)
+                         Assert.Same(F.frmOffice, oUI.FrontOffice())
+                         Assert.Equal("Pat" & vbCrLf & "Office", F.frmOffice.labName.Text)
+
+                         Dim sSave As String = UiDriver.SavesPath(TORMETIX.modGlobal.League.GetSaveName(0) & ".pbb")
+                         oUI.PressAndChooseFile(F.frmTopBar.butSave, sSave)
+                         oUI.PressAndChooseFile(F.frmTopBar.butLoad, sSave)
+                         oUI.LoadUser("Nora Newgm")
+                         Assert.Same(F.frmOffice, oUI.FrontOffice())
+                         Assert.Equal("Nora" & vbCrLf & "Newgm", F.frmOffice.labName.Text)
+                         Assert.Equal("52", F.frmOffice.labAge.Text)
+                         Assert.Equal(oNora.GetCityName & " " & oNora.GetTeamName, F.frmOffice.labTeamName.Text)
+                     End Sub)
+    End Sub
+
+    ' Once the schedule is made (day 13), the office shows the team's next game, and Opponent
+    ' opens that team's roster.
+    <Fact>
+    Public Sub OfficeShowsTheNextGameAndOpponentOpensItsRoster()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         PostDay12()
+                         oUI.ContinueAs(Manager)
+                         oUI.OpenEmail(Scheduling)
+                         oUI.Press(F.frmOffice.butAction1)
+                         oUI.OpenOffice()
+                         ' The team's first game from today in the schedule.
+                         Dim iDay As Integer = TORMETIX.modGlobal.League.GameDate - 1
+                         Dim iOpponent As Short = 0
+                         Do While iOpponent = 0
+                             iDay += 1
+                             With TORMETIX.modGlobal.ScheduleList(iDay)
+                                 For g As Short = 1 To .Count
+                                     If .Item(g).Home = iTeam Then iOpponent = .Item(g).Visitor
+                                     If .Item(g).Visitor = iTeam Then iOpponent = .Item(g).Home
+                                 Next
+                             End With
+                         Loop
+                         Assert.StartsWith("Next Game : " & TORMETIX.modGlobal.ConvertShortDate(iDay), F.frmOffice.labNextGame.Text)
+                         Assert.EndsWith(TORMETIX.modGlobal.TeamList.Item(iOpponent).GetCityName, F.frmOffice.labNextGame.Text)
+
+                         oUI.Press(F.frmOffice.butOpponent)
+                         oUI.WaitFor(Function() F.frmRoster.Visible, 10)
+                         Assert.Equal(iOpponent, CShort(F.frmRoster.cmbTeams.SelectedValue))
+                         oUI.OpenOffice()
+                     End Sub)
+    End Sub
+
+    ' Dates shows the season's key dates, dated for the league's season.
+    <Fact>
+    Public Sub DatesShowTheSeasonsKeyDates()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Manager)
+                         oUI.Press(F.frmOffice.butDates)
+                         Assert.True(F.frmOffice.fraDates.Visible)
+                         Dim sDates As String = String.Join(vbCrLf, F.frmOffice.fraDates.Controls.OfType(Of Label)().Select(Function(l) l.Text))
+                         Assert.Contains(TORMETIX.modGlobal.ConvertFullDate(12) & " - Scheduling For The Season", sDates)
+                         Assert.Contains(TORMETIX.modGlobal.ConvertFullDate(134) & " - Regular Season Begins", sDates)
+                         oUI.Press(F.frmOffice.butCloseDates)
+                         Assert.False(F.frmOffice.fraDates.Visible)
+                     End Sub)
+    End Sub
+
 End Class

@@ -55,6 +55,24 @@ Partial Public Class UiDriver
         End If
     End Sub
 
+    ' Switches the top bar's user list to sUser (a manager's "First Last" or "Commissioner's
+    ' Office"), as picking him there does.
+    Public Sub SwitchUser(ByVal sUser As String)
+        With TORMETIX.My.MyProject.Forms.frmTopBar.cmbUser
+            .SelectedIndex = .FindStringExact(sUser)
+        End With
+        Application.DoEvents()
+    End Sub
+
+    ' The office in front of the main window: of the open offices, the one nearest the user.
+    Public Function FrontOffice() As Form
+        Dim oClient = TORMETIX.My.MyProject.Forms.frmBackground.Controls.OfType(Of MdiClient)().Single()
+        For Each oChild As Control In oClient.Controls
+            If oChild.Visible AndAlso (oChild.Name = "frmOffice" OrElse oChild.Name = "frmCommishOffice") Then Return oChild
+        Next
+        Return Nothing
+    End Function
+
     ' Opens the e-mail of the user's office with its Email button and opens the message with
     ' this subject as a click on its row does. Returns the row.
     Public Function OpenEmail(ByVal sSubject As String) As Integer
