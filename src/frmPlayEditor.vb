@@ -75,6 +75,11 @@ Public Class frmPlayEditor
             Me.imgSpots(q).Location = Me.picCourt.PointToClient(PointToScreen(Me.imgSpots(q).Location))
             Me.imgSpots(q).Parent = Me.picCourt
         Next q
+        ' The players go onto the court too, at the place they have on picHolder.
+        For q As Short = 1 To 5
+            Me.imgArray(q).Location = Me.picCourt.PointToClient(Me.picHolder.PointToScreen(Me.imgArray(q).Location))
+            Me.imgArray(q).Parent = Me.picCourt
+        Next q
 
         For q As Short = 1 To 15
             ' Markers use the spot table plus 100 pixels across, while players use the table
@@ -243,6 +248,7 @@ Public Class frmPlayEditor
         Me.butRunPlay.Enabled = True
         For MO = 1 To 5
             Me.imgArray(MO).Enabled = True
+            Me.imgArray(MO).Visible = True
         Next MO
 
         Me.cmbAction.Enabled = True
@@ -283,6 +289,7 @@ Public Class frmPlayEditor
         Me.butRunPlay.Enabled = True
         For MO As Short = 1 To 5
             Me.imgArray(MO).Enabled = True
+            Me.imgArray(MO).Visible = True
         Next MO
 
         Me.cmbAction.Enabled = True
@@ -527,8 +534,10 @@ Public Class frmPlayEditor
     ''' stage: index 0 is Pass and 1 is Dribble. Pass values are player numbers, and dribble values
     ''' are spot numbers that match the imgSpots index.
     ''' </summary>
-    Private Sub cmbAction_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAction.Click
-        lstValues.Clear()
+    Private Sub cmbAction_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAction.SelectedIndexChanged
+        ' Mono keeps the place in a bound list when the same list is bound again, so each
+        ' rebinding takes a new list.
+        lstValues = New ArrayList
 
         'Reset the receipt box
         cmbTarget.DataSource = Nothing
@@ -582,7 +591,7 @@ Public Class frmPlayEditor
     ''' SelectedValue is the Value of the chosen pair: a player number for a pass, a spot number for
     ''' a dribble.
     ''' </summary>
-    Private Sub cmbTarget_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbTarget.Click
+    Private Sub cmbTarget_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbTarget.SelectionChangeCommitted
         'Save Target to playreceipt
         PlayReceipt(CurrentStage) = cmbTarget.SelectedValue
     End Sub
