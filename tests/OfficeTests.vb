@@ -2,7 +2,8 @@ Option Strict Off
 Option Explicit On
 
 ' The manager's office and the team info screen, from a league created with a human GM: the office
-' shows his team, e-mail is read, answered and deleted, the owner's call is answered.
+' shows his team, e-mail is read, answered and deleted, the owner's call is answered, a play is made
+' in the play editor.
 Public Class OfficeTests
 
     Private Const Manager As String = "Pat Office"
@@ -222,6 +223,60 @@ Public Class OfficeTests
                          Assert.True(CBool(UiDriver.ReadRows(UiDriver.SavesFile(ManagerCoa), "SELECT * FROM Calls WHERE Id = " & iCall, "Taken").Single()("Taken")))
                          TORMETIX.modGlobal.CheckPhone()
                          Assert.Equal(0, CInt(TORMETIX.modGlobal.CallLoaded))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PlayMadeInTheEditorIsSavedLoadedAgainAndRun()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Manager)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.Press(F.frmOffice.butEditor)
+                         oUI.WaitFor(Function() F.frmPlayEditor.Visible, 10)
+                         Dim E = F.frmPlayEditor
+                         Dim oPlayers() As PictureBox = {Nothing, E.picPlayer1, E.picPlayer2, E.picPlayer3, E.picPlayer4, E.picPlayer5}
+                         oUI.Press(E.butNewPlay)
+                         ' Stage 1: the five are placed on spots 1, 6, 7, 12 and 13; the point guard passes to the shooting guard.
+                         Dim oSpots() As PictureBox = {Nothing, E.imgSpot1, E.imgSpot6, E.imgSpot7, E.imgSpot12, E.imgSpot13}
+                         For p As Integer = 1 To 5
+                             Assert.True(oPlayers(p).Visible)
+                             oUI.Press(oPlayers(p))
+                             oUI.Press(oSpots(p))
+                         Next
+                         oUI.Choose(E.cmbTarget, "Shooting Guard")
+                         Dim oStage1 As Drawing.Point = E.picPlayer1.Location
+                         ' Stage 2: the point guard cuts to the free throw line, the shooting guard dribbles to the corner.
+                         oUI.Press(E.butNextStage)
+                         oUI.Press(E.picPlayer1)
+                         oUI.Press(E.imgSpot14)
+                         oUI.Choose(E.cmbAction, "Dribble")
+                         oUI.Choose(E.cmbTarget, "Right Short Corner")
+                         Dim oStage2 As Drawing.Point = E.picPlayer1.Location
+                         Assert.NotEqual(oStage1, oStage2)
+                         E.txtPlayName.Text = "Test Cut"
+                         oUI.Press(E.butSavePlay)
+                         Dim sFile As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "plays", "Test Cut.ply")
+                         Try
+                             Assert.Equal("1 6 7 12 13 0 2|14 6 7 12 13 1 8", String.Join("|", From s In {"Stage1", "Stage2"} Select String.Join(" ", UiDriver.ReadRows(sFile, "SELECT * FROM " & s, "PGLoc", "SGLoc", "SFLoc", "PFLoc", "CLoc", "Action", "Receiver").Single().Values)))
+
+                             ' Opened again, the play is loaded from its file and run: the markers go through its stages.
+                             oUI.Press(E.butClose)
+                             oUI.Press(F.frmOffice.butEditor)
+                             oUI.WaitFor(Function() F.frmPlayEditor.Visible, 10)
+                             E = F.frmPlayEditor
+                             E.cmbPlays.SelectedItem = "Test Cut.ply"
+                             oUI.Press(E.butLoadPlay)
+                             Assert.Equal(oStage1, E.picPlayer1.Location)
+                             Assert.Equal("Shooting Guard", E.cmbTarget.Text)
+                             oUI.Press(E.butRunPlay)
+                             oUI.WaitFor(Function() Not E.MoveTimer.Enabled, 10)
+                             Assert.Equal(oStage2, E.picPlayer1.Location)
+                             Assert.Equal("Right Short Corner", E.cmbTarget.Text)
+                             oUI.Press(E.butClose)
+                         Finally
+                             IO.File.Delete(sFile)
+                         End Try
                      End Sub)
     End Sub
 

@@ -95,6 +95,14 @@ Partial Public Class UiDriver
         Return oList
     End Function
 
+    ' An item chosen from a combo's list as a click on it chooses it: it becomes the selection and the
+    ' choice is committed.
+    Public Sub Choose(ByVal oCombo As ComboBox, ByVal sItem As String)
+        oCombo.SelectedIndex = oCombo.FindStringExact(sItem)
+        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oCombo, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     ' A working file of the saves folder ("commish.coa", "Pat_Office.coa", "working.pbb").
     Public Shared Function SavesFile(ByVal sName As String) As String
         Return IO.Path.Combine(My.Application.Info.DirectoryPath, "saves", sName)
