@@ -643,7 +643,7 @@ Partial Public Class frmOffice
             ' the suggestion is filed, and like the coach path it compares only the first digit of
             ' the ID.
             For tempShort = 1 To SuggestionList.Count
-                If SuggestionList.Item(tempShort).Player = cmbSubject.SelectedValue And SuggestionList.Item(tempShort).Length > SuggestionList.Item(tempShort).TimeExpired And Int(SuggestionList.Item(tempShort).SuggestionID / 10) = (callerVariable(1)) Then
+                If SuggestionList.Item(tempShort).Player = cmbCallList.SelectedValue And SuggestionList.Item(tempShort).Length > SuggestionList.Item(tempShort).TimeExpired And Int(SuggestionList.Item(tempShort).SuggestionID / 10) = (callerVariable(1)) Then
                     tempReturn = False
                 End If
             Next
@@ -654,7 +654,7 @@ Partial Public Class frmOffice
 
                 With tempSuggestion
                     .Length = (callerVariable(3) * 7)
-                    .Player = cmbSubject.SelectedValue
+                    .Player = cmbCallList.SelectedValue
                     .SuggestedBy = 3
                     .SuggestedTo = 3
                     ' Same ID packing as the coach path, more * 10 + less, so both paths block
@@ -666,7 +666,7 @@ Partial Public Class frmOffice
                 SuggestionList.Add(tempSuggestion)
 
                 Dim tempPlayer As clsPlayer
-                tempPlayer = PlayerList.Item(cmbSubject.SelectedValue)
+                tempPlayer = PlayerList.Item(cmbCallList.SelectedValue)
 
                 Dim tempX As Integer
                 tempX = 5

@@ -259,4 +259,42 @@ Public Class OfficeTests
                      End Sub)
     End Sub
 
+    ' A GM who is also coach dials one of his players during the season and asks him to shoot more
+    ' threes and post up less for a week: the instruction is filed for that player, the call hangs
+    ' up, and the roster's strategy panel shows it among his instructions.
+    <Fact>
+    Public Sub ADialledPlayersInstructionIsFiledAndShownOnTheRoster()
+        UiDriver.Run(Sub(oUI)
+                         Dim iTeam As Short = oUI.NewLeague("Pat", "Coach", 0, True)
+                         oUI.ContinueAs("Pat Coach")
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         Dim O = F.frmOffice
+                         Dim iPlayer As Short = TORMETIX.modGlobal.TeamList.Item(iTeam).GetCurrentPlayers(1)
+                         Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(iPlayer)
+                         ' A day of the season; the owner's day-1 call is left waiting.
+                         TORMETIX.modGlobal.League.GameDate = 150
+                         TORMETIX.modGlobal.CallLoaded = 0
+                         oUI.Press(O.butPhone)
+                         O.cmbCallList.SelectedValue = iPlayer
+                         oUI.Press(O.butDial)
+                         Assert.Equal(oPlayer.GetFirstName & " " & oPlayer.GetLastName, O.labCaller.Text)
+                         ' His playing style: shoot more threes, post up less, for 1 week.
+                         For Each oReply As Button In New Button() {O.butResponse0, O.butResponse0, O.butResponse2, O.butResponse0}
+                             oUI.Press(oReply)
+                         Next
+                         Dim oFiled = Enumerable.Range(1, TORMETIX.modGlobal.SuggestionList.Count).Select(Function(i) TORMETIX.modGlobal.SuggestionList.Item(i)).Single()
+                         Assert.Equal(iPlayer, oFiled.Player)
+                         Assert.Equal(13, CInt(oFiled.SuggestionID))
+                         Assert.Equal(7, CInt(oFiled.Length))
+                         Assert.True(O.CallTimer.Enabled)
+                         Assert.False(O.butResponse0.Enabled)
+
+                         oUI.OpenRoster()
+                         oUI.Press(F.frmRoster.butStrategy)
+                         F.frmRoster.cmbPlayer.SelectedValue = iPlayer
+                         Assert.StartsWith("Shoot More Threes / Post Up Less - ends ", F.frmRoster.fraStrategies.Controls.Find("labCurrentInstruction0", True)(0).Text)
+                         oUI.OpenOffice()
+                     End Sub)
+    End Sub
+
 End Class
