@@ -259,14 +259,15 @@ Public Class OfficeTests
                      End Sub)
     End Sub
 
-    ' A GM who is also coach dials one of his players during the season and asks him to shoot more
-    ' threes and post up less for a week: the instruction is filed for that player, the call hangs
-    ' up, and the roster's strategy panel shows it among his instructions.
+    ' The GM (who coaches too in a league of the default global mode) dials one of his players during
+    ' the season and asks him to shoot more threes and post up less for a week: the instruction is
+    ' filed for that player, the call hangs up, and the roster's strategy panel shows it among his
+    ' instructions.
     <Fact>
     Public Sub ADialledPlayersInstructionIsFiledAndShownOnTheRoster()
         UiDriver.Run(Sub(oUI)
-                         Dim iTeam As Short = oUI.NewLeague("Pat", "Coach", 0, True)
-                         oUI.ContinueAs("Pat Coach")
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Manager)
                          Dim F = TORMETIX.My.MyProject.Forms
                          Dim O = F.frmOffice
                          Dim iPlayer As Short = TORMETIX.modGlobal.TeamList.Item(iTeam).GetCurrentPlayers(1)

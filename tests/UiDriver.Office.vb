@@ -8,10 +8,10 @@ Partial Public Class UiDriver
 
     ' A new league of the default settings, made through the three creation steps; ends at
     ' frmLoadLeague. The third step's Next waits for a person: the human GM sFirst sLast is added
-    ' through its own controls (Save Player, team iTeam or the first of the pro-league list, GM and,
-    ' with bCoach, also coach, Accept); his team is returned. A league already loaded is left as its
-    ' user leaves it: the top bar's New, then Continue.
-    Public Function NewLeague(ByVal sFirst As String, ByVal sLast As String, Optional ByVal iTeam As Short = 0, Optional ByVal bCoach As Boolean = False) As Short
+    ' through its own controls (Save Player, team iTeam or the first of the pro-league list, Accept);
+    ' his team is returned. A league already loaded is left as its user leaves it: the top bar's New,
+    ' then Continue.
+    Public Function NewLeague(ByVal sFirst As String, ByVal sLast As String, Optional ByVal iTeam As Short = 0) As Short
         Dim F = TORMETIX.My.MyProject.Forms
         StartDemo()
         OpenCreation()
@@ -29,7 +29,7 @@ Partial Public Class UiDriver
             If iTeam > 0 Then .cmbTeams.SelectedValue = iTeam
             iTeam = .cmbTeams.SelectedValue
             .chkGM.Checked = True
-            .chkCoach.Checked = bCoach
+            .chkCoach.Checked = False
             Press(.butAccept)
             Assert.True(.butNext.Enabled)
             Press(.butNext)
