@@ -1,7 +1,7 @@
 Partial Public Class frmAwards
     Inherits System.Windows.Forms.Form
 
-    Dim PlayerListSorted(1000) As String
+    Friend PlayerListSorted(1000) As String
     ''' <summary>
     ''' Scores every candidate for award sType at league level iLg, sorts the scores and fills
     ''' PlayerListSorted from slot 1 onward, reading ps from its last item backward.

@@ -403,6 +403,59 @@ Public Class SeasonTests
                      End Sub)
     End Sub
 
+    ' The metrics guide from the office's magazine after some games: the pro league's players who
+    ' played, five a page, ranked by the awards' offence (MVP) score and, on Defense, by their defence
+    ' (DPOY) score, each with his season numbers; Next and Previous turn the pages to the last player.
+    <Fact>
+    Public Sub MetricsGuideRanksThePlayersWhoPlayedWithTheirNumbers()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.ManagerLeague()
+                         TORMETIX.modGlobal.League.GameDate = 134
+                         UiDriver.PlaySeasonStats()
+                         oUI.Press(F.frmTopBar.butOffice)
+                         oUI.WaitFor(Function() F.frmOffice.Visible)
+                         oUI.Press(F.frmOffice.butMagazine)
+                         oUI.Press(F.frmOffice.imgMag4)
+                         oUI.WaitFor(Function() F.frmMetrics.Visible)
+                         Dim M = F.frmMetrics
+                         Dim League = TORMETIX.modGlobal.League
+                         Dim iPlayed As Integer = Enumerable.Range(1, TORMETIX.modGlobal.PlayerList.Count).Count(Function(p) TORMETIX.modGlobal.PlayerList.Item(p).TeamID > 0 And TORMETIX.modGlobal.PlayerList.Item(p).TeamID <= League.NumTeams AndAlso TORMETIX.modGlobal.CurrentStatsList.Item(p).G > 0)
+                         Dim fOffence As Func(Of TORMETIX.clsPlayer, Integer) = Function(p)
+                                                                                     With TORMETIX.modGlobal.CurrentStatsList.Item(p.PlayerID)
+                                                                                         Return .Points + .ORebs + .DRebs + .Assists + .Blocks + .Steals - .Turnovers - (.FGA - .FGM) - (.FTA - .FTM)
+                                                                                     End With
+                                                                                 End Function
+                         Dim fShown As Func(Of Integer, TORMETIX.clsPlayer) = Function(r)
+                                                                                  Dim sName As String = M.Controls("labPlayerName" & r).Text
+                                                                                  Return Enumerable.Range(1, TORMETIX.modGlobal.PlayerList.Count).Select(Function(p) TORMETIX.modGlobal.PlayerList.Item(p)).Single(Function(p) sName.EndsWith(". " & p.GetFirstName & " " & p.GetLastName) And p.TeamID > 0 And p.TeamID <= League.NumTeams)
+                                                                              End Function
+                         For r As Integer = 1 To 5
+                             Assert.StartsWith(r & ". ", M.Controls("labPlayerName" & r).Text)
+                             Dim oLine = TORMETIX.modGlobal.CurrentStatsList.Item(fShown(r).PlayerID)
+                             Assert.Equal("G 82   MPG " & Format(oLine.MPG, "0.0") & "   PPG " & Format(oLine.PPG, "0.0") & "   RPG " & Format(oLine.RPG, "0.0"), M.Controls("labStats" & r).Text.Substring(0, M.Controls("labStats" & r).Text.IndexOf("   APG")))
+                             If r > 1 Then Assert.True(fOffence(fShown(r - 1)) >= fOffence(fShown(r)))
+                         Next
+                         Dim sFirst As String = M.Controls("labPlayerName1").Text
+                         Assert.False(M.butPrevPlayer.Enabled)
+                         oUI.Press(M.butNextPlayer)
+                         Assert.StartsWith("6. ", M.Controls("labPlayerName1").Text)
+                         oUI.Press(M.butPrevPlayer)
+                         Assert.Equal(sFirst, M.Controls("labPlayerName1").Text)
+                         Do While M.butNextPlayer.Enabled
+                             oUI.Press(M.butNextPlayer)
+                         Loop
+                         Assert.StartsWith(iPlayed & ". ", M.Controls("labPlayerName" & ((iPlayed - 1) Mod 5 + 1)).Text)
+
+                         oUI.Press(M.butDefense)
+                         Assert.StartsWith("1. ", M.Controls("labPlayerName1").Text)
+                         Assert.StartsWith("Defense", M.labTitle.Text)
+                         Assert.False(M.butDefense.Visible)
+                         oUI.Press(M.butClose)
+                         Assert.False(M.Visible)
+                     End Sub)
+    End Sub
+
     ' The creation options: the New Roster source makes fictional players (new names, teams dealt
     ' anew) and a human manager added in step 3 becomes his team's GM and a user of the league; the
     ' post-draft start opens on day 107. Both leagues have every team's roster and staff.
