@@ -150,9 +150,9 @@ Partial Public Class frmGameScreen
         labPFs5 = LayControl(New System.Windows.Forms.Label, "labPFs5", fraStrategy0, 725, 279, 40, 18)
         imgEN5 = LayControl(New System.Windows.Forms.PictureBox, "imgEN5", fraStrategy0, 770, 283, 100, 8)
         imgEN5.BackColor = System.Drawing.Color.LimeGreen
-        butRatings0 = LayControl(New System.Windows.Forms.Button, "butRatings0", fraStrategy0, 10, 382, 90, 24)
+        butRatings0 = LayControl(New System.Windows.Forms.Button, "butRatings0", fraStrategy0, 180, 382, 90, 24)
         butRatings0.Text = "Ratings"
-        butStats0 = LayControl(New System.Windows.Forms.Button, "butStats0", fraStrategy0, 105, 382, 90, 24)
+        butStats0 = LayControl(New System.Windows.Forms.Button, "butStats0", fraStrategy0, 275, 382, 90, 24)
         butStats0.Text = "Stats"
         butOtherTeamStrategy0 = LayControl(New System.Windows.Forms.Button, "butOtherTeamStrategy0", fraStrategy0, 680, 380, 140, 26)
         butOtherTeamStrategy0.Text = "Other Team"
@@ -271,9 +271,9 @@ Partial Public Class frmGameScreen
         labPFs10 = LayControl(New System.Windows.Forms.Label, "labPFs10", fraStrategy1, 725, 279, 40, 18)
         imgEN10 = LayControl(New System.Windows.Forms.PictureBox, "imgEN10", fraStrategy1, 770, 283, 100, 8)
         imgEN10.BackColor = System.Drawing.Color.LimeGreen
-        butRatings1 = LayControl(New System.Windows.Forms.Button, "butRatings1", fraStrategy1, 10, 382, 90, 24)
+        butRatings1 = LayControl(New System.Windows.Forms.Button, "butRatings1", fraStrategy1, 180, 382, 90, 24)
         butRatings1.Text = "Ratings"
-        butStats1 = LayControl(New System.Windows.Forms.Button, "butStats1", fraStrategy1, 105, 382, 90, 24)
+        butStats1 = LayControl(New System.Windows.Forms.Button, "butStats1", fraStrategy1, 275, 382, 90, 24)
         butStats1.Text = "Stats"
         butOtherTeamStrategy1 = LayControl(New System.Windows.Forms.Button, "butOtherTeamStrategy1", fraStrategy1, 680, 380, 140, 26)
         butOtherTeamStrategy1.Text = "Other Team"

@@ -24,6 +24,7 @@ Partial Public Class frmRoster
         fraHelp.Top = imgHelp.Top
         fraHelp.Left = imgHelp.Left + 25
         fraHelp.Visible = True
+        fraHelp.BringToFront()
     End Sub
 
     Private Sub imgHelp_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles imgHelp.MouseLeave

@@ -73,7 +73,6 @@ Partial Public Class frmRoster
         TeamStatsGrid.Visible = False
         fraStrategies.Visible = False
         ShowStatsTabs(False)
-        RatingsGrid.BringToFront()
     End Sub
 
     ''' <summary>
@@ -189,13 +188,6 @@ Partial Public Class frmRoster
         TeamStatsGrid.Visible = False
         fraStrategies.Visible = False
         ShowStatsTabs(True)
-        If statsTab = 2 Then
-            StatsGrid2.BringToFront()
-        ElseIf statsTab = 3 Then
-            StatsGrid3.BringToFront()
-        Else
-            StatsGrid1.BringToFront()
-        End If
     End Sub
 
     ''' <summary>
@@ -282,7 +274,6 @@ Partial Public Class frmRoster
         TeamStatsGrid.Visible = False
         fraStrategies.Visible = False
         ShowStatsTabs(False)
-        ContractsGrid.BringToFront()
     End Sub
 
     ''' <summary>
@@ -322,7 +313,6 @@ Partial Public Class frmRoster
         TeamStatsGrid.Visible = False
         ShowStatsTabs(False)
         fraStrategies.Visible = True
-        fraStrategies.BringToFront()
     End Sub
 
     ''' <summary>
@@ -368,7 +358,6 @@ Partial Public Class frmRoster
         TeamStatsGrid.Visible = True
         fraStrategies.Visible = False
         ShowStatsTabs(False)
-        TeamStatsGrid.BringToFront()
     End Sub
 
 End Class

@@ -39,7 +39,7 @@ Public Class GameTests
                          Assert.True(G.fraStrategy0.Visible)
                          Assert.False(G.Timer1.Enabled)
                          Assert.Equal(12, G.HomeRosterGrid.RowCount)
-                         oUI.Press(G.butStats0)
+                         oUI.PressOnTop(G.butStats0)
                          Dim iChosen As Integer = G.HomeStatsGrid.Item(1, 6).Value
                          Dim sJersey As String = G.HomeStatsGrid.Item(0, 6).Value
                          oUI.ClickCell(G.HomeStatsGrid, 1, 6)

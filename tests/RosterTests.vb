@@ -70,16 +70,18 @@ Public Class RosterTests
                          Dim lCutBefore As Long = oTeam.TotalCutSalary
                          Dim iTransactions As Integer = TORMETIX.modGlobal.TransactionList.Count
 
-                         oUI.SelectRow(R.GeneralGrid, oUI.RowOf(R.GeneralGrid, 8, iPlayer))
+                         ' Chosen in the ratings view: the warning shows over that view's grid.
+                         oUI.Press(R.butRatings)
+                         oUI.SelectRow(R.RatingsGrid, oUI.RowOf(R.RatingsGrid, 17, iPlayer))
                          Assert.True(R.butCutPlayer.Enabled)
                          oUI.Press(R.butCutPlayer)
                          Assert.True(R.fraCutWarning.Visible)
-                         oUI.Press(R.butCut)
+                         oUI.PressOnTop(R.butCut)
 
                          Assert.False(OnRoster(1, iPlayer))
                          Assert.Equal(iPlayers - 1, CInt(oTeam.NumPlayers))
                          Assert.Equal(0, CInt(oPlayer.TeamID))
-                         Assert.Equal(-1, oUI.RowOf(R.GeneralGrid, 8, iPlayer))
+                         Assert.Equal(-1, oUI.RowOf(R.RatingsGrid, 17, iPlayer))
                          Assert.Equal(iTransactions + 1, TORMETIX.modGlobal.TransactionList.Count)
                          Assert.Equal(1, oUI.CountRows("SELECT * FROM Transactions WHERE PlayerID = " & oPlayer.UniqueID & " AND [Transaction] LIKE 'Released by%'"))
                          ' The default finance model keeps the whole contract on the team's books as cut salary.
@@ -190,7 +192,7 @@ Public Class RosterTests
                          Assert.True(R.butRenounce.Enabled)
                          oUI.Press(R.butRenounce)
                          Assert.True(R.fraRenounce.Visible)
-                         oUI.Press(R.butRenounceOK)
+                         oUI.PressOnTop(R.butRenounceOK)
                          Assert.Equal(0, CInt(oPlayer.LastTeamID))
                          Assert.Equal(0, CInt(oPlayer.BirdYears))
                          Assert.Equal(-1, oUI.RowOf(R.ContractsGrid, 9, iPlayer))
@@ -226,6 +228,71 @@ Public Class RosterTests
                          Assert.Contains(oUI.Messages, Function(m) m.EndsWith("Your cannot have more than 15 players on your roster!"))
                          Assert.Equal(15, CInt(oTeam.NumPlayers))
                          Assert.Equal(0, CInt(TORMETIX.modGlobal.PlayerList.Item(iPlayer).TeamID))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheInjuryReportOverTheRatingsClosesByItsButton()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         oUI.OpenRoster()
+                         Dim R = F.frmRoster
+                         oUI.Press(R.butRatings)
+                         oUI.Press(R.butInjury)
+                         Assert.True(R.fraInjuryReport.Visible)
+                         oUI.PressOnTop(R.butClose)
+                         Assert.False(R.fraInjuryReport.Visible)
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnExtensionOfferedFromTheContractsViewIsAccepted()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(2)
+                         oUI.OpenRoster()
+                         Dim R = F.frmRoster
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(2)
+                         ' A player of at most 4 years in the league: his offer is held to the league maximum only.
+                         Dim oPlayer = Enumerable.Range(1, oTeam.NumPlayers).Select(Function(i) TORMETIX.modGlobal.PlayerList.Item(oTeam.GetCurrentPlayers(i))).First(Function(p) p.CanBeExtended And p.GetExperience(1) <= 4)
+                         Dim iYearsLeft As Integer = oPlayer.ContractYearsLeft
+                         oUI.Press(R.butContracts)
+                         oUI.SelectRow(R.ContractsGrid, oUI.RowOf(R.ContractsGrid, 9, oPlayer.PlayerID))
+                         oUI.Press(R.butExtension)
+                         Assert.True(R.fraExtension.Visible)
+                         ' The panel fills in his demand; offered as it stands, it is accepted.
+                         Dim iYears As Integer = CInt(R.txtYears.Text)
+                         oUI.PressOnTop(R.butOfferExtension)
+                         Assert.Equal("I accept your offer!", R.labReply.Text)
+                         Assert.Equal(iYearsLeft + iYears, CInt(oPlayer.ContractYearsLeft))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OnContractDecisionsDayTheSecondRounderIsSignedAndTheFirstRoundersOptionTaken()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         ' Through the college draft to day 11, whose action opens the roster on its contracts view.
+                         oUI.AdvanceTo(11)
+                         oUI.PressAction()
+                         Dim R = F.frmRoster
+                         oUI.WaitFor(Function() R.Visible AndAlso R.ContractsGrid.Visible)
+                         Dim PL = TORMETIX.modGlobal.PlayerList
+                         Dim oPicks = Enumerable.Range(1, PL.Count).Select(Function(i) PL.Item(i)).Where(Function(p) p.TeamID = 1 And p.DraftYear = TORMETIX.modGlobal.League.SeasonID).ToList()
+
+                         Dim oSecond = oPicks.First(Function(p) p.DraftRound = 2)
+                         oUI.SelectRow(R.ContractsGrid, oUI.RowOf(R.ContractsGrid, 9, oSecond.PlayerID))
+                         Assert.Equal("Sign Rookie", R.butSignDraftPick.Text)
+                         oUI.Press(R.butSignDraftPick)
+                         oUI.PressOnTop(R.butSignPick)
+                         Assert.Equal(TORMETIX.modGlobal.League.GetLeagueMin(0), oSecond.GetContractYear(1))
+
+                         Dim oFirst = oPicks.First(Function(p) p.DraftRound = 1)
+                         oUI.SelectRow(R.ContractsGrid, oUI.RowOf(R.ContractsGrid, 9, oFirst.PlayerID))
+                         Assert.Equal("Rookie Option", R.butRookieOption.Text)
+                         oUI.Press(R.butRookieOption)
+                         oUI.PressOnTop(R.butSignOption)
+                         Assert.Equal(3, CInt(oFirst.ContractYearsLeft))
+                         Assert.True(oFirst.GetContractYear(3) > 0)
                      End Sub)
     End Sub
 

@@ -78,6 +78,21 @@ Partial Public Class UiDriver
         Application.DoEvents()
     End Sub
 
+    ' A click at the control's centre, where the mouse lands on what is drawn on top: the control
+    ' must be the topmost visible one there (not under another control of its form), then it is
+    ' pressed.
+    Public Sub PressOnTop(ByVal oControl As Control)
+        Dim oPoint As Drawing.Point = oControl.PointToScreen(New Drawing.Point(oControl.Width \ 2, oControl.Height \ 2))
+        Dim oHit As Control = oControl.FindForm()
+        Dim oChild As Control = oHit
+        Do Until oChild Is Nothing OrElse oChild Is oControl
+            oHit = oChild
+            oChild = oHit.GetChildAtPoint(oHit.PointToClient(oPoint), GetChildAtPointSkip.Invisible)
+        Loop
+        If oChild Is Nothing Then Throw New InvalidOperationException("A click at the centre of " & oControl.Name & " lands on " & oHit.Name)
+        Press(oControl)
+    End Sub
+
     ' What the program's start showed before the demo button: the licence panel and the messages.
     Public Shared LicencePanelShown As Boolean
     Public Shared StartMessages As New List(Of String)
