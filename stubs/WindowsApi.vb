@@ -30,12 +30,13 @@ Module WindowsApi
         Return 1
     End Function
 
-    ' shell32: opens the file or address with the system's handler. As ShellExecute does, it returns
-    ' a value above 32 on success and an error code (2, file not found) otherwise.
+    ' shell32: opens the file or address with the system's opener, xdg-open (Mono's own shell
+    ' execute finds no handler for an address). As ShellExecute does, it returns a value above 32
+    ' on success and an error code (2, file not found) otherwise.
     Public Function ShellExecute(ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
         Try
-            Dim oStart As New ProcessStartInfo(lpFile, If(lpParameters, ""))
-            oStart.UseShellExecute = True
+            Dim oStart As New ProcessStartInfo("xdg-open", """" & lpFile & """")
+            oStart.UseShellExecute = False
             If Not String.IsNullOrEmpty(lpDirectory) Then oStart.WorkingDirectory = lpDirectory
             Process.Start(oStart)
             Return 42

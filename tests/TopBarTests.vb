@@ -270,4 +270,43 @@ Public Class TopBarTests
                      End Sub)
     End Sub
 
+    ' The licence panel's Webstore, the top bar's Web and Help and the Credits' site link hand their
+    ' address or file to the system's opener (here a logging xdg-open put first on the PATH).
+    <Fact>
+    Public Sub AddressesAndFilesGoToTheOpener()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.StartDemo()
+                         Dim sDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "opener-" & Process.GetCurrentProcess().Id)
+                         IO.Directory.CreateDirectory(sDir)
+                         Dim sLog As String = IO.Path.Combine(sDir, "log")
+                         IO.File.WriteAllText(IO.Path.Combine(sDir, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$*"" >> """ & sLog & """" & vbLf)
+                         Process.Start("chmod", "+x """ & IO.Path.Combine(sDir, "xdg-open") & """").WaitForExit()
+                         Dim sPath As String = Environment.GetEnvironmentVariable("PATH")
+                         Environment.SetEnvironmentVariable("PATH", sDir & ":" & sPath)
+                         Try
+                             Dim oOpened = Function() If(IO.File.Exists(sLog), IO.File.ReadAllLines(sLog), New String() {})
+                             ' The splash stays behind the main menu with its licence panel as the start left it.
+                             F.frmSplash.Visible = True
+                             oUI.Press(F.frmSplash.butStore)
+                             F.frmSplash.Visible = False
+                             oUI.WaitFor(Function() oOpened().Length = 1, 10)
+                             oUI.Press(F.frmTopBar.butWeb)
+                             oUI.WaitFor(Function() oOpened().Length = 2, 10)
+                             oUI.Press(F.frmTopBar.butHelp)
+                             oUI.WaitFor(Function() oOpened().Length = 3, 10)
+                             oUI.Press(F.frmTopBar.butCredits)
+                             oUI.WaitFor(Function() F.frmCredits.Visible, 10)
+                             oUI.Press(F.frmCredits.labWS)
+                             oUI.WaitFor(Function() oOpened().Length = 4, 10)
+                             oUI.Press(F.frmCredits.butClose)
+                             Assert.Equal(New String() {"http://store.eSellerate.net/s.aspx?s=STORE_ID", "www.gamesite.example",
+                                                        My.Application.Info.DirectoryPath & "/help/DDSPB2Help.pdf", "www.gamepublisher.example"}, oOpened())
+                         Finally
+                             Environment.SetEnvironmentVariable("PATH", sPath)
+                             IO.Directory.Delete(sDir, True)
+                         End Try
+                     End Sub)
+    End Sub
+
 End Class
