@@ -1,7 +1,17 @@
 Partial Public Class CSimEngine
 
-    Private ShotDefender As Short
-    Private HelpDefender As Short
+    ' The first and second defender at the ball spot for the last shot (0 = none), as
+    ' GetShotResult sets them.
+    Private ReadOnly Property ShotDefender As Short
+        Get
+            Return hby
+        End Get
+    End Property
+    Private ReadOnly Property HelpDefender As Short
+        Get
+            Return hbz
+        End Get
+    End Property
     Private ReadOnly Property Players As PlayerInfo(,)
         Get
             Return hde

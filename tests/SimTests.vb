@@ -52,17 +52,20 @@ Public Class SimTests
                              Assert.Equal(1, CInt(oLoser.Losses))
                          Next
                          Assert.Equal(New Integer() {iGames, iGames}, Totals())
-                         ' Every player of a team that played has his game (or none) in the season stats.
-                         Dim iPlayed As Integer = 0
+                         ' Every player of a team that played has his game (or none) in the season stats,
+                         ' with the shots his defence blocked (a few a game).
+                         Dim iPlayed As Integer = 0, iBlocks As Integer = 0
                          For p As Integer = 1 To TORMETIX.modGlobal.PlayerList.Count
                              Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(p)
                              If oPlayer.TeamID >= 1 And oPlayer.TeamID <= 32 Then
                                  Dim iG As Integer = TORMETIX.modGlobal.CurrentStatsList.Item(oPlayer.PlayerID).G
                                  Assert.InRange(iG, 0, 1)
                                  iPlayed += iG
+                                 iBlocks += TORMETIX.modGlobal.CurrentStatsList.Item(oPlayer.PlayerID).Blocks
                              End If
                          Next
                          Assert.True(iPlayed >= 10 * iGames, iPlayed & " players played in " & iGames & " games")
+                         Assert.True(iBlocks >= 2 * iGames, iBlocks & " blocks in " & iGames & " games")
                          ' The screen shows the day just played with its scores and its leaders.
                          With G().frmDaySchedule
                              Assert.Equal(133, .cmbPickDay.SelectedIndex)
