@@ -20,6 +20,11 @@ Public Class frmBoxScore
     Public Sub New()
         ' calling New() automatically calls InitializeComponent()
         InitializeComponent()
+        ' Under Mono a bound grid remakes its columns when its window is made; the grids get their
+        ' windows here, before InitializeGrid sets their widths and hides the id columns.
+        For Each oGrid As DataGridView In New DataGridView() {HomeStatsGrid, AwayStatsGrid}
+            Dim hWnd As IntPtr = oGrid.Handle
+        Next
 
     End Sub
 
@@ -166,6 +171,9 @@ Public Class frmBoxScore
         Me.Top = 133
 
         Me.Visible = True
+        ' Mono places a grid's scroll bar only while the grid is shown; the rows came in hidden.
+        HomeStatsGrid.PerformLayout()
+        AwayStatsGrid.PerformLayout()
         frmPopup.Close()
 
     End Sub
@@ -227,9 +235,6 @@ Public Class frmBoxScore
             HomeStatsGrid.Columns(18).Width = 35 'PTS
 
             ' id and posid stay in the table for the card lookup and the sort, but are not shown.
-            HomeStatsGrid.Columns(19).Width = 0 'id
-            HomeStatsGrid.Columns(20).Width = 0 'posid
-
             HomeStatsGrid.Columns(19).Visible = False 'hide id
             HomeStatsGrid.Columns(20).Visible = False 'hide posid
 
@@ -283,9 +288,6 @@ Public Class frmBoxScore
             AwayStatsGrid.Columns(16).Width = 29 'TO
             AwayStatsGrid.Columns(17).Width = 29 'BK
             AwayStatsGrid.Columns(18).Width = 35 'PTS
-
-            AwayStatsGrid.Columns(19).Width = 0 'id
-            AwayStatsGrid.Columns(20).Width = 0 'posid
 
             AwayStatsGrid.Columns(19).Visible = False 'hide id
             AwayStatsGrid.Columns(20).Visible = False 'hide posid

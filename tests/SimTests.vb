@@ -72,6 +72,42 @@ Public Class SimTests
                      End Sub)
     End Sub
 
+    ' A simmed game's box score opens from Play/Sim's results and from the team schedule: the points
+    ' column is shown, and each side's players' points add up to its final score.
+    <Fact>
+    Public Sub BoxScoreOfASimmedGameAddsUpToItsScore()
+        UiDriver.Run(Sub(oUI)
+                         oUI.SeasonLeague()
+                         oUI.PlaySim("Sim Day")
+                         Dim oGame = TORMETIX.modGlobal.ScheduleList(134).Item(1)
+                         For Each sFrom As String In New String() {"Play/Sim", "team schedule"}
+                             If sFrom = "Play/Sim" Then
+                                 oUI.Press(G().frmDaySchedule.Controls.Find("imgBoxScore1", True)(0))
+                             Else
+                                 oUI.Press(G().frmTopBar.butSchedule)
+                                 oUI.WaitFor(Function() G().frmSchedule.Visible)
+                                 G().frmSchedule.cmbTeams.SelectedValue = oGame.Home
+                                 Dim oGrid As DataGridView = G().frmSchedule.ScheduleGrid
+                                 Dim iRow As Integer = Enumerable.Range(0, oGrid.RowCount).First(Function(r) CInt(oGrid.Item(5, r).Value) = 134)
+                                 oUI.ClickCell(oGrid, 0, iRow, True)
+                             End If
+                             oUI.WaitFor(Function() G().frmBoxScore.Visible)
+                             Dim B = G().frmBoxScore
+                             Assert.Equal(CStr(oGame.HomeScore), B.labHFinal.Text)
+                             Assert.Equal(CStr(oGame.VisitorScore), B.labVFinal.Text)
+                             For Each oSide In {New With {.Grid = B.HomeStatsGrid, .Score = oGame.HomeScore}, New With {.Grid = B.AwayStatsGrid, .Score = oGame.VisitorScore}}
+                                 Assert.Equal(35, oSide.Grid.Columns("PTS").Width)
+                                 Dim iPoints As Integer = 0
+                                 For r As Integer = 0 To oSide.Grid.RowCount - 1
+                                     If CStr(oSide.Grid.Item("Name", r).Value) <> "TOTALS" Then iPoints += CInt(oSide.Grid.Item("PTS", r).Value)
+                                 Next
+                                 Assert.Equal(CInt(oSide.Score), iPoints)
+                             Next
+                             oUI.Press(B.butClose)
+                         Next
+                     End Sub)
+    End Sub
+
     ' Sim Week sims the days to the week's end in a row (134 is the second day of its week: 5 days).
     <Fact>
     Public Sub SimWeekPlaysTheDaysInARow()

@@ -4,9 +4,12 @@ Option Explicit On
 ' Steps of a watched game: the exhibition screen starts it, the game screen plays it.
 Partial Public Class UiDriver
 
-    ' A cell click on a grid, as the program's CellClick handlers see it.
-    Public Sub ClickCell(ByVal oGrid As DataGridView, ByVal iColumn As Integer, ByVal iRow As Integer)
-        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oGrid, New Object() {New DataGridViewCellEventArgs(iColumn, iRow)})
+    ' A cell click (or double click) on a grid, as the program's CellClick and CellDoubleClick
+    ' handlers see it.
+    Public Sub ClickCell(ByVal oGrid As DataGridView, ByVal iColumn As Integer, ByVal iRow As Integer, Optional ByVal bDouble As Boolean = False)
+        For Each sEvent As String In If(bDouble, New String() {"OnCellClick", "OnCellDoubleClick"}, New String() {"OnCellClick"})
+            GetType(DataGridView).GetMethod(sEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oGrid, New Object() {New DataGridViewCellEventArgs(iColumn, iRow)})
+        Next
         Application.DoEvents()
     End Sub
 
