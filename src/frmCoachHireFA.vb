@@ -680,7 +680,8 @@ Public Class frmCoachHireFA
 
     Private Sub CoachGrid_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles CoachGrid.SelectionChanged
 
-        If CoachGrid.RowCount > 0 Then
+        ' Mono raises this while ShowCoaches refills the shown grid, before any row is current.
+        If CoachGrid.RowCount > 0 And CoachGrid.CurrentRow IsNot Nothing Then
             ' Keyboard or sort changes move the current row without any click, so the candidate is
             ' refreshed here as well.
             If CoachGrid.CurrentRow.Index > -1 Then

@@ -86,6 +86,48 @@ Public Class SeasonTests
                      End Sub)
     End Sub
 
+    ' Coach hiring (days 2-8) with the screen open: the position filters list the coaches who take the
+    ' empty 3rd assistant's job, an offer of a coach's demand is made, and Advance decides it: he signs
+    ' and the results window lists the signing.
+    <Fact>
+    Public Sub CoachHiringOffersAreDecidedOnAdvanceAndListed()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         Dim iTeam As Short = oUI.NewLeague("Pat", "Hire")
+                         oUI.LoadUser("Pat Hire")
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(iTeam)
+                         Dim iFired As Short = oTeam.GetCoachID(4)
+                         oUI.OpenStaff()
+                         oUI.Press(F.frmStaff.butFire3)
+                         oUI.Press(F.frmStaff.butFireOK)
+                         oUI.AdvanceTo(2)
+                         oUI.PressAction()
+                         Dim H = F.frmCoachHireFA
+                         oUI.WaitFor(Function() H.Visible)
+                         For Each oBox As CheckBox In {H.chkPosition1, H.chkPosition2, H.chkPosition3}
+                             oUI.Press(oBox)
+                         Next
+                         Dim oCoaches = Enumerable.Range(0, H.CoachGrid.RowCount).Select(Function(r) TORMETIX.modGlobal.NonPlayerList.Item(CShort(H.CoachGrid.Item(15, r).Value))).ToList()
+                         Assert.NotEmpty(oCoaches)
+                         Assert.All(oCoaches, Sub(c) Assert.Equal(4, CInt(c.CoachLevel)))
+                         Dim iRow As Integer = oCoaches.FindIndex(Function(c) c.NonPlayerID <> iFired)
+                         Dim oCoach = oCoaches(iRow)
+                         oUI.ClickCell(H.CoachGrid, 0, iRow)
+                         H.txtContract.Text = oCoach.GetCurrentDemand(iTeam)
+                         H.txtYears.Text = oCoach.GetYearsDemand(iTeam)
+                         oUI.Press(H.butOffer)
+                         Assert.Equal(oCoach.NonPlayerID, oTeam.GetCoachOffering(4))
+
+                         oUI.Press(F.frmTopBar.butAdvance)
+                         Assert.Equal(oCoach.NonPlayerID, oTeam.GetCoachID(4))
+                         Assert.Equal(iTeam, oCoach.TeamID)
+                         Assert.True(F.frmResults.Visible)
+                         Assert.Contains(" sign " & oCoach.GetFirstName & " " & oCoach.GetLastName & " to a ", F.frmResults.txtResults.Text)
+                         F.frmResults.Close()
+                         H.Close()
+                     End Sub)
+    End Sub
+
     ' With the head coach's slot empty, the 1st assistant is promoted into it; a coach demoted into
     ' an empty slot below leaves his own slot empty (or quits, by his attitude).
     <Fact>
