@@ -27,8 +27,8 @@ Public Class frmSchedule
 
         ScheduleData.Columns.Add("Date", GetType(String))
         ScheduleData.Columns.Add("Opponent", GetType(String))
-        ScheduleData.Columns.Add("Result", GetType(String))
         ScheduleData.Columns.Add("Attend", GetType(String))
+        ScheduleData.Columns.Add("Result", GetType(String))
         ScheduleData.Columns.Add("gameid", GetType(Short))
         ScheduleData.Columns.Add("gameday", GetType(Short))
         ScheduleData.Columns.Add("oppid", GetType(Short))

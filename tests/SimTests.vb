@@ -92,6 +92,7 @@ Public Class SimTests
                                  G().frmSchedule.cmbTeams.SelectedValue = oGame.Home
                                  Dim oGrid As DataGridView = G().frmSchedule.ScheduleGrid
                                  Dim iRow As Integer = Enumerable.Range(0, oGrid.RowCount).First(Function(r) CInt(oGrid.Item(5, r).Value) = 134)
+                                 Assert.Matches("^[WL] ", CStr(oGrid.Item("Result", iRow).Value))
                                  oUI.ClickCell(oGrid, 0, iRow, True)
                              End If
                              oUI.WaitFor(Function() G().frmBoxScore.Visible)
