@@ -757,8 +757,9 @@ Public Class frmLeagueLeaders
                             upDateDgv = StatGrid.Rows.Item(StatGrid.RowCount - 1)
 
                             ' The user's team is shown in yellow. A user whose TeamID is 0 gets no
-                            ' highlight.
-                            If (PlayerList.Item(tempLeaders(num)).TeamID = NonPlayerList.Item(UserLoaded).TeamID) Then
+                            ' highlight, nor does the Commissioner's Office (UserLoaded 0), which has
+                            ' no entry in NonPlayerList.
+                            If UserLoaded > 0 AndAlso (PlayerList.Item(tempLeaders(num)).TeamID = NonPlayerList.Item(UserLoaded).TeamID) Then
                                 If (NonPlayerList.Item(UserLoaded).TeamID > 0) Then
                                     upDateDgv.DefaultCellStyle.ForeColor = Color.Yellow
                                 Else
@@ -822,7 +823,7 @@ Public Class frmLeagueLeaders
                             Else
                                 dt.Rows.Add(tNum, sNum, strOutput, PlayerList.Item(tempLeaders(num)).PlayerID)
                                 upDateDgv = StatGrid.Rows.Item(StatGrid.RowCount - 1)
-                                If (PlayerList.Item(tempLeaders(num)).TeamID = NonPlayerList.Item(UserLoaded).TeamID) Then
+                                If UserLoaded > 0 AndAlso (PlayerList.Item(tempLeaders(num)).TeamID = NonPlayerList.Item(UserLoaded).TeamID) Then
                                     If (NonPlayerList.Item(UserLoaded).TeamID > 0) Then
                                         upDateDgv.DefaultCellStyle.ForeColor = Color.Yellow
                                     Else

@@ -32,7 +32,8 @@ Public Class SimTests
 
     ' Sim Day on the season's first day plays every game of the day through CSimEngine: each has a
     ' score with a winner, the standings count one win and one loss per game, the players who played
-    ' have their game in the season stats, the screen shows the day's results and the date moves on.
+    ' have their game in the season stats, the screen shows the day's results, the date moves on and the
+    ' Leaders screen lists the day's leaders.
     <Fact>
     Public Sub SimDayPlaysEveryGameOfTheDay()
         UiDriver.Run(Sub(oUI)
@@ -54,7 +55,7 @@ Public Class SimTests
                          Assert.Equal(New Integer() {iGames, iGames}, Totals())
                          ' Every player of a team that played has his game (or none) in the season stats,
                          ' with the shots his defence blocked (a few a game).
-                         Dim iPlayed As Integer = 0, iBlocks As Integer = 0
+                         Dim iPlayed As Integer = 0, iBlocks As Integer = 0, iMostBlocks As Integer = 0
                          For p As Integer = 1 To TORMETIX.modGlobal.PlayerList.Count
                              Dim oPlayer = TORMETIX.modGlobal.PlayerList.Item(p)
                              If oPlayer.TeamID >= 1 And oPlayer.TeamID <= 32 Then
@@ -62,6 +63,7 @@ Public Class SimTests
                                  Assert.InRange(iG, 0, 1)
                                  iPlayed += iG
                                  iBlocks += TORMETIX.modGlobal.CurrentStatsList.Item(oPlayer.PlayerID).Blocks
+                                 iMostBlocks = Math.Max(iMostBlocks, TORMETIX.modGlobal.CurrentStatsList.Item(oPlayer.PlayerID).Blocks)
                              End If
                          Next
                          Assert.True(iPlayed >= 10 * iGames, iPlayed & " players played in " & iGames & " games")
@@ -72,6 +74,14 @@ Public Class SimTests
                              Assert.False(.butPlaySimButton.Enabled)
                              Assert.NotEqual("", .labPPG1.Text)
                          End With
+                         ' The top bar's Leaders lists the league's leaders of the day: the blocks leader first.
+                         oUI.Press(G().frmTopBar.butLeaders)
+                         Dim oLeaders = G().frmLeagueLeaders
+                         oUI.WaitFor(Function() oLeaders.Visible)
+                         oLeaders.cmbStat.SelectedIndex = oLeaders.cmbStat.FindStringExact("Blocks Per Game")
+                         Assert.Equal(Format(iMostBlocks, "0.0"), oLeaders.StatGrid.Rows(0).Cells(2).Value)
+                         oUI.Press(G().frmTopBar.butOffice)
+                         oUI.WaitFor(Function() oLeaders.IsDisposed)
                      End Sub)
     End Sub
 
