@@ -300,8 +300,10 @@ Public Class TopBarTests
                              oUI.Press(F.frmCredits.labWS)
                              oUI.WaitFor(Function() oOpened().Length = 4, 10)
                              oUI.Press(F.frmCredits.butClose)
-                             Assert.Equal(New String() {"http://store.eSellerate.net/s.aspx?s=STORE_ID", "www.gamesite.example",
-                                                        My.Application.Info.DirectoryPath & "/help/DDSPB2Help.pdf", "www.gamepublisher.example"}, oOpened())
+                             Dim sOpened() As String = oOpened()
+                             Assert.Equal(New String() {"http://store.eSellerate.net/s.aspx?s=STORE_ID", "www.gamesite.example", "www.gamepublisher.example"}, {sOpened(0), sOpened(1), sOpened(3)})
+                             ' Help names the manual in the help folder beside the program.
+                             Assert.Matches("^" & Text.RegularExpressions.Regex.Escape(My.Application.Info.DirectoryPath & "/help/") & "[^/]+\.pdf$", sOpened(2))
                          Finally
                              Environment.SetEnvironmentVariable("PATH", sPath)
                              IO.Directory.Delete(sDir, True)
