@@ -31,9 +31,11 @@ Module WindowsApi
     End Function
 
     ' shell32: opens the file or address with the system's opener, xdg-open (Mono's own shell
-    ' execute finds no handler for an address). As ShellExecute does, it returns a value above 32
-    ' on success and an error code (2, file not found) otherwise.
+    ' execute finds no handler for an address). A bare "www." address is an address to ShellExecute,
+    ' so it goes on as one (http://); xdg-open would take it for a file. As ShellExecute does, it
+    ' returns a value above 32 on success and an error code (2, file not found) otherwise.
     Public Function ShellExecute(ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+        If lpFile.StartsWith("www.", StringComparison.OrdinalIgnoreCase) Then lpFile = "http://" & lpFile
         Try
             Dim oStart As New ProcessStartInfo("xdg-open", """" & lpFile & """")
             oStart.UseShellExecute = False

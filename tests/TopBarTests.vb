@@ -271,7 +271,8 @@ Public Class TopBarTests
     End Sub
 
     ' The licence panel's Webstore, the top bar's Web and Help and the Credits' site link hand their
-    ' address or file to the system's opener (here a logging xdg-open put first on the PATH).
+    ' address or file to the system's opener (here a logging xdg-open put first on the PATH); a bare
+    ' www. address goes as an http:// address.
     <Fact>
     Public Sub AddressesAndFilesGoToTheOpener()
         UiDriver.Run(Sub(oUI)
@@ -301,9 +302,10 @@ Public Class TopBarTests
                              oUI.WaitFor(Function() oOpened().Length = 4, 10)
                              oUI.Press(F.frmCredits.butClose)
                              Dim sOpened() As String = oOpened()
-                             Assert.Equal(New String() {"http://store.eSellerate.net/s.aspx?s=STORE_ID", "www.gamesite.example", "www.gamepublisher.example"}, {sOpened(0), sOpened(1), sOpened(3)})
-                             ' Help names the manual in the help folder beside the program.
+                             Assert.Equal(New String() {"http://store.eSellerate.net/s.aspx?s=STORE_ID", "http://www.gamesite.example", "http://www.gamepublisher.example"}, {sOpened(0), sOpened(1), sOpened(3)})
+                             ' Help opens the manual in the help folder beside the program, and it is there as a PDF.
                              Assert.Matches("^" & Text.RegularExpressions.Regex.Escape(My.Application.Info.DirectoryPath & "/help/") & "[^/]+\.pdf$", sOpened(2))
+                             Assert.StartsWith("%PDF", IO.File.ReadAllText(sOpened(2)))
                          Finally
                              Environment.SetEnvironmentVariable("PATH", sPath)
                              IO.Directory.Delete(sDir, True)
