@@ -232,7 +232,7 @@ Public Class CommishOfficeTests
 
     ' Expansion on day 1: Finalize Team(s) makes the new teams and opens their draft; the manager
     ' protects his players, the computer protects for the others and picks for the new teams, which
-    ' end with players and stand in the standings.
+    ' end with players and stand in the standings, and get their four coaches before day 5 ends.
     <Fact>
     Public Sub ExpansionDraftGivesTheNewTeamsPlayersAndAPlaceInTheStandings()
         UiDriver.Run(Sub(oUI)
@@ -282,6 +282,17 @@ Public Class CommishOfficeTests
                          Next
                          oUI.Press(F.frmTopBar.butOffice)
                          oUI.WaitFor(Function() S.IsDisposed)
+
+                         ' The computer hires the new teams' coaches on days 2-5 from the free coaches of
+                         ' their country, and the league goes on past day 5 with all four jobs filled.
+                         Assert.Equal(iOldTeams + 2, CInt(TORMETIX.modGlobal.League.NumTeams))
+                         oUI.AdvanceTo(6)
+                         Assert.True(TORMETIX.modGlobal.League.GameDate > 5)
+                         For t As Short = iOldTeams + 1 To TORMETIX.modGlobal.League.NumTeams
+                             For c As Short = 1 To 4
+                                 Assert.True(Teams.Item(t).GetCoachID(c) > 0)
+                             Next
+                         Next
                      End Sub)
     End Sub
 
