@@ -16,6 +16,13 @@ Public Class frmCoachHireFA
     Private positionItems As New ArrayList
     Private coachTable As New DataTable
 
+    Public Sub New()
+        InitializeComponent()
+        ' Under Mono a bound grid remakes its columns when its window is made; the grid gets its
+        ' window here, before LoadCoachGrid sets the widths and hides columns 15 to 24.
+        Dim hWnd As IntPtr = CoachGrid.Handle
+    End Sub
+
     Private Sub frmCoachHireFA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = frmBackground
         Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & ("/graphics/resource/coachhirefa.res"))
@@ -226,7 +233,9 @@ Public Class frmCoachHireFA
         hasOpening = False
         openCount = 0
 
-        positionItems.Clear()
+        ' Mono keeps the place in a bound list when the same list is bound again, so each
+        ' rebinding takes a new list.
+        positionItems = New ArrayList
 
         cmbPosition.DataSource = Nothing
         cmbPosition.Items.Clear()

@@ -86,9 +86,11 @@ Public Class SeasonTests
                      End Sub)
     End Sub
 
-    ' Coach hiring (days 2-8) with the screen open: the position filters list the coaches who take the
-    ' empty 3rd assistant's job, an offer of a coach's demand is made, and Advance decides it: he signs
-    ' and the results window lists the signing.
+    ' Coach hiring (days 2-8) with the screen open, the 2nd and 3rd assistants fired: the coach grid
+    ' shows the widths it sets, hides its helper columns and has every shown column within reach; the
+    ' position filters list the coaches who take the 3rd assistant's job (the position combo's last
+    ' entry), an offer of a coach's demand is made, and Advance decides it: he signs, the results
+    ' window lists the signing and the combo is left with the 2nd assistant's job.
     <Fact>
     Public Sub CoachHiringOffersAreDecidedOnAdvanceAndListed()
         UiDriver.Run(Sub(oUI)
@@ -96,21 +98,32 @@ Public Class SeasonTests
                          Dim iTeam As Short = oUI.NewLeague("Pat", "Hire")
                          oUI.LoadUser("Pat Hire")
                          Dim oTeam = TORMETIX.modGlobal.TeamList.Item(iTeam)
-                         Dim iFired As Short = oTeam.GetCoachID(4)
+                         Dim iFired() As Short = {oTeam.GetCoachID(3), oTeam.GetCoachID(4)}
                          oUI.OpenStaff()
+                         oUI.Press(F.frmStaff.butFire2)
+                         oUI.Press(F.frmStaff.butFireOK)
                          oUI.Press(F.frmStaff.butFire3)
                          oUI.Press(F.frmStaff.butFireOK)
                          oUI.AdvanceTo(2)
                          oUI.PressAction()
                          Dim H = F.frmCoachHireFA
                          oUI.WaitFor(Function() H.Visible)
+                         Dim oGrid As DataGridView = H.CoachGrid
+                         Assert.Equal({120, 30, 30, 40, 40, 40, 37, 30, 80, 80, 80, 85, 80, 70, 70}, Enumerable.Range(0, 15).Select(Function(c) oGrid.Columns(c).Width).ToArray())
+                         Assert.All(Enumerable.Range(15, 10), Sub(c) Assert.False(oGrid.Columns(c).Visible))
+                         ' The shown columns fit beside the vertical scroll bar, or a horizontal one reaches them.
+                         Dim oBars = oGrid.Controls.OfType(Of ScrollBar)().Where(Function(b) b.Visible).ToList()
+                         Dim iShown As Integer = oGrid.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).Sum(Function(c) c.Width)
+                         Assert.True(oBars.OfType(Of HScrollBar)().Any() OrElse iShown <= oGrid.ClientSize.Width - oBars.OfType(Of VScrollBar)().Sum(Function(b) b.Width), "shown columns " & iShown & " px, grid " & oGrid.ClientSize.Width & " px")
+                         H.cmbPosition.SelectedIndex = H.cmbPosition.Items.Count - 1
+                         Assert.Equal(4, CInt(H.cmbPosition.SelectedValue))
                          For Each oBox As CheckBox In {H.chkPosition1, H.chkPosition2, H.chkPosition3}
                              oUI.Press(oBox)
                          Next
                          Dim oCoaches = Enumerable.Range(0, H.CoachGrid.RowCount).Select(Function(r) TORMETIX.modGlobal.NonPlayerList.Item(CShort(H.CoachGrid.Item(15, r).Value))).ToList()
                          Assert.NotEmpty(oCoaches)
                          Assert.All(oCoaches, Sub(c) Assert.Equal(4, CInt(c.CoachLevel)))
-                         Dim iRow As Integer = oCoaches.FindIndex(Function(c) c.NonPlayerID <> iFired)
+                         Dim iRow As Integer = oCoaches.FindIndex(Function(c) Not iFired.Contains(c.NonPlayerID))
                          Dim oCoach = oCoaches(iRow)
                          oUI.ClickCell(H.CoachGrid, 0, iRow)
                          H.txtContract.Text = oCoach.GetCurrentDemand(iTeam)
@@ -123,6 +136,8 @@ Public Class SeasonTests
                          Assert.Equal(iTeam, oCoach.TeamID)
                          Assert.True(F.frmResults.Visible)
                          Assert.Contains(" sign " & oCoach.GetFirstName & " " & oCoach.GetLastName & " to a ", F.frmResults.txtResults.Text)
+                         Assert.Equal(1, H.cmbPosition.Items.Count)
+                         Assert.Equal(3, CInt(H.cmbPosition.SelectedValue))
                          F.frmResults.Close()
                          H.Close()
                      End Sub)
