@@ -111,7 +111,7 @@ Public Class frmCoachHireFA
             ' The For loop above leaves i at maxlim + 1, so n covers indices 0 to maxlim - 1,
             ' every item in teamItems.
             For n = 0 To i - 2
-                If teamItems.Item(n) = League.TeamLoaded Then cmbTeams.SelectedIndex = n
+                If teamItems.Item(n).Value = League.TeamLoaded Then cmbTeams.SelectedIndex = n
             Next
         Else
             'single player, GM mode, just load the team

@@ -36,7 +36,10 @@ Public Class CreateTests
                          oRows.AddNew()
                          oRows.Fields("Subject").Value = "test"
                          oRows.Update()
-                         Assert.True(oDb.OpenRecordset("SELECT * FROM Emails WHERE Subject = 'TEST'").Fields("ID").Value > 0)
+                         oRows = oDb.OpenRecordset("SELECT * FROM Emails WHERE Subject = 'TEST'")
+                         Assert.True(oRows.Fields("ID").Value > 0)
+                         ' The row has no Type, which the office's CheckEmail reads, so it goes again.
+                         oRows.Delete()
                          oDb.Close()
                      End Sub)
     End Sub

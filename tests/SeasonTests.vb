@@ -140,6 +140,17 @@ Public Class SeasonTests
                          Assert.Equal(3, CInt(H.cmbPosition.SelectedValue))
                          F.frmResults.Close()
                          H.Close()
+
+                         ' The commissioner's screen lists every team and chooses the one his staff screen loaded.
+                         oUI.SwitchUser("Commissioner's Office")
+                         oUI.OpenStaff()
+                         F.frmStaff.cmbTeams.SelectedValue = iTeam
+                         oUI.PressAction()
+                         H = F.frmCoachHireFA
+                         oUI.WaitFor(Function() H.Visible)
+                         Assert.Equal(TORMETIX.modGlobal.League.NumTeams + If(TORMETIX.modGlobal.League.IgnoreForeign, 16, 88), H.cmbTeams.Items.Count)
+                         Assert.Equal(iTeam, CShort(H.cmbTeams.SelectedValue))
+                         H.Close()
                      End Sub)
     End Sub
 
