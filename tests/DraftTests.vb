@@ -220,6 +220,10 @@ Public Class CollegeDraftTests
                              Assert.True((oThis.PlayoffSeed = 0 And oNext.PlayoffSeed > 0) OrElse ((oThis.PlayoffSeed = 0) = (oNext.PlayoffSeed = 0) And oThis.Losses >= oNext.Losses), "round 2 pick " & k & ": " & oThis.GetTeamName & " (seed " & oThis.PlayoffSeed & ", " & oThis.Losses & " losses) before " & oNext.GetTeamName & " (seed " & oNext.PlayoffSeed & ", " & oNext.Losses & " losses)")
                          Next
                          Assert.Empty(oUI.DraftOtherLoopFaults)
+                         ' The draft is left by its exit button, which stops its show's timers; left open,
+                         ' they would keep ticking through the tests that follow.
+                         oUI.Press(F.frmCollegeDraft.butDraftControl)
+                         oUI.WaitFor(Function() Not F.frmCollegeDraft.Visible)
                      End Sub)
     End Sub
 
