@@ -17,6 +17,9 @@ Partial Public Class UiDriver
     ' loading a save): the first two teams of the list, the home side under the user's control.
     Public Sub StartExhibition()
         Dim F = TORMETIX.My.MyProject.Forms
+        ' The main menu's way has no user choice open; left open, the next test would continue it
+        ' into the league the exhibition's end drops.
+        If F.frmLoadLeague.Visible Then F.frmLoadLeague.Close()
         F.frmExhibitionGame.Show()
         WaitFor(Function() F.frmExhibitionGame.Visible)
         Press(F.frmExhibitionGame.imgHomeD)
