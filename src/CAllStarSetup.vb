@@ -52,6 +52,8 @@ Public Class CAllStarSetup
         ' The file is opened exclusive and writable, so no other open of working.pbb can succeed
         ' until gme is closed at the end.
         gme = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & "working.pbb", True, False)
+        gmf = Nothing
+        Try
         ' Every honour lands here. Each AddNew/Update pair commits one row at once, with no
         ' transaction around the batch.
         gmf = gme.OpenRecordset("Awards")
@@ -604,13 +606,17 @@ Public Class CAllStarSetup
             SummerTeamList(32 + k + 2).SetCoachID(TeamList(lTempBestTeam).GetCoachID(1), 1)
         Next k
 
+        Finally
         ' The recordset is closed and released before its database, and both are released before
         ' the roster setup runs.
-        gmf.Close()
-        Marshal.ReleaseComObject(gmf)
+            If gmf IsNot Nothing Then
+                gmf.Close()
+                Marshal.ReleaseComObject(gmf)
+            End If
 
-        gme.Close()
-        Marshal.ReleaseComObject(gme)
+            gme.Close()
+            Marshal.ReleaseComObject(gme)
+        End Try
 
         With RosterSetup
             .Initialize(33, False)
