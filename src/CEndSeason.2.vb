@@ -477,6 +477,8 @@ Partial Public Class CEndSeason
             Recordset.Delete()
             Recordset.MoveNext()
         Loop
+        Recordset.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(Recordset)
         'reset fantasy guide~2.4.2~
         Recordset = Database.OpenRecordset("FantasyGuide")
         Do Until Recordset.EOF
