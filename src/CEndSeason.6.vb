@@ -774,11 +774,11 @@ Partial Public Class CEndSeason
                         .GMPlayoffs = 0
                         .GMTitles = 0
                         .GMWinSeasons = 0
-                        .Greed = PlayerList.Item(X).Greed
+                        .Greed = VB.Int(VBMath.Rnd * 10) + 1
                         .IsHuman = False
                         .NonPlayerID = .NonPlayerID
                         .OffPace = VB.Int(VBMath.Rnd * 8) + 2
-                        .Personality = PlayerList.Item(X).Personality
+                        .Personality = VB.Int(VBMath.Rnd * 10) + 1
                         .PlayerPref = VB.Int(VBMath.Rnd * 8) + 2
                         .Rotation = VB.Int(VBMath.Rnd * 8) + 2
                         For k = 1 To 120
