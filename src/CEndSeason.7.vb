@@ -371,7 +371,7 @@ Partial Public Class CEndSeason
 					NonPlayerList.Item(TeamList.Item(TeamIndex).GMID).FireRating = NonPlayerList.Item(TeamList.Item(TeamIndex).GMID).FireRating - FireMod
 				End If
 				' Only a GM who is not human is rated and possibly fired by the owner here.
-				If Not (NonPlayerList.Item(TeamList.Item(TeamIndex).GMID).IsHuman) Then
+				If (TeamList.Item(TeamIndex).GMID > 0) AndAlso Not (NonPlayerList.Item(TeamList.Item(TeamIndex).GMID).IsHuman) Then
 					If OwnerMod > 0 Then
 						' Rnd returns values in [0, 1), so VoteInd is 1 to 10. A lower
 						' OwnerPatience charges the full OwnerMod more often: 9 in 10 at patience
@@ -497,11 +497,13 @@ Partial Public Class CEndSeason
 								NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).SetContractYear(NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).GetContractYear(YearIndex + 1), YearIndex)
 							Next YearIndex
 							If NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).ContractYears = 0 Then
-								TransString = NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).GetLastName & "'s contract has run out"
-								NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).TeamID = 0
 								If ((Not TeamList.Item(TeamIndex).HumanOwned) Or (League.AutoManage)) And (TeamList.Item(TeamIndex).GetCoachID(1) > 0) Then
-									NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).SetContractYear(Int(ContractLeft * 1.05), 0)
+									TransString = NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).GetLastName & "'s contract has been extended for one year"
+									NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).SetContractYear(Int(ContractLeft * 1.05), 1)
+									NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).ContractYears = 1
 								Else
+									TransString = NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).GetLastName & "'s contract has run out"
+									NonPlayerList.Item(TeamList.Item(TeamIndex).GetCoachID(CoachIndex)).TeamID = 0
 									TeamList.Item(TeamIndex).SetCoachID(0, CoachIndex)
 								End If
 								tran = New clsTransaction
