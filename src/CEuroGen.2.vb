@@ -423,7 +423,7 @@ Partial Public Class CEuroGen
                     .Inactive = False
                     .InjuryID = 0
                     .IsRFA = False
-                    .JerseyNum = 0
+                    .JerseyNum = NewMember.JerseyNum
                     .LastTeamID = 0
                     .Loyalty = NewMember.Loyalty
                     .MinimumAccepting = 0
@@ -457,7 +457,7 @@ Partial Public Class CEuroGen
                     Next
                     .SetDisplayHeight(NewMember.GetDisplayHeight)
                     For AttributeNum = 1 To 2
-                        .SetExperience(0, AttributeNum)
+                        .SetExperience(NewMember.GetExperience(AttributeNum), AttributeNum)
                     Next
                     .SetFirstName(NewMember.GetFirstName)
                     .SetLastName(NewMember.GetLastName)
