@@ -210,8 +210,10 @@ Partial Public Class CGameEngine
                                 End If
                             End If
                         Else
-                            ' Unlike DrivesFaced, this counter is updated without checking gtq.
-                            C6AA1(gva.Defenders, gtq).DrivesStopped = CShort(C6AA1(gva.Defenders, gtq).DrivesStopped + 1)
+                            ' Like DrivesFaced, this counter is updated only when gtq is above zero.
+                            If gtq > 0 Then
+                                C6AA1(gva.Defenders, gtq).DrivesStopped = CShort(C6AA1(gva.Defenders, gtq).DrivesStopped + 1)
+                            End If
                             ' A stopped drive always gets an offensive-foul check before the
                             ' handler is pushed back out.
                             gva.FoulOnPlay = CheckForOffFoul()
@@ -314,6 +316,7 @@ Partial Public Class CGameEngine
                                         End If
                                     End If
                                 End While
+                            End If
                                 ' This help step stores the helper in DefenseLocation2 while
                                 ' clearing his old spot in DefenseLocation.
                                 If gvc.PassedOffDrive = False Then
@@ -389,7 +392,6 @@ Partial Public Class CGameEngine
                                         End If
                                     End If
                                 End If
-                            End If
                         End If '//CHECK IF DEFENSE IS SETTING UP FROM AN IN BOUNDS
                     Else
                         ' Inbound setup: the handler only relocates, with no one-on-one and no

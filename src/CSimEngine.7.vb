@@ -171,7 +171,9 @@ Partial Public Class CSimEngine
 								End If
 							End If
 						Else
-							hdf(hdk.Defenders, hby).DrivesStopped = hdf(hdk.Defenders, hby).DrivesStopped + 1
+							If hby > 0 Then
+								hdf(hdk.Defenders, hby).DrivesStopped = hdf(hdk.Defenders, hby).DrivesStopped + 1
+							End If
 							' A stopped drive always gets the offensive foul check, with or
 							' without help.
 							hdk.FoulOnPlay = CheckForOffFoul()
