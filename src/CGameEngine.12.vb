@@ -157,7 +157,7 @@ Partial Public Class CGameEngine
                 If (gva.BallPosition >= 12) And (gva.BallPosition <> 14) Then
                     For loc = 1 To 16
                         If gva.OffenseLocation(loc) = idx Then
-                            If (loc = 12) Or (loc = 13) Or (loc >= 14) Then
+                            If (loc = 12) Or (loc = 13) Or (loc > 14) Then
                                 awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
                             Else
                                 awayReb(idx) = 0
@@ -167,7 +167,7 @@ Partial Public Class CGameEngine
                     Next loc
                     For loc = 1 To 16
                         If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
-                            If (loc = 12) Or (loc = 13) Or (loc >= 14) Then
+                            If (loc = 12) Or (loc = 13) Or (loc > 14) Then
                                 homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
                             Else
                                 homeReb(idx) = 0
@@ -382,7 +382,9 @@ Partial Public Class CGameEngine
                     ' example, 4 defensive and 2 offensive show "6 REB".
                     frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & C6AA1(gva.Possession, gva.PlayerWithBall).DRebs + C6AA1(gva.Possession, gva.PlayerWithBall).ORebs & " REB"
                     ' Image.FromFile throws if the logo file is missing.
+                    Dim oldLogo As System.Drawing.Image = frmGameScreen.imgPopupLogo.Image
                     frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(gva.Possession).LogoPath)
+                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
                 gtt = "DefReb"
@@ -478,7 +480,9 @@ Partial Public Class CGameEngine
                 gxs("OffRebound")
                 If gtw <> "Block" Then
                     frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & C6AA1(gva.Possession, gva.PlayerWithBall).DRebs + C6AA1(gva.Possession, gva.PlayerWithBall).ORebs & " REB"
+                    Dim oldLogo As System.Drawing.Image = frmGameScreen.imgPopupLogo.Image
                     frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(gva.Possession).LogoPath)
+                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
                 gtt = "HC"
