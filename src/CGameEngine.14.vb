@@ -95,7 +95,7 @@ Partial Public Class CGameEngine
             intRoll = CShort(Int(100 * Rnd()) + 1)
             ' The shooter draws a foul when the roll (1 to 100) is at or under Rating_DrawFoul.
             ' The defender's count in RosterBoxScore must also be under 5.
-            If intRoll <= GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).Rating_DrawFoul And RosterBoxScore(GameStatus.Defenders, intFastBreakDefender).Fouls < 5 Then
+            If intRoll <= GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).Rating_DrawFoul And RosterBoxScore(GameStatus.Defenders, GetRosterSlot(GameStatus.Defenders, intFastBreakDefender)).Fouls < 5 Then
                 'Defensive foul on the shot
                 GameStatus.FoulOnPlay = True
                 Call ResetShotClock()
@@ -151,7 +151,7 @@ Partial Public Class CGameEngine
                     intTimeOnFloor = 2
                     'Creates Popup
                     frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).PlayerName & " (" & gsmTeamList(GameStatus.Possession).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).Points & " PTS - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGM & "/" & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA & " FG"
-                    frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
+                    Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
                     frmGameScreen.PopupTimer.Enabled = True
                 Else
                     GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA = GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA + 1
@@ -195,7 +195,7 @@ Partial Public Class CGameEngine
                     intTimeOnFloor = 2
                     'Creates Popup
                     frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).PlayerName & " (" & gsmTeamList(GameStatus.Possession).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).Points & " PTS - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGM & "/" & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA & " FG"
-                    frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
+                    Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
                     frmGameScreen.PopupTimer.Enabled = True
                 ElseIf intRoll <= 100 Then
                     GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA = GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA + 1
@@ -213,7 +213,7 @@ Partial Public Class CGameEngine
                     strPlayText = "Blocked"
                     'Creates Popup
                     frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Defenders, intFastBreakDefender).PlayerName & " (" & gsmTeamList(GameStatus.Defenders).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Defenders, intFastBreakDefender).Blocks & " BLKS"
-                    frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & gsmTeamList(GameStatus.Defenders).LogoPath)
+                    Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Defenders).LogoPath)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
             End If
@@ -459,7 +459,7 @@ Partial Public Class CGameEngine
                 GameBoxScore(GameStatus.Defenders, intBlockedBy).Touches = GameBoxScore(GameStatus.Defenders, intBlockedBy).Touches + 1
                 'Creates Popup
                 frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Possession, GameStatus.PotentialAssistBy).PlayerName & " (" & gsmTeamList(GameStatus.Possession).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Possession, GameStatus.PotentialAssistBy).Turnovers & " TOs"
-                frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
+                Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
                 frmGameScreen.PopupTimer.Enabled = True
 
             Else
@@ -468,7 +468,7 @@ Partial Public Class CGameEngine
                 GameBoxScore(GameStatus.Defenders, intBlockedBy).Touches = GameBoxScore(GameStatus.Defenders, intBlockedBy).Touches + 1
                 'Creates Popup
                 frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).PlayerName & " (" & gsmTeamList(GameStatus.Possession).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).Turnovers & " TOs"
-                frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
+                Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
                 frmGameScreen.PopupTimer.Enabled = True
 
             End If
@@ -621,5 +621,21 @@ Partial Public Class CGameEngine
         End If
 
     End Sub
+
+    Private Sub SetPopupLogo(ByVal strPath As String)
+        Dim imgOld As System.Drawing.Image = frmGameScreen.imgPopupLogo.Image
+        frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(strPath)
+        If imgOld IsNot Nothing Then imgOld.Dispose()
+    End Sub
+
+    Private Function GetRosterSlot(ByVal intTeam As Int16, ByVal intSlot As Int16) As Int16
+        Dim intRosterCounter As Int16
+        For intRosterCounter = 1 To 12
+            If TeamRoster(intTeam, intRosterCounter).PlayerID = GamePlayers(intTeam, intSlot).PlayerID Then
+                Return intRosterCounter
+            End If
+        Next intRosterCounter
+        Return intSlot
+    End Function
 
 End Class
