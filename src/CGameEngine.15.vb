@@ -727,7 +727,7 @@ Partial Public Class CGameEngine
             frmGameScreen.imgRef.Visible = True
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "The ball bounces out of bounds"
             frmGameScreen.labPBP.Text = "Out of bounds - " & guw(gva.Possession).CityName & " ball"
-        ElseIf mode = "TeamReb1" Then
+        ElseIf mode = "TeamReb3" Then
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_dead.Image
             frmGameScreen.imgRef.Visible = True
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "The ball is knocked out of bounds by the defense"
