@@ -104,7 +104,8 @@ Partial Public Class CGameEngine
                 guw(x).NumSuites = TeamList.Item(guw(x).TeamID).ExecutiveSeats
                 guw(x).CityFans = TeamList.Item(guw(x).TeamID).TeamFansPct
                 guw(x).GamesPlayed = CShort(TeamList.Item(guw(x).TeamID).GamesPlayed)
-                guw(x).TotalAttendance = CShort(TeamList.Item(guw(x).TeamID).TotalAttend)
+                ' TotalAttendance is a Short in the team record, so a larger season total is capped.
+                guw(x).TotalAttendance = CShort(Math.Min(TeamList.Item(guw(x).TeamID).TotalAttend, Short.MaxValue))
                 guw(x).TeamWins = CShort(TeamList.Item(guw(x).TeamID).TeamWins)
                 guw(x).TeamLosses = CShort(TeamList.Item(guw(x).TeamID).TeamLosses)
                 guw(x).NumPlayers = TeamList.Item(guw(x).TeamID).NumPlayers
@@ -188,7 +189,7 @@ Partial Public Class CGameEngine
                 guw(x).NumSuites = TeamList.Item(guw(x).TeamID).ExecutiveSeats
                 guw(x).CityFans = TeamList.Item(guw(x).TeamID).TeamFansPct
                 guw(x).GamesPlayed = CShort(TeamList.Item(guw(x).TeamID).GamesPlayed)
-                guw(x).TotalAttendance = CShort(TeamList.Item(guw(x).TeamID).TotalAttend)
+                guw(x).TotalAttendance = CShort(Math.Min(TeamList.Item(guw(x).TeamID).TotalAttend, Short.MaxValue))
                 guw(x).TeamWins = CShort(TeamList.Item(guw(x).TeamID).TeamWins)
                 guw(x).TeamLosses = CShort(TeamList.Item(guw(x).TeamID).TeamLosses)
                 guw(x).NumPlayers = TeamList.Item(guw(x).TeamID).NumPlayers

@@ -189,7 +189,7 @@ Partial Public Class CSimEngine
                 sim_teams(GatherTeamData).NumSuites = TeamList.Item(sim_teams(GatherTeamData).TeamID).ExecutiveSeats
                 sim_teams(GatherTeamData).CityFans = TeamList.Item(sim_teams(GatherTeamData).TeamID).TeamFansPct
                 sim_teams(GatherTeamData).GamesPlayed = TeamList.Item(sim_teams(GatherTeamData).TeamID).GamesPlayed
-                sim_teams(GatherTeamData).TotalAttendance = TeamList.Item(sim_teams(GatherTeamData).TeamID).TotalAttend
+                sim_teams(GatherTeamData).TotalAttendance = CShort(Math.Min(TeamList.Item(sim_teams(GatherTeamData).TeamID).TotalAttend, Short.MaxValue))
                 sim_teams(GatherTeamData).TeamWins = TeamList.Item(sim_teams(GatherTeamData).TeamID).TeamWins
                 sim_teams(GatherTeamData).TeamLosses = TeamList.Item(sim_teams(GatherTeamData).TeamID).TeamLosses
                 sim_teams(GatherTeamData).NumPlayers = TeamList.Item(sim_teams(GatherTeamData).TeamID).NumPlayers
@@ -273,7 +273,7 @@ Partial Public Class CSimEngine
                 sim_teams(GatherTeamData).NumSuites = TeamList.Item(sim_teams(GatherTeamData).TeamID).ExecutiveSeats
                 sim_teams(GatherTeamData).CityFans = TeamList.Item(sim_teams(GatherTeamData).TeamID).TeamFansPct
                 sim_teams(GatherTeamData).GamesPlayed = TeamList.Item(sim_teams(GatherTeamData).TeamID).GamesPlayed
-                sim_teams(GatherTeamData).TotalAttendance = TeamList.Item(sim_teams(GatherTeamData).TeamID).TotalAttend
+                sim_teams(GatherTeamData).TotalAttendance = CShort(Math.Min(TeamList.Item(sim_teams(GatherTeamData).TeamID).TotalAttend, Short.MaxValue))
                 sim_teams(GatherTeamData).TeamWins = TeamList.Item(sim_teams(GatherTeamData).TeamID).TeamWins
                 sim_teams(GatherTeamData).TeamLosses = TeamList.Item(sim_teams(GatherTeamData).TeamID).TeamLosses
                 sim_teams(GatherTeamData).NumPlayers = TeamList.Item(sim_teams(GatherTeamData).TeamID).NumPlayers
