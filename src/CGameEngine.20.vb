@@ -63,16 +63,12 @@ Partial Public Class CGameEngine
                 .labAwayTeam0.Text = UCase(TeamList(VisitorID).GetCityName())
                 .labAwayTeam1.Text = UCase(TeamList(VisitorID).GetCityName())
                 If modGlobal.fileExists(League.GetLogoPath & TeamList(VisitorID).GetLogoPath) = True Then
-                    ' Each control gets its own image loaded from the file.
-                    .imgAwayLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(VisitorID).GetLogoPath)
-                    .imgAwayLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(VisitorID).GetLogoPath)
-                    .imgAwayLogo2.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(VisitorID).GetLogoPath)
+                    ' The controls share one image loaded once from the file.
+                    SetLogos(League.GetLogoPath & TeamList(VisitorID).GetLogoPath, .imgAwayLogo0, .imgAwayLogo1, .imgAwayLogo2)
 
                 Else
                     ' A missing logo file clears the picture, so no earlier image stays on screen.
-                    .imgAwayLogo0.Image = Nothing
-                    .imgAwayLogo1.Image = Nothing
-                    .imgAwayLogo2.Image = Nothing
+                    SetLogos(Nothing, .imgAwayLogo0, .imgAwayLogo1, .imgAwayLogo2)
                 End If
                 .labAwayMascot.Text = TeamList(VisitorID).GetTeamName
 
@@ -80,13 +76,9 @@ Partial Public Class CGameEngine
                 .labAwayTeam0.Text = UCase(SummerTeamList(VisitorID).GetCityName())
                 .labAwayTeam1.Text = UCase(SummerTeamList(VisitorID).GetCityName())
                 If modGlobal.fileExists(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath) = True Then
-                    .imgAwayLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath)
-                    .imgAwayLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath)
-                    .imgAwayLogo2.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath)
+                    SetLogos(League.GetLogoPath & SummerTeamList(VisitorID).GetLogoPath, .imgAwayLogo0, .imgAwayLogo1, .imgAwayLogo2)
                 Else
-                    .imgAwayLogo0.Image = Nothing
-                    .imgAwayLogo1.Image = Nothing
-                    .imgAwayLogo2.Image = Nothing
+                    SetLogos(Nothing, .imgAwayLogo0, .imgAwayLogo1, .imgAwayLogo2)
                 End If
 
                 .labAwayMascot.Text = SummerTeamList(VisitorID).GetTeamName
@@ -99,27 +91,19 @@ Partial Public Class CGameEngine
                 .labHomeTeam0.Text = UCase(TeamList(HomeID).GetCityName())
                 .labHomeTeam1.Text = UCase(TeamList(HomeID).GetCityName())
                 If modGlobal.fileExists(League.GetLogoPath & TeamList(HomeID).GetLogoPath) = True Then
-                    .imgHomeLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(HomeID).GetLogoPath)
-                    .imgHomeLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(HomeID).GetLogoPath)
-                    .imgHomeLogo2.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList(HomeID).GetLogoPath)
+                    SetLogos(League.GetLogoPath & TeamList(HomeID).GetLogoPath, .imgHomeLogo0, .imgHomeLogo1, .imgHomeLogo2)
 
                 Else
-                    .imgHomeLogo0.Image = Nothing
-                    .imgHomeLogo1.Image = Nothing
-                    .imgHomeLogo2.Image = Nothing
+                    SetLogos(Nothing, .imgHomeLogo0, .imgHomeLogo1, .imgHomeLogo2)
                 End If
                 .labHomeMascot.Text = TeamList(HomeID).GetTeamName
             Else
                 .labHomeTeam0.Text = UCase(SummerTeamList(HomeID).GetCityName())
                 .labHomeTeam1.Text = UCase(SummerTeamList(HomeID).GetCityName())
                 If modGlobal.fileExists(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath) = True Then
-                    .imgHomeLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath)
-                    .imgHomeLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath)
-                    .imgHomeLogo2.Image = System.Drawing.Image.FromFile(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath)
+                    SetLogos(League.GetLogoPath & SummerTeamList(HomeID).GetLogoPath, .imgHomeLogo0, .imgHomeLogo1, .imgHomeLogo2)
                 Else
-                    .imgHomeLogo0.Image = Nothing
-                    .imgHomeLogo1.Image = Nothing
-                    .imgHomeLogo2.Image = Nothing
+                    SetLogos(Nothing, .imgHomeLogo0, .imgHomeLogo1, .imgHomeLogo2)
                 End If
 
                 .labHomeMascot.Text = SummerTeamList(HomeID).GetTeamName
@@ -283,8 +267,8 @@ Partial Public Class CGameEngine
 
             '---you can change how to determine who is player of the game here by using the box score
             If gva.IsEndOfGame = False Then
-                .imgPOTHlogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(0).LogoPath)
-                .imgPlayer0.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(0, POTPlayer(0)).Photo)
+                If modGlobal.fileExists(League.GetLogoPath() & guw(0).LogoPath) Then .imgPOTHlogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(0).LogoPath) Else .imgPOTHlogo0.Image = Nothing
+                If modGlobal.fileExists(League.GetPhotoPath() & gux(0, POTPlayer(0)).Photo) Then .imgPlayer0.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(0, POTPlayer(0)).Photo) Else .imgPlayer0.Image = Nothing
                 .labPlayer0.Text = UCase(gux(0, POTPlayer(0)).PlayerName)
                 .labPoints0.Text = CStr(gvb(0, POTPlayer(0)).Points)
                 .labRebs0.Text = CStr(gvb(0, POTPlayer(0)).ORebs + gvb(0, POTPlayer(0)).DRebs)
@@ -292,8 +276,8 @@ Partial Public Class CGameEngine
                 .labSteals0.Text = CStr(gvb(0, POTPlayer(0)).Steals)
                 .labAssists0.Text = CStr(gvb(0, POTPlayer(0)).Assists)
 
-                .imgPOTHlogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(1).LogoPath)
-                .imgPlayer1.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(1, POTPlayer(1)).Photo)
+                If modGlobal.fileExists(League.GetLogoPath() & guw(1).LogoPath) Then .imgPOTHlogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(1).LogoPath) Else .imgPOTHlogo1.Image = Nothing
+                If modGlobal.fileExists(League.GetPhotoPath() & gux(1, POTPlayer(1)).Photo) Then .imgPlayer1.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(1, POTPlayer(1)).Photo) Else .imgPlayer1.Image = Nothing
                 .labPlayer1.Text = UCase(gux(1, POTPlayer(1)).PlayerName)
                 .labPoints1.Text = CStr(gvb(1, POTPlayer(1)).Points)
                 .labRebs1.Text = CStr(gvb(1, POTPlayer(1)).ORebs + gvb(1, POTPlayer(1)).DRebs)
@@ -302,8 +286,8 @@ Partial Public Class CGameEngine
                 .labAssists1.Text = CStr(gvb(1, POTPlayer(1)).Assists)
             Else
                 Dim POTWinner As Short = POTPlayer(2)
-                .imgPOTGlogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(POTWinner).LogoPath)
-                .imgPlayer2.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(POTWinner, POTPlayer(POTWinner)).Photo)
+                If modGlobal.fileExists(League.GetLogoPath() & guw(POTWinner).LogoPath) Then .imgPOTGlogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(POTWinner).LogoPath) Else .imgPOTGlogo.Image = Nothing
+                If modGlobal.fileExists(League.GetPhotoPath() & gux(POTWinner, POTPlayer(POTWinner)).Photo) Then .imgPlayer2.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(POTWinner, POTPlayer(POTWinner)).Photo) Else .imgPlayer2.Image = Nothing
                 .labPlayer2.Text = UCase(gux(POTWinner, POTPlayer(POTWinner)).PlayerName)
                 .labPoints2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Points)
                 .labRebs2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).ORebs + _
@@ -360,6 +344,20 @@ Partial Public Class CGameEngine
         If gtv Then
             frmGameScreen.chkPause.CheckState = CheckState.Unchecked
         End If
+    End Sub
+
+    Private Shared Sub SetLogos(ByVal path As String, ByVal ParamArray boxes() As PictureBox)
+        Dim logo As System.Drawing.Image = Nothing
+        If path IsNot Nothing Then
+            Using img As System.Drawing.Image = System.Drawing.Image.FromFile(path)
+                logo = New System.Drawing.Bitmap(img)
+            End Using
+        End If
+        For Each box As PictureBox In boxes
+            Dim old As System.Drawing.Image = box.Image
+            box.Image = logo
+            If old IsNot Nothing AndAlso old IsNot logo Then old.Dispose()
+        Next
     End Sub
 
     ''' <summary>
