@@ -713,6 +713,15 @@ Partial Public Class CGameEngine
                                 If gvb(ctr, ctr2).Assists >= 10 Then temp(ctr) += 1
                                 If gvb(ctr, ctr2).Steals >= 10 Then temp(ctr) += 1
                                 If gvb(ctr, ctr2).Blocks >= 10 Then temp(ctr) += 1
+                                If temp(ctr) = 2 Then
+                                    tempstat.DoubleDoubles += 1
+                                    PlayerList.Item(gux(ctr, ctr2).PlayerID).DoubleDoubles += 1
+                                ElseIf temp(ctr) >= 3 Then
+                                    tempstat.DoubleDoubles += 1
+                                    tempstat.TripleDoubles += 1
+                                    PlayerList.Item(gux(ctr, ctr2).PlayerID).DoubleDoubles += 1
+                                    PlayerList.Item(gux(ctr, ctr2).PlayerID).TripleDoubles += 1
+                                End If
 
                                 tempstat.FGIA = tempstat.FGIA + gvb(ctr, ctr2).FGIA
                                 tempstat.FGIM = tempstat.FGIM + gvb(ctr, ctr2).FGIM
