@@ -255,7 +255,7 @@ Partial Public Class CGameEngine
                     End If
                 Next
                 'find opponent
-                If Teams(0).TeamID = PlayerList.Item(PlayerId).TeamID Then
+                If Teams(0).TeamID = PlayerList.Item(CStr(PlayerId)).TeamID Then
                     OppID = Teams(1).TeamID
                     HomID = Teams(0).TeamID
                 Else
@@ -269,7 +269,7 @@ Partial Public Class CGameEngine
                 LeagueGameRecordList(CStr(GlobalLeagueid)).Item(0).SetRecordHome(field, HomID)
                 LeagueGameRecordList(CStr(GlobalLeagueid)).Item(0).SetRecordOpp(field, OppID)
                 ' The team stored on a league record is the player's TeamID.
-                LeagueGameRecordList(CStr(GlobalLeagueid)).Item(0).SetRecordTeam(field, PlayerList.Item(PlayerId).TeamID)
+                LeagueGameRecordList(CStr(GlobalLeagueid)).Item(0).SetRecordTeam(field, PlayerList.Item(CStr(PlayerId)).TeamID)
                 LeagueGameRecordList(CStr(GlobalLeagueid)).Item(0).SetRecordValue(field, newvalue)
                 ThePlayer = Nothing
                 LeagueGameRecordList(CStr(GlobalLeagueid)).Item(0).SetRecordYear(field, League.SeasonID)
