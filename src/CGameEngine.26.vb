@@ -328,7 +328,7 @@ Partial Public Class CGameEngine
 				tempset = 1
 			End If
 		End If
-		If gva.PlayerWithBall > 1 And gva.IsInbounds And gvc.OffenseSet <= 1 Then
+		If gva.PlayerWithBall > 1 And gva.IsInbounds And tempset <= 1 Then
 			tempset = 0
 		End If
 		If guw(gva.Possession).PlayCalled > 0 Then
@@ -367,7 +367,7 @@ Partial Public Class CGameEngine
 		Dim temproll As Short = VB.Int(10 * Rnd) + 1
 		Dim tempoffense As Short = B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Handling + temproll
 		temproll = VB.Int(45 * Rnd) + 1
-		tempdefense = VB.Int(B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Steal / 2) + VB.Int(B6AAA(gva.Defenders, gva.PlayerWithBall).Rating_Defender / 2) + temproll
+		tempdefense = VB.Int(B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Steal / 2) + VB.Int(B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Defender / 2) + temproll
 		' Pressure 5 and 1 shift the total by 15, 4 and 2 by 5, and 3 leaves it unchanged.
 		If gvc.DefensePressure = 5 Then
 			tempdefense = tempdefense + 15
