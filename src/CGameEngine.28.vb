@@ -122,6 +122,8 @@ Partial Public Class CGameEngine
         If gva.Minutes = 0 And gva.Seconds <= 2 Or gva.ShotClock <= 2 Then
             ShotPref = ShotPref + 50
             Desire = True
+            WillShoot = True
+            TempDesire = 0
         Else
             Desire = WillShoot
         End If
