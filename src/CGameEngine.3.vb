@@ -28,6 +28,7 @@ Partial Public Class CGameEngine
         ' GameLog, GameValues, two teams, two depth charts, then 12 players for home and 12 for
         ' visitors.
         FileOpen(1, PlaybackFile, OpenMode.Binary, OpenAccess.Read)
+        Try
         FileGet(1, GameLog)
         ' Rnd(-1) must come before Randomize so that the same GameKey always restarts the same
         ' sequence. Every later Rnd call in this method, and its order, is part of the replay:
@@ -358,7 +359,9 @@ Partial Public Class CGameEngine
 
         ' The file is closed before the substitution check and UI refresh, which need the starters
         ' and team defense set above.
-        FileClose(1)
+        Finally
+            FileClose(1)
+        End Try
 
         CheckForSubs()
         UpdateScoreboard()
