@@ -169,6 +169,7 @@ Partial Public Class CGameEngine
                     C3AA1(ShootingTeam, jVar) = B6AAA(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = jVar
                     gva.PlayerWithBall = ShootingPlayer
+                    jVar = 5 'exit loop
                 End If
                 jVar = jVar + 1
             Loop
@@ -464,21 +465,25 @@ Partial Public Class CGameEngine
                     ' do home
                     C7AA1(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(B6AAA(0, jVar).PlayerID).TeamID).HomeNoColor)
                     ' A missing jersey file leaves the box empty instead of failing the load.
+                    Dim pVar As System.Drawing.Image = gvf(jVar).Image
                     If fileExists(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(B6AAA(0, jVar).PlayerID).TeamID).GetHomeJerseyPath()) Then
                         gvf(jVar).Image = System.Drawing.Bitmap.FromFile(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(B6AAA(0, jVar).PlayerID).TeamID).GetHomeJerseyPath())
                     Else
                         gvf(jVar).Image = Nothing
                     End If
+                    If pVar IsNot Nothing Then pVar.Dispose()
                     gvf(jVar).Visible = True
                     C7AA1(jVar).Visible = True
 
                     ' do away
                     gvg(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(B6AAA(1, jVar).PlayerID).TeamID).AwayNoColor)
+                    pVar = B7AAA(jVar).Image
                     If fileExists(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(B6AAA(1, jVar).PlayerID).TeamID).GetAwayJerseyPath()) Then
                         B7AAA(jVar).Image = System.Drawing.Bitmap.FromFile(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(B6AAA(1, jVar).PlayerID).TeamID).GetAwayJerseyPath())
                     Else
                         B7AAA(jVar).Image = Nothing
                     End If
+                    If pVar IsNot Nothing Then pVar.Dispose()
                     B7AAA(jVar).Visible = True
                     gvg(jVar).Visible = True
                 Next jVar
