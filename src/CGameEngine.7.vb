@@ -16,7 +16,8 @@ Partial Public Class CGameEngine
         Dim Random_Renamed As Short
         Dim i, j, X As Short
 
-        If gva.HomeTech = True Then
+        ' A technical already charged before a timeout waits in ShootTech and is not charged again.
+        If gva.HomeTech = True And gvc.PlayFlag <> "ShootTech" Then
             SetSoundFile("whistle")
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
             frmGameScreen.imgRef.Visible = True
@@ -69,7 +70,7 @@ Partial Public Class CGameEngine
             End If
             gtx = 1
             gvc.PlayFlag = "ShootTech"
-        ElseIf gva.VisitorTech = True Then
+        ElseIf gva.VisitorTech = True And gvc.PlayFlag <> "ShootTech" Then
             SetSoundFile("whistle")
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
             frmGameScreen.imgRef.Visible = True
@@ -165,9 +166,9 @@ Partial Public Class CGameEngine
 
         ' A timeout takes precedence over the play step; no play step runs in this call.
         If TimeOutFlag = True Then
-            ' During free throws PlayFlag is kept so the shooting resumes after the timeout;
-            ' otherwise the possession restarts.
-            If gvc.PlayFlag = "ShootFreeThrow" Then
+            ' During free throws and technical shots PlayFlag is kept so the shooting resumes
+            ' after the timeout; otherwise the possession restarts.
+            If gvc.PlayFlag = "ShootFreeThrow" Or gvc.PlayFlag = "ShootTech" Then
                 gva.IsTimeout = True
             Else
                 gva.IsNewPossession = True
@@ -227,7 +228,7 @@ Partial Public Class CGameEngine
         If intTeam = 0 Then
             guz.HomeTimesWorked = guz.HomeTimesWorked + 1
             ' Each complaint adds 1, so every 20th complaint lowers the tolerance by 5.
-            If guz.HomeTimesWorked = 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+            If guz.HomeTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
                 guz.Tolerance = guz.Tolerance - 5
                 guz.HomeTimesWorked = 0
             End If
@@ -259,7 +260,7 @@ Partial Public Class CGameEngine
             End If
         Else
             guz.VisitorTimesWorked = guz.VisitorTimesWorked + 1
-            If guz.VisitorTimesWorked = 20 Then
+            If guz.VisitorTimesWorked >= 20 Then
                 guz.Tolerance = guz.Tolerance - 5
                 guz.VisitorTimesWorked = 0
             End If
@@ -300,10 +301,9 @@ Partial Public Class CGameEngine
         Dim ReturnValue As Boolean
 
         If intTeam = 0 Then
-            ' The check is for exactly 20, so with steps of 10 it fires only when the count was 0
-            ' or 10 before the shout.
+            ' Steps of 10 can carry the count past 20, so the check is for 20 or more.
             guz.HomeTimesWorked = guz.HomeTimesWorked + 10
-            If guz.HomeTimesWorked = 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+            If guz.HomeTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
                 guz.Tolerance = guz.Tolerance - 5
                 guz.HomeTimesWorked = 0
             End If
@@ -337,7 +337,7 @@ Partial Public Class CGameEngine
             End If
         Else
             guz.VisitorTimesWorked = guz.VisitorTimesWorked + 10
-            If guz.VisitorTimesWorked = 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+            If guz.VisitorTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
                 guz.Tolerance = guz.Tolerance - 5
                 guz.VisitorTimesWorked = 0
             End If

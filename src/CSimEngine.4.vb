@@ -471,7 +471,8 @@ Partial Public Class CSimEngine
 
         ' HomeTech is tested as a Boolean, so any nonzero value counts. hcc keeps the prior
         ' possession before the ball goes to the other team.
-        If hdk.HomeTech Then ' Generate a technical foul against the coach
+        ' A technical already charged before a timeout waits in ShootTech and is not charged again.
+        If hdk.HomeTech And C6AA1.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
             hcc = hdk.Possession
             hdk.Possession = 1
             hdk.Defenders = 0
@@ -503,7 +504,7 @@ Partial Public Class CSimEngine
             End If
             B3AAA = 1
             C6AA1.PlayFlag = "ShootTech"
-        ElseIf hdk.VisitorTech Then ' Generate a technical foul against the coach
+        ElseIf hdk.VisitorTech And C6AA1.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
             hcc = hdk.Possession
             hdk.Possession = 0
             hdk.Defenders = 1
@@ -580,7 +581,7 @@ Partial Public Class CSimEngine
         If TimeOutFlag Then
             ' A pending free throw keeps its flag and only marks the timeout. Otherwise the
             ' possession restarts from a dead ball.
-            If C6AA1.PlayFlag = "ShootFreeThrow" Then
+            If C6AA1.PlayFlag = "ShootFreeThrow" Or C6AA1.PlayFlag = "ShootTech" Then
                 hdk.IsTimeout = True
             Else
                 hdk.IsNewPossession = True
