@@ -643,10 +643,10 @@ Partial Public Class CPlayoffScheduleMaker
                     z2 = z2 + 1
                     ' Each best-of-five series is decided from ConfWins. That count holds only
                     ' series games, because all cup records were zeroed at day 262 and comp 1
-                    ' records were kept at day 282. The home side advances only when its ConfWins
-                    ' is exactly 3; any other value sends the visitor through. TeamList is indexed
+                    ' records were kept at day 282. The home side advances when its ConfWins
+                    ' is 3 or more; any lower value sends the visitor through. TeamList is indexed
                     ' by team id here.
-                    If TeamList.Item(ScheduleList(276).Item(x).Home).ConfWins = 3 Then
+                    If TeamList.Item(ScheduleList(276).Item(x).Home).ConfWins >= 3 Then
 
                         TempTeam2(z2) = ScheduleList(276).Item(x).Home
                     Else
