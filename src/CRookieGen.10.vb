@@ -10,6 +10,7 @@ Partial Public Class CRookieGen
 
         ' Opened in exclusive, read-only mode, since the pool file is only read here.
         rkfDB = DAODBEngine_definst.OpenDatabase(League.GetDDSCBPath() & "DDSCBPool.rkf", True, True)
+        Try
         Dim rs As DAO.Recordset = rkfDB.OpenRecordset("SELECT * FROM Rookies")
         Do While Not rs.EOF
             ' A fresh object per row is required because the list stores references, so reusing
@@ -128,9 +129,11 @@ Partial Public Class CRookieGen
             End With
             rs.MoveNext()
         Loop
+        Finally
         rkfDB.Close()
         ' Releases the COM wrapper after Close so the database object is freed.
         System.Runtime.InteropServices.Marshal.ReleaseComObject(rkfDB)
+        End Try
     End Sub
 
 End Class
