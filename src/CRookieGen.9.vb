@@ -182,6 +182,7 @@ Partial Public Class CRookieGen
         Dim o As New clsRookie
         ' The draft pool file is opened exclusive and read-only.
         db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\DraftPool.rkf", True, True)
+        Try
         Dim rs As Recordset
         rs = db.OpenRecordset("SELECT * FROM Rookies")
         Do Until rs.EOF
@@ -296,9 +297,11 @@ Partial Public Class CRookieGen
             End With
             rs.MoveNext()
         Loop
+        Finally
         db.Close()
         ' Close ends the exclusive open, and releasing the reference frees the DAO object without
         ' waiting for garbage collection.
         System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
+        End Try
     End Sub
 End Class
