@@ -31,8 +31,8 @@ Public Sub Initialize(ByVal bImport As Boolean)
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True
-            ' Progress total for generation; iIncrements rises once per CreateRookie call.
-            iProgress = 600
+            ' Progress total for generation; iIncrements rises once per CreateRookie, CreateIntlRookie and CreateEuroRookie call.
+            iProgress = If(League.UseHighSchool = True, 500, 400) + If(League.UseForeign = True, 20 + If(League.IgnoreForeign = True, 80, 0), 0)
             iIncrements = 0
             .labMessage.Text = "Generating Rookies"
             System.Windows.Forms.Application.DoEvents()
@@ -127,7 +127,7 @@ Public Sub Initialize(ByVal bImport As Boolean)
 
     ' Only teams whose GM is not human get their rosters set up; human rosters are left alone.
     For iTeam = 1 To League.NumTeams
-        If Not NonPlayerList.Item(TeamList.Item(iTeam).GMID).IsHuman Then
+        If TeamList.Item(iTeam).GMID = 0 OrElse Not NonPlayerList.Item(TeamList.Item(iTeam).GMID).IsHuman Then
             oRoster.Initialize(iTeam, False)
         End If
     Next iTeam
@@ -199,7 +199,7 @@ Public Sub InitDDSCB()
 
     If League.GameDate = 133 Then
         For iTeam = 1 To League.NumTeams
-            If Not NonPlayerList.Item(TeamList.Item(iTeam).GMID).IsHuman Then
+            If TeamList.Item(iTeam).GMID = 0 OrElse Not NonPlayerList.Item(TeamList.Item(iTeam).GMID).IsHuman Then
                 oRoster.Initialize(iTeam, False)
             End If
         Next iTeam
