@@ -79,7 +79,7 @@ Public Class CRosterSetup
                 uRoster(s).Credits = CInt(PlayerList.Item(uRoster(s).PlayerID).Credits + Int((CurrentStatsList.Item(uRoster(s).PlayerID).PPG + CurrentStatsList.Item(uRoster(s).PlayerID).APG + CurrentStatsList.Item(uRoster(s).PlayerID).RPG + CurrentStatsList.Item(uRoster(s).PlayerID).BPG + CurrentStatsList.Item(uRoster(s).PlayerID).SPG - CurrentStatsList.Item(uRoster(s).PlayerID).TOPG - ((CurrentStatsList.Item(uRoster(s).PlayerID).FGA - CurrentStatsList.Item(uRoster(s).PlayerID).FGM) / CurrentStatsList.Item(uRoster(s).PlayerID).G) - ((CurrentStatsList.Item(uRoster(s).PlayerID).FTA - CurrentStatsList.Item(uRoster(s).PlayerID).FTM) / CurrentStatsList.Item(uRoster(s).PlayerID).G)) * 82))
                 'add big boost to guys with great defensive rating
                 If PlayerList.Item(uRoster(s).PlayerID).GetDefender(1) >= 85 Then
-                    j = Int(j + 150)
+                    uRoster(s).Credits = uRoster(s).Credits + 150
                 End If
                 ' Credits here are the stored value plus Int(per-game line × 82). The line is PPG
                 ' + APG + RPG + BPG + SPG − TOPG − missed FG per game − missed FT per game.
@@ -182,7 +182,7 @@ Public Class CRosterSetup
                             uRoster(s).Credits = CInt(PlayerList.Item(uRoster(s).PlayerID).Credits + Int((CurrentStatsList.Item(uRoster(s).PlayerID).PPG + CurrentStatsList.Item(uRoster(s).PlayerID).APG + CurrentStatsList.Item(uRoster(s).PlayerID).RPG + CurrentStatsList.Item(uRoster(s).PlayerID).BPG + CurrentStatsList.Item(uRoster(s).PlayerID).SPG - CurrentStatsList.Item(uRoster(s).PlayerID).TOPG - ((CurrentStatsList.Item(uRoster(s).PlayerID).FGA - CurrentStatsList.Item(uRoster(s).PlayerID).FGM) / CurrentStatsList.Item(uRoster(s).PlayerID).G) - ((CurrentStatsList.Item(uRoster(s).PlayerID).FTA - CurrentStatsList.Item(uRoster(s).PlayerID).FTM) / CurrentStatsList.Item(uRoster(s).PlayerID).G)) * 82))
                             'add big boost to guys with great defensive rating
                             If PlayerList.Item(uRoster(s).PlayerID).GetDefender(1) >= 85 Then
-                                j = Int(j + 150)
+                                uRoster(s).Credits = uRoster(s).Credits + 150
                             End If
                             If uRoster(s).Credits < 1 Then
                                 uRoster(s).Credits = 1
@@ -207,7 +207,7 @@ Public Class CRosterSetup
                         End If
                         'add big boost to guys with great defensive rating
                         If PlayerList.Item(uRoster(s).PlayerID).GetDefender(1) >= 85 Then
-                            j = Int(j + 150)
+                            uRoster(s).Credits = uRoster(s).Credits + 150
                         End If
                         If uRoster(s).Credits < 1 Then
                             uRoster(s).Credits = 1
@@ -470,7 +470,9 @@ Public Class CRosterSetup
                         ' credits, EffEndurance 60, InjuryLength 20 (y = 10), TimeInjured 4 gives
                         ' (60 + 40 × 6 / 10) / 100 = 0.84, so 840. A TimeInjured above y pushes
                         ' the factor below EffEndurance.
-                        uRoster(s).Credits = Int(uRoster(s).Credits * (InjuryList.Item(uRoster(s).InjuryID).EffEndurance + ((100 - InjuryList.Item(uRoster(s).InjuryID).EffEndurance) * (y - PlayerList.Item(uRoster(s).PlayerID).TimeInjured)) / y) / 100)
+                        If y > 0 Then
+                            uRoster(s).Credits = Int(uRoster(s).Credits * (InjuryList.Item(uRoster(s).InjuryID).EffEndurance + ((100 - InjuryList.Item(uRoster(s).InjuryID).EffEndurance) * (y - PlayerList.Item(uRoster(s).PlayerID).TimeInjured)) / y) / 100)
+                        End If
                     End If
                 End If
                 ' Rhythm scales every value, injured or not: Rhythm 9 gives ×1.1 (1000 → 1100) and
@@ -1239,6 +1241,8 @@ Public Class CRosterSetup
                 ' short one overwrites an earlier one, so the highest-numbered short position
                 ' wins. Example: PG and C both short gives NeedPos = 5.
                 For M = 1 To NeedPlayers
+                    SignID = 0
+                    AltID = 0
                     BestCredits = 0
                     NeedPos = 0
                     AltCredits = 0
@@ -1682,6 +1686,7 @@ Public Class CRosterSetup
                         Exit For
                     End If
                     SignID = 0
+                    AltID = 0
                     BestCredits = 0
                     NeedPos = 0
                     AltCredits = 0
