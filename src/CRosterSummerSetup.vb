@@ -152,6 +152,7 @@ Public Class CRosterSummerSetup
                 If aPlayers(i).Credits <= 0 Then aPlayers(i).Credits = 1
 			
                 If aPlayers(i).Inactive = True Then aPlayers(i).Credits = -1
+                If aPlayers(i).InjurySeverity = -100 Then aPlayers(i).Credits = -1
             Else
                 aPlayers(i).Credits = -100
             End If
