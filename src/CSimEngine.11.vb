@@ -233,9 +233,9 @@ Partial Public Class CSimEngine
                         C6AA1.PlayFlag = "ShootFreeThrow"
                     End If
                 Else
-                    C6AA1.PlayResult = "2 Points"
                     ' A made basket with no foul hands the ball to the other team.
                     MoveToNewBasket()
+                    C6AA1.PlayResult = "2 Points"
                     C6AA1.PlayFlag = "ContinuePossession"
                 End If          'foul on play false check
             End If              'foul on play check
