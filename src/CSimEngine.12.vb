@@ -385,7 +385,7 @@ Partial Public Class CSimEngine
 						hdk.OffenseLocation(10) = 3
 						hdk.OffenseLocation(4) = 4
 						hdk.OffenseLocation(12) = 5
-					ElseIf hdk.PlayerWithBall = 5 Then 
+					Else
 						hdk.OffenseLocation(1) = 1
 						hdk.OffenseLocation(2) = 2
 						hdk.OffenseLocation(7) = 3
@@ -401,7 +401,7 @@ Partial Public Class CSimEngine
 						hdk.OffenseLocation(3) = 3
 						hdk.OffenseLocation(5) = 4
 						hdk.OffenseLocation(13) = 5
-					ElseIf hdk.PlayerWithBall = 5 Then 
+					Else
 						hdk.OffenseLocation(1) = 1
 						hdk.OffenseLocation(6) = 2
 						hdk.OffenseLocation(3) = 3
@@ -417,7 +417,7 @@ Partial Public Class CSimEngine
 						hdk.OffenseLocation(3) = 3
 						hdk.OffenseLocation(13) = 4
 						hdk.OffenseLocation(14) = 5
-					ElseIf hdk.PlayerWithBall = 5 Then 
+					Else
 						hdk.OffenseLocation(1) = 1
 						hdk.OffenseLocation(11) = 2
 						hdk.OffenseLocation(3) = 3
@@ -479,7 +479,7 @@ Partial Public Class CSimEngine
 						hdk.OffenseLocation(2) = 2
 						hdk.OffenseLocation(14) = 3
 						hdk.OffenseLocation(12) = 5
-					ElseIf hdk.PlayerWithBall = 5 Then 
+					Else
 						hdk.OffenseLocation(2) = 2
 						hdk.OffenseLocation(3) = 3
 						hdk.OffenseLocation(14) = 5
