@@ -1115,7 +1115,7 @@ Partial Public Class CSimEngine
                     If playoffRound = 2 Then
                         If TeamList.Item(homeTeamID).PlayoffWins = 3 Then
                             TeamList.Item(homeTeamID).TeamChampionships = TeamList.Item(homeTeamID).TeamChampionships + 1
-                            NonPlayerList.Item(TeamList.Item(homeTeamID).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(homeTeamID).GetCoachID(1)).GetTitles(2) + 1, 2)
+                            NonPlayerList.Item(TeamList.Item(homeTeamID).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(homeTeamID).GetCoachID(1)).GetTitles(3) + 1, 3)
                             For j = 1 To TeamList.Item(homeTeamID).NumPlayers
                                 PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
@@ -1123,7 +1123,7 @@ Partial Public Class CSimEngine
                             USE_Champions(homeTeamID, visitorTeamID)
                         ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 3 Then
                             TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
-                            NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).GetTitles(2) + 1, 2)
+                            NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).GetTitles(3) + 1, 3)
                             For j = 1 To TeamList.Item(visitorTeamID).NumPlayers
                                 PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
