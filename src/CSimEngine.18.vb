@@ -176,7 +176,7 @@ Partial Public Class CSimEngine
         End If
         ' On an inbound with the ball not at player 1, sets 0 and 1 fall back to set 0.
         If HomeTeam.PlayerWithBall > 1 And HomeTeam.IsInbounds Then
-            If GameAction.OffenseSet <= 1 Then GetOffenseSet = 0
+            If GetOffenseSet <= 1 Then GetOffenseSet = 0
         End If
 
         ' SpecificPlay and MatchedPlay must be read before PlayCalled is cleared below.
@@ -226,7 +226,7 @@ Partial Public Class CSimEngine
 
         intChoice = CShort(Int(45 * Rnd()) + 1)
         intDefense = CShort(Int(HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_Steal / 2) + _
-            Int(HomePlayers(HomeTeam.Defenders, HomeTeam.PlayerWithBall).Rating_Defender / 2) + intChoice)
+            Int(HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_Defender / 2) + intChoice)
 
         If GameAction.DefensePressure = 5 Then
             intDefense = intDefense + 15
