@@ -57,7 +57,7 @@ Partial Public Class CSimEngine
         If OffensivePlayerID > 0 Then
             If EnginePlayer(GameState.Possession, GameState.PlayerWithBall).Rating_Discipline >= 85 Then
                 BaseFoulNumber = CShort(Int(BaseFoulNumber * 0.85))
-            ElseIf EnginePlayer(GameState.Possession, GameState.PlayerWithBall).Rating_Discipline >= 70 And EnginePlayer(GameState.Possession, GameState.PlayerWithBall).Rating_Discipline < 75 Then
+            ElseIf EnginePlayer(GameState.Possession, GameState.PlayerWithBall).Rating_Discipline >= 70 And EnginePlayer(GameState.Possession, GameState.PlayerWithBall).Rating_Discipline < 85 Then
                 BaseFoulNumber = CShort(Int(BaseFoulNumber * 0.9))
             ElseIf EnginePlayer(GameState.Possession, GameState.PlayerWithBall).Rating_Discipline >= 60 And EnginePlayer(GameState.Possession, GameState.PlayerWithBall).Rating_Discipline < 70 Then
                 BaseFoulNumber = CShort(Int(BaseFoulNumber * 1))
@@ -839,7 +839,7 @@ Partial Public Class CSimEngine
 
         Else
 
-            SliceTwo = CShort(Int(100 * Rnd()) + 1)
+            SliceTwo = CShort(Int((OffensivePassFrequency(1) + OffensivePassFrequency(2) + OffensivePassFrequency(3) + OffensivePassFrequency(4) + OffensivePassFrequency(5)) * Rnd()) + 1)
             'convert certainty to %
             If SliceTwo <= OffensivePassFrequency(1) Then
                 GetOutlet = 1
