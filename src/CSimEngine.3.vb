@@ -209,6 +209,7 @@ Partial Public Class CSimEngine
                     hcb(ShootingTeam, teamIndex) = hde(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = teamIndex
                     hdk.PlayerWithBall = ShootingPlayer
+                    Exit For
                 End If
             Next
             If isInMatrix = False Then
