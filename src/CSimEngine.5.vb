@@ -81,7 +81,7 @@ Partial Public Class CSimEngine
             ' Adds 10 toward the same limit of 20 that WorkRef counts by 1, so Tolerance drops 5
             ' on every second yell.
             hdj.HomeTimesWorked = hdj.HomeTimesWorked + 10
-            If hdj.HomeTimesWorked = 20 Then
+            If hdj.HomeTimesWorked >= 20 Then
                 hdj.Tolerance = hdj.Tolerance - 5
                 hdj.HomeTimesWorked = 0
             End If
@@ -107,7 +107,7 @@ Partial Public Class CSimEngine
         Else
 
             hdj.VisitorTimesWorked = hdj.VisitorTimesWorked + 10
-            If hdj.VisitorTimesWorked = 20 Then
+            If hdj.VisitorTimesWorked >= 20 Then
                 hdj.Tolerance = hdj.Tolerance - 5
                 hdj.VisitorTimesWorked = 0
             End If
