@@ -264,6 +264,7 @@ Partial Public Class CSimEngine
 										bPlaced = True
 									End If
 								Loop
+							End If
 								If Not C6AA1.PassedOffDrive Then
 									If hdk.BallPosition = 16 Then
 										If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) Then
@@ -338,7 +339,6 @@ Partial Public Class CSimEngine
 										End If
 									End If
 								End If
-							End If
 						End If
 					Else
 						bPlaced = False
