@@ -128,7 +128,7 @@ Partial Public Class CSimEngine
                 End If
 
                 hdl(3)
-            ElseIf (ar = "Miss" Or ar = "Block") And GameInfo.BallPosition <= 5 And GameInfo.FoulOnPlay = False Then
+            ElseIf (ar = "Miss" Or ar = "Block" Or ar = "Block2") And GameInfo.BallPosition <= 5 And GameInfo.FoulOnPlay = False Then
                 Statistics(GameInfo.Possession, GameInfo.PlayerWithBall).FGA3 += 1
             End If
 
