@@ -162,7 +162,7 @@ Partial Public Class CSimEngine
                     'Rebounding
                     For i = 1 To 16
                         If hdk.OffenseLocation(i) = x Then
-                            If i = 12 Or i = 13 Or i >= 14 Then
+                            If i = 12 Or i = 13 Or i > 14 Then
                                 'Offensive Players can rebound from these positions.
                                 DefReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
                             Else
@@ -178,7 +178,7 @@ Partial Public Class CSimEngine
                     For i = 1 To 16
                         If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
-                            If (i = 12) Or (i = 13) Or (i >= 14) Then
+                            If (i = 12) Or (i = 13) Or (i > 14) Then
                                 ' The home team is defending here, so its defensive chances go
                                 ' into OffReboundChance, which always holds the home team.
                                 OffReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
