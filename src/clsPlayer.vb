@@ -185,7 +185,7 @@ Public Class clsPlayer
         ' and default.jpg is the fallback. For example, first name " First " and last name "Last"
         ' look for "first_last.jpg".
         If Dir(My.Application.Info.DirectoryPath & "/graphics/players/" & Trim(LCase(mFirstName)) & "_" & Trim(LCase(mLastName)) & ".jpg") = "" Then
-            If Dir(My.Application.Info.DirectoryPath & "/graphics/players/fac/" & Trim(mPhoto)) = "" Then
+            If Trim(mPhoto) = "" OrElse Dir(My.Application.Info.DirectoryPath & "/graphics/players/fac/" & Trim(mPhoto)) = "" Then
                 GetPhoto = "default.jpg"
             Else
                 GetPhoto = "fac/" & Trim(mPhoto)
