@@ -106,7 +106,7 @@ Public Class clsRookie
         ' Dir keeps one shared search state, so each call here ends any Dir enumeration a caller
         ' has in progress.
         If Dir(My.Application.Info.DirectoryPath & "/graphics/players/" & Trim(LCase(s_FirstName)) & "_" & Trim(LCase(s_LastName)) & ".jpg") = "" Then
-            If Dir(My.Application.Info.DirectoryPath & "/graphics/players/fac/" & Trim(s_Photo)) = "" Then
+            If Trim(s_Photo) = "" OrElse Dir(My.Application.Info.DirectoryPath & "/graphics/players/fac/" & Trim(s_Photo)) = "" Then
                 GetPhoto = "default.jpg"
             Else
                 GetPhoto = "fac/" & Trim(s_Photo)
