@@ -1,5 +1,6 @@
 Public Class clsSuggestionList
     Private mCol As New Collection
+    Private mNextKey As Integer
 
     Public Function Item(ByVal Index As Object) As clsSuggestion
         On Error GoTo L0
@@ -8,9 +9,10 @@ Public Class clsSuggestionList
 L0:
     End Function
     Public Sub Add(ByVal oSuggestion As clsSuggestion)
-        ' The key is one more than SuggestionList's count at the time, and Add raises an error if
-        ' that key already exists.
-        mCol.Add(oSuggestion, CStr(SuggestionList.Count + 1))
+        ' The key is one more than the last key this list handed out, so it never repeats
+        ' within this list.
+        mNextKey = mNextKey + 1
+        mCol.Add(oSuggestion, CStr(mNextKey))
     End Sub
     Public Function Count() As Short
         Count = mCol.Count
