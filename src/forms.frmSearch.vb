@@ -404,7 +404,7 @@ Public Class frmSearch
     End Sub
     
     Private Sub SearchGrid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SearchGrid.CellDoubleClick
-        If e.RowIndex > -1 Then
+        If e.RowIndex > -1 AndAlso CInt(SearchGrid.Item(1, e.RowIndex).Value) <> 0 Then
             Dim index As Short = e.RowIndex
             ' IDs below 500, free agents included, open the player card. 500 and above open the
             ' rookie card.
