@@ -151,6 +151,7 @@ Partial Public Class frmAlmanac
         End If
 
         'set up logo picture
+        If imgLeagueLogo1.Image IsNot Nothing Then imgLeagueLogo1.Image.Dispose()
         If fileExists(League.GetLogoPath & League.GetLeagueLogoPath(League.LeagueLoaded)) Then 'has a logo
             imgLeagueLogo1.Image = Image.FromFile(League.GetLogoPath & League.GetLeagueLogoPath(League.LeagueLoaded))
         Else
@@ -312,6 +313,7 @@ Partial Public Class frmAlmanac
         End If
 
         'set up logo picture
+        If imgLeagueLogo2.Image IsNot Nothing Then imgLeagueLogo2.Image.Dispose()
         If fileExists(League.GetLogoPath & League.GetLeagueLogoPath(League.LeagueLoaded)) Then 'has a logo
             ' The logo path is the shared logo folder from GetLogoPath followed by the league's
             ' own logo path.
