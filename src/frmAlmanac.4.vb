@@ -10,6 +10,7 @@ Partial Public Class frmAlmanac
     Private AwardIndex As Short
     Private db As DAO.Database
     Private PBBrs As DAO.Recordset
+    Private ChampsLeague As Integer
 
 #Region "Tables (DataTable)"
     Private tableStandings1 As New DataTable
@@ -201,7 +202,8 @@ Partial Public Class frmAlmanac
         ' open database
         db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & "working.pbb", True, True)
         ' Newest season first.
-        PBBrs = db.OpenRecordset("SELECT * FROM Champions Where LeagueID = " & League.LeagueLoaded & " ORDER BY SeasonID Desc")
+        ChampsLeague = League.LeagueLoaded
+        PBBrs = db.OpenRecordset("SELECT * FROM Champions Where LeagueID = " & ChampsLeague & " ORDER BY SeasonID Desc")
         Do Until PBBrs.EOF
 
             ChampsFound = ChampsFound + 1
@@ -254,7 +256,7 @@ Partial Public Class frmAlmanac
         PlayID = Me.ChampsGrid.Item(0, RecordNum).Value
 
         db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & "working.pbb", True, True)
-        PBBrs = db.OpenRecordset("SELECT * FROM Champions Where SeasonID = " & PlayID & " AND LeagueID = " & League.LeagueLoaded)
+        PBBrs = db.OpenRecordset("SELECT * FROM Champions Where SeasonID = " & PlayID & " AND LeagueID = " & ChampsLeague)
 
         ' When no row matches, every champion field is cleared.
         If PBBrs.RecordCount = 0 Then
@@ -268,11 +270,13 @@ Partial Public Class frmAlmanac
 
             ' ChampID indexes TeamList. The logo is loaded only when its file exists; otherwise
             ' the picture is cleared.
+            Dim oldLogo As System.Drawing.Image = Me.imgChampLogo.Image
             If fileExists(League.GetLogoPath & TeamList.Item(PBBrs.Fields("ChampID").Value).GetLogoPath) Then
                 Me.imgChampLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList.Item(PBBrs.Fields("ChampID").Value).GetLogoPath)
             Else
                 Me.imgChampLogo.Image = Nothing
             End If
+            If oldLogo IsNot Nothing Then oldLogo.Dispose()
 
             Me.labChampCity.Text = (PBBrs.Fields("Champs").Value)
             Me.labChampTeam.Text = " "
