@@ -21,6 +21,8 @@ Partial Public Class frmAlmanac
         Dim saveyear As Short = CShort(cmbAwardsYear.SelectedValue)
         Dim prefix As String
         Dim awardname As String = ""
+        Dim oldBG As Image = imgAwardBG.Image
+        Dim oldLogo As Image = imgAwardTeamLogo.Image
         ' Only types 1 to 12 are handled. Any other value leaves awardname empty and keeps the
         ' previous background image.
         If AwardNum = 1 Then
@@ -60,6 +62,7 @@ Partial Public Class frmAlmanac
             awardname = "All-Rookie 2nd Team"
             imgAwardBG.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/almanacallrookie2.res")
         End If
+        If oldBG IsNot Nothing AndAlso imgAwardBG.Image IsNot oldBG Then oldBG.Dispose()
         If League.LeagueLoaded <= 2 Then
             prefix = League.GetSaveName(League.LeagueLoaded) & " "
         Else
@@ -119,6 +122,7 @@ Partial Public Class frmAlmanac
 
 
         End If
+        If oldLogo IsNot Nothing AndAlso imgAwardTeamLogo.Image IsNot oldLogo Then oldLogo.Dispose()
         db.Close()
         ReleaseComObject(db)
     End Sub
@@ -193,7 +197,7 @@ Partial Public Class frmAlmanac
                 ' case-insensitively. For example, "John Smith" matches "smith".
                 parts = Split(rs.Fields("PlayerName").Value)
 
-                If LCase(parts(1)) = LCase(txtLastName.Text) Then ' compare last name
+                If UBound(parts) >= 1 AndAlso LCase(parts(1)) = LCase(txtLastName.Text) Then ' compare last name
 
                     ' SeasonStats has a row per season, so a PlayerID already in PlayerList is
                     ' skipped to list each player once.
