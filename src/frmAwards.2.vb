@@ -188,7 +188,9 @@ Partial Public Class frmAwards
                                     iPt = Int(.DRebs / 4) + .Blocks + .Steals + .TOForced - (20 * 6) + (PlayerList.Item(i).GetDefender(1) * 4)
                                 End If
 
-                                ps.Add(.PlayerID, Format(iPt, "00000"))
+                                ' Defensive scores can be negative; the 1000 offset keeps text order
+                                ' matching numeric order.
+                                ps.Add(.PlayerID, Format(iPt + 1000, "00000"))
 
                             End With
                         ElseIf iLg = 2 Then
@@ -199,7 +201,7 @@ Partial Public Class frmAwards
                                     iPt = Int(.DRebs / 4) + .Blocks + .Steals + .TOForced - (20 * 6) + (PlayerList.Item(i).GetDefender(1) * 4)
                                 End If
 
-                                ps.Add(.PlayerID, Format(iPt, "00000"))
+                                ps.Add(.PlayerID, Format(iPt + 1000, "00000"))
 
                             End With
                         End If
