@@ -51,6 +51,24 @@ Partial Public Class frmAwards
 		fraAward2.Visible = False
 		fraAward3.Visible = False
 		
+		ReleaseImage(fraAward1.BackgroundImage)
+		ReleaseImage(fraAward2.BackgroundImage)
+		ReleaseImage(fraAward3.BackgroundImage)
+		ReleaseImage(imgTeamLogo.Image)
+		ReleaseImage(imgPlayer.Image)
+		ReleaseImage(imgTeamLogo3.Image)
+		ReleaseImage(imgCoach.Image)
+		ReleaseImage(imgTeamLogo2_0.Image)
+		ReleaseImage(imgTeamLogo2_1.Image)
+		ReleaseImage(imgTeamLogo2_2.Image)
+		ReleaseImage(imgTeamLogo2_3.Image)
+		ReleaseImage(imgTeamLogo2_4.Image)
+		ReleaseImage(imgPlayer2_0.Image)
+		ReleaseImage(imgPlayer2_1.Image)
+		ReleaseImage(imgPlayer2_2.Image)
+		ReleaseImage(imgPlayer2_3.Image)
+		ReleaseImage(imgPlayer2_4.Image)
+		
 		If mlAward > 0 Then
 			' i is a Short, so every key read from the award arrays below must lie between -32768
 			' and 32767. With Option Strict Off a wider value is converted without a cast and
@@ -975,5 +993,10 @@ Partial Public Class frmAwards
 			End If
 		End If
 		
+	End Sub
+	
+	Private Shared Sub ReleaseImage(ByRef img As Image)
+		If img IsNot Nothing Then img.Dispose()
+		img = Nothing
 	End Sub
 End Class
