@@ -198,6 +198,15 @@ Partial Public Class frmAwards
 		' A cleared selection (index -1) gives 0 and falls into the last branch.
 		mlLeague = CShort(Me.cmbLeague.SelectedIndex + 1)
 
+		If imgLogo.Image IsNot Nothing Then
+			imgLogo.Image.Dispose()
+			imgLogo.Image = Nothing
+		End If
+		If imgLogo2.Image IsNot Nothing Then
+			imgLogo2.Image.Dispose()
+			imgLogo2.Image = Nothing
+		End If
+
 		If mlLeague = 1 Then
 			If fileExists(modGlobal.League.GetLogoPath & modGlobal.League.GetLeagueLogoPath(1)) Then
 				imgLogo.Image = Image.FromFile(modGlobal.League.GetLogoPath & modGlobal.League.GetLeagueLogoPath(1))
