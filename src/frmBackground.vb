@@ -156,16 +156,13 @@ Public Class frmBackground
     End Sub
 
     ''' <summary>
-    ''' Moves the window one pixel per move event toward the cursor, however far it is. oldX and
-    ''' oldY stay at the grab point, so the window keeps creeping until that point is back under the
-    ''' cursor.
+    ''' Moves the window by the cursor's offset from the grab point. oldX and oldY stay at the grab
+    ''' point, so the window follows until that point is back under the cursor.
     ''' </summary>
     Private Sub imgHeader_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles imgHeader.MouseMove
         If (bMouseDown) Then
-            If (e.X > oldX) Then Me.Left = (Me.Left + 1)
-            If (e.X < oldX) Then Me.Left = (Me.Left - 1)
-            If (e.Y > oldY) Then Me.Top = (Me.Top + 1)
-            If (e.Y < oldY) Then Me.Top = (Me.Top - 1)
+            Me.Left = (Me.Left + (e.X - oldX))
+            Me.Top = (Me.Top + (e.Y - oldY))
         End If
     End Sub
 
