@@ -36,6 +36,7 @@ Public Class frmBoxScore
         Me.MdiParent = frmBackground
 
         ' The background image is read from disk on every ShowBox call.
+        If Me.BackgroundImage IsNot Nothing Then Me.BackgroundImage.Dispose() : Me.BackgroundImage = Nothing
         Me.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics" & "/resource/boxscore.res")
         InitializeGrid()
 
@@ -53,6 +54,8 @@ Public Class frmBoxScore
                 ' Team numbers below 500 index TeamList. Higher numbers are summer teams, whose
                 ' SummerTeamList index is the number minus 468; for example, 512 reads
                 ' SummerTeamList item 44. bolSummer records which list PopulateStatGrid must use.
+                If imgHome.Image IsNot Nothing Then imgHome.Image.Dispose() : imgHome.Image = Nothing
+                If imgVisitor.Image IsNot Nothing Then imgVisitor.Image.Dispose() : imgVisitor.Image = Nothing
                 If ScheduleList(Day).Item(CShort(i)).Home < 500 Then
                     bolSummer = False
                     labArena.Text = UCase(TeamList.Item(ScheduleList(Day).Item(CShort(i)).Home).GetArena)
@@ -700,8 +703,8 @@ Public Class frmBoxScore
         ' The final order comes from posid. Starters rank 1 to 5 by their starting slot, bench
         ' players who played rank 10, DNP players rank 100 and the totals row ranks 20000, so
         ' TOTALS is always the last row.
-        Me.HomeStatsGrid.Sort(Me.HomeStatsGrid.Columns.Item("posid"), System.ComponentModel.ListSortDirection.Ascending)
-        Me.AwayStatsGrid.Sort(Me.AwayStatsGrid.Columns.Item("posid"), System.ComponentModel.ListSortDirection.Ascending)
+        HomeGridSource.Sort = "posid ASC, PTS DESC"
+        AwayGridSource.Sort = "posid ASC, PTS DESC"
 
         iIncrements += 1
         frmPopup.MoveBar()
