@@ -223,6 +223,8 @@ Public Class frmCoachHireFA
         ' least one position is open, and leaves 0 when none is.
         selectedPosition = 0
         Call PrepTeam()
+        ' The grid is refiltered for the new team once LoadCoachGrid has built its columns.
+        If coachTable.Columns.Count > 0 Then Call ShowCoaches()
     End Sub
 
     Public Sub PrepTeam()
@@ -520,20 +522,24 @@ Public Class frmCoachHireFA
         'shows the current candidate to hire
         Dim coach As clsNonPlayer
         coach = NonPlayerList.Item(selectedCoachID)
+        Dim oldPhoto As Image = imgCoach.Image
         If fileExists(League.GetNonPlayerPhotoPath & coach.GetNonPlayerPhoto) = True Then
             imgCoach.Image = Image.FromFile(League.GetNonPlayerPhotoPath & coach.GetNonPlayerPhoto)
         Else
             imgCoach.Image = Nothing
         End If
+        If oldPhoto IsNot Nothing Then oldPhoto.Dispose()
         labCoachToHire.Text = coach.GetFirstName & " " & coach.GetLastName
         labExperience.Text = coach.GetExperience(statLevel)
         labAge.Text = coach.Age
 
+        Dim oldFlag As Image = imgFlag.Image
         If fileExists(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & CountryList.Item(coach.Country).GetCollegeLogo) Then
             imgFlag.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & CountryList.Item(coach.Country).GetCollegeLogo)
         Else
             imgFlag.Image = Nothing
         End If
+        If oldFlag IsNot Nothing Then oldFlag.Dispose()
 
         ' Each bar is barWidth scaled by a rating out of 10, truncated. For example, 7 gives
         ' Int(70 * 0.7) = 49 pixels, and 10 gives the full 70.
