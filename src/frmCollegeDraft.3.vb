@@ -149,7 +149,9 @@ Partial Public Class frmCollegeDraft
             PlayNonLoopSound(True, "\audio\interface\chime.wav")
             picCurrentCover.Visible = True
             ud = 0
+            Dim oldShowLogo As Image = imgShowTeamLogo.Image
             imgShowTeamLogo.Image = Nothing
+            If oldShowLogo IsNot Nothing Then oldShowLogo.Dispose()
             CurrentPickTimer.Enabled = True
             ' vo is zero-based and uo is one-based. In round 2 the slot is uo minus NumTeams, so
             ' with 30 teams, overall pick 35 hides label 4.
@@ -366,6 +368,7 @@ Partial Public Class frmCollegeDraft
         For k = 0 To League.NumTeams - 1
             If C00A1 <= 2 Then
                 vo(k).Text = B10AA(k + 1, C00A1)
+                Dim oldLogo As Image = vn(k).Image
                 If C00A1 = 1 Then
                     If fileExists(uw(intOrder(k + 1))) Then
                         vn(k).Image = Image.FromFile(uw(intOrder(k + 1)))
@@ -379,6 +382,7 @@ Partial Public Class frmCollegeDraft
                         vn(k).Image = Nothing
                     End If
                 End If
+                If oldLogo IsNot Nothing Then oldLogo.Dispose()
             End If
         Next k
         ' The board holds 32 slots, 0 to 31. Slots from NumTeams up are hidden.
@@ -426,11 +430,13 @@ Partial Public Class frmCollegeDraft
         End If
         ' This is skipped once the round is 3, so intOrder is not read past the last pick.
         If C00A1 <= 2 Then
+            Dim oldCurrentLogo As Image = imgCurrentLogo.Image
             If fileExists(uw(intOrder(uo))) Then
                 imgCurrentLogo.Image = Image.FromFile(uw(intOrder(uo)))
             Else
                 imgCurrentLogo.Image = Nothing
             End If
+            If oldCurrentLogo IsNot Nothing Then oldCurrentLogo.Dispose()
             labCurrentTeam.Text = UCase(TeamList.Item(intOrder(uo)).GetTeamAbbrev)
             labCurrentRound.Text = "Round " & C00A1
             labCurrentPick.Text = "Pick #" & uo
