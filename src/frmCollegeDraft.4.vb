@@ -352,7 +352,7 @@ Partial Public Class frmCollegeDraft
 			End If
 		End If
 		'FINAL MULTIPLE GRADE
-		If TEAMID_Renamed > 0 Then
+		If TEAMID_Renamed > 0 AndAlso TeamList.Item(TEAMID_Renamed).GetCoachID(1) > 0 Then
 			' The head coach's player-development rating sets how much the slot-4 grade counts: 55
 			' or lower splits 50/50, 85 or higher 30/70, otherwise 40/60. Example: grades 600 and
 			' 800 with a rating of 90 give 180 + 560 = 740.
@@ -364,7 +364,7 @@ Partial Public Class frmCollegeDraft
 				SCOUTVALUE = Int(MultipleGrade * 0.4 + TOTALP * 0.6)
 			End If
 		Else
-			' With no team the middle 40/60 split applies.
+			' With no team or no head coach the middle 40/60 split applies.
 			SCOUTVALUE = Int(MultipleGrade * 0.4 + TOTALP * 0.6)
 		End If
 		'CONVERT FOR COLLEGE DRAFT TALENT 1 - 10 SCALE
