@@ -20,13 +20,17 @@ Partial Public Class frmCollegeDraft
 
         labMGCity.Text = TeamList.Item(League.TeamLoaded).GetCityName
         labMGTeam.Text = TeamList.Item(League.TeamLoaded).GetTeamName
+        Dim tOldLogo0 As System.Drawing.Image = imgMGLogo0.Image
+        Dim tOldLogo1 As System.Drawing.Image = imgMGLogo1.Image
         If fileExists(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath) = True Then
             imgMGLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & (TeamList.Item(League.TeamLoaded).GetLogoPath))
-            imgMGLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & (TeamList.Item(League.TeamLoaded).GetLogoPath))
+            imgMGLogo1.Image = imgMGLogo0.Image
         Else
             imgMGLogo0.Image = Nothing
             imgMGLogo1.Image = Nothing
         End If
+        If tOldLogo0 IsNot Nothing Then tOldLogo0.Dispose()
+        If tOldLogo1 IsNot Nothing AndAlso tOldLogo1 IsNot tOldLogo0 Then tOldLogo1.Dispose()
 
         For Y = 1 To TeamList.Item(League.TeamLoaded).NumPlayers
             vm(Y) = TeamList.Item(League.TeamLoaded).GetCurrentPlayers(Y)
@@ -157,6 +161,7 @@ Partial Public Class frmCollegeDraft
             labShowTeam2.Text = sShowTeams(2)
         End If
 
+        Dim tOldShowLogo As System.Drawing.Image = imgShowTeamLogo.Image
         If ub <= League.NumTeams Then    'If normal team
             If fileExists(League.GetLogoPath & TeamList.Item(iShowTeamIDs(ub)).GetLogoPath) = True Then
                 imgShowTeamLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath & (TeamList.Item(iShowTeamIDs(ub)).GetLogoPath))
@@ -172,6 +177,7 @@ Partial Public Class frmCollegeDraft
             End If
 
         End If
+        If tOldShowLogo IsNot Nothing Then tOldShowLogo.Dispose()
 
         Y = 0
         Z = 0
