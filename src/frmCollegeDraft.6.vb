@@ -348,15 +348,15 @@ Partial Public Class frmCollegeDraft
                     If uo - 1 = n Then
                         pickRating = "exact"
                     ElseIf uo - 1 < n Then
-                        ' The early side measures n - uo - 1. Example: if uo is 11 (pick 10
-                        ' just made) and n is 14, the value is 14 - 11 - 1 = 2, rated "early".
-                        ' If n is 30, the value is 18, rated "way too early". Anything over 20
+                        ' The early side measures n - (uo - 1). Example: if uo is 11 (pick 10
+                        ' just made) and n is 14, the value is 14 - 10 = 4, rated "early".
+                        ' If n is 30, the value is 20, rated "way too early". Anything over 20
                         ' is "crazy early".
-                        If n - uo - 1 <= 5 Then
+                        If n - (uo - 1) <= 5 Then
                             pickRating = "early"
-                        ElseIf n - uo - 1 <= 10 Then
+                        ElseIf n - (uo - 1) <= 10 Then
                             pickRating = "too early"
-                        ElseIf n - uo - 1 <= 20 Then
+                        ElseIf n - (uo - 1) <= 20 Then
                             pickRating = "way too early"
                         Else
                             pickRating = "crazy early"
@@ -938,7 +938,7 @@ Partial Public Class frmCollegeDraft
                     ElseIf PlayerList.Item(ul).GetPassing(2) + roll >= 50 Then
                         comment = "In my opinion, " & PlayerList.Item(ul).GetLastName() & " is pretty average in this area. He's not going to hurt you probably but he also won't make enough plays where coaches want him on the floor simply for his passing ability."
                     Else
-                        comment = "If " & TeamList.Item(intOrder(uo - 1)).GetCityName() & " selected " & PlayerList.Item(ul).GetLastName() & " in the hopes that he'll be putting up a lot of points they're going to be dissapointed. He just doesn't have the skills to be a scorer."
+                        comment = "If " & TeamList.Item(intOrder(uo - 1)).GetCityName() & " selected " & PlayerList.Item(ul).GetLastName() & " in the hopes that he'll be setting up his teammates they're going to be dissapointed. He just doesn't have the vision to be a playmaker."
                     End If
                 ElseIf uj = 3 Or uj = 13 Then
                     If PlayerList.Item(ul).GetDReb(2) + roll >= 90 Then
