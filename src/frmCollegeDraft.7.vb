@@ -52,15 +52,24 @@ Partial Public Class frmCollegeDraft
 		Dim TestPlayer As clsPlayer
 		TestPlayer = PlayerList.Item((RookieID))
 
+        Dim OldPic As System.Drawing.Image = imgRookiePic.Image
+        Dim OldLogo As System.Drawing.Image = imgRookieTeam.Image
+
         ' Falls back to default.jpg when the player's photo file is missing.
         If fileExists(League.GetPhotoPath & TestPlayer.GetPhoto) = True Then
             imgRookiePic.Image = System.Drawing.Image.FromFile(League.GetPhotoPath & TestPlayer.GetPhoto)
         Else
             imgRookiePic.Image = System.Drawing.Image.FromFile(League.GetPhotoPath & "default.jpg")
         End If
+        If OldPic IsNot Nothing Then OldPic.Dispose()
 
 		' DraftOrder is one higher than the intOrder index of the team that made the pick.
-		imgRookieTeam.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList.Item((intOrder(DraftOrder - 1))).GetLogoPath)
+		If fileExists(League.GetLogoPath & TeamList.Item((intOrder(DraftOrder - 1))).GetLogoPath) Then
+			imgRookieTeam.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList.Item((intOrder(DraftOrder - 1))).GetLogoPath)
+		Else
+			imgRookieTeam.Image = Nothing
+		End If
+        If OldLogo IsNot Nothing Then OldLogo.Dispose()
 		labRookieName.Text = TestPlayer.GetFirstName & " " & TestPlayer.GetLastName
 		labRookieCollege.Text = TestPlayer.GetCollege
         labRookieInfo.Text = TestPlayer.GetDisplayHeight & "     " & TestPlayer.Weight & " lbs."
@@ -212,7 +221,7 @@ Partial Public Class frmCollegeDraft
             ' Only rights from earlier drafts are acted on here, since DraftYear must differ from
             ' the current season. Rights granted above for this season's picks wait until a later
             ' season.
-            If PlayerList.Item((I)).RightsHeld > 0 And PlayerList.Item((I)).RightsHeld < League.NumTeams And PlayerList.Item((I)).DraftYear <> League.SeasonID And PlayerList.Item((I)).GetLastName <> "rookie" Then
+            If PlayerList.Item((I)).RightsHeld > 0 And PlayerList.Item((I)).RightsHeld <= League.NumTeams And PlayerList.Item((I)).DraftYear <> League.SeasonID And PlayerList.Item((I)).GetLastName <> "rookie" Then
                 If (League.AutoOffseason = True Or NonPlayerList.Item(TeamList.Item((PlayerList.Item((I)).RightsHeld)).GMID).IsHuman = False) And TeamList.Item((PlayerList.Item((I)).RightsHeld)).NumPlayers < 15 Then
                     J = 0
                     ' Value blends 70% current and 30% potential credits, e.g. 600 current and 800
