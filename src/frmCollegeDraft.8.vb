@@ -86,9 +86,9 @@ Partial Public Class frmCollegeDraft
                     If CountryList.Item(PlayerList.Item(i).GetCollege) Is Nothing Then
                         DoOn = False
                     Else
-                        ' Only the pick number is compared, not the round, and an equal pick
-                        ' counts as highest.
-                        If PlayerList.Item(i).DraftPick <= CountryList.Item(PlayerList.Item(i).GetCollege).HighestDrafted Then
+                        ' HighestDrafted holds the overall pick, so a later round adds NumTeams
+                        ' per round. An equal pick counts as highest.
+                        If (PlayerList.Item(i).DraftRound - 1) * League.NumTeams + PlayerList.Item(i).DraftPick <= CountryList.Item(PlayerList.Item(i).GetCollege).HighestDrafted Then
                             NewStatStr = "Highest player ever drafted from " & PlayerList.Item(i).GetCollege
                             DoOn = True
                         Else
@@ -96,7 +96,7 @@ Partial Public Class frmCollegeDraft
                         End If
                     End If
                 Else
-                    If PlayerList.Item(i).DraftPick <= CollegeList.Item(PlayerList.Item(i).GetCollege).HighestDrafted Then
+                    If (PlayerList.Item(i).DraftRound - 1) * League.NumTeams + PlayerList.Item(i).DraftPick <= CollegeList.Item(PlayerList.Item(i).GetCollege).HighestDrafted Then
                         NewStatStr = "Highest player ever drafted from " & PlayerList.Item(i).GetCollege
                         DoOn = True
                     Else
@@ -105,7 +105,7 @@ Partial Public Class frmCollegeDraft
 
                 End If
 
-            ElseIf ss <= 20 And PlayerList.Item(i).DraftPick <= 5 Then
+            ElseIf ss <= 20 And PlayerList.Item(i).DraftRound = 1 And PlayerList.Item(i).DraftPick <= 5 Then
                 If CollegeList.Item(PlayerList.Item(i).GetCollege) Is Nothing Then
                     If CountryList.Item(PlayerList.Item(i).GetCollege) Is Nothing Then
                         DoOn = False
@@ -128,7 +128,7 @@ Partial Public Class frmCollegeDraft
                     End If
                 End If
 
-            ElseIf ss <= 23 And PlayerList.Item(i).DraftPick = 1 Then
+            ElseIf ss <= 23 And PlayerList.Item(i).DraftRound = 1 And PlayerList.Item(i).DraftPick = 1 Then
                 If CollegeList.Item(PlayerList.Item(i).GetCollege) Is Nothing Then
                     If CountryList.Item(PlayerList.Item(i).GetCollege) Is Nothing Then
                         DoOn = False
@@ -312,17 +312,17 @@ Partial Public Class frmCollegeDraft
                     Do While DraftRS.EOF = False
                         If DraftRS.Fields("SeasonID").Value < League.SeasonID Then
                             DoOn = True
-                            ' A row becomes the new best only if both its round and its pick are
-                            ' lower. After a 1-10, neither 1-5 (same round) nor 2-3 replaces it.
+                            ' A row becomes the new best if its round is lower, or its round is
+                            ' the same and its pick is lower. After a 1-10, 1-5 replaces it but 2-3 does not.
                             ' The start values of 100 let the first earlier-season row always win.
-                            If DraftRS.Fields("Round").Value < SS1 AndAlso DraftRS.Fields("Pick").Value < SS2 Then
+                            If DraftRS.Fields("Round").Value < SS1 OrElse (DraftRS.Fields("Round").Value = SS1 AndAlso DraftRS.Fields("Pick").Value < SS2) Then
                                 SS1 = DraftRS.Fields("Round").Value
                                 SS2 = DraftRS.Fields("Pick").Value
                                 ' If the best earlier pick is at or ahead of this player's round
                                 ' and pick, it is still the top one; otherwise this player has
                                 ' passed it. The text is rewritten on each new best, so the last
                                 ' improvement decides the message.
-                                If SS1 <= PlayerList.Item(i).DraftRound And SS2 <= PlayerList.Item(i).DraftPick Then
+                                If SS1 < PlayerList.Item(i).DraftRound OrElse (SS1 = PlayerList.Item(i).DraftRound AndAlso SS2 <= PlayerList.Item(i).DraftPick) Then
                                     NewStatStr = "Top player chosen from " & college & " was " & DraftRS.Fields("PlayerName").Value & " by the " & DraftRS.Fields("Team").Value & " in the " & DraftRS.Fields("SeasonID").Value & _
                                     " draft (" & DraftRS.Fields("Round").Value & "-" & DraftRS.Fields("Pick").Value & ")"
                                 Else
