@@ -496,7 +496,7 @@ Partial Public Class frmCollegeDraft
 		' On the tenth tick the timer stops and the counter resets. The war room is rebuilt only
 		' on the trade-block screen.
 		If TradeAlert = 10 Then
-			fraCard.Visible = False
+			fraTrade.Visible = False
 			TradeAlert = 0
 			TradeTimer.Enabled = False
 			ScreenDestination = 1
