@@ -419,15 +419,15 @@ Partial Public Class frmCollegeDraft
                 TeamCheck = NonPlayerList.Item(UserLoaded).TeamID
             End If
             If fileExists(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath) Then
-                imgWarRoomLogo0.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath)
-                imgWarRoomLogo1.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath)
-                imgWarRoomLogo2.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath)
-                imgWarRoomLogo3.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath)
+                SetLogo(imgWarRoomLogo0, LoadLogoCopy(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath))
+                SetLogo(imgWarRoomLogo1, LoadLogoCopy(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath))
+                SetLogo(imgWarRoomLogo2, LoadLogoCopy(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath))
+                SetLogo(imgWarRoomLogo3, LoadLogoCopy(League.GetLogoPath & TeamList.Item(TeamCheck).GetLogoPath))
             Else
-                imgWarRoomLogo0.Image = Nothing
-                imgWarRoomLogo1.Image = Nothing
-                imgWarRoomLogo2.Image = Nothing
-                imgWarRoomLogo3.Image = Nothing
+                SetLogo(imgWarRoomLogo0, Nothing)
+                SetLogo(imgWarRoomLogo1, Nothing)
+                SetLogo(imgWarRoomLogo2, Nothing)
+                SetLogo(imgWarRoomLogo3, Nothing)
             End If
             ' Selecting is allowed only when the shown team is the one on the clock.
             If TeamCheck = intOrder(CurrentPickIndex) Then
@@ -437,6 +437,16 @@ Partial Public Class frmCollegeDraft
             End If
             fraWarRoom.Visible = True
         End If
+    End Sub
+    Private Function LoadLogoCopy(ByVal LogoFile As String) As Image
+        Using Source As Image = Image.FromFile(LogoFile)
+            Return New Bitmap(Source)
+        End Using
+    End Function
+    Private Sub SetLogo(ByVal Box As PictureBox, ByVal NewImage As Image)
+        Dim OldImage As Image = Box.Image
+        Box.Image = NewImage
+        If OldImage IsNot Nothing Then OldImage.Dispose()
     End Sub
     Private Sub CardTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CardTimer.Tick
         CurrentCard += 1
@@ -501,14 +511,16 @@ Partial Public Class frmCollegeDraft
             imgExPlayerComment.Visible = False
             labExpertComment.Visible = False
             imgExpertComment.Visible = False
-            imgShowTeamLogo.Image = Nothing
+            SetLogo(imgShowTeamLogo, Nothing)
             imgCommishCover.Visible = False
         ElseIf ShowCount = 4 Then
             labHostComment.Visible = False
             imgHostComment.Visible = False
             ' CurrentPickIndex already points past the pick being announced, so the shown pick is
             ' CurrentPickIndex - 1.
-            imgShowTeamLogo.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(intOrder(CurrentPickIndex - 1)).GetLogoPath)
+            If fileExists(League.GetLogoPath & TeamList.Item(intOrder(CurrentPickIndex - 1)).GetLogoPath) Then
+                imgShowTeamLogo.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(intOrder(CurrentPickIndex - 1)).GetLogoPath)
+            End If
             If (CurrentPickIndex - 1) <= League.NumTeams Then
                 labShowRound.Text = "RD 1"
             Else
@@ -534,7 +546,7 @@ Partial Public Class frmCollegeDraft
                 PositionList(CurrentPickIndex - League.NumTeams - 2).Visible = True
             End If
         ElseIf ShowCount = 10 Then
-            imgShowTeamLogo.Image = Nothing
+            SetLogo(imgShowTeamLogo, Nothing)
             labShowRound.Text = ""
             labShowPick.Text = ""
             labShowPlayer.Text = ""
