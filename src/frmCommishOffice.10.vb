@@ -265,6 +265,10 @@ Partial Public Class frmCommishOffice
             .SetEvalPot(Val(txtEvalPot_POT.Text), 2)
             .SetFirstName(txtFirstName.Text)
             .SetLastName(txtLastName.Text)
+            If System.IO.File.Exists(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\" & .GetFirstName & "_" & .GetLastName & ".coa") Then
+                MsgBox("A manager with this name already exists.")
+                Exit Sub
+            End If
             .SetStrategy(Val(txtStrategy.Text), 1)
             .SetStrategy(Val(txtStrategy_POT.Text), 2)
             .TeamID = cmbTeams.SelectedValue
@@ -362,8 +366,8 @@ Partial Public Class frmCommishOffice
         NonPlayerList.Add(tmpNonPlayer)
 
         ' The save file is a copy of user.dat named First_Last.coa inside the league's save
-        ' folder. FileCopy replaces an existing file, so a second manager with the same first and
-        ' last name overwrites the first one's file.
+        ' folder. A name whose file already exists is refused above, so no manager's file is
+        ' replaced here.
         FileCopy(My.Application.Info.DirectoryPath & "\user.dat", My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\" & NonPlayerList.Item(NonPlayerList.Count).GetFirstName & "_" & NonPlayerList.Item(NonPlayerList.Count).GetLastName & ".coa")
 
         cell = My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\" & NonPlayerList.Item(NonPlayerList.Count).GetFirstName & "_" & NonPlayerList.Item(NonPlayerList.Count).GetLastName & ".coa"
