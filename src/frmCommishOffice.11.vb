@@ -67,7 +67,9 @@ Partial Public Class frmCommishOffice
             ' be set first. Windows accepts the forward slashes. Image.FromFile keeps the file
             ' locked while the image is in use, and throws if the file is missing or is not a
             ' readable image.
+            Dim imgOld As Image = imgTeamLogo1.Image
             imgTeamLogo1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & txtLogo1.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -89,7 +91,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtLogo2.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgTeamLogo2.Image
             imgTeamLogo2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & txtLogo2.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -111,7 +115,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtCourt1.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgCourt1.Image
             imgCourt1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/courts/" & txtCourt1.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -130,7 +136,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtCourt2.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgCourt2.Image
             imgCourt2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/courts/" & txtCourt2.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -153,7 +161,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtHomeJersey1.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgHomeJersey1.Image
             imgHomeJersey1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtHomeJersey1.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -172,7 +182,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtHomeJersey2.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgHomeJersey2.Image
             imgHomeJersey2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtHomeJersey2.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -191,7 +203,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtAwayJersey1.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgAwayJersey1.Image
             imgAwayJersey1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtAwayJersey1.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -210,7 +224,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtAwayJersey2.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgAwayJersey2.Image
             imgAwayJersey2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtAwayJersey2.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -229,7 +245,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtAltJersey1.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgAltJersey1.Image
             imgAltJersey1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtAltJersey1.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
@@ -248,7 +266,9 @@ Partial Public Class frmCommishOffice
 
         If Not intDialogResult = DialogResult.Cancel Then
             txtAltJersey2.Text = FileDialog.SafeFileName
+            Dim imgOld As Image = imgAltJersey2.Image
             imgAltJersey2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtAltJersey2.Text)
+            If imgOld IsNot Nothing Then imgOld.Dispose()
         End If
 
     End Sub
