@@ -81,6 +81,10 @@ Partial Public Class frmCommishOffice
                 End If
             Next x
         Next t
+        Call Me.adr.Clear()
+        Call Me.ads.Clear()
+        Me.cmbTeam1GM.DataSource = Nothing
+        Me.cmbTeam2GM.DataSource = Nothing
         Me.cmbTeam1GM.Items.Clear()
         Me.cmbTeam2GM.Items.Clear()
         ' Value 0 stands for AI control and is added first, so it sits at index 0, which both
