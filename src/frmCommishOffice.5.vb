@@ -674,10 +674,10 @@ Partial Public Class frmCommishOffice
                 .SetDivName("Atlantic", 1)
                 .SetDivName("Central", 2)
                 .SetDivName("Southeast", 3)
-                .SetDivName("n/a", 4)
-                .SetDivName("Southwest", 5)
-                .SetDivName("Northwest", 6)
-                .SetDivName("Pacific", 7)
+                .SetDivName("Southwest", 4)
+                .SetDivName("Northwest", 5)
+                .SetDivName("Pacific", 6)
+                .SetDivName("n/a", 7)
                 .SetDivName("n/a", 8)
             End With
 
@@ -836,7 +836,7 @@ Partial Public Class frmCommishOffice
                     ElseIf .OrigID = 23 Then
                         NewID(c) = 23
                     ElseIf .OrigID = 24 Then
-                        NewID(c) = 18
+                        NewID(c) = 19
                     ElseIf .OrigID = 25 Then
                         NewID(c) = 28
                     ElseIf .OrigID = 26 Then
