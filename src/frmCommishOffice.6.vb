@@ -329,19 +329,22 @@ Partial Public Class frmCommishOffice
                 End If
             ElseIf actionButtons(clicked).Text = "continue" Then
                 dc.InitDDSCB()
+                import = True
             End If
         Else
             If actionButtons(clicked).Text = "exercise rights" Then
                 ExerciseDraftRights(matchPlayer)
+                import = True
             ElseIf actionButtons(clicked).Text = "ignore rights" Then
                 'do nothing
             ElseIf actionButtons(clicked).Text = "give up rights" Then
                 PlayerList.Item(matchPlayer).RightsHeld = 0
+                import = True
             End If
 
         End If
 
-        ' ActionTaken is written only when a schedule or draft pool was actually initialised. If
+        ' ActionTaken is written only when the chosen action was actually carried out. If
         ' the import file is missing, the email stays flagged, so it can be tried again.
         If import = True Then
             Dim path As String = My.Application.Info.DirectoryPath & "\saves\commish.coa"
@@ -459,6 +462,7 @@ Partial Public Class frmCommishOffice
         ElseIf text = "matchoffer" Then
             matchPlayer = CShort(rs.Fields("Player").Value)
         ElseIf text = "rightsheld" Then
+            matchPlayer = CShort(rs.Fields("Player").Value)
             actionButtons(1).Text = "exercise rights"
             actionButtons(2).Text = "ignore rights"
             actionButtons(3).Text = "give up rights"
@@ -520,6 +524,14 @@ Partial Public Class frmCommishOffice
                 actionButtons(3).Text = ""
 
                 actionButtons(1).Enabled = True
+                actionButtons(2).Enabled = False
+                actionButtons(3).Enabled = False
+            ElseIf text <> "rightsheld" Then
+                actionButtons(1).Text = " "
+                actionButtons(2).Text = " "
+                actionButtons(3).Text = " "
+
+                actionButtons(1).Enabled = False
                 actionButtons(2).Enabled = False
                 actionButtons(3).Enabled = False
             End If
