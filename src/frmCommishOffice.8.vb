@@ -20,6 +20,7 @@ Partial Public Class frmCommishOffice
             ' The second argument True opens the file exclusively and the third opens it
             ' read-only, so the import never writes back to the edit database.
             X = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\DB\" & League.GetSaveName(0) & "edit.mdb", True, True)
+            Try
             Rs = X.OpenRecordset("SELECT * FROM Players ORDER BY PlayerID")
             While Rs.EOF = False
                 ' Each row updates the player already in PlayerList under the same PlayerID; rows
@@ -123,12 +124,16 @@ Partial Public Class frmCommishOffice
                 End With
                 Rs.MoveNext()
             End While
+            Finally
+            If Rs IsNot Nothing Then
             Rs.Close()
             ' The recordset is released before its database, and each only after Close, so the COM
             ' handles on the file are dropped now rather than at garbage collection.
             System.Runtime.InteropServices.Marshal.ReleaseComObject(Rs)
+            End If
             X.Close()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(X)
+            End Try
             MsgBox("League data imported!")
         Else
             MsgBox("Cannot find the file " & My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\DB\" & League.GetSaveName(0) & "edit.mdb")
@@ -192,9 +197,9 @@ Partial Public Class frmCommishOffice
                     For i = 1 To 7
                         NonPlayerList.Item(cmbGMs.SelectedValue).SetContractYear(NonPlayerList.Item(TeamList.Item(tmpTeamID).GMID).GetContractYear(i), i)
                     Next i
-                    ' The contract length is read from the team's first coach, not from the GM
+                    ' The contract length is read from the same GM
                     ' whose salaries were copied above.
-                    NonPlayerList.Item(cmbGMs.SelectedValue).ContractYears = NonPlayerList.Item(TeamList.Item(tmpTeamID).GetCoachID(1)).ContractYears
+                    NonPlayerList.Item(cmbGMs.SelectedValue).ContractYears = NonPlayerList.Item(TeamList.Item(tmpTeamID).GMID).ContractYears
                     NonPlayerList.Item(cmbGMs.SelectedValue).TeamID = tmpTeamID
                     'if the last GM isn't the head coach then we need to make sure to clear this former GM off the board
                     If TeamList.Item(tmpTeamID).GMID <> TeamList.Item(tmpTeamID).GetCoachID(1) Then
@@ -302,13 +307,16 @@ Partial Public Class frmCommishOffice
             ' carries no folder.
             tmpNonPlayer.SetNonPlayerPhoto(tmpImportPicture.SafeFileName)
             ' Image.FromFile keeps the picture file open for as long as the image exists.
+            Dim tmpOldImage As Image = imgUser.Image
             imgUser.Image = Image.FromFile(tmpImportPicture.FileName)
+            If tmpOldImage IsNot Nothing Then tmpOldImage.Dispose()
         End If
     End Sub
 
     Private Sub cmbCountry_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCountry.SelectedIndexChanged
         ' SelectedValue is used as an index into tmpCountryCode, so every country value must be a
         ' valid index of that array. The entry is the flag's file name under graphics/flags/small.
+        Dim tmpOldFlag As Image = imgFlag.Image
         If fileExists(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & tmpCountryCode(CInt(cmbCountry.SelectedValue))) = True Then
             imgFlag.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & tmpCountryCode(CInt(cmbCountry.SelectedValue)))
         Else
@@ -316,5 +324,6 @@ Partial Public Class frmCommishOffice
             ' flag.
             imgFlag.Image = Nothing
         End If
+        If tmpOldFlag IsNot Nothing Then tmpOldFlag.Dispose()
     End Sub
 End Class
