@@ -491,6 +491,7 @@ gthsajd3:
         End If
     End Sub
     Private Sub cmbTeams_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbTeams.SelectedIndexChanged
+        Dim oldLogo As System.Drawing.Image = imgLogo.Image
         ' A Value of 0 means "-NONE-". While the list is being rebound, SelectedValue can be
         ' Nothing, which compares as 0 under Option Strict Off.
         If cmbTeams.SelectedValue > 0 Then
@@ -504,6 +505,7 @@ gthsajd3:
         Else
             imgLogo.Image = Nothing
         End If
+        If oldLogo IsNot Nothing Then oldLogo.Dispose()
     End Sub
     Private Sub txtEvalOff_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtEvalOff.TextChanged
         ' Val reads the leading number and gives 0 for non-numeric text. Writing a clamped value
