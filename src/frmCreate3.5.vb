@@ -7,11 +7,13 @@ Partial Public Class frmCreate3
     Private Sub cmbCountry_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCountry.SelectedIndexChanged
         ' The flag names in aoc sit one slot after the matching combo entry. A missing file clears
         ' the picture instead of throwing.
+        Dim oldFlag As Image = imgFlag.Image
         If fileExists(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & aoc(cmbCountry.SelectedIndex + 1)) Then
             imgFlag.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & aoc(cmbCountry.SelectedIndex + 1))
         Else
             imgFlag.Image = Nothing
         End If
+        If oldFlag IsNot Nothing Then oldFlag.Dispose()
     End Sub
 
     Private Sub butAccept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butAccept.Click
