@@ -1591,7 +1591,7 @@ Partial Public Class frmCreate3
             While x = False
                 x = True
                 Rand1 = Int((Rnd() * 40) + 1)
-                For j = 33 To 44
+                For j = 33 To 48
                     If "fac/" & Format(Rand1, "000") & ".jpg" = TeamList.Item(j).GetOwnerPhoto Then
                         x = False
                     End If
