@@ -35,7 +35,9 @@ Public Class frmCreateNew
         With frmTopBar
             ' Image.FromFile throws if topbar.res is missing and keeps the file open while the
             ' image is in use.
+            Dim oldBackground As Image = .BackgroundImage
             .BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/topbar.res")
+            If oldBackground IsNot Nothing Then oldBackground.Dispose()
             .butLoad.Enabled = False
             .butCreate.Enabled = False
             .butSave.Enabled = False
