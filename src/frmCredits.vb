@@ -9,6 +9,12 @@ Public Class frmCredits
         Left = 3
     End Sub
 
+    Private Sub frmCredits_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        Dim img As Image = BackgroundImage
+        BackgroundImage = Nothing
+        If img IsNot Nothing Then img.Dispose()
+    End Sub
+
     Private Sub labWS_Click(ByVal sender As Object, ByVal e As EventArgs) Handles labWS.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
