@@ -210,10 +210,10 @@ Partial Public Class frmDaySchedule
                             End If
                         Else
                             y = Int(SelectedDay / 7)
-                            ' Here r is shifted by 2. For example, day 40 gives 5 + 2 = 7, which
-                            ' is above 5, so division records are shown.
-                            r = SelectedDay - (7 * y) + 2
-                            If r > 5 Or SelectedDay >= 335 Then
+                            ' Here r is SelectedDay mod 7, as in the filter. For example, day 40
+                            ' gives r = 5, so division records are shown.
+                            r = SelectedDay - (7 * y)
+                            If r >= 5 Or SelectedDay >= 335 Then
                                 If SelectedDay < 335 Then
                                     labGameInfo(index).Text = TeamList.Item(ScheduleList(SelectedDay).Item(x).Visitor).GetCityName & " (" & TeamList.Item(ScheduleList(SelectedDay).Item(x).Visitor).DivWins & "-" & TeamList.Item(ScheduleList(SelectedDay).Item(x).Visitor).DivLosses & ")  @  "
                                     labGameInfo(index).Text = labGameInfo(index).Text & TeamList.Item(ScheduleList(SelectedDay).Item(x).Home).GetCityName & " (" & TeamList.Item(ScheduleList(SelectedDay).Item(x).Home).DivWins & "-" & TeamList.Item(ScheduleList(SelectedDay).Item(x).Home).DivLosses & ")"
@@ -371,6 +371,7 @@ Partial Public Class frmDaySchedule
     Private Sub cmbLeague_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLeague.SelectedIndexChanged
         'Only runs if a human has selected a league
         LeagueIsSelected = CType(cmbLeague.SelectedValue, Short)
+        Dim OldLogo As System.Drawing.Image = imgLeagueLogo.Image
         If LeagueIsSelected <= 2 Then
             ' Leagues 1 and 2 use their own logo entry, and every other league shares entry 3. A
             ' missing file clears the image.
@@ -386,6 +387,7 @@ Partial Public Class frmDaySchedule
                 imgLeagueLogo.Image = Nothing
             End If
         End If
+        If OldLogo IsNot Nothing Then OldLogo.Dispose()
 
         ' Changing league refilters the same SelectedDay.
         DisplayDaysGames()
