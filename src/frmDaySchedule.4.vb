@@ -18,6 +18,7 @@ Partial Public Class frmDaySchedule
         Dim sLoop, sLoop2, sGame, rr, tt, x, y, z, ub, lb As Short
         Dim lTotal As Short
         Dim sDays As Short
+        Dim oldLogo As Image
 
         ' The total is worked out only on the first call of a multi-day run. It is reset to 0 only
         ' when the run ends, so later days keep the same denominator.
@@ -74,11 +75,17 @@ Partial Public Class frmDaySchedule
                 ' For example, 512 becomes entry 44.
                 If ScheduleList(avs).Item(sGame).Home < 500 Then
                     g_iProgress = 0
+                    oldLogo = imgAwayLogo.Image
+                    imgAwayLogo.Image = Nothing
+                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
                     If fileExists(League.GetLogoPath & TeamList.Item(ScheduleList(avs).Item(sGame).Visitor).GetLogoPath()) Then
                         imgAwayLogo.Image = Image.FromFile((League.GetLogoPath & TeamList.Item(ScheduleList(avs).Item(sGame).Visitor).GetLogoPath()))
                     Else
                         imgAwayLogo.Image = Nothing
                     End If
+                    oldLogo = imgHomeLogo.Image
+                    imgHomeLogo.Image = Nothing
+                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
                     If fileExists(League.GetLogoPath & TeamList.Item(ScheduleList(avs).Item(sGame).Home).GetLogoPath()) Then
                         imgHomeLogo.Image = Image.FromFile((League.GetLogoPath & TeamList.Item(ScheduleList(avs).Item(sGame).Home).GetLogoPath()))
                     Else
@@ -139,11 +146,17 @@ Partial Public Class frmDaySchedule
                     SimGame = Nothing
                 Else
                     g_iProgress = 0
+                    oldLogo = imgAwayLogo.Image
+                    imgAwayLogo.Image = Nothing
+                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
                     If fileExists(League.GetLogoPath & SummerTeamList.Item(ScheduleList(avs).Item(sGame).Visitor - 468).GetLogoPath()) Then
                         imgAwayLogo.Image = Image.FromFile(League.GetLogoPath & SummerTeamList.Item(ScheduleList(avs).Item(sGame).Visitor - 468).GetLogoPath())
                     Else
                         imgAwayLogo.Image = Nothing
                     End If
+                    oldLogo = imgHomeLogo.Image
+                    imgHomeLogo.Image = Nothing
+                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
                     If fileExists(League.GetLogoPath & SummerTeamList.Item(ScheduleList(avs).Item(sGame).Home - 468).GetLogoPath()) Then
                         imgHomeLogo.Image = Image.FromFile(League.GetLogoPath & SummerTeamList.Item(ScheduleList(avs).Item(sGame).Home - 468).GetLogoPath())
                     Else
