@@ -31,7 +31,7 @@ Partial Public Class frmDaySchedule
                     For x = 9 To 12
                         If TeamList.Item(it_Renamed).GetDepthChart(x) > 0 Then
                             If PlayerList.Item(TeamList.Item(it_Renamed).GetDepthChart(x)).Credits >= 930 And _
-                              PlayerList.Item(TeamList.Item(it_Renamed).GetCurrentPlayers(x)).Age >= 26 And PlayerList.Item(TeamList.Item(it_Renamed).GetCurrentPlayers(x)).InjuryID = 0 Then
+                              PlayerList.Item(TeamList.Item(it_Renamed).GetDepthChart(x)).Age >= 26 And PlayerList.Item(TeamList.Item(it_Renamed).GetDepthChart(x)).InjuryID = 0 Then
                                 PlayerList.Item(TeamList.Item(it_Renamed).GetDepthChart(x)).TradeBlock = True
                             End If
                         End If
@@ -226,7 +226,7 @@ Partial Public Class frmDaySchedule
                                 Factor = Factor - 5
                             End If
 
-                            Factor = Int(Rnd() * 11) - 5
+                            Factor = Factor + Int(Rnd() * 11) - 5
                         End If
 
                         'Cap the gains...
@@ -382,7 +382,7 @@ Partial Public Class frmDaySchedule
                             Blocking = (.GetOReb(2) - 30) / 70 * 4.5 + (.GetDReb(2) - 30) / 70 * 11
                             Speed = (.GetBlock(2) - 30) / 70 * 3.5
                             Steals = (.GetSteal(2) - 30) / 70 * 2.5
-                            PassRisk = PointProd / ((.GetHandling(2) - 29) / 70 * 4.5)
+                            PassRisk = PointProd / ((Math.Max(.GetHandling(2), 30) - 29) / 70 * 4.5)
                             FTAtt = (100 - .GetFT(1)) / 100 * ((.GetScoring(2) - 20) * 0.06 + .GetDrawFoul(1) * 0.22)
 
                             ' FGAtt adds up shot preferences weighted by the current shooting
