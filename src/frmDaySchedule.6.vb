@@ -470,7 +470,7 @@ Partial Public Class frmDaySchedule
                             If (PlayerList.Item(TeamList.Item(teamID).GetCurrentPlayers(team1)).Personality <= (NonPlayerList.Item(TeamList.Item(teamID).GetCoachID(1)).Discipline * 8)) Then
                                 limit = (NonPlayerList.Item(TeamList.Item(teamID).GetCoachID(1)).Discipline * 8) - PlayerList.Item(TeamList.Item(teamID).GetCurrentPlayers(team1)).Personality
                                 If (number <= limit) Then
-                                    PlayerList.Item(TeamList.Item(teamID).GetCurrentPlayers(team1)).AttitudeC = PlayerList.Item(TeamList.Item(teamID).GetCurrentPlayers(team1)).AttitudeC - (Int(Rnd() * 3)) + 1
+                                    PlayerList.Item(TeamList.Item(teamID).GetCurrentPlayers(team1)).AttitudeC = PlayerList.Item(TeamList.Item(teamID).GetCurrentPlayers(team1)).AttitudeC - (Int(Rnd() * 3) + 1)
                                 End If
                             Else
                                 ' Above that mark, example Discipline 5 and Personality 60: 40 +
