@@ -148,7 +148,7 @@ Partial Public Class frmDaySchedule
                     tempadjust = (((.GetBlock(2) - 30) / 70) * 3.5)
                     TSLR = (((.GetSteal(2) - 30) / 70) * 2.5)
 
-                    statmod = rankadjust / (((.GetHandling(2) - 29) / 70) * 4.5)
+                    statmod = rankadjust / (((Math.Max(.GetHandling(2), 30) - 29) / 70) * 4.5)
 
                     foulstat = (100 - .GetFT(1)) / 100 * ((.GetScoring(2) - 20) * 0.06 + (.GetDrawFoul(1) * 0.22))
 
