@@ -42,9 +42,11 @@ Public Class frmDeleteLeague
 
         'Delete the file
         FileName = My.Application.Info.DirectoryPath & "\saves\" & strLeagueName & ".pbb"
-        ' Kill raises an error if the file is missing; this delete is not checked with fileExists,
-        ' unlike the working file below.
-        Kill(FileName)
+        ' Kill raises an error if the file is missing, so this delete is checked with fileExists,
+        ' like the working file below.
+        If fileExists(FileName) = True Then
+            Kill(FileName)
+        End If
 
         'Exit Game
 
@@ -55,7 +57,11 @@ Public Class frmDeleteLeague
         'Remove text from HUD
         With frmTopBar
             'Reset image in case game window has been resized
-            .BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/topbar.res")
+            Dim oldImage As Image = .BackgroundImage
+            Using img As Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/topbar.res")
+                .BackgroundImage = New Bitmap(img)
+            End Using
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' Every league-specific button is disabled or hidden so the top bar shows nothing from
             ' the deleted league.
             .butLoad.Enabled = False
