@@ -158,11 +158,15 @@ Public Class frmEditorCommish
         Me.cmbPosition.SelectedIndex = nPlayer.Position - 1
 
         ' With no photo file the image is cleared, so no earlier picture stays on screen.
+        Dim oldPhoto As Image = Me.imgPhoto.Image
         If fileExists(League.GetPhotoPath & nPlayer.GetPhoto) Then
-            Me.imgPhoto.Image = Image.FromFile(League.GetPhotoPath & nPlayer.GetPhoto)
+            Using srcPhoto As Image = Image.FromFile(League.GetPhotoPath & nPlayer.GetPhoto)
+                Me.imgPhoto.Image = New Bitmap(srcPhoto)
+            End Using
         Else
             Me.imgPhoto.Image = Nothing
         End If
+        If oldPhoto IsNot Nothing Then oldPhoto.Dispose()
 
         m_Ratings(1).Text = nPlayer.GetFGD(1)
         m_Ratings(2).Text = nPlayer.GetFGI(1)
