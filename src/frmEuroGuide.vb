@@ -201,6 +201,7 @@ Public Class frmEuroGuide
         For i = selectedplayer To playernumber
             oPos = oPos + 1
             currentid(oPos) = EuroTop50(i)
+            ReleaseSlotImages(oPos)
             If EuroTop50(i) > 0 Then
                 player = PlayerList.Item(EuroTop50(i))
                 labPlayerName(oPos).Text = player.GetFirstName + " " + player.GetLastName
@@ -210,14 +211,14 @@ Public Class frmEuroGuide
                 labPos(oPos).Text = ConvertPosition(player.Position)
                 labFrom(oPos).Text = player.GetCollege
                 If fileExists(League.GetPhotoPath + player.GetPhoto) Then
-                    imgPlayer(oPos).Image = Image.FromFile(League.GetPhotoPath + player.GetPhoto)
+                    imgPlayer(oPos).Image = LoadImageCopy(League.GetPhotoPath + player.GetPhoto)
                 Else
                     imgPlayer(oPos).Image = Nothing
                 End If
                 ' A TeamID of 0 or less shows no logo and TeamList is not consulted.
                 If player.TeamID > 0 Then
                     If fileExists(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath) Then
-                        imgTeam(oPos).Image = Image.FromFile(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath)
+                        imgTeam(oPos).Image = LoadImageCopy(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath)
                     Else
                         imgTeam(oPos).Image = Nothing
                     End If
@@ -233,12 +234,12 @@ Public Class frmEuroGuide
                 ' weaknesses are joined with " ...... "; with empty strengths the text starts with
                 ' the separator.
                 rs = db.OpenRecordset("SELECT * FROM Players WHERE RookieID = " & player.PlayerID)
-                If rs.Fields("Strengths").Value <> "" Then
+                If Not IsDBNull(rs.Fields("Strengths").Value) AndAlso rs.Fields("Strengths").Value <> "" Then
                     labStrengths(oPos).Text = rs.Fields("Strengths").Value
                 Else
                     labStrengths(oPos).Text = ""
                 End If
-                If rs.Fields("Weaknesses").Value <> "" Then
+                If Not IsDBNull(rs.Fields("Weaknesses").Value) AndAlso rs.Fields("Weaknesses").Value <> "" Then
                     labStrengths(oPos).Text = labStrengths(oPos).Text + " ...... " & rs.Fields("Weaknesses").Value
                 End If
 
@@ -306,6 +307,7 @@ Public Class frmEuroGuide
         For i = selectedplayer To playernumber
             oPos = oPos + 1
             currentid(oPos) = EuroBigBoard(Position, i) 'contains the id number of the five players currently being displayed
+            ReleaseSlotImages(oPos)
             If EuroBigBoard(Position, i) > 0 Then
                 player = PlayerList.Item(EuroBigBoard(Position, i))
                 labPlayerName(oPos).Text = player.GetFirstName + " " + player.GetLastName
@@ -315,13 +317,13 @@ Public Class frmEuroGuide
                 labPos(oPos).Text = ConvertPosition(player.Position)
                 labFrom(oPos).Text = player.GetCollege
                 If fileExists(League.GetPhotoPath + player.GetPhoto) Then
-                    imgPlayer(oPos).Image = Image.FromFile(League.GetPhotoPath + player.GetPhoto)
+                    imgPlayer(oPos).Image = LoadImageCopy(League.GetPhotoPath + player.GetPhoto)
                 Else
                     imgPlayer(oPos).Image = Nothing
                 End If
                 If player.TeamID > 0 Then
                     If fileExists(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath) Then
-                        imgTeam(oPos).Image = Image.FromFile(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath)
+                        imgTeam(oPos).Image = LoadImageCopy(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath)
                     Else
                         imgTeam(oPos).Image = Nothing
                     End If
@@ -331,12 +333,12 @@ Public Class frmEuroGuide
                 dbfile = My.Application.Info.DirectoryPath + "/saves/" + "commish.coa"
                 db = DAODBEngine_definst.OpenDatabase(dbfile, True, True, ";pwd=DB_PASSWORD_PLACEHOLDER")
                 rs = db.OpenRecordset("SELECT * FROM Players WHERE RookieID = " & player.PlayerID)
-                If rs.Fields("Strengths").Value <> "" Then
+                If Not IsDBNull(rs.Fields("Strengths").Value) AndAlso rs.Fields("Strengths").Value <> "" Then
                     labStrengths(oPos).Text = rs.Fields("Strengths").Value
                 Else
                     labStrengths(oPos).Text = ""
                 End If
-                If rs.Fields("Weaknesses").Value <> "" Then
+                If Not IsDBNull(rs.Fields("Weaknesses").Value) AndAlso rs.Fields("Weaknesses").Value <> "" Then
                     labStrengths(oPos).Text = labStrengths(oPos).Text + " ...... " & rs.Fields("Weaknesses").Value
                 End If
 
@@ -389,6 +391,7 @@ Public Class frmEuroGuide
         For i = selectedplayer To playernumber
             oPos = oPos + 1
             currentid(oPos) = EuroSleepers(i)
+            ReleaseSlotImages(oPos)
             If EuroSleepers(i) > 0 Then
                 player = PlayerList.Item(EuroSleepers(i))
                 labPlayerName(oPos).Text = player.GetFirstName + " " + player.GetLastName
@@ -398,13 +401,13 @@ Public Class frmEuroGuide
                 labPos(oPos).Text = ConvertPosition(player.Position)
                 labFrom(oPos).Text = player.GetCollege
                 If fileExists(League.GetPhotoPath + player.GetPhoto) Then
-                    imgPlayer(oPos).Image = Image.FromFile(League.GetPhotoPath + player.GetPhoto)
+                    imgPlayer(oPos).Image = LoadImageCopy(League.GetPhotoPath + player.GetPhoto)
                 Else
                     imgPlayer(oPos).Image = Nothing
                 End If
                 If player.TeamID > 0 Then
                     If fileExists(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath) Then
-                        imgTeam(oPos).Image = Image.FromFile(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath)
+                        imgTeam(oPos).Image = LoadImageCopy(League.GetLogoPath + TeamList.Item(player.TeamID).GetLogoPath)
                     Else
                         imgTeam(oPos).Image = Nothing
                     End If
@@ -414,12 +417,12 @@ Public Class frmEuroGuide
                 dbfile = My.Application.Info.DirectoryPath + "/saves/" + "commish.coa"
                 db = DAODBEngine_definst.OpenDatabase(dbfile, True, True, ";pwd=DB_PASSWORD_PLACEHOLDER")
                 rs = db.OpenRecordset("SELECT * FROM Players WHERE RookieID = " & player.PlayerID)
-                If rs.Fields("Strengths").Value <> "" Then
+                If Not IsDBNull(rs.Fields("Strengths").Value) AndAlso rs.Fields("Strengths").Value <> "" Then
                     labStrengths(oPos).Text = rs.Fields("Strengths").Value
                 Else
                     labStrengths(oPos).Text = ""
                 End If
-                If rs.Fields("Weaknesses").Value <> "" Then
+                If Not IsDBNull(rs.Fields("Weaknesses").Value) AndAlso rs.Fields("Weaknesses").Value <> "" Then
                     labStrengths(oPos).Text = labStrengths(oPos).Text + " ...... " & rs.Fields("Weaknesses").Value
                 End If
 
@@ -536,4 +539,17 @@ Public Class frmEuroGuide
         Next
 
     End Sub
+    Private Sub ReleaseSlotImages(ByVal slot As Short)
+        Dim oldPlayer As Image = imgPlayer(slot).Image
+        Dim oldTeam As Image = imgTeam(slot).Image
+        imgPlayer(slot).Image = Nothing
+        imgTeam(slot).Image = Nothing
+        If oldPlayer IsNot Nothing Then oldPlayer.Dispose()
+        If oldTeam IsNot Nothing Then oldTeam.Dispose()
+    End Sub
+    Private Function LoadImageCopy(ByVal path As String) As Image
+        Using img As Image = Image.FromFile(path)
+            Return New Bitmap(img)
+        End Using
+    End Function
 End Class
