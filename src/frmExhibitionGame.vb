@@ -256,6 +256,7 @@ Public Class frmExhibitionGame
     End Sub
 
     Private Sub cmbAwayJersey_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAwayJersey.SelectedIndexChanged
+        Dim oldImage As Image = imgAwayJersey.Image
         ' Jersey rows are 0 = Home, 1 = Away, 2 = Alternate, in the order the team handlers add
         ' them.
         If cmbAwayJersey.SelectedIndex = 0 Then
@@ -281,6 +282,7 @@ Public Class frmExhibitionGame
             End If
             labAwayJerseyNum.ForeColor = ColorTranslator.FromOle(TeamList(VisitorTeamID).AltNoColor)
         End If
+        If oldImage IsNot Nothing AndAlso oldImage IsNot imgAwayJersey.Image Then oldImage.Dispose()
 
         VisitorJersey = cmbAwayJersey.SelectedIndex
         PlayGame.VisitorJersey = VisitorJersey
@@ -289,6 +291,7 @@ Public Class frmExhibitionGame
 
     Private Sub cmbAwayTeam_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbAwayTeam.SelectedIndexChanged
         GetTeam()
+        If imgAwayJersey.Image IsNot Nothing Then imgAwayJersey.Image.Dispose() : imgAwayJersey.Image = Nothing
 
         ' On a separator row there is no team, so the jersey choices are emptied instead of
         ' filled.
@@ -304,6 +307,7 @@ Public Class frmExhibitionGame
 
             ' A visiting side starts in its away jersey.
             VisitorJersey = 1
+            PlayGame.VisitorJersey = VisitorJersey
             labAwayJerseyNum.ForeColor = ColorTranslator.FromOle(TeamList(VisitorTeamID).AwayNoColor)
 
             cmbAwayJersey.Items.Clear()
@@ -317,6 +321,7 @@ Public Class frmExhibitionGame
     End Sub
 
     Private Sub cmbHomeJersey_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbHomeJersey.SelectedIndexChanged
+        Dim oldImage As Image = imgHomeJersey.Image
         If cmbHomeJersey.SelectedIndex = 0 Then
             If fileExists(League.GetJerseyPath & TeamList(HomeTeamID).GetHomeJerseyPath()) Then
                 imgHomeJersey.Image = Image.FromFile(League.GetJerseyPath & TeamList(HomeTeamID).GetHomeJerseyPath())
@@ -339,12 +344,14 @@ Public Class frmExhibitionGame
             End If
             labHomeJerseyNum.ForeColor = ColorTranslator.FromOle(TeamList(HomeTeamID).AltNoColor)
         End If
+        If oldImage IsNot Nothing AndAlso oldImage IsNot imgHomeJersey.Image Then oldImage.Dispose()
         HomeJersey = cmbHomeJersey.SelectedIndex
         PlayGame.HomeJersey = HomeJersey
     End Sub
 
     Private Sub cmbHomeTeam_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbHomeTeam.SelectedIndexChanged
         GetTeam()
+        If imgHomeJersey.Image IsNot Nothing Then imgHomeJersey.Image.Dispose() : imgHomeJersey.Image = Nothing
 
         If HomeTeamID = -10 Then
             imgHomeJersey.Image = Nothing
@@ -361,6 +368,7 @@ Public Class frmExhibitionGame
 
             ' A home side starts in its home jersey.
             HomeJersey = 0
+            PlayGame.HomeJersey = HomeJersey
             cmbHomeJersey.Items.Clear()
             cmbHomeJersey.Items.Add("Home")
             cmbHomeJersey.Items.Add("Away")
@@ -382,6 +390,7 @@ Public Class frmExhibitionGame
             HomeTeamID = CInt(cmbHomeTeam.SelectedValue)
 
             ' SelectedIndex + 1 matches the 1-based filling of HomePhoto.
+            If imgHomeLogo.Image IsNot Nothing Then imgHomeLogo.Image.Dispose() : imgHomeLogo.Image = Nothing
             If fileExists(League.GetLogoPath & HomePhoto(cmbHomeTeam.SelectedIndex + 1)) Then
                 imgHomeLogo.Image = Image.FromFile(League.GetLogoPath & HomePhoto(cmbHomeTeam.SelectedIndex + 1))
             Else
@@ -393,6 +402,7 @@ Public Class frmExhibitionGame
             VisitorTeamID = 1
         Else
             VisitorTeamID = CInt(cmbAwayTeam.SelectedValue)
+            If imgAwayLogo.Image IsNot Nothing Then imgAwayLogo.Image.Dispose() : imgAwayLogo.Image = Nothing
             If fileExists(League.GetLogoPath & HomePhoto(cmbAwayTeam.SelectedIndex + 1)) Then
                 imgAwayLogo.Image = Image.FromFile(League.GetLogoPath & HomePhoto(cmbAwayTeam.SelectedIndex + 1))
             Else
