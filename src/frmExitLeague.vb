@@ -58,7 +58,9 @@ Public Class frmExitLeague
         With frmTopBar
             ' Image.FromFile throws if the file is missing and keeps the file open while the image
             ' is in use.
+            Dim oldBackground As System.Drawing.Image = .BackgroundImage
             .BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/topbar.res")
+            If oldBackground IsNot Nothing Then oldBackground.Dispose()
 
             ' File commands stay on the bar but disabled; the league controls below are hidden
             ' instead.
