@@ -247,6 +247,7 @@ Public Class frmFantasyGuide
         For i = currentViewLine To j
             searchCount = searchCount + 1
             selectedListViewPlayerID(searchCount) = selectedListViewLine2(i)
+            ReleaseSlotImages(searchCount)
             ' An ID of 0 means no player at this rank. The Else branch blanks the slot so text and
             ' images from the previous page do not remain.
             If selectedListViewLine2(i) > 0 Then
@@ -286,7 +287,7 @@ Public Class frmFantasyGuide
                     rst = db.OpenRecordset("SELECT * FROM Players WHERE " & _
                      "RookieID = " & .PlayerID)
 
-                    If rst.Fields("Strengths").Value <> "" Then
+                    If Not IsDBNull(rst.Fields("Strengths").Value) AndAlso rst.Fields("Strengths").Value <> "" Then
                         labelStrengths(searchCount).Text = rst.Fields("Strengths").Value
                     Else
                         labelStrengths(searchCount).Text = ""
@@ -294,7 +295,7 @@ Public Class frmFantasyGuide
 
                     ' Weaknesses are appended after " ...... ". When Strengths is empty, the text
                     ' starts with the separator.
-                    If rst.Fields("Weaknesses").Value <> "" Then
+                    If Not IsDBNull(rst.Fields("Weaknesses").Value) AndAlso rst.Fields("Weaknesses").Value <> "" Then
                         labelStrengths(searchCount).Text = labelStrengths(searchCount).Text & " ...... " & rst.Fields("Weaknesses").Value
                     End If
 
@@ -364,6 +365,7 @@ Public Class frmFantasyGuide
         For i = currentViewLine To j
             searchCount = searchCount + 1
             selectedListViewPlayerID(searchCount) = selectedListViewLine(guidePosition, i)
+            ReleaseSlotImages(searchCount)
             If selectedListViewLine(guidePosition, i) > 0 Then
                 With PlayerList.Item(selectedListViewLine(guidePosition, i))
                     labelPlayer(searchCount).Text = .GetFirstName & " " & .GetLastName
@@ -396,13 +398,13 @@ Public Class frmFantasyGuide
                     rst = db.OpenRecordset("SELECT * FROM Players WHERE " & _
                      "RookieID = " & .PlayerID)
 
-                    If rst.Fields("Strengths").Value <> "" Then
+                    If Not IsDBNull(rst.Fields("Strengths").Value) AndAlso rst.Fields("Strengths").Value <> "" Then
                         labelStrengths(searchCount).Text = rst.Fields("Strengths").Value
                     Else
                         labelStrengths(searchCount).Text = ""
                     End If
 
-                    If rst.Fields("Weaknesses").Value <> "" Then
+                    If Not IsDBNull(rst.Fields("Weaknesses").Value) AndAlso rst.Fields("Weaknesses").Value <> "" Then
                         labelStrengths(searchCount).Text = labelStrengths(searchCount).Text & " ...... " & rst.Fields("Weaknesses").Value
                     End If
 
@@ -459,6 +461,7 @@ Public Class frmFantasyGuide
         For i = currentViewLine To j
             searchCount = searchCount + 1
             selectedListViewPlayerID(searchCount) = selectedListViewLine3(i)
+            ReleaseSlotImages(searchCount)
             If selectedListViewLine3(i) > 0 Then
                 With PlayerList.Item(selectedListViewLine3(i))
                     labelPlayer(searchCount).Text = .GetFirstName & " " & .GetLastName
@@ -491,13 +494,13 @@ Public Class frmFantasyGuide
                     rst = db.OpenRecordset("SELECT * FROM Players WHERE " & _
                      "RookieID = " & .PlayerID)
 
-                    If rst.Fields("Strengths").Value <> "" Then
+                    If Not IsDBNull(rst.Fields("Strengths").Value) AndAlso rst.Fields("Strengths").Value <> "" Then
                         labelStrengths(searchCount).Text = rst.Fields("Strengths").Value
                     Else
                         labelStrengths(searchCount).Text = ""
                     End If
 
-                    If rst.Fields("Weaknesses").Value <> "" Then
+                    If Not IsDBNull(rst.Fields("Weaknesses").Value) AndAlso rst.Fields("Weaknesses").Value <> "" Then
                         labelStrengths(searchCount).Text = labelStrengths(searchCount).Text & " ...... " & rst.Fields("Weaknesses").Value
                     End If
 
@@ -519,6 +522,16 @@ Public Class frmFantasyGuide
                 labelStrengths(searchCount).Text = ""
             End If
         Next i
+    End Sub
+
+    Private Sub ReleaseSlotImages(ByVal slot As Short)
+        Dim oldImage As Image
+        oldImage = playerPic(slot).Image
+        playerPic(slot).Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+        oldImage = teamPic(slot).Image
+        teamPic(slot).Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     ''' <summary>
