@@ -17,6 +17,10 @@ Public Class frmFeedback
 
         Me.labFeedback.Text = sFeedback
 
+        If Me.imgLogo0.Image IsNot Nothing Then Me.imgLogo0.Image.Dispose() : Me.imgLogo0.Image = Nothing
+        If Me.imgPlayer.Image IsNot Nothing Then Me.imgPlayer.Image.Dispose() : Me.imgPlayer.Image = Nothing
+        If Me.imgFlag.Image IsNot Nothing Then Me.imgFlag.Image.Dispose() : Me.imgFlag.Image = Nothing
+
         With PlayerList.Item(iPlayer)
 
             Me.labPlayerName.Text = .GetFirstName & " " & .GetLastName
@@ -35,7 +39,11 @@ Public Class frmFeedback
                 End If
             Else
                 '0 - league photo
-                Me.imgLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & League.GetLeagueLogoPath(1))
+                If fileExists(League.GetLogoPath & League.GetLeagueLogoPath(1)) Then
+                    Me.imgLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & League.GetLeagueLogoPath(1))
+                Else
+                    Me.imgLogo0.Image = Nothing
+                End If
             End If
 
             '- show photo
