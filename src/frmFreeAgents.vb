@@ -117,7 +117,7 @@ Public Class frmFreeAgents
 
     ''' <summary>
     ''' Completes a signing. It records the transaction in memory and in the save file, pulls the
-    ''' player off a team 33..44 roster, and gives a one-year contract at the tier salary. It then
+    ''' player off a team 33..48 roster, and gives a one-year contract at the tier salary. It then
     ''' assigns a free jersey number and a roster and depth-chart slot, and rebuilds computer-run
     ''' rosters. It refuses at 15 players.
     ''' </summary>
@@ -193,9 +193,9 @@ Public Class frmFreeAgents
             End If
 
             'if they were suspended and then released beyond what they owe, they are a new player
-            If PlayerList.Item(Item).TeamID >= 33 And PlayerList.Item(Item).TeamID <= 44 Then
+            If PlayerList.Item(Item).TeamID >= 33 And PlayerList.Item(Item).TeamID <= 48 Then
 
-                ' The player is still on the roster of a team 33..44. Drop him from its count,
+                ' The player is still on the roster of a team 33..48. Drop him from its count,
                 ' current players and depth chart before he is reassigned.
                 With TeamList.Item(PlayerList.Item(Item).TeamID)
 
@@ -413,7 +413,7 @@ Public Class frmFreeAgents
 
         Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        ' Item 0 means no row is selected. Only SetupGrid resets it.
+        ' Item 0 means no row is selected. SetupGrid and a team change reset it.
         If Item = 0 Then
 
             MsgBox("You need to select a player to sign first!")
@@ -707,6 +707,7 @@ Public Class frmFreeAgents
         If Loaded = True And cmbTeams.SelectedValue <> Nothing Then
 
             LastTeamToShow = cmbTeams.SelectedValue
+            Item = 0
             Call ShowTeam()
             Call ShowPlayers()
 
@@ -942,6 +943,7 @@ Public Class frmFreeAgents
     Public Sub ShowTeam()
 
         'display logo
+        Dim OldLogo As Image = imgLogo.Image
         If fileExists(League.GetLogoPath() & TeamList.Item(LastTeamToShow).GetLogoPath) = True Then
 
             imgLogo.Image = Image.FromFile(League.GetLogoPath() & TeamList.Item(LastTeamToShow).GetLogoPath)
@@ -951,6 +953,8 @@ Public Class frmFreeAgents
             imgLogo.Image = Nothing
 
         End If
+
+        If OldLogo IsNot Nothing Then OldLogo.Dispose()
 
         'display salary
         If LastTeamToShow <= 32 Then
@@ -965,6 +969,7 @@ Public Class frmFreeAgents
 
         Else
 
+            labCap0.Text = "$" & Format(TeamList.Item(LastTeamToShow).CapStatus, "0,000")
             labCap0.Visible = True
 
         End If
@@ -1272,6 +1277,10 @@ Public Class frmFreeAgents
 
                         End If
 
+                        For L = 3 To 12
+                            If NewString(L) <> "" Then DoubleVars(L) = CDbl(NewString(L)) Else DoubleVars(L) = 0
+                        Next L
+
                         With PlayerList.Item(J)
 
                             If LastTeamToShow <= 48 Then
@@ -1369,6 +1378,10 @@ Public Class frmFreeAgents
                             End If
 
                         End With
+
+                        For L = 3 To 12
+                            If NewString(L) <> "" Then DoubleVars(L) = CDbl(NewString(L)) Else DoubleVars(L) = 0
+                        Next L
 
                         With PlayerList.Item(J)
 
