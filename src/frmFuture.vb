@@ -212,8 +212,8 @@ Partial Public Class frmFuture
             ' highest credits.
             RookieGrid.Sort(RookieGrid.Columns("credits"), System.ComponentModel.ListSortDirection.Descending)
             For GR = 1 To RookieList.Count()
-                RookieList.Item(RookieGrid.Item(14, GR - 1).Value).Rank = GR
-                RookieGrid.Item(1, GR - 1).Value = GR
+                RookieList.Item(RookieGrid.Item(13, GR - 1).Value).Rank = GR
+                RookieGrid.Item(0, GR - 1).Value = GR
             Next
         End If
 
