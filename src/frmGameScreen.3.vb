@@ -28,7 +28,9 @@ Partial Public Class frmGameScreen
             End If
 
             With frmTopBar
+                Dim OldTopBarImage As Image = .BackgroundImage
                 .BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/topbar2.res")
+                If OldTopBarImage IsNot Nothing Then OldTopBarImage.Dispose()
                 .butCreate.Enabled = True
                 .butLoad.Enabled = True
                 .butSave.Enabled = True
