@@ -36,7 +36,9 @@ Partial Public Class frmGameScreen
                     ' overwrites the target at the next step. Reversing this order loses that
                     ' player.
                     SetHomeLineup(GetHomeLineup(Position), oldlocation)
+                    Dim starimage As Image = cec(oldlocation).Image
                     cec(oldlocation).Image = cec(Position).Image
+                    If oldlocation <> Position AndAlso starimage IsNot Nothing Then starimage.Dispose()
                     cee(oldlocation).Text = cee(Position).Text
                     cef(oldlocation).Width = cef(Position).Width
                 End If
@@ -44,7 +46,9 @@ Partial Public Class frmGameScreen
                 If ced(oldlocation + 5).Enabled = False Or ced(Position).Enabled = False Then Exit Sub
                 ced(oldlocation + 5).Text = ced(Position).Text
                 SetAwayLineup(GetAwayLineup(Position - 5), oldlocation)
+                Dim starimage As Image = cec(oldlocation + 5).Image
                 cec(oldlocation + 5).Image = cec(Position).Image
+                If oldlocation + 5 <> Position AndAlso starimage IsNot Nothing Then starimage.Dispose()
                 cee(oldlocation + 5).Text = cee(Position).Text
                 cef(oldlocation + 5).Width = cef(Position).Width
             End If
@@ -74,7 +78,9 @@ Partial Public Class frmGameScreen
             Next
 
             ' Image.FromFile throws if the photo file is missing.
+            Dim oldimage As Image = cec(Position).Image
             cec(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto)
+            If oldimage IsNot Nothing AndAlso (Not selectedstar OrElse oldlocation = Position) Then oldimage.Dispose()
             ced(Position).Text = cdz.PlayerName
             cee(Position).Text = cdz.Fouls
             If cdz.EN > 0 Then
@@ -103,7 +109,9 @@ Partial Public Class frmGameScreen
                     x = VisitorRosterGrid.RowCount - 1
                 End If
             Next
+            Dim oldimage As Image = cec(Position).Image
             cec(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto)
+            If oldimage IsNot Nothing AndAlso (Not selectedstar OrElse oldlocation + 5 = Position) Then oldimage.Dispose()
             ced(Position).Text = cdz.PlayerName
             cee(Position).Text = cdz.Fouls
             If cdz.EN > 0 Then
