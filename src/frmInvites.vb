@@ -86,6 +86,15 @@ Public Class frmInvites
 
     End Sub
 
+    Private Sub frmInvites_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+
+        ' release the background image loaded in Load
+        Dim imgBackground As System.Drawing.Image = BackgroundImage
+        BackgroundImage = Nothing
+        If imgBackground IsNot Nothing Then imgBackground.Dispose()
+
+    End Sub
+
     Private Sub frmInvites_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim i As Short
