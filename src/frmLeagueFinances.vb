@@ -118,10 +118,10 @@ Public Class frmLeagueFinances
                     For c As Integer = 1 To ScheduleList(b).Count
                         If ScheduleList(b).Item(c).Home = a Then
                             tAttend(a) += ScheduleList(b).Item(c).Attendance
-                            ' Attendance is summed for every home entry, but a game is only
-                            ' counted once HomeScore is above zero. The average is therefore taken
-                            ' over played games.
-                            If ScheduleList(b).Item(c).HomeScore > 0 Then
+                            ' Attendance is summed for every home entry, and a game is counted
+                            ' when it has attendance. The average is therefore taken over played
+                            ' games.
+                            If ScheduleList(b).Item(c).Attendance > 0 Then
                                 tGames(a) += 1
                             End If
                         End If
@@ -172,7 +172,7 @@ Public Class frmLeagueFinances
                     For c As Integer = 1 To ScheduleList(b).Count
                         If ScheduleList(b).Item(c).Home = a Then
                             tAttend(a) += ScheduleList(b).Item(c).Attendance
-                            If ScheduleList(b).Item(c).HomeScore > 0 Then
+                            If ScheduleList(b).Item(c).Attendance > 0 Then
                                 tGames(a) += 1
                             End If
                         End If
@@ -210,7 +210,7 @@ Public Class frmLeagueFinances
                     For c As Integer = 1 To ScheduleList(b).Count
                         If ScheduleList(b).Item(c).Home = a Then
                             tAttend(a) += ScheduleList(b).Item(c).Attendance
-                            If ScheduleList(b).Item(c).HomeScore > 0 Then
+                            If ScheduleList(b).Item(c).Attendance > 0 Then
                                 tGames(a) += 1
                             End If
                         End If
@@ -239,7 +239,7 @@ Public Class frmLeagueFinances
                         curPct = 0
                     End If
 
-                    FinancetList.Rows.Add(.GetCityName, "$" & Format(.TeamSalary, "0,000"), "$" & Format(.Cash - .TeamSalary, "0,000"), " ", "$" & Format(cSalary, "0,000"), Format(capSpace, "0,000"), " ", Format(tAttend(a), "0,000"), tAverage, tPct, .CapStatus, luxobj, cSalary, curPct)
+                    FinancetList.Rows.Add(.GetCityName, "$" & Format(.TeamSalary, "0,000"), "$" & Format(.Cash - .TeamSalary, "0,000"), " ", "$" & Format(cSalary, "0,000"), Format(capSpace, "0,000"), " ", Format(tAttend(a), "0,000"), tAverage, tPct, .Cash - .TeamSalary, luxobj, cSalary, curPct)
                 End With
 
             Next
