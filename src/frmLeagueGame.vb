@@ -307,6 +307,7 @@ Partial Public Class frmLeagueGame
 	''' anything else is Alternate.
 	''' </summary>
 	Private Sub cmbAwayJersey_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAwayJersey.SelectedIndexChanged
+		Dim oldImage As System.Drawing.Image = imgAwayJersey.Image
 		
 		If cmbAwayJersey.SelectedIndex = 0 Then
 			If fileExists(League.GetJerseyPath & TeamList.Item(AwayTeam).GetHomeJerseyPath) Then
@@ -331,12 +332,15 @@ Partial Public Class frmLeagueGame
 			labAwayJerseyNum.ForeColor = ColorTranslator.FromOle(TeamList.Item(AwayTeam).AltNoColor)
 		End If
 		
+		If oldImage IsNot Nothing AndAlso oldImage IsNot imgAwayJersey.Image Then oldImage.Dispose()
+		
 		' The combo index is the jersey number. It is mirrored into AwayJerseyTemp.
 		AwayJerseyNum = cmbAwayJersey.SelectedIndex
 		AwayJerseyTemp = CShort(AwayJerseyNum)
 	End Sub
 	
 	Private Sub cmbHomeJersey_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbHomeJersey.SelectedIndexChanged
+		Dim oldImage As System.Drawing.Image = imgHomeJersey.Image
 		
 		If cmbHomeJersey.SelectedIndex = 0 Then
 			If fileExists(League.GetJerseyPath & TeamList.Item(HomeTeam).GetHomeJerseyPath) Then
@@ -360,6 +364,8 @@ Partial Public Class frmLeagueGame
 			End If
 			labHomeJerseyNum.ForeColor = ColorTranslator.FromOle(TeamList.Item(HomeTeam).AltNoColor)
 		End If
+		
+		If oldImage IsNot Nothing AndAlso oldImage IsNot imgHomeJersey.Image Then oldImage.Dispose()
 		
 		HomeJerseyNum = cmbHomeJersey.SelectedIndex
 		HomeJerseyTemp = CShort(HomeJerseyNum)
