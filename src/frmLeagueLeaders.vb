@@ -410,9 +410,9 @@ Public Class frmLeagueLeaders
         gTopLeaders = 0
 
         cmbStat.SelectedIndex = 0
-        ' Uses gStatType as last set by FillLeadersDispatcher. Setting SelectedIndex to an index
-        ' the combo already has raises no change event.
-        FillTeamLeaders()
+        ' Goes through FillLeadersDispatcher so gStatType takes the opponent value. Setting
+        ' SelectedIndex to an index the combo already has raises no change event.
+        FillLeadersDispatcher()
     End Sub
 
     ''' <summary>
@@ -1519,16 +1519,24 @@ NextPlayer:
             If gPlayerOrTeam = 0 Then
                 id = StatGrid.Item(3, iRow).Value
                 If (id > 0) Then
-                    ' The photo is loaded without the fileExists check used for the logo. A
-                    ' missing photo file makes Image.FromFile throw FileNotFoundException.
-                    Me.imgPlayer.Image =
-                             Drawing.Image.FromFile(League.GetPhotoPath() & PlayerList.Item(id).GetPhoto)
+                    ' The photo is loaded only when its file exists, as with the logo. The images
+                    ' shown before are disposed once they have been replaced.
+                    Dim oldPhoto As Image = Me.imgPlayer.Image
+                    Dim oldLogo As Image = Me.imgTeamLogo.Image
+                    If (fileExists(League.GetPhotoPath() & PlayerList.Item(id).GetPhoto) = True) Then
+                        Me.imgPlayer.Image =
+                                 Drawing.Image.FromFile(League.GetPhotoPath() & PlayerList.Item(id).GetPhoto)
+                    Else
+                        Me.imgPlayer.Image = Nothing
+                    End If
                     If (fileExists(League.GetLogoPath() & TeamList.Item(PlayerList.Item(id).TeamID).GetLogoPath) = True) Then
                         Me.imgTeamLogo.Image =
                                 Drawing.Image.FromFile(League.GetLogoPath() & TeamList.Item(PlayerList.Item(id).TeamID).GetLogoPath)
                     Else
                         Me.imgTeamLogo.Image = Nothing
                     End If
+                    If oldPhoto IsNot Nothing Then oldPhoto.Dispose()
+                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
                     ' These captions must follow the same gStatType numbering as the cmbStat
                     ' lists.
                     If gTotalsOrAverages = 0 Then
@@ -1603,12 +1611,14 @@ NextPlayer:
                 ' In team mode column 3 holds a TeamID.
                 id = StatGrid.Item(3, iRow).Value
                 If (id > 0) Then
+                    Dim oldLogo2 As Image = Me.imgTeamLogo2.Image
                     If (fileExists(League.GetLogoPath() & TeamList.Item(id).GetLogoPath) = True) Then
                         Me.imgTeamLogo2.Image =
                                 Drawing.Image.FromFile(League.GetLogoPath() & TeamList.Item(id).GetLogoPath)
                     Else
                         Me.imgTeamLogo2.Image = Nothing
                     End If
+                    If oldLogo2 IsNot Nothing Then oldLogo2.Dispose()
                     ' Includes the opponent codes 13–21, which are the list value plus 12.
                     If gTotalsOrAverages = 0 Then
                         If gStatType = 1 Then
