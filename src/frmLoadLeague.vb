@@ -38,6 +38,7 @@ Public Class frmLoadLeague
                 Me.Close()
             Else
                 MsgBox("The password entered is incorrect!")
+                Exit Sub
             End If
         ElseIf (cmbUsers.SelectedValue = 0) Then
             If (League.IsMPLeague = False) Then
@@ -51,9 +52,11 @@ Public Class frmLoadLeague
                 Me.Close()
             Else
                 MsgBox("The password entered is incorrect!")
+                Exit Sub
             End If
         Else
             MsgBox("You need to select a valid user!")
+            Exit Sub
         End If
         ' Shows the in-league toolbar; frmLoadOtherLeague hides these same controls before a load.
         With frmTopBar
