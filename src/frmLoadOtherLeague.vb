@@ -110,5 +110,6 @@ Public Class frmLoadOtherLeague
                 frmLoadLeague.Show()
             End If
         End With
+        fOfd.Dispose()
     End Sub
 End Class
