@@ -904,11 +904,13 @@ Public Class frmLottery
 		tid = TeamList.Item(finprob(cnt2)).GetDraftPicks(1)
 		labCurrentPick.Text = "Selection #" & cnt2
 		labCurrentTeam.Text = TeamList.Item(tid).GetCityName & " " & TeamList.Item(tid).GetTeamName
+        Dim oldLogo As System.Drawing.Image = imgCurrentTeamLogo.Image
         If fileExists(League.GetLogoPath() & TeamList.Item(tid).GetLogoPath) Then
             imgCurrentTeamLogo.Image = Image.FromFile(League.GetLogoPath() & TeamList.Item(tid).GetLogoPath)
         Else
             imgCurrentTeamLogo.Image = Nothing
         End If
+        If oldLogo IsNot Nothing Then oldLogo.Dispose()
 		imgCurrentTeamLogo.Visible = True
 		
         If fileExists(League.GetLogoPath() & TeamList.Item(tid).GetLogoPath) Then
