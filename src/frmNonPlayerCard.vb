@@ -197,6 +197,7 @@ Public Class frmNonPlayerCard
             End If
 
             'Logo
+            If imgLogo.Image IsNot Nothing Then imgLogo.Image.Dispose()
             If .TeamID > 0 Then
                 ' A team logo is used first; someone with no team gets league logo 1 if Country is
                 ' 1, otherwise league logo 3. A missing file clears the picture.
@@ -220,6 +221,7 @@ Public Class frmNonPlayerCard
             End If
 
             'Photo
+            If imgPhoto.Image IsNot Nothing Then imgPhoto.Image.Dispose()
             If fileExists(League.GetNonPlayerPhotoPath & .GetNonPlayerPhoto) Then
                 imgPhoto.Image = Image.FromFile(League.GetNonPlayerPhotoPath & .GetNonPlayerPhoto)
             Else
@@ -229,6 +231,7 @@ Public Class frmNonPlayerCard
             End If
 
             'Flag
+            If imgFlag.Image IsNot Nothing Then imgFlag.Image.Dispose()
             If fileExists(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & CountryList.Item(.Country).GetCollegeLogo) Then
                 imgFlag.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & CountryList.Item(.Country).GetCollegeLogo)
             Else
@@ -299,11 +302,11 @@ Public Class frmNonPlayerCard
             imgRating13.Width = Int(75 * (.OffPace / 10))
 
             'Label Ratings
-            labRating1.Width = .GetEvalOff(1)
-            labRating2.Width = .GetEvalDef(1)
-            labRating3.Width = .GetEvalPot(1)
-            labRating4.Width = .GetDevPlayer(1)
-            labRating5.Width = .GetStrategy(1)
+            labRating1.Text = .GetEvalOff(1)
+            labRating2.Text = .GetEvalDef(1)
+            labRating3.Text = .GetEvalPot(1)
+            labRating4.Text = .GetDevPlayer(1)
+            labRating5.Text = .GetStrategy(1)
         End With
 
     End Sub
@@ -325,6 +328,7 @@ Public Class frmNonPlayerCard
 
         'Open History Table
         rs = conn.OpenRecordset("SELECT * FROM CoachHistory ORDER BY Season DESC")
+        Try
 
         'Traverse the table
         Do While Not rs.EOF
@@ -365,6 +369,7 @@ Public Class frmNonPlayerCard
             'Move to next record in table
             rs.MoveNext()
         Loop
+        Finally
 
         'Close the recordset
         rs.Close()
@@ -376,6 +381,7 @@ Public Class frmNonPlayerCard
         conn.Close()
 
         Runtime.InteropServices.Marshal.ReleaseComObject(conn)
+        End Try
     End Sub
 
     Private Sub ShowCardCareerStats()
