@@ -55,6 +55,8 @@ Public Class frmNotes
     Private Sub frmNotes_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Dim NoteQuery As String
 
+        If UserLoaded <= 0 Then Exit Sub
+
         ' This path must match the one built in ShowNotes, or the notes go to a different file.
         DBFile = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(UserLoaded).GetFirstName & "_" & NonPlayerList.Item(UserLoaded).GetLastName & ".coa"
         DAODBEngine_definst.SetOption(62, 15000)
