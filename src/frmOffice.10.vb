@@ -521,9 +521,9 @@ Partial Public Class frmOffice
         SetupWeek()
         butPrevWeek.Visible = True
         butNextWeek.Visible = True
-        If mintFirstDay = 7 Then
+        If mintFirstDay < 6 Then
             butPrevWeek.Visible = False
-        ElseIf mintFirstDay = 358 Then
+        ElseIf mintFirstDay > 362 Then
             butNextWeek.Visible = False
         End If
     End Sub
@@ -535,9 +535,9 @@ Partial Public Class frmOffice
         SetupWeek()
         butPrevWeek.Visible = True
         butNextWeek.Visible = True
-        If mintFirstDay = 7 Then
+        If mintFirstDay < 6 Then
             butPrevWeek.Visible = False
-        ElseIf mintFirstDay = 358 Then
+        ElseIf mintFirstDay > 362 Then
             butNextWeek.Visible = False
         End If
     End Sub
@@ -606,10 +606,10 @@ Partial Public Class frmOffice
             TeamID1 = 33 'West edge
             TeamID2 = 48 'East edge
         Else
-            ' Conference leagues get one team ID for both edges: CurrentLg 3 gives 49 to 49, so q
-            ' is 1.
+            ' Conference leagues get eight team IDs: CurrentLg 3 gives 49 to 56, so q
+            ' is 8.
             TeamID1 = 41 + (CurrentLg - 2) * 8
-            TeamID2 = 41 + (CurrentLg - 2) * 8
+            TeamID2 = 48 + (CurrentLg - 2) * 8
         End If
 
         q = (TeamID2 - TeamID1) + 1
