@@ -32,7 +32,11 @@ Partial Public Class frmOffice
 		ddj.Clear()
 		' 10000 in the second column marks a row that is not a player. The double-click handlers
 		' skip such rows.
-		ddj.Rows.Add(League.GetLeagueName(CF0A1) & " Power Rankings", 10000)
+		If CF0A1 <= 2 Then
+			ddj.Rows.Add(League.GetLeagueName(CF0A1) & " Power Rankings", 10000)
+		Else
+			ddj.Rows.Add(League.GetConfName(CF0A1) & " Power Rankings", 10000)
+		End If
 		ddj.Rows.Add(" ", 10000)
 		
 		' CF0A1 picks the team-ID range. 1 or less covers every team, 2 covers 33 to 48, and
