@@ -57,7 +57,11 @@ Partial Public Class frmOffice
                 ' The subject is replaced by a step name, so from here on CD0A1 no longer equals
                 ' the value in the Calls table.
                 CD0A1 = "ownermeeting1"
-                imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(modGlobal.League.TeamLoaded).GetOwnerPhoto())
+                If modGlobal.fileExists(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(modGlobal.League.TeamLoaded).GetOwnerPhoto()) Then
+                    imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(modGlobal.League.TeamLoaded).GetOwnerPhoto())
+                Else
+                    imgCaller.Image = Nothing
+                End If
                 labCaller.Text = modGlobal.TeamList.Item(modGlobal.League.TeamLoaded).GetOwnerName()
                 ' League 1 asks the user to predict the season from six answers. Other leagues
                 ' state the owner's own target from OwnerWin and offer only two answers.
@@ -270,7 +274,11 @@ Partial Public Class frmOffice
                 ' GM turns it into a refusal.
                 If betterGMs <= richerTeams + 3 Then
                     CD0A1 = "ownergmoffer1"
-                    imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                    If modGlobal.fileExists(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto()) Then
+                        imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                    Else
+                        imgCaller.Image = Nothing
+                    End If
                     labCaller.Text = modGlobal.TeamList.Item(teamId).GetOwnerName()
                     labCallerResponse.Text = "Hello " & modGlobal.NonPlayerList.Item(modGlobal.UserLoaded).GetFirstName() & ". You're interested in becoming our general manager? Sure, we'd love to have you here with us. What do you say?"
                     dea(0).Text = "Sure, I'll take the job"
@@ -286,7 +294,11 @@ Partial Public Class frmOffice
                 Else
                     ' A refusal sets no new CD0A1. It clears all six slots and ends the call
                     ' through the timer.
-                    imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                    If modGlobal.fileExists(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto()) Then
+                        imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                    Else
+                        imgCaller.Image = Nothing
+                    End If
                     labCaller.Text = modGlobal.TeamList.Item(teamId).GetOwnerName()
                     labCallerResponse.Text = "Hello " & modGlobal.NonPlayerList.Item(modGlobal.UserLoaded).GetFirstName() & ". You're interested in becoming our general manager? I'm sorry but you're not on our short list right now. Good luck in finding a position elsewhere."
                     For i = 0 To 5
@@ -300,7 +312,11 @@ Partial Public Class frmOffice
                 End If
             ElseIf teamId > 32 And teamId <= 48 Then
                 CD0A1 = "ownergmoffer1"
-                imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                If modGlobal.fileExists(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto()) Then
+                    imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                Else
+                    imgCaller.Image = Nothing
+                End If
                 labCaller.Text = modGlobal.TeamList.Item(teamId).GetOwnerName()
                 labCallerResponse.Text = "Hello " & modGlobal.NonPlayerList.Item(modGlobal.UserLoaded).GetFirstName() & ". You're interested in becoming our general manager? Sure, we'd love to have you here with us. What do you say?"
                 dea(0).Text = "Sure, I'll take the job"
@@ -356,7 +372,11 @@ Partial Public Class frmOffice
                 Next
                 If betterGMs <= richerTeams + 3 Then
                     CD0A1 = "ownergmoffer1"
-                    imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                    If modGlobal.fileExists(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto()) Then
+                        imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                    Else
+                        imgCaller.Image = Nothing
+                    End If
                     labCaller.Text = modGlobal.TeamList.Item(teamId).GetOwnerName()
                     labCallerResponse.Text = "Hello " & modGlobal.NonPlayerList.Item(modGlobal.UserLoaded).GetFirstName() & ". You're interested in becoming our general manager? Sure, we'd love to have you here with us. What do you say?"
                     dea(0).Text = "Sure, I'll take the job"
@@ -370,7 +390,11 @@ Partial Public Class frmOffice
                         dea(i).Visible = False
                     Next
                 Else
-                    imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                    If modGlobal.fileExists(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto()) Then
+                        imgCaller.Image = System.Drawing.Image.FromFile(modGlobal.League.GetOwnerPhotoPath() & modGlobal.TeamList.Item(teamId).GetOwnerPhoto())
+                    Else
+                        imgCaller.Image = Nothing
+                    End If
                     labCaller.Text = modGlobal.TeamList.Item(teamId).GetOwnerName()
                     labCallerResponse.Text = "Hello " & modGlobal.NonPlayerList.Item(modGlobal.UserLoaded).GetFirstName() & ". You're interested in becoming our general manager? I'm sorry but you're not on our short list right now. Good luck in finding a position elsewhere."
                     For i = 0 To 5
