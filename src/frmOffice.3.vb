@@ -379,6 +379,8 @@ Partial Public Class frmOffice
             we = 0
         End If
 
+        If imgAway.Image IsNot Nothing Then imgAway.Image.Dispose()
+        If imgHome.Image IsNot Nothing Then imgHome.Image.Dispose()
         imgAway.Image = Nothing
         imgHome.Image = Nothing
         labAwayRec.Text = ""
@@ -388,6 +390,8 @@ Partial Public Class frmOffice
         If TORMETIX.League.GameDate > 0 Then
             For jj = 1 To ScheduleList(TORMETIX.League.GameDate).Count
                 If ScheduleList(TORMETIX.League.GameDate).Item(jj).Home = we Or ScheduleList(TORMETIX.League.GameDate).Item(jj).Visitor = we Then
+                    If imgAway.Image IsNot Nothing Then imgAway.Image.Dispose()
+                    If imgHome.Image IsNot Nothing Then imgHome.Image.Dispose()
                     If fileExists(TORMETIX.League.GetLogoPath & TeamList.Item(ScheduleList(TORMETIX.League.GameDate).Item(jj).Visitor).GetLogoPath) Then
                         imgAway.Image = Image.FromFile(TORMETIX.League.GetLogoPath & TeamList.Item(ScheduleList(TORMETIX.League.GameDate).Item(jj).Visitor).GetLogoPath)
                     Else
