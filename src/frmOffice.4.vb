@@ -17,6 +17,7 @@ Partial Public Class frmOffice
             With frmTopBar
                 ' The file is checked first because Image.FromFile throws on a missing file. A
                 ' missing logo leaves the box blank instead.
+                If .imgSmallLogo.Image IsNot Nothing Then .imgSmallLogo.Image.Dispose() : .imgSmallLogo.Image = Nothing
                 If fileExists(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath) = True Then
                     .imgSmallLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath)
                 Else
@@ -29,6 +30,7 @@ Partial Public Class frmOffice
         Else
             With frmTopBar
                 ' Users with no team show league logo slot 0 and no record.
+                If .imgSmallLogo.Image IsNot Nothing Then .imgSmallLogo.Image.Dispose() : .imgSmallLogo.Image = Nothing
                 If fileExists(League.GetLeagueLogoPath(0)) = True Then
                     .imgSmallLogo.Image = System.Drawing.Image.FromFile(League.GetLeagueLogoPath(0))
                 Else
@@ -43,6 +45,7 @@ Partial Public Class frmOffice
         With NonPlayerList.Item(UserLoaded)
 
             ' As with the logos, a missing photo clears the picture instead of throwing.
+            If imgCoachPhoto.Image IsNot Nothing Then imgCoachPhoto.Image.Dispose() : imgCoachPhoto.Image = Nothing
             If fileExists(League.GetNonPlayerPhotoPath & .GetNonPlayerPhoto) = True Then
                 imgCoachPhoto.Image = System.Drawing.Image.FromFile(League.GetNonPlayerPhotoPath & .GetNonPlayerPhoto)
             Else
