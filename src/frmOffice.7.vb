@@ -1189,9 +1189,9 @@ Partial Public Class frmOffice
 
                 End If
             Else
-                ' Choices 0 to 3 are handled as attempts to keep the job. Anything above 3 is
+                ' Choices 0 to 2 are handled as attempts to keep the job. Anything above 2 is
                 ' treated as talking back.
-                If clickedID <= 3 Then
+                If clickedID <= 2 Then
                     'GM is trying to worm his way out
                     If clickedID = 0 Then
                         'If he knows nothing then tough luck kid
@@ -1281,7 +1281,7 @@ Partial Public Class frmOffice
                 Else
                     'GM talked back - he's gone
                     labCallerResponse.Text = "What did you say? That's it, you're fired. Clean out your office ASAP."
-                    ' Choice 4 ends the job regardless of FireRating.
+                    ' Choices 3 and 4 end the job regardless of FireRating.
                     TeamList.Item(League.TeamLoaded).GMID = 0
                     If TeamList.Item(League.TeamLoaded).GetCoachID(1) = UserLoaded Then
                         TeamList.Item(League.TeamLoaded).SetCoachID(0, 1)
