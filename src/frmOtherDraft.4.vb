@@ -484,11 +484,13 @@ Partial Public Class frmOtherDraft
                 If dod <= 12 And League.GameDate = 0 Or dod <= 10 And League.GameDate = 108 Then
                     dos(i).Text = BA0AA(doi(i), dod)
                     dot(i).Text = CA0A1(doi(i), dod)
+                    Dim OldSlotImage As System.Drawing.Image = dor(i).Image
                     If fileExists(League.GetLogoPath() & dok(doi(i))) Then
                         dor(i).Image = System.Drawing.Image.FromFile(League.GetLogoPath() & dok(doi(i)))
                     Else
                         dor(i).Image = Nothing
                     End If
+                    If OldSlotImage IsNot Nothing Then OldSlotImage.Dispose()
                 End If
             End If
         Next i
@@ -527,11 +529,13 @@ Partial Public Class frmOtherDraft
         ' Skipped once the round limit is passed, which leaves the last team on display and avoids
         ' further doi(doe) lookups.
         If dod <= 12 And League.GameDate = 0 Or dod <= 10 And League.GameDate = 108 Then
+            Dim OldCurrentImage As System.Drawing.Image = imgCurrentLogo.Image
             If fileExists(League.GetLogoPath() & dok(doi(doe))) Then
                 imgCurrentLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & dok(doi(doe)))
             Else
                 imgCurrentLogo.Image = Nothing
             End If
+            If OldCurrentImage IsNot Nothing Then OldCurrentImage.Dispose()
             If League.GameDate = 0 Then
                 lblCurrentTeam.Text = TeamList.Item(doi(doe)).GetCityName & " " & TeamList.Item(doi(doe)).GetTeamName
             Else
