@@ -143,7 +143,7 @@ Partial Public Class frmOtherDraft
         Next j
 
         For j = 0 To DraftGrid.RowCount - 1
-            PlayerOrder(j) = CShort(DraftGrid.Item(22, e.RowIndex).Value)
+            PlayerOrder(j + 1) = CShort(DraftGrid.Item(22, j).Value)
         Next j
 
         ' ShowCard takes a 1-based position, so the row index is shifted by one.
