@@ -88,9 +88,9 @@ Partial Public Class frmPlayerCard
 			pbRat(13).Width = Int(.GetBballIQ(3) / j * 75)
 			If League.DisplayMode = 0 Then
 				' On the 10 scale, stamina is (Endurance - 80) / 2, rounded down. For example, 96
-				' gives 8, and any negative result is shown as 1.
+				' gives 8, and any result below 1 is shown as 1.
 				iCnt = Int((.Endurance - 80) / 2)
-				If iCnt < 0 Then iCnt = 1
+				If iCnt < 1 Then iCnt = 1
 				lblRat(14).Text = CStr(iCnt)
 				pbRat(14).Width = Int(iCnt / j * 75)
 			Else
@@ -130,7 +130,7 @@ Partial Public Class frmPlayerCard
 			If League.DisplayMode = 0 Then
 				' iCnt can be reused as a temporary here because the loop below sets it again.
 				iCnt = Int((.Endurance - 80) / 2)
-				If iCnt < 0 Then iCnt = 1
+				If iCnt < 1 Then iCnt = 1
 				lblRat2(14).Text = CStr(iCnt)
 				pbRat2(14).Width = Int(iCnt / j * 75)
 			Else
