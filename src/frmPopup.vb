@@ -17,8 +17,8 @@ Public Class frmPopup
     End Sub
     Public Sub MoveBar()
 
-        ' Counts past the total drop back to one step short of full.
-        If iIncrements > iProgress Then iIncrements = iProgress - 1
+        ' Counts past the total are held at full.
+        If iIncrements > iProgress Then iIncrements = iProgress
 
         ' Example: 3 of 10 steps gives 78 pixels.
         imgProgressBar.Width = CInt(iIncrements / iProgress * 260)
