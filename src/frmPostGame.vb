@@ -11,11 +11,11 @@ Public Class frmPostGame
         Me.Visible = False
         ' Image.FromFile throws if the file is missing and keeps the file open while the image is
         ' in use.
-        Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/halftime.res") 'Read In Background
+        SetBackground(Me, "/graphics/resource/halftime.res") 'Read In Background
 
-        fraTeamStats.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/halftimeteamstats.res")
-        fraPlayerStats.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/halftimeplayerstats.res")
-        fraPOTH.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/halftimeplayers.res")
+        SetBackground(fraTeamStats, "/graphics/resource/halftimeteamstats.res")
+        SetBackground(fraPlayerStats, "/graphics/resource/halftimeplayerstats.res")
+        SetBackground(fraPOTH, "/graphics/resource/halftimeplayers.res")
 
         fraSide.Visible = False
         butReturn.Visible = True
@@ -28,11 +28,11 @@ Public Class frmPostGame
 
     Public Sub DisplayEnd()
         Me.Visible = False
-        Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/postgame.res") 'Read In Background
+        SetBackground(Me, "/graphics/resource/postgame.res") 'Read In Background
 
-        fraTeamStats.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/postgameteamstats.res")
-        fraPlayerStats.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/postgameplayerstats.res")
-        fraPOTG.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + "/graphics/resource/playerofgame.res")
+        SetBackground(fraTeamStats, "/graphics/resource/postgameteamstats.res")
+        SetBackground(fraPlayerStats, "/graphics/resource/postgameplayerstats.res")
+        SetBackground(fraPOTG, "/graphics/resource/playerofgame.res")
 
         ' The per-quarter score panel is shown only after the final whistle.
         fraSide.Visible = True
@@ -128,6 +128,12 @@ Public Class frmPostGame
         fraPlayerStats.Visible = False
         fraPOTH.Visible = False
         fraPOTG.Visible = True
+    End Sub
+
+    Private Sub SetBackground(ByVal c As Control, ByVal file As String)
+        Dim old As Image = c.BackgroundImage
+        c.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath + file)
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
 End Class
