@@ -10,6 +10,10 @@ Public Class LeagueGameTests
         UiDriver.Run(Sub(oUI)
                          Dim F = TORMETIX.My.MyProject.Forms
                          oUI.SeasonLeague()
+                         ' Season attendance totals past 32767 (two sold-out home games) still let the day's games start.
+                         For t As Short = 1 To 48
+                             TORMETIX.modGlobal.TeamList.Item(t).TotalAttend = 40000
+                         Next
                          Dim iDay As Integer = TORMETIX.modGlobal.League.GameDate
                          oUI.Press(F.frmTopBar.butPlaySim)
                          oUI.WaitFor(Function() F.frmDaySchedule.Visible)
