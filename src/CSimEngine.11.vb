@@ -34,7 +34,7 @@ Partial Public Class CSimEngine
             rndNum = Int(100 * Rnd()) + 1
             ' The draw-foul rating acts as a percent chance against a 1 to 100 roll. No foul is
             ' drawn once the defender has five or more fouls in B6AAA.
-            If rndNum <= hde(hdk.Possession, hdk.PlayerWithBall).Rating_DrawFoul And B6AAA(hdk.Defenders, hca).Fouls < 5 Then
+            If rndNum <= hde(hdk.Possession, hdk.PlayerWithBall).Rating_DrawFoul And hdf(hdk.Defenders, hca).Fouls < 5 Then
 
                 hdk.FoulOnPlay = True
                 RestartShotClock()
