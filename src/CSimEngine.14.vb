@@ -718,6 +718,21 @@ Partial Public Class CSimEngine
                                     If GameStats(i, j).Fouls = 6 Then
                                         .DQ = .DQ + 1
                                     End If
+                                    doubleCount = 0
+                                    If GameStats(i, j).Points >= 10 Then doubleCount += 1
+                                    If GameStats(i, j).ORebs + GameStats(i, j).DRebs >= 10 Then doubleCount += 1
+                                    If GameStats(i, j).Assists >= 10 Then doubleCount += 1
+                                    If GameStats(i, j).Steals >= 10 Then doubleCount += 1
+                                    If GameStats(i, j).Blocks >= 10 Then doubleCount += 1
+                                    If doubleCount = 2 Then
+                                        .DoubleDoubles = .DoubleDoubles + 1
+                                        PlayerList.Item(GamePlayers(i, j).PlayerID).DoubleDoubles = PlayerList.Item(GamePlayers(i, j).PlayerID).DoubleDoubles + 1
+                                    ElseIf doubleCount >= 3 Then
+                                        .DoubleDoubles = .DoubleDoubles + 1
+                                        .TripleDoubles = .TripleDoubles + 1
+                                        PlayerList.Item(GamePlayers(i, j).PlayerID).DoubleDoubles = PlayerList.Item(GamePlayers(i, j).PlayerID).DoubleDoubles + 1
+                                        PlayerList.Item(GamePlayers(i, j).PlayerID).TripleDoubles = PlayerList.Item(GamePlayers(i, j).PlayerID).TripleDoubles + 1
+                                    End If
                                     .FGIA = .FGIA + GameStats(i, j).FGIA
                                     .FGIM = .FGIM + GameStats(i, j).FGIM
                                     .FGJA = .FGJA + GameStats(i, j).FGJA
@@ -734,8 +749,7 @@ Partial Public Class CSimEngine
                                     .Techs = .Techs + GameStats(i, j).Techs
 
                                     ' In this branch, only players whose own TeamID is above 32
-                                    ' build up week and month scores. Double-doubles are not
-                                    ' counted here.
+                                    ' build up week and month scores.
                                     If PlayerList.Item(GamePlayers(i, j).PlayerID).TeamID > 32 Then
                                         PlayerList.Item(GamePlayers(i, j).PlayerID).WeekScore = PlayerList.Item(GamePlayers(i, j).PlayerID).WeekScore + (GameStats(i, j).Points * 2) + GameStats(i, j).Assists + GameStats(i, j).ORebs + GameStats(i, j).DRebs + (GameStats(i, j).Steals * 2) + (GameStats(i, j).Blocks * 2)
                                         PlayerList.Item(GamePlayers(i, j).PlayerID).MonthScore = PlayerList.Item(GamePlayers(i, j).PlayerID).MonthScore + (GameStats(i, j).Points * 2) + GameStats(i, j).Assists + GameStats(i, j).ORebs + GameStats(i, j).DRebs + (GameStats(i, j).Steals * 2) + (GameStats(i, j).Blocks * 2)
