@@ -217,7 +217,7 @@ Partial Public Class CSimEngine
 
 				' The holder's side is found from the player's own TeamID in PlayerList, not from
 				' the teamID argument.
-				If hdg(0).TeamID = modGlobal.PlayerList.Item(playerID).TeamID Then
+				If hdg(0).TeamID = modGlobal.PlayerList.Item(CStr(playerID)).TeamID Then
 					oppTeam = hdg(1).TeamID
 					homeTeam = hdg(0).TeamID
 				Else
@@ -230,7 +230,7 @@ Partial Public Class CSimEngine
                     modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(0).SetRecordLastName(statName, .GetLastName())
                     modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(0).SetRecordHome(statName, homeTeam)
                     modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(0).SetRecordOpp(statName, oppTeam)
-                    modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(0).SetRecordTeam(statName, modGlobal.PlayerList.Item(playerID).TeamID)
+                    modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(0).SetRecordTeam(statName, modGlobal.PlayerList.Item(CStr(playerID)).TeamID)
                     modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(0).SetRecordValue(statName, statValue)
                 End With
 
