@@ -603,6 +603,8 @@ Partial Public Class CSimEngine
         If (GameState.Minutes = 0 And GameState.Seconds <= 2) Or GameState.ShotClock <= 2 Then
             LabDri = LabDri + 50
             GetShotDesire = True
+            AdvDec = True
+            SliceTwo = 0
         Else
             GetShotDesire = AdvDec
         End If
