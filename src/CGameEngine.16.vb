@@ -347,7 +347,7 @@ Partial Public Class CGameEngine
                         GameState.OffenseLocation(10) = 3
                         GameState.OffenseLocation(4) = 4
                         GameState.OffenseLocation(12) = 5
-                    ElseIf GameState.PlayerWithBall = 5 Then
+                    Else
                         GameState.OffenseLocation(1) = 1
                         GameState.OffenseLocation(2) = 2
                         GameState.OffenseLocation(7) = 3
@@ -361,7 +361,7 @@ Partial Public Class CGameEngine
                         GameState.OffenseLocation(3) = 3
                         GameState.OffenseLocation(5) = 4
                         GameState.OffenseLocation(13) = 5
-                    ElseIf GameState.PlayerWithBall = 5 Then
+                    Else
                         GameState.OffenseLocation(1) = 1
                         GameState.OffenseLocation(6) = 2
                         GameState.OffenseLocation(3) = 3
@@ -375,7 +375,7 @@ Partial Public Class CGameEngine
                         GameState.OffenseLocation(3) = 3
                         GameState.OffenseLocation(13) = 4
                         GameState.OffenseLocation(14) = 5
-                    ElseIf GameState.PlayerWithBall = 5 Then
+                    Else
                         GameState.OffenseLocation(1) = 1
                         GameState.OffenseLocation(11) = 2
                         GameState.OffenseLocation(3) = 3
@@ -439,7 +439,7 @@ Partial Public Class CGameEngine
                         GameState.OffenseLocation(2) = 2
                         GameState.OffenseLocation(14) = 3
                         GameState.OffenseLocation(12) = 5
-                    ElseIf GameState.PlayerWithBall = 5 Then
+                    Else
                         GameState.OffenseLocation(2) = 2
                         GameState.OffenseLocation(3) = 3
                         GameState.OffenseLocation(14) = 5
