@@ -12,9 +12,9 @@ Partial Public Class CPlayoffScheduleMaker
             For i = 1 To ScheduleList(276).Count
                 ' Only day-276 games whose home team number is above 48 are checked.
                 If (ScheduleList(276).Item(i).Home > 48) Then
-                    ' A pairing is picked when either side has exactly three conference wins, so
+                    ' A pairing is picked when either side has three or more conference wins, so
                     ' one day-276 game can mark both teams.
-                    If (TeamList.Item(ScheduleList(276).Item(i).Home).ConfWins = 3 Or TeamList.Item(ScheduleList(276).Item(i).Visitor).ConfWins = 3) Then
+                    If (TeamList.Item(ScheduleList(276).Item(i).Home).ConfWins >= 3 Or TeamList.Item(ScheduleList(276).Item(i).Visitor).ConfWins >= 3) Then
                         'get the conference champions
                         'home team
                         'visiting team
@@ -53,7 +53,7 @@ Partial Public Class CPlayoffScheduleMaker
             For i = 1 To ScheduleList(276).Count
                 If (ScheduleList(276).Item(i).Home > 48) Then
 
-                    If (TeamList.Item(ScheduleList(276).Item(i).Home).ConfWins = 3 Or TeamList.Item(ScheduleList(276).Item(i).Visitor).ConfWins = 3) Then
+                    If (TeamList.Item(ScheduleList(276).Item(i).Home).ConfWins >= 3 Or TeamList.Item(ScheduleList(276).Item(i).Visitor).ConfWins >= 3) Then
                         'get the conference champions
                         'home team
                         'visiting team
@@ -81,7 +81,7 @@ Partial Public Class CPlayoffScheduleMaker
         ElseIf League.GameDate = 289 Then '3rd yr
             For i = 1 To ScheduleList(276).Count
                 If (ScheduleList(276).Item(i).Home > 48) Then
-                    If (TeamList.Item(ScheduleList(276).Item(i).Home).ConfWins = 3 Or TeamList.Item(ScheduleList(276).Item(i).Visitor).ConfWins = 3) Then
+                    If (TeamList.Item(ScheduleList(276).Item(i).Home).ConfWins >= 3 Or TeamList.Item(ScheduleList(276).Item(i).Visitor).ConfWins >= 3) Then
                         'get the conference champions
                         'home team
                         'visiting team
