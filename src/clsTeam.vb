@@ -153,7 +153,7 @@ Public Class clsTeam
 		' Big Owner " looks for big_owner.jpg. Dir returns an empty string when no matching file
 		' exists.
 		If Dir(My.Application.Info.DirectoryPath & "/graphics/owners/" & Replace(Trim(LCase(msOwnerName)), " ", "_") & ".jpg") = "" Then
-			If Dir(My.Application.Info.DirectoryPath & "/graphics/owners/fac/" & Trim(msOwnerPhoto)) = "" Then
+			If Trim(msOwnerPhoto) = "" OrElse Dir(My.Application.Info.DirectoryPath & "/graphics/owners/fac/" & Trim(msOwnerPhoto)) = "" Then
 				sphoto = "default.jpg"
 			Else
 				sphoto = "fac/" & Trim(msOwnerPhoto)

@@ -132,7 +132,7 @@ Public Class clsNonPlayer
         ' plus the stored photo name, then default.jpg. The result is relative to
         ' graphics/nonplayers. Dir returns an empty string when nothing matches.
         If Dir(My.Application.Info.DirectoryPath & "/graphics/nonplayers/" & Trim(LCase(sFirstName)) & "_" & Trim(LCase(sLastName)) & ".jpg") = "" Then
-            If Dir(My.Application.Info.DirectoryPath & "/graphics/nonplayers/fac/" & Trim(sNonPlayerPhoto)) = "" Then
+            If Trim(sNonPlayerPhoto) = "" OrElse Dir(My.Application.Info.DirectoryPath & "/graphics/nonplayers/fac/" & Trim(sNonPlayerPhoto)) = "" Then
                 sTemp = "default.jpg"
             Else
                 sTemp = "fac/" & Trim(sNonPlayerPhoto)
