@@ -136,7 +136,7 @@ Partial Public Class CEndSeason
         Dim newTrans As clsTransaction = New clsTransaction
 
         For TeamIndex = 1 To League.NumTeams
-            If NonPlayerList.Item(TeamList.Item(TeamIndex).GMID).IsHuman = False Or League.AutoManage = True Then
+            If TeamList.Item(TeamIndex).GMID = 0 OrElse NonPlayerList.Item(TeamList.Item(TeamIndex).GMID).IsHuman = False Or League.AutoManage = True Then
                 'AI team resigning
                 'They will try to extend every player with the exception of mimimum salary players.
                 For Y = 1 To TeamList.Item(TeamIndex).NumPlayers

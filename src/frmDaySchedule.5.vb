@@ -13,7 +13,7 @@ Partial Public Class frmDaySchedule
 		Dim x As Short
 
         For it_Renamed = 1 To League.NumTeams
-            If NonPlayerList.Item(TeamList.Item(it_Renamed).GMID).IsHuman = False Or League.AutoManage = True Then
+            If TeamList.Item(it_Renamed).GMID = 0 OrElse NonPlayerList.Item(TeamList.Item(it_Renamed).GMID).IsHuman = False Or League.AutoManage = True Then
                 For x = 1 To TeamList.Item(it_Renamed).NumPlayers
                     If PlayerList.Item(TeamList.Item(it_Renamed).GetCurrentPlayers(x)).AttitudeC <= 20 Or PlayerList.Item(TeamList.Item(it_Renamed).GetCurrentPlayers(x)).AttitudeT <= 20 _
                       Or PlayerList.Item(TeamList.Item(it_Renamed).GetCurrentPlayers(x)).AttitudeO <= 20 Then
@@ -55,7 +55,7 @@ Partial Public Class frmDaySchedule
 		' 245 match neither branch, so no CPU trades are started on those days.
 		If League.GameDate > 245 And League.GameDate <= 247 Then
             For it_Renamed = 1 To League.NumTeams
-                If NonPlayerList.Item(TeamList.Item(it_Renamed).GMID).IsHuman = False And TeamList.Item(it_Renamed).WinPct >= 575 Then
+                If (TeamList.Item(it_Renamed).GMID = 0 OrElse NonPlayerList.Item(TeamList.Item(it_Renamed).GMID).IsHuman = False) And TeamList.Item(it_Renamed).WinPct >= 575 Then
                     Call modCPUTradeAI.DoCPUTrades(TeamList.Item(it_Renamed).TeamID, False)
                 End If
             Next it_Renamed
@@ -64,7 +64,7 @@ Partial Public Class frmDaySchedule
 			' day 233 to 241 it must also have a WinPct of at least 525.
 			If League.GameDate < 233 Then
                 For it_Renamed = 1 To League.NumTeams
-                    If NonPlayerList.Item(TeamList.Item(it_Renamed).GMID).IsHuman = False And TeamList.Item(it_Renamed).NumPlayers < 15 Then
+                    If (TeamList.Item(it_Renamed).GMID = 0 OrElse NonPlayerList.Item(TeamList.Item(it_Renamed).GMID).IsHuman = False) And TeamList.Item(it_Renamed).NumPlayers < 15 Then
                         ' Int(Rnd() * 100) + 1 gives 1 to 100, so a qualifying team has a 5
                         ' percent chance of trading on any given day.
                         Team2 = Int(Rnd() * 100) + 1
@@ -75,7 +75,7 @@ Partial Public Class frmDaySchedule
                 Next it_Renamed
 			Else
                 For it_Renamed = 1 To League.NumTeams
-                    If NonPlayerList.Item(TeamList.Item(it_Renamed).GMID).IsHuman = False And TeamList.Item(it_Renamed).NumPlayers < 15 Then
+                    If (TeamList.Item(it_Renamed).GMID = 0 OrElse NonPlayerList.Item(TeamList.Item(it_Renamed).GMID).IsHuman = False) And TeamList.Item(it_Renamed).NumPlayers < 15 Then
                         Team2 = Int(Rnd() * 100) + 1
                         If Team2 <= 5 Then
                             If TeamList.Item(it_Renamed).WinPct >= 525 And TeamList.Item(it_Renamed).NumPlayers < 15 Then
