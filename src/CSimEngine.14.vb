@@ -1020,7 +1020,7 @@ Partial Public Class CSimEngine
                                 For j = 1 To TeamList.Item(homeTeamID).NumPlayers
                                     PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
-                                NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
+                                If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
                                 ' The winner is passed first and the loser second.
                                 USE_Champions(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
@@ -1035,7 +1035,7 @@ Partial Public Class CSimEngine
                                 For j = 1 To TeamList.Item(visitorTeamID).NumPlayers
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
-                                NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
+                                If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
                                 USE_Champions(visitorTeamID, homeTeamID)
                             End If
                         End If
@@ -1053,7 +1053,7 @@ Partial Public Class CSimEngine
                                 For j = 1 To TeamList.Item(homeTeamID).NumPlayers
                                     PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
-                                NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
+                                If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
                                 USE_Champions(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
                                 TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
@@ -1067,7 +1067,7 @@ Partial Public Class CSimEngine
                                 For j = 1 To TeamList.Item(visitorTeamID).NumPlayers
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
-                                NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
+                                If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
                                 USE_Champions(visitorTeamID, homeTeamID)
                             End If
                         End If
@@ -1085,7 +1085,7 @@ Partial Public Class CSimEngine
                                 For j = 1 To TeamList.Item(homeTeamID).NumPlayers
                                     PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
-                                NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
+                                If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
                                 USE_Champions(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
                                 TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
@@ -1099,7 +1099,7 @@ Partial Public Class CSimEngine
                                 For j = 1 To TeamList.Item(visitorTeamID).NumPlayers
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
-                                NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
+                                If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
                                 USE_Champions(visitorTeamID, homeTeamID)
                             End If
                         End If
@@ -1112,7 +1112,7 @@ Partial Public Class CSimEngine
                             For j = 1 To TeamList.Item(homeTeamID).NumPlayers
                                 PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
-                            NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
+                            If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
                             USE_Champions(homeTeamID, visitorTeamID)
                         ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 2 Then
                             TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
@@ -1120,7 +1120,7 @@ Partial Public Class CSimEngine
                             For j = 1 To TeamList.Item(visitorTeamID).NumPlayers
                                 PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
-                            NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
+                            If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
                             USE_Champions(visitorTeamID, homeTeamID)
                         End If
                     End If
@@ -1133,7 +1133,7 @@ Partial Public Class CSimEngine
                             For j = 1 To TeamList.Item(homeTeamID).NumPlayers
                                 PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
-                            NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
+                            If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
                             USE_Champions(homeTeamID, visitorTeamID)
                         ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 3 Then
                             TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
@@ -1141,7 +1141,7 @@ Partial Public Class CSimEngine
                             For j = 1 To TeamList.Item(visitorTeamID).NumPlayers
                                 PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
-                            NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
+                            If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
                             USE_Champions(visitorTeamID, homeTeamID)
                         End If
                     End If

@@ -338,7 +338,7 @@ Partial Public Class CSimEngine
         Runtime.InteropServices.Marshal.ReleaseComObject(x)
 
         ' Set after the record is written, so a failed database write leaves FireRating unchanged.
-        NonPlayerList.Item(TeamList.Item(WinnerID).GMID).FireRating = -10
+        If TeamList.Item(WinnerID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(WinnerID).GMID).FireRating = -10
 
     End Sub
 
