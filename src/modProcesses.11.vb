@@ -98,7 +98,8 @@ Partial Module modProcesses
                 randnum = CShort(Int(Rnd() * 100) + 1)
 
                 ' A Personality below 1 matches no branch and leaves the base at 0.
-                If NonPlayerList.Item(TeamList.Item(t).GMID).Personality >= 9 Then
+                If TeamList.Item(t).GMID = 0 Then
+                ElseIf NonPlayerList.Item(TeamList.Item(t).GMID).Personality >= 9 Then
                     If randnum <= 5 Then
                         Loyalty = 2
                     Else

@@ -59,7 +59,8 @@ Partial Module modProcesses
                             ExtendInt = Int(Rnd() * 100) + 1
                             ' GM personality adds a base: 9+ gives 1 (2 at 5%), 7-8 gives 1, 4-6
                             ' gives 0, 2-3 gives -1, and 1 gives -1 (-2 at 5%).
-                            If NonPlayerList(TeamList(x).GMID).Personality >= 9 Then
+                            If TeamList(x).GMID = 0 Then
+                            ElseIf NonPlayerList(TeamList(x).GMID).Personality >= 9 Then
                                 If ExtendInt <= 5 Then
                                     TempBO = 2
                                 Else

@@ -337,7 +337,8 @@ Partial Module modProcesses
             k = Int(Rnd() * 100) + 1
 
             'first determine GM personality effects
-            If NonPlayerList.Item(TeamList.Item(i).GMID).Personality >= 9 Then
+            If TeamList.Item(i).GMID = 0 Then
+            ElseIf NonPlayerList.Item(TeamList.Item(i).GMID).Personality >= 9 Then
                 'loose GM
                 If k <= 5 Then
                     TeamCounter = 2
