@@ -259,6 +259,10 @@ Public Class SimTests
                              Next
                              Assert.NotEmpty(oPlayed)
 
+                             ' A team whose GM has left (GM ID 0) goes through the season's end as well.
+                             TORMETIX.modGlobal.NonPlayerList.Item(TORMETIX.modGlobal.TeamList.Item(2).GMID).TeamID = 0
+                             TORMETIX.modGlobal.TeamList.Item(2).GMID = 0
+
                              ' Day 353: the lottery; its Continue moves to day 363.
                              oUI.PressAction()
                              oUI.WaitFor(Function() F.frmLottery.Visible)
