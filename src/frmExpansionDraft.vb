@@ -1187,7 +1187,7 @@ Public Class frmExpansionDraft
                 Next
                 Dim iRow As Short
                 For i = 0 To DraftGrid.RowCount - 1
-                    PlayerOrder(i) = CShort(DraftGrid(22, e.RowIndex).Value)
+                    PlayerOrder(i + 1) = CShort(DraftGrid(22, i).Value)
                 Next
                 ' The card gets a 1-based row number.
                 iRow = CShort(e.RowIndex + 1)
