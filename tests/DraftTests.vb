@@ -138,8 +138,11 @@ Public Class CollegeDraftTests
                          oUI.WaitFor(Function() F.frmCollegeDraft.Visible)
                          Dim D = F.frmCollegeDraft
                          oUI.Press(D.butDraftControl)
+                         ' The team on the clock has no logo file: its pick's show still reaches the rookie's card.
+                         TL.Item(Enumerable.Range(1, League.NumTeams).First(Function(t) UCase(TL.Item(t).GetTeamAbbrev) = D.labCurrentTeam.Text)).SetLogoPath("nologo.gif")
                          oUI.Press(D.butCPUPick)
                          Assert.Equal("Pick #2", D.labCurrentPick.Text)
+                         oUI.WaitFor(Function() D.fraCard.Visible, 30)
                          oUI.Press(D.butSkipPick)
                          Assert.Equal(UCase(TL.Item(oUI.DraftManagerTeam).GetTeamAbbrev), D.labCurrentTeam.Text)
                          oUI.Press(D.butWarRoom)
