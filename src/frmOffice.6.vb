@@ -382,8 +382,8 @@ Partial Public Class frmOffice
                     MsgBox("The draftpool.rkf file is missing from your league folder!")
                 End If
             ElseIf ddr(replyidx).Text = "continue" Then
-                ' "continue" does not set defaultresult, so the email is not marked handled.
                 rookiegen.InitDDSCB()
+                defaultresult = True
             End If
         End If
 		
