@@ -67,6 +67,13 @@ Public Class CommishOfficeTests
                          TORMETIX.modGlobal.League.GameDate = 11
                          TORMETIX.modGlobal.AdvanceDate(1)
                          Assert.Single(UiDriver.CoaEmails("Nora_Newgm.coa", Scheduling))
+                         ' A second "Nora Newgm" is refused, and her mailbox keeps its mail.
+                         oUI.Press(C.butNewGM)
+                         C.txtFirstName.Text = "Nora"
+                         C.txtLastName.Text = "Newgm"
+                         oUI.Press(C.butSaveGM)
+                         Assert.Contains(oUI.Messages, Function(m) m.Contains("A manager with this name already exists."))
+                         Assert.Single(UiDriver.CoaEmails("Nora_Newgm.coa", Scheduling))
                      End Sub)
     End Sub
 
@@ -137,6 +144,12 @@ Public Class CommishOfficeTests
                          TORMETIX.modGlobal.IsDemo = False
                          Try
                              Dim iTeamA As Short = oUI.NewLeague("Pat", "Office", 0, "pw")
+                             ' A wrong password is refused and opens nothing of the league.
+                             F.frmLoadLeague.cmbUsers.SelectedIndex = F.frmLoadLeague.cmbUsers.FindStringExact(Commissioner)
+                             F.frmLoadLeague.txtPassword.Text = "wrong"
+                             oUI.Press(F.frmLoadLeague.butContinue)
+                             Assert.Contains(oUI.Messages, Function(m) m.Contains("The password entered is incorrect!"))
+                             Assert.False(F.frmTopBar.butOffice.Visible)
                              oUI.ContinueAs(Commissioner, "pw")
                              Dim C = F.frmCommishOffice
                              oUI.Press(C.butNewGM)
