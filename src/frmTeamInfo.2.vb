@@ -57,9 +57,12 @@ Partial Public Class frmTeamInfo
 
         'Finds the first name
         temp = Split(cTeam.GetOwnerName, " ")
-        ' Unlike the logo and jerseys, the owner photo has no file check, so a missing file
-        ' throws.
-        imgOwner.Image = Image.FromFile(League.GetOwnerPhotoPath & cTeam.GetOwnerPhoto)
+        ' As with the logo, a missing owner photo clears the picture instead of throwing.
+        If fileExists(League.GetOwnerPhotoPath & cTeam.GetOwnerPhoto) Then
+            imgOwner.Image = Image.FromFile(League.GetOwnerPhotoPath & cTeam.GetOwnerPhoto)
+        Else
+            imgOwner.Image = Nothing
+        End If
         labOwnerFirstName.Text = temp(0)
         ' The owner name must contain a space, because a single word leaves no temp(1) and throws.
         ' With three words, only the second is shown as the last name.
