@@ -117,6 +117,21 @@ Public Class RosterTests
                          Assert.Equal(TORMETIX.modGlobal.League.GetLeagueMin(oPlayer.GetExperience(1)), oPlayer.GetContractYear(1))
                          Assert.True(oUI.RowOf(F.frmRoster.GeneralGrid, 8, iPlayer) >= 0)
                          Assert.Equal(1, oUI.CountRows("SELECT * FROM Transactions WHERE PlayerID = " & oPlayer.UniqueID & " AND [Transaction] LIKE 'Signed by%'"))
+
+                         ' A listed player on a D-League roster (teams 33 to 48, 45 as well) leaves it when signed.
+                         oUI.Press(F.frmRoster.butSignFA)
+                         oUI.WaitFor(Function() F.frmFreeAgents.Visible, 20)
+                         Dim iRow As Integer = 0
+                         Dim oDPlayer = TORMETIX.modGlobal.PlayerList.Item(F.frmFreeAgents.PlayersGrid.Item("pid", iRow).Value)
+                         Dim oDTeam = TORMETIX.modGlobal.TeamList.Item(45)
+                         oDTeam.NumPlayers += 1
+                         oDTeam.SetCurrentPlayers(oDPlayer.PlayerID, oDTeam.NumPlayers)
+                         oDPlayer.TeamID = 45
+                         oUI.ClickCell(F.frmFreeAgents.PlayersGrid, iRow)
+                         oUI.Press(F.frmFreeAgents.butSignPlayer)
+                         oUI.Press(F.frmFreeAgents.butSignFA)
+                         Assert.Equal(1, CInt(oDPlayer.TeamID))
+                         Assert.False(OnRoster(oDTeam.TeamID, oDPlayer.PlayerID))
                      End Sub)
     End Sub
 
