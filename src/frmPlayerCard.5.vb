@@ -245,8 +245,8 @@ Partial Public Class frmPlayerCard
         If dxl.RecordCount > 0 Then
             ' When strengths are empty but weaknesses are not, the label starts with the " ......
             ' " separator.
-            If dxl.Fields("Strengths").Value <> "" Then labStrengths.Text = dxl.Fields("Strengths").Value Else labStrengths.Text = ""
-            If dxl.Fields("Weaknesses").Value <> "" Then labStrengths.Text = labStrengths.Text & " ...... " & dxl.Fields("Weaknesses").Value
+            If Not IsDBNull(dxl.Fields("Strengths").Value) AndAlso dxl.Fields("Strengths").Value <> "" Then labStrengths.Text = dxl.Fields("Strengths").Value Else labStrengths.Text = ""
+            If Not IsDBNull(dxl.Fields("Weaknesses").Value) AndAlso dxl.Fields("Weaknesses").Value <> "" Then labStrengths.Text = labStrengths.Text & " ...... " & dxl.Fields("Weaknesses").Value
             dxn = dxl.Fields("Credits").Value
         Else
             labStrengths.Text = ""

@@ -231,7 +231,7 @@ Partial Module modReports
 
 
             'Scouting report item
-            If rs.Fields("Weaknesses").Value <> "" Then
+            If Not IsDBNull(rs.Fields("Weaknesses").Value) AndAlso rs.Fields("Weaknesses").Value <> "" Then
                 PrintLine(4, "            <td height=""9""><font face=""Verdana"" size=""1""><b><font size=""2"">" + rs.Fields("Strengths").Value + " ...... " + rs.Fields("Weaknesses").Value + "</font></b></font> </td>")
             Else
                 PrintLine(4, "            <td height=""9""><font face=""Verdana"" size=""1""><b><font size=""2"">" + rs.Fields("Strengths").Value + "</font></b></font> </td>")
