@@ -56,7 +56,7 @@ Partial Public Class frmRoster
                     ' Stamina on the 10 scale is shown as on the player card.
                     If League.DisplayMode = 0 Then
                         endurance = Int((.Endurance - 80) / 2)
-                        If endurance < 0 Then endurance = 1
+                        If endurance < 1 Then endurance = 1
                     Else
                         endurance = .Endurance
                     End If
