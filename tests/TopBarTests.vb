@@ -192,6 +192,12 @@ Public Class TopBarTests
                          oUI.Press(oTop.butSearch)
                          Dim oSearch = F.frmSearch
                          oUI.WaitFor(Function() oSearch.Visible, 10)
+                         ' A search that finds nobody shows its placeholder row, which a double click leaves alone.
+                         oSearch.txtLastName.Text = "Nobody"
+                         CType(oSearch.Controls.Find("chkItem1", True)(0), CheckBox).Checked = True
+                         oUI.Press(oSearch.butGo)
+                         Assert.Equal("No Matches Were Found", CStr(oSearch.SearchGrid.Item(0, 0).Value))
+                         oUI.ClickCell(oSearch.SearchGrid, 0, 0, True)
                          oUI.Press(oSearch.butClose)
                          Assert.True(oSearch.IsDisposed)
                          oUI.Press(oTop.butOptions)
