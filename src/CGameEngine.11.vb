@@ -19,7 +19,6 @@ Partial Public Class CGameEngine
 		Dim lCounter2 As Short
 		Dim lSecondsOffClock As Short
 		Dim player As String
-		Dim lOldLogo As Image
 		
 		' Cleared before GetShotResult, which may set it; every later branch reads it.
 		gva.FoulOnPlay = False
@@ -76,9 +75,7 @@ Partial Public Class CGameEngine
 				'ShowPopUpStats
 				frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGM) & "/" & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGA) & " FG"
 				' Image.FromFile throws if the combined logo path does not exist.
-				lOldLogo = frmGameScreen.imgPopupLogo.Image
-				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Possession).LogoPath)
-				If lOldLogo IsNot Nothing Then lOldLogo.Dispose()
+				SetLogos(League.GetLogoPath & guw(gva.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 				
 			ElseIf player = "3 Points" Then 
@@ -99,9 +96,7 @@ Partial Public Class CGameEngine
 				Call Increment_Score(3)
 				'ShowPopUpStats
 				frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGM3) & "/" & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGA3) & " 3P"
-				lOldLogo = frmGameScreen.imgPopupLogo.Image
-				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Possession).LogoPath)
-				If lOldLogo IsNot Nothing Then lOldLogo.Dispose()
+				SetLogos(League.GetLogoPath & guw(gva.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 				
 			ElseIf (player = "Miss" Or player = "Block" Or player = "Block2") And (gva.BallPosition <= 5) And (Not gva.FoulOnPlay) Then 
@@ -170,16 +165,12 @@ Partial Public Class CGameEngine
 			If (player = "Block") And (Not gva.FoulOnPlay) Then
 				C6AA1(gva.Defenders, gtq).Blocks = C6AA1(gva.Defenders, gtq).Blocks + 1
 				frmGameScreen.labPopUp1.Text = B6AAA(gva.Defenders, gtq).PlayerName & " (" & guw(gva.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(gva.Defenders, gtq).Blocks) & " BLKS"
-				lOldLogo = frmGameScreen.imgPopupLogo.Image
-				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Defenders).LogoPath)
-				If lOldLogo IsNot Nothing Then lOldLogo.Dispose()
+				SetLogos(League.GetLogoPath & guw(gva.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 			ElseIf (player = "Block2") And (Not gva.FoulOnPlay) Then 
 				C6AA1(gva.Defenders, gtr).Blocks = C6AA1(gva.Defenders, gtr).Blocks + 1
 				frmGameScreen.labPopUp1.Text = B6AAA(gva.Defenders, gtr).PlayerName & " (" & guw(gva.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(gva.Defenders, gtr).Blocks) & " BLKS"
-				lOldLogo = frmGameScreen.imgPopupLogo.Image
-				frmGameScreen.imgPopupLogo.Image = Image.FromFile(League.GetLogoPath & guw(gva.Defenders).LogoPath)
-				If lOldLogo IsNot Nothing Then lOldLogo.Dispose()
+				SetLogos(League.GetLogoPath & guw(gva.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 			End If
 			

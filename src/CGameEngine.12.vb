@@ -382,9 +382,7 @@ Partial Public Class CGameEngine
                     ' example, 4 defensive and 2 offensive show "6 REB".
                     frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & C6AA1(gva.Possession, gva.PlayerWithBall).DRebs + C6AA1(gva.Possession, gva.PlayerWithBall).ORebs & " REB"
                     ' Image.FromFile throws if the logo file is missing.
-                    Dim oldLogo As System.Drawing.Image = frmGameScreen.imgPopupLogo.Image
-                    frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(gva.Possession).LogoPath)
-                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
+                    SetLogos(League.GetLogoPath() & guw(gva.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
                 gtt = "DefReb"
@@ -480,9 +478,7 @@ Partial Public Class CGameEngine
                 gxs("OffRebound")
                 If gtw <> "Block" Then
                     frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & C6AA1(gva.Possession, gva.PlayerWithBall).DRebs + C6AA1(gva.Possession, gva.PlayerWithBall).ORebs & " REB"
-                    Dim oldLogo As System.Drawing.Image = frmGameScreen.imgPopupLogo.Image
-                    frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(gva.Possession).LogoPath)
-                    If oldLogo IsNot Nothing Then oldLogo.Dispose()
+                    SetLogos(League.GetLogoPath() & guw(gva.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
                 gtt = "HC"

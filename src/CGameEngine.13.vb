@@ -427,7 +427,7 @@ Partial Public Class CGameEngine
 			MyState.BasketScored = True
 			MyPlayType.PlayResult = "1 Point"
 			frmGameScreen.labPopUp1.Text = MyPlayers((MyState.Possession), (MyState.PlayerWithBall)).PlayerName & " (" & MyTeams(MyState.Possession).TeamAbbrev & ") - " & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).Points & " PTS - " & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).FTM & "/" & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).FTA & " FT"
-			ShowPopupLogo(League.GetLogoPath() & MyTeams(MyState.Possession).LogoPath)
+			SetLogos(League.GetLogoPath() & MyTeams(MyState.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 		Else
 			'foul shot set up '
 			MyPlayType.PlayResult = "FT Miss"
@@ -636,7 +636,7 @@ Partial Public Class CGameEngine
 			'Report the play'
 			ThePoints = 1
 			frmGameScreen.labPopUp1.Text = MyPlayers((MyState.Possession), (MyState.PlayerWithBall)).PlayerName & " (" & MyTeams(MyState.Possession).TeamAbbrev & ") - " & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).Points & " PTS - " & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).FTM & "/" & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).FTA & " FT"
-			ShowPopupLogo(League.GetLogoPath() & MyTeams(MyState.Possession).LogoPath)
+			SetLogos(League.GetLogoPath() & MyTeams(MyState.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 			
 			'Write PBP on the side of the page'
 			SetSoundFile("make")

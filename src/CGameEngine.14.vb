@@ -151,7 +151,7 @@ Partial Public Class CGameEngine
                     intTimeOnFloor = 2
                     'Creates Popup
                     frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).PlayerName & " (" & gsmTeamList(GameStatus.Possession).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).Points & " PTS - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGM & "/" & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA & " FG"
-                    Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
+                    SetLogos(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 Else
                     GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA = GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA + 1
@@ -195,7 +195,7 @@ Partial Public Class CGameEngine
                     intTimeOnFloor = 2
                     'Creates Popup
                     frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).PlayerName & " (" & gsmTeamList(GameStatus.Possession).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).Points & " PTS - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGM & "/" & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA & " FG"
-                    Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
+                    SetLogos(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 ElseIf intRoll <= 100 Then
                     GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA = GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA + 1
@@ -213,7 +213,7 @@ Partial Public Class CGameEngine
                     strPlayText = "Blocked"
                     'Creates Popup
                     frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Defenders, intFastBreakDefender).PlayerName & " (" & gsmTeamList(GameStatus.Defenders).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Defenders, intFastBreakDefender).Blocks & " BLKS"
-                    Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Defenders).LogoPath)
+                    SetLogos(League.GetLogoPath() & gsmTeamList(GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
             End If
@@ -459,7 +459,7 @@ Partial Public Class CGameEngine
                 GameBoxScore(GameStatus.Defenders, intBlockedBy).Touches = GameBoxScore(GameStatus.Defenders, intBlockedBy).Touches + 1
                 'Creates Popup
                 frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Possession, GameStatus.PotentialAssistBy).PlayerName & " (" & gsmTeamList(GameStatus.Possession).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Possession, GameStatus.PotentialAssistBy).Turnovers & " TOs"
-                Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
+                SetLogos(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
 
             Else
@@ -468,7 +468,7 @@ Partial Public Class CGameEngine
                 GameBoxScore(GameStatus.Defenders, intBlockedBy).Touches = GameBoxScore(GameStatus.Defenders, intBlockedBy).Touches + 1
                 'Creates Popup
                 frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).PlayerName & " (" & gsmTeamList(GameStatus.Possession).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).Turnovers & " TOs"
-                Call SetPopupLogo(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath)
+                SetLogos(League.GetLogoPath() & gsmTeamList(GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
 
             End If
@@ -620,12 +620,6 @@ Partial Public Class CGameEngine
             GameStatus.ShotClock = GameStatus.Seconds
         End If
 
-    End Sub
-
-    Private Sub SetPopupLogo(ByVal strPath As String)
-        Dim imgOld As System.Drawing.Image = frmGameScreen.imgPopupLogo.Image
-        frmGameScreen.imgPopupLogo.Image = System.Drawing.Image.FromFile(strPath)
-        If imgOld IsNot Nothing Then imgOld.Dispose()
     End Sub
 
     Private Function GetRosterSlot(ByVal intTeam As Int16, ByVal intSlot As Int16) As Int16

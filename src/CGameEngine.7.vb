@@ -242,16 +242,16 @@ Partial Public Class CGameEngine
             If Random_Renamed > guz.Tolerance Then
                 guz.HomeFavor = guz.HomeFavor - 1
                 frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee warns the coach."
-                ShowPopupLogo(League.GetLogoPath & guw(0).LogoPath)
+                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             ElseIf Random_Renamed < Int(guz.Tolerance / 7) Then
                 guz.HomeFavor = guz.HomeFavor + 1
                 frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee considers the complaint."
-                ShowPopupLogo(League.GetLogoPath & guw(0).LogoPath)
+                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             Else
                 frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee ignores the coach."
-                ShowPopupLogo(League.GetLogoPath & guw(0).LogoPath)
+                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
             ' At -8 or lower a technical is flagged, and CAAA1 calls it on its next run.
@@ -270,16 +270,16 @@ Partial Public Class CGameEngine
             If Random_Renamed > guz.Tolerance Then
                 guz.VisitorFavor = guz.VisitorFavor - 1
                 frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee warns the coach."
-                ShowPopupLogo(League.GetLogoPath & guw(1).LogoPath)
+                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             ElseIf Random_Renamed < Int(guz.Tolerance / 7) Then
                 guz.VisitorFavor = guz.VisitorFavor + 1
                 frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee considers the complaint."
-                ShowPopupLogo(League.GetLogoPath & guw(1).LogoPath)
+                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             Else
                 frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee ignores the coach."
-                ShowPopupLogo(League.GetLogoPath & guw(1).LogoPath)
+                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
             If guz.VisitorFavor <= -8 And guz.VisitorTechs <= 2 Then
@@ -315,19 +315,19 @@ Partial Public Class CGameEngine
             If Random_Renamed < Int(guz.Tolerance / 2) Then
                 guz.HomeFavor = guz.HomeFavor - 2
                 frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee sternly warns the coach."
-                ShowPopupLogo(League.GetLogoPath & guw(0).LogoPath)
+                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             ElseIf Random_Renamed < 99 Then
                 ' Int(Rnd() * 7) - 3 moves the favour by anywhere from -3 to +3.
                 guz.HomeFavor = guz.HomeFavor + Int(Rnd() * 7) - 3
                 frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee threatens the coach!"
-                ShowPopupLogo(League.GetLogoPath & guw(0).LogoPath)
+                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = True
             Else
                 frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee ignores the coach."
-                ShowPopupLogo(League.GetLogoPath & guw(0).LogoPath)
+                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             End If
@@ -349,18 +349,18 @@ Partial Public Class CGameEngine
             If Random_Renamed < Int(guz.Tolerance / 2) Then
                 guz.VisitorFavor = guz.VisitorFavor - 2
                 frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee sternly warns the coach."
-                ShowPopupLogo(League.GetLogoPath & guw(1).LogoPath)
+                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             ElseIf Random_Renamed < 99 Then
                 guz.VisitorFavor = guz.VisitorFavor + Int(Rnd() * 7) - 3
                 frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee threatens the coach!"
-                ShowPopupLogo(League.GetLogoPath & guw(1).LogoPath)
+                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = True
             Else
                 frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee ignores the coach."
-                ShowPopupLogo(League.GetLogoPath & guw(1).LogoPath)
+                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             End If

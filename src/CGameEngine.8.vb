@@ -38,18 +38,18 @@ Partial Public Class CGameEngine
                 'FOUL CALLED
                 guz.HomeFavor = guz.HomeFavor - 1
                 frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee warns " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                ShowPopupLogo(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             ElseIf k < Int(guz.Tolerance / 10) Then
                 'NO FOUL CALLED EVEN FOUL IS DESERVED
                 guz.HomeFavor = guz.HomeFavor + 1
                 frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee listens to " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                ShowPopupLogo(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             Else
                 'NO FOUL CALLED
                 frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee ignores " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                ShowPopupLogo(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
 
@@ -82,18 +82,18 @@ Partial Public Class CGameEngine
                 'FOUL CALLED
                 guz.VisitorFavor = guz.VisitorFavor - 1
                 frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee warns " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                ShowPopupLogo(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             ElseIf k < Int(guz.Tolerance / 10) Then
                 'NO FOUL CALLED EVEN FOUL IS DESERVED
                 guz.VisitorFavor = guz.VisitorFavor + 1
                 frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee listens to " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                ShowPopupLogo(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             Else
                 'NO FOUL CALLED
                 frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee ignores " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                ShowPopupLogo(modGlobal.League.GetLogoPath() & guw(e).LogoPath)
+                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
 
@@ -111,14 +111,6 @@ Partial Public Class CGameEngine
             End If
         End If
 
-    End Sub
-
-    Private Sub ShowPopupLogo(ByVal path As String)
-        Dim oldImage As Image = frmGameScreen.imgPopupLogo.Image
-        Using fileImage As Image = Image.FromFile(path)
-            frmGameScreen.imgPopupLogo.Image = New Bitmap(fileImage)
-        End Using
-        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     ''' <summary>
