@@ -26,7 +26,7 @@ Public Class FictionalPlayersTests
                          Dim F = TORMETIX.My.MyProject.Forms
                          oUI.StartDemo()
                          If F.frmLoadLeague.Visible Then F.frmLoadLeague.Close()
-                         IO.Directory.Delete(UiDriver.SavesPath(""), True)
+                         If IO.Directory.Exists(UiDriver.SavesPath("")) Then IO.Directory.Delete(UiDriver.SavesPath(""), True)
                          IO.Directory.CreateDirectory(UiDriver.SavesPath(""))
                          oUI.Press(F.frmMainMenu.butCreateNew)
                          oUI.WaitFor(Function() F.frmCreate.Visible)
