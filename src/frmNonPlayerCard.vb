@@ -574,7 +574,7 @@ Public Class frmNonPlayerCard
             For i As Short = 1 To 1800
 
                 ' The first 0 marks the end of the list, so the entry before it is the last one; a
-                ' list with no 0 ends at 1799.
+                ' list with no 0 ends at 1800.
                 If PlayerOrder(i) = 0 Then
                     'We found the end
                     intStart = i - 1
@@ -582,7 +582,7 @@ Public Class frmNonPlayerCard
                     i = 1800
                 ElseIf i = 1800 Then
                     'Reset all the way to the back
-                    intStart = 1799
+                    intStart = 1800
                 End If
             Next i
             txtNPID.Text = PlayerOrder(intStart)

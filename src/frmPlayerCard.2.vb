@@ -142,7 +142,7 @@ Partial Public Class frmPlayerCard
                         intCounter = 1800
                     Else
                         If intCounter = 1800 Then
-                            intCurrentPlayerNum = 1799
+                            intCurrentPlayerNum = 1800
                         End If
                     End If
                 Next intCounter
@@ -424,6 +424,10 @@ Partial Public Class frmPlayerCard
                 labRightsHeld.Visible = False
             End If
 
+            Dim oldLogo0 As Image = imgLogo0.Image
+            Dim oldLogo1 As Image = imgLogo1.Image
+            Dim oldPhoto As Image = imgPlayer.Image
+            Dim oldFlag As Image = imgFlag.Image
             If .TeamID > 0 Then
                 ' If a team's logo file is absent, both logo boxes are cleared instead of loaded.
                 If fileExists(League.GetLogoPath & TeamList.Item(.TeamID).GetLogoPath) = True Then
@@ -449,6 +453,10 @@ Partial Public Class frmPlayerCard
             Else
                 imgFlag.Image = Nothing
             End If
+            If oldLogo0 IsNot Nothing Then oldLogo0.Dispose()
+            If oldLogo1 IsNot Nothing Then oldLogo1.Dispose()
+            If oldPhoto IsNot Nothing Then oldPhoto.Dispose()
+            If oldFlag IsNot Nothing Then oldFlag.Dispose()
 
             If .TeamID > 0 Then
                 labTeamName.Text = TeamList.Item(.TeamID).GetCityName & " " & TeamList.Item(.TeamID).GetTeamName

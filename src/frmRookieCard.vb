@@ -111,14 +111,14 @@ Public Class frmRookieCard
             Else
                 ' When at the first slot, wrap to the last filled slot. The scan stops at the
                 ' first zero and steps back one; setting Loop1 to 1800 ends the loop early. If all
-                ' 1800 slots are filled, it lands on 1799.
+                ' 1800 slots are filled, it lands on 1800.
                 For Loop1 = 1 To 1800
                     If PlayerOrder(Loop1) = 0 Then
                         mintStart = Loop1 - 1
                         Loop1 = 1800
                     Else
                         If Loop1 = 1800 Then
-                            mintStart = 1799
+                            mintStart = 1800
                         End If
                     End If
                 Next Loop1
@@ -182,6 +182,7 @@ Public Class frmRookieCard
         labAge.Text = CStr(player.Age)
         labFrom.Text = player.GetCollege
         sCollege = player.GetCollege()
+        Dim oldLogo As System.Drawing.Image = imgLogo.Image
         Select Case sCollege
             Case "none", "None"
                 ' With no college, a player whose Country is above 1 gets that country's flag, and
@@ -210,11 +211,14 @@ Public Class frmRookieCard
                     End If
                 End If
         End Select
+        If oldLogo IsNot Nothing Then oldLogo.Dispose()
+        Dim oldPhoto As System.Drawing.Image = imgPlayer.Image
         If fileExists(League.GetPhotoPath & player.GetPhoto()) = True Then
             imgPlayer.Image = System.Drawing.Image.FromFile(League.GetPhotoPath & player.GetPhoto())
         Else
             imgPlayer.Image = Nothing
         End If
+        If oldPhoto IsNot Nothing Then oldPhoto.Dispose()
         ' The bars are hidden and reset to full width before being resized, then shown again
         ' below.
         imgShot0.Visible = False
