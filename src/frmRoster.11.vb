@@ -224,9 +224,16 @@ Partial Public Class frmRoster
 		Next k
 
 		' A depth chart entry of 0 is an empty slot, and no card is shown for it.
-		If TeamList.Item(League.TeamLoaded).GetDepthChart(index) > 0 Then
+		' The card follows the roster the labels show (esp, set by chkSummer).
+		Dim cardPlayer As Short
+		If Not esp Then
+			cardPlayer = TeamList.Item(League.TeamLoaded).GetDepthChart(index)
+		Else
+			cardPlayer = SummerTeamList.Item(League.TeamLoaded).GetDepthChart(index)
+		End If
+		If cardPlayer > 0 Then
 			Dim cardIndex As Short = index
-			frmPlayerCard.txtPID.Text = CStr(TeamList.Item(League.TeamLoaded).GetDepthChart(index))
+			frmPlayerCard.txtPID.Text = CStr(cardPlayer)
 			frmPlayerCard.Visible = False
 			frmPlayerCard.FormatCard()
             frmPlayerCard.ShowCard(cardIndex, True)
@@ -337,12 +344,14 @@ Partial Public Class frmRoster
             ElseIf Val(etq(index).Text) > 100 Then
                 etq(index).Text = CStr(100)
             End If
-            If TeamList.Item(League.TeamLoaded).GetDepthChart(index) > 0 Then
-                If League.TeamLoaded > 32 Or (League.GameDate < 14 Or League.GameDate > 26) Then
+            If League.TeamLoaded > 32 Or (League.GameDate < 14 Or League.GameDate > 26) Then
+                If TeamList.Item(League.TeamLoaded).GetDepthChart(index) > 0 Then
                     ' CShort rounds a fractional entry half to even. For example, 50.5 is stored
                     ' as 50 and 51.5 as 52.
                     PlayerList.Item(TeamList.Item(League.TeamLoaded).GetDepthChart(index)).SubOut = CShort(Val(etq(index).Text))
-                Else
+                End If
+            Else
+                If SummerTeamList.Item(League.TeamLoaded).GetDepthChart(index) > 0 Then
                     PlayerList.Item(SummerTeamList.Item(League.TeamLoaded).GetDepthChart(index)).SubOut = CShort(Val(etq(index).Text))
                 End If
             End If
