@@ -55,6 +55,8 @@ Partial Public Class frmRoster
             End If
         End If
 
+        If imgTeamLogo0.Image IsNot Nothing Then imgTeamLogo0.Image.Dispose()
+        If imgTeamLogo1.Image IsNot Nothing Then imgTeamLogo1.Image.Dispose()
         If FileExists(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath) = True Then
             imgTeamLogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath)
             imgTeamLogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath)
