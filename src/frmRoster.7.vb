@@ -38,6 +38,9 @@ Partial Public Class frmRoster
         Else
             DummyTeamList = SummerTeamList
         End If
+        Dim oldImage As System.Drawing.Image = fraSubMatrix.BackgroundImage
+        fraSubMatrix.BackgroundImage = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         With DummyTeamList.Item(League.TeamLoaded)
             If cmbSituation.SelectedIndex < 4 Then
                 If League.TeamLoaded <= 48 Then
