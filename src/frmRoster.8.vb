@@ -171,10 +171,10 @@ Partial Public Class frmRoster
 					TeamWins(x) = TeamWins(x + 1)
 					TeamWins(x + 1) = TeamWins(31)
 				End If
-				' These two checks look only at win percentage, not series points, and run on the
-				' pair as it stands after any swap above. With equal percentages, more wins moves
-				' a team up, then more losses moves it down.
-				If (WinPrcntg(x) = WinPrcntg(x + 1)) AndAlso (TeamWins(x) < TeamWins(x + 1)) Then
+				' These two checks apply only when series points and win percentage are both equal,
+				' and run on the pair as it stands after any swap above. With equal percentages,
+				' more wins moves a team up, then more losses moves it down.
+				If (SeriesPoints(x) = SeriesPoints(x + 1)) AndAlso (WinPrcntg(x) = WinPrcntg(x + 1)) AndAlso (TeamWins(x) < TeamWins(x + 1)) Then
 					SeriesPoints(31) = SeriesPoints(x)
 					SeriesPoints(x) = SeriesPoints(x + 1)
 					SeriesPoints(x + 1) = SeriesPoints(31)
@@ -191,7 +191,7 @@ Partial Public Class frmRoster
 					TeamWins(x) = TeamWins(x + 1)
 					TeamWins(x + 1) = TeamWins(31)
 				End If
-				If (WinPrcntg(x) = WinPrcntg(x + 1)) AndAlso (TeamLosses(x) > TeamLosses(x + 1)) Then
+				If (SeriesPoints(x) = SeriesPoints(x + 1)) AndAlso (WinPrcntg(x) = WinPrcntg(x + 1)) AndAlso (TeamLosses(x) > TeamLosses(x + 1)) Then
 					SeriesPoints(31) = SeriesPoints(x)
 					SeriesPoints(x) = SeriesPoints(x + 1)
 					SeriesPoints(x + 1) = SeriesPoints(31)
@@ -253,8 +253,7 @@ Partial Public Class frmRoster
             End If
 
             ' Actions are updated only with no user loaded or when the user is GM of the shown
-            ' team. Otherwise the buttons keep the state of the previous selection, and only the
-            ' cut rule at the end applies.
+            ' team. Otherwise every action is disabled.
             If (UserLoaded = 0) Or (TeamList.Item(League.TeamLoaded).GMID = UserLoaded) Then
                 ' Visible roster so enable roster functions
                 If League.TeamLoaded <= 32 Then
@@ -336,14 +335,14 @@ Partial Public Class frmRoster
                                 butSignDraftPick.Enabled = False
                                 butRenounce.Enabled = False
                             End If
-                            butCut.Enabled = False
+                            butCutPlayer.Enabled = False
                         Else
                             butExtension.Enabled = False
                             butRookieOption.Text = "Exercise Option"
                             butRookieOption.Enabled = False
                             butSignDraftPick.Text = "Contract Offer"
                             butSignDraftPick.Enabled = False
-                            butCut.Enabled = False
+                            butCutPlayer.Enabled = False
                             ' Renounce stays open for any former player of this team who is
                             ' without a team and not an RFA.
                             If (PlayerList.Item(TeamRosterPlayer).TeamID = 0) And (PlayerList.Item(TeamRosterPlayer).LastTeamID = League.TeamLoaded) And (PlayerList.Item(TeamRosterPlayer).IsRFA = False) Then
@@ -470,6 +469,18 @@ Partial Public Class frmRoster
                     butAssign.Visible = True
                     butRecall.Visible = False
                 End If
+            Else
+                butCutPlayer.Enabled = False
+                butExtension.Enabled = False
+                butRenounce.Enabled = False
+                butSignDraftPick.Text = "Contract Offer"
+                butSignDraftPick.Enabled = False
+                butRookieOption.Text = "Exercise Option"
+                butRookieOption.Enabled = False
+                butAssign.Enabled = False
+                butRecall.Enabled = False
+                butAssign.Visible = True
+                butRecall.Visible = False
             End If
 
             ' This runs after every branch above, including when the GM check failed, so it can

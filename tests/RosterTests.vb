@@ -23,8 +23,18 @@ Public Class RosterTests
     Public Sub RosterShowsTheManagersPlayersWithTheirRatingsStatsAndContracts()
         UiDriver.Run(Sub(oUI)
                          oUI.CreateLeagueWithManager(1)
+                         ' Level on win percentage with a division rival (10-5 against 8-4, the others 5-10): the
+                         ' team with more wins leads the division, half a game ahead.
+                         Dim TL = TORMETIX.modGlobal.TeamList
+                         Dim oDivision = Enumerable.Range(2, TORMETIX.modGlobal.League.NumTeams - 1).Select(Function(i) TL.Item(i)).Where(Function(t) t.DivisionID = TL.Item(1).DivisionID).ToList()
+                         For Each oOther In oDivision
+                             oOther.Wins = 5 : oOther.Losses = 10 : oOther.WinPct = 333
+                         Next
+                         TL.Item(1).Wins = 10 : TL.Item(1).Losses = 5 : TL.Item(1).WinPct = 666
+                         oDivision(0).Wins = 8 : oDivision(0).Losses = 4 : oDivision(0).WinPct = 666
                          oUI.OpenRoster()
                          Dim R = F.frmRoster
+                         Assert.Equal("0 GB", R.labDivision.Text)
                          Dim oTeam = TORMETIX.modGlobal.TeamList.Item(1)
                          Assert.Equal(CInt(oTeam.NumPlayers), R.GeneralGrid.Rows.Count)
                          For i As Short = 1 To oTeam.NumPlayers
