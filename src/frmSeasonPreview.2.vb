@@ -190,6 +190,8 @@ Partial Public Class frmSeasonPreview
         ' save file.
         dbPreview = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\commish.coa", True, True, ";pwd=YOUR_DB_PASSWORD")
 
+        Try
+
         rsPreview = dbPreview.OpenRecordset("SELECT * FROM SeasonPrev WHERE ConfID = 1 ORDER BY ConfRank")
 
         Do While rsPreview.EOF = False
@@ -206,6 +208,7 @@ Partial Public Class frmSeasonPreview
         rsPreview.Close()
         ' Releases the COM recordset before the variable is reused for the conference 2 query.
         System.Runtime.InteropServices.Marshal.ReleaseComObject(rsPreview)
+        rsPreview = Nothing
 
         ' Resets so conference 2 logos also start at slot 0.
         counter = 0
@@ -220,11 +223,15 @@ Partial Public Class frmSeasonPreview
 
         Loop
 
-        rsPreview.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(rsPreview)
-        dbPreview.Close()
-        ' Database is released only after both recordsets are closed.
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(dbPreview)
+        Finally
+            If rsPreview IsNot Nothing Then
+                rsPreview.Close()
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(rsPreview)
+            End If
+            dbPreview.Close()
+            ' Database is released only after both recordsets are closed.
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(dbPreview)
+        End Try
 
     End Sub
 
