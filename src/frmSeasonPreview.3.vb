@@ -13,16 +13,21 @@ Partial Public Class frmSeasonPreview
         ' Opened exclusive and read-only. Each call opens its own handle and releases it at the
         ' end, so nothing from here stays open between team changes.
         Dim SeasonPrev As DAO.Database = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\commish.coa", True, True, ";pwd=YOUR_DB_PASSWORD")
-        Dim Prev As DAO.Recordset
+        Dim Prev As DAO.Recordset = Nothing
         Dim x As Short
+        Try
 
         ' Both values are joined into the SQL as bare numbers. Only the first matching row is
         ' read, so the conference and rank pair is expected to identify one team.
         Prev = SeasonPrev.OpenRecordset("SELECT * FROM SeasonPrev WHERE ConfID = " & currConf & " AND ConfRank = " & currTeam)
 
         ' Logo, coach, etc.
+        Dim oldLogo As Image = imgTeamLogo.Image
         imgTeamLogo.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(Prev.Fields("TeamID").Value).GetLogoPath)
+        If oldLogo IsNot Nothing Then oldLogo.Dispose()
+        Dim oldCourt As Image = imgCourt.Image
         imgCourt.Image = Image.FromFile(League.GetCourtPath & TeamList.Item(Prev.Fields("TeamID").Value).GetCourtPath)
+        If oldCourt IsNot Nothing Then oldCourt.Dispose()
         ' TeamList, NonPlayerList and PlayerList are all indexed by the IDs stored in the row, so
         ' every ID read here must be present in its list.
         labTeam.Text = TeamList.Item(Prev.Fields("TeamID").Value).GetCityName & " " & TeamList.Item(Prev.Fields("TeamID").Value).GetTeamName
@@ -284,10 +289,14 @@ Partial Public Class frmSeasonPreview
 
         ' The recordset is closed before its database. ReleaseComObject then lets DAO go of the
         ' file now instead of at some later garbage collection.
-        Prev.Close()
-        Marshal.ReleaseComObject(Prev)
-        SeasonPrev.Close()
-        Marshal.ReleaseComObject(SeasonPrev)
+        Finally
+            If Prev IsNot Nothing Then
+                Prev.Close()
+                Marshal.ReleaseComObject(Prev)
+            End If
+            SeasonPrev.Close()
+            Marshal.ReleaseComObject(SeasonPrev)
+        End Try
 
         ' Rank 1 is the first team in the conference, and confTeam(currConf) is the last.
         ' The buttons are disabled at those ends so navigation cannot step outside them.
