@@ -482,7 +482,7 @@ Partial Public Class frmStaff
         End If
         If League.IsMPLeague = False Or UserLoaded = 0 Then
 
-            If NonPlayerList.Item(SelectedCoachID).IsHuman = True Then
+            If NonPlayerList.Item(SelectedCoachID).IsHuman = True And AcceptOffer = True Then
                 AcceptOffer = True
             End If
 
