@@ -13,12 +13,14 @@ Partial Public Class frmStaff
     Dim CoachTable As New DataTable
 
     Private Sub ShowGM()
+        If imgTeamLogo.Image IsNot Nothing Then imgTeamLogo.Image.Dispose()
         If fileExists(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath) Then
             imgTeamLogo.Image = Image.FromFile(League.GetLogoPath & TeamList.Item(League.TeamLoaded).GetLogoPath)
         Else
             imgTeamLogo.Image = Nothing
         End If
 
+        If imgStaff0.Image IsNot Nothing Then imgStaff0.Image.Dispose()
         If TeamList.Item(League.TeamLoaded).GMID > 0 Then
             With NonPlayerList.Item(TeamList.Item(League.TeamLoaded).GMID)
                 If fileExists(League.GetNonPlayerPhotoPath & .GetNonPlayerPhoto) Then
@@ -81,6 +83,7 @@ Partial Public Class frmStaff
         ' Label, photo and bar arrays are indexed 0-4 with 0 as the GM. The button arrays are
         ' indexed 0-3, hence CoachCount - 1 below.
         For CoachCount = 1 To 4
+            If imgStaff(CoachCount).Image IsNot Nothing Then imgStaff(CoachCount).Image.Dispose()
             If TeamList.Item(League.TeamLoaded).GetCoachID(CoachCount) > 0 Then
                 With NonPlayerList.Item(TeamList.Item(League.TeamLoaded).GetCoachID(CoachCount))
                     If fileExists(League.GetNonPlayerPhotoPath & .GetNonPlayerPhoto) Then
