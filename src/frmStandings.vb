@@ -224,6 +224,7 @@ Public Class frmStandings
     ''' visible.
     ''' </summary>
     Private Sub cmbConference_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbConference.SelectedIndexChanged
+        Dim oldLogo As Image = imgLogo.Image
         If League.LeagueLoaded = 1 Then
             If cmbConference.SelectedIndex = 0 Then
                 cmNum = 1
@@ -259,6 +260,7 @@ Public Class frmStandings
             fillGrid12()
             fillGrid34()
         End If
+        If oldLogo IsNot Nothing AndAlso oldLogo IsNot imgLogo.Image Then oldLogo.Dispose()
 
         ' Keeps the current view mode (standings or playoffs) when switching entries.
         If current = 0 Then
@@ -312,7 +314,7 @@ Public Class frmStandings
         ' Setting SelectedIndex fires cmbConference_SelectedIndexChanged, which sets cmNum before
         ' fillGrid34 reads it. In league 1 the user's team opens its own conference; other leagues
         ' open at entry 0.
-        If League.TeamLoaded <= 32 Then
+        If League.TeamLoaded <= 32 AndAlso cmbLeagues.SelectedIndex = 0 Then
             If TeamList.Item(League.TeamLoaded).ConferenceID = 1 Then
                 cmbConference.SelectedIndex = 0
             Else
@@ -997,6 +999,7 @@ Public Class frmStandings
 
         ' Counts seeds up to the first empty slot: rfirst1 of 5, 9, 2, 0 gives playoffcount 3.
         ' Setting team to 16 ends the loop at the next step.
+        playoffcount = 16
         For team As Short = 1 To 16
             If rfirst1(team) = 0 Then
                 playoffcount = CShort(team - 1)
@@ -1034,6 +1037,7 @@ Public Class frmStandings
 
         playoff2Table.Rows.Add(UCase(League.GetConfName(2)) & " CONFERENCE", "W", "L", "PCT", "GB", 0, "CONF", "DIV", "HOME", "AWAY", 0)
 
+        playoffcount = 16
         For team As Short = 1 To 16
             If rfirst2(team) = 0 Then
                 playoffcount = CShort(team - 1)
@@ -1565,6 +1569,7 @@ Public Class frmStandings
             ' Runs unless head-to-head settled a two-team tie, and only for fewer than nine teams.
             If (divmax > 2 Or randominput = False) And divmax < 9 Then
                 'Compare conference wins
+                randominput = True
                 For leader = 0 To CShort(divmax - 1)
                     If playoffleader(innerloop + leader) > 0 Then
                         randomtie(leader + 1) = TeamList.Item(playoffleader(innerloop + leader)).ConfWins
@@ -1606,6 +1611,8 @@ Public Class frmStandings
                     Next
                 Else
                     'Compare division wins
+                    randominput = True
+                    Array.Clear(randomrank, 0, randomrank.Length)
                     For leader = 0 To CShort(divmax - 1)
                         If playoffleader(innerloop + leader) > 0 Then
                             randomtie(leader + 1) = TeamList.Item(playoffleader(innerloop + leader)).DivWins
@@ -1644,6 +1651,8 @@ Public Class frmStandings
                         Next
                     Else
                         'Compare game scores
+                        randominput = True
+                        Array.Clear(randomrank, 0, randomrank.Length)
                         For leader = 0 To CShort(divmax - 1)
                             randomtie(leader + 1) = 0
 
@@ -1744,6 +1753,7 @@ Public Class frmStandings
 
             If (divmax > 2 Or randominput = False) And divmax < 9 Then
                 'Compare conference wins
+                randominput = True
                 For leader = 0 To CShort(divmax - 1)
                     If playoffleader2(innerloop + leader) > 0 Then
                         randomtie(leader + 1) = TeamList.Item(playoffleader2(innerloop + leader)).ConfWins
@@ -1780,6 +1790,8 @@ Public Class frmStandings
                     Next
                 Else
                     'Compare division wins
+                    randominput = True
+                    Array.Clear(randomrank, 0, randomrank.Length)
                     For leader = 0 To CShort(divmax - 1)
                         If playoffleader2(innerloop + leader) > 0 Then
                             randomtie(leader + 1) = TeamList.Item(playoffleader2(innerloop + leader)).DivWins
@@ -1819,6 +1831,8 @@ Public Class frmStandings
                         Next
                     Else
                         'Compare game scores
+                        randominput = True
+                        Array.Clear(randomrank, 0, randomrank.Length)
                         For leader = 0 To CShort(divmax - 1)
                             randomtie(leader + 1) = 0
 

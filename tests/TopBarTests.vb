@@ -189,6 +189,21 @@ Public Class TopBarTests
                              oUI.WaitFor(Function() oForm.IsDisposed AndAlso F.frmCommishOffice.Visible, 10)
                          Next
 
+                         ' A team of the second conference, chosen on Team Info, opens the standings at its
+                         ' conference; the second league, of one entry, then opens at that entry.
+                         oUI.Press(oTop.butTeamInfo)
+                         oUI.WaitFor(Function() F.frmTeamInfo.Visible, 10)
+                         Dim oTeams = TORMETIX.modGlobal.TeamList
+                         F.frmTeamInfo.cmbTeams.SelectedValue = Enumerable.Range(1, TORMETIX.modGlobal.League.NumTeams).Select(Function(t) CShort(t)).First(Function(t) oTeams.Item(t).ConferenceID = 2)
+                         oUI.Press(oTop.butStandings)
+                         Dim S = F.frmStandings
+                         oUI.WaitFor(Function() S.Visible, 10)
+                         Assert.Equal(1, S.cmbConference.SelectedIndex)
+                         S.cmbLeagues.SelectedIndex = 1
+                         Assert.Equal(0, S.cmbConference.SelectedIndex)
+                         oUI.Press(oTop.butOffice)
+                         oUI.WaitFor(Function() S.IsDisposed AndAlso F.frmCommishOffice.Visible, 10)
+
                          oUI.Press(oTop.butSearch)
                          Dim oSearch = F.frmSearch
                          oUI.WaitFor(Function() oSearch.Visible, 10)
