@@ -77,9 +77,13 @@ Partial Public Class frmGameScreen
                 End If
             Next
 
-            ' Image.FromFile throws if the photo file is missing.
+            ' As on the starting lineups, a missing photo file leaves the picture box empty.
             Dim oldimage As Image = cec(Position).Image
-            cec(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto)
+            If fileExists(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto) Then
+                cec(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto)
+            Else
+                cec(Position).Image = Nothing
+            End If
             If oldimage IsNot Nothing AndAlso (Not selectedstar OrElse oldlocation = Position) Then oldimage.Dispose()
             ced(Position).Text = cdz.PlayerName
             cee(Position).Text = cdz.Fouls
@@ -110,7 +114,11 @@ Partial Public Class frmGameScreen
                 End If
             Next
             Dim oldimage As Image = cec(Position).Image
-            cec(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto)
+            If fileExists(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto) Then
+                cec(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto)
+            Else
+                cec(Position).Image = Nothing
+            End If
             If oldimage IsNot Nothing AndAlso (Not selectedstar OrElse oldlocation + 5 = Position) Then oldimage.Dispose()
             ced(Position).Text = cdz.PlayerName
             cee(Position).Text = cdz.Fouls

@@ -114,16 +114,14 @@ Public Class frmStartingLineups
         labHomeLN = ControlArrayUtils.getControlArray(Me, "labHomeLN", "")
 
         Dim i As Short
-        ' Summer depth charts are used here for GameDate 26 or earlier too, but Load picks logos
-        ' and names by GameType alone.
-        If League.GameDate <= 26 Or PlayGame.GameType = 6 Then
+        ' Summer depth charts are used here by GameType alone, as Load picks logos and names.
+        If PlayGame.GameType = 6 Then
 
             ' The loops read slots 1 to 5, so each control array must hold an entry at each of
             ' those indexes.
             For i = 1 To 5
-                ' Unlike the logos, photo files are not checked first, so Bitmap.FromFile throws
-                ' if one is missing.
-                imgHomePlayer(i).Image = Bitmap.FromFile(League.GetPhotoPath & PlayerList.Item(SummerTeamList.Item(HomeTeamIndex).GetDepthChart(i)).GetPhoto)
+                ' As with the logos, a missing photo file leaves the picture box empty.
+                imgHomePlayer(i).Image = LoadPhoto(League.GetPhotoPath & PlayerList.Item(SummerTeamList.Item(HomeTeamIndex).GetDepthChart(i)).GetPhoto)
                 labHomeFN(i).Text = LCase(PlayerList.Item(SummerTeamList.Item(HomeTeamIndex).GetDepthChart(i)).GetFirstName)
                 labHomeLN(i).Text = UCase(PlayerList.Item(SummerTeamList.Item(HomeTeamIndex).GetDepthChart(i)).GetLastName)
                 labHomeNum(i).Text = PlayerList.Item(SummerTeamList.Item(HomeTeamIndex).GetDepthChart(i)).JerseyNum
@@ -131,7 +129,7 @@ Public Class frmStartingLineups
 
             'AWAY LINEUPS
             For i = 1 To 5
-                imgAwayPlayer(i).Image = Bitmap.FromFile(League.GetPhotoPath & PlayerList.Item(SummerTeamList.Item(AwayTeamIndex).GetDepthChart(i)).GetPhoto)
+                imgAwayPlayer(i).Image = LoadPhoto(League.GetPhotoPath & PlayerList.Item(SummerTeamList.Item(AwayTeamIndex).GetDepthChart(i)).GetPhoto)
                 labAwayFN(i).Text = LCase(PlayerList.Item(SummerTeamList.Item(AwayTeamIndex).GetDepthChart(i)).GetFirstName)
                 labAwayLN(i).Text = UCase(PlayerList.Item(SummerTeamList.Item(AwayTeamIndex).GetDepthChart(i)).GetLastName)
                 labAwayNum(i).Text = PlayerList.Item(SummerTeamList.Item(AwayTeamIndex).GetDepthChart(i)).JerseyNum
@@ -140,7 +138,7 @@ Public Class frmStartingLineups
         Else
             'HOME
             For i = 1 To 5
-                imgHomePlayer(i).Image = Bitmap.FromFile(League.GetPhotoPath & PlayerList.Item(TeamList.Item(HomeTeamIndex).GetDepthChart(i)).GetPhoto)
+                imgHomePlayer(i).Image = LoadPhoto(League.GetPhotoPath & PlayerList.Item(TeamList.Item(HomeTeamIndex).GetDepthChart(i)).GetPhoto)
                 labHomeFN(i).Text = LCase(PlayerList.Item(TeamList.Item(HomeTeamIndex).GetDepthChart(i)).GetFirstName)
                 labHomeLN(i).Text = UCase(PlayerList.Item(TeamList.Item(HomeTeamIndex).GetDepthChart(i)).GetLastName)
                 labHomeNum(i).Text = PlayerList.Item(TeamList.Item(HomeTeamIndex).GetDepthChart(i)).JerseyNum
@@ -148,7 +146,7 @@ Public Class frmStartingLineups
 
             'AWAY LINEUPS
             For i = 1 To 5
-                imgAwayPlayer(i).Image = Bitmap.FromFile(League.GetPhotoPath & PlayerList.Item(TeamList.Item(AwayTeamIndex).GetDepthChart(i)).GetPhoto)
+                imgAwayPlayer(i).Image = LoadPhoto(League.GetPhotoPath & PlayerList.Item(TeamList.Item(AwayTeamIndex).GetDepthChart(i)).GetPhoto)
                 labAwayFN(i).Text = LCase(PlayerList.Item(TeamList.Item(AwayTeamIndex).GetDepthChart(i)).GetFirstName)
                 labAwayLN(i).Text = UCase(PlayerList.Item(TeamList.Item(AwayTeamIndex).GetDepthChart(i)).GetLastName)
                 labAwayNum(i).Text = PlayerList.Item(TeamList.Item(AwayTeamIndex).GetDepthChart(i)).JerseyNum
@@ -172,4 +170,11 @@ Public Class frmStartingLineups
             labHomeLN(i).Left = labHomeFN(i).Left + labHomeFN(i).Width - 7
         Next i
     End Sub
+
+    Private Function LoadPhoto(ByVal path As String) As Image
+        If fileExists(path) = True Then
+            Return Bitmap.FromFile(path)
+        End If
+        Return Nothing
+    End Function
 End Class
