@@ -49,6 +49,7 @@ Partial Public Class frmTeamInfo
         Dim temp() As String
         Dim cTeam As clsTeam = TeamList.Item(League.TeamLoaded)
         ' Logo - Display team logo
+        If imgTeamLogo.Image IsNot Nothing Then imgTeamLogo.Image.Dispose()
         If fileExists(League.GetLogoPath & cTeam.GetLogoPath) Then
             imgTeamLogo.Image = Image.FromFile(League.GetLogoPath & cTeam.GetLogoPath)
         Else
@@ -58,6 +59,7 @@ Partial Public Class frmTeamInfo
         'Finds the first name
         temp = Split(cTeam.GetOwnerName, " ")
         ' As with the logo, a missing owner photo clears the picture instead of throwing.
+        If imgOwner.Image IsNot Nothing Then imgOwner.Image.Dispose()
         If fileExists(League.GetOwnerPhotoPath & cTeam.GetOwnerPhoto) Then
             imgOwner.Image = Image.FromFile(League.GetOwnerPhotoPath & cTeam.GetOwnerPhoto)
         Else
@@ -189,18 +191,21 @@ Partial Public Class frmTeamInfo
         End If
 
         'Display jerseys
+        If imgHomeJ.Image IsNot Nothing Then imgHomeJ.Image.Dispose()
         If fileExists(League.GetJerseyPath & cTeam.GetHomeJerseyPath) Then
             imgHomeJ.Image = Image.FromFile(League.GetJerseyPath & cTeam.GetHomeJerseyPath)
         Else
             imgHomeJ.Image = Nothing
         End If
 
+        If imgAwayJ.Image IsNot Nothing Then imgAwayJ.Image.Dispose()
         If fileExists(League.GetJerseyPath & cTeam.GetAwayJerseyPath) Then
             imgAwayJ.Image = Image.FromFile(League.GetJerseyPath & cTeam.GetAwayJerseyPath)
         Else
             imgAwayJ.Image = Nothing
         End If
 
+        If imgAltJ.Image IsNot Nothing Then imgAltJ.Image.Dispose()
         If fileExists(League.GetJerseyPath & cTeam.GetAltJerseyPath) Then
             imgAltJ.Image = Image.FromFile(League.GetJerseyPath & cTeam.GetAltJerseyPath)
         Else
@@ -427,6 +432,7 @@ Partial Public Class frmTeamInfo
         Dim temp As String
 
         For num = 0 To 4
+            If fyi(num).Image IsNot Nothing Then fyi(num).Image.Dispose()
             fyi(num).Image = Nothing
             fyj(num).Text = " "
         Next
@@ -539,6 +545,7 @@ Partial Public Class frmTeamInfo
         Dim num As Short
 
         For num = 0 To 4
+            If BCAAA(num).Image IsNot Nothing Then BCAAA(num).Image.Dispose()
             BCAAA(num).Image = Nothing
             CCAA1(num).Text = " "
             fyk(num).Text = " "

@@ -455,11 +455,15 @@ Partial Public Class frmTeamInfo
     Private Sub DisplayInfo()
 
         ' A missing or unset logo clears the picture instead of failing.
+        Dim oldLogo As Image = imgTeamLogo.Image
         If fileExists(League.GetLogoPath & TeamList(League.TeamLoaded).GetLogoPath) Then
-            imgTeamLogo.Image = Image.FromFile(League.GetLogoPath & TeamList(League.TeamLoaded).GetLogoPath)
+            Using logo As Image = Image.FromFile(League.GetLogoPath & TeamList(League.TeamLoaded).GetLogoPath)
+                imgTeamLogo.Image = New Bitmap(logo)
+            End Using
         Else
             imgTeamLogo.Image = Nothing
         End If
+        If oldLogo IsNot Nothing Then oldLogo.Dispose()
 
         ' Only one of the two frames is visible at a time. Both frames share the same position, as
         ' set in Load.
