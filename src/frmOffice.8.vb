@@ -267,6 +267,7 @@ Partial Public Class frmOffice
 
         Else
 
+            If frmTopBar.imgSmallLogo.Image IsNot Nothing Then frmTopBar.imgSmallLogo.Image.Dispose()
             frmTopBar.imgSmallLogo.Image = Nothing
             Me.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/banners/default.jpg")
             imgLogo.Image = Nothing

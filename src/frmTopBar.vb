@@ -422,6 +422,7 @@ Public Class frmTopBar
         If UserLoaded = 0 Then
             Me.labPlace.Text = ""
             Me.labRecord.Text = ""
+            If Me.imgSmallLogo.Image IsNot Nothing Then Me.imgSmallLogo.Image.Dispose()
             Me.imgSmallLogo.Image = Nothing
             frmCommishOffice.Show()
             frmCommishOffice.Visible = True
@@ -1437,11 +1438,13 @@ Public Class frmTopBar
             labRecord.Text = CStr(tmpTeam.Wins) & "-" & CStr(tmpTeam.Losses)
 
             ' A missing logo file leaves the picture empty rather than failing.
+            Dim oldLogo As Image = imgSmallLogo.Image
             If fileExists(League.GetLogoPath & tmpTeam.GetLogoPath) Then
                 imgSmallLogo.Image = Image.FromFile(League.GetLogoPath & tmpTeam.GetLogoPath)
             Else
                 imgSmallLogo.Image = Nothing
             End If
+            If oldLogo IsNot Nothing Then oldLogo.Dispose()
 
             tmpPlace = 1
 
@@ -1480,6 +1483,7 @@ Public Class frmTopBar
 
             labPlace.Text = ""
             labRecord.Text = ""
+            If imgSmallLogo.Image IsNot Nothing Then imgSmallLogo.Image.Dispose()
             imgSmallLogo.Image = Nothing
 
         End If
@@ -1612,7 +1616,7 @@ Public Class frmTopBar
                     End If
                 End If
 
-                If divWinPct(i) = divWinPct(i + 1) Then
+                If divGamesBack(i) = divGamesBack(i + 1) And divWinPct(i) = divWinPct(i + 1) Then
                     If divWins(i) < divWins(i + 1) Then
                         divGamesBack(31) = divGamesBack(i)
                         divGamesBack(i) = divGamesBack(i + 1)
@@ -1636,7 +1640,7 @@ Public Class frmTopBar
                     End If
                 End If
 
-                If divWinPct(i) = divWinPct(i + 1) Then
+                If divGamesBack(i) = divGamesBack(i + 1) And divWinPct(i) = divWinPct(i + 1) Then
                     If divLosses(i) > divLosses(i + 1) Then
                         divGamesBack(31) = divGamesBack(i)
                         divGamesBack(i) = divGamesBack(i + 1)
