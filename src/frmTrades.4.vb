@@ -29,12 +29,14 @@ Partial Public Class frmTrades
 			
 			strYear = "" 'Initialize this variable.
 			
+			Dim oldLogo0 As System.Drawing.Image = imgTeamLogo0.Image
 			If FileExists((League.GetLogoPath & TeamList.Item(cmbTeam1.SelectedValue).GetLogoPath)) Then
 				' Bitmap.FromFile keeps the logo file open for as long as the image is alive.
 				imgTeamLogo0.Image = System.Drawing.Bitmap.FromFile(League.GetLogoPath & TeamList.Item(cmbTeam1.SelectedValue).GetLogoPath)
 			Else
 				imgTeamLogo0.Image = Nothing
 			End If
+			If oldLogo0 IsNot Nothing Then oldLogo0.Dispose()
 			
 			k = -1 'Set this variable.
 			
@@ -217,9 +219,9 @@ Partial Public Class frmTrades
 				Next i2
 			Next i
 			
-			If cmbTeam1.SelectedIndex = cmbTeam2.SelectedIndex Then
+			If cmbTeam1.SelectedValue = cmbTeam2.SelectedValue Then
 				'If the teams are the same
-				If (cmbTeam1.SelectedIndex <> 0) Then
+				If (cmbTeam2.SelectedIndex <> 0) Then
 					cmbTeam2.SelectedIndex = 0
 				Else
 					cmbTeam2.SelectedIndex = 1
@@ -240,11 +242,13 @@ Partial Public Class frmTrades
 			
 			strYear = ""
 			
+			Dim oldLogo1 As System.Drawing.Image = imgTeamLogo1.Image
 			If FileExists((League.GetLogoPath & TeamList.Item(cmbTeam2.SelectedValue).GetLogoPath)) Then
 				imgTeamLogo1.Image = System.Drawing.Bitmap.FromFile(League.GetLogoPath & TeamList.Item(cmbTeam2.SelectedValue).GetLogoPath)
 			Else
 				imgTeamLogo1.Image = Nothing
 			End If
+			If oldLogo1 IsNot Nothing Then oldLogo1.Dispose()
 			
 			k = -1 'Initialize this variable.
 			

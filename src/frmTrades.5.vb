@@ -164,9 +164,10 @@ Partial Public Class frmTrades
             End If
         End If
 
-        ' cmbTeam1_SelectedIndexChanged is called directly with cmbTeam1 as sender and empty EventArgs once the selection is
-        ' set.
+        ' Both combo handlers are called directly with empty EventArgs once the selection is set, so
+        ' team 2's lists are filled even when team 1's same-team check leaves team 2's entry as it is.
         cmbTeam1_SelectedIndexChanged(cmbTeam1, New EventArgs())
+        cmbTeam2_SelectedIndexChanged(cmbTeam2, New EventArgs())
 
 
     End Sub
