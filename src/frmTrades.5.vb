@@ -309,8 +309,8 @@ Partial Public Class frmTrades
                 BAH = False
                 For BBD = 0 To Team1Grid.RowCount - 1
                     If Not BBD = gge And Team1Grid.Item(3, BBD).Value > 10000 Then
-                        If Team1Grid.Item(0, BBD).Value = Team1Grid.Item(0, BBD).Value - 1 AndAlso _
-                        Trim$(Mid$(Team1TradeGrid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, gge).Value, 1)) Then
+                        If Team1Grid.Item(0, BBD).Value = Team1Grid.Item(0, gge).Value - 1 AndAlso _
+                        Trim$(Mid$(Team1Grid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, gge).Value, 1)) Then
 
                             BAE = True
                             For BAI = 0 To Team1TradeGrid.RowCount - 1
@@ -366,9 +366,11 @@ Partial Public Class frmTrades
             End If
         Next
         If BAE = False Then
-            txtTeam1NumTrade.Text = Val(txtTeam1NumTrade.Text) + 1
             ' The Team 1 trade grid takes at most 5 rows.
-            If Team1TradeGrid.RowCount < 5 Then gha.ImportRow(ggy.Rows(gge))
+            If Team1TradeGrid.RowCount < 5 Then
+                gha.ImportRow(ggy.Rows(gge))
+                txtTeam1NumTrade.Text = Val(txtTeam1NumTrade.Text) + 1
+            End If
         End If
 
 
@@ -447,7 +449,7 @@ Partial Public Class frmTrades
         ggg = ggr
 
         ' Only rows with a nonzero pid were counted when added, so only those lower the count.
-        If Team1TradeGrid.Item(3, ggg).Value <> 0 Then
+        If ggg >= 0 AndAlso Team1TradeGrid.Item(3, ggg).Value <> 0 Then
             txtTeam1NumTrade.Text = Val(txtTeam1NumTrade.Text) - 1
         End If
 
