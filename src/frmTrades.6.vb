@@ -55,8 +55,8 @@ Partial Public Class frmTrades
                     For j2 = 0 To Team2Grid.RowCount - 1
                         If j2 <> ggf And Team2Grid(3, j2).Value > 10000 Then
 
-                            If Team2Grid(0, j2).Value = Team2Grid(0, j2).Value - 1 Then
-                                If Trim(Microsoft.VisualBasic.Mid(Team2TradeGrid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, ggf).Value, 1)) Then
+                            If Team2Grid(0, j2).Value = Team2Grid(0, ggf).Value - 1 Then
+                                If Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, ggf).Value, 1)) Then
                                     j = True
                                     For k1 = 0 To Team2TradeGrid.RowCount - 1
                                         If Team2TradeGrid(3, k1).Value = Team2Grid(3, j2).Value Then
@@ -112,10 +112,10 @@ Partial Public Class frmTrades
 
         'add the player to the trade grid
         If p1 = False Then
-            txtTeam2NumTrade.Text = Val(txtTeam2NumTrade.Text) + 1
             ' A row is imported only while the trade grid has fewer than five rows, which keeps
             ' Team 2's IDs within L2.
             If Team2TradeGrid.RowCount < 5 Then
+                txtTeam2NumTrade.Text = Val(txtTeam2NumTrade.Text) + 1
                 ' ggf indexes both Team2Grid and ghb.Rows, so the grid rows must stay in the same
                 ' order as the table rows.
                 ghd.ImportRow(ghb.Rows(ggf))
@@ -188,12 +188,11 @@ Partial Public Class frmTrades
 
         ggh = ggr
 
-        'adjust number traded
-        If Team2TradeGrid(3, ggh).Value <> 0 Then
-            txtTeam2NumTrade.Text = Val(txtTeam2NumTrade.Text) - 1
-        End If
-
         If ggh >= 0 Then
+            'adjust number traded
+            If Team2TradeGrid(3, ggh).Value <> 0 Then
+                txtTeam2NumTrade.Text = Val(txtTeam2NumTrade.Text) - 1
+            End If
             ghd.Rows.RemoveAt(ggh)
         End If
 
