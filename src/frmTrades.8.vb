@@ -29,11 +29,13 @@ Partial Public Class frmTrades
 				End If
 				butTeam1RemoveBlock.Enabled = False
 				With PlayerList.Item(PID)
+					Dim OldPhoto0 As Image = imgPlayer0.Image
 					If fileExists(League.GetPhotoPath & .GetPhoto) Then
 						imgPlayer0.Image = Image.FromFile(League.GetPhotoPath & .GetPhoto)
 					Else
 						imgPlayer0.Image = Nothing
 					End If
+					If OldPhoto0 IsNot Nothing Then OldPhoto0.Dispose()
 					labPlayer0.Text = .GetFirstName & " " & .GetLastName
 					labHeight0.Text = .GetDisplayHeight()
 					labWeight0.Text = .Weight & " lbs"
@@ -102,11 +104,13 @@ Partial Public Class frmTrades
 				End If
 				butTeam2RemoveBlock.Enabled = False
 				With PlayerList.Item(PID)
+					Dim OldPhoto1 As Image = imgPlayer1.Image
 					If fileExists(League.GetPhotoPath & .GetPhoto) Then
 						imgPlayer1.Image = Image.FromFile(League.GetPhotoPath & .GetPhoto)
 					Else
 						imgPlayer1.Image = Nothing
 					End If
+					If OldPhoto1 IsNot Nothing Then OldPhoto1.Dispose()
 					labPlayer1.Text = .GetFirstName & " " & .GetLastName
 					labHeight1.Text = .GetDisplayHeight()
 					labWeight1.Text = .Weight & " lbs"
