@@ -650,8 +650,6 @@ Public Class frmTrainingCamp
         cmbPlayer.DataSource = Nothing
         cmbPlayer.Items.Clear()
 
-        arrPositions.Add(New ValueDescriptionPair(1, "PG"))
-
         For n = 1 To TeamList.Item(League.TeamLoaded).NumPlayers
             arrPlayers.Add(New ValueDescriptionPair(TeamList.Item(League.TeamLoaded).GetCurrentPlayers(n), PlayerList.Item(TeamList.Item(League.TeamLoaded).GetCurrentPlayers(n)).GetFirstName & " " & PlayerList.Item(TeamList.Item(League.TeamLoaded).GetCurrentPlayers(n)).GetLastName))
         Next n
@@ -663,11 +661,13 @@ Public Class frmTrainingCamp
         End With
 
         'redraw the logo
+        Dim oldLogo As System.Drawing.Image = imgLogo.Image
         If fileExists(League.GetLogoPath() & TeamList.Item(League.TeamLoaded).GetLogoPath()) = True Then
             imgLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & TeamList.Item(League.TeamLoaded).GetLogoPath())
         Else
             imgLogo.Image = Nothing
         End If
+        If oldLogo IsNot Nothing Then oldLogo.Dispose()
 
         'redraw team label and points left
         labTeam.Text = TeamList.Item(League.TeamLoaded).GetCityName & " " & TeamList.Item(League.TeamLoaded).GetTeamName
@@ -702,7 +702,15 @@ Public Class frmTrainingCamp
         End If
 
         ' Selecting PG loads its drill values into selectors 7-11.
-        cmbPosition.SelectedIndex = 0
+        If cmbPosition.SelectedIndex = 0 Then
+            cmbPosition_SelectedIndexChanged(cmbPosition, EventArgs.Empty)
+        Else
+            cmbPosition.SelectedIndex = 0
+        End If
+
+        ' The team selectors are loaded with mfInitLoad raised, so UpdateSelect neither trims
+        ' nor stores them.
+        mfInitLoad = True
 
         ' This uses the same value / 5 - 1 mapping, so each team session value must be a multiple
         ' of 5 from 5 to 100.
