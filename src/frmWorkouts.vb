@@ -440,6 +440,10 @@ Public Class frmWorkouts
 
         tempCollege = PlayerList.Item(PlayerID).GetCollege
 
+        ReleaseImage(imgPlayer)
+        ReleaseImage(imgLogo)
+        ReleaseImage(imgLeagueLogo)
+
         imgPlayer.Image = Image.FromFile(myFolder & PlayerList.Item(PlayerID).GetPhoto)
         ' A prospect without a college shows his country's flag when Country is above 1, and
         ' otherwise the default college logo.
@@ -576,6 +580,12 @@ Public Class frmWorkouts
         End If
 
     End Sub
+    Private Sub ReleaseImage(ByVal box As PictureBox)
+        Dim oldImage As Image = box.Image
+        box.Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+    End Sub
+
     Private Sub FillPlayerCard()
 
         Dim pass As Short
