@@ -81,15 +81,15 @@ Module modAudio
     Public Sub StopLoopSound()
 
         If g_iSound = 0 Then Exit Sub
-        ' This plays synchronously, so the call returns only after it finishes.
-        sndPlaySound(" ", SND_SYNC)
+        ' A null file name stops any sound that is playing, and no default sound plays in its place.
+        sndPlaySound(Nothing, SND_NODEFAULT)
 
     End Sub
 
     Public Sub StopGameSounds()
 
         If g_iSound = 0 Then Exit Sub
-        sndPlaySound(" ", SND_SYNC)
+        sndPlaySound(Nothing, SND_NODEFAULT)
 
     End Sub
 
