@@ -717,6 +717,7 @@ Module modBinary
         Rookie.MPG = pRookie.MPG
         Rookie.FGAPG = pRookie.FGAPG
         Rookie.FG3APG = pRookie.FG3APG
+        ' Saved rookie records leave FGPercent empty; GetRookie fills it from FG3Percent.
         Rookie.FG3Percent = pRookie.FGPercent
         Rookie.FG3Percent = pRookie.FG3Percent
         Rookie.FTPercent = pRookie.FTPercent
@@ -1947,6 +1948,7 @@ Module modBinary
 
         'Open for input
         FileOpen(1, sFile, OpenMode.Binary, OpenAccess.Read)
+        Try
 
         'Load the Structure of the Game
         GetConfig()
@@ -2098,6 +2100,11 @@ Module modBinary
 
         'Close the file
         FileClose(1)
+        Catch
+            FileClose(1)
+            frmPopup.Close()
+            Throw
+        End Try
 
         'Backup current career record
         FileCopy(LeagueSaveDir() & "career.pbb", My.Application.Info.DirectoryPath & "\saves\working.pbb")
