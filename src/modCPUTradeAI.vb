@@ -278,12 +278,12 @@ Module modCPUTradeAI
                 If GetEligible(iValue(p)) = 1 Then
                     bAssign = True
                     For k = 1 To 5
-                        If TeamList.Item(iTeam1).GetDepthChart(k) = PlayerList.Item(TeamList.Item(iTeam1).GetCurrentPlayers(p)).PlayerID Then
+                        If TeamList.Item(iTeam1).GetDepthChart(k) = iValue(p) Then
                             bAssign = False
                         End If
                     Next k
                     For k = 1 To 5
-                        If Trade1(k) = PlayerList.Item(TeamList.Item(iTeam1).GetCurrentPlayers(p)).PlayerID Then
+                        If Trade1(k) = iValue(p) Then
                             bAssign = False
                         End If
                     Next k
@@ -292,10 +292,10 @@ Module modCPUTradeAI
                     bAssign = False
                 End If
                 If bAssign Then
-                    If AuditContract(PlayerList.Item(TeamList.Item(iTeam1).GetCurrentPlayers(p)).PlayerID) = 1 Then
+                    If AuditContract(iValue(p)) = 1 Then
                         i = i + 1
-                        Trade1(i) = PlayerList.Item(TeamList.Item(iTeam1).GetCurrentPlayers(p)).PlayerID
-                        lSalary2 = lSalary2 + PlayerList.Item(TeamList.Item(iTeam1).GetCurrentPlayers(p)).GetContractYear(1)
+                        Trade1(i) = iValue(p)
+                        lSalary2 = lSalary2 + PlayerList.Item(iValue(p)).GetContractYear(1)
                     End If
                     ' Salary is re-checked after each candidate. A result of 1 ends the loop with
                     ' a value check. A negative result (iTeam2 now over its limit) ends it with no
@@ -388,7 +388,7 @@ Module modCPUTradeAI
                 ElseIf iValueCheck >= -150 Then 
                     If TeamList.Item(iTeam2).GetDraftPicks(1) = TeamList.Item(iTeam2).TeamID Then
                         lValue1 = GetPickValue(iTeam2, 1, 0, 0)
-                        If iValueCheck - lValue1 >= -10 And iValueCheck - lValue1 <= 10 Then
+                        If iValueCheck + lValue1 >= -10 And iValueCheck + lValue1 <= 10 Then
                             t = t + 1
                             Trade2(t) = 10001
                             iValueCheck = 1
@@ -1863,6 +1863,7 @@ Module modCPUTradeAI
         Dim iTotal As Short
         Dim iTemp As Short
         Dim rTemp As Integer
+        Dim bInactive As Boolean
         Dim sTemp As String
         Dim clsTrans As New clsTransaction
         Dim o As New CRosterSetup
@@ -1886,6 +1887,7 @@ Module modCPUTradeAI
             Next x
         Next y
         For y = 16 To iTotal
+            bInactive = PlayerList.Item(Rookie(y)).Inactive
             ' All seven contract years are charged here; years with no salary add nothing.
             For w = 1 To 7
                 If League.FinanceModel = 0 Then
@@ -1923,7 +1925,7 @@ Module modCPUTradeAI
                 End If
             Next x
             TeamList.Item(iTeamToFix).NumPlayers = TeamList.Item(iTeamToFix).NumPlayers - 1
-            If PlayerList.Item(Rookie(y)).Inactive Then
+            If bInactive Then
                 PlayerList.Item(Rookie(y)).Inactive = False
                 TeamList.Item(iTeamToFix).NumInactive = TeamList.Item(iTeamToFix).NumInactive - 1
                 TeamList.Item(TeamList.Item(iTeamToFix).AffilID).NumPlayers = TeamList.Item(TeamList.Item(iTeamToFix).AffilID).NumPlayers - 1
