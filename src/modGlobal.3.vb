@@ -80,10 +80,10 @@ Partial Module modGlobal
             ElseIf txtMonth = 12 Then
                 txtMonthName = "December"
             End If
-            ' The year follows the league's current GameDate, not intDay. Once the league is past
-            ' day 195, every converted day gets SeasonID + 1 except day 365, which keeps SeasonID.
+            ' The year follows intDay, as in ConvertFullDate. Days 196 to 365 (January 1 to
+            ' June 19) get SeasonID + 1.
             ' Right keeps the last two characters, so a SeasonID ending in 15 shows as 15.
-            If League.GameDate <= 195 Or intDay = 365 Then
+            If intDay <= 195 Then
                 txtYear = League.SeasonID
                 strDay = txtMonth & "/" & txtDay & "/" & Right(txtYear, 2)
             Else
@@ -256,7 +256,7 @@ Partial Module modGlobal
             ElseIf txtMonth = 12 Then
                 txtMonthName = "December"
             End If
-            ' Unlike ConvertDate, the year here depends only on intDay. Days 196 to 365 (January 1
+            ' As in ConvertDate, the year here depends only on intDay. Days 196 to 365 (January 1
             ' to June 19) take SeasonID + 1, whatever the league's current date is.
             If intDay <= 195 Then
                 strDay = txtMonthName & " " & txtDay & ", " & League.SeasonID

@@ -55,6 +55,10 @@ Public Class OfficeTests
                          Assert.Equal(sWelcome, O.labSubject.Text)
                          Assert.NotEqual("", O.txtEmail.Text)
                          Assert.Equal(1, CInt(UiDriver.CoaEmails(ManagerCoa, sWelcome).Single()("Read")))
+                         ' Read after New Year (day 200), the day-12 e-mail keeps its own date, in the season's first year.
+                         TORMETIX.modGlobal.League.GameDate = 200
+                         oUI.SelectEmail(Scheduling)
+                         Assert.Equal("7/1/" & Right(CStr(TORMETIX.modGlobal.League.SeasonID), 2), O.labDate.Text)
                      End Sub)
     End Sub
 
