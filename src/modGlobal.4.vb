@@ -232,6 +232,7 @@ Partial Module modGlobal
         If League.GameDate = 0 Then
             'do fantasy
             frmTopBar.butAction.Text = "fantasy draft"
+            If UserLoaded <= 0 Then frmTopBar.butAction.Enabled = True
         ElseIf League.GameDate = 107 Then
 
             frmTopBar.butAction.Text = "d-league assign"
