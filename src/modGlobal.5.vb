@@ -590,6 +590,8 @@ Partial Module modGlobal
             Next intPass
 
             modGlobal.TeamList.Item(ctObj.TeamID).NumPlayers = modGlobal.TeamList.Item(ctObj.TeamID).NumPlayers - 1
+            modGlobal.TeamList.Item(ctObj.TeamID).TeamSalary = modGlobal.TeamList.Item(ctObj.TeamID).TeamSalary - ctObj.GetContractYear(1)
+            modGlobal.TeamList.Item(ctObj.TeamID).CapStatus = modGlobal.League.SalaryCap - modGlobal.TeamList.Item(ctObj.TeamID).TeamSalary
             ' The releasing team receives a fixed 500,000 buyout, which matches the amount stated
             ' in the email.
             modGlobal.TeamList.Item(ctObj.TeamID).Cash = modGlobal.TeamList.Item(ctObj.TeamID).Cash + 500000
@@ -740,10 +742,11 @@ Partial Module modGlobal
         ctObj = Nothing
 
         ' The player is re-read through iPID because ctObj was released. The total covers all
-        ' seven contract years, of which only years 1 and 2 are set here.
+        ' seven contract years, of which years 3 to 7 are cleared to 0 here.
         lValue = 0
 
         For intPass = 1 To 7
+            If intPass > 2 Then Call modGlobal.PlayerList.Item(iPID).SetContractYear(0, intPass)
             lValue = lValue + modGlobal.PlayerList.Item(iPID).GetContractYear(intPass)
         Next intPass
 
