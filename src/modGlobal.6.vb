@@ -370,8 +370,7 @@ Partial Module modGlobal
 					iRecordSet.Fields("FG3").Value = tmp
 					
 					
-					iRecordSet.Fields("FGJ").Value = Int(PlayerList.Item(iPID).GetPrefJumper(1) * PlayerList.Item(iPID).GetFGJ(1) / 100 + PlayerList.Item(iPID).GetPrefPerim(1) * PlayerList.Item(iPID).GetFG3(1) / 100 + PlayerList.Item(iPID).GetPrefDrive(1) / 2 * PlayerList.Item(iPID).GetFGJ(1) / 100)
-					iRecordSet.Fields("FGI").Value = Int((PlayerList.Item(iPID).GetPrefDunk(1) + PlayerList.Item(iPID).GetPrefPost(1) + PlayerList.Item(iPID).GetPrefDrive(1) / 2) * PlayerList.Item(iPID).GetScoring(1) / 100 + PlayerList.Item(iPID).GetPrefPost(1) * (PlayerList.Item(iPID).GetFGI(1) - 45) / 100 + PlayerList.Item(iPID).GetScoring(1) / 10)
+					iRecordSet.Fields("FGJ").Value = Int(PlayerList.Item(iPID).GetPrefJumper(1) * iRecordSet.Fields("FGJ").Value / 100 + PlayerList.Item(iPID).GetPrefPerim(1) * iRecordSet.Fields("FG3").Value / 100 + PlayerList.Item(iPID).GetPrefDrive(1) / 2 * iRecordSet.Fields("FGJ").Value / 100)
 					
 					
 					For loop2 = 1 To 5
@@ -380,6 +379,7 @@ Partial Module modGlobal
 					Next 
 					tmp = Int(tp(1) * 0.35 + tp(2) * 0.15 + tp(3) * 0.1 + tp(4) * 0.1 + tp(5) * 0.3)
 					iRecordSet.Fields("Scoring").Value = tmp
+					iRecordSet.Fields("FGI").Value = Int((PlayerList.Item(iPID).GetPrefDunk(1) + PlayerList.Item(iPID).GetPrefPost(1) + PlayerList.Item(iPID).GetPrefDrive(1) / 2) * iRecordSet.Fields("Scoring").Value / 100 + PlayerList.Item(iPID).GetPrefPost(1) * (iRecordSet.Fields("FGI").Value - 45) / 100 + iRecordSet.Fields("Scoring").Value / 10)
 					
 					
 					For loop2 = 1 To 5
@@ -498,8 +498,7 @@ Partial Module modGlobal
 					tmp = Int(tp(1) * 0.35 + tp(2) * 0.15 + tp(3) * 0.1 + tp(4) * 0.1 + tp(5) * 0.3)
 					iRecordSet.Fields("FG3_POT").Value = tmp
 					
-					iRecordSet.Fields("FGJ_POT").Value = Int(PlayerList.Item(iPID).GetPrefJumper(1) * PlayerList.Item(iPID).GetFGJ(2) / 100 + PlayerList.Item(iPID).GetPrefPerim(1) * PlayerList.Item(iPID).GetFG3(2) / 100 + PlayerList.Item(iPID).GetPrefDrive(1) / 2 * PlayerList.Item(iPID).GetFGJ(2) / 100)
-					iRecordSet.Fields("FGI_POT").Value = Int((PlayerList.Item(iPID).GetPrefDunk(1) + PlayerList.Item(iPID).GetPrefPost(1) + PlayerList.Item(iPID).GetPrefDrive(1) / 2) * PlayerList.Item(iPID).GetScoring(2) / 100 + PlayerList.Item(iPID).GetPrefPost(1) * (PlayerList.Item(iPID).GetFGI(2) - 45) / 100 + PlayerList.Item(iPID).GetScoring(2) / 10)
+					iRecordSet.Fields("FGJ_POT").Value = Int(PlayerList.Item(iPID).GetPrefJumper(1) * iRecordSet.Fields("FGJ_POT").Value / 100 + PlayerList.Item(iPID).GetPrefPerim(1) * iRecordSet.Fields("FG3_POT").Value / 100 + PlayerList.Item(iPID).GetPrefDrive(1) / 2 * iRecordSet.Fields("FGJ_POT").Value / 100)
 					
 					For loop2 = 1 To 5
 						tp(loop2) = Int(PlayerList.Item(iPID).GetScoring(2) * (tScout(3, loop2) / 100))
@@ -507,6 +506,7 @@ Partial Module modGlobal
 					Next 
 					tmp = Int(tp(1) * 0.35 + tp(2) * 0.15 + tp(3) * 0.1 + tp(4) * 0.1 + tp(5) * 0.3)
 					iRecordSet.Fields("Scoring_POT").Value = tmp
+					iRecordSet.Fields("FGI_POT").Value = Int((PlayerList.Item(iPID).GetPrefDunk(1) + PlayerList.Item(iPID).GetPrefPost(1) + PlayerList.Item(iPID).GetPrefDrive(1) / 2) * iRecordSet.Fields("Scoring_POT").Value / 100 + PlayerList.Item(iPID).GetPrefPost(1) * (iRecordSet.Fields("FGI_POT").Value - 45) / 100 + iRecordSet.Fields("Scoring_POT").Value / 10)
 					
 					For loop2 = 1 To 5
 						tp(loop2) = Int(PlayerList.Item(iPID).GetPassing(2) * (tScout(3, loop2) / 100))
@@ -642,6 +642,12 @@ Partial Module modGlobal
 			End If
 			
 			
+			
+			If iRecordSet.Fields("FGD").Value > iRecordSet.Fields("FGD_POT").Value Then
+				iRecordSet.Edit()
+				iRecordSet.Fields("FGD_POT").Value = iRecordSet.Fields("FGD").Value
+				iRecordSet.Update()
+			End If
 			
 			If iRecordSet.Fields("FGI").Value > iRecordSet.Fields("FGI_POT").Value Then
 				iRecordSet.Edit()
