@@ -547,27 +547,29 @@ Public Class frmWorkouts
 
             GameDatabase = DAODBEngine_definst.OpenDatabase(strPath, True, True, ";pwd=DB_PASSWORD_PLACEHOLDER")
 
-            ' Each rank from 1 to NumTeams is read with its own query, and each expects a Scouted
-            ' row with that MockRank.
+            ' Each rank from 1 to NumTeams is read with its own query. A rank the mock draft gave no
+            ' prospect (fewer prospects than teams) has no Scouted row and is left out.
             For counter = 1 To League.NumTeams
                 GameRecordset = GameDatabase.OpenRecordset("SELECT * FROM Scouted Where MockRank = " & counter)
-                tempPlayer = PlayerList.Item(GameRecordset.Fields.Item("PlayerID").Value)
-                tempBuf = tempPlayer.GetDisplayHeight & " - "
-                If tempPlayer.Position = 1 Then
-                    tempBuf = tempBuf & "PG"
-                ElseIf tempPlayer.Position = 2 Then
-                    tempBuf = tempBuf & "SG"
-                ElseIf tempPlayer.Position = 3 Then
-                    tempBuf = tempBuf & "SF"
-                ElseIf tempPlayer.Position = 4 Then
-                    tempBuf = tempBuf & "PF"
-                ElseIf tempPlayer.Position = 5 Then
-                    tempBuf = tempBuf & "C"
+                If Not GameRecordset.EOF Then
+                    tempPlayer = PlayerList.Item(GameRecordset.Fields.Item("PlayerID").Value)
+                    tempBuf = tempPlayer.GetDisplayHeight & " - "
+                    If tempPlayer.Position = 1 Then
+                        tempBuf = tempBuf & "PG"
+                    ElseIf tempPlayer.Position = 2 Then
+                        tempBuf = tempBuf & "SG"
+                    ElseIf tempPlayer.Position = 3 Then
+                        tempBuf = tempBuf & "SF"
+                    ElseIf tempPlayer.Position = 4 Then
+                        tempBuf = tempBuf & "PF"
+                    ElseIf tempPlayer.Position = 5 Then
+                        tempBuf = tempBuf & "C"
+                    End If
+
+                    tempRows = MockTable.Rows
+
+                    tempRow = tempRows.Add(counter & ". " & TeamList.Item(tempMock(counter)).GetCityName, tempPlayer.GetFirstName & " " & tempPlayer.GetLastName & " (" & tempBuf & ")")
                 End If
-
-                tempRows = MockTable.Rows
-
-                tempRow = tempRows.Add(counter & ". " & TeamList.Item(tempMock(counter)).GetCityName, tempPlayer.GetFirstName & " " & tempPlayer.GetLastName & " (" & tempBuf & ")")
 
                 tempPlayer = Nothing
                 GameRecordset.Close()

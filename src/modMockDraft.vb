@@ -459,12 +459,14 @@ Module modMockDraft
                 PRODDB = DAODBEngine_definst.OpenDatabase(strTemp, True, False, ";pwd=DB_PASSWORD")
 
                 For lTH As Short = 1 To League.NumTeams
-                    VIRUSrs = PRODDB.OpenRecordset("SELECT * FROM Scouted WHERE PlayerId = " & MockPicks(lTH))
-                    VIRUSrs.Edit()
-                    VIRUSrs.Fields("MockRank").Value = lTH
-                    VIRUSrs.Update(1, False)
-                    VIRUSrs.Close()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(VIRUSrs)
+                    If MockPicks(lTH) > 0 Then
+                        VIRUSrs = PRODDB.OpenRecordset("SELECT * FROM Scouted WHERE PlayerId = " & MockPicks(lTH))
+                        VIRUSrs.Edit()
+                        VIRUSrs.Fields("MockRank").Value = lTH
+                        VIRUSrs.Update(1, False)
+                        VIRUSrs.Close()
+                        System.Runtime.InteropServices.Marshal.ReleaseComObject(VIRUSrs)
+                    End If
                 Next
 
                 PRODDB.Close()
