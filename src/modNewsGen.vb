@@ -103,6 +103,7 @@ Module modNewsGen
             m_LossPlayers(j).Score = 0
         Next
 
+        m_iStoryValue = 0
         Dim iStartGame As Short = 1
         Dim iEndGame As Short = ScheduleList(GameDate).Count
         Dim opt As Short
@@ -161,7 +162,7 @@ Module modNewsGen
                     If .clsGameStatsList.Item(GameID).Assists >= 10 Then NumDoubles = NumDoubles + 1
                     If .clsGameStatsList.Item(GameID).Steals >= 10 Then NumDoubles = NumDoubles + 1
                     If .clsGameStatsList.Item(GameID).Blocks >= 10 Then NumDoubles = NumDoubles + 1
-                    ' m_iStoryValue is only ever raised here, never lowered. A score of 80 or more
+                    ' m_iStoryValue starts at 0 for each game and is only raised here. A score of 80 or more
                     ' gives 4, and 60 or more gives 2. A triple double, or two teams at 600 or
                     ' more from League.GameDate 160 on, gives 3.
                     If tTD >= 80 And m_iStoryValue < 4 Then

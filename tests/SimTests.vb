@@ -53,6 +53,19 @@ Public Class SimTests
                              Assert.Equal(1, CInt(oLoser.Losses))
                          Next
                          Assert.Equal(New Integer() {iGames, iGames}, Totals())
+                         ' Each game's story has the news value of its own player of the game's line (points
+                         ' twice, assists, rebounds, blocks and steals twice): 4 from 80, 3 for a triple
+                         ' double, 2 from 60, else 0; an earlier game's value is not carried over.
+                         Dim oStories = UiDriver.ReadRows(UiDriver.SavesFile("working.pbb"), "SELECT * FROM MediaNews WHERE StoryType = 5 AND Day = 135", "RefID", "StoryValue")
+                         Assert.NotEmpty(oStories)
+                         For Each oStory In oStories
+                             Dim iPOTG As Short = TORMETIX.modGlobal.ScheduleList(134).Item(CStr(oStory("RefID"))).POTG
+                             With TORMETIX.modGlobal.PlayerList.Item(iPOTG).clsGameStatsList.Item(CStr(oStory("RefID")))
+                                 Dim iLine As Integer = .Points * 2 + .Assists + .ORebs + .DRebs + .Blocks * 2 + .Steals * 2
+                                 Dim iDoubles As Integer = New Integer() {.Points, .ORebs + .DRebs, .Assists, .Steals, .Blocks}.Count(Function(n) n >= 10)
+                                 Assert.Equal(If(iLine >= 80, 4, If(iDoubles >= 3, 3, If(iLine >= 60, 2, 0))), CInt(oStory("StoryValue")))
+                             End With
+                         Next
                          ' Every player of a team that played has his game (or none) in the season stats,
                          ' with the shots his defence blocked (a few a game).
                          Dim iPlayed As Integer = 0, iBlocks As Integer = 0, iMostBlocks As Integer = 0
