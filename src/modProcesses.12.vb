@@ -321,6 +321,8 @@ Partial Module modProcesses
                     tmpMoney = Int(Rnd() * 10) + 1
                     tmpDP = tmpDP + tmpMoney
                     tmpCallingRights(7) = tmpDP - tmpCallingRights(1) - tmpCallingRights(2) - tmpCallingRights(3) - tmpCallingRights(4) - tmpCallingRights(5) - tmpCallingRights(6)
+                Else
+                    Continue For
                 End If
 
                 ' For teams above 32, a Country 1 player's score is divided by 4 and floored.
