@@ -192,7 +192,7 @@ Partial Module modProcesses
                             iAmt = iAmt - 30
                         End If
                         'Veteran growth... less growth
-                        iAmt = iAmt + (10 * (.GetExperience(1) - 1)) + 10
+                        iAmt = iAmt - (10 * (.GetExperience(1) - 1)) + 10
 
                         'player work
                         If .WorkEthic >= 80 Then
