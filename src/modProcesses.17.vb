@@ -97,6 +97,7 @@ Partial Module modProcesses
                         End If
                     End If
                     NonPlayerList.Item(z).IsGM = True
+                    NonPlayerList.Item(z).TeamID = t(i)
                     TeamList.Item(t(i)).GMID = z
                     s = "The " & TeamList.Item(t(i)).GetCityName & " " & TeamList.Item(t(i)).GetTeamName & " have named " & NonPlayerList.Item(z).GetFirstName & " " & NonPlayerList.Item(z).GetLastName & " as their general manager."
                     oTrans = New clsTransaction
@@ -169,6 +170,7 @@ Partial Module modProcesses
                         End If
                     End If
                     NonPlayerList.Item(z).IsGM = True
+                    NonPlayerList.Item(z).TeamID = t(i)
                     TeamList.Item(t(i)).GMID = z
                     s = "The " & TeamList.Item(t(i)).GetCityName & " " & TeamList.Item(t(i)).GetTeamName & " have named " & NonPlayerList.Item(z).GetFirstName & " " & NonPlayerList.Item(z).GetLastName & " as their general manager."
                     oTrans = New clsTransaction
@@ -242,6 +244,7 @@ Partial Module modProcesses
                         End If
                     End If
                     NonPlayerList.Item(z).IsGM = True
+                    NonPlayerList.Item(z).TeamID = t(i)
                     TeamList.Item(t(i)).GMID = z
                     s = "The " & TeamList.Item(t(i)).GetCityName & " " & TeamList.Item(t(i)).GetTeamName & " have named " & NonPlayerList.Item(z).GetFirstName & " " & NonPlayerList.Item(z).GetLastName & " as their general manager."
                     oTrans = New clsTransaction
