@@ -111,6 +111,7 @@ Partial Module modProcesses
                             Next j
                         Next tmpCoach
                         'workout the new highest offer.
+                        tmpTeams = 0
                         For tmpCoach = 1 To NonPlayerList.Item(k).CoachLevel
                             ' A coach who still holds a slot only considers a higher-ranked job,
                             ' meaning a lower slot number than the one held. When slot 1 (head
@@ -234,6 +235,8 @@ Partial Module modProcesses
                                     .SetAction(tmpString)
                                 End With
                                 TransactionList.Add(tmpTrans)
+                            Else
+                                tmpTeams = 0
                             End If
                         End If
 
