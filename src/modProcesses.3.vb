@@ -160,6 +160,8 @@ Partial Module modProcesses
                     ' Opens the manager's save exclusively and writable, so this fails if the file
                     ' is already open elsewhere.
                     DB = DAODBEngine_definst.OpenDatabase(dbString, True, False, ";pwd=PASSWORD_PLACEHOLDER")
+                    rs = Nothing
+                    Try
                     ' Only players this manager has scouted are updated; the rest of the table is
                     ' left as is.
                     rs = DB.OpenRecordset("SELECT * FROM Scouted WHERE Scouted = True", , )
@@ -276,7 +278,7 @@ Partial Module modProcesses
                             ' The passing share saved in nBonus is divided by a handling factor
                             ' that reaches 4.5 at a handling of 99. For example, handling 64 gives
                             ' a factor of 2.25, so lower handling takes a larger cut from passing.
-                            nStats = nStats - (nBonus / (((.GetHandling(1) - 29) / 70) * (4.5)))
+                            nStats = nStats - (nBonus / (((Math.Max(.GetHandling(1), 30) - 29) / 70) * (4.5)))
                             
 105:
                             '2-2 off rebounding/defensive rebounding
@@ -393,7 +395,7 @@ Partial Module modProcesses
 202:
                             ' Uses the potential passing share in nBonus together with the slot-2
                             ' handling.
-                            nStats = nStats - (nBonus / (((.GetHandling(2) - 29) / 70) * (4.5)))
+                            nStats = nStats - (nBonus / (((Math.Max(.GetHandling(2), 30) - 29) / 70) * (4.5)))
 205:
                             '2-2 off rebounding/defensive rebounding
                             For iCoach = 1 To 5
@@ -526,13 +528,17 @@ Partial Module modProcesses
                         rs.MoveNext()
                     Loop
                     
+                    Finally
+                    If rs IsNot Nothing Then
                     rs.Close()
                       
                     ' Releases the COM objects after closing so the save file is freed before the
                     ' next manager's save is opened.
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
+                    End If
                     DB.Close()
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(DB)
+                    End Try
                 End If
             End If
             
