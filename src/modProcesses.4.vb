@@ -56,7 +56,7 @@ Partial Module modProcesses
                             ' 27 or younger, at most 3 in GetExperience(1), and under 1420 credits
                             ' unless that experience is 0.
                             If PlayerList.Item(iCtr).TeamID = 0 And PlayerList.Item(iCtr).Age <= 27 And PlayerList.Item(iCtr).GetExperience(1) <= 3 And (PlayerList.Item(iCtr).Credits < 1420 Or PlayerList.Item(iCtr).GetExperience(1) = 0) And PlayerList.Item(iCtr).OwnedBy = 0 And PlayerList.Item(iCtr).Country = 1 And PlayerList.Item(iCtr).IsRFA = False And PlayerList.Item(iCtr).RightsHeld = 0 Then
-                                iNumAvail = iNumAvail + 1
+                                If PlayerList.Item(iCtr).Credits > 0 Then iNumAvail = iNumAvail + 1
                                 If PlayerList.Item(iCtr).Position = lCurrentChoice Then
                                     ' The strict > means a player with 0 or fewer credits is never
                                     ' picked. On equal credits the earlier player in the list
@@ -92,8 +92,8 @@ Partial Module modProcesses
             Next iTeam
 
             ' Without bFinal only one pass runs. With bFinal, passes repeat while the scan for the
-            ' last team handled found eligible players. A pass with no short team leaves the count
-            ' at 0 and ends the loop.
+            ' last team handled found eligible players with more than 0 credits. A pass with no
+            ' short team leaves the count at 0 and ends the loop.
             If bFinal = False Then
                 bFound = True
             ElseIf iNumAvail > 0 Then
