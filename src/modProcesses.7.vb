@@ -488,7 +488,7 @@ Partial Module modProcesses
                       maxYears = 5
                       If years > maxYears Then years = maxYears
 
-                      raise = Int(FAList(faOrder(FA)).GetSalaryOffer(Team, 1) * (raisePct / 100))
+                      raise = Int(offer * (raisePct / 100))
                       FAList(faOrder(FA)).SetSalaryOffer(offer, Team, 1)
                       FAList(faOrder(FA)).SetSalaryYears(1, Team)
                       If FAList(faOrder(FA)).YearsDemand = years Then
@@ -803,7 +803,7 @@ Partial Module modProcesses
                     maxYears = 5
                     If years > maxYears Then years = maxYears
 
-                    raise = Int(FAList(faOrder(FA)).GetSalaryOffer(Team, 1) * (raisePct / 100))
+                    raise = Int(offer * (raisePct / 100))
                     FAList(faOrder(FA)).SetSalaryOffer(offer, Team, 1)
                     FAList(faOrder(FA)).SetSalaryYears(1, Team)
                     If FAList(faOrder(FA)).YearsDemand = years Then
@@ -1117,7 +1117,7 @@ Partial Module modProcesses
                       maxYears = 5
                       If years > maxYears Then years = maxYears
 
-                      raise = Int(FAList(faOrder(FA)).GetSalaryOffer(Team, 1) * (raisePct / 100))
+                      raise = Int(offer * (raisePct / 100))
                       FAList(faOrder(FA)).SetSalaryOffer(offer, Team, 1)
                       FAList(faOrder(FA)).SetSalaryYears(1, Team)
                       If FAList(faOrder(FA)).YearsDemand = years Then

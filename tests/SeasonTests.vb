@@ -246,7 +246,8 @@ Public Class SeasonTests
     ' Off-season free agency on day 27, for a team over the cap: the screen refuses an offer above the
     ' minimum; a mid-level exception offer meeting the demand of a player who wants the team most is
     ' taken when the day is advanced (he signs for the offered years and salary); a minimum offer far
-    ' below a greedy player's demand is dropped by his rules and he does not sign with the team.
+    ' below a greedy player's demand is dropped by his rules and he does not sign with the team. A
+    ' computer team's mid-level exception offer rises by 8% of its first year each later year.
     <Fact>
     Public Sub FreeAgentsTakeOrRefuseOffersByTheRules()
         UiDriver.Run(Sub(oUI)
@@ -285,6 +286,29 @@ Public Class SeasonTests
                          Assert.True(TORMETIX.modGlobal.TeamList.Item(1).OfferedMidException)
                          MakeOffer(oUI, oRefuser.PlayerID, "min", 0, 1)
                          Assert.True(oRefuser.GetSalaryOffer(1, 1) > 0)
+                         ' A star whom only team 2 (a computer team far over the cap) courts is offered its mid-level
+                         ' exception for the five years he asks.
+                         Dim oStar As TORMETIX.clsFA = Nothing
+                         For i As Integer = 1 To FAs.Count
+                             If oStar Is Nothing And FAs.Item(i) IsNot oTaker And FAs.Item(i) IsNot oRefuser And Not Players.Item(FAs.Item(i).PlayerID).IsRFA Then oStar = FAs.Item(i)
+                         Next
+                         For t As Short = 1 To 120
+                             oStar.SetWillPlayFor(If(t = 2, 100, 0), t)
+                         Next
+                         oStar.SalaryDemand = iMid
+                         oStar.YearsDemand = 5
+                         oStar.RFADaysLeft = 0
+                         With Players.Item(oStar.PlayerID)
+                             .Credits = 5000
+                             .Age = 25
+                             .LastTeamID = 0
+                             .RightsHeld = 0
+                         End With
+                         With TORMETIX.modGlobal.TeamList.Item(2)
+                             .CapStatus = -50000000
+                             .UsedMidException = False
+                             .OfferedMidException = False
+                         End With
 
                          oUI.Press(F.frmTopBar.butAdvance)
                          oUI.WaitFor(Function() TORMETIX.modGlobal.League.GameDate = 28)
@@ -296,6 +320,8 @@ Public Class SeasonTests
                          Assert.True(TORMETIX.modGlobal.TeamList.Item(1).UsedMidException)
                          Assert.NotEqual(1, CInt(Players.Item(oRefuser.PlayerID).TeamID))
                          Assert.Equal(0, oRefuser.GetSalaryOffer(1, 1))
+                         Dim iYear2 As Integer = If(Players.Item(oStar.PlayerID).TeamID = 2, Players.Item(oStar.PlayerID).GetContractYear(2), oStar.GetSalaryOffer(2, 2))
+                         Assert.Equal(iMid + Int(iMid * 0.08), iYear2)
                      End Sub)
     End Sub
 
