@@ -109,7 +109,7 @@ Partial Module modProcesses
                                             ' year; e.g. 1,000,000 at WinPct 600 for 3 years
                                             ' scores 1,900,000. A tie also makes this team back
                                             ' off.
-                                            If TeamList.Item(x).GetCoachOfferSalary(y) + TeamList.Item(x).WinPct * 500000 / 1000 * TeamList.Item(x).GetCoachOfferYears(y) <= TeamList.Item(zz).GetCoachOfferSalary(y) + TeamList.Item(zz).WinPct * 500000 / 1000 * TeamList.Item(zz).GetCoachOfferYears(y) Then
+                                            If Math.Max(If(n <= Offer, n, Offer), 25000) + TeamList.Item(x).WinPct * 500000 / 1000 * OfferYears <= TeamList.Item(zz).GetCoachOfferSalary(y) + TeamList.Item(zz).WinPct * 500000 / 1000 * TeamList.Item(zz).GetCoachOfferYears(y) Then
                                                 Accept = False
                                             End If
                                         End If
