@@ -53,6 +53,7 @@ Partial Module modReports
         ' database password. It is reused by the scouting query for every player and closed only
         ' after the loop.
         dbModRep = DAODBEngine_definst.OpenDatabase(sDummy, False, False, ";pwd=DB_PASSWORD")
+        Try
 
         ' The same index i reads PlayerList, CurrentStatsList, DLeagueStatsList and
         ' PlayoffStatsList. The three stat lists must therefore hold one entry per player, in the
@@ -953,9 +954,18 @@ Partial Module modReports
 
         Next
 
-        ' This closes only after every page is written, because each iteration's scouting query
-        ' uses it.
+        Catch
+            FileClose(4)
+            Try
+                dbWorking.Close()
+            Catch
+            End Try
+            Throw
+        Finally
+        ' This closes after every page is written, or when the loop stops early, because each
+        ' iteration's scouting query uses it.
         dbModRep.Close()
+        End Try
     End Sub
 
 End Module
