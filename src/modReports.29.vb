@@ -74,7 +74,7 @@ Partial Module modReports
 				
 				' With equal iTieBreak, the team with more wins goes first, then the one with
 				' fewer losses.
-				If iTieBreak(iPos) = iTieBreak(iPos + 1) Then
+				If dGamesBehind(iPos) = dGamesBehind(iPos + 1) AndAlso iTieBreak(iPos) = iTieBreak(iPos + 1) Then
 					If iWins(iPos) < iWins(iPos + 1) Then
 						dGamesBehind(31) = dGamesBehind(iPos)
 						dGamesBehind(iPos) = dGamesBehind(iPos + 1)
@@ -97,7 +97,7 @@ Partial Module modReports
 					End If
 				End If
 				
-				If iTieBreak(iPos) = iTieBreak(iPos + 1) Then
+				If dGamesBehind(iPos) = dGamesBehind(iPos + 1) AndAlso iTieBreak(iPos) = iTieBreak(iPos + 1) AndAlso iWins(iPos) = iWins(iPos + 1) Then
 					If iLosses(iPos) > iLosses(iPos + 1) Then
 						dGamesBehind(31) = dGamesBehind(iPos)
 						dGamesBehind(iPos) = dGamesBehind(iPos + 1)
