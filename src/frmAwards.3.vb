@@ -994,9 +994,4 @@ Partial Public Class frmAwards
 		End If
 		
 	End Sub
-	
-	Private Shared Sub ReleaseImage(ByRef img As Image)
-		If img IsNot Nothing Then img.Dispose()
-		img = Nothing
-	End Sub
 End Class

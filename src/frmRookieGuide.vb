@@ -155,8 +155,8 @@ Public Class frmRookieGuide
         i = 0
         For x = starti To endi
             i = i + 1
-            ClearImage(imgPlayer(i))
-            ClearImage(imgTeam(i))
+            ReleaseImage(imgPlayer(i).Image)
+            ReleaseImage(imgTeam(i).Image)
             ' RookieMock only goes up to 32. Slots past that on the last page are blanked instead
             ' of indexed.
             If x <= 32 Then
@@ -262,8 +262,8 @@ Public Class frmRookieGuide
         i = 0
         For x = starti To endi
             i = i + 1
-            ClearImage(imgPlayer(i))
-            ClearImage(imgTeam(i))
+            ReleaseImage(imgPlayer(i).Image)
+            ReleaseImage(imgTeam(i).Image)
             ' Keeps the player ID shown in each slot, so PrivateClickEvent can tell which prospect
             ' was clicked. 0 means an empty slot.
             RookiePos(i) = RookieGuide(PosType, x)
@@ -426,10 +426,5 @@ Public Class frmRookieGuide
                 End If
             End If
         Next x
-    End Sub
-    Private Sub ClearImage(ByVal pic As System.Windows.Forms.PictureBox)
-        Dim old As System.Drawing.Image = pic.Image
-        pic.Image = Nothing
-        If old IsNot Nothing Then old.Dispose()
     End Sub
 End Class

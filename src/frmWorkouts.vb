@@ -440,9 +440,9 @@ Public Class frmWorkouts
 
         tempCollege = PlayerList.Item(PlayerID).GetCollege
 
-        ReleaseImage(imgPlayer)
-        ReleaseImage(imgLogo)
-        ReleaseImage(imgLeagueLogo)
+        ReleaseImage(imgPlayer.Image)
+        ReleaseImage(imgLogo.Image)
+        ReleaseImage(imgLeagueLogo.Image)
 
         imgPlayer.Image = Image.FromFile(myFolder & PlayerList.Item(PlayerID).GetPhoto)
         ' A prospect without a college shows his country's flag when Country is above 1, and
@@ -582,12 +582,6 @@ Public Class frmWorkouts
         End If
 
     End Sub
-    Private Sub ReleaseImage(ByVal box As PictureBox)
-        Dim oldImage As Image = box.Image
-        box.Image = Nothing
-        If oldImage IsNot Nothing Then oldImage.Dispose()
-    End Sub
-
     Private Sub FillPlayerCard()
 
         Dim pass As Short

@@ -14,6 +14,12 @@ Partial Module modGlobal
 			fileExists = False
 		End If
 	End Function
+
+	' Disposes a shown image (one loaded from file) and clears the property that holds it.
+	Sub ReleaseImage(ByRef img As Image)
+		If img IsNot Nothing Then img.Dispose()
+		img = Nothing
+	End Sub
 	
 	
 	Function Rand(ByVal low As Integer, ByVal high As Integer) As Integer
