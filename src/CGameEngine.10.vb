@@ -28,11 +28,11 @@ Partial Public Class CGameEngine
 
         '//FIRST CHECK IF DRIVER TRIES A SHOT
         '//THIS LIMITS THE ABILITY TO PASS UNLESS A FOUL LEADS TO A FREE THROW SHOT
-        If B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDrive + B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDunk > 0 Then
+        If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
             ' Drive preference as a whole-number percent of drive plus dunk preference. Example:
             ' PrefDrive 30 and PrefDunk 70 give 30, so OffenseDistance is 70 and a won one-on-one
             ' ends at spot 16 on 70 of 100 rolls.
-            DefDistPenalty = CShort(Int((B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDrive / (B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDrive + B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDunk)) * 100))
+            DefDistPenalty = CShort(Int((B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive / (B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk)) * 100))
         Else
             ' With both preferences at zero the split is skipped so there is no division by zero.
             ' OffenseDistance becomes 100 and every roll sends the driver to 16.
@@ -47,20 +47,20 @@ Partial Public Class CGameEngine
         DidOffenseIsoX = CheckForStolenDribble()
 
         '//IF NOT STOLEN CHECK FOR OFFENSIVE MISTAKE
-        If DidOffenseIsoX = False And gva.FoulOnPlay = False Then
+        If DidOffenseIsoX = False And m_GameStatus.FoulOnPlay = False Then
             ' Runs only when the dribble was not stolen and no foul is flagged, so a steal or a
             ' foul is never also counted as a mistake.
             IsOffensiveTurnover = CheckForOffenseMistake()
         End If
 
         '// CHECK IF NO FOUL ON THE BALL HANDLER
-        If gva.FoulOnPlay = False And IsOffensiveTurnover = False Then
+        If m_GameStatus.FoulOnPlay = False And IsOffensiveTurnover = False Then
 
             '// CHECK IF NO STEAL CAUGHT DRIBBLE OR INTERCEPT
             If DidOffenseIsoX = False Then
 
                 '//CHECK IF BALL IS IN MIDDLE OF COURT OR ON DEFENCE SIDE OF LANE
-                If gva.BallPosition < 12 Or gva.BallPosition = 14 Then
+                If m_GameStatus.BallPosition < 12 Or m_GameStatus.BallPosition = 14 Then
 
                     '//CHECK IF DEFENSE IS NOT ON INBOUND, IF SO, ISIX CAN'T BE DONE
                     If gvc.DefenseSet <> 2 Then
@@ -70,55 +70,55 @@ Partial Public Class CGameEngine
                         ' The drive is counted against gtq only when it is above zero, and before
                         ' the outcome is known.
                         If gtq > 0 Then
-                            C6AA1(gva.Defenders, gtq).DrivesFaced = CShort(C6AA1(gva.Defenders, gtq).DrivesFaced + 1)
+                            C6AA1(m_GameStatus.Defenders, gtq).DrivesFaced = CShort(C6AA1(m_GameStatus.Defenders, gtq).DrivesFaced + 1)
                         End If
                         ' Any result other than "Offense" counts as a stop by the defense.
                         If TempStr = "Offense" Then
 
                             '//Check if offense won the ISoX
-                            If gva.BallPosition Mod 2 = 1 Then
+                            If m_GameStatus.BallPosition Mod 2 = 1 Then
                                 '//if ball handler is on the left wing, then cover lane 13 or 15
-                                gva.OffenseLocation(gva.BallPosition) = 0
+                                m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
                                 ' Otherwise the handler takes the first empty spot among the
                                 ' fallbacks.
                                 If Distance <= OffenseDistance Then
                                     'move to lane on ISOX position
-                                    gva.OffenseLocation(16) = gva.PlayerWithBall
-                                    gva.BallPosition = 16
+                                    m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+                                    m_GameStatus.BallPosition = 16
                                 Else
                                     ' The left-wing fallback order is 13, then 15. Spot 16 is the
                                     ' last resort and is assigned without checking that it is
                                     ' empty.
-                                    If gva.OffenseLocation(13) = 0 Then
-                                        gva.OffenseLocation(13) = gva.PlayerWithBall
-                                        gva.BallPosition = 13
-                                    ElseIf gva.OffenseLocation(15) = 0 Then
-                                        gva.OffenseLocation(15) = gva.PlayerWithBall
-                                        gva.BallPosition = 15
+                                    If m_GameStatus.OffenseLocation(13) = 0 Then
+                                        m_GameStatus.OffenseLocation(13) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 13
+                                    ElseIf m_GameStatus.OffenseLocation(15) = 0 Then
+                                        m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 15
                                     Else
-                                        gva.OffenseLocation(16) = gva.PlayerWithBall
-                                        gva.BallPosition = 16
+                                        m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 16
                                     End If
                                 End If
                             Else
                                 '//if ball handler is on the right wing, then cover lane 12 or 15
-                                gva.OffenseLocation(gva.BallPosition) = 0
+                                m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
                                 If Distance <= OffenseDistance Then
                                     'move to lane on ISOX position
-                                    gva.OffenseLocation(16) = gva.PlayerWithBall
-                                    gva.BallPosition = 16
+                                    m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+                                    m_GameStatus.BallPosition = 16
                                 Else '// distance > OffenseDistance
                                     ' Right-wing mirror: 12, then 15, then 16 without an emptiness
                                     ' check.
-                                    If gva.OffenseLocation(12) = 0 Then
-                                        gva.OffenseLocation(12) = gva.PlayerWithBall
-                                        gva.BallPosition = 12
-                                    ElseIf gva.OffenseLocation(15) = 0 Then
-                                        gva.OffenseLocation(15) = gva.PlayerWithBall
-                                        gva.BallPosition = 15
+                                    If m_GameStatus.OffenseLocation(12) = 0 Then
+                                        m_GameStatus.OffenseLocation(12) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 12
+                                    ElseIf m_GameStatus.OffenseLocation(15) = 0 Then
+                                        m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 15
                                     Else
-                                        gva.OffenseLocation(16) = gva.PlayerWithBall
-                                        gva.BallPosition = 16
+                                        m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 16
                                     End If
                                 End If
                             End If
@@ -126,78 +126,78 @@ Partial Public Class CGameEngine
                             ' Help rotation happens only while no pass has come off a drive.
                             If gvc.PassedOffDrive = False Then
                                 '//offense moves into low post
-                                If gva.BallPosition = 16 Then
+                                If m_GameStatus.BallPosition = 16 Then
                                     '//Check if Anyone Can Block At Lane
-                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(16) = gva.DefenseLocation(15)
-                                        gva.DefenseLocation(15) = 0
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(15)
+                                        m_GameStatus.DefenseLocation(15) = 0
                                         ' Set only when a helper left a spot. Without it the
                                         ' shot-or-pass step always shoots.
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(16) = gva.DefenseLocation(12)
-                                        gva.DefenseLocation(12) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(12)
+                                        m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
-                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(16) = gva.DefenseLocation(13)
-                                        gva.DefenseLocation(13) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(13)
+                                        m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
                                         Lane = 13
                                     End If
-                                ElseIf gva.BallPosition = 15 Then
+                                ElseIf m_GameStatus.BallPosition = 15 Then
                                     ' With the ball at 15, the helper is sought at 16 first, then
                                     ' 12, then 13.
-                                    If gva.DefenseLocation(16) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(16)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(16)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(15) = gva.DefenseLocation(16)
-                                        gva.DefenseLocation(16) = 0
+                                    If m_GameStatus.DefenseLocation(16) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(16)
+                                        m_GameStatus.DefenseLocation(16) = 0
                                         CanMakeOffPass = True
                                         Lane = 16
-                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(15) = gva.DefenseLocation(12)
-                                        gva.DefenseLocation(12) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(12)
+                                        m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
-                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(15) = gva.DefenseLocation(13)
-                                        gva.DefenseLocation(13) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(13)
+                                        m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
                                         Lane = 13
                                     End If
-                                ElseIf gva.BallPosition = 12 Then
+                                ElseIf m_GameStatus.BallPosition = 12 Then
                                     ' Each ball spot has its own helper order. For 12 it is 15, 8,
                                     ' 13; for 13 it is 15, 9, 12.
-                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(12) = gva.DefenseLocation(15)
-                                        gva.DefenseLocation(15) = 0
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(15)
+                                        m_GameStatus.DefenseLocation(15) = 0
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf gva.DefenseLocation(8) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(8)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(8)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(12) = gva.DefenseLocation(8)
-                                        gva.DefenseLocation(8) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(8) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(8)
+                                        m_GameStatus.DefenseLocation(8) = 0
                                         CanMakeOffPass = True
                                         Lane = 8
-                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(12) = gva.DefenseLocation(13)
-                                        gva.DefenseLocation(13) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(13)
+                                        m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
                                         Lane = 13
                                     End If
-                                ElseIf gva.BallPosition = 13 Then
-                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(13) = gva.DefenseLocation(15)
-                                        gva.DefenseLocation(15) = 0
+                                ElseIf m_GameStatus.BallPosition = 13 Then
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(15)
+                                        m_GameStatus.DefenseLocation(15) = 0
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf gva.DefenseLocation(9) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(9)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(9)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(13) = gva.DefenseLocation(9)
-                                        gva.DefenseLocation(9) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(9) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(9)
+                                        m_GameStatus.DefenseLocation(9) = 0
                                         CanMakeOffPass = True
                                         Lane = 9
-                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation(13) = gva.DefenseLocation(12)
-                                        gva.DefenseLocation(12) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(12)
+                                        m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
                                     End If
@@ -206,24 +206,24 @@ Partial Public Class CGameEngine
                                     ' The offensive-foul check runs only when a helper stepped
                                     ' over. Its result replaces FoulOnPlay, which was False on
                                     ' entry to this branch.
-                                    gva.FoulOnPlay = CheckForOffFoul()
+                                    m_GameStatus.FoulOnPlay = CheckForOffFoul()
                                 End If
                             End If
                         Else
                             ' Like DrivesFaced, this counter is updated only when gtq is above zero.
                             If gtq > 0 Then
-                                C6AA1(gva.Defenders, gtq).DrivesStopped = CShort(C6AA1(gva.Defenders, gtq).DrivesStopped + 1)
+                                C6AA1(m_GameStatus.Defenders, gtq).DrivesStopped = CShort(C6AA1(m_GameStatus.Defenders, gtq).DrivesStopped + 1)
                             End If
                             ' A stopped drive always gets an offensive-foul check before the
                             ' handler is pushed back out.
-                            gva.FoulOnPlay = CheckForOffFoul()
+                            m_GameStatus.FoulOnPlay = CheckForOffFoul()
                             Dim bVal As Boolean = False
-                            If gva.BallPosition Mod 2 = 1 Then
+                            If m_GameStatus.BallPosition Mod 2 = 1 Then
                                 '//if offense loses one on one , ball goes into middle
-                                gva.OffenseLocation(gva.BallPosition) = 0
+                                m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
                                 ' Both the handler and his defender leave the wing spot before the
                                 ' new spot is drawn.
-                                gva.DefenseLocation(gva.BallPosition) = 0
+                                m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
                                 ' Redraws until it lands on an empty spot among 7, 11, 9, 13 and
                                 ' 15, so at least one of them must be free for the loop to end.
                                 ' Each spot has a one-in-five chance per draw.
@@ -231,40 +231,40 @@ Partial Public Class CGameEngine
                                     '//get random pass target
                                     Dim BP As Short = CShort(Int(5 * Rnd()) + 1)
                                     If BP = 1 Then
-                                        If gva.OffenseLocation(7) = 0 Then
-                                            gva.OffenseLocation(7) = gva.PlayerWithBall
+                                        If m_GameStatus.OffenseLocation(7) = 0 Then
+                                            m_GameStatus.OffenseLocation(7) = m_GameStatus.PlayerWithBall
                                             ' The handler's own defender follows him to the new
                                             ' spot.
-                                            gva.DefenseLocation(7) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 7
+                                            m_GameStatus.DefenseLocation(7) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 7
                                             bVal = True
                                         End If
                                     ElseIf BP = 2 Then
-                                        If gva.OffenseLocation(11) = 0 Then
-                                            gva.OffenseLocation(11) = gva.PlayerWithBall
-                                            gva.DefenseLocation(11) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 11
+                                        If m_GameStatus.OffenseLocation(11) = 0 Then
+                                            m_GameStatus.OffenseLocation(11) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(11) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 11
                                             bVal = True
                                         End If
                                     ElseIf BP = 3 Then
-                                        If gva.OffenseLocation(9) = 0 Then
-                                            gva.OffenseLocation(9) = gva.PlayerWithBall
-                                            gva.DefenseLocation(9) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 9
+                                        If m_GameStatus.OffenseLocation(9) = 0 Then
+                                            m_GameStatus.OffenseLocation(9) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(9) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 9
                                             bVal = True
                                         End If
                                     ElseIf BP = 4 Then
-                                        If gva.OffenseLocation(13) = 0 Then
-                                            gva.OffenseLocation(13) = gva.PlayerWithBall
-                                            gva.DefenseLocation(13) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 13
+                                        If m_GameStatus.OffenseLocation(13) = 0 Then
+                                            m_GameStatus.OffenseLocation(13) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(13) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 13
                                             bVal = True
                                         End If
                                     ElseIf BP = 5 Then
-                                        If gva.OffenseLocation(15) = 0 Then
-                                            gva.OffenseLocation(15) = gva.PlayerWithBall
-                                            gva.DefenseLocation(15) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 15
+                                        If m_GameStatus.OffenseLocation(15) = 0 Then
+                                            m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(15) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 15
                                             bVal = True
                                         End If
                                     End If
@@ -272,46 +272,46 @@ Partial Public Class CGameEngine
 
                             Else
                                 '//if offense loses one on one , ball goes into middle
-                                gva.OffenseLocation(gva.BallPosition) = 0
-                                gva.DefenseLocation(gva.BallPosition) = 0
+                                m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
+                                m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
                                 ' Same retry over 6, 10, 8, 12 and 15. At least one must be empty
                                 ' for the loop to end.
                                 While Not bVal
                                     '//get random pass target
                                     Dim BP As Short = CShort(Int(5 * Rnd()) + 1)
                                     If BP = 1 Then
-                                        If gva.OffenseLocation(6) = 0 Then
-                                            gva.OffenseLocation(6) = gva.PlayerWithBall
-                                            gva.DefenseLocation(6) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 6
+                                        If m_GameStatus.OffenseLocation(6) = 0 Then
+                                            m_GameStatus.OffenseLocation(6) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(6) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 6
                                             bVal = True
                                         End If
                                     ElseIf BP = 2 Then
-                                        If gva.OffenseLocation(10) = 0 Then
-                                            gva.OffenseLocation(10) = gva.PlayerWithBall
-                                            gva.DefenseLocation(10) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 10
+                                        If m_GameStatus.OffenseLocation(10) = 0 Then
+                                            m_GameStatus.OffenseLocation(10) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(10) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 10
                                             bVal = True
                                         End If
                                     ElseIf BP = 3 Then
-                                        If gva.OffenseLocation(8) = 0 Then
-                                            gva.OffenseLocation(8) = gva.PlayerWithBall
-                                            gva.DefenseLocation(8) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 8
+                                        If m_GameStatus.OffenseLocation(8) = 0 Then
+                                            m_GameStatus.OffenseLocation(8) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(8) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 8
                                             bVal = True
                                         End If
                                     ElseIf BP = 4 Then
-                                        If gva.OffenseLocation(12) = 0 Then
-                                            gva.OffenseLocation(12) = gva.PlayerWithBall
-                                            gva.DefenseLocation(12) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 12
+                                        If m_GameStatus.OffenseLocation(12) = 0 Then
+                                            m_GameStatus.OffenseLocation(12) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(12) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 12
                                             bVal = True
                                         End If
                                     ElseIf BP = 5 Then
-                                        If gva.OffenseLocation(15) = 0 Then
-                                            gva.OffenseLocation(15) = gva.PlayerWithBall
-                                            gva.DefenseLocation(15) = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-                                            gva.BallPosition = 15
+                                        If m_GameStatus.OffenseLocation(15) = 0 Then
+                                            m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
+                                            m_GameStatus.DefenseLocation(15) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.BallPosition = 15
                                             bVal = True
                                         End If
                                     End If
@@ -321,72 +321,72 @@ Partial Public Class CGameEngine
                                 ' clearing his old spot in DefenseLocation.
                                 If gvc.PassedOffDrive = False Then
                                     '//offense moves into low post
-                                    If gva.BallPosition = 16 Then
+                                    If m_GameStatus.BallPosition = 16 Then
                                         '//Check if Anyone Can Block At Lane
-                                        If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(16) = gva.DefenseLocation(15)
-                                            gva.DefenseLocation(15) = 0
+                                        If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
+                                            m_GameStatus.DefenseLocation(15) = 0
                                             CanMakeOffPass = True
                                             Lane = 15
-                                        ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(16) = gva.DefenseLocation(12)
-                                            gva.DefenseLocation(12) = 0
+                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(12)
+                                            m_GameStatus.DefenseLocation(12) = 0
                                             CanMakeOffPass = True
                                             Lane = 12
-                                        ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(16) = gva.DefenseLocation(13)
-                                            gva.DefenseLocation(13) = 0
+                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(13)
+                                            m_GameStatus.DefenseLocation(13) = 0
                                             CanMakeOffPass = True
                                             Lane = 13
                                         End If
-                                    ElseIf gva.BallPosition = 15 Then
-                                        If gva.DefenseLocation(16) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(16)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(16)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(15) = gva.DefenseLocation(16)
-                                            gva.DefenseLocation(16) = 0
+                                    ElseIf m_GameStatus.BallPosition = 15 Then
+                                        If m_GameStatus.DefenseLocation(16) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(16)
+                                            m_GameStatus.DefenseLocation(16) = 0
                                             CanMakeOffPass = True
                                             Lane = 16
-                                        ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(15) = gva.DefenseLocation(12)
-                                            gva.DefenseLocation(12) = 0
+                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(12)
+                                            m_GameStatus.DefenseLocation(12) = 0
                                             CanMakeOffPass = True
                                             Lane = 12
-                                        ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(15) = gva.DefenseLocation(13)
-                                            gva.DefenseLocation(13) = 0
+                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(13)
+                                            m_GameStatus.DefenseLocation(13) = 0
                                             CanMakeOffPass = True
                                             Lane = 13
                                         End If
-                                    ElseIf gva.BallPosition = 12 Then
-                                        If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(12) = gva.DefenseLocation(15)
-                                            gva.DefenseLocation(15) = 0
+                                    ElseIf m_GameStatus.BallPosition = 12 Then
+                                        If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(15)
+                                            m_GameStatus.DefenseLocation(15) = 0
                                             CanMakeOffPass = True
                                             Lane = 15
-                                        ElseIf gva.DefenseLocation(8) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(8)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(8)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(12) = gva.DefenseLocation(8)
-                                            gva.DefenseLocation(8) = 0
+                                        ElseIf m_GameStatus.DefenseLocation(8) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(8)
+                                            m_GameStatus.DefenseLocation(8) = 0
                                             CanMakeOffPass = True
                                             Lane = 8
-                                        ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(12) = gva.DefenseLocation(13)
-                                            gva.DefenseLocation(13) = 0
+                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(13)
+                                            m_GameStatus.DefenseLocation(13) = 0
                                             CanMakeOffPass = True
                                             Lane = 13
                                         End If
-                                    ElseIf gva.BallPosition = 13 Then
-                                        If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(13) = gva.DefenseLocation(15)
-                                            gva.DefenseLocation(15) = 0
+                                    ElseIf m_GameStatus.BallPosition = 13 Then
+                                        If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(15)
+                                            m_GameStatus.DefenseLocation(15) = 0
                                             CanMakeOffPass = True
                                             Lane = 15
-                                        ElseIf gva.DefenseLocation(9) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(9)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(9)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(13) = gva.DefenseLocation(9)
-                                            gva.DefenseLocation(9) = 0
+                                        ElseIf m_GameStatus.DefenseLocation(9) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(9)
+                                            m_GameStatus.DefenseLocation(9) = 0
                                             CanMakeOffPass = True
                                             Lane = 9
-                                        ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
-                                            gva.DefenseLocation2(13) = gva.DefenseLocation(12)
-                                            gva.DefenseLocation(12) = 0
+                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                            m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(12)
+                                            m_GameStatus.DefenseLocation(12) = 0
                                             CanMakeOffPass = True
                                             Lane = 12
                                         End If
@@ -398,73 +398,73 @@ Partial Public Class CGameEngine
                         ' help. CanMakeOffPass stays False, so the play ends in a shot unless a
                         ' foul is flagged. Defender spots are not changed.
                         Dim bVal As Boolean = False
-                        If gva.BallPosition = 1 Then
+                        If m_GameStatus.BallPosition = 1 Then
                             '//If IsInbounds in the pocket then pass to any other pocket spot
-                            gva.OffenseLocation(gva.BallPosition) = 0
+                            m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
                             ' From pocket spot 1 the pick is among five spots, including 14. Each
                             ' of these loops needs at least one of its spots empty to exit.
                             While bVal = False
                                 Dim BP As Short = CShort(Int(5 * Rnd()) + 1)
                                 If BP = 1 Then
-                                    If gva.OffenseLocation(10) = 0 Then
-                                        gva.OffenseLocation(10) = gva.PlayerWithBall
-                                        gva.BallPosition = 10
+                                    If m_GameStatus.OffenseLocation(10) = 0 Then
+                                        m_GameStatus.OffenseLocation(10) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 10
                                         bVal = True
                                     End If
                                 ElseIf BP = 2 Then
-                                    If gva.OffenseLocation(11) = 0 Then
-                                        gva.OffenseLocation(11) = gva.PlayerWithBall
-                                        gva.BallPosition = 11
+                                    If m_GameStatus.OffenseLocation(11) = 0 Then
+                                        m_GameStatus.OffenseLocation(11) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 11
                                         bVal = True
                                     End If
                                 ElseIf BP = 3 Then
-                                    If gva.OffenseLocation(6) = 0 Then
-                                        gva.OffenseLocation(6) = gva.PlayerWithBall
-                                        gva.BallPosition = 6
+                                    If m_GameStatus.OffenseLocation(6) = 0 Then
+                                        m_GameStatus.OffenseLocation(6) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 6
                                         bVal = True
                                     End If
                                 ElseIf BP = 4 Then
-                                    If gva.OffenseLocation(7) = 0 Then
-                                        gva.OffenseLocation(7) = gva.PlayerWithBall
-                                        gva.BallPosition = 7
+                                    If m_GameStatus.OffenseLocation(7) = 0 Then
+                                        m_GameStatus.OffenseLocation(7) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 7
                                         bVal = True
                                     End If
                                 ElseIf BP = 5 Then
-                                    If gva.OffenseLocation(14) = 0 Then
-                                        gva.OffenseLocation(14) = gva.PlayerWithBall
-                                        gva.BallPosition = 14
+                                    If m_GameStatus.OffenseLocation(14) = 0 Then
+                                        m_GameStatus.OffenseLocation(14) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 14
                                         bVal = True
                                     End If
                                 End If
                             End While
-                        ElseIf gva.BallPosition Mod 2 = 1 Then
+                        ElseIf m_GameStatus.BallPosition Mod 2 = 1 Then
                             '//If IsInbounds to left side
-                            gva.OffenseLocation(gva.BallPosition) = 0
+                            m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
                             ' An odd spot picks among four spots: 7, 11, 9 and 14.
                             While bVal = False
                                 Dim BP As Short = CShort(Int(4 * Rnd()) + 1)
                                 If BP = 1 Then
-                                    If gva.OffenseLocation(7) = 0 Then
-                                        gva.OffenseLocation(7) = gva.PlayerWithBall
-                                        gva.BallPosition = 7
+                                    If m_GameStatus.OffenseLocation(7) = 0 Then
+                                        m_GameStatus.OffenseLocation(7) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 7
                                         bVal = True
                                     End If
                                 ElseIf BP = 2 Then
-                                    If gva.OffenseLocation(11) = 0 Then
-                                        gva.OffenseLocation(11) = gva.PlayerWithBall
-                                        gva.BallPosition = 11
+                                    If m_GameStatus.OffenseLocation(11) = 0 Then
+                                        m_GameStatus.OffenseLocation(11) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 11
                                         bVal = True
                                     End If
                                 ElseIf BP = 3 Then
-                                    If gva.OffenseLocation(9) = 0 Then
-                                        gva.OffenseLocation(9) = gva.PlayerWithBall
-                                        gva.BallPosition = 9
+                                    If m_GameStatus.OffenseLocation(9) = 0 Then
+                                        m_GameStatus.OffenseLocation(9) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 9
                                         bVal = True
                                     End If
                                 ElseIf BP = 4 Then
-                                    If gva.OffenseLocation(14) = 0 Then
-                                        gva.OffenseLocation(14) = gva.PlayerWithBall
-                                        gva.BallPosition = 14
+                                    If m_GameStatus.OffenseLocation(14) = 0 Then
+                                        m_GameStatus.OffenseLocation(14) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 14
                                         bVal = True
                                     End If
 
@@ -472,33 +472,33 @@ Partial Public Class CGameEngine
                             End While
                         Else
                             '//If IsInbounds to right side
-                            gva.OffenseLocation(gva.BallPosition) = 0
+                            m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
                             ' An even spot picks among 6, 10, 8 and 14. An inbound at 14 lands
                             ' here, and since its spot was just cleared it can be drawn again.
                             While bVal = False
                                 Dim BP As Short = CShort(Int(4 * Rnd()) + 1)
                                 If BP = 1 Then
-                                    If gva.OffenseLocation(6) = 0 Then
-                                        gva.OffenseLocation(6) = gva.PlayerWithBall
-                                        gva.BallPosition = 6
+                                    If m_GameStatus.OffenseLocation(6) = 0 Then
+                                        m_GameStatus.OffenseLocation(6) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 6
                                         bVal = True
                                     End If
                                 ElseIf BP = 2 Then
-                                    If gva.OffenseLocation(10) = 0 Then
-                                        gva.OffenseLocation(10) = gva.PlayerWithBall
-                                        gva.BallPosition = 10
+                                    If m_GameStatus.OffenseLocation(10) = 0 Then
+                                        m_GameStatus.OffenseLocation(10) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 10
                                         bVal = True
                                     End If
                                 ElseIf BP = 3 Then
-                                    If gva.OffenseLocation(8) = 0 Then
-                                        gva.OffenseLocation(8) = gva.PlayerWithBall
-                                        gva.BallPosition = 8
+                                    If m_GameStatus.OffenseLocation(8) = 0 Then
+                                        m_GameStatus.OffenseLocation(8) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 8
                                         bVal = True
                                     End If
                                 ElseIf BP = 4 Then
-                                    If gva.OffenseLocation(14) = 0 Then
-                                        gva.OffenseLocation(14) = gva.PlayerWithBall
-                                        gva.BallPosition = 14
+                                    If m_GameStatus.OffenseLocation(14) = 0 Then
+                                        m_GameStatus.OffenseLocation(14) = m_GameStatus.PlayerWithBall
+                                        m_GameStatus.BallPosition = 14
                                         bVal = True
                                     End If
 
@@ -518,27 +518,27 @@ Partial Public Class CGameEngine
                             ' The recovering defender wins on a roll of at most Rating_Defender
                             ' minus 10. Example: a rating of 75 wins on 1 to 65, or 65 percent. A
                             ' rating of 10 or less never wins.
-                            If R <= B6AAA(gva.Defenders, gtq).Rating_Defender - 10 Then
+                            If R <= B6AAA(m_GameStatus.Defenders, gtq).Rating_Defender - 10 Then
                                 '//if on play covered by defense, if defense wins ISOX then covers lane 16
-                                gva.DefenseLocation(gva.BallPosition) = 0
-                                gva.DefenseLocation(16) = gtq
+                                m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
+                                m_GameStatus.DefenseLocation(16) = gtq
                                 If gvc.PassedOffDrive = False Then
                                     ' The helper goes to DefenseLocation2 because
                                     ' DefenseLocation(16) now holds gtq, and writing there would
                                     ' overwrite him.
-                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation2(16) = gva.DefenseLocation(15)
-                                        gva.DefenseLocation(15) = 0
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
+                                        m_GameStatus.DefenseLocation(15) = 0
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation2(16) = gva.DefenseLocation(12)
-                                        gva.DefenseLocation(12) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(12)
+                                        m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
-                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) Then
-                                        gva.DefenseLocation2(16) = gva.DefenseLocation(13)
-                                        gva.DefenseLocation(13) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(13)
+                                        m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
                                         Lane = 13
                                     End If
@@ -548,19 +548,19 @@ Partial Public Class CGameEngine
                                 If gvc.PassedOffDrive = False Then
                                     ' A helper already standing on the ball's spot is skipped, so
                                     ' the defender on the ball is never the one pulled to 16.
-                                    If gva.DefenseLocation(15) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(15)).Rating_Defender >= 70) And gva.BallPosition <> 15 Then
-                                        gva.DefenseLocation(16) = gva.DefenseLocation(15)
-                                        gva.DefenseLocation(15) = 0
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 15 Then
+                                        m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(15)
+                                        m_GameStatus.DefenseLocation(15) = 0
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf gva.DefenseLocation(12) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(12)).Rating_Defender >= 70) And gva.BallPosition <> 12 Then
-                                        gva.DefenseLocation(16) = gva.DefenseLocation(12)
-                                        gva.DefenseLocation(12) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 12 Then
+                                        m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(12)
+                                        m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
-                                    ElseIf gva.DefenseLocation(13) > 0 And (B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(gva.Defenders, gva.DefenseLocation(13)).Rating_Defender >= 70) And gva.BallPosition <> 13 Then
-                                        gva.DefenseLocation(16) = gva.DefenseLocation(13)
-                                        gva.DefenseLocation(13) = 0
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 13 Then
+                                        m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(13)
+                                        m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
                                         Lane = 13
                                     End If
@@ -569,17 +569,17 @@ Partial Public Class CGameEngine
                         End If
                     End If
                     '// offense moves into low post
-                    gva.OffenseLocation(gva.BallPosition) = 0
-                    gva.OffenseLocation(16) = gva.PlayerWithBall
-                    gva.BallPosition = 16
+                    m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
+                    m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+                    m_GameStatus.BallPosition = 16
                 End If
 
-                If gva.FoulOnPlay = False Then
+                If m_GameStatus.FoulOnPlay = False Then
                     ' VB's Or does not short-circuit, so OffenseLocation(Lane) is read even when
                     ' no helper moved and Lane is still 0; index 0 must stay valid. Any one of the
                     ' four conditions forces a shot, including fewer than five seconds on the shot
                     ' clock.
-                    If CanMakeOffPass = False Or B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Passing < 85 Or gva.OffenseLocation(Lane) = 0 Or gva.ShotClock < 5 Then
+                    If CanMakeOffPass = False Or B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 85 Or m_GameStatus.OffenseLocation(Lane) = 0 Or m_GameStatus.ShotClock < 5 Then
                         '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
                         CheckIfPass(1)
                         gvc.PlayerDecision = "Shot"
@@ -588,14 +588,14 @@ Partial Public Class CGameEngine
                         frmGameScreen.MoveTimer.Enabled = True
                     Else
                         Dim R As Short = CShort(Int(100 * Rnd()) + 1)
-                        If R <= Int(B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Passing / (B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Passing + B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Scoring) * 100) Then
+                        If R <= Int(B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing / (B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing + B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Scoring) * 100) Then
                             ' On a later call with this still True, each help-defense step is
                             ' skipped. CanMakeOffPass then stays False and the drive ends in a
                             ' shot, not a second pass.
                             gvc.PassedOffDrive = True
                             ' The target is whoever stands on the spot the helper vacated. The
                             ' shot-or-pass test already required that spot to hold a player.
-                            gvc.PassTarget = gva.OffenseLocation(Lane)
+                            gvc.PassTarget = m_GameStatus.OffenseLocation(Lane)
                             gvc.PlayerDecision = "Pass"
                             gvc.PlayFlag = "CarryOutAction"
                             gtt = "HC"
@@ -624,39 +624,39 @@ Partial Public Class CGameEngine
                 Dim x As Short
                 FastBreakVerdict()
 
-                If gva.Quarter <= 2 Then
+                If m_GameStatus.Quarter <= 2 Then
                     '// dealing with the basket on the left
-                    If gva.Possession = 0 Then
+                    If m_GameStatus.Possession = 0 Then
                         ' The ball image is drawn 18 pixels left or 30 pixels right of the
                         ' holder's sprite and 8 pixels below its top. Team 0 uses gvf and team 1
                         ' uses B7AAA, and the sides swap after the second quarter.
-                        frmGameScreen.imgBall.Left = gvf(gva.PlayerWithBall).Left - 18
-                        frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
+                        frmGameScreen.imgBall.Left = gvf(m_GameStatus.PlayerWithBall).Left - 18
+                        frmGameScreen.imgBall.Top = gvf(m_GameStatus.PlayerWithBall).Top + 8
                     Else
-                        frmGameScreen.imgBall.Left = B7AAA(gva.PlayerWithBall).Left + 30
-                        frmGameScreen.imgBall.Top = B7AAA(gva.PlayerWithBall).Top + 8
+                        frmGameScreen.imgBall.Left = B7AAA(m_GameStatus.PlayerWithBall).Left + 30
+                        frmGameScreen.imgBall.Top = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                     End If
                 Else
                     '// dealing with the basket on the right
-                    If gva.Possession = 1 Then
-                        frmGameScreen.imgBall.Left = B7AAA(gva.PlayerWithBall).Left - 18
-                        frmGameScreen.imgBall.Top = B7AAA(gva.PlayerWithBall).Top + 8
+                    If m_GameStatus.Possession = 1 Then
+                        frmGameScreen.imgBall.Left = B7AAA(m_GameStatus.PlayerWithBall).Left - 18
+                        frmGameScreen.imgBall.Top = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                     Else
-                        frmGameScreen.imgBall.Left = gvf(gva.PlayerWithBall).Left + 30
-                        frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
+                        frmGameScreen.imgBall.Left = gvf(m_GameStatus.PlayerWithBall).Left + 30
+                        frmGameScreen.imgBall.Top = gvf(m_GameStatus.PlayerWithBall).Top + 8
                     End If
                 End If
                 StatusEndPlay()
                 '//create x number to determine if fast break will occur
                 x = CShort(Int(100 * Rnd()) + 1)
                 '//DETERMINE IF OFFENSE IS ON FAST BREAK
-                If x >= 20 And (gva.BallPosition <= 3 Or gva.BallPosition = 6 Or gva.BallPosition = 7) Then
+                If x >= 20 And (m_GameStatus.BallPosition <= 3 Or m_GameStatus.BallPosition = 6 Or m_GameStatus.BallPosition = 7) Then
                     '//FAST BREAK
                     gvc.PlayFlag = "FastBreak"
                 Else
                     ' A fast break needs x of 20 or more (81 of 100 rolls) and the ball at 3 or
                     ' below, 6 or 7. Any other steal restarts the ball at pocket spot 1.
-                    gva.BallPosition = 1
+                    m_GameStatus.BallPosition = 1
                     '//CONTINUE POSSESSION IN 1 VS 1 SITUATION
                     gvc.PlayFlag = "ContinuePossession"
                 End If
@@ -666,31 +666,31 @@ Partial Public Class CGameEngine
             ' On a turnover with no foul, the ball goes to spot 0 and IsInbounds is cleared. If
             ' both a foul and a turnover were flagged, neither branch runs and PlayFlag keeps its
             ' prior value.
-            If gva.FoulOnPlay <> True And IsOffensiveTurnover = True Then
+            If m_GameStatus.FoulOnPlay <> True And IsOffensiveTurnover = True Then
                 FastBreakVerdict()
                 StatusEndPlay()
-                gva.IsInbounds = False
-                gva.BallPosition = 0
+                m_GameStatus.IsInbounds = False
+                m_GameStatus.BallPosition = 0
                 CheckForSubs()
                 gvc.PlayFlag = "ContinuePossession"
-            ElseIf gva.FoulOnPlay = True And IsOffensiveTurnover = False Then
+            ElseIf m_GameStatus.FoulOnPlay = True And IsOffensiveTurnover = False Then
                 ' The dead ball and substitutions come before the bonus check.
-                gva.IsDeadball = True
+                m_GameStatus.IsDeadball = True
                 CheckForSubs()
                 ' Defenders 0 is checked against home team fouls and Defenders 1 against away team
                 ' fouls. Five or more gives two free throws; fewer just continues the possession.
-                If gva.Defenders = 0 And gva.TeamFoulsHome >= 5 Then
+                If m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome >= 5 Then
                     gvc.IsShootingFoul = True
                     gvc.FoulShotsLeft = 2
                     gvc.PlayFlag = "ShootFreeThrow"
-                ElseIf gva.Defenders = 0 And gva.TeamFoulsHome < 5 Then
+                ElseIf m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome < 5 Then
                     gvc.PlayFlag = "ContinuePossession"
                 End If
-                If gva.Defenders = 1 And gva.TeamFoulsAway >= 5 Then
+                If m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway >= 5 Then
                     gvc.IsShootingFoul = True
                     gvc.FoulShotsLeft = 2
                     gvc.PlayFlag = "ShootFreeThrow"
-                ElseIf gva.Defenders = 1 And gva.TeamFoulsAway < 5 Then
+                ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway < 5 Then
                     gvc.PlayFlag = "ContinuePossession"
                 End If
             End If

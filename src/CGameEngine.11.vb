@@ -21,7 +21,7 @@ Partial Public Class CGameEngine
 		Dim player As String
 		
 		' Cleared before GetShotResult, which may set it; every later branch reads it.
-		gva.FoulOnPlay = False
+		m_GameStatus.FoulOnPlay = False
 		
 		fGoals = CheckForOffenseMistake
 		If Not fGoals Then
@@ -29,9 +29,9 @@ Partial Public Class CGameEngine
 			player = GetShotResult
 			
 			' Clock runs before any stat is recorded, so fouled shots also use time.
-			If (gva.BallPosition >= 12) And (gva.BallPosition <> 14) Then
+			If (m_GameStatus.BallPosition >= 12) And (m_GameStatus.BallPosition <> 14) Then
 				lSecondsOffClock = GetTimeOffClock(1, 2)
-			ElseIf gva.BallPosition < 6 Then 
+			ElseIf m_GameStatus.BallPosition < 6 Then 
 				lSecondsOffClock = GetTimeOffClock(2, 3)
 			Else
 				lSecondsOffClock = GetTimeOffClock(1, 3)
@@ -40,69 +40,69 @@ Partial Public Class CGameEngine
 			Call TakeTimeOff(lSecondsOffClock)
 			
 			'If FoulOnPlay remains FALSE then there is a shot
-			If (Not gva.FoulOnPlay) Or (gva.FoulOnPlay And (player = "2 Points" Or player = "3 Points")) Then
+			If (Not m_GameStatus.FoulOnPlay) Or (m_GameStatus.FoulOnPlay And (player = "2 Points" Or player = "3 Points")) Then
 				' The attempt counts unless a foul was called; a fouled shot that still went in
 				' counts as an attempt, so a fouled miss goes to free throws with no FGA.
-				C6AA1(gva.Possession, gva.PlayerWithBall).FGA = C6AA1(gva.Possession, gva.PlayerWithBall).FGA + 1
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA + 1
 				' Positions 12, 13 and 15 and up count as inside shots and 6 to 11 and 14 as jump
 				' shots. Positions 0 to 5 count as neither.
-				If ((gva.BallPosition = 12) Or (gva.BallPosition = 13) Or (gva.BallPosition >= 15)) Then
-					C6AA1(gva.Possession, gva.PlayerWithBall).FGIA = C6AA1(gva.Possession, gva.PlayerWithBall).FGIA + 1
-				ElseIf (gva.BallPosition > 5) And (gva.BallPosition <> 16) Then 
-					C6AA1(gva.Possession, gva.PlayerWithBall).FGJA = C6AA1(gva.Possession, gva.PlayerWithBall).FGJA + 1
+				If ((m_GameStatus.BallPosition = 12) Or (m_GameStatus.BallPosition = 13) Or (m_GameStatus.BallPosition >= 15)) Then
+					C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIA = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIA + 1
+				ElseIf (m_GameStatus.BallPosition > 5) And (m_GameStatus.BallPosition <> 16) Then 
+					C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJA = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJA + 1
 				End If
 				If gtq > 0 Then
-					C6AA1(gva.Defenders, gtq).ShotsFaced = C6AA1(gva.Defenders, gtq).ShotsFaced + 1
+					C6AA1(m_GameStatus.Defenders, gtq).ShotsFaced = C6AA1(m_GameStatus.Defenders, gtq).ShotsFaced + 1
 				End If
 			End If
 			
 			If player = "2 Points" Then
 				
-				C6AA1(gva.Possession, gva.PlayerWithBall).FGM = C6AA1(gva.Possession, gva.PlayerWithBall).FGM + 1
-				C6AA1(gva.Possession, gva.PlayerWithBall).Points = C6AA1(gva.Possession, gva.PlayerWithBall).Points + 2
-				C6AA1(gva.Possession, gva.PotentialAssistBy).Assists = C6AA1(gva.Possession, gva.PotentialAssistBy).Assists + 1
-				If gva.Possession = 0 Then
-					gva.ScoreHome = gva.ScoreHome + 2
-				ElseIf gva.Possession = 1 Then 
-					gva.ScoreAway = gva.ScoreAway + 2
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM + 1
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 2
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists = C6AA1(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists + 1
+				If m_GameStatus.Possession = 0 Then
+					m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 2
+				ElseIf m_GameStatus.Possession = 1 Then 
+					m_GameStatus.ScoreAway = m_GameStatus.ScoreAway + 2
 				End If
 				
 				' Makes with at least 19 SecondsOff count as fast-break points.
-				If gva.SecondsOff >= 19 Then
-					guw(gva.Possession).FastBreakPoints = guw(gva.Possession).FastBreakPoints + 2
+				If m_GameStatus.SecondsOff >= 19 Then
+					guw(m_GameStatus.Possession).FastBreakPoints = guw(m_GameStatus.Possession).FastBreakPoints + 2
 				End If
 				Call Increment_Score(2)
 				'ShowPopUpStats
-				frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGM) & "/" & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGA) & " FG"
+				frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & guw(m_GameStatus.Possession).TeamAbbrev & ") - " & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM) & "/" & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA) & " FG"
 				' Image.FromFile throws if the combined logo path does not exist.
-				SetLogos(League.GetLogoPath & guw(gva.Possession).LogoPath, frmGameScreen.imgPopupLogo)
+				SetLogos(League.GetLogoPath & guw(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 				
 			ElseIf player = "3 Points" Then 
-				C6AA1(gva.Possession, gva.PlayerWithBall).FGM = C6AA1(gva.Possession, gva.PlayerWithBall).FGM + 1
-				C6AA1(gva.Possession, gva.PlayerWithBall).FGA3 = C6AA1(gva.Possession, gva.PlayerWithBall).FGA3 + 1
-				C6AA1(gva.Possession, gva.PlayerWithBall).FGM3 = C6AA1(gva.Possession, gva.PlayerWithBall).FGM3 + 1
-				C6AA1(gva.Possession, gva.PlayerWithBall).Points = C6AA1(gva.Possession, gva.PlayerWithBall).Points + 3
-				C6AA1(gva.Possession, gva.PotentialAssistBy).Assists = C6AA1(gva.Possession, gva.PotentialAssistBy).Assists + 1
-				If gva.Possession = 0 Then
-					gva.ScoreHome = gva.ScoreHome + 3
-				ElseIf gva.Possession = 1 Then 
-					gva.ScoreAway = gva.ScoreAway + 3
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM + 1
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 + 1
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3 = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3 + 1
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 3
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists = C6AA1(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists + 1
+				If m_GameStatus.Possession = 0 Then
+					m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 3
+				ElseIf m_GameStatus.Possession = 1 Then 
+					m_GameStatus.ScoreAway = m_GameStatus.ScoreAway + 3
 				End If
 				
-				If gva.SecondsOff >= 19 Then
-					guw(gva.Possession).FastBreakPoints = guw(gva.Possession).FastBreakPoints + 3
+				If m_GameStatus.SecondsOff >= 19 Then
+					guw(m_GameStatus.Possession).FastBreakPoints = guw(m_GameStatus.Possession).FastBreakPoints + 3
 				End If
 				Call Increment_Score(3)
 				'ShowPopUpStats
-				frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGM3) & "/" & CStr(C6AA1(gva.Possession, gva.PlayerWithBall).FGA3) & " 3P"
-				SetLogos(League.GetLogoPath & guw(gva.Possession).LogoPath, frmGameScreen.imgPopupLogo)
+				frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & guw(m_GameStatus.Possession).TeamAbbrev & ") - " & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3) & "/" & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3) & " 3P"
+				SetLogos(League.GetLogoPath & guw(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 				
-			ElseIf (player = "Miss" Or player = "Block" Or player = "Block2") And (gva.BallPosition <= 5) And (Not gva.FoulOnPlay) Then 
+			ElseIf (player = "Miss" Or player = "Block" Or player = "Block2") And (m_GameStatus.BallPosition <= 5) And (Not m_GameStatus.FoulOnPlay) Then 
 				' Made threes add FGA3 whatever the position, but a miss or block counts toward
 				' FGA3 only from positions 0 to 5 and only without a foul.
-				C6AA1(gva.Possession, gva.PlayerWithBall).FGA3 = C6AA1(gva.Possession, gva.PlayerWithBall).FGA3 + 1
+				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 + 1
 			End If
 			
 			'Assign points for made baskets
@@ -113,13 +113,13 @@ Partial Public Class CGameEngine
 				Else
 					lAmount = 3
 				End If
-				If (gva.BallPosition = 12) Or (gva.BallPosition = 13) Or (gva.BallPosition >= 15) Then
-					C6AA1(gva.Possession, gva.PlayerWithBall).FGIM = C6AA1(gva.Possession, gva.PlayerWithBall).FGIM + 1
-				ElseIf (gva.BallPosition > 5) And (gva.BallPosition <> 16) Then 
-					C6AA1(gva.Possession, gva.PlayerWithBall).FGJM = C6AA1(gva.Possession, gva.PlayerWithBall).FGJM + 1
+				If (m_GameStatus.BallPosition = 12) Or (m_GameStatus.BallPosition = 13) Or (m_GameStatus.BallPosition >= 15) Then
+					C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIM = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIM + 1
+				ElseIf (m_GameStatus.BallPosition > 5) And (m_GameStatus.BallPosition <> 16) Then 
+					C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJM = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJM + 1
 				End If
 				If gtq > 0 Then
-					C6AA1(gva.Defenders, gtq).PointsAllowed = C6AA1(gva.Defenders, gtq).PointsAllowed + lAmount
+					C6AA1(m_GameStatus.Defenders, gtq).PointsAllowed = C6AA1(m_GameStatus.Defenders, gtq).PointsAllowed + lAmount
 				End If
 			End If
 			
@@ -128,9 +128,9 @@ Partial Public Class CGameEngine
 			If lAmount > 0 Then
 				'Add the points to the floor stat of all on floor for scoring team
 				For lCounter = 1 To 5
-					C6AA1(gva.Possession, lCounter).OnFloor = C6AA1(gva.Possession, lCounter).OnFloor + lAmount
+					C6AA1(m_GameStatus.Possession, lCounter).OnFloor = C6AA1(m_GameStatus.Possession, lCounter).OnFloor + lAmount
 					'And take away [points,oncourt] for opp team
-					C6AA1(gva.Defenders, lCounter).OnFloor = C6AA1(gva.Defenders, lCounter).OnFloor - lAmount
+					C6AA1(m_GameStatus.Defenders, lCounter).OnFloor = C6AA1(m_GameStatus.Defenders, lCounter).OnFloor - lAmount
 				Next 
 				
 				' Bench players whose PlayerID does not match any of the five on floor get the
@@ -139,38 +139,38 @@ Partial Public Class CGameEngine
 					lFound = False
 					'Add the points to the off floor stat of the scoring team
 					For lCounter2 = 1 To 5
-						If gux(gva.Possession, lCounter).PlayerID = B6AAA(gva.Possession, lCounter2).PlayerID Then
+						If gux(m_GameStatus.Possession, lCounter).PlayerID = B6AAA(m_GameStatus.Possession, lCounter2).PlayerID Then
 							lFound = True
 						End If
 					Next 
 					If Not lFound Then
-						gvb(gva.Possession, lCounter).OffFloor = gvb(gva.Possession, lCounter).OffFloor + lAmount
+						gvb(m_GameStatus.Possession, lCounter).OffFloor = gvb(m_GameStatus.Possession, lCounter).OffFloor + lAmount
 					End If
 					
 					lFound = False
 					'Take away the points from the off floor stat of the opp team
 					For lCounter2 = 1 To 5
-						If gux(gva.Defenders, lCounter).PlayerID = B6AAA(gva.Defenders, lCounter2).PlayerID Then
+						If gux(m_GameStatus.Defenders, lCounter).PlayerID = B6AAA(m_GameStatus.Defenders, lCounter2).PlayerID Then
 							lFound = True
 						End If
 					Next 
 					If Not lFound Then
-						gvb(gva.Defenders, lCounter).OffFloor = gvb(gva.Defenders, lCounter).OffFloor - lAmount
+						gvb(m_GameStatus.Defenders, lCounter).OffFloor = gvb(m_GameStatus.Defenders, lCounter).OffFloor - lAmount
 					End If
 				Next 
 				
 			End If
 			
 			'add blocks
-			If (player = "Block") And (Not gva.FoulOnPlay) Then
-				C6AA1(gva.Defenders, gtq).Blocks = C6AA1(gva.Defenders, gtq).Blocks + 1
-				frmGameScreen.labPopUp1.Text = B6AAA(gva.Defenders, gtq).PlayerName & " (" & guw(gva.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(gva.Defenders, gtq).Blocks) & " BLKS"
-				SetLogos(League.GetLogoPath & guw(gva.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
+			If (player = "Block") And (Not m_GameStatus.FoulOnPlay) Then
+				C6AA1(m_GameStatus.Defenders, gtq).Blocks = C6AA1(m_GameStatus.Defenders, gtq).Blocks + 1
+				frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Defenders, gtq).PlayerName & " (" & guw(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(m_GameStatus.Defenders, gtq).Blocks) & " BLKS"
+				SetLogos(League.GetLogoPath & guw(m_GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
-			ElseIf (player = "Block2") And (Not gva.FoulOnPlay) Then 
-				C6AA1(gva.Defenders, gtr).Blocks = C6AA1(gva.Defenders, gtr).Blocks + 1
-				frmGameScreen.labPopUp1.Text = B6AAA(gva.Defenders, gtr).PlayerName & " (" & guw(gva.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(gva.Defenders, gtr).Blocks) & " BLKS"
-				SetLogos(League.GetLogoPath & guw(gva.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
+			ElseIf (player = "Block2") And (Not m_GameStatus.FoulOnPlay) Then 
+				C6AA1(m_GameStatus.Defenders, gtr).Blocks = C6AA1(m_GameStatus.Defenders, gtr).Blocks + 1
+				frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Defenders, gtr).PlayerName & " (" & guw(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(m_GameStatus.Defenders, gtr).Blocks) & " BLKS"
+				SetLogos(League.GetLogoPath & guw(m_GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 			End If
 			
@@ -191,13 +191,13 @@ Partial Public Class CGameEngine
 			gvc.PlayStage = gvc.PlayStage + 1
 			' Only a plain Miss starts MoveTimer; blocked shots go to the rebound without setting
 			' gtt.
-			If ((player = "Block") Or (player = "Block2") Or (player = "Miss")) And (Not gva.FoulOnPlay) Then
+			If ((player = "Block") Or (player = "Block2") Or (player = "Miss")) And (Not m_GameStatus.FoulOnPlay) Then
 				gvc.PlayFlag = "ReboundBall"
 				If player = "Miss" Then
 					gtt = "ShotMiss"
 					frmGameScreen.MoveTimer.Enabled = True
 				End If
-			ElseIf gva.FoulOnPlay Then 
+			ElseIf m_GameStatus.FoulOnPlay Then 
 				' Subs are checked before free throws are set up. A made fouled shot uses the
 				' ShotMake2 move.
 				CheckForSubs() '3-7-02
@@ -211,7 +211,7 @@ Partial Public Class CGameEngine
 				End If
 			Else 'Scored basket, ContinuePossession
 				' BasketScored is set before StatusEndPlay runs.
-				gva.BasketScored = True
+				m_GameStatus.BasketScored = True
 				Call StatusEndPlay()
 				gvc.PlayFlag = "ContinuePossession"
 				gtt = "ShotMake"
@@ -224,8 +224,8 @@ Partial Public Class CGameEngine
 			' here.
 			Call FastBreakVerdict()
 			Call StatusEndPlay()
-			gva.IsInbounds = False
-			gva.BallPosition = 0
+			m_GameStatus.IsInbounds = False
+			m_GameStatus.BallPosition = 0
 			Call CheckForSubs()
 			gvc.PlayFlag = "ContinuePossession"
 		End If

@@ -42,8 +42,8 @@ Partial Public Class CGameEngine
         roll = 0
         ' A rebound follows a miss, so no made basket or pending assist may carry into the next
         ' play.
-        gva.BasketScored = False
-        gva.PotentialAssistBy = 0
+        m_GameStatus.BasketScored = False
+        m_GameStatus.PotentialAssistBy = 0
         Dim rebTeam As String
         rebTeam = ""
         Dim rebType As String
@@ -54,17 +54,17 @@ Partial Public Class CGameEngine
             ' Home has the ball here. Home weights use offensive ratings and away weights use
             ' defensive ratings. The Possession = 1 branch below mirrors this with the teams
             ' swapped.
-            If gva.Possession = 0 Then
+            If m_GameStatus.Possession = 0 Then
                 ' Ball at 12, 13, 15 or 16: only players at those spots count. Spot 14 is left out
                 ' on both sides.
-                If (gva.BallPosition >= 12) And (gva.BallPosition <> 14) Then
+                If (m_GameStatus.BallPosition >= 12) And (m_GameStatus.BallPosition <> 14) Then
                     For loc = 1 To 16
-                        If gva.OffenseLocation(loc) = idx Then
+                        If m_GameStatus.OffenseLocation(loc) = idx Then
                             If (loc = 12) Or (loc = 13) Or (loc > 14) Then
                                 ' Offensive ratings are divided by 2.5 and truncated, while
                                 ' defensive ratings are taken whole. OReb 50 gives weight 20
                                 ' against DReb 50 giving 50, so the defense is favoured.
-                                homeReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                homeReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                             Else
                                 homeReb(idx) = 0
                             End If
@@ -75,9 +75,9 @@ Partial Public Class CGameEngine
                         End If
                     Next loc
                     For loc = 1 To 16
-                        If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                        If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                             If (loc = 12) Or (loc = 13) Or (loc > 14) Then
-                                awayReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                awayReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
                             Else
                                 awayReb(idx) = 0
                             End If
@@ -87,11 +87,11 @@ Partial Public Class CGameEngine
                 Else
                     ' Ball at 10, 11 or 14: offense counts at 12 and up except 14, while defense
                     ' counts at 12 and up including 14.
-                    If gva.BallPosition >= 10 Then
+                    If m_GameStatus.BallPosition >= 10 Then
                         For loc = 1 To 16
-                            If gva.OffenseLocation(loc) = idx Then
+                            If m_GameStatus.OffenseLocation(loc) = idx Then
                                 If (loc >= 12) And (loc <> 14) Then
-                                    homeReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                    homeReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                 Else
                                     homeReb(idx) = 0
                                 End If
@@ -99,9 +99,9 @@ Partial Public Class CGameEngine
                             End If
                         Next loc
                         For loc = 1 To 16
-                            If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                            If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                                 If loc >= 12 Then
-                                    awayReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                    awayReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
                                 Else
                                     awayReb(idx) = 0
                                 End If
@@ -110,11 +110,11 @@ Partial Public Class CGameEngine
                         Next loc
                     Else
                         ' Ball at 6 to 9: anyone beyond spot 5 counts.
-                        If gva.BallPosition > 5 Then
+                        If m_GameStatus.BallPosition > 5 Then
                             For loc = 1 To 16
-                                If gva.OffenseLocation(loc) = idx Then
+                                If m_GameStatus.OffenseLocation(loc) = idx Then
                                     If loc > 5 Then
-                                        homeReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                        homeReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                     Else
                                         homeReb(idx) = 0
                                     End If
@@ -122,9 +122,9 @@ Partial Public Class CGameEngine
                                 End If
                             Next loc
                             For loc = 1 To 16
-                                If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                                If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                                     If loc > 5 Then
-                                        awayReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                        awayReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
                                     Else
                                         awayReb(idx) = 0
                                     End If
@@ -135,9 +135,9 @@ Partial Public Class CGameEngine
                             ' Ball at 5 or below: offense still needs a spot beyond 5, but every
                             ' defender counts wherever they stand.
                             For loc = 1 To 16
-                                If gva.OffenseLocation(loc) = idx Then
+                                If m_GameStatus.OffenseLocation(loc) = idx Then
                                     If loc > 5 Then
-                                        homeReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                        homeReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                     Else
                                         homeReb(idx) = 0
                                     End If
@@ -145,20 +145,20 @@ Partial Public Class CGameEngine
                                 End If
                             Next loc
                             For loc = 1 To 16
-                                If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
-                                    awayReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
+                                    awayReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
                                     loc = 16
                                 End If
                             Next loc
                         End If
                     End If
                 End If
-            ElseIf gva.Possession = 1 Then
-                If (gva.BallPosition >= 12) And (gva.BallPosition <> 14) Then
+            ElseIf m_GameStatus.Possession = 1 Then
+                If (m_GameStatus.BallPosition >= 12) And (m_GameStatus.BallPosition <> 14) Then
                     For loc = 1 To 16
-                        If gva.OffenseLocation(loc) = idx Then
+                        If m_GameStatus.OffenseLocation(loc) = idx Then
                             If (loc = 12) Or (loc = 13) Or (loc > 14) Then
-                                awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                awayReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                             Else
                                 awayReb(idx) = 0
                             End If
@@ -166,9 +166,9 @@ Partial Public Class CGameEngine
                         End If
                     Next loc
                     For loc = 1 To 16
-                        If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                        If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                             If (loc = 12) Or (loc = 13) Or (loc > 14) Then
-                                homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                homeReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
                             Else
                                 homeReb(idx) = 0
                             End If
@@ -176,11 +176,11 @@ Partial Public Class CGameEngine
                         End If
                     Next loc
                 Else
-                    If gva.BallPosition >= 10 Then
+                    If m_GameStatus.BallPosition >= 10 Then
                         For loc = 1 To 16
-                            If gva.OffenseLocation(loc) = idx Then
+                            If m_GameStatus.OffenseLocation(loc) = idx Then
                                 If (loc >= 12) And (loc <> 14) Then
-                                    awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                    awayReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                 Else
                                     awayReb(idx) = 0
                                 End If
@@ -188,9 +188,9 @@ Partial Public Class CGameEngine
                             End If
                         Next loc
                         For loc = 1 To 16
-                            If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                            If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                                 If loc >= 12 Then
-                                    homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                    homeReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
                                 Else
                                     homeReb(idx) = 0
                                 End If
@@ -198,11 +198,11 @@ Partial Public Class CGameEngine
                             End If
                         Next loc
                     Else
-                        If gva.BallPosition > 5 Then
+                        If m_GameStatus.BallPosition > 5 Then
                             For loc = 1 To 16
-                                If gva.OffenseLocation(loc) = idx Then
+                                If m_GameStatus.OffenseLocation(loc) = idx Then
                                     If loc > 5 Then
-                                        awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                        awayReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                     Else
                                         awayReb(idx) = 0
                                     End If
@@ -210,9 +210,9 @@ Partial Public Class CGameEngine
                                 End If
                             Next loc
                             For loc = 1 To 16
-                                If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
+                                If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                                     If loc > 5 Then
-                                        homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                        homeReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
                                     Else
                                         homeReb(idx) = 0
                                     End If
@@ -221,9 +221,9 @@ Partial Public Class CGameEngine
                             Next loc
                         Else
                             For loc = 1 To 16
-                                If gva.OffenseLocation(loc) = idx Then
+                                If m_GameStatus.OffenseLocation(loc) = idx Then
                                     If loc > 5 Then
-                                        awayReb(idx) = CShort(Int(B6AAA(gva.Possession, idx).Rating_OReb / 2.5))
+                                        awayReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                     Else
                                         awayReb(idx) = 0
                                     End If
@@ -231,8 +231,8 @@ Partial Public Class CGameEngine
                                 End If
                             Next loc
                             For loc = 1 To 16
-                                If (gva.DefenseLocation(loc) = idx) Or (gva.DefenseLocation2(loc) = idx) Then
-                                    homeReb(idx) = Int(B6AAA(gva.Defenders, idx).Rating_DReb)
+                                If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
+                                    homeReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
                                     loc = 16
                                 End If
                             Next loc
@@ -250,7 +250,7 @@ Partial Public Class CGameEngine
         ' defense total, and an offensive edge adds diff/60 of the offense total. Defense total
         ' 200 with edge 3 becomes 206; offense total 80 with edge 3 becomes 84. Non-numeric text
         ' reads as 0 through Val.
-        If gva.Possession = 0 Then
+        If m_GameStatus.Possession = 0 Then
             If Val(gwb(1).Text) > Val(gwa(0).Text) Then
                 awayTotal = CShort(System.Math.Round(awayTotal + Int(awayTotal * ((Val(gwb(1).Text) - Val(gwa(0).Text)) / 100))))
             ElseIf Val(gwa(0).Text) > Val(gwb(1).Text) Then
@@ -269,14 +269,14 @@ Partial Public Class CGameEngine
         roll = CShort(System.Math.Round(Int(total * Rnd()) + 1))
         If roll <= homeTotal Then
             rebTeam = "Home"
-            If gva.Possession = 0 Then
+            If m_GameStatus.Possession = 0 Then
                 rebType = "Offensive"
             Else
                 rebType = "Defensive"
             End If
         ElseIf roll > homeTotal Then
             rebTeam = "Away"
-            If gva.Possession = 1 Then
+            If m_GameStatus.Possession = 1 Then
                 rebType = "Offensive"
             Else
                 rebType = "Defensive"
@@ -287,44 +287,44 @@ Partial Public Class CGameEngine
             ' and so on. Anything past player 4's range goes to player 5.
             pick = CShort(System.Math.Round(Int(homeTotal * Rnd()) + 1))
             If pick <= homeReb(1) Then
-                gva.PlayerWithBall = 1
+                m_GameStatus.PlayerWithBall = 1
             ElseIf (pick > homeReb(1)) And (pick <= homeReb(1) + homeReb(2)) Then
-                gva.PlayerWithBall = 2
+                m_GameStatus.PlayerWithBall = 2
             ElseIf (pick > homeReb(1) + homeReb(2)) And (pick <= homeReb(1) + homeReb(2) + homeReb(3)) Then
-                gva.PlayerWithBall = 3
+                m_GameStatus.PlayerWithBall = 3
             ElseIf (pick > homeReb(1) + homeReb(2) + homeReb(3)) And (pick <= homeReb(1) + homeReb(2) + homeReb(3) + homeReb(4)) Then
-                gva.PlayerWithBall = 4
+                m_GameStatus.PlayerWithBall = 4
             Else
-                gva.PlayerWithBall = 5
+                m_GameStatus.PlayerWithBall = 5
             End If
         ElseIf rebTeam = "Away" Then
             pick = CShort(System.Math.Round(Int(awayTotal * Rnd()) + 1))
             If pick <= awayReb(1) Then
-                gva.PlayerWithBall = 1
+                m_GameStatus.PlayerWithBall = 1
             ElseIf (pick > awayReb(1)) And (pick <= awayReb(1) + awayReb(2)) Then
-                gva.PlayerWithBall = 2
+                m_GameStatus.PlayerWithBall = 2
             ElseIf (pick > awayReb(1) + awayReb(2)) And (pick <= awayReb(1) + awayReb(2) + awayReb(3)) Then
-                gva.PlayerWithBall = 3
+                m_GameStatus.PlayerWithBall = 3
             ElseIf (pick > awayReb(1) + awayReb(2) + awayReb(3)) And (pick <= awayReb(1) + awayReb(2) + awayReb(3) + awayReb(4)) Then
-                gva.PlayerWithBall = 4
+                m_GameStatus.PlayerWithBall = 4
             Else
-                gva.PlayerWithBall = 5
+                m_GameStatus.PlayerWithBall = 5
             End If
         End If
         ' The ball moves to the rebounder's spot. If the rebounder appears at several spots the
         ' last one wins, and if at none the position is left as it was.
         For idx = 1 To 16
             If rebType = "Offensive" Then
-                If gva.OffenseLocation(idx) = gva.PlayerWithBall Then gva.BallPosition = idx
+                If m_GameStatus.OffenseLocation(idx) = m_GameStatus.PlayerWithBall Then m_GameStatus.BallPosition = idx
             Else
-                If (gva.DefenseLocation(idx) = gva.PlayerWithBall) Or (gva.DefenseLocation2(idx) = gva.PlayerWithBall) Then gva.BallPosition = idx
+                If (m_GameStatus.DefenseLocation(idx) = m_GameStatus.PlayerWithBall) Or (m_GameStatus.DefenseLocation2(idx) = m_GameStatus.PlayerWithBall) Then m_GameStatus.BallPosition = idx
             End If
         Next idx
         teamRebound = False
         ' Team rebound odds: 15% near the basket (12, 13, 15, 16) and 2% elsewhere on a defensive
         ' board. An offensive board gets 15% near the basket and none elsewhere. Each chance is a
         ' roll of 1 to 100.
-        If rebType = "Defensive" And gva.BallPosition >= 12 And (gva.BallPosition <> 14) Then
+        If rebType = "Defensive" And m_GameStatus.BallPosition >= 12 And (m_GameStatus.BallPosition <> 14) Then
             chance = CShort(System.Math.Round(Int(Rnd() * 100) + 1))
             If chance <= 15 Then
                 teamRebound = True
@@ -336,7 +336,7 @@ Partial Public Class CGameEngine
                 teamRebound = True
                 teamRebPlay = "TeamReb2"
             End If
-        ElseIf rebType = "Offensive" And gva.BallPosition >= 12 And (gva.BallPosition <> 14) Then
+        ElseIf rebType = "Offensive" And m_GameStatus.BallPosition >= 12 And (m_GameStatus.BallPosition <> 14) Then
             chance = CShort(System.Math.Round(Int(Rnd() * 100) + 1))
             If chance <= 15 Then
                 teamRebound = True
@@ -349,15 +349,15 @@ Partial Public Class CGameEngine
         If teamRebound = False Then
             ' A player is credited only when no foul was on the play, or when the miss was a free
             ' throw. Team rebounds never credit a player.
-            If gva.FoulOnPlay = False Or (gvc.PlayResult = "FT Miss" And gva.FoulOnPlay = True) Then
+            If m_GameStatus.FoulOnPlay = False Or (gvc.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True) Then
                 If rebTeam = "Home" And rebType = "Defensive" Then
-                    C6AA1(0, gva.PlayerWithBall).DRebs = CShort(C6AA1(0, gva.PlayerWithBall).DRebs + 1)
+                    C6AA1(0, m_GameStatus.PlayerWithBall).DRebs = CShort(C6AA1(0, m_GameStatus.PlayerWithBall).DRebs + 1)
                 ElseIf rebTeam = "Home" And rebType = "Offensive" Then
-                    C6AA1(0, gva.PlayerWithBall).ORebs = CShort(C6AA1(0, gva.PlayerWithBall).ORebs + 1)
+                    C6AA1(0, m_GameStatus.PlayerWithBall).ORebs = CShort(C6AA1(0, m_GameStatus.PlayerWithBall).ORebs + 1)
                 ElseIf rebTeam = "Away" And rebType = "Defensive" Then
-                    C6AA1(1, gva.PlayerWithBall).DRebs = CShort(C6AA1(1, gva.PlayerWithBall).DRebs + 1)
+                    C6AA1(1, m_GameStatus.PlayerWithBall).DRebs = CShort(C6AA1(1, m_GameStatus.PlayerWithBall).DRebs + 1)
                 ElseIf rebTeam = "Away" And rebType = "Offensive" Then
-                    C6AA1(1, gva.PlayerWithBall).ORebs = CShort(C6AA1(1, gva.PlayerWithBall).ORebs + 1)
+                    C6AA1(1, m_GameStatus.PlayerWithBall).ORebs = CShort(C6AA1(1, m_GameStatus.PlayerWithBall).ORebs + 1)
                 End If
             End If
             ' After a block ("Block" or "Block2"), ResetShotClock runs only when the defense recovers.
@@ -369,9 +369,9 @@ Partial Public Class CGameEngine
             Else
                 ResetShotClock()
             End If
-            gva.FoulOnPlay = False
+            m_GameStatus.FoulOnPlay = False
             If rebType = "Defensive" Then
-                ' StatusEndPlay runs before gxs and the popup, both of which read gva.Possession. Keep
+                ' StatusEndPlay runs before gxs and the popup, both of which read m_GameStatus.Possession. Keep
                 ' this order.
                 StatusEndPlay()
                 gvc.PlayFlag = "ContinuePossession"
@@ -380,9 +380,9 @@ Partial Public Class CGameEngine
                 If gtw <> "Block" Then
                     ' + binds tighter than &, so the popup shows the sum of DRebs and ORebs. For
                     ' example, 4 defensive and 2 offensive show "6 REB".
-                    frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & C6AA1(gva.Possession, gva.PlayerWithBall).DRebs + C6AA1(gva.Possession, gva.PlayerWithBall).ORebs & " REB"
+                    frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & guw(m_GameStatus.Possession).TeamAbbrev & ") - " & C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DRebs + C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).ORebs & " REB"
                     ' Image.FromFile throws if the logo file is missing.
-                    SetLogos(League.GetLogoPath() & guw(gva.Possession).LogoPath, frmGameScreen.imgPopupLogo)
+                    SetLogos(League.GetLogoPath() & guw(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
                 gtt = "DefReb"
@@ -393,64 +393,64 @@ Partial Public Class CGameEngine
                 ' guard. The second defense layer is then cleared.
                 If gvc.DefenseSet = 1 Then
                     For idx = 1 To 16
-                        If gva.OffenseLocation(idx) > 0 Then
-                            gva.DefenseLocation(idx) = B6AAA(gva.Possession, gva.OffenseLocation(idx)).DefendedBy
+                        If m_GameStatus.OffenseLocation(idx) > 0 Then
+                            m_GameStatus.DefenseLocation(idx) = B6AAA(m_GameStatus.Possession, m_GameStatus.OffenseLocation(idx)).DefendedBy
                         End If
                     Next idx
                     For idx = 1 To 16
-                        gva.DefenseLocation2(idx) = 0
+                        m_GameStatus.DefenseLocation2(idx) = 0
                     Next idx
-                    If gva.BallPosition >= 10 Then
+                    If m_GameStatus.BallPosition >= 10 Then
                         ' Runs from 9 down to 2 so a player pushed forward to idx+4 is not moved a
                         ' second time in the same pass. Each occupied spot tries idx+4, then 15,
                         ' then 14, taking the first free one. The move happens when a 1 to 10 roll
                         ' is at or below the team's gwa (offense) or gwb (defense) value.
                         For idx = 9 To 2 Step -1
-                            If gva.OffenseLocation(idx) > 0 Then
-                                If gva.OffenseLocation(idx + 4) = 0 Then
+                            If m_GameStatus.OffenseLocation(idx) > 0 Then
+                                If m_GameStatus.OffenseLocation(idx + 4) = 0 Then
                                     chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                    If chance <= Val(gwa(gva.Possession).Text) Then
-                                        gva.OffenseLocation(idx + 4) = gva.OffenseLocation(idx)
-                                        gva.OffenseLocation(idx) = 0
+                                    If chance <= Val(gwa(m_GameStatus.Possession).Text) Then
+                                        m_GameStatus.OffenseLocation(idx + 4) = m_GameStatus.OffenseLocation(idx)
+                                        m_GameStatus.OffenseLocation(idx) = 0
                                     End If
                                 Else
-                                    If gva.OffenseLocation(15) = 0 Then
+                                    If m_GameStatus.OffenseLocation(15) = 0 Then
                                         chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                        If chance <= Val(gwa(gva.Possession).Text) Then
-                                            gva.OffenseLocation(15) = gva.OffenseLocation(idx)
-                                            gva.OffenseLocation(idx) = 0
+                                        If chance <= Val(gwa(m_GameStatus.Possession).Text) Then
+                                            m_GameStatus.OffenseLocation(15) = m_GameStatus.OffenseLocation(idx)
+                                            m_GameStatus.OffenseLocation(idx) = 0
                                         End If
                                     Else
-                                        If gva.OffenseLocation(14) = 0 Then
+                                        If m_GameStatus.OffenseLocation(14) = 0 Then
                                             chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                            If chance <= Val(gwa(gva.Possession).Text) Then
-                                                gva.OffenseLocation(14) = gva.OffenseLocation(idx)
-                                                gva.OffenseLocation(idx) = 0
+                                            If chance <= Val(gwa(m_GameStatus.Possession).Text) Then
+                                                m_GameStatus.OffenseLocation(14) = m_GameStatus.OffenseLocation(idx)
+                                                m_GameStatus.OffenseLocation(idx) = 0
                                             End If
                                         End If
                                     End If
                                 End If
                             End If
-                            If gva.DefenseLocation(idx) > 0 Then
-                                If gva.DefenseLocation(idx + 4) = 0 Then
+                            If m_GameStatus.DefenseLocation(idx) > 0 Then
+                                If m_GameStatus.DefenseLocation(idx + 4) = 0 Then
                                     chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                    If chance <= Val(gwb(gva.Defenders).Text) Then
-                                        gva.DefenseLocation(idx + 4) = gva.DefenseLocation(idx)
-                                        gva.DefenseLocation(idx) = 0
+                                    If chance <= Val(gwb(m_GameStatus.Defenders).Text) Then
+                                        m_GameStatus.DefenseLocation(idx + 4) = m_GameStatus.DefenseLocation(idx)
+                                        m_GameStatus.DefenseLocation(idx) = 0
                                     End If
                                 Else
-                                    If gva.DefenseLocation(15) = 0 Then
+                                    If m_GameStatus.DefenseLocation(15) = 0 Then
                                         chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                        If chance <= Val(gwb(gva.Defenders).Text) Then
-                                            gva.DefenseLocation(15) = gva.DefenseLocation(idx)
-                                            gva.DefenseLocation(idx) = 0
+                                        If chance <= Val(gwb(m_GameStatus.Defenders).Text) Then
+                                            m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(idx)
+                                            m_GameStatus.DefenseLocation(idx) = 0
                                         End If
                                     Else
-                                        If gva.DefenseLocation(14) = 0 Then
+                                        If m_GameStatus.DefenseLocation(14) = 0 Then
                                             chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                            If chance <= Val(gwb(gva.Defenders).Text) Then
-                                                gva.DefenseLocation(14) = gva.DefenseLocation(idx)
-                                                gva.DefenseLocation(idx) = 0
+                                            If chance <= Val(gwb(m_GameStatus.Defenders).Text) Then
+                                                m_GameStatus.DefenseLocation(14) = m_GameStatus.DefenseLocation(idx)
+                                                m_GameStatus.DefenseLocation(idx) = 0
                                             End If
                                         End If
                                     End If
@@ -461,7 +461,7 @@ Partial Public Class CGameEngine
                 End If
                 ' Putback: at spots 12, 13, 15 or 16, a roll of 10 or more out of 100 (91%) turns
                 ' straight into a shot. Otherwise the possession is reset.
-                If gva.BallPosition = 12 Or gva.BallPosition = 13 Or gva.BallPosition >= 15 Then
+                If m_GameStatus.BallPosition = 12 Or m_GameStatus.BallPosition = 13 Or m_GameStatus.BallPosition >= 15 Then
                     shotRoll = CShort(System.Math.Round(Int(100 * Rnd()) + 1))
                     If shotRoll >= 10 Then
                         gvc.PlayerDecision = "Shot"
@@ -474,11 +474,11 @@ Partial Public Class CGameEngine
                 End If
                 ' Marks the possession as a second chance and counts a touch for the rebounder.
                 gvc.SecondChance = True
-                C6AA1(gva.Possession, gva.PlayerWithBall).Touches = CShort(C6AA1(gva.Possession, gva.PlayerWithBall).Touches + 1)
+                C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = CShort(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1)
                 gxs("OffRebound")
                 If gtw <> "Block" Then
-                    frmGameScreen.labPopUp1.Text = B6AAA(gva.Possession, gva.PlayerWithBall).PlayerName & " (" & guw(gva.Possession).TeamAbbrev & ") - " & C6AA1(gva.Possession, gva.PlayerWithBall).DRebs + C6AA1(gva.Possession, gva.PlayerWithBall).ORebs & " REB"
-                    SetLogos(League.GetLogoPath() & guw(gva.Possession).LogoPath, frmGameScreen.imgPopupLogo)
+                    frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & guw(m_GameStatus.Possession).TeamAbbrev & ") - " & C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DRebs + C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).ORebs & " REB"
+                    SetLogos(League.GetLogoPath() & guw(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
                 gtt = "HC"
@@ -488,11 +488,11 @@ Partial Public Class CGameEngine
             ' TeamReb3 is an offensive team rebound. The ball is restarted at spot 1 without ResetShotClock
             ' or StatusEndPlay.
             If teamRebPlay = "TeamReb3" Then
-                gva.FoulOnPlay = False
-                gva.IsDeadball = True
-                gva.BallPosition = 1
+                m_GameStatus.FoulOnPlay = False
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.BallPosition = 1
                 gxs(teamRebPlay)
-                gva.IsInbounds = False
+                m_GameStatus.IsInbounds = False
                 CheckForSubs()
                 gvc.PlayFlag = "ContinuePossession"
                 gtt = "ShotOB"
@@ -501,12 +501,12 @@ Partial Public Class CGameEngine
                 ' Defensive team rebounds, from TeamReb1 or TeamReb2, run ResetShotClock and StatusEndPlay and
                 ' restart the ball at spot 0.
                 ResetShotClock()
-                gva.FoulOnPlay = False
-                gva.IsDeadball = True
+                m_GameStatus.FoulOnPlay = False
+                m_GameStatus.IsDeadball = True
                 StatusEndPlay()
-                gva.BallPosition = 0
+                m_GameStatus.BallPosition = 0
                 gxs(teamRebPlay)
-                gva.IsInbounds = False
+                m_GameStatus.IsInbounds = False
                 CheckForSubs()
                 gvc.PlayFlag = "ContinuePossession"
                 gtt = "ShotOB"

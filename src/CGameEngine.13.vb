@@ -57,7 +57,7 @@ Partial Public Class CGameEngine
 	End Property
 	Private ReadOnly Property MyState As g_UGameStatus
 	    Get
-	        Return gva
+	        Return m_GameStatus
 	    End Get
 	End Property
 	Private ReadOnly Property MyCurrentStarStats As g_UPlayerGameLog(,)

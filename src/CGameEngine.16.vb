@@ -1,7 +1,7 @@
 Partial Public Class CGameEngine
     Private ReadOnly Property GameState As g_UGameStatus
         Get
-            Return gva
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property DrawStyle As g_UGame

@@ -5,125 +5,125 @@ Partial Public Class CGameEngine
     ''' DefenseLocation slot into DefenseLocation2 at the ball's position.
     ''' </summary>
     Private Sub ApplyDoubleTeam()
-        If B6AAA(gva.Possession, gva.PlayerWithBall).Doubled = 1 Then
+        If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Doubled = 1 Then
             ' Positions 1 and 16 or above never draw a double team.
-            If gva.BallPosition > 1 And gva.BallPosition < 16 Then
-                If gva.BallPosition = 2 Then
-                    If gva.DefenseLocation(1) > 0 Then
+            If m_GameStatus.BallPosition > 1 And m_GameStatus.BallPosition < 16 Then
+                If m_GameStatus.BallPosition = 2 Then
+                    If m_GameStatus.DefenseLocation(1) > 0 Then
                         ' A value above 0 marks an occupied slot; the source is zeroed so the
                         ' defender is held only in DefenseLocation2.
-                        gva.DefenseLocation2(2) = gva.DefenseLocation(1)
-                        gva.DefenseLocation(1) = 0
+                        m_GameStatus.DefenseLocation2(2) = m_GameStatus.DefenseLocation(1)
+                        m_GameStatus.DefenseLocation(1) = 0
                     End If
-                ElseIf gva.BallPosition = 3 Then
-                    If gva.DefenseLocation(1) > 0 Then
-                        gva.DefenseLocation2(3) = gva.DefenseLocation(1)
-                        gva.DefenseLocation(1) = 0
+                ElseIf m_GameStatus.BallPosition = 3 Then
+                    If m_GameStatus.DefenseLocation(1) > 0 Then
+                        m_GameStatus.DefenseLocation2(3) = m_GameStatus.DefenseLocation(1)
+                        m_GameStatus.DefenseLocation(1) = 0
                     End If
-                ElseIf gva.BallPosition = 4 Then
-                    If gva.DefenseLocation(2) > 0 Then
-                        gva.DefenseLocation2(4) = gva.DefenseLocation(2)
-                        gva.DefenseLocation(2) = 0
+                ElseIf m_GameStatus.BallPosition = 4 Then
+                    If m_GameStatus.DefenseLocation(2) > 0 Then
+                        m_GameStatus.DefenseLocation2(4) = m_GameStatus.DefenseLocation(2)
+                        m_GameStatus.DefenseLocation(2) = 0
                     End If
-                ElseIf gva.BallPosition = 5 Then
-                    If gva.DefenseLocation(3) > 0 Then
-                        gva.DefenseLocation2(5) = gva.DefenseLocation(3)
-                        gva.DefenseLocation(3) = 0
+                ElseIf m_GameStatus.BallPosition = 5 Then
+                    If m_GameStatus.DefenseLocation(3) > 0 Then
+                        m_GameStatus.DefenseLocation2(5) = m_GameStatus.DefenseLocation(3)
+                        m_GameStatus.DefenseLocation(3) = 0
                     End If
-                ElseIf gva.BallPosition = 6 Then
+                ElseIf m_GameStatus.BallPosition = 6 Then
                     ' Where several source slots are listed, the first occupied one in this
                     ' order is taken and the rest stay put. If none is occupied, nothing
                     ' changes.
-                    If gva.DefenseLocation(10) > 0 Then
-                        gva.DefenseLocation2(6) = gva.DefenseLocation(10)
-                        gva.DefenseLocation(10) = 0
-                    ElseIf gva.DefenseLocation(2) > 0 Then
-                        gva.DefenseLocation2(6) = gva.DefenseLocation(2)
-                        gva.DefenseLocation(2) = 0
+                    If m_GameStatus.DefenseLocation(10) > 0 Then
+                        m_GameStatus.DefenseLocation2(6) = m_GameStatus.DefenseLocation(10)
+                        m_GameStatus.DefenseLocation(10) = 0
+                    ElseIf m_GameStatus.DefenseLocation(2) > 0 Then
+                        m_GameStatus.DefenseLocation2(6) = m_GameStatus.DefenseLocation(2)
+                        m_GameStatus.DefenseLocation(2) = 0
                     End If
-                ElseIf gva.BallPosition = 7 Then
-                    If gva.DefenseLocation(11) > 0 Then
-                        gva.DefenseLocation2(7) = gva.DefenseLocation(11)
-                        gva.DefenseLocation(11) = 0
-                    ElseIf gva.DefenseLocation(3) > 0 Then
-                        gva.DefenseLocation2(7) = gva.DefenseLocation(3)
-                        gva.DefenseLocation(3) = 0
+                ElseIf m_GameStatus.BallPosition = 7 Then
+                    If m_GameStatus.DefenseLocation(11) > 0 Then
+                        m_GameStatus.DefenseLocation2(7) = m_GameStatus.DefenseLocation(11)
+                        m_GameStatus.DefenseLocation(11) = 0
+                    ElseIf m_GameStatus.DefenseLocation(3) > 0 Then
+                        m_GameStatus.DefenseLocation2(7) = m_GameStatus.DefenseLocation(3)
+                        m_GameStatus.DefenseLocation(3) = 0
                     End If
-                ElseIf gva.BallPosition = 8 Then
-                    If gva.DefenseLocation(4) > 0 Then
-                        gva.DefenseLocation2(8) = gva.DefenseLocation(4)
-                        gva.DefenseLocation(4) = 0
-                    ElseIf gva.DefenseLocation(6) > 0 Then
-                        gva.DefenseLocation2(8) = gva.DefenseLocation(6)
-                        gva.DefenseLocation(6) = 0
+                ElseIf m_GameStatus.BallPosition = 8 Then
+                    If m_GameStatus.DefenseLocation(4) > 0 Then
+                        m_GameStatus.DefenseLocation2(8) = m_GameStatus.DefenseLocation(4)
+                        m_GameStatus.DefenseLocation(4) = 0
+                    ElseIf m_GameStatus.DefenseLocation(6) > 0 Then
+                        m_GameStatus.DefenseLocation2(8) = m_GameStatus.DefenseLocation(6)
+                        m_GameStatus.DefenseLocation(6) = 0
                     End If
-                ElseIf gva.BallPosition = 9 Then
-                    If gva.DefenseLocation(5) > 0 Then
-                        gva.DefenseLocation2(9) = gva.DefenseLocation(5)
-                        gva.DefenseLocation(5) = 0
-                    ElseIf gva.DefenseLocation(7) > 0 Then
-                        gva.DefenseLocation2(9) = gva.DefenseLocation(7)
-                        gva.DefenseLocation(7) = 0
+                ElseIf m_GameStatus.BallPosition = 9 Then
+                    If m_GameStatus.DefenseLocation(5) > 0 Then
+                        m_GameStatus.DefenseLocation2(9) = m_GameStatus.DefenseLocation(5)
+                        m_GameStatus.DefenseLocation(5) = 0
+                    ElseIf m_GameStatus.DefenseLocation(7) > 0 Then
+                        m_GameStatus.DefenseLocation2(9) = m_GameStatus.DefenseLocation(7)
+                        m_GameStatus.DefenseLocation(7) = 0
                     End If
-                ElseIf gva.BallPosition = 10 Then
-                    If gva.DefenseLocation(14) > 0 Then
-                        gva.DefenseLocation2(10) = gva.DefenseLocation(14)
-                        gva.DefenseLocation(14) = 0
-                    ElseIf gva.DefenseLocation(6) > 0 Then
-                        gva.DefenseLocation2(10) = gva.DefenseLocation(6)
-                        gva.DefenseLocation(6) = 0
+                ElseIf m_GameStatus.BallPosition = 10 Then
+                    If m_GameStatus.DefenseLocation(14) > 0 Then
+                        m_GameStatus.DefenseLocation2(10) = m_GameStatus.DefenseLocation(14)
+                        m_GameStatus.DefenseLocation(14) = 0
+                    ElseIf m_GameStatus.DefenseLocation(6) > 0 Then
+                        m_GameStatus.DefenseLocation2(10) = m_GameStatus.DefenseLocation(6)
+                        m_GameStatus.DefenseLocation(6) = 0
                     End If
-                ElseIf gva.BallPosition = 11 Then
-                    If gva.DefenseLocation(14) > 0 Then
-                        gva.DefenseLocation2(11) = gva.DefenseLocation(14)
-                        gva.DefenseLocation(14) = 0
-                    ElseIf gva.DefenseLocation(7) > 0 Then
-                        gva.DefenseLocation2(11) = gva.DefenseLocation(7)
-                        gva.DefenseLocation(7) = 0
+                ElseIf m_GameStatus.BallPosition = 11 Then
+                    If m_GameStatus.DefenseLocation(14) > 0 Then
+                        m_GameStatus.DefenseLocation2(11) = m_GameStatus.DefenseLocation(14)
+                        m_GameStatus.DefenseLocation(14) = 0
+                    ElseIf m_GameStatus.DefenseLocation(7) > 0 Then
+                        m_GameStatus.DefenseLocation2(11) = m_GameStatus.DefenseLocation(7)
+                        m_GameStatus.DefenseLocation(7) = 0
                     End If
-                ElseIf gva.BallPosition = 12 Then
-                    If gva.DefenseLocation(6) > 0 Then
-                        gva.DefenseLocation2(12) = gva.DefenseLocation(6)
-                        gva.DefenseLocation(6) = 0
-                    ElseIf gva.DefenseLocation(8) > 0 Then
-                        gva.DefenseLocation2(12) = gva.DefenseLocation(8)
-                        gva.DefenseLocation(8) = 0
-                    ElseIf gva.DefenseLocation(15) > 0 Then
-                        gva.DefenseLocation2(12) = gva.DefenseLocation(15)
-                        gva.DefenseLocation(15) = 0
+                ElseIf m_GameStatus.BallPosition = 12 Then
+                    If m_GameStatus.DefenseLocation(6) > 0 Then
+                        m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(6)
+                        m_GameStatus.DefenseLocation(6) = 0
+                    ElseIf m_GameStatus.DefenseLocation(8) > 0 Then
+                        m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(8)
+                        m_GameStatus.DefenseLocation(8) = 0
+                    ElseIf m_GameStatus.DefenseLocation(15) > 0 Then
+                        m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(15)
+                        m_GameStatus.DefenseLocation(15) = 0
                     End If
-                ElseIf gva.BallPosition = 13 Then
-                    If gva.DefenseLocation(7) > 0 Then
-                        gva.DefenseLocation2(13) = gva.DefenseLocation(7)
-                        gva.DefenseLocation(7) = 0
-                    ElseIf gva.DefenseLocation(9) > 0 Then
-                        gva.DefenseLocation2(13) = gva.DefenseLocation(9)
-                        gva.DefenseLocation(9) = 0
-                    ElseIf gva.DefenseLocation(15) > 0 Then
-                        gva.DefenseLocation2(13) = gva.DefenseLocation(15)
-                        gva.DefenseLocation(15) = 0
+                ElseIf m_GameStatus.BallPosition = 13 Then
+                    If m_GameStatus.DefenseLocation(7) > 0 Then
+                        m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(7)
+                        m_GameStatus.DefenseLocation(7) = 0
+                    ElseIf m_GameStatus.DefenseLocation(9) > 0 Then
+                        m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(9)
+                        m_GameStatus.DefenseLocation(9) = 0
+                    ElseIf m_GameStatus.DefenseLocation(15) > 0 Then
+                        m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(15)
+                        m_GameStatus.DefenseLocation(15) = 0
                     End If
-                ElseIf gva.BallPosition = 14 Then
-                    If gva.DefenseLocation(11) > 0 Then
-                        gva.DefenseLocation2(14) = gva.DefenseLocation(11)
-                        gva.DefenseLocation(11) = 0
-                    ElseIf gva.DefenseLocation(10) > 0 Then
-                        gva.DefenseLocation2(14) = gva.DefenseLocation(10)
-                        gva.DefenseLocation(10) = 0
-                    ElseIf gva.DefenseLocation(1) > 0 Then
-                        gva.DefenseLocation2(14) = gva.DefenseLocation(1)
-                        gva.DefenseLocation(1) = 0
+                ElseIf m_GameStatus.BallPosition = 14 Then
+                    If m_GameStatus.DefenseLocation(11) > 0 Then
+                        m_GameStatus.DefenseLocation2(14) = m_GameStatus.DefenseLocation(11)
+                        m_GameStatus.DefenseLocation(11) = 0
+                    ElseIf m_GameStatus.DefenseLocation(10) > 0 Then
+                        m_GameStatus.DefenseLocation2(14) = m_GameStatus.DefenseLocation(10)
+                        m_GameStatus.DefenseLocation(10) = 0
+                    ElseIf m_GameStatus.DefenseLocation(1) > 0 Then
+                        m_GameStatus.DefenseLocation2(14) = m_GameStatus.DefenseLocation(1)
+                        m_GameStatus.DefenseLocation(1) = 0
                     End If
-                ElseIf gva.BallPosition = 15 Then
-                    If gva.DefenseLocation(11) > 0 Then
-                        gva.DefenseLocation2(15) = gva.DefenseLocation(11)
-                        gva.DefenseLocation(11) = 0
-                    ElseIf gva.DefenseLocation(10) > 0 Then
-                        gva.DefenseLocation2(15) = gva.DefenseLocation(10)
-                        gva.DefenseLocation(10) = 0
-                    ElseIf gva.DefenseLocation(14) > 0 Then
-                        gva.DefenseLocation2(15) = gva.DefenseLocation(14)
-                        gva.DefenseLocation(14) = 0
+                ElseIf m_GameStatus.BallPosition = 15 Then
+                    If m_GameStatus.DefenseLocation(11) > 0 Then
+                        m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(11)
+                        m_GameStatus.DefenseLocation(11) = 0
+                    ElseIf m_GameStatus.DefenseLocation(10) > 0 Then
+                        m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(10)
+                        m_GameStatus.DefenseLocation(10) = 0
+                    ElseIf m_GameStatus.DefenseLocation(14) > 0 Then
+                        m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(14)
+                        m_GameStatus.DefenseLocation(14) = 0
                     End If
                 End If
             End If
@@ -139,7 +139,7 @@ Partial Public Class CGameEngine
             ' The team with the ball, and the defending team while DefensePressure is below 4,
             ' use the low factors 1.1 and 1.15. A defense at pressure 4 or more falls to the
             ' else branch and drains at 1.6 and 1.65.
-            If gva.Possession = BBB1 Or (gva.Defenders = BBB1 And gvc.DefensePressure < 4) Then
+            If m_GameStatus.Possession = BBB1 Or (m_GameStatus.Defenders = BBB1 And gvc.DefensePressure < 4) Then
                 For AAA1 = 1 To 5
                     ' Slot 5 drains a little faster than slots 1 to 4: 1.15 against 1.1 here,
                     ' and 1.65 against 1.6 below.
@@ -222,12 +222,12 @@ Partial Public Class CGameEngine
         Call SetSoundFile("whistle")
         frmGameScreen.imgRef.Image = frmGameScreen.imgRef_timeout.Image
         frmGameScreen.imgRef.Visible = True
-        gva.IsNewPossession = True
+        m_GameStatus.IsNewPossession = True
         ' Only 0 and 1 charge a timeout, set a dead ball and log it. Any other value still
         ' runs the energy steps below.
         If TimeOutTeam = 0 Then
-            gva.HomeTimeOuts = gva.HomeTimeOuts - 1
-            gva.IsDeadball = True
+            m_GameStatus.HomeTimeOuts = m_GameStatus.HomeTimeOuts - 1
+            m_GameStatus.IsDeadball = True
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & "Timeout called by the " & guw(0).TeamName & "."
 
             ' Moves the caret to the end so the new line scrolls into view.
@@ -235,8 +235,8 @@ Partial Public Class CGameEngine
             frmGameScreenMod.txtPBP.ScrollToCaret()
 
         ElseIf TimeOutTeam = 1 Then
-            gva.AwayTimeOuts = gva.AwayTimeOuts - 1
-            gva.IsDeadball = True
+            m_GameStatus.AwayTimeOuts = m_GameStatus.AwayTimeOuts - 1
+            m_GameStatus.IsDeadball = True
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & "Timeout called by the " & guw(1).TeamName & "."
 
             frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
@@ -251,9 +251,9 @@ Partial Public Class CGameEngine
 
 
         'useless timeout at end of game
-        If gva.Quarter >= 4 And gva.Minutes < 2 Then
+        If m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes < 2 Then
             ' Position 1 lies outside the 2 to 15 range where ApplyDoubleTeam moves defenders.
-            gva.BallPosition = 1
+            m_GameStatus.BallPosition = 1
         End If
 
         'replace player box energies with lineup energies (keeps injured numbers in sync)
@@ -323,7 +323,7 @@ Partial Public Class CGameEngine
 
         '************OFFENSE START TIMEOUT SCRIPT****************
 
-        If TimeOutTeam >= 0 And gva.FoulOnPlay = False Then
+        If TimeOutTeam >= 0 And m_GameStatus.FoulOnPlay = False Then
             PlayerChosen = Int(100 * Rnd()) + 1
 
             ' Runs for the home team whenever HomeControl is 0, whichever team called the
@@ -333,16 +333,16 @@ Partial Public Class CGameEngine
                 ' Possession 0 the late test is the away lead, and with Possession 1 it is the
                 ' home lead. So the check is always whether the team with the ball trails by
                 ' exactly 3 or 2.
-                If gva.Possession = 0 Then
+                If m_GameStatus.Possession = 0 Then
                     ' The late rule applies only with 0 minutes and under 30 seconds left; the
                     ' quarter is not checked.
-                    If gva.Minutes = 0 And gva.Seconds < 30 Then
+                    If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
                         ' This team's gvy checkbox also forces play 3, but only inside those
                         ' final 30 seconds.
-                        If gva.ScoreAway - gva.ScoreHome = 3 Or gvy(0).CheckState = CheckState.Checked Then
+                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or gvy(0).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
                             guw(0).PlayCalled = 3
-                        ElseIf gva.ScoreAway - gva.ScoreHome = 2 Then
+                        ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
                             ' Down by exactly 2, plays 1 and 2 are chosen at 50% each.
                             If PlayerChosen > 50 Then
                                 guw(0).PlayCalled = 1
@@ -368,11 +368,11 @@ Partial Public Class CGameEngine
                         End If
                     End If
                 Else
-                    If gva.Minutes = 0 And gva.Seconds < 30 Then
-                        If gva.ScoreHome - gva.ScoreAway = 3 Or gvy(0).CheckState = CheckState.Checked Then
+                    If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
+                        If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or gvy(0).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
                             guw(0).PlayCalled = 3
-                        ElseIf gva.ScoreHome - gva.ScoreAway = 2 Then
+                        ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
                             If PlayerChosen > 50 Then
                                 guw(0).PlayCalled = 1
                             Else
@@ -405,12 +405,12 @@ Partial Public Class CGameEngine
                 ' preference.
                 If guw(0).PlayCalled < 3 Then
                     For AAA1 = 1 To 5
-                        PlayerWeight(AAA1) = B6AAA(gva.Possession, AAA1).Rating_Scoring
+                        PlayerWeight(AAA1) = B6AAA(m_GameStatus.Possession, AAA1).Rating_Scoring
                         basesum = basesum + PlayerWeight(AAA1)
                     Next
                 Else
                     For AAA1 = 1 To 5
-                        PlayerWeight(AAA1) = B6AAA(gva.Possession, AAA1).Rating_PrefPerim
+                        PlayerWeight(AAA1) = B6AAA(m_GameStatus.Possession, AAA1).Rating_PrefPerim
                         basesum = basesum + PlayerWeight(AAA1)
                     Next
                 End If
@@ -444,27 +444,27 @@ Partial Public Class CGameEngine
                 For AAA1 = 1 To 5
                     ' PlayerCalled(2) still holds a slot index here, so the target is excluded
                     ' by slot. Strict > keeps the earlier slot on ties.
-                    If B6AAA(gva.Possession, AAA1).Rating_Passing > complej And AAA1 <> guw(0).PlayerCalled(2) Then
-                        complej = B6AAA(gva.Possession, AAA1).Rating_Passing
+                    If B6AAA(m_GameStatus.Possession, AAA1).Rating_Passing > complej And AAA1 <> guw(0).PlayerCalled(2) Then
+                        complej = B6AAA(m_GameStatus.Possession, AAA1).Rating_Passing
                         PointGuard = AAA1
                     End If
                 Next
                 ' Both entries are converted from slot numbers to PlayerIDs. PlayerCalled(2)
                 ' must be converted only after the point guard loop, which compares it as a
                 ' slot.
-                guw(0).PlayerCalled(1) = B6AAA(gva.Possession, PointGuard).PlayerID
-                guw(0).PlayerCalled(2) = B6AAA(gva.Possession, guw(0).PlayerCalled(2)).PlayerID
+                guw(0).PlayerCalled(1) = B6AAA(m_GameStatus.Possession, PointGuard).PlayerID
+                guw(0).PlayerCalled(2) = B6AAA(m_GameStatus.Possession, guw(0).PlayerCalled(2)).PlayerID
             End If
 
             '**************VISITOR****************
             If VisitorControl = 0 Then
                 ' Same rules as the home block, with gvy(1) as this team's checkbox.
-                If gva.Possession = 0 Then
-                    If gva.Minutes = 0 And gva.Seconds < 30 Then
-                        If gva.ScoreAway - gva.ScoreHome = 3 Or gvy(1).CheckState = CheckState.Checked Then
+                If m_GameStatus.Possession = 0 Then
+                    If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
+                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or gvy(1).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
                             guw(1).PlayCalled = 3
-                        ElseIf gva.ScoreAway - gva.ScoreHome = 2 Then
+                        ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
                             ' PlayerChosen here is the last roll drawn above: the home target
                             ' roll if the home block ran, otherwise the play roll.
                             If PlayerChosen > 50 Then
@@ -489,11 +489,11 @@ Partial Public Class CGameEngine
                         End If
                     End If
                 Else
-                    If gva.Minutes = 0 And gva.Seconds < 30 Then
-                        If gva.ScoreHome - gva.ScoreAway = 3 Or gvy(1).CheckState = CheckState.Checked Then
+                    If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
+                        If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or gvy(1).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
                             guw(1).PlayCalled = 3
-                        ElseIf gva.ScoreHome - gva.ScoreAway = 2 Then
+                        ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
                             If PlayerChosen > 50 Then
                                 guw(1).PlayCalled = 1
                             Else
@@ -522,12 +522,12 @@ Partial Public Class CGameEngine
                 PlayerChosen = Int(100 * Rnd()) + 1
                 If guw(1).PlayCalled < 3 Then
                     For AAA1 = 1 To 5
-                        PlayerWeight(AAA1) = B6AAA(gva.Possession, AAA1).Rating_Scoring
+                        PlayerWeight(AAA1) = B6AAA(m_GameStatus.Possession, AAA1).Rating_Scoring
                         basesum = basesum + PlayerWeight(AAA1)
                     Next
                 Else
                     For AAA1 = 1 To 5
-                        PlayerWeight(AAA1) = B6AAA(gva.Possession, AAA1).Rating_PrefPerim
+                        PlayerWeight(AAA1) = B6AAA(m_GameStatus.Possession, AAA1).Rating_PrefPerim
                         basesum = basesum + PlayerWeight(AAA1)
                     Next
                 End If
@@ -553,13 +553,13 @@ Partial Public Class CGameEngine
                 complej = 0
                 PointGuard = 0
                 For AAA1 = 1 To 5
-                    If B6AAA(gva.Possession, AAA1).Rating_Passing > complej And AAA1 <> guw(1).PlayerCalled(2) Then
-                        complej = B6AAA(gva.Possession, AAA1).Rating_Passing
+                    If B6AAA(m_GameStatus.Possession, AAA1).Rating_Passing > complej And AAA1 <> guw(1).PlayerCalled(2) Then
+                        complej = B6AAA(m_GameStatus.Possession, AAA1).Rating_Passing
                         PointGuard = AAA1
                     End If
                 Next
-                guw(1).PlayerCalled(1) = B6AAA(gva.Possession, PointGuard).PlayerID
-                guw(1).PlayerCalled(2) = B6AAA(gva.Possession, guw(1).PlayerCalled(2)).PlayerID
+                guw(1).PlayerCalled(1) = B6AAA(m_GameStatus.Possession, PointGuard).PlayerID
+                guw(1).PlayerCalled(2) = B6AAA(m_GameStatus.Possession, guw(1).PlayerCalled(2)).PlayerID
             End If
         End If
         ' With the team cleared to -1, the offense script cannot run on a later call until a

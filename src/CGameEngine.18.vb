@@ -56,7 +56,7 @@ Partial Public Class CGameEngine
         ' The ball stays at top 312 and glides sideways. The possession value alone picks which
         ' side it heads for.
         If gtt = "JumpBall" Then
-            If gva.Possession = 0 Then
+            If m_GameStatus.Possession = 0 Then
                 frmGameScreen.imgBall.Top = 312
                 frmGameScreen.imgBall.Left = CInt(frmGameScreen.imgBall.Left + Int((673 - frmGameScreen.imgBall.Left) * (iStep / iSimSpeed)))
             Else
@@ -68,118 +68,118 @@ Partial Public Class CGameEngine
         ElseIf gtt = "HC" Then 'Half Court Setup then
             ' The first argument to the coordinate lookups is 1 in quarters 1-2 and 2 afterwards,
             ' so the layout mirrors at halftime.
-            If gva.Quarter <= 2 Then
+            If m_GameStatus.Quarter <= 2 Then
                 ' gvf sprites follow team 0 and B7AAA sprites team 1. OffenseLocation always
                 ' describes the team in possession, so the two location arrays swap sprite sets
                 ' when Possession changes.
-                If gva.Possession = 1 Then
+                If m_GameStatus.Possession = 1 Then
                     For x = 1 To 16
-                        If gva.OffenseLocation(x) > 0 Then
-                            iOffLeft(gva.OffenseLocation(x)) = GetLeftCord(1, x, 0, 0)
-                            iOffTop(gva.OffenseLocation(x)) = GetTopCord(1, x, 0, 0)
+                        If m_GameStatus.OffenseLocation(x) > 0 Then
+                            iOffLeft(m_GameStatus.OffenseLocation(x)) = GetLeftCord(1, x, 0, 0)
+                            iOffTop(m_GameStatus.OffenseLocation(x)) = GetTopCord(1, x, 0, 0)
                         End If
                     Next
                     For x = 1 To 16
-                        If gva.DefenseLocation(x) > 0 Then
-                            iDefLeft(gva.DefenseLocation(x)) = GetLeftCord(1, x, 1, 0)
-                            iDefTop(gva.DefenseLocation(x)) = GetTopCord(1, x, 1, 0)
+                        If m_GameStatus.DefenseLocation(x) > 0 Then
+                            iDefLeft(m_GameStatus.DefenseLocation(x)) = GetLeftCord(1, x, 1, 0)
+                            iDefTop(m_GameStatus.DefenseLocation(x)) = GetTopCord(1, x, 1, 0)
                         End If
                     Next
                     ' A slot listed in DefenseLocation2 holds two defenders, placed 12 px above
                     ' and 12 px below the slot point. This loop must run after the DefenseLocation
                     ' loop, because it overwrites the Top that loop set.
                     For x = 1 To 16
-                        If gva.DefenseLocation2(x) > 0 Then
-                            iDefLeft(gva.DefenseLocation2(x)) = GetLeftCord(1, x, 1, 0)
-                            iDefTop(gva.DefenseLocation2(x)) = GetTopCord(1, x, 1, 0) - 12
-                            If gva.DefenseLocation(x) > 0 Then
-                                iDefTop(gva.DefenseLocation(x)) = GetTopCord(1, x, 1, 0) + 12
+                        If m_GameStatus.DefenseLocation2(x) > 0 Then
+                            iDefLeft(m_GameStatus.DefenseLocation2(x)) = GetLeftCord(1, x, 1, 0)
+                            iDefTop(m_GameStatus.DefenseLocation2(x)) = GetTopCord(1, x, 1, 0) - 12
+                            If m_GameStatus.DefenseLocation(x) > 0 Then
+                                iDefTop(m_GameStatus.DefenseLocation(x)) = GetTopCord(1, x, 1, 0) + 12
                             End If
                         End If
                     Next
                 Else
                     For x = 1 To 16
-                        If gva.DefenseLocation(x) > 0 Then
-                            iOffLeft(gva.DefenseLocation(x)) = GetLeftCord(1, x, 0, 1)
-                            iOffTop(gva.DefenseLocation(x)) = GetTopCord(1, x, 0, 1)
+                        If m_GameStatus.DefenseLocation(x) > 0 Then
+                            iOffLeft(m_GameStatus.DefenseLocation(x)) = GetLeftCord(1, x, 0, 1)
+                            iOffTop(m_GameStatus.DefenseLocation(x)) = GetTopCord(1, x, 0, 1)
                         End If
                     Next
                     ' This is the same double-team split as above, applied to B7AAA while team 1
                     ' defends.
                     For x = 1 To 16
-                        If gva.DefenseLocation2(x) > 0 Then
-                            iOffLeft(gva.DefenseLocation2(x)) = GetLeftCord(1, x, 0, 1)
-                            iOffTop(gva.DefenseLocation2(x)) = GetTopCord(1, x, 0, 1) - 12
-                            If gva.DefenseLocation(x) > 0 Then
-                                iOffTop(gva.DefenseLocation(x)) = GetTopCord(1, x, 0, 1) + 12
+                        If m_GameStatus.DefenseLocation2(x) > 0 Then
+                            iOffLeft(m_GameStatus.DefenseLocation2(x)) = GetLeftCord(1, x, 0, 1)
+                            iOffTop(m_GameStatus.DefenseLocation2(x)) = GetTopCord(1, x, 0, 1) - 12
+                            If m_GameStatus.DefenseLocation(x) > 0 Then
+                                iOffTop(m_GameStatus.DefenseLocation(x)) = GetTopCord(1, x, 0, 1) + 12
                             End If
                         End If
                     Next
                     For x = 1 To 16
-                        If gva.OffenseLocation(x) > 0 Then
-                            iDefLeft(gva.OffenseLocation(x)) = GetLeftCord(1, x, 1, 1)
-                            iDefTop(gva.OffenseLocation(x)) = GetTopCord(1, x, 1, 1)
+                        If m_GameStatus.OffenseLocation(x) > 0 Then
+                            iDefLeft(m_GameStatus.OffenseLocation(x)) = GetLeftCord(1, x, 1, 1)
+                            iDefTop(m_GameStatus.OffenseLocation(x)) = GetTopCord(1, x, 1, 1)
                         End If
                     Next
                 End If
                 ' The ball target comes from the slot holding PlayerWithBall. If more than one
                 ' slot matches, the last one wins. If none matches, the target stays 0,0.
                 For x = 1 To 16
-                    If gva.PlayerWithBall = gva.OffenseLocation(x) Then
-                        iBallLeft = GetLeftBallCord(1, x, gva.Possession)
-                        iBallTop = GetTopBallCord(1, x, gva.Possession)
+                    If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(x) Then
+                        iBallLeft = GetLeftBallCord(1, x, m_GameStatus.Possession)
+                        iBallTop = GetTopBallCord(1, x, m_GameStatus.Possession)
                     End If
                 Next
             Else
-                If gva.Possession = 1 Then
+                If m_GameStatus.Possession = 1 Then
                     For x = 1 To 16
-                        If gva.OffenseLocation(x) > 0 Then
-                            iOffLeft(gva.OffenseLocation(x)) = GetLeftCord(2, x, 0, 0)
-                            iOffTop(gva.OffenseLocation(x)) = GetTopCord(2, x, 0, 0)
+                        If m_GameStatus.OffenseLocation(x) > 0 Then
+                            iOffLeft(m_GameStatus.OffenseLocation(x)) = GetLeftCord(2, x, 0, 0)
+                            iOffTop(m_GameStatus.OffenseLocation(x)) = GetTopCord(2, x, 0, 0)
                         End If
                     Next
                     For x = 1 To 16
-                        If gva.DefenseLocation(x) > 0 Then
-                            iDefLeft(gva.DefenseLocation(x)) = GetLeftCord(2, x, 1, 0)
-                            iDefTop(gva.DefenseLocation(x)) = GetTopCord(2, x, 1, 0)
+                        If m_GameStatus.DefenseLocation(x) > 0 Then
+                            iDefLeft(m_GameStatus.DefenseLocation(x)) = GetLeftCord(2, x, 1, 0)
+                            iDefTop(m_GameStatus.DefenseLocation(x)) = GetTopCord(2, x, 1, 0)
                         End If
                     Next
                     For x = 1 To 16
-                        If gva.DefenseLocation2(x) > 0 Then
-                            iDefLeft(gva.DefenseLocation2(x)) = GetLeftCord(2, x, 1, 0)
-                            iDefTop(gva.DefenseLocation2(x)) = GetTopCord(2, x, 1, 0) - 12
-                            If gva.DefenseLocation(x) > 0 Then
-                                iDefTop(gva.DefenseLocation(x)) = GetTopCord(2, x, 1, 0) + 12
+                        If m_GameStatus.DefenseLocation2(x) > 0 Then
+                            iDefLeft(m_GameStatus.DefenseLocation2(x)) = GetLeftCord(2, x, 1, 0)
+                            iDefTop(m_GameStatus.DefenseLocation2(x)) = GetTopCord(2, x, 1, 0) - 12
+                            If m_GameStatus.DefenseLocation(x) > 0 Then
+                                iDefTop(m_GameStatus.DefenseLocation(x)) = GetTopCord(2, x, 1, 0) + 12
                             End If
                         End If
                     Next
                 Else
                     For x = 1 To 16
-                        If gva.DefenseLocation(x) > 0 Then
-                            iOffLeft(gva.DefenseLocation(x)) = GetLeftCord(2, x, 0, 1)
-                            iOffTop(gva.DefenseLocation(x)) = GetTopCord(2, x, 0, 1)
+                        If m_GameStatus.DefenseLocation(x) > 0 Then
+                            iOffLeft(m_GameStatus.DefenseLocation(x)) = GetLeftCord(2, x, 0, 1)
+                            iOffTop(m_GameStatus.DefenseLocation(x)) = GetTopCord(2, x, 0, 1)
                         End If
                     Next
                     For x = 1 To 16
-                        If gva.DefenseLocation2(x) > 0 Then
-                            iOffLeft(gva.DefenseLocation2(x)) = GetLeftCord(2, x, 0, 1)
-                            iOffTop(gva.DefenseLocation2(x)) = GetTopCord(2, x, 0, 1) - 12
-                            If gva.DefenseLocation(x) > 0 Then
-                                iOffTop(gva.DefenseLocation(x)) = GetTopCord(2, x, 0, 1) + 12
+                        If m_GameStatus.DefenseLocation2(x) > 0 Then
+                            iOffLeft(m_GameStatus.DefenseLocation2(x)) = GetLeftCord(2, x, 0, 1)
+                            iOffTop(m_GameStatus.DefenseLocation2(x)) = GetTopCord(2, x, 0, 1) - 12
+                            If m_GameStatus.DefenseLocation(x) > 0 Then
+                                iOffTop(m_GameStatus.DefenseLocation(x)) = GetTopCord(2, x, 0, 1) + 12
                             End If
                         End If
                     Next
                     For x = 1 To 16
-                        If gva.OffenseLocation(x) > 0 Then
-                            iDefLeft(gva.OffenseLocation(x)) = GetLeftCord(2, x, 1, 1)
-                            iDefTop(gva.OffenseLocation(x)) = GetTopCord(2, x, 1, 1)
+                        If m_GameStatus.OffenseLocation(x) > 0 Then
+                            iDefLeft(m_GameStatus.OffenseLocation(x)) = GetLeftCord(2, x, 1, 1)
+                            iDefTop(m_GameStatus.OffenseLocation(x)) = GetTopCord(2, x, 1, 1)
                         End If
                     Next
                 End If
                 For x = 1 To 16
-                    If gva.PlayerWithBall = gva.OffenseLocation(x) Then
-                        iBallLeft = GetLeftBallCord(2, x, gva.Possession)
-                        iBallTop = GetTopBallCord(2, x, gva.Possession)
+                    If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(x) Then
+                        iBallLeft = GetLeftBallCord(2, x, m_GameStatus.Possession)
+                        iBallTop = GetTopBallCord(2, x, m_GameStatus.Possession)
                     End If
                 Next
             End If
@@ -230,23 +230,23 @@ Partial Public Class CGameEngine
                 ' This is the first HCFB frame. The ball snaps to its holder's current sprite,
                 ' before any earlier frame has moved that sprite. The +30 and -18 offsets put it
                 ' on opposite sides of the sprite for the two halves.
-                If gva.Possession = 0 Then
-                    If gva.Quarter <= 2 Then
-                        iBallLeft = gvf(gva.PlayerWithBall).Left + 30
-                        iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                If m_GameStatus.Possession = 0 Then
+                    If m_GameStatus.Quarter <= 2 Then
+                        iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left + 30
+                        iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                     Else
-                        iBallLeft = gvf(gva.PlayerWithBall).Left - 18
-                        iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                        iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left - 18
+                        iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                     End If
                     frmGameScreen.imgBall.Left = iBallLeft
                     frmGameScreen.imgBall.Top = iBallTop
                 Else
-                    If gva.Quarter <= 2 Then
-                        iBallLeft = B7AAA(gva.PlayerWithBall).Left - 18
-                        iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+                    If m_GameStatus.Quarter <= 2 Then
+                        iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left - 18
+                        iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                     Else
-                        iBallLeft = B7AAA(gva.PlayerWithBall).Left + 30
-                        iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+                        iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left + 30
+                        iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                     End If
                     frmGameScreen.imgBall.Left = iBallLeft
                     frmGameScreen.imgBall.Top = iBallTop
@@ -256,21 +256,21 @@ Partial Public Class CGameEngine
         ElseIf gtt = "Pass" Then
             ' Ball target beside the receiver. Team 0 uses +30 in the first half and -18 in the
             ' second, and team 1 uses the reverse, both 8 px below the sprite top.
-            If gva.Quarter <= 2 Then
-                If gva.Possession = 1 Then
-                    iBallLeft = B7AAA(gva.PlayerWithBall).Left - 18
-                    iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+            If m_GameStatus.Quarter <= 2 Then
+                If m_GameStatus.Possession = 1 Then
+                    iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left - 18
+                    iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                 Else
-                    iBallLeft = gvf(gva.PlayerWithBall).Left + 30
-                    iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                    iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left + 30
+                    iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                 End If
             Else
-                If gva.Possession = 0 Then
-                    iBallLeft = gvf(gva.PlayerWithBall).Left - 18
-                    iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                If m_GameStatus.Possession = 0 Then
+                    iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left - 18
+                    iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                 Else
-                    iBallLeft = B7AAA(gva.PlayerWithBall).Left + 30
-                    iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+                    iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left + 30
+                    iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                 End If
             End If
             If iBallLeft > frmGameScreen.imgBall.Left Then
@@ -287,21 +287,21 @@ Partial Public Class CGameEngine
         ElseIf gtt = "PassOB" Then
             ' Inbound passes use smaller offsets (-12/+16, +3) than Pass and swap which sprite set
             ' each Possession value selects.
-            If gva.Quarter <= 2 Then
-                If gva.Possession = 0 Then
-                    iBallLeft = B7AAA(gva.PlayerWithBall).Left - 12
-                    iBallTop = B7AAA(gva.PlayerWithBall).Top + 3
+            If m_GameStatus.Quarter <= 2 Then
+                If m_GameStatus.Possession = 0 Then
+                    iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left - 12
+                    iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 3
                 Else
-                    iBallLeft = gvf(gva.PlayerWithBall).Left + 16
-                    iBallTop = gvf(gva.PlayerWithBall).Top + 3
+                    iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left + 16
+                    iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 3
                 End If
             Else
-                If gva.Possession = 1 Then
-                    iBallLeft = gvf(gva.PlayerWithBall).Left - 12
-                    iBallTop = gvf(gva.PlayerWithBall).Top + 3
+                If m_GameStatus.Possession = 1 Then
+                    iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left - 12
+                    iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 3
                 Else
-                    iBallLeft = B7AAA(gva.PlayerWithBall).Left + 16
-                    iBallTop = B7AAA(gva.PlayerWithBall).Top + 3
+                    iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left + 16
+                    iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 3
                 End If
             End If
             If iBallLeft > frmGameScreen.imgBall.Left Then
@@ -334,8 +334,8 @@ Partial Public Class CGameEngine
         ElseIf gtt = "ShotMiss" Then
             ' The shot target is one of two fixed points at top 312. ShotMiss and ShotMake2 share
             ' this Possession-to-side mapping, and ShotMake uses the opposite mapping.
-            If gva.Quarter <= 2 Then
-                If gva.Possession = 0 Then
+            If m_GameStatus.Quarter <= 2 Then
+                If m_GameStatus.Possession = 0 Then
                     iBallLeft = 79
                     iBallTop = 312
                 Else
@@ -343,7 +343,7 @@ Partial Public Class CGameEngine
                     iBallTop = 312
                 End If
             Else
-                If gva.Possession = 1 Then
+                If m_GameStatus.Possession = 1 Then
                     iBallLeft = 79
                     iBallTop = 312
                 Else
@@ -374,8 +374,8 @@ Partial Public Class CGameEngine
         ElseIf gtt = "ShotMake" Then
             ' This mapping is the mirror of ShotMiss: team 1 in the first half, or team 0 in the
             ' second, goes to 79.
-            If gva.Quarter <= 2 Then
-                If gva.Possession = 1 Then
+            If m_GameStatus.Quarter <= 2 Then
+                If m_GameStatus.Possession = 1 Then
                     iBallLeft = 79
                     iBallTop = 312
                 Else
@@ -383,7 +383,7 @@ Partial Public Class CGameEngine
                     iBallTop = 312
                 End If
             Else
-                If gva.Possession = 0 Then
+                If m_GameStatus.Possession = 0 Then
                     iBallLeft = 79
                     iBallTop = 312
                 Else
@@ -410,8 +410,8 @@ Partial Public Class CGameEngine
 
         ElseIf gtt = "ShotMake2" Then
             ' This has the same green marker as ShotMake but the ShotMiss side mapping.
-            If gva.Quarter <= 2 Then
-                If gva.Possession = 0 Then
+            If m_GameStatus.Quarter <= 2 Then
+                If m_GameStatus.Possession = 0 Then
                     iBallLeft = 79
                     iBallTop = 312
                 Else
@@ -419,7 +419,7 @@ Partial Public Class CGameEngine
                     iBallTop = 312
                 End If
             Else
-                If gva.Possession = 1 Then
+                If m_GameStatus.Possession = 1 Then
                     iBallLeft = 79
                     iBallTop = 312
                 Else
@@ -444,21 +444,21 @@ Partial Public Class CGameEngine
             End If
 
         ElseIf gtt = "DefReb" Then
-            If gva.Quarter <= 2 Then
-                If gva.Possession = 1 Then
-                    iBallLeft = B7AAA(gva.PlayerWithBall).Left - 18
-                    iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+            If m_GameStatus.Quarter <= 2 Then
+                If m_GameStatus.Possession = 1 Then
+                    iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left - 18
+                    iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                 Else
-                    iBallLeft = gvf(gva.PlayerWithBall).Left + 30
-                    iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                    iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left + 30
+                    iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                 End If
             Else
-                If gva.Possession = 0 Then
-                    iBallLeft = gvf(gva.PlayerWithBall).Left - 18
-                    iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                If m_GameStatus.Possession = 0 Then
+                    iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left - 18
+                    iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                 Else
-                    iBallLeft = B7AAA(gva.PlayerWithBall).Left + 30
-                    iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+                    iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left + 30
+                    iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                 End If
             End If
             If iBallLeft > frmGameScreen.imgBall.Left Then
@@ -476,8 +476,8 @@ Partial Public Class CGameEngine
             ' The team in possession gets a fixed five-player formation, mirrored by half. Only
             ' that team's targets are filled here, and the opponents' targets are derived from
             ' them below.
-            If gva.Quarter <= 2 Then
-                If gva.Possession = 0 Then
+            If m_GameStatus.Quarter <= 2 Then
+                If m_GameStatus.Possession = 0 Then
                     iDefLeft(1) = 308
                     iDefTop(1) = 152
                     iDefLeft(2) = 211
@@ -501,7 +501,7 @@ Partial Public Class CGameEngine
                     iOffTop(5) = 72
                 End If
             Else
-                If gva.Possession = 1 Then
+                If m_GameStatus.Possession = 1 Then
                     iOffLeft(1) = 308
                     iOffTop(1) = 152
                     iOffLeft(2) = 211
@@ -528,12 +528,12 @@ Partial Public Class CGameEngine
             ' Each opposing sprite is assigned to the matchup given by B6AAA(team, x).DefendedBy.
             ' It is placed 25 px beside that player at the same Top, on a side that flips at
             ' halftime. DefendedBy must fall within 0 to 5 to index the target arrays.
-            If gva.Possession = 0 Then
+            If m_GameStatus.Possession = 0 Then
                 ' When gtu is True, the opposing team gets no target and is not moved by this
                 ' branch at all.
                 If gtu = False Then
                     For x = 1 To 5
-                        If gva.Quarter <= 2 Then
+                        If m_GameStatus.Quarter <= 2 Then
                             iOffLeft(B6AAA(0, x).DefendedBy) = iDefLeft(x) - 25
                         Else
                             iOffLeft(B6AAA(0, x).DefendedBy) = iDefLeft(x) + 25
@@ -556,13 +556,13 @@ Partial Public Class CGameEngine
                     End If
                     ' The ball is placed directly, not eased. It rides with the holder using the
                     ' same +30/-18 and +8 offsets as Pass.
-                    If gva.PlayerWithBall = x Then
-                        If gva.Quarter <= 2 Then
-                            iBallLeft = gvf(gva.PlayerWithBall).Left + 30
-                            iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                    If m_GameStatus.PlayerWithBall = x Then
+                        If m_GameStatus.Quarter <= 2 Then
+                            iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left + 30
+                            iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                         Else
-                            iBallLeft = gvf(gva.PlayerWithBall).Left - 18
-                            iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                            iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left - 18
+                            iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                         End If
                         frmGameScreen.imgBall.Left = iBallLeft
                         frmGameScreen.imgBall.Top = iBallTop
@@ -587,7 +587,7 @@ Partial Public Class CGameEngine
                 ' the 25 px gap on the other side.
                 If gtu = False Then
                     For x = 1 To 5
-                        If gva.Quarter <= 2 Then
+                        If m_GameStatus.Quarter <= 2 Then
                             iDefLeft(B6AAA(1, x).DefendedBy) = iOffLeft(x) + 25
                         Else
                             iDefLeft(B6AAA(1, x).DefendedBy) = iOffLeft(x) - 25
@@ -606,13 +606,13 @@ Partial Public Class CGameEngine
                     Else
                         B7AAA(x).Top = CInt(B7AAA(x).Top - Int((B7AAA(x).Top - iOffTop(x)) * (iStep / iSimSpeed)))
                     End If
-                    If gva.PlayerWithBall = x Then
-                        If gva.Quarter <= 2 Then
-                            iBallLeft = B7AAA(gva.PlayerWithBall).Left - 18
-                            iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+                    If m_GameStatus.PlayerWithBall = x Then
+                        If m_GameStatus.Quarter <= 2 Then
+                            iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left - 18
+                            iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                         Else
-                            iBallLeft = B7AAA(gva.PlayerWithBall).Left + 30
-                            iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+                            iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left + 30
+                            iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                         End If
                         frmGameScreen.imgBall.Left = iBallLeft
                         frmGameScreen.imgBall.Top = iBallTop
@@ -637,8 +637,8 @@ Partial Public Class CGameEngine
             ' Targets are relative to the current sprite position, so they are recomputed every
             ' frame. Each frame moves Int(11 * iStep / iSimSpeed) px sideways, which with
             ' iSimSpeed 12 is 0 px at iStep 1, 5 px at iStep 6 and 11 px on the last frame.
-            If gva.Quarter <= 2 Then
-                If gva.Possession = 0 Then
+            If m_GameStatus.Quarter <= 2 Then
+                If m_GameStatus.Possession = 0 Then
                     For x = 1 To 5
                         iDefLeft(x) = gvf(x).Left - 11
                         ' Vertical drift is 2 px toward top 152. Int(2 * iStep / iSimSpeed) stays
@@ -661,7 +661,7 @@ Partial Public Class CGameEngine
                     Next
                 End If
             Else
-                If gva.Possession = 1 Then
+                If m_GameStatus.Possession = 1 Then
                     For x = 1 To 5
                         iOffLeft(x) = B7AAA(x).Left - 11
                         If B7AAA(x).Top > 152 Then
@@ -683,9 +683,9 @@ Partial Public Class CGameEngine
             End If
             ' Unlike BallUp, the opposing team here always follows its matchups, since no gtu
             ' check applies.
-            If gva.Possession = 0 Then
+            If m_GameStatus.Possession = 0 Then
                 For x = 1 To 5
-                    If gva.Quarter <= 2 Then
+                    If m_GameStatus.Quarter <= 2 Then
                         iOffLeft(B6AAA(0, x).DefendedBy) = iDefLeft(x) - 25
                     Else
                         iOffLeft(B6AAA(0, x).DefendedBy) = iDefLeft(x) + 25
@@ -703,13 +703,13 @@ Partial Public Class CGameEngine
                     Else
                         gvf(x).Top = CInt(gvf(x).Top - Int((gvf(x).Top - iDefTop(x)) * (iStep / iSimSpeed)))
                     End If
-                    If gva.PlayerWithBall = x Then
-                        If gva.Quarter <= 2 Then
-                            iBallLeft = gvf(gva.PlayerWithBall).Left + 30
-                            iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                    If m_GameStatus.PlayerWithBall = x Then
+                        If m_GameStatus.Quarter <= 2 Then
+                            iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left + 30
+                            iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                         Else
-                            iBallLeft = gvf(gva.PlayerWithBall).Left - 18
-                            iBallTop = gvf(gva.PlayerWithBall).Top + 8
+                            iBallLeft = gvf(m_GameStatus.PlayerWithBall).Left - 18
+                            iBallTop = gvf(m_GameStatus.PlayerWithBall).Top + 8
                         End If
                         frmGameScreen.imgBall.Left = iBallLeft
                         frmGameScreen.imgBall.Top = iBallTop
@@ -731,7 +731,7 @@ Partial Public Class CGameEngine
                 ' This mirrors the Possession 0 case: team 1 moves first and carries the ball, and
                 ' team 0 follows at a 25 px offset.
                 For x = 1 To 5
-                    If gva.Quarter <= 2 Then
+                    If m_GameStatus.Quarter <= 2 Then
                         iDefLeft(B6AAA(1, x).DefendedBy) = iOffLeft(x) + 25
                     Else
                         iDefLeft(B6AAA(1, x).DefendedBy) = iOffLeft(x) - 25
@@ -749,13 +749,13 @@ Partial Public Class CGameEngine
                     Else
                         B7AAA(x).Top = CInt(B7AAA(x).Top - Int((B7AAA(x).Top - iOffTop(x)) * (iStep / iSimSpeed)))
                     End If
-                    If gva.PlayerWithBall = x Then
-                        If gva.Quarter <= 2 Then
-                            iBallLeft = B7AAA(gva.PlayerWithBall).Left - 18
-                            iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+                    If m_GameStatus.PlayerWithBall = x Then
+                        If m_GameStatus.Quarter <= 2 Then
+                            iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left - 18
+                            iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                         Else
-                            iBallLeft = B7AAA(gva.PlayerWithBall).Left + 30
-                            iBallTop = B7AAA(gva.PlayerWithBall).Top + 8
+                            iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left + 30
+                            iBallTop = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                         End If
                         frmGameScreen.imgBall.Left = iBallLeft
                         frmGameScreen.imgBall.Top = iBallTop
@@ -795,27 +795,27 @@ Partial Public Class CGameEngine
             frmGameScreen.MoveTimer.Enabled = False
             ' The clock resumes only when not paused. On a dead ball it also requires chkPause to
             ' be unchecked.
-            If (gva.IsDeadball = False Or (gva.IsDeadball = True And frmGameScreen.chkPause.CheckState = CheckState.Unchecked)) And IsPaused = False Then
+            If (m_GameStatus.IsDeadball = False Or (m_GameStatus.IsDeadball = True And frmGameScreen.chkPause.CheckState = CheckState.Unchecked)) And IsPaused = False Then
                 frmGameScreen.Timer1.Enabled = True
             End If
             ' The ball sprite is hidden between moves, and the ring around the holder takes its
             ' place.
             frmGameScreen.imgBall.Visible = False
             ' After a miss no one holds the ball, so no ring is drawn.
-            If gva.IsInbounds = True And gtt <> "ShotMiss" Then
-                If gva.Possession = 0 Then
+            If m_GameStatus.IsInbounds = True And gtt <> "ShotMiss" Then
+                If m_GameStatus.Possession = 0 Then
                     ' The ring is 8 px larger than the holder's sprite and shifted 4 px up and
                     ' left, so it surrounds the sprite with 4 px on every side.
-                    frmGameScreen.picWithBall.Width = gvf(gva.PlayerWithBall).Width + 8
-                    frmGameScreen.picWithBall.Height = gvf(gva.PlayerWithBall).Height + 8
-                    frmGameScreen.picWithBall.Left = gvf(gva.PlayerWithBall).Left - 4
-                    frmGameScreen.picWithBall.Top = gvf(gva.PlayerWithBall).Top - 4
+                    frmGameScreen.picWithBall.Width = gvf(m_GameStatus.PlayerWithBall).Width + 8
+                    frmGameScreen.picWithBall.Height = gvf(m_GameStatus.PlayerWithBall).Height + 8
+                    frmGameScreen.picWithBall.Left = gvf(m_GameStatus.PlayerWithBall).Left - 4
+                    frmGameScreen.picWithBall.Top = gvf(m_GameStatus.PlayerWithBall).Top - 4
                     frmGameScreen.picWithBall.Visible = True
                 Else
-                    frmGameScreen.picWithBall.Width = B7AAA(gva.PlayerWithBall).Width + 8
-                    frmGameScreen.picWithBall.Height = B7AAA(gva.PlayerWithBall).Height + 8
-                    frmGameScreen.picWithBall.Left = B7AAA(gva.PlayerWithBall).Left - 4
-                    frmGameScreen.picWithBall.Top = B7AAA(gva.PlayerWithBall).Top - 4
+                    frmGameScreen.picWithBall.Width = B7AAA(m_GameStatus.PlayerWithBall).Width + 8
+                    frmGameScreen.picWithBall.Height = B7AAA(m_GameStatus.PlayerWithBall).Height + 8
+                    frmGameScreen.picWithBall.Left = B7AAA(m_GameStatus.PlayerWithBall).Left - 4
+                    frmGameScreen.picWithBall.Top = B7AAA(m_GameStatus.PlayerWithBall).Top - 4
                     frmGameScreen.picWithBall.Visible = True
                 End If
             End If

@@ -9,11 +9,11 @@ Partial Public Class CGameEngine
     ' Purpose : Run play 1 which is a quick slant pass play - really
     '           a screen pass to a fast wr.
 
-    If (gva.Quarter >= 3) Then
+    If (m_GameStatus.Quarter >= 3) Then
       ' From the third quarter the two picture arrays swap roles. Here gvf takes the formation
       ' when Possession is 0, and B7AAA takes the turned copy. Before halftime the same
       ' coordinates go to B7AAA when Possession is 1.
-      If (gva.Possession = 0) Then
+      If (m_GameStatus.Possession = 0) Then
         ' Set wr to player with ball location
         gvf(1).Left = 137
         gvf(1).Top = 435
@@ -47,16 +47,16 @@ Partial Public Class CGameEngine
           B7AAA(5).Top = 297
         ElseIf (gvc.DefenseSet = 3) Then
           ' Set zone defense in corresponding "offense" position
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 1).DefendedBy)).Left = 177
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 1).DefendedBy)).Top = 429
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 2).DefendedBy)).Left = 191
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 2).DefendedBy)).Top = 289
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 3).DefendedBy)).Left = 92
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 3).DefendedBy)).Top = 366
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 4).DefendedBy)).Left = 487
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 4).DefendedBy)).Top = 477
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 5).DefendedBy)).Left = 550
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 5).DefendedBy)).Top = 156
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Left = 177
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Top = 429
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Left = 191
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Top = 289
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Left = 92
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Top = 366
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Left = 487
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Top = 477
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Left = 550
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Top = 156
         End If
         ' Place ball on appropriate spot
         frmGameScreen.imgBall.Left = 33
@@ -96,16 +96,16 @@ Partial Public Class CGameEngine
           gvf(5).Top = 307
         ElseIf (gvc.DefenseSet = 3) Then
           ' set zone defense in computer offense position
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 1).DefendedBy)).Left = 822
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 1).DefendedBy)).Top = 175
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 2).DefendedBy)).Left = 808
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 2).DefendedBy)).Top = 315
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 3).DefendedBy)).Left = 907
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 3).DefendedBy)).Top = 238
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 4).DefendedBy)).Left = 512
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 4).DefendedBy)).Top = 127
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 5).DefendedBy)).Left = 449
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 5).DefendedBy)).Top = 448
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Left = 822
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Top = 175
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Left = 808
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Top = 315
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Left = 907
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Top = 238
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Left = 512
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Top = 127
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Left = 449
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Top = 448
         End If
         ' Place ball on appropriate spot
         frmGameScreen.imgBall.Left = 990
@@ -115,7 +115,7 @@ Partial Public Class CGameEngine
 
       ' First half: B7AAA uses the formation when Possession is 1, and gvf gets the half-turned
       ' copy. This mirrors the second-half block above with the arrays exchanged.
-      If (gva.Possession = 1) Then
+      If (m_GameStatus.Possession = 1) Then
         ' Set wr to player with ball location
         B7AAA(1).Left = 137
         B7AAA(1).Top = 435
@@ -149,16 +149,16 @@ Partial Public Class CGameEngine
           gvf(5).Top = 297
         ElseIf (gvc.DefenseSet = 3) Then
           ' Set zone defense in corresponding "offense" position
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 1).DefendedBy)).Left = 177
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 1).DefendedBy)).Top = 429
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 2).DefendedBy)).Left = 191
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 2).DefendedBy)).Top = 289
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 3).DefendedBy)).Left = 92
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 3).DefendedBy)).Top = 366
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 4).DefendedBy)).Left = 487
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 4).DefendedBy)).Top = 477
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 5).DefendedBy)).Left = 550
-          gvf(Convert.ToInt32(B6AAA(gva.Possession, 5).DefendedBy)).Top = 156
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Left = 177
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Top = 429
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Left = 191
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Top = 289
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Left = 92
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Top = 366
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Left = 487
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Top = 477
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Left = 550
+          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Top = 156
         End If
         ' Place ball on appropriate spot
         frmGameScreen.imgBall.Left = 33
@@ -198,16 +198,16 @@ Partial Public Class CGameEngine
           B7AAA(5).Top = 307
         ElseIf (gvc.DefenseSet = 3) Then
           ' set zone defense in computer offense position
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 1).DefendedBy)).Left = 822
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 1).DefendedBy)).Top = 175
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 2).DefendedBy)).Left = 808
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 2).DefendedBy)).Top = 315
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 3).DefendedBy)).Left = 907
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 3).DefendedBy)).Top = 238
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 4).DefendedBy)).Left = 512
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 4).DefendedBy)).Top = 127
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 5).DefendedBy)).Left = 449
-          B7AAA(Convert.ToInt32(B6AAA(gva.Possession, 5).DefendedBy)).Top = 448
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Left = 822
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Top = 175
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Left = 808
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Top = 315
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Left = 907
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Top = 238
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Left = 512
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Top = 127
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Left = 449
+          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Top = 448
         End If
         ' Place ball on appropriate spot
         frmGameScreen.imgBall.Left = 990
@@ -231,7 +231,7 @@ Partial Public Class CGameEngine
     ReDim TheTarget(5)
 
     ' Purpose : Run play 2 which is a pass between the upright wr's
-    TheTarget(1) = gva.PlayerWithBall 'best receivers for this pattern
+    TheTarget(1) = m_GameStatus.PlayerWithBall 'best receivers for this pattern
     ' Targets start with the carrier, then the other two of players 1 to 3, then 4 and 5. Carrier
     ' 2 gives 2,3,1,4,5, and carrier 3 gives 3,1,2,4,5.
     If (TheTarget(1) = 3) Then
@@ -247,8 +247,8 @@ Partial Public Class CGameEngine
     TheTarget(4) = 4
     TheTarget(5) = 5
 
-    If (gva.Quarter >= 3) Then
-      If (gva.Possession = 0) Then
+    If (m_GameStatus.Quarter >= 3) Then
+      If (m_GameStatus.Possession = 0) Then
         ' Set 3 wr's to player with ball location
         gvf(TheTarget(1)).Left = 470
         gvf(TheTarget(1)).Top = 468
@@ -324,7 +324,7 @@ Partial Public Class CGameEngine
         frmGameScreen.imgBall.Top = 595
       End If
     Else
-      If (gva.Possession = 1) Then
+      If (m_GameStatus.Possession = 1) Then
         ' Set 3 wr's to player with ball location
         B7AAA(Convert.ToInt32(TheTarget(1))).Left = 470
         B7AAA(Convert.ToInt32(TheTarget(1))).Top = 468
@@ -415,39 +415,39 @@ Partial Public Class CGameEngine
 
     ' Purpose : Run play 3 which is one wr running deep and the other
     '           wide out running an out route.  Both are covered by one DB
-    If (gva.PlayerWithBall = 1) Then
+    If (m_GameStatus.PlayerWithBall = 1) Then
       TheTargetOne = 2
       TheTargetTwo = 3
       TheTargetThree = 5
       TheTargetFour = 4
-    ElseIf (gva.PlayerWithBall = 2) Then
+    ElseIf (m_GameStatus.PlayerWithBall = 2) Then
       TheTargetOne = 1
       TheTargetTwo = 3
       TheTargetThree = 5
       TheTargetFour = 4
-    ElseIf (gva.PlayerWithBall = 3) Then
+    ElseIf (m_GameStatus.PlayerWithBall = 3) Then
       TheTargetOne = 1
       TheTargetTwo = 2
       TheTargetThree = 5
       TheTargetFour = 4
-    ElseIf (gva.PlayerWithBall = 4) Then
+    ElseIf (m_GameStatus.PlayerWithBall = 4) Then
       TheTargetOne = 1
       TheTargetTwo = 2
       TheTargetThree = 5
       TheTargetFour = 3
-    ElseIf (gva.PlayerWithBall = 5) Then
+    ElseIf (m_GameStatus.PlayerWithBall = 5) Then
       TheTargetOne = 1
       TheTargetTwo = 2
       TheTargetThree = 4
       TheTargetFour = 3
     End If
-    If (gva.Quarter >= 3) Then
+    If (m_GameStatus.Quarter >= 3) Then
       ' In the second half gvf takes this layout when Possession is 0. In the first half B7AAA
       ' takes it when Possession is 1.
-      If (gva.Possession = 0) Then
+      If (m_GameStatus.Possession = 0) Then
         ' Set 3 wr's to player with ball location
-        gvf(Convert.ToInt32(gva.PlayerWithBall)).Left = 736
-        gvf(Convert.ToInt32(gva.PlayerWithBall)).Top = 302
+        gvf(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Left = 736
+        gvf(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Top = 302
 
         gvf(Convert.ToInt32(TheTargetOne)).Left = 523
         gvf(Convert.ToInt32(TheTargetOne)).Top = 351
@@ -483,8 +483,8 @@ Partial Public Class CGameEngine
         frmGameScreen.imgBall.Top = 310
       Else
         ' Set 3 wr's to player with ball location
-        B7AAA(Convert.ToInt32(gva.PlayerWithBall)).Left = 263
-        B7AAA(Convert.ToInt32(gva.PlayerWithBall)).Top = 302
+        B7AAA(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Left = 263
+        B7AAA(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Top = 302
 
         B7AAA(Convert.ToInt32(TheTargetOne)).Left = 476
         B7AAA(Convert.ToInt32(TheTargetOne)).Top = 253
@@ -520,10 +520,10 @@ Partial Public Class CGameEngine
         frmGameScreen.imgBall.Top = 310
       End If
     Else
-      If (gva.Possession = 1) Then
+      If (m_GameStatus.Possession = 1) Then
         ' Set 3 wr's to player with ball location
-        B7AAA(Convert.ToInt32(gva.PlayerWithBall)).Left = 736
-        B7AAA(Convert.ToInt32(gva.PlayerWithBall)).Top = 302
+        B7AAA(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Left = 736
+        B7AAA(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Top = 302
 
         B7AAA(Convert.ToInt32(TheTargetOne)).Left = 523
         B7AAA(Convert.ToInt32(TheTargetOne)).Top = 351
@@ -559,8 +559,8 @@ Partial Public Class CGameEngine
         frmGameScreen.imgBall.Top = 310
       Else
         ' Set 3 wr's to player with ball location
-        gvf(Convert.ToInt32(gva.PlayerWithBall)).Left = 263
-        gvf(Convert.ToInt32(gva.PlayerWithBall)).Top = 302
+        gvf(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Left = 263
+        gvf(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Top = 302
 
         gvf(Convert.ToInt32(TheTargetOne)).Left = 476
         gvf(Convert.ToInt32(TheTargetOne)).Top = 253
@@ -620,17 +620,17 @@ Partial Public Class CGameEngine
     ' 1,2,4,5. PlayerWithBall must be 1 to 5; otherwise all five pass the test and the fifth write
     ' goes past TheReceiver(4).
     For Increment = 1 To 5
-      If (Increment <> gva.PlayerWithBall) Then
+      If (Increment <> m_GameStatus.PlayerWithBall) Then
         ReceiverIndex = ReceiverIndex + 1S
         TheReceiver(ReceiverIndex) = Increment
       End If
     Next Increment
 
-    If (gva.Quarter >= 3) Then
-      If (gva.Possession = 0) Then
+    If (m_GameStatus.Quarter >= 3) Then
+      If (m_GameStatus.Possession = 0) Then
         ' Set wr to player with ball location
-        gvf(Convert.ToInt32(gva.PlayerWithBall)).Left = 736
-        gvf(Convert.ToInt32(gva.PlayerWithBall)).Top = 302
+        gvf(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Left = 736
+        gvf(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Top = 302
 
         gvf(Convert.ToInt32(TheReceiver(1))).Left = 410
         gvf(Convert.ToInt32(TheReceiver(1))).Top = 383
@@ -664,8 +664,8 @@ Partial Public Class CGameEngine
         frmGameScreen.imgBall.Top = 310
       Else
         ' Set wr to player with ball location
-        B7AAA(Convert.ToInt32(gva.PlayerWithBall)).Left = 263
-        B7AAA(Convert.ToInt32(gva.PlayerWithBall)).Top = 302
+        B7AAA(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Left = 263
+        B7AAA(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Top = 302
 
         ' This is the half-turn of the layout above: 410,383 becomes 589,221, since Left pairs sum
         ' to 999 and Top pairs sum to 604.
@@ -702,10 +702,10 @@ Partial Public Class CGameEngine
         frmGameScreen.imgBall.Top = 310
       End If
     Else
-      If (gva.Possession = 1) Then
+      If (m_GameStatus.Possession = 1) Then
         ' Set wr to player with ball location
-        B7AAA(Convert.ToInt32(gva.PlayerWithBall)).Left = 736
-        B7AAA(Convert.ToInt32(gva.PlayerWithBall)).Top = 302
+        B7AAA(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Left = 736
+        B7AAA(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Top = 302
 
         B7AAA(Convert.ToInt32(TheReceiver(1))).Left = 410
         B7AAA(Convert.ToInt32(TheReceiver(1))).Top = 383
@@ -739,8 +739,8 @@ Partial Public Class CGameEngine
         frmGameScreen.imgBall.Top = 310
       Else
         ' Set wr to player with ball location
-        gvf(Convert.ToInt32(gva.PlayerWithBall)).Left = 263
-        gvf(Convert.ToInt32(gva.PlayerWithBall)).Top = 302
+        gvf(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Left = 263
+        gvf(Convert.ToInt32(m_GameStatus.PlayerWithBall)).Top = 302
 
         gvf(Convert.ToInt32(TheReceiver(1))).Left = 589
         gvf(Convert.ToInt32(TheReceiver(1))).Top = 221

@@ -12,57 +12,57 @@ Partial Public Class CGameEngine
         Dim z As Short
         Dim TopScorer As Boolean
 
-        gva.Initialize()
+        m_GameStatus.Initialize()
 
-        gva.Quarter = 1
+        m_GameStatus.Quarter = 1
         ' GameType below 7 plays 12-minute quarters (720 seconds), and 7 and over plays 10-minute
         ' quarters (600 seconds). QSeconds must equal Minutes × 60.
         If GameType < 7 Then
-            gva.Minutes = 12
-            gva.Seconds = 0
-            gva.QSeconds = 720
+            m_GameStatus.Minutes = 12
+            m_GameStatus.Seconds = 0
+            m_GameStatus.QSeconds = 720
         Else
-            gva.Minutes = 10
-            gva.Seconds = 0
-            gva.QSeconds = 600
+            m_GameStatus.Minutes = 10
+            m_GameStatus.Seconds = 0
+            m_GameStatus.QSeconds = 600
         End If
-        gva.ShotClock = 24
-        gva.ScoreHome = 0
-        gva.ScoreAway = 0
-        gva.Possession = 0
-        gva.Defenders = 1
+        m_GameStatus.ShotClock = 24
+        m_GameStatus.ScoreHome = 0
+        m_GameStatus.ScoreAway = 0
+        m_GameStatus.Possession = 0
+        m_GameStatus.Defenders = 1
 
-        gva.TeamFoulsHome = 0
-        gva.TeamFoulsAway = 0
-        gva.HomeTimeOuts = 6
-        gva.AwayTimeOuts = 6
-        gva.BonusHome = False
-        gva.BonusAway = False
-        gva.IsStartOfGame = True
-        gva.IsEndOfGame = False
-        gva.IsDeadball = True
-        gva.IsTimeout = False
-        gva.PossessionArrow = 0
-        gva.BallPosition = 1
-        gva.BasketScored = False
-        gva.IsNewPossession = True
+        m_GameStatus.TeamFoulsHome = 0
+        m_GameStatus.TeamFoulsAway = 0
+        m_GameStatus.HomeTimeOuts = 6
+        m_GameStatus.AwayTimeOuts = 6
+        m_GameStatus.BonusHome = False
+        m_GameStatus.BonusAway = False
+        m_GameStatus.IsStartOfGame = True
+        m_GameStatus.IsEndOfGame = False
+        m_GameStatus.IsDeadball = True
+        m_GameStatus.IsTimeout = False
+        m_GameStatus.PossessionArrow = 0
+        m_GameStatus.BallPosition = 1
+        m_GameStatus.BasketScored = False
+        m_GameStatus.IsNewPossession = True
 
-        gva.HomeTech = False
-        gva.VisitorTech = False
+        m_GameStatus.HomeTech = False
+        m_GameStatus.VisitorTech = False
 
         For x = 1 To 20
-            gva.HomeScore(x) = 0
-            gva.VisitorScore(x) = 0
+            m_GameStatus.HomeScore(x) = 0
+            m_GameStatus.VisitorScore(x) = 0
         Next x
 
         For x = 1 To 16
-            gva.OffenseLocation(x) = 0
-            gva.DefenseLocation(x) = 0
-            gva.DefenseLocation2(x) = 0
+            m_GameStatus.OffenseLocation(x) = 0
+            m_GameStatus.DefenseLocation(x) = 0
+            m_GameStatus.DefenseLocation2(x) = 0
         Next x
 
-        gva.LeadChanges = 0
-        gva.Ties = 0
+        m_GameStatus.LeadChanges = 0
+        m_GameStatus.Ties = 0
 
         ShootingTeam = 0
         ShootingPlayer = 0

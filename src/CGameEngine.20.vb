@@ -84,7 +84,7 @@ Partial Public Class CGameEngine
                 .labAwayMascot.Text = SummerTeamList(VisitorID).GetTeamName
             End If
             '---get the final score of the away team
-            .labAwayScore.Text = CStr(gva.ScoreAway)
+            .labAwayScore.Text = CStr(m_GameStatus.ScoreAway)
 
             '---get the home logo and team name here
             If GameType <> 6 Then
@@ -109,7 +109,7 @@ Partial Public Class CGameEngine
                 .labHomeMascot.Text = SummerTeamList(HomeID).GetTeamName
             End If
             '---get the final score of the home team
-            .labHomeScore.Text = CStr(gva.ScoreHome)
+            .labHomeScore.Text = CStr(m_GameStatus.ScoreHome)
 
             UpdateToSubPage()
 
@@ -118,7 +118,7 @@ Partial Public Class CGameEngine
             .labTeamStat0.Text = CStr(guk)
             .labTeamStat1.Text = CStr(guv)
 
-            .labTeamStat2.Text = CStr(gva.AwayTimeOuts)
+            .labTeamStat2.Text = CStr(m_GameStatus.AwayTimeOuts)
 
             .labTeamStat3.Text = CStr(guq)
             .labTeamStat4.Text = CStr(guq + gur)
@@ -152,7 +152,7 @@ Partial Public Class CGameEngine
             .labTeamStat19.Text = CStr(gty)
             .labTeamStat20.Text = CStr(guj)
 
-            .labTeamStat21.Text = CStr(gva.HomeTimeOuts)
+            .labTeamStat21.Text = CStr(m_GameStatus.HomeTimeOuts)
 
             .labTeamStat22.Text = CStr(gue)
             .labTeamStat23.Text = CStr(gue + guf)
@@ -258,7 +258,7 @@ Partial Public Class CGameEngine
             Next I
 
             'determine POTG
-            If gva.ScoreHome > gva.ScoreAway Then
+            If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                 POTPlayer(2) = 0
             Else
                 POTPlayer(2) = 1
@@ -266,7 +266,7 @@ Partial Public Class CGameEngine
 
 
             '---you can change how to determine who is player of the game here by using the box score
-            If gva.IsEndOfGame = False Then
+            If m_GameStatus.IsEndOfGame = False Then
                 If modGlobal.fileExists(League.GetLogoPath() & guw(0).LogoPath) Then .imgPOTHlogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(0).LogoPath) Else .imgPOTHlogo0.Image = Nothing
                 If modGlobal.fileExists(League.GetPhotoPath() & gux(0, POTPlayer(0)).Photo) Then .imgPlayer0.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(0, POTPlayer(0)).Photo) Else .imgPlayer0.Image = Nothing
                 .labPlayer0.Text = UCase(gux(0, POTPlayer(0)).PlayerName)
@@ -301,43 +301,43 @@ Partial Public Class CGameEngine
                 ' VisitorScore is a running total, so each quarter is the difference of two
                 ' checkpoints. Example: 25 at index 4 and 52 at index 8 means 27 in the second
                 ' quarter.
-                .labA1.Text = CStr(gva.VisitorScore(4))
-                .labA2.Text = CStr(gva.VisitorScore(8) - gva.VisitorScore(4))
-                .labA3.Text = CStr(gva.VisitorScore(12) - gva.VisitorScore(8))
-                .labA4.Text = CStr(gva.VisitorScore(16) - gva.VisitorScore(12))
+                .labA1.Text = CStr(m_GameStatus.VisitorScore(4))
+                .labA2.Text = CStr(m_GameStatus.VisitorScore(8) - m_GameStatus.VisitorScore(4))
+                .labA3.Text = CStr(m_GameStatus.VisitorScore(12) - m_GameStatus.VisitorScore(8))
+                .labA4.Text = CStr(m_GameStatus.VisitorScore(16) - m_GameStatus.VisitorScore(12))
                 ' A game that ended in the fourth quarter shows "-". Otherwise the last positive
                 ' entry in 17 to 20 minus the regulation total at 16 gives all overtime points
                 ' combined.
-                If gva.Quarter = 4 Then
+                If m_GameStatus.Quarter = 4 Then
                     .labAOT.Text = "-"
                 Else
                     For I = 17 To 20
-                        If gva.VisitorScore(I) > 0 Then
-                            .labAOT.Text = CStr(gva.VisitorScore(I) - gva.VisitorScore(16))
+                        If m_GameStatus.VisitorScore(I) > 0 Then
+                            .labAOT.Text = CStr(m_GameStatus.VisitorScore(I) - m_GameStatus.VisitorScore(16))
                         End If
                     Next I
                 End If
-                .labAF.Text = CStr(gva.ScoreAway)
+                .labAF.Text = CStr(m_GameStatus.ScoreAway)
 
                 .labHome.Text = guw(0).TeamAbbrev
                 ' HomeScore uses the same running-total layout as VisitorScore.
-                .labH1.Text = CStr(gva.HomeScore(4))
-                .labH2.Text = CStr(gva.HomeScore(8) - gva.HomeScore(4))
-                .labH3.Text = CStr(gva.HomeScore(12) - gva.HomeScore(8))
-                .labH4.Text = CStr(gva.HomeScore(16) - gva.HomeScore(12))
-                If gva.Quarter = 4 Then
+                .labH1.Text = CStr(m_GameStatus.HomeScore(4))
+                .labH2.Text = CStr(m_GameStatus.HomeScore(8) - m_GameStatus.HomeScore(4))
+                .labH3.Text = CStr(m_GameStatus.HomeScore(12) - m_GameStatus.HomeScore(8))
+                .labH4.Text = CStr(m_GameStatus.HomeScore(16) - m_GameStatus.HomeScore(12))
+                If m_GameStatus.Quarter = 4 Then
                     .labHOT.Text = "-"
                 Else
                     For I = 17 To 20
-                        If gva.HomeScore(I) > 0 Then
-                            .labHOT.Text = CStr(gva.HomeScore(I) - gva.HomeScore(16))
+                        If m_GameStatus.HomeScore(I) > 0 Then
+                            .labHOT.Text = CStr(m_GameStatus.HomeScore(I) - m_GameStatus.HomeScore(16))
                         End If
                     Next I
                 End If
-                .labHF.Text = CStr(gva.ScoreHome)
+                .labHF.Text = CStr(m_GameStatus.ScoreHome)
 
-                .labLC.Text = CStr(gva.LeadChanges)
-                .labTie.Text = CStr(gva.Ties)
+                .labLC.Text = CStr(m_GameStatus.LeadChanges)
+                .labTie.Text = CStr(m_GameStatus.Ties)
             End If
         End With
         ' The pause box is cleared only when pausing on demand is enabled.
@@ -390,33 +390,33 @@ Partial Public Class CGameEngine
         Dim RandomSpeed As Short
 
         If PassType = 1 Then
-            If B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 90 Then
+            If B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
                 RateOnChance = 5
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 80 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
                 RateOnChance = 15
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 70 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
                 RateOnChance = 20
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 60 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
                 RateOnChance = 25
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 50 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
                 RateOnChance = 30
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 40 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
                 RateOnChance = 35
             Else
                 RateOnChance = 40
             End If
         Else
-            If B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 90 Then
+            If B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
                 RateOnChance = 10
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 80 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
                 RateOnChance = 16
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 70 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
                 RateOnChance = 20
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 60 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
                 RateOnChance = 24
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 50 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
                 RateOnChance = 27
-            ElseIf B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Passing >= 40 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
                 RateOnChance = 30
             Else
                 RateOnChance = 32
@@ -428,7 +428,7 @@ Partial Public Class CGameEngine
         RandomSpeed = Int(Rnd() * 100) + 1
         If RandomSpeed <= RateOnChance Then
             ' Clearing the passer to 0 is what cancels the assist for this possession.
-            gva.PotentialAssistBy = 0
+            m_GameStatus.PotentialAssistBy = 0
         End If
 
     End Sub

@@ -1,6 +1,6 @@
 Partial Public Class CGameEngine
     ''' <summary>
-    ''' Post-game bookkeeping for the game in gva, gux, gvb and guw. It runs at most once per game,
+    ''' Post-game bookkeeping for the game in m_GameStatus, gux, gvb and guw. It runs at most once per game,
     ''' guarded by EndGameCalled.
     ''' </summary>
     Private Sub C2AA1()
@@ -27,7 +27,7 @@ Partial Public Class CGameEngine
 
         ' EndGameCalled is set only after all updates finish, so a repeat call records nothing a
         ' second time. An exception before that point leaves the flag False.
-        If Not gva.EndGameCalled Then
+        If Not m_GameStatus.EndGameCalled Then
 
             Dim ctr, ctr3 As Short
 
@@ -35,10 +35,10 @@ Partial Public Class CGameEngine
             If GameType > 0 Then
                 PSDoevents()
 
-                frmDaySchedule.labAwayScore.Text = gva.ScoreAway
-                frmDaySchedule.labHomeScore.Text = gva.ScoreHome
+                frmDaySchedule.labAwayScore.Text = m_GameStatus.ScoreAway
+                frmDaySchedule.labHomeScore.Text = m_GameStatus.ScoreHome
                 ' A tie falls to the else branch and highlights the away side.
-                If gva.ScoreHome > gva.ScoreAway Then
+                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                     frmDaySchedule.labHomeScore.ForeColor = ColorTranslator.FromOle(60415)
                     frmDaySchedule.labHomeTeam.ForeColor = ColorTranslator.FromOle(60415)
                 Else
@@ -46,7 +46,7 @@ Partial Public Class CGameEngine
                     frmDaySchedule.labAwayTeam.ForeColor = ColorTranslator.FromOle(60415)
                 End If
             End If
-            gva.IsDeadball = True
+            m_GameStatus.IsDeadball = True
 
             'update players stats
             For ctr = 0 To 1
@@ -71,7 +71,7 @@ Partial Public Class CGameEngine
             ' doubled bar. A tie falls to the else branch and is scanned as an away win. Strict >
             ' keeps the earlier slot on equal scores. If every player scores 0, hplayer2 and
             ' hplayer1 stay 0.
-            If gva.ScoreHome > gva.ScoreAway Then
+            If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
 
                 For ctr = 0 To 0
                     For ctr2 = 1 To 12
@@ -163,19 +163,19 @@ Partial Public Class CGameEngine
             End If
 
             'tally scores
-            If gva.Quarter <= 4 Then
+            If m_GameStatus.Quarter <= 4 Then
                 ' Running scores are stored at the end of each period. Regulation quarter q goes
                 ' to index q x 4 (4, 8, 12, 16). Overtimes 5 to 7 go to 17 to 19, so quarter 6
                 ' lands on 18, and any later period shares index 20. The box score below reads
                 ' these indexes, so this mapping and those reads must change together.
-                gva.HomeScore(gva.Quarter * 4) = gva.ScoreHome
-                gva.VisitorScore(gva.Quarter * 4) = gva.ScoreAway
-            ElseIf gva.Quarter <= 7 Then
-                gva.HomeScore(gva.Quarter - 4 + 16) = gva.ScoreHome
-                gva.VisitorScore(gva.Quarter - 4 + 16) = gva.ScoreAway
+                m_GameStatus.HomeScore(m_GameStatus.Quarter * 4) = m_GameStatus.ScoreHome
+                m_GameStatus.VisitorScore(m_GameStatus.Quarter * 4) = m_GameStatus.ScoreAway
+            ElseIf m_GameStatus.Quarter <= 7 Then
+                m_GameStatus.HomeScore(m_GameStatus.Quarter - 4 + 16) = m_GameStatus.ScoreHome
+                m_GameStatus.VisitorScore(m_GameStatus.Quarter - 4 + 16) = m_GameStatus.ScoreAway
             Else
-                gva.HomeScore(20) = gva.ScoreHome
-                gva.VisitorScore(20) = gva.ScoreAway
+                m_GameStatus.HomeScore(20) = m_GameStatus.ScoreHome
+                m_GameStatus.VisitorScore(20) = m_GameStatus.ScoreAway
             End If
 
             If GameType > 0 Then
@@ -266,8 +266,8 @@ Partial Public Class CGameEngine
                     ' above 32, any entry whose Home is above 500 also matches.
                     If (ScheduleList(League.GameDate).Item(ctr).Home = guw(0).TeamID And ScheduleList(League.GameDate).Item(ctr).Visitor = guw(1).TeamID) Or (ScheduleList(League.GameDate).Item(ctr).Home > 500 And guw(0).TeamID > 32) Then
                         'add boxscore here
-                        ScheduleList(League.GameDate).Item(ctr).HomeScore = gva.ScoreHome
-                        ScheduleList(League.GameDate).Item(ctr).VisitorScore = gva.ScoreAway
+                        ScheduleList(League.GameDate).Item(ctr).HomeScore = m_GameStatus.ScoreHome
+                        ScheduleList(League.GameDate).Item(ctr).VisitorScore = m_GameStatus.ScoreAway
 
                         ' Game types 5 and 6 skip the fan model and always fill the building to
                         ' 100%.
@@ -396,29 +396,29 @@ Partial Public Class CGameEngine
 
                         ' The quarter fields receive the running score at the end of each quarter,
                         ' not the points scored within that quarter.
-                        ScheduleList(League.GameDate).Item(ctr).VisitorQ1 = gva.VisitorScore(4)
-                        ScheduleList(League.GameDate).Item(ctr).VisitorQ2 = gva.VisitorScore(8)
-                        ScheduleList(League.GameDate).Item(ctr).VisitorQ3 = gva.VisitorScore(12)
-                        ScheduleList(League.GameDate).Item(ctr).VisitorQ4 = gva.VisitorScore(16)
+                        ScheduleList(League.GameDate).Item(ctr).VisitorQ1 = m_GameStatus.VisitorScore(4)
+                        ScheduleList(League.GameDate).Item(ctr).VisitorQ2 = m_GameStatus.VisitorScore(8)
+                        ScheduleList(League.GameDate).Item(ctr).VisitorQ3 = m_GameStatus.VisitorScore(12)
+                        ScheduleList(League.GameDate).Item(ctr).VisitorQ4 = m_GameStatus.VisitorScore(16)
                         ' A nonzero index 17 means at least one overtime was played. The entry
                         ' just before the first zero slot holds the final overtime running score.
                         ' If slots 17 to 20 are all nonzero, the field is left unset.
-                        If gva.VisitorScore(17) <> 0 Then
+                        If m_GameStatus.VisitorScore(17) <> 0 Then
                             For ctr2 = 17 To 20
-                                If gva.VisitorScore(ctr2) = 0 Then
-                                    ScheduleList(League.GameDate).Item(ctr).VisitorQOT = gva.VisitorScore(ctr2 - 1)
+                                If m_GameStatus.VisitorScore(ctr2) = 0 Then
+                                    ScheduleList(League.GameDate).Item(ctr).VisitorQOT = m_GameStatus.VisitorScore(ctr2 - 1)
                                     Exit For
                                 End If
                             Next
                         End If
-                        ScheduleList(League.GameDate).Item(ctr).HomeQ1 = gva.HomeScore(4)
-                        ScheduleList(League.GameDate).Item(ctr).HomeQ2 = gva.HomeScore(8)
-                        ScheduleList(League.GameDate).Item(ctr).HomeQ3 = gva.HomeScore(12)
-                        ScheduleList(League.GameDate).Item(ctr).HomeQ4 = gva.HomeScore(16)
-                        If gva.HomeScore(17) <> 0 Then
+                        ScheduleList(League.GameDate).Item(ctr).HomeQ1 = m_GameStatus.HomeScore(4)
+                        ScheduleList(League.GameDate).Item(ctr).HomeQ2 = m_GameStatus.HomeScore(8)
+                        ScheduleList(League.GameDate).Item(ctr).HomeQ3 = m_GameStatus.HomeScore(12)
+                        ScheduleList(League.GameDate).Item(ctr).HomeQ4 = m_GameStatus.HomeScore(16)
+                        If m_GameStatus.HomeScore(17) <> 0 Then
                             For ctr2 = 17 To 20
-                                If gva.VisitorScore(ctr2) = 0 Then
-                                    ScheduleList(League.GameDate).Item(ctr).HomeQOT = gva.HomeScore(ctr2 - 1)
+                                If m_GameStatus.VisitorScore(ctr2) = 0 Then
+                                    ScheduleList(League.GameDate).Item(ctr).HomeQOT = m_GameStatus.HomeScore(ctr2 - 1)
                                     Exit For
                                 End If
                             Next
@@ -426,14 +426,14 @@ Partial Public Class CGameEngine
                         ' Slots 1 to 15 copy the stored running scores. Slot 16 takes the final
                         ' score rather than index 16, so it includes any overtime.
                         For ctr2 = 1 To 15
-                            ScheduleList(League.GameDate).Item(ctr).SetHomeInc(gva.HomeScore(ctr2), ctr2)
-                            ScheduleList(League.GameDate).Item(ctr).SetVisitorInc(gva.VisitorScore(ctr2), ctr2)
+                            ScheduleList(League.GameDate).Item(ctr).SetHomeInc(m_GameStatus.HomeScore(ctr2), ctr2)
+                            ScheduleList(League.GameDate).Item(ctr).SetVisitorInc(m_GameStatus.VisitorScore(ctr2), ctr2)
                         Next
-                        ScheduleList(League.GameDate).Item(ctr).SetHomeInc(gva.ScoreHome, 16)
-                        ScheduleList(League.GameDate).Item(ctr).SetVisitorInc(gva.ScoreAway, 16)
+                        ScheduleList(League.GameDate).Item(ctr).SetHomeInc(m_GameStatus.ScoreHome, 16)
+                        ScheduleList(League.GameDate).Item(ctr).SetVisitorInc(m_GameStatus.ScoreAway, 16)
 
-                        ScheduleList(League.GameDate).Item(ctr).LeadChanges = gva.LeadChanges
-                        ScheduleList(League.GameDate).Item(ctr).Ties = gva.Ties
+                        ScheduleList(League.GameDate).Item(ctr).LeadChanges = m_GameStatus.LeadChanges
+                        ScheduleList(League.GameDate).Item(ctr).Ties = m_GameStatus.Ties
 
                         ScheduleList(League.GameDate).Item(ctr).HomePointsInPaint = guw(0).PointsInPaint
                         ScheduleList(League.GameDate).Item(ctr).HomeSecondChancePoints = guw(0).SecondChancePoints
@@ -758,7 +758,7 @@ Partial Public Class CGameEngine
                     ' into slot 2, and above 48 into slot 3. Coach slot 1 on each team is
                     ' credited, and a tie counts as an away win.
                     If HomeID <= 32 Then
-                        If gva.ScoreHome > gva.ScoreAway Then
+                        If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                             NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).SetWins(NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).GetWins(1) + 1, 1)
                             NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(1)).SetLosses(NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(1)).GetLosses(1) + 1, 1)
                         Else
@@ -766,7 +766,7 @@ Partial Public Class CGameEngine
                             NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).SetLosses(NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).GetLosses(1) + 1, 1)
                         End If
                     ElseIf HomeID <= 48 Then
-                        If gva.ScoreHome > gva.ScoreAway Then
+                        If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                             NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).SetWins(NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).GetWins(2) + 1, 2)
                             NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(1)).SetLosses(NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(1)).GetLosses(2) + 1, 2)
                         Else
@@ -774,7 +774,7 @@ Partial Public Class CGameEngine
                             NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).SetLosses(NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).GetLosses(2) + 1, 2)
                         End If
                     Else
-                        If gva.ScoreHome > gva.ScoreAway Then
+                        If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                             NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).SetWins(NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(1)).GetWins(3) + 1, 3)
                             NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(1)).SetLosses(NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(1)).GetLosses(3) + 1, 3)
                         Else
@@ -788,7 +788,7 @@ Partial Public Class CGameEngine
 
                     'update team wins and losses
 
-                    If gva.ScoreHome > gva.ScoreAway Then
+                    If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                         TeamList.Item(guw(0).TeamID).Wins += 1
                         TeamList.Item(guw(1).TeamID).Losses += 1
                         TeamList.Item(guw(0).TeamID).HomeWins += 1
@@ -815,7 +815,7 @@ Partial Public Class CGameEngine
                     ' match.
                     If GameType < 5 Then
                         If TeamList.Item(guw(0).TeamID).ConferenceID = TeamList.Item(guw(1).TeamID).ConferenceID Then
-                            If gva.ScoreHome > gva.ScoreAway Then
+                            If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                                 TeamList.Item(guw(0).TeamID).ConfWins += 1
                                 TeamList.Item(guw(1).TeamID).ConfLosses += 1
                             Else
@@ -824,7 +824,7 @@ Partial Public Class CGameEngine
                             End If
 
                             If TeamList.Item(guw(0).TeamID).DivisionID = TeamList.Item(guw(1).TeamID).DivisionID Then
-                                If gva.ScoreHome > gva.ScoreAway Then
+                                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                                     TeamList.Item(guw(0).TeamID).DivWins += 1
                                     TeamList.Item(guw(1).TeamID).DivLosses += 1
                                 Else
@@ -836,7 +836,7 @@ Partial Public Class CGameEngine
                     ElseIf GameType = 7 Or GameType = 10 Then
                         ' Types 7 and 10 count straight into division records, with no conference
                         ' or division check.
-                        If gva.ScoreHome > gva.ScoreAway Then
+                        If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                             TeamList.Item(guw(0).TeamID).DivWins += 1
                             TeamList.Item(guw(1).TeamID).DivLosses += 1
                         Else
@@ -846,7 +846,7 @@ Partial Public Class CGameEngine
                     ElseIf GameType = 8 Or GameType = 11 Then
                         ' Types 8 and 11 count straight into conference records, with no
                         ' conference check.
-                        If gva.ScoreHome > gva.ScoreAway Then
+                        If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                             TeamList.Item(guw(0).TeamID).ConfWins += 1
                             TeamList.Item(guw(1).TeamID).ConfLosses += 1
                         Else
@@ -944,7 +944,7 @@ Partial Public Class CGameEngine
                     Next
                 Next
                 ' A tie credits the visitor with the playoff win.
-                If gva.ScoreHome > gva.ScoreAway Then
+                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                     TeamList.Item(guw(0).TeamID).PlayoffWins += 1
                     TeamList.Item(guw(1).TeamID).PlayoffLosses += 1
                 Else
@@ -1146,7 +1146,7 @@ Partial Public Class CGameEngine
 
             ' This is marked done before the story is made, so a failure there cannot lead to
             ' stats being recorded again on a repeat call.
-            gva.EndGameCalled = True
+            m_GameStatus.EndGameCalled = True
 
             ' And binds tighter than Or, so this reads as types 1 to 4 or types 7 to 12. Types 0,
             ' 5 and 6 get no story.

@@ -13,7 +13,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property GameStats As g_UGameStatus
         Get
-            Return gva
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property MinPlayed As g_UPlayerGameLog(,)

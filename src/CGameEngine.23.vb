@@ -15,7 +15,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property GameSituation As g_UGameStatus
         Get
-            Return gva
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property BoxScore As g_UPlayerGameLog(,)

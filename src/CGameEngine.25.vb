@@ -12,7 +12,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property GameInfo As g_UGameStatus
         Get
-            Return gva
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property Results As g_UPlayerGameLog(,)

@@ -59,52 +59,52 @@ Partial Public Class CGameEngine
 		Dim tempzone As Short
 		If useset Then
 			' Pressure applies only at ball position 0 and not on an inbound.
-			If gva.BallPosition = 0 And Not gva.IsInbounds Then
+			If m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds Then
 				' Val reads non-numeric text as 0, which falls to the lowest step. Values above 10
 				' match no branch and leave 0.
-				If Val(gwd(gva.Defenders).Text) = 10 Then
+				If Val(gwd(m_GameStatus.Defenders).Text) = 10 Then
 					temppressure = 90
-				ElseIf Val(gwd(gva.Defenders).Text) = 9 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 9 Then
 					temppressure = 75
-				ElseIf Val(gwd(gva.Defenders).Text) = 8 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 8 Then
 					temppressure = 50
-				ElseIf Val(gwd(gva.Defenders).Text) = 7 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 7 Then
 					temppressure = 30
-				ElseIf Val(gwd(gva.Defenders).Text) = 6 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 6 Then
 					temppressure = 20
-				ElseIf Val(gwd(gva.Defenders).Text) = 5 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 5 Then
 					temppressure = 15
-				ElseIf Val(gwd(gva.Defenders).Text) = 4 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 4 Then
 					temppressure = 10
-				ElseIf Val(gwd(gva.Defenders).Text) = 3 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 3 Then
 					temppressure = 5
-				ElseIf Val(gwd(gva.Defenders).Text) = 2 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 2 Then
 					temppressure = 3
-				ElseIf Val(gwd(gva.Defenders).Text) <= 1 Then
+				ElseIf Val(gwd(m_GameStatus.Defenders).Text) <= 1 Then
 					temppressure = 0
 				End If
 			Else
 				temppressure = 0
 			End If
-			If Val(gwc(gva.Defenders).Text) = 10 Then
+			If Val(gwc(m_GameStatus.Defenders).Text) = 10 Then
 				tempzone = 90
-			ElseIf Val(gwc(gva.Defenders).Text) = 9 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 9 Then
 				tempzone = 75
-			ElseIf Val(gwc(gva.Defenders).Text) = 8 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 8 Then
 				tempzone = 60
-			ElseIf Val(gwc(gva.Defenders).Text) = 7 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 7 Then
 				tempzone = 50
-			ElseIf Val(gwc(gva.Defenders).Text) = 6 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 6 Then
 				tempzone = 35
-			ElseIf Val(gwc(gva.Defenders).Text) = 5 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 5 Then
 				tempzone = 25
-			ElseIf Val(gwc(gva.Defenders).Text) = 4 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 4 Then
 				tempzone = 15
-			ElseIf Val(gwc(gva.Defenders).Text) = 3 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 3 Then
 				tempzone = 10
-			ElseIf Val(gwc(gva.Defenders).Text) = 2 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 2 Then
 				tempzone = 5
-			ElseIf Val(gwc(gva.Defenders).Text) <= 1 Then
+			ElseIf Val(gwc(m_GameStatus.Defenders).Text) <= 1 Then
 				tempzone = 0
 			End If
 			tempsteal = VB.Int(100 * Rnd) + 1
@@ -116,7 +116,7 @@ Partial Public Class CGameEngine
 			Else
 				' And binds before Or, so this reads (team 0 and HomeControl 1) or (team 1 and
 				' VisitorControl 1). Those teams re-pick 80 percent of the time and others 20.
-				If gva.Defenders = 0 And HomeControl = 1 Or gva.Defenders = 1 And VisitorControl = 1 Then
+				If m_GameStatus.Defenders = 0 And HomeControl = 1 Or m_GameStatus.Defenders = 1 And VisitorControl = 1 Then
 					tempchance = 80
 				Else
 					tempchance = 20
@@ -124,29 +124,29 @@ Partial Public Class CGameEngine
 				temproll = VB.Int(100 * Rnd) + 1
 				' LastDefense 0 forces a fresh pick. A kept set 3 drops to 1, so set 3 never
 				' carries over from the last possession.
-				If temproll <= tempchance Or guw(gva.Defenders).LastDefense = 0 Then
+				If temproll <= tempchance Or guw(m_GameStatus.Defenders).LastDefense = 0 Then
 					If tempsteal <= tempzone Then
 						tempdefenseset = 2
 					Else
 						tempdefenseset = 1
 					End If
-				ElseIf guw(gva.Defenders).LastDefense = 3 Then
+				ElseIf guw(m_GameStatus.Defenders).LastDefense = 3 Then
 					tempdefenseset = 1
 				Else
-					tempdefenseset = guw(gva.Defenders).LastDefense
+					tempdefenseset = guw(m_GameStatus.Defenders).LastDefense
 				End If
 			End If
 		End If
 		' With IntFoul 1 at position 0, a team whose control value is 0 is forced into set 3.
-		If tempdefenseset < 3 AndAlso (guw(gva.Defenders).IntFoul = 1 And gva.BallPosition = 0 And Not gva.IsInbounds) Then
-			If gva.Defenders = 0 And HomeControl = 0 Then
+		If tempdefenseset < 3 AndAlso (guw(m_GameStatus.Defenders).IntFoul = 1 And m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds) Then
+			If m_GameStatus.Defenders = 0 And HomeControl = 0 Then
 				tempdefenseset = 3
-			ElseIf gva.Defenders = 1 And VisitorControl = 0 Then
+			ElseIf m_GameStatus.Defenders = 1 And VisitorControl = 0 Then
 				tempdefenseset = 3
 			End If
 		End If
 		' This is stored after the IntFoul override, so the next call sees the set actually used.
-		guw(gva.Defenders).LastDefense = tempdefenseset
+		guw(m_GameStatus.Defenders).LastDefense = tempdefenseset
 		GetDefenseSet = tempdefenseset
 	End Function
 
@@ -158,43 +158,43 @@ Partial Public Class CGameEngine
 		Dim templow As Short
 		Dim tempmid As Short
 		If useset Then
-			If Val(gwe(gva.Defenders).Text) <= 1 Then
+			If Val(gwe(m_GameStatus.Defenders).Text) <= 1 Then
 				templow = 80
 				tempmid = 20
 				tempfull = 0
-			ElseIf Val(gwe(gva.Defenders).Text) = 2 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 2 Then
 				templow = 60
 				tempmid = 30
 				tempfull = 10
-			ElseIf Val(gwe(gva.Defenders).Text) = 3 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 3 Then
 				templow = 40
 				tempmid = 40
 				tempfull = 20
-			ElseIf Val(gwe(gva.Defenders).Text) = 4 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 4 Then
 				templow = 30
 				tempmid = 50
 				tempfull = 20
-			ElseIf Val(gwe(gva.Defenders).Text) = 5 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 5 Then
 				templow = 25
 				tempmid = 55
 				tempfull = 20
-			ElseIf Val(gwe(gva.Defenders).Text) = 6 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 6 Then
 				templow = 20
 				tempmid = 55
 				tempfull = 25
-			ElseIf Val(gwe(gva.Defenders).Text) = 7 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 7 Then
 				templow = 20
 				tempmid = 40
 				tempfull = 40
-			ElseIf Val(gwe(gva.Defenders).Text) = 8 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 8 Then
 				templow = 20
 				tempmid = 50
 				tempfull = 30
-			ElseIf Val(gwe(gva.Defenders).Text) = 9 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 9 Then
 				templow = 10
 				tempmid = 30
 				tempfull = 60
-			ElseIf Val(gwe(gva.Defenders).Text) <= 10 Then
+			ElseIf Val(gwe(m_GameStatus.Defenders).Text) <= 10 Then
 				templow = 0
 				tempmid = 20
 				tempfull = 80
@@ -223,61 +223,61 @@ Partial Public Class CGameEngine
 		Dim chance2 As Short
 		Dim chance4 As Short
 		If useset Then
-			If Val(C9AA1(gva.Possession).Text) <= 1 Then
+			If Val(C9AA1(m_GameStatus.Possession).Text) <= 1 Then
 				chance1 = 60
 				chance2 = 35
 				chance3 = 5
 				chance4 = 0
 				chance5 = 0
-			ElseIf Val(C9AA1(gva.Possession).Text) = 2 Then
+			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 2 Then
 				chance1 = 50
 				chance2 = 35
 				chance3 = 10
 				chance4 = 5
 				chance5 = 0
-			ElseIf Val(C9AA1(gva.Possession).Text) = 3 Then
+			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 3 Then
 				chance1 = 40
 				chance2 = 35
 				chance3 = 15
 				chance4 = 5
 				chance5 = 5
-			ElseIf Val(C9AA1(gva.Possession).Text) = 4 Then
+			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 4 Then
 				chance1 = 35
 				chance2 = 30
 				chance3 = 20
 				chance4 = 10
 				chance5 = 5
-			ElseIf Val(C9AA1(gva.Possession).Text) = 5 Then
+			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 5 Then
 				chance1 = 30
 				chance2 = 30
 				chance3 = 20
 				chance4 = 10
 				chance5 = 10
-			ElseIf Val(C9AA1(gva.Possession).Text) = 6 Then
+			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 6 Then
 				chance1 = 25
 				chance2 = 25
 				chance3 = 20
 				chance4 = 15
 				chance5 = 15
-			ElseIf Val(C9AA1(gva.Possession).Text) = 7 Then
+			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 7 Then
 				chance1 = 20
 				chance2 = 25
 				chance3 = 15
 				chance4 = 15
 				chance5 = 25
-			ElseIf Val(C9AA1(gva.Possession).Text) = 8 Then
+			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 8 Then
 				chance1 = 15
 				chance2 = 20
 				chance3 = 15
 				chance4 = 15
 				chance5 = 35
-			ElseIf Val(C9AA1(gva.Possession).Text) = 9 Then
+			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 9 Then
 				chance1 = 10
 				chance2 = 15
 				chance3 = 15
 				chance4 = 20
 				chance5 = 40
-			ElseIf guy(gva.Possession).OffPace >= 10 Then
+			ElseIf guy(m_GameStatus.Possession).OffPace >= 10 Then
 				chance1 = 5
 				chance2 = 10
 				chance3 = 15
@@ -311,13 +311,13 @@ Partial Public Class CGameEngine
 		Dim tempset As Short
 		If useset Then
 			If gvc.DefenseSet <> 2 Then
-				If guw(gva.Possession).NumPlays > 0 And (gva.Possession = 0 And HomeControl = 0 Or gva.Possession = 1 And VisitorControl = 0) Then
+				If guw(m_GameStatus.Possession).NumPlays > 0 And (m_GameStatus.Possession = 0 And HomeControl = 0 Or m_GameStatus.Possession = 1 And VisitorControl = 0) Then
 					Dim tempplay As Short = VB.Int(Rnd * 100) + 1
 					If tempplay <= 15 Then
-						tempplay = VB.Int(Rnd * guw(gva.Possession).NumPlays) + 1
+						tempplay = VB.Int(Rnd * guw(m_GameStatus.Possession).NumPlays) + 1
 						' Playbook play n maps to set n + 4, and its use is counted.
 						tempset = tempplay + 4
-						guw(gva.Possession).PlaybookUse(tempplay) = guw(gva.Possession).PlaybookUse(tempplay) + 1
+						guw(m_GameStatus.Possession).PlaybookUse(tempplay) = guw(m_GameStatus.Possession).PlaybookUse(tempplay) + 1
 					Else
 						tempset = 0
 					End If
@@ -328,29 +328,29 @@ Partial Public Class CGameEngine
 				tempset = 1
 			End If
 		End If
-		If gva.PlayerWithBall > 1 And gva.IsInbounds And tempset <= 1 Then
+		If m_GameStatus.PlayerWithBall > 1 And m_GameStatus.IsInbounds And tempset <= 1 Then
 			tempset = 0
 		End If
-		If guw(gva.Possession).PlayCalled > 0 Then
+		If guw(m_GameStatus.Possession).PlayCalled > 0 Then
 			gvc.SpecificPlay = True
 		Else
 			gvc.SpecificPlay = False
 		End If
 		' Two teams with no play called and equal PlayerCalled(2) also count as a match. Both
 		' flags must be set before PlayCalled is cleared below.
-		If guw(gva.Possession).PlayCalled = guw(gva.Defenders).PlayCalled And guw(gva.Possession).PlayerCalled(2) = guw(gva.Defenders).PlayerCalled(2) Then
+		If guw(m_GameStatus.Possession).PlayCalled = guw(m_GameStatus.Defenders).PlayCalled And guw(m_GameStatus.Possession).PlayerCalled(2) = guw(m_GameStatus.Defenders).PlayerCalled(2) Then
 			gvc.MatchedPlay = True
 		Else
 			gvc.MatchedPlay = False
 		End If
 		' A called play overrides both the playbook roll and the inbound reset above, giving set
 		' PlayCalled + 1.
-		If guw(gva.Possession).PlayCalled > 0 Then
-			tempset = guw(gva.Possession).PlayCalled + 1
+		If guw(m_GameStatus.Possession).PlayCalled > 0 Then
+			tempset = guw(m_GameStatus.Possession).PlayCalled + 1
 		End If
 		' Both teams are cleared here, so a called play is used for one possession only.
-		guw(gva.Possession).PlayCalled = 0
-		guw(gva.Defenders).PlayCalled = 0
+		guw(m_GameStatus.Possession).PlayCalled = 0
+		guw(m_GameStatus.Defenders).PlayCalled = 0
 		gvc.PlayStage = 1
 		If tempset = 1 Then
 			' Only set 1 gets a version, from 1 to 4.
@@ -365,9 +365,9 @@ Partial Public Class CGameEngine
 		Dim tempresult As String
 		Dim tempdefense As Short
 		Dim temproll As Short = VB.Int(10 * Rnd) + 1
-		Dim tempoffense As Short = B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Handling + temproll
+		Dim tempoffense As Short = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling + temproll
 		temproll = VB.Int(45 * Rnd) + 1
-		tempdefense = VB.Int(B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Steal / 2) + VB.Int(B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Defender / 2) + temproll
+		tempdefense = VB.Int(B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal / 2) + VB.Int(B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender / 2) + temproll
 		' Pressure 5 and 1 shift the total by 15, 4 and 2 by 5, and 3 leaves it unchanged.
 		If gvc.DefensePressure = 5 Then
 			tempdefense = tempdefense + 15
@@ -379,17 +379,17 @@ Partial Public Class CGameEngine
 			tempdefense = tempdefense - 15
 		End If
 		' A defender more than 40 heavier than the ball handler loses 60 from his total.
-		If B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Weight - B6AAA(gva.Possession, gva.PlayerWithBall).Weight > 40 Then
+		If B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight > 40 Then
 			tempdefense = tempdefense - 60
 		End If
-		C6AA1(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).DrivesFaced = C6AA1(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).DrivesFaced + 1
+		C6AA1(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesFaced = C6AA1(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesFaced + 1
 		' Ties go to the offense. DrivesFaced counts every drive, while DrivesStopped counts only
 		' defense wins.
 		If tempoffense >= tempdefense Then
 			tempresult = "Offense"
 		Else
 			tempresult = "Defense"
-			C6AA1(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).DrivesStopped = C6AA1(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).DrivesStopped + 1
+			C6AA1(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesStopped = C6AA1(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesStopped + 1
 		End If
 		CheckOneonOne = tempresult
 	End Function
@@ -397,20 +397,20 @@ Partial Public Class CGameEngine
 	Public Function CheckForStolenDribble() As Boolean
 		Dim tempstolen As Boolean
 		Dim tempdefense As Short
-		If gva.BallPosition = 0 Then
-			tempdefense = B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Steal
+		If m_GameStatus.BallPosition = 0 Then
+			tempdefense = B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal
 			' gtq holds the defender who gets the Steals credit below.
-			gtq = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
-		ElseIf gva.DefenseLocation(gva.BallPosition) > 0 Then
-			tempdefense = B6AAA(gva.Defenders, gva.DefenseLocation(gva.BallPosition)).Rating_Steal
-			gtq = gva.DefenseLocation(gva.BallPosition)
+			gtq = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+		ElseIf m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) > 0 Then
+			tempdefense = B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)).Rating_Steal
+			gtq = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
 		Else
 			' With no defender at that spot, -1000 leaves no chance of a steal.
 			tempdefense = -1000
 			gtq = 0
 		End If
 		Dim tempenergy As Short
-		Dim tempoffense As Short = B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Handling
+		Dim tempoffense As Short = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling
 		tempdefense = VB.Int(tempdefense * 0.55)
 		If gvc.DefensePressure <= 2 Then
 			tempdefense = tempdefense - 5
@@ -418,9 +418,9 @@ Partial Public Class CGameEngine
 			tempdefense = tempdefense + 5
 		End If
 		' Energy costs one point per 10 missing, rounded down, so energy 75 costs 2.
-		tempenergy = VB.Int((100 - B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10)
 		tempdefense = tempdefense - tempenergy
-		tempenergy = VB.Int((100 - B6AAA(gva.Possession, gva.PlayerWithBall).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
 		tempoffense = tempoffense - tempenergy
 		Dim temproll As Short = VB.Int(60 * Rnd) + 1
 		tempdefense = tempdefense + temproll
@@ -437,16 +437,16 @@ Partial Public Class CGameEngine
 			tempstolen = False
 		End If
 		If gvc.DefenseSet = 2 Then
-			gva.FoulOnPlay = False
+			m_GameStatus.FoulOnPlay = False
 		Else
-			gva.FoulOnPlay = CheckForFoul()
+			m_GameStatus.FoulOnPlay = CheckForFoul()
 		End If
 		' A foul cancels the steal, and no steal is credited.
-		If gva.FoulOnPlay Then
+		If m_GameStatus.FoulOnPlay Then
 			tempstolen = False
-		ElseIf tempstolen And Not gva.FoulOnPlay Then
-			C6AA1(gva.Defenders, gtq).Steals = C6AA1(gva.Defenders, gtq).Steals + 1
-			gva.BasketScored = False
+		ElseIf tempstolen And Not m_GameStatus.FoulOnPlay Then
+			C6AA1(m_GameStatus.Defenders, gtq).Steals = C6AA1(m_GameStatus.Defenders, gtq).Steals + 1
+			m_GameStatus.BasketScored = False
 			gxs("DribbleStolen")
 		End If
 		CheckForStolenDribble = tempstolen
@@ -458,12 +458,12 @@ Partial Public Class CGameEngine
 		If gvc.DefenseSet <> 2 Then
 			' Assigning to Short rounds. Steal 70 gives 21 + 39 = 60, and the 0.61 factor below
 			' then makes 36.
-			tempdefense = B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Steal * 0.3 + 39
-			gtq = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+			tempdefense = B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal * 0.3 + 39
+			gtq = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		Else
-			gtq = gva.DefenseLocation(gva.BallPosition)
+			gtq = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
 			If gtq > 0 Then
-				tempdefense = B6AAA(gva.Defenders, gtq).Rating_Steal * 0.25 + 39
+				tempdefense = B6AAA(m_GameStatus.Defenders, gtq).Rating_Steal * 0.25 + 39
 			Else
 				' -100 keeps the defense total far below normal offense totals. gtq 0 only fills
 				' the stat index.
@@ -472,10 +472,10 @@ Partial Public Class CGameEngine
 			End If
 		End If
 		Dim tempenergy As Short
-		Dim tempoffense As Short = 40 + VB.Int(0.25 * B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Handling)
-		If gva.BallPosition <= 5 Then
+		Dim tempoffense As Short = 40 + VB.Int(0.25 * B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Handling)
+		If m_GameStatus.BallPosition <= 5 Then
 			tempdefense = VB.Int(tempdefense * 0.61)
-		ElseIf gva.BallPosition <= 9 Then
+		ElseIf m_GameStatus.BallPosition <= 9 Then
 			tempdefense = VB.Int(tempdefense * 0.63)
 		Else
 			tempdefense = VB.Int(tempdefense * 0.65)
@@ -490,14 +490,14 @@ Partial Public Class CGameEngine
 			tempoffense = tempoffense - 2
 		End If
 		' A defending team ahead by 20 or more has its steal total halved.
-		If gva.Defenders = 0 And gva.ScoreHome - gva.ScoreAway >= 20 Then
+		If m_GameStatus.Defenders = 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway >= 20 Then
 			tempdefense = VB.Int(tempdefense * 0.5)
-		ElseIf gva.Defenders = 1 And gva.ScoreAway - gva.ScoreHome >= 20 Then
+		ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome >= 20 Then
 			tempdefense = VB.Int(tempdefense * 0.5)
 		End If
-		tempenergy = VB.Int((100 - B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10)
 		tempdefense = tempdefense - tempenergy
-		tempenergy = VB.Int((100 - B6AAA(gva.Possession, gva.PlayerWithBall).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
 		tempoffense = tempoffense - tempenergy
 		Dim temproll As Short = VB.Int(60 * Rnd) + 1
 		tempdefense = tempdefense + temproll
@@ -510,11 +510,11 @@ Partial Public Class CGameEngine
 			tempstolen = False
 		End If
 		If tempstolen Then
-			C6AA1(gva.Defenders, gtq).Steals = C6AA1(gva.Defenders, gtq).Steals + 1
-			gva.BasketScored = False
-			Dim tempplayer As Short = gva.PlayerWithBall
+			C6AA1(m_GameStatus.Defenders, gtq).Steals = C6AA1(m_GameStatus.Defenders, gtq).Steals + 1
+			m_GameStatus.BasketScored = False
+			Dim tempplayer As Short = m_GameStatus.PlayerWithBall
 			' The ball goes to the stealing defender's index before gxs runs.
-			gva.PlayerWithBall = gtq
+			m_GameStatus.PlayerWithBall = gtq
 			gxs("PassStolen")
 		End If
 		CheckForStolenPass = tempstolen
@@ -524,7 +524,7 @@ Partial Public Class CGameEngine
 		Dim tempeight As Boolean
 		Dim temproll As Short = 0
 		temproll = VB.Int(100 * Rnd) + 1
-		If B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Defender >= 90 Then
+		If B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender >= 90 Then
 			temproll = temproll + 10
 		End If
 		' Only a roll of 100 passes, which is 1 percent. A defender rated 90 or more adds 10, so
@@ -546,25 +546,25 @@ Partial Public Class CGameEngine
 		' gives 20, a 2 percent mistake.
 		Dim temproll As Short = VB.Int(1000 * Rnd) + 1
 		If gvc.PlayerDecision = "Shot" Then
-			tempchance = VB.Int((100 - B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Handling) * 0.5)
+			tempchance = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling) * 0.5)
 		ElseIf gvc.PlayerDecision = "Pass" Then
-			tempchance = VB.Int((100 - B6AAA(gva.Possession, gva.PotentialAssistBy).Rating_Handling) * 0.4)
+			tempchance = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Handling) * 0.4)
 		Else
-			tempchance = VB.Int((100 - B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Handling) * 0.45)
+			tempchance = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling) * 0.45)
 		End If
 		If gvc.DefensePressure <= 2 Then
 			tempchance = tempchance - 2
 		ElseIf gvc.DefensePressure >= 4 Then
 			tempchance = tempchance + 2
 		End If
-		tempenergy = VB.Int((100 - B6AAA(gva.Possession, gva.PlayerWithBall).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
 		tempchance = tempchance + tempenergy
 		If tempchance >= temproll Then
 			tempmistake = True
 			' The dead ball state is set before ResetShotClock and gxs run.
-			gva.IsDeadball = True
-			gva.IsInbounds = False
-			gva.IsTimeout = False
+			m_GameStatus.IsDeadball = True
+			m_GameStatus.IsInbounds = False
+			m_GameStatus.IsTimeout = False
 			ResetShotClock()
 			If gvc.PlayerDecision = "Shot" Then
 				gxs("BadShotDribble")
@@ -573,7 +573,7 @@ Partial Public Class CGameEngine
 			Else
 				gxs("BadDribble")
 			End If
-			gtq = B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy
+			gtq = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		Else
 			tempmistake = False
 		End If

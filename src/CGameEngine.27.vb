@@ -37,7 +37,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property _GameState As g_UGameStatus
         Get
-            Return gva
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property _CurrentAction As g_UGame

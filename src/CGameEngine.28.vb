@@ -34,25 +34,25 @@ Partial Public Class CGameEngine
 
         ' modified on 1/29/99 to not include playstage
         ' if post ball then NOT jumper shot
-        If gva.BallPosition < 6 Then
+        If m_GameStatus.BallPosition < 6 Then
             ' Positions below 6 use the perimeter preference, and 6 to 11 and 14 use the jumper
             ' preference. Positions 12, 13 and 15 and up use the post preference.
-            ShotPref = B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefPerim
-        ElseIf (gva.BallPosition >= 6 And gva.BallPosition < 12) Or gva.BallPosition = 14 Then
-            ShotPref = B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefJumper
+            ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefPerim
+        ElseIf (m_GameStatus.BallPosition >= 6 And m_GameStatus.BallPosition < 12) Or m_GameStatus.BallPosition = 14 Then
+            ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefJumper
         Else
-            ShotPref = B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefPost
+            ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefPost
         End If
 
         ' adjust preference based on whether they have room
         If gvc.DefenseSet <> 2 Then
-            If gva.DefenseLocation(gva.BallPosition) = 0 Then
+            If m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0 Then
                 ' An unguarded ball spot sets OpenAdj to the full preference, which doubles it at
                 ' the open-man stage.
                 OpenAdj = ShotPref
             Else
                 ' if I have a defender but someone else open (add 1/28/99)
-                If gva.DefenseLocation2(gva.BallPosition) > 0 Then
+                If m_GameStatus.DefenseLocation2(m_GameStatus.BallPosition) > 0 Then
                     ' Int floors toward negative infinity, so ShotPref 50 gives -12.5 and an
                     ' OpenAdj of -13. With a defender at the ball and nobody else open, OpenAdj
                     ' stays 0.
@@ -61,7 +61,7 @@ Partial Public Class CGameEngine
             End If
         Else
             ' adjust for zone defense lanes
-            If gva.BallPosition >= 12 Then
+            If m_GameStatus.BallPosition >= 12 Then
                 ' Under DefenseSet 2 OpenAdj is never set and stays 0, so the open-man stage
                 ' changes nothing. The preference is scaled by spot instead: 90% at 12 and above,
                 ' 130% below.
@@ -73,9 +73,9 @@ Partial Public Class CGameEngine
 
         ' if threes only on then may shoot as much as they want
         ' from jumper and zero out
-        If gva.BallPosition < 6 Then
-            If guw(gva.Possession).ShootThrees = 1 Then
-                If gva.Minutes <= 0 Then
+        If m_GameStatus.BallPosition < 6 Then
+            If guw(m_GameStatus.Possession).ShootThrees = 1 Then
+                If m_GameStatus.Minutes <= 0 Then
                     ShotPref = ShotPref * 10
                     ' force late game
                 Else
@@ -85,8 +85,8 @@ Partial Public Class CGameEngine
                 End If
             End If
         Else
-            If guw(gva.Possession).ShootThrees = 1 Then
-                If gva.Minutes <= 1 Then
+            If guw(m_GameStatus.Possession).ShootThrees = 1 Then
+                If m_GameStatus.Minutes <= 1 Then
                     ' Off the perimeter with threes only on, the preference is zero from 1 minute
                     ' left and cut to a tenth before that.
                     ShotPref = 0
@@ -97,18 +97,18 @@ Partial Public Class CGameEngine
         End If
 
         ' double for two for one shot at tail end of quarter
-        If gva.Minutes = 0 And gva.Seconds <= 45 And gva.Seconds >= 30 Then
+        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 45 And m_GameStatus.Seconds >= 30 Then
             ' The preference is doubled only while 30 to 45 seconds remain in the last minute.
-            If guw(gva.Possession).TwoForOne = 1 Then
+            If guw(m_GameStatus.Possession).TwoForOne = 1 Then
                 ShotPref = ShotPref * 2
             End If
         End If
 
         ' my last shot
         ' 1.0.0 check to see if less than a certain time on clock
-        If gva.Minutes = 0 And gva.Seconds <= 24 And gva.ShotClock <= gva.Seconds Then
-            If guw(gva.Possession).LastShot = 1 Then
-                If gva.Seconds > 5 Then
+        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 24 And m_GameStatus.ShotClock <= m_GameStatus.Seconds Then
+            If guw(m_GameStatus.Possession).LastShot = 1 Then
+                If m_GameStatus.Seconds > 5 Then
                     ShotPref = VB.Int(ShotPref * 0.1)
                     ' 2.01.O2 added logic so there is enough time to show foul message
                     IsEndGame = True
@@ -119,7 +119,7 @@ Partial Public Class CGameEngine
         ' if roll exceeds preference then does not shoot
         If TempDesire > ShotPref Then WillShoot = False
         ' if shot clock expired
-        If gva.Minutes = 0 And gva.Seconds <= 2 Or gva.ShotClock <= 2 Then
+        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 2 Or m_GameStatus.ShotClock <= 2 Then
             ShotPref = ShotPref + 50
             Desire = True
             WillShoot = True
@@ -131,34 +131,34 @@ Partial Public Class CGameEngine
         ' The assigned defender's rating sets DefenderAdj in bands. A weak defender raises the
         ' preference by up to 10% and a strong one lowers it by up to 10%. A rating above 100
         ' leaves DefenderAdj at 0.
-        If B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Defender <= 45 Then
+        If B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 45 Then
             DefenderAdj = 10
-        ElseIf B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Defender <= 60 Then
+        ElseIf B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 60 Then
             DefenderAdj = 5
-        ElseIf B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Defender <= 70 Then
+        ElseIf B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 70 Then
             DefenderAdj = 0
-        ElseIf B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Defender <= 85 Then
+        ElseIf B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 85 Then
             DefenderAdj = -5
-        ElseIf B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Rating_Defender <= 100 Then
+        ElseIf B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 100 Then
             DefenderAdj = -10
         End If
 
         ' for perimeter shots adjust for height
         ' adjust shooting desire based on height of defender
         ' if I am taller, shoot more often, else shoot less often
-        If gva.BallPosition >= 12 And gva.BallPosition <> 14 Then
-            If B6AAA(gva.Possession, gva.PlayerWithBall).Height _
-                    - B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Height >= 4 Then
+        If m_GameStatus.BallPosition >= 12 And m_GameStatus.BallPosition <> 14 Then
+            If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Height _
+                    - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Height >= 4 Then
                 HeightAdj = 3
-            ElseIf B6AAA(gva.Possession, gva.PlayerWithBall).Height _
-                    - B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Height <= -4 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Height _
+                    - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Height <= -4 Then
                 HeightAdj = -3
             End If
-            If B6AAA(gva.Possession, gva.PlayerWithBall).Weight _
-                    - B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Weight >= 30 Then
+            If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight _
+                    - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight >= 30 Then
                 WeightAdj = 3
-            ElseIf B6AAA(gva.Possession, gva.PlayerWithBall).Weight _
-                     - B6AAA(gva.Defenders, B6AAA(gva.Possession, gva.PlayerWithBall).DefendedBy).Weight <= -30 Then
+            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight _
+                     - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight <= -30 Then
                 WeightAdj = -3
             End If
         End If
@@ -259,32 +259,32 @@ Partial Public Class CGameEngine
 
                 ' if I am on the wing or in the paint, drive hard.
                 ' otherwise dunk
-                If gva.BallPosition < 12 Or gva.BallPosition = 14 Then
+                If m_GameStatus.BallPosition < 12 Or m_GameStatus.BallPosition = 14 Then
                     ' / is floating division and binds before +, so this is Drive plus half of
                     ' Dunk, rounded to even when stored in the Short. Drive 60 and Dunk 35 give
                     ' 77.5, stored as 78.
-                    ShotPref = B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDrive + B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDunk / 2
+                    ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk / 2
                 Else
-                    ShotPref = B6AAA(gva.Possession, gva.PlayerWithBall).Rating_PrefDunk
+                    ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk
                 End If
 
                 ' if threes only on then will never drive hard
-                If guw(gva.Possession).ShootThrees = 1 Then
+                If guw(m_GameStatus.Possession).ShootThrees = 1 Then
                     ShotPref = VB.Int(ShotPref * 0.1)
                 End If
 
                 ' double for two for one drive at tail end of quarter
-                If gva.Minutes = 0 And gva.Seconds <= 45 And gva.Seconds >= 30 Then
-                    If guw(gva.Possession).TwoForOne = 1 Then
+                If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 45 And m_GameStatus.Seconds >= 30 Then
+                    If guw(m_GameStatus.Possession).TwoForOne = 1 Then
                         ShotPref = ShotPref * 2
                     End If
                 End If
 
                 ' my last drive
                 ' 1.0.0 check to see if less than a certain time on clock
-                If gva.Minutes = 0 And gva.Seconds <= 24 And gva.ShotClock <= gva.Seconds Then
-                    If guw(gva.Possession).LastShot = 1 Then
-                        If gva.Seconds > 5 Then
+                If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 24 And m_GameStatus.ShotClock <= m_GameStatus.Seconds Then
+                    If guw(m_GameStatus.Possession).LastShot = 1 Then
+                        If m_GameStatus.Seconds > 5 Then
                             ShotPref = VB.Int(ShotPref * 0.1)
                             ' 2.01.O2 added logic so there is enough time to show foul message
                             IsEndGame = True
@@ -301,7 +301,7 @@ Partial Public Class CGameEngine
                     gvc.PlayerDecision = "Drive"
                 End If
                 ' A second defender at the ball spot forces a pass even after Drive was chosen.
-                If gva.DefenseLocation2(gva.BallPosition) > 0 Then
+                If m_GameStatus.DefenseLocation2(m_GameStatus.BallPosition) > 0 Then
                     gvc.PlayerDecision = "Pass"
                     WillShoot = False
                 End If
@@ -340,9 +340,9 @@ Partial Public Class CGameEngine
         For PlayerNum = 1 To 5
             ' Only players with passing of 45 or more and handling above 50 get a weight. The rest
             ' keep 0 and can be picked only through the remainder below.
-            If B6AAA(gva.Possession, PlayerNum).Rating_Passing >= 45 And B6AAA(gva.Possession, PlayerNum).Rating_Handling > 50 Then
+            If B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Passing >= 45 And B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Handling > 50 Then
                 SomePlayer = True
-                sumArray(PlayerNum) = B6AAA(gva.Possession, PlayerNum).Rating_Passing
+                sumArray(PlayerNum) = B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Passing
                 PassTotal = PassTotal + sumArray(PlayerNum)
             End If
         Next PlayerNum
@@ -395,11 +395,11 @@ Partial Public Class CGameEngine
             For PlayerNum = 1 To 5
                 ' assign preference totals for current location by directions set
                 ' current setting assigns starting point as shooting prefs
-                If gva.PlayerWithBall = PlayerNum Then
+                If m_GameStatus.PlayerWithBall = PlayerNum Then
                     sumArray(PlayerNum) = 0
                 Else
                     ' 3.6 is weighting on passing prefs
-                    sumArray(PlayerNum) = VB.Int(((B6AAA(gva.Possession, PlayerNum).Rating_Scoring * 3.6) + (B6AAA(gva.Possession, PlayerNum).Rating_Passing * 0.4)) / 4)
+                    sumArray(PlayerNum) = VB.Int(((B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Scoring * 3.6) + (B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Passing * 0.4)) / 4)
                 End If
                 ' see if the person is defended
                 If gvc.DefenseSet = 1 Then
@@ -407,12 +407,12 @@ Partial Public Class CGameEngine
                     For Spot = 1 To 16
                         ' A player listed at more than one spot gets these adjustments once per
                         ' spot, so they compound.
-                        If gva.OffenseLocation(Spot) = PlayerNum Then
+                        If m_GameStatus.OffenseLocation(Spot) = PlayerNum Then
                             ' execute same set adjustments for open man considerations
                             If Spot >= 12 Then
                                 ' Passes to spot 12 and above are cut to 75% when the holder's
                                 ' passing is below 65, and to 95% otherwise.
-                                If B6AAA(gva.Possession, gva.PlayerWithBall).Rating_Passing < 65 Then
+                                If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 65 Then
                                     sumArray(PlayerNum) = VB.Int(sumArray(PlayerNum) * 0.75)
                                 Else
                                     sumArray(PlayerNum) = VB.Int(sumArray(PlayerNum) * 0.95)
@@ -422,7 +422,7 @@ Partial Public Class CGameEngine
                                 sumArray(PlayerNum) = VB.Int(sumArray(PlayerNum) * 1.05)
                             End If
                             ' adjust passing desire for defended people in zone defense
-                            If gva.DefenseLocation(Spot) = 0 Then
+                            If m_GameStatus.DefenseLocation(Spot) = 0 Then
                                 ' An unguarded spot adds 10% on top of the spot factor.
                                 sumArray(PlayerNum) = VB.Int(sumArray(PlayerNum) * 1.1)
                             End If
@@ -430,7 +430,7 @@ Partial Public Class CGameEngine
                     Next Spot
                 Else
                     For Spot = 1 To 16
-                        If gva.OffenseLocation(Spot) = PlayerNum Then
+                        If m_GameStatus.OffenseLocation(Spot) = PlayerNum Then
                             If Spot >= 12 Then
                                 ' Outside DefenseSet 1, spots 12 and up drop to 80% and spots
                                 ' below 6 rise by 15%. Spots 6 to 11 are left alone.
@@ -464,7 +464,7 @@ Partial Public Class CGameEngine
                 PassOption = 5
             End If ' random player selector
             ' circumvent pass to self
-            If PassOption = gva.PlayerWithBall Then
+            If PassOption = m_GameStatus.PlayerWithBall Then
                 If PassOption = 1 Then
                     PassOption = 2
                 Else
@@ -474,7 +474,7 @@ Partial Public Class CGameEngine
 
         ElseIf gvc.OffenseSet = 1 Then  ' if ball is being passed
             If gvc.PlayVersion = 1 Or gvc.PlayVersion = 2 Then
-                If gva.PlayerWithBall = 1 Then
+                If m_GameStatus.PlayerWithBall = 1 Then
                     If staySet Then
                         PassOption = 5
                     Else
@@ -485,11 +485,11 @@ Partial Public Class CGameEngine
                             PassOption = 3
                         End If
                     End If
-                ElseIf gva.PlayerWithBall = 2 Then
+                ElseIf m_GameStatus.PlayerWithBall = 2 Then
                     If staySet Then
                         PassOption = 5
                     Else
-                        If gva.BallPosition = 2 Then
+                        If m_GameStatus.BallPosition = 2 Then
                             Random_Renamed = VB.Int(Rnd() * 100) + 1
                             If Random_Renamed <= 50 Then
                                 PassOption = 1
@@ -500,11 +500,11 @@ Partial Public Class CGameEngine
                             PassOption = 1
                         End If
                     End If
-                ElseIf gva.PlayerWithBall = 3 Then
+                ElseIf m_GameStatus.PlayerWithBall = 3 Then
                     If staySet Then
                         PassOption = 5
                     Else
-                        If gva.BallPosition = 3 Then
+                        If m_GameStatus.BallPosition = 3 Then
                             Random_Renamed = VB.Int(Rnd() * 100) + 1
                             If Random_Renamed <= 50 Then
                                 PassOption = 1
@@ -515,9 +515,9 @@ Partial Public Class CGameEngine
                             PassOption = 1
                         End If
                     End If
-                ElseIf gva.PlayerWithBall = 4 Then
+                ElseIf m_GameStatus.PlayerWithBall = 4 Then
                     ' only the wing or 2 man get to shoot
-                    If gva.BallPosition = 4 Or gva.BallPosition = 8 Then
+                    If m_GameStatus.BallPosition = 4 Or m_GameStatus.BallPosition = 8 Then
                         If staySet Then
                             Random_Renamed = VB.Int(Rnd() * 100) + 1
                             If Random_Renamed <= 50 Then
@@ -548,8 +548,8 @@ Partial Public Class CGameEngine
                             PassOption = 1
                         End If
                     End If
-                ElseIf gva.PlayerWithBall = 5 Then
-                    If gva.BallPosition = 14 Then
+                ElseIf m_GameStatus.PlayerWithBall = 5 Then
+                    If m_GameStatus.BallPosition = 14 Then
                         If staySet Then  ' dunks
                             PassOption = 4
                         Else
@@ -564,7 +564,7 @@ Partial Public Class CGameEngine
                         End If
                     ElseIf staySet Then  ' reset pass location after pass then goes
                         PassOption = 3
-                    ElseIf gva.BallPosition = 12 Then   ' passed from right corner
+                    ElseIf m_GameStatus.BallPosition = 12 Then   ' passed from right corner
                         Random_Renamed = VB.Int(Rnd() * 100) + 1
                         If Random_Renamed <= 40 Then
                             PassOption = 2
@@ -573,7 +573,7 @@ Partial Public Class CGameEngine
                         Else
                             PassOption = 1
                         End If
-                    ElseIf gva.BallPosition = 13 Then  ' ball pass from left corner
+                    ElseIf m_GameStatus.BallPosition = 13 Then  ' ball pass from left corner
                         Random_Renamed = VB.Int(Rnd() * 100) + 1
                         If Random_Renamed <= 40 Then
                             PassOption = 3
@@ -596,7 +596,7 @@ Partial Public Class CGameEngine
                     End If
                 End If
             ElseIf gvc.PlayVersion = 3 Or gvc.PlayVersion = 4 Then
-                If gva.PlayerWithBall = 1 Then
+                If m_GameStatus.PlayerWithBall = 1 Then
                     If staySet Then
                         PassOption = 5
                     Else
@@ -607,7 +607,7 @@ Partial Public Class CGameEngine
                             PassOption = 3
                         End If
                     End If
-                ElseIf gva.PlayerWithBall = 2 Then
+                ElseIf m_GameStatus.PlayerWithBall = 2 Then
                     If staySet Then
                         Random_Renamed = VB.Int(Rnd() * 100) + 1
                         If Random_Renamed <= 80 Then
@@ -618,7 +618,7 @@ Partial Public Class CGameEngine
                     Else
                         PassOption = 1
                     End If
-                ElseIf gva.PlayerWithBall = 3 Then
+                ElseIf m_GameStatus.PlayerWithBall = 3 Then
                     If staySet Then
                         Random_Renamed = VB.Int(Rnd() * 100) + 1
                         If Random_Renamed <= 80 Then
@@ -629,7 +629,7 @@ Partial Public Class CGameEngine
                     Else
                         PassOption = 1
                     End If
-                ElseIf gva.PlayerWithBall = 4 Then
+                ElseIf m_GameStatus.PlayerWithBall = 4 Then
                     If staySet Then
                         PassOption = 2
                     Else
@@ -640,8 +640,8 @@ Partial Public Class CGameEngine
                             PassOption = 1
                         End If
                     End If
-                ElseIf gva.PlayerWithBall = 5 Then
-                    If gva.BallPosition = 14 Then
+                ElseIf m_GameStatus.PlayerWithBall = 5 Then
+                    If m_GameStatus.BallPosition = 14 Then
                         If staySet = False Then
                             Random_Renamed = VB.Int(Rnd() * 100) + 1
                             If Random_Renamed <= 40 Then
@@ -672,31 +672,31 @@ Partial Public Class CGameEngine
             For PlayerNum = 1 To 5
                 ' The last teammate whose PlayerID matches PlayerCalled(2) wins. With no match,
                 ' PassOption stays 0.
-                If B6AAA(gva.Possession, PlayerNum).PlayerID = guw(gva.Possession).PlayerCalled(2) Then PassOption = PlayerNum
+                If B6AAA(m_GameStatus.Possession, PlayerNum).PlayerID = guw(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
         ElseIf gvc.OffenseSet = 3 Then ' 3 PLAY
             For PlayerNum = 1 To 5
-                If B6AAA(gva.Possession, PlayerNum).PlayerID = guw(gva.Possession).PlayerCalled(2) Then PassOption = PlayerNum
+                If B6AAA(m_GameStatus.Possession, PlayerNum).PlayerID = guw(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
         ElseIf gvc.OffenseSet = 4 Then
             For PlayerNum = 1 To 5
-                If B6AAA(gva.Possession, PlayerNum).PlayerID = guw(gva.Possession).PlayerCalled(2) Then PassOption = PlayerNum
+                If B6AAA(m_GameStatus.Possession, PlayerNum).PlayerID = guw(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
         ElseIf gvc.OffenseSet > 4 Then    ' playlist
             ' play that player has called 2nd is option to pass to
-            PassOption = PlayList.Item(guw(gva.Possession).PlayIDs(gvc.OffenseSet - 4)).GetTarget((gvc.PlayStage))
+            PassOption = PlayList.Item(guw(m_GameStatus.Possession).PlayIDs(gvc.OffenseSet - 4)).GetTarget((gvc.PlayStage))
         End If
 
 
         ' check to make sure not passing to self
 
-        If PassOption = gva.PlayerWithBall Then
+        If PassOption = m_GameStatus.PlayerWithBall Then
             ValidTarget = False
             While ValidTarget = False
                 ' Rerolls uniformly over 1 to 5 until the pick differs from the holder. The result
                 ' is random, not the neighbour used in the stock branch.
                 PassOption = VB.Int(Rnd() * 5) + 1
-                If PassOption <> gva.PlayerWithBall Then ValidTarget = True
+                If PassOption <> m_GameStatus.PlayerWithBall Then ValidTarget = True
             End While
         End If
 

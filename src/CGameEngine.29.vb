@@ -41,7 +41,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property Current As g_UGameStatus
         Get
-            Return gva
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property OnTheBoardWhat As g_UGame

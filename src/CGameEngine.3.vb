@@ -5,7 +5,7 @@ Partial Public Class CGameEngine
     Private gux(1, 12) As g_UPlayerBox
     Private guy(1) As g_UCoach
     Private guz As g_UReferee
-    Private gva As New g_UGameStatus
+    Private m_GameStatus As New g_UGameStatus
     Private gvb(1, 12) As g_UPlayerGameLog
 
     ''' <summary>
@@ -35,7 +35,7 @@ Partial Public Class CGameEngine
         ' adding, removing or reordering one shifts every draw after it.
         Rnd(-1) : Randomize(GameLog.GameKey)
 
-        With gva
+        With m_GameStatus
             .Initialize()
             .Quarter = 1
             .Minutes = 12
@@ -66,16 +66,16 @@ Partial Public Class CGameEngine
         End With
 
         For intCounter As Short = 1 To 20
-            gva.HomeScore(intCounter) = 0
-            gva.VisitorScore(intCounter) = 0
+            m_GameStatus.HomeScore(intCounter) = 0
+            m_GameStatus.VisitorScore(intCounter) = 0
         Next intCounter
         For intCounter As Short = 1 To 16
-            gva.OffenseLocation(intCounter) = 0
-            gva.DefenseLocation(intCounter) = 0
-            gva.DefenseLocation2(intCounter) = 0
+            m_GameStatus.OffenseLocation(intCounter) = 0
+            m_GameStatus.DefenseLocation(intCounter) = 0
+            m_GameStatus.DefenseLocation2(intCounter) = 0
         Next intCounter
-        gva.LeadChanges = 0
-        gva.Ties = 0
+        m_GameStatus.LeadChanges = 0
+        m_GameStatus.Ties = 0
 
         ShootingTeam = 0
         ShootingPlayer = 0

@@ -648,22 +648,22 @@ Partial Public Class CGameEngine
         If tempFouls >= 6 Then
             tempInTrouble = True
         Else
-            If gva.Quarter = 1 Then
+            If m_GameStatus.Quarter = 1 Then
                 If tempFouls >= 2 Then
                     tempInTrouble = True
                 End If
-            ElseIf gva.Quarter = 2 Then
+            ElseIf m_GameStatus.Quarter = 2 Then
                 If tempFouls >= 3 Then
                     tempInTrouble = True
                 End If
-            ElseIf gva.Quarter = 3 Then
+            ElseIf m_GameStatus.Quarter = 3 Then
                 If tempFouls >= 4 Then
                     tempInTrouble = True
                 End If
-            ElseIf gva.Quarter = 4 Then
+            ElseIf m_GameStatus.Quarter = 4 Then
                 ' The 5-foul limit applies only while Minutes is above 6. From 6 down, and in any
                 ' quarter outside 1 to 4, only the 6-foul mark counts.
-                If gva.Minutes > 6 Then
+                If m_GameStatus.Minutes > 6 Then
                     If tempFouls >= 5 Then
                         tempInTrouble = True
                     End If

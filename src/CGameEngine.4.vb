@@ -17,7 +17,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property GameStatus As g_UGameStatus
         Get
-            Return gva
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property PlayerStatsTot As g_UPlayerGameLog(,)

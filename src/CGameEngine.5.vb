@@ -93,15 +93,15 @@ Partial Public Class CGameEngine
 
         ' get which group of five players is currently on the floor
         If GameType < 7 Then
-            If gva.Minutes >= 10 Then
+            If m_GameStatus.Minutes >= 10 Then
                 wVar = 1
-            ElseIf gva.Minutes >= 8 Then
+            ElseIf m_GameStatus.Minutes >= 8 Then
                 wVar = 2
-            ElseIf gva.Minutes >= 6 Then
+            ElseIf m_GameStatus.Minutes >= 6 Then
                 wVar = 3
-            ElseIf gva.Minutes >= 4 Then
+            ElseIf m_GameStatus.Minutes >= 4 Then
                 wVar = 4
-            ElseIf gva.Minutes >= 2 Then
+            ElseIf m_GameStatus.Minutes >= 2 Then
                 wVar = 5
             Else
                 wVar = 6
@@ -109,13 +109,13 @@ Partial Public Class CGameEngine
         Else    ' no 10th minute subs in quarter play
             ' Quarter play has only five blocks, so column 6 of each quarter is never picked.
             ' Example: third quarter with 3 minutes left gives wVar 4 and column 16.
-            If gva.Minutes >= 8 Then
+            If m_GameStatus.Minutes >= 8 Then
                 wVar = 1
-            ElseIf gva.Minutes >= 6 Then
+            ElseIf m_GameStatus.Minutes >= 6 Then
                 wVar = 2
-            ElseIf gva.Minutes >= 4 Then
+            ElseIf m_GameStatus.Minutes >= 4 Then
                 wVar = 3
-            ElseIf gva.Minutes >= 2 Then
+            ElseIf m_GameStatus.Minutes >= 2 Then
                 wVar = 4
             Else
                 wVar = 5
@@ -126,28 +126,28 @@ Partial Public Class CGameEngine
         ' SubMatrix column for this quarter and two-minute block, with six columns per
         ' quarter. Example: 12-minute quarters, third quarter with 5 minutes left gives wVar 4
         ' and column (3 - 1) * 6 + 4 = 16. Regulation uses columns 1 to 24.
-        nVar = (gva.Quarter - 1) * 6 + wVar
+        nVar = (m_GameStatus.Quarter - 1) * 6 + wVar
 
         ' Column 25 is the overtime lineup and column 26 the garbage time lineup. In the last
         ' 4 minutes a 25-point margin sends both teams to 26. Earlier, a 40-point margin in
         ' the fourth or 55 in the third only sets cVar, so below just the leading team (iVar)
         ' goes to 26.
-        If gva.Quarter > 4 Then
+        If m_GameStatus.Quarter > 4 Then
             nVar = 25
-        ElseIf gva.Quarter = 4 And gva.Minutes <= 4 Then
-            If CShort(gva.ScoreHome - gva.ScoreAway) >= 25 Or CShort(gva.ScoreAway - gva.ScoreHome) >= 25 Then
+        ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 4 Then
+            If CShort(m_GameStatus.ScoreHome - m_GameStatus.ScoreAway) >= 25 Or CShort(m_GameStatus.ScoreAway - m_GameStatus.ScoreHome) >= 25 Then
                 nVar = 26 ' sub into the garbage time lineup
                 cVar = False
             End If
-        ElseIf gva.Quarter = 4 And gva.Minutes > 4 Then
-            If CShort(gva.ScoreHome - gva.ScoreAway) >= 40 Or CShort(gva.ScoreAway - gva.ScoreHome) >= 40 Then
+        ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes > 4 Then
+            If CShort(m_GameStatus.ScoreHome - m_GameStatus.ScoreAway) >= 40 Or CShort(m_GameStatus.ScoreAway - m_GameStatus.ScoreHome) >= 40 Then
                 cVar = True
-                If gva.ScoreHome > gva.ScoreAway Then iVar = 0 Else iVar = 1
+                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then iVar = 0 Else iVar = 1
             End If
-        ElseIf gva.Quarter = 3 Then
-            If CShort(gva.ScoreHome - gva.ScoreAway) >= 55 Or CShort(gva.ScoreAway - gva.ScoreHome) >= 55 Then
+        ElseIf m_GameStatus.Quarter = 3 Then
+            If CShort(m_GameStatus.ScoreHome - m_GameStatus.ScoreAway) >= 55 Or CShort(m_GameStatus.ScoreAway - m_GameStatus.ScoreHome) >= 55 Then
                 cVar = True
-                If gva.ScoreHome > gva.ScoreAway Then iVar = 0 Else iVar = 1
+                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then iVar = 0 Else iVar = 1
             End If
         End If
 
@@ -158,7 +158,7 @@ Partial Public Class CGameEngine
             If cVar And (iVar = ShootingTeam) Then
                 nVar = 26 ' substitute means everyone goes to garbage time
             ElseIf cVar And (iVar <> ShootingTeam) Then
-                nVar = ((gva.Quarter - 1) * 6) + wVar ' sub out of garbage time
+                nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
             End If
             jVar = 1
             Do While jVar <= 5
@@ -168,7 +168,7 @@ Partial Public Class CGameEngine
                     oVar = True
                     C3AA1(ShootingTeam, jVar) = B6AAA(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = jVar
-                    gva.PlayerWithBall = ShootingPlayer
+                    m_GameStatus.PlayerWithBall = ShootingPlayer
                     jVar = 5 'exit loop
                 End If
                 jVar = jVar + 1
@@ -189,7 +189,7 @@ Partial Public Class CGameEngine
                 If cVar And (iVar = jVar) Then
                     nVar = 26   ' substitute means everyone goes to garbage time
                 ElseIf cVar And (iVar <> jVar) Then
-                    nVar = ((gva.Quarter - 1) * 6) + wVar ' sub out of garbage time
+                    nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
                 End If
                 kVar = 1
                 Do While kVar <= 5
@@ -216,7 +216,7 @@ Partial Public Class CGameEngine
                 If cVar And (iVar = jVar) Then
                     nVar = 26   ' substitute means everyone goes to garbage time
                 ElseIf cVar And (iVar <> jVar) Then
-                    nVar = ((gva.Quarter - 1) * 6) + wVar ' sub out of garbage time
+                    nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
                 End If
                 kVar = 1
                 Do While kVar <= 5  'find what position is empty
@@ -254,7 +254,7 @@ Partial Public Class CGameEngine
                 If cVar And (iVar = jVar) Then
                     nVar = 26   ' substitute means everyone goes to garbage time
                 ElseIf cVar And (iVar <> jVar) Then
-                    nVar = ((gva.Quarter - 1) * 6) + wVar ' sub out of garbage time
+                    nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
                 End If
                 kVar = 1
                 Do While kVar <= 5  'find what position is empty
@@ -289,7 +289,7 @@ Partial Public Class CGameEngine
                 If cVar And (iVar = jVar) Then
                     nVar = 26   ' substitute means everyone goes to garbage time
                 ElseIf cVar And (iVar <> jVar) Then
-                    nVar = ((gva.Quarter - 1) * 6) + wVar ' sub out of garbage time
+                    nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
                 End If
                 kVar = 1
                 Do While kVar <= 5  'find what position is empty
@@ -492,7 +492,7 @@ Partial Public Class CGameEngine
         End If
 
         '^^^^^^^ BUILD LIVE LINEUP INFO ^^^^^^^^^^
-        If gva.IsStartOfGame = False Then Call UpdateScoreboard()
+        If m_GameStatus.IsStartOfGame = False Then Call UpdateScoreboard()
         ' this checks for time outs
         Call CheckForTimeOut()
     End Sub
@@ -515,41 +515,41 @@ Partial Public Class CGameEngine
         ' see if a player has fouled out
         Call gwx()
 
-        Select Case gva.Minutes ' if minutes is below zero, we will still have 0 on the clock
+        Select Case m_GameStatus.Minutes ' if minutes is below zero, we will still have 0 on the clock
             Case 12            ' start of a quarter; the first quarter opens with a jump ball
                 frmGameScreenMod.txtPBP.Text = " "  ' Reset Play-by-Play
-                If gva.Quarter = 1 Then gvc.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter = 1 Then gvc.PlayFlag = "JumpBall"
             Case 10     ' quarter play opens the game with 10 minutes on the clock
                 ' Only quarter play (GameType 7 and up) starts at 10. A game with 12-minute
                 ' quarters passes 10 minutes mid-quarter and must not get a jump ball there.
-                If gva.Quarter = 1 And GameType >= 7 Then
+                If m_GameStatus.Quarter = 1 And GameType >= 7 Then
                     gvc.PlayFlag = "JumpBall"
                 End If
             Case 5      'the only jump balls are in the 5th+ quarters
                 ' Overtime periods start at 5 minutes, so a 5 on the clock in regulation is
                 ' ignored.
-                If gva.Quarter > 4 Then gvc.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter > 4 Then gvc.PlayFlag = "JumpBall"
             Case Is < 1
-                If gva.Minutes <= 0 Then gva.Minutes = 0
+                If m_GameStatus.Minutes <= 0 Then m_GameStatus.Minutes = 0
                 ' The period ends only when both minutes and seconds have run out.
-                If gva.Seconds <= 0 Then
-                    gva.Seconds = 0     'don't let it go negative
+                If m_GameStatus.Seconds <= 0 Then
+                    m_GameStatus.Seconds = 0     'don't let it go negative
                     Call SetSoundFile("horn") 'horn.wav sounds
 
                     ' Determine end of game
-                    If gva.Quarter >= 4 And gva.ScoreAway <> gva.ScoreHome Then
-                        gva.IsEndOfGame = True
+                    If m_GameStatus.Quarter >= 4 And m_GameStatus.ScoreAway <> m_GameStatus.ScoreHome Then
+                        m_GameStatus.IsEndOfGame = True
                     End If
 
 
                     ' Display to the user depending on condition and set the play flag
-                    If gva.IsEndOfGame = False Then
-                        If gva.Quarter = 1 Or gva.Quarter = 3 Then ' end of quarter...
+                    If m_GameStatus.IsEndOfGame = False Then
+                        If m_GameStatus.Quarter = 1 Or m_GameStatus.Quarter = 3 Then ' end of quarter...
                             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the quarter."
                             frmGameScreenMod.txtPBP.Select(Len(frmGameScreenMod.txtPBP.Text), 0)
                             frmGameScreenMod.txtPBP.ScrollToCaret()
                             frmGameScreen.labPBP.Text = "End Of Quarter"
-                        ElseIf gva.Quarter = 2 Then ' end of half...
+                        ElseIf m_GameStatus.Quarter = 2 Then ' end of half...
                             If frmGameScreen.chkHalf.CheckState = CheckState.Checked Then
                                 ' gtv is True only when the pause is turned on here. False
                                 ' means the user had already paused.
@@ -567,7 +567,7 @@ Partial Public Class CGameEngine
                             Else
                                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the half."
                             End If
-                        ElseIf gva.Quarter = 4 Then
+                        ElseIf m_GameStatus.Quarter = 4 Then
                             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the regulation."
                         Else ' end of overtime...
                             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the overtime period."
@@ -577,7 +577,7 @@ Partial Public Class CGameEngine
                         gvc.PlayFlag = "NewQ"
 
                     Else
-                        frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the game." & vbNewLine & "The final score is " & guw(0).CityName & " " & gva.ScoreHome & " and " & guw(1).CityName & " " & gva.ScoreAway & vbNewLine & vbNewLine & "<< Press the play button to continue to post-game wrap-up >>"
+                        frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the game." & vbNewLine & "The final score is " & guw(0).CityName & " " & m_GameStatus.ScoreHome & " and " & guw(1).CityName & " " & m_GameStatus.ScoreAway & vbNewLine & vbNewLine & "<< Press the play button to continue to post-game wrap-up >>"
                         frmGameScreenMod.txtPBP.Select(Len(frmGameScreenMod.txtPBP.Text), 0)
                         frmGameScreenMod.txtPBP.ScrollToCaret()
                         frmGameScreen.labPBP.Text = "End Of Game - Press Play Button"
@@ -589,25 +589,25 @@ Partial Public Class CGameEngine
         Dim quarterMark As Short
         ' Each regulation quarter splits into four marks at 9, 6 and 3 minutes, numbered 1-16
         ' across the game. Example: second quarter with 7 minutes left gives mark 6.
-        If gva.Quarter = 1 Then
-            If gva.Minutes >= 9 Then quarterMark = 1 : GoTo ScoringQuarterTime
-            If gva.Minutes >= 6 Then quarterMark = 2 : GoTo ScoringQuarterTime
-            If gva.Minutes >= 3 Then quarterMark = 3 : GoTo ScoringQuarterTime
+        If m_GameStatus.Quarter = 1 Then
+            If m_GameStatus.Minutes >= 9 Then quarterMark = 1 : GoTo ScoringQuarterTime
+            If m_GameStatus.Minutes >= 6 Then quarterMark = 2 : GoTo ScoringQuarterTime
+            If m_GameStatus.Minutes >= 3 Then quarterMark = 3 : GoTo ScoringQuarterTime
             quarterMark = 4
-        ElseIf gva.Quarter = 2 Then
-            If gva.Minutes >= 9 Then quarterMark = 5 : GoTo ScoringQuarterTime
-            If gva.Minutes >= 6 Then quarterMark = 6 : GoTo ScoringQuarterTime
-            If gva.Minutes >= 3 Then quarterMark = 7 : GoTo ScoringQuarterTime
+        ElseIf m_GameStatus.Quarter = 2 Then
+            If m_GameStatus.Minutes >= 9 Then quarterMark = 5 : GoTo ScoringQuarterTime
+            If m_GameStatus.Minutes >= 6 Then quarterMark = 6 : GoTo ScoringQuarterTime
+            If m_GameStatus.Minutes >= 3 Then quarterMark = 7 : GoTo ScoringQuarterTime
             quarterMark = 8
-        ElseIf gva.Quarter = 3 Then
-            If gva.Minutes >= 9 Then quarterMark = 9 : GoTo ScoringQuarterTime
-            If gva.Minutes >= 6 Then quarterMark = 10 : GoTo ScoringQuarterTime
-            If gva.Minutes >= 3 Then quarterMark = 11 : GoTo ScoringQuarterTime
+        ElseIf m_GameStatus.Quarter = 3 Then
+            If m_GameStatus.Minutes >= 9 Then quarterMark = 9 : GoTo ScoringQuarterTime
+            If m_GameStatus.Minutes >= 6 Then quarterMark = 10 : GoTo ScoringQuarterTime
+            If m_GameStatus.Minutes >= 3 Then quarterMark = 11 : GoTo ScoringQuarterTime
             quarterMark = 12
-        ElseIf gva.Quarter = 4 Then
-            If gva.Minutes >= 9 Then quarterMark = 13 : GoTo ScoringQuarterTime
-            If gva.Minutes >= 6 Then quarterMark = 14 : GoTo ScoringQuarterTime
-            If gva.Minutes >= 3 Then quarterMark = 15 : GoTo ScoringQuarterTime
+        ElseIf m_GameStatus.Quarter = 4 Then
+            If m_GameStatus.Minutes >= 9 Then quarterMark = 13 : GoTo ScoringQuarterTime
+            If m_GameStatus.Minutes >= 6 Then quarterMark = 14 : GoTo ScoringQuarterTime
+            If m_GameStatus.Minutes >= 3 Then quarterMark = 15 : GoTo ScoringQuarterTime
             quarterMark = 16
         End If
         ' store the score at this mark; overtime has none
@@ -615,8 +615,8 @@ ScoringQuarterTime:
         ' Overtime leaves quarterMark at 0, so nothing is stored. The score is written on
         ' every possession, so each mark keeps the last score seen within it.
         If quarterMark > 0 Then
-            gva.HomeScore(quarterMark) = gva.ScoreHome
-            gva.VisitorScore(quarterMark) = gva.ScoreAway
+            m_GameStatus.HomeScore(quarterMark) = m_GameStatus.ScoreHome
+            m_GameStatus.VisitorScore(quarterMark) = m_GameStatus.ScoreAway
         End If
 
         'set where the program will proceed to continue the play

@@ -28,9 +28,9 @@ Partial Public Class CGameEngine
 				' Only tempers 9 and 10 can trigger this, at 1 in 50 and 2 in 50.
 				If (guy(S).Temper = 9 And RN = 1) Or (guy(S).Temper = 10 And RN <= 2) Then
 					' A team already at 2 technicals, or not under computer control, is skipped.
-					If S = 0 And gva.HomeTech < 2 And HomeControl = 0 Then
+					If S = 0 And m_GameStatus.HomeTech < 2 And HomeControl = 0 Then
 						YellRef(0)
-					ElseIf S = 1 And gva.VisitorTech < 2 And VisitorControl = 0 Then 
+					ElseIf S = 1 And m_GameStatus.VisitorTech < 2 And VisitorControl = 0 Then 
 						YellRef(1)
 					End If
 				End If
@@ -42,9 +42,9 @@ Partial Public Class CGameEngine
 				RN = CInt(Int((15 * Rnd()) + 1))
 				' The chance is Temper in 15; for example, Temper 6 gives 6 in 15.
 				If RN <= guy(S).Temper Then
-					If S = 0 And gva.HomeTech < 2 And HomeControl = 0 Then
+					If S = 0 And m_GameStatus.HomeTech < 2 And HomeControl = 0 Then
 						WorkRef(0)
-					ElseIf S = 1 And gva.VisitorTech < 2 And VisitorControl = 0 Then 
+					ElseIf S = 1 And m_GameStatus.VisitorTech < 2 And VisitorControl = 0 Then 
 						WorkRef(1)
 					End If
 				End If
@@ -52,22 +52,22 @@ Partial Public Class CGameEngine
 			Loop Until S > 1
 		End If
 		
-		If gva.Quarter >= 4 Then
-			If gva.Minutes = 0 Then
+		If m_GameStatus.Quarter >= 4 Then
+			If m_GameStatus.Minutes = 0 Then
 				' With Minutes at 0 from quarter 4 on, the computer calls a timeout while trailing
 				' by 1 to 9 with the ball. This needs no foul on the play, BallPosition 0,
 				' PlayCalled 0 and OffenseSet at most 1.
-				If HomeControl = 0 And gva.Possession = 0 And gva.FoulOnPlay = False Then
-					If gva.ScoreAway - gva.ScoreHome > 0 And gva.ScoreAway - gva.ScoreHome <= 9 Then
-						If gva.HomeTimeOuts > 0 And gva.BallPosition = 0 And guw(gva.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
+				If HomeControl = 0 And m_GameStatus.Possession = 0 And m_GameStatus.FoulOnPlay = False Then
+					If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 9 Then
+						If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And guw(m_GameStatus.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
 							TimeOutFlag = True
 							TimeOutTeam = 0
 						End If
 					End If
 				End If
-				If VisitorControl = 0 And gva.Possession = 1 And gva.FoulOnPlay = False Then
-					If gva.ScoreHome - gva.ScoreAway > 0 And gva.ScoreHome - gva.ScoreAway <= 9 Then
-						If gva.AwayTimeOuts > 0 And gva.BallPosition = 0 And guw(gva.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
+				If VisitorControl = 0 And m_GameStatus.Possession = 1 And m_GameStatus.FoulOnPlay = False Then
+					If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 9 Then
+						If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And guw(m_GameStatus.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
 							TimeOutFlag = True
 							TimeOutTeam = 1
 						End If
@@ -83,18 +83,18 @@ Partial Public Class CGameEngine
 		' A trailing team fouls when down 1 to 6 inside 30 seconds, or down 4 to 9 with more
 		' seconds left while Minutes is 0. With Minutes at 1 and 30 seconds or fewer, it fouls
 		' when down 7 to 12.
-		If gva.Quarter >= 4 Then
-			If gva.Minutes = 0 Then
-				If gva.Seconds <= 30 Then
+		If m_GameStatus.Quarter >= 4 Then
+			If m_GameStatus.Minutes = 0 Then
+				If m_GameStatus.Seconds <= 30 Then
 					If HomeControl = 0 Then
-						If gva.ScoreAway - gva.ScoreHome > 0 And gva.ScoreAway - gva.ScoreHome <= 6 Then
+						If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 6 Then
 							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
 							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 					If VisitorControl = 0 Then
-						If gva.ScoreHome - gva.ScoreAway > 0 And gva.ScoreHome - gva.ScoreAway <= 6 Then
+						If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 6 Then
 							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
 							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -102,31 +102,31 @@ Partial Public Class CGameEngine
 					End If
 				Else
 					If HomeControl = 0 Then
-						If gva.ScoreAway - gva.ScoreHome > 3 And gva.ScoreAway - gva.ScoreHome < 10 Then
+						If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 3 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < 10 Then
 							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
 							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 					If VisitorControl = 0 Then
-						If gva.ScoreHome - gva.ScoreAway > 3 And gva.ScoreHome - gva.ScoreAway < 10 Then
+						If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 3 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < 10 Then
 							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
 							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 				End If
-			ElseIf gva.Minutes = 1 Then
-				If gva.Seconds <= 30 Then
+			ElseIf m_GameStatus.Minutes = 1 Then
+				If m_GameStatus.Seconds <= 30 Then
 					If HomeControl = 0 Then
-						If gva.ScoreAway - gva.ScoreHome > 6 And gva.ScoreAway - gva.ScoreHome <= 12 Then
+						If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 6 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 12 Then
 							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
 							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 					If VisitorControl = 0 Then
-						If gva.ScoreHome - gva.ScoreAway > 6 And gva.ScoreHome - gva.ScoreAway <= 12 Then
+						If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 6 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 12 Then
 							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
 							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -138,41 +138,41 @@ Partial Public Class CGameEngine
 		
 		If HomeControl = 0 Then gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 		If VisitorControl = 0 Then gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
-		If gva.Quarter >= 4 Then
+		If m_GameStatus.Quarter >= 4 Then
 			' A team shoots threes when trailing by 3 or more inside 24 seconds, or by 8 or more
 			' with Seconds up to 75. In quarter 4 only, with Minutes at 6 or less, the margin is
 			' 15 or more. The first matching window decides.
-			If gva.Minutes = 0 And gva.Seconds <= 24 Then
-				If gva.ScoreAway - gva.ScoreHome <= -3 And VisitorControl = 0 Then
+			If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 24 Then
+				If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -3 And VisitorControl = 0 Then
 					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
-				ElseIf gva.ScoreAway - gva.ScoreHome > -3 And VisitorControl = 0 Then 
+				ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -3 And VisitorControl = 0 Then 
 					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
-				If gva.ScoreHome - gva.ScoreAway <= -3 And HomeControl = 0 Then
+				If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -3 And HomeControl = 0 Then
 					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
-				ElseIf gva.ScoreHome - gva.ScoreAway > -3 And HomeControl = 0 Then 
+				ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -3 And HomeControl = 0 Then 
 					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
-			ElseIf gva.Minutes = 0 And gva.Seconds <= 75 Then 
-				If gva.ScoreAway - gva.ScoreHome <= -8 And VisitorControl = 0 Then
+			ElseIf m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 75 Then 
+				If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -8 And VisitorControl = 0 Then
 					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
-				ElseIf gva.ScoreAway - gva.ScoreHome > -8 And VisitorControl = 0 Then 
+				ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -8 And VisitorControl = 0 Then 
 					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
-				If gva.ScoreHome - gva.ScoreAway <= -8 And HomeControl = 0 Then
+				If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -8 And HomeControl = 0 Then
 					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
-				ElseIf gva.ScoreHome - gva.ScoreAway > -8 And HomeControl = 0 Then 
+				ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -8 And HomeControl = 0 Then 
 					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
-			ElseIf gva.Quarter = 4 And gva.Minutes <= 6 Then 
-				If gva.ScoreAway - gva.ScoreHome <= -15 And VisitorControl = 0 Then
+			ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 6 Then 
+				If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -15 And VisitorControl = 0 Then
 					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
-				ElseIf gva.ScoreAway - gva.ScoreHome > -15 And VisitorControl = 0 Then 
+				ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -15 And VisitorControl = 0 Then 
 					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
-				If gva.ScoreHome - gva.ScoreAway <= -15 And HomeControl = 0 Then
+				If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -15 And HomeControl = 0 Then
 					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
-				ElseIf gva.ScoreHome - gva.ScoreAway > -15 And HomeControl = 0 Then 
+				ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -15 And HomeControl = 0 Then 
 					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
 			End If
@@ -182,13 +182,13 @@ Partial Public Class CGameEngine
 		If VisitorControl = 0 Then gvz(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 		' Two-for-one has no quarter check. It applies with 31 to 50 seconds left, and only to a
 		' team trailing by 4 or more.
-		If gva.Minutes = 0 And gva.Seconds > 30 And gva.Seconds <= 50 Then
-			If gva.ScoreAway - gva.ScoreHome < -3 And VisitorControl = 0 Then
+		If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds > 30 And m_GameStatus.Seconds <= 50 Then
+			If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < -3 And VisitorControl = 0 Then
 				gvz(1).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf VisitorControl = 0 Then 
 				gvz(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
-			If gva.ScoreHome - gva.ScoreAway < -3 And HomeControl = 0 Then
+			If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < -3 And HomeControl = 0 Then
 				gvz(0).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf HomeControl = 0 Then 
 				gvz(0).CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -199,24 +199,24 @@ Partial Public Class CGameEngine
 		If VisitorControl = 0 Then B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 		' Last shot goes to the leading team inside 25 seconds of any quarter. Otherwise, with
 		' Minutes at 1 or less from quarter 4 on, it needs a lead of 10 or more.
-		If gva.Minutes = 0 And gva.Seconds <= 25 Then
-			If gva.ScoreAway - gva.ScoreHome > 0 And VisitorControl = 0 Then
+		If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 25 Then
+			If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And VisitorControl = 0 Then
 				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf VisitorControl = 0 Then 
 				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
-			If gva.ScoreHome - gva.ScoreAway > 0 And HomeControl = 0 Then
+			If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And HomeControl = 0 Then
 				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf HomeControl = 0 Then 
 				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
-		ElseIf gva.Minutes <= 1 And gva.Quarter >= 4 Then
-			If gva.ScoreAway - gva.ScoreHome > 9 And VisitorControl = 0 Then
+		ElseIf m_GameStatus.Minutes <= 1 And m_GameStatus.Quarter >= 4 Then
+			If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 9 And VisitorControl = 0 Then
 				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf VisitorControl = 0 Then 
 				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
-			If gva.ScoreHome - gva.ScoreAway > 9 And HomeControl = 0 Then
+			If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 9 And HomeControl = 0 Then
 				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf HomeControl = 0 Then 
 				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -326,7 +326,7 @@ Partial Public Class CGameEngine
 					If PlayerList.Item(B6AAA(0, B6AAA(1, I).DefendedBy).PlayerID).Credits >= 2000 Then
 						' Foul trouble means 2 or more fouls in quarter 1, 3 in quarter 2, 4 in
 						' quarter 3, or 5 from quarter 4 on while Minutes is still 5 or more.
-						If (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 2 And gva.Quarter = 1) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 3 And gva.Quarter = 2) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 4 And gva.Quarter = 3) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 5 And gva.Quarter >= 4 And gva.Minutes >= 5) Then
+						If (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5) Then
 							RefCall = False
 							For S = 1 To 5
 								If (B6AAA(0, S).Rating_Defender >= 65) Then
@@ -354,7 +354,7 @@ Partial Public Class CGameEngine
 			For I = 1 To 5
 				If B6AAA(0, I).Rating_Scoring >= 80 Then
 					If PlayerList.Item(B6AAA(1, B6AAA(0, I).DefendedBy).PlayerID).Credits >= 2000 Then
-						If (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 2 And gva.Quarter = 1) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 3 And gva.Quarter = 2) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 4 And gva.Quarter = 3) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 5 And gva.Quarter >= 4 And gva.Minutes >= 5) Then
+						If (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5) Then
 							RefCall = False
 							For S = 1 To 5
 								If (B6AAA(1, S).Rating_Defender >= 65) Then
@@ -394,58 +394,58 @@ Partial Public Class CGameEngine
 		
 		' The closing score is stored before Quarter advances. Quarter 2 goes to slot 8, quarter 4
 		' to slot 16 and Quarter 6 to slot 18, and every period after 7 shares slot 20.
-		If gva.Quarter <= 4 Then
-			gva.HomeScore(gva.Quarter * 4) = gva.ScoreHome
-			gva.VisitorScore(gva.Quarter * 4) = gva.ScoreAway
-		ElseIf gva.Quarter <= 7 Then
-			gva.HomeScore(gva.Quarter - 4 + 16) = gva.ScoreHome
-			gva.VisitorScore(gva.Quarter - 4 + 16) = gva.ScoreAway
+		If m_GameStatus.Quarter <= 4 Then
+			m_GameStatus.HomeScore(m_GameStatus.Quarter * 4) = m_GameStatus.ScoreHome
+			m_GameStatus.VisitorScore(m_GameStatus.Quarter * 4) = m_GameStatus.ScoreAway
+		ElseIf m_GameStatus.Quarter <= 7 Then
+			m_GameStatus.HomeScore(m_GameStatus.Quarter - 4 + 16) = m_GameStatus.ScoreHome
+			m_GameStatus.VisitorScore(m_GameStatus.Quarter - 4 + 16) = m_GameStatus.ScoreAway
 		Else
-			gva.HomeScore(20) = gva.ScoreHome
-			gva.VisitorScore(20) = gva.ScoreAway
+			m_GameStatus.HomeScore(20) = m_GameStatus.ScoreHome
+			m_GameStatus.VisitorScore(20) = m_GameStatus.ScoreAway
 		End If
 		
-		gva.IsDeadball = True
-		gva.IsInbounds = False
-		gva.IsTimeout = False
-		gva.BallPosition = 1
-		gva.BonusHome = False
-		gva.BonusAway = False
-		gva.TeamFoulsHome = 0
-		gva.TeamFoulsAway = 0
-		gva.ShotClock = 24
+		m_GameStatus.IsDeadball = True
+		m_GameStatus.IsInbounds = False
+		m_GameStatus.IsTimeout = False
+		m_GameStatus.BallPosition = 1
+		m_GameStatus.BonusHome = False
+		m_GameStatus.BonusAway = False
+		m_GameStatus.TeamFoulsHome = 0
+		m_GameStatus.TeamFoulsAway = 0
+		m_GameStatus.ShotClock = 24
 		
-		gva.Quarter = gva.Quarter + 1
-		If gva.Quarter < 5 Then
+		m_GameStatus.Quarter = m_GameStatus.Quarter + 1
+		If m_GameStatus.Quarter < 5 Then
 			' A GameType under 7 plays 12-minute quarters of 720 seconds; otherwise quarters are
 			' 10 minutes, or 600 seconds.
 			If GameType < 7 Then
-				gva.Minutes = 12
-				gva.Seconds = 0
-				gva.QSeconds = 720
+				m_GameStatus.Minutes = 12
+				m_GameStatus.Seconds = 0
+				m_GameStatus.QSeconds = 720
 			Else
-				gva.Minutes = 10
-				gva.Seconds = 0
-				gva.QSeconds = 600
+				m_GameStatus.Minutes = 10
+				m_GameStatus.Seconds = 0
+				m_GameStatus.QSeconds = 600
 			End If
 		Else
 			' Every period from the fifth on lasts 5 minutes and resets both teams to 3 timeouts.
-			gva.Minutes = 5
-			gva.Seconds = 0
-			gva.QSeconds = 300
-			gva.HomeTimeOuts = 3
-			gva.AwayTimeOuts = 3
+			m_GameStatus.Minutes = 5
+			m_GameStatus.Seconds = 0
+			m_GameStatus.QSeconds = 300
+			m_GameStatus.HomeTimeOuts = 3
+			m_GameStatus.AwayTimeOuts = 3
 		End If
 		
 		' The arrow team gets the ball, then the arrow flips. Defenders always ends up opposite
 		' Possession.
-		gva.Possession = gva.PossessionArrow
-		If gva.PossessionArrow = 0 Then
-			gva.PossessionArrow = 1
-			gva.Defenders = 1
+		m_GameStatus.Possession = m_GameStatus.PossessionArrow
+		If m_GameStatus.PossessionArrow = 0 Then
+			m_GameStatus.PossessionArrow = 1
+			m_GameStatus.Defenders = 1
 		Else
-			gva.PossessionArrow = 0
-			gva.Defenders = 0
+			m_GameStatus.PossessionArrow = 0
+			m_GameStatus.Defenders = 0
 		End If
 		
 		Dim I As Short
@@ -462,7 +462,7 @@ Partial Public Class CGameEngine
 			For I = 1 To 12
 				' Quarter has already advanced, so a player needs 6 minutes per finished quarter
 				' to lose 1 endurance. For example, entering quarter 3 the mark is 12 minutes.
-				If Int(gvb(S, I).SecondsPlayed / 60) >= 6 * (gva.Quarter - 1) Then
+				If Int(gvb(S, I).SecondsPlayed / 60) >= 6 * (m_GameStatus.Quarter - 1) Then
 					gux(S, I).Rating_Endurance = gux(S, I).Rating_Endurance - 1
 				End If
 			Next 
@@ -473,7 +473,7 @@ Partial Public Class CGameEngine
 		TimeOut()
 		
 		' Entering quarter 3 refills energy to MaxHealth in both gux and B6AAA.
-		If gva.Quarter = 3 Then
+		If m_GameStatus.Quarter = 3 Then
 			For S = 0 To 1
 				For I = 1 To 12
 					gux(S, I).Rating_CurrentEnergy = gux(S, I).Rating_MaxHealth

@@ -17,7 +17,7 @@ Partial Public Class CGameEngine
         Dim i, j, X As Short
 
         ' A technical already charged before a timeout waits in ShootTech and is not charged again.
-        If gva.HomeTech = True And gvc.PlayFlag <> "ShootTech" Then
+        If m_GameStatus.HomeTech = True And gvc.PlayFlag <> "ShootTech" Then
             SetSoundFile("whistle")
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
             frmGameScreen.imgRef.Visible = True
@@ -26,13 +26,13 @@ Partial Public Class CGameEngine
             frmGameScreenMod.txtPBP.ScrollToCaret()
             frmGameScreen.labPBP.Text = "Technical Foul - " & guy(0).CoachName
             ' gts keeps the possession as it stood before the technical shot.
-            gts = gva.Possession
-            gva.Possession = 1 'Home team gets the ball shot.
-            gva.Defenders = 0
-            gva.IsDeadball = True
-            gva.IsInbounds = False
-            gva.IsTimeout = False
-            gva.BallPosition = 1
+            gts = m_GameStatus.Possession
+            m_GameStatus.Possession = 1 'Home team gets the ball shot.
+            m_GameStatus.Defenders = 0
+            m_GameStatus.IsDeadball = True
+            m_GameStatus.IsInbounds = False
+            m_GameStatus.IsTimeout = False
+            m_GameStatus.BallPosition = 1
             guz.HomeTechs = guz.HomeTechs + 1
             ' Ejection fires only when the count reaches exactly 2; a later technical takes the
             ' Else path.
@@ -70,7 +70,7 @@ Partial Public Class CGameEngine
             End If
             gtx = 1
             gvc.PlayFlag = "ShootTech"
-        ElseIf gva.VisitorTech = True And gvc.PlayFlag <> "ShootTech" Then
+        ElseIf m_GameStatus.VisitorTech = True And gvc.PlayFlag <> "ShootTech" Then
             SetSoundFile("whistle")
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
             frmGameScreen.imgRef.Visible = True
@@ -78,13 +78,13 @@ Partial Public Class CGameEngine
             frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
             frmGameScreenMod.txtPBP.ScrollToCaret()
             frmGameScreen.labPBP.Text = "Technical Foul - " & guy(1).CoachName
-            gts = gva.Possession
-            gva.Possession = 0 'Visitor team gets the ball shot.
-            gva.Defenders = 1
-            gva.IsDeadball = True
-            gva.IsInbounds = False
-            gva.IsTimeout = False
-            gva.BallPosition = 1
+            gts = m_GameStatus.Possession
+            m_GameStatus.Possession = 0 'Visitor team gets the ball shot.
+            m_GameStatus.Defenders = 1
+            m_GameStatus.IsDeadball = True
+            m_GameStatus.IsInbounds = False
+            m_GameStatus.IsTimeout = False
+            m_GameStatus.BallPosition = 1
             guz.VisitorTechs = guz.VisitorTechs + 1
             If guz.VisitorTechs = 2 Then
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & guz.RefName & " has ejected " & guy(1).CoachName & " from the game."
@@ -116,14 +116,14 @@ Partial Public Class CGameEngine
         End If
 
         ' The temper roll runs only when no coach technical was pending on entry to this call.
-        If Not gva.HomeTech And Not gva.VisitorTech Then
+        If Not m_GameStatus.HomeTech And Not m_GameStatus.VisitorTech Then
             For i = 0 To 1
                 For X = 1 To 5
                     ' Each player has a 1 in 60 chance per call to be tested.
                     Random_Renamed = Int(60 * Rnd()) + 1
                     ' Once a team's technical flag is set, that team's remaining players skip the
                     ' test.
-                    If (i = 0 And gva.HomeTech) Or (i = 1 And gva.VisitorTech) Then
+                    If (i = 0 And m_GameStatus.HomeTech) Or (i = 1 And m_GameStatus.VisitorTech) Then
                         Random_Renamed = 0
                     End If
                     If Random_Renamed = 1 Then
@@ -139,25 +139,25 @@ Partial Public Class CGameEngine
             Next i
             ' A technical raised during the loop is handled here in the same call; this path
             ' neither adds to HomeTechs or VisitorTechs nor ejects anyone.
-            If gva.HomeTech Then
-                gts = gva.Possession
-                gva.Possession = 1 'Home team gets the ball shot.
-                gva.Defenders = 0
-                gva.IsDeadball = True
-                gva.IsInbounds = False
-                gva.IsTimeout = False
-                gva.BallPosition = 1
+            If m_GameStatus.HomeTech Then
+                gts = m_GameStatus.Possession
+                m_GameStatus.Possession = 1 'Home team gets the ball shot.
+                m_GameStatus.Defenders = 0
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.IsInbounds = False
+                m_GameStatus.IsTimeout = False
+                m_GameStatus.BallPosition = 1
                 guz.HomeFavor = -2
                 gtx = 1
                 gvc.PlayFlag = "ShootTech"
-            ElseIf gva.VisitorTech Then
-                gts = gva.Possession
-                gva.Possession = 0 'Visitor team gets the ball shot.
-                gva.Defenders = 1
-                gva.IsDeadball = True
-                gva.IsInbounds = False
-                gva.IsTimeout = False
-                gva.BallPosition = 1
+            ElseIf m_GameStatus.VisitorTech Then
+                gts = m_GameStatus.Possession
+                m_GameStatus.Possession = 0 'Visitor team gets the ball shot.
+                m_GameStatus.Defenders = 1
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.IsInbounds = False
+                m_GameStatus.IsTimeout = False
+                m_GameStatus.BallPosition = 1
                 guz.VisitorFavor = -2
                 gtx = 1
                 gvc.PlayFlag = "ShootTech"
@@ -169,13 +169,13 @@ Partial Public Class CGameEngine
             ' During free throws and technical shots PlayFlag is kept so the shooting resumes
             ' after the timeout; otherwise the possession restarts.
             If gvc.PlayFlag = "ShootFreeThrow" Or gvc.PlayFlag = "ShootTech" Then
-                gva.IsTimeout = True
+                m_GameStatus.IsTimeout = True
             Else
-                gva.IsNewPossession = True
-                gva.IsInbounds = False
-                gva.IsDeadball = True
-                gva.IsTimeout = True
-                gva.BallPosition = 1
+                m_GameStatus.IsNewPossession = True
+                m_GameStatus.IsInbounds = False
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.IsTimeout = True
+                m_GameStatus.BallPosition = 1
                 gvc.PlayFlag = "ContinuePossession"
             End If
             TimeOut()
@@ -256,7 +256,7 @@ Partial Public Class CGameEngine
             End If
             ' At -8 or lower a technical is flagged, and CAAA1 calls it on its next run.
             If guz.HomeFavor <= -8 And guz.HomeTechs <= 2 Then
-                gva.HomeTech = True
+                m_GameStatus.HomeTech = True
             End If
         Else
             guz.VisitorTimesWorked = guz.VisitorTimesWorked + 1
@@ -283,7 +283,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.PopupTimer.Enabled = True
             End If
             If guz.VisitorFavor <= -8 And guz.VisitorTechs <= 2 Then
-                gva.VisitorTech = True
+                m_GameStatus.VisitorTech = True
             End If
         End If
 
@@ -333,7 +333,7 @@ Partial Public Class CGameEngine
             End If
             ' A threat flags a technical whatever the favour is.
             If ReturnValue = True And guz.HomeTechs <= 2 Then
-                gva.HomeTech = True
+                m_GameStatus.HomeTech = True
             End If
         Else
             guz.VisitorTimesWorked = guz.VisitorTimesWorked + 10
@@ -365,7 +365,7 @@ Partial Public Class CGameEngine
                 ReturnValue = False
             End If
             If ReturnValue = True And guz.VisitorTechs <= 2 Then
-                gva.VisitorTech = True
+                m_GameStatus.VisitorTech = True
             End If
         End If
 

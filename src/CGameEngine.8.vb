@@ -58,7 +58,7 @@ Partial Public Class CGameEngine
             ' raises it.
             If guz.HomeFavor <= -10 Then
                 'TECHNICAL FOUL
-                gva.HomeTech = True
+                m_GameStatus.HomeTech = True
                 C6AA1(e, i).Techs = C6AA1(e, i).Techs + 1
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The referee has called a technical foul on " & B6AAA(e, i).PlayerName & "!"
                 frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
@@ -100,7 +100,7 @@ Partial Public Class CGameEngine
             ' Same rule as the home side, using the visitor counters.
             If guz.VisitorFavor <= -10 Then
                 'TECHNICAL FOUL
-                gva.VisitorTech = True
+                m_GameStatus.VisitorTech = True
                 C6AA1(e, i).Techs = C6AA1(e, i).Techs + 1
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The referee has called a technical foul on " & B6AAA(e, i).PlayerName & "!"
                 frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
@@ -123,25 +123,25 @@ Partial Public Class CGameEngine
         Dim JumpBall As Short
         Dim Player As Short
 
-        gva.IsNewPossession = True
-        gva.BasketScored = False
-        gva.IsInbounds = True
-        gva.IsDeadball = False
-        gva.IsTimeout = False
-        gva.IsStartOfGame = False
+        m_GameStatus.IsNewPossession = True
+        m_GameStatus.BasketScored = False
+        m_GameStatus.IsInbounds = True
+        m_GameStatus.IsDeadball = False
+        m_GameStatus.IsTimeout = False
+        m_GameStatus.IsStartOfGame = False
         JumpBall = GetJumpBall(0, 1)
-        gva.Possession = JumpBall
+        m_GameStatus.Possession = JumpBall
         If JumpBall = 0 Then
-            gva.PossessionArrow = 1
-            gva.Defenders = 1
+            m_GameStatus.PossessionArrow = 1
+            m_GameStatus.Defenders = 1
         Else
-            gva.PossessionArrow = 0
-            gva.Defenders = 0
+            m_GameStatus.PossessionArrow = 0
+            m_GameStatus.Defenders = 0
         End If
 
         ' First quarter only: slots 1 to 5 are credited as starters, and StartingPosition records
         ' each player's slot.
-        If gva.Quarter = 1 Then
+        If m_GameStatus.Quarter = 1 Then
             For ShortETime = 0 To 1
                 For Player = 1 To 5
                     C6AA1(ShortETime, Player).GamesStarted = 1
@@ -150,15 +150,15 @@ Partial Public Class CGameEngine
             Next
         End If
 
-        gva.PlayerWithBall = 1
-        gva.BallPosition = 1
+        m_GameStatus.PlayerWithBall = 1
+        m_GameStatus.BallPosition = 1
 
         ShortETime = GetTimeOffClock(1, 2)
         TakeTimeOff(ShortETime)
 
         gvc.PlayFlag = "ContinuePossession"
         ' imgArrow1 is shown when team 0 has the ball, matching PossessionArrow = 1.
-        If gva.Possession = 0 Then
+        If m_GameStatus.Possession = 0 Then
             frmGameScreen.imgArrow1.Visible = True
             frmGameScreen.imgArrow0.Visible = False
         Else
@@ -171,7 +171,7 @@ Partial Public Class CGameEngine
         Select Case JumpBall
             Case 0
                 If HomeControl = 1 Then
-                    If gva.HomeTimeOuts > 0 Then
+                    If m_GameStatus.HomeTimeOuts > 0 Then
                         frmGameScreen.butTimeout0.Enabled = True
                     Else
                         frmGameScreen.butTimeout0.Enabled = False
@@ -182,7 +182,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.butTimeout1.Enabled = False
             Case Else
                 If VisitorControl = 1 Then
-                    If gva.AwayTimeOuts > 0 Then
+                    If m_GameStatus.AwayTimeOuts > 0 Then
                         frmGameScreen.butTimeout1.Enabled = True
                     Else
                         frmGameScreen.butTimeout1.Enabled = False
@@ -218,7 +218,7 @@ Partial Public Class CGameEngine
         gvc.PassedOffDrive = False
         gvc.PassedOffDouble = False
         gvc.MadeRightPass = False
-        gva.FoulOnPlay = False
+        m_GameStatus.FoulOnPlay = False
         ShootingTeam = 0
         ShootingPlayer = 0
         TimeOutFlag = False
@@ -227,11 +227,11 @@ Partial Public Class CGameEngine
 
         ' gxb runs first so a new possession is set up before PlayFlag is chosen from IsInbounds
         ' and BallPosition.
-        If gva.IsNewPossession = True Then gxb()
+        If m_GameStatus.IsNewPossession = True Then gxb()
 
-        If gva.IsInbounds = False Then
+        If m_GameStatus.IsInbounds = False Then
             gvc.PlayFlag = "InboundBall"
-        ElseIf gva.BallPosition = 0 Then
+        ElseIf m_GameStatus.BallPosition = 0 Then
             gvc.PlayFlag = "BringBallUp"
         Else
             gvc.PlayFlag = "DetermineAction"
@@ -248,26 +248,26 @@ Partial Public Class CGameEngine
         Dim ShortETime As Short
 
         gvc.NewPlayStarted = True
-        gva.IsDeadball = False
+        m_GameStatus.IsDeadball = False
         gvc.DefenseSet = GetDefenseSet()   '0 = Press; 1 = 2-3; 2 = 3 Quarter; 3 = Man In the Back
 
-        If gva.Quarter = 1 Then
+        If m_GameStatus.Quarter = 1 Then
             ' Seconds pad to two digits, so 3 minutes 5 seconds logs as 3:05.
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "1st Quarter"
-        ElseIf gva.Quarter = 2 Then
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "1st Quarter"
+        ElseIf m_GameStatus.Quarter = 2 Then
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "2nd Quarter"
-        ElseIf gva.Quarter = 3 Then
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "2nd Quarter"
+        ElseIf m_GameStatus.Quarter = 3 Then
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "3rd Quarter"
-        ElseIf gva.Quarter = 4 Then
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "3rd Quarter"
+        ElseIf m_GameStatus.Quarter = 4 Then
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "4th Quarter"
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "4th Quarter"
         Else
             ' Any quarter past 4 is logged as Overtime.
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & gva.ScoreAway & ", " & guw(0).TeamName & " " & gva.ScoreHome & " - " & gva.Minutes & ":" & Format(gva.Seconds, "00") & ", " & "Overtime"
+                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "Overtime"
         End If
         frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
         frmGameScreenMod.txtPBP.ScrollToCaret()
@@ -275,7 +275,7 @@ Partial Public Class CGameEngine
         gvc.DefensePressure = GetDefensePressure()
         gvc.OffensePace = GetOffensePace()
         'Check for last possession of game
-        If gva.Minutes = 0 And gva.Seconds < 30 Then
+        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
             ' This test looks only at the clock, so pace 4 is forced in the last 30 seconds of
             ' every period, not only the last one.
             gvc.OffensePace = 4
@@ -283,12 +283,12 @@ Partial Public Class CGameEngine
         gvc.OffenseSet = GetOffenseSet()    '0 = Motion; 1 = Dribble Drive; 2 = Shuffle
 
         ' Cleared here so gxa does not rerun this setup on later plays of the same possession.
-        gva.IsNewPossession = False
+        m_GameStatus.IsNewPossession = False
 
         ' Runoff happens only with 15 or more on the shot clock and at least a minute left.
         ' Seconds by pace: 1 gives 4-7, 2 gives 4-6, 3 gives 3-6, 4 gives 3-4, any other gives
         ' 2-4.
-        If gva.ShotClock >= 15 And gva.Minutes >= 1 Then
+        If m_GameStatus.ShotClock >= 15 And m_GameStatus.Minutes >= 1 Then
             'TAKE TIME OFF CLOCK BASED ON OFFENSIVE PACE
             If gvc.OffensePace = 1 Then
                 ShortETime = Int(Rnd() * 4) + 4
@@ -324,43 +324,43 @@ Partial Public Class CGameEngine
         Dim C As Short
 
         'TAKE TIME OFF THE CLOCK
-        gva.PlayerWithBall = 1
+        m_GameStatus.PlayerWithBall = 1
 #If True Then
         C = GetTimeOffClock(1, 1)
         TakeTimeOff(C)
 #End If
-        gva.IsInbounds = True
-        gva.IsDeadball = False
+        m_GameStatus.IsInbounds = True
+        m_GameStatus.IsDeadball = False
 
 #If True Then
         ' For a called play, the slot whose PlayerID matches PlayerCalled(1) takes the ball. If
         ' none of slots 1-5 match, slot 1 keeps it.
         If gvc.SpecificPlay = True Then
             For C9 = 1 To 5
-                If B6AAA(gva.Possession, C9).PlayerID = guw(gva.Possession).PlayerCalled(1) Then gva.PlayerWithBall = C9
+                If B6AAA(m_GameStatus.Possession, C9).PlayerID = guw(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.PlayerWithBall = C9
             Next C9
         End If
 #End If
 
         'DETERMINE WHICHEVER TEAM RECOVERES THE LOOSE BALL AFTER A MADE BASKET
-        C6AA1(gva.Possession, gva.PlayerWithBall).Touches = C6AA1(gva.Possession, gva.PlayerWithBall).Touches + 1
+        C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         ' The touch above goes to the holder chosen so far, and a reassignment in the branch below
         ' adds no touch. BallPosition 0 goes through gxw to BringBallUp. Any other value is set to
         ' 1 and goes through gxx to DetermineAction.
-        If gva.BallPosition = 0 Then
+        If m_GameStatus.BallPosition = 0 Then
             'THUS THE PLAY STARTED WITH THE BALL IN THE FRONT COURT
             If gvc.DefenseSet = 3 Then     'MAN IN THE BACK
                 'THE BALL GOAL TENDING DEFENSE
                 '1) REVERSE THE BASKET SCORED
                 '2) REPERFORM THE INBOUND
-                gva.BasketScored = True
+                m_GameStatus.BasketScored = True
 
                 'DETERMINE WHICHEVER PLAYER WILL INBOUND AFTER A GOAL TENDING/BASKET INTERFERENCE 
                 Spot = 0
                 ' Slot 1's handling counts double. With ratings 60 and 60 the weights are 120 and
                 ' 60, so slot 1 gets Int(120/180*100) = 66 and inbounds on rolls 1-66.
-                MaxChoice(1) = B6AAA(gva.Possession, 1).Rating_Handling * 2
-                MaxChoice(2) = B6AAA(gva.Possession, 2).Rating_Handling
+                MaxChoice(1) = B6AAA(m_GameStatus.Possession, 1).Rating_Handling * 2
+                MaxChoice(2) = B6AAA(m_GameStatus.Possession, 2).Rating_Handling
                 Spot = MaxChoice(1) + MaxChoice(2)
                 ' This guards the division when both ratings are 0. Slot 1's share is then 0, so
                 ' slot 2 always inbounds.
@@ -371,9 +371,9 @@ Partial Public Class CGameEngine
                 'DETERMINE WHICHEVER PLAYER WILL INBOUND
                 Player = Int(Rnd() * 100) + 1
                 If Player <= MaxChoice(1) Then
-                    gva.PlayerWithBall = 1
+                    m_GameStatus.PlayerWithBall = 1
                 Else
-                    gva.PlayerWithBall = 2
+                    m_GameStatus.PlayerWithBall = 2
                 End If
 
             End If
@@ -381,7 +381,7 @@ Partial Public Class CGameEngine
             gvc.PlayFlag = "BringBallUp"
         Else
             'THUS THE PLAY STARTED WITH THE BALL IN THE BACK COURT
-            gva.BallPosition = 1
+            m_GameStatus.BallPosition = 1
             gxx()
             gvc.PlayFlag = "DetermineAction"
         End If
@@ -401,56 +401,56 @@ Partial Public Class CGameEngine
         Dim C2 As Short
 
         'decision to fast break handled here so actions do not concurrent
-        If gva.BasketScored = False Then
-            gva.BallPosition = 1
+        If m_GameStatus.BasketScored = False Then
+            m_GameStatus.BallPosition = 1
 
             C28 = GetTimeOffClock(2, 4)   'FAST BREAK LAYUP;  MOTION
             TakeTimeOff(C28)
 
             Outlet = GetOutlet()
             ' If GetOutlet picks the current holder, no pass is shown and no assist is pending.
-            If gva.PlayerWithBall = Outlet Then
+            If m_GameStatus.PlayerWithBall = Outlet Then
                 gxs("BallUp")
             Else
                 ' The passer is the potential assister only for the Outlet play. It is reset to 0
                 ' afterwards so it does not carry into later plays.
-                gva.PotentialAssistBy = gva.PlayerWithBall
-                gva.PlayerWithBall = Outlet
+                m_GameStatus.PotentialAssistBy = m_GameStatus.PlayerWithBall
+                m_GameStatus.PlayerWithBall = Outlet
                 gxs("Outlet")
-                gva.PotentialAssistBy = 0
+                m_GameStatus.PotentialAssistBy = 0
                 gvc.OffenseSet = GetOffenseSet() '0=Motion;1=Dribble Drive;2=Shuffle
                 ' Court sides switch after quarter 2. Each team's ball offset flips between -18
                 ' (left of the player image) and +30 (right of it).
-                If gva.Quarter <= 2 Then
-                    If gva.Possession = 1 Then
-                        frmGameScreen.imgBall.Left = B7AAA(gva.PlayerWithBall).Left - 18
-                        frmGameScreen.imgBall.Top = B7AAA(gva.PlayerWithBall).Top + 8
+                If m_GameStatus.Quarter <= 2 Then
+                    If m_GameStatus.Possession = 1 Then
+                        frmGameScreen.imgBall.Left = B7AAA(m_GameStatus.PlayerWithBall).Left - 18
+                        frmGameScreen.imgBall.Top = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                     Else
-                        frmGameScreen.imgBall.Left = gvf(gva.PlayerWithBall).Left + 30
-                        frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
+                        frmGameScreen.imgBall.Left = gvf(m_GameStatus.PlayerWithBall).Left + 30
+                        frmGameScreen.imgBall.Top = gvf(m_GameStatus.PlayerWithBall).Top + 8
                     End If
                 Else
-                    If gva.Possession = 0 Then
-                        frmGameScreen.imgBall.Left = gvf(gva.PlayerWithBall).Left - 18
-                        frmGameScreen.imgBall.Top = gvf(gva.PlayerWithBall).Top + 8
+                    If m_GameStatus.Possession = 0 Then
+                        frmGameScreen.imgBall.Left = gvf(m_GameStatus.PlayerWithBall).Left - 18
+                        frmGameScreen.imgBall.Top = gvf(m_GameStatus.PlayerWithBall).Top + 8
                     Else
-                        frmGameScreen.imgBall.Left = B7AAA(gva.PlayerWithBall).Left + 30
-                        frmGameScreen.imgBall.Top = B7AAA(gva.PlayerWithBall).Top + 8
+                        frmGameScreen.imgBall.Left = B7AAA(m_GameStatus.PlayerWithBall).Left + 30
+                        frmGameScreen.imgBall.Top = B7AAA(m_GameStatus.PlayerWithBall).Top + 8
                     End If
                 End If
             End If
             gvc.PlayFlag = "ContinuePossession"
             ' The touch goes to the outlet receiver, after the reassignment above.
-            C6AA1(gva.Possession, gva.PlayerWithBall).Touches = C6AA1(gva.Possession, gva.PlayerWithBall).Touches + 1
+            C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         Else
-            gva.BasketScored = False
+            m_GameStatus.BasketScored = False
             ' After a made basket only BallPosition 0 is handled. Otherwise clearing BasketScored
             ' is all that happens.
-            If gva.BallPosition = 0 Then
+            If m_GameStatus.BallPosition = 0 Then
                 ' DefenseSet 3 (Man In the Back in the list in gxb) skips the runoff and ball-up
                 ' and hands over to CheckBasicPlayStarters at PressStage 1.
                 If gvc.DefenseSet < 3 Then     'NOT MAN IN THE BACK
-                    gva.BallPosition = 1
+                    m_GameStatus.BallPosition = 1
                     C2 = GetTimeOffClock(2, 5)
                     TakeTimeOff(C2)
                     gxs("BallUp")

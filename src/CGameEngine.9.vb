@@ -28,7 +28,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property Game As g_UGameStatus
         Get
-            Return gva
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property Play As g_UGame

@@ -33,61 +33,61 @@ Partial Public Class CSimEngine
 
         MasterMaxRoll = 0
         tempInt1 = 0
-        hdk.BasketScored = False
-        If hdk.Possession = 0 Then
-            If hdk.PlayerWithBall <= 3 Then
+        m_GameStatus.BasketScored = False
+        If m_GameStatus.Possession = 0 Then
+            If m_GameStatus.PlayerWithBall <= 3 Then
                 HomeReboundOdds(1) = 0
                 HomeReboundOdds(2) = 0
                 HomeReboundOdds(3) = 0
                 ' Offensive weight is half the OReb rating, rounded down (60 gives 30). Only two
                 ' of slots 3 to 5 get a weight, never the shooter's own slot. Slots 1 and 2 always
                 ' get 0.
-                HomeReboundOdds(4) = Int(hde(hdk.Possession, 4).Rating_OReb / 2)
-                HomeReboundOdds(5) = Int(hde(hdk.Possession, 5).Rating_OReb / 2)
-            ElseIf hdk.PlayerWithBall = 4 Then
+                HomeReboundOdds(4) = Int(hde(m_GameStatus.Possession, 4).Rating_OReb / 2)
+                HomeReboundOdds(5) = Int(hde(m_GameStatus.Possession, 5).Rating_OReb / 2)
+            ElseIf m_GameStatus.PlayerWithBall = 4 Then
                 HomeReboundOdds(1) = 0
                 HomeReboundOdds(2) = 0
-                HomeReboundOdds(3) = Int(hde(hdk.Possession, 3).Rating_OReb / 2)
+                HomeReboundOdds(3) = Int(hde(m_GameStatus.Possession, 3).Rating_OReb / 2)
                 HomeReboundOdds(4) = 0
-                HomeReboundOdds(5) = Int(hde(hdk.Possession, 5).Rating_OReb / 2)
-            ElseIf hdk.PlayerWithBall = 5 Then
+                HomeReboundOdds(5) = Int(hde(m_GameStatus.Possession, 5).Rating_OReb / 2)
+            ElseIf m_GameStatus.PlayerWithBall = 5 Then
                 HomeReboundOdds(1) = 0
                 HomeReboundOdds(2) = 0
-                HomeReboundOdds(3) = Int(hde(hdk.Possession, 3).Rating_OReb / 2)
-                HomeReboundOdds(4) = Int(hde(hdk.Possession, 4).Rating_OReb / 2)
+                HomeReboundOdds(3) = Int(hde(m_GameStatus.Possession, 3).Rating_OReb / 2)
+                HomeReboundOdds(4) = Int(hde(m_GameStatus.Possession, 4).Rating_OReb / 2)
                 HomeReboundOdds(5) = 0
             End If
             AwayReboundOdds(1) = 0
             ' Defenders weigh slots 2 to 5 at their full DReb rating. Slot 1 always gets 0.
-            AwayReboundOdds(2) = Int(hde(hdk.Defenders, 2).Rating_DReb)
-            AwayReboundOdds(3) = Int(hde(hdk.Defenders, 3).Rating_DReb)
-            AwayReboundOdds(4) = Int(hde(hdk.Defenders, 4).Rating_DReb)
-            AwayReboundOdds(5) = Int(hde(hdk.Defenders, 5).Rating_DReb)
+            AwayReboundOdds(2) = Int(hde(m_GameStatus.Defenders, 2).Rating_DReb)
+            AwayReboundOdds(3) = Int(hde(m_GameStatus.Defenders, 3).Rating_DReb)
+            AwayReboundOdds(4) = Int(hde(m_GameStatus.Defenders, 4).Rating_DReb)
+            AwayReboundOdds(5) = Int(hde(m_GameStatus.Defenders, 5).Rating_DReb)
         Else
-            If hdk.PlayerWithBall <= 3 Then
+            If m_GameStatus.PlayerWithBall <= 3 Then
                 AwayReboundOdds(1) = 0
                 AwayReboundOdds(2) = 0
                 AwayReboundOdds(3) = 0
-                AwayReboundOdds(4) = Int(hde(hdk.Possession, 4).Rating_OReb / 2)
-                AwayReboundOdds(5) = Int(hde(hdk.Possession, 5).Rating_OReb / 2)
-            ElseIf hdk.PlayerWithBall = 4 Then
+                AwayReboundOdds(4) = Int(hde(m_GameStatus.Possession, 4).Rating_OReb / 2)
+                AwayReboundOdds(5) = Int(hde(m_GameStatus.Possession, 5).Rating_OReb / 2)
+            ElseIf m_GameStatus.PlayerWithBall = 4 Then
                 AwayReboundOdds(1) = 0
                 AwayReboundOdds(2) = 0
-                AwayReboundOdds(3) = Int(hde(hdk.Possession, 3).Rating_OReb / 2)
+                AwayReboundOdds(3) = Int(hde(m_GameStatus.Possession, 3).Rating_OReb / 2)
                 AwayReboundOdds(4) = 0
-                AwayReboundOdds(5) = Int(hde(hdk.Possession, 5).Rating_OReb / 2)
-            ElseIf hdk.PlayerWithBall = 5 Then
+                AwayReboundOdds(5) = Int(hde(m_GameStatus.Possession, 5).Rating_OReb / 2)
+            ElseIf m_GameStatus.PlayerWithBall = 5 Then
                 AwayReboundOdds(1) = 0
                 AwayReboundOdds(2) = 0
-                AwayReboundOdds(3) = Int(hde(hdk.Possession, 3).Rating_OReb / 2)
-                AwayReboundOdds(4) = Int(hde(hdk.Possession, 4).Rating_OReb / 2)
+                AwayReboundOdds(3) = Int(hde(m_GameStatus.Possession, 3).Rating_OReb / 2)
+                AwayReboundOdds(4) = Int(hde(m_GameStatus.Possession, 4).Rating_OReb / 2)
                 AwayReboundOdds(5) = 0
             End If
             HomeReboundOdds(1) = 0
-            HomeReboundOdds(2) = Int(hde(hdk.Defenders, 2).Rating_DReb)
-            HomeReboundOdds(3) = Int(hde(hdk.Defenders, 3).Rating_DReb)
-            HomeReboundOdds(4) = Int(hde(hdk.Defenders, 4).Rating_DReb)
-            HomeReboundOdds(5) = Int(hde(hdk.Defenders, 5).Rating_DReb)
+            HomeReboundOdds(2) = Int(hde(m_GameStatus.Defenders, 2).Rating_DReb)
+            HomeReboundOdds(3) = Int(hde(m_GameStatus.Defenders, 3).Rating_DReb)
+            HomeReboundOdds(4) = Int(hde(m_GameStatus.Defenders, 4).Rating_DReb)
+            HomeReboundOdds(5) = Int(hde(m_GameStatus.Defenders, 5).Rating_DReb)
         End If
         tempInt0 = 1
         Do While tempInt0 <= 5
@@ -103,14 +103,14 @@ Partial Public Class CSimEngine
         Dim LabelSide, LabelSide2 As String
         If tempInt1 <= HomeMaxRoll Then
             LabelSide = "Home"
-            If hdk.Possession = 0 Then
+            If m_GameStatus.Possession = 0 Then
                 LabelSide2 = "Offensive"
             Else
                 LabelSide2 = "Defensive"
             End If
         ElseIf tempInt1 > HomeMaxRoll Then
             LabelSide = "Away"
-            If hdk.Possession = 1 Then
+            If m_GameStatus.Possession = 1 Then
                 LabelSide2 = "Offensive"
             Else
                 LabelSide2 = "Defensive"
@@ -125,29 +125,29 @@ Partial Public Class CSimEngine
             ' The Else also takes any roll past the sum of slots 1 to 4.
             V2 = Int(HomeMaxRoll * Rnd()) + 1
             If V2 <= HomeReboundOdds(1) Then
-                hdk.PlayerWithBall = 1
+                m_GameStatus.PlayerWithBall = 1
             ElseIf V2 > HomeReboundOdds(1) And V2 <= HomeReboundOdds(1) + HomeReboundOdds(2) Then
-                hdk.PlayerWithBall = 2
+                m_GameStatus.PlayerWithBall = 2
             ElseIf V2 > HomeReboundOdds(1) + HomeReboundOdds(2) And V2 <= HomeReboundOdds(1) + HomeReboundOdds(2) + HomeReboundOdds(3) Then
-                hdk.PlayerWithBall = 3
+                m_GameStatus.PlayerWithBall = 3
             ElseIf V2 > HomeReboundOdds(1) + HomeReboundOdds(2) + HomeReboundOdds(3) And V2 <= HomeReboundOdds(1) + HomeReboundOdds(2) + HomeReboundOdds(3) + HomeReboundOdds(4) Then
-                hdk.PlayerWithBall = 4
+                m_GameStatus.PlayerWithBall = 4
             Else
-                hdk.PlayerWithBall = 5
+                m_GameStatus.PlayerWithBall = 5
             End If
         ElseIf LabelSide = "Away" Then
             V3 = Int(AwayMaxRoll * Rnd()) + 1
 
             If V3 <= AwayReboundOdds(1) Then
-                hdk.PlayerWithBall = 1
+                m_GameStatus.PlayerWithBall = 1
             ElseIf V3 > AwayReboundOdds(1) And V3 <= AwayReboundOdds(1) + AwayReboundOdds(2) Then
-                hdk.PlayerWithBall = 2
+                m_GameStatus.PlayerWithBall = 2
             ElseIf V3 > AwayReboundOdds(1) + AwayReboundOdds(2) And V3 <= AwayReboundOdds(1) + AwayReboundOdds(2) + AwayReboundOdds(3) Then
-                hdk.PlayerWithBall = 3
+                m_GameStatus.PlayerWithBall = 3
             ElseIf V3 > AwayReboundOdds(1) + AwayReboundOdds(2) + AwayReboundOdds(3) And V3 <= AwayReboundOdds(1) + AwayReboundOdds(2) + AwayReboundOdds(3) + AwayReboundOdds(4) Then
-                hdk.PlayerWithBall = 4
+                m_GameStatus.PlayerWithBall = 4
             Else
-                hdk.PlayerWithBall = 5
+                m_GameStatus.PlayerWithBall = 5
             End If
         End If
         LabelSide2 = ""
@@ -156,27 +156,27 @@ Partial Public Class CSimEngine
         ' numbered spot wins. A defensive rebounder is searched in both defense arrays.
         Do While tempInt0 <= 16
             If LabelSide2 = "Offensive" Then
-                If hdk.OffenseLocation(tempInt0) = hdk.PlayerWithBall Then
-                    hdk.BallPosition = tempInt0
+                If m_GameStatus.OffenseLocation(tempInt0) = m_GameStatus.PlayerWithBall Then
+                    m_GameStatus.BallPosition = tempInt0
                 End If
             Else
-                If hdk.DefenseLocation(tempInt0) = hdk.PlayerWithBall Or hdk.DefenseLocation2(tempInt0) = hdk.PlayerWithBall Then
-                    hdk.BallPosition = tempInt0
+                If m_GameStatus.DefenseLocation(tempInt0) = m_GameStatus.PlayerWithBall Or m_GameStatus.DefenseLocation2(tempInt0) = m_GameStatus.PlayerWithBall Then
+                    m_GameStatus.BallPosition = tempInt0
                 End If
             End If
             tempInt0 = tempInt0 + 1
         Loop
         ' And binds tighter than Or. Rebounds are credited either with no block and no foul on the
         ' play, or after a missed free throw that came from a foul.
-        If C6AA1.PlayResult <> "Block" And C6AA1.PlayResult <> "Block2" And hdk.FoulOnPlay = False Or C6AA1.PlayResult = "FT Miss" And hdk.FoulOnPlay = True Then
+        If C6AA1.PlayResult <> "Block" And C6AA1.PlayResult <> "Block2" And m_GameStatus.FoulOnPlay = False Or C6AA1.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True Then
             If LabelSide = "Home" And LabelSide2 = "Defensive" Then
-                hdf(0, hdk.PlayerWithBall).DRebs = hdf(0, hdk.PlayerWithBall).DRebs + 1
+                hdf(0, m_GameStatus.PlayerWithBall).DRebs = hdf(0, m_GameStatus.PlayerWithBall).DRebs + 1
             ElseIf LabelSide = "Home" And LabelSide2 = "Offensive" Then
-                hdf(0, hdk.PlayerWithBall).ORebs = hdf(0, hdk.PlayerWithBall).ORebs + 1
+                hdf(0, m_GameStatus.PlayerWithBall).ORebs = hdf(0, m_GameStatus.PlayerWithBall).ORebs + 1
             ElseIf LabelSide = "Away" And LabelSide2 = "Defensive" Then
-                hdf(1, hdk.PlayerWithBall).DRebs = hdf(1, hdk.PlayerWithBall).DRebs + 1
+                hdf(1, m_GameStatus.PlayerWithBall).DRebs = hdf(1, m_GameStatus.PlayerWithBall).DRebs + 1
             ElseIf LabelSide = "Away" And LabelSide2 = "Offensive" Then
-                hdf(1, hdk.PlayerWithBall).ORebs = hdf(1, hdk.PlayerWithBall).ORebs + 1
+                hdf(1, m_GameStatus.PlayerWithBall).ORebs = hdf(1, m_GameStatus.PlayerWithBall).ORebs + 1
             End If
         End If
         Dim BallAttempt As Short
@@ -185,17 +185,17 @@ Partial Public Class CSimEngine
         RestartShotClock()
 
         ' Must stay after the rebound credit check above, which reads this flag.
-        hdk.FoulOnPlay = False
+        m_GameStatus.FoulOnPlay = False
         If LabelSide2 = "Defensive" Then
             MoveToNewBasket()
             C6AA1.PlayFlag = "ContinuePossession"
             WaitAFew("DefRebound")
         Else
             ' An offensive rebound at a spot below 10 starts a new possession.
-            If hdk.BallPosition < 10 Then
-                hdk.IsNewPossession = True
+            If m_GameStatus.BallPosition < 10 Then
+                m_GameStatus.IsNewPossession = True
             End If
-            If hdk.BallPosition = 12 Or hdk.BallPosition = 13 Or hdk.BallPosition >= 15 Then
+            If m_GameStatus.BallPosition = 12 Or m_GameStatus.BallPosition = 13 Or m_GameStatus.BallPosition >= 15 Then
                 ' At spots 12, 13, 15 and 16, rolls 10 to 100 (91 of 100) go straight to a putback
                 ' shot. The rest reset the possession.
                 BallAttempt = Int(100 * Rnd()) + 1 '<-- random roll 1 - 100
@@ -209,7 +209,7 @@ Partial Public Class CSimEngine
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
             C6AA1.SecondChance = True
-            hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
             WaitAFew("OffRebound")
         End If
 
@@ -227,34 +227,34 @@ Partial Public Class CSimEngine
         Dim tempInt0, RoleValue, FreeThrowLotto, DeadBallCode As Short    '         ENG171008Edit
         Dim FreeThrowPointsScored As Short
         FreeThrowPointsScored = 0
-        hdk.BallPosition = 14
+        m_GameStatus.BallPosition = 14
 
         FreeThrowLotto = 0
         ' Roll 1 to 97 plus a fatigue penalty. The shot is good if the total is at or below
         ' Rating_FT.
         FreeThrowLotto = Int(Rnd() * 97) + 1
-        DeadBallCode = Int(100 - hde(hdk.Possession, hdk.PlayerWithBall).Rating_CurrentEnergy)
+        DeadBallCode = Int(100 - hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy)
         ' Assigning to Short rounds to the nearest even number. Energy 70 gives 30/10 = 3, energy
         ' 75 gives 2.5, which rounds to 2.
         DeadBallCode = DeadBallCode / 10
         FreeThrowLotto = FreeThrowLotto + DeadBallCode
         ' Every attempt counts as an FTA, made or missed.
-        hdf(hdk.Possession, hdk.PlayerWithBall).FTA = hdf(hdk.Possession, hdk.PlayerWithBall).FTA + 1
-        If FreeThrowLotto <= hde(hdk.Possession, hdk.PlayerWithBall).Rating_FT Then
-            hdf(hdk.Possession, hdk.PlayerWithBall).FTM = hdf(hdk.Possession, hdk.PlayerWithBall).FTM + 1
-            hdf(hdk.Possession, hdk.PlayerWithBall).Points = hdf(hdk.Possession, hdk.PlayerWithBall).Points + 1
-            If hdk.Possession = 0 Then
-                hdk.ScoreHome = hdk.ScoreHome + 1
-            ElseIf hdk.Possession = 1 Then
-                hdk.ScoreAway = hdk.ScoreAway + 1
+        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTA = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTA + 1
+        If FreeThrowLotto <= hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FT Then
+            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTM = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTM + 1
+            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 1
+            If m_GameStatus.Possession = 0 Then
+                m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 1
+            ElseIf m_GameStatus.Possession = 1 Then
+                m_GameStatus.ScoreAway = m_GameStatus.ScoreAway + 1
             End If
             hdl(1)
             FreeThrowPointsScored = 1
-            hdk.BasketScored = True
+            m_GameStatus.BasketScored = True
             C6AA1.PlayResult = "1 Point"
         Else
             C6AA1.PlayResult = "FT Miss"
-            hdk.BasketScored = False
+            m_GameStatus.BasketScored = False
         End If
         ' The trip ends when this reaches 0. It drops by one per call, whatever the result.
         C6AA1.FoulShotsLeft = C6AA1.FoulShotsLeft - 1
@@ -263,8 +263,8 @@ Partial Public Class CSimEngine
             For tempInt0 = 1 To 5
                 ' Plus-minus: each of the five shooters on the floor gains the point and each
                 ' defender on the floor loses it.
-                hdf(hdk.Possession, tempInt0).OnFloor = hdf(hdk.Possession, tempInt0).OnFloor + FreeThrowPointsScored
-                hdf(hdk.Defenders, tempInt0).OnFloor = hdf(hdk.Defenders, tempInt0).OnFloor - FreeThrowPointsScored
+                hdf(m_GameStatus.Possession, tempInt0).OnFloor = hdf(m_GameStatus.Possession, tempInt0).OnFloor + FreeThrowPointsScored
+                hdf(m_GameStatus.Defenders, tempInt0).OnFloor = hdf(m_GameStatus.Defenders, tempInt0).OnFloor - FreeThrowPointsScored
             Next tempInt0
             ' Bench players, the roster entries 1 to 12 whose PlayerID matches none of the five on
             ' the floor, get the same swing in OffFloor.
@@ -273,21 +273,21 @@ Partial Public Class CSimEngine
                 'COMMENTS: Check for the main substitutions array.
                 V3 = False
                 For RoleValue = 1 To 5
-                    If hdh(hdk.Possession, tempInt0).PlayerID = hde(hdk.Possession, RoleValue).PlayerID Then
+                    If hdh(m_GameStatus.Possession, tempInt0).PlayerID = hde(m_GameStatus.Possession, RoleValue).PlayerID Then
                         V3 = True
                     End If
                 Next RoleValue
                 If V3 = False Then
-                    B6AAA(hdk.Possession, tempInt0).OffFloor = B6AAA(hdk.Possession, tempInt0).OffFloor + FreeThrowPointsScored
+                    B6AAA(m_GameStatus.Possession, tempInt0).OffFloor = B6AAA(m_GameStatus.Possession, tempInt0).OffFloor + FreeThrowPointsScored
                 End If
                 V3 = False
                 For RoleValue = 1 To 5
-                    If hdh(hdk.Defenders, tempInt0).PlayerID = hde(hdk.Defenders, RoleValue).PlayerID Then
+                    If hdh(m_GameStatus.Defenders, tempInt0).PlayerID = hde(m_GameStatus.Defenders, RoleValue).PlayerID Then
                         V3 = True
                     End If
                 Next RoleValue
                 If V3 = False Then
-                    B6AAA(hdk.Defenders, tempInt0).OffFloor = B6AAA(hdk.Defenders, tempInt0).OffFloor - FreeThrowPointsScored
+                    B6AAA(m_GameStatus.Defenders, tempInt0).OffFloor = B6AAA(m_GameStatus.Defenders, tempInt0).OffFloor - FreeThrowPointsScored
                 End If
             Next tempInt0
         End If
@@ -296,13 +296,13 @@ Partial Public Class CSimEngine
             ShootingTeam = 0
             ' After a missed last shot the ball stays live for a rebound. After a made one, subs
             ' are checked and play moves on.
-            If hdk.BasketScored = False Then
-                hdk.IsInbounds = True
-                hdk.IsDeadball = False  '         SRH180523Add
+            If m_GameStatus.BasketScored = False Then
+                m_GameStatus.IsInbounds = True
+                m_GameStatus.IsDeadball = False  '         SRH180523Add
                 C6AA1.PlayFlag = "ReboundBallFT"
             Else
                 CheckForSubs()
-                hdk.IsInbounds = False
+                m_GameStatus.IsInbounds = False
                 MoveToNewBasket()
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
@@ -315,10 +315,10 @@ Partial Public Class CSimEngine
     ''' </summary>
     Private Sub hec()
 
-        hdk.IsDeadball = True
-        hdk.IsInbounds = False
-        hdk.HomeTech = False
-        hdk.VisitorTech = False
+        m_GameStatus.IsDeadball = True
+        m_GameStatus.IsInbounds = False
+        m_GameStatus.HomeTech = False
+        m_GameStatus.VisitorTech = False
 
         'COMMENTS: Thow the Technical Free Throw here.
         Dim iLooper, Vh1, FreeThrowPointsScored As Short
@@ -331,30 +331,30 @@ Partial Public Class CSimEngine
         ' The on-floor player with the highest Rating_FT shoots. The strict > keeps the lower slot
         ' on a tie.
         For iLooper = 1 To 5
-            If hde(hdk.Possession, iLooper).Rating_FT > TechShooterRoll Then
+            If hde(m_GameStatus.Possession, iLooper).Rating_FT > TechShooterRoll Then
                 TechShooter = iLooper
-                hdk.PlayerWithBall = TechShooter
-                TechShooterRoll = hde(hdk.Possession, iLooper).Rating_FT
+                m_GameStatus.PlayerWithBall = TechShooter
+                TechShooterRoll = hde(m_GameStatus.Possession, iLooper).Rating_FT
             End If
         Next iLooper
 
-        hdk.BallPosition = 14
+        m_GameStatus.BallPosition = 14
         ShotLotto = Int(Rnd() * 100) + 1
         ' This fatigue penalty is half the energy deficit, much larger than on a regular free
         ' throw. Energy 70 gives 30 * 5 / 10 = 15 added to a 1 to 100 roll.
-        DeadBallCode = Int(100 - hde(hdk.Possession, TechShooter).Rating_CurrentEnergy) * 5
+        DeadBallCode = Int(100 - hde(m_GameStatus.Possession, TechShooter).Rating_CurrentEnergy) * 5
         DeadBallCode = DeadBallCode / 10
         ShotLotto = ShotLotto + DeadBallCode
-        hdf(hdk.Possession, TechShooter).FTA = hdf(hdk.Possession, TechShooter).FTA + 1
+        hdf(m_GameStatus.Possession, TechShooter).FTA = hdf(m_GameStatus.Possession, TechShooter).FTA + 1
         Vh1 = Int(3 * Rnd()) + 1
 
-        If ShotLotto <= hde(hdk.Possession, hdk.PlayerWithBall).Rating_FT Then
-            hdf(hdk.Possession, TechShooter).FTM = hdf(hdk.Possession, TechShooter).FTM + 1
-            hdf(hdk.Possession, TechShooter).Points = hdf(hdk.Possession, TechShooter).Points + 1
-            If hdk.Possession = 0 Then
-                hdk.ScoreHome = hdk.ScoreHome + 1
-            ElseIf hdk.Possession = 1 Then
-                hdk.ScoreAway = hdk.ScoreAway + 1
+        If ShotLotto <= hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FT Then
+            hdf(m_GameStatus.Possession, TechShooter).FTM = hdf(m_GameStatus.Possession, TechShooter).FTM + 1
+            hdf(m_GameStatus.Possession, TechShooter).Points = hdf(m_GameStatus.Possession, TechShooter).Points + 1
+            If m_GameStatus.Possession = 0 Then
+                m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 1
+            ElseIf m_GameStatus.Possession = 1 Then
+                m_GameStatus.ScoreAway = m_GameStatus.ScoreAway + 1
             End If
             hdl(1)
             FreeThrowPointsScored = 1
@@ -363,20 +363,20 @@ Partial Public Class CSimEngine
 
         ' hcc must hold 0 or 1 here. Defenders is always set to the other side. hcc is cleared to
         ' 0 for the next technical.
-        hdk.Possession = hcc
-        If hdk.Possession = 0 Then
-            hdk.Defenders = 1
+        m_GameStatus.Possession = hcc
+        If m_GameStatus.Possession = 0 Then
+            m_GameStatus.Defenders = 1
         Else
-            hdk.Defenders = 0
+            m_GameStatus.Defenders = 0
         End If
         hcc = 0
 
         CheckForSubs()
 
-        hdk.IsInbounds = False
+        m_GameStatus.IsInbounds = False
         ' Play restarts from spot 1 as a fresh possession, whether or not the shot went in.
-        hdk.BallPosition = 1
-        hdk.IsNewPossession = True
+        m_GameStatus.BallPosition = 1
+        m_GameStatus.IsNewPossession = True
         C6AA1.PlayFlag = "ContinuePossession"
 
     End Sub
@@ -387,7 +387,7 @@ Partial Public Class CSimEngine
     ''' </summary>
     Private Sub hed()
 
-        hdk.PotentialAssistBy = 0   '         ENG171224Add
+        m_GameStatus.PotentialAssistBy = 0   '         ENG171224Add
 
         Dim PossibleGuys(5) As Short ' Holds the Offensive players bench position.
         Dim AvoidedGuys(5) As Short ' Holds the Offensive players that need to be avoided when the fill, pick and return takes place.
@@ -402,15 +402,15 @@ Partial Public Class CSimEngine
         If C6AA1.DefenseSet <= 2 Then
             hca = 0
             For gm = 1 To 16
-                If hdk.OffenseLocation(gm) > 0 Then
+                If m_GameStatus.OffenseLocation(gm) > 0 Then
                     If hca = 0 Then
-                        hca = hdk.OffenseLocation(gm)
+                        hca = m_GameStatus.OffenseLocation(gm)
                     End If
                 End If
             Next gm
         Else
             For gm = 1 To 5
-                If hde(hdk.Defenders, gm).DefendedBy = hdk.PlayerWithBall Then  '<-- If this defender guards the current ballhandler
+                If hde(m_GameStatus.Defenders, gm).DefendedBy = m_GameStatus.PlayerWithBall Then  '<-- If this defender guards the current ballhandler
                     hca = gm
                 End If
             Next gm
@@ -431,17 +431,17 @@ Partial Public Class CSimEngine
         For TempAttackPosition = 0 To 1
             GuyCount = 0
             For FastBreakOffRating = 1 To 15
-                If hdk.Defenders = TempAttackPosition Then  '<-- hdk.Possession(0=Home,1=Away) '
-                    If hdk.OffenseLocation(FastBreakOffRating) > 0 And hdk.OffenseLocation(FastBreakOffRating) <> hca Then
+                If m_GameStatus.Defenders = TempAttackPosition Then  '<-- m_GameStatus.Possession(0=Home,1=Away) '
+                    If m_GameStatus.OffenseLocation(FastBreakOffRating) > 0 And m_GameStatus.OffenseLocation(FastBreakOffRating) <> hca Then
                         GuyCount = GuyCount + 1
-                        PossibleGuys(GuyCount) = hdk.OffenseLocation(FastBreakOffRating)
+                        PossibleGuys(GuyCount) = m_GameStatus.OffenseLocation(FastBreakOffRating)
                     End If
                 Else
-                    If hdk.DefenseLocation(FastBreakOffRating) > 0 And hdk.DefenseLocation(FastBreakOffRating) <> hdk.PlayerWithBall Then
-                        If Not DontPickAnyMoreGuys(hdk.DefenseLocation(FastBreakOffRating)) Then
-                            DontPickAnyMoreGuys(hdk.DefenseLocation(FastBreakOffRating)) = True
+                    If m_GameStatus.DefenseLocation(FastBreakOffRating) > 0 And m_GameStatus.DefenseLocation(FastBreakOffRating) <> m_GameStatus.PlayerWithBall Then
+                        If Not DontPickAnyMoreGuys(m_GameStatus.DefenseLocation(FastBreakOffRating)) Then
+                            DontPickAnyMoreGuys(m_GameStatus.DefenseLocation(FastBreakOffRating)) = True
                             GuyCount = GuyCount + 1
-                            AvoidedGuys(GuyCount) = hdk.DefenseLocation(FastBreakOffRating)
+                            AvoidedGuys(GuyCount) = m_GameStatus.DefenseLocation(FastBreakOffRating)
                         End If
                     End If
                 End If
@@ -450,25 +450,25 @@ Partial Public Class CSimEngine
 
         'COMMENTS: Reset all locations for that Possession
         For TempAttackPosition = 1 To 16
-            hdk.OffenseLocation(TempAttackPosition) = 0
-            hdk.DefenseLocation(TempAttackPosition) = 0
-            hdk.DefenseLocation2(TempAttackPosition) = 0
+            m_GameStatus.OffenseLocation(TempAttackPosition) = 0
+            m_GameStatus.DefenseLocation(TempAttackPosition) = 0
+            m_GameStatus.DefenseLocation2(TempAttackPosition) = 0
         Next TempAttackPosition
 
         'COMMENTS: Assign the locations for this possession.
-        hdk.BallPosition = 16
-        hdk.OffenseLocation(16) = hdk.PlayerWithBall
-        hdk.DefenseLocation(16) = hca
+        m_GameStatus.BallPosition = 16
+        m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+        m_GameStatus.DefenseLocation(16) = hca
         ' The two lists cross over: AvoidedGuys fill the offense spots and PossibleGuys fill the
         ' defense spots, in the order collected. Spots stay 0 where fewer than four were found.
-        hdk.OffenseLocation(15) = AvoidedGuys(1)
-        hdk.OffenseLocation(6) = AvoidedGuys(2)
-        hdk.OffenseLocation(11) = AvoidedGuys(3)
-        hdk.OffenseLocation(1) = AvoidedGuys(4)
-        hdk.DefenseLocation(15) = PossibleGuys(1)
-        hdk.DefenseLocation(6) = PossibleGuys(2)
-        hdk.DefenseLocation(11) = PossibleGuys(3)
-        hdk.DefenseLocation(1) = PossibleGuys(4)
+        m_GameStatus.OffenseLocation(15) = AvoidedGuys(1)
+        m_GameStatus.OffenseLocation(6) = AvoidedGuys(2)
+        m_GameStatus.OffenseLocation(11) = AvoidedGuys(3)
+        m_GameStatus.OffenseLocation(1) = AvoidedGuys(4)
+        m_GameStatus.DefenseLocation(15) = PossibleGuys(1)
+        m_GameStatus.DefenseLocation(6) = PossibleGuys(2)
+        m_GameStatus.DefenseLocation(11) = PossibleGuys(3)
+        m_GameStatus.DefenseLocation(1) = PossibleGuys(4)
 
         'COMMENTS: Create the new FastBreakShot holding area here.
         C6AA1.PlayFlag = "FastBreakShot"

@@ -14,9 +14,9 @@ Partial Public Class CSimEngine
         ' The roll is 1 to 10, so 5 to 10 (six chances in ten), or hca above 1, leads to the
         ' offensive-foul check. Otherwise no offensive foul is called.
         If blockreason >= 5 Or hca > 1 Then
-            hdk.FoulOnPlay = CheckForOffFoul()
+            m_GameStatus.FoulOnPlay = CheckForOffFoul()
         Else
-            hdk.FoulOnPlay = False
+            m_GameStatus.FoulOnPlay = False
         End If
 
         Dim intSwingThePlayers As Short
@@ -24,7 +24,7 @@ Partial Public Class CSimEngine
         ' The offensive foul is booked before MoveToNewBasket. HandleTurnOver reads FoulOnPlay to
         ' record a charge and credits Possession and Defenders, and MoveToNewBasket then swaps the
         ' teams and clears FoulOnPlay.
-        If hdk.FoulOnPlay = True Then
+        If m_GameStatus.FoulOnPlay = True Then
             HandleTurnOver()
             MoveToNewBasket()
             CheckForSubs()
@@ -34,36 +34,36 @@ Partial Public Class CSimEngine
             rndNum = Int(100 * Rnd()) + 1
             ' The draw-foul rating acts as a percent chance against a 1 to 100 roll. No foul is
             ' drawn once the defender has five or more fouls in B6AAA.
-            If rndNum <= hde(hdk.Possession, hdk.PlayerWithBall).Rating_DrawFoul And hdf(hdk.Defenders, hca).Fouls < 5 Then
+            If rndNum <= hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_DrawFoul And hdf(m_GameStatus.Defenders, hca).Fouls < 5 Then
 
-                hdk.FoulOnPlay = True
+                m_GameStatus.FoulOnPlay = True
                 RestartShotClock()
-                hdk.IsDeadball = True
-                hdk.IsInbounds = False
-                hdk.IsTimeout = False
-                hdk.IsNewPossession = True
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.IsInbounds = False
+                m_GameStatus.IsTimeout = False
+                m_GameStatus.IsNewPossession = True
                 C6AA1.NewPlayStarted = True
-                With hdf(hdk.Defenders, hca)
+                With hdf(m_GameStatus.Defenders, hca)
                     .Fouls = .Fouls + 1
                 End With
 
-                If hdk.Defenders = 0 Then
-                    hdk.TeamFoulsHome = hdk.TeamFoulsHome + 1
+                If m_GameStatus.Defenders = 0 Then
+                    m_GameStatus.TeamFoulsHome = m_GameStatus.TeamFoulsHome + 1
                     ' Team fouls are capped at 5, and from the fifth one on the other team is in
                     ' the bonus.
-                    If hdk.TeamFoulsHome > 5 Then hdk.TeamFoulsHome = 5
-                    If hdk.TeamFoulsHome >= 5 Then
-                        hdk.BonusAway = True
-                        ShootingPlayer = hdk.PlayerWithBall
-                        ShootingTeam = hdk.Possession
+                    If m_GameStatus.TeamFoulsHome > 5 Then m_GameStatus.TeamFoulsHome = 5
+                    If m_GameStatus.TeamFoulsHome >= 5 Then
+                        m_GameStatus.BonusAway = True
+                        ShootingPlayer = m_GameStatus.PlayerWithBall
+                        ShootingTeam = m_GameStatus.Possession
                     End If
                 Else
-                    hdk.TeamFoulsAway = hdk.TeamFoulsAway + 1
-                    If hdk.TeamFoulsAway > 5 Then hdk.TeamFoulsAway = 5
-                    If hdk.TeamFoulsAway >= 5 Then
-                        hdk.BonusHome = True
-                        ShootingPlayer = hdk.PlayerWithBall
-                        ShootingTeam = hdk.Possession
+                    m_GameStatus.TeamFoulsAway = m_GameStatus.TeamFoulsAway + 1
+                    If m_GameStatus.TeamFoulsAway > 5 Then m_GameStatus.TeamFoulsAway = 5
+                    If m_GameStatus.TeamFoulsAway >= 5 Then
+                        m_GameStatus.BonusHome = True
+                        ShootingPlayer = m_GameStatus.PlayerWithBall
+                        ShootingTeam = m_GameStatus.Possession
                     End If
                 End If
 
@@ -72,22 +72,22 @@ Partial Public Class CSimEngine
                 ' follows.
                 If rndNum <= 25 Then          'make it and get foul shot
 
-                    hdk.BasketScored = True
+                    m_GameStatus.BasketScored = True
 
-                    With hdf(hdk.Possession, hdk.PlayerWithBall)
+                    With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                         .FGA = .FGA + 1
                         .FGM = .FGM + 1
                         .FGIA = .FGIA + 1
                         .FGIM = .FGIM + 1
                         .Points = .Points + 2
-                        If hdk.Possession = 0 Then
-                            hdk.ScoreHome = hdk.ScoreHome + 2
+                        If m_GameStatus.Possession = 0 Then
+                            m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 2
                         Else
-                            hdk.ScoreAway = hdk.ScoreAway + 2
+                            m_GameStatus.ScoreAway = m_GameStatus.ScoreAway + 2
                         End If
                     End With
 
-                    hdg(hdk.Possession).FastBreakPoints = hdg(hdk.Possession).FastBreakPoints + 2
+                    hdg(m_GameStatus.Possession).FastBreakPoints = hdg(m_GameStatus.Possession).FastBreakPoints + 2
                     hdl(2)
 
                     strResult = "FBMake"
@@ -97,24 +97,24 @@ Partial Public Class CSimEngine
 
                 Else                        'miss it and get foul shot
 
-                    With hdf(hdk.Possession, hdk.PlayerWithBall)
+                    With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                         .FGA = .FGA + 1
                         .FGIA = .FGIA + 1
                     End With
 
-                    hdk.BasketScored = False
-                    hdk.IsInbounds = False
+                    m_GameStatus.BasketScored = False
+                    m_GameStatus.IsInbounds = False
                     strResult = "FBMiss"
 
                 End If
 
             Else
-                hdk.FoulOnPlay = False
+                m_GameStatus.FoulOnPlay = False
                 rndNum = Int(100 * Rnd()) + 1
                 ' Block chance in percent is a tenth of the rating above 25, truncated. A rating
                 ' of 75 gives 5 and 100 gives 7. A rating of 25 or less gives zero or less, so no
                 ' block can happen.
-                Dim defenderBlock As Short = Int((hde(hdk.Defenders, hca).Rating_Block - 25) * 0.1)
+                Dim defenderBlock As Short = Int((hde(m_GameStatus.Defenders, hca).Rating_Block - 25) * 0.1)
                 Dim defenderBlockAttempt As Short = Int(Rnd() * 100) + 1
                 If defenderBlockAttempt <= defenderBlock Then
                     ' 500 lies past both the make and miss ranges, so it forces the blocked-shot
@@ -123,46 +123,46 @@ Partial Public Class CSimEngine
                 End If
                 ' Without a block, rolls 1 to 95 make the shot and 96 to 100 miss it.
                 If rndNum <= 95 Then              'made the FB
-                    hdk.BasketScored = True
-                    hdk.IsInbounds = False
-                    With hdf(hdk.Possession, hdk.PlayerWithBall)
+                    m_GameStatus.BasketScored = True
+                    m_GameStatus.IsInbounds = False
+                    With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                         .FGA = .FGA + 1
                         .FGM = .FGM + 1
                         .FGIA = .FGIA + 1
                         .FGIM = .FGIM + 1
                         .Points = .Points + 2
-                        If hdk.Possession = 0 Then
-                            hdk.ScoreHome = hdk.ScoreHome + 2
+                        If m_GameStatus.Possession = 0 Then
+                            m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 2
                         Else
-                            hdk.ScoreAway = hdk.ScoreAway + 2
+                            m_GameStatus.ScoreAway = m_GameStatus.ScoreAway + 2
                         End If
                     End With
 
-                    hdg(hdk.Possession).FastBreakPoints = hdg(hdk.Possession).FastBreakPoints + 2
+                    hdg(m_GameStatus.Possession).FastBreakPoints = hdg(m_GameStatus.Possession).FastBreakPoints + 2
                     hdl(2)
 
                     strResult = "FBMake"
                     intSwingThePlayers = 2
                 Else
                     If rndNum <= 100 Then
-                        With hdf(hdk.Possession, hdk.PlayerWithBall)
+                        With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                             .FGA = .FGA + 1
                             .FGIA = .FGIA + 1
                         End With
-                        hdk.BasketScored = False
+                        m_GameStatus.BasketScored = False
                         ' The miss stays live in bounds so a rebound can be contested.
-                        hdk.IsInbounds = True
+                        m_GameStatus.IsInbounds = True
                         strResult = "FBMiss"
                     Else
-                        With hdf(hdk.Possession, hdk.PlayerWithBall)
+                        With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                             .FGA = .FGA + 1
                             .FGIA = .FGIA + 1
                         End With
-                        With hdf(hdk.Defenders, hca)
+                        With hdf(m_GameStatus.Defenders, hca)
                             .Blocks = .Blocks + 1
                         End With
-                        hdk.BasketScored = False
-                        hdk.IsInbounds = True
+                        m_GameStatus.BasketScored = False
+                        m_GameStatus.IsInbounds = True
                         ' The blocker is stored in hby, the defender HandleTurnOver credits.
                         hby = hca
                         strResult = "Blocked"
@@ -171,9 +171,9 @@ Partial Public Class CSimEngine
             End If
 
             ' An assist counts only when the basket was made, including an and-one.
-            If hdk.PotentialAssistBy > 0 Then           'there was a set screen
-                If hdk.BasketScored Then
-                    With hdf(hdk.Possession, hdk.PotentialAssistBy)
+            If m_GameStatus.PotentialAssistBy > 0 Then           'there was a set screen
+                If m_GameStatus.BasketScored Then
+                    With hdf(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy)
                         .Assists = .Assists + 1
                     End With
                 End If
@@ -187,26 +187,26 @@ Partial Public Class CSimEngine
             WaitAFew(strResult)
             If intSwingThePlayers > 0 Then
                 For intPlayerTurn = 1 To 5
-                    hdf(hdk.Possession, intPlayerTurn).OnFloor = hdf(hdk.Possession, intPlayerTurn).OnFloor + intSwingThePlayers
-                    hdf(hdk.Defenders, intPlayerTurn).OnFloor = hdf(hdk.Defenders, intPlayerTurn).OnFloor - intSwingThePlayers
+                    hdf(m_GameStatus.Possession, intPlayerTurn).OnFloor = hdf(m_GameStatus.Possession, intPlayerTurn).OnFloor + intSwingThePlayers
+                    hdf(m_GameStatus.Defenders, intPlayerTurn).OnFloor = hdf(m_GameStatus.Defenders, intPlayerTurn).OnFloor - intSwingThePlayers
                 Next intPlayerTurn
 
                 'Check if subs need to know about the possession
                 For intPlayerTurn = 1 To 12
                     Dim blnSUB_FOUND As Boolean = False
                     For intPlayerIndex = 1 To 5
-                        If hdh(hdk.Possession, intPlayerTurn).PlayerID = hde(hdk.Possession, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
+                        If hdh(m_GameStatus.Possession, intPlayerTurn).PlayerID = hde(m_GameStatus.Possession, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
                     Next
                     If blnSUB_FOUND = False Then
-                        B6AAA(hdk.Possession, intPlayerTurn).OffFloor = B6AAA(hdk.Possession, intPlayerTurn).OffFloor + intSwingThePlayers
+                        B6AAA(m_GameStatus.Possession, intPlayerTurn).OffFloor = B6AAA(m_GameStatus.Possession, intPlayerTurn).OffFloor + intSwingThePlayers
                     End If
                     blnSUB_FOUND = False
 
                     For intPlayerIndex = 1 To 5
-                        If hdh(hdk.Defenders, intPlayerTurn).PlayerID = hde(hdk.Defenders, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
+                        If hdh(m_GameStatus.Defenders, intPlayerTurn).PlayerID = hde(m_GameStatus.Defenders, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
                     Next
                     If blnSUB_FOUND = False Then
-                        B6AAA(hdk.Defenders, intPlayerTurn).OffFloor = B6AAA(hdk.Defenders, intPlayerTurn).OffFloor - intSwingThePlayers
+                        B6AAA(m_GameStatus.Defenders, intPlayerTurn).OffFloor = B6AAA(m_GameStatus.Defenders, intPlayerTurn).OffFloor - intSwingThePlayers
                     End If
                 Next intPlayerTurn
 
@@ -215,15 +215,15 @@ Partial Public Class CSimEngine
 
 
             ' Blocked shots also land here, since they leave both flags False.
-            If hdk.BasketScored = False And hdk.FoulOnPlay = False Then          'shot is missed, let a rebound be attempted
+            If m_GameStatus.BasketScored = False And m_GameStatus.FoulOnPlay = False Then          'shot is missed, let a rebound be attempted
                 C6AA1.PlayFlag = "ReboundBall"
             Else                            'not a missed shot     
-                If hdk.FoulOnPlay = True Then
-                    ShootingPlayer = hdk.PlayerWithBall
-                    ShootingTeam = hdk.Possession
+                If m_GameStatus.FoulOnPlay = True Then
+                    ShootingPlayer = m_GameStatus.PlayerWithBall
+                    ShootingTeam = m_GameStatus.Possession
                     CheckForSubs()
                     ' A made shot with a foul gives one free throw, and a missed one gives two.
-                    If hdk.BasketScored Then
+                    If m_GameStatus.BasketScored Then
                         C6AA1.IsShootingFoul = True
                         C6AA1.FoulShotsLeft = 1            'make 1
                         C6AA1.PlayFlag = "ShootFreeThrow"
@@ -255,22 +255,22 @@ Partial Public Class CSimEngine
         Dim arrBasket As Short() = New Short(4) {}
         Dim assignedDefense As Boolean()
         assignedDefense = New Boolean(5) {}
-        hdk.PotentialAssistBy = 0
+        m_GameStatus.PotentialAssistBy = 0
         hca = 0
 
         ' hca becomes the first nonzero OffenseLocation value in slots 1 to 16, or 1 when all are
         ' zero.
         For shtPlayerIndex = 1 To 16
-            If hdk.OffenseLocation(shtPlayerIndex) > 0 Then
+            If m_GameStatus.OffenseLocation(shtPlayerIndex) > 0 Then
                 If hca = 0 Then
-                    hca = hdk.OffenseLocation(shtPlayerIndex)
+                    hca = m_GameStatus.OffenseLocation(shtPlayerIndex)
                 End If
             End If
         Next
 
         If hca = 0 Then hca = 1
 
-        hdk.BallPosition = 16
+        m_GameStatus.BallPosition = 16
         C6AA1.PlayFlag = "FastBreakShot"
 
         rndNum = Int(100 * Rnd()) + 1
@@ -282,13 +282,13 @@ Partial Public Class CSimEngine
             ' excluded, so the loop ends.
             While Not bln_OK
                 shtPossessingPlayer = Int(5 * Rnd()) + 1
-                If shtPossessingPlayer <> hdk.PlayerWithBall Then
+                If shtPossessingPlayer <> m_GameStatus.PlayerWithBall Then
                     bln_OK = True
                 End If
             End While
-            hdk.PotentialAssistBy = hdk.PlayerWithBall
-            hdk.PlayerWithBall = shtPossessingPlayer
-            With hdf(hdk.Possession, hdk.PlayerWithBall)
+            m_GameStatus.PotentialAssistBy = m_GameStatus.PlayerWithBall
+            m_GameStatus.PlayerWithBall = shtPossessingPlayer
+            With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                 .Touches = .Touches + 1
             End With
         End If
@@ -308,21 +308,21 @@ Partial Public Class CSimEngine
             Next offenders
             availDefToCover = 0
             For shtPlayerIndex = 1 To 15
-                If hdk.Defenders = shtTeam Then
+                If m_GameStatus.Defenders = shtTeam Then
 
-                    If hdk.OffenseLocation(shtPlayerIndex) > 0 And hdk.OffenseLocation(shtPlayerIndex) <> hca Then
-                        If assignedDefense(hdk.OffenseLocation(shtPlayerIndex)) = False Then
-                            assignedDefense(hdk.OffenseLocation(shtPlayerIndex)) = True
+                    If m_GameStatus.OffenseLocation(shtPlayerIndex) > 0 And m_GameStatus.OffenseLocation(shtPlayerIndex) <> hca Then
+                        If assignedDefense(m_GameStatus.OffenseLocation(shtPlayerIndex)) = False Then
+                            assignedDefense(m_GameStatus.OffenseLocation(shtPlayerIndex)) = True
                             availDefToCover = availDefToCover + 1
-                            arrBasket(availDefToCover) = hdk.OffenseLocation(shtPlayerIndex)
+                            arrBasket(availDefToCover) = m_GameStatus.OffenseLocation(shtPlayerIndex)
                         End If
                     End If
                 Else            'attacking team
-                    If hdk.DefenseLocation(shtPlayerIndex) > 0 And hdk.DefenseLocation(shtPlayerIndex) <> hdk.PlayerWithBall Then
-                        If assignedDefense(hdk.DefenseLocation(shtPlayerIndex)) = False Then
-                            assignedDefense(hdk.DefenseLocation(shtPlayerIndex)) = True
+                    If m_GameStatus.DefenseLocation(shtPlayerIndex) > 0 And m_GameStatus.DefenseLocation(shtPlayerIndex) <> m_GameStatus.PlayerWithBall Then
+                        If assignedDefense(m_GameStatus.DefenseLocation(shtPlayerIndex)) = False Then
+                            assignedDefense(m_GameStatus.DefenseLocation(shtPlayerIndex)) = True
                             availDefToCover = availDefToCover + 1
-                            sFB(availDefToCover) = hdk.DefenseLocation(shtPlayerIndex)
+                            sFB(availDefToCover) = m_GameStatus.DefenseLocation(shtPlayerIndex)
                         End If
                     End If
                 End If
@@ -331,26 +331,26 @@ Partial Public Class CSimEngine
         Next shtTeam
 
         For shtPlayerIndex = 1 To 16
-            hdk.OffenseLocation(shtPlayerIndex) = 0
-            hdk.DefenseLocation(shtPlayerIndex) = 0
-            hdk.DefenseLocation2(shtPlayerIndex) = 0
+            m_GameStatus.OffenseLocation(shtPlayerIndex) = 0
+            m_GameStatus.DefenseLocation(shtPlayerIndex) = 0
+            m_GameStatus.DefenseLocation2(shtPlayerIndex) = 0
         Next shtPlayerIndex
 
         ' The ball handler goes to slot 16, the same slot as BallPosition.
-        hdk.OffenseLocation(16) = hdk.PlayerWithBall
+        m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
 
-        hdk.DefenseLocation(16) = hca
+        m_GameStatus.DefenseLocation(16) = hca
         ' The gathered lists are written crosswise: values taken from DefenseLocation go to
         ' OffenseLocation slots, and values from OffenseLocation go to DefenseLocation slots. A
         ' zero left in a list leaves that slot empty.
-        hdk.OffenseLocation(15) = sFB(1)
-        hdk.OffenseLocation(6) = sFB(2)
-        hdk.OffenseLocation(11) = sFB(3)
-        hdk.OffenseLocation(1) = sFB(4)
-        hdk.DefenseLocation(15) = arrBasket(1)
-        hdk.DefenseLocation(6) = arrBasket(2)
-        hdk.DefenseLocation(11) = arrBasket(3)
-        hdk.DefenseLocation(1) = arrBasket(4)
+        m_GameStatus.OffenseLocation(15) = sFB(1)
+        m_GameStatus.OffenseLocation(6) = sFB(2)
+        m_GameStatus.OffenseLocation(11) = sFB(3)
+        m_GameStatus.OffenseLocation(1) = sFB(4)
+        m_GameStatus.DefenseLocation(15) = arrBasket(1)
+        m_GameStatus.DefenseLocation(6) = arrBasket(2)
+        m_GameStatus.DefenseLocation(11) = arrBasket(3)
+        m_GameStatus.DefenseLocation(1) = arrBasket(4)
 
 
     End Sub
@@ -358,36 +358,36 @@ Partial Public Class CSimEngine
     Private Sub HandleTurnOver()
         ' Without a foul, a turnover after a pass is charged to PotentialAssistBy, and otherwise
         ' to the ball handler. In both cases hby gets the forced turnover and a touch.
-        If hdk.FoulOnPlay = False Then                 'let a new possession start and give the D a touch
+        If m_GameStatus.FoulOnPlay = False Then                 'let a new possession start and give the D a touch
             If C6AA1.PlayerDecision = "Pass" Then
-                With hdf(hdk.Possession, hdk.PotentialAssistBy)
+                With hdf(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy)
                     .Turnovers = .Turnovers + 1
                 End With
-                With hdf(hdk.Defenders, hby)
+                With hdf(m_GameStatus.Defenders, hby)
                     .TOForced = .TOForced + 1
                     .Touches = .Touches + 1
                 End With
             Else
-                With hdf(hdk.Possession, hdk.PlayerWithBall)
+                With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                     .Turnovers = .Turnovers + 1
                 End With
-                With hdf(hdk.Defenders, hby)
+                With hdf(m_GameStatus.Defenders, hby)
                     .TOForced = .TOForced + 1
                     .Touches = .Touches + 1
                 End With
             End If
-            hdk.IsNewPossession = True
+            m_GameStatus.IsNewPossession = True
         Else                                'charging foul on Offense
             ' A charge costs the ball handler a turnover and credits hby with a forced turnover
             ' and a charge.
-            With hdf(hdk.Possession, hdk.PlayerWithBall)
+            With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                 .Turnovers = .Turnovers + 1
             End With
-            With hdf(hdk.Defenders, hby)
+            With hdf(m_GameStatus.Defenders, hby)
                 .TOForced = .TOForced + 1
                 .Charges = .Charges + 1
             End With
-            hdk.IsNewPossession = True
+            m_GameStatus.IsNewPossession = True
         End If
 
     End Sub
@@ -396,19 +396,19 @@ Partial Public Class CSimEngine
         Dim intTeam As Short
 
         ClearAll_OffenseDefenseLocs()
-        hdk.BallPosition = 0
-        hdk.PotentialAssistBy = 0
+        m_GameStatus.BallPosition = 0
+        m_GameStatus.PotentialAssistBy = 0
 
         RestartShotClock()
 
-        intTeam = hdk.Possession
+        intTeam = m_GameStatus.Possession
 
-        hdk.Possession = hdk.Defenders
-        hdk.Defenders = intTeam
-        hdk.IsNewPossession = True
-        hdk.TimeOffClock = 0
+        m_GameStatus.Possession = m_GameStatus.Defenders
+        m_GameStatus.Defenders = intTeam
+        m_GameStatus.IsNewPossession = True
+        m_GameStatus.TimeOffClock = 0
         ' After a made basket the ball must be inbounded; otherwise IsInbounds keeps its value.
-        If hdk.BasketScored Then hdk.IsInbounds = False
+        If m_GameStatus.BasketScored Then m_GameStatus.IsInbounds = False
 
         C6AA1.PlayerDecision = ""
         C6AA1.DesiredLocation = ""
@@ -422,7 +422,7 @@ Partial Public Class CSimEngine
         C6AA1.PassedOffDouble = False
         C6AA1.SecondChance = False
         C6AA1.MadeRightPass = False
-        hdk.FoulOnPlay = False
+        m_GameStatus.FoulOnPlay = False
         ' Nothing assigned to a Short stores 0.
         ShootingTeam = Nothing
         ShootingPlayer = Nothing
@@ -434,7 +434,7 @@ Partial Public Class CSimEngine
     Public Sub TakeTimeOff(ByRef intSecs As Short)
         Dim shtPossessingPlayer As Short
         Dim shtPlayerIndex As Short
-        With hdk
+        With m_GameStatus
             .QSeconds = .QSeconds - intSecs
             .ShotClock = .ShotClock - intSecs
             ' intSecs is ByRef, so the caller sees it trimmed to the time actually left. With 3
@@ -462,7 +462,7 @@ Partial Public Class CSimEngine
         End With
     End Sub
     Private Sub RestartShotClock()
-        With hdk
+        With m_GameStatus
             ' The shot clock never exceeds the game time left: with 0:17 remaining it is set to
             ' 17. It reads Minutes and Seconds, so TakeTimeOff must have updated them first.
             If .Minutes > 0 Then            'enough time left for 24 second clock
@@ -489,27 +489,27 @@ Partial Public Class CSimEngine
 
         ' Every fast-break result pins the ball at slot 16.
         If strPlayResult = "FBMake" Then
-            hdk.BallPosition = 16
+            m_GameStatus.BallPosition = 16
         ElseIf strPlayResult = "FBMiss" Then
-            hdk.BallPosition = 16
+            m_GameStatus.BallPosition = 16
 
         ElseIf strPlayResult = "FBMakewPass" Then
-            hdk.BallPosition = 16
+            m_GameStatus.BallPosition = 16
         ElseIf strPlayResult = "FBMisswPass" Then
-            hdk.BallPosition = 16
+            m_GameStatus.BallPosition = 16
 
         ElseIf strPlayResult = "PassStop" Then
             ' A PassStop at these slots raises a shot clock below 14 to 14, but never above the
             ' game time left.
-            If hdk.BallPosition = 1 Or hdk.BallPosition = 6 Or hdk.BallPosition = 7 Or hdk.BallPosition = 10 Or hdk.BallPosition = 11 Or hdk.BallPosition = 14 Or hdk.BallPosition = 15 Then
-                If hdk.ShotClock < 14 Then
-                    If hdk.Minutes > 0 Then            'enough time left for 24 second clock
-                        hdk.ShotClock = 14
+            If m_GameStatus.BallPosition = 1 Or m_GameStatus.BallPosition = 6 Or m_GameStatus.BallPosition = 7 Or m_GameStatus.BallPosition = 10 Or m_GameStatus.BallPosition = 11 Or m_GameStatus.BallPosition = 14 Or m_GameStatus.BallPosition = 15 Then
+                If m_GameStatus.ShotClock < 14 Then
+                    If m_GameStatus.Minutes > 0 Then            'enough time left for 24 second clock
+                        m_GameStatus.ShotClock = 14
                     Else
-                        If hdk.Seconds >= 14 Then
-                            hdk.ShotClock = 14
+                        If m_GameStatus.Seconds >= 14 Then
+                            m_GameStatus.ShotClock = 14
                         Else
-                            hdk.ShotClock = hdk.Seconds
+                            m_GameStatus.ShotClock = m_GameStatus.Seconds
                         End If
                     End If
                 End If

@@ -23,43 +23,43 @@ Partial Public Class CSimEngine
 			' Sets above 4 are playbook plays indexed by OffenseSet - 4. Once PlayStage reaches
 			' the play's TotalStages, the team falls back to set 0 and gets a fresh formation
 			' below.
-			If C6AA1.PlayStage >= PlayList.Item(hdg(hdk.Possession).PlayIDs(C6AA1.OffenseSet - 4)).TotalStages Then
+			If C6AA1.PlayStage >= PlayList.Item(hdg(m_GameStatus.Possession).PlayIDs(C6AA1.OffenseSet - 4)).TotalStages Then
 				C6AA1.OffenseSet = 0
 			Else
 				I = Int(Rnd * 15) + 2
-				If I < hdg(hdk.Possession).PlaybookUse(C6AA1.OffenseSet - 4) Then C6AA1.OffenseSet = 0
+				If I < hdg(m_GameStatus.Possession).PlaybookUse(C6AA1.OffenseSet - 4) Then C6AA1.OffenseSet = 0
 			End If
 		End If
 		
 		'Save Old Offense & Defense Positions As New Offense Positions Have Been Determined
 		For x = 1 To 16
-			SwitchPlayer(x) = hdk.DefenseLocation(x)
+			SwitchPlayer(x) = m_GameStatus.DefenseLocation(x)
 			
 			'If We're Still Using The Same Offense Set From The Last Time An Offense Set Was Used By Our Team
 			If (C6AA1.OffenseSet > 1 And C6AA1.OffenseSet <= 4) And C6AA1.PlayStage = 2 Then
 				'Set Old Location Rates To: Old Location Rates
-				hdk.OffenseLocation(x) = hdk.OffenseLocation(x)
+				m_GameStatus.OffenseLocation(x) = m_GameStatus.OffenseLocation(x)
 				' At stage 2, sets 2 to 4 leave all location arrays as they were. The later
 				' "PlayStage <> 2" checks and the man-to-man check rely on this to keep the
 				' previous formation and matchups.
-				hdk.DefenseLocation(x) = hdk.DefenseLocation(x)
-				hdk.DefenseLocation2(x) = hdk.DefenseLocation2(x)
+				m_GameStatus.DefenseLocation(x) = m_GameStatus.DefenseLocation(x)
+				m_GameStatus.DefenseLocation2(x) = m_GameStatus.DefenseLocation2(x)
 				
 				'If We're Starting A New Position Set Up - Setting Initial Formations Or Finished Running A Play
 			ElseIf C6AA1.OffenseSet = 0 And C6AA1.PlayStage >= 2 Then 
 				'Save The Old Offensive Set Location
-				RelocateIt(x) = hdk.OffenseLocation(x)
+				RelocateIt(x) = m_GameStatus.OffenseLocation(x)
 				'Set New Location Rates To: No One On Court
-				hdk.OffenseLocation(x) = 0
-				hdk.DefenseLocation(x) = 0
-				hdk.DefenseLocation2(x) = 0
+				m_GameStatus.OffenseLocation(x) = 0
+				m_GameStatus.DefenseLocation(x) = 0
+				m_GameStatus.DefenseLocation2(x) = 0
 			Else
 				'Set New Location Rates To: No One On Court
-				hdk.OffenseLocation(x) = 0
+				m_GameStatus.OffenseLocation(x) = 0
 				' Clearing here means every other set starts from an empty court, so the set code
 				' below only fills spots.
-				hdk.DefenseLocation(x) = 0
-				hdk.DefenseLocation2(x) = 0
+				m_GameStatus.DefenseLocation(x) = 0
+				m_GameStatus.DefenseLocation2(x) = 0
 			End If
 		Next x
 		
@@ -68,9 +68,9 @@ Partial Public Class CSimEngine
 			'If We Are Setting Up The Initial Offense
 			If C6AA1.PlayStage = 1 Then
 				'Position Team Members Randomly (No Logic - This Is Just To Initially Set Up A Formation)
-				hdk.OffenseLocation(1) = hdk.PlayerWithBall
+				m_GameStatus.OffenseLocation(1) = m_GameStatus.PlayerWithBall
 				For I = 1 To 5
-					If I <> hdk.PlayerWithBall Then
+					If I <> m_GameStatus.PlayerWithBall Then
 						' y runs 1 to 100 against running totals of the shot preferences. With
 						' Post 20, Dunk 10, Jumper 30 and Drive 15, a y of 30 or less takes the
 						' first group, 31 to 60 spots 6 to 11, 61 to 75 spots 2 to 9, and the rest
@@ -79,7 +79,7 @@ Partial Public Class CSimEngine
 						TestIt = False
 						
 						'Along The Three Point Line
-						If y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk Then
+						If y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk Then
 							
 							' Spot 1 holds the carrier and at most three teammates are placed
 							' before the last one, so one of these five spots is always free and
@@ -88,54 +88,54 @@ Partial Public Class CSimEngine
 							Do Until TestIt = True
 								j = j + 1
 								If j = 1 Then
-									If hdk.OffenseLocation(12) = 0 Then
-										hdk.OffenseLocation(12) = I
+									If m_GameStatus.OffenseLocation(12) = 0 Then
+										m_GameStatus.OffenseLocation(12) = I
 										TestIt = True
 									End If
 								ElseIf j = 2 Then 
-									If hdk.OffenseLocation(13) = 0 Then
-										hdk.OffenseLocation(13) = I
+									If m_GameStatus.OffenseLocation(13) = 0 Then
+										m_GameStatus.OffenseLocation(13) = I
 										TestIt = True
 									End If
 								ElseIf j = 3 Then 
-									If hdk.OffenseLocation(15) = 0 Then
-										hdk.OffenseLocation(15) = I
+									If m_GameStatus.OffenseLocation(15) = 0 Then
+										m_GameStatus.OffenseLocation(15) = I
 										TestIt = True
 									End If
 								ElseIf j = 4 Then 
-									If hdk.OffenseLocation(8) = 0 Then
-										hdk.OffenseLocation(8) = I
+									If m_GameStatus.OffenseLocation(8) = 0 Then
+										m_GameStatus.OffenseLocation(8) = I
 										TestIt = True
 									End If
 								ElseIf j = 5 Then 
-									If hdk.OffenseLocation(9) = 0 Then
-										hdk.OffenseLocation(9) = I
+									If m_GameStatus.OffenseLocation(9) = 0 Then
+										m_GameStatus.OffenseLocation(9) = I
 										TestIt = True
 									End If
 								End If
 							Loop 
 							
 							'In The Paint
-						ElseIf y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk + hde(hdk.Possession, I).Rating_PrefJumper Then 
+						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper Then 
 							
 							Do Until TestIt = True
 								' Int(6 * Rnd) + 6 gives 6 to 11. Draws repeat until an empty spot
 								' turns up.
 								j = Int(6 * Rnd) + 6
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
 							
 							'Midrange
-						ElseIf y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk + hde(hdk.Possession, I).Rating_PrefJumper + hde(hdk.Possession, I).Rating_PrefDrive Then 
+						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper + hde(m_GameStatus.Possession, I).Rating_PrefDrive Then 
 							
 							Do Until TestIt = True
 								' Int(8 * Rnd) + 2 gives 2 to 9.
 								j = Int(8 * Rnd) + 2
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
@@ -144,8 +144,8 @@ Partial Public Class CSimEngine
 								' Int(5 * Rnd) + 1 gives 1 to 5. Spot 1 is the carrier's, so only
 								' 2 to 5 can be taken.
 								j = Int(5 * Rnd) + 1
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
@@ -156,22 +156,22 @@ Partial Public Class CSimEngine
 				'If We're Not Setting Up The Initial Formations - We're Switching Positions After A Play
 			Else
 				'Keep The Ball Carrier At The Ball Position
-				hdk.OffenseLocation(hdk.BallPosition) = hdk.PlayerWithBall
+				m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = m_GameStatus.PlayerWithBall
 				
 				'Do We Need To Clear Any Old Position Numbers Due To The Changes We Just Made Above:
 				For x = 1 To 16
 					'Getting Rid Of Ball Carrier's Old Record
-					If RelocateIt(x) = hdk.PlayerWithBall Then RelocateIt(x) = 0
+					If RelocateIt(x) = m_GameStatus.PlayerWithBall Then RelocateIt(x) = 0
 				Next x
 				
 				'Randomly Assign Players To The Rest Of The Formation
 				For I = 1 To 5
-					If I <> hdk.PlayerWithBall Then
+					If I <> m_GameStatus.PlayerWithBall Then
 						y = Int(Rnd * 100) + 1
 						TestIt = False
 						
 						'Along The Three Point Line
-						If y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk Then
+						If y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk Then
 							
 							For aa = 1 To 16
 								' Only the first saved spot of each player is used. A player with
@@ -180,7 +180,7 @@ Partial Public Class CSimEngine
 									' A player who stays put keeps his RelocateIt entry, which
 									' goes on reserving that spot against the others.
 									If aa = 8 Or aa = 9 Or aa = 12 Or aa = 13 Or aa = 15 Then 'The Original Player Is Still In The Same Position - Let Him Stay There
-										hdk.OffenseLocation(aa) = I
+										m_GameStatus.OffenseLocation(aa) = I
 									Else 'They'll Have To Switch Positions Many Times - Let's Reassign Them
 										j = 0
 										Do Until TestIt = True
@@ -191,8 +191,8 @@ Partial Public Class CSimEngine
 												' not yet handled is not taken. Clearing the
 												' player's entries afterwards frees his old spot for
 												' later teammates.
-												If hdk.OffenseLocation(12) = 0 And RelocateIt(12) = 0 Then
-													hdk.OffenseLocation(12) = I
+												If m_GameStatus.OffenseLocation(12) = 0 And RelocateIt(12) = 0 Then
+													m_GameStatus.OffenseLocation(12) = I
 													For i4 = 1 To 16
 														'Remove This Player From The Rest Of The List Of Player To Be Moved
 														If RelocateIt(i4) = I Then RelocateIt(i4) = 0
@@ -200,8 +200,8 @@ Partial Public Class CSimEngine
 													TestIt = True
 												End If
 											ElseIf j = 2 Then 
-												If hdk.OffenseLocation(13) = 0 And RelocateIt(13) = 0 Then
-													hdk.OffenseLocation(13) = I
+												If m_GameStatus.OffenseLocation(13) = 0 And RelocateIt(13) = 0 Then
+													m_GameStatus.OffenseLocation(13) = I
 													For i4 = 1 To 16
 														'Remove This Player From The Rest Of The List Of Player To Be Moved
 														If RelocateIt(i4) = I Then RelocateIt(i4) = 0
@@ -209,8 +209,8 @@ Partial Public Class CSimEngine
 													TestIt = True
 												End If
 											ElseIf j = 3 Then 
-												If hdk.OffenseLocation(15) = 0 And RelocateIt(15) = 0 Then
-													hdk.OffenseLocation(15) = I
+												If m_GameStatus.OffenseLocation(15) = 0 And RelocateIt(15) = 0 Then
+													m_GameStatus.OffenseLocation(15) = I
 													For i4 = 1 To 16
 														'Remove This Player From The Rest Of The List Of Player To Be Moved
 														If RelocateIt(i4) = I Then RelocateIt(i4) = 0
@@ -218,8 +218,8 @@ Partial Public Class CSimEngine
 													TestIt = True
 												End If
 											ElseIf j = 4 Then 
-												If hdk.OffenseLocation(8) = 0 And RelocateIt(8) = 0 Then
-													hdk.OffenseLocation(8) = I
+												If m_GameStatus.OffenseLocation(8) = 0 And RelocateIt(8) = 0 Then
+													m_GameStatus.OffenseLocation(8) = I
 													For i4 = 1 To 16
 														'Remove This Player From The Rest Of The List Of Player To Be Moved
 														If RelocateIt(i4) = I Then RelocateIt(i4) = 0
@@ -227,8 +227,8 @@ Partial Public Class CSimEngine
 													TestIt = True
 												End If
 											ElseIf j = 5 Then 
-												If hdk.OffenseLocation(9) = 0 And RelocateIt(9) = 0 Then
-													hdk.OffenseLocation(9) = I
+												If m_GameStatus.OffenseLocation(9) = 0 And RelocateIt(9) = 0 Then
+													m_GameStatus.OffenseLocation(9) = I
 													For i4 = 1 To 16
 														'Remove This Player From The Rest Of The List Of Player To Be Moved
 														If RelocateIt(i4) = I Then RelocateIt(i4) = 0
@@ -245,17 +245,17 @@ Partial Public Class CSimEngine
 							Next aa
 							
 							'In The Paint
-						ElseIf y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk + hde(hdk.Possession, I).Rating_PrefJumper Then 
+						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper Then 
 							
 							For aa = 1 To 16
 								If RelocateIt(aa) = I Then 'We Know We Have A Player To Reposition - Location Matters
 									If aa >= 6 And aa <= 11 Then 'The Original Player Is Still In The Same Position - Let Him Stay
-										hdk.OffenseLocation(aa) = I
+										m_GameStatus.OffenseLocation(aa) = I
 									Else
 										Do Until TestIt = True
 											j = Int(6 * Rnd) + 6
-											If hdk.OffenseLocation(j) = 0 And RelocateIt(j) = 0 Then
-												hdk.OffenseLocation(j) = I
+											If m_GameStatus.OffenseLocation(j) = 0 And RelocateIt(j) = 0 Then
+												m_GameStatus.OffenseLocation(j) = I
 												For i4 = 1 To 16
 													'Remove This Player From The Rest Of The List Of Player To Be Moved
 													If RelocateIt(i4) = I Then RelocateIt(i4) = 0
@@ -269,17 +269,17 @@ Partial Public Class CSimEngine
 							Next aa
 							
 							'Midrange
-						ElseIf y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk + hde(hdk.Possession, I).Rating_PrefJumper + hde(hdk.Possession, I).Rating_PrefDrive Then 
+						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper + hde(m_GameStatus.Possession, I).Rating_PrefDrive Then 
 							
 							For aa = 1 To 16
 								If RelocateIt(aa) = I Then 'We Know We Have A Player To Reposition - Location Matters
 									If aa >= 2 And aa <= 9 Then 'The Original Player Is Still In The Same Position - Let Him Stay
-										hdk.OffenseLocation(aa) = I
+										m_GameStatus.OffenseLocation(aa) = I
 									Else
 										Do Until TestIt = True
 											j = Int(8 * Rnd) + 2
-											If hdk.OffenseLocation(j) = 0 And RelocateIt(j) = 0 Then
-												hdk.OffenseLocation(j) = I
+											If m_GameStatus.OffenseLocation(j) = 0 And RelocateIt(j) = 0 Then
+												m_GameStatus.OffenseLocation(j) = I
 												For i4 = 1 To 16
 													'Remove This Player From The Rest Of The List Of Player To Be Moved
 													If RelocateIt(i4) = I Then RelocateIt(i4) = 0
@@ -295,12 +295,12 @@ Partial Public Class CSimEngine
 							For aa = 1 To 16
 								If RelocateIt(aa) = I Then 'We Know We Have A Player To Reposition - Location Matters
 									If aa >= 1 And aa <= 5 Then 'The Original Player Is Still In The Same Position - Let Him Stay
-										hdk.OffenseLocation(aa) = I
+										m_GameStatus.OffenseLocation(aa) = I
 									Else
 										Do Until TestIt = True
 											j = Int(5 * Rnd) + 1
-											If hdk.OffenseLocation(j) = 0 And RelocateIt(j) = 0 Then
-												hdk.OffenseLocation(j) = I
+											If m_GameStatus.OffenseLocation(j) = 0 And RelocateIt(j) = 0 Then
+												m_GameStatus.OffenseLocation(j) = I
 												For i4 = 1 To 16
 													'Remove This Player From The Rest Of The List Of Player To Be Moved
 													If RelocateIt(i4) = I Then RelocateIt(i4) = 0
@@ -324,181 +324,181 @@ Partial Public Class CSimEngine
 			' Each table is chosen by BallPosition alone, and the real ball spot is found again
 			' after placement.
 			If C6AA1.PlayVersion = 1 Or C6AA1.PlayVersion = 2 Then
-				If hdk.BallPosition = 1 Then
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(2) = 2
-					hdk.OffenseLocation(3) = 3
-					hdk.OffenseLocation(13) = 4
-					hdk.OffenseLocation(14) = 5
-				ElseIf hdk.BallPosition = 2 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(2) = 2
-					hdk.OffenseLocation(7) = 3
+				If m_GameStatus.BallPosition = 1 Then
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(2) = 2
+					m_GameStatus.OffenseLocation(3) = 3
+					m_GameStatus.OffenseLocation(13) = 4
+					m_GameStatus.OffenseLocation(14) = 5
+				ElseIf m_GameStatus.BallPosition = 2 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(2) = 2
+					m_GameStatus.OffenseLocation(7) = 3
 					' y is drawn once per call and only player 4 uses it. With Rating_PrefPerim 60
 					' he takes spot 4 60 times in 100, otherwise spot 8.
-					If y <= hde(hdk.Possession, 4).Rating_PrefPerim Then
-						hdk.OffenseLocation(4) = 4
+					If y <= hde(m_GameStatus.Possession, 4).Rating_PrefPerim Then
+						m_GameStatus.OffenseLocation(4) = 4
 					Else
-						hdk.OffenseLocation(8) = 4
+						m_GameStatus.OffenseLocation(8) = 4
 					End If
-					hdk.OffenseLocation(10) = 5
-				ElseIf hdk.BallPosition = 3 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(6) = 2
-					hdk.OffenseLocation(3) = 3
-					If y <= hde(hdk.Possession, 4).Rating_PrefPerim Then
-						hdk.OffenseLocation(5) = 4
+					m_GameStatus.OffenseLocation(10) = 5
+				ElseIf m_GameStatus.BallPosition = 3 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(6) = 2
+					m_GameStatus.OffenseLocation(3) = 3
+					If y <= hde(m_GameStatus.Possession, 4).Rating_PrefPerim Then
+						m_GameStatus.OffenseLocation(5) = 4
 					Else
-						hdk.OffenseLocation(9) = 4
+						m_GameStatus.OffenseLocation(9) = 4
 					End If
-					hdk.OffenseLocation(11) = 5
-				ElseIf hdk.BallPosition = 4 Or hdk.BallPosition = 12 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(2) = 2
-					hdk.OffenseLocation(10) = 3
-					hdk.OffenseLocation(4) = 4
-					hdk.OffenseLocation(12) = 5
-				ElseIf hdk.BallPosition = 5 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(11) = 2
-					hdk.OffenseLocation(3) = 3
-					hdk.OffenseLocation(5) = 4
-					hdk.OffenseLocation(13) = 5
-				ElseIf hdk.BallPosition = 6 Or hdk.BallPosition = 9 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(6) = 2
-					hdk.OffenseLocation(3) = 3
-					hdk.OffenseLocation(9) = 4
-					hdk.OffenseLocation(11) = 5
-				ElseIf hdk.BallPosition = 7 Or hdk.BallPosition = 8 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(2) = 2
-					hdk.OffenseLocation(7) = 3
-					hdk.OffenseLocation(8) = 4
-					hdk.OffenseLocation(10) = 5
+					m_GameStatus.OffenseLocation(11) = 5
+				ElseIf m_GameStatus.BallPosition = 4 Or m_GameStatus.BallPosition = 12 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(2) = 2
+					m_GameStatus.OffenseLocation(10) = 3
+					m_GameStatus.OffenseLocation(4) = 4
+					m_GameStatus.OffenseLocation(12) = 5
+				ElseIf m_GameStatus.BallPosition = 5 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(11) = 2
+					m_GameStatus.OffenseLocation(3) = 3
+					m_GameStatus.OffenseLocation(5) = 4
+					m_GameStatus.OffenseLocation(13) = 5
+				ElseIf m_GameStatus.BallPosition = 6 Or m_GameStatus.BallPosition = 9 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(6) = 2
+					m_GameStatus.OffenseLocation(3) = 3
+					m_GameStatus.OffenseLocation(9) = 4
+					m_GameStatus.OffenseLocation(11) = 5
+				ElseIf m_GameStatus.BallPosition = 7 Or m_GameStatus.BallPosition = 8 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(2) = 2
+					m_GameStatus.OffenseLocation(7) = 3
+					m_GameStatus.OffenseLocation(8) = 4
+					m_GameStatus.OffenseLocation(10) = 5
 					
 					'Ball In The Low Post Position
-				ElseIf hdk.BallPosition = 10 Then 
-					If hdk.PlayerWithBall = 3 Then
-						hdk.OffenseLocation(1) = 1
-						hdk.OffenseLocation(2) = 2
-						hdk.OffenseLocation(10) = 3
-						hdk.OffenseLocation(4) = 4
-						hdk.OffenseLocation(12) = 5
+				ElseIf m_GameStatus.BallPosition = 10 Then 
+					If m_GameStatus.PlayerWithBall = 3 Then
+						m_GameStatus.OffenseLocation(1) = 1
+						m_GameStatus.OffenseLocation(2) = 2
+						m_GameStatus.OffenseLocation(10) = 3
+						m_GameStatus.OffenseLocation(4) = 4
+						m_GameStatus.OffenseLocation(12) = 5
 					Else
-						hdk.OffenseLocation(1) = 1
-						hdk.OffenseLocation(2) = 2
-						hdk.OffenseLocation(7) = 3
-						hdk.OffenseLocation(8) = 4
-						hdk.OffenseLocation(10) = 5
-					End If
-					
-					'Ball In The Low Post Position
-				ElseIf hdk.BallPosition = 11 Then 
-					If hdk.PlayerWithBall = 2 Then
-						hdk.OffenseLocation(1) = 1
-						hdk.OffenseLocation(11) = 2
-						hdk.OffenseLocation(3) = 3
-						hdk.OffenseLocation(5) = 4
-						hdk.OffenseLocation(13) = 5
-					Else
-						hdk.OffenseLocation(1) = 1
-						hdk.OffenseLocation(6) = 2
-						hdk.OffenseLocation(3) = 3
-						hdk.OffenseLocation(9) = 4
-						hdk.OffenseLocation(11) = 5
+						m_GameStatus.OffenseLocation(1) = 1
+						m_GameStatus.OffenseLocation(2) = 2
+						m_GameStatus.OffenseLocation(7) = 3
+						m_GameStatus.OffenseLocation(8) = 4
+						m_GameStatus.OffenseLocation(10) = 5
 					End If
 					
 					'Ball In The Low Post Position
-				ElseIf hdk.BallPosition = 13 Then 
-					If hdk.PlayerWithBall = 4 Then
-						hdk.OffenseLocation(1) = 1
-						hdk.OffenseLocation(2) = 2
-						hdk.OffenseLocation(3) = 3
-						hdk.OffenseLocation(13) = 4
-						hdk.OffenseLocation(14) = 5
+				ElseIf m_GameStatus.BallPosition = 11 Then 
+					If m_GameStatus.PlayerWithBall = 2 Then
+						m_GameStatus.OffenseLocation(1) = 1
+						m_GameStatus.OffenseLocation(11) = 2
+						m_GameStatus.OffenseLocation(3) = 3
+						m_GameStatus.OffenseLocation(5) = 4
+						m_GameStatus.OffenseLocation(13) = 5
 					Else
-						hdk.OffenseLocation(1) = 1
-						hdk.OffenseLocation(11) = 2
-						hdk.OffenseLocation(3) = 3
-						hdk.OffenseLocation(5) = 4
-						hdk.OffenseLocation(13) = 5
+						m_GameStatus.OffenseLocation(1) = 1
+						m_GameStatus.OffenseLocation(6) = 2
+						m_GameStatus.OffenseLocation(3) = 3
+						m_GameStatus.OffenseLocation(9) = 4
+						m_GameStatus.OffenseLocation(11) = 5
 					End If
-				ElseIf hdk.BallPosition = 14 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(2) = 2
-					hdk.OffenseLocation(3) = 3
-					hdk.OffenseLocation(13) = 4
-					hdk.OffenseLocation(14) = 5
+					
+					'Ball In The Low Post Position
+				ElseIf m_GameStatus.BallPosition = 13 Then 
+					If m_GameStatus.PlayerWithBall = 4 Then
+						m_GameStatus.OffenseLocation(1) = 1
+						m_GameStatus.OffenseLocation(2) = 2
+						m_GameStatus.OffenseLocation(3) = 3
+						m_GameStatus.OffenseLocation(13) = 4
+						m_GameStatus.OffenseLocation(14) = 5
+					Else
+						m_GameStatus.OffenseLocation(1) = 1
+						m_GameStatus.OffenseLocation(11) = 2
+						m_GameStatus.OffenseLocation(3) = 3
+						m_GameStatus.OffenseLocation(5) = 4
+						m_GameStatus.OffenseLocation(13) = 5
+					End If
+				ElseIf m_GameStatus.BallPosition = 14 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(2) = 2
+					m_GameStatus.OffenseLocation(3) = 3
+					m_GameStatus.OffenseLocation(13) = 4
+					m_GameStatus.OffenseLocation(14) = 5
 				Else
 					' Any other BallPosition puts the carrier on his spot and the others on spots
 					' 1, 2, 3, 13 and 14 by lineup number.
-					hdk.OffenseLocation(hdk.BallPosition) = hdk.PlayerWithBall
+					m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = m_GameStatus.PlayerWithBall
 					For I = 1 To 5
-						If hdk.PlayerWithBall <> I Then
+						If m_GameStatus.PlayerWithBall <> I Then
 							If I = 1 Then
-								hdk.OffenseLocation(1) = I
+								m_GameStatus.OffenseLocation(1) = I
 							ElseIf I = 2 Then 
-								hdk.OffenseLocation(2) = I
+								m_GameStatus.OffenseLocation(2) = I
 							ElseIf I = 3 Then 
-								hdk.OffenseLocation(3) = I
+								m_GameStatus.OffenseLocation(3) = I
 							ElseIf I = 4 Then 
-								hdk.OffenseLocation(13) = I
+								m_GameStatus.OffenseLocation(13) = I
 							ElseIf I = 5 Then 
-								hdk.OffenseLocation(14) = I
+								m_GameStatus.OffenseLocation(14) = I
 							End If
 						End If
 					Next I
 				End If
 			ElseIf C6AA1.PlayVersion = 3 Or C6AA1.PlayVersion = 4 Then 
-				If hdk.BallPosition = 1 Or hdk.BallPosition = 12 Or hdk.BallPosition = 13 Then
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(2) = 2
-					hdk.OffenseLocation(3) = 3
-					hdk.OffenseLocation(13) = 4
-					hdk.OffenseLocation(14) = 5
-				ElseIf hdk.BallPosition = 2 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(2) = 2
-					hdk.OffenseLocation(14) = 3
-					hdk.OffenseLocation(13) = 4
-					hdk.OffenseLocation(12) = 5
-				ElseIf hdk.BallPosition = 3 Then 
-					hdk.OffenseLocation(1) = 1
-					hdk.OffenseLocation(14) = 2
-					hdk.OffenseLocation(3) = 3
-					hdk.OffenseLocation(13) = 4
-					hdk.OffenseLocation(12) = 5
-				ElseIf hdk.BallPosition = 14 Then 
-					hdk.OffenseLocation(1) = 1
-					If hdk.PlayerWithBall = 2 Then
-						hdk.OffenseLocation(14) = 2
-						hdk.OffenseLocation(3) = 3
-						hdk.OffenseLocation(12) = 5
-					ElseIf hdk.PlayerWithBall = 3 Then 
-						hdk.OffenseLocation(2) = 2
-						hdk.OffenseLocation(14) = 3
-						hdk.OffenseLocation(12) = 5
+				If m_GameStatus.BallPosition = 1 Or m_GameStatus.BallPosition = 12 Or m_GameStatus.BallPosition = 13 Then
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(2) = 2
+					m_GameStatus.OffenseLocation(3) = 3
+					m_GameStatus.OffenseLocation(13) = 4
+					m_GameStatus.OffenseLocation(14) = 5
+				ElseIf m_GameStatus.BallPosition = 2 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(2) = 2
+					m_GameStatus.OffenseLocation(14) = 3
+					m_GameStatus.OffenseLocation(13) = 4
+					m_GameStatus.OffenseLocation(12) = 5
+				ElseIf m_GameStatus.BallPosition = 3 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					m_GameStatus.OffenseLocation(14) = 2
+					m_GameStatus.OffenseLocation(3) = 3
+					m_GameStatus.OffenseLocation(13) = 4
+					m_GameStatus.OffenseLocation(12) = 5
+				ElseIf m_GameStatus.BallPosition = 14 Then 
+					m_GameStatus.OffenseLocation(1) = 1
+					If m_GameStatus.PlayerWithBall = 2 Then
+						m_GameStatus.OffenseLocation(14) = 2
+						m_GameStatus.OffenseLocation(3) = 3
+						m_GameStatus.OffenseLocation(12) = 5
+					ElseIf m_GameStatus.PlayerWithBall = 3 Then 
+						m_GameStatus.OffenseLocation(2) = 2
+						m_GameStatus.OffenseLocation(14) = 3
+						m_GameStatus.OffenseLocation(12) = 5
 					Else
-						hdk.OffenseLocation(2) = 2
-						hdk.OffenseLocation(3) = 3
-						hdk.OffenseLocation(14) = 5
+						m_GameStatus.OffenseLocation(2) = 2
+						m_GameStatus.OffenseLocation(3) = 3
+						m_GameStatus.OffenseLocation(14) = 5
 					End If
-					hdk.OffenseLocation(13) = 4
+					m_GameStatus.OffenseLocation(13) = 4
 				Else
-					hdk.OffenseLocation(hdk.BallPosition) = hdk.PlayerWithBall
+					m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = m_GameStatus.PlayerWithBall
 					For I = 1 To 5
-						If hdk.PlayerWithBall <> I Then
+						If m_GameStatus.PlayerWithBall <> I Then
 							If I = 1 Then
-								hdk.OffenseLocation(1) = I
+								m_GameStatus.OffenseLocation(1) = I
 							ElseIf I = 2 Then 
-								hdk.OffenseLocation(2) = I
+								m_GameStatus.OffenseLocation(2) = I
 							ElseIf I = 3 Then 
-								hdk.OffenseLocation(3) = I
+								m_GameStatus.OffenseLocation(3) = I
 							ElseIf I = 4 Then 
-								hdk.OffenseLocation(13) = I
+								m_GameStatus.OffenseLocation(13) = I
 							ElseIf I = 5 Then 
-								hdk.OffenseLocation(14) = I
+								m_GameStatus.OffenseLocation(14) = I
 							End If
 						End If
 					Next I
@@ -513,17 +513,17 @@ Partial Public Class CSimEngine
 				' PlayerCalled(1) goes to spot 1 before anyone else is placed, so the screener
 				' always finds a free spot.
 				For I = 1 To 5
-					If hde(hdk.Possession, I).PlayerID = hdg(hdk.Possession).PlayerCalled(1) Then hdk.OffenseLocation(1) = I
+					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.OffenseLocation(1) = I
 				Next I
 				
 				'Now The Screener
 				For I = 1 To 5
-					If hde(hdk.Possession, I).PlayerID = hdg(hdk.Possession).PlayerCalled(2) Then
+					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
 						y = Int(Rnd * 100) + 1
 						TestIt = False
 						
 						'In The Paint
-						If y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk Then
+						If y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk Then
 							
 							Do Until TestIt = True
 								j = Int(5 * Rnd) + 1
@@ -539,14 +539,14 @@ Partial Public Class CSimEngine
 									j = 15
 								End If
 								
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
 							
 							'Midrange
-						ElseIf y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk + hde(hdk.Possession, I).Rating_PrefJumper + hde(hdk.Possession, I).Rating_PrefDrive Then 
+						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper + hde(m_GameStatus.Possession, I).Rating_PrefDrive Then 
 							
 							' A draw above Post + Dunk but within Jumper lands here too, since
 							' this test adds Jumper and Drive together.
@@ -564,8 +564,8 @@ Partial Public Class CSimEngine
 									j = 14
 								End If
 								
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
@@ -573,8 +573,8 @@ Partial Public Class CSimEngine
 							Do Until TestIt = True
 								' Int(4 * Rnd) + 2 gives spots 2 to 5.
 								j = Int(4 * Rnd) + 2
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
@@ -584,31 +584,31 @@ Partial Public Class CSimEngine
 				
 				'Then Everybody Else
 				For I = 1 To 5
-					If hde(hdk.Possession, I).PlayerID <> hdg(hdk.Possession).PlayerCalled(1) And hde(hdk.Possession, I).PlayerID <> hdg(hdk.Possession).PlayerCalled(2) Then
+					If hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(1) And hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(2) Then
 						y = Int(Rnd * 100) + 1
 						TestIt = False
 						
 						'Paint Area 8-14
-						If y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk Then
+						If y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk Then
 							
 							Do Until TestIt = True
 								' Int(7 * Rnd) + 8 gives spots 8 to 14.
 								j = Int(7 * Rnd) + 8
 								
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
 							
 							'Midrange
-						ElseIf y <= hde(hdk.Possession, I).Rating_PrefPost + hde(hdk.Possession, I).Rating_PrefDunk + hde(hdk.Possession, I).Rating_PrefJumper + hde(hdk.Possession, I).Rating_PrefDrive Then 
+						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper + hde(m_GameStatus.Possession, I).Rating_PrefDrive Then 
 							
 							Do Until TestIt = True
 								j = Int(8 * Rnd) + 2
 								
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
@@ -618,8 +618,8 @@ Partial Public Class CSimEngine
 								' spots and the last one always finds one free.
 								j = Int(4 * Rnd) + 2
 								
-								If hdk.OffenseLocation(j) = 0 Then
-									hdk.OffenseLocation(j) = I
+								If m_GameStatus.OffenseLocation(j) = 0 Then
+									m_GameStatus.OffenseLocation(j) = I
 									TestIt = True
 								End If
 							Loop 
@@ -632,33 +632,33 @@ Partial Public Class CSimEngine
 		ElseIf C6AA1.OffenseSet = 3 Then 
 			If C6AA1.PlayStage <> 2 Then
 				For I = 1 To 5
-					If hde(hdk.Possession, I).PlayerID = hdg(hdk.Possession).PlayerCalled(1) Then
-						hdk.OffenseLocation(6) = I
+					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(1) Then
+						m_GameStatus.OffenseLocation(6) = I
 						' This BallPosition is provisional. The scan after all sets recomputes it
 						' from where PlayerWithBall stands.
-						hdk.BallPosition = 6
+						m_GameStatus.BallPosition = 6
 					End If
 					
-					If hde(hdk.Possession, I).PlayerID = hdg(hdk.Possession).PlayerCalled(2) Then
-						hdk.OffenseLocation(10) = I
+					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+						m_GameStatus.OffenseLocation(10) = I
 					End If
 				Next I
 				
 				'Everybody Else
 				For I = 1 To 5
-					If hde(hdk.Possession, I).PlayerID <> hdg(hdk.Possession).PlayerCalled(1) And hde(hdk.Possession, I).PlayerID <> hdg(hdk.Possession).PlayerCalled(2) Then
+					If hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(1) And hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(2) Then
 						' The fixed spots 3, 5, 7, 11 and 13 by lineup number never clash with
 						' spots 6 and 10 used by the called players.
 						If I = 1 Then
-							hdk.OffenseLocation(3) = 1
+							m_GameStatus.OffenseLocation(3) = 1
 						ElseIf I = 2 Then 
-							hdk.OffenseLocation(5) = 2
+							m_GameStatus.OffenseLocation(5) = 2
 						ElseIf I = 3 Then 
-							hdk.OffenseLocation(7) = 3
+							m_GameStatus.OffenseLocation(7) = 3
 						ElseIf I = 4 Then 
-							hdk.OffenseLocation(11) = 4
+							m_GameStatus.OffenseLocation(11) = 4
 						ElseIf I = 5 Then 
-							hdk.OffenseLocation(13) = 5
+							m_GameStatus.OffenseLocation(13) = 5
 						End If
 					End If
 				Next I
@@ -669,30 +669,30 @@ Partial Public Class CSimEngine
 			If C6AA1.PlayStage <> 2 Then
 				For I = 1 To 5
 					
-					If hde(hdk.Possession, I).PlayerID = hdg(hdk.Possession).PlayerCalled(1) Then hdk.OffenseLocation(1) = I
+					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.OffenseLocation(1) = I
 					
-					If hde(hdk.Possession, I).PlayerID = hdg(hdk.Possession).PlayerCalled(2) Then
+					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
 						' Int(2 * Rnd) + 2 puts the second called player on spot 2 or 3 with equal
 						' odds. The others' spots 4, 5, 7, 13 and 14 never clash with 1, 2 or 3.
 						j = Int(2 * Rnd) + 2
-						hdk.OffenseLocation(j) = I
+						m_GameStatus.OffenseLocation(j) = I
 					End If
 				Next I
 				
 				'Everybody Else
 				For I = 1 To 5
-					If hde(hdk.Possession, I).PlayerID <> hdg(hdk.Possession).PlayerCalled(1) And hde(hdk.Possession, I).PlayerID <> hdg(hdk.Possession).PlayerCalled(2) Then
+					If hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(1) And hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(2) Then
 						
 						If I = 1 Then
-							hdk.OffenseLocation(4) = 1
+							m_GameStatus.OffenseLocation(4) = 1
 						ElseIf I = 2 Then 
-							hdk.OffenseLocation(5) = 2
+							m_GameStatus.OffenseLocation(5) = 2
 						ElseIf I = 3 Then 
-							hdk.OffenseLocation(7) = 3
+							m_GameStatus.OffenseLocation(7) = 3
 						ElseIf I = 4 Then 
-							hdk.OffenseLocation(14) = 4
+							m_GameStatus.OffenseLocation(14) = 4
 						ElseIf I = 5 Then 
-							hdk.OffenseLocation(13) = 5
+							m_GameStatus.OffenseLocation(13) = 5
 						End If
 					End If
 				Next I
@@ -703,7 +703,7 @@ Partial Public Class CSimEngine
 		' The last spot holding the carrier wins. If he was placed nowhere, BallPosition keeps its
 		' old value.
 		For x = 1 To 16
-			If hdk.PlayerWithBall = hdk.OffenseLocation(x) Then hdk.BallPosition = x
+			If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(x) Then m_GameStatus.BallPosition = x
 		Next x
 		
 		If C6AA1.DefenseSet = 1 Then
@@ -711,10 +711,10 @@ Partial Public Class CSimEngine
 			' the offense kept its formation and the defense arrays were left as they were.
 			If C6AA1.OffenseSet <= 1 Or C6AA1.OffenseSet > 4 Or (C6AA1.OffenseSet > 1 And Not (C6AA1.PlayStage = 2)) Then
 				For x = 1 To 16
-					If hdk.OffenseLocation(x) > 0 Then
+					If m_GameStatus.OffenseLocation(x) > 0 Then
 						' Each defender takes the spot of the offensive player he guards, read
 						' from that player's DefendedBy.
-						hdk.DefenseLocation(x) = hde(hdk.Possession, hdk.OffenseLocation(x)).DefendedBy
+						m_GameStatus.DefenseLocation(x) = hde(m_GameStatus.Possession, m_GameStatus.OffenseLocation(x)).DefendedBy
 					End If
 				Next x
 				
@@ -725,56 +725,56 @@ Partial Public Class CSimEngine
 		ElseIf C6AA1.DefenseSet = 2 Then 
 			' The zone is always rebuilt from scratch, and DefenseLocation2 stays empty in a zone.
 			For x = 1 To 16
-				hdk.DefenseLocation(x) = 0
-				hdk.DefenseLocation2(x) = 0
+				m_GameStatus.DefenseLocation(x) = 0
+				m_GameStatus.DefenseLocation2(x) = 0
 			Next x
 			
-			If hdk.BallPosition = 1 Then
-				hdk.DefenseLocation(11) = 1
-				hdk.DefenseLocation(10) = 2
-				hdk.DefenseLocation(13) = 3
-				hdk.DefenseLocation(12) = 4
-				hdk.DefenseLocation(15) = 5
-			ElseIf hdk.BallPosition = 2 Then 
-				hdk.DefenseLocation(10) = 1
-				hdk.DefenseLocation(2) = 2
-				hdk.DefenseLocation(15) = 3
-				hdk.DefenseLocation(8) = 4
-				hdk.DefenseLocation(12) = 5
-			ElseIf hdk.BallPosition = 3 Then 
-				hdk.DefenseLocation(3) = 1
-				hdk.DefenseLocation(11) = 2
-				hdk.DefenseLocation(9) = 3
-				hdk.DefenseLocation(15) = 4
-				hdk.DefenseLocation(13) = 5
-			ElseIf hdk.BallPosition = 4 Then 
-				hdk.DefenseLocation(10) = 1
-				hdk.DefenseLocation(6) = 2
-				hdk.DefenseLocation(15) = 3
-				hdk.DefenseLocation(4) = 4
-				hdk.DefenseLocation(12) = 5
-			ElseIf hdk.BallPosition = 5 Then 
-				hdk.DefenseLocation(7) = 1
-				hdk.DefenseLocation(11) = 2
-				hdk.DefenseLocation(5) = 3
-				hdk.DefenseLocation(15) = 4
-				hdk.DefenseLocation(13) = 5
+			If m_GameStatus.BallPosition = 1 Then
+				m_GameStatus.DefenseLocation(11) = 1
+				m_GameStatus.DefenseLocation(10) = 2
+				m_GameStatus.DefenseLocation(13) = 3
+				m_GameStatus.DefenseLocation(12) = 4
+				m_GameStatus.DefenseLocation(15) = 5
+			ElseIf m_GameStatus.BallPosition = 2 Then 
+				m_GameStatus.DefenseLocation(10) = 1
+				m_GameStatus.DefenseLocation(2) = 2
+				m_GameStatus.DefenseLocation(15) = 3
+				m_GameStatus.DefenseLocation(8) = 4
+				m_GameStatus.DefenseLocation(12) = 5
+			ElseIf m_GameStatus.BallPosition = 3 Then 
+				m_GameStatus.DefenseLocation(3) = 1
+				m_GameStatus.DefenseLocation(11) = 2
+				m_GameStatus.DefenseLocation(9) = 3
+				m_GameStatus.DefenseLocation(15) = 4
+				m_GameStatus.DefenseLocation(13) = 5
+			ElseIf m_GameStatus.BallPosition = 4 Then 
+				m_GameStatus.DefenseLocation(10) = 1
+				m_GameStatus.DefenseLocation(6) = 2
+				m_GameStatus.DefenseLocation(15) = 3
+				m_GameStatus.DefenseLocation(4) = 4
+				m_GameStatus.DefenseLocation(12) = 5
+			ElseIf m_GameStatus.BallPosition = 5 Then 
+				m_GameStatus.DefenseLocation(7) = 1
+				m_GameStatus.DefenseLocation(11) = 2
+				m_GameStatus.DefenseLocation(5) = 3
+				m_GameStatus.DefenseLocation(15) = 4
+				m_GameStatus.DefenseLocation(13) = 5
 			Else
 				
 				' Ball spots above 5 use one of two tables by parity. Spot 10 takes the even table
 				' and 11 the odd one, and a BallPosition of 0 also takes the even table.
-				If hdk.BallPosition Mod 2 <> 1 Then
-					hdk.DefenseLocation(14) = 1
-					hdk.DefenseLocation(6) = 2
-					hdk.DefenseLocation(15) = 3
-					hdk.DefenseLocation(8) = 4
-					hdk.DefenseLocation(12) = 5
+				If m_GameStatus.BallPosition Mod 2 <> 1 Then
+					m_GameStatus.DefenseLocation(14) = 1
+					m_GameStatus.DefenseLocation(6) = 2
+					m_GameStatus.DefenseLocation(15) = 3
+					m_GameStatus.DefenseLocation(8) = 4
+					m_GameStatus.DefenseLocation(12) = 5
 				Else
-					hdk.DefenseLocation(7) = 1
-					hdk.DefenseLocation(14) = 2
-					hdk.DefenseLocation(9) = 3
-					hdk.DefenseLocation(15) = 4
-					hdk.DefenseLocation(13) = 5
+					m_GameStatus.DefenseLocation(7) = 1
+					m_GameStatus.DefenseLocation(14) = 2
+					m_GameStatus.DefenseLocation(9) = 3
+					m_GameStatus.DefenseLocation(15) = 4
+					m_GameStatus.DefenseLocation(13) = 5
 				End If
 			End If
 		End If

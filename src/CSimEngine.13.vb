@@ -27,19 +27,19 @@ Partial Public Class CSimEngine
         Dim y As Short
         Dim x As Short
 
-        hdk.IsNewPossession = True
+        m_GameStatus.IsNewPossession = True
 
         ' Only TimeOutTeam 0 or 1 spends a timeout and marks a dead ball. Any other value still
         ' runs the sync and energy steps.
         If TimeOutTeam = 0 Then
-            hdk.HomeTimeOuts = hdk.HomeTimeOuts - 1
-            hdk.IsDeadball = True
+            m_GameStatus.HomeTimeOuts = m_GameStatus.HomeTimeOuts - 1
+            m_GameStatus.IsDeadball = True
         ElseIf TimeOutTeam = 1 Then
-            hdk.AwayTimeOuts = hdk.AwayTimeOuts - 1
-            hdk.IsDeadball = True
+            m_GameStatus.AwayTimeOuts = m_GameStatus.AwayTimeOuts - 1
+            m_GameStatus.IsDeadball = True
         End If
         ' From the fourth quarter on, with under two minutes left, the ball is set to position 1.
-        If hdk.Quarter >= 4 And hdk.Minutes < 2 Then hdk.BallPosition = 1
+        If m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes < 2 Then m_GameStatus.BallPosition = 1
         ' Copies each on-court entry and its hdf record into the hdh and B6AAA slot with the same
         ' PlayerID. This runs before the energy boost, so both copies start the boost from the
         ' same value. Slots with no on-court match are left unchanged.
@@ -90,19 +90,19 @@ Partial Public Class CSimEngine
         Next
 
         ' Play calling is skipped when TimeOutTeam is negative or a foul occurred on the play.
-        If TimeOutTeam >= 0 And hdk.FoulOnPlay = False Then
+        If TimeOutTeam >= 0 And m_GameStatus.FoulOnPlay = False Then
             Shotroll2 = Int(100 * Rnd()) + 1
             If HomeControl = 0 Then
-                ' Branching follows hdk.Possession, not the team being set, so the margin is
+                ' Branching follows m_GameStatus.Possession, not the team being set, so the margin is
                 ' always taken from the side with the ball: away minus home when Possession is 0,
                 ' home minus away otherwise. In the last 30 seconds of any quarter, a 3-point
                 ' deficit or ShootThrees = 1 forces play 3. A 2-point deficit splits plays 1 and 2
                 ' evenly, and anything else uses the normal odds.
-                If hdk.Possession = 0 Then
-                    If hdk.Minutes = 0 And hdk.Seconds < 30 Then
-                        If hdk.ScoreAway - hdk.ScoreHome = 3 Or hdg(0).ShootThrees = 1 Then
+                If m_GameStatus.Possession = 0 Then
+                    If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
+                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or hdg(0).ShootThrees = 1 Then
                             hdg(0).PlayCalled = 3
-                        ElseIf hdk.ScoreAway - hdk.ScoreHome = 2 Then
+                        ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
                             If Shotroll2 > 50 Then
                                 hdg(0).PlayCalled = 1
                             Else
@@ -128,10 +128,10 @@ Partial Public Class CSimEngine
                             hdg(0).PlayCalled = 3
                         End If
                     End If
-                ElseIf hdk.Minutes = 0 And hdk.Seconds < 30 Then
-                    If hdk.ScoreHome - hdk.ScoreAway = 3 Or hdg(0).ShootThrees = 1 Then
+                ElseIf m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
+                    If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or hdg(0).ShootThrees = 1 Then
                         hdg(0).PlayCalled = 3
-                    ElseIf hdk.ScoreHome - hdk.ScoreAway = 2 Then
+                    ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
                         If Shotroll2 > 50 Then
                             hdg(0).PlayCalled = 1
                         Else
@@ -162,13 +162,13 @@ Partial Public Class CSimEngine
                 ' Rating_PrefPerim.
                 If hdg(0).PlayCalled < 3 Then
                     For i = 1 To 5
-                        CalcArray(i) = hde(hdk.Possession, i).Rating_Scoring
+                        CalcArray(i) = hde(m_GameStatus.Possession, i).Rating_Scoring
                         TempTotal2 = TempTotal2 + CalcArray(i)
                     Next
 
                 Else
                     For i = 1 To 5
-                        CalcArray(i) = hde(hdk.Possession, i).Rating_PrefPerim
+                        CalcArray(i) = hde(m_GameStatus.Possession, i).Rating_PrefPerim
                         TempTotal2 = TempTotal2 + CalcArray(i)
                     Next
                 End If
@@ -198,24 +198,24 @@ Partial Public Class CSimEngine
                     ' Strict > keeps the lowest slot on ties and skips the chosen shooter. If
                     ' every other slot has Rating_Passing 0, BestPass2 stays 0 and slot 0 is read
                     ' below.
-                    If hde(hdk.Possession, i).Rating_Passing > BestPass And i <> hdg(0).PlayerCalled(2) Then
-                        BestPass = hde(hdk.Possession, i).Rating_Passing
+                    If hde(m_GameStatus.Possession, i).Rating_Passing > BestPass And i <> hdg(0).PlayerCalled(2) Then
+                        BestPass = hde(m_GameStatus.Possession, i).Rating_Passing
                         BestPass2 = i
                     End If
                 Next
-                hdg(0).PlayerCalled(1) = hde(hdk.Possession, BestPass2).PlayerID
+                hdg(0).PlayerCalled(1) = hde(m_GameStatus.Possession, BestPass2).PlayerID
                 ' PlayerCalled(2) holds a slot index 1-5 until here. The passer search compares
                 ' against that index, so it must run before this line turns it into a PlayerID.
-                hdg(0).PlayerCalled(2) = hde(hdk.Possession, hdg(0).PlayerCalled(2)).PlayerID
+                hdg(0).PlayerCalled(2) = hde(m_GameStatus.Possession, hdg(0).PlayerCalled(2)).PlayerID
             End If
             ' Shotroll2 is not re-rolled here. It holds the player-pick roll from the home block
             ' if HomeControl is 0, otherwise the play roll drawn at the top.
             If VisitorControl = 0 Then
-                If hdk.Possession = 0 Then
-                    If hdk.Minutes = 0 And hdk.Seconds < 30 Then
-                        If hdk.ScoreAway - hdk.ScoreHome = 3 Or hdg(1).ShootThrees = 1 Then
+                If m_GameStatus.Possession = 0 Then
+                    If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
+                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or hdg(1).ShootThrees = 1 Then
                             hdg(1).PlayCalled = 3
-                        ElseIf hdk.ScoreAway - hdk.ScoreHome = 2 Then
+                        ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
                             If Shotroll2 > 50 Then
                                 hdg(1).PlayCalled = 1
                             Else
@@ -239,10 +239,10 @@ Partial Public Class CSimEngine
                             hdg(1).PlayCalled = 3
                         End If
                     End If
-                ElseIf hdk.Minutes = 0 And hdk.Seconds < 30 Then
-                    If hdk.ScoreHome - hdk.ScoreAway = 3 Or hdg(1).ShootThrees = 1 Then
+                ElseIf m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
+                    If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or hdg(1).ShootThrees = 1 Then
                         hdg(1).PlayCalled = 3
-                    ElseIf hdk.ScoreHome - hdk.ScoreAway = 2 Then
+                    ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
                         If Shotroll2 > 50 Then
                             hdg(1).PlayCalled = 1
                         Else
@@ -271,14 +271,14 @@ Partial Public Class CSimEngine
                 Shotroll2 = Int(100 * Rnd()) + 1
                 If hdg(1).PlayCalled < 3 Then
                     For i = 1 To 5
-                        ' Players come from hde(hdk.Possession, ...), the side with the ball, even
+                        ' Players come from hde(m_GameStatus.Possession, ...), the side with the ball, even
                         ' while filling hdg(1).
-                        CalcArray(i) = hde(hdk.Possession, i).Rating_Scoring
+                        CalcArray(i) = hde(m_GameStatus.Possession, i).Rating_Scoring
                         TempTotal2 = TempTotal2 + CalcArray(i)
                     Next
                 Else
                     For i = 1 To 5
-                        CalcArray(i) = hde(hdk.Possession, i).Rating_PrefPerim
+                        CalcArray(i) = hde(m_GameStatus.Possession, i).Rating_PrefPerim
                         TempTotal2 = TempTotal2 + CalcArray(i)
                     Next
                 End If
@@ -300,13 +300,13 @@ Partial Public Class CSimEngine
                 BestPass = 0
                 BestPass2 = 0
                 For i = 1 To 5
-                    If hde(hdk.Possession, i).Rating_Passing > BestPass And i <> hdg(1).PlayerCalled(2) Then
-                        BestPass = hde(hdk.Possession, i).Rating_Passing
+                    If hde(m_GameStatus.Possession, i).Rating_Passing > BestPass And i <> hdg(1).PlayerCalled(2) Then
+                        BestPass = hde(m_GameStatus.Possession, i).Rating_Passing
                         BestPass2 = i
                     End If
                 Next
-                hdg(1).PlayerCalled(1) = hde(hdk.Possession, BestPass2).PlayerID
-                hdg(1).PlayerCalled(2) = hde(hdk.Possession, hdg(1).PlayerCalled(2)).PlayerID
+                hdg(1).PlayerCalled(1) = hde(m_GameStatus.Possession, BestPass2).PlayerID
+                hdg(1).PlayerCalled(2) = hde(m_GameStatus.Possession, hdg(1).PlayerCalled(2)).PlayerID
             End If
         End If
         ' Resetting to -1 keeps the play-calling block from running on a later call until a new
@@ -325,121 +325,121 @@ Partial Public Class CSimEngine
     ''' cleared. Positions 1 and 16 or above, or an undoubled handler, leave both arrays untouched.
     ''' </summary>
     Private Sub HandleTrap()
-        If hde(hdk.Possession, hdk.PlayerWithBall).Doubled = 1 Then
-            If hdk.BallPosition > 1 And hdk.BallPosition < 16 Then
-                If hdk.BallPosition = 2 Then
-                    If hdk.DefenseLocation(1) > 0 Then
-                        hdk.DefenseLocation2(2) = hdk.DefenseLocation(1)
-                        hdk.DefenseLocation(1) = 0
+        If hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Doubled = 1 Then
+            If m_GameStatus.BallPosition > 1 And m_GameStatus.BallPosition < 16 Then
+                If m_GameStatus.BallPosition = 2 Then
+                    If m_GameStatus.DefenseLocation(1) > 0 Then
+                        m_GameStatus.DefenseLocation2(2) = m_GameStatus.DefenseLocation(1)
+                        m_GameStatus.DefenseLocation(1) = 0
                     End If
-                ElseIf hdk.BallPosition = 3 Then
-                    If hdk.DefenseLocation(1) > 0 Then
-                        hdk.DefenseLocation2(3) = hdk.DefenseLocation(1)
-                        hdk.DefenseLocation(1) = 0
+                ElseIf m_GameStatus.BallPosition = 3 Then
+                    If m_GameStatus.DefenseLocation(1) > 0 Then
+                        m_GameStatus.DefenseLocation2(3) = m_GameStatus.DefenseLocation(1)
+                        m_GameStatus.DefenseLocation(1) = 0
                     End If
-                ElseIf hdk.BallPosition = 4 Then
-                    If hdk.DefenseLocation(2) > 0 Then
-                        hdk.DefenseLocation2(4) = hdk.DefenseLocation(2)
-                        hdk.DefenseLocation(2) = 0
+                ElseIf m_GameStatus.BallPosition = 4 Then
+                    If m_GameStatus.DefenseLocation(2) > 0 Then
+                        m_GameStatus.DefenseLocation2(4) = m_GameStatus.DefenseLocation(2)
+                        m_GameStatus.DefenseLocation(2) = 0
                     End If
-                ElseIf hdk.BallPosition = 5 Then
-                    If hdk.DefenseLocation(3) > 0 Then
-                        hdk.DefenseLocation2(5) = hdk.DefenseLocation(3)
-                        hdk.DefenseLocation(3) = 0
+                ElseIf m_GameStatus.BallPosition = 5 Then
+                    If m_GameStatus.DefenseLocation(3) > 0 Then
+                        m_GameStatus.DefenseLocation2(5) = m_GameStatus.DefenseLocation(3)
+                        m_GameStatus.DefenseLocation(3) = 0
                     End If
-                ElseIf hdk.BallPosition = 6 Then
+                ElseIf m_GameStatus.BallPosition = 6 Then
                     ' Candidates are tried in the order written. Only the first occupied one
                     ' moves, and if none is occupied nothing changes.
-                    If hdk.DefenseLocation(10) > 0 Then
-                        hdk.DefenseLocation2(6) = hdk.DefenseLocation(10)
-                        hdk.DefenseLocation(10) = 0
-                    ElseIf hdk.DefenseLocation(2) > 0 Then
-                        hdk.DefenseLocation2(6) = hdk.DefenseLocation(2)
-                        hdk.DefenseLocation(2) = 0
+                    If m_GameStatus.DefenseLocation(10) > 0 Then
+                        m_GameStatus.DefenseLocation2(6) = m_GameStatus.DefenseLocation(10)
+                        m_GameStatus.DefenseLocation(10) = 0
+                    ElseIf m_GameStatus.DefenseLocation(2) > 0 Then
+                        m_GameStatus.DefenseLocation2(6) = m_GameStatus.DefenseLocation(2)
+                        m_GameStatus.DefenseLocation(2) = 0
                     End If
-                ElseIf hdk.BallPosition = 7 Then
-                    If hdk.DefenseLocation(11) > 0 Then
-                        hdk.DefenseLocation2(7) = hdk.DefenseLocation(11)
-                        hdk.DefenseLocation(11) = 0
-                    ElseIf hdk.DefenseLocation(3) > 0 Then
-                        hdk.DefenseLocation2(7) = hdk.DefenseLocation(3)
-                        hdk.DefenseLocation(3) = 0
+                ElseIf m_GameStatus.BallPosition = 7 Then
+                    If m_GameStatus.DefenseLocation(11) > 0 Then
+                        m_GameStatus.DefenseLocation2(7) = m_GameStatus.DefenseLocation(11)
+                        m_GameStatus.DefenseLocation(11) = 0
+                    ElseIf m_GameStatus.DefenseLocation(3) > 0 Then
+                        m_GameStatus.DefenseLocation2(7) = m_GameStatus.DefenseLocation(3)
+                        m_GameStatus.DefenseLocation(3) = 0
                     End If
-                ElseIf hdk.BallPosition = 8 Then
-                    If hdk.DefenseLocation(4) > 0 Then
-                        hdk.DefenseLocation2(8) = hdk.DefenseLocation(4)
-                        hdk.DefenseLocation(4) = 0
-                    ElseIf hdk.DefenseLocation(6) > 0 Then
-                        hdk.DefenseLocation2(8) = hdk.DefenseLocation(6)
-                        hdk.DefenseLocation(6) = 0
+                ElseIf m_GameStatus.BallPosition = 8 Then
+                    If m_GameStatus.DefenseLocation(4) > 0 Then
+                        m_GameStatus.DefenseLocation2(8) = m_GameStatus.DefenseLocation(4)
+                        m_GameStatus.DefenseLocation(4) = 0
+                    ElseIf m_GameStatus.DefenseLocation(6) > 0 Then
+                        m_GameStatus.DefenseLocation2(8) = m_GameStatus.DefenseLocation(6)
+                        m_GameStatus.DefenseLocation(6) = 0
                     End If
-                ElseIf hdk.BallPosition = 9 Then
-                    If hdk.DefenseLocation(5) > 0 Then
-                        hdk.DefenseLocation2(9) = hdk.DefenseLocation(5)
-                        hdk.DefenseLocation(5) = 0
-                    ElseIf hdk.DefenseLocation(7) > 0 Then
-                        hdk.DefenseLocation2(9) = hdk.DefenseLocation(7)
-                        hdk.DefenseLocation(7) = 0
+                ElseIf m_GameStatus.BallPosition = 9 Then
+                    If m_GameStatus.DefenseLocation(5) > 0 Then
+                        m_GameStatus.DefenseLocation2(9) = m_GameStatus.DefenseLocation(5)
+                        m_GameStatus.DefenseLocation(5) = 0
+                    ElseIf m_GameStatus.DefenseLocation(7) > 0 Then
+                        m_GameStatus.DefenseLocation2(9) = m_GameStatus.DefenseLocation(7)
+                        m_GameStatus.DefenseLocation(7) = 0
                     End If
-                ElseIf hdk.BallPosition = 10 Then
-                    If hdk.DefenseLocation(14) > 0 Then
-                        hdk.DefenseLocation2(10) = hdk.DefenseLocation(14)
-                        hdk.DefenseLocation(14) = 0
-                    ElseIf hdk.DefenseLocation(6) > 0 Then
-                        hdk.DefenseLocation2(10) = hdk.DefenseLocation(6)
-                        hdk.DefenseLocation(6) = 0
+                ElseIf m_GameStatus.BallPosition = 10 Then
+                    If m_GameStatus.DefenseLocation(14) > 0 Then
+                        m_GameStatus.DefenseLocation2(10) = m_GameStatus.DefenseLocation(14)
+                        m_GameStatus.DefenseLocation(14) = 0
+                    ElseIf m_GameStatus.DefenseLocation(6) > 0 Then
+                        m_GameStatus.DefenseLocation2(10) = m_GameStatus.DefenseLocation(6)
+                        m_GameStatus.DefenseLocation(6) = 0
                     End If
-                ElseIf hdk.BallPosition = 11 Then
-                    If hdk.DefenseLocation(14) > 0 Then
-                        hdk.DefenseLocation2(11) = hdk.DefenseLocation(14)
-                        hdk.DefenseLocation(14) = 0
-                    ElseIf hdk.DefenseLocation(7) > 0 Then
-                        hdk.DefenseLocation2(11) = hdk.DefenseLocation(7)
-                        hdk.DefenseLocation(7) = 0
+                ElseIf m_GameStatus.BallPosition = 11 Then
+                    If m_GameStatus.DefenseLocation(14) > 0 Then
+                        m_GameStatus.DefenseLocation2(11) = m_GameStatus.DefenseLocation(14)
+                        m_GameStatus.DefenseLocation(14) = 0
+                    ElseIf m_GameStatus.DefenseLocation(7) > 0 Then
+                        m_GameStatus.DefenseLocation2(11) = m_GameStatus.DefenseLocation(7)
+                        m_GameStatus.DefenseLocation(7) = 0
                     End If
-                ElseIf hdk.BallPosition = 12 Then
-                    If hdk.DefenseLocation(6) > 0 Then
-                        hdk.DefenseLocation2(12) = hdk.DefenseLocation(6)
-                        hdk.DefenseLocation(6) = 0
-                    ElseIf hdk.DefenseLocation(8) > 0 Then
-                        hdk.DefenseLocation2(12) = hdk.DefenseLocation(8)
-                        hdk.DefenseLocation(8) = 0
-                    ElseIf hdk.DefenseLocation(15) > 0 Then
-                        hdk.DefenseLocation2(12) = hdk.DefenseLocation(15)
-                        hdk.DefenseLocation(15) = 0
+                ElseIf m_GameStatus.BallPosition = 12 Then
+                    If m_GameStatus.DefenseLocation(6) > 0 Then
+                        m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(6)
+                        m_GameStatus.DefenseLocation(6) = 0
+                    ElseIf m_GameStatus.DefenseLocation(8) > 0 Then
+                        m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(8)
+                        m_GameStatus.DefenseLocation(8) = 0
+                    ElseIf m_GameStatus.DefenseLocation(15) > 0 Then
+                        m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(15)
+                        m_GameStatus.DefenseLocation(15) = 0
                     End If
-                ElseIf hdk.BallPosition = 13 Then
-                    If hdk.DefenseLocation(7) > 0 Then
-                        hdk.DefenseLocation2(13) = hdk.DefenseLocation(7)
-                        hdk.DefenseLocation(7) = 0
-                    ElseIf hdk.DefenseLocation(9) > 0 Then
-                        hdk.DefenseLocation2(13) = hdk.DefenseLocation(9)
-                        hdk.DefenseLocation(9) = 0
-                    ElseIf hdk.DefenseLocation(15) > 0 Then
-                        hdk.DefenseLocation2(13) = hdk.DefenseLocation(15)
-                        hdk.DefenseLocation(15) = 0
+                ElseIf m_GameStatus.BallPosition = 13 Then
+                    If m_GameStatus.DefenseLocation(7) > 0 Then
+                        m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(7)
+                        m_GameStatus.DefenseLocation(7) = 0
+                    ElseIf m_GameStatus.DefenseLocation(9) > 0 Then
+                        m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(9)
+                        m_GameStatus.DefenseLocation(9) = 0
+                    ElseIf m_GameStatus.DefenseLocation(15) > 0 Then
+                        m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(15)
+                        m_GameStatus.DefenseLocation(15) = 0
                     End If
-                ElseIf hdk.BallPosition = 14 Then
-                    If hdk.DefenseLocation(11) > 0 Then
-                        hdk.DefenseLocation2(14) = hdk.DefenseLocation(11)
-                        hdk.DefenseLocation(11) = 0
-                    ElseIf hdk.DefenseLocation(10) > 0 Then
-                        hdk.DefenseLocation2(14) = hdk.DefenseLocation(10)
-                        hdk.DefenseLocation(10) = 0
-                    ElseIf hdk.DefenseLocation(1) > 0 Then
-                        hdk.DefenseLocation2(14) = hdk.DefenseLocation(1)
-                        hdk.DefenseLocation(1) = 0
+                ElseIf m_GameStatus.BallPosition = 14 Then
+                    If m_GameStatus.DefenseLocation(11) > 0 Then
+                        m_GameStatus.DefenseLocation2(14) = m_GameStatus.DefenseLocation(11)
+                        m_GameStatus.DefenseLocation(11) = 0
+                    ElseIf m_GameStatus.DefenseLocation(10) > 0 Then
+                        m_GameStatus.DefenseLocation2(14) = m_GameStatus.DefenseLocation(10)
+                        m_GameStatus.DefenseLocation(10) = 0
+                    ElseIf m_GameStatus.DefenseLocation(1) > 0 Then
+                        m_GameStatus.DefenseLocation2(14) = m_GameStatus.DefenseLocation(1)
+                        m_GameStatus.DefenseLocation(1) = 0
                     End If
-                ElseIf hdk.BallPosition = 15 Then
-                    If hdk.DefenseLocation(11) > 0 Then
-                        hdk.DefenseLocation2(15) = hdk.DefenseLocation(11)
-                        hdk.DefenseLocation(11) = 0
-                    ElseIf hdk.DefenseLocation(10) > 0 Then
-                        hdk.DefenseLocation2(15) = hdk.DefenseLocation(10)
-                        hdk.DefenseLocation(10) = 0
-                    ElseIf hdk.DefenseLocation(14) > 0 Then
-                        hdk.DefenseLocation2(15) = hdk.DefenseLocation(14)
-                        hdk.DefenseLocation(14) = 0
+                ElseIf m_GameStatus.BallPosition = 15 Then
+                    If m_GameStatus.DefenseLocation(11) > 0 Then
+                        m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(11)
+                        m_GameStatus.DefenseLocation(11) = 0
+                    ElseIf m_GameStatus.DefenseLocation(10) > 0 Then
+                        m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(10)
+                        m_GameStatus.DefenseLocation(10) = 0
+                    ElseIf m_GameStatus.DefenseLocation(14) > 0 Then
+                        m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(14)
+                        m_GameStatus.DefenseLocation(14) = 0
                     End If
                 End If
             End If
@@ -455,7 +455,7 @@ Partial Public Class CSimEngine
                 ' The lower factors (1.1, 1.15) apply to the side in possession, and to the
                 ' defenders when DefensePressure is below 4. Defenders at pressure 4 or more drain
                 ' with 1.6 and 1.65. Slot 5 always drains slightly faster than slots 1-4.
-                If hdk.Possession = i Or (hdk.Defenders = i And C6AA1.DefensePressure < 4) Then
+                If m_GameStatus.Possession = i Or (m_GameStatus.Defenders = i And C6AA1.DefensePressure < 4) Then
                     If y < 5 Then
                         ' Drain is 9 × (0.075 - CurrentEnergy × Rating_Endurance / 150000) ×
                         ' factor, so it shrinks as energy and endurance rise. With energy 100,
@@ -521,33 +521,33 @@ Partial Public Class CSimEngine
         Dim PotAsRt As Short
 
         If z = 1 Then
-            If hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 90 Then
+            If hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
                 PotAsRt = 5
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 80 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
                 PotAsRt = 15
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 70 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
                 PotAsRt = 20
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 60 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
                 PotAsRt = 25
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 50 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
                 PotAsRt = 30
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 40 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
                 PotAsRt = 35
             Else
                 PotAsRt = 40
             End If
         Else
-            If hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 90 Then
+            If hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
                 PotAsRt = 10
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 80 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
                 PotAsRt = 16
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 70 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
                 PotAsRt = 20
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 60 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
                 PotAsRt = 24
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 50 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
                 PotAsRt = 27
-            ElseIf hde(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 40 Then
+            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
                 PotAsRt = 30
             Else
                 PotAsRt = 32
@@ -556,7 +556,7 @@ Partial Public Class CSimEngine
         ' The roll is 1-100, so PotAsRt is a direct percentage: passing 75 with z = 1 gives a 20%
         ' chance.
         Shotroll = Int(Rnd() * 100) + 1
-        If Shotroll <= PotAsRt Then hdk.PotentialAssistBy = 0
+        If Shotroll <= PotAsRt Then m_GameStatus.PotentialAssistBy = 0
     End Sub
 
 #End Region 'Private Methods

@@ -60,13 +60,13 @@ Partial Public Class CSimEngine
 
                         'If the team lost and the player did not get enough time on the court
                         If x1 = 0 Then
-                            If hdk.ScoreHome < hdk.ScoreAway Then
+                            If m_GameStatus.ScoreHome < m_GameStatus.ScoreAway Then
                                 If B6AAA(x1, y1).SecondsPlayed < Minutes Then
                                     FoundPlayer = True
                                 End If
                             End If
                         Else
-                            If hdk.ScoreAway < hdk.ScoreHome Then
+                            If m_GameStatus.ScoreAway < m_GameStatus.ScoreHome Then
                                 If B6AAA(x1, y1).SecondsPlayed < Minutes Then
                                     FoundPlayer = True
                                 End If
@@ -204,7 +204,7 @@ Partial Public Class CSimEngine
                         ' time gives -1 or 0. Injured players keep 0.
                         If .InjuryID = 0 Then
                             If x1 = 0 Then
-                                If hdk.ScoreHome > hdk.ScoreAway Then
+                                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                                     ' A winner already at AttitudeC 100 who played enough falls
                                     ' through both tests and keeps Atti 0.
                                     If B6AAA(x1, y1).SecondsPlayed >= Minutes And .AttitudeC < 100 Then
@@ -218,7 +218,7 @@ Partial Public Class CSimEngine
                                     Atti = Int(Rnd * 2) - 1
                                 End If
                             Else
-                                If hdk.ScoreAway > hdk.ScoreHome Then
+                                If m_GameStatus.ScoreAway > m_GameStatus.ScoreHome Then
                                     If B6AAA(x1, y1).SecondsPlayed >= Minutes And .AttitudeC < 100 Then
                                         Atti = Int(Rnd * 2) + 1
                                     ElseIf B6AAA(x1, y1).SecondsPlayed < Minutes Then

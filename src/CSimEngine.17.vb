@@ -243,41 +243,41 @@ Partial Public Class CSimEngine
 	End Sub
 
     ''' <summary>
-    ''' These properties only pass through the clock state held in hdk.
+    ''' These properties only pass through the clock state held in m_GameStatus.
     ''' </summary>
     Public ReadOnly Property IsEndOfGame() As Boolean
         Get
-            IsEndOfGame = hdk.IsEndOfGame
+            IsEndOfGame = m_GameStatus.IsEndOfGame
         End Get
     End Property
     Public ReadOnly Property IsStartOfGame() As Boolean
         Get
-            IsStartOfGame = hdk.IsStartOfGame
+            IsStartOfGame = m_GameStatus.IsStartOfGame
         End Get
     End Property
     Public ReadOnly Property IsDeadball() As Boolean
         Get
-            IsDeadball = hdk.IsDeadball
+            IsDeadball = m_GameStatus.IsDeadball
         End Get
     End Property
     Public ReadOnly Property Minutes() As Short
         Get
-            Minutes = hdk.Minutes
+            Minutes = m_GameStatus.Minutes
         End Get
     End Property
     Public ReadOnly Property Quarter() As Short
         Get
-            Quarter = hdk.Quarter
+            Quarter = m_GameStatus.Quarter
         End Get
     End Property
     Public ReadOnly Property HomeTimeOuts() As Short
         Get
-            HomeTimeOuts = hdk.HomeTimeOuts
+            HomeTimeOuts = m_GameStatus.HomeTimeOuts
         End Get
     End Property
     Public ReadOnly Property AwayTimeOuts() As Short
         Get
-            AwayTimeOuts = hdk.AwayTimeOuts
+            AwayTimeOuts = m_GameStatus.AwayTimeOuts
         End Get
     End Property
 
@@ -327,9 +327,9 @@ Partial Public Class CSimEngine
         If CAN_CHANGE Then
             ' Full-court pressure is considered only when BallPosition is 0 and the ball is not
             ' being inbounded. A FullCtD above 10 matches no case and leaves FullCountVal at 0.
-            If hdk.BallPosition = 0 And Not hdk.IsInbounds Then
+            If m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds Then
                 'Determine whether AI should make a defensive change, according to settings vs. opponent's ratings
-                Select Case hdi(hdk.Defenders).FullCtD
+                Select Case hdi(m_GameStatus.Defenders).FullCtD
                     Case 10
                         FullCountVal = 90
                     Case 9
@@ -357,7 +357,7 @@ Partial Public Class CSimEngine
             End If
 
             ' A ZoneD above 10 matches no case and leaves ZoneVal at 0, so no zone is picked.
-            Select Case hdi(hdk.Defenders).ZoneD
+            Select Case hdi(m_GameStatus.Defenders).ZoneD
                 Case 10
                     ZoneVal = 90
                 Case 9
@@ -390,7 +390,7 @@ Partial Public Class CSimEngine
             Else
                 prob2 = CShort(Int(100 * Rnd()) + 1)
                 'Consider reversion to type
-                If prob2 <= 20 Or hdg(hdk.Defenders).LastDefense = 0 Then
+                If prob2 <= 20 Or hdg(m_GameStatus.Defenders).LastDefense = 0 Then
                     'Base Percentage: 20
                     If probreversion <= ZoneVal Then
                         actionnum = eDefenseSetNum.Zone23
@@ -398,10 +398,10 @@ Partial Public Class CSimEngine
                         actionnum = eDefenseSetNum.ManToMan
                     End If
                 Else
-                    If hdg(hdk.Defenders).LastDefense = 3 Then
+                    If hdg(m_GameStatus.Defenders).LastDefense = 3 Then
                         actionnum = eDefenseSetNum.ManToMan
                     Else
-                        actionnum = hdg(hdk.Defenders).LastDefense
+                        actionnum = hdg(m_GameStatus.Defenders).LastDefense
                     End If
                 End If
             End If
@@ -410,17 +410,17 @@ Partial Public Class CSimEngine
 
 		' When this side's control flag is 0 and IntFoul is 1, a set below 3 is forced to 3, but
 		' only in the same ball-position and inbounds state that allows full court.
-		If actionnum < 3 And hdg(hdk.Defenders).IntFoul = 1 And hdk.BallPosition = 0 And Not hdk.IsInbounds Then
-			If hdk.Defenders = 0 And HomeControl = 0 Then
+		If actionnum < 3 And hdg(m_GameStatus.Defenders).IntFoul = 1 And m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds Then
+			If m_GameStatus.Defenders = 0 And HomeControl = 0 Then
 				actionnum = 3
-			ElseIf hdk.Defenders = 1 And VisitorControl = 0 Then 
+			ElseIf m_GameStatus.Defenders = 1 And VisitorControl = 0 Then 
 				actionnum = 3
 			End If
 		End If
 
 		' The set is stored after the override, so a forced 3 comes back as man-to-man the next
 		' time the last set is repeated.
-		hdg(hdk.Defenders).LastDefense = actionnum
+		hdg(m_GameStatus.Defenders).LastDefense = actionnum
 		GetDefenseSet = actionnum
 
 	End Function
@@ -433,7 +433,7 @@ Partial Public Class CSimEngine
 		Dim Soft, Normal, Tight As Short
 
         If CAN_CHANGE Then
-            Select Case hdi(hdk.Defenders).DefIntensity
+            Select Case hdi(m_GameStatus.Defenders).DefIntensity
                 Case Is <= 1
                     Soft = 80
                     Normal = 20

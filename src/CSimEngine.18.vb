@@ -39,7 +39,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property HomeTeam As CoreInfo
         Get
-            Return hdk
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property HomeTeamStats As BoxscoreStats(,)

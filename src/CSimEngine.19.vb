@@ -30,7 +30,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property GameState As CoreInfo
         Get
-            Return hdk
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property PlayState As Controls

@@ -5,7 +5,7 @@ Partial Public Class CSimEngine
 
     Private ReadOnly Property game_scores As CoreInfo
         Get
-            Return hdk
+            Return m_GameStatus
         End Get
     End Property
     Private ReadOnly Property sim_teams As TeamBasic()

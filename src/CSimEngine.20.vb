@@ -22,12 +22,12 @@ Partial Public Class CSimEngine
 
             For P1 = 1 To 5
                 'Set scoring rating (ignoring those with ball)
-                If hdk.PlayerWithBall = P1 Then
+                If m_GameStatus.PlayerWithBall = P1 Then
                     intPlayerPreference(P1) = 0
                 Else
                     ' The weight is 0.9 of scoring plus 0.1 of passing, floored. Scoring 80 and
                     ' Passing 60 give (288 + 24) / 4 = 78.
-                    intPlayerPreference(P1) = Int((hde(hdk.Possession, P1).Rating_Scoring * 3.6 + hde(hdk.Possession, P1).Rating_Passing * 0.4) / 4)
+                    intPlayerPreference(P1) = Int((hde(m_GameStatus.Possession, P1).Rating_Scoring * 3.6 + hde(m_GameStatus.Possession, P1).Rating_Passing * 0.4) / 4)
                 End If
 
                 'Adjust pass option chances based on coverage
@@ -35,11 +35,11 @@ Partial Public Class CSimEngine
                     For i = 1 To 16
                         ' Not (x <> P1) is x = P1. Every spot the player holds applies its factor
                         ' again, so factors compound across spots.
-                        If Not hdk.OffenseLocation(i) <> P1 Then
+                        If Not m_GameStatus.OffenseLocation(i) <> P1 Then
                             ' Spots 12 and up cut the weight, more sharply when the passer's
                             ' rating is below 65. Spots 1 to 5 raise it, and 6 to 11 leave it.
                             If i >= 12 Then
-                                If hde(hdk.Possession, hdk.PlayerWithBall).Rating_Passing < 65 Then
+                                If hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 65 Then
                                     intPlayerPreference(P1) = Int(intPlayerPreference(P1) * 0.75)
                                 Else
                                     intPlayerPreference(P1) = Int(intPlayerPreference(P1) * 0.95)
@@ -48,14 +48,14 @@ Partial Public Class CSimEngine
                                 intPlayerPreference(P1) = Int(intPlayerPreference(P1) * 1.05)
                             End If
                             ' An empty defender spot adds 10% on top.
-                            If hdk.DefenseLocation(i) = 0 Then
+                            If m_GameStatus.DefenseLocation(i) = 0 Then
                                 intPlayerPreference(P1) = Int(intPlayerPreference(P1) * 1.1)
                             End If
                         End If
                     Next i
                 Else
                     For i = 1 To 16
-                        If Not hdk.OffenseLocation(i) <> P1 Then
+                        If Not m_GameStatus.OffenseLocation(i) <> P1 Then
                             If i >= 12 Then
                                 intPlayerPreference(P1) = Int(intPlayerPreference(P1) * 0.8)
                             ElseIf i < 6 Then
@@ -94,7 +94,7 @@ Partial Public Class CSimEngine
 
             ' The holder's own share is 0, so this is reached when the holder is 5 and the
             ' leftover band is drawn. 5 goes to 4, and 1 would go to 2.
-            If ReturnVal = hdk.PlayerWithBall Then
+            If ReturnVal = m_GameStatus.PlayerWithBall Then
                 If ReturnVal = 1 Then
                     ReturnVal = 2
                 Else
@@ -107,7 +107,7 @@ Partial Public Class CSimEngine
             ' OffenseSet 1 follows fixed routes keyed on the holder and BallPosition. Each Rnd
             ' draw splits between the listed receivers.
             If C6AA1.PlayVersion = 1 Or C6AA1.PlayVersion = 2 Then
-                If hdk.PlayerWithBall = 1 Then
+                If m_GameStatus.PlayerWithBall = 1 Then
                     If GoToPO = True Then
                         ReturnVal = 5
                     Else
@@ -118,11 +118,11 @@ Partial Public Class CSimEngine
                             ReturnVal = 3
                         End If
                     End If
-                ElseIf hdk.PlayerWithBall = 2 Then
+                ElseIf m_GameStatus.PlayerWithBall = 2 Then
                     If GoToPO = True Then
                         ReturnVal = 5
                     Else
-                        If hdk.BallPosition = 2 Then
+                        If m_GameStatus.BallPosition = 2 Then
                             i = Int(Rnd() * 100) + 1
                             If i <= 50 Then
                                 ReturnVal = 1
@@ -133,11 +133,11 @@ Partial Public Class CSimEngine
                             ReturnVal = 1
                         End If
                     End If
-                ElseIf hdk.PlayerWithBall = 3 Then
+                ElseIf m_GameStatus.PlayerWithBall = 3 Then
                     If GoToPO = True Then
                         ReturnVal = 5
                     Else
-                        If hdk.BallPosition = 3 Then
+                        If m_GameStatus.BallPosition = 3 Then
                             i = Int(Rnd() * 100) + 1
                             If i <= 50 Then
                                 ReturnVal = 1
@@ -148,8 +148,8 @@ Partial Public Class CSimEngine
                             ReturnVal = 1
                         End If
                     End If
-                ElseIf hdk.PlayerWithBall = 4 Then
-                    If hdk.BallPosition = 4 Or hdk.BallPosition = 8 Then
+                ElseIf m_GameStatus.PlayerWithBall = 4 Then
+                    If m_GameStatus.BallPosition = 4 Or m_GameStatus.BallPosition = 8 Then
                         If GoToPO = True Then
                             i = Int(Rnd() * 100) + 1
                             If i <= 50 Then
@@ -182,8 +182,8 @@ Partial Public Class CSimEngine
                             End If
                         End If
                     End If
-                ElseIf hdk.PlayerWithBall = 5 Then
-                    If hdk.BallPosition = 14 Then
+                ElseIf m_GameStatus.PlayerWithBall = 5 Then
+                    If m_GameStatus.BallPosition = 14 Then
                         If GoToPO = True Then
                             ReturnVal = 4
                         Else
@@ -200,7 +200,7 @@ Partial Public Class CSimEngine
                     Else
                         If GoToPO = True Then
                             ReturnVal = 3
-                        ElseIf hdk.BallPosition = 12 Then
+                        ElseIf m_GameStatus.BallPosition = 12 Then
                             i = Int(Rnd() * 100) + 1
                             If i <= 40 Then
                                 ReturnVal = 2
@@ -209,7 +209,7 @@ Partial Public Class CSimEngine
                             Else
                                 ReturnVal = 1
                             End If
-                        ElseIf hdk.BallPosition = 13 Then
+                        ElseIf m_GameStatus.BallPosition = 13 Then
                             i = Int(Rnd() * 100) + 1
                             If i <= 40 Then
                                 ReturnVal = 3
@@ -234,7 +234,7 @@ Partial Public Class CSimEngine
                     End If
                 End If
             ElseIf C6AA1.PlayVersion = 3 Or C6AA1.PlayVersion = 4 Then
-                If hdk.PlayerWithBall = 1 Then
+                If m_GameStatus.PlayerWithBall = 1 Then
                     If GoToPO = True Then
                         ReturnVal = 5
                     Else
@@ -245,7 +245,7 @@ Partial Public Class CSimEngine
                             ReturnVal = 3
                         End If
                     End If
-                ElseIf hdk.PlayerWithBall = 2 Then
+                ElseIf m_GameStatus.PlayerWithBall = 2 Then
                     If GoToPO = True Then
                         i = Int(Rnd() * 100) + 1
                         If i <= 80 Then
@@ -256,7 +256,7 @@ Partial Public Class CSimEngine
                     Else
                         ReturnVal = 1
                     End If
-                ElseIf hdk.PlayerWithBall = 3 Then
+                ElseIf m_GameStatus.PlayerWithBall = 3 Then
                     If GoToPO = True Then
                         i = Int(Rnd() * 100) + 1
                         If i <= 80 Then
@@ -267,7 +267,7 @@ Partial Public Class CSimEngine
                     Else
                         ReturnVal = 1
                     End If
-                ElseIf hdk.PlayerWithBall = 4 Then
+                ElseIf m_GameStatus.PlayerWithBall = 4 Then
                     If GoToPO = True Then
                         ReturnVal = 2
                     Else
@@ -278,8 +278,8 @@ Partial Public Class CSimEngine
                             ReturnVal = 1
                         End If
                     End If
-                ElseIf hdk.PlayerWithBall = 5 Then
-                    If hdk.BallPosition = 14 Then
+                ElseIf m_GameStatus.PlayerWithBall = 5 Then
+                    If m_GameStatus.BallPosition = 14 Then
                         If GoToPO = True Then
                             ReturnVal = 4
                         Else
@@ -313,7 +313,7 @@ Partial Public Class CSimEngine
             ' no slot matches, ReturnVal stays 0 and 0 is returned, because the final guard tests
             ' only for the holder. Sets 3 and 4 work the same way.
             For i2 = 1 To 5
-                If hde(hdk.Possession, i2).PlayerID = hdg(hdk.Possession).PlayerCalled(2) Then
+                If hde(m_GameStatus.Possession, i2).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
                     ReturnVal = i2
                 End If
             Next i2
@@ -321,7 +321,7 @@ Partial Public Class CSimEngine
         ElseIf C6AA1.OffenseSet = 3 Then
 
             For i2 = 1 To 5
-                If hde(hdk.Possession, i2).PlayerID = hdg(hdk.Possession).PlayerCalled(2) Then
+                If hde(m_GameStatus.Possession, i2).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
                     ReturnVal = i2
                 End If
             Next i2
@@ -329,7 +329,7 @@ Partial Public Class CSimEngine
         ElseIf C6AA1.OffenseSet = 4 Then
 
             For i2 = 1 To 5
-                If hde(hdk.Possession, i2).PlayerID = hdg(hdk.Possession).PlayerCalled(2) Then
+                If hde(m_GameStatus.Possession, i2).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
                     ReturnVal = i2
                 End If
             Next i2
@@ -337,17 +337,17 @@ Partial Public Class CSimEngine
         ElseIf C6AA1.OffenseSet > 4 Then
 
             ' The play index is OffenseSet - 4, so set 5 uses the first entry of PlayIDs.
-            ReturnVal = PlayList(hdg(hdk.Possession).PlayIDs(C6AA1.OffenseSet - 4)).GetTarget(C6AA1.PlayStage)
+            ReturnVal = PlayList(hdg(m_GameStatus.Possession).PlayIDs(C6AA1.OffenseSet - 4)).GetTarget(C6AA1.PlayStage)
 
         End If
 
         ' Final guard for every branch: a result equal to the holder is redrawn uniformly from the
         ' other four slots. GoToPO is reused as the loop flag.
-        If ReturnVal = hdk.PlayerWithBall Then
+        If ReturnVal = m_GameStatus.PlayerWithBall Then
             GoToPO = False
             Do Until GoToPO = True
                 ReturnVal = Int(Rnd() * 5) + 1
-                If ReturnVal <> hdk.PlayerWithBall Then
+                If ReturnVal <> m_GameStatus.PlayerWithBall Then
                     GoToPO = True
                 End If
             Loop
@@ -369,23 +369,23 @@ Partial Public Class CSimEngine
 		Dim MyNumber As Short
         Dim checker As Boolean
 
-        hdk.SecondsOff = hdk.ShotClock
+        m_GameStatus.SecondsOff = m_GameStatus.ShotClock
         RunningTotal = 0
 		MyNumber = 0
 		
 		' Spots 1-5 are threes. Spots 6-11 and 14 use FGJ, 12, 13 and 15 use FGI, and 16 uses FGD
 		' only for a player with PrefDunk above 0. Any other spot leaves the base at 0.
-		If hdk.BallPosition <= 5 Then
-			RunningTotal = hde(hdk.Possession, hdk.PlayerWithBall).Rating_3PT
-		ElseIf (hdk.BallPosition < 12 Or hdk.BallPosition = 14) Then
-			RunningTotal = hde(hdk.Possession, hdk.PlayerWithBall).Rating_FGJ
-		ElseIf hdk.BallPosition < 16 Then 
-			RunningTotal = hde(hdk.Possession, hdk.PlayerWithBall).Rating_FGI
-		ElseIf hdk.BallPosition = 16 Then
-			If hde(hdk.Possession, hdk.PlayerWithBall).Rating_PrefDunk > 0 Then
-				RunningTotal = hde(hdk.Possession, hdk.PlayerWithBall).Rating_FGD
+		If m_GameStatus.BallPosition <= 5 Then
+			RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_3PT
+		ElseIf (m_GameStatus.BallPosition < 12 Or m_GameStatus.BallPosition = 14) Then
+			RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGJ
+		ElseIf m_GameStatus.BallPosition < 16 Then 
+			RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGI
+		ElseIf m_GameStatus.BallPosition = 16 Then
+			If hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
+				RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGD
 			Else
-				RunningTotal = hde(hdk.Possession, hdk.PlayerWithBall).Rating_FGI
+				RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGI
 			End If
 		End If
 		
@@ -399,38 +399,38 @@ Partial Public Class CSimEngine
 		If GameType <> 6 Then
 			' With a 20-point margin as tested, weak defense adds up to 25%, and TeamDefense 85+
 			' adds nothing. Here hdg is indexed by Defenders.
-			If hdk.Defenders = 0 And hdk.ScoreHome - hdk.ScoreAway >= 20 Then
-				If hdg(hdk.Defenders).TeamDefense >= 85 Then
+			If m_GameStatus.Defenders = 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway >= 20 Then
+				If hdg(m_GameStatus.Defenders).TeamDefense >= 85 Then
 					RunningTotal = Int(RunningTotal * 1)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 80 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 80 Then 
 					RunningTotal = Int(RunningTotal * 1.02)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 75 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 75 Then 
 					RunningTotal = Int(RunningTotal * 1.04)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 70 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 70 Then 
 					RunningTotal = Int(RunningTotal * 1.06)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 65 Then
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 65 Then
 					RunningTotal = Int(RunningTotal * 1.08)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 60 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 60 Then 
 					RunningTotal = Int(RunningTotal * 1.1)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 55 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 55 Then 
 					RunningTotal = Int(RunningTotal * 1.15)
 				Else
 					RunningTotal = Int(RunningTotal * 1.25)
 				End If
-			ElseIf hdk.Defenders = 1 And hdk.ScoreAway - hdk.ScoreHome >= 20 Then
-				If hdg(hdk.Defenders).TeamDefense >= 85 Then
+			ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome >= 20 Then
+				If hdg(m_GameStatus.Defenders).TeamDefense >= 85 Then
 					RunningTotal = Int(RunningTotal * 1)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 80 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 80 Then 
 					RunningTotal = Int(RunningTotal * 1.02)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 75 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 75 Then 
 					RunningTotal = Int(RunningTotal * 1.04)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 70 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 70 Then 
 					RunningTotal = Int(RunningTotal * 1.06)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 65 Then
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 65 Then
 					RunningTotal = Int(RunningTotal * 1.08)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 60 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 60 Then 
 					RunningTotal = Int(RunningTotal * 1.1)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 55 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 55 Then 
 					RunningTotal = Int(RunningTotal * 1.15)
 				Else
 					RunningTotal = Int(RunningTotal * 1.25)
@@ -438,19 +438,19 @@ Partial Public Class CSimEngine
 			Else
 				' Normal case: 85+ cuts 5%, 70-74 is neutral and below 55 adds 20%. FGJ 60 against
 				' TeamDefense 62 gives Int(60 * 1.075) = 64.
-				If hdg(hdk.Defenders).TeamDefense >= 85 Then
+				If hdg(m_GameStatus.Defenders).TeamDefense >= 85 Then
 					RunningTotal = Int(RunningTotal * .95)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 80 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 80 Then 
 					RunningTotal = Int(RunningTotal * .97)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 75 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 75 Then 
 					RunningTotal = Int(RunningTotal * .99)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 70 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 70 Then 
 					RunningTotal = Int(RunningTotal * 1)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 65 Then
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 65 Then
 					RunningTotal = Int(RunningTotal * 1.025)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 60 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 60 Then 
 					RunningTotal = Int(RunningTotal * 1.075)
-				ElseIf hdg(hdk.Defenders).TeamDefense >= 55 Then 
+				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 55 Then 
 					RunningTotal = Int(RunningTotal * 1.1)
 				Else
 					RunningTotal = Int(RunningTotal * 1.2)
@@ -462,15 +462,15 @@ Partial Public Class CSimEngine
 		
 		' Fatigue penalty. Energy 65 gives Int(2.5) = 2 off. Int rounds down, so energy 95 gives
 		' -1 and adds a point.
-		OffenseScore = Int((90 - (hde(hdk.Possession, hdk.PlayerWithBall).Rating_CurrentEnergy)) / 10)
+		OffenseScore = Int((90 - (hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy)) / 10)
 		RunningTotal = RunningTotal - OffenseScore
 		
 		' Passer ratings come from hdh, not hde. A rating of 90+ adds a point, and 45 or less
 		' takes one away.
-		If hdk.PotentialAssistBy <> 0 Then
-			If hdh(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing >= 90 Then
+		If m_GameStatus.PotentialAssistBy <> 0 Then
+			If hdh(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
 				RunningTotal = RunningTotal + 1
-			ElseIf hdh(hdk.Possession, hdk.PotentialAssistBy).Rating_Passing <= 45 Then 
+			ElseIf hdh(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing <= 45 Then 
 				RunningTotal = RunningTotal - 1
 			End If
 		End If
@@ -481,11 +481,11 @@ Partial Public Class CSimEngine
         DefHighScore = 0
 
         For i As Int16 = 1 To 5
-            If hde(hdk.Possession, i).Rating_Scoring > OffHighScore Then
-                OffHighScore = hde(hdk.Possession, i).Rating_Scoring
+            If hde(m_GameStatus.Possession, i).Rating_Scoring > OffHighScore Then
+                OffHighScore = hde(m_GameStatus.Possession, i).Rating_Scoring
             End If
-            If hde(hdk.Defenders, i).Rating_Scoring > DefHighScore Then
-                DefHighScore = hde(hdk.Defenders, i).Rating_Scoring
+            If hde(m_GameStatus.Defenders, i).Rating_Scoring > DefHighScore Then
+                DefHighScore = hde(m_GameStatus.Defenders, i).Rating_Scoring
             End If
         Next i
 
@@ -507,7 +507,7 @@ Partial Public Class CSimEngine
         Dim b2block As Short
         Dim B2LowerI As Short
 
-        hby = hdk.DefenseLocation(hdk.BallPosition)
+        hby = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
 
         If hby = 0 Then
             BlockAmt = 0
@@ -515,45 +515,45 @@ Partial Public Class CSimEngine
         Else
             ' Flat penalty per defender, negative below 75. Block 87 gives 2, and Block 60 gives
             ' Int(-2.5) = -3.
-            BlockAmt = Int((hde(hdk.Defenders, hby).Rating_Block - 75) / 6)
+            BlockAmt = Int((hde(m_GameStatus.Defenders, hby).Rating_Block - 75) / 6)
 
             ' Block chance in percent. Block 80 gives Int(32.5) = 32, which is then scaled by
             ' spot. The dunk test comes first, so a dunker at 16 gets 5% of it and a non-dunker at
             ' 16 takes the 1.35 branch.
-            LowerI = Int((hde(hdk.Defenders, hby).Rating_Block - 30) * 0.65)
+            LowerI = Int((hde(m_GameStatus.Defenders, hby).Rating_Block - 30) * 0.65)
 
-            If hdk.BallPosition = 16 And _
-                hde(hdk.Possession, hdk.PlayerWithBall).Rating_PrefDunk > 0 Then
+            If m_GameStatus.BallPosition = 16 And _
+                hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
                 LowerI = Int(LowerI * 0.05)
-            ElseIf hdk.BallPosition <= 5 Then
+            ElseIf m_GameStatus.BallPosition <= 5 Then
                 LowerI = Int(LowerI * 0.35)
-            ElseIf hdk.BallPosition >= 15 Then
+            ElseIf m_GameStatus.BallPosition >= 15 Then
                 LowerI = Int(LowerI * 1.35)
-            ElseIf hdk.BallPosition >= 10 Then
+            ElseIf m_GameStatus.BallPosition >= 10 Then
                 LowerI = Int(LowerI * 1.2)
             Else
                 LowerI = Int(LowerI * 1.15)
             End If
         End If
 
-        hbz = hdk.DefenseLocation2(hdk.BallPosition)
+        hbz = m_GameStatus.DefenseLocation2(m_GameStatus.BallPosition)
 
         If hbz = 0 Then
             b2block = 0
             B2LowerI = 0
         Else
-            b2block = Int((hde(hdk.Defenders, hbz).Rating_Block - 75) / 6)
+            b2block = Int((hde(m_GameStatus.Defenders, hbz).Rating_Block - 75) / 6)
 
-            B2LowerI = Int((hde(hdk.Defenders, hbz).Rating_Block - 30) * 0.65)
+            B2LowerI = Int((hde(m_GameStatus.Defenders, hbz).Rating_Block - 30) * 0.65)
 
-            If hdk.BallPosition = 16 And _
-              hde(hdk.Possession, hdk.PlayerWithBall).Rating_PrefDunk > 0 Then
+            If m_GameStatus.BallPosition = 16 And _
+              hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
                 B2LowerI = Int(B2LowerI * 0.05)
-            ElseIf hdk.BallPosition <= 5 Then
+            ElseIf m_GameStatus.BallPosition <= 5 Then
                 B2LowerI = Int(B2LowerI * 0.35)
-            ElseIf hdk.BallPosition >= 15 Then
+            ElseIf m_GameStatus.BallPosition >= 15 Then
                 B2LowerI = Int(B2LowerI * 1.35)
-            ElseIf hdk.BallPosition >= 10 Then
+            ElseIf m_GameStatus.BallPosition >= 10 Then
                 B2LowerI = Int(B2LowerI * 1.2)
             Else
                 B2LowerI = Int(B2LowerI * 1.15)
@@ -585,8 +585,8 @@ Partial Public Class CSimEngine
         If checker = False Then
             ' Without a block, the flat penalty applies only at spots 12 and up except 14, and it
             ' is floored at zero.
-            If hdk.BallPosition >= 12 And _
-                hdk.BallPosition <> 14 Then
+            If m_GameStatus.BallPosition >= 12 And _
+                m_GameStatus.BallPosition <> 14 Then
                 BlockAmt = BlockAmt + LowerI
                 b2block = b2block + B2LowerI
                 If BlockAmt < 0 Then BlockAmt = 0
@@ -602,44 +602,44 @@ Partial Public Class CSimEngine
 
         RunningTotal = RunningTotal - BlockAmt - b2block
 
-        ' CheckForFoul runs only with a defender at the ball's spot. Otherwise hdk.FoulOnPlay
+        ' CheckForFoul runs only with a defender at the ball's spot. Otherwise m_GameStatus.FoulOnPlay
         ' keeps its prior value and still drives the result below.
         If hby > 0 Then
-            hdk.FoulOnPlay = CheckForFoul()
+            m_GameStatus.FoulOnPlay = CheckForFoul()
 
-            If hdk.FoulOnPlay = True Then
+            If m_GameStatus.FoulOnPlay = True Then
                 ' A foul cuts the make chance to a fifth, for example 50 to 10.
                 RunningTotal = Int(RunningTotal * 0.2)
             End If
         End If
 
-        If hdk.BallPosition <= 5 Then
+        If m_GameStatus.BallPosition <= 5 Then
             ' RestartShotClock is called only on a make, before the result fields are set.
             If MyNumber <= RunningTotal Then
                 Call RestartShotClock()
                 ReturnVal = "3 Points"
-                hdk.BasketScored = True
-                hdk.IsInbounds = False
+                m_GameStatus.BasketScored = True
+                m_GameStatus.IsInbounds = False
             Else
                 ReturnVal = "Miss"
-                hdk.BasketScored = False
-                hdk.IsInbounds = True
+                m_GameStatus.BasketScored = False
+                m_GameStatus.IsInbounds = True
             End If
         Else
             If MyNumber <= RunningTotal Then
                 Call RestartShotClock()
                 ReturnVal = "2 Points"
-                hdk.BasketScored = True
-                hdk.IsInbounds = False
+                m_GameStatus.BasketScored = True
+                m_GameStatus.IsInbounds = False
             Else
                 ReturnVal = "Miss"
-                hdk.BasketScored = False
-                hdk.IsInbounds = True
+                m_GameStatus.BasketScored = False
+                m_GameStatus.IsInbounds = True
             End If
         End If
 
         ' A fouled miss keeps the label "Miss" even when a block roll succeeded.
-        If ReturnVal = "Miss" And hdk.FoulOnPlay = False Then
+        If ReturnVal = "Miss" And m_GameStatus.FoulOnPlay = False Then
             If checker = True And BlockAmt >= 1000 Then
                 ReturnVal = "Block"
             ElseIf checker = True And b2block >= 1000 Then
@@ -650,12 +650,12 @@ Partial Public Class CSimEngine
         End If
 
 
-        If hdk.FoulOnPlay = True Then
+        If m_GameStatus.FoulOnPlay = True Then
             C6AA1.IsShootingFoul = True
-            If hdk.BallPosition <= 5 And (ReturnVal = "Miss" Or ReturnVal = "Block" Or ReturnVal = "Block2") Then
+            If m_GameStatus.BallPosition <= 5 And (ReturnVal = "Miss" Or ReturnVal = "Block" Or ReturnVal = "Block2") Then
                 'three point
                 C6AA1.FoulShotsLeft = 3
-            ElseIf hdk.BallPosition > 5 And (ReturnVal = "Miss" Or ReturnVal = "Block" Or ReturnVal = "Block2") Then
+            ElseIf m_GameStatus.BallPosition > 5 And (ReturnVal = "Miss" Or ReturnVal = "Block" Or ReturnVal = "Block2") Then
                 'two point
                 C6AA1.FoulShotsLeft = 2
             Else
@@ -664,8 +664,8 @@ Partial Public Class CSimEngine
             End If
             ' ShootingPlayer and ShootingTeam change only on a foul; otherwise they keep their
             ' previous values.
-            ShootingPlayer = hdk.PlayerWithBall
-            ShootingTeam = hdk.Possession
+            ShootingPlayer = m_GameStatus.PlayerWithBall
+            ShootingTeam = m_GameStatus.Possession
         End If
 
         GetShotResult = ReturnVal
@@ -709,13 +709,13 @@ Partial Public Class CSimEngine
         ' other quarter or time flags only six fouls.
         If intFouls >= 6 Then
             IsInFoulTrouble = True
-        ElseIf hdk.Quarter = 1 Then
+        ElseIf m_GameStatus.Quarter = 1 Then
             IsInFoulTrouble = intFouls >= 2
-        ElseIf hdk.Quarter = 2 Then
+        ElseIf m_GameStatus.Quarter = 2 Then
             IsInFoulTrouble = intFouls >= 3
-        ElseIf hdk.Quarter = 3 Then
+        ElseIf m_GameStatus.Quarter = 3 Then
             IsInFoulTrouble = intFouls >= 4
-        ElseIf hdk.Quarter = 4 And hdk.Minutes > 6 Then
+        ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes > 6 Then
             IsInFoulTrouble = intFouls >= 5
         End If
 

@@ -6,7 +6,7 @@ Partial Public Class CSimEngine
     Public Sub UpdateScoreboard()
         Dim index, total As Short
         'ShotClock bug fix
-        If hdk.ShotClock < 0 Then hdk.ShotClock = 0
+        If m_GameStatus.ShotClock < 0 Then m_GameStatus.ShotClock = 0
         'Home team
         total = 0
         For index = 1 To 5
@@ -26,63 +26,63 @@ Partial Public Class CSimEngine
 
     Private Sub hdl(ByRef points As Short)
         ' Only two-point baskets from BallPosition 12 or more count as paint points.
-        If hdk.BallPosition >= 12 And points = 2 Then
-            hdg(hdk.Possession).PointsInPaint = hdg(hdk.Possession).PointsInPaint + points
+        If m_GameStatus.BallPosition >= 12 And points = 2 Then
+            hdg(m_GameStatus.Possession).PointsInPaint = hdg(m_GameStatus.Possession).PointsInPaint + points
         End If
         If C6AA1.SecondChance = True Then
-            hdg(hdk.Possession).SecondChancePoints = hdg(hdk.Possession).SecondChancePoints + points
+            hdg(m_GameStatus.Possession).SecondChancePoints = hdg(m_GameStatus.Possession).SecondChancePoints + points
         End If
-        If hdk.Possession = 0 Then
-            If hdk.ScoreHome > hdk.ScoreAway Then
-                If hdk.ScoreHome - hdk.ScoreAway > hdg(0).BiggestLead Then hdg(0).BiggestLead = hdk.ScoreHome - hdk.ScoreAway
+        If m_GameStatus.Possession = 0 Then
+            If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
+                If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > hdg(0).BiggestLead Then hdg(0).BiggestLead = m_GameStatus.ScoreHome - m_GameStatus.ScoreAway
                 ' Runs after the points are already in the score, so subtracting them gives the
                 ' score before this basket. A lead change is counted when that earlier score was
                 ' level or behind: home 50-52 scoring 3 reaches 53-52 and counts. Going from a tie
                 ' into the lead also counts.
-                If (hdk.ScoreHome - points) <= hdk.ScoreAway Then hdk.LeadChanges = hdk.LeadChanges + 1
+                If (m_GameStatus.ScoreHome - points) <= m_GameStatus.ScoreAway Then m_GameStatus.LeadChanges = m_GameStatus.LeadChanges + 1
             End If
         Else
-            If hdk.ScoreAway > hdk.ScoreHome Then
-                If hdk.ScoreAway - hdk.ScoreHome > hdg(1).BiggestLead Then hdg(1).BiggestLead = hdk.ScoreAway - hdk.ScoreHome
-                If (hdk.ScoreAway - points) <= hdk.ScoreHome Then hdk.LeadChanges = hdk.LeadChanges + 1
+            If m_GameStatus.ScoreAway > m_GameStatus.ScoreHome Then
+                If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > hdg(1).BiggestLead Then hdg(1).BiggestLead = m_GameStatus.ScoreAway - m_GameStatus.ScoreHome
+                If (m_GameStatus.ScoreAway - points) <= m_GameStatus.ScoreHome Then m_GameStatus.LeadChanges = m_GameStatus.LeadChanges + 1
             End If
         End If
         ' Only reached after a score, so equal totals here mean the basket just tied the game.
-        If hdk.ScoreHome = hdk.ScoreAway Then hdk.Ties = hdk.Ties + 1
+        If m_GameStatus.ScoreHome = m_GameStatus.ScoreAway Then m_GameStatus.Ties = m_GameStatus.Ties + 1
     End Sub
     Public Sub CheckForTimeOut()
         ' Scripted timeouts apply only to GameType 4 or lower.
         If GameType > 4 Then Exit Sub
         ' Each branch matches exact remaining timeout counts for both teams, so it applies only
         ' while those counts hold.
-        If hdk.Quarter = 1 And hdk.Minutes <= 5 And hdk.HomeTimeOuts = 6 And hdk.AwayTimeOuts = 6 Then
+        If m_GameStatus.Quarter = 1 And m_GameStatus.Minutes <= 5 And m_GameStatus.HomeTimeOuts = 6 And m_GameStatus.AwayTimeOuts = 6 Then
             TimeOutTeam = 0
             TimeOut()
-        ElseIf hdk.Quarter = 2 And hdk.Minutes <= 8 And hdk.HomeTimeOuts = 5 And hdk.AwayTimeOuts = 6 Then
+        ElseIf m_GameStatus.Quarter = 2 And m_GameStatus.Minutes <= 8 And m_GameStatus.HomeTimeOuts = 5 And m_GameStatus.AwayTimeOuts = 6 Then
             TimeOutTeam = 1
             TimeOut()
-        ElseIf hdk.Quarter = 2 And hdk.Minutes <= 8 And hdk.HomeTimeOuts = 6 And hdk.AwayTimeOuts < 6 Then
+        ElseIf m_GameStatus.Quarter = 2 And m_GameStatus.Minutes <= 8 And m_GameStatus.HomeTimeOuts = 6 And m_GameStatus.AwayTimeOuts < 6 Then
             TimeOutTeam = 0
             TimeOut()
-        ElseIf hdk.Quarter = 2 And hdk.Minutes <= 5 And hdk.HomeTimeOuts = 5 And hdk.AwayTimeOuts = 5 Then
+        ElseIf m_GameStatus.Quarter = 2 And m_GameStatus.Minutes <= 5 And m_GameStatus.HomeTimeOuts = 5 And m_GameStatus.AwayTimeOuts = 5 Then
             TimeOutTeam = 0 'random
             TimeOut()
-        ElseIf hdk.Quarter = 2 And hdk.Minutes <= 5 And hdk.HomeTimeOuts < 5 And hdk.AwayTimeOuts = 6 Then
+        ElseIf m_GameStatus.Quarter = 2 And m_GameStatus.Minutes <= 5 And m_GameStatus.HomeTimeOuts < 5 And m_GameStatus.AwayTimeOuts = 6 Then
             TimeOutTeam = 1
             TimeOut()
-        ElseIf hdk.Quarter = 3 And hdk.Minutes <= 5 And hdk.HomeTimeOuts = 4 And hdk.AwayTimeOuts = 5 Then
+        ElseIf m_GameStatus.Quarter = 3 And m_GameStatus.Minutes <= 5 And m_GameStatus.HomeTimeOuts = 4 And m_GameStatus.AwayTimeOuts = 5 Then
             TimeOutTeam = 1
             TimeOut()
-        ElseIf hdk.Quarter = 3 And hdk.Minutes <= 5 And hdk.HomeTimeOuts = 5 And hdk.AwayTimeOuts = 4 Then
+        ElseIf m_GameStatus.Quarter = 3 And m_GameStatus.Minutes <= 5 And m_GameStatus.HomeTimeOuts = 5 And m_GameStatus.AwayTimeOuts = 4 Then
             TimeOutTeam = 0
             TimeOut()
-        ElseIf hdk.Quarter = 4 And hdk.Minutes <= 8 And hdk.HomeTimeOuts = 3 And hdk.AwayTimeOuts = 3 Then
+        ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 8 And m_GameStatus.HomeTimeOuts = 3 And m_GameStatus.AwayTimeOuts = 3 Then
             TimeOutTeam = 0 'random
             TimeOut()
-        ElseIf hdk.Quarter = 4 And hdk.Minutes <= 5 And hdk.HomeTimeOuts = 2 And hdk.AwayTimeOuts = 3 Then
+        ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 5 And m_GameStatus.HomeTimeOuts = 2 And m_GameStatus.AwayTimeOuts = 3 Then
             TimeOutTeam = 1
             TimeOut()
-        ElseIf hdk.Quarter = 4 And hdk.Minutes <= 5 And hdk.HomeTimeOuts = 3 And hdk.AwayTimeOuts = 2 Then
+        ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 5 And m_GameStatus.HomeTimeOuts = 3 And m_GameStatus.AwayTimeOuts = 2 Then
             TimeOutTeam = 0
             TimeOut()
         End If
@@ -140,27 +140,27 @@ Partial Public Class CSimEngine
 
         'Set Fatique by Minute
         If GameType < 7 Then
-            If hdk.Minutes >= 10 Then
+            If m_GameStatus.Minutes >= 10 Then
                 fatiguePeriod = 1
-            ElseIf hdk.Minutes >= 8 Then
+            ElseIf m_GameStatus.Minutes >= 8 Then
                 fatiguePeriod = 2
-            ElseIf hdk.Minutes >= 6 Then
+            ElseIf m_GameStatus.Minutes >= 6 Then
                 fatiguePeriod = 3
-            ElseIf hdk.Minutes >= 4 Then
+            ElseIf m_GameStatus.Minutes >= 4 Then
                 fatiguePeriod = 4
-            ElseIf hdk.Minutes >= 2 Then
+            ElseIf m_GameStatus.Minutes >= 2 Then
                 fatiguePeriod = 5
             Else
                 fatiguePeriod = 6
             End If
         Else
-            If hdk.Minutes >= 8 Then
+            If m_GameStatus.Minutes >= 8 Then
                 fatiguePeriod = 1
-            ElseIf hdk.Minutes >= 6 Then
+            ElseIf m_GameStatus.Minutes >= 6 Then
                 fatiguePeriod = 2
-            ElseIf hdk.Minutes >= 4 Then
+            ElseIf m_GameStatus.Minutes >= 4 Then
                 fatiguePeriod = 3
-            ElseIf hdk.Minutes >= 2 Then
+            ElseIf m_GameStatus.Minutes >= 2 Then
                 fatiguePeriod = 4
             Else
                 fatiguePeriod = 5
@@ -171,27 +171,27 @@ Partial Public Class CSimEngine
         ' Regulation columns run 1 to 24, six per quarter. For example, the third quarter with 7
         ' minutes left gives period 3 and column 12 + 3 = 15. Column 25 is overtime and 26 is the
         ' blowout lineup.
-        matrixColumn = ((hdk.Quarter - 1) * 6) + fatiguePeriod
-        If hdk.Quarter > 4 Then
+        matrixColumn = ((m_GameStatus.Quarter - 1) * 6) + fatiguePeriod
+        If m_GameStatus.Quarter > 4 Then
             matrixColumn = 25
-        ElseIf hdk.Quarter = 4 And hdk.Minutes <= 4 Then
+        ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 4 Then
             ' A margin of 25 or more in the last 4 minutes sends both teams to column 26.
             ' isBlowout stays False, so the per-team loops do not override that column.
-            If hdk.ScoreHome - hdk.ScoreAway >= 25 Or hdk.ScoreAway - hdk.ScoreHome >= 25 Then
+            If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway >= 25 Or m_GameStatus.ScoreAway - m_GameStatus.ScoreHome >= 25 Then
                 matrixColumn = 26
                 isBlowout = False
             End If
-        ElseIf hdk.Quarter = 4 And hdk.Minutes > 4 Then
+        ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes > 4 Then
             ' Earlier blowouts switch only the leading team to column 26. The trailing team keeps
             ' its normal column in the per-team loops.
-            If hdk.ScoreHome - hdk.ScoreAway >= 40 Or hdk.ScoreAway - hdk.ScoreHome >= 40 Then
+            If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway >= 40 Or m_GameStatus.ScoreAway - m_GameStatus.ScoreHome >= 40 Then
                 isBlowout = True
-                If hdk.ScoreHome > hdk.ScoreAway Then leadingTeam = 0 Else leadingTeam = 1
+                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then leadingTeam = 0 Else leadingTeam = 1
             End If
-        ElseIf hdk.Quarter = 3 Then
-            If hdk.ScoreHome - hdk.ScoreAway >= 55 Or hdk.ScoreAway - hdk.ScoreHome >= 55 Then
+        ElseIf m_GameStatus.Quarter = 3 Then
+            If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway >= 55 Or m_GameStatus.ScoreAway - m_GameStatus.ScoreHome >= 55 Then
                 isBlowout = True
-                If hdk.ScoreHome > hdk.ScoreAway Then leadingTeam = 0 Else leadingTeam = 1
+                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then leadingTeam = 0 Else leadingTeam = 1
             End If
         End If
 
@@ -201,14 +201,14 @@ Partial Public Class CSimEngine
             If isBlowout = True And leadingTeam = ShootingTeam Then
                 matrixColumn = 26
             ElseIf isBlowout = True And leadingTeam <> ShootingTeam Then
-                matrixColumn = ((hdk.Quarter - 1) * 6) + fatiguePeriod
+                matrixColumn = ((m_GameStatus.Quarter - 1) * 6) + fatiguePeriod
             End If
             For teamIndex = 1 To 5
                 If hdg(ShootingTeam).SubMatrix(teamIndex, matrixColumn) = hde(ShootingTeam, ShootingPlayer).PlayerID Then
                     isInMatrix = True
                     hcb(ShootingTeam, teamIndex) = hde(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = teamIndex
-                    hdk.PlayerWithBall = ShootingPlayer
+                    m_GameStatus.PlayerWithBall = ShootingPlayer
                     Exit For
                 End If
             Next
@@ -224,7 +224,7 @@ Partial Public Class CSimEngine
                 If isBlowout = True And leadingTeam = teamIndex Then
                     matrixColumn = 26
                 ElseIf isBlowout = True And leadingTeam <> teamIndex Then
-                    matrixColumn = ((hdk.Quarter - 1) * 6) + fatiguePeriod
+                    matrixColumn = ((m_GameStatus.Quarter - 1) * 6) + fatiguePeriod
                 End If
 
                 For slot = 1 To 5
@@ -247,7 +247,7 @@ Partial Public Class CSimEngine
                 If isBlowout = True And leadingTeam = teamIndex Then
                     matrixColumn = 26
                 ElseIf isBlowout = True And leadingTeam <> teamIndex Then
-                    matrixColumn = ((hdk.Quarter - 1) * 6) + fatiguePeriod
+                    matrixColumn = ((m_GameStatus.Quarter - 1) * 6) + fatiguePeriod
                 End If
 
                 For slot = 1 To 5
@@ -277,7 +277,7 @@ Partial Public Class CSimEngine
                 If isBlowout = True And leadingTeam = teamIndex Then
                     matrixColumn = 26
                 ElseIf isBlowout = True And leadingTeam <> teamIndex Then
-                    matrixColumn = ((hdk.Quarter - 1) * 6) + fatiguePeriod
+                    matrixColumn = ((m_GameStatus.Quarter - 1) * 6) + fatiguePeriod
                 End If
 
                 For slot = 1 To 5
@@ -303,7 +303,7 @@ Partial Public Class CSimEngine
                 If isBlowout = True And leadingTeam = teamIndex Then
                     matrixColumn = 26
                 ElseIf isBlowout = True And leadingTeam <> teamIndex Then
-                    matrixColumn = ((hdk.Quarter - 1) * 6) + fatiguePeriod
+                    matrixColumn = ((m_GameStatus.Quarter - 1) * 6) + fatiguePeriod
                 End If
 
                 For slot = 1 To 5
@@ -391,7 +391,7 @@ Partial Public Class CSimEngine
         Next
 
         ' Defense ratings are refreshed after substitutions, except at the start of the game.
-        If hdk.IsStartOfGame = False Then
+        If m_GameStatus.IsStartOfGame = False Then
             UpdateScoreboard()
         End If
 
@@ -407,21 +407,21 @@ NextStep:
 
         ' Jump balls open the first quarter at 12 minutes, or at 10 for GameType 7 and up, and
         ' each overtime period at 5.
-        Select Case hdk.Minutes
+        Select Case m_GameStatus.Minutes
             Case 12
-                If hdk.Quarter = 1 Then C6AA1.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter = 1 Then C6AA1.PlayFlag = "JumpBall"
             Case 10
-                If hdk.Quarter = 1 And GameType >= 7 Then C6AA1.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter = 1 And GameType >= 7 Then C6AA1.PlayFlag = "JumpBall"
             Case 5
-                If hdk.Quarter > 4 Then C6AA1.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter > 4 Then C6AA1.PlayFlag = "JumpBall"
             Case Is < 1
-                If hdk.Minutes <= 0 Then hdk.Minutes = 0
-                If hdk.Seconds <= 0 Then
-                    hdk.Seconds = 0
+                If m_GameStatus.Minutes <= 0 Then m_GameStatus.Minutes = 0
+                If m_GameStatus.Seconds <= 0 Then
+                    m_GameStatus.Seconds = 0
                     '<<<Check to see if end of game needs to be set by quarter
-                    If hdk.Quarter >= 4 And (hdk.ScoreAway <> hdk.ScoreHome) Then hdk.IsEndOfGame = True
+                    If m_GameStatus.Quarter >= 4 And (m_GameStatus.ScoreAway <> m_GameStatus.ScoreHome) Then m_GameStatus.IsEndOfGame = True
 
-                    If hdk.IsEndOfGame = False Then
+                    If m_GameStatus.IsEndOfGame = False Then
                         C6AA1.PlayFlag = "NewQ"
                     Else
                         C6AA1.PlayFlag = "EndGame"
@@ -435,42 +435,42 @@ NextStep:
         scoreSegment = 0
         ' Each regulation quarter is split into four 3-minute segments, numbered 1 to 16. The
         ' second quarter at 7 minutes gives segment 6. Overtime records nothing.
-        If hdk.Quarter = 1 Then
-            If hdk.Minutes >= 9 Then
+        If m_GameStatus.Quarter = 1 Then
+            If m_GameStatus.Minutes >= 9 Then
                 scoreSegment = 1
-            ElseIf hdk.Minutes >= 6 Then
+            ElseIf m_GameStatus.Minutes >= 6 Then
                 scoreSegment = 2
-            ElseIf hdk.Minutes >= 3 Then
+            ElseIf m_GameStatus.Minutes >= 3 Then
                 scoreSegment = 3
             Else
                 scoreSegment = 4
             End If
-        ElseIf hdk.Quarter = 2 Then
-            If hdk.Minutes >= 9 Then
+        ElseIf m_GameStatus.Quarter = 2 Then
+            If m_GameStatus.Minutes >= 9 Then
                 scoreSegment = 5
-            ElseIf hdk.Minutes >= 6 Then
+            ElseIf m_GameStatus.Minutes >= 6 Then
                 scoreSegment = 6
-            ElseIf hdk.Minutes >= 3 Then
+            ElseIf m_GameStatus.Minutes >= 3 Then
                 scoreSegment = 7
             Else
                 scoreSegment = 8
             End If
-        ElseIf hdk.Quarter = 3 Then
-            If hdk.Minutes >= 9 Then
+        ElseIf m_GameStatus.Quarter = 3 Then
+            If m_GameStatus.Minutes >= 9 Then
                 scoreSegment = 9
-            ElseIf hdk.Minutes >= 6 Then
+            ElseIf m_GameStatus.Minutes >= 6 Then
                 scoreSegment = 10
-            ElseIf hdk.Minutes >= 3 Then
+            ElseIf m_GameStatus.Minutes >= 3 Then
                 scoreSegment = 11
             Else
                 scoreSegment = 12
             End If
-        ElseIf hdk.Quarter = 4 Then
-            If hdk.Minutes >= 9 Then
+        ElseIf m_GameStatus.Quarter = 4 Then
+            If m_GameStatus.Minutes >= 9 Then
                 scoreSegment = 13
-            ElseIf hdk.Minutes >= 6 Then
+            ElseIf m_GameStatus.Minutes >= 6 Then
                 scoreSegment = 14
-            ElseIf hdk.Minutes >= 3 Then
+            ElseIf m_GameStatus.Minutes >= 3 Then
                 scoreSegment = 15
             Else
                 scoreSegment = 16
@@ -479,8 +479,8 @@ NextStep:
         If scoreSegment > 0 Then
             ' Overwritten every possession, so each segment keeps the score from its last
             ' possession.
-            hdk.HomeScore(scoreSegment) = hdk.ScoreHome
-            hdk.VisitorScore(scoreSegment) = hdk.ScoreAway
+            m_GameStatus.HomeScore(scoreSegment) = m_GameStatus.ScoreHome
+            m_GameStatus.VisitorScore(scoreSegment) = m_GameStatus.ScoreAway
         End If
 
         'Check if it's time for New Quarter
@@ -495,7 +495,7 @@ NextStep:
         End If
 
         '--- Master Loop CODE
-        If hdk.IsEndOfGame = False Then
+        If m_GameStatus.IsEndOfGame = False Then
             ' Runs again, one step at a time, until IsEndOfGame is set.
             GoTo NextStep
         End If

@@ -31,9 +31,9 @@ Partial Public Class CSimEngine
                 ' 2/50 chance.
                 If hdi(ALOOP).Temper = 9 And Temper = 1 Or hdi(ALOOP).Temper = 10 And Temper <= 2 Then
                     ' Only computer-coached teams with fewer than 2 technicals are eligible.
-                    If ALOOP = 0 And hdk.HomeTech < 2 And HomeControl = 0 Then
+                    If ALOOP = 0 And m_GameStatus.HomeTech < 2 And HomeControl = 0 Then
                         Call YellRef(0)
-                    ElseIf ALOOP = 1 And hdk.VisitorTech < 2 And VisitorControl = 0 Then
+                    ElseIf ALOOP = 1 And m_GameStatus.VisitorTech < 2 And VisitorControl = 0 Then
                         Call YellRef(1)
                     End If
                 End If
@@ -43,31 +43,31 @@ Partial Public Class CSimEngine
                 Temper = Int(15 * Rnd()) + 1
                 ' The roll is 1 to 15, so a temper of 9 triggers on 9/15 of tries.
                 If Temper <= hdi(ALOOP).Temper Then
-                    If ALOOP = 0 And hdk.HomeTech < 2 And HomeControl = 0 Then
+                    If ALOOP = 0 And m_GameStatus.HomeTech < 2 And HomeControl = 0 Then
                         Call WorkRef(0)
-                    ElseIf ALOOP = 1 And hdk.VisitorTech < 2 And VisitorControl = 0 Then
+                    ElseIf ALOOP = 1 And m_GameStatus.VisitorTech < 2 And VisitorControl = 0 Then
                         Call WorkRef(1)
                     End If
                 End If
             Next ALOOP
         End If
 
-        If hdk.Quarter >= 4 Then
-            If hdk.Minutes = 0 Then
-                If HomeControl = 0 And hdk.Possession = 0 And hdk.FoulOnPlay = False Then
-                    If hdk.ScoreAway - hdk.ScoreHome > 0 And hdk.ScoreAway - hdk.ScoreHome <= 9 Then
-                        ' Possession is 0 in this branch, so hdg(hdk.Possession) is the home
+        If m_GameStatus.Quarter >= 4 Then
+            If m_GameStatus.Minutes = 0 Then
+                If HomeControl = 0 And m_GameStatus.Possession = 0 And m_GameStatus.FoulOnPlay = False Then
+                    If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 9 Then
+                        ' Possession is 0 in this branch, so hdg(m_GameStatus.Possession) is the home
                         ' entry. The timeout is only called before a play is called and with
                         ' OffenseSet at 1 or less.
-                        If hdk.HomeTimeOuts > 0 And hdk.BallPosition = 0 And hdg(hdk.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
+                        If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And hdg(m_GameStatus.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
                             TimeOutFlag = True
                             TimeOutTeam = 0
                         End If
                     End If
                 End If
-                If VisitorControl = 0 And hdk.Possession = 1 And hdk.FoulOnPlay = False Then
-                    If hdk.ScoreHome - hdk.ScoreAway > 0 And hdk.ScoreHome - hdk.ScoreAway <= 9 Then
-                        If hdk.AwayTimeOuts > 0 And hdk.BallPosition = 0 And hdg(hdk.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
+                If VisitorControl = 0 And m_GameStatus.Possession = 1 And m_GameStatus.FoulOnPlay = False Then
+                    If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 9 Then
+                        If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And hdg(m_GameStatus.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
                             TimeOutFlag = True
                             TimeOutTeam = 1
                         End If
@@ -80,63 +80,63 @@ Partial Public Class CSimEngine
         ' If, so a user-controlled team keeps the cleared 0.
         hdg(0).IntFoul = 0
         hdg(1).IntFoul = 0
-        If hdk.Quarter >= 4 Then
-            If hdk.Minutes = 0 Then
-                If hdk.Seconds <= 30 Then
+        If m_GameStatus.Quarter >= 4 Then
+            If m_GameStatus.Minutes = 0 Then
+                If m_GameStatus.Seconds <= 30 Then
                     ' Final 30 seconds: trailing by 1 to 6 sets the intentional-foul flag.
-                    If HomeControl = 0 Then If hdk.ScoreAway - hdk.ScoreHome > 0 And hdk.ScoreAway - hdk.ScoreHome <= 6 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
-                    If VisitorControl = 0 Then If hdk.ScoreHome - hdk.ScoreAway > 0 And hdk.ScoreHome - hdk.ScoreAway <= 6 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 6 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
+                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 6 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
                 Else
                     ' From 31 to 59 seconds left: trailing by 4 to 9.
-                    If HomeControl = 0 Then If hdk.ScoreAway - hdk.ScoreHome > 3 And hdk.ScoreAway - hdk.ScoreHome < 10 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
-                    If VisitorControl = 0 Then If hdk.ScoreHome - hdk.ScoreAway > 3 And hdk.ScoreHome - hdk.ScoreAway < 10 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 3 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < 10 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
+                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 3 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < 10 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
                 End If
-            ElseIf hdk.Minutes = 1 Then
-                If hdk.Seconds <= 30 Then
+            ElseIf m_GameStatus.Minutes = 1 Then
+                If m_GameStatus.Seconds <= 30 Then
                     ' From 1:00 to 1:30 left: trailing by 7 to 12. With Minutes = 1 and more than
                     ' 30 seconds left, no change is made.
-                    If HomeControl = 0 Then If hdk.ScoreAway - hdk.ScoreHome > 6 And hdk.ScoreAway - hdk.ScoreHome <= 12 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
-                    If VisitorControl = 0 Then If hdk.ScoreHome - hdk.ScoreAway > 6 And hdk.ScoreHome - hdk.ScoreAway <= 12 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 6 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 12 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
+                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 6 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 12 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
                 End If
             End If
         End If
         hdg(0).ShootThrees = 0
         hdg(1).ShootThrees = 0
-        If hdk.Quarter >= 4 Then
+        If m_GameStatus.Quarter >= 4 Then
             ' Checks run from closest to the end outward. Within 24 seconds a 3-point deficit sets
             ' ShootThrees, later in the final minute 8 points, and with 6 minutes or less in Q4
             ' only 15 points.
-            If hdk.Minutes = 0 And hdk.Seconds <= 24 Then
-                If hdk.ScoreAway - hdk.ScoreHome <= -3 And VisitorControl = 0 Then
+            If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 24 Then
+                If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -3 And VisitorControl = 0 Then
                     hdg(1).ShootThrees = 1
-                ElseIf hdk.ScoreAway - hdk.ScoreHome > -3 And VisitorControl = 0 Then
+                ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -3 And VisitorControl = 0 Then
                     hdg(1).ShootThrees = 0
                 End If
-                If hdk.ScoreHome - hdk.ScoreAway <= -3 And HomeControl = 0 Then
+                If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -3 And HomeControl = 0 Then
                     hdg(0).ShootThrees = 1
-                ElseIf hdk.ScoreHome - hdk.ScoreAway > -3 And HomeControl = 0 Then
+                ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -3 And HomeControl = 0 Then
                     hdg(0).ShootThrees = 0
                 End If
-            ElseIf hdk.Minutes = 0 And hdk.Seconds <= 75 Then
-                If hdk.ScoreAway - hdk.ScoreHome <= -8 And VisitorControl = 0 Then
+            ElseIf m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 75 Then
+                If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -8 And VisitorControl = 0 Then
                     hdg(1).ShootThrees = 1
-                ElseIf hdk.ScoreAway - hdk.ScoreHome > -8 And VisitorControl = 0 Then
+                ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -8 And VisitorControl = 0 Then
                     hdg(1).ShootThrees = 0
                 End If
-                If hdk.ScoreHome - hdk.ScoreAway <= -8 And HomeControl = 0 Then
+                If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -8 And HomeControl = 0 Then
                     hdg(0).ShootThrees = 1
-                ElseIf hdk.ScoreHome - hdk.ScoreAway > -8 And HomeControl = 0 Then
+                ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -8 And HomeControl = 0 Then
                     hdg(0).ShootThrees = 0
                 End If
-            ElseIf hdk.Quarter = 4 And hdk.Minutes <= 6 Then
-                If hdk.ScoreAway - hdk.ScoreHome <= -15 And VisitorControl = 0 Then
+            ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 6 Then
+                If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -15 And VisitorControl = 0 Then
                     hdg(1).ShootThrees = 1
-                ElseIf hdk.ScoreAway - hdk.ScoreHome > -15 And VisitorControl = 0 Then
+                ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -15 And VisitorControl = 0 Then
                     hdg(1).ShootThrees = 0
                 End If
-                If hdk.ScoreHome - hdk.ScoreAway <= -15 And HomeControl = 0 Then
+                If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -15 And HomeControl = 0 Then
                     hdg(0).ShootThrees = 1
-                ElseIf hdk.ScoreHome - hdk.ScoreAway > -15 And HomeControl = 0 Then
+                ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -15 And HomeControl = 0 Then
                     hdg(0).ShootThrees = 0
                 End If
             End If
@@ -145,13 +145,13 @@ Partial Public Class CSimEngine
         hdg(1).TwoForOne = 0
         ' This has no quarter check, so it applies in the 31 to 50 second window of every quarter
         ' when trailing by 4 or more.
-        If hdk.Minutes = 0 And hdk.Seconds > 30 And hdk.Seconds <= 50 Then
-            If hdk.ScoreAway - hdk.ScoreHome < -3 And VisitorControl = 0 Then
+        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds > 30 And m_GameStatus.Seconds <= 50 Then
+            If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < -3 And VisitorControl = 0 Then
                 hdg(1).TwoForOne = 1
             ElseIf VisitorControl = 0 Then
                 hdg(1).TwoForOne = 0
             End If
-            If hdk.ScoreHome - hdk.ScoreAway < -3 And HomeControl = 0 Then
+            If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < -3 And HomeControl = 0 Then
                 hdg(0).TwoForOne = 1
             ElseIf HomeControl = 0 Then
                 hdg(0).TwoForOne = 0
@@ -161,24 +161,24 @@ Partial Public Class CSimEngine
         hdg(1).LastShot = 0
         ' The final 25 seconds of any quarter with any lead sets LastShot. In Q4 and later, with 1
         ' minute or less, a lead of 10 or more also sets it.
-        If hdk.Minutes = 0 And hdk.Seconds <= 25 Then
-            If hdk.ScoreAway - hdk.ScoreHome > 0 And VisitorControl = 0 Then
+        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 25 Then
+            If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And VisitorControl = 0 Then
                 hdg(1).LastShot = 1
             ElseIf VisitorControl = 0 Then
                 hdg(1).LastShot = 0
             End If
-            If hdk.ScoreHome - hdk.ScoreAway > 0 And HomeControl = 0 Then
+            If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And HomeControl = 0 Then
                 hdg(0).LastShot = 1
             ElseIf HomeControl = 0 Then
                 hdg(0).LastShot = 0
             End If
-        ElseIf hdk.Minutes <= 1 And hdk.Quarter >= 4 Then
-            If hdk.ScoreAway - hdk.ScoreHome > 9 And VisitorControl = 0 Then
+        ElseIf m_GameStatus.Minutes <= 1 And m_GameStatus.Quarter >= 4 Then
+            If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 9 And VisitorControl = 0 Then
                 hdg(1).LastShot = 1
             ElseIf VisitorControl = 0 Then
                 hdg(1).LastShot = 0
             End If
-            If hdk.ScoreHome - hdk.ScoreAway > 9 And HomeControl = 0 Then
+            If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 9 And HomeControl = 0 Then
                 hdg(0).LastShot = 1
             ElseIf HomeControl = 0 Then
                 hdg(0).LastShot = 0
@@ -298,7 +298,7 @@ Partial Public Class CSimEngine
                         ' VB And binds before Or, so each term pairs a foul count with a quarter:
                         ' 2 fouls in Q1, 3 in Q2, 4 in Q3, or 5 in Q4 and later with 5 or more
                         ' minutes left.
-                        If hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 2 And hdk.Quarter = 1 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 3 And hdk.Quarter = 2 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 4 And hdk.Quarter = 3 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 5 And hdk.Quarter >= 4 And hdk.Minutes >= 5 Then
+                        If hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5 Then
                             Found = False
                             For HomeSearch = 1 To 5
                                 If hde(0, HomeSearch).Rating_Defender >= 65 Then
@@ -329,7 +329,7 @@ Partial Public Class CSimEngine
             For ALOOP = 1 To 5
                 If hde(0, ALOOP).Rating_Scoring >= 80 Then
                     If PlayerList.Item(hde(1, hde(0, ALOOP).DefendedBy).PlayerID).Credits >= 2000 Then
-                        If hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 2 And hdk.Quarter = 1 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 3 And hdk.Quarter = 2 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 4 And hdk.Quarter = 3 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 5 And hdk.Quarter >= 4 And hdk.Minutes >= 5 Then
+                        If hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5 Then
                             Found = False
                             For HomeSearch = 1 To 5
                                 If hde(1, HomeSearch).Rating_Defender >= 65 Then
@@ -361,62 +361,62 @@ Partial Public Class CSimEngine
     ''' </summary>
     Private Sub BAAAA()
 
-        If hdk.Quarter <= 4 Then
+        If m_GameStatus.Quarter <= 4 Then
             ' The score snapshot must be taken before Quarter is incremented. Regulation quarters
             ' go to slots 4, 8, 12 and 16. Overtimes 5 to 7 go to 17 to 19. Every later overtime
             ' overwrites slot 20.
-            hdk.HomeScore(hdk.Quarter * 4) = hdk.ScoreHome
-            hdk.VisitorScore(hdk.Quarter * 4) = hdk.ScoreAway
-        ElseIf hdk.Quarter <= 7 Then
-            hdk.HomeScore(hdk.Quarter - 4 + 16) = hdk.ScoreHome
-            hdk.VisitorScore(hdk.Quarter - 4 + 16) = hdk.ScoreAway
+            m_GameStatus.HomeScore(m_GameStatus.Quarter * 4) = m_GameStatus.ScoreHome
+            m_GameStatus.VisitorScore(m_GameStatus.Quarter * 4) = m_GameStatus.ScoreAway
+        ElseIf m_GameStatus.Quarter <= 7 Then
+            m_GameStatus.HomeScore(m_GameStatus.Quarter - 4 + 16) = m_GameStatus.ScoreHome
+            m_GameStatus.VisitorScore(m_GameStatus.Quarter - 4 + 16) = m_GameStatus.ScoreAway
         Else
-            hdk.HomeScore(20) = hdk.ScoreHome
-            hdk.VisitorScore(20) = hdk.ScoreAway
+            m_GameStatus.HomeScore(20) = m_GameStatus.ScoreHome
+            m_GameStatus.VisitorScore(20) = m_GameStatus.ScoreAway
         End If
 
         ' After the snapshot, the ball is dead, team fouls and bonus are cleared, and the shot
         ' clock is reset for the new period.
-        hdk.IsDeadball = True
-        hdk.IsInbounds = False
-        hdk.IsTimeout = False
-        hdk.BallPosition = 1
-        hdk.BonusHome = False
-        hdk.BonusAway = False
-        hdk.TeamFoulsHome = 0
-        hdk.TeamFoulsAway = 0
-        hdk.ShotClock = 24
-        hdk.Quarter += 1
-        If hdk.Quarter < 5 Then
+        m_GameStatus.IsDeadball = True
+        m_GameStatus.IsInbounds = False
+        m_GameStatus.IsTimeout = False
+        m_GameStatus.BallPosition = 1
+        m_GameStatus.BonusHome = False
+        m_GameStatus.BonusAway = False
+        m_GameStatus.TeamFoulsHome = 0
+        m_GameStatus.TeamFoulsAway = 0
+        m_GameStatus.ShotClock = 24
+        m_GameStatus.Quarter += 1
+        If m_GameStatus.Quarter < 5 Then
             ' GameType below 7 uses 12-minute quarters (720 seconds). Otherwise quarters are 10
             ' minutes (600 seconds). QSeconds must equal Minutes * 60 + Seconds.
             If GameType < 7 Then
-                hdk.Minutes = 12
-                hdk.Seconds = 0
-                hdk.QSeconds = 720
+                m_GameStatus.Minutes = 12
+                m_GameStatus.Seconds = 0
+                m_GameStatus.QSeconds = 720
             Else
-                hdk.Minutes = 10
-                hdk.Seconds = 0
-                hdk.QSeconds = 600
+                m_GameStatus.Minutes = 10
+                m_GameStatus.Seconds = 0
+                m_GameStatus.QSeconds = 600
             End If
         Else
             ' Every overtime is 5 minutes, and each team's timeouts are set to 3 rather than
             ' added.
-            hdk.Minutes = 5
-            hdk.Seconds = 0
-            hdk.QSeconds = 300
-            hdk.HomeTimeOuts = 3
-            hdk.AwayTimeOuts = 3
+            m_GameStatus.Minutes = 5
+            m_GameStatus.Seconds = 0
+            m_GameStatus.QSeconds = 300
+            m_GameStatus.HomeTimeOuts = 3
+            m_GameStatus.AwayTimeOuts = 3
         End If
         ' The team on the arrow gets the ball. The arrow then flips, and Defenders is set to the
         ' team without the ball.
-        hdk.Possession = hdk.PossessionArrow
-        If hdk.PossessionArrow = 0 Then
-            hdk.PossessionArrow = 1
-            hdk.Defenders = 1
+        m_GameStatus.Possession = m_GameStatus.PossessionArrow
+        If m_GameStatus.PossessionArrow = 0 Then
+            m_GameStatus.PossessionArrow = 1
+            m_GameStatus.Defenders = 1
         Else
-            hdk.PossessionArrow = 0
-            hdk.Defenders = 0
+            m_GameStatus.PossessionArrow = 0
+            m_GameStatus.Defenders = 0
         End If
 
         Dim ALOOP, BLOOP As Short
@@ -432,7 +432,7 @@ Partial Public Class CSimEngine
             For BLOOP = 1 To 12
                 ' Quarter has already been incremented. Entering Q3, players with 12 or more whole
                 ' minutes (SecondsPlayed / 60) lose 1 endurance. Entering Q2 the threshold is 6.
-                If Int(B6AAA(ALOOP, BLOOP).SecondsPlayed / 60) >= 6 * (hdk.Quarter - 1) Then
+                If Int(B6AAA(ALOOP, BLOOP).SecondsPlayed / 60) >= 6 * (m_GameStatus.Quarter - 1) Then
                     hdh(ALOOP, BLOOP).Rating_Endurance -= 1
                 End If
             Next BLOOP
@@ -444,7 +444,7 @@ Partial Public Class CSimEngine
 
         ' Quarter 3 follows halftime. Energy is refilled to MaxHealth in both hdh (1 to 12) and
         ' hde (1 to 5), so the two stay equal before CheckForSubs runs.
-        If hdk.Quarter = 3 Then
+        If m_GameStatus.Quarter = 3 Then
             For ALOOP = 0 To 1
                 For BLOOP = 1 To 12
                     hdh(ALOOP, BLOOP).Rating_CurrentEnergy = hdh(ALOOP, BLOOP).Rating_MaxHealth
@@ -472,14 +472,14 @@ Partial Public Class CSimEngine
         ' HomeTech is tested as a Boolean, so any nonzero value counts. hcc keeps the prior
         ' possession before the ball goes to the other team.
         ' A technical already charged before a timeout waits in ShootTech and is not charged again.
-        If hdk.HomeTech And C6AA1.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
-            hcc = hdk.Possession
-            hdk.Possession = 1
-            hdk.Defenders = 0
-            hdk.IsDeadball = True
-            hdk.IsInbounds = False
-            hdk.IsTimeout = False
-            hdk.BallPosition = 1
+        If m_GameStatus.HomeTech And C6AA1.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
+            hcc = m_GameStatus.Possession
+            m_GameStatus.Possession = 1
+            m_GameStatus.Defenders = 0
+            m_GameStatus.IsDeadball = True
+            m_GameStatus.IsInbounds = False
+            m_GameStatus.IsTimeout = False
+            m_GameStatus.BallPosition = 1
             hdj.HomeTechs += 1
             ' On the second technical, the coach is replaced by the team's coach ID 2 and the team
             ' is handed to the computer.
@@ -504,14 +504,14 @@ Partial Public Class CSimEngine
             End If
             B3AAA = 1
             C6AA1.PlayFlag = "ShootTech"
-        ElseIf hdk.VisitorTech And C6AA1.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
-            hcc = hdk.Possession
-            hdk.Possession = 0
-            hdk.Defenders = 1
-            hdk.IsDeadball = True
-            hdk.IsInbounds = False
-            hdk.IsTimeout = False
-            hdk.BallPosition = 1
+        ElseIf m_GameStatus.VisitorTech And C6AA1.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
+            hcc = m_GameStatus.Possession
+            m_GameStatus.Possession = 0
+            m_GameStatus.Defenders = 1
+            m_GameStatus.IsDeadball = True
+            m_GameStatus.IsInbounds = False
+            m_GameStatus.IsTimeout = False
+            m_GameStatus.BallPosition = 1
             hdj.VisitorTechs += 1
             If hdj.VisitorTechs = 2 Then
                 hdi(1).CoachName = NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetLastName()
@@ -535,14 +535,14 @@ Partial Public Class CSimEngine
             C6AA1.PlayFlag = "ShootTech"
         End If
 
-        If hdk.HomeTech = 0 And hdk.VisitorTech = 0 Then
+        If m_GameStatus.HomeTech = 0 And m_GameStatus.VisitorTech = 0 Then
             For BLOOP = 0 To 1
                 For BLOOP2 = 1 To 5
                     ' Each of the 10 players has a 1/60 roll per call.
                     DriftedPlayer = Int(60 * Rnd()) + 1
                     ' This line only runs when neither team has a technical, so it never forces
                     ' DriftedPlayer to 0 here.
-                    If BLOOP = 0 And hdk.HomeTech = True Or BLOOP = 1 And hdk.VisitorTech = True Then DriftedPlayer = 0
+                    If BLOOP = 0 And m_GameStatus.HomeTech = True Or BLOOP = 1 And m_GameStatus.VisitorTech = True Then DriftedPlayer = 0
                     If DriftedPlayer = 1 Then
                         Temper = Int(95 * Rnd()) + 1
                         ' Threshold is 55% attitude plus 45% personality. Example: attitude 80 and
@@ -553,25 +553,25 @@ Partial Public Class CSimEngine
                     End If
                 Next BLOOP2
             Next BLOOP
-            If hdk.HomeTech Then
-                hcc = hdk.Possession
-                hdk.Possession = 1
-                hdk.Defenders = 0
-                hdk.IsDeadball = True
-                hdk.IsInbounds = False
-                hdk.IsTimeout = False
-                hdk.BallPosition = 1
+            If m_GameStatus.HomeTech Then
+                hcc = m_GameStatus.Possession
+                m_GameStatus.Possession = 1
+                m_GameStatus.Defenders = 0
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.IsInbounds = False
+                m_GameStatus.IsTimeout = False
+                m_GameStatus.BallPosition = 1
                 hdj.HomeFavor = -2
                 B3AAA = 1
                 C6AA1.PlayFlag = "ShootTech"
-            ElseIf hdk.VisitorTech Then
-                hcc = hdk.Possession
-                hdk.Possession = 0
-                hdk.Defenders = 1
-                hdk.IsDeadball = True
-                hdk.IsInbounds = False
-                hdk.IsTimeout = False
-                hdk.BallPosition = 1
+            ElseIf m_GameStatus.VisitorTech Then
+                hcc = m_GameStatus.Possession
+                m_GameStatus.Possession = 0
+                m_GameStatus.Defenders = 1
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.IsInbounds = False
+                m_GameStatus.IsTimeout = False
+                m_GameStatus.BallPosition = 1
                 hdj.VisitorFavor = -2
                 B3AAA = 1
                 C6AA1.PlayFlag = "ShootTech"
@@ -582,13 +582,13 @@ Partial Public Class CSimEngine
             ' A pending free throw keeps its flag and only marks the timeout. Otherwise the
             ' possession restarts from a dead ball.
             If C6AA1.PlayFlag = "ShootFreeThrow" Or C6AA1.PlayFlag = "ShootTech" Then
-                hdk.IsTimeout = True
+                m_GameStatus.IsTimeout = True
             Else
-                hdk.IsNewPossession = True
-                hdk.IsInbounds = False
-                hdk.IsDeadball = True
-                hdk.IsTimeout = True
-                hdk.BallPosition = 1
+                m_GameStatus.IsNewPossession = True
+                m_GameStatus.IsInbounds = False
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.IsTimeout = True
+                m_GameStatus.BallPosition = 1
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
             Call TimeOut()

@@ -34,7 +34,7 @@ Partial Public Class CSimEngine
             ' The flag is set here but never cleared, and favor is not reset, so every later call
             ' at -8 or below sets it again while HomeTechs is 2 or less.
             If hdj.HomeFavor <= -8 And hdj.HomeTechs <= 2 Then
-                hdk.HomeTech = True
+                m_GameStatus.HomeTech = True
             End If
 
         Else
@@ -57,7 +57,7 @@ Partial Public Class CSimEngine
             End If
 
             If hdj.VisitorFavor <= -8 And hdj.VisitorTechs <= 2 Then
-                hdk.VisitorTech = True
+                m_GameStatus.VisitorTech = True
             End If
 
         End If
@@ -101,7 +101,7 @@ Partial Public Class CSimEngine
             End If
 
             If blnTech = True And hdj.HomeTechs <= 2 Then
-                hdk.HomeTech = True
+                m_GameStatus.HomeTech = True
             End If
 
         Else
@@ -127,7 +127,7 @@ Partial Public Class CSimEngine
             End If
 
             If blnTech = True And hdj.VisitorTechs <= 2 Then
-                hdk.VisitorTech = True
+                m_GameStatus.VisitorTech = True
             End If
 
         End If
@@ -163,7 +163,7 @@ Partial Public Class CSimEngine
             ' This has no cap on technicals, unlike WorkRef. While favor stays at -10 or below,
             ' each call adds another technical to the player.
             If hdj.HomeFavor <= -10 Then
-                hdk.HomeTech = True
+                m_GameStatus.HomeTech = True
                 hdf(intTeam, intPlayer).Techs = hdf(intTeam, intPlayer).Techs + 1
             End If
 
@@ -184,7 +184,7 @@ Partial Public Class CSimEngine
             End If
 
             If hdj.VisitorFavor <= -10 Then
-                hdk.VisitorTech = True
+                m_GameStatus.VisitorTech = True
                 hdf(intTeam, intPlayer).Techs = hdf(intTeam, intPlayer).Techs + 1
             End If
 
@@ -197,28 +197,28 @@ Partial Public Class CSimEngine
         Dim i As Short
 
         ' IsInbounds is set True so hdp goes straight to play rather than to an inbound.
-        hdk.IsNewPossession = True
-        hdk.BasketScored = False
-        hdk.IsInbounds = True
-        hdk.IsDeadball = False
-        hdk.IsTimeout = False
-        hdk.IsStartOfGame = False
+        m_GameStatus.IsNewPossession = True
+        m_GameStatus.BasketScored = False
+        m_GameStatus.IsInbounds = True
+        m_GameStatus.IsDeadball = False
+        m_GameStatus.IsTimeout = False
+        m_GameStatus.IsStartOfGame = False
 
         i = GetJumpBall(0, 1)
         ' GetJumpBall's winner takes possession. The arrow and the defending side both go to the
         ' other team.
-        hdk.Possession = i
+        m_GameStatus.Possession = i
         If i = 0 Then
-            hdk.PossessionArrow = 1
-            hdk.Defenders = 1
+            m_GameStatus.PossessionArrow = 1
+            m_GameStatus.Defenders = 1
         Else
-            hdk.PossessionArrow = 0
-            hdk.Defenders = 0
+            m_GameStatus.PossessionArrow = 0
+            m_GameStatus.Defenders = 0
         End If
 
         ' Only the first quarter's opening jump marks slots 1 to 5 as starters and records their
         ' positions.
-        If hdk.Quarter = 1 Then
+        If m_GameStatus.Quarter = 1 Then
             Dim intTeam As Short
             Dim intPlayer As Short
 
@@ -230,8 +230,8 @@ Partial Public Class CSimEngine
             Next
         End If
 
-        hdk.PlayerWithBall = 1
-        hdk.BallPosition = 1
+        m_GameStatus.PlayerWithBall = 1
+        m_GameStatus.BallPosition = 1
 
         Dim j As Short
 
@@ -255,7 +255,7 @@ Partial Public Class CSimEngine
         C6AA1.PassedOffDrive = False
         C6AA1.PassedOffDouble = False
         C6AA1.MadeRightPass = False
-        hdk.FoulOnPlay = False
+        m_GameStatus.FoulOnPlay = False
         Me.ShootingTeam = 0
         Me.ShootingPlayer = 0
         Me.TimeOutFlag = False
@@ -263,15 +263,15 @@ Partial Public Class CSimEngine
 
         ' hdq runs before the routing below because it may use up clock and resets the defensive
         ' and offensive sets for the new possession.
-        If hdk.IsNewPossession = True Then
+        If m_GameStatus.IsNewPossession = True Then
             hdq()
         End If
 
         ' Order matters. An inbound still pending comes first, then a ball in the backcourt
         ' (position 0), then a half-court action.
-        If hdk.IsInbounds = False Then
+        If m_GameStatus.IsInbounds = False Then
             C6AA1.PlayFlag = "InboundBall"
-        ElseIf hdk.BallPosition = 0 Then
+        ElseIf m_GameStatus.BallPosition = 0 Then
             C6AA1.PlayFlag = "BringBallUp"
         Else
             C6AA1.PlayFlag = "DetermineAction"
@@ -285,19 +285,19 @@ Partial Public Class CSimEngine
 
         C6AA1.NewPlayStarted = True
 
-        hdk.IsDeadball = False
+        m_GameStatus.IsDeadball = False
         C6AA1.DefenseSet = GetDefenseSet()
         C6AA1.DefensePressure = GetDefensePressure()
         C6AA1.OffensePace = GetOffensePace()
         ' Pace 4 is forced in the last 30 seconds of a period, whatever GetOffensePace chose.
-        If hdk.Minutes = 0 And hdk.Seconds < 30 Then C6AA1.OffensePace = 4
+        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then C6AA1.OffensePace = 4
         C6AA1.OffenseSet = GetOffenseSet()
 
         ' Cleared before any time is taken, so hdp does not start the same possession twice.
-        hdk.IsNewPossession = False
+        m_GameStatus.IsNewPossession = False
 
         'UPGRADED
-        If hdk.ShotClock >= 15 And hdk.Minutes >= 1 Then
+        If m_GameStatus.ShotClock >= 15 And m_GameStatus.Minutes >= 1 Then
 
             If C6AA1.OffensePace = 1 Then
                 ' Seconds taken by pace: 1 gives 4 to 7, 2 gives 4 to 6, 3 gives 3 to 6, 4 gives 3
@@ -331,33 +331,33 @@ Partial Public Class CSimEngine
         Dim intTotal As Short
         Dim f As Short
 
-        hdk.PlayerWithBall = 1
+        m_GameStatus.PlayerWithBall = 1
         t = Me.GetTimeOffClock(1, 1)
         TakeTimeOff(t)
-        hdk.IsInbounds = True
-        hdk.IsDeadball = False
+        m_GameStatus.IsInbounds = True
+        m_GameStatus.IsDeadball = False
 
         If C6AA1.SpecificPlay = True Then
             For i = 1 To 5
                 ' If no slot matches the called player, the ball stays with slot 1. If several
                 ' match, the last one wins.
-                If hde(hdk.Possession, i).PlayerID = hdg(hdk.Possession).PlayerCalled(1) Then
-                    hdk.PlayerWithBall = i
+                If hde(m_GameStatus.Possession, i).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(1) Then
+                    m_GameStatus.PlayerWithBall = i
                 End If
             Next i
         End If
 
         ' The touch is counted only after the inbounder is final.
-        hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
 
-        If hdk.BallPosition = 0 Then
+        If m_GameStatus.BallPosition = 0 Then
             If C6AA1.DefenseSet = 3 Then
                 ' Setting BasketScored sends hds down the press path against this full-court
                 ' defense.
-                hdk.BasketScored = True
+                m_GameStatus.BasketScored = True
                 intTotal = 0
-                intPct(1) = hde(hdk.Possession, 1).Rating_Handling * 2
-                intPct(2) = hde(hdk.Possession, 2).Rating_Handling
+                intPct(1) = hde(m_GameStatus.Possession, 1).Rating_Handling * 2
+                intPct(2) = hde(m_GameStatus.Possession, 2).Rating_Handling
                 intTotal = intPct(1) + intPct(2)
                 If intTotal <= 0 Then
                     intTotal = 1
@@ -369,14 +369,14 @@ Partial Public Class CSimEngine
                 intPct(2) = 100 - intPct(1)
                 intRoll = Int(Rnd() * 100) + 1
                 If intRoll <= intPct(1) Then
-                    hdk.PlayerWithBall = 1
-                Else : hdk.PlayerWithBall = 2
+                    m_GameStatus.PlayerWithBall = 1
+                Else : m_GameStatus.PlayerWithBall = 2
                 End If
             End If
             C6AA1.PlayFlag = "BringBallUp"
         Else
             f = 1               'Reset ball position after inbounding ball after halfcourt
-            hdk.BallPosition = f   'shoot by defense
+            m_GameStatus.BallPosition = f   'shoot by defense
             C6AA1.PlayFlag = "DetermineAction"
         End If
         Me.WaitAFew("Inbound")
@@ -388,32 +388,32 @@ Partial Public Class CSimEngine
         Dim intOutlet As Short
         Dim t As Short
 
-        If hdk.BasketScored = False Then
-            hdk.BallPosition = 1
+        If m_GameStatus.BasketScored = False Then
+            m_GameStatus.BallPosition = 1
             t = Me.GetTimeOffClock(2, 4)
             TakeTimeOff(t)
             intOutlet = GetOutlet()
             ' If the holder is already the outlet, nothing changes hands. Otherwise the passer is
             ' a potential assister only for the WaitAFew call, and the set is re-picked for the new
             ' handler.
-            If hdk.PlayerWithBall = intOutlet Then
+            If m_GameStatus.PlayerWithBall = intOutlet Then
                 Me.WaitAFew("BallUp")
             Else
-                hdk.PotentialAssistBy = hdk.PlayerWithBall
-                hdk.PlayerWithBall = intOutlet
+                m_GameStatus.PotentialAssistBy = m_GameStatus.PlayerWithBall
+                m_GameStatus.PlayerWithBall = intOutlet
                 Me.WaitAFew("Outlet")
-                hdk.PotentialAssistBy = 0
+                m_GameStatus.PotentialAssistBy = 0
                 C6AA1.OffenseSet = GetOffenseSet()
             End If
             C6AA1.PlayFlag = "ContinuePossession"
-            hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         Else
-            hdk.BasketScored = False
+            m_GameStatus.BasketScored = False
             ' After a score, a press is run only against DefenseSet 3 or higher, and only from the
             ' backcourt.
-            If hdk.BallPosition = 0 Then
+            If m_GameStatus.BallPosition = 0 Then
                 If C6AA1.DefenseSet < 3 Then
-                    hdk.BallPosition = 1
+                    m_GameStatus.BallPosition = 1
                     t = Me.GetTimeOffClock(2, 5)
                     TakeTimeOff(t)
                     Me.WaitAFew("BallUp")
@@ -438,18 +438,18 @@ Partial Public Class CSimEngine
         Dim strResult As String
 
         ' Fouls are checked only for a defense whose IntFoul is 1.
-        If hdg(hdk.Defenders).IntFoul = 1 Then
-            hdk.FoulOnPlay = CheckForFoul()
+        If hdg(m_GameStatus.Defenders).IntFoul = 1 Then
+            m_GameStatus.FoulOnPlay = CheckForFoul()
         Else
-            hdk.FoulOnPlay = False
+            m_GameStatus.FoulOnPlay = False
         End If
 
-        If hdk.FoulOnPlay = False Then
+        If m_GameStatus.FoulOnPlay = False Then
 
             ' Stage 1 only hands control to RunPress and moves to stage 2. No clock runs and
             ' nothing is resolved.
             If C6AA1.PressStage = 1 Then
-                hdk.FoulOnPlay = False
+                m_GameStatus.FoulOnPlay = False
                 blnStolen = False
                 blnMistake = False
                 C6AA1.PlayFlag = "RunPress"
@@ -460,7 +460,7 @@ Partial Public Class CSimEngine
                 ' Winning the one-on-one skips every turnover check.
                 strResult = CheckOneonOne()
                 If strResult = "Offense" Then
-                    hdk.BallPosition = 1
+                    m_GameStatus.BallPosition = 1
                     C6AA1.PlayFlag = "DetermineAction"
                     blnBallUp = True
                     Me.WaitAFew("BallUp")
@@ -469,54 +469,54 @@ Partial Public Class CSimEngine
                     ' mistake, then eight seconds.
                     blnStolen = CheckForStolenDribble()
                     C6AA1.PlayerDecision = "Drive"
-                    If blnStolen = False And hdk.FoulOnPlay = False Then
+                    If blnStolen = False And m_GameStatus.FoulOnPlay = False Then
                         blnMistake = CheckForOffenseMistake()
                         If blnMistake = False Then
                             blnEightSeconds = CheckForEightSeconds()
                         End If
                     End If
 
-                    If blnStolen = True And hdk.FoulOnPlay = False Then
+                    If blnStolen = True And m_GameStatus.FoulOnPlay = False Then
                         HandleTurnOver()
                         ' A steal becomes a fast break on rolls 11 to 100, so 90 in 100 times.
                         intRoll = Int(100 * Rnd()) + 1
                         If intRoll > 10 Then
                             C6AA1.PlayFlag = "FastBreak"
                         Else
-                            hdk.BallPosition = 1
+                            m_GameStatus.BallPosition = 1
                             C6AA1.PlayFlag = "ContinuePossession"
                         End If
                         MoveToNewBasket()
-                    ElseIf blnStolen = False And blnMistake = True And hdk.FoulOnPlay = False Then
+                    ElseIf blnStolen = False And blnMistake = True And m_GameStatus.FoulOnPlay = False Then
                         HandleTurnOver()
                         MoveToNewBasket()
-                        hdk.BallPosition = 1
+                        m_GameStatus.BallPosition = 1
                         C6AA1.PlayFlag = "ContinuePossession"
-                    ElseIf blnStolen = False And blnEightSeconds = True And hdk.FoulOnPlay = False Then
+                    ElseIf blnStolen = False And blnEightSeconds = True And m_GameStatus.FoulOnPlay = False Then
                         HandleTurnOver()
                         MoveToNewBasket()
-                        hdk.BallPosition = 1
+                        m_GameStatus.BallPosition = 1
                         C6AA1.PlayFlag = "ContinuePossession"
-                    ElseIf blnStolen = False And blnMistake = False And blnEightSeconds = False And hdk.FoulOnPlay = False Then
-                        hdk.BallPosition = 1
+                    ElseIf blnStolen = False And blnMistake = False And blnEightSeconds = False And m_GameStatus.FoulOnPlay = False Then
+                        m_GameStatus.BallPosition = 1
                         C6AA1.PlayFlag = "DetermineAction"
                         Me.WaitAFew("BallUp")
                         blnBallUp = True
-                    ElseIf hdk.FoulOnPlay = True Then
+                    ElseIf m_GameStatus.FoulOnPlay = True Then
                         ' Two free throws are given when the defending team has 5 or more team
                         ' fouls. Otherwise the offense keeps the ball with no shots.
-                        If hdk.Defenders = 0 And hdk.TeamFoulsHome >= 5 Then
+                        If m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome >= 5 Then
                             C6AA1.IsShootingFoul = True
                             C6AA1.FoulShotsLeft = 2
                             C6AA1.PlayFlag = "ShootFreeThrow"
-                        ElseIf hdk.Defenders = 0 And hdk.TeamFoulsHome < 5 Then
+                        ElseIf m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome < 5 Then
                             C6AA1.PlayFlag = "ContinuePossession"
                         End If
-                        If hdk.Defenders = 1 And hdk.TeamFoulsAway >= 5 Then
+                        If m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway >= 5 Then
                             C6AA1.IsShootingFoul = True
                             C6AA1.FoulShotsLeft = 2
                             C6AA1.PlayFlag = "ShootFreeThrow"
-                        ElseIf hdk.Defenders = 1 And hdk.TeamFoulsAway < 5 Then
+                        ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway < 5 Then
                             C6AA1.PlayFlag = "ContinuePossession"
                         End If
                     End If
@@ -527,7 +527,7 @@ Partial Public Class CSimEngine
                 C6AA1.DefenseSet = GetDefenseSet()
                 ' A ball brought up by someone other than slot 1 under set 0 or 1 resets the play
                 ' to set 0, stage 1.
-                If hdk.PlayerWithBall > 1 And C6AA1.OffenseSet <= 1 Then
+                If m_GameStatus.PlayerWithBall > 1 And C6AA1.OffenseSet <= 1 Then
                     C6AA1.OffenseSet = 0
                     C6AA1.PlayStage = 1
                 ElseIf C6AA1.DefenseSet > 1 Then
@@ -543,20 +543,20 @@ Partial Public Class CSimEngine
             ' clock, and subs are checked before the free-throw decision.
             t = Me.GetTimeOffClock(1, 2)
             TakeTimeOff(t)
-            hdk.IsDeadball = True
+            m_GameStatus.IsDeadball = True
             CheckForSubs()
-            If hdk.Defenders = 0 And hdk.TeamFoulsHome >= 5 Then
+            If m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome >= 5 Then
                 C6AA1.IsShootingFoul = True
                 C6AA1.FoulShotsLeft = 2
                 C6AA1.PlayFlag = "ShootFreeThrow"
-            ElseIf hdk.Defenders = 0 And hdk.TeamFoulsHome < 5 Then
+            ElseIf m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome < 5 Then
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
-            If hdk.Defenders = 1 And hdk.TeamFoulsAway >= 5 Then
+            If m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway >= 5 Then
                 C6AA1.IsShootingFoul = True
                 C6AA1.FoulShotsLeft = 2
                 C6AA1.PlayFlag = "ShootFreeThrow"
-            ElseIf hdk.Defenders = 1 And hdk.TeamFoulsAway < 5 Then
+            ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway < 5 Then
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
 
@@ -567,7 +567,7 @@ Partial Public Class CSimEngine
     Private Sub hdu()
 
         ' Position 0 is the backcourt, so hei is skipped until the ball is past it.
-        If hdk.BallPosition > 0 Then
+        If m_GameStatus.BallPosition > 0 Then
             hei()
         End If
         C6AA1.PlayFlag = "DetermineAction2"
@@ -579,19 +579,19 @@ Partial Public Class CSimEngine
         C6AA1.PlayerDecision = GetPlayerDecision()
         ' Only a pass decision is checked for a foul here.
         If C6AA1.PlayerDecision = "Pass" Then
-            hdk.FoulOnPlay = CheckForFoul()
+            m_GameStatus.FoulOnPlay = CheckForFoul()
         End If
 
-        If hdk.FoulOnPlay = True Then
-            hdk.IsDeadball = True
+        If m_GameStatus.FoulOnPlay = True Then
+            m_GameStatus.IsDeadball = True
             CheckForSubs()
             ' The bonus flags decide the shots here, not the team-foul counts that hdt uses.
-            If hdk.Defenders = 0 And hdk.BonusAway = True Then
+            If m_GameStatus.Defenders = 0 And m_GameStatus.BonusAway = True Then
                 C6AA1.IsShootingFoul = True
                 C6AA1.FoulShotsLeft = 2
                 C6AA1.PlayFlag = "ShootFreeThrow"
                 Exit Sub
-            ElseIf hdk.Defenders = 1 And hdk.BonusHome = True Then
+            ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.BonusHome = True Then
                 C6AA1.IsShootingFoul = True
                 C6AA1.FoulShotsLeft = 2
                 C6AA1.PlayFlag = "ShootFreeThrow"
@@ -603,19 +603,19 @@ Partial Public Class CSimEngine
                 RestartShotClock()
                 Exit Sub
             End If
-        ElseIf hdk.ShotClock <= 0 And C6AA1.PlayerDecision <> "Shot" Then
+        ElseIf m_GameStatus.ShotClock <= 0 And C6AA1.PlayerDecision <> "Shot" Then
             ' hby is set to the handler's defender before HandleTurnOver and MoveToNewBasket run.
-            hby = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
+            hby = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
             C6AA1.PlayerDecision = "Dribble"
             HandleTurnOver()
             MoveToNewBasket()
-            hdk.BasketScored = False
-            hdk.IsDeadball = True
-            hdk.IsInbounds = False
-            hdk.IsTimeout = False
-            hdk.BallPosition = 0
+            m_GameStatus.BasketScored = False
+            m_GameStatus.IsDeadball = True
+            m_GameStatus.IsInbounds = False
+            m_GameStatus.IsTimeout = False
+            m_GameStatus.BallPosition = 0
             C6AA1.PlayFlag = "ContinuePossession"
-            hdk.IsNewPossession = True
+            m_GameStatus.IsNewPossession = True
             C6AA1.NewPlayStarted = True
             CheckForSubs()
             Exit Sub
@@ -647,7 +647,7 @@ Partial Public Class CSimEngine
         Dim i As Short
         Dim t As Short
 
-        hdk.FoulOnPlay = False
+        m_GameStatus.FoulOnPlay = False
         Dim Stolen As Boolean = False
         Dim Mistake As Boolean
 
@@ -655,13 +655,13 @@ Partial Public Class CSimEngine
         t = Me.GetTimeOffClock(1, 2)
         TakeTimeOff(t)
         ' The passer is kept as the potential assister before the ball moves.
-        hdk.PotentialAssistBy = hdk.PlayerWithBall
-        hdk.PlayerWithBall = C6AA1.PassTarget
+        m_GameStatus.PotentialAssistBy = m_GameStatus.PlayerWithBall
+        m_GameStatus.PlayerWithBall = C6AA1.PassTarget
         ' This scans all 16 spots and the last match wins. If the receiver is in none,
         ' BallPosition keeps its old value.
         For i = 1 To 16
-            If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
-                hdk.BallPosition = i
+            If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
+                m_GameStatus.BallPosition = i
             End If
         Next i
 
@@ -682,29 +682,29 @@ Partial Public Class CSimEngine
             If intRoll >= 55 Then
                 C6AA1.PlayFlag = "PassStealFastBreak"
             Else
-                hdk.BallPosition = 0
+                m_GameStatus.BallPosition = 0
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
         ElseIf Stolen = False And Mistake = True Then
             HandleTurnOver()
             MoveToNewBasket()
             ' A mistake leaves the ball dead with an inbound pending from the backcourt.
-            hdk.IsInbounds = False
-            hdk.BallPosition = 0
+            m_GameStatus.IsInbounds = False
+            m_GameStatus.BallPosition = 0
             CheckForSubs()
             C6AA1.PlayFlag = "ContinuePossession"
         Else
 
-            If hdg(hdk.Defenders).IntFoul = 1 And Stolen = False Then
-                hdk.FoulOnPlay = CheckForFoul()
-                If hdk.FoulOnPlay = True Then
-                    hdk.IsDeadball = True
+            If hdg(m_GameStatus.Defenders).IntFoul = 1 And Stolen = False Then
+                m_GameStatus.FoulOnPlay = CheckForFoul()
+                If m_GameStatus.FoulOnPlay = True Then
+                    m_GameStatus.IsDeadball = True
                     CheckForSubs()
-                    If hdk.Defenders = 0 And hdk.BonusAway = True Then
+                    If m_GameStatus.Defenders = 0 And m_GameStatus.BonusAway = True Then
                         C6AA1.IsShootingFoul = True
                         C6AA1.FoulShotsLeft = 2
                         C6AA1.PlayFlag = "ShootFreeThrow"
-                    ElseIf hdk.Defenders = 1 And hdk.BonusHome = True Then
+                    ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.BonusHome = True Then
                         C6AA1.IsShootingFoul = True
                         C6AA1.FoulShotsLeft = 2
                         C6AA1.PlayFlag = "ShootFreeThrow"
@@ -727,17 +727,17 @@ Partial Public Class CSimEngine
                             Me.WaitAFew(howThisPlayEnded)
                             C6AA1.PlayResult = "PassOK"
                             C6AA1.PlayFlag = "DetermineAction"
-                            hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                             hei()
                         Else
                             ' A stopped pass makes the ball dead with an inbound pending and
                             ' starts a new possession. Possession is not changed here.
                             howThisPlayEnded = "PassStop"
                             Me.WaitAFew(howThisPlayEnded)
-                            hdk.IsDeadball = True
-                            hdk.IsInbounds = False
-                            hdk.IsTimeout = False
-                            hdk.IsNewPossession = True
+                            m_GameStatus.IsDeadball = True
+                            m_GameStatus.IsInbounds = False
+                            m_GameStatus.IsTimeout = False
+                            m_GameStatus.IsNewPossession = True
                             C6AA1.NewPlayStarted = True
                             CheckForSubs()
                             C6AA1.PlayFlag = "ContinuePossession"
@@ -746,24 +746,24 @@ Partial Public Class CSimEngine
                         ' The position is found again after the receiver changed, and the pass off
                         ' a drive is announced as PassHelp.
                         For i = 1 To 16
-                            If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
-                                hdk.BallPosition = i
+                            If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
+                                m_GameStatus.BallPosition = i
                             End If
                         Next i
                         Me.WaitAFew("PassHelp")
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
-                        hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                     ElseIf C6AA1.PassedOffDouble = True Then
                         For i = 1 To 16
-                            If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
-                                hdk.BallPosition = i
+                            If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
+                                m_GameStatus.BallPosition = i
                             End If
                         Next i
                         Me.WaitAFew("PassOK")
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
-                        hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                     End If
                 End If
             Else
@@ -776,39 +776,39 @@ Partial Public Class CSimEngine
                         Me.WaitAFew(howThisPlayEnded)
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
-                        hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                         hei()
                     Else
                         howThisPlayEnded = "PassStop"
                         Me.WaitAFew(howThisPlayEnded)
-                        hdk.IsDeadball = True
-                        hdk.IsInbounds = False
-                        hdk.IsTimeout = False
-                        hdk.IsNewPossession = True
+                        m_GameStatus.IsDeadball = True
+                        m_GameStatus.IsInbounds = False
+                        m_GameStatus.IsTimeout = False
+                        m_GameStatus.IsNewPossession = True
                         C6AA1.NewPlayStarted = True
                         CheckForSubs()
                         C6AA1.PlayFlag = "ContinuePossession"
                     End If
                 ElseIf C6AA1.PassedOffDrive = True Then
                     For i = 1 To 16
-                        If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
-                            hdk.BallPosition = i
+                        If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
+                            m_GameStatus.BallPosition = i
                         End If
                     Next i
                     Me.WaitAFew("PassHelp")
                     C6AA1.PlayResult = "PassOK"
                     C6AA1.PlayFlag = "DetermineAction"
-                    hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                    hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                 ElseIf C6AA1.PassedOffDouble = True Then
                     For i = 1 To 16
-                        If hdk.PlayerWithBall = hdk.OffenseLocation(i) Then
-                            hdk.BallPosition = i
+                        If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
+                            m_GameStatus.BallPosition = i
                         End If
                     Next i
                     Me.WaitAFew("PassOK")
                     C6AA1.PlayResult = "PassOK"
                     C6AA1.PlayFlag = "DetermineAction"
-                    hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                    hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                 End If
             End If
         End If

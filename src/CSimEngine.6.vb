@@ -12,7 +12,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property GameEngineObj As CoreInfo
         Get
-            Return hdk
+            Return m_GameStatus
         End Get
     End Property
 

@@ -15,14 +15,14 @@ Partial Public Class CSimEngine
 		Dim bPlaced As Boolean
 		Dim FastBreakRand, DrivePct, DunkPct, HelpFrom, DriveRand, SpotRand As Short
 		' PrefTotal is the base for splitting a winning drive between the side spots and 16.
-		Dim PrefTotal As Short = hde(hdk.Possession, hdk.PlayerWithBall).Rating_PrefDrive + hde(hdk.Possession, hdk.PlayerWithBall).Rating_PrefDunk
+		Dim PrefTotal As Short = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk
 
 		' If both preferences are 0, the division would be by zero. DrivePct 0 then makes DunkPct
 		' 100, so a winning drive always ends at 16.
 		If PrefTotal > 0 Then
 			' / is floating division and Int truncates, so the remainder goes to DunkPct. Example:
 			' PrefDrive 1 and PrefDunk 2 give DrivePct 33 and DunkPct 67.
-			DrivePct = VB.Int(hde(hdk.Possession, hdk.PlayerWithBall).Rating_PrefDrive / PrefTotal * 100)
+			DrivePct = VB.Int(hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive / PrefTotal * 100)
 		Else
 			DrivePct = 0
 		End If
@@ -34,132 +34,132 @@ Partial Public Class CSimEngine
 		' The steal is checked first. The mistake check runs only if there was no steal and no
 		' foul.
 		bStolen = CheckForStolenDribble()
-		If Not bStolen And Not hdk.FoulOnPlay Then
+		If Not bStolen And Not m_GameStatus.FoulOnPlay Then
 			bMistake = CheckForOffenseMistake()
 		End If
 
-		If Not hdk.FoulOnPlay And Not bMistake Then
+		If Not m_GameStatus.FoulOnPlay And Not bMistake Then
 			If Not bStolen Then
 				' Positions 12, 13, 15 and 16 take the branch at 405 instead.
-				If hdk.BallPosition < 12 Or hdk.BallPosition = 14 Then
+				If m_GameStatus.BallPosition < 12 Or m_GameStatus.BallPosition = 14 Then
 					' With DefenseSet 2 there is no one-on-one and no DrivesFaced count; the
 					' driver only moves to another outer spot.
 					If C6AA1.DefenseSet <> 2 Then
 						Dim OneOnOneResult As String = CheckOneonOne()
 						If hby > 0 Then
-							hdf(hdk.Defenders, hby).DrivesFaced = hdf(hdk.Defenders, hby).DrivesFaced + 1
+							hdf(m_GameStatus.Defenders, hby).DrivesFaced = hdf(m_GameStatus.Defenders, hby).DrivesFaced + 1
 						End If
 						If OneOnOneResult = "Offense" Then
 							' Drives from odd spots go toward 13 and from even spots toward 12; 15
 							' and 16 are open to both.
-							If hdk.BallPosition Mod 2 = 1 Then
+							If m_GameStatus.BallPosition Mod 2 = 1 Then
 								' The old spot is cleared first so the driver is never listed at
 								' two spots.
-								hdk.OffenseLocation(hdk.BallPosition) = 0
+								m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
 								If DriveRand <= DunkPct Then
-									hdk.OffenseLocation(16) = hdk.PlayerWithBall
-									hdk.BallPosition = 16
-								ElseIf hdk.OffenseLocation(13) = 0 Then
-									hdk.OffenseLocation(13) = hdk.PlayerWithBall
-									hdk.BallPosition = 13
-								ElseIf hdk.OffenseLocation(15) = 0 Then
-									hdk.OffenseLocation(15) = hdk.PlayerWithBall
-									hdk.BallPosition = 15
+									m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 16
+								ElseIf m_GameStatus.OffenseLocation(13) = 0 Then
+									m_GameStatus.OffenseLocation(13) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 13
+								ElseIf m_GameStatus.OffenseLocation(15) = 0 Then
+									m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 15
 								Else
-									hdk.OffenseLocation(16) = hdk.PlayerWithBall
-									hdk.BallPosition = 16
+									m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 16
 								End If
 							Else
-								hdk.OffenseLocation(hdk.BallPosition) = 0
+								m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
 								If DriveRand <= DunkPct Then
-									hdk.OffenseLocation(16) = hdk.PlayerWithBall
-									hdk.BallPosition = 16
-								ElseIf hdk.OffenseLocation(12) = 0 Then
-									hdk.OffenseLocation(12) = hdk.PlayerWithBall
-									hdk.BallPosition = 12
-								ElseIf hdk.OffenseLocation(15) = 0 Then
-									hdk.OffenseLocation(15) = hdk.PlayerWithBall
-									hdk.BallPosition = 15
+									m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 16
+								ElseIf m_GameStatus.OffenseLocation(12) = 0 Then
+									m_GameStatus.OffenseLocation(12) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 12
+								ElseIf m_GameStatus.OffenseLocation(15) = 0 Then
+									m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 15
 								Else
-									hdk.OffenseLocation(16) = hdk.PlayerWithBall
-									hdk.BallPosition = 16
+									m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 16
 								End If
 							End If
 							' Help rotates only when no pass off a drive has happened. Without
 							' help, bHelpDefense stays False and the decision below is a shot.
 							If Not C6AA1.PassedOffDrive Then
-								If hdk.BallPosition = 16 Then
+								If m_GameStatus.BallPosition = 16 Then
 									' And and Or do not short-circuit here, so hde is indexed with
 									' DefenseLocation(15) even when that spot holds 0, and hde
 									' needs a player slot 0. A helper qualifies with Block of 60
 									' or more or Defender of 70 or more. Spots are checked in the
 									' order 15, 12, 13, and only the first match moves.
-									If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(16) = hdk.DefenseLocation(15)
-										hdk.DefenseLocation(15) = 0
+									If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(15)
+										m_GameStatus.DefenseLocation(15) = 0
 										bHelpDefense = True
 										' HelpFrom records the spot the helper left; the offensive
 										' player on it becomes the pass target below.
 										HelpFrom = 15
-									ElseIf hdk.DefenseLocation(12) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(16) = hdk.DefenseLocation(12)
-										hdk.DefenseLocation(12) = 0
+									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(12)
+										m_GameStatus.DefenseLocation(12) = 0
 										bHelpDefense = True
 										HelpFrom = 12
-									ElseIf hdk.DefenseLocation(13) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(16) = hdk.DefenseLocation(13)
-										hdk.DefenseLocation(13) = 0
+									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(13)
+										m_GameStatus.DefenseLocation(13) = 0
 										bHelpDefense = True
 										HelpFrom = 13
 									End If
-								ElseIf hdk.BallPosition = 15 Then
-									If hdk.DefenseLocation(16) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(16)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(16)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(15) = hdk.DefenseLocation(16)
-										hdk.DefenseLocation(16) = 0
+								ElseIf m_GameStatus.BallPosition = 15 Then
+									If m_GameStatus.DefenseLocation(16) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(16)
+										m_GameStatus.DefenseLocation(16) = 0
 										bHelpDefense = True
 										HelpFrom = 16
-									ElseIf hdk.DefenseLocation(12) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(15) = hdk.DefenseLocation(12)
-										hdk.DefenseLocation(12) = 0
+									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(12)
+										m_GameStatus.DefenseLocation(12) = 0
 										bHelpDefense = True
 										HelpFrom = 12
-									ElseIf hdk.DefenseLocation(13) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(15) = hdk.DefenseLocation(13)
-										hdk.DefenseLocation(13) = 0
+									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(13)
+										m_GameStatus.DefenseLocation(13) = 0
 										bHelpDefense = True
 										HelpFrom = 13
 									End If
-								ElseIf hdk.BallPosition = 12 Then
-									If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(12) = hdk.DefenseLocation(15)
-										hdk.DefenseLocation(15) = 0
+								ElseIf m_GameStatus.BallPosition = 12 Then
+									If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(15)
+										m_GameStatus.DefenseLocation(15) = 0
 										bHelpDefense = True
 										HelpFrom = 15
-									ElseIf hdk.DefenseLocation(8) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(8)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(8)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(12) = hdk.DefenseLocation(8)
-										hdk.DefenseLocation(8) = 0
+									ElseIf m_GameStatus.DefenseLocation(8) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(8)
+										m_GameStatus.DefenseLocation(8) = 0
 										bHelpDefense = True
 										HelpFrom = 8
-									ElseIf hdk.DefenseLocation(13) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(12) = hdk.DefenseLocation(13)
-										hdk.DefenseLocation(13) = 0
+									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(13)
+										m_GameStatus.DefenseLocation(13) = 0
 										bHelpDefense = True
 										HelpFrom = 13
 									End If
-								ElseIf hdk.BallPosition = 13 Then
-									If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(13) = hdk.DefenseLocation(15)
-										hdk.DefenseLocation(15) = 0
+								ElseIf m_GameStatus.BallPosition = 13 Then
+									If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(15)
+										m_GameStatus.DefenseLocation(15) = 0
 										bHelpDefense = True
 										HelpFrom = 15
-									ElseIf hdk.DefenseLocation(9) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(9)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(9)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(13) = hdk.DefenseLocation(9)
-										hdk.DefenseLocation(9) = 0
+									ElseIf m_GameStatus.DefenseLocation(9) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(9)
+										m_GameStatus.DefenseLocation(9) = 0
 										bHelpDefense = True
 										HelpFrom = 9
-									ElseIf hdk.DefenseLocation(12) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Defender >= 70) Then
-										hdk.DefenseLocation(13) = hdk.DefenseLocation(12)
-										hdk.DefenseLocation(12) = 0
+									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+										m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(12)
+										m_GameStatus.DefenseLocation(12) = 0
 										bHelpDefense = True
 										HelpFrom = 12
 									End If
@@ -167,173 +167,173 @@ Partial Public Class CSimEngine
 								' An offensive foul is only possible once a helper has stepped
 								' into the driver's spot.
 								If bHelpDefense Then
-									hdk.FoulOnPlay = CheckForOffFoul()
+									m_GameStatus.FoulOnPlay = CheckForOffFoul()
 								End If
 							End If
 						Else
 							If hby > 0 Then
-								hdf(hdk.Defenders, hby).DrivesStopped = hdf(hdk.Defenders, hby).DrivesStopped + 1
+								hdf(m_GameStatus.Defenders, hby).DrivesStopped = hdf(m_GameStatus.Defenders, hby).DrivesStopped + 1
 							End If
 							' A stopped drive always gets the offensive foul check, with or
 							' without help.
-							hdk.FoulOnPlay = CheckForOffFoul()
+							m_GameStatus.FoulOnPlay = CheckForOffFoul()
 							bPlaced = False
-							If hdk.BallPosition Mod 2 = 1 Then
+							If m_GameStatus.BallPosition Mod 2 = 1 Then
 								' Both the driver and the defender at his spot are cleared. The
 								' driver's own DefendedBy is then placed with him at the new spot.
-								hdk.OffenseLocation(hdk.BallPosition) = 0
-								hdk.DefenseLocation(hdk.BallPosition) = 0
+								m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
+								m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
 								' Rerolls until a roll lands on a free spot; a roll of 5 with 15
 								' taken just rerolls. At least one of 7, 11, 9, 13 and 15 must be
 								' empty or this loop does not end.
 								Do While Not bPlaced
 									SpotRand = VB.Int(5 * VB.Rnd()) + 1
 									If SpotRand = 1 Then
-										If hdk.OffenseLocation(7) = 0 Then
-											hdk.OffenseLocation(7) = hdk.PlayerWithBall
-											hdk.DefenseLocation(7) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-											hdk.BallPosition = 7
+										If m_GameStatus.OffenseLocation(7) = 0 Then
+											m_GameStatus.OffenseLocation(7) = m_GameStatus.PlayerWithBall
+											m_GameStatus.DefenseLocation(7) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.BallPosition = 7
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 2 Then
-										If hdk.OffenseLocation(11) = 0 Then
-											hdk.OffenseLocation(11) = hdk.PlayerWithBall
-											hdk.DefenseLocation(11) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-											hdk.BallPosition = 11
+										If m_GameStatus.OffenseLocation(11) = 0 Then
+											m_GameStatus.OffenseLocation(11) = m_GameStatus.PlayerWithBall
+											m_GameStatus.DefenseLocation(11) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.BallPosition = 11
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 3 Then
-										If hdk.OffenseLocation(9) = 0 Then
-											hdk.OffenseLocation(9) = hdk.PlayerWithBall
-											hdk.DefenseLocation(9) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-											hdk.BallPosition = 9
+										If m_GameStatus.OffenseLocation(9) = 0 Then
+											m_GameStatus.OffenseLocation(9) = m_GameStatus.PlayerWithBall
+											m_GameStatus.DefenseLocation(9) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.BallPosition = 9
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 4 Then
-										If hdk.OffenseLocation(13) = 0 Then
-											hdk.OffenseLocation(13) = hdk.PlayerWithBall
-											hdk.DefenseLocation(13) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-											hdk.BallPosition = 13
+										If m_GameStatus.OffenseLocation(13) = 0 Then
+											m_GameStatus.OffenseLocation(13) = m_GameStatus.PlayerWithBall
+											m_GameStatus.DefenseLocation(13) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.BallPosition = 13
 											bPlaced = True
 										End If
-									ElseIf SpotRand = 5 AndAlso hdk.OffenseLocation(15) = 0 Then
-										hdk.OffenseLocation(15) = hdk.PlayerWithBall
-										hdk.DefenseLocation(15) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-										hdk.BallPosition = 15
+									ElseIf SpotRand = 5 AndAlso m_GameStatus.OffenseLocation(15) = 0 Then
+										m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
+										m_GameStatus.DefenseLocation(15) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+										m_GameStatus.BallPosition = 15
 										bPlaced = True
 									End If
 								Loop
 							Else
-								hdk.OffenseLocation(hdk.BallPosition) = 0
-								hdk.DefenseLocation(hdk.BallPosition) = 0
+								m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
+								m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
 								' Same retry rule with spots 6, 10, 8, 12 and 15.
 								Do While Not bPlaced
 									SpotRand = VB.Int(5 * VB.Rnd()) + 1
 									If SpotRand = 1 Then
-										If hdk.OffenseLocation(6) = 0 Then
-											hdk.OffenseLocation(6) = hdk.PlayerWithBall
-											hdk.DefenseLocation(6) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-											hdk.BallPosition = 6
+										If m_GameStatus.OffenseLocation(6) = 0 Then
+											m_GameStatus.OffenseLocation(6) = m_GameStatus.PlayerWithBall
+											m_GameStatus.DefenseLocation(6) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.BallPosition = 6
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 2 Then
-										If hdk.OffenseLocation(10) = 0 Then
-											hdk.OffenseLocation(10) = hdk.PlayerWithBall
-											hdk.DefenseLocation(10) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-											hdk.BallPosition = 10
+										If m_GameStatus.OffenseLocation(10) = 0 Then
+											m_GameStatus.OffenseLocation(10) = m_GameStatus.PlayerWithBall
+											m_GameStatus.DefenseLocation(10) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.BallPosition = 10
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 3 Then
-										If hdk.OffenseLocation(8) = 0 Then
-											hdk.OffenseLocation(8) = hdk.PlayerWithBall
-											hdk.DefenseLocation(8) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-											hdk.BallPosition = 8
+										If m_GameStatus.OffenseLocation(8) = 0 Then
+											m_GameStatus.OffenseLocation(8) = m_GameStatus.PlayerWithBall
+											m_GameStatus.DefenseLocation(8) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.BallPosition = 8
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 4 Then
-										If hdk.OffenseLocation(12) = 0 Then
-											hdk.OffenseLocation(12) = hdk.PlayerWithBall
-											hdk.DefenseLocation(12) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-											hdk.BallPosition = 12
+										If m_GameStatus.OffenseLocation(12) = 0 Then
+											m_GameStatus.OffenseLocation(12) = m_GameStatus.PlayerWithBall
+											m_GameStatus.DefenseLocation(12) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.BallPosition = 12
 											bPlaced = True
 										End If
-									ElseIf SpotRand = 5 AndAlso hdk.OffenseLocation(15) = 0 Then
-										hdk.OffenseLocation(15) = hdk.PlayerWithBall
-										hdk.DefenseLocation(15) = hde(hdk.Possession, hdk.PlayerWithBall).DefendedBy
-										hdk.BallPosition = 15
+									ElseIf SpotRand = 5 AndAlso m_GameStatus.OffenseLocation(15) = 0 Then
+										m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
+										m_GameStatus.DefenseLocation(15) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+										m_GameStatus.BallPosition = 15
 										bPlaced = True
 									End If
 								Loop
 							End If
 								If Not C6AA1.PassedOffDrive Then
-									If hdk.BallPosition = 16 Then
-										If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) Then
+									If m_GameStatus.BallPosition = 16 Then
+										If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 											' In this branch the helper is written to
 											' DefenseLocation2, while the spot it leaves is
 											' cleared in DefenseLocation.
-											hdk.DefenseLocation2(16) = hdk.DefenseLocation(15)
-											hdk.DefenseLocation(15) = 0
+											m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
+											m_GameStatus.DefenseLocation(15) = 0
 											bHelpDefense = True
 											HelpFrom = 15
-										ElseIf hdk.DefenseLocation(12) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(16) = hdk.DefenseLocation(12)
-											hdk.DefenseLocation(12) = 0
+										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(12)
+											m_GameStatus.DefenseLocation(12) = 0
 											bHelpDefense = True
 											HelpFrom = 12
-										ElseIf hdk.DefenseLocation(13) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(16) = hdk.DefenseLocation(13)
-											hdk.DefenseLocation(13) = 0
+										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(13)
+											m_GameStatus.DefenseLocation(13) = 0
 											bHelpDefense = True
 											HelpFrom = 13
 										End If
-									ElseIf hdk.BallPosition = 15 Then
-										If hdk.DefenseLocation(16) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(16)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(16)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(15) = hdk.DefenseLocation(16)
-											hdk.DefenseLocation(16) = 0
+									ElseIf m_GameStatus.BallPosition = 15 Then
+										If m_GameStatus.DefenseLocation(16) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(16)
+											m_GameStatus.DefenseLocation(16) = 0
 											bHelpDefense = True
 											HelpFrom = 16
-										ElseIf hdk.DefenseLocation(12) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(15) = hdk.DefenseLocation(12)
-											hdk.DefenseLocation(12) = 0
+										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(12)
+											m_GameStatus.DefenseLocation(12) = 0
 											bHelpDefense = True
 											HelpFrom = 12
-										ElseIf hdk.DefenseLocation(13) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(15) = hdk.DefenseLocation(13)
-											hdk.DefenseLocation(13) = 0
+										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(13)
+											m_GameStatus.DefenseLocation(13) = 0
 											bHelpDefense = True
 											HelpFrom = 13
 										End If
-									ElseIf hdk.BallPosition = 12 Then
-										If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(12) = hdk.DefenseLocation(15)
-											hdk.DefenseLocation(15) = 0
+									ElseIf m_GameStatus.BallPosition = 12 Then
+										If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(15)
+											m_GameStatus.DefenseLocation(15) = 0
 											bHelpDefense = True
 											HelpFrom = 15
-										ElseIf hdk.DefenseLocation(8) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(8)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(8)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(12) = hdk.DefenseLocation(8)
-											hdk.DefenseLocation(8) = 0
+										ElseIf m_GameStatus.DefenseLocation(8) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(8)
+											m_GameStatus.DefenseLocation(8) = 0
 											bHelpDefense = True
 											HelpFrom = 8
-										ElseIf hdk.DefenseLocation(13) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(12) = hdk.DefenseLocation(13)
-											hdk.DefenseLocation(13) = 0
+										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(13)
+											m_GameStatus.DefenseLocation(13) = 0
 											bHelpDefense = True
 											HelpFrom = 13
 										End If
-									ElseIf hdk.BallPosition = 13 Then
-										If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(13) = hdk.DefenseLocation(15)
-											hdk.DefenseLocation(15) = 0
+									ElseIf m_GameStatus.BallPosition = 13 Then
+										If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(15)
+											m_GameStatus.DefenseLocation(15) = 0
 											bHelpDefense = True
 											HelpFrom = 15
-										ElseIf hdk.DefenseLocation(9) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(9)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(9)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(13) = hdk.DefenseLocation(9)
-											hdk.DefenseLocation(9) = 0
+										ElseIf m_GameStatus.DefenseLocation(9) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(9)
+											m_GameStatus.DefenseLocation(9) = 0
 											bHelpDefense = True
 											HelpFrom = 9
-										ElseIf hdk.DefenseLocation(12) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Defender >= 70) Then
-											hdk.DefenseLocation2(13) = hdk.DefenseLocation(12)
-											hdk.DefenseLocation(12) = 0
+										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+											m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(12)
+											m_GameStatus.DefenseLocation(12) = 0
 											bHelpDefense = True
 											HelpFrom = 12
 										End If
@@ -342,97 +342,97 @@ Partial Public Class CSimEngine
 						End If
 					Else
 						bPlaced = False
-						If hdk.BallPosition = 1 Then
-							hdk.OffenseLocation(hdk.BallPosition) = 0
+						If m_GameStatus.BallPosition = 1 Then
+							m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
 							' One of 10, 11, 6, 7 or 14 must be free for this loop to end. Only
 							' the offense moves here; DefenseLocation is left as it was.
 							Do While Not bPlaced
 								SpotRand = VB.Int(5 * VB.Rnd()) + 1
 								If SpotRand = 1 Then
-									If hdk.OffenseLocation(10) = 0 Then
-										hdk.OffenseLocation(10) = hdk.PlayerWithBall
-										hdk.BallPosition = 10
+									If m_GameStatus.OffenseLocation(10) = 0 Then
+										m_GameStatus.OffenseLocation(10) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 10
 										bPlaced = True
 									End If
 								ElseIf SpotRand = 2 Then
-									If hdk.OffenseLocation(11) = 0 Then
-										hdk.OffenseLocation(11) = hdk.PlayerWithBall
-										hdk.BallPosition = 11
+									If m_GameStatus.OffenseLocation(11) = 0 Then
+										m_GameStatus.OffenseLocation(11) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 11
 										bPlaced = True
 									End If
 								ElseIf SpotRand = 3 Then
-									If hdk.OffenseLocation(6) = 0 Then
-										hdk.OffenseLocation(6) = hdk.PlayerWithBall
-										hdk.BallPosition = 6
+									If m_GameStatus.OffenseLocation(6) = 0 Then
+										m_GameStatus.OffenseLocation(6) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 6
 										bPlaced = True
 									End If
 								ElseIf SpotRand = 4 Then
-									If hdk.OffenseLocation(7) = 0 Then
-										hdk.OffenseLocation(7) = hdk.PlayerWithBall
-										hdk.BallPosition = 7
+									If m_GameStatus.OffenseLocation(7) = 0 Then
+										m_GameStatus.OffenseLocation(7) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 7
 										bPlaced = True
 									End If
-								ElseIf SpotRand = 5 AndAlso hdk.OffenseLocation(14) = 0 Then
-									hdk.OffenseLocation(14) = hdk.PlayerWithBall
-									hdk.BallPosition = 14
+								ElseIf SpotRand = 5 AndAlso m_GameStatus.OffenseLocation(14) = 0 Then
+									m_GameStatus.OffenseLocation(14) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 14
 									bPlaced = True
 								End If
 							Loop
-						ElseIf hdk.BallPosition Mod 2 = 1 Then
-							hdk.OffenseLocation(hdk.BallPosition) = 0
+						ElseIf m_GameStatus.BallPosition Mod 2 = 1 Then
+							m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
 							' Int(4 * Rnd()) + 1 gives 1 to 4, so only four spots are possible;
 							' one of 7, 11, 9 or 14 must be free.
 							Do While Not bPlaced
 								SpotRand = VB.Int(4 * VB.Rnd()) + 1
 								If SpotRand = 1 Then
-									If hdk.OffenseLocation(7) = 0 Then
-										hdk.OffenseLocation(7) = hdk.PlayerWithBall
-										hdk.BallPosition = 7
+									If m_GameStatus.OffenseLocation(7) = 0 Then
+										m_GameStatus.OffenseLocation(7) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 7
 										bPlaced = True
 									End If
 								ElseIf SpotRand = 2 Then
-									If hdk.OffenseLocation(11) = 0 Then
-										hdk.OffenseLocation(11) = hdk.PlayerWithBall
-										hdk.BallPosition = 11
+									If m_GameStatus.OffenseLocation(11) = 0 Then
+										m_GameStatus.OffenseLocation(11) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 11
 										bPlaced = True
 									End If
 								ElseIf SpotRand = 3 Then
-									If hdk.OffenseLocation(9) = 0 Then
-										hdk.OffenseLocation(9) = hdk.PlayerWithBall
-										hdk.BallPosition = 9
+									If m_GameStatus.OffenseLocation(9) = 0 Then
+										m_GameStatus.OffenseLocation(9) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 9
 										bPlaced = True
 									End If
-								ElseIf SpotRand = 4 AndAlso hdk.OffenseLocation(14) = 0 Then
-									hdk.OffenseLocation(14) = hdk.PlayerWithBall
-									hdk.BallPosition = 14
+								ElseIf SpotRand = 4 AndAlso m_GameStatus.OffenseLocation(14) = 0 Then
+									m_GameStatus.OffenseLocation(14) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 14
 									bPlaced = True
 								End If
 							Loop
 						Else
-							hdk.OffenseLocation(hdk.BallPosition) = 0
+							m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
 							Do While Not bPlaced
 								SpotRand = VB.Int(4 * VB.Rnd()) + 1
 								If SpotRand = 1 Then
-									If hdk.OffenseLocation(6) = 0 Then
-										hdk.OffenseLocation(6) = hdk.PlayerWithBall
-										hdk.BallPosition = 6
+									If m_GameStatus.OffenseLocation(6) = 0 Then
+										m_GameStatus.OffenseLocation(6) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 6
 										bPlaced = True
 									End If
 								ElseIf SpotRand = 2 Then
-									If hdk.OffenseLocation(10) = 0 Then
-										hdk.OffenseLocation(10) = hdk.PlayerWithBall
-										hdk.BallPosition = 10
+									If m_GameStatus.OffenseLocation(10) = 0 Then
+										m_GameStatus.OffenseLocation(10) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 10
 										bPlaced = True
 									End If
 								ElseIf SpotRand = 3 Then
-									If hdk.OffenseLocation(8) = 0 Then
-										hdk.OffenseLocation(8) = hdk.PlayerWithBall
-										hdk.BallPosition = 8
+									If m_GameStatus.OffenseLocation(8) = 0 Then
+										m_GameStatus.OffenseLocation(8) = m_GameStatus.PlayerWithBall
+										m_GameStatus.BallPosition = 8
 										bPlaced = True
 									End If
-								ElseIf SpotRand = 4 AndAlso hdk.OffenseLocation(14) = 0 Then
-									hdk.OffenseLocation(14) = hdk.PlayerWithBall
-									hdk.BallPosition = 14
+								ElseIf SpotRand = 4 AndAlso m_GameStatus.OffenseLocation(14) = 0 Then
+									m_GameStatus.OffenseLocation(14) = m_GameStatus.PlayerWithBall
+									m_GameStatus.BallPosition = 14
 									bPlaced = True
 								End If
 							Loop
@@ -444,23 +444,23 @@ Partial Public Class CSimEngine
 						' The defender follows the driver to 16 with a chance of Rating_Defender
 						' minus 10 percent. Example: a rating of 75 accepts draws 1 to 65, a 65
 						' percent chance; a rating of 10 or less never follows.
-						If SpotRand <= hde(hdk.Defenders, hby).Rating_Defender - 10 Then
-							hdk.DefenseLocation(hdk.BallPosition) = 0
-							hdk.DefenseLocation(16) = hby
+						If SpotRand <= hde(m_GameStatus.Defenders, hby).Rating_Defender - 10 Then
+							m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
+							m_GameStatus.DefenseLocation(16) = hby
 							If Not C6AA1.PassedOffDrive Then
-								If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) Then
-									hdk.DefenseLocation2(16) = hdk.DefenseLocation(15)
-									hdk.DefenseLocation(15) = 0
+								If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+									m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
+									m_GameStatus.DefenseLocation(15) = 0
 									bHelpDefense = True
 									HelpFrom = 15
-								ElseIf hdk.DefenseLocation(12) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Defender >= 70) Then
-									hdk.DefenseLocation2(16) = hdk.DefenseLocation(12)
-									hdk.DefenseLocation(12) = 0
+								ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+									m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(12)
+									m_GameStatus.DefenseLocation(12) = 0
 									bHelpDefense = True
 									HelpFrom = 12
-								ElseIf hdk.DefenseLocation(13) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Defender >= 70) Then
-									hdk.DefenseLocation2(16) = hdk.DefenseLocation(13)
-									hdk.DefenseLocation(13) = 0
+								ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+									m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(13)
+									m_GameStatus.DefenseLocation(13) = 0
 									bHelpDefense = True
 									HelpFrom = 13
 								End If
@@ -468,19 +468,19 @@ Partial Public Class CSimEngine
 						ElseIf Not C6AA1.PassedOffDrive Then
 							' Here the helper may not come from the spot the ball is on, since the
 							' driver leaves that spot for 16 below.
-							If hdk.DefenseLocation(15) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(15)).Rating_Defender >= 70) And hdk.BallPosition <> 15 Then
-								hdk.DefenseLocation(16) = hdk.DefenseLocation(15)
-								hdk.DefenseLocation(15) = 0
+							If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 15 Then
+								m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(15)
+								m_GameStatus.DefenseLocation(15) = 0
 								bHelpDefense = True
 								HelpFrom = 15
-							ElseIf hdk.DefenseLocation(12) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(12)).Rating_Defender >= 70) And hdk.BallPosition <> 12 Then
-								hdk.DefenseLocation(16) = hdk.DefenseLocation(12)
-								hdk.DefenseLocation(12) = 0
+							ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 12 Then
+								m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(12)
+								m_GameStatus.DefenseLocation(12) = 0
 								bHelpDefense = True
 								HelpFrom = 12
-							ElseIf hdk.DefenseLocation(13) > 0 And (hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Block >= 60 Or hde(hdk.Defenders, hdk.DefenseLocation(13)).Rating_Defender >= 70) And hdk.BallPosition <> 13 Then
-								hdk.DefenseLocation(16) = hdk.DefenseLocation(13)
-								hdk.DefenseLocation(13) = 0
+							ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 13 Then
+								m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(13)
+								m_GameStatus.DefenseLocation(13) = 0
 								bHelpDefense = True
 								HelpFrom = 13
 							End If
@@ -488,18 +488,18 @@ Partial Public Class CSimEngine
 					End If
 					' From 12, 13, 15 or 16 the driver always ends at 16, whatever the draws
 					' above.
-					hdk.OffenseLocation(hdk.BallPosition) = 0
-					hdk.OffenseLocation(16) = hdk.PlayerWithBall
-					hdk.BallPosition = 16
+					m_GameStatus.OffenseLocation(m_GameStatus.BallPosition) = 0
+					m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
+					m_GameStatus.BallPosition = 16
 				End If
 
-				If Not hdk.FoulOnPlay Then
+				If Not m_GameStatus.FoulOnPlay Then
 					' VB Or evaluates every operand, so OffenseLocation(HelpFrom) is read even
 					' when no help came. HelpFrom then stays 0, so OffenseLocation must accept
 					' index 0. A pass is only considered when help came, the driver's Passing is
 					' at least 85, a teammate stands on the spot the helper left, and the shot
 					' clock is at 5 or more.
-					If Not bHelpDefense Or hde(hdk.Possession, hdk.PlayerWithBall).Rating_Passing < 85 Or hdk.OffenseLocation(HelpFrom) = 0 Or hdk.ShotClock < 5 Then
+					If Not bHelpDefense Or hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 85 Or m_GameStatus.OffenseLocation(HelpFrom) = 0 Or m_GameStatus.ShotClock < 5 Then
 						AddPotentialAssistEffect(1)
 						C6AA1.PlayerDecision = "Shot"
 						C6AA1.PlayFlag = "CarryOutAction"
@@ -507,11 +507,11 @@ Partial Public Class CSimEngine
 						SpotRand = VB.Int(100 * VB.Rnd()) + 1
 						' The pass chance is Passing over Passing plus Scoring, truncated.
 						' Example: Passing 90 and Scoring 60 give 60, so draws 1 to 60 pass.
-						If SpotRand <= VB.Int(hde(hdk.Possession, hdk.PlayerWithBall).Rating_Passing / (hde(hdk.Possession, hdk.PlayerWithBall).Rating_Passing + hde(hdk.Possession, hdk.PlayerWithBall).Rating_Scoring) * 100) Then
+						If SpotRand <= VB.Int(hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing / (hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing + hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Scoring) * 100) Then
 							' While this stays True, no help rotation is simulated on a drive, so
 							' the decision after such a drive is always a shot.
 							C6AA1.PassedOffDrive = True
-							C6AA1.PassTarget = hdk.OffenseLocation(HelpFrom)
+							C6AA1.PassTarget = m_GameStatus.OffenseLocation(HelpFrom)
 							C6AA1.PlayerDecision = "Pass"
 							C6AA1.PlayFlag = "CarryOutAction"
 						Else
@@ -532,38 +532,38 @@ Partial Public Class CSimEngine
 				FastBreakRand = VB.Int(100 * VB.Rnd()) + 1
 				' Draws 20 to 100 give a fast break, an 81 percent chance, but only with the ball
 				' at 3 or below, 6 or 7. Otherwise the ball goes back to 1.
-				If FastBreakRand >= 20 And (hdk.BallPosition <= 3 Or hdk.BallPosition = 6 Or hdk.BallPosition = 7) Then
+				If FastBreakRand >= 20 And (m_GameStatus.BallPosition <= 3 Or m_GameStatus.BallPosition = 6 Or m_GameStatus.BallPosition = 7) Then
 					C6AA1.PlayFlag = "FastBreak"
 				Else
-					hdk.BallPosition = 1
+					m_GameStatus.BallPosition = 1
 					C6AA1.PlayFlag = "ContinuePossession"
 				End If
 			End If
-		ElseIf Not hdk.FoulOnPlay And bMistake Then
+		ElseIf Not m_GameStatus.FoulOnPlay And bMistake Then
 			HandleTurnOver()
 			MoveToNewBasket()
 			' A mistake leaves the ball dead and out of bounds at position 0.
-			hdk.IsInbounds = False
-			hdk.BallPosition = 0
+			m_GameStatus.IsInbounds = False
+			m_GameStatus.BallPosition = 0
 			CheckForSubs()
 			C6AA1.PlayFlag = "ContinuePossession"
-		ElseIf hdk.FoulOnPlay And Not bMistake Then
-			hdk.IsDeadball = True
+		ElseIf m_GameStatus.FoulOnPlay And Not bMistake Then
+			m_GameStatus.IsDeadball = True
 			CheckForSubs()
 			' Defenders 0 checks home fouls and 1 checks away fouls. Five or more team fouls give
 			' two free throws; fewer keep the possession going.
-			If hdk.Defenders = 0 And hdk.TeamFoulsHome >= 5 Then
+			If m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome >= 5 Then
 				C6AA1.IsShootingFoul = True
 				C6AA1.FoulShotsLeft = 2
 				C6AA1.PlayFlag = "ShootFreeThrow"
-			ElseIf hdk.Defenders = 0 And hdk.TeamFoulsHome < 5 Then
+			ElseIf m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome < 5 Then
 				C6AA1.PlayFlag = "ContinuePossession"
 			End If
-			If hdk.Defenders = 1 And hdk.TeamFoulsAway >= 5 Then
+			If m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway >= 5 Then
 				C6AA1.IsShootingFoul = True
 				C6AA1.FoulShotsLeft = 2
 				C6AA1.PlayFlag = "ShootFreeThrow"
-			ElseIf hdk.Defenders = 1 And hdk.TeamFoulsAway < 5 Then
+			ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway < 5 Then
 				C6AA1.PlayFlag = "ContinuePossession"
 			End If
 		End If

@@ -34,7 +34,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property GameInfo As CoreInfo
         Get
-            Return hdk
+            Return m_GameStatus
         End Get
     End Property
 

@@ -34,8 +34,8 @@ Partial Public Class CSimEngine
         TotalRebounds = 0
         ReboundNumber = 0
         'Make sure point flag is reset.
-        hdk.BasketScored = False
-        hdk.PotentialAssistBy = 0
+        m_GameStatus.BasketScored = False
+        m_GameStatus.PotentialAssistBy = 0
 
         'Use the player ratings based on the ball location to determine
         'who is eligible to get rebounds.
@@ -43,17 +43,17 @@ Partial Public Class CSimEngine
         WhoReb1 = ""
         NewRebounderWho = ""
         For x = 1 To 5
-            If hdk.Possession = 0 Then
+            If m_GameStatus.Possession = 0 Then
                 '**OFFENSE**
-                If hdk.BallPosition >= 12 And hdk.BallPosition <> 14 Then
+                If m_GameStatus.BallPosition >= 12 And m_GameStatus.BallPosition <> 14 Then
                     For i = 1 To 16
                         ' Setting i to 16 makes this the last pass of the For loop. Only the
                         ' player's first spot counts, and a player found at no spot keeps a chance
                         ' of 0.
-                        If hdk.OffenseLocation(i) = x Then
+                        If m_GameStatus.OffenseLocation(i) = x Then
                             If i = 12 Or i = 13 Or i > 14 Then
                                 'Offensive Players can rebound from these positions.
-                                OffReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
+                                OffReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 OffReboundChance(x) = 0
@@ -65,22 +65,22 @@ Partial Public Class CSimEngine
                     'Defensive Rebounding
                     For i = 1 To 16
                         ' A spot can hold two defenders, so both location arrays are checked.
-                        If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
+                        If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If (i = 12) Or (i = 13) Or (i > 14) Then
-                                DefReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
+                                DefReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 DefReboundChance(x) = 0
                             End If
                             i = 16
                         End If
                     Next
-                ElseIf hdk.BallPosition >= 10 Then
+                ElseIf m_GameStatus.BallPosition >= 10 Then
                     For i = 1 To 16
-                        If hdk.OffenseLocation(i) = x Then
+                        If m_GameStatus.OffenseLocation(i) = x Then
                             If i >= 12 And i <> 14 Then
                                 'Offensive Players can rebound from these positions.
-                                OffReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
+                                OffReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 OffReboundChance(x) = 0
@@ -91,23 +91,23 @@ Partial Public Class CSimEngine
                     Next
                     'Defensive Rebounding
                     For i = 1 To 16
-                        If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
+                        If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If i >= 12 Then
-                                DefReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
+                                DefReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 DefReboundChance(x) = 0
                             End If
                             i = 16
                         End If
                     Next
-                ElseIf hdk.BallPosition > 5 Then
+                ElseIf m_GameStatus.BallPosition > 5 Then
                     'Offensive Rebounding
                     For i = 1 To 16
-                        If hdk.OffenseLocation(i) = x Then
+                        If m_GameStatus.OffenseLocation(i) = x Then
                             If i > 5 Then
                                 'Offensive Players can rebound from these positions.
-                                OffReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
+                                OffReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
 
                             Else
                                 'Players not at full court get no offensive rebounds.
@@ -119,10 +119,10 @@ Partial Public Class CSimEngine
                     Next
                     'Defensive Rebounding
                     For i = 1 To 16
-                        If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
+                        If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If i > 5 Then
-                                DefReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
+                                DefReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 DefReboundChance(x) = 0
                             End If
@@ -133,10 +133,10 @@ Partial Public Class CSimEngine
                 Else
                     'Offensive Rebounding
                     For i = 1 To 16
-                        If hdk.OffenseLocation(i) = x Then
+                        If m_GameStatus.OffenseLocation(i) = x Then
                             If i > 5 Then
                                 'Offensive Players can rebound from these positions.
-                                OffReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
+                                OffReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 OffReboundChance(x) = 0
@@ -149,22 +149,22 @@ Partial Public Class CSimEngine
                     'Defensive Rebounding
                     For i = 1 To 16
                         ' With the ball at spot 5 or below, a defender at any spot can rebound.
-                        If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
+                        If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
-                            DefReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
+                            DefReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
                             i = 16
                         End If
                     Next
                 End If
-            ElseIf hdk.Possession = 1 Then
+            ElseIf m_GameStatus.Possession = 1 Then
                 '*****AWAY TEAM HAS POSSESSION of the BALL!******
-                If hdk.BallPosition >= 12 And hdk.BallPosition <> 14 Then
+                If m_GameStatus.BallPosition >= 12 And m_GameStatus.BallPosition <> 14 Then
                     'Rebounding
                     For i = 1 To 16
-                        If hdk.OffenseLocation(i) = x Then
+                        If m_GameStatus.OffenseLocation(i) = x Then
                             If i = 12 Or i = 13 Or i > 14 Then
                                 'Offensive Players can rebound from these positions.
-                                DefReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
+                                DefReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 DefReboundChance(x) = 0
@@ -176,25 +176,25 @@ Partial Public Class CSimEngine
 
                     'Defensive Rebounding
                     For i = 1 To 16
-                        If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
+                        If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If (i = 12) Or (i = 13) Or (i > 14) Then
                                 ' The home team is defending here, so its defensive chances go
                                 ' into OffReboundChance, which always holds the home team.
-                                OffReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
+                                OffReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 OffReboundChance(x) = 0
                             End If
                             i = 16
                         End If
                     Next
-                ElseIf hdk.BallPosition >= 10 Then
+                ElseIf m_GameStatus.BallPosition >= 10 Then
                     'Rebounding
                     For i = 1 To 16
-                        If hdk.OffenseLocation(i) = x Then
+                        If m_GameStatus.OffenseLocation(i) = x Then
                             If i >= 12 And i <> 14 Then
                                 'Offensive Players can rebound from these positions.
-                                DefReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
+                                DefReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 DefReboundChance(x) = 0
@@ -206,10 +206,10 @@ Partial Public Class CSimEngine
 
                     'Defensive Rebounding
                     For i = 1 To 16
-                        If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
+                        If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If i >= 12 Then
-                                OffReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
+                                OffReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 OffReboundChance(x) = 0
                             End If
@@ -217,13 +217,13 @@ Partial Public Class CSimEngine
                         End If
                     Next
 
-                ElseIf hdk.BallPosition > 5 Then
+                ElseIf m_GameStatus.BallPosition > 5 Then
                     'Rebounding
                     For i = 1 To 16
-                        If hdk.OffenseLocation(i) = x Then
+                        If m_GameStatus.OffenseLocation(i) = x Then
                             If i > 5 Then
                                 'Offensive Players can rebound from these positions.
-                                DefReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
+                                DefReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 DefReboundChance(x) = 0
@@ -235,10 +235,10 @@ Partial Public Class CSimEngine
 
                     'Defensive Rebounding
                     For i = 1 To 16
-                        If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
+                        If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If i > 5 Then
-                                OffReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
+                                OffReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 OffReboundChance(x) = 0
                             End If
@@ -248,10 +248,10 @@ Partial Public Class CSimEngine
                 Else
                     'Rebounding
                     For i = 1 To 16
-                        If hdk.OffenseLocation(i) = x Then
+                        If m_GameStatus.OffenseLocation(i) = x Then
                             If i > 5 Then
                                 'Offensive Players can rebound from these positions.
-                                DefReboundChance(x) = Int(hde(hdk.Possession, x).Rating_OReb / 2.5)
+                                DefReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 DefReboundChance(x) = 0
@@ -263,9 +263,9 @@ Partial Public Class CSimEngine
 
                     'Defensive Rebounding
                     For i = 1 To 16
-                        If hdk.DefenseLocation(i) = x Or hdk.DefenseLocation2(i) = x Then
+                        If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
-                            OffReboundChance(x) = Int(hde(hdk.Defenders, x).Rating_DReb)
+                            OffReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
                             i = 16
                         End If
                     Next
@@ -279,7 +279,7 @@ Partial Public Class CSimEngine
             DefReb = DefReb + DefReboundChance(x)
         Next
         'Here we will add in a modifier , for crash ratings
-        If hdk.Possession = 0 Then
+        If m_GameStatus.Possession = 0 Then
             'Home off v Away def.
             If hdi(1).CrashDefReb > hdi(0).CrashOffReb Then
                 'Away crashing too much
@@ -310,14 +310,14 @@ Partial Public Class CSimEngine
         ' WhoReb1 then depends on which side was shooting.
         If ReboundNumber <= OffReb Then
             ReboundingTeam = "Home"
-            If hdk.Possession = 0 Then
+            If m_GameStatus.Possession = 0 Then
                 WhoReb1 = "Offensive"
             Else
                 WhoReb1 = "Defensive"
             End If
         ElseIf ReboundNumber > OffReb Then
             ReboundingTeam = "Away"
-            If hdk.Possession = 1 Then
+            If m_GameStatus.Possession = 1 Then
                 WhoReb1 = "Offensive"
             Else
                 WhoReb1 = "Defensive"
@@ -331,45 +331,45 @@ Partial Public Class CSimEngine
             ' with chance 0 can never be picked except as player 5.
             ReboundRandom = Int(OffReb * Rnd()) + 1
             If ReboundRandom <= OffReboundChance(1) Then
-                hdk.PlayerWithBall = 1
+                m_GameStatus.PlayerWithBall = 1
             ElseIf ReboundRandom > OffReboundChance(1) And ReboundRandom <= (OffReboundChance(1) + OffReboundChance(2)) Then
-                hdk.PlayerWithBall = 2
+                m_GameStatus.PlayerWithBall = 2
             ElseIf ReboundRandom > (OffReboundChance(1) + OffReboundChance(2)) And ReboundRandom <= (OffReboundChance(1) + OffReboundChance(2) + OffReboundChance(3)) Then
-                hdk.PlayerWithBall = 3
+                m_GameStatus.PlayerWithBall = 3
             ElseIf ReboundRandom > (OffReboundChance(1) + OffReboundChance(2) + OffReboundChance(3)) And ReboundRandom <= (OffReboundChance(1) + OffReboundChance(2) + OffReboundChance(3) + OffReboundChance(4)) Then
-                hdk.PlayerWithBall = 4
+                m_GameStatus.PlayerWithBall = 4
             Else
-                hdk.PlayerWithBall = 5
+                m_GameStatus.PlayerWithBall = 5
             End If
         ElseIf ReboundingTeam = "Away" Then
             ReboundRandom = Int(DefReb * Rnd()) + 1
             If ReboundRandom <= DefReboundChance(1) Then
-                hdk.PlayerWithBall = 1
+                m_GameStatus.PlayerWithBall = 1
             ElseIf ReboundRandom > DefReboundChance(1) And ReboundRandom <= (DefReboundChance(1) + DefReboundChance(2)) Then
-                hdk.PlayerWithBall = 2
+                m_GameStatus.PlayerWithBall = 2
             ElseIf ReboundRandom > (DefReboundChance(1) + DefReboundChance(2)) And ReboundRandom <= (DefReboundChance(1) + DefReboundChance(2) + DefReboundChance(3)) Then
-                hdk.PlayerWithBall = 3
+                m_GameStatus.PlayerWithBall = 3
             ElseIf ReboundRandom > (DefReboundChance(1) + DefReboundChance(2) + DefReboundChance(3)) And ReboundRandom <= (DefReboundChance(1) + DefReboundChance(2) + DefReboundChance(3) + DefReboundChance(4)) Then
-                hdk.PlayerWithBall = 4
+                m_GameStatus.PlayerWithBall = 4
             Else
-                hdk.PlayerWithBall = 5
+                m_GameStatus.PlayerWithBall = 5
             End If
         End If
         'Move the ball to the rebounder's location.
         For x = 1 To 16
             If WhoReb1 = "Offensive" Then
-                If hdk.OffenseLocation(x) = hdk.PlayerWithBall Then
-                    hdk.BallPosition = x
+                If m_GameStatus.OffenseLocation(x) = m_GameStatus.PlayerWithBall Then
+                    m_GameStatus.BallPosition = x
                 End If
             Else
-                If hdk.DefenseLocation(x) = hdk.PlayerWithBall Or hdk.DefenseLocation2(x) = hdk.PlayerWithBall Then
-                    hdk.BallPosition = x
+                If m_GameStatus.DefenseLocation(x) = m_GameStatus.PlayerWithBall Or m_GameStatus.DefenseLocation2(x) = m_GameStatus.PlayerWithBall Then
+                    m_GameStatus.BallPosition = x
                 End If
             End If
         Next
         IgnoreTheseGuys = False
         'Flag for possible cross-court reb 
-        If WhoReb1 = "Defensive" And hdk.BallPosition >= 12 And hdk.BallPosition <> 14 Then
+        If WhoReb1 = "Defensive" And m_GameStatus.BallPosition >= 12 And m_GameStatus.BallPosition <> 14 Then
             Roll4 = Int(Rnd() * 100) + 1
             If Roll4 <= 15 Then
                 IgnoreTheseGuys = True
@@ -381,7 +381,7 @@ Partial Public Class CSimEngine
                 IgnoreTheseGuys = True
                 NewRebounderWho = "TeamReb2"
             End If
-        ElseIf WhoReb1 = "Offensive" And hdk.BallPosition >= 12 And hdk.BallPosition <> 14 Then
+        ElseIf WhoReb1 = "Offensive" And m_GameStatus.BallPosition >= 12 And m_GameStatus.BallPosition <> 14 Then
             Roll4 = Int(Rnd() * 100) + 1
             If Roll4 <= 15 Then
                 IgnoreTheseGuys = True
@@ -397,15 +397,15 @@ Partial Public Class CSimEngine
             ' A rebound is credited only when no foul was flagged, or when the play was a missed
             ' free throw. FoulOnPlay must still be set at this point, because it is cleared just
             ' below.
-            If hdk.FoulOnPlay = False Or (C6AA1.PlayResult = "FT Miss" And hdk.FoulOnPlay = True) Then
+            If m_GameStatus.FoulOnPlay = False Or (C6AA1.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True) Then
                 If (ReboundingTeam = "Home" And WhoReb1 = "Defensive") Then
-                    hdf(0, hdk.PlayerWithBall).DRebs = hdf(0, hdk.PlayerWithBall).DRebs + 1
+                    hdf(0, m_GameStatus.PlayerWithBall).DRebs = hdf(0, m_GameStatus.PlayerWithBall).DRebs + 1
                 ElseIf (ReboundingTeam = "Home" And WhoReb1 = "Offensive") Then
-                    hdf(0, hdk.PlayerWithBall).ORebs = hdf(0, hdk.PlayerWithBall).ORebs + 1
+                    hdf(0, m_GameStatus.PlayerWithBall).ORebs = hdf(0, m_GameStatus.PlayerWithBall).ORebs + 1
                 ElseIf (ReboundingTeam = "Away" And WhoReb1 = "Defensive") Then
-                    hdf(1, hdk.PlayerWithBall).DRebs = hdf(1, hdk.PlayerWithBall).DRebs + 1
+                    hdf(1, m_GameStatus.PlayerWithBall).DRebs = hdf(1, m_GameStatus.PlayerWithBall).DRebs + 1
                 ElseIf (ReboundingTeam = "Away" And WhoReb1 = "Offensive") Then
-                    hdf(1, hdk.PlayerWithBall).ORebs = hdf(1, hdk.PlayerWithBall).ORebs + 1
+                    hdf(1, m_GameStatus.PlayerWithBall).ORebs = hdf(1, m_GameStatus.PlayerWithBall).ORebs + 1
                 End If
             End If
             ' After a block, RestartShotClock runs only on a defensive rebound. Otherwise it runs on every
@@ -418,7 +418,7 @@ Partial Public Class CSimEngine
                 RestartShotClock()
             End If
             'Reset the foul flag.
-            hdk.FoulOnPlay = False
+            m_GameStatus.FoulOnPlay = False
             If WhoReb1 = "Defensive" Then
                 Call MoveToNewBasket()
                 C6AA1.PlayFlag = "ContinuePossession"
@@ -428,78 +428,78 @@ Partial Public Class CSimEngine
                 If C6AA1.DefenseSet = 1 Then
                     'Set Defensive Locations if team is on defense
                     For i = 1 To 16
-                        If hdk.OffenseLocation(i) > 0 Then
-                            hdk.DefenseLocation(i) = hde(hdk.Possession, hdk.OffenseLocation(i)).DefendedBy
+                        If m_GameStatus.OffenseLocation(i) > 0 Then
+                            m_GameStatus.DefenseLocation(i) = hde(m_GameStatus.Possession, m_GameStatus.OffenseLocation(i)).DefendedBy
                         End If
                     Next i
                     'defense didn't switch off of an offensive rebound.
                     For i = 1 To 16
                         ' The second defender slot is cleared so that no switch carries over past
                         ' the offensive rebound.
-                        hdk.DefenseLocation2(i) = 0
+                        m_GameStatus.DefenseLocation2(i) = 0
                     Next
-                    If hdk.BallPosition >= 10 Then
+                    If m_GameStatus.BallPosition >= 10 Then
                         ' Spots are walked from 9 down to 2. A player moved from i to i+4 lands on
                         ' a spot the loop has already passed, so each player moves at most once
                         ' per rebound. Spots 14 and 15 lie outside 2..9 and are never walked
                         ' again.
                         For i = 9 To 2 Step -1
-                            If hdk.OffenseLocation(i) > 0 Then
-                                If hdk.OffenseLocation(i + 4) = 0 Then
+                            If m_GameStatus.OffenseLocation(i) > 0 Then
+                                If m_GameStatus.OffenseLocation(i + 4) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
                                     ' Roll4 runs from 1 to 10, so the chance to crash is
                                     ' CrashOffReb in 10. For example, 3 gives 30%, 0 never crashes
                                     ' and 10 always does.
-                                    If Roll4 <= hdi(hdk.Possession).CrashOffReb Then
+                                    If Roll4 <= hdi(m_GameStatus.Possession).CrashOffReb Then
                                         'Try to crash the boards
                                         'reassign the offense again
-                                        hdk.OffenseLocation(i + 4) = hdk.OffenseLocation(i)
-                                        hdk.OffenseLocation(i) = 0
+                                        m_GameStatus.OffenseLocation(i + 4) = m_GameStatus.OffenseLocation(i)
+                                        m_GameStatus.OffenseLocation(i) = 0
                                     End If
-                                ElseIf hdk.OffenseLocation(15) = 0 Then
+                                ElseIf m_GameStatus.OffenseLocation(15) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(hdk.Possession).CrashOffReb Then
+                                    If Roll4 <= hdi(m_GameStatus.Possession).CrashOffReb Then
                                         'Try to crash the boards
                                         'reassign the offense again
-                                        hdk.OffenseLocation(15) = hdk.OffenseLocation(i)
-                                        hdk.OffenseLocation(i) = 0
+                                        m_GameStatus.OffenseLocation(15) = m_GameStatus.OffenseLocation(i)
+                                        m_GameStatus.OffenseLocation(i) = 0
                                     End If
-                                ElseIf hdk.OffenseLocation(14) = 0 Then
+                                ElseIf m_GameStatus.OffenseLocation(14) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(hdk.Possession).CrashOffReb Then
+                                    If Roll4 <= hdi(m_GameStatus.Possession).CrashOffReb Then
                                         'Try to crash the boards
                                         'reassign the offense again
-                                        hdk.OffenseLocation(14) = hdk.OffenseLocation(i)
-                                        hdk.OffenseLocation(i) = 0
+                                        m_GameStatus.OffenseLocation(14) = m_GameStatus.OffenseLocation(i)
+                                        m_GameStatus.OffenseLocation(i) = 0
                                     End If
                                 End If
                             End If
                             ' Defenders crash on the same rule as the offense, using the defending
                             ' team's CrashDefReb against a 1-10 roll.
-                            If hdk.DefenseLocation(i) > 0 Then
-                                If hdk.DefenseLocation(i + 4) = 0 Then
+                            If m_GameStatus.DefenseLocation(i) > 0 Then
+                                If m_GameStatus.DefenseLocation(i + 4) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(hdk.Defenders).CrashDefReb Then
+                                    If Roll4 <= hdi(m_GameStatus.Defenders).CrashDefReb Then
                                         'Try to crash the boards
                                         'reassign the defense again
-                                        hdk.DefenseLocation(i + 4) = hdk.DefenseLocation(i)
-                                        hdk.DefenseLocation(i) = 0
+                                        m_GameStatus.DefenseLocation(i + 4) = m_GameStatus.DefenseLocation(i)
+                                        m_GameStatus.DefenseLocation(i) = 0
                                     End If
-                                ElseIf hdk.DefenseLocation(15) = 0 Then
+                                ElseIf m_GameStatus.DefenseLocation(15) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(hdk.Defenders).CrashDefReb Then
+                                    If Roll4 <= hdi(m_GameStatus.Defenders).CrashDefReb Then
                                         'Try to crash the boards
                                         'reassign the defense again
-                                        hdk.DefenseLocation(15) = hdk.DefenseLocation(i)
-                                        hdk.DefenseLocation(i) = 0
+                                        m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(i)
+                                        m_GameStatus.DefenseLocation(i) = 0
                                     End If
-                                ElseIf hdk.DefenseLocation(14) = 0 Then
+                                ElseIf m_GameStatus.DefenseLocation(14) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(hdk.Defenders).CrashDefReb Then
+                                    If Roll4 <= hdi(m_GameStatus.Defenders).CrashDefReb Then
                                         'Try to crash the boards
                                         'reassign the defense again
-                                        hdk.DefenseLocation(14) = hdk.DefenseLocation(i)
-                                        hdk.DefenseLocation(i) = 0
+                                        m_GameStatus.DefenseLocation(14) = m_GameStatus.DefenseLocation(i)
+                                        m_GameStatus.DefenseLocation(i) = 0
                                     End If
                                 End If
                             End If
@@ -508,7 +508,7 @@ Partial Public Class CSimEngine
                 End If
                 ' A putback is possible only from spots 12, 13, 15 and 16. YesNo of 10 or more,
                 ' which is 91 values out of 100, sends the play straight to a shot.
-                If hdk.BallPosition = 12 Or hdk.BallPosition = 13 Or hdk.BallPosition >= 15 Then
+                If m_GameStatus.BallPosition = 12 Or m_GameStatus.BallPosition = 13 Or m_GameStatus.BallPosition >= 15 Then
                     YesNo = Int(100 * Rnd()) + 1
                     If YesNo >= 10 Then
                         'Figure out which shot to go to next.
@@ -523,18 +523,18 @@ Partial Public Class CSimEngine
                 C6AA1.SecondChance = True
                 ' Possession does not change on an offensive rebound, so the touch is credited to
                 ' the shooting team.
-                hdf(hdk.Possession, hdk.PlayerWithBall).Touches = hdf(hdk.Possession, hdk.PlayerWithBall).Touches + 1
+                hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                 Call WaitAFew("OffRebound")
             End If
         Else
             ' The offensive team rebound puts the ball at spot 1 and calls neither RestartShotClock nor
             ' MoveToNewBasket. The defensive team rebounds below call both and put the ball at 0.
             If NewRebounderWho = "TeamReb3" Then
-                hdk.FoulOnPlay = False
-                hdk.IsDeadball = True
-                hdk.BallPosition = 1
+                m_GameStatus.FoulOnPlay = False
+                m_GameStatus.IsDeadball = True
+                m_GameStatus.BallPosition = 1
                 WaitAFew(NewRebounderWho)
-                hdk.IsInbounds = False
+                m_GameStatus.IsInbounds = False
                 ' The dead ball comes before CheckForSubs, so substitutions can happen before the
                 ' inbound.
                 CheckForSubs()
@@ -542,12 +542,12 @@ Partial Public Class CSimEngine
             Else
                 RestartShotClock()
                 'Reset the foul flag.
-                hdk.FoulOnPlay = False
-                hdk.IsDeadball = True
+                m_GameStatus.FoulOnPlay = False
+                m_GameStatus.IsDeadball = True
                 Call MoveToNewBasket()
-                hdk.BallPosition = 0
+                m_GameStatus.BallPosition = 0
                 WaitAFew(NewRebounderWho)
-                hdk.IsInbounds = False
+                m_GameStatus.IsInbounds = False
                 CheckForSubs()
                 C6AA1.PlayFlag = "ContinuePossession"
             End If

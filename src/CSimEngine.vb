@@ -23,7 +23,7 @@ Partial Public Class CSimEngine
     Dim hdh(1, 12) As PlayerInfo
     Dim hdi(1) As CoachBasic
     Dim hdj As Referee
-    Dim hdk As New CoreInfo
+    Dim m_GameStatus As New CoreInfo
     ''' <summary>
     ''' Same 2 x 13 shape as hdh; writing 0 To changes nothing, since arrays start at zero.
     ''' </summary>
