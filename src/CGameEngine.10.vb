@@ -28,11 +28,11 @@ Partial Public Class CGameEngine
 
         '//FIRST CHECK IF DRIVER TRIES A SHOT
         '//THIS LIMITS THE ABILITY TO PASS UNLESS A FOUL LEADS TO A FREE THROW SHOT
-        If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
+        If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
             ' Drive preference as a whole-number percent of drive plus dunk preference. Example:
             ' PrefDrive 30 and PrefDunk 70 give 30, so OffenseDistance is 70 and a won one-on-one
             ' ends at spot 16 on 70 of 100 rolls.
-            DefDistPenalty = CShort(Int((B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive / (B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk)) * 100))
+            DefDistPenalty = CShort(Int((m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive / (m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk)) * 100))
         Else
             ' With both preferences at zero the split is skipped so there is no division by zero.
             ' OffenseDistance becomes 100 and every roll sends the driver to 16.
@@ -70,7 +70,7 @@ Partial Public Class CGameEngine
                         ' The drive is counted against gtq only when it is above zero, and before
                         ' the outcome is known.
                         If gtq > 0 Then
-                            C6AA1(m_GameStatus.Defenders, gtq).DrivesFaced = CShort(C6AA1(m_GameStatus.Defenders, gtq).DrivesFaced + 1)
+                            m_OnCourtStats(m_GameStatus.Defenders, gtq).DrivesFaced = CShort(m_OnCourtStats(m_GameStatus.Defenders, gtq).DrivesFaced + 1)
                         End If
                         ' Any result other than "Offense" counts as a stop by the defense.
                         If TempStr = "Offense" Then
@@ -128,19 +128,19 @@ Partial Public Class CGameEngine
                                 '//offense moves into low post
                                 If m_GameStatus.BallPosition = 16 Then
                                     '//Check if Anyone Can Block At Lane
-                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(15)
                                         m_GameStatus.DefenseLocation(15) = 0
                                         ' Set only when a helper left a spot. Without it the
                                         ' shot-or-pass step always shoots.
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(12)
                                         m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
-                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(13)
                                         m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
@@ -149,17 +149,17 @@ Partial Public Class CGameEngine
                                 ElseIf m_GameStatus.BallPosition = 15 Then
                                     ' With the ball at 15, the helper is sought at 16 first, then
                                     ' 12, then 13.
-                                    If m_GameStatus.DefenseLocation(16) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
+                                    If m_GameStatus.DefenseLocation(16) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(16)
                                         m_GameStatus.DefenseLocation(16) = 0
                                         CanMakeOffPass = True
                                         Lane = 16
-                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(12)
                                         m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
-                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(13)
                                         m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
@@ -168,34 +168,34 @@ Partial Public Class CGameEngine
                                 ElseIf m_GameStatus.BallPosition = 12 Then
                                     ' Each ball spot has its own helper order. For 12 it is 15, 8,
                                     ' 13; for 13 it is 15, 9, 12.
-                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(15)
                                         m_GameStatus.DefenseLocation(15) = 0
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf m_GameStatus.DefenseLocation(8) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(8) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(8)
                                         m_GameStatus.DefenseLocation(8) = 0
                                         CanMakeOffPass = True
                                         Lane = 8
-                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(13)
                                         m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
                                         Lane = 13
                                     End If
                                 ElseIf m_GameStatus.BallPosition = 13 Then
-                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(15)
                                         m_GameStatus.DefenseLocation(15) = 0
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf m_GameStatus.DefenseLocation(9) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(9) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(9)
                                         m_GameStatus.DefenseLocation(9) = 0
                                         CanMakeOffPass = True
                                         Lane = 9
-                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(12)
                                         m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
@@ -212,7 +212,7 @@ Partial Public Class CGameEngine
                         Else
                             ' Like DrivesFaced, this counter is updated only when gtq is above zero.
                             If gtq > 0 Then
-                                C6AA1(m_GameStatus.Defenders, gtq).DrivesStopped = CShort(C6AA1(m_GameStatus.Defenders, gtq).DrivesStopped + 1)
+                                m_OnCourtStats(m_GameStatus.Defenders, gtq).DrivesStopped = CShort(m_OnCourtStats(m_GameStatus.Defenders, gtq).DrivesStopped + 1)
                             End If
                             ' A stopped drive always gets an offensive-foul check before the
                             ' handler is pushed back out.
@@ -235,35 +235,35 @@ Partial Public Class CGameEngine
                                             m_GameStatus.OffenseLocation(7) = m_GameStatus.PlayerWithBall
                                             ' The handler's own defender follows him to the new
                                             ' spot.
-                                            m_GameStatus.DefenseLocation(7) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(7) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 7
                                             bVal = True
                                         End If
                                     ElseIf BP = 2 Then
                                         If m_GameStatus.OffenseLocation(11) = 0 Then
                                             m_GameStatus.OffenseLocation(11) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(11) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(11) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 11
                                             bVal = True
                                         End If
                                     ElseIf BP = 3 Then
                                         If m_GameStatus.OffenseLocation(9) = 0 Then
                                             m_GameStatus.OffenseLocation(9) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(9) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(9) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 9
                                             bVal = True
                                         End If
                                     ElseIf BP = 4 Then
                                         If m_GameStatus.OffenseLocation(13) = 0 Then
                                             m_GameStatus.OffenseLocation(13) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(13) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(13) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 13
                                             bVal = True
                                         End If
                                     ElseIf BP = 5 Then
                                         If m_GameStatus.OffenseLocation(15) = 0 Then
                                             m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(15) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(15) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 15
                                             bVal = True
                                         End If
@@ -282,35 +282,35 @@ Partial Public Class CGameEngine
                                     If BP = 1 Then
                                         If m_GameStatus.OffenseLocation(6) = 0 Then
                                             m_GameStatus.OffenseLocation(6) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(6) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(6) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 6
                                             bVal = True
                                         End If
                                     ElseIf BP = 2 Then
                                         If m_GameStatus.OffenseLocation(10) = 0 Then
                                             m_GameStatus.OffenseLocation(10) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(10) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(10) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 10
                                             bVal = True
                                         End If
                                     ElseIf BP = 3 Then
                                         If m_GameStatus.OffenseLocation(8) = 0 Then
                                             m_GameStatus.OffenseLocation(8) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(8) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(8) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 8
                                             bVal = True
                                         End If
                                     ElseIf BP = 4 Then
                                         If m_GameStatus.OffenseLocation(12) = 0 Then
                                             m_GameStatus.OffenseLocation(12) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(12) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(12) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 12
                                             bVal = True
                                         End If
                                     ElseIf BP = 5 Then
                                         If m_GameStatus.OffenseLocation(15) = 0 Then
                                             m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
-                                            m_GameStatus.DefenseLocation(15) = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+                                            m_GameStatus.DefenseLocation(15) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
                                             m_GameStatus.BallPosition = 15
                                             bVal = True
                                         End If
@@ -323,68 +323,68 @@ Partial Public Class CGameEngine
                                     '//offense moves into low post
                                     If m_GameStatus.BallPosition = 16 Then
                                         '//Check if Anyone Can Block At Lane
-                                        If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
                                             m_GameStatus.DefenseLocation(15) = 0
                                             CanMakeOffPass = True
                                             Lane = 15
-                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(12)
                                             m_GameStatus.DefenseLocation(12) = 0
                                             CanMakeOffPass = True
                                             Lane = 12
-                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(13)
                                             m_GameStatus.DefenseLocation(13) = 0
                                             CanMakeOffPass = True
                                             Lane = 13
                                         End If
                                     ElseIf m_GameStatus.BallPosition = 15 Then
-                                        If m_GameStatus.DefenseLocation(16) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
+                                        If m_GameStatus.DefenseLocation(16) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(16)
                                             m_GameStatus.DefenseLocation(16) = 0
                                             CanMakeOffPass = True
                                             Lane = 16
-                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(12)
                                             m_GameStatus.DefenseLocation(12) = 0
                                             CanMakeOffPass = True
                                             Lane = 12
-                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(13)
                                             m_GameStatus.DefenseLocation(13) = 0
                                             CanMakeOffPass = True
                                             Lane = 13
                                         End If
                                     ElseIf m_GameStatus.BallPosition = 12 Then
-                                        If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(15)
                                             m_GameStatus.DefenseLocation(15) = 0
                                             CanMakeOffPass = True
                                             Lane = 15
-                                        ElseIf m_GameStatus.DefenseLocation(8) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
+                                        ElseIf m_GameStatus.DefenseLocation(8) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(8)
                                             m_GameStatus.DefenseLocation(8) = 0
                                             CanMakeOffPass = True
                                             Lane = 8
-                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                        ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(13)
                                             m_GameStatus.DefenseLocation(13) = 0
                                             CanMakeOffPass = True
                                             Lane = 13
                                         End If
                                     ElseIf m_GameStatus.BallPosition = 13 Then
-                                        If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                        If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(15)
                                             m_GameStatus.DefenseLocation(15) = 0
                                             CanMakeOffPass = True
                                             Lane = 15
-                                        ElseIf m_GameStatus.DefenseLocation(9) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
+                                        ElseIf m_GameStatus.DefenseLocation(9) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(9)
                                             m_GameStatus.DefenseLocation(9) = 0
                                             CanMakeOffPass = True
                                             Lane = 9
-                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                        ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
                                             m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(12)
                                             m_GameStatus.DefenseLocation(12) = 0
                                             CanMakeOffPass = True
@@ -518,7 +518,7 @@ Partial Public Class CGameEngine
                             ' The recovering defender wins on a roll of at most Rating_Defender
                             ' minus 10. Example: a rating of 75 wins on 1 to 65, or 65 percent. A
                             ' rating of 10 or less never wins.
-                            If R <= B6AAA(m_GameStatus.Defenders, gtq).Rating_Defender - 10 Then
+                            If R <= m_OnCourt(m_GameStatus.Defenders, gtq).Rating_Defender - 10 Then
                                 '//if on play covered by defense, if defense wins ISOX then covers lane 16
                                 m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
                                 m_GameStatus.DefenseLocation(16) = gtq
@@ -526,17 +526,17 @@ Partial Public Class CGameEngine
                                     ' The helper goes to DefenseLocation2 because
                                     ' DefenseLocation(16) now holds gtq, and writing there would
                                     ' overwrite him.
-                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
                                         m_GameStatus.DefenseLocation(15) = 0
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(12)
                                         m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
-                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(13)
                                         m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
@@ -548,17 +548,17 @@ Partial Public Class CGameEngine
                                 If gvc.PassedOffDrive = False Then
                                     ' A helper already standing on the ball's spot is skipped, so
                                     ' the defender on the ball is never the one pulled to 16.
-                                    If m_GameStatus.DefenseLocation(15) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 15 Then
+                                    If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 15 Then
                                         m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(15)
                                         m_GameStatus.DefenseLocation(15) = 0
                                         CanMakeOffPass = True
                                         Lane = 15
-                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 12 Then
+                                    ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 12 Then
                                         m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(12)
                                         m_GameStatus.DefenseLocation(12) = 0
                                         CanMakeOffPass = True
                                         Lane = 12
-                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 13 Then
+                                    ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 13 Then
                                         m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(13)
                                         m_GameStatus.DefenseLocation(13) = 0
                                         CanMakeOffPass = True
@@ -579,7 +579,7 @@ Partial Public Class CGameEngine
                     ' no helper moved and Lane is still 0; index 0 must stay valid. Any one of the
                     ' four conditions forces a shot, including fewer than five seconds on the shot
                     ' clock.
-                    If CanMakeOffPass = False Or B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 85 Or m_GameStatus.OffenseLocation(Lane) = 0 Or m_GameStatus.ShotClock < 5 Then
+                    If CanMakeOffPass = False Or m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 85 Or m_GameStatus.OffenseLocation(Lane) = 0 Or m_GameStatus.ShotClock < 5 Then
                         '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
                         CheckIfPass(1)
                         gvc.PlayerDecision = "Shot"
@@ -588,7 +588,7 @@ Partial Public Class CGameEngine
                         frmGameScreen.MoveTimer.Enabled = True
                     Else
                         Dim R As Short = CShort(Int(100 * Rnd()) + 1)
-                        If R <= Int(B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing / (B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing + B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Scoring) * 100) Then
+                        If R <= Int(m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing / (m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing + m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Scoring) * 100) Then
                             ' On a later call with this still True, each help-defense step is
                             ' skipped. CanMakeOffPass then stays False and the drive ends in a
                             ' shot, not a second pass.

@@ -43,24 +43,24 @@ Partial Public Class CGameEngine
 			If (Not m_GameStatus.FoulOnPlay) Or (m_GameStatus.FoulOnPlay And (player = "2 Points" Or player = "3 Points")) Then
 				' The attempt counts unless a foul was called; a fouled shot that still went in
 				' counts as an attempt, so a fouled miss goes to free throws with no FGA.
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA + 1
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA + 1
 				' Positions 12, 13 and 15 and up count as inside shots and 6 to 11 and 14 as jump
 				' shots. Positions 0 to 5 count as neither.
 				If ((m_GameStatus.BallPosition = 12) Or (m_GameStatus.BallPosition = 13) Or (m_GameStatus.BallPosition >= 15)) Then
-					C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIA = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIA + 1
+					m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIA = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIA + 1
 				ElseIf (m_GameStatus.BallPosition > 5) And (m_GameStatus.BallPosition <> 16) Then 
-					C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJA = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJA + 1
+					m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJA = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJA + 1
 				End If
 				If gtq > 0 Then
-					C6AA1(m_GameStatus.Defenders, gtq).ShotsFaced = C6AA1(m_GameStatus.Defenders, gtq).ShotsFaced + 1
+					m_OnCourtStats(m_GameStatus.Defenders, gtq).ShotsFaced = m_OnCourtStats(m_GameStatus.Defenders, gtq).ShotsFaced + 1
 				End If
 			End If
 			
 			If player = "2 Points" Then
 				
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM + 1
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 2
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists = C6AA1(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists + 1
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM + 1
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 2
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists + 1
 				If m_GameStatus.Possession = 0 Then
 					m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 2
 				ElseIf m_GameStatus.Possession = 1 Then 
@@ -69,21 +69,21 @@ Partial Public Class CGameEngine
 				
 				' Makes with at least 19 SecondsOff count as fast-break points.
 				If m_GameStatus.SecondsOff >= 19 Then
-					guw(m_GameStatus.Possession).FastBreakPoints = guw(m_GameStatus.Possession).FastBreakPoints + 2
+					m_Teams(m_GameStatus.Possession).FastBreakPoints = m_Teams(m_GameStatus.Possession).FastBreakPoints + 2
 				End If
 				Call Increment_Score(2)
 				'ShowPopUpStats
-				frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & guw(m_GameStatus.Possession).TeamAbbrev & ") - " & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM) & "/" & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA) & " FG"
+				frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & m_Teams(m_GameStatus.Possession).TeamAbbrev & ") - " & CStr(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points) & " PTS - " & CStr(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM) & "/" & CStr(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA) & " FG"
 				' Image.FromFile throws if the combined logo path does not exist.
-				SetLogos(League.GetLogoPath & guw(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
+				SetLogos(League.GetLogoPath & m_Teams(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 				
 			ElseIf player = "3 Points" Then 
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM + 1
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 + 1
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3 = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3 + 1
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 3
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists = C6AA1(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists + 1
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM + 1
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 + 1
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3 = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3 + 1
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 3
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Assists + 1
 				If m_GameStatus.Possession = 0 Then
 					m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 3
 				ElseIf m_GameStatus.Possession = 1 Then 
@@ -91,18 +91,18 @@ Partial Public Class CGameEngine
 				End If
 				
 				If m_GameStatus.SecondsOff >= 19 Then
-					guw(m_GameStatus.Possession).FastBreakPoints = guw(m_GameStatus.Possession).FastBreakPoints + 3
+					m_Teams(m_GameStatus.Possession).FastBreakPoints = m_Teams(m_GameStatus.Possession).FastBreakPoints + 3
 				End If
 				Call Increment_Score(3)
 				'ShowPopUpStats
-				frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & guw(m_GameStatus.Possession).TeamAbbrev & ") - " & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points) & " PTS - " & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3) & "/" & CStr(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3) & " 3P"
-				SetLogos(League.GetLogoPath & guw(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
+				frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & m_Teams(m_GameStatus.Possession).TeamAbbrev & ") - " & CStr(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points) & " PTS - " & CStr(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGM3) & "/" & CStr(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3) & " 3P"
+				SetLogos(League.GetLogoPath & m_Teams(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 				
 			ElseIf (player = "Miss" Or player = "Block" Or player = "Block2") And (m_GameStatus.BallPosition <= 5) And (Not m_GameStatus.FoulOnPlay) Then 
 				' Made threes add FGA3 whatever the position, but a miss or block counts toward
 				' FGA3 only from positions 0 to 5 and only without a foul.
-				C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 + 1
+				m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGA3 + 1
 			End If
 			
 			'Assign points for made baskets
@@ -114,12 +114,12 @@ Partial Public Class CGameEngine
 					lAmount = 3
 				End If
 				If (m_GameStatus.BallPosition = 12) Or (m_GameStatus.BallPosition = 13) Or (m_GameStatus.BallPosition >= 15) Then
-					C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIM = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIM + 1
+					m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIM = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGIM + 1
 				ElseIf (m_GameStatus.BallPosition > 5) And (m_GameStatus.BallPosition <> 16) Then 
-					C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJM = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJM + 1
+					m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJM = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJM + 1
 				End If
 				If gtq > 0 Then
-					C6AA1(m_GameStatus.Defenders, gtq).PointsAllowed = C6AA1(m_GameStatus.Defenders, gtq).PointsAllowed + lAmount
+					m_OnCourtStats(m_GameStatus.Defenders, gtq).PointsAllowed = m_OnCourtStats(m_GameStatus.Defenders, gtq).PointsAllowed + lAmount
 				End If
 			End If
 			
@@ -128,9 +128,9 @@ Partial Public Class CGameEngine
 			If lAmount > 0 Then
 				'Add the points to the floor stat of all on floor for scoring team
 				For lCounter = 1 To 5
-					C6AA1(m_GameStatus.Possession, lCounter).OnFloor = C6AA1(m_GameStatus.Possession, lCounter).OnFloor + lAmount
+					m_OnCourtStats(m_GameStatus.Possession, lCounter).OnFloor = m_OnCourtStats(m_GameStatus.Possession, lCounter).OnFloor + lAmount
 					'And take away [points,oncourt] for opp team
-					C6AA1(m_GameStatus.Defenders, lCounter).OnFloor = C6AA1(m_GameStatus.Defenders, lCounter).OnFloor - lAmount
+					m_OnCourtStats(m_GameStatus.Defenders, lCounter).OnFloor = m_OnCourtStats(m_GameStatus.Defenders, lCounter).OnFloor - lAmount
 				Next 
 				
 				' Bench players whose PlayerID does not match any of the five on floor get the
@@ -139,23 +139,23 @@ Partial Public Class CGameEngine
 					lFound = False
 					'Add the points to the off floor stat of the scoring team
 					For lCounter2 = 1 To 5
-						If gux(m_GameStatus.Possession, lCounter).PlayerID = B6AAA(m_GameStatus.Possession, lCounter2).PlayerID Then
+						If m_Roster(m_GameStatus.Possession, lCounter).PlayerID = m_OnCourt(m_GameStatus.Possession, lCounter2).PlayerID Then
 							lFound = True
 						End If
 					Next 
 					If Not lFound Then
-						gvb(m_GameStatus.Possession, lCounter).OffFloor = gvb(m_GameStatus.Possession, lCounter).OffFloor + lAmount
+						m_RosterStats(m_GameStatus.Possession, lCounter).OffFloor = m_RosterStats(m_GameStatus.Possession, lCounter).OffFloor + lAmount
 					End If
 					
 					lFound = False
 					'Take away the points from the off floor stat of the opp team
 					For lCounter2 = 1 To 5
-						If gux(m_GameStatus.Defenders, lCounter).PlayerID = B6AAA(m_GameStatus.Defenders, lCounter2).PlayerID Then
+						If m_Roster(m_GameStatus.Defenders, lCounter).PlayerID = m_OnCourt(m_GameStatus.Defenders, lCounter2).PlayerID Then
 							lFound = True
 						End If
 					Next 
 					If Not lFound Then
-						gvb(m_GameStatus.Defenders, lCounter).OffFloor = gvb(m_GameStatus.Defenders, lCounter).OffFloor - lAmount
+						m_RosterStats(m_GameStatus.Defenders, lCounter).OffFloor = m_RosterStats(m_GameStatus.Defenders, lCounter).OffFloor - lAmount
 					End If
 				Next 
 				
@@ -163,14 +163,14 @@ Partial Public Class CGameEngine
 			
 			'add blocks
 			If (player = "Block") And (Not m_GameStatus.FoulOnPlay) Then
-				C6AA1(m_GameStatus.Defenders, gtq).Blocks = C6AA1(m_GameStatus.Defenders, gtq).Blocks + 1
-				frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Defenders, gtq).PlayerName & " (" & guw(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(m_GameStatus.Defenders, gtq).Blocks) & " BLKS"
-				SetLogos(League.GetLogoPath & guw(m_GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
+				m_OnCourtStats(m_GameStatus.Defenders, gtq).Blocks = m_OnCourtStats(m_GameStatus.Defenders, gtq).Blocks + 1
+				frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " (" & m_Teams(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(m_OnCourtStats(m_GameStatus.Defenders, gtq).Blocks) & " BLKS"
+				SetLogos(League.GetLogoPath & m_Teams(m_GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 			ElseIf (player = "Block2") And (Not m_GameStatus.FoulOnPlay) Then 
-				C6AA1(m_GameStatus.Defenders, gtr).Blocks = C6AA1(m_GameStatus.Defenders, gtr).Blocks + 1
-				frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Defenders, gtr).PlayerName & " (" & guw(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(C6AA1(m_GameStatus.Defenders, gtr).Blocks) & " BLKS"
-				SetLogos(League.GetLogoPath & guw(m_GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
+				m_OnCourtStats(m_GameStatus.Defenders, gtr).Blocks = m_OnCourtStats(m_GameStatus.Defenders, gtr).Blocks + 1
+				frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Defenders, gtr).PlayerName & " (" & m_Teams(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(m_OnCourtStats(m_GameStatus.Defenders, gtr).Blocks) & " BLKS"
+				SetLogos(League.GetLogoPath & m_Teams(m_GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 			End If
 			

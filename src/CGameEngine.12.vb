@@ -64,7 +64,7 @@ Partial Public Class CGameEngine
                                 ' Offensive ratings are divided by 2.5 and truncated, while
                                 ' defensive ratings are taken whole. OReb 50 gives weight 20
                                 ' against DReb 50 giving 50, so the defense is favoured.
-                                homeReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
+                                homeReb(idx) = CShort(Int(m_OnCourt(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                             Else
                                 homeReb(idx) = 0
                             End If
@@ -77,7 +77,7 @@ Partial Public Class CGameEngine
                     For loc = 1 To 16
                         If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                             If (loc = 12) Or (loc = 13) Or (loc > 14) Then
-                                awayReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
+                                awayReb(idx) = Int(m_OnCourt(m_GameStatus.Defenders, idx).Rating_DReb)
                             Else
                                 awayReb(idx) = 0
                             End If
@@ -91,7 +91,7 @@ Partial Public Class CGameEngine
                         For loc = 1 To 16
                             If m_GameStatus.OffenseLocation(loc) = idx Then
                                 If (loc >= 12) And (loc <> 14) Then
-                                    homeReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
+                                    homeReb(idx) = CShort(Int(m_OnCourt(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                 Else
                                     homeReb(idx) = 0
                                 End If
@@ -101,7 +101,7 @@ Partial Public Class CGameEngine
                         For loc = 1 To 16
                             If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                                 If loc >= 12 Then
-                                    awayReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
+                                    awayReb(idx) = Int(m_OnCourt(m_GameStatus.Defenders, idx).Rating_DReb)
                                 Else
                                     awayReb(idx) = 0
                                 End If
@@ -114,7 +114,7 @@ Partial Public Class CGameEngine
                             For loc = 1 To 16
                                 If m_GameStatus.OffenseLocation(loc) = idx Then
                                     If loc > 5 Then
-                                        homeReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
+                                        homeReb(idx) = CShort(Int(m_OnCourt(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                     Else
                                         homeReb(idx) = 0
                                     End If
@@ -124,7 +124,7 @@ Partial Public Class CGameEngine
                             For loc = 1 To 16
                                 If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                                     If loc > 5 Then
-                                        awayReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
+                                        awayReb(idx) = Int(m_OnCourt(m_GameStatus.Defenders, idx).Rating_DReb)
                                     Else
                                         awayReb(idx) = 0
                                     End If
@@ -137,7 +137,7 @@ Partial Public Class CGameEngine
                             For loc = 1 To 16
                                 If m_GameStatus.OffenseLocation(loc) = idx Then
                                     If loc > 5 Then
-                                        homeReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
+                                        homeReb(idx) = CShort(Int(m_OnCourt(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                     Else
                                         homeReb(idx) = 0
                                     End If
@@ -146,7 +146,7 @@ Partial Public Class CGameEngine
                             Next loc
                             For loc = 1 To 16
                                 If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
-                                    awayReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
+                                    awayReb(idx) = Int(m_OnCourt(m_GameStatus.Defenders, idx).Rating_DReb)
                                     loc = 16
                                 End If
                             Next loc
@@ -158,7 +158,7 @@ Partial Public Class CGameEngine
                     For loc = 1 To 16
                         If m_GameStatus.OffenseLocation(loc) = idx Then
                             If (loc = 12) Or (loc = 13) Or (loc > 14) Then
-                                awayReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
+                                awayReb(idx) = CShort(Int(m_OnCourt(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                             Else
                                 awayReb(idx) = 0
                             End If
@@ -168,7 +168,7 @@ Partial Public Class CGameEngine
                     For loc = 1 To 16
                         If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                             If (loc = 12) Or (loc = 13) Or (loc > 14) Then
-                                homeReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
+                                homeReb(idx) = Int(m_OnCourt(m_GameStatus.Defenders, idx).Rating_DReb)
                             Else
                                 homeReb(idx) = 0
                             End If
@@ -180,7 +180,7 @@ Partial Public Class CGameEngine
                         For loc = 1 To 16
                             If m_GameStatus.OffenseLocation(loc) = idx Then
                                 If (loc >= 12) And (loc <> 14) Then
-                                    awayReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
+                                    awayReb(idx) = CShort(Int(m_OnCourt(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                 Else
                                     awayReb(idx) = 0
                                 End If
@@ -190,7 +190,7 @@ Partial Public Class CGameEngine
                         For loc = 1 To 16
                             If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                                 If loc >= 12 Then
-                                    homeReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
+                                    homeReb(idx) = Int(m_OnCourt(m_GameStatus.Defenders, idx).Rating_DReb)
                                 Else
                                     homeReb(idx) = 0
                                 End If
@@ -202,7 +202,7 @@ Partial Public Class CGameEngine
                             For loc = 1 To 16
                                 If m_GameStatus.OffenseLocation(loc) = idx Then
                                     If loc > 5 Then
-                                        awayReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
+                                        awayReb(idx) = CShort(Int(m_OnCourt(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                     Else
                                         awayReb(idx) = 0
                                     End If
@@ -212,7 +212,7 @@ Partial Public Class CGameEngine
                             For loc = 1 To 16
                                 If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
                                     If loc > 5 Then
-                                        homeReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
+                                        homeReb(idx) = Int(m_OnCourt(m_GameStatus.Defenders, idx).Rating_DReb)
                                     Else
                                         homeReb(idx) = 0
                                     End If
@@ -223,7 +223,7 @@ Partial Public Class CGameEngine
                             For loc = 1 To 16
                                 If m_GameStatus.OffenseLocation(loc) = idx Then
                                     If loc > 5 Then
-                                        awayReb(idx) = CShort(Int(B6AAA(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
+                                        awayReb(idx) = CShort(Int(m_OnCourt(m_GameStatus.Possession, idx).Rating_OReb / 2.5))
                                     Else
                                         awayReb(idx) = 0
                                     End If
@@ -232,7 +232,7 @@ Partial Public Class CGameEngine
                             Next loc
                             For loc = 1 To 16
                                 If (m_GameStatus.DefenseLocation(loc) = idx) Or (m_GameStatus.DefenseLocation2(loc) = idx) Then
-                                    homeReb(idx) = Int(B6AAA(m_GameStatus.Defenders, idx).Rating_DReb)
+                                    homeReb(idx) = Int(m_OnCourt(m_GameStatus.Defenders, idx).Rating_DReb)
                                     loc = 16
                                 End If
                             Next loc
@@ -351,13 +351,13 @@ Partial Public Class CGameEngine
             ' throw. Team rebounds never credit a player.
             If m_GameStatus.FoulOnPlay = False Or (gvc.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True) Then
                 If rebTeam = "Home" And rebType = "Defensive" Then
-                    C6AA1(0, m_GameStatus.PlayerWithBall).DRebs = CShort(C6AA1(0, m_GameStatus.PlayerWithBall).DRebs + 1)
+                    m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs = CShort(m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs + 1)
                 ElseIf rebTeam = "Home" And rebType = "Offensive" Then
-                    C6AA1(0, m_GameStatus.PlayerWithBall).ORebs = CShort(C6AA1(0, m_GameStatus.PlayerWithBall).ORebs + 1)
+                    m_OnCourtStats(0, m_GameStatus.PlayerWithBall).ORebs = CShort(m_OnCourtStats(0, m_GameStatus.PlayerWithBall).ORebs + 1)
                 ElseIf rebTeam = "Away" And rebType = "Defensive" Then
-                    C6AA1(1, m_GameStatus.PlayerWithBall).DRebs = CShort(C6AA1(1, m_GameStatus.PlayerWithBall).DRebs + 1)
+                    m_OnCourtStats(1, m_GameStatus.PlayerWithBall).DRebs = CShort(m_OnCourtStats(1, m_GameStatus.PlayerWithBall).DRebs + 1)
                 ElseIf rebTeam = "Away" And rebType = "Offensive" Then
-                    C6AA1(1, m_GameStatus.PlayerWithBall).ORebs = CShort(C6AA1(1, m_GameStatus.PlayerWithBall).ORebs + 1)
+                    m_OnCourtStats(1, m_GameStatus.PlayerWithBall).ORebs = CShort(m_OnCourtStats(1, m_GameStatus.PlayerWithBall).ORebs + 1)
                 End If
             End If
             ' After a block ("Block" or "Block2"), ResetShotClock runs only when the defense recovers.
@@ -380,9 +380,9 @@ Partial Public Class CGameEngine
                 If gtw <> "Block" Then
                     ' + binds tighter than &, so the popup shows the sum of DRebs and ORebs. For
                     ' example, 4 defensive and 2 offensive show "6 REB".
-                    frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & guw(m_GameStatus.Possession).TeamAbbrev & ") - " & C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DRebs + C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).ORebs & " REB"
+                    frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & m_Teams(m_GameStatus.Possession).TeamAbbrev & ") - " & m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DRebs + m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).ORebs & " REB"
                     ' Image.FromFile throws if the logo file is missing.
-                    SetLogos(League.GetLogoPath() & guw(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
+                    SetLogos(League.GetLogoPath() & m_Teams(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
                 gtt = "DefReb"
@@ -394,7 +394,7 @@ Partial Public Class CGameEngine
                 If gvc.DefenseSet = 1 Then
                     For idx = 1 To 16
                         If m_GameStatus.OffenseLocation(idx) > 0 Then
-                            m_GameStatus.DefenseLocation(idx) = B6AAA(m_GameStatus.Possession, m_GameStatus.OffenseLocation(idx)).DefendedBy
+                            m_GameStatus.DefenseLocation(idx) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.OffenseLocation(idx)).DefendedBy
                         End If
                     Next idx
                     For idx = 1 To 16
@@ -474,11 +474,11 @@ Partial Public Class CGameEngine
                 End If
                 ' Marks the possession as a second chance and counts a touch for the rebounder.
                 gvc.SecondChance = True
-                C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = CShort(C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1)
+                m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = CShort(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1)
                 gxs("OffRebound")
                 If gtw <> "Block" Then
-                    frmGameScreen.labPopUp1.Text = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & guw(m_GameStatus.Possession).TeamAbbrev & ") - " & C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DRebs + C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).ORebs & " REB"
-                    SetLogos(League.GetLogoPath() & guw(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
+                    frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & m_Teams(m_GameStatus.Possession).TeamAbbrev & ") - " & m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DRebs + m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).ORebs & " REB"
+                    SetLogos(League.GetLogoPath() & m_Teams(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
                 gtt = "HC"

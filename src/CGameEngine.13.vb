@@ -37,22 +37,22 @@ Partial Public Class CGameEngine
 	End Property
 	Private ReadOnly Property MyPlayers As g_UPlayerBox(,)
 	    Get
-	        Return B6AAA
+	        Return m_OnCourt
 	    End Get
 	End Property
 	Private ReadOnly Property MyPlayerStats As g_UPlayerGameLog(,)
 	    Get
-	        Return C6AA1
+	        Return m_OnCourtStats
 	    End Get
 	End Property
 	Private ReadOnly Property MyTeams As g_UTeamGameInfo()
 	    Get
-	        Return guw
+	        Return m_Teams
 	    End Get
 	End Property
 	Private ReadOnly Property MyCurrentStarPlayers As g_UPlayerBox(,)
 	    Get
-	        Return gux
+	        Return m_Roster
 	    End Get
 	End Property
 	Private ReadOnly Property MyState As g_UGameStatus
@@ -62,7 +62,7 @@ Partial Public Class CGameEngine
 	End Property
 	Private ReadOnly Property MyCurrentStarStats As g_UPlayerGameLog(,)
 	    Get
-	        Return gvb
+	        Return m_RosterStats
 	    End Get
 	End Property
 	Private ReadOnly Property MyPlayType As g_UGame

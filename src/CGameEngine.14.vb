@@ -19,27 +19,27 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property GamePlayers As g_UPlayerBox(,)
         Get
-            Return B6AAA
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property GameBoxScore As g_UPlayerGameLog(,)
         Get
-            Return C6AA1
+            Return m_OnCourtStats
         End Get
     End Property
     Private ReadOnly Property gsmTeamList As g_UTeamGameInfo()
         Get
-            Return guw
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property TeamRoster As g_UPlayerBox(,)
         Get
-            Return gux
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property RosterBoxScore As g_UPlayerGameLog(,)
         Get
-            Return gvb
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property CoachDecision As g_UGame

@@ -5,7 +5,7 @@ Partial Public Class CGameEngine
     ''' DefenseLocation slot into DefenseLocation2 at the ball's position.
     ''' </summary>
     Private Sub ApplyDoubleTeam()
-        If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Doubled = 1 Then
+        If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Doubled = 1 Then
             ' Positions 1 and 16 or above never draw a double team.
             If m_GameStatus.BallPosition > 1 And m_GameStatus.BallPosition < 16 Then
                 If m_GameStatus.BallPosition = 2 Then
@@ -148,28 +148,28 @@ Partial Public Class CGameEngine
                         ' energy 80 and endurance 75 the product is 6000, giving 9 * 0.035 *
                         ' 1.1 = 0.3465. Once energy * endurance passes 11250 the bracket turns
                         ' negative and this line adds energy instead.
-                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((B6AAA(BBB1, AAA1).Rating_CurrentEnergy * B6AAA(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.1)
-                        If B6AAA(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
-                            B6AAA(BBB1, AAA1).Rating_CurrentEnergy = 0
+                        m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy * m_OnCourt(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.1)
+                        If m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                            m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = 0
                         End If
                     Else
-                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((B6AAA(BBB1, AAA1).Rating_CurrentEnergy * B6AAA(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.15)
-                        If B6AAA(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
-                            B6AAA(BBB1, AAA1).Rating_CurrentEnergy = 0
+                        m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy * m_OnCourt(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.15)
+                        If m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                            m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = 0
                         End If
                     End If
                 Next AAA1
             Else
                 For AAA1 = 1 To 5
                     If AAA1 < 5 Then
-                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((B6AAA(BBB1, AAA1).Rating_CurrentEnergy * B6AAA(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.6)
-                        If B6AAA(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
-                            B6AAA(BBB1, AAA1).Rating_CurrentEnergy = 0
+                        m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy * m_OnCourt(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.6)
+                        If m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                            m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = 0
                         End If
                     Else
-                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((B6AAA(BBB1, AAA1).Rating_CurrentEnergy * B6AAA(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.65)
-                        If B6AAA(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
-                            B6AAA(BBB1, AAA1).Rating_CurrentEnergy = 0
+                        m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy - (9 * (0.075 - ((m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy * m_OnCourt(BBB1, AAA1).Rating_Endurance) / 150000)) * 1.65)
+                        If m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                            m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = 0
                         End If
                     End If
                 Next AAA1
@@ -181,16 +181,16 @@ Partial Public Class CGameEngine
                 ' Every roster player gains 1 minus the drain term at factor 2.5. Energy 80
                 ' and endurance 75 give 1 - 0.7875 = 0.2125. When energy * endurance is under
                 ' about 4583 the drain term exceeds 1, so the player loses energy instead.
-                gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_CurrentEnergy + (1 - (9 * (0.075 - ((gux(BBB1, AAA1).Rating_CurrentEnergy * gux(BBB1, AAA1).Rating_Endurance) / 150000)) * 2.5))
+                m_Roster(BBB1, AAA1).Rating_CurrentEnergy = m_Roster(BBB1, AAA1).Rating_CurrentEnergy + (1 - (9 * (0.075 - ((m_Roster(BBB1, AAA1).Rating_CurrentEnergy * m_Roster(BBB1, AAA1).Rating_Endurance) / 150000)) * 2.5))
                 ' The MaxHealth cap comes before the 0 to 100 clamp, so a MaxHealth above 100
                 ' still ends at 100.
-                If gux(BBB1, AAA1).Rating_CurrentEnergy > gux(BBB1, AAA1).Rating_MaxHealth Then
-                    gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_MaxHealth
+                If m_Roster(BBB1, AAA1).Rating_CurrentEnergy > m_Roster(BBB1, AAA1).Rating_MaxHealth Then
+                    m_Roster(BBB1, AAA1).Rating_CurrentEnergy = m_Roster(BBB1, AAA1).Rating_MaxHealth
                 End If
-                If gux(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
-                    gux(BBB1, AAA1).Rating_CurrentEnergy = 100
-                ElseIf gux(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
-                    gux(BBB1, AAA1).Rating_CurrentEnergy = 0
+                If m_Roster(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
+                    m_Roster(BBB1, AAA1).Rating_CurrentEnergy = 100
+                ElseIf m_Roster(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                    m_Roster(BBB1, AAA1).Rating_CurrentEnergy = 0
                 End If
             Next AAA1
         Next BBB1
@@ -198,15 +198,15 @@ Partial Public Class CGameEngine
         'check for injury health glitch
         For BBB1 = 0 To 1
             For AAA1 = 1 To 12
-                If gux(BBB1, AAA1).InjuryID > 0 Then
-                    If gux(BBB1, AAA1).Rating_CurrentEnergy > gux(BBB1, AAA1).Rating_MaxHealth Then
-                        gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_MaxHealth
+                If m_Roster(BBB1, AAA1).InjuryID > 0 Then
+                    If m_Roster(BBB1, AAA1).Rating_CurrentEnergy > m_Roster(BBB1, AAA1).Rating_MaxHealth Then
+                        m_Roster(BBB1, AAA1).Rating_CurrentEnergy = m_Roster(BBB1, AAA1).Rating_MaxHealth
                     End If
                 End If
-                If gux(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
-                    gux(BBB1, AAA1).Rating_CurrentEnergy = 100
-                ElseIf gux(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
-                    gux(BBB1, AAA1).Rating_CurrentEnergy = 0
+                If m_Roster(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
+                    m_Roster(BBB1, AAA1).Rating_CurrentEnergy = 100
+                ElseIf m_Roster(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                    m_Roster(BBB1, AAA1).Rating_CurrentEnergy = 0
                 End If
             Next AAA1
         Next BBB1
@@ -228,7 +228,7 @@ Partial Public Class CGameEngine
         If TimeOutTeam = 0 Then
             m_GameStatus.HomeTimeOuts = m_GameStatus.HomeTimeOuts - 1
             m_GameStatus.IsDeadball = True
-            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & "Timeout called by the " & guw(0).TeamName & "."
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & "Timeout called by the " & m_Teams(0).TeamName & "."
 
             ' Moves the caret to the end so the new line scrolls into view.
             frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
@@ -237,7 +237,7 @@ Partial Public Class CGameEngine
         ElseIf TimeOutTeam = 1 Then
             m_GameStatus.AwayTimeOuts = m_GameStatus.AwayTimeOuts - 1
             m_GameStatus.IsDeadball = True
-            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & "Timeout called by the " & guw(1).TeamName & "."
+            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & "Timeout called by the " & m_Teams(1).TeamName & "."
 
             frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
             frmGameScreenMod.txtPBP.ScrollToCaret()
@@ -264,9 +264,9 @@ Partial Public Class CGameEngine
                     ' entry wherever it sits; roster players not on court keep their own
                     ' record. This runs before the recovery so both arrays start from the
                     ' court values.
-                    If gux(BBB1, AAA1).PlayerID = B6AAA(BBB1, CCC1).PlayerID Then
-                        gux(BBB1, AAA1) = B6AAA(BBB1, CCC1)
-                        gvb(BBB1, AAA1) = C6AA1(BBB1, CCC1)
+                    If m_Roster(BBB1, AAA1).PlayerID = m_OnCourt(BBB1, CCC1).PlayerID Then
+                        m_Roster(BBB1, AAA1) = m_OnCourt(BBB1, CCC1)
+                        m_RosterStats(BBB1, AAA1) = m_OnCourtStats(BBB1, CCC1)
                     End If
                 Next
             Next
@@ -278,44 +278,44 @@ Partial Public Class CGameEngine
                 ' Int truncates after the 3% bump: 80 becomes 82 (from 82.4). Below about 34
                 ' the gain is under one point, so 20 stays 20 (from 20.6) and any fraction
                 ' left by EndPossessionEnergy is dropped.
-                B6AAA(BBB1, AAA1).Rating_CurrentEnergy = Int(B6AAA(BBB1, AAA1).Rating_CurrentEnergy * 1.03)
-                If B6AAA(BBB1, AAA1).Rating_CurrentEnergy > B6AAA(BBB1, AAA1).Rating_MaxHealth Then
-                    B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_MaxHealth
+                m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = Int(m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy * 1.03)
+                If m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy > m_OnCourt(BBB1, AAA1).Rating_MaxHealth Then
+                    m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = m_OnCourt(BBB1, AAA1).Rating_MaxHealth
                 End If
             Next AAA1
         Next BBB1
         For BBB1 = 0 To 1
             For AAA1 = 1 To 12
-                gux(BBB1, AAA1).Rating_CurrentEnergy = Int(gux(BBB1, AAA1).Rating_CurrentEnergy * 1.03)
-                If gux(BBB1, AAA1).Rating_CurrentEnergy > gux(BBB1, AAA1).Rating_MaxHealth Then
-                    gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_MaxHealth
+                m_Roster(BBB1, AAA1).Rating_CurrentEnergy = Int(m_Roster(BBB1, AAA1).Rating_CurrentEnergy * 1.03)
+                If m_Roster(BBB1, AAA1).Rating_CurrentEnergy > m_Roster(BBB1, AAA1).Rating_MaxHealth Then
+                    m_Roster(BBB1, AAA1).Rating_CurrentEnergy = m_Roster(BBB1, AAA1).Rating_MaxHealth
                 End If
             Next AAA1
         Next BBB1
 
-        'check for injury health glitch in B6AAA and gux     etc. --yes I know its redundant... 
+        'check for injury health glitch in m_OnCourt and m_Roster     etc. --yes I know its redundant... 
         'its just a patch, be greatful you're getting it!
         For BBB1 = 0 To 1
             For AAA1 = 1 To 5
-                If B6AAA(BBB1, AAA1).InjuryID > 0 Then
-                    If B6AAA(BBB1, AAA1).Rating_CurrentEnergy > B6AAA(BBB1, AAA1).Rating_MaxHealth Then
-                        B6AAA(BBB1, AAA1).Rating_CurrentEnergy = B6AAA(BBB1, AAA1).Rating_MaxHealth
+                If m_OnCourt(BBB1, AAA1).InjuryID > 0 Then
+                    If m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy > m_OnCourt(BBB1, AAA1).Rating_MaxHealth Then
+                        m_OnCourt(BBB1, AAA1).Rating_CurrentEnergy = m_OnCourt(BBB1, AAA1).Rating_MaxHealth
                     End If
                 End If
-                ' Clamps roster slots 1 to 5 of gux to 0..100, inside the same loop that caps
+                ' Clamps roster slots 1 to 5 of m_Roster to 0..100, inside the same loop that caps
                 ' injured court players.
-                If gux(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
-                    gux(BBB1, AAA1).Rating_CurrentEnergy = 100
-                ElseIf gux(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
-                    gux(BBB1, AAA1).Rating_CurrentEnergy = 0
+                If m_Roster(BBB1, AAA1).Rating_CurrentEnergy > 100 Then
+                    m_Roster(BBB1, AAA1).Rating_CurrentEnergy = 100
+                ElseIf m_Roster(BBB1, AAA1).Rating_CurrentEnergy < 0 Then
+                    m_Roster(BBB1, AAA1).Rating_CurrentEnergy = 0
                 End If
             Next
         Next
         For BBB1 = 0 To 1
             For AAA1 = 1 To 12
-                If gux(BBB1, AAA1).InjuryID > 0 Then
-                    If gux(BBB1, AAA1).Rating_CurrentEnergy > gux(BBB1, AAA1).Rating_MaxHealth Then
-                        gux(BBB1, AAA1).Rating_CurrentEnergy = gux(BBB1, AAA1).Rating_MaxHealth
+                If m_Roster(BBB1, AAA1).InjuryID > 0 Then
+                    If m_Roster(BBB1, AAA1).Rating_CurrentEnergy > m_Roster(BBB1, AAA1).Rating_MaxHealth Then
+                        m_Roster(BBB1, AAA1).Rating_CurrentEnergy = m_Roster(BBB1, AAA1).Rating_MaxHealth
                     End If
                 End If
             Next
@@ -341,57 +341,57 @@ Partial Public Class CGameEngine
                         ' final 30 seconds.
                         If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or gvy(0).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
-                            guw(0).PlayCalled = 3
+                            m_Teams(0).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
                             ' Down by exactly 2, plays 1 and 2 are chosen at 50% each.
                             If PlayerChosen > 50 Then
-                                guw(0).PlayCalled = 1
+                                m_Teams(0).PlayCalled = 1
                             Else
-                                guw(0).PlayCalled = 2
+                                m_Teams(0).PlayCalled = 2
                             End If
                         ElseIf PlayerChosen > 60 Then
-                            guw(0).PlayCalled = 1
+                            m_Teams(0).PlayCalled = 1
                         ElseIf PlayerChosen > 20 Then
-                            guw(0).PlayCalled = 2
+                            m_Teams(0).PlayCalled = 2
                         Else
-                            guw(0).PlayCalled = 3
+                            m_Teams(0).PlayCalled = 3
                         End If
                     Else
                         ' Rolls 61-100 give play 1 (40%), 21-60 play 2 (40%) and 1-20 play 3
                         ' (20%).
                         If PlayerChosen > 60 Then
-                            guw(0).PlayCalled = 1
+                            m_Teams(0).PlayCalled = 1
                         ElseIf PlayerChosen > 20 Then
-                            guw(0).PlayCalled = 2
+                            m_Teams(0).PlayCalled = 2
                         Else
-                            guw(0).PlayCalled = 3
+                            m_Teams(0).PlayCalled = 3
                         End If
                     End If
                 Else
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
                         If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or gvy(0).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
-                            guw(0).PlayCalled = 3
+                            m_Teams(0).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
                             If PlayerChosen > 50 Then
-                                guw(0).PlayCalled = 1
+                                m_Teams(0).PlayCalled = 1
                             Else
-                                guw(0).PlayCalled = 2
+                                m_Teams(0).PlayCalled = 2
                             End If
                         ElseIf PlayerChosen > 60 Then
-                            guw(0).PlayCalled = 1
+                            m_Teams(0).PlayCalled = 1
                         ElseIf PlayerChosen > 20 Then
-                            guw(0).PlayCalled = 2
+                            m_Teams(0).PlayCalled = 2
                         Else
-                            guw(0).PlayCalled = 3
+                            m_Teams(0).PlayCalled = 3
                         End If
                     Else
                         If PlayerChosen > 60 Then
-                            guw(0).PlayCalled = 1
+                            m_Teams(0).PlayCalled = 1
                         ElseIf PlayerChosen > 20 Then
-                            guw(0).PlayCalled = 2
+                            m_Teams(0).PlayCalled = 2
                         Else
-                            guw(0).PlayCalled = 3
+                            m_Teams(0).PlayCalled = 3
                         End If
                     End If
                 End If
@@ -403,14 +403,14 @@ Partial Public Class CGameEngine
                 ' Weights come from the team with the ball, not from the team whose plan is
                 ' being set. Plays 1 and 2 use the scoring rating and play 3 uses perimeter
                 ' preference.
-                If guw(0).PlayCalled < 3 Then
+                If m_Teams(0).PlayCalled < 3 Then
                     For AAA1 = 1 To 5
-                        PlayerWeight(AAA1) = B6AAA(m_GameStatus.Possession, AAA1).Rating_Scoring
+                        PlayerWeight(AAA1) = m_OnCourt(m_GameStatus.Possession, AAA1).Rating_Scoring
                         basesum = basesum + PlayerWeight(AAA1)
                     Next
                 Else
                     For AAA1 = 1 To 5
-                        PlayerWeight(AAA1) = B6AAA(m_GameStatus.Possession, AAA1).Rating_PrefPerim
+                        PlayerWeight(AAA1) = m_OnCourt(m_GameStatus.Possession, AAA1).Rating_PrefPerim
                         basesum = basesum + PlayerWeight(AAA1)
                     Next
                 End If
@@ -427,15 +427,15 @@ Partial Public Class CGameEngine
                     PlayerPct(AAA1) = Int((PlayerWeight(AAA1) / basesum) * 100)
                 Next
                 If PlayerChosen <= PlayerPct(1) Then
-                    guw(0).PlayerCalled(2) = 1
+                    m_Teams(0).PlayerCalled(2) = 1
                 ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) Then
-                    guw(0).PlayerCalled(2) = 2
+                    m_Teams(0).PlayerCalled(2) = 2
                 ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) + PlayerPct(3) Then
-                    guw(0).PlayerCalled(2) = 3
+                    m_Teams(0).PlayerCalled(2) = 3
                 ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) + PlayerPct(3) + PlayerPct(4) Then
-                    guw(0).PlayerCalled(2) = 4
+                    m_Teams(0).PlayerCalled(2) = 4
                 Else
-                    guw(0).PlayerCalled(2) = 5
+                    m_Teams(0).PlayerCalled(2) = 5
                 End If
 
                 'SELECT POINT GUARD
@@ -444,16 +444,16 @@ Partial Public Class CGameEngine
                 For AAA1 = 1 To 5
                     ' PlayerCalled(2) still holds a slot index here, so the target is excluded
                     ' by slot. Strict > keeps the earlier slot on ties.
-                    If B6AAA(m_GameStatus.Possession, AAA1).Rating_Passing > complej And AAA1 <> guw(0).PlayerCalled(2) Then
-                        complej = B6AAA(m_GameStatus.Possession, AAA1).Rating_Passing
+                    If m_OnCourt(m_GameStatus.Possession, AAA1).Rating_Passing > complej And AAA1 <> m_Teams(0).PlayerCalled(2) Then
+                        complej = m_OnCourt(m_GameStatus.Possession, AAA1).Rating_Passing
                         PointGuard = AAA1
                     End If
                 Next
                 ' Both entries are converted from slot numbers to PlayerIDs. PlayerCalled(2)
                 ' must be converted only after the point guard loop, which compares it as a
                 ' slot.
-                guw(0).PlayerCalled(1) = B6AAA(m_GameStatus.Possession, PointGuard).PlayerID
-                guw(0).PlayerCalled(2) = B6AAA(m_GameStatus.Possession, guw(0).PlayerCalled(2)).PlayerID
+                m_Teams(0).PlayerCalled(1) = m_OnCourt(m_GameStatus.Possession, PointGuard).PlayerID
+                m_Teams(0).PlayerCalled(2) = m_OnCourt(m_GameStatus.Possession, m_Teams(0).PlayerCalled(2)).PlayerID
             End If
 
             '**************VISITOR****************
@@ -463,56 +463,56 @@ Partial Public Class CGameEngine
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
                         If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or gvy(1).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
-                            guw(1).PlayCalled = 3
+                            m_Teams(1).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
                             ' PlayerChosen here is the last roll drawn above: the home target
                             ' roll if the home block ran, otherwise the play roll.
                             If PlayerChosen > 50 Then
-                                guw(1).PlayCalled = 1
+                                m_Teams(1).PlayCalled = 1
                             Else
-                                guw(1).PlayCalled = 2
+                                m_Teams(1).PlayCalled = 2
                             End If
                         ElseIf PlayerChosen > 60 Then
-                            guw(1).PlayCalled = 1
+                            m_Teams(1).PlayCalled = 1
                         ElseIf PlayerChosen > 20 Then
-                            guw(1).PlayCalled = 2
+                            m_Teams(1).PlayCalled = 2
                         Else
-                            guw(1).PlayCalled = 3
+                            m_Teams(1).PlayCalled = 3
                         End If
                     Else
                         If PlayerChosen > 60 Then
-                            guw(1).PlayCalled = 1
+                            m_Teams(1).PlayCalled = 1
                         ElseIf PlayerChosen > 20 Then
-                            guw(1).PlayCalled = 2
+                            m_Teams(1).PlayCalled = 2
                         Else
-                            guw(1).PlayCalled = 3
+                            m_Teams(1).PlayCalled = 3
                         End If
                     End If
                 Else
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
                         If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or gvy(1).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
-                            guw(1).PlayCalled = 3
+                            m_Teams(1).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
                             If PlayerChosen > 50 Then
-                                guw(1).PlayCalled = 1
+                                m_Teams(1).PlayCalled = 1
                             Else
-                                guw(1).PlayCalled = 2
+                                m_Teams(1).PlayCalled = 2
                             End If
                         ElseIf PlayerChosen > 60 Then
-                            guw(1).PlayCalled = 1
+                            m_Teams(1).PlayCalled = 1
                         ElseIf PlayerChosen > 20 Then
-                            guw(1).PlayCalled = 2
+                            m_Teams(1).PlayCalled = 2
                         Else
-                            guw(1).PlayCalled = 3
+                            m_Teams(1).PlayCalled = 3
                         End If
                     Else
                         If PlayerChosen > 60 Then
-                            guw(1).PlayCalled = 1
+                            m_Teams(1).PlayCalled = 1
                         ElseIf PlayerChosen > 20 Then
-                            guw(1).PlayCalled = 2
+                            m_Teams(1).PlayCalled = 2
                         Else
-                            guw(1).PlayCalled = 3
+                            m_Teams(1).PlayCalled = 3
                         End If
                     End If
                 End If
@@ -520,14 +520,14 @@ Partial Public Class CGameEngine
                 '*************CHOOSE PLAYER TO CALL TIMEOUT FOR
                 basesum = 0
                 PlayerChosen = Int(100 * Rnd()) + 1
-                If guw(1).PlayCalled < 3 Then
+                If m_Teams(1).PlayCalled < 3 Then
                     For AAA1 = 1 To 5
-                        PlayerWeight(AAA1) = B6AAA(m_GameStatus.Possession, AAA1).Rating_Scoring
+                        PlayerWeight(AAA1) = m_OnCourt(m_GameStatus.Possession, AAA1).Rating_Scoring
                         basesum = basesum + PlayerWeight(AAA1)
                     Next
                 Else
                     For AAA1 = 1 To 5
-                        PlayerWeight(AAA1) = B6AAA(m_GameStatus.Possession, AAA1).Rating_PrefPerim
+                        PlayerWeight(AAA1) = m_OnCourt(m_GameStatus.Possession, AAA1).Rating_PrefPerim
                         basesum = basesum + PlayerWeight(AAA1)
                     Next
                 End If
@@ -538,28 +538,28 @@ Partial Public Class CGameEngine
                     PlayerPct(AAA1) = Int((PlayerWeight(AAA1) / basesum) * 100)
                 Next
                 If PlayerChosen <= PlayerPct(1) Then
-                    guw(1).PlayerCalled(2) = 1
+                    m_Teams(1).PlayerCalled(2) = 1
                 ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) Then
-                    guw(1).PlayerCalled(2) = 2
+                    m_Teams(1).PlayerCalled(2) = 2
                 ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) + PlayerPct(3) Then
-                    guw(1).PlayerCalled(2) = 3
+                    m_Teams(1).PlayerCalled(2) = 3
                 ElseIf PlayerChosen <= PlayerPct(1) + PlayerPct(2) + PlayerPct(3) + PlayerPct(4) Then
-                    guw(1).PlayerCalled(2) = 4
+                    m_Teams(1).PlayerCalled(2) = 4
                 Else
-                    guw(1).PlayerCalled(2) = 5
+                    m_Teams(1).PlayerCalled(2) = 5
                 End If
 
                 'SELECT POINT GUARD
                 complej = 0
                 PointGuard = 0
                 For AAA1 = 1 To 5
-                    If B6AAA(m_GameStatus.Possession, AAA1).Rating_Passing > complej And AAA1 <> guw(1).PlayerCalled(2) Then
-                        complej = B6AAA(m_GameStatus.Possession, AAA1).Rating_Passing
+                    If m_OnCourt(m_GameStatus.Possession, AAA1).Rating_Passing > complej And AAA1 <> m_Teams(1).PlayerCalled(2) Then
+                        complej = m_OnCourt(m_GameStatus.Possession, AAA1).Rating_Passing
                         PointGuard = AAA1
                     End If
                 Next
-                guw(1).PlayerCalled(1) = B6AAA(m_GameStatus.Possession, PointGuard).PlayerID
-                guw(1).PlayerCalled(2) = B6AAA(m_GameStatus.Possession, guw(1).PlayerCalled(2)).PlayerID
+                m_Teams(1).PlayerCalled(1) = m_OnCourt(m_GameStatus.Possession, PointGuard).PlayerID
+                m_Teams(1).PlayerCalled(2) = m_OnCourt(m_GameStatus.Possession, m_Teams(1).PlayerCalled(2)).PlayerID
             End If
         End If
         ' With the team cleared to -1, the offense script cannot run on a later call until a

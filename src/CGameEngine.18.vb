@@ -525,7 +525,7 @@ Partial Public Class CGameEngine
                     iDefTop(5) = 72
                 End If
             End If
-            ' Each opposing sprite is assigned to the matchup given by B6AAA(team, x).DefendedBy.
+            ' Each opposing sprite is assigned to the matchup given by m_OnCourt(team, x).DefendedBy.
             ' It is placed 25 px beside that player at the same Top, on a side that flips at
             ' halftime. DefendedBy must fall within 0 to 5 to index the target arrays.
             If m_GameStatus.Possession = 0 Then
@@ -534,11 +534,11 @@ Partial Public Class CGameEngine
                 If gtu = False Then
                     For x = 1 To 5
                         If m_GameStatus.Quarter <= 2 Then
-                            iOffLeft(B6AAA(0, x).DefendedBy) = iDefLeft(x) - 25
+                            iOffLeft(m_OnCourt(0, x).DefendedBy) = iDefLeft(x) - 25
                         Else
-                            iOffLeft(B6AAA(0, x).DefendedBy) = iDefLeft(x) + 25
+                            iOffLeft(m_OnCourt(0, x).DefendedBy) = iDefLeft(x) + 25
                         End If
-                        iOffTop(B6AAA(0, x).DefendedBy) = iDefTop(x)
+                        iOffTop(m_OnCourt(0, x).DefendedBy) = iDefTop(x)
                     Next
                 End If
                 ' The team in possession moves first, so the ball can snap to its holder's
@@ -588,11 +588,11 @@ Partial Public Class CGameEngine
                 If gtu = False Then
                     For x = 1 To 5
                         If m_GameStatus.Quarter <= 2 Then
-                            iDefLeft(B6AAA(1, x).DefendedBy) = iOffLeft(x) + 25
+                            iDefLeft(m_OnCourt(1, x).DefendedBy) = iOffLeft(x) + 25
                         Else
-                            iDefLeft(B6AAA(1, x).DefendedBy) = iOffLeft(x) - 25
+                            iDefLeft(m_OnCourt(1, x).DefendedBy) = iOffLeft(x) - 25
                         End If
-                        iDefTop(B6AAA(1, x).DefendedBy) = iOffTop(x)
+                        iDefTop(m_OnCourt(1, x).DefendedBy) = iOffTop(x)
                     Next
                 End If
                 For x = 1 To 5
@@ -686,11 +686,11 @@ Partial Public Class CGameEngine
             If m_GameStatus.Possession = 0 Then
                 For x = 1 To 5
                     If m_GameStatus.Quarter <= 2 Then
-                        iOffLeft(B6AAA(0, x).DefendedBy) = iDefLeft(x) - 25
+                        iOffLeft(m_OnCourt(0, x).DefendedBy) = iDefLeft(x) - 25
                     Else
-                        iOffLeft(B6AAA(0, x).DefendedBy) = iDefLeft(x) + 25
+                        iOffLeft(m_OnCourt(0, x).DefendedBy) = iDefLeft(x) + 25
                     End If
-                    iOffTop(B6AAA(0, x).DefendedBy) = iDefTop(x)
+                    iOffTop(m_OnCourt(0, x).DefendedBy) = iDefTop(x)
                 Next
                 For x = 1 To 5
                     If iDefLeft(x) > gvf(x).Left Then
@@ -732,11 +732,11 @@ Partial Public Class CGameEngine
                 ' team 0 follows at a 25 px offset.
                 For x = 1 To 5
                     If m_GameStatus.Quarter <= 2 Then
-                        iDefLeft(B6AAA(1, x).DefendedBy) = iOffLeft(x) + 25
+                        iDefLeft(m_OnCourt(1, x).DefendedBy) = iOffLeft(x) + 25
                     Else
-                        iDefLeft(B6AAA(1, x).DefendedBy) = iOffLeft(x) - 25
+                        iDefLeft(m_OnCourt(1, x).DefendedBy) = iOffLeft(x) - 25
                     End If
-                    iDefTop(B6AAA(1, x).DefendedBy) = iOffTop(x)
+                    iDefTop(m_OnCourt(1, x).DefendedBy) = iOffTop(x)
                 Next
                 For x = 1 To 5
                     If iOffLeft(x) > B7AAA(x).Left Then

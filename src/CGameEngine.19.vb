@@ -47,16 +47,16 @@ Partial Public Class CGameEngine
           B7AAA(5).Top = 297
         ElseIf (gvc.DefenseSet = 3) Then
           ' Set zone defense in corresponding "offense" position
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Left = 177
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Top = 429
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Left = 191
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Top = 289
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Left = 92
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Top = 366
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Left = 487
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Top = 477
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Left = 550
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Top = 156
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Left = 177
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Top = 429
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 2).DefendedBy)).Left = 191
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 2).DefendedBy)).Top = 289
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 3).DefendedBy)).Left = 92
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 3).DefendedBy)).Top = 366
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 4).DefendedBy)).Left = 487
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 4).DefendedBy)).Top = 477
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 5).DefendedBy)).Left = 550
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 5).DefendedBy)).Top = 156
         End If
         ' Place ball on appropriate spot
         frmGameScreen.imgBall.Left = 33
@@ -96,16 +96,16 @@ Partial Public Class CGameEngine
           gvf(5).Top = 307
         ElseIf (gvc.DefenseSet = 3) Then
           ' set zone defense in computer offense position
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Left = 822
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Top = 175
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Left = 808
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Top = 315
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Left = 907
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Top = 238
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Left = 512
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Top = 127
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Left = 449
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Top = 448
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Left = 822
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Top = 175
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 2).DefendedBy)).Left = 808
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 2).DefendedBy)).Top = 315
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 3).DefendedBy)).Left = 907
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 3).DefendedBy)).Top = 238
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 4).DefendedBy)).Left = 512
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 4).DefendedBy)).Top = 127
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 5).DefendedBy)).Left = 449
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 5).DefendedBy)).Top = 448
         End If
         ' Place ball on appropriate spot
         frmGameScreen.imgBall.Left = 990
@@ -149,16 +149,16 @@ Partial Public Class CGameEngine
           gvf(5).Top = 297
         ElseIf (gvc.DefenseSet = 3) Then
           ' Set zone defense in corresponding "offense" position
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Left = 177
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Top = 429
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Left = 191
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Top = 289
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Left = 92
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Top = 366
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Left = 487
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Top = 477
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Left = 550
-          gvf(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Top = 156
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Left = 177
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Top = 429
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 2).DefendedBy)).Left = 191
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 2).DefendedBy)).Top = 289
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 3).DefendedBy)).Left = 92
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 3).DefendedBy)).Top = 366
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 4).DefendedBy)).Left = 487
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 4).DefendedBy)).Top = 477
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 5).DefendedBy)).Left = 550
+          gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 5).DefendedBy)).Top = 156
         End If
         ' Place ball on appropriate spot
         frmGameScreen.imgBall.Left = 33
@@ -198,16 +198,16 @@ Partial Public Class CGameEngine
           B7AAA(5).Top = 307
         ElseIf (gvc.DefenseSet = 3) Then
           ' set zone defense in computer offense position
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Left = 822
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 1).DefendedBy)).Top = 175
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Left = 808
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 2).DefendedBy)).Top = 315
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Left = 907
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 3).DefendedBy)).Top = 238
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Left = 512
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 4).DefendedBy)).Top = 127
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Left = 449
-          B7AAA(Convert.ToInt32(B6AAA(m_GameStatus.Possession, 5).DefendedBy)).Top = 448
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Left = 822
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Top = 175
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 2).DefendedBy)).Left = 808
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 2).DefendedBy)).Top = 315
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 3).DefendedBy)).Left = 907
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 3).DefendedBy)).Top = 238
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 4).DefendedBy)).Left = 512
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 4).DefendedBy)).Top = 127
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 5).DefendedBy)).Left = 449
+          B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 5).DefendedBy)).Top = 448
         End If
         ' Place ball on appropriate spot
         frmGameScreen.imgBall.Left = 990
@@ -268,20 +268,20 @@ Partial Public Class CGameEngine
         gvf(TheTarget(5)).Top = 316
 
         ' Set computer defense in offense position
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(1)).DefendedBy)).Left = 529
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(1)).DefendedBy)).Top = 428
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(1)).DefendedBy)).Left = 529
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(1)).DefendedBy)).Top = 428
 
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(2)).DefendedBy)).Left = 591
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(2)).DefendedBy)).Top = 212
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(2)).DefendedBy)).Left = 591
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(2)).DefendedBy)).Top = 212
 
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(3)).DefendedBy)).Left = 610
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(3)).DefendedBy)).Top = 504
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(3)).DefendedBy)).Left = 610
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(3)).DefendedBy)).Top = 504
 
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(4)).DefendedBy)).Left = 838
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(4)).DefendedBy)).Top = 421
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(4)).DefendedBy)).Left = 838
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(4)).DefendedBy)).Top = 421
 
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(5)).DefendedBy)).Left = 839
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(5)).DefendedBy)).Top = 294
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(5)).DefendedBy)).Left = 839
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(5)).DefendedBy)).Top = 294
 
         frmGameScreen.imgBall.Left = 548
         frmGameScreen.imgBall.Top = 595
@@ -305,20 +305,20 @@ Partial Public Class CGameEngine
         B7AAA(Convert.ToInt32(TheTarget(5))).Top = 316
 
         ' Set computer defense in appropriate position
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(1)).DefendedBy)).Left = 481
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(1)).DefendedBy)).Top = 428
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(1)).DefendedBy)).Left = 481
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(1)).DefendedBy)).Top = 428
 
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(2)).DefendedBy)).Left = 419
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(2)).DefendedBy)).Top = 212
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(2)).DefendedBy)).Left = 419
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(2)).DefendedBy)).Top = 212
 
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(3)).DefendedBy)).Left = 400
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(3)).DefendedBy)).Top = 504
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(3)).DefendedBy)).Left = 400
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(3)).DefendedBy)).Top = 504
 
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(4)).DefendedBy)).Left = 172
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(4)).DefendedBy)).Top = 421
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(4)).DefendedBy)).Left = 172
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(4)).DefendedBy)).Top = 421
 
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(5)).DefendedBy)).Left = 171
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(5)).DefendedBy)).Top = 294
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(5)).DefendedBy)).Left = 171
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(5)).DefendedBy)).Top = 294
 
         frmGameScreen.imgBall.Left = 486
         frmGameScreen.imgBall.Top = 595
@@ -344,20 +344,20 @@ Partial Public Class CGameEngine
         B7AAA(Convert.ToInt32(TheTarget(5))).Top = 316
 
         ' Set computer defense in offense position
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(1)).DefendedBy)).Left = 529
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(1)).DefendedBy)).Top = 428
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(1)).DefendedBy)).Left = 529
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(1)).DefendedBy)).Top = 428
 
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(2)).DefendedBy)).Left = 591
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(2)).DefendedBy)).Top = 212
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(2)).DefendedBy)).Left = 591
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(2)).DefendedBy)).Top = 212
 
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(3)).DefendedBy)).Left = 610
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(3)).DefendedBy)).Top = 504
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(3)).DefendedBy)).Left = 610
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(3)).DefendedBy)).Top = 504
 
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(4)).DefendedBy)).Left = 838
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(4)).DefendedBy)).Top = 421
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(4)).DefendedBy)).Left = 838
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(4)).DefendedBy)).Top = 421
 
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(5)).DefendedBy)).Left = 839
-        gvf(Convert.ToInt32(B6AAA(0, TheTarget(5)).DefendedBy)).Top = 294
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(5)).DefendedBy)).Left = 839
+        gvf(Convert.ToInt32(m_OnCourt(0, TheTarget(5)).DefendedBy)).Top = 294
 
         frmGameScreen.imgBall.Left = 548
         frmGameScreen.imgBall.Top = 595
@@ -381,20 +381,20 @@ Partial Public Class CGameEngine
         gvf(Convert.ToInt32(TheTarget(5))).Top = 316
 
         ' Set computer defense in appropriate position
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(1)).DefendedBy)).Left = 481
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(1)).DefendedBy)).Top = 428
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(1)).DefendedBy)).Left = 481
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(1)).DefendedBy)).Top = 428
 
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(2)).DefendedBy)).Left = 419
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(2)).DefendedBy)).Top = 212
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(2)).DefendedBy)).Left = 419
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(2)).DefendedBy)).Top = 212
 
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(3)).DefendedBy)).Left = 400
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(3)).DefendedBy)).Top = 504
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(3)).DefendedBy)).Left = 400
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(3)).DefendedBy)).Top = 504
 
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(4)).DefendedBy)).Left = 172
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(4)).DefendedBy)).Top = 421
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(4)).DefendedBy)).Left = 172
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(4)).DefendedBy)).Top = 421
 
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(5)).DefendedBy)).Left = 171
-        B7AAA(Convert.ToInt32(B6AAA(0, TheTarget(5)).DefendedBy)).Top = 294
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(5)).DefendedBy)).Left = 171
+        B7AAA(Convert.ToInt32(m_OnCourt(0, TheTarget(5)).DefendedBy)).Top = 294
 
         frmGameScreen.imgBall.Left = 486
         frmGameScreen.imgBall.Top = 595

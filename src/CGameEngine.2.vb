@@ -87,262 +87,262 @@ Partial Public Class CGameEngine
         guz.VisitorTechs = 0
         '-------------- SET UP TEAM VALUES ----------------
 
-        guw(0).TeamID = HomeID
-        guw(1).TeamID = VisitorID
+        m_Teams(0).TeamID = HomeID
+        m_Teams(1).TeamID = VisitorID
         ' GameType below 5 or 7 and over read everything from TeamList; 5 and 6 mix in
         ' SummerTeamList as set out in their branches. The same split decides where players and
         ' starters come from further down.
         If (GameType < 5) Or (GameType >= 7) Then
             'set values here for non-season games
             For x = 0 To 1
-                guw(x).Initialize()
-                guw(x).CityName = TeamList.Item(guw(x).TeamID).GetCityName
-                guw(x).TeamName = TeamList.Item(guw(x).TeamID).GetTeamName
-                guw(x).Arena = TeamList.Item(guw(x).TeamID).GetArena
-                guw(x).TeamAbbrev = TeamList.Item(guw(x).TeamID).GetTeamAbbrev
-                guw(x).Capacity = CShort(TeamList.Item(guw(x).TeamID).Capacity)
-                guw(x).NumSuites = TeamList.Item(guw(x).TeamID).ExecutiveSeats
-                guw(x).CityFans = TeamList.Item(guw(x).TeamID).TeamFansPct
-                guw(x).GamesPlayed = CShort(TeamList.Item(guw(x).TeamID).GamesPlayed)
+                m_Teams(x).Initialize()
+                m_Teams(x).CityName = TeamList.Item(m_Teams(x).TeamID).GetCityName
+                m_Teams(x).TeamName = TeamList.Item(m_Teams(x).TeamID).GetTeamName
+                m_Teams(x).Arena = TeamList.Item(m_Teams(x).TeamID).GetArena
+                m_Teams(x).TeamAbbrev = TeamList.Item(m_Teams(x).TeamID).GetTeamAbbrev
+                m_Teams(x).Capacity = CShort(TeamList.Item(m_Teams(x).TeamID).Capacity)
+                m_Teams(x).NumSuites = TeamList.Item(m_Teams(x).TeamID).ExecutiveSeats
+                m_Teams(x).CityFans = TeamList.Item(m_Teams(x).TeamID).TeamFansPct
+                m_Teams(x).GamesPlayed = CShort(TeamList.Item(m_Teams(x).TeamID).GamesPlayed)
                 ' TotalAttendance is a Short in the team record, so a larger season total is capped.
-                guw(x).TotalAttendance = CShort(Math.Min(TeamList.Item(guw(x).TeamID).TotalAttend, Short.MaxValue))
-                guw(x).TeamWins = CShort(TeamList.Item(guw(x).TeamID).TeamWins)
-                guw(x).TeamLosses = CShort(TeamList.Item(guw(x).TeamID).TeamLosses)
-                guw(x).NumPlayers = TeamList.Item(guw(x).TeamID).NumPlayers
+                m_Teams(x).TotalAttendance = CShort(Math.Min(TeamList.Item(m_Teams(x).TeamID).TotalAttend, Short.MaxValue))
+                m_Teams(x).TeamWins = CShort(TeamList.Item(m_Teams(x).TeamID).TeamWins)
+                m_Teams(x).TeamLosses = CShort(TeamList.Item(m_Teams(x).TeamID).TeamLosses)
+                m_Teams(x).NumPlayers = TeamList.Item(m_Teams(x).TeamID).NumPlayers
                 'the depth chart is set up in the playerlist module.
-                guw(x).Depth_C1 = TeamList.Item(guw(x).TeamID).GetDepthChart(5)
-                guw(x).Depth_PF1 = TeamList.Item(guw(x).TeamID).GetDepthChart(4)
-                guw(x).Depth_SF1 = TeamList.Item(guw(x).TeamID).GetDepthChart(3)
-                guw(x).Depth_SG1 = TeamList.Item(guw(x).TeamID).GetDepthChart(2)
-                guw(x).Depth_PG1 = TeamList.Item(guw(x).TeamID).GetDepthChart(1)
+                m_Teams(x).Depth_C1 = TeamList.Item(m_Teams(x).TeamID).GetDepthChart(5)
+                m_Teams(x).Depth_PF1 = TeamList.Item(m_Teams(x).TeamID).GetDepthChart(4)
+                m_Teams(x).Depth_SF1 = TeamList.Item(m_Teams(x).TeamID).GetDepthChart(3)
+                m_Teams(x).Depth_SG1 = TeamList.Item(m_Teams(x).TeamID).GetDepthChart(2)
+                m_Teams(x).Depth_PG1 = TeamList.Item(m_Teams(x).TeamID).GetDepthChart(1)
                 ' Depth chart entries 6 to 12 fill bench slots 1 to 7.
                 For y = 6 To 12
-                    guw(x).Depth_Bench(y - 5) = TeamList.Item(guw(x).TeamID).GetDepthChart(y)
+                    m_Teams(x).Depth_Bench(y - 5) = TeamList.Item(m_Teams(x).TeamID).GetDepthChart(y)
                 Next y
-                guw(x).UseCoachSetting = TeamList.Item(guw(x).TeamID).UseCoachSetting
+                m_Teams(x).UseCoachSetting = TeamList.Item(m_Teams(x).TeamID).UseCoachSetting
                 'assign the correct jerseys to the correct team
                 If x = 0 Then
                     ' HomeJersey and VisitorJersey pick the home (0), away (1) or alternate (2)
                     ' set for either side. Any other value leaves JerseyPath and NumberColor as
-                    ' guw(x).Initialize left them.
+                    ' m_Teams(x).Initialize left them.
                     If HomeJersey = 0 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetHomeJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).HomeNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetHomeJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).HomeNoColor
                     ElseIf HomeJersey = 1 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAwayJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AwayNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAwayJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AwayNoColor
                     ElseIf HomeJersey = 2 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAltJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AltNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAltJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AltNoColor
                     End If
                 Else
                     If VisitorJersey = 0 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetHomeJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).HomeNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetHomeJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).HomeNoColor
                     ElseIf VisitorJersey = 1 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAwayJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AwayNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAwayJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AwayNoColor
                     ElseIf VisitorJersey = 2 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAltJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AltNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAltJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AltNoColor
                     End If
                 End If
-                guw(x).PrimeColor = TeamList.Item(guw(x).TeamID).PrimeColor
-                guw(x).SecondColor = TeamList.Item(guw(x).TeamID).SecondColor
-                guw(x).LogoPath = TeamList.Item(guw(x).TeamID).GetLogoPath
+                m_Teams(x).PrimeColor = TeamList.Item(m_Teams(x).TeamID).PrimeColor
+                m_Teams(x).SecondColor = TeamList.Item(m_Teams(x).TeamID).SecondColor
+                m_Teams(x).LogoPath = TeamList.Item(m_Teams(x).TeamID).GetLogoPath
                 For y = 1 To 5
                     For z = 1 To 26
-                        guw(x).SubMatrix(y, z) = TeamList.Item(guw(x).TeamID).GetSubMatrix(y, z)
+                        m_Teams(x).SubMatrix(y, z) = TeamList.Item(m_Teams(x).TeamID).GetSubMatrix(y, z)
                     Next z
                 Next y
                 'team defense is calculated in this sub (per quarter)
-                guw(x).TeamDefense = 0
-                guw(x).PointsInPaint = 0
-                guw(x).SecondChancePoints = 0
-                guw(x).FastBreakPoints = 0
-                guw(x).BiggestLead = 0
-                guw(x).IntFoul = 0
-                guw(x).ShootThrees = 0
-                guw(x).LastShot = 0
-                guw(x).TwoForOne = 0
-                guw(x).LastDefense = 0
+                m_Teams(x).TeamDefense = 0
+                m_Teams(x).PointsInPaint = 0
+                m_Teams(x).SecondChancePoints = 0
+                m_Teams(x).FastBreakPoints = 0
+                m_Teams(x).BiggestLead = 0
+                m_Teams(x).IntFoul = 0
+                m_Teams(x).ShootThrees = 0
+                m_Teams(x).LastShot = 0
+                m_Teams(x).TwoForOne = 0
+                m_Teams(x).LastDefense = 0
                 'now make up the playbooks to be used for each team
                 For y = 1 To 10
-                    guw(x).PlaybookUse(y) = 0
-                    If TeamList.Item(guw(x).TeamID).GetPlaybook(y) > 0 Then
+                    m_Teams(x).PlaybookUse(y) = 0
+                    If TeamList.Item(m_Teams(x).TeamID).GetPlaybook(y) > 0 Then
                         ' NumPlays ends up as the highest index with a playbook ID above 0, not as
                         ' a count of plays. An index whose ID is 0 gets no PlayIDs entry.
-                        guw(x).NumPlays = y
-                        guw(x).PlayIDs(y) = TeamList.Item(guw(x).TeamID).GetPlaybook(y)
+                        m_Teams(x).NumPlays = y
+                        m_Teams(x).PlayIDs(y) = TeamList.Item(m_Teams(x).TeamID).GetPlaybook(y)
                     End If
                 Next y
             Next x
         ElseIf GameType = 5 Then
             'set values here for a regular season game
             For x = 0 To 1
-                guw(x).Initialize()
-                guw(x).CityName = TeamList.Item(guw(x).TeamID).GetCityName
-                guw(x).TeamName = TeamList.Item(guw(x).TeamID).GetTeamName
-                guw(x).TeamAbbrev = TeamList.Item(guw(x).TeamID).GetTeamAbbrev
-                guw(x).Arena = TeamList.Item(guw(x).TeamID).GetArena
-                guw(x).Capacity = CShort(TeamList.Item(guw(x).TeamID).Capacity)
-                guw(x).NumSuites = TeamList.Item(guw(x).TeamID).ExecutiveSeats
-                guw(x).CityFans = TeamList.Item(guw(x).TeamID).TeamFansPct
-                guw(x).GamesPlayed = CShort(TeamList.Item(guw(x).TeamID).GamesPlayed)
-                guw(x).TotalAttendance = CShort(Math.Min(TeamList.Item(guw(x).TeamID).TotalAttend, Short.MaxValue))
-                guw(x).TeamWins = CShort(TeamList.Item(guw(x).TeamID).TeamWins)
-                guw(x).TeamLosses = CShort(TeamList.Item(guw(x).TeamID).TeamLosses)
-                guw(x).NumPlayers = TeamList.Item(guw(x).TeamID).NumPlayers
+                m_Teams(x).Initialize()
+                m_Teams(x).CityName = TeamList.Item(m_Teams(x).TeamID).GetCityName
+                m_Teams(x).TeamName = TeamList.Item(m_Teams(x).TeamID).GetTeamName
+                m_Teams(x).TeamAbbrev = TeamList.Item(m_Teams(x).TeamID).GetTeamAbbrev
+                m_Teams(x).Arena = TeamList.Item(m_Teams(x).TeamID).GetArena
+                m_Teams(x).Capacity = CShort(TeamList.Item(m_Teams(x).TeamID).Capacity)
+                m_Teams(x).NumSuites = TeamList.Item(m_Teams(x).TeamID).ExecutiveSeats
+                m_Teams(x).CityFans = TeamList.Item(m_Teams(x).TeamID).TeamFansPct
+                m_Teams(x).GamesPlayed = CShort(TeamList.Item(m_Teams(x).TeamID).GamesPlayed)
+                m_Teams(x).TotalAttendance = CShort(Math.Min(TeamList.Item(m_Teams(x).TeamID).TotalAttend, Short.MaxValue))
+                m_Teams(x).TeamWins = CShort(TeamList.Item(m_Teams(x).TeamID).TeamWins)
+                m_Teams(x).TeamLosses = CShort(TeamList.Item(m_Teams(x).TeamID).TeamLosses)
+                m_Teams(x).NumPlayers = TeamList.Item(m_Teams(x).TeamID).NumPlayers
                 'the depth chart is set up in the playerlist module.
-                guw(x).Depth_C1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(5)
+                m_Teams(x).Depth_C1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(5)
                 ' A regular season game takes its depth chart and sub matrix from SummerTeamList,
                 ' while names, arena, gate figures, record and playbook come from TeamList. The
                 ' player loop and starter search below read the same SummerTeamList depth chart
                 ' for this GameType.
-                guw(x).Depth_PF1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(4)
-                guw(x).Depth_SF1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(3)
-                guw(x).Depth_SG1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(2)
-                guw(x).Depth_PG1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(1)
+                m_Teams(x).Depth_PF1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(4)
+                m_Teams(x).Depth_SF1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(3)
+                m_Teams(x).Depth_SG1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(2)
+                m_Teams(x).Depth_PG1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(1)
                 For y = 6 To 12
-                    guw(x).Depth_Bench(y - 5) = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(y)
+                    m_Teams(x).Depth_Bench(y - 5) = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(y)
                 Next y
-                guw(x).UseCoachSetting = TeamList.Item(guw(x).TeamID).UseCoachSetting
+                m_Teams(x).UseCoachSetting = TeamList.Item(m_Teams(x).TeamID).UseCoachSetting
                 'assign the correct jerseys to the correct team
                 If x = 0 Then
                     If HomeJersey = 0 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetHomeJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).HomeNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetHomeJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).HomeNoColor
                     ElseIf HomeJersey = 1 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAwayJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AwayNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAwayJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AwayNoColor
                     ElseIf HomeJersey = 2 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAltJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AltNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAltJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AltNoColor
                     End If
                 Else
                     If VisitorJersey = 0 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetHomeJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).HomeNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetHomeJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).HomeNoColor
                     ElseIf VisitorJersey = 1 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAwayJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AwayNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAwayJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AwayNoColor
                     ElseIf VisitorJersey = 2 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAltJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AltNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAltJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AltNoColor
                     End If
                 End If
-                guw(x).PrimeColor = TeamList.Item(guw(x).TeamID).PrimeColor
-                guw(x).SecondColor = TeamList.Item(guw(x).TeamID).SecondColor
-                guw(x).LogoPath = TeamList.Item(guw(x).TeamID).GetLogoPath
+                m_Teams(x).PrimeColor = TeamList.Item(m_Teams(x).TeamID).PrimeColor
+                m_Teams(x).SecondColor = TeamList.Item(m_Teams(x).TeamID).SecondColor
+                m_Teams(x).LogoPath = TeamList.Item(m_Teams(x).TeamID).GetLogoPath
                 For y = 1 To 5
                     For z = 1 To 26
-                        guw(x).SubMatrix(y, z) = SummerTeamList.Item(guw(x).TeamID).GetSubMatrix(y, z)
+                        m_Teams(x).SubMatrix(y, z) = SummerTeamList.Item(m_Teams(x).TeamID).GetSubMatrix(y, z)
                     Next z
                 Next y
                 'team defense is calculated in this sub (per quarter)
-                guw(x).TeamDefense = 0
-                guw(x).PointsInPaint = 0
-                guw(x).SecondChancePoints = 0
-                guw(x).FastBreakPoints = 0
-                guw(x).BiggestLead = 0
-                guw(x).IntFoul = 0
-                guw(x).ShootThrees = 0
-                guw(x).LastShot = 0
-                guw(x).TwoForOne = 0
-                guw(x).LastDefense = 0
+                m_Teams(x).TeamDefense = 0
+                m_Teams(x).PointsInPaint = 0
+                m_Teams(x).SecondChancePoints = 0
+                m_Teams(x).FastBreakPoints = 0
+                m_Teams(x).BiggestLead = 0
+                m_Teams(x).IntFoul = 0
+                m_Teams(x).ShootThrees = 0
+                m_Teams(x).LastShot = 0
+                m_Teams(x).TwoForOne = 0
+                m_Teams(x).LastDefense = 0
                 'now make up the playbooks to be used for each team
                 For y = 1 To 10
-                    guw(x).PlaybookUse(y) = 0
-                    If TeamList.Item(guw(x).TeamID).GetPlaybook(y) > 0 Then
-                        guw(x).NumPlays = y
-                        guw(x).PlayIDs(y) = TeamList.Item(guw(x).TeamID).GetPlaybook(y)
+                    m_Teams(x).PlaybookUse(y) = 0
+                    If TeamList.Item(m_Teams(x).TeamID).GetPlaybook(y) > 0 Then
+                        m_Teams(x).NumPlays = y
+                        m_Teams(x).PlayIDs(y) = TeamList.Item(m_Teams(x).TeamID).GetPlaybook(y)
                     End If
                 Next y
             Next x
         ElseIf GameType = 6 Then
             'set values here for a summer league game
             For x = 0 To 1
-                guw(x).Initialize()
+                m_Teams(x).Initialize()
                 ' A summer league game takes names, roster size, depth chart, logo and sub matrix
                 ' from SummerTeamList. It still reads jerseys, colors and playbook from TeamList
                 ' by the same TeamID, and all arena, gate and record fields are zeroed.
-                guw(x).CityName = SummerTeamList.Item(guw(x).TeamID).GetCityName
-                guw(x).TeamName = SummerTeamList.Item(guw(x).TeamID).GetTeamName
-                guw(x).TeamAbbrev = SummerTeamList.Item(guw(x).TeamID).GetTeamAbbrev
-                guw(x).Arena = ""
-                guw(x).Capacity = 0
-                guw(x).TicketPriceFloor = 0
-                guw(x).TicketPriceLower = 0
-                guw(x).TicketPriceUpper = 0
-                guw(x).TicketPriceCheap = 0
-                guw(x).NumSuites = 0
-                guw(x).SuitePrice = 0
-                guw(x).CityFans = 0
-                guw(x).GamesPlayed = 0
-                guw(x).TotalAttendance = 0
-                guw(x).TeamWins = 0
-                guw(x).TeamLosses = 0
-                guw(x).NumPlayers = SummerTeamList.Item(guw(x).TeamID).NumPlayers
+                m_Teams(x).CityName = SummerTeamList.Item(m_Teams(x).TeamID).GetCityName
+                m_Teams(x).TeamName = SummerTeamList.Item(m_Teams(x).TeamID).GetTeamName
+                m_Teams(x).TeamAbbrev = SummerTeamList.Item(m_Teams(x).TeamID).GetTeamAbbrev
+                m_Teams(x).Arena = ""
+                m_Teams(x).Capacity = 0
+                m_Teams(x).TicketPriceFloor = 0
+                m_Teams(x).TicketPriceLower = 0
+                m_Teams(x).TicketPriceUpper = 0
+                m_Teams(x).TicketPriceCheap = 0
+                m_Teams(x).NumSuites = 0
+                m_Teams(x).SuitePrice = 0
+                m_Teams(x).CityFans = 0
+                m_Teams(x).GamesPlayed = 0
+                m_Teams(x).TotalAttendance = 0
+                m_Teams(x).TeamWins = 0
+                m_Teams(x).TeamLosses = 0
+                m_Teams(x).NumPlayers = SummerTeamList.Item(m_Teams(x).TeamID).NumPlayers
                 'the depth chart is set up in the playerlist module.
-                guw(x).Depth_C1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(5)
-                guw(x).Depth_PF1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(4)
-                guw(x).Depth_SF1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(3)
-                guw(x).Depth_SG1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(2)
-                guw(x).Depth_PG1 = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(1)
+                m_Teams(x).Depth_C1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(5)
+                m_Teams(x).Depth_PF1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(4)
+                m_Teams(x).Depth_SF1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(3)
+                m_Teams(x).Depth_SG1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(2)
+                m_Teams(x).Depth_PG1 = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(1)
                 For y = 6 To 12
-                    guw(x).Depth_Bench(y - 5) = SummerTeamList.Item(guw(x).TeamID).GetDepthChart(y)
+                    m_Teams(x).Depth_Bench(y - 5) = SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(y)
                 Next y
                 ' The summer side always uses the head coach's tendencies, never the GM's.
-                guw(x).UseCoachSetting = True
+                m_Teams(x).UseCoachSetting = True
                 'assign the correct jerseys to the correct team
                 If x = 0 Then
                     If HomeJersey = 0 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetHomeJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).HomeNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetHomeJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).HomeNoColor
                     ElseIf HomeJersey = 1 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAwayJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AwayNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAwayJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AwayNoColor
                     ElseIf HomeJersey = 2 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAltJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AltNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAltJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AltNoColor
                     End If
                 Else
                     If VisitorJersey = 0 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetHomeJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).HomeNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetHomeJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).HomeNoColor
                     ElseIf VisitorJersey = 1 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAwayJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AwayNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAwayJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AwayNoColor
                     ElseIf VisitorJersey = 2 Then
-                        guw(x).JerseyPath = TeamList.Item(guw(x).TeamID).GetAltJerseyPath
-                        guw(x).NumberColor = TeamList.Item(guw(x).TeamID).AltNoColor
+                        m_Teams(x).JerseyPath = TeamList.Item(m_Teams(x).TeamID).GetAltJerseyPath
+                        m_Teams(x).NumberColor = TeamList.Item(m_Teams(x).TeamID).AltNoColor
                     End If
                 End If
-                guw(x).PrimeColor = TeamList.Item(guw(x).TeamID).PrimeColor
-                guw(x).SecondColor = TeamList.Item(guw(x).TeamID).SecondColor
-                guw(x).LogoPath = SummerTeamList.Item(guw(x).TeamID).GetLogoPath
+                m_Teams(x).PrimeColor = TeamList.Item(m_Teams(x).TeamID).PrimeColor
+                m_Teams(x).SecondColor = TeamList.Item(m_Teams(x).TeamID).SecondColor
+                m_Teams(x).LogoPath = SummerTeamList.Item(m_Teams(x).TeamID).GetLogoPath
                 For y = 1 To 5
                     For z = 1 To 26
-                        guw(x).SubMatrix(y, z) = SummerTeamList.Item(guw(x).TeamID).GetSubMatrix(y, z)
+                        m_Teams(x).SubMatrix(y, z) = SummerTeamList.Item(m_Teams(x).TeamID).GetSubMatrix(y, z)
                     Next z
                 Next y
                 'team defense is calculated in this sub (per quarter)
-                guw(x).TeamDefense = 0
-                guw(x).PointsInPaint = 0
-                guw(x).SecondChancePoints = 0
-                guw(x).FastBreakPoints = 0
-                guw(x).BiggestLead = 0
-                guw(x).IntFoul = 0
-                guw(x).ShootThrees = 0
-                guw(x).LastShot = 0
-                guw(x).TwoForOne = 0
-                guw(x).LastDefense = 0
+                m_Teams(x).TeamDefense = 0
+                m_Teams(x).PointsInPaint = 0
+                m_Teams(x).SecondChancePoints = 0
+                m_Teams(x).FastBreakPoints = 0
+                m_Teams(x).BiggestLead = 0
+                m_Teams(x).IntFoul = 0
+                m_Teams(x).ShootThrees = 0
+                m_Teams(x).LastShot = 0
+                m_Teams(x).TwoForOne = 0
+                m_Teams(x).LastDefense = 0
                 'now make up the playbooks to be used for each team
                 For y = 1 To 10
-                    guw(x).PlaybookUse(y) = 0
-                    If TeamList.Item(guw(x).TeamID).GetPlaybook(y) > 0 Then
-                        guw(x).NumPlays = y
-                        guw(x).PlayIDs(y) = TeamList.Item(guw(x).TeamID).GetPlaybook(y)
+                    m_Teams(x).PlaybookUse(y) = 0
+                    If TeamList.Item(m_Teams(x).TeamID).GetPlaybook(y) > 0 Then
+                        m_Teams(x).NumPlays = y
+                        m_Teams(x).PlayIDs(y) = TeamList.Item(m_Teams(x).TeamID).GetPlaybook(y)
                     End If
                 Next y
             Next x
@@ -353,13 +353,13 @@ Partial Public Class CGameEngine
         guy(1).TeamID = VisitorID
         For x = 0 To 1
             'set coach name, strategies and attitude
-            guy(x).CoachName = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).GetFirstName & " " & _
-              NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).GetLastName
+            guy(x).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetFirstName & " " & _
+              NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetLastName
             ' StrategyAddition is 2 for a strategy of 90 or more, 1 for 80-89 and 0 below that.
-            guy(x).Strategy = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).GetStrategy(1)
+            guy(x).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetStrategy(1)
             ' Attitude and temper both come from Personality and move in opposite directions.
             ' Example: Personality 3 gives CoachAttitude 2 and Temper 8.
-            guy(x).CoachAttitude = CShort(NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).Personality - 1)
+            guy(x).CoachAttitude = CShort(NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).Personality - 1)
             If guy(x).Strategy >= 90 Then
                 guy(x).StrategyAddition = 2
             ElseIf guy(x).Strategy >= 80 Then
@@ -368,24 +368,24 @@ Partial Public Class CGameEngine
                 guy(x).StrategyAddition = 0
             End If
             'coach picture, temper, and sub patterns
-            guy(x).CoachPhoto = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).GetNonPlayerPhoto
-            guy(x).Temper = CShort(11 - NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).Personality)
+            guy(x).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetNonPlayerPhoto
+            guy(x).Temper = CShort(11 - NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).Personality)
             ' When UseCoachSetting is off, the rebounding, defense and pace tendencies come from
             ' the team's GM entry in NonPlayerList instead of the head coach.
-            If guw(x).UseCoachSetting = True Then
-                guy(x).CrashDefReb = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).CrashDefReb
-                guy(x).CrashOffReb = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).CrashOffReb
-                guy(x).DefIntensity = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).DefIntesity
-                guy(x).FullCtD = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).FullCtD
-                guy(x).OffPace = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).OffPace
-                guy(x).ZoneD = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GetCoachID(1)).ZoneD
+            If m_Teams(x).UseCoachSetting = True Then
+                guy(x).CrashDefReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).CrashDefReb
+                guy(x).CrashOffReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).CrashOffReb
+                guy(x).DefIntensity = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).DefIntesity
+                guy(x).FullCtD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).FullCtD
+                guy(x).OffPace = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).OffPace
+                guy(x).ZoneD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).ZoneD
             Else
-                guy(x).CrashDefReb = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GMID).CrashDefReb
-                guy(x).CrashOffReb = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GMID).CrashOffReb
-                guy(x).DefIntensity = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GMID).DefIntesity
-                guy(x).FullCtD = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GMID).FullCtD
-                guy(x).OffPace = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GMID).OffPace
-                guy(x).ZoneD = NonPlayerList.Item(TeamList.Item(guw(x).TeamID).GMID).ZoneD
+                guy(x).CrashDefReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).CrashDefReb
+                guy(x).CrashOffReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).CrashOffReb
+                guy(x).DefIntensity = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).DefIntesity
+                guy(x).FullCtD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).FullCtD
+                guy(x).OffPace = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).OffPace
+                guy(x).ZoneD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).ZoneD
             End If
         Next x
 
@@ -396,198 +396,198 @@ Partial Public Class CGameEngine
                 'determine whether we are playing a game with a summer league team
                 If (GameType < 5) Or (GameType >= 7) Then
                     'check to see if there is a valid player ID
-                    If TeamList.Item(guw(x).TeamID).GetDepthChart(y) > 0 Then
-                        TP = PlayerList.Item(TeamList.Item(guw(x).TeamID).GetDepthChart(y))
-                        gux(x, y).PlayerID = TP.PlayerID
-                        gux(x, y).FirstName = TP.GetFirstName
-                        gux(x, y).LastName = TP.GetLastName
-                        gux(x, y).PlayerName = TP.GetFirstName & " " & TP.GetLastName
-                        gux(x, y).Age = TP.Age
+                    If TeamList.Item(m_Teams(x).TeamID).GetDepthChart(y) > 0 Then
+                        TP = PlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetDepthChart(y))
+                        m_Roster(x, y).PlayerID = TP.PlayerID
+                        m_Roster(x, y).FirstName = TP.GetFirstName
+                        m_Roster(x, y).LastName = TP.GetLastName
+                        m_Roster(x, y).PlayerName = TP.GetFirstName & " " & TP.GetLastName
+                        m_Roster(x, y).Age = TP.Age
                         ' TeamID 48 and below reads experience index 1, and higher IDs read index
                         ' 2.
                         If TP.TeamID <= 48 Then
-                            gux(x, y).Experience = CShort(TP.GetExperience(1))
+                            m_Roster(x, y).Experience = CShort(TP.GetExperience(1))
                         Else
-                            gux(x, y).Experience = CShort(TP.GetExperience(2))
+                            m_Roster(x, y).Experience = CShort(TP.GetExperience(2))
                         End If
-                        gux(x, y).Position = TP.Position
-                        gux(x, y).JerseyNumber = TP.JerseyNum
-                        gux(x, y).DisplayHeight = TP.GetDisplayHeight
-                        gux(x, y).Height = TP.Height
-                        gux(x, y).Weight = TP.Weight
+                        m_Roster(x, y).Position = TP.Position
+                        m_Roster(x, y).JerseyNumber = TP.JerseyNum
+                        m_Roster(x, y).DisplayHeight = TP.GetDisplayHeight
+                        m_Roster(x, y).Height = TP.Height
+                        m_Roster(x, y).Weight = TP.Weight
                         ' Attitude is weighted 65/25/10 across the three values and truncated.
                         ' Example: 80, 60 and 50 give 52 + 15 + 5 = 72.
-                        gux(x, y).Attitude = Int((TP.AttitudeT * 0.65) + (TP.AttitudeC * 0.25) + (TP.AttitudeO * 0.1))
-                        gux(x, y).Motivation = CShort(TP.Motivation)
-                        gux(x, y).Rhythm = TP.Rhythm
-                        gux(x, y).Consistency = TP.Consistency
-                        gux(x, y).DepthPG = TP.DepthPG
-                        gux(x, y).DepthSG = TP.DepthSG
-                        gux(x, y).DepthSF = TP.DepthSF
-                        gux(x, y).DepthPF = TP.DepthPF
-                        gux(x, y).DepthC = TP.DepthC
-                        gux(x, y).Durability = TP.Durability
-                        gux(x, y).Rating_PrefDunk = TP.GetPrefDunk(2)
-                        gux(x, y).Rating_PrefPerim = TP.GetPrefPerim(2)
-                        gux(x, y).Rating_PrefJumper = TP.GetPrefJumper(2)
-                        gux(x, y).Rating_PrefDrive = TP.GetPrefDrive(2)
-                        gux(x, y).Rating_PrefPost = TP.GetPrefPost(2)
-                        gux(x, y).Rating_FGD = TP.GetFGD(1)
-                        gux(x, y).Rating_FGI = TP.GetFGI(1)
-                        gux(x, y).Rating_FGJ = TP.GetFGJ(1)
+                        m_Roster(x, y).Attitude = Int((TP.AttitudeT * 0.65) + (TP.AttitudeC * 0.25) + (TP.AttitudeO * 0.1))
+                        m_Roster(x, y).Motivation = CShort(TP.Motivation)
+                        m_Roster(x, y).Rhythm = TP.Rhythm
+                        m_Roster(x, y).Consistency = TP.Consistency
+                        m_Roster(x, y).DepthPG = TP.DepthPG
+                        m_Roster(x, y).DepthSG = TP.DepthSG
+                        m_Roster(x, y).DepthSF = TP.DepthSF
+                        m_Roster(x, y).DepthPF = TP.DepthPF
+                        m_Roster(x, y).DepthC = TP.DepthC
+                        m_Roster(x, y).Durability = TP.Durability
+                        m_Roster(x, y).Rating_PrefDunk = TP.GetPrefDunk(2)
+                        m_Roster(x, y).Rating_PrefPerim = TP.GetPrefPerim(2)
+                        m_Roster(x, y).Rating_PrefJumper = TP.GetPrefJumper(2)
+                        m_Roster(x, y).Rating_PrefDrive = TP.GetPrefDrive(2)
+                        m_Roster(x, y).Rating_PrefPost = TP.GetPrefPost(2)
+                        m_Roster(x, y).Rating_FGD = TP.GetFGD(1)
+                        m_Roster(x, y).Rating_FGI = TP.GetFGI(1)
+                        m_Roster(x, y).Rating_FGJ = TP.GetFGJ(1)
                         ' Free throw rating shifts by -2 to +2 each game, and only the top is
                         ' capped. Example: 98 + 2 = 100, which is capped to 99.
-                        gux(x, y).Rating_FT = CShort(TP.GetFT(1) + (Int(Rnd() * 5) - 2))
-                        If gux(x, y).Rating_FT >= 100 Then gux(x, y).Rating_FT = 99
-                        gux(x, y).Rating_3PT = TP.GetFG3(1)
-                        gux(x, y).Rating_Scoring = TP.GetScoring(1)
-                        gux(x, y).Rating_Passing = TP.GetPassing(1)
-                        gux(x, y).Rating_Handling = TP.GetHandling(1)
-                        gux(x, y).Rating_OReb = TP.GetOReb(1)
-                        gux(x, y).Rating_DReb = TP.GetDReb(1)
-                        gux(x, y).Rating_Block = TP.GetBlock(1)
-                        gux(x, y).Rating_Steal = TP.GetSteal(1)
-                        gux(x, y).Rating_Discipline = TP.GetDiscipline(1)
-                        gux(x, y).Rating_DrawFoul = TP.GetDrawFoul(1)
-                        gux(x, y).Rating_Endurance = TP.Endurance
-                        gux(x, y).Rating_IQ = TP.GetBballIQ(1)
-                        gux(x, y).Rating_Defender = TP.GetDefender(1)
+                        m_Roster(x, y).Rating_FT = CShort(TP.GetFT(1) + (Int(Rnd() * 5) - 2))
+                        If m_Roster(x, y).Rating_FT >= 100 Then m_Roster(x, y).Rating_FT = 99
+                        m_Roster(x, y).Rating_3PT = TP.GetFG3(1)
+                        m_Roster(x, y).Rating_Scoring = TP.GetScoring(1)
+                        m_Roster(x, y).Rating_Passing = TP.GetPassing(1)
+                        m_Roster(x, y).Rating_Handling = TP.GetHandling(1)
+                        m_Roster(x, y).Rating_OReb = TP.GetOReb(1)
+                        m_Roster(x, y).Rating_DReb = TP.GetDReb(1)
+                        m_Roster(x, y).Rating_Block = TP.GetBlock(1)
+                        m_Roster(x, y).Rating_Steal = TP.GetSteal(1)
+                        m_Roster(x, y).Rating_Discipline = TP.GetDiscipline(1)
+                        m_Roster(x, y).Rating_DrawFoul = TP.GetDrawFoul(1)
+                        m_Roster(x, y).Rating_Endurance = TP.Endurance
+                        m_Roster(x, y).Rating_IQ = TP.GetBballIQ(1)
+                        m_Roster(x, y).Rating_Defender = TP.GetDefender(1)
                         ' GameType 0 starts everyone at 100 energy and health regardless of
                         ' EnduranceMax.
                         If GameType = 0 Then
-                            gux(x, y).Rating_CurrentEnergy = 100
-                            gux(x, y).Rating_MaxHealth = 100
+                            m_Roster(x, y).Rating_CurrentEnergy = 100
+                            m_Roster(x, y).Rating_MaxHealth = 100
                         Else
-                            gux(x, y).Rating_CurrentEnergy = TP.EnduranceMax
-                            gux(x, y).Rating_MaxHealth = TP.EnduranceMax
+                            m_Roster(x, y).Rating_CurrentEnergy = TP.EnduranceMax
+                            m_Roster(x, y).Rating_MaxHealth = TP.EnduranceMax
                         End If
-                        gux(x, y).InjuryID = TP.InjuryID
-                        gux(x, y).TimeInjured = TP.TimeInjured
-                        gux(x, y).DayInjured = TP.DayInjured
-                        gux(x, y).TotalInjury = TP.InjuryLength
-                        gux(x, y).Today = League.GameDate
-                        gux(x, y).SubOut = TP.SubOut
-                        gux(x, y).IsOutOfGame = False
-                        gux(x, y).Ejected = False
-                        gux(x, y).Doubled = 0
+                        m_Roster(x, y).InjuryID = TP.InjuryID
+                        m_Roster(x, y).TimeInjured = TP.TimeInjured
+                        m_Roster(x, y).DayInjured = TP.DayInjured
+                        m_Roster(x, y).TotalInjury = TP.InjuryLength
+                        m_Roster(x, y).Today = League.GameDate
+                        m_Roster(x, y).SubOut = TP.SubOut
+                        m_Roster(x, y).IsOutOfGame = False
+                        m_Roster(x, y).Ejected = False
+                        m_Roster(x, y).Doubled = 0
 
-                        gux(x, y).Photo = TP.GetPhoto
+                        m_Roster(x, y).Photo = TP.GetPhoto
 
                         TP = Nothing
                     Else
                         ' An empty depth slot keeps PlayerID 0 and IsOutOfGame True. It is still
                         ' walked by every pass below and never matches a starter because its ID is
                         ' 0.
-                        gux(x, y).PlayerID = 0
-                        gux(x, y).IsOutOfGame = True
+                        m_Roster(x, y).PlayerID = 0
+                        m_Roster(x, y).IsOutOfGame = True
                     End If
                 Else
                     'check to see if there is a valid player ID
-                    If SummerTeamList.Item(guw(x).TeamID).GetDepthChart(y) > 0 Then
-                        TP = PlayerList.Item(SummerTeamList.Item(guw(x).TeamID).GetDepthChart(y))
-                        gux(x, y).PlayerID = TP.PlayerID
-                        gux(x, y).FirstName = TP.GetFirstName
-                        gux(x, y).LastName = TP.GetLastName
-                        gux(x, y).PlayerName = TP.GetFirstName & " " & TP.GetLastName
-                        gux(x, y).Age = TP.Age
-                        gux(x, y).Experience = CShort(TP.GetExperience(1))
-                        gux(x, y).Position = TP.Position
-                        gux(x, y).JerseyNumber = TP.JerseyNum
-                        gux(x, y).DisplayHeight = TP.GetDisplayHeight
-                        gux(x, y).Height = TP.Height
-                        gux(x, y).Weight = TP.Weight
-                        gux(x, y).Motivation = CShort(TP.Motivation)
-                        gux(x, y).Rhythm = TP.Rhythm
-                        gux(x, y).Consistency = TP.Consistency
-                        gux(x, y).DepthPG = TP.DepthPG
-                        gux(x, y).DepthSG = TP.DepthSG
-                        gux(x, y).DepthSF = TP.DepthSF
-                        gux(x, y).DepthPF = TP.DepthPF
-                        gux(x, y).DepthC = TP.DepthC
-                        gux(x, y).Durability = TP.Durability
+                    If SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(y) > 0 Then
+                        TP = PlayerList.Item(SummerTeamList.Item(m_Teams(x).TeamID).GetDepthChart(y))
+                        m_Roster(x, y).PlayerID = TP.PlayerID
+                        m_Roster(x, y).FirstName = TP.GetFirstName
+                        m_Roster(x, y).LastName = TP.GetLastName
+                        m_Roster(x, y).PlayerName = TP.GetFirstName & " " & TP.GetLastName
+                        m_Roster(x, y).Age = TP.Age
+                        m_Roster(x, y).Experience = CShort(TP.GetExperience(1))
+                        m_Roster(x, y).Position = TP.Position
+                        m_Roster(x, y).JerseyNumber = TP.JerseyNum
+                        m_Roster(x, y).DisplayHeight = TP.GetDisplayHeight
+                        m_Roster(x, y).Height = TP.Height
+                        m_Roster(x, y).Weight = TP.Weight
+                        m_Roster(x, y).Motivation = CShort(TP.Motivation)
+                        m_Roster(x, y).Rhythm = TP.Rhythm
+                        m_Roster(x, y).Consistency = TP.Consistency
+                        m_Roster(x, y).DepthPG = TP.DepthPG
+                        m_Roster(x, y).DepthSG = TP.DepthSG
+                        m_Roster(x, y).DepthSF = TP.DepthSF
+                        m_Roster(x, y).DepthPF = TP.DepthPF
+                        m_Roster(x, y).DepthC = TP.DepthC
+                        m_Roster(x, y).Durability = TP.Durability
 
-                        gux(x, y).Rating_PrefDunk = TP.GetPrefDunk(2)
-                        gux(x, y).Rating_PrefPerim = TP.GetPrefPerim(2)
-                        gux(x, y).Rating_PrefJumper = TP.GetPrefJumper(2)
-                        gux(x, y).Rating_PrefDrive = TP.GetPrefDrive(2)
-                        gux(x, y).Rating_PrefPost = TP.GetPrefPost(2)
+                        m_Roster(x, y).Rating_PrefDunk = TP.GetPrefDunk(2)
+                        m_Roster(x, y).Rating_PrefPerim = TP.GetPrefPerim(2)
+                        m_Roster(x, y).Rating_PrefJumper = TP.GetPrefJumper(2)
+                        m_Roster(x, y).Rating_PrefDrive = TP.GetPrefDrive(2)
+                        m_Roster(x, y).Rating_PrefPost = TP.GetPrefPost(2)
 
-                        gux(x, y).Rating_FGD = TP.GetFGD(1)
-                        gux(x, y).Rating_FGI = TP.GetFGI(1)
-                        gux(x, y).Rating_FGJ = TP.GetFGJ(1)
-                        gux(x, y).Rating_FT = CShort(TP.GetFT(1) + (Int(Rnd() * 5) - 2))
-                        If gux(x, y).Rating_FT >= 100 Then gux(x, y).Rating_FT = 99
-                        gux(x, y).Rating_3PT = TP.GetFG3(1)
-                        gux(x, y).Rating_Scoring = TP.GetScoring(1)
-                        gux(x, y).Rating_Passing = TP.GetPassing(1)
-                        gux(x, y).Rating_Handling = TP.GetHandling(1)
-                        gux(x, y).Rating_OReb = TP.GetOReb(1)
-                        gux(x, y).Rating_DReb = TP.GetDReb(1)
-                        gux(x, y).Rating_Block = TP.GetBlock(1)
-                        gux(x, y).Rating_Steal = TP.GetSteal(1)
-                        gux(x, y).Rating_Discipline = TP.GetDiscipline(1)
-                        gux(x, y).Rating_DrawFoul = TP.GetDrawFoul(1)
-                        gux(x, y).Rating_Endurance = TP.Endurance
-                        gux(x, y).Rating_IQ = TP.GetBballIQ(1)
-                        gux(x, y).Rating_Defender = TP.GetDefender(1)
-                        gux(x, y).Rating_CurrentEnergy = TP.EnduranceMax
-                        gux(x, y).Rating_MaxHealth = TP.EnduranceMax
-                        gux(x, y).InjuryID = TP.InjuryID
-                        gux(x, y).TimeInjured = TP.TimeInjured
-                        gux(x, y).DayInjured = TP.DayInjured
-                        gux(x, y).TotalInjury = TP.InjuryLength
-                        gux(x, y).Today = League.GameDate
-                        gux(x, y).SubOut = TP.SubOut
-                        gux(x, y).IsOutOfGame = False
-                        gux(x, y).Ejected = False
-                        gux(x, y).Doubled = 0
+                        m_Roster(x, y).Rating_FGD = TP.GetFGD(1)
+                        m_Roster(x, y).Rating_FGI = TP.GetFGI(1)
+                        m_Roster(x, y).Rating_FGJ = TP.GetFGJ(1)
+                        m_Roster(x, y).Rating_FT = CShort(TP.GetFT(1) + (Int(Rnd() * 5) - 2))
+                        If m_Roster(x, y).Rating_FT >= 100 Then m_Roster(x, y).Rating_FT = 99
+                        m_Roster(x, y).Rating_3PT = TP.GetFG3(1)
+                        m_Roster(x, y).Rating_Scoring = TP.GetScoring(1)
+                        m_Roster(x, y).Rating_Passing = TP.GetPassing(1)
+                        m_Roster(x, y).Rating_Handling = TP.GetHandling(1)
+                        m_Roster(x, y).Rating_OReb = TP.GetOReb(1)
+                        m_Roster(x, y).Rating_DReb = TP.GetDReb(1)
+                        m_Roster(x, y).Rating_Block = TP.GetBlock(1)
+                        m_Roster(x, y).Rating_Steal = TP.GetSteal(1)
+                        m_Roster(x, y).Rating_Discipline = TP.GetDiscipline(1)
+                        m_Roster(x, y).Rating_DrawFoul = TP.GetDrawFoul(1)
+                        m_Roster(x, y).Rating_Endurance = TP.Endurance
+                        m_Roster(x, y).Rating_IQ = TP.GetBballIQ(1)
+                        m_Roster(x, y).Rating_Defender = TP.GetDefender(1)
+                        m_Roster(x, y).Rating_CurrentEnergy = TP.EnduranceMax
+                        m_Roster(x, y).Rating_MaxHealth = TP.EnduranceMax
+                        m_Roster(x, y).InjuryID = TP.InjuryID
+                        m_Roster(x, y).TimeInjured = TP.TimeInjured
+                        m_Roster(x, y).DayInjured = TP.DayInjured
+                        m_Roster(x, y).TotalInjury = TP.InjuryLength
+                        m_Roster(x, y).Today = League.GameDate
+                        m_Roster(x, y).SubOut = TP.SubOut
+                        m_Roster(x, y).IsOutOfGame = False
+                        m_Roster(x, y).Ejected = False
+                        m_Roster(x, y).Doubled = 0
 
-                        gux(x, y).Photo = TP.GetPhoto
+                        m_Roster(x, y).Photo = TP.GetPhoto
 
                         TP = Nothing
                     Else
-                        gux(x, y).PlayerID = 0
-                        gux(x, y).IsOutOfGame = True
+                        m_Roster(x, y).PlayerID = 0
+                        m_Roster(x, y).IsOutOfGame = True
                     End If
                 End If
 
-                'now that the "gux" array is filled, so move the data from
-                'gux to gvb
-                gvb(x, y).PlayerID = gux(x, y).PlayerID
+                'now that the "m_Roster" array is filled, so move the data from
+                'm_Roster to m_RosterStats
+                m_RosterStats(x, y).PlayerID = m_Roster(x, y).PlayerID
                 ' Every slot's game stats start at zero, empty slots included, so nothing carries
                 ' over from a previous game.
-                gvb(x, y).SeasonID = 0
-                gvb(x, y).GamesPlayedIn = 0
-                gvb(x, y).GamesStarted = 0
-                gvb(x, y).SecondsPlayed = 0
-                gvb(x, y).FGA = 0
-                gvb(x, y).FGM = 0
-                gvb(x, y).FTA = 0
-                gvb(x, y).FTM = 0
-                gvb(x, y).FGA3 = 0
-                gvb(x, y).FGM3 = 0
-                gvb(x, y).Points = 0
-                gvb(x, y).Assists = 0
-                gvb(x, y).ORebs = 0
-                gvb(x, y).DRebs = 0
-                gvb(x, y).Steals = 0
-                gvb(x, y).Blocks = 0
-                gvb(x, y).Turnovers = 0
-                gvb(x, y).Fouls = 0
-                gvb(x, y).FGIA = 0
-                gvb(x, y).FGIM = 0
-                gvb(x, y).FGJA = 0
-                gvb(x, y).FGJM = 0
-                gvb(x, y).Touches = 0
-                gvb(x, y).OnFloor = 0
-                gvb(x, y).OffFloor = 0
-                gvb(x, y).DrivesFaced = 0
-                gvb(x, y).DrivesStopped = 0
-                gvb(x, y).ShotsFaced = 0
-                gvb(x, y).PointsAllowed = 0
-                gvb(x, y).TOForced = 0
-                gvb(x, y).Charges = 0
-                gvb(x, y).Techs = 0
+                m_RosterStats(x, y).SeasonID = 0
+                m_RosterStats(x, y).GamesPlayedIn = 0
+                m_RosterStats(x, y).GamesStarted = 0
+                m_RosterStats(x, y).SecondsPlayed = 0
+                m_RosterStats(x, y).FGA = 0
+                m_RosterStats(x, y).FGM = 0
+                m_RosterStats(x, y).FTA = 0
+                m_RosterStats(x, y).FTM = 0
+                m_RosterStats(x, y).FGA3 = 0
+                m_RosterStats(x, y).FGM3 = 0
+                m_RosterStats(x, y).Points = 0
+                m_RosterStats(x, y).Assists = 0
+                m_RosterStats(x, y).ORebs = 0
+                m_RosterStats(x, y).DRebs = 0
+                m_RosterStats(x, y).Steals = 0
+                m_RosterStats(x, y).Blocks = 0
+                m_RosterStats(x, y).Turnovers = 0
+                m_RosterStats(x, y).Fouls = 0
+                m_RosterStats(x, y).FGIA = 0
+                m_RosterStats(x, y).FGIM = 0
+                m_RosterStats(x, y).FGJA = 0
+                m_RosterStats(x, y).FGJM = 0
+                m_RosterStats(x, y).Touches = 0
+                m_RosterStats(x, y).OnFloor = 0
+                m_RosterStats(x, y).OffFloor = 0
+                m_RosterStats(x, y).DrivesFaced = 0
+                m_RosterStats(x, y).DrivesStopped = 0
+                m_RosterStats(x, y).ShotsFaced = 0
+                m_RosterStats(x, y).PointsAllowed = 0
+                m_RosterStats(x, y).TOForced = 0
+                m_RosterStats(x, y).Charges = 0
+                m_RosterStats(x, y).Techs = 0
             Next y
         Next x
 
@@ -599,17 +599,17 @@ Partial Public Class CGameEngine
             For x = 0 To 1
                 TopScorer = False
                 For y = 1 To 12
-                    If gux(x, y).Rating_Scoring >= 65 Then
+                    If m_Roster(x, y).Rating_Scoring >= 65 Then
                         TopScorer = True
                     End If
                 Next y
                 If TopScorer = False Then
                     'this team doesn't have anyone with a high enough score ratings, so take points away from everyone
                     For y = 1 To 12
-                        gux(x, y).Rating_Scoring = gux(x, y).Rating_Scoring - 5
+                        m_Roster(x, y).Rating_Scoring = m_Roster(x, y).Rating_Scoring - 5
                         'now adjust FGJ and 3pt FG to take shooting off the two reduced ones
-                        gux(x, y).Rating_FGJ = Int(gux(x, y).Rating_FGJ * 0.9)
-                        gux(x, y).Rating_3PT = Int(gux(x, y).Rating_3PT * 0.9)
+                        m_Roster(x, y).Rating_FGJ = Int(m_Roster(x, y).Rating_FGJ * 0.9)
+                        m_Roster(x, y).Rating_3PT = Int(m_Roster(x, y).Rating_3PT * 0.9)
                     Next y
                 End If
             Next x
@@ -629,35 +629,35 @@ Partial Public Class CGameEngine
             ' the 95 band and becomes 100.
             For y = 1 To 12
                 'refresh the motivation ratings first
-                If gux(x, y).Motivation = 100 Then
-                    gux(x, y).Motivation = 102
-                ElseIf gux(x, y).Motivation >= 95 Then
-                    gux(x, y).Motivation = 100
-                ElseIf gux(x, y).Motivation >= 90 And gux(x, y).Motivation < 95 Then
-                    gux(x, y).Motivation = 99
-                ElseIf gux(x, y).Motivation >= 85 And gux(x, y).Motivation < 90 Then
-                    gux(x, y).Motivation = 98
-                ElseIf gux(x, y).Motivation >= 80 And gux(x, y).Motivation < 85 Then
-                    gux(x, y).Motivation = 96
-                ElseIf gux(x, y).Motivation >= 75 And gux(x, y).Motivation < 80 Then
-                    gux(x, y).Motivation = 94
-                ElseIf gux(x, y).Motivation < 75 Then
-                    gux(x, y).Motivation = 92
+                If m_Roster(x, y).Motivation = 100 Then
+                    m_Roster(x, y).Motivation = 102
+                ElseIf m_Roster(x, y).Motivation >= 95 Then
+                    m_Roster(x, y).Motivation = 100
+                ElseIf m_Roster(x, y).Motivation >= 90 And m_Roster(x, y).Motivation < 95 Then
+                    m_Roster(x, y).Motivation = 99
+                ElseIf m_Roster(x, y).Motivation >= 85 And m_Roster(x, y).Motivation < 90 Then
+                    m_Roster(x, y).Motivation = 98
+                ElseIf m_Roster(x, y).Motivation >= 80 And m_Roster(x, y).Motivation < 85 Then
+                    m_Roster(x, y).Motivation = 96
+                ElseIf m_Roster(x, y).Motivation >= 75 And m_Roster(x, y).Motivation < 80 Then
+                    m_Roster(x, y).Motivation = 94
+                ElseIf m_Roster(x, y).Motivation < 75 Then
+                    m_Roster(x, y).Motivation = 92
                 End If
 
                 'now adjust the ratings based on the consistency
                 InjuryBase = CShort(Int((100 * Rnd()) + 1))
-                If InjuryBase <= gux(x, y).Consistency Then
+                If InjuryBase <= m_Roster(x, y).Consistency Then
                     InjuryBase = 100
                 Else
                     InjuryFigure = CShort(Int((2 * Rnd()) + 1))
-                    If (InjuryBase - gux(x, y).Consistency) < 10 Then
+                    If (InjuryBase - m_Roster(x, y).Consistency) < 10 Then
                         If InjuryFigure = 1 Then
                             InjuryBase = 98
                         Else
                             InjuryBase = 102
                         End If
-                    ElseIf (InjuryBase - gux(x, y).Consistency) >= 10 And (InjuryBase - gux(x, y).Consistency) < 20 Then
+                    ElseIf (InjuryBase - m_Roster(x, y).Consistency) >= 10 And (InjuryBase - m_Roster(x, y).Consistency) < 20 Then
                         If InjuryFigure = 1 Then
                             InjuryBase = 96
                         Else
@@ -675,25 +675,25 @@ Partial Public Class CGameEngine
                 ' TempPercent + Rhythm / 10) × InjuryBase / 100). Example: a home FGJ of 60 with
                 ' Rhythm 30 and InjuryBase 98 gives (60 + 3) × 0.98 = 61.74, which truncates to
                 ' 61.
-                gux(x, y).Rating_FGD = Int(((gux(x, y).Rating_FGD * TempPercent * 1) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_FGI = Int(((gux(x, y).Rating_FGI * TempPercent * 1) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_FGJ = Int(((gux(x, y).Rating_FGJ * TempPercent * 1) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_FT = Int(((gux(x, y).Rating_FT * TempPercent * 1) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_3PT = Int(((gux(x, y).Rating_3PT * TempPercent * 1) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_FGD = Int(((m_Roster(x, y).Rating_FGD * TempPercent * 1) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_FGI = Int(((m_Roster(x, y).Rating_FGI * TempPercent * 1) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_FGJ = Int(((m_Roster(x, y).Rating_FGJ * TempPercent * 1) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_FT = Int(((m_Roster(x, y).Rating_FT * TempPercent * 1) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_3PT = Int(((m_Roster(x, y).Rating_3PT * TempPercent * 1) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
                 ' From here on each rating is also scaled by the remapped Motivation as a percent.
                 ' Example: a visitor Scoring of 70 with Motivation 96, Rhythm 50 and InjuryBase
                 ' 104 gives (70 × 0.97 × 0.96 + 5) × 1.04 = 72.99, which truncates to 72.
                 ' Endurance, DrawFoul and the Pref ratings are not touched by this pass.
-                gux(x, y).Rating_Scoring = Int(((gux(x, y).Rating_Scoring * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_Passing = Int(((gux(x, y).Rating_Passing * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_Handling = Int(((gux(x, y).Rating_Handling * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_OReb = Int(((gux(x, y).Rating_OReb * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_DReb = Int(((gux(x, y).Rating_DReb * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_Block = Int(((gux(x, y).Rating_Block * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_Steal = Int(((gux(x, y).Rating_Steal * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_Discipline = Int(((gux(x, y).Rating_Discipline * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_Defender = Int(((gux(x, y).Rating_Defender * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
-                gux(x, y).Rating_IQ = Int(((gux(x, y).Rating_IQ * TempPercent * (gux(x, y).Motivation / 100)) + (gux(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_Scoring = Int(((m_Roster(x, y).Rating_Scoring * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_Passing = Int(((m_Roster(x, y).Rating_Passing * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_Handling = Int(((m_Roster(x, y).Rating_Handling * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_OReb = Int(((m_Roster(x, y).Rating_OReb * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_DReb = Int(((m_Roster(x, y).Rating_DReb * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_Block = Int(((m_Roster(x, y).Rating_Block * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_Steal = Int(((m_Roster(x, y).Rating_Steal * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_Discipline = Int(((m_Roster(x, y).Rating_Discipline * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_Defender = Int(((m_Roster(x, y).Rating_Defender * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
+                m_Roster(x, y).Rating_IQ = Int(((m_Roster(x, y).Rating_IQ * TempPercent * (m_Roster(x, y).Motivation / 100)) + (m_Roster(x, y).Rhythm / 10)) * InjuryBase / 100)
             Next y
         Next x
 
@@ -701,96 +701,96 @@ Partial Public Class CGameEngine
         For x = 0 To 1
             For y = 1 To 12
                 'first we look to apply injury penalties to those that have already been hurt
-                'as we go through each player, look at their gux().InjuryID to see if anything has happened
-                If gux(x, y).InjuryID > 0 Then
+                'as we go through each player, look at their m_Roster().InjuryID to see if anything has happened
+                If m_Roster(x, y).InjuryID > 0 Then
                     'now determine if the full penalties should be placed on the player, or if it should be handled gradually
-                    If gux(x, y).TimeInjured / gux(x, y).TotalInjury >= 0.5 Then
-                        gux(x, y).Rating_FGD = Int((gux(x, y).Rating_FGD * (InjuryList.Item(gux(x, y).InjuryID).EffShooting / 100)))
-                        gux(x, y).Rating_FGI = Int((gux(x, y).Rating_FGI * (InjuryList.Item(gux(x, y).InjuryID).EffShooting / 100)))
-                        gux(x, y).Rating_FGJ = Int((gux(x, y).Rating_FGJ * (InjuryList.Item(gux(x, y).InjuryID).EffShooting / 100)))
-                        gux(x, y).Rating_FT = Int((gux(x, y).Rating_FT * (InjuryList.Item(gux(x, y).InjuryID).EffShooting / 100)))
-                        gux(x, y).Rating_3PT = Int((gux(x, y).Rating_3PT * (InjuryList.Item(gux(x, y).InjuryID).EffShooting / 100)))
-                        gux(x, y).Rating_Scoring = Int((gux(x, y).Rating_Scoring * (InjuryList.Item(gux(x, y).InjuryID).EffScoring / 100)))
-                        gux(x, y).Rating_Passing = Int((gux(x, y).Rating_Passing * (InjuryList.Item(gux(x, y).InjuryID).EffPassing / 100)))
-                        gux(x, y).Rating_Handling = Int((gux(x, y).Rating_Handling * (InjuryList.Item(gux(x, y).InjuryID).EffHandling / 100)))
-                        gux(x, y).Rating_OReb = Int((gux(x, y).Rating_OReb * (InjuryList.Item(gux(x, y).InjuryID).EffRebounding / 100)))
-                        gux(x, y).Rating_DReb = Int((gux(x, y).Rating_DReb * (InjuryList.Item(gux(x, y).InjuryID).EffRebounding / 100)))
-                        gux(x, y).Rating_Block = Int((gux(x, y).Rating_Block * (InjuryList.Item(gux(x, y).InjuryID).EffBlocking / 100)))
-                        gux(x, y).Rating_Steal = Int((gux(x, y).Rating_Steal * (InjuryList.Item(gux(x, y).InjuryID).EffStealing / 100)))
-                        gux(x, y).Rating_Defender = Int((gux(x, y).Rating_Defender * (InjuryList.Item(gux(x, y).InjuryID).EffDefense / 100)))
-                        gux(x, y).Rating_Endurance = Int((gux(x, y).Rating_Endurance * (InjuryList.Item(gux(x, y).InjuryID).EffEndurance / 100)))
-                        gux(x, y).Rating_MaxHealth = Int((gux(x, y).Rating_MaxHealth * (InjuryList.Item(gux(x, y).InjuryID).EffEndurance / 100)))
+                    If m_Roster(x, y).TimeInjured / m_Roster(x, y).TotalInjury >= 0.5 Then
+                        m_Roster(x, y).Rating_FGD = Int((m_Roster(x, y).Rating_FGD * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting / 100)))
+                        m_Roster(x, y).Rating_FGI = Int((m_Roster(x, y).Rating_FGI * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting / 100)))
+                        m_Roster(x, y).Rating_FGJ = Int((m_Roster(x, y).Rating_FGJ * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting / 100)))
+                        m_Roster(x, y).Rating_FT = Int((m_Roster(x, y).Rating_FT * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting / 100)))
+                        m_Roster(x, y).Rating_3PT = Int((m_Roster(x, y).Rating_3PT * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting / 100)))
+                        m_Roster(x, y).Rating_Scoring = Int((m_Roster(x, y).Rating_Scoring * (InjuryList.Item(m_Roster(x, y).InjuryID).EffScoring / 100)))
+                        m_Roster(x, y).Rating_Passing = Int((m_Roster(x, y).Rating_Passing * (InjuryList.Item(m_Roster(x, y).InjuryID).EffPassing / 100)))
+                        m_Roster(x, y).Rating_Handling = Int((m_Roster(x, y).Rating_Handling * (InjuryList.Item(m_Roster(x, y).InjuryID).EffHandling / 100)))
+                        m_Roster(x, y).Rating_OReb = Int((m_Roster(x, y).Rating_OReb * (InjuryList.Item(m_Roster(x, y).InjuryID).EffRebounding / 100)))
+                        m_Roster(x, y).Rating_DReb = Int((m_Roster(x, y).Rating_DReb * (InjuryList.Item(m_Roster(x, y).InjuryID).EffRebounding / 100)))
+                        m_Roster(x, y).Rating_Block = Int((m_Roster(x, y).Rating_Block * (InjuryList.Item(m_Roster(x, y).InjuryID).EffBlocking / 100)))
+                        m_Roster(x, y).Rating_Steal = Int((m_Roster(x, y).Rating_Steal * (InjuryList.Item(m_Roster(x, y).InjuryID).EffStealing / 100)))
+                        m_Roster(x, y).Rating_Defender = Int((m_Roster(x, y).Rating_Defender * (InjuryList.Item(m_Roster(x, y).InjuryID).EffDefense / 100)))
+                        m_Roster(x, y).Rating_Endurance = Int((m_Roster(x, y).Rating_Endurance * (InjuryList.Item(m_Roster(x, y).InjuryID).EffEndurance / 100)))
+                        m_Roster(x, y).Rating_MaxHealth = Int((m_Roster(x, y).Rating_MaxHealth * (InjuryList.Item(m_Roster(x, y).InjuryID).EffEndurance / 100)))
                     Else
                         'we'll apply half penalties right away, in this case because the player is still injured greater than 50%
-                        gux(x, y).Rating_FGD = Int((gux(x, y).Rating_FGD * (InjuryList.Item(gux(x, y).InjuryID).EffShooting + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffShooting) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_FGD = Int((m_Roster(x, y).Rating_FGD * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
                         ' Each rating in this branch is scaled by Eff + (100 - Eff) ×
                         ' ((TotalInjury / 2 - TimeInjured) / (TotalInjury / 2)). At TimeInjured 0
                         ' the factor is 100, so nothing changes, and it falls to the full Eff
                         ' value as TimeInjured reaches half of TotalInjury. Example: EffShooting
                         ' 80, TotalInjury 20 and TimeInjured 5 give 80 + 20 × 0.5 = 90, so an FGJ
                         ' of 70 becomes 63.
-                        gux(x, y).Rating_FGI = Int((gux(x, y).Rating_FGI * (InjuryList.Item(gux(x, y).InjuryID).EffShooting + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffShooting) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_FGJ = Int((gux(x, y).Rating_FGJ * (InjuryList.Item(gux(x, y).InjuryID).EffShooting + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffShooting) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_FT = Int((gux(x, y).Rating_FT * (InjuryList.Item(gux(x, y).InjuryID).EffShooting + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffShooting) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_3PT = Int((gux(x, y).Rating_3PT * (InjuryList.Item(gux(x, y).InjuryID).EffShooting + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffShooting) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_Scoring = Int((gux(x, y).Rating_Scoring * (InjuryList.Item(gux(x, y).InjuryID).EffScoring + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffScoring) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_Passing = Int((gux(x, y).Rating_Passing * (InjuryList.Item(gux(x, y).InjuryID).EffPassing + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffPassing) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_Handling = Int((gux(x, y).Rating_Handling * (InjuryList.Item(gux(x, y).InjuryID).EffHandling + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffHandling) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_OReb = Int((gux(x, y).Rating_OReb * (InjuryList.Item(gux(x, y).InjuryID).EffRebounding + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffRebounding) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_DReb = Int((gux(x, y).Rating_DReb * (InjuryList.Item(gux(x, y).InjuryID).EffRebounding + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffRebounding) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_Block = Int((gux(x, y).Rating_Block * (InjuryList.Item(gux(x, y).InjuryID).EffBlocking + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffBlocking) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_Steal = Int((gux(x, y).Rating_Steal * (InjuryList.Item(gux(x, y).InjuryID).EffStealing + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffStealing) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_Defender = Int((gux(x, y).Rating_Defender * (InjuryList.Item(gux(x, y).InjuryID).EffDefense + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffDefense) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_Endurance = Int((gux(x, y).Rating_Endurance * (InjuryList.Item(gux(x, y).InjuryID).EffEndurance + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffEndurance) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
-                        gux(x, y).Rating_MaxHealth = Int((gux(x, y).Rating_MaxHealth * (InjuryList.Item(gux(x, y).InjuryID).EffEndurance + ((100 - _
-                        InjuryList.Item(gux(x, y).InjuryID).EffEndurance) * (((gux(x, y).TotalInjury / 2) - gux(x, y).TimeInjured) / (gux(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_FGI = Int((m_Roster(x, y).Rating_FGI * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_FGJ = Int((m_Roster(x, y).Rating_FGJ * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_FT = Int((m_Roster(x, y).Rating_FT * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_3PT = Int((m_Roster(x, y).Rating_3PT * (InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffShooting) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_Scoring = Int((m_Roster(x, y).Rating_Scoring * (InjuryList.Item(m_Roster(x, y).InjuryID).EffScoring + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffScoring) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_Passing = Int((m_Roster(x, y).Rating_Passing * (InjuryList.Item(m_Roster(x, y).InjuryID).EffPassing + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffPassing) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_Handling = Int((m_Roster(x, y).Rating_Handling * (InjuryList.Item(m_Roster(x, y).InjuryID).EffHandling + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffHandling) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_OReb = Int((m_Roster(x, y).Rating_OReb * (InjuryList.Item(m_Roster(x, y).InjuryID).EffRebounding + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffRebounding) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_DReb = Int((m_Roster(x, y).Rating_DReb * (InjuryList.Item(m_Roster(x, y).InjuryID).EffRebounding + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffRebounding) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_Block = Int((m_Roster(x, y).Rating_Block * (InjuryList.Item(m_Roster(x, y).InjuryID).EffBlocking + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffBlocking) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_Steal = Int((m_Roster(x, y).Rating_Steal * (InjuryList.Item(m_Roster(x, y).InjuryID).EffStealing + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffStealing) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_Defender = Int((m_Roster(x, y).Rating_Defender * (InjuryList.Item(m_Roster(x, y).InjuryID).EffDefense + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffDefense) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_Endurance = Int((m_Roster(x, y).Rating_Endurance * (InjuryList.Item(m_Roster(x, y).InjuryID).EffEndurance + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffEndurance) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
+                        m_Roster(x, y).Rating_MaxHealth = Int((m_Roster(x, y).Rating_MaxHealth * (InjuryList.Item(m_Roster(x, y).InjuryID).EffEndurance + ((100 - _
+                        InjuryList.Item(m_Roster(x, y).InjuryID).EffEndurance) * (((m_Roster(x, y).TotalInjury / 2) - m_Roster(x, y).TimeInjured) / (m_Roster(x, y).TotalInjury / 2))))) / 100)
                     End If
                 End If
 
                 'now apply to each player their current energy, which will be based on
                 'whether or not they are going to be subbed out of the game
-                If gux(x, y).InjuryID <> 0 Then
+                If m_Roster(x, y).InjuryID <> 0 Then
                     ' An injured player whose MaxHealth after the penalties is no more than SubOut
                     ' + 5 is halved only on a computer-controlled side (Control = 0). Example:
                     ' MaxHealth 60 with SubOut 58 meets 60 <= 63, so a computer team drops him to
                     ' 30. A human-controlled side keeps the full value. In every case below 55,
                     ' CurrentEnergy is set to MaxHealth.
-                    If gux(x, y).InjuryID < 55 Then
+                    If m_Roster(x, y).InjuryID < 55 Then
                         'this player is injured, so check to see if he is going to be benched
-                        If gux(x, y).Rating_MaxHealth <= gux(x, y).SubOut + 5 Then
+                        If m_Roster(x, y).Rating_MaxHealth <= m_Roster(x, y).SubOut + 5 Then
                             'check to see if the player is on the bench or being managed by the computer
                             If (x = 0 And HomeControl = 0) Or (x = 1 And VisitorControl = 0) Then
                                 'he is, so we need to adjust his max health and current energy
-                                gux(x, y).Rating_MaxHealth = Int(gux(x, y).Rating_MaxHealth * 0.5)
-                                gux(x, y).Rating_CurrentEnergy = gux(x, y).Rating_MaxHealth
+                                m_Roster(x, y).Rating_MaxHealth = Int(m_Roster(x, y).Rating_MaxHealth * 0.5)
+                                m_Roster(x, y).Rating_CurrentEnergy = m_Roster(x, y).Rating_MaxHealth
                             Else
                                 'this isn't an AI team, so we don't need to change the number, just need to set current energy = max health
-                                gux(x, y).Rating_CurrentEnergy = gux(x, y).Rating_MaxHealth
+                                m_Roster(x, y).Rating_CurrentEnergy = m_Roster(x, y).Rating_MaxHealth
                             End If
                         Else
-                            gux(x, y).Rating_CurrentEnergy = gux(x, y).Rating_MaxHealth
+                            m_Roster(x, y).Rating_CurrentEnergy = m_Roster(x, y).Rating_MaxHealth
                         End If
-                    ElseIf gux(x, y).InjuryID = 55 Then
+                    ElseIf m_Roster(x, y).InjuryID = 55 Then
                         'this player has a season ending injury, so we shouldn't let him play
-                        gux(x, y).Rating_CurrentEnergy = 0
+                        m_Roster(x, y).Rating_CurrentEnergy = 0
                         ' InjuryID 55 zeroes energy and health and marks the player out. IDs above
                         ' 55 are not handled here and keep CurrentEnergy as loaded.
-                        gux(x, y).Rating_MaxHealth = 0
-                        gux(x, y).IsOutOfGame = True
+                        m_Roster(x, y).Rating_MaxHealth = 0
+                        m_Roster(x, y).IsOutOfGame = True
                     End If
                 End If
             Next y
@@ -800,17 +800,17 @@ Partial Public Class CGameEngine
         If (GameType < 5) Or (GameType >= 7) Then
             ' Each of the five starting depth slots, 1 (PG) to 5 (C), is matched by PlayerID
             ' against the 12 loaded players. The match is copied with its adjusted ratings into
-            ' B6AAA and its zeroed stats into C6AA1, and DefendedBy is set to the slot number.
+            ' m_OnCourt and its zeroed stats into m_OnCourtStats, and DefendedBy is set to the slot number.
             ' This has to run after the rating and injury passes so starters carry the final
             ' values.
             z = 0
             For y = 1 To 5
                 For x = 1 To 12
-                    If gux(0, x).PlayerID = TeamList.Item(HomeID).GetDepthChart(y) Then
-                        B6AAA(0, y) = gux(0, x)
-                        B6AAA(0, y).DefendedBy = y
-                        C6AA1(0, y) = gvb(0, x)
-                        z = CShort(z + B6AAA(0, y).Rating_Defender)
+                    If m_Roster(0, x).PlayerID = TeamList.Item(HomeID).GetDepthChart(y) Then
+                        m_OnCourt(0, y) = m_Roster(0, x)
+                        m_OnCourt(0, y).DefendedBy = y
+                        m_OnCourtStats(0, y) = m_RosterStats(0, x)
+                        z = CShort(z + m_OnCourt(0, y).Rating_Defender)
                         ' Setting the loop variable to 12 ends the search at the first match, so a
                         ' later duplicate ID is never taken.
                         x = 12
@@ -819,51 +819,51 @@ Partial Public Class CGameEngine
             Next y
             ' The sum is always divided by 5, even when a depth slot found no match. Example: 60 +
             ' 55 + 70 + 65 + 62 = 312, and 312 / 5 gives 62.
-            guw(0).TeamDefense = CShort(Int(z / 5))
+            m_Teams(0).TeamDefense = CShort(Int(z / 5))
             'and visitor defense
             z = 0
             For y = 1 To 5
                 For x = 1 To 12
-                    If gux(1, x).PlayerID = TeamList.Item(VisitorID).GetDepthChart(y) Then
-                        B6AAA(1, y) = gux(1, x)
-                        B6AAA(1, y).DefendedBy = y
-                        C6AA1(1, y) = gvb(1, x)
-                        z = CShort(z + B6AAA(1, y).Rating_Defender)
+                    If m_Roster(1, x).PlayerID = TeamList.Item(VisitorID).GetDepthChart(y) Then
+                        m_OnCourt(1, y) = m_Roster(1, x)
+                        m_OnCourt(1, y).DefendedBy = y
+                        m_OnCourtStats(1, y) = m_RosterStats(1, x)
+                        z = CShort(z + m_OnCourt(1, y).Rating_Defender)
                         x = 12
                     End If
                 Next x
             Next y
-            guw(1).TeamDefense = CShort(Int(z / 5))
+            m_Teams(1).TeamDefense = CShort(Int(z / 5))
         Else
             ' GameType 5 and 6 look up starters in SummerTeamList, because their players were
             ' loaded from that depth chart.
             z = 0
             For y = 1 To 5
                 For x = 1 To 12
-                    If gux(0, x).PlayerID = SummerTeamList.Item(HomeID).GetDepthChart(y) Then
-                        B6AAA(0, y) = gux(0, x)
-                        B6AAA(0, y).DefendedBy = y
-                        C6AA1(0, y) = gvb(0, x)
-                        z = CShort(z + B6AAA(0, y).Rating_Defender)
+                    If m_Roster(0, x).PlayerID = SummerTeamList.Item(HomeID).GetDepthChart(y) Then
+                        m_OnCourt(0, y) = m_Roster(0, x)
+                        m_OnCourt(0, y).DefendedBy = y
+                        m_OnCourtStats(0, y) = m_RosterStats(0, x)
+                        z = CShort(z + m_OnCourt(0, y).Rating_Defender)
                         x = 12
                     End If
                 Next x
             Next y
-            guw(0).TeamDefense = CShort(Int(z / 5))
+            m_Teams(0).TeamDefense = CShort(Int(z / 5))
             'and visitor defense
             z = 0
             For y = 1 To 5
                 For x = 1 To 12
-                    If gux(1, x).PlayerID = SummerTeamList.Item(VisitorID).GetDepthChart(y) Then
-                        B6AAA(1, y) = gux(1, x)
-                        B6AAA(1, y).DefendedBy = y
-                        C6AA1(1, y) = gvb(1, x)
-                        z = CShort(z + B6AAA(1, y).Rating_Defender)
+                    If m_Roster(1, x).PlayerID = SummerTeamList.Item(VisitorID).GetDepthChart(y) Then
+                        m_OnCourt(1, y) = m_Roster(1, x)
+                        m_OnCourt(1, y).DefendedBy = y
+                        m_OnCourtStats(1, y) = m_RosterStats(1, x)
+                        z = CShort(z + m_OnCourt(1, y).Rating_Defender)
                         x = 12
                     End If
                 Next x
             Next y
-            guw(1).TeamDefense = CShort(Int(z / 5))
+            m_Teams(1).TeamDefense = CShort(Int(z / 5))
         End If
 
         '---------------- FINISH UP AND SET INITIAL VALUES ---------------------

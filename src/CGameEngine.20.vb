@@ -57,7 +57,7 @@ Partial Public Class CGameEngine
         Dim BestPlayer As Short
 
         With frmPostGame
-            .labArena.Text = guw(0).Arena
+            .labArena.Text = m_Teams(0).Arena
             '---get the away logo and team name here
             If GameType <> 6 Then
                 .labAwayTeam0.Text = UCase(TeamList(VisitorID).GetCityName())
@@ -113,8 +113,8 @@ Partial Public Class CGameEngine
 
             UpdateToSubPage()
 
-            ' Labels 0 to 18 belong to the away side (guw(1), AwayTimeOuts). Labels 19 to 37
-            ' belong to the home side (guw(0), HomeTimeOuts).
+            ' Labels 0 to 18 belong to the away side (m_Teams(1), AwayTimeOuts). Labels 19 to 37
+            ' belong to the home side (m_Teams(0), HomeTimeOuts).
             .labTeamStat0.Text = CStr(guk)
             .labTeamStat1.Text = CStr(guv)
 
@@ -144,10 +144,10 @@ Partial Public Class CGameEngine
             Else
                 .labTeamStat14.Text = ".000"
             End If
-            .labTeamStat15.Text = CStr(guw(1).PointsInPaint)
-            .labTeamStat16.Text = CStr(guw(1).SecondChancePoints)
-            .labTeamStat17.Text = CStr(guw(1).FastBreakPoints)
-            .labTeamStat18.Text = CStr(guw(1).BiggestLead)
+            .labTeamStat15.Text = CStr(m_Teams(1).PointsInPaint)
+            .labTeamStat16.Text = CStr(m_Teams(1).SecondChancePoints)
+            .labTeamStat17.Text = CStr(m_Teams(1).FastBreakPoints)
+            .labTeamStat18.Text = CStr(m_Teams(1).BiggestLead)
 
             .labTeamStat19.Text = CStr(gty)
             .labTeamStat20.Text = CStr(guj)
@@ -178,10 +178,10 @@ Partial Public Class CGameEngine
             Else
                 .labTeamStat33.Text = ".000"
             End If
-            .labTeamStat34.Text = CStr(guw(0).PointsInPaint)
-            .labTeamStat35.Text = CStr(guw(0).SecondChancePoints)
-            .labTeamStat36.Text = CStr(guw(0).FastBreakPoints)
-            .labTeamStat37.Text = CStr(guw(0).BiggestLead)
+            .labTeamStat34.Text = CStr(m_Teams(0).PointsInPaint)
+            .labTeamStat35.Text = CStr(m_Teams(0).SecondChancePoints)
+            .labTeamStat36.Text = CStr(m_Teams(0).FastBreakPoints)
+            .labTeamStat37.Text = CStr(m_Teams(0).BiggestLead)
 
 
             .HomeSource.DataSource = BCAAA
@@ -243,8 +243,8 @@ Partial Public Class CGameEngine
                 For J = 1 To 12
                     'get the total game score
                     'weight points, steals and blocks heavier
-                    GMSC = gvb(I, J).Points * 2 + gvb(I, J).ORebs + _
-                       gvb(I, J).DRebs + gvb(I, J).Assists + gvb(I, J).Steals * 2 + gvb(I, J).Blocks * 2
+                    GMSC = m_RosterStats(I, J).Points * 2 + m_RosterStats(I, J).ORebs + _
+                       m_RosterStats(I, J).DRebs + m_RosterStats(I, J).Assists + m_RosterStats(I, J).Steals * 2 + m_RosterStats(I, J).Blocks * 2
 
                     ' The test is strictly greater, so on equal game scores the lower slot number
                     ' keeps the award.
@@ -267,37 +267,37 @@ Partial Public Class CGameEngine
 
             '---you can change how to determine who is player of the game here by using the box score
             If m_GameStatus.IsEndOfGame = False Then
-                If modGlobal.fileExists(League.GetLogoPath() & guw(0).LogoPath) Then .imgPOTHlogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(0).LogoPath) Else .imgPOTHlogo0.Image = Nothing
-                If modGlobal.fileExists(League.GetPhotoPath() & gux(0, POTPlayer(0)).Photo) Then .imgPlayer0.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(0, POTPlayer(0)).Photo) Else .imgPlayer0.Image = Nothing
-                .labPlayer0.Text = UCase(gux(0, POTPlayer(0)).PlayerName)
-                .labPoints0.Text = CStr(gvb(0, POTPlayer(0)).Points)
-                .labRebs0.Text = CStr(gvb(0, POTPlayer(0)).ORebs + gvb(0, POTPlayer(0)).DRebs)
-                .labBlocks0.Text = CStr(gvb(0, POTPlayer(0)).Blocks)
-                .labSteals0.Text = CStr(gvb(0, POTPlayer(0)).Steals)
-                .labAssists0.Text = CStr(gvb(0, POTPlayer(0)).Assists)
+                If modGlobal.fileExists(League.GetLogoPath() & m_Teams(0).LogoPath) Then .imgPOTHlogo0.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & m_Teams(0).LogoPath) Else .imgPOTHlogo0.Image = Nothing
+                If modGlobal.fileExists(League.GetPhotoPath() & m_Roster(0, POTPlayer(0)).Photo) Then .imgPlayer0.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & m_Roster(0, POTPlayer(0)).Photo) Else .imgPlayer0.Image = Nothing
+                .labPlayer0.Text = UCase(m_Roster(0, POTPlayer(0)).PlayerName)
+                .labPoints0.Text = CStr(m_RosterStats(0, POTPlayer(0)).Points)
+                .labRebs0.Text = CStr(m_RosterStats(0, POTPlayer(0)).ORebs + m_RosterStats(0, POTPlayer(0)).DRebs)
+                .labBlocks0.Text = CStr(m_RosterStats(0, POTPlayer(0)).Blocks)
+                .labSteals0.Text = CStr(m_RosterStats(0, POTPlayer(0)).Steals)
+                .labAssists0.Text = CStr(m_RosterStats(0, POTPlayer(0)).Assists)
 
-                If modGlobal.fileExists(League.GetLogoPath() & guw(1).LogoPath) Then .imgPOTHlogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(1).LogoPath) Else .imgPOTHlogo1.Image = Nothing
-                If modGlobal.fileExists(League.GetPhotoPath() & gux(1, POTPlayer(1)).Photo) Then .imgPlayer1.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(1, POTPlayer(1)).Photo) Else .imgPlayer1.Image = Nothing
-                .labPlayer1.Text = UCase(gux(1, POTPlayer(1)).PlayerName)
-                .labPoints1.Text = CStr(gvb(1, POTPlayer(1)).Points)
-                .labRebs1.Text = CStr(gvb(1, POTPlayer(1)).ORebs + gvb(1, POTPlayer(1)).DRebs)
-                .labBlocks1.Text = CStr(gvb(1, POTPlayer(1)).Blocks)
-                .labSteals1.Text = CStr(gvb(1, POTPlayer(1)).Steals)
-                .labAssists1.Text = CStr(gvb(1, POTPlayer(1)).Assists)
+                If modGlobal.fileExists(League.GetLogoPath() & m_Teams(1).LogoPath) Then .imgPOTHlogo1.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & m_Teams(1).LogoPath) Else .imgPOTHlogo1.Image = Nothing
+                If modGlobal.fileExists(League.GetPhotoPath() & m_Roster(1, POTPlayer(1)).Photo) Then .imgPlayer1.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & m_Roster(1, POTPlayer(1)).Photo) Else .imgPlayer1.Image = Nothing
+                .labPlayer1.Text = UCase(m_Roster(1, POTPlayer(1)).PlayerName)
+                .labPoints1.Text = CStr(m_RosterStats(1, POTPlayer(1)).Points)
+                .labRebs1.Text = CStr(m_RosterStats(1, POTPlayer(1)).ORebs + m_RosterStats(1, POTPlayer(1)).DRebs)
+                .labBlocks1.Text = CStr(m_RosterStats(1, POTPlayer(1)).Blocks)
+                .labSteals1.Text = CStr(m_RosterStats(1, POTPlayer(1)).Steals)
+                .labAssists1.Text = CStr(m_RosterStats(1, POTPlayer(1)).Assists)
             Else
                 Dim POTWinner As Short = POTPlayer(2)
-                If modGlobal.fileExists(League.GetLogoPath() & guw(POTWinner).LogoPath) Then .imgPOTGlogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & guw(POTWinner).LogoPath) Else .imgPOTGlogo.Image = Nothing
-                If modGlobal.fileExists(League.GetPhotoPath() & gux(POTWinner, POTPlayer(POTWinner)).Photo) Then .imgPlayer2.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & gux(POTWinner, POTPlayer(POTWinner)).Photo) Else .imgPlayer2.Image = Nothing
-                .labPlayer2.Text = UCase(gux(POTWinner, POTPlayer(POTWinner)).PlayerName)
-                .labPoints2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Points)
-                .labRebs2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).ORebs + _
-                                    gvb(POTWinner, POTPlayer(POTWinner)).DRebs)
-                .labBlocks2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Blocks)
-                .labSteals2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Steals)
-                .labAssists2.Text = CStr(gvb(POTWinner, POTPlayer(POTWinner)).Assists)
+                If modGlobal.fileExists(League.GetLogoPath() & m_Teams(POTWinner).LogoPath) Then .imgPOTGlogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & m_Teams(POTWinner).LogoPath) Else .imgPOTGlogo.Image = Nothing
+                If modGlobal.fileExists(League.GetPhotoPath() & m_Roster(POTWinner, POTPlayer(POTWinner)).Photo) Then .imgPlayer2.Image = System.Drawing.Image.FromFile(League.GetPhotoPath() & m_Roster(POTWinner, POTPlayer(POTWinner)).Photo) Else .imgPlayer2.Image = Nothing
+                .labPlayer2.Text = UCase(m_Roster(POTWinner, POTPlayer(POTWinner)).PlayerName)
+                .labPoints2.Text = CStr(m_RosterStats(POTWinner, POTPlayer(POTWinner)).Points)
+                .labRebs2.Text = CStr(m_RosterStats(POTWinner, POTPlayer(POTWinner)).ORebs + _
+                                    m_RosterStats(POTWinner, POTPlayer(POTWinner)).DRebs)
+                .labBlocks2.Text = CStr(m_RosterStats(POTWinner, POTPlayer(POTWinner)).Blocks)
+                .labSteals2.Text = CStr(m_RosterStats(POTWinner, POTPlayer(POTWinner)).Steals)
+                .labAssists2.Text = CStr(m_RosterStats(POTWinner, POTPlayer(POTWinner)).Assists)
 
 
-                .labAway.Text = guw(1).TeamAbbrev
+                .labAway.Text = m_Teams(1).TeamAbbrev
                 ' VisitorScore is a running total, so each quarter is the difference of two
                 ' checkpoints. Example: 25 at index 4 and 52 at index 8 means 27 in the second
                 ' quarter.
@@ -319,7 +319,7 @@ Partial Public Class CGameEngine
                 End If
                 .labAF.Text = CStr(m_GameStatus.ScoreAway)
 
-                .labHome.Text = guw(0).TeamAbbrev
+                .labHome.Text = m_Teams(0).TeamAbbrev
                 ' HomeScore uses the same running-total layout as VisitorScore.
                 .labH1.Text = CStr(m_GameStatus.HomeScore(4))
                 .labH2.Text = CStr(m_GameStatus.HomeScore(8) - m_GameStatus.HomeScore(4))
@@ -390,33 +390,33 @@ Partial Public Class CGameEngine
         Dim RandomSpeed As Short
 
         If PassType = 1 Then
-            If B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
+            If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
                 RateOnChance = 5
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
                 RateOnChance = 15
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
                 RateOnChance = 20
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
                 RateOnChance = 25
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
                 RateOnChance = 30
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
                 RateOnChance = 35
             Else
                 RateOnChance = 40
             End If
         Else
-            If B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
+            If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
                 RateOnChance = 10
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
                 RateOnChance = 16
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
                 RateOnChance = 20
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
                 RateOnChance = 24
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
                 RateOnChance = 27
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
                 RateOnChance = 30
             Else
                 RateOnChance = 32

@@ -3,12 +3,12 @@ Imports System.Runtime.InteropServices
 Partial Public Class CGameEngine
     Private ReadOnly Property DSeed As g_UTeamGameInfo()
         Get
-            Return guw
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property MinDefID As g_UPlayerBox(,)
         Get
-            Return gux
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property GameStats As g_UGameStatus
@@ -18,7 +18,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property MinPlayed As g_UPlayerGameLog(,)
         Get
-            Return gvb
+            Return m_RosterStats
         End Get
     End Property
     ''' <summary>

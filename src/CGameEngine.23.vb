@@ -5,7 +5,7 @@ Partial Public Class CGameEngine
     ''' </summary>
     Private ReadOnly Property TeamData As g_UPlayerBox(,)
         Get
-            Return B6AAA
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property TeamStrategy As g_UCoach()
@@ -20,12 +20,12 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property BoxScore As g_UPlayerGameLog(,)
         Get
-            Return gvb
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property TeamStats As g_UTeamGameInfo()
         Get
-            Return guw
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property GameSets As g_UGame

@@ -5,7 +5,7 @@ Partial Public Class CGameEngine
 
     Private ReadOnly Property GameRoster As g_UPlayerBox(,)
         Get
-            Return gux
+            Return m_Roster
         End Get
     End Property
 
@@ -129,7 +129,7 @@ Partial Public Class CGameEngine
         If rndinjury <= 5 Then
             ' A player on for 60 seconds or less is never injured after the game, whatever the
             ' roll.
-            If gvb(InjuredTeam, InjuredPlayer).SecondsPlayed > 60 Then
+            If m_RosterStats(InjuredTeam, InjuredPlayer).SecondsPlayed > 60 Then
                 PostGameInjury = True
             Else
                 PostGameInjury = False

@@ -2,12 +2,12 @@ Imports TORMETIX.modGlobal
 Partial Public Class CGameEngine
     Private ReadOnly Property Players As g_UPlayerBox(,)
         Get
-            Return B6AAA
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property Ratings As g_UPlayerBox(,)
         Get
-            Return gux
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property GameInfo As g_UGameStatus
@@ -17,7 +17,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property Results As g_UPlayerGameLog(,)
         Get
-            Return gvb
+            Return m_RosterStats
         End Get
     End Property
     Private Sub RecordHighGameStats()

@@ -17,18 +17,18 @@ Partial Public Class CGameEngine
 		Dim chosenplayer As Short
 		' A height gap over 6 gives the taller player the tip outright. Over 3 and up to 6, the
 		' taller player wins 2 rolls in 3.
-		If B6AAA(0, 5).Height - B6AAA(1, 5).Height > 6 Then
+		If m_OnCourt(0, 5).Height - m_OnCourt(1, 5).Height > 6 Then
 			chosenplayer = 0
-		ElseIf B6AAA(1, 5).Height - B6AAA(0, 5).Height > 6 Then 
+		ElseIf m_OnCourt(1, 5).Height - m_OnCourt(0, 5).Height > 6 Then 
 			chosenplayer = 1
-		ElseIf (B6AAA(0, 5).Height - B6AAA(1, 5).Height > 3 And B6AAA(0, 5).Height - B6AAA(1, 5).Height <= 6) Then 
+		ElseIf (m_OnCourt(0, 5).Height - m_OnCourt(1, 5).Height > 3 And m_OnCourt(0, 5).Height - m_OnCourt(1, 5).Height <= 6) Then 
 			chosenplayer = VB.Int(3 * VBMath.Rnd)
 			If chosenplayer = 2 Then
 				chosenplayer = 1
 			Else
 				chosenplayer = 0
 			End If
-		ElseIf (B6AAA(1, 5).Height - B6AAA(0, 5).Height > 3 And B6AAA(1, 5).Height - B6AAA(0, 5).Height <= 6) Then 
+		ElseIf (m_OnCourt(1, 5).Height - m_OnCourt(0, 5).Height > 3 And m_OnCourt(1, 5).Height - m_OnCourt(0, 5).Height <= 6) Then 
 			chosenplayer = VB.Int(3 * VBMath.Rnd)
 			If chosenplayer = 2 Then
 				chosenplayer = 0
@@ -124,21 +124,21 @@ Partial Public Class CGameEngine
 				temproll = VB.Int(100 * Rnd) + 1
 				' LastDefense 0 forces a fresh pick. A kept set 3 drops to 1, so set 3 never
 				' carries over from the last possession.
-				If temproll <= tempchance Or guw(m_GameStatus.Defenders).LastDefense = 0 Then
+				If temproll <= tempchance Or m_Teams(m_GameStatus.Defenders).LastDefense = 0 Then
 					If tempsteal <= tempzone Then
 						tempdefenseset = 2
 					Else
 						tempdefenseset = 1
 					End If
-				ElseIf guw(m_GameStatus.Defenders).LastDefense = 3 Then
+				ElseIf m_Teams(m_GameStatus.Defenders).LastDefense = 3 Then
 					tempdefenseset = 1
 				Else
-					tempdefenseset = guw(m_GameStatus.Defenders).LastDefense
+					tempdefenseset = m_Teams(m_GameStatus.Defenders).LastDefense
 				End If
 			End If
 		End If
 		' With IntFoul 1 at position 0, a team whose control value is 0 is forced into set 3.
-		If tempdefenseset < 3 AndAlso (guw(m_GameStatus.Defenders).IntFoul = 1 And m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds) Then
+		If tempdefenseset < 3 AndAlso (m_Teams(m_GameStatus.Defenders).IntFoul = 1 And m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds) Then
 			If m_GameStatus.Defenders = 0 And HomeControl = 0 Then
 				tempdefenseset = 3
 			ElseIf m_GameStatus.Defenders = 1 And VisitorControl = 0 Then
@@ -146,7 +146,7 @@ Partial Public Class CGameEngine
 			End If
 		End If
 		' This is stored after the IntFoul override, so the next call sees the set actually used.
-		guw(m_GameStatus.Defenders).LastDefense = tempdefenseset
+		m_Teams(m_GameStatus.Defenders).LastDefense = tempdefenseset
 		GetDefenseSet = tempdefenseset
 	End Function
 
@@ -311,13 +311,13 @@ Partial Public Class CGameEngine
 		Dim tempset As Short
 		If useset Then
 			If gvc.DefenseSet <> 2 Then
-				If guw(m_GameStatus.Possession).NumPlays > 0 And (m_GameStatus.Possession = 0 And HomeControl = 0 Or m_GameStatus.Possession = 1 And VisitorControl = 0) Then
+				If m_Teams(m_GameStatus.Possession).NumPlays > 0 And (m_GameStatus.Possession = 0 And HomeControl = 0 Or m_GameStatus.Possession = 1 And VisitorControl = 0) Then
 					Dim tempplay As Short = VB.Int(Rnd * 100) + 1
 					If tempplay <= 15 Then
-						tempplay = VB.Int(Rnd * guw(m_GameStatus.Possession).NumPlays) + 1
+						tempplay = VB.Int(Rnd * m_Teams(m_GameStatus.Possession).NumPlays) + 1
 						' Playbook play n maps to set n + 4, and its use is counted.
 						tempset = tempplay + 4
-						guw(m_GameStatus.Possession).PlaybookUse(tempplay) = guw(m_GameStatus.Possession).PlaybookUse(tempplay) + 1
+						m_Teams(m_GameStatus.Possession).PlaybookUse(tempplay) = m_Teams(m_GameStatus.Possession).PlaybookUse(tempplay) + 1
 					Else
 						tempset = 0
 					End If
@@ -331,26 +331,26 @@ Partial Public Class CGameEngine
 		If m_GameStatus.PlayerWithBall > 1 And m_GameStatus.IsInbounds And tempset <= 1 Then
 			tempset = 0
 		End If
-		If guw(m_GameStatus.Possession).PlayCalled > 0 Then
+		If m_Teams(m_GameStatus.Possession).PlayCalled > 0 Then
 			gvc.SpecificPlay = True
 		Else
 			gvc.SpecificPlay = False
 		End If
 		' Two teams with no play called and equal PlayerCalled(2) also count as a match. Both
 		' flags must be set before PlayCalled is cleared below.
-		If guw(m_GameStatus.Possession).PlayCalled = guw(m_GameStatus.Defenders).PlayCalled And guw(m_GameStatus.Possession).PlayerCalled(2) = guw(m_GameStatus.Defenders).PlayerCalled(2) Then
+		If m_Teams(m_GameStatus.Possession).PlayCalled = m_Teams(m_GameStatus.Defenders).PlayCalled And m_Teams(m_GameStatus.Possession).PlayerCalled(2) = m_Teams(m_GameStatus.Defenders).PlayerCalled(2) Then
 			gvc.MatchedPlay = True
 		Else
 			gvc.MatchedPlay = False
 		End If
 		' A called play overrides both the playbook roll and the inbound reset above, giving set
 		' PlayCalled + 1.
-		If guw(m_GameStatus.Possession).PlayCalled > 0 Then
-			tempset = guw(m_GameStatus.Possession).PlayCalled + 1
+		If m_Teams(m_GameStatus.Possession).PlayCalled > 0 Then
+			tempset = m_Teams(m_GameStatus.Possession).PlayCalled + 1
 		End If
 		' Both teams are cleared here, so a called play is used for one possession only.
-		guw(m_GameStatus.Possession).PlayCalled = 0
-		guw(m_GameStatus.Defenders).PlayCalled = 0
+		m_Teams(m_GameStatus.Possession).PlayCalled = 0
+		m_Teams(m_GameStatus.Defenders).PlayCalled = 0
 		gvc.PlayStage = 1
 		If tempset = 1 Then
 			' Only set 1 gets a version, from 1 to 4.
@@ -365,9 +365,9 @@ Partial Public Class CGameEngine
 		Dim tempresult As String
 		Dim tempdefense As Short
 		Dim temproll As Short = VB.Int(10 * Rnd) + 1
-		Dim tempoffense As Short = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling + temproll
+		Dim tempoffense As Short = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling + temproll
 		temproll = VB.Int(45 * Rnd) + 1
-		tempdefense = VB.Int(B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal / 2) + VB.Int(B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender / 2) + temproll
+		tempdefense = VB.Int(m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal / 2) + VB.Int(m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender / 2) + temproll
 		' Pressure 5 and 1 shift the total by 15, 4 and 2 by 5, and 3 leaves it unchanged.
 		If gvc.DefensePressure = 5 Then
 			tempdefense = tempdefense + 15
@@ -379,17 +379,17 @@ Partial Public Class CGameEngine
 			tempdefense = tempdefense - 15
 		End If
 		' A defender more than 40 heavier than the ball handler loses 60 from his total.
-		If B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight > 40 Then
+		If m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight > 40 Then
 			tempdefense = tempdefense - 60
 		End If
-		C6AA1(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesFaced = C6AA1(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesFaced + 1
+		m_OnCourtStats(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesFaced = m_OnCourtStats(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesFaced + 1
 		' Ties go to the offense. DrivesFaced counts every drive, while DrivesStopped counts only
 		' defense wins.
 		If tempoffense >= tempdefense Then
 			tempresult = "Offense"
 		Else
 			tempresult = "Defense"
-			C6AA1(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesStopped = C6AA1(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesStopped + 1
+			m_OnCourtStats(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesStopped = m_OnCourtStats(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).DrivesStopped + 1
 		End If
 		CheckOneonOne = tempresult
 	End Function
@@ -398,11 +398,11 @@ Partial Public Class CGameEngine
 		Dim tempstolen As Boolean
 		Dim tempdefense As Short
 		If m_GameStatus.BallPosition = 0 Then
-			tempdefense = B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal
+			tempdefense = m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal
 			' gtq holds the defender who gets the Steals credit below.
-			gtq = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+			gtq = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		ElseIf m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) > 0 Then
-			tempdefense = B6AAA(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)).Rating_Steal
+			tempdefense = m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)).Rating_Steal
 			gtq = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
 		Else
 			' With no defender at that spot, -1000 leaves no chance of a steal.
@@ -410,7 +410,7 @@ Partial Public Class CGameEngine
 			gtq = 0
 		End If
 		Dim tempenergy As Short
-		Dim tempoffense As Short = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling
+		Dim tempoffense As Short = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling
 		tempdefense = VB.Int(tempdefense * 0.55)
 		If gvc.DefensePressure <= 2 Then
 			tempdefense = tempdefense - 5
@@ -418,9 +418,9 @@ Partial Public Class CGameEngine
 			tempdefense = tempdefense + 5
 		End If
 		' Energy costs one point per 10 missing, rounded down, so energy 75 costs 2.
-		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10)
 		tempdefense = tempdefense - tempenergy
-		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
 		tempoffense = tempoffense - tempenergy
 		Dim temproll As Short = VB.Int(60 * Rnd) + 1
 		tempdefense = tempdefense + temproll
@@ -445,7 +445,7 @@ Partial Public Class CGameEngine
 		If m_GameStatus.FoulOnPlay Then
 			tempstolen = False
 		ElseIf tempstolen And Not m_GameStatus.FoulOnPlay Then
-			C6AA1(m_GameStatus.Defenders, gtq).Steals = C6AA1(m_GameStatus.Defenders, gtq).Steals + 1
+			m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals = m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals + 1
 			m_GameStatus.BasketScored = False
 			gxs("DribbleStolen")
 		End If
@@ -458,12 +458,12 @@ Partial Public Class CGameEngine
 		If gvc.DefenseSet <> 2 Then
 			' Assigning to Short rounds. Steal 70 gives 21 + 39 = 60, and the 0.61 factor below
 			' then makes 36.
-			tempdefense = B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal * 0.3 + 39
-			gtq = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+			tempdefense = m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal * 0.3 + 39
+			gtq = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		Else
 			gtq = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
 			If gtq > 0 Then
-				tempdefense = B6AAA(m_GameStatus.Defenders, gtq).Rating_Steal * 0.25 + 39
+				tempdefense = m_OnCourt(m_GameStatus.Defenders, gtq).Rating_Steal * 0.25 + 39
 			Else
 				' -100 keeps the defense total far below normal offense totals. gtq 0 only fills
 				' the stat index.
@@ -472,7 +472,7 @@ Partial Public Class CGameEngine
 			End If
 		End If
 		Dim tempenergy As Short
-		Dim tempoffense As Short = 40 + VB.Int(0.25 * B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Handling)
+		Dim tempoffense As Short = 40 + VB.Int(0.25 * m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Handling)
 		If m_GameStatus.BallPosition <= 5 Then
 			tempdefense = VB.Int(tempdefense * 0.61)
 		ElseIf m_GameStatus.BallPosition <= 9 Then
@@ -495,9 +495,9 @@ Partial Public Class CGameEngine
 		ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome >= 20 Then
 			tempdefense = VB.Int(tempdefense * 0.5)
 		End If
-		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10)
 		tempdefense = tempdefense - tempenergy
-		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
 		tempoffense = tempoffense - tempenergy
 		Dim temproll As Short = VB.Int(60 * Rnd) + 1
 		tempdefense = tempdefense + temproll
@@ -510,7 +510,7 @@ Partial Public Class CGameEngine
 			tempstolen = False
 		End If
 		If tempstolen Then
-			C6AA1(m_GameStatus.Defenders, gtq).Steals = C6AA1(m_GameStatus.Defenders, gtq).Steals + 1
+			m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals = m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals + 1
 			m_GameStatus.BasketScored = False
 			Dim tempplayer As Short = m_GameStatus.PlayerWithBall
 			' The ball goes to the stealing defender's index before gxs runs.
@@ -524,7 +524,7 @@ Partial Public Class CGameEngine
 		Dim tempeight As Boolean
 		Dim temproll As Short = 0
 		temproll = VB.Int(100 * Rnd) + 1
-		If B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender >= 90 Then
+		If m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender >= 90 Then
 			temproll = temproll + 10
 		End If
 		' Only a roll of 100 passes, which is 1 percent. A defender rated 90 or more adds 10, so
@@ -546,18 +546,18 @@ Partial Public Class CGameEngine
 		' gives 20, a 2 percent mistake.
 		Dim temproll As Short = VB.Int(1000 * Rnd) + 1
 		If gvc.PlayerDecision = "Shot" Then
-			tempchance = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling) * 0.5)
+			tempchance = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling) * 0.5)
 		ElseIf gvc.PlayerDecision = "Pass" Then
-			tempchance = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Handling) * 0.4)
+			tempchance = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Handling) * 0.4)
 		Else
-			tempchance = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling) * 0.45)
+			tempchance = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling) * 0.45)
 		End If
 		If gvc.DefensePressure <= 2 Then
 			tempchance = tempchance - 2
 		ElseIf gvc.DefensePressure >= 4 Then
 			tempchance = tempchance + 2
 		End If
-		tempenergy = VB.Int((100 - B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
+		tempenergy = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
 		tempchance = tempchance + tempenergy
 		If tempchance >= temproll Then
 			tempmistake = True
@@ -573,7 +573,7 @@ Partial Public Class CGameEngine
 			Else
 				gxs("BadDribble")
 			End If
-			gtq = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+			gtq = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		Else
 			tempmistake = False
 		End If

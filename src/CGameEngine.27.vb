@@ -2,27 +2,27 @@ Partial Public Class CGameEngine
 
     Private ReadOnly Property _PlayersUsed As g_UPlayerBox(,)
         Get
-            Return gux
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property _PlayersOnFloor As g_UPlayerBox(,)
         Get
-            Return B6AAA
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property _PlayerStatistics As g_UPlayerGameLog(,)
         Get
-            Return C6AA1
+            Return m_OnCourtStats
         End Get
     End Property
     Private ReadOnly Property _PlayerStatisticsBackup As g_UPlayerGameLog(,)
         Get
-            Return gvb
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property _TeamInfo As g_UTeamGameInfo()
         Get
-            Return guw
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property _CoachingSkills As g_UCoach()

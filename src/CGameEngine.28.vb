@@ -37,11 +37,11 @@ Partial Public Class CGameEngine
         If m_GameStatus.BallPosition < 6 Then
             ' Positions below 6 use the perimeter preference, and 6 to 11 and 14 use the jumper
             ' preference. Positions 12, 13 and 15 and up use the post preference.
-            ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefPerim
+            ShotPref = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefPerim
         ElseIf (m_GameStatus.BallPosition >= 6 And m_GameStatus.BallPosition < 12) Or m_GameStatus.BallPosition = 14 Then
-            ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefJumper
+            ShotPref = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefJumper
         Else
-            ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefPost
+            ShotPref = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefPost
         End If
 
         ' adjust preference based on whether they have room
@@ -74,7 +74,7 @@ Partial Public Class CGameEngine
         ' if threes only on then may shoot as much as they want
         ' from jumper and zero out
         If m_GameStatus.BallPosition < 6 Then
-            If guw(m_GameStatus.Possession).ShootThrees = 1 Then
+            If m_Teams(m_GameStatus.Possession).ShootThrees = 1 Then
                 If m_GameStatus.Minutes <= 0 Then
                     ShotPref = ShotPref * 10
                     ' force late game
@@ -85,7 +85,7 @@ Partial Public Class CGameEngine
                 End If
             End If
         Else
-            If guw(m_GameStatus.Possession).ShootThrees = 1 Then
+            If m_Teams(m_GameStatus.Possession).ShootThrees = 1 Then
                 If m_GameStatus.Minutes <= 1 Then
                     ' Off the perimeter with threes only on, the preference is zero from 1 minute
                     ' left and cut to a tenth before that.
@@ -99,7 +99,7 @@ Partial Public Class CGameEngine
         ' double for two for one shot at tail end of quarter
         If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 45 And m_GameStatus.Seconds >= 30 Then
             ' The preference is doubled only while 30 to 45 seconds remain in the last minute.
-            If guw(m_GameStatus.Possession).TwoForOne = 1 Then
+            If m_Teams(m_GameStatus.Possession).TwoForOne = 1 Then
                 ShotPref = ShotPref * 2
             End If
         End If
@@ -107,7 +107,7 @@ Partial Public Class CGameEngine
         ' my last shot
         ' 1.0.0 check to see if less than a certain time on clock
         If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 24 And m_GameStatus.ShotClock <= m_GameStatus.Seconds Then
-            If guw(m_GameStatus.Possession).LastShot = 1 Then
+            If m_Teams(m_GameStatus.Possession).LastShot = 1 Then
                 If m_GameStatus.Seconds > 5 Then
                     ShotPref = VB.Int(ShotPref * 0.1)
                     ' 2.01.O2 added logic so there is enough time to show foul message
@@ -131,15 +131,15 @@ Partial Public Class CGameEngine
         ' The assigned defender's rating sets DefenderAdj in bands. A weak defender raises the
         ' preference by up to 10% and a strong one lowers it by up to 10%. A rating above 100
         ' leaves DefenderAdj at 0.
-        If B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 45 Then
+        If m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 45 Then
             DefenderAdj = 10
-        ElseIf B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 60 Then
+        ElseIf m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 60 Then
             DefenderAdj = 5
-        ElseIf B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 70 Then
+        ElseIf m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 70 Then
             DefenderAdj = 0
-        ElseIf B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 85 Then
+        ElseIf m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 85 Then
             DefenderAdj = -5
-        ElseIf B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 100 Then
+        ElseIf m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender <= 100 Then
             DefenderAdj = -10
         End If
 
@@ -147,18 +147,18 @@ Partial Public Class CGameEngine
         ' adjust shooting desire based on height of defender
         ' if I am taller, shoot more often, else shoot less often
         If m_GameStatus.BallPosition >= 12 And m_GameStatus.BallPosition <> 14 Then
-            If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Height _
-                    - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Height >= 4 Then
+            If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Height _
+                    - m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Height >= 4 Then
                 HeightAdj = 3
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Height _
-                    - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Height <= -4 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Height _
+                    - m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Height <= -4 Then
                 HeightAdj = -3
             End If
-            If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight _
-                    - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight >= 30 Then
+            If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight _
+                    - m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight >= 30 Then
                 WeightAdj = 3
-            ElseIf B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight _
-                     - B6AAA(m_GameStatus.Defenders, B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight <= -30 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Weight _
+                     - m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Weight <= -30 Then
                 WeightAdj = -3
             End If
         End If
@@ -263,19 +263,19 @@ Partial Public Class CGameEngine
                     ' / is floating division and binds before +, so this is Drive plus half of
                     ' Dunk, rounded to even when stored in the Short. Drive 60 and Dunk 35 give
                     ' 77.5, stored as 78.
-                    ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk / 2
+                    ShotPref = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk / 2
                 Else
-                    ShotPref = B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk
+                    ShotPref = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk
                 End If
 
                 ' if threes only on then will never drive hard
-                If guw(m_GameStatus.Possession).ShootThrees = 1 Then
+                If m_Teams(m_GameStatus.Possession).ShootThrees = 1 Then
                     ShotPref = VB.Int(ShotPref * 0.1)
                 End If
 
                 ' double for two for one drive at tail end of quarter
                 If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 45 And m_GameStatus.Seconds >= 30 Then
-                    If guw(m_GameStatus.Possession).TwoForOne = 1 Then
+                    If m_Teams(m_GameStatus.Possession).TwoForOne = 1 Then
                         ShotPref = ShotPref * 2
                     End If
                 End If
@@ -283,7 +283,7 @@ Partial Public Class CGameEngine
                 ' my last drive
                 ' 1.0.0 check to see if less than a certain time on clock
                 If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 24 And m_GameStatus.ShotClock <= m_GameStatus.Seconds Then
-                    If guw(m_GameStatus.Possession).LastShot = 1 Then
+                    If m_Teams(m_GameStatus.Possession).LastShot = 1 Then
                         If m_GameStatus.Seconds > 5 Then
                             ShotPref = VB.Int(ShotPref * 0.1)
                             ' 2.01.O2 added logic so there is enough time to show foul message
@@ -340,9 +340,9 @@ Partial Public Class CGameEngine
         For PlayerNum = 1 To 5
             ' Only players with passing of 45 or more and handling above 50 get a weight. The rest
             ' keep 0 and can be picked only through the remainder below.
-            If B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Passing >= 45 And B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Handling > 50 Then
+            If m_OnCourt(m_GameStatus.Possession, PlayerNum).Rating_Passing >= 45 And m_OnCourt(m_GameStatus.Possession, PlayerNum).Rating_Handling > 50 Then
                 SomePlayer = True
-                sumArray(PlayerNum) = B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Passing
+                sumArray(PlayerNum) = m_OnCourt(m_GameStatus.Possession, PlayerNum).Rating_Passing
                 PassTotal = PassTotal + sumArray(PlayerNum)
             End If
         Next PlayerNum
@@ -399,7 +399,7 @@ Partial Public Class CGameEngine
                     sumArray(PlayerNum) = 0
                 Else
                     ' 3.6 is weighting on passing prefs
-                    sumArray(PlayerNum) = VB.Int(((B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Scoring * 3.6) + (B6AAA(m_GameStatus.Possession, PlayerNum).Rating_Passing * 0.4)) / 4)
+                    sumArray(PlayerNum) = VB.Int(((m_OnCourt(m_GameStatus.Possession, PlayerNum).Rating_Scoring * 3.6) + (m_OnCourt(m_GameStatus.Possession, PlayerNum).Rating_Passing * 0.4)) / 4)
                 End If
                 ' see if the person is defended
                 If gvc.DefenseSet = 1 Then
@@ -412,7 +412,7 @@ Partial Public Class CGameEngine
                             If Spot >= 12 Then
                                 ' Passes to spot 12 and above are cut to 75% when the holder's
                                 ' passing is below 65, and to 95% otherwise.
-                                If B6AAA(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 65 Then
+                                If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 65 Then
                                     sumArray(PlayerNum) = VB.Int(sumArray(PlayerNum) * 0.75)
                                 Else
                                     sumArray(PlayerNum) = VB.Int(sumArray(PlayerNum) * 0.95)
@@ -672,19 +672,19 @@ Partial Public Class CGameEngine
             For PlayerNum = 1 To 5
                 ' The last teammate whose PlayerID matches PlayerCalled(2) wins. With no match,
                 ' PassOption stays 0.
-                If B6AAA(m_GameStatus.Possession, PlayerNum).PlayerID = guw(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
+                If m_OnCourt(m_GameStatus.Possession, PlayerNum).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
         ElseIf gvc.OffenseSet = 3 Then ' 3 PLAY
             For PlayerNum = 1 To 5
-                If B6AAA(m_GameStatus.Possession, PlayerNum).PlayerID = guw(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
+                If m_OnCourt(m_GameStatus.Possession, PlayerNum).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
         ElseIf gvc.OffenseSet = 4 Then
             For PlayerNum = 1 To 5
-                If B6AAA(m_GameStatus.Possession, PlayerNum).PlayerID = guw(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
+                If m_OnCourt(m_GameStatus.Possession, PlayerNum).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
         ElseIf gvc.OffenseSet > 4 Then    ' playlist
             ' play that player has called 2nd is option to pass to
-            PassOption = PlayList.Item(guw(m_GameStatus.Possession).PlayIDs(gvc.OffenseSet - 4)).GetTarget((gvc.PlayStage))
+            PassOption = PlayList.Item(m_Teams(m_GameStatus.Possession).PlayIDs(gvc.OffenseSet - 4)).GetTarget((gvc.PlayStage))
         End If
 
 

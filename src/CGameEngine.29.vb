@@ -26,17 +26,17 @@ Partial Public Class CGameEngine
     ''' </summary>
     Private ReadOnly Property PlayerRatings As g_UPlayerBox(,)
         Get
-            Return B6AAA
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property TeamRatings As g_UTeamGameInfo()
         Get
-            Return guw
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property PlayerRatings2 As g_UPlayerBox(,)
         Get
-            Return B6AAA
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property Current As g_UGameStatus

@@ -1,12 +1,12 @@
 Partial Public Class CGameEngine
-    Private B6AAA(1, 5) As g_UPlayerBox
-    Private C6AA1(1, 5) As g_UPlayerGameLog
-    Private guw(1) As g_UTeamGameInfo
-    Private gux(1, 12) As g_UPlayerBox
+    Private m_OnCourt(1, 5) As g_UPlayerBox
+    Private m_OnCourtStats(1, 5) As g_UPlayerGameLog
+    Private m_Teams(1) As g_UTeamGameInfo
+    Private m_Roster(1, 12) As g_UPlayerBox
     Private guy(1) As g_UCoach
     Private guz As g_UReferee
     Private m_GameStatus As New g_UGameStatus
-    Private gvb(1, 12) As g_UPlayerGameLog
+    Private m_RosterStats(1, 12) As g_UPlayerGameLog
 
     ''' <summary>
     ''' Rebuilds a recorded game from PlaybackFile so it replays exactly. State is reset, teams and
@@ -83,14 +83,14 @@ Partial Public Class CGameEngine
         FileGet(1, GameValues)
         guz = GameValues
 
-        guw(0).Initialize()
-        guw(1).Initialize()
-        guw(0).TeamID = HomeID
-        guw(1).TeamID = VisitorID
+        m_Teams(0).Initialize()
+        m_Teams(1).Initialize()
+        m_Teams(0).TeamID = HomeID
+        m_Teams(1).TeamID = VisitorID
 
         For intCounter As Short = 0 To 1
             FileGet(1, Team)
-            guw(intCounter) = Team
+            m_Teams(intCounter) = Team
         Next intCounter
 
         guy(0).TeamID = HomeID
@@ -106,9 +106,9 @@ Partial Public Class CGameEngine
                 ' Home players fill row 0 and visitors fill row 1, in slots 1 to 12. Each
                 ' game-stat row starts at zero and keeps the same PlayerID as its ratings row.
                 FileGet(1, Player)
-                gux(intCounter, intCounter2) = Player
-                With gvb(intCounter, intCounter2)
-                    .PlayerID = gux(intCounter, intCounter2).PlayerID
+                m_Roster(intCounter, intCounter2) = Player
+                With m_RosterStats(intCounter, intCounter2)
+                    .PlayerID = m_Roster(intCounter, intCounter2).PlayerID
                     .SeasonID = 0
                     .GamesPlayedIn = 0
                     .GamesStarted = 0
@@ -153,9 +153,9 @@ Partial Public Class CGameEngine
         For intCounter As Short = 0 To 1
             For intCounter2 As Short = 1 To 12
                 ' Adds -2 to +2. A result of 100 or more is clamped to 99.
-                gux(intCounter, intCounter2).Rating_FT = gux(intCounter, intCounter2).Rating_FT + Int(Rnd() * 5) - 2
-                If gux(intCounter, intCounter2).Rating_FT >= 100 Then
-                    gux(intCounter, intCounter2).Rating_FT = 99
+                m_Roster(intCounter, intCounter2).Rating_FT = m_Roster(intCounter, intCounter2).Rating_FT + Int(Rnd() * 5) - 2
+                If m_Roster(intCounter, intCounter2).Rating_FT >= 100 Then
+                    m_Roster(intCounter, intCounter2).Rating_FT = 99
                 End If
             Next intCounter2
         Next intCounter
@@ -168,7 +168,7 @@ Partial Public Class CGameEngine
             End If
             For intCounter2 As Short = 1 To 12
                 'motivation level
-                With gux(intCounter, intCounter2)
+                With m_Roster(intCounter, intCounter2)
                     ' This test must stay ahead of the >= 95 branch, or 100 would map to 100
                     ' instead of 102. Any value above 100 falls into the >= 95 branch.
                     If .Motivation = 100 Then
@@ -192,16 +192,16 @@ Partial Public Class CGameEngine
                 ' Otherwise form moves by 2, 4 or 6 points up or down with equal odds, depending
                 ' on whether the roll misses by under 10, by 10 to 19, or by 20 or more.
                 Dim intROLL As Short = Int(100 * Rnd()) + 1
-                If intROLL <= gux(intCounter, intCounter2).Consistency Then
+                If intROLL <= m_Roster(intCounter, intCounter2).Consistency Then
                     intROLL = 100
                 Else
                     Dim intPosNeg As Short = Int(2 * Rnd()) + 1
-                    If intROLL - gux(intCounter, intCounter2).Consistency < 10 Then
+                    If intROLL - m_Roster(intCounter, intCounter2).Consistency < 10 Then
                         If intPosNeg = 1 Then
                             intROLL = 98
                         Else : intROLL = 102
                         End If
-                    ElseIf intROLL - gux(intCounter, intCounter2).Consistency >= 10 And intROLL - gux(intCounter, intCounter2).Consistency < 20 Then
+                    ElseIf intROLL - m_Roster(intCounter, intCounter2).Consistency >= 10 And intROLL - m_Roster(intCounter, intCounter2).Consistency < 20 Then
                         If intPosNeg = 1 Then
                             intROLL = 96
                         Else : intROLL = 104
@@ -214,7 +214,7 @@ Partial Public Class CGameEngine
                     End If
                 End If
 
-                With gux(intCounter, intCounter2)
+                With m_Roster(intCounter, intCounter2)
                     ' Shooting ratings ignore Motivation. Example: home FGD 80, Rhythm 20, roll
                     ' 102 gives (80 + 2) * 1.02 = 83.64, which becomes 83.
                     .Rating_FGD = Int((.Rating_FGD * dblPenalty * 1 + (.Rhythm / 10)) * intROLL / 100)
@@ -242,45 +242,45 @@ Partial Public Class CGameEngine
         'new code to calculate injured players' pre-game ratings
         For intCounter As Short = 0 To 1
             For intCounter2 As Short = 1 To 12
-                If gux(intCounter, intCounter2).InjuryID > 0 Then
-                    With gux(intCounter, intCounter2)
-                        .Rating_FGD = Int(.Rating_FGD * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffShooting / 100))
-                        .Rating_FGI = Int(.Rating_FGI * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffShooting / 100))
-                        .Rating_FGJ = Int(.Rating_FGJ * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffShooting / 100))
-                        .Rating_FT = Int(.Rating_FT * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffShooting / 100))
-                        .Rating_3PT = Int(.Rating_3PT * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffShooting / 100))
-                        .Rating_Scoring = Int(.Rating_Scoring * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffScoring / 100))
-                        .Rating_Passing = Int(.Rating_Passing * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffPassing / 100))
-                        .Rating_Handling = Int(.Rating_Handling * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffHandling / 100))
-                        .Rating_OReb = Int(.Rating_OReb * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffRebounding / 100))
-                        .Rating_DReb = Int(.Rating_DReb * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffRebounding / 100))
-                        .Rating_Block = Int(.Rating_Block * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffBlocking / 100))
-                        .Rating_Steal = Int(.Rating_Steal * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffStealing / 100))
-                        .Rating_Defender = Int(.Rating_Defender * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffDefense / 100))
-                        .Rating_Endurance = Int(.Rating_Endurance * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffEndurance / 100))
-                        .Rating_MaxHealth = Int(.Rating_MaxHealth * (InjuryList.Item(gux(intCounter, intCounter2).InjuryID).EffEndurance / 100))
+                If m_Roster(intCounter, intCounter2).InjuryID > 0 Then
+                    With m_Roster(intCounter, intCounter2)
+                        .Rating_FGD = Int(.Rating_FGD * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffShooting / 100))
+                        .Rating_FGI = Int(.Rating_FGI * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffShooting / 100))
+                        .Rating_FGJ = Int(.Rating_FGJ * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffShooting / 100))
+                        .Rating_FT = Int(.Rating_FT * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffShooting / 100))
+                        .Rating_3PT = Int(.Rating_3PT * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffShooting / 100))
+                        .Rating_Scoring = Int(.Rating_Scoring * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffScoring / 100))
+                        .Rating_Passing = Int(.Rating_Passing * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffPassing / 100))
+                        .Rating_Handling = Int(.Rating_Handling * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffHandling / 100))
+                        .Rating_OReb = Int(.Rating_OReb * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffRebounding / 100))
+                        .Rating_DReb = Int(.Rating_DReb * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffRebounding / 100))
+                        .Rating_Block = Int(.Rating_Block * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffBlocking / 100))
+                        .Rating_Steal = Int(.Rating_Steal * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffStealing / 100))
+                        .Rating_Defender = Int(.Rating_Defender * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffDefense / 100))
+                        .Rating_Endurance = Int(.Rating_Endurance * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffEndurance / 100))
+                        .Rating_MaxHealth = Int(.Rating_MaxHealth * (InjuryList.Item(m_Roster(intCounter, intCounter2).InjuryID).EffEndurance / 100))
                     End With
                 End If
 
                 ' Players with InjuryID 0 keep whatever CurrentEnergy was loaded. So do IDs above
                 ' 55.
-                If gux(intCounter, intCounter2).InjuryID <> 0 Then
-                    If gux(intCounter, intCounter2).InjuryID < 55 Then
-                        If gux(intCounter, intCounter2).Rating_MaxHealth <= gux(intCounter, intCounter2).SubOut + 5 Then
+                If m_Roster(intCounter, intCounter2).InjuryID <> 0 Then
+                    If m_Roster(intCounter, intCounter2).InjuryID < 55 Then
+                        If m_Roster(intCounter, intCounter2).Rating_MaxHealth <= m_Roster(intCounter, intCounter2).SubOut + 5 Then
                             ' And binds tighter than Or. This reads as (home and HomeControl = 0)
                             ' or (visitor and VisitorControl = 0). Only teams with control 0 get
                             ' the halving, so 45 becomes 22.
                             If intCounter = 0 And HomeControl = 0 Or intCounter = 1 And VisitorControl = 0 Then
-                                gux(intCounter, intCounter2).Rating_MaxHealth = Int(gux(intCounter, intCounter2).Rating_MaxHealth * 0.5)
-                                gux(intCounter, intCounter2).Rating_CurrentEnergy = gux(intCounter, intCounter2).Rating_MaxHealth
-                            Else : gux(intCounter, intCounter2).Rating_CurrentEnergy = gux(intCounter, intCounter2).Rating_MaxHealth
+                                m_Roster(intCounter, intCounter2).Rating_MaxHealth = Int(m_Roster(intCounter, intCounter2).Rating_MaxHealth * 0.5)
+                                m_Roster(intCounter, intCounter2).Rating_CurrentEnergy = m_Roster(intCounter, intCounter2).Rating_MaxHealth
+                            Else : m_Roster(intCounter, intCounter2).Rating_CurrentEnergy = m_Roster(intCounter, intCounter2).Rating_MaxHealth
                             End If
-                        Else : gux(intCounter, intCounter2).Rating_CurrentEnergy = gux(intCounter, intCounter2).Rating_MaxHealth
+                        Else : m_Roster(intCounter, intCounter2).Rating_CurrentEnergy = m_Roster(intCounter, intCounter2).Rating_MaxHealth
                         End If
-                    ElseIf gux(intCounter, intCounter2).InjuryID = 55 Then
-                        gux(intCounter, intCounter2).Rating_CurrentEnergy = 0
-                        gux(intCounter, intCounter2).Rating_MaxHealth = 0
-                        gux(intCounter, intCounter2).IsOutOfGame = True
+                    ElseIf m_Roster(intCounter, intCounter2).InjuryID = 55 Then
+                        m_Roster(intCounter, intCounter2).Rating_CurrentEnergy = 0
+                        m_Roster(intCounter, intCounter2).Rating_MaxHealth = 0
+                        m_Roster(intCounter, intCounter2).IsOutOfGame = True
                     End If
                 End If
             Next intCounter2
@@ -294,68 +294,68 @@ Partial Public Class CGameEngine
         'get team defense
         intDefTally = 0
         For intCounter As Short = 1 To 12
-            If gux(0, intCounter).PlayerID = guw(0).Depth_PG1 Then
-                B6AAA(0, 1) = gux(0, intCounter)
-                B6AAA(0, 1).DefendedBy = 1
-                C6AA1(0, 1) = gvb(0, intCounter)
-                intDefTally = intDefTally + B6AAA(0, 1).Rating_Defender
-            ElseIf gux(0, intCounter).PlayerID = guw(0).Depth_SG1 Then
-                B6AAA(0, 2) = gux(0, intCounter)
-                B6AAA(0, 2).DefendedBy = 2
-                C6AA1(0, 2) = gvb(0, intCounter)
-                intDefTally = intDefTally + B6AAA(0, 2).Rating_Defender
-            ElseIf gux(0, intCounter).PlayerID = guw(0).Depth_SF1 Then
-                B6AAA(0, 3) = gux(0, intCounter)
-                B6AAA(0, 3).DefendedBy = 3
-                C6AA1(0, 3) = gvb(0, intCounter)
-                intDefTally = intDefTally + B6AAA(0, 3).Rating_Defender
-            ElseIf gux(0, intCounter).PlayerID = guw(0).Depth_PF1 Then
-                B6AAA(0, 4) = gux(0, intCounter)
-                B6AAA(0, 4).DefendedBy = 4
-                C6AA1(0, 4) = gvb(0, intCounter)
-                intDefTally = intDefTally + B6AAA(0, 4).Rating_Defender
-            ElseIf gux(0, intCounter).PlayerID = guw(0).Depth_C1 Then
-                B6AAA(0, 5) = gux(0, intCounter)
-                B6AAA(0, 5).DefendedBy = 5
-                C6AA1(0, 5) = gvb(0, intCounter)
-                intDefTally = intDefTally + B6AAA(0, 5).Rating_Defender
+            If m_Roster(0, intCounter).PlayerID = m_Teams(0).Depth_PG1 Then
+                m_OnCourt(0, 1) = m_Roster(0, intCounter)
+                m_OnCourt(0, 1).DefendedBy = 1
+                m_OnCourtStats(0, 1) = m_RosterStats(0, intCounter)
+                intDefTally = intDefTally + m_OnCourt(0, 1).Rating_Defender
+            ElseIf m_Roster(0, intCounter).PlayerID = m_Teams(0).Depth_SG1 Then
+                m_OnCourt(0, 2) = m_Roster(0, intCounter)
+                m_OnCourt(0, 2).DefendedBy = 2
+                m_OnCourtStats(0, 2) = m_RosterStats(0, intCounter)
+                intDefTally = intDefTally + m_OnCourt(0, 2).Rating_Defender
+            ElseIf m_Roster(0, intCounter).PlayerID = m_Teams(0).Depth_SF1 Then
+                m_OnCourt(0, 3) = m_Roster(0, intCounter)
+                m_OnCourt(0, 3).DefendedBy = 3
+                m_OnCourtStats(0, 3) = m_RosterStats(0, intCounter)
+                intDefTally = intDefTally + m_OnCourt(0, 3).Rating_Defender
+            ElseIf m_Roster(0, intCounter).PlayerID = m_Teams(0).Depth_PF1 Then
+                m_OnCourt(0, 4) = m_Roster(0, intCounter)
+                m_OnCourt(0, 4).DefendedBy = 4
+                m_OnCourtStats(0, 4) = m_RosterStats(0, intCounter)
+                intDefTally = intDefTally + m_OnCourt(0, 4).Rating_Defender
+            ElseIf m_Roster(0, intCounter).PlayerID = m_Teams(0).Depth_C1 Then
+                m_OnCourt(0, 5) = m_Roster(0, intCounter)
+                m_OnCourt(0, 5).DefendedBy = 5
+                m_OnCourtStats(0, 5) = m_RosterStats(0, intCounter)
+                intDefTally = intDefTally + m_OnCourt(0, 5).Rating_Defender
             End If
         Next intCounter
         ' The tally is always divided by 5 and truncated. Starters of 60, 65, 70, 72 and 80 give
         ' 347 / 5 = 69.4, which becomes 69.
-        guw(0).TeamDefense = Int(intDefTally / 5)
+        m_Teams(0).TeamDefense = Int(intDefTally / 5)
 
         'get team defense
         intDefTally = 0
         For intCounter As Short = 1 To 12
-            If gux(1, intCounter).PlayerID = guw(1).Depth_PG1 Then
-                B6AAA(1, 1) = gux(1, intCounter)
-                B6AAA(1, 1).DefendedBy = 1
-                C6AA1(1, 1) = gvb(1, intCounter)
-                intDefTally = intDefTally + B6AAA(1, 1).Rating_Defender
-            ElseIf gux(1, intCounter).PlayerID = guw(1).Depth_SG1 Then
-                B6AAA(1, 2) = gux(1, intCounter)
-                B6AAA(1, 2).DefendedBy = 2
-                C6AA1(1, 2) = gvb(1, intCounter)
-                intDefTally = intDefTally + B6AAA(1, 2).Rating_Defender
-            ElseIf gux(1, intCounter).PlayerID = guw(1).Depth_SF1 Then
-                B6AAA(1, 3) = gux(1, intCounter)
-                B6AAA(1, 3).DefendedBy = 3
-                C6AA1(1, 3) = gvb(1, intCounter)
-                intDefTally = intDefTally + B6AAA(1, 3).Rating_Defender
-            ElseIf gux(1, intCounter).PlayerID = guw(1).Depth_PF1 Then
-                B6AAA(1, 4) = gux(1, intCounter)
-                B6AAA(1, 4).DefendedBy = 4
-                C6AA1(1, 4) = gvb(1, intCounter)
-                intDefTally = intDefTally + B6AAA(1, 4).Rating_Defender
-            ElseIf gux(1, intCounter).PlayerID = guw(1).Depth_C1 Then
-                B6AAA(1, 5) = gux(1, intCounter)
-                B6AAA(1, 5).DefendedBy = 5
-                C6AA1(1, 5) = gvb(1, intCounter)
-                intDefTally = intDefTally + B6AAA(1, 5).Rating_Defender
+            If m_Roster(1, intCounter).PlayerID = m_Teams(1).Depth_PG1 Then
+                m_OnCourt(1, 1) = m_Roster(1, intCounter)
+                m_OnCourt(1, 1).DefendedBy = 1
+                m_OnCourtStats(1, 1) = m_RosterStats(1, intCounter)
+                intDefTally = intDefTally + m_OnCourt(1, 1).Rating_Defender
+            ElseIf m_Roster(1, intCounter).PlayerID = m_Teams(1).Depth_SG1 Then
+                m_OnCourt(1, 2) = m_Roster(1, intCounter)
+                m_OnCourt(1, 2).DefendedBy = 2
+                m_OnCourtStats(1, 2) = m_RosterStats(1, intCounter)
+                intDefTally = intDefTally + m_OnCourt(1, 2).Rating_Defender
+            ElseIf m_Roster(1, intCounter).PlayerID = m_Teams(1).Depth_SF1 Then
+                m_OnCourt(1, 3) = m_Roster(1, intCounter)
+                m_OnCourt(1, 3).DefendedBy = 3
+                m_OnCourtStats(1, 3) = m_RosterStats(1, intCounter)
+                intDefTally = intDefTally + m_OnCourt(1, 3).Rating_Defender
+            ElseIf m_Roster(1, intCounter).PlayerID = m_Teams(1).Depth_PF1 Then
+                m_OnCourt(1, 4) = m_Roster(1, intCounter)
+                m_OnCourt(1, 4).DefendedBy = 4
+                m_OnCourtStats(1, 4) = m_RosterStats(1, intCounter)
+                intDefTally = intDefTally + m_OnCourt(1, 4).Rating_Defender
+            ElseIf m_Roster(1, intCounter).PlayerID = m_Teams(1).Depth_C1 Then
+                m_OnCourt(1, 5) = m_Roster(1, intCounter)
+                m_OnCourt(1, 5).DefendedBy = 5
+                m_OnCourtStats(1, 5) = m_RosterStats(1, intCounter)
+                intDefTally = intDefTally + m_OnCourt(1, 5).Rating_Defender
             End If
         Next intCounter
-        guw(1).TeamDefense = Int(intDefTally / 5)
+        m_Teams(1).TeamDefense = Int(intDefTally / 5)
 
         ' The file is closed before the substitution check and UI refresh, which need the starters
         ' and team defense set above.

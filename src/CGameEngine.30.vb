@@ -632,10 +632,10 @@ Partial Public Class CGameEngine
         Dim tempFouls As Short, tempInTrouble As Boolean, i As Short
         tempInTrouble = False
         For i = 1 To 12
-            If gux(intTeam, i).PlayerID = intPlayer Then
-                tempFouls = gvb(intTeam, i).Fouls
+            If m_Roster(intTeam, i).PlayerID = intPlayer Then
+                tempFouls = m_RosterStats(intTeam, i).Fouls
                 'CASE THE PLAYER IS OUT OF THE GAME
-                If gux(intTeam, i).IsOutOfGame = True Then
+                If m_Roster(intTeam, i).IsOutOfGame = True Then
                     ' Forcing 6 makes a player who is out of the game count as fouled out in every
                     ' quarter.
                     tempFouls = 6
@@ -684,8 +684,8 @@ Partial Public Class CGameEngine
         Dim temptrue As Boolean
         temptrue = False
         For tempCounter = 1 To 12
-            If gux(intTeam, tempCounter).PlayerID = intPlayer Then
-                If gux(intTeam, tempCounter).Rating_CurrentEnergy <= gux(intTeam, tempCounter).SubOut Then
+            If m_Roster(intTeam, tempCounter).PlayerID = intPlayer Then
+                If m_Roster(intTeam, tempCounter).Rating_CurrentEnergy <= m_Roster(intTeam, tempCounter).SubOut Then
                     temptrue = True
                 End If
             End If
@@ -707,23 +707,23 @@ Partial Public Class CGameEngine
         tempTrue = False
 
     For tempLooper = 1 To 12
-        If gux(intTeam, tempLooper).PlayerID = intPlayer Then
-            If gux(intTeam, tempLooper).Position = intPositionNeeded Then
+        If m_Roster(intTeam, tempLooper).PlayerID = intPlayer Then
+            If m_Roster(intTeam, tempLooper).Position = intPositionNeeded Then
                 tempTrue = True
             Else
-                If gux(intTeam, tempLooper).DepthPG = True And intPositionNeeded = 1 Then
+                If m_Roster(intTeam, tempLooper).DepthPG = True And intPositionNeeded = 1 Then
                     tempTrue = True
                 Else
-                    If gux(intTeam, tempLooper).DepthSG = True And intPositionNeeded = 2 Then
+                    If m_Roster(intTeam, tempLooper).DepthSG = True And intPositionNeeded = 2 Then
                         tempTrue = True
                     Else
-                        If gux(intTeam, tempLooper).DepthSF = True And intPositionNeeded = 3 Then
+                        If m_Roster(intTeam, tempLooper).DepthSF = True And intPositionNeeded = 3 Then
                             tempTrue = True
                         Else
-                            If gux(intTeam, tempLooper).DepthPF = True And intPositionNeeded = 4 Then
+                            If m_Roster(intTeam, tempLooper).DepthPF = True And intPositionNeeded = 4 Then
                                 tempTrue = True
                             Else
-                                If gux(intTeam, tempLooper).DepthC = True And intPositionNeeded = 5 Then
+                                If m_Roster(intTeam, tempLooper).DepthC = True And intPositionNeeded = 5 Then
                                     tempTrue = True
                                 End If
                             End If

@@ -2,17 +2,17 @@ Partial Public Class CGameEngine
 #Region "Private Variables"
     Private ReadOnly Property PlayerControl As g_UPlayerBox(,)
         Get
-            Return B6AAA
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property TeamTmpStats As g_UTeamGameInfo()
         Get
-            Return guw
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property PlayerStats As g_UPlayerBox(,)
         Get
-            Return gux
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property GameStatus As g_UGameStatus
@@ -22,7 +22,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property PlayerStatsTot As g_UPlayerGameLog(,)
         Get
-            Return gvb
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property RebTmp As g_UGame
@@ -139,16 +139,16 @@ Partial Public Class CGameEngine
                         Else
                             .HomeStatsGrid(1, ii - 1).Value = PlayerStats(0, i).FirstName & " " & PlayerStats(0, i).LastName
                         End If
-                        .HomeStatsGrid(2, ii - 1).Value = CStr(C6AA1(0, ii).Points)
-                        .HomeStatsGrid(3, ii - 1).Value = CStr(C6AA1(0, ii).Assists)
-                        .HomeStatsGrid(4, ii - 1).Value = CStr(C6AA1(0, ii).ORebs)
-                        .HomeStatsGrid(5, ii - 1).Value = CStr(C6AA1(0, ii).ORebs + C6AA1(0, ii).DRebs)
-                        .HomeStatsGrid(6, ii - 1).Value = CStr(C6AA1(0, ii).Steals)
-                        .HomeStatsGrid(7, ii - 1).Value = CStr(C6AA1(0, ii).Blocks)
-                        .HomeStatsGrid(8, ii - 1).Value = CStr(C6AA1(0, ii).Turnovers)
-                        .HomeStatsGrid(9, ii - 1).Value = CStr(C6AA1(0, ii).Fouls)
+                        .HomeStatsGrid(2, ii - 1).Value = CStr(m_OnCourtStats(0, ii).Points)
+                        .HomeStatsGrid(3, ii - 1).Value = CStr(m_OnCourtStats(0, ii).Assists)
+                        .HomeStatsGrid(4, ii - 1).Value = CStr(m_OnCourtStats(0, ii).ORebs)
+                        .HomeStatsGrid(5, ii - 1).Value = CStr(m_OnCourtStats(0, ii).ORebs + m_OnCourtStats(0, ii).DRebs)
+                        .HomeStatsGrid(6, ii - 1).Value = CStr(m_OnCourtStats(0, ii).Steals)
+                        .HomeStatsGrid(7, ii - 1).Value = CStr(m_OnCourtStats(0, ii).Blocks)
+                        .HomeStatsGrid(8, ii - 1).Value = CStr(m_OnCourtStats(0, ii).Turnovers)
+                        .HomeStatsGrid(9, ii - 1).Value = CStr(m_OnCourtStats(0, ii).Fouls)
                         .HomeStatsGrid(10, ii - 1).Value = CStr(Int(PlayerControl(0, ii).Rating_CurrentEnergy))
-                        .HomeStatsGrid(11, ii - 1).Value = C6AA1(0, ii).FGM & "-" & C6AA1(0, ii).FGA
+                        .HomeStatsGrid(11, ii - 1).Value = m_OnCourtStats(0, ii).FGM & "-" & m_OnCourtStats(0, ii).FGA
                     End With
                     HomePlayerJersey(ii).Text = PlayerStats(0, i).JerseyNumber
                     ' Energy is drained at double rate onto a 24-pixel bar. Energy 100 gives 24,
@@ -178,16 +178,16 @@ Partial Public Class CGameEngine
                         Else
                             .AwayStatsGrid(1, ii - 1).Value = PlayerStats(1, i).FirstName & " " & PlayerStats(1, i).LastName
                         End If
-                        .AwayStatsGrid(2, ii - 1).Value = CStr(C6AA1(1, ii).Points)
-                        .AwayStatsGrid(3, ii - 1).Value = CStr(C6AA1(1, ii).Assists)
-                        .AwayStatsGrid(4, ii - 1).Value = CStr(C6AA1(1, ii).ORebs)
-                        .AwayStatsGrid(5, ii - 1).Value = CStr(C6AA1(1, ii).ORebs + C6AA1(1, ii).DRebs)
-                        .AwayStatsGrid(6, ii - 1).Value = CStr(C6AA1(1, ii).Steals)
-                        .AwayStatsGrid(7, ii - 1).Value = CStr(C6AA1(1, ii).Blocks)
-                        .AwayStatsGrid(8, ii - 1).Value = CStr(C6AA1(1, ii).Turnovers)
-                        .AwayStatsGrid(9, ii - 1).Value = CStr(C6AA1(1, ii).Fouls)
+                        .AwayStatsGrid(2, ii - 1).Value = CStr(m_OnCourtStats(1, ii).Points)
+                        .AwayStatsGrid(3, ii - 1).Value = CStr(m_OnCourtStats(1, ii).Assists)
+                        .AwayStatsGrid(4, ii - 1).Value = CStr(m_OnCourtStats(1, ii).ORebs)
+                        .AwayStatsGrid(5, ii - 1).Value = CStr(m_OnCourtStats(1, ii).ORebs + m_OnCourtStats(1, ii).DRebs)
+                        .AwayStatsGrid(6, ii - 1).Value = CStr(m_OnCourtStats(1, ii).Steals)
+                        .AwayStatsGrid(7, ii - 1).Value = CStr(m_OnCourtStats(1, ii).Blocks)
+                        .AwayStatsGrid(8, ii - 1).Value = CStr(m_OnCourtStats(1, ii).Turnovers)
+                        .AwayStatsGrid(9, ii - 1).Value = CStr(m_OnCourtStats(1, ii).Fouls)
                         .AwayStatsGrid(10, ii - 1).Value = CStr(Int(PlayerControl(1, ii).Rating_CurrentEnergy))
-                        .AwayStatsGrid(11, ii - 1).Value = C6AA1(1, ii).FGM & "-" & C6AA1(1, ii).FGA
+                        .AwayStatsGrid(11, ii - 1).Value = m_OnCourtStats(1, ii).FGM & "-" & m_OnCourtStats(1, ii).FGA
                     End With
                     AwayPlayerJersey(ii).Text = PlayerStats(1, i).JerseyNumber
                     If Int((100 - (Int((100 - PlayerControl(1, ii).Rating_CurrentEnergy) * 2))) / 100 * 24) >= 0 Then
@@ -226,7 +226,7 @@ Partial Public Class CGameEngine
                     ' taken from both.
                     If PlayerStats(TeamCount, i).PlayerID = PlayerControl(TeamCount, ii).PlayerID Then
                         bMatch = True
-                        tempOR = tempOR + C6AA1(TeamCount, ii).ORebs
+                        tempOR = tempOR + m_OnCourtStats(TeamCount, ii).ORebs
                     End If
                 Next ii
                 If bMatch = False Then tempOR = tempOR + PlayerStatsTot(TeamCount, i).ORebs
@@ -246,7 +246,7 @@ Partial Public Class CGameEngine
                 For ii = 1 To 5
                     If PlayerStats(TeamCount, i).PlayerID = PlayerControl(TeamCount, ii).PlayerID Then
                         bMatch = True
-                        tempDR = tempDR + C6AA1(TeamCount, ii).DRebs
+                        tempDR = tempDR + m_OnCourtStats(TeamCount, ii).DRebs
                     End If
                 Next ii
                 If bMatch = False Then tempDR = tempDR + PlayerStatsTot(TeamCount, i).DRebs
@@ -263,7 +263,7 @@ Partial Public Class CGameEngine
                 For ii = 1 To 5
                     If PlayerStats(TeamCount, i).PlayerID = PlayerControl(TeamCount, ii).PlayerID Then
                         bMatch = True
-                        tempBLK = tempBLK + C6AA1(TeamCount, ii).Blocks
+                        tempBLK = tempBLK + m_OnCourtStats(TeamCount, ii).Blocks
                     End If
                 Next ii
                 If bMatch = False Then tempBLK = tempBLK + PlayerStatsTot(TeamCount, i).Blocks
@@ -276,7 +276,7 @@ Partial Public Class CGameEngine
                 For ii = 1 To 5
                     If PlayerStats(TeamCount, i).PlayerID = PlayerControl(TeamCount, ii).PlayerID Then
                         bMatch = True
-                        TempSTL = TempSTL + C6AA1(TeamCount, ii).Steals
+                        TempSTL = TempSTL + m_OnCourtStats(TeamCount, ii).Steals
                     End If
                 Next ii
                 If bMatch = False Then TempSTL = TempSTL + PlayerStatsTot(TeamCount, i).Steals
@@ -289,7 +289,7 @@ Partial Public Class CGameEngine
                 For ii = 1 To 5
                     If PlayerStats(TeamCount, i).PlayerID = PlayerControl(TeamCount, ii).PlayerID Then
                         bMatch = True
-                        tempTO = tempTO + C6AA1(TeamCount, ii).Turnovers
+                        tempTO = tempTO + m_OnCourtStats(TeamCount, ii).Turnovers
                     End If
                 Next ii
                 If bMatch = False Then tempTO = tempTO + PlayerStatsTot(TeamCount, i).Turnovers
@@ -304,8 +304,8 @@ Partial Public Class CGameEngine
                 For ii = 1 To 5
                     If PlayerStats(TeamCount, i).PlayerID = PlayerControl(TeamCount, ii).PlayerID Then
                         bMatch = True
-                        tempFGA = tempFGA + C6AA1(TeamCount, ii).FGA
-                        tempFGM = tempFGM + C6AA1(TeamCount, ii).FGM
+                        tempFGA = tempFGA + m_OnCourtStats(TeamCount, ii).FGA
+                        tempFGM = tempFGM + m_OnCourtStats(TeamCount, ii).FGM
                     End If
                 Next ii
                 If bMatch = False Then
@@ -331,8 +331,8 @@ Partial Public Class CGameEngine
                 For ii = 1 To 5
                     If PlayerStats(TeamCount, i).PlayerID = PlayerControl(TeamCount, ii).PlayerID Then
                         bMatch = True
-                        tempFGA = tempFGA + C6AA1(TeamCount, ii).FTA
-                        tempFGM = tempFGM + C6AA1(TeamCount, ii).FTM
+                        tempFGA = tempFGA + m_OnCourtStats(TeamCount, ii).FTA
+                        tempFGM = tempFGM + m_OnCourtStats(TeamCount, ii).FTM
                     End If
                 Next ii
                 If bMatch = False Then
@@ -354,8 +354,8 @@ Partial Public Class CGameEngine
                 For ii = 1 To 5
                     If PlayerStats(TeamCount, i).PlayerID = PlayerControl(TeamCount, ii).PlayerID Then
                         bMatch = True
-                        tempFGA = tempFGA + C6AA1(TeamCount, ii).FGA3
-                        tempFGM = tempFGM + C6AA1(TeamCount, ii).FGM3
+                        tempFGA = tempFGA + m_OnCourtStats(TeamCount, ii).FGA3
+                        tempFGM = tempFGM + m_OnCourtStats(TeamCount, ii).FGM3
                     End If
                 Next ii
                 If bMatch = False Then

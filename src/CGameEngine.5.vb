@@ -53,13 +53,13 @@ Partial Public Class CGameEngine
         Do While jVar <= 1
             ' Slots 1-5 hold the depth chart starters by position (PG to C), and slots 6-12
             ' hold the seven bench players.
-            uVar(jVar, 1) = guw(jVar).Depth_PG1
-            uVar(jVar, 2) = guw(jVar).Depth_SG1
-            uVar(jVar, 3) = guw(jVar).Depth_SF1
-            uVar(jVar, 4) = guw(jVar).Depth_PF1
-            uVar(jVar, 5) = guw(jVar).Depth_C1
+            uVar(jVar, 1) = m_Teams(jVar).Depth_PG1
+            uVar(jVar, 2) = m_Teams(jVar).Depth_SG1
+            uVar(jVar, 3) = m_Teams(jVar).Depth_SF1
+            uVar(jVar, 4) = m_Teams(jVar).Depth_PF1
+            uVar(jVar, 5) = m_Teams(jVar).Depth_C1
             For kVar = 6 To 12
-                uVar(jVar, kVar) = guw(jVar).Depth_Bench(kVar - 5)
+                uVar(jVar, kVar) = m_Teams(jVar).Depth_Bench(kVar - 5)
             Next
             jVar = jVar + 1
         Loop
@@ -82,9 +82,9 @@ Partial Public Class CGameEngine
                 For lVar = 1 To 5
                     ' Copy the state of the players on the floor back into the substitution
                     ' arrays, so the checks below see it as it is now.
-                    If gux(jVar, kVar).PlayerID = B6AAA(jVar, lVar).PlayerID Then ' if player is on the court
-                        gux(jVar, kVar) = B6AAA(jVar, lVar) ' set lineup defense, etc reflect the current defensive situation
-                        gvb(jVar, kVar) = C6AA1(jVar, lVar) ' same for the substitutions matrix
+                    If m_Roster(jVar, kVar).PlayerID = m_OnCourt(jVar, lVar).PlayerID Then ' if player is on the court
+                        m_Roster(jVar, kVar) = m_OnCourt(jVar, lVar) ' set lineup defense, etc reflect the current defensive situation
+                        m_RosterStats(jVar, kVar) = m_OnCourtStats(jVar, lVar) ' same for the substitutions matrix
                     End If
                 Next
             Next
@@ -164,9 +164,9 @@ Partial Public Class CGameEngine
             Do While jVar <= 5
                 ' Keep the shooter on the floor. If the new column lists him, he takes that
                 ' slot, and ShootingPlayer and PlayerWithBall follow him to the new index.
-                If guw(ShootingTeam).SubMatrix(jVar, nVar) = B6AAA(ShootingTeam, ShootingPlayer).PlayerID Then
+                If m_Teams(ShootingTeam).SubMatrix(jVar, nVar) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID Then
                     oVar = True
-                    C3AA1(ShootingTeam, jVar) = B6AAA(ShootingTeam, ShootingPlayer).PlayerID
+                    C3AA1(ShootingTeam, jVar) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = jVar
                     m_GameStatus.PlayerWithBall = ShootingPlayer
                     jVar = 5 'exit loop
@@ -174,7 +174,7 @@ Partial Public Class CGameEngine
                 jVar = jVar + 1
             Loop
             ' insert the original shooter
-            If oVar = False Then C3AA1(ShootingTeam, ShootingPlayer) = B6AAA(ShootingTeam, ShootingPlayer).PlayerID
+            If oVar = False Then C3AA1(ShootingTeam, ShootingPlayer) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
 
         End If
 
@@ -196,9 +196,9 @@ Partial Public Class CGameEngine
                     If C3AA1(jVar, kVar) = 0 Then
                         ' First choice is the player the SubMatrix lists for this slot, unless
                         ' he is in foul trouble or tired.
-                        If IsInFoulTrouble(jVar, guw(jVar).SubMatrix(kVar, nVar)) = False Then
-                            If IsPlayerTired(jVar, guw(jVar).SubMatrix(kVar, nVar)) = False Then
-                                C3AA1(jVar, kVar) = guw(jVar).SubMatrix(kVar, nVar)
+                        If IsInFoulTrouble(jVar, m_Teams(jVar).SubMatrix(kVar, nVar)) = False Then
+                            If IsPlayerTired(jVar, m_Teams(jVar).SubMatrix(kVar, nVar)) = False Then
+                                C3AA1(jVar, kVar) = m_Teams(jVar).SubMatrix(kVar, nVar)
                             End If
 
                         End If
@@ -302,12 +302,12 @@ Partial Public Class CGameEngine
                                     ' is not read again after the previous pass.
                                     nVar = 1
                                     Do While nVar <= 12
-                                        If gux(jVar, nVar).PlayerID = uVar(jVar, mVar) Then
+                                        If m_Roster(jVar, nVar).PlayerID = uVar(jVar, mVar) Then
 
-                                            rVar = gvb(jVar, nVar).Fouls
+                                            rVar = m_RosterStats(jVar, nVar).Fouls
                                             ' A player out of the game is given 6 fouls so he is
                                             ' skipped the same as one who fouled out.
-                                            If gux(jVar, nVar).IsOutOfGame Then rVar = 6
+                                            If m_Roster(jVar, nVar).IsOutOfGame Then rVar = 6
                                         End If
                                         nVar = nVar + 1
                                     Loop
@@ -345,9 +345,9 @@ Partial Public Class CGameEngine
                             If IsInGameAlready(jVar, uVar(jVar, mVar)) = False Then
                                 nVar = 1
                                 Do While nVar <= 12
-                                    If gux(jVar, nVar).PlayerID = uVar(jVar, mVar) Then
-                                        rVar = gvb(jVar, nVar).Fouls
-                                        If gux(jVar, nVar).IsOutOfGame Then rVar = 6
+                                    If m_Roster(jVar, nVar).PlayerID = uVar(jVar, mVar) Then
+                                        rVar = m_RosterStats(jVar, nVar).Fouls
+                                        If m_Roster(jVar, nVar).IsOutOfGame Then rVar = 6
 
                                     End If
                                     nVar = nVar + 1
@@ -401,7 +401,7 @@ Partial Public Class CGameEngine
                     Do While mVar <= 5
                         ' A slot counts as a substitution only when its player is nowhere in
                         ' the current live lineup. Empty slots are never logged.
-                        If C3AA1(jVar, kVar) = B6AAA(jVar, mVar).PlayerID Or C3AA1(jVar, kVar) = 0 Then zVar = False
+                        If C3AA1(jVar, kVar) = m_OnCourt(jVar, mVar).PlayerID Or C3AA1(jVar, kVar) = 0 Then zVar = False
                         mVar = mVar + 1
                     Loop
                     If zVar Then
@@ -409,7 +409,7 @@ Partial Public Class CGameEngine
                         ' The team name header is written once, before the first incoming
                         ' player.
                         If fVar = False Then
-                            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & guw(jVar).TeamName & " Substitutions"
+                            frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & vbNewLine & m_Teams(jVar).TeamName & " Substitutions"
                             frmGameScreenMod.txtPBP.Select(Len(frmGameScreenMod.txtPBP.Text), 0)
                             frmGameScreenMod.txtPBP.ScrollToCaret()
                             fVar = True
@@ -437,13 +437,13 @@ Partial Public Class CGameEngine
                 Do While kVar <= 5
                     mVar = 1
                     Do While mVar <= 12
-                        If gux(jVar, mVar).PlayerID = C3AA1(jVar, kVar) Then
+                        If m_Roster(jVar, mVar).PlayerID = C3AA1(jVar, kVar) Then
                             ' DefendedBy belongs to the slot, not the player, so the incoming
                             ' player keeps the outgoing player's matchup.
-                            rVar = B6AAA(jVar, kVar).DefendedBy
-                            B6AAA(jVar, kVar) = gux(jVar, mVar)
-                            C6AA1(jVar, kVar) = gvb(jVar, mVar)
-                            B6AAA(jVar, kVar).DefendedBy = rVar
+                            rVar = m_OnCourt(jVar, kVar).DefendedBy
+                            m_OnCourt(jVar, kVar) = m_Roster(jVar, mVar)
+                            m_OnCourtStats(jVar, kVar) = m_RosterStats(jVar, mVar)
+                            m_OnCourt(jVar, kVar).DefendedBy = rVar
                             If jVar = 0 Then frmGameScreen.SetHomeLineup(C3AA1(jVar, kVar), kVar) ' just to set eyes/ defense
                             If jVar = 1 Then frmGameScreen.SetAwayLineup(C3AA1(jVar, kVar), kVar) ' just to set eyes/ defense
 
@@ -463,11 +463,11 @@ Partial Public Class CGameEngine
             With frmGameScreen
                 For jVar = 1 To 5
                     ' do home
-                    C7AA1(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(B6AAA(0, jVar).PlayerID).TeamID).HomeNoColor)
+                    C7AA1(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(m_OnCourt(0, jVar).PlayerID).TeamID).HomeNoColor)
                     ' A missing jersey file leaves the box empty instead of failing the load.
                     Dim pVar As System.Drawing.Image = gvf(jVar).Image
-                    If fileExists(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(B6AAA(0, jVar).PlayerID).TeamID).GetHomeJerseyPath()) Then
-                        gvf(jVar).Image = System.Drawing.Bitmap.FromFile(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(B6AAA(0, jVar).PlayerID).TeamID).GetHomeJerseyPath())
+                    If fileExists(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(m_OnCourt(0, jVar).PlayerID).TeamID).GetHomeJerseyPath()) Then
+                        gvf(jVar).Image = System.Drawing.Bitmap.FromFile(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(m_OnCourt(0, jVar).PlayerID).TeamID).GetHomeJerseyPath())
                     Else
                         gvf(jVar).Image = Nothing
                     End If
@@ -476,10 +476,10 @@ Partial Public Class CGameEngine
                     C7AA1(jVar).Visible = True
 
                     ' do away
-                    gvg(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(B6AAA(1, jVar).PlayerID).TeamID).AwayNoColor)
+                    gvg(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(m_OnCourt(1, jVar).PlayerID).TeamID).AwayNoColor)
                     pVar = B7AAA(jVar).Image
-                    If fileExists(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(B6AAA(1, jVar).PlayerID).TeamID).GetAwayJerseyPath()) Then
-                        B7AAA(jVar).Image = System.Drawing.Bitmap.FromFile(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(B6AAA(1, jVar).PlayerID).TeamID).GetAwayJerseyPath())
+                    If fileExists(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(m_OnCourt(1, jVar).PlayerID).TeamID).GetAwayJerseyPath()) Then
+                        B7AAA(jVar).Image = System.Drawing.Bitmap.FromFile(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(m_OnCourt(1, jVar).PlayerID).TeamID).GetAwayJerseyPath())
                     Else
                         B7AAA(jVar).Image = Nothing
                     End If
@@ -577,7 +577,7 @@ Partial Public Class CGameEngine
                         gvc.PlayFlag = "NewQ"
 
                     Else
-                        frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the game." & vbNewLine & "The final score is " & guw(0).CityName & " " & m_GameStatus.ScoreHome & " and " & guw(1).CityName & " " & m_GameStatus.ScoreAway & vbNewLine & vbNewLine & "<< Press the play button to continue to post-game wrap-up >>"
+                        frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the game." & vbNewLine & "The final score is " & m_Teams(0).CityName & " " & m_GameStatus.ScoreHome & " and " & m_Teams(1).CityName & " " & m_GameStatus.ScoreAway & vbNewLine & vbNewLine & "<< Press the play button to continue to post-game wrap-up >>"
                         frmGameScreenMod.txtPBP.Select(Len(frmGameScreenMod.txtPBP.Text), 0)
                         frmGameScreenMod.txtPBP.ScrollToCaret()
                         frmGameScreen.labPBP.Text = "End Of Game - Press Play Button"

@@ -59,7 +59,7 @@ Partial Public Class CGameEngine
 				' PlayCalled 0 and OffenseSet at most 1.
 				If HomeControl = 0 And m_GameStatus.Possession = 0 And m_GameStatus.FoulOnPlay = False Then
 					If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 9 Then
-						If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And guw(m_GameStatus.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
+						If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
 							TimeOutFlag = True
 							TimeOutTeam = 0
 						End If
@@ -67,7 +67,7 @@ Partial Public Class CGameEngine
 				End If
 				If VisitorControl = 0 And m_GameStatus.Possession = 1 And m_GameStatus.FoulOnPlay = False Then
 					If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 9 Then
-						If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And guw(m_GameStatus.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
+						If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
 							TimeOutFlag = True
 							TimeOutTeam = 1
 						End If
@@ -227,57 +227,57 @@ Partial Public Class CGameEngine
 			For I = 1 To 5
 				' The home computer marks Doubled on visitor row 1, so each side flags the other
 				' side's scorers.
-				If B6AAA(1, I).Rating_Scoring >= 80 Then
+				If m_OnCourt(1, I).Rating_Scoring >= 80 Then
 					RN = CInt(Int((100 * Rnd()) + 1))
-					' The chance is 20 in 100 when C6AA1(0, I) has under 5 fouls and 10 in 100 at
+					' The chance is 20 in 100 when m_OnCourtStats(0, I) has under 5 fouls and 10 in 100 at
 					' exactly 5. Six or more fouls always clears Doubled.
-					If RN <= 20 And C6AA1(0, I).Fouls < 5 Then
-						B6AAA(1, I).Doubled = 1
-					ElseIf RN <= 10 And C6AA1(0, I).Fouls = 5 Then
-						B6AAA(1, I).Doubled = 1
+					If RN <= 20 And m_OnCourtStats(0, I).Fouls < 5 Then
+						m_OnCourt(1, I).Doubled = 1
+					ElseIf RN <= 10 And m_OnCourtStats(0, I).Fouls = 5 Then
+						m_OnCourt(1, I).Doubled = 1
 					Else
-						B6AAA(1, I).Doubled = 0
+						m_OnCourt(1, I).Doubled = 0
 					End If
 				Else
-					B6AAA(1, I).Doubled = 0
+					m_OnCourt(1, I).Doubled = 0
 				End If
 			Next 
 		End If
 		If VisitorControl = 0 Then
 			For I = 1 To 5
-				If B6AAA(0, I).Rating_Scoring >= 80 Then
+				If m_OnCourt(0, I).Rating_Scoring >= 80 Then
 					RN = CInt(Int((100 * Rnd()) + 1))
-					If RN <= 20 And C6AA1(1, I).Fouls < 5 Then
-						B6AAA(0, I).Doubled = 1
-					ElseIf RN <= 10 And C6AA1(1, I).Fouls = 5 Then
-						B6AAA(0, I).Doubled = 1
+					If RN <= 20 And m_OnCourtStats(1, I).Fouls < 5 Then
+						m_OnCourt(0, I).Doubled = 1
+					ElseIf RN <= 10 And m_OnCourtStats(1, I).Fouls = 5 Then
+						m_OnCourt(0, I).Doubled = 1
 					Else
-						B6AAA(0, I).Doubled = 0
+						m_OnCourt(0, I).Doubled = 0
 					End If
 				Else
-					B6AAA(0, I).Doubled = 0
+					m_OnCourt(0, I).Doubled = 0
 				End If
 			Next 
 		End If
 		
 		If HomeControl = 0 Then
 			For I = 1 To 5
-				If B6AAA(1, I).Rating_Scoring >= 80 Then
-					If B6AAA(0, B6AAA(1, I).DefendedBy).Rating_Defender < 85 Then
+				If m_OnCourt(1, I).Rating_Scoring >= 80 Then
+					If m_OnCourt(0, m_OnCourt(1, I).DefendedBy).Rating_Defender < 85 Then
 						RefCall = False
 						For S = 1 To 5
-							If B6AAA(0, S).Rating_Defender >= 85 And B6AAA(0, S).Rating_Scoring < 84 Then
+							If m_OnCourt(0, S).Rating_Defender >= 85 And m_OnCourt(0, S).Rating_Scoring < 84 Then
 								For J = 1 To 5
-									If B6AAA(1, J).DefendedBy = S Then
+									If m_OnCourt(1, J).DefendedBy = S Then
 										' Swap only if I's current defender is at most 2 shorter
 										' and at most 20 heavier than S. For example, heights 78
 										' against 80 pass, but 77 against 80 do not. Exchanging
 										' the two values keeps every defender guarding exactly one
 										' opponent.
-										If (B6AAA(1, J).Rating_Scoring < 85) And (B6AAA(0, B6AAA(1, I).DefendedBy).Height - B6AAA(0, B6AAA(1, J).DefendedBy).Height >= -2) And (B6AAA(0, B6AAA(1, I).DefendedBy).Weight - B6AAA(0, B6AAA(1, J).DefendedBy).Weight <= 20) Then
-											TEMPRND = B6AAA(1, I).DefendedBy
-											B6AAA(1, I).DefendedBy = B6AAA(1, J).DefendedBy
-											B6AAA(1, J).DefendedBy = TEMPRND
+										If (m_OnCourt(1, J).Rating_Scoring < 85) And (m_OnCourt(0, m_OnCourt(1, I).DefendedBy).Height - m_OnCourt(0, m_OnCourt(1, J).DefendedBy).Height >= -2) And (m_OnCourt(0, m_OnCourt(1, I).DefendedBy).Weight - m_OnCourt(0, m_OnCourt(1, J).DefendedBy).Weight <= 20) Then
+											TEMPRND = m_OnCourt(1, I).DefendedBy
+											m_OnCourt(1, I).DefendedBy = m_OnCourt(1, J).DefendedBy
+											m_OnCourt(1, J).DefendedBy = TEMPRND
 											' Setting the loop variable to 5 ends this loop after
 											' the current pass, so each scorer gets at most one
 											' swap.
@@ -296,17 +296,17 @@ Partial Public Class CGameEngine
 		
 		If VisitorControl = 0 Then
 			For I = 1 To 5
-				If B6AAA(0, I).Rating_Scoring >= 80 Then
-					If B6AAA(1, B6AAA(0, I).DefendedBy).Rating_Defender < 85 Then
+				If m_OnCourt(0, I).Rating_Scoring >= 80 Then
+					If m_OnCourt(1, m_OnCourt(0, I).DefendedBy).Rating_Defender < 85 Then
 						RefCall = False
 						For S = 1 To 5
-							If B6AAA(1, S).Rating_Defender >= 85 And B6AAA(1, S).Rating_Scoring < 84 Then
+							If m_OnCourt(1, S).Rating_Defender >= 85 And m_OnCourt(1, S).Rating_Scoring < 84 Then
 								For J = 1 To 5
-									If B6AAA(0, J).DefendedBy = S Then
-										If (B6AAA(0, J).Rating_Scoring < 85) And (B6AAA(1, B6AAA(0, I).DefendedBy).Height - B6AAA(1, B6AAA(0, J).DefendedBy).Height >= -2) And (B6AAA(1, B6AAA(0, I).DefendedBy).Weight - B6AAA(1, B6AAA(0, J).DefendedBy).Weight <= 20) Then
-											TEMPRND = B6AAA(0, I).DefendedBy
-											B6AAA(0, I).DefendedBy = B6AAA(0, J).DefendedBy
-											B6AAA(0, J).DefendedBy = TEMPRND
+									If m_OnCourt(0, J).DefendedBy = S Then
+										If (m_OnCourt(0, J).Rating_Scoring < 85) And (m_OnCourt(1, m_OnCourt(0, I).DefendedBy).Height - m_OnCourt(1, m_OnCourt(0, J).DefendedBy).Height >= -2) And (m_OnCourt(1, m_OnCourt(0, I).DefendedBy).Weight - m_OnCourt(1, m_OnCourt(0, J).DefendedBy).Weight <= 20) Then
+											TEMPRND = m_OnCourt(0, I).DefendedBy
+											m_OnCourt(0, I).DefendedBy = m_OnCourt(0, J).DefendedBy
+											m_OnCourt(0, J).DefendedBy = TEMPRND
 											J = 5
 											RefCall = True
 										End If
@@ -322,20 +322,20 @@ Partial Public Class CGameEngine
 		
 		If HomeControl = 0 Then
 			For I = 1 To 5
-				If B6AAA(1, I).Rating_Scoring >= 80 Then
-					If PlayerList.Item(B6AAA(0, B6AAA(1, I).DefendedBy).PlayerID).Credits >= 2000 Then
+				If m_OnCourt(1, I).Rating_Scoring >= 80 Then
+					If PlayerList.Item(m_OnCourt(0, m_OnCourt(1, I).DefendedBy).PlayerID).Credits >= 2000 Then
 						' Foul trouble means 2 or more fouls in quarter 1, 3 in quarter 2, 4 in
 						' quarter 3, or 5 from quarter 4 on while Minutes is still 5 or more.
-						If (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3) Or (C6AA1(0, B6AAA(1, I).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5) Then
+						If (m_OnCourtStats(0, m_OnCourt(1, I).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1) Or (m_OnCourtStats(0, m_OnCourt(1, I).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2) Or (m_OnCourtStats(0, m_OnCourt(1, I).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3) Or (m_OnCourtStats(0, m_OnCourt(1, I).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5) Then
 							RefCall = False
 							For S = 1 To 5
-								If (B6AAA(0, S).Rating_Defender >= 65) Then
+								If (m_OnCourt(0, S).Rating_Defender >= 65) Then
 									For J = 1 To 5
-										If B6AAA(1, J).DefendedBy = S Then ' 'IF SMALLER DOESNT WORK WITH SCORING, THEN WHOEVER HAS ATTACKERFOUL STAYS OPEN AND OTHER DEFENDS HIM WHERE
-											If (B6AAA(1, J).Rating_Scoring < B6AAA(1, I).Rating_Scoring) And (B6AAA(0, B6AAA(1, I).DefendedBy).Height - B6AAA(0, B6AAA(1, J).DefendedBy).Height >= -2) And (B6AAA(0, B6AAA(1, I).DefendedBy).Weight - B6AAA(0, B6AAA(1, J).DefendedBy).Weight <= 20) Then
-												TEMPRND = B6AAA(1, I).DefendedBy
-												B6AAA(1, I).DefendedBy = B6AAA(1, J).DefendedBy
-												B6AAA(1, J).DefendedBy = TEMPRND
+										If m_OnCourt(1, J).DefendedBy = S Then ' 'IF SMALLER DOESNT WORK WITH SCORING, THEN WHOEVER HAS ATTACKERFOUL STAYS OPEN AND OTHER DEFENDS HIM WHERE
+											If (m_OnCourt(1, J).Rating_Scoring < m_OnCourt(1, I).Rating_Scoring) And (m_OnCourt(0, m_OnCourt(1, I).DefendedBy).Height - m_OnCourt(0, m_OnCourt(1, J).DefendedBy).Height >= -2) And (m_OnCourt(0, m_OnCourt(1, I).DefendedBy).Weight - m_OnCourt(0, m_OnCourt(1, J).DefendedBy).Weight <= 20) Then
+												TEMPRND = m_OnCourt(1, I).DefendedBy
+												m_OnCourt(1, I).DefendedBy = m_OnCourt(1, J).DefendedBy
+												m_OnCourt(1, J).DefendedBy = TEMPRND
 												J = 5
 												RefCall = True
 											End If
@@ -352,18 +352,18 @@ Partial Public Class CGameEngine
 		
 		If VisitorControl = 0 Then
 			For I = 1 To 5
-				If B6AAA(0, I).Rating_Scoring >= 80 Then
-					If PlayerList.Item(B6AAA(1, B6AAA(0, I).DefendedBy).PlayerID).Credits >= 2000 Then
-						If (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3) Or (C6AA1(1, B6AAA(0, I).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5) Then
+				If m_OnCourt(0, I).Rating_Scoring >= 80 Then
+					If PlayerList.Item(m_OnCourt(1, m_OnCourt(0, I).DefendedBy).PlayerID).Credits >= 2000 Then
+						If (m_OnCourtStats(1, m_OnCourt(0, I).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1) Or (m_OnCourtStats(1, m_OnCourt(0, I).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2) Or (m_OnCourtStats(1, m_OnCourt(0, I).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3) Or (m_OnCourtStats(1, m_OnCourt(0, I).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5) Then
 							RefCall = False
 							For S = 1 To 5
-								If (B6AAA(1, S).Rating_Defender >= 65) Then
+								If (m_OnCourt(1, S).Rating_Defender >= 65) Then
 									For J = 1 To 5
-										If B6AAA(0, J).DefendedBy = S Then
-											If (B6AAA(0, J).Rating_Scoring < B6AAA(0, I).Rating_Scoring) And (B6AAA(1, B6AAA(0, I).DefendedBy).Height - B6AAA(1, B6AAA(0, J).DefendedBy).Height >= -2) And (B6AAA(1, B6AAA(0, I).DefendedBy).Weight - B6AAA(1, B6AAA(0, J).DefendedBy).Weight <= 20) Then
-												TEMPRND = B6AAA(0, I).DefendedBy
-												B6AAA(0, I).DefendedBy = B6AAA(0, J).DefendedBy
-												B6AAA(0, J).DefendedBy = TEMPRND
+										If m_OnCourt(0, J).DefendedBy = S Then
+											If (m_OnCourt(0, J).Rating_Scoring < m_OnCourt(0, I).Rating_Scoring) And (m_OnCourt(1, m_OnCourt(0, I).DefendedBy).Height - m_OnCourt(1, m_OnCourt(0, J).DefendedBy).Height >= -2) And (m_OnCourt(1, m_OnCourt(0, I).DefendedBy).Weight - m_OnCourt(1, m_OnCourt(0, J).DefendedBy).Weight <= 20) Then
+												TEMPRND = m_OnCourt(0, I).DefendedBy
+												m_OnCourt(0, I).DefendedBy = m_OnCourt(0, J).DefendedBy
+												m_OnCourt(0, J).DefendedBy = TEMPRND
 												J = 5
 												RefCall = True
 											End If
@@ -382,10 +382,10 @@ Partial Public Class CGameEngine
 			For S = 0 To 1
 				' CheckState converts to 0 for Unchecked and 1 for Checked. Boxes of
 				' human-controlled teams are copied as well.
-				guw(S).ShootThrees = CShort(gvy(S).CheckState)
-				guw(S).IntFoul = CShort(gvx(S).CheckState)
-				guw(S).TwoForOne = CShort(gvz(S).CheckState)
-				guw(S).LastShot = CShort(B9AAA(S).CheckState)
+				m_Teams(S).ShootThrees = CShort(gvy(S).CheckState)
+				m_Teams(S).IntFoul = CShort(gvx(S).CheckState)
+				m_Teams(S).TwoForOne = CShort(gvz(S).CheckState)
+				m_Teams(S).LastShot = CShort(B9AAA(S).CheckState)
 			Next 
 		End With
 	End Sub
@@ -462,8 +462,8 @@ Partial Public Class CGameEngine
 			For I = 1 To 12
 				' Quarter has already advanced, so a player needs 6 minutes per finished quarter
 				' to lose 1 endurance. For example, entering quarter 3 the mark is 12 minutes.
-				If Int(gvb(S, I).SecondsPlayed / 60) >= 6 * (m_GameStatus.Quarter - 1) Then
-					gux(S, I).Rating_Endurance = gux(S, I).Rating_Endurance - 1
+				If Int(m_RosterStats(S, I).SecondsPlayed / 60) >= 6 * (m_GameStatus.Quarter - 1) Then
+					m_Roster(S, I).Rating_Endurance = m_Roster(S, I).Rating_Endurance - 1
 				End If
 			Next 
 		Next 
@@ -472,16 +472,16 @@ Partial Public Class CGameEngine
 		TimeOutTeam = -1
 		TimeOut()
 		
-		' Entering quarter 3 refills energy to MaxHealth in both gux and B6AAA.
+		' Entering quarter 3 refills energy to MaxHealth in both m_Roster and m_OnCourt.
 		If m_GameStatus.Quarter = 3 Then
 			For S = 0 To 1
 				For I = 1 To 12
-					gux(S, I).Rating_CurrentEnergy = gux(S, I).Rating_MaxHealth
+					m_Roster(S, I).Rating_CurrentEnergy = m_Roster(S, I).Rating_MaxHealth
 				Next 
 			Next 
 			For S = 0 To 1
 				For I = 1 To 5
-					B6AAA(S, I).Rating_CurrentEnergy = B6AAA(S, I).Rating_MaxHealth
+					m_OnCourt(S, I).Rating_CurrentEnergy = m_OnCourt(S, I).Rating_MaxHealth
 				Next 
 			Next 
 		End If

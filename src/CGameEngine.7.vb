@@ -44,10 +44,10 @@ Partial Public Class CGameEngine
                     MsgBox("ATTENTION : You have been ejected from the game." & vbNewLine & "You no longer have control over your team for the remainder of this game.", , "Ejection")
                 End If
                 ' The coach from GetCoachID(2) takes over the name, temper, strategy and photo.
-                guy(0).CoachName = NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).GetLastName
+                guy(0).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetLastName
                 ' Temper is the inverse of personality; for example, Personality 8 gives Temper 3.
-                guy(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).Personality
-                guy(0).Strategy = NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).GetStrategy(1)
+                guy(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).Personality
+                guy(0).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetStrategy(1)
                 ' 90 or higher gives a bonus of 2, 80 to 89 gives 1, and anything lower gives 0.
                 If guy(0).Strategy >= 90 Then
                     guy(0).StrategyAddition = 2
@@ -56,7 +56,7 @@ Partial Public Class CGameEngine
                 Else
                     guy(0).StrategyAddition = 0
                 End If
-                guy(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(guw(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto
+                guy(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto
                 ' Zero stops the user from controlling this team for the rest of the game.
                 HomeControl = 0
                 ' Favour is set back to -2, so WorkRef needs more complaints to reach the -8
@@ -93,9 +93,9 @@ Partial Public Class CGameEngine
                 If VisitorControl = 1 Then
                     MsgBox("ATTENTION : You have been ejected from the game." & vbNewLine & "You no longer have control over your team for the remainder of this game.", , "Ejection")
                 End If
-                guy(1).CoachName = NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).GetLastName
-                guy(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).Personality
-                guy(1).Strategy = NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).GetStrategy(1)
+                guy(1).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetLastName
+                guy(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).Personality
+                guy(1).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetStrategy(1)
                 If guy(1).Strategy >= 90 Then
                     guy(1).StrategyAddition = 2
                 ElseIf guy(1).Strategy >= 80 Then
@@ -103,7 +103,7 @@ Partial Public Class CGameEngine
                 Else
                     guy(1).StrategyAddition = 0
                 End If
-                guy(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(guw(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto
+                guy(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto
                 VisitorControl = 0
                 guz.VisitorFavor = -2
             Else
@@ -131,7 +131,7 @@ Partial Public Class CGameEngine
                         ' for example, 60 and 80 give Int(33 + 36) = 69, so j from 69 to 95 passes
                         ' (27 of 95).
                         j = Int(95 * Rnd()) + 1
-                        If j >= Int((B6AAA(i, X).Attitude * 0.55) + (PlayerList.Item(B6AAA(i, X).PlayerID).Personality * 0.45)) Then
+                        If j >= Int((m_OnCourt(i, X).Attitude * 0.55) + (PlayerList.Item(m_OnCourt(i, X).PlayerID).Personality * 0.45)) Then
                             gwy(i, X)
                         End If
                     End If
@@ -241,17 +241,17 @@ Partial Public Class CGameEngine
             ' Int(70 / 7) = 10), and the rest is ignored.
             If Random_Renamed > guz.Tolerance Then
                 guz.HomeFavor = guz.HomeFavor - 1
-                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee warns the coach."
-                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee warns the coach."
+                SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             ElseIf Random_Renamed < Int(guz.Tolerance / 7) Then
                 guz.HomeFavor = guz.HomeFavor + 1
-                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee considers the complaint."
-                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee considers the complaint."
+                SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             Else
-                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee ignores the coach."
-                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee ignores the coach."
+                SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
             ' At -8 or lower a technical is flagged, and CAAA1 calls it on its next run.
@@ -269,17 +269,17 @@ Partial Public Class CGameEngine
 
             If Random_Renamed > guz.Tolerance Then
                 guz.VisitorFavor = guz.VisitorFavor - 1
-                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee warns the coach."
-                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee warns the coach."
+                SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             ElseIf Random_Renamed < Int(guz.Tolerance / 7) Then
                 guz.VisitorFavor = guz.VisitorFavor + 1
-                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee considers the complaint."
-                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee considers the complaint."
+                SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             Else
-                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee ignores the coach."
-                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee ignores the coach."
+                SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
             If guz.VisitorFavor <= -8 And guz.VisitorTechs <= 2 Then
@@ -314,20 +314,20 @@ Partial Public Class CGameEngine
             ' technical), 35 to 98 is a threat, and 99 to 100 is ignored.
             If Random_Renamed < Int(guz.Tolerance / 2) Then
                 guz.HomeFavor = guz.HomeFavor - 2
-                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee sternly warns the coach."
-                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee sternly warns the coach."
+                SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             ElseIf Random_Renamed < 99 Then
                 ' Int(Rnd() * 7) - 3 moves the favour by anywhere from -3 to +3.
                 guz.HomeFavor = guz.HomeFavor + Int(Rnd() * 7) - 3
-                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee threatens the coach!"
-                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee threatens the coach!"
+                SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = True
             Else
-                frmGameScreen.labPopUp1.Text = guw(0).TeamName & " - The referee ignores the coach."
-                SetLogos(League.GetLogoPath & guw(0).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee ignores the coach."
+                SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             End If
@@ -348,19 +348,19 @@ Partial Public Class CGameEngine
 
             If Random_Renamed < Int(guz.Tolerance / 2) Then
                 guz.VisitorFavor = guz.VisitorFavor - 2
-                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee sternly warns the coach."
-                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee sternly warns the coach."
+                SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             ElseIf Random_Renamed < 99 Then
                 guz.VisitorFavor = guz.VisitorFavor + Int(Rnd() * 7) - 3
-                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee threatens the coach!"
-                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee threatens the coach!"
+                SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = True
             Else
-                frmGameScreen.labPopUp1.Text = guw(1).TeamName & " - The referee ignores the coach."
-                SetLogos(League.GetLogoPath & guw(1).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee ignores the coach."
+                SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             End If

@@ -37,19 +37,19 @@ Partial Public Class CGameEngine
             If k > guz.Tolerance Then
                 'FOUL CALLED
                 guz.HomeFavor = guz.HomeFavor - 1
-                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee warns " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee warns " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
+                SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             ElseIf k < Int(guz.Tolerance / 10) Then
                 'NO FOUL CALLED EVEN FOUL IS DESERVED
                 guz.HomeFavor = guz.HomeFavor + 1
-                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee listens to " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee listens to " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
+                SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             Else
                 'NO FOUL CALLED
-                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee ignores " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee ignores " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
+                SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
 
@@ -59,11 +59,11 @@ Partial Public Class CGameEngine
             If guz.HomeFavor <= -10 Then
                 'TECHNICAL FOUL
                 m_GameStatus.HomeTech = True
-                C6AA1(e, i).Techs = C6AA1(e, i).Techs + 1
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The referee has called a technical foul on " & B6AAA(e, i).PlayerName & "!"
+                m_OnCourtStats(e, i).Techs = m_OnCourtStats(e, i).Techs + 1
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The referee has called a technical foul on " & m_OnCourt(e, i).PlayerName & "!"
                 frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
                 frmGameScreenMod.txtPBP.ScrollToCaret()
-                frmGameScreen.labPBP.Text = "Technical Foul - " & B6AAA(e, i).PlayerName
+                frmGameScreen.labPBP.Text = "Technical Foul - " & m_OnCourt(e, i).PlayerName
                 frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
                 frmGameScreen.imgRef.Visible = True
             End If
@@ -81,19 +81,19 @@ Partial Public Class CGameEngine
             If k > guz.Tolerance Then
                 'FOUL CALLED
                 guz.VisitorFavor = guz.VisitorFavor - 1
-                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee warns " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee warns " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
+                SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             ElseIf k < Int(guz.Tolerance / 10) Then
                 'NO FOUL CALLED EVEN FOUL IS DESERVED
                 guz.VisitorFavor = guz.VisitorFavor + 1
-                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee listens to " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee listens to " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
+                SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             Else
                 'NO FOUL CALLED
-                frmGameScreen.labPopUp1.Text = guw(e).TeamName & " - The referee ignores " & Trim(Mid(B6AAA(e, i).FirstName, 1, 1)) & ". " & B6AAA(e, i).LastName
-                SetLogos(modGlobal.League.GetLogoPath() & guw(e).LogoPath, frmGameScreen.imgPopupLogo)
+                frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee ignores " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
+                SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
 
@@ -101,11 +101,11 @@ Partial Public Class CGameEngine
             If guz.VisitorFavor <= -10 Then
                 'TECHNICAL FOUL
                 m_GameStatus.VisitorTech = True
-                C6AA1(e, i).Techs = C6AA1(e, i).Techs + 1
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The referee has called a technical foul on " & B6AAA(e, i).PlayerName & "!"
+                m_OnCourtStats(e, i).Techs = m_OnCourtStats(e, i).Techs + 1
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbCrLf & "The referee has called a technical foul on " & m_OnCourt(e, i).PlayerName & "!"
                 frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
                 frmGameScreenMod.txtPBP.ScrollToCaret()
-                frmGameScreen.labPBP.Text = "Technical Foul - " & B6AAA(e, i).PlayerName
+                frmGameScreen.labPBP.Text = "Technical Foul - " & m_OnCourt(e, i).PlayerName
                 frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
                 frmGameScreen.imgRef.Visible = True
             End If
@@ -144,8 +144,8 @@ Partial Public Class CGameEngine
         If m_GameStatus.Quarter = 1 Then
             For ShortETime = 0 To 1
                 For Player = 1 To 5
-                    C6AA1(ShortETime, Player).GamesStarted = 1
-                    C6AA1(ShortETime, Player).StartingPosition = Player
+                    m_OnCourtStats(ShortETime, Player).GamesStarted = 1
+                    m_OnCourtStats(ShortETime, Player).StartingPosition = Player
                 Next
             Next
         End If
@@ -254,20 +254,20 @@ Partial Public Class CGameEngine
         If m_GameStatus.Quarter = 1 Then
             ' Seconds pad to two digits, so 3 minutes 5 seconds logs as 3:05.
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "1st Quarter"
+                vbCrLf & vbCrLf & m_Teams(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & m_Teams(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "1st Quarter"
         ElseIf m_GameStatus.Quarter = 2 Then
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "2nd Quarter"
+                vbCrLf & vbCrLf & m_Teams(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & m_Teams(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "2nd Quarter"
         ElseIf m_GameStatus.Quarter = 3 Then
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "3rd Quarter"
+                vbCrLf & vbCrLf & m_Teams(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & m_Teams(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "3rd Quarter"
         ElseIf m_GameStatus.Quarter = 4 Then
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "4th Quarter"
+                vbCrLf & vbCrLf & m_Teams(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & m_Teams(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "4th Quarter"
         Else
             ' Any quarter past 4 is logged as Overtime.
             frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & _
-                vbCrLf & vbCrLf & guw(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & guw(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "Overtime"
+                vbCrLf & vbCrLf & m_Teams(1).TeamName & " " & m_GameStatus.ScoreAway & ", " & m_Teams(0).TeamName & " " & m_GameStatus.ScoreHome & " - " & m_GameStatus.Minutes & ":" & Format(m_GameStatus.Seconds, "00") & ", " & "Overtime"
         End If
         frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
         frmGameScreenMod.txtPBP.ScrollToCaret()
@@ -337,13 +337,13 @@ Partial Public Class CGameEngine
         ' none of slots 1-5 match, slot 1 keeps it.
         If gvc.SpecificPlay = True Then
             For C9 = 1 To 5
-                If B6AAA(m_GameStatus.Possession, C9).PlayerID = guw(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.PlayerWithBall = C9
+                If m_OnCourt(m_GameStatus.Possession, C9).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.PlayerWithBall = C9
             Next C9
         End If
 #End If
 
         'DETERMINE WHICHEVER TEAM RECOVERES THE LOOSE BALL AFTER A MADE BASKET
-        C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+        m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         ' The touch above goes to the holder chosen so far, and a reassignment in the branch below
         ' adds no touch. BallPosition 0 goes through gxw to BringBallUp. Any other value is set to
         ' 1 and goes through gxx to DetermineAction.
@@ -359,8 +359,8 @@ Partial Public Class CGameEngine
                 Spot = 0
                 ' Slot 1's handling counts double. With ratings 60 and 60 the weights are 120 and
                 ' 60, so slot 1 gets Int(120/180*100) = 66 and inbounds on rolls 1-66.
-                MaxChoice(1) = B6AAA(m_GameStatus.Possession, 1).Rating_Handling * 2
-                MaxChoice(2) = B6AAA(m_GameStatus.Possession, 2).Rating_Handling
+                MaxChoice(1) = m_OnCourt(m_GameStatus.Possession, 1).Rating_Handling * 2
+                MaxChoice(2) = m_OnCourt(m_GameStatus.Possession, 2).Rating_Handling
                 Spot = MaxChoice(1) + MaxChoice(2)
                 ' This guards the division when both ratings are 0. Slot 1's share is then 0, so
                 ' slot 2 always inbounds.
@@ -441,7 +441,7 @@ Partial Public Class CGameEngine
             End If
             gvc.PlayFlag = "ContinuePossession"
             ' The touch goes to the outlet receiver, after the reassignment above.
-            C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = C6AA1(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+            m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         Else
             m_GameStatus.BasketScored = False
             ' After a made basket only BallPosition 0 is handled. Otherwise clearing BasketScored

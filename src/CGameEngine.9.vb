@@ -18,12 +18,12 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property PlayerCard As g_UPlayerBox(,)
         Get
-            Return B6AAA
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property Teams As g_UTeamGameInfo()
         Get
-            Return guw
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property Game As g_UGameStatus
@@ -384,7 +384,7 @@ Partial Public Class CGameEngine
                             gxs("PassOK")
                             Play.PlayResult = "PassOK"
                             Play.PlayFlag = "DetermineAction"
-                            C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
+                            m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                             SetPlayerLocations()
                         Case Else
                             gxs("PassStop")
@@ -405,7 +405,7 @@ Partial Public Class CGameEngine
                     gxs("PassHelp")
                     Play.PlayResult = "PassOK"
                     Play.PlayFlag = "DetermineAction"
-                    C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
+                    m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                     tmAction = "Pass"
                     frmGameScreen.MoveTimer.Enabled = True
                 ElseIf Play.PassedOffDouble = True Then
@@ -415,7 +415,7 @@ Partial Public Class CGameEngine
                     gxs("PassOK")
                     Play.PlayResult = "PassOK"
                     Play.PlayFlag = "DetermineAction"
-                    C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
+                    m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                 End If
                 tmAction = "Pass"
                 frmGameScreen.MoveTimer.Enabled = True
@@ -435,7 +435,7 @@ Partial Public Class CGameEngine
                         gxs("PassOK")
                         Play.PlayResult = "PassOK"
                         Play.PlayFlag = "DetermineAction"
-                        C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
+                        m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                         SetPlayerLocations()
                     Case Else
                         'PASS WAS COMPLETED...IT RESULTED IN A TURNOVER... SET IT UP FOR A TURNOVER
@@ -457,7 +457,7 @@ Partial Public Class CGameEngine
                 gxs("PassHelp")
                 Play.PlayResult = "PassOK"
                 Play.PlayFlag = "DetermineAction"
-                C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
+                m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                 tmAction = "Pass"
                 frmGameScreen.MoveTimer.Enabled = True
             ElseIf Play.PassedOffDouble = True Then
@@ -467,7 +467,7 @@ Partial Public Class CGameEngine
                 gxs("PassOK")
                 Play.PlayResult = "PassOK"
                 Play.PlayFlag = "DetermineAction"
-                C6AA1(Game.Possession, Game.PlayerWithBall).Touches = C6AA1(Game.Possession, Game.PlayerWithBall).Touches + 1
+                m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                 tmAction = "Pass"
                 frmGameScreen.MoveTimer.Enabled = True
             End If

@@ -97,8 +97,8 @@ Partial Public Class CGameEngine
     ''' </summary>
     Public Sub CallPlay(ByVal PlayNumber As Short)
         If PlayNumber > 3 Then Exit Sub
-        If HomeControl = 1 Then guw(0).PlayCalled = PlayNumber
-        If VisitorControl = 1 Then guw(1).PlayCalled = PlayNumber
+        If HomeControl = 1 Then m_Teams(0).PlayCalled = PlayNumber
+        If VisitorControl = 1 Then m_Teams(1).PlayCalled = PlayNumber
     End Sub
 
     ''' <summary>
@@ -116,9 +116,9 @@ Partial Public Class CGameEngine
                 ' the players on the court go back to the roster first, with their game so far
                 For r = 1 To 12
                     For s = 1 To 5
-                        If gux(t, r).PlayerID = B6AAA(t, s).PlayerID Then
-                            gux(t, r) = B6AAA(t, s)
-                            gvb(t, r) = C6AA1(t, s)
+                        If m_Roster(t, r).PlayerID = m_OnCourt(t, s).PlayerID Then
+                            m_Roster(t, r) = m_OnCourt(t, s)
+                            m_RosterStats(t, r) = m_OnCourtStats(t, s)
                         End If
                     Next s
                 Next r
@@ -128,13 +128,13 @@ Partial Public Class CGameEngine
                     Else
                         iPlayer = frmGameScreen.GetAwayLineup(s)
                     End If
-                    If iPlayer > 0 And iPlayer <> B6AAA(t, s).PlayerID Then
+                    If iPlayer > 0 And iPlayer <> m_OnCourt(t, s).PlayerID Then
                         For r = 1 To 12
-                            If gux(t, r).PlayerID = iPlayer Then
-                                iDefendedBy = B6AAA(t, s).DefendedBy
-                                B6AAA(t, s) = gux(t, r)
-                                C6AA1(t, s) = gvb(t, r)
-                                B6AAA(t, s).DefendedBy = iDefendedBy
+                            If m_Roster(t, r).PlayerID = iPlayer Then
+                                iDefendedBy = m_OnCourt(t, s).DefendedBy
+                                m_OnCourt(t, s) = m_Roster(t, r)
+                                m_OnCourtStats(t, s) = m_RosterStats(t, r)
+                                m_OnCourt(t, s).DefendedBy = iDefendedBy
                             End If
                         Next r
                     End If
@@ -159,9 +159,9 @@ Partial Public Class CGameEngine
         For t = 0 To 1
             For r = 1 To 12
                 For s = 1 To 5
-                    If gux(t, r).PlayerID = B6AAA(t, s).PlayerID Then
-                        gux(t, r) = B6AAA(t, s)
-                        gvb(t, r) = C6AA1(t, s)
+                    If m_Roster(t, r).PlayerID = m_OnCourt(t, s).PlayerID Then
+                        m_Roster(t, r) = m_OnCourt(t, s)
+                        m_RosterStats(t, r) = m_OnCourtStats(t, s)
                     End If
                 Next s
             Next r
@@ -172,19 +172,19 @@ Partial Public Class CGameEngine
             For s = 1 To 5
                 k = s + 5 * t
                 If t = 0 Then
-                    frmGameScreen.SetHomeLineup(B6AAA(t, s).PlayerID, s)
+                    frmGameScreen.SetHomeLineup(m_OnCourt(t, s).PlayerID, s)
                 Else
-                    frmGameScreen.SetAwayLineup(B6AAA(t, s).PlayerID, s)
+                    frmGameScreen.SetAwayLineup(m_OnCourt(t, s).PlayerID, s)
                 End If
-                If fileExists(League.GetPhotoPath & B6AAA(t, s).Photo) Then
-                    imgSubPlayer(k).Image = System.Drawing.Image.FromFile(League.GetPhotoPath & B6AAA(t, s).Photo)
+                If fileExists(League.GetPhotoPath & m_OnCourt(t, s).Photo) Then
+                    imgSubPlayer(k).Image = System.Drawing.Image.FromFile(League.GetPhotoPath & m_OnCourt(t, s).Photo)
                 Else
                     imgSubPlayer(k).Image = Nothing
                 End If
-                labSubPlayerName(k).Text = B6AAA(t, s).PlayerName
-                labSubFouls(k).Text = CStr(C6AA1(t, s).Fouls)
-                If B6AAA(t, s).Rating_CurrentEnergy > 0 Then
-                    imgSubEnergy(k).Width = Int(B6AAA(t, s).Rating_CurrentEnergy / 100 * 100)
+                labSubPlayerName(k).Text = m_OnCourt(t, s).PlayerName
+                labSubFouls(k).Text = CStr(m_OnCourtStats(t, s).Fouls)
+                If m_OnCourt(t, s).Rating_CurrentEnergy > 0 Then
+                    imgSubEnergy(k).Width = Int(m_OnCourt(t, s).Rating_CurrentEnergy / 100 * 100)
                 Else
                     imgSubEnergy(k).Width = 0
                 End If
@@ -210,18 +210,18 @@ Partial Public Class CGameEngine
                 End If
             Next
             For r = 1 To 12
-                If gux(t, r).PlayerID > 0 Then
-                    With gux(t, r)
+                If m_Roster(t, r).PlayerID > 0 Then
+                    With m_Roster(t, r)
                         tRoster.Rows.Add(CStr(.JerseyNumber), .PlayerID, Choose(.Position, "PG", "SG", "SF", "PF", "C"), .PlayerName, .Age, .DisplayHeight, .Weight, _
                             .Rating_FGD, .Rating_FGI, .Rating_FGJ, .Rating_FT, .Rating_3PT, .Rating_Scoring, .Rating_Passing, .Rating_Handling, _
                             .Rating_OReb, .Rating_DReb, .Rating_Block, .Rating_Steal, .Rating_Defender, .Rating_Discipline, .Rating_IQ, Int(.Rating_CurrentEnergy))
                     End With
-                    With gvb(t, r)
+                    With m_RosterStats(t, r)
                         sPct = ".000"
                         If .FGA > 0 Then sPct = Format(.FGM / .FGA, ".000")
                         sPct3 = ".000"
                         If .FGA3 > 0 Then sPct3 = Format(.FGM3 / .FGA3, ".000")
-                        tBox.Rows.Add(CStr(gux(t, r).JerseyNumber), gux(t, r).PlayerID, gux(t, r).PlayerName, Choose(gux(t, r).Position, "PG", "SG", "SF", "PF", "C"), _
+                        tBox.Rows.Add(CStr(m_Roster(t, r).JerseyNumber), m_Roster(t, r).PlayerID, m_Roster(t, r).PlayerName, Choose(m_Roster(t, r).Position, "PG", "SG", "SF", "PF", "C"), _
                             Int(.SecondsPlayed / 60), .Points, .FGM & "-" & .FGA, sPct, .FGM3 & "-" & .FGA3, sPct3, .FTM & "-" & .FTA, _
                             .ORebs, .ORebs + .DRebs, .Assists, .Steals, .Blocks, .Turnovers, .Fouls, .OnFloor, .FGM, .FGA, .FGM3, .FGA3, .FTM, .FTA)
                         iTotal(t, 0) = iTotal(t, 0) + .Points

@@ -42,52 +42,52 @@ Partial Public Class CSimEngine
                 ' Offensive weight is half the OReb rating, rounded down (60 gives 30). Only two
                 ' of slots 3 to 5 get a weight, never the shooter's own slot. Slots 1 and 2 always
                 ' get 0.
-                HomeReboundOdds(4) = Int(hde(m_GameStatus.Possession, 4).Rating_OReb / 2)
-                HomeReboundOdds(5) = Int(hde(m_GameStatus.Possession, 5).Rating_OReb / 2)
+                HomeReboundOdds(4) = Int(m_OnCourt(m_GameStatus.Possession, 4).Rating_OReb / 2)
+                HomeReboundOdds(5) = Int(m_OnCourt(m_GameStatus.Possession, 5).Rating_OReb / 2)
             ElseIf m_GameStatus.PlayerWithBall = 4 Then
                 HomeReboundOdds(1) = 0
                 HomeReboundOdds(2) = 0
-                HomeReboundOdds(3) = Int(hde(m_GameStatus.Possession, 3).Rating_OReb / 2)
+                HomeReboundOdds(3) = Int(m_OnCourt(m_GameStatus.Possession, 3).Rating_OReb / 2)
                 HomeReboundOdds(4) = 0
-                HomeReboundOdds(5) = Int(hde(m_GameStatus.Possession, 5).Rating_OReb / 2)
+                HomeReboundOdds(5) = Int(m_OnCourt(m_GameStatus.Possession, 5).Rating_OReb / 2)
             ElseIf m_GameStatus.PlayerWithBall = 5 Then
                 HomeReboundOdds(1) = 0
                 HomeReboundOdds(2) = 0
-                HomeReboundOdds(3) = Int(hde(m_GameStatus.Possession, 3).Rating_OReb / 2)
-                HomeReboundOdds(4) = Int(hde(m_GameStatus.Possession, 4).Rating_OReb / 2)
+                HomeReboundOdds(3) = Int(m_OnCourt(m_GameStatus.Possession, 3).Rating_OReb / 2)
+                HomeReboundOdds(4) = Int(m_OnCourt(m_GameStatus.Possession, 4).Rating_OReb / 2)
                 HomeReboundOdds(5) = 0
             End If
             AwayReboundOdds(1) = 0
             ' Defenders weigh slots 2 to 5 at their full DReb rating. Slot 1 always gets 0.
-            AwayReboundOdds(2) = Int(hde(m_GameStatus.Defenders, 2).Rating_DReb)
-            AwayReboundOdds(3) = Int(hde(m_GameStatus.Defenders, 3).Rating_DReb)
-            AwayReboundOdds(4) = Int(hde(m_GameStatus.Defenders, 4).Rating_DReb)
-            AwayReboundOdds(5) = Int(hde(m_GameStatus.Defenders, 5).Rating_DReb)
+            AwayReboundOdds(2) = Int(m_OnCourt(m_GameStatus.Defenders, 2).Rating_DReb)
+            AwayReboundOdds(3) = Int(m_OnCourt(m_GameStatus.Defenders, 3).Rating_DReb)
+            AwayReboundOdds(4) = Int(m_OnCourt(m_GameStatus.Defenders, 4).Rating_DReb)
+            AwayReboundOdds(5) = Int(m_OnCourt(m_GameStatus.Defenders, 5).Rating_DReb)
         Else
             If m_GameStatus.PlayerWithBall <= 3 Then
                 AwayReboundOdds(1) = 0
                 AwayReboundOdds(2) = 0
                 AwayReboundOdds(3) = 0
-                AwayReboundOdds(4) = Int(hde(m_GameStatus.Possession, 4).Rating_OReb / 2)
-                AwayReboundOdds(5) = Int(hde(m_GameStatus.Possession, 5).Rating_OReb / 2)
+                AwayReboundOdds(4) = Int(m_OnCourt(m_GameStatus.Possession, 4).Rating_OReb / 2)
+                AwayReboundOdds(5) = Int(m_OnCourt(m_GameStatus.Possession, 5).Rating_OReb / 2)
             ElseIf m_GameStatus.PlayerWithBall = 4 Then
                 AwayReboundOdds(1) = 0
                 AwayReboundOdds(2) = 0
-                AwayReboundOdds(3) = Int(hde(m_GameStatus.Possession, 3).Rating_OReb / 2)
+                AwayReboundOdds(3) = Int(m_OnCourt(m_GameStatus.Possession, 3).Rating_OReb / 2)
                 AwayReboundOdds(4) = 0
-                AwayReboundOdds(5) = Int(hde(m_GameStatus.Possession, 5).Rating_OReb / 2)
+                AwayReboundOdds(5) = Int(m_OnCourt(m_GameStatus.Possession, 5).Rating_OReb / 2)
             ElseIf m_GameStatus.PlayerWithBall = 5 Then
                 AwayReboundOdds(1) = 0
                 AwayReboundOdds(2) = 0
-                AwayReboundOdds(3) = Int(hde(m_GameStatus.Possession, 3).Rating_OReb / 2)
-                AwayReboundOdds(4) = Int(hde(m_GameStatus.Possession, 4).Rating_OReb / 2)
+                AwayReboundOdds(3) = Int(m_OnCourt(m_GameStatus.Possession, 3).Rating_OReb / 2)
+                AwayReboundOdds(4) = Int(m_OnCourt(m_GameStatus.Possession, 4).Rating_OReb / 2)
                 AwayReboundOdds(5) = 0
             End If
             HomeReboundOdds(1) = 0
-            HomeReboundOdds(2) = Int(hde(m_GameStatus.Defenders, 2).Rating_DReb)
-            HomeReboundOdds(3) = Int(hde(m_GameStatus.Defenders, 3).Rating_DReb)
-            HomeReboundOdds(4) = Int(hde(m_GameStatus.Defenders, 4).Rating_DReb)
-            HomeReboundOdds(5) = Int(hde(m_GameStatus.Defenders, 5).Rating_DReb)
+            HomeReboundOdds(2) = Int(m_OnCourt(m_GameStatus.Defenders, 2).Rating_DReb)
+            HomeReboundOdds(3) = Int(m_OnCourt(m_GameStatus.Defenders, 3).Rating_DReb)
+            HomeReboundOdds(4) = Int(m_OnCourt(m_GameStatus.Defenders, 4).Rating_DReb)
+            HomeReboundOdds(5) = Int(m_OnCourt(m_GameStatus.Defenders, 5).Rating_DReb)
         End If
         tempInt0 = 1
         Do While tempInt0 <= 5
@@ -170,13 +170,13 @@ Partial Public Class CSimEngine
         ' play, or after a missed free throw that came from a foul.
         If C6AA1.PlayResult <> "Block" And C6AA1.PlayResult <> "Block2" And m_GameStatus.FoulOnPlay = False Or C6AA1.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True Then
             If LabelSide = "Home" And LabelSide2 = "Defensive" Then
-                hdf(0, m_GameStatus.PlayerWithBall).DRebs = hdf(0, m_GameStatus.PlayerWithBall).DRebs + 1
+                m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs = m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs + 1
             ElseIf LabelSide = "Home" And LabelSide2 = "Offensive" Then
-                hdf(0, m_GameStatus.PlayerWithBall).ORebs = hdf(0, m_GameStatus.PlayerWithBall).ORebs + 1
+                m_OnCourtStats(0, m_GameStatus.PlayerWithBall).ORebs = m_OnCourtStats(0, m_GameStatus.PlayerWithBall).ORebs + 1
             ElseIf LabelSide = "Away" And LabelSide2 = "Defensive" Then
-                hdf(1, m_GameStatus.PlayerWithBall).DRebs = hdf(1, m_GameStatus.PlayerWithBall).DRebs + 1
+                m_OnCourtStats(1, m_GameStatus.PlayerWithBall).DRebs = m_OnCourtStats(1, m_GameStatus.PlayerWithBall).DRebs + 1
             ElseIf LabelSide = "Away" And LabelSide2 = "Offensive" Then
-                hdf(1, m_GameStatus.PlayerWithBall).ORebs = hdf(1, m_GameStatus.PlayerWithBall).ORebs + 1
+                m_OnCourtStats(1, m_GameStatus.PlayerWithBall).ORebs = m_OnCourtStats(1, m_GameStatus.PlayerWithBall).ORebs + 1
             End If
         End If
         Dim BallAttempt As Short
@@ -209,7 +209,7 @@ Partial Public Class CSimEngine
                 C6AA1.PlayFlag = "ContinuePossession"
             End If
             C6AA1.SecondChance = True
-            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+            m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
             WaitAFew("OffRebound")
         End If
 
@@ -233,16 +233,16 @@ Partial Public Class CSimEngine
         ' Roll 1 to 97 plus a fatigue penalty. The shot is good if the total is at or below
         ' Rating_FT.
         FreeThrowLotto = Int(Rnd() * 97) + 1
-        DeadBallCode = Int(100 - hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy)
+        DeadBallCode = Int(100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy)
         ' Assigning to Short rounds to the nearest even number. Energy 70 gives 30/10 = 3, energy
         ' 75 gives 2.5, which rounds to 2.
         DeadBallCode = DeadBallCode / 10
         FreeThrowLotto = FreeThrowLotto + DeadBallCode
         ' Every attempt counts as an FTA, made or missed.
-        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTA = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTA + 1
-        If FreeThrowLotto <= hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FT Then
-            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTM = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTM + 1
-            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 1
+        m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTA = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTA + 1
+        If FreeThrowLotto <= m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FT Then
+            m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTM = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FTM + 1
+            m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Points + 1
             If m_GameStatus.Possession = 0 Then
                 m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 1
             ElseIf m_GameStatus.Possession = 1 Then
@@ -263,8 +263,8 @@ Partial Public Class CSimEngine
             For tempInt0 = 1 To 5
                 ' Plus-minus: each of the five shooters on the floor gains the point and each
                 ' defender on the floor loses it.
-                hdf(m_GameStatus.Possession, tempInt0).OnFloor = hdf(m_GameStatus.Possession, tempInt0).OnFloor + FreeThrowPointsScored
-                hdf(m_GameStatus.Defenders, tempInt0).OnFloor = hdf(m_GameStatus.Defenders, tempInt0).OnFloor - FreeThrowPointsScored
+                m_OnCourtStats(m_GameStatus.Possession, tempInt0).OnFloor = m_OnCourtStats(m_GameStatus.Possession, tempInt0).OnFloor + FreeThrowPointsScored
+                m_OnCourtStats(m_GameStatus.Defenders, tempInt0).OnFloor = m_OnCourtStats(m_GameStatus.Defenders, tempInt0).OnFloor - FreeThrowPointsScored
             Next tempInt0
             ' Bench players, the roster entries 1 to 12 whose PlayerID matches none of the five on
             ' the floor, get the same swing in OffFloor.
@@ -273,21 +273,21 @@ Partial Public Class CSimEngine
                 'COMMENTS: Check for the main substitutions array.
                 V3 = False
                 For RoleValue = 1 To 5
-                    If hdh(m_GameStatus.Possession, tempInt0).PlayerID = hde(m_GameStatus.Possession, RoleValue).PlayerID Then
+                    If m_Roster(m_GameStatus.Possession, tempInt0).PlayerID = m_OnCourt(m_GameStatus.Possession, RoleValue).PlayerID Then
                         V3 = True
                     End If
                 Next RoleValue
                 If V3 = False Then
-                    B6AAA(m_GameStatus.Possession, tempInt0).OffFloor = B6AAA(m_GameStatus.Possession, tempInt0).OffFloor + FreeThrowPointsScored
+                    m_RosterStats(m_GameStatus.Possession, tempInt0).OffFloor = m_RosterStats(m_GameStatus.Possession, tempInt0).OffFloor + FreeThrowPointsScored
                 End If
                 V3 = False
                 For RoleValue = 1 To 5
-                    If hdh(m_GameStatus.Defenders, tempInt0).PlayerID = hde(m_GameStatus.Defenders, RoleValue).PlayerID Then
+                    If m_Roster(m_GameStatus.Defenders, tempInt0).PlayerID = m_OnCourt(m_GameStatus.Defenders, RoleValue).PlayerID Then
                         V3 = True
                     End If
                 Next RoleValue
                 If V3 = False Then
-                    B6AAA(m_GameStatus.Defenders, tempInt0).OffFloor = B6AAA(m_GameStatus.Defenders, tempInt0).OffFloor - FreeThrowPointsScored
+                    m_RosterStats(m_GameStatus.Defenders, tempInt0).OffFloor = m_RosterStats(m_GameStatus.Defenders, tempInt0).OffFloor - FreeThrowPointsScored
                 End If
             Next tempInt0
         End If
@@ -331,10 +331,10 @@ Partial Public Class CSimEngine
         ' The on-floor player with the highest Rating_FT shoots. The strict > keeps the lower slot
         ' on a tie.
         For iLooper = 1 To 5
-            If hde(m_GameStatus.Possession, iLooper).Rating_FT > TechShooterRoll Then
+            If m_OnCourt(m_GameStatus.Possession, iLooper).Rating_FT > TechShooterRoll Then
                 TechShooter = iLooper
                 m_GameStatus.PlayerWithBall = TechShooter
-                TechShooterRoll = hde(m_GameStatus.Possession, iLooper).Rating_FT
+                TechShooterRoll = m_OnCourt(m_GameStatus.Possession, iLooper).Rating_FT
             End If
         Next iLooper
 
@@ -342,15 +342,15 @@ Partial Public Class CSimEngine
         ShotLotto = Int(Rnd() * 100) + 1
         ' This fatigue penalty is half the energy deficit, much larger than on a regular free
         ' throw. Energy 70 gives 30 * 5 / 10 = 15 added to a 1 to 100 roll.
-        DeadBallCode = Int(100 - hde(m_GameStatus.Possession, TechShooter).Rating_CurrentEnergy) * 5
+        DeadBallCode = Int(100 - m_OnCourt(m_GameStatus.Possession, TechShooter).Rating_CurrentEnergy) * 5
         DeadBallCode = DeadBallCode / 10
         ShotLotto = ShotLotto + DeadBallCode
-        hdf(m_GameStatus.Possession, TechShooter).FTA = hdf(m_GameStatus.Possession, TechShooter).FTA + 1
+        m_OnCourtStats(m_GameStatus.Possession, TechShooter).FTA = m_OnCourtStats(m_GameStatus.Possession, TechShooter).FTA + 1
         Vh1 = Int(3 * Rnd()) + 1
 
-        If ShotLotto <= hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FT Then
-            hdf(m_GameStatus.Possession, TechShooter).FTM = hdf(m_GameStatus.Possession, TechShooter).FTM + 1
-            hdf(m_GameStatus.Possession, TechShooter).Points = hdf(m_GameStatus.Possession, TechShooter).Points + 1
+        If ShotLotto <= m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FT Then
+            m_OnCourtStats(m_GameStatus.Possession, TechShooter).FTM = m_OnCourtStats(m_GameStatus.Possession, TechShooter).FTM + 1
+            m_OnCourtStats(m_GameStatus.Possession, TechShooter).Points = m_OnCourtStats(m_GameStatus.Possession, TechShooter).Points + 1
             If m_GameStatus.Possession = 0 Then
                 m_GameStatus.ScoreHome = m_GameStatus.ScoreHome + 1
             ElseIf m_GameStatus.Possession = 1 Then
@@ -410,7 +410,7 @@ Partial Public Class CSimEngine
             Next gm
         Else
             For gm = 1 To 5
-                If hde(m_GameStatus.Defenders, gm).DefendedBy = m_GameStatus.PlayerWithBall Then  '<-- If this defender guards the current ballhandler
+                If m_OnCourt(m_GameStatus.Defenders, gm).DefendedBy = m_GameStatus.PlayerWithBall Then  '<-- If this defender guards the current ballhandler
                     hca = gm
                 End If
             Next gm

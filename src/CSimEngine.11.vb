@@ -33,8 +33,8 @@ Partial Public Class CSimEngine
 
             rndNum = Int(100 * Rnd()) + 1
             ' The draw-foul rating acts as a percent chance against a 1 to 100 roll. No foul is
-            ' drawn once the defender has five or more fouls in B6AAA.
-            If rndNum <= hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_DrawFoul And hdf(m_GameStatus.Defenders, hca).Fouls < 5 Then
+            ' drawn once the defender has five or more fouls in m_RosterStats.
+            If rndNum <= m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_DrawFoul And m_OnCourtStats(m_GameStatus.Defenders, hca).Fouls < 5 Then
 
                 m_GameStatus.FoulOnPlay = True
                 RestartShotClock()
@@ -43,7 +43,7 @@ Partial Public Class CSimEngine
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.IsNewPossession = True
                 C6AA1.NewPlayStarted = True
-                With hdf(m_GameStatus.Defenders, hca)
+                With m_OnCourtStats(m_GameStatus.Defenders, hca)
                     .Fouls = .Fouls + 1
                 End With
 
@@ -74,7 +74,7 @@ Partial Public Class CSimEngine
 
                     m_GameStatus.BasketScored = True
 
-                    With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
+                    With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                         .FGA = .FGA + 1
                         .FGM = .FGM + 1
                         .FGIA = .FGIA + 1
@@ -87,7 +87,7 @@ Partial Public Class CSimEngine
                         End If
                     End With
 
-                    hdg(m_GameStatus.Possession).FastBreakPoints = hdg(m_GameStatus.Possession).FastBreakPoints + 2
+                    m_Teams(m_GameStatus.Possession).FastBreakPoints = m_Teams(m_GameStatus.Possession).FastBreakPoints + 2
                     hdl(2)
 
                     strResult = "FBMake"
@@ -97,7 +97,7 @@ Partial Public Class CSimEngine
 
                 Else                        'miss it and get foul shot
 
-                    With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
+                    With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                         .FGA = .FGA + 1
                         .FGIA = .FGIA + 1
                     End With
@@ -114,7 +114,7 @@ Partial Public Class CSimEngine
                 ' Block chance in percent is a tenth of the rating above 25, truncated. A rating
                 ' of 75 gives 5 and 100 gives 7. A rating of 25 or less gives zero or less, so no
                 ' block can happen.
-                Dim defenderBlock As Short = Int((hde(m_GameStatus.Defenders, hca).Rating_Block - 25) * 0.1)
+                Dim defenderBlock As Short = Int((m_OnCourt(m_GameStatus.Defenders, hca).Rating_Block - 25) * 0.1)
                 Dim defenderBlockAttempt As Short = Int(Rnd() * 100) + 1
                 If defenderBlockAttempt <= defenderBlock Then
                     ' 500 lies past both the make and miss ranges, so it forces the blocked-shot
@@ -125,7 +125,7 @@ Partial Public Class CSimEngine
                 If rndNum <= 95 Then              'made the FB
                     m_GameStatus.BasketScored = True
                     m_GameStatus.IsInbounds = False
-                    With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
+                    With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                         .FGA = .FGA + 1
                         .FGM = .FGM + 1
                         .FGIA = .FGIA + 1
@@ -138,14 +138,14 @@ Partial Public Class CSimEngine
                         End If
                     End With
 
-                    hdg(m_GameStatus.Possession).FastBreakPoints = hdg(m_GameStatus.Possession).FastBreakPoints + 2
+                    m_Teams(m_GameStatus.Possession).FastBreakPoints = m_Teams(m_GameStatus.Possession).FastBreakPoints + 2
                     hdl(2)
 
                     strResult = "FBMake"
                     intSwingThePlayers = 2
                 Else
                     If rndNum <= 100 Then
-                        With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
+                        With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                             .FGA = .FGA + 1
                             .FGIA = .FGIA + 1
                         End With
@@ -154,11 +154,11 @@ Partial Public Class CSimEngine
                         m_GameStatus.IsInbounds = True
                         strResult = "FBMiss"
                     Else
-                        With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
+                        With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                             .FGA = .FGA + 1
                             .FGIA = .FGIA + 1
                         End With
-                        With hdf(m_GameStatus.Defenders, hca)
+                        With m_OnCourtStats(m_GameStatus.Defenders, hca)
                             .Blocks = .Blocks + 1
                         End With
                         m_GameStatus.BasketScored = False
@@ -173,7 +173,7 @@ Partial Public Class CSimEngine
             ' An assist counts only when the basket was made, including an and-one.
             If m_GameStatus.PotentialAssistBy > 0 Then           'there was a set screen
                 If m_GameStatus.BasketScored Then
-                    With hdf(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy)
+                    With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy)
                         .Assists = .Assists + 1
                     End With
                 End If
@@ -187,26 +187,26 @@ Partial Public Class CSimEngine
             WaitAFew(strResult)
             If intSwingThePlayers > 0 Then
                 For intPlayerTurn = 1 To 5
-                    hdf(m_GameStatus.Possession, intPlayerTurn).OnFloor = hdf(m_GameStatus.Possession, intPlayerTurn).OnFloor + intSwingThePlayers
-                    hdf(m_GameStatus.Defenders, intPlayerTurn).OnFloor = hdf(m_GameStatus.Defenders, intPlayerTurn).OnFloor - intSwingThePlayers
+                    m_OnCourtStats(m_GameStatus.Possession, intPlayerTurn).OnFloor = m_OnCourtStats(m_GameStatus.Possession, intPlayerTurn).OnFloor + intSwingThePlayers
+                    m_OnCourtStats(m_GameStatus.Defenders, intPlayerTurn).OnFloor = m_OnCourtStats(m_GameStatus.Defenders, intPlayerTurn).OnFloor - intSwingThePlayers
                 Next intPlayerTurn
 
                 'Check if subs need to know about the possession
                 For intPlayerTurn = 1 To 12
                     Dim blnSUB_FOUND As Boolean = False
                     For intPlayerIndex = 1 To 5
-                        If hdh(m_GameStatus.Possession, intPlayerTurn).PlayerID = hde(m_GameStatus.Possession, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
+                        If m_Roster(m_GameStatus.Possession, intPlayerTurn).PlayerID = m_OnCourt(m_GameStatus.Possession, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
                     Next
                     If blnSUB_FOUND = False Then
-                        B6AAA(m_GameStatus.Possession, intPlayerTurn).OffFloor = B6AAA(m_GameStatus.Possession, intPlayerTurn).OffFloor + intSwingThePlayers
+                        m_RosterStats(m_GameStatus.Possession, intPlayerTurn).OffFloor = m_RosterStats(m_GameStatus.Possession, intPlayerTurn).OffFloor + intSwingThePlayers
                     End If
                     blnSUB_FOUND = False
 
                     For intPlayerIndex = 1 To 5
-                        If hdh(m_GameStatus.Defenders, intPlayerTurn).PlayerID = hde(m_GameStatus.Defenders, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
+                        If m_Roster(m_GameStatus.Defenders, intPlayerTurn).PlayerID = m_OnCourt(m_GameStatus.Defenders, intPlayerIndex).PlayerID Then blnSUB_FOUND = True
                     Next
                     If blnSUB_FOUND = False Then
-                        B6AAA(m_GameStatus.Defenders, intPlayerTurn).OffFloor = B6AAA(m_GameStatus.Defenders, intPlayerTurn).OffFloor - intSwingThePlayers
+                        m_RosterStats(m_GameStatus.Defenders, intPlayerTurn).OffFloor = m_RosterStats(m_GameStatus.Defenders, intPlayerTurn).OffFloor - intSwingThePlayers
                     End If
                 Next intPlayerTurn
 
@@ -288,7 +288,7 @@ Partial Public Class CSimEngine
             End While
             m_GameStatus.PotentialAssistBy = m_GameStatus.PlayerWithBall
             m_GameStatus.PlayerWithBall = shtPossessingPlayer
-            With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
+            With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                 .Touches = .Touches + 1
             End With
         End If
@@ -360,18 +360,18 @@ Partial Public Class CSimEngine
         ' to the ball handler. In both cases hby gets the forced turnover and a touch.
         If m_GameStatus.FoulOnPlay = False Then                 'let a new possession start and give the D a touch
             If C6AA1.PlayerDecision = "Pass" Then
-                With hdf(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy)
+                With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy)
                     .Turnovers = .Turnovers + 1
                 End With
-                With hdf(m_GameStatus.Defenders, hby)
+                With m_OnCourtStats(m_GameStatus.Defenders, hby)
                     .TOForced = .TOForced + 1
                     .Touches = .Touches + 1
                 End With
             Else
-                With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
+                With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                     .Turnovers = .Turnovers + 1
                 End With
-                With hdf(m_GameStatus.Defenders, hby)
+                With m_OnCourtStats(m_GameStatus.Defenders, hby)
                     .TOForced = .TOForced + 1
                     .Touches = .Touches + 1
                 End With
@@ -380,10 +380,10 @@ Partial Public Class CSimEngine
         Else                                'charging foul on Offense
             ' A charge costs the ball handler a turnover and credits hby with a forced turnover
             ' and a charge.
-            With hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
+            With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                 .Turnovers = .Turnovers + 1
             End With
-            With hdf(m_GameStatus.Defenders, hby)
+            With m_OnCourtStats(m_GameStatus.Defenders, hby)
                 .TOForced = .TOForced + 1
                 .Charges = .Charges + 1
             End With
@@ -456,7 +456,7 @@ Partial Public Class CSimEngine
             ' Only slots 1 to 5 of each team gain playing time.
             For shtPossessingPlayer = 0 To 1
                 For shtPlayerIndex = 1 To 5
-                    hdf(shtPossessingPlayer, shtPlayerIndex).SecondsPlayed = hdf(shtPossessingPlayer, shtPlayerIndex).SecondsPlayed + intSecs
+                    m_OnCourtStats(shtPossessingPlayer, shtPlayerIndex).SecondsPlayed = m_OnCourtStats(shtPossessingPlayer, shtPlayerIndex).SecondsPlayed + intSecs
                 Next shtPlayerIndex
             Next shtPossessingPlayer
         End With

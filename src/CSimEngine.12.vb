@@ -23,11 +23,11 @@ Partial Public Class CSimEngine
 			' Sets above 4 are playbook plays indexed by OffenseSet - 4. Once PlayStage reaches
 			' the play's TotalStages, the team falls back to set 0 and gets a fresh formation
 			' below.
-			If C6AA1.PlayStage >= PlayList.Item(hdg(m_GameStatus.Possession).PlayIDs(C6AA1.OffenseSet - 4)).TotalStages Then
+			If C6AA1.PlayStage >= PlayList.Item(m_Teams(m_GameStatus.Possession).PlayIDs(C6AA1.OffenseSet - 4)).TotalStages Then
 				C6AA1.OffenseSet = 0
 			Else
 				I = Int(Rnd * 15) + 2
-				If I < hdg(m_GameStatus.Possession).PlaybookUse(C6AA1.OffenseSet - 4) Then C6AA1.OffenseSet = 0
+				If I < m_Teams(m_GameStatus.Possession).PlaybookUse(C6AA1.OffenseSet - 4) Then C6AA1.OffenseSet = 0
 			End If
 		End If
 		
@@ -79,7 +79,7 @@ Partial Public Class CSimEngine
 						TestIt = False
 						
 						'Along The Three Point Line
-						If y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk Then
+						If y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk Then
 							
 							' Spot 1 holds the carrier and at most three teammates are placed
 							' before the last one, so one of these five spots is always free and
@@ -116,7 +116,7 @@ Partial Public Class CSimEngine
 							Loop 
 							
 							'In The Paint
-						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper Then 
+						ElseIf y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefJumper Then 
 							
 							Do Until TestIt = True
 								' Int(6 * Rnd) + 6 gives 6 to 11. Draws repeat until an empty spot
@@ -129,7 +129,7 @@ Partial Public Class CSimEngine
 							Loop 
 							
 							'Midrange
-						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper + hde(m_GameStatus.Possession, I).Rating_PrefDrive Then 
+						ElseIf y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefJumper + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDrive Then 
 							
 							Do Until TestIt = True
 								' Int(8 * Rnd) + 2 gives 2 to 9.
@@ -171,7 +171,7 @@ Partial Public Class CSimEngine
 						TestIt = False
 						
 						'Along The Three Point Line
-						If y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk Then
+						If y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk Then
 							
 							For aa = 1 To 16
 								' Only the first saved spot of each player is used. A player with
@@ -245,7 +245,7 @@ Partial Public Class CSimEngine
 							Next aa
 							
 							'In The Paint
-						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper Then 
+						ElseIf y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefJumper Then 
 							
 							For aa = 1 To 16
 								If RelocateIt(aa) = I Then 'We Know We Have A Player To Reposition - Location Matters
@@ -269,7 +269,7 @@ Partial Public Class CSimEngine
 							Next aa
 							
 							'Midrange
-						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper + hde(m_GameStatus.Possession, I).Rating_PrefDrive Then 
+						ElseIf y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefJumper + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDrive Then 
 							
 							For aa = 1 To 16
 								If RelocateIt(aa) = I Then 'We Know We Have A Player To Reposition - Location Matters
@@ -336,7 +336,7 @@ Partial Public Class CSimEngine
 					m_GameStatus.OffenseLocation(7) = 3
 					' y is drawn once per call and only player 4 uses it. With Rating_PrefPerim 60
 					' he takes spot 4 60 times in 100, otherwise spot 8.
-					If y <= hde(m_GameStatus.Possession, 4).Rating_PrefPerim Then
+					If y <= m_OnCourt(m_GameStatus.Possession, 4).Rating_PrefPerim Then
 						m_GameStatus.OffenseLocation(4) = 4
 					Else
 						m_GameStatus.OffenseLocation(8) = 4
@@ -346,7 +346,7 @@ Partial Public Class CSimEngine
 					m_GameStatus.OffenseLocation(1) = 1
 					m_GameStatus.OffenseLocation(6) = 2
 					m_GameStatus.OffenseLocation(3) = 3
-					If y <= hde(m_GameStatus.Possession, 4).Rating_PrefPerim Then
+					If y <= m_OnCourt(m_GameStatus.Possession, 4).Rating_PrefPerim Then
 						m_GameStatus.OffenseLocation(5) = 4
 					Else
 						m_GameStatus.OffenseLocation(9) = 4
@@ -513,17 +513,17 @@ Partial Public Class CSimEngine
 				' PlayerCalled(1) goes to spot 1 before anyone else is placed, so the screener
 				' always finds a free spot.
 				For I = 1 To 5
-					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.OffenseLocation(1) = I
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.OffenseLocation(1) = I
 				Next I
 				
 				'Now The Screener
 				For I = 1 To 5
-					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
 						y = Int(Rnd * 100) + 1
 						TestIt = False
 						
 						'In The Paint
-						If y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk Then
+						If y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk Then
 							
 							Do Until TestIt = True
 								j = Int(5 * Rnd) + 1
@@ -546,7 +546,7 @@ Partial Public Class CSimEngine
 							Loop 
 							
 							'Midrange
-						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper + hde(m_GameStatus.Possession, I).Rating_PrefDrive Then 
+						ElseIf y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefJumper + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDrive Then 
 							
 							' A draw above Post + Dunk but within Jumper lands here too, since
 							' this test adds Jumper and Drive together.
@@ -584,12 +584,12 @@ Partial Public Class CSimEngine
 				
 				'Then Everybody Else
 				For I = 1 To 5
-					If hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(1) And hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID <> m_Teams(m_GameStatus.Possession).PlayerCalled(1) And m_OnCourt(m_GameStatus.Possession, I).PlayerID <> m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
 						y = Int(Rnd * 100) + 1
 						TestIt = False
 						
 						'Paint Area 8-14
-						If y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk Then
+						If y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk Then
 							
 							Do Until TestIt = True
 								' Int(7 * Rnd) + 8 gives spots 8 to 14.
@@ -602,7 +602,7 @@ Partial Public Class CSimEngine
 							Loop 
 							
 							'Midrange
-						ElseIf y <= hde(m_GameStatus.Possession, I).Rating_PrefPost + hde(m_GameStatus.Possession, I).Rating_PrefDunk + hde(m_GameStatus.Possession, I).Rating_PrefJumper + hde(m_GameStatus.Possession, I).Rating_PrefDrive Then 
+						ElseIf y <= m_OnCourt(m_GameStatus.Possession, I).Rating_PrefPost + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDunk + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefJumper + m_OnCourt(m_GameStatus.Possession, I).Rating_PrefDrive Then 
 							
 							Do Until TestIt = True
 								j = Int(8 * Rnd) + 2
@@ -632,21 +632,21 @@ Partial Public Class CSimEngine
 		ElseIf C6AA1.OffenseSet = 3 Then 
 			If C6AA1.PlayStage <> 2 Then
 				For I = 1 To 5
-					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(1) Then
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(1) Then
 						m_GameStatus.OffenseLocation(6) = I
 						' This BallPosition is provisional. The scan after all sets recomputes it
 						' from where PlayerWithBall stands.
 						m_GameStatus.BallPosition = 6
 					End If
 					
-					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
 						m_GameStatus.OffenseLocation(10) = I
 					End If
 				Next I
 				
 				'Everybody Else
 				For I = 1 To 5
-					If hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(1) And hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID <> m_Teams(m_GameStatus.Possession).PlayerCalled(1) And m_OnCourt(m_GameStatus.Possession, I).PlayerID <> m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
 						' The fixed spots 3, 5, 7, 11 and 13 by lineup number never clash with
 						' spots 6 and 10 used by the called players.
 						If I = 1 Then
@@ -669,9 +669,9 @@ Partial Public Class CSimEngine
 			If C6AA1.PlayStage <> 2 Then
 				For I = 1 To 5
 					
-					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.OffenseLocation(1) = I
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.OffenseLocation(1) = I
 					
-					If hde(m_GameStatus.Possession, I).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
 						' Int(2 * Rnd) + 2 puts the second called player on spot 2 or 3 with equal
 						' odds. The others' spots 4, 5, 7, 13 and 14 never clash with 1, 2 or 3.
 						j = Int(2 * Rnd) + 2
@@ -681,7 +681,7 @@ Partial Public Class CSimEngine
 				
 				'Everybody Else
 				For I = 1 To 5
-					If hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(1) And hde(m_GameStatus.Possession, I).PlayerID <> hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+					If m_OnCourt(m_GameStatus.Possession, I).PlayerID <> m_Teams(m_GameStatus.Possession).PlayerCalled(1) And m_OnCourt(m_GameStatus.Possession, I).PlayerID <> m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
 						
 						If I = 1 Then
 							m_GameStatus.OffenseLocation(4) = 1
@@ -714,7 +714,7 @@ Partial Public Class CSimEngine
 					If m_GameStatus.OffenseLocation(x) > 0 Then
 						' Each defender takes the spot of the offensive player he guards, read
 						' from that player's DefendedBy.
-						m_GameStatus.DefenseLocation(x) = hde(m_GameStatus.Possession, m_GameStatus.OffenseLocation(x)).DefendedBy
+						m_GameStatus.DefenseLocation(x) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.OffenseLocation(x)).DefendedBy
 					End If
 				Next x
 				

@@ -40,15 +40,15 @@ Partial Public Class CSimEngine
         End If
         ' From the fourth quarter on, with under two minutes left, the ball is set to position 1.
         If m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes < 2 Then m_GameStatus.BallPosition = 1
-        ' Copies each on-court entry and its hdf record into the hdh and B6AAA slot with the same
+        ' Copies each on-court entry and its m_OnCourtStats record into the m_Roster and m_RosterStats slot with the same
         ' PlayerID. This runs before the energy boost, so both copies start the boost from the
         ' same value. Slots with no on-court match are left unchanged.
         For y = 0 To 1
             For x = 1 To 12
                 For i = 1 To 5
-                    If hdh(y, x).PlayerID = hde(y, i).PlayerID Then
-                        hdh(y, x) = hde(y, i)
-                        B6AAA(y, x) = hdf(y, i)
+                    If m_Roster(y, x).PlayerID = m_OnCourt(y, i).PlayerID Then
+                        m_Roster(y, x) = m_OnCourt(y, i)
+                        m_RosterStats(y, x) = m_OnCourtStats(y, i)
                     End If
                 Next
             Next
@@ -58,33 +58,33 @@ Partial Public Class CSimEngine
             For x = 1 To 5
                 ' Int drops the fraction after the 3% gain: 50 becomes 51, while any whole value
                 ' of 33 or less stays the same (33 × 1.03 = 33.99).
-                hde(y, x).Rating_CurrentEnergy = Int(hde(y, x).Rating_CurrentEnergy * 1.03)
-                If hde(y, x).Rating_CurrentEnergy > hde(y, x).Rating_MaxHealth Then hde(y, x).Rating_CurrentEnergy = hde(y, x).Rating_MaxHealth
+                m_OnCourt(y, x).Rating_CurrentEnergy = Int(m_OnCourt(y, x).Rating_CurrentEnergy * 1.03)
+                If m_OnCourt(y, x).Rating_CurrentEnergy > m_OnCourt(y, x).Rating_MaxHealth Then m_OnCourt(y, x).Rating_CurrentEnergy = m_OnCourt(y, x).Rating_MaxHealth
             Next
         Next
         For y = 0 To 1
             For x = 1 To 12
-                hdh(y, x).Rating_CurrentEnergy = Int(hdh(y, x).Rating_CurrentEnergy * 1.03)
-                If hdh(y, x).Rating_CurrentEnergy > hdh(y, x).Rating_MaxHealth Then hdh(y, x).Rating_CurrentEnergy = hdh(y, x).Rating_MaxHealth
+                m_Roster(y, x).Rating_CurrentEnergy = Int(m_Roster(y, x).Rating_CurrentEnergy * 1.03)
+                If m_Roster(y, x).Rating_CurrentEnergy > m_Roster(y, x).Rating_MaxHealth Then m_Roster(y, x).Rating_CurrentEnergy = m_Roster(y, x).Rating_MaxHealth
             Next
         Next
         For y = 0 To 1
             For x = 1 To 5
-                If hde(y, x).InjuryID > 0 Then
-                    If hde(y, x).Rating_CurrentEnergy > hde(y, x).Rating_MaxHealth Then hde(y, x).Rating_CurrentEnergy = hde(y, x).Rating_MaxHealth
+                If m_OnCourt(y, x).InjuryID > 0 Then
+                    If m_OnCourt(y, x).Rating_CurrentEnergy > m_OnCourt(y, x).Rating_MaxHealth Then m_OnCourt(y, x).Rating_CurrentEnergy = m_OnCourt(y, x).Rating_MaxHealth
                 End If
-                ' Only hdh slots 1-5 are clamped to 0-100 in this loop.
-                If hdh(y, x).Rating_CurrentEnergy > 100 Then
-                    hdh(y, x).Rating_CurrentEnergy = 100
-                ElseIf hdh(y, x).Rating_CurrentEnergy < 0 Then
-                    hdh(y, x).Rating_CurrentEnergy = 0
+                ' Only m_Roster slots 1-5 are clamped to 0-100 in this loop.
+                If m_Roster(y, x).Rating_CurrentEnergy > 100 Then
+                    m_Roster(y, x).Rating_CurrentEnergy = 100
+                ElseIf m_Roster(y, x).Rating_CurrentEnergy < 0 Then
+                    m_Roster(y, x).Rating_CurrentEnergy = 0
                 End If
             Next
         Next
         For y = 0 To 1
             For x = 1 To 12
-                If hdh(y, x).InjuryID > 0 Then
-                    If hdh(y, x).Rating_CurrentEnergy > hdh(y, x).Rating_MaxHealth Then hdh(y, x).Rating_CurrentEnergy = hdh(y, x).Rating_MaxHealth
+                If m_Roster(y, x).InjuryID > 0 Then
+                    If m_Roster(y, x).Rating_CurrentEnergy > m_Roster(y, x).Rating_MaxHealth Then m_Roster(y, x).Rating_CurrentEnergy = m_Roster(y, x).Rating_MaxHealth
                 End If
             Next
         Next
@@ -100,59 +100,59 @@ Partial Public Class CSimEngine
                 ' evenly, and anything else uses the normal odds.
                 If m_GameStatus.Possession = 0 Then
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
-                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or hdg(0).ShootThrees = 1 Then
-                            hdg(0).PlayCalled = 3
+                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or m_Teams(0).ShootThrees = 1 Then
+                            m_Teams(0).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
                             If Shotroll2 > 50 Then
-                                hdg(0).PlayCalled = 1
+                                m_Teams(0).PlayCalled = 1
                             Else
-                                hdg(0).PlayCalled = 2
+                                m_Teams(0).PlayCalled = 2
                             End If
                         Else
                             If Shotroll2 > 60 Then
-                                hdg(0).PlayCalled = 1
+                                m_Teams(0).PlayCalled = 1
                             ElseIf Shotroll2 > 20 Then
-                                hdg(0).PlayCalled = 2
+                                m_Teams(0).PlayCalled = 2
                             Else
-                                hdg(0).PlayCalled = 3
+                                m_Teams(0).PlayCalled = 3
                             End If
                         End If
                     Else
                         ' Normal odds on a 1-100 roll: above 60 gives play 1 (40%), 21-60 gives
                         ' play 2 (40%), and 1-20 gives play 3 (20%).
                         If Shotroll2 > 60 Then
-                            hdg(0).PlayCalled = 1
+                            m_Teams(0).PlayCalled = 1
                         ElseIf Shotroll2 > 20 Then
-                            hdg(0).PlayCalled = 2
+                            m_Teams(0).PlayCalled = 2
                         Else
-                            hdg(0).PlayCalled = 3
+                            m_Teams(0).PlayCalled = 3
                         End If
                     End If
                 ElseIf m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
-                    If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or hdg(0).ShootThrees = 1 Then
-                        hdg(0).PlayCalled = 3
+                    If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or m_Teams(0).ShootThrees = 1 Then
+                        m_Teams(0).PlayCalled = 3
                     ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
                         If Shotroll2 > 50 Then
-                            hdg(0).PlayCalled = 1
+                            m_Teams(0).PlayCalled = 1
                         Else
-                            hdg(0).PlayCalled = 2
+                            m_Teams(0).PlayCalled = 2
                         End If
                     Else
                         If Shotroll2 > 60 Then
-                            hdg(0).PlayCalled = 1
+                            m_Teams(0).PlayCalled = 1
                         ElseIf Shotroll2 > 20 Then
-                            hdg(0).PlayCalled = 2
+                            m_Teams(0).PlayCalled = 2
                         Else
-                            hdg(0).PlayCalled = 3
+                            m_Teams(0).PlayCalled = 3
                         End If
                     End If
                 Else
                     If Shotroll2 > 60 Then
-                        hdg(0).PlayCalled = 1
+                        m_Teams(0).PlayCalled = 1
                     ElseIf Shotroll2 > 20 Then
-                        hdg(0).PlayCalled = 2
+                        m_Teams(0).PlayCalled = 2
                     Else
-                        hdg(0).PlayCalled = 3
+                        m_Teams(0).PlayCalled = 3
                     End If
                 End If
 
@@ -160,15 +160,15 @@ Partial Public Class CSimEngine
                 Shotroll2 = Int(100 * Rnd()) + 1
                 ' Plays 1 and 2 weight the shooter pick by Rating_Scoring; play 3 weights it by
                 ' Rating_PrefPerim.
-                If hdg(0).PlayCalled < 3 Then
+                If m_Teams(0).PlayCalled < 3 Then
                     For i = 1 To 5
-                        CalcArray(i) = hde(m_GameStatus.Possession, i).Rating_Scoring
+                        CalcArray(i) = m_OnCourt(m_GameStatus.Possession, i).Rating_Scoring
                         TempTotal2 = TempTotal2 + CalcArray(i)
                     Next
 
                 Else
                     For i = 1 To 5
-                        CalcArray(i) = hde(m_GameStatus.Possession, i).Rating_PrefPerim
+                        CalcArray(i) = m_OnCourt(m_GameStatus.Possession, i).Rating_PrefPerim
                         TempTotal2 = TempTotal2 + CalcArray(i)
                     Next
                 End If
@@ -182,15 +182,15 @@ Partial Public Class CSimEngine
                     CalcArray2(i) = Int(CalcArray(i) / TempTotal2 * 100)
                 Next
                 If Shotroll2 <= CalcArray2(1) Then
-                    hdg(0).PlayerCalled(2) = 1
+                    m_Teams(0).PlayerCalled(2) = 1
                 ElseIf Shotroll2 <= CalcArray2(1) + CalcArray2(2) Then
-                    hdg(0).PlayerCalled(2) = 2
+                    m_Teams(0).PlayerCalled(2) = 2
                 ElseIf Shotroll2 <= CalcArray2(1) + CalcArray2(2) + CalcArray2(3) Then
-                    hdg(0).PlayerCalled(2) = 3
+                    m_Teams(0).PlayerCalled(2) = 3
                 ElseIf Shotroll2 <= CalcArray2(1) + CalcArray2(2) + CalcArray2(3) + CalcArray2(4) Then
-                    hdg(0).PlayerCalled(2) = 4
+                    m_Teams(0).PlayerCalled(2) = 4
                 Else
-                    hdg(0).PlayerCalled(2) = 5
+                    m_Teams(0).PlayerCalled(2) = 5
                 End If
                 BestPass = 0
                 BestPass2 = 0
@@ -198,87 +198,87 @@ Partial Public Class CSimEngine
                     ' Strict > keeps the lowest slot on ties and skips the chosen shooter. If
                     ' every other slot has Rating_Passing 0, BestPass2 stays 0 and slot 0 is read
                     ' below.
-                    If hde(m_GameStatus.Possession, i).Rating_Passing > BestPass And i <> hdg(0).PlayerCalled(2) Then
-                        BestPass = hde(m_GameStatus.Possession, i).Rating_Passing
+                    If m_OnCourt(m_GameStatus.Possession, i).Rating_Passing > BestPass And i <> m_Teams(0).PlayerCalled(2) Then
+                        BestPass = m_OnCourt(m_GameStatus.Possession, i).Rating_Passing
                         BestPass2 = i
                     End If
                 Next
-                hdg(0).PlayerCalled(1) = hde(m_GameStatus.Possession, BestPass2).PlayerID
+                m_Teams(0).PlayerCalled(1) = m_OnCourt(m_GameStatus.Possession, BestPass2).PlayerID
                 ' PlayerCalled(2) holds a slot index 1-5 until here. The passer search compares
                 ' against that index, so it must run before this line turns it into a PlayerID.
-                hdg(0).PlayerCalled(2) = hde(m_GameStatus.Possession, hdg(0).PlayerCalled(2)).PlayerID
+                m_Teams(0).PlayerCalled(2) = m_OnCourt(m_GameStatus.Possession, m_Teams(0).PlayerCalled(2)).PlayerID
             End If
             ' Shotroll2 is not re-rolled here. It holds the player-pick roll from the home block
             ' if HomeControl is 0, otherwise the play roll drawn at the top.
             If VisitorControl = 0 Then
                 If m_GameStatus.Possession = 0 Then
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
-                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or hdg(1).ShootThrees = 1 Then
-                            hdg(1).PlayCalled = 3
+                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or m_Teams(1).ShootThrees = 1 Then
+                            m_Teams(1).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
                             If Shotroll2 > 50 Then
-                                hdg(1).PlayCalled = 1
+                                m_Teams(1).PlayCalled = 1
                             Else
-                                hdg(1).PlayCalled = 2
+                                m_Teams(1).PlayCalled = 2
                             End If
                         Else
                             If Shotroll2 > 60 Then
-                                hdg(1).PlayCalled = 1
+                                m_Teams(1).PlayCalled = 1
                             ElseIf Shotroll2 > 20 Then
-                                hdg(1).PlayCalled = 2
+                                m_Teams(1).PlayCalled = 2
                             Else
-                                hdg(1).PlayCalled = 3
+                                m_Teams(1).PlayCalled = 3
                             End If
                         End If
                     Else
                         If Shotroll2 > 60 Then
-                            hdg(1).PlayCalled = 1
+                            m_Teams(1).PlayCalled = 1
                         ElseIf Shotroll2 > 20 Then
-                            hdg(1).PlayCalled = 2
+                            m_Teams(1).PlayCalled = 2
                         Else
-                            hdg(1).PlayCalled = 3
+                            m_Teams(1).PlayCalled = 3
                         End If
                     End If
                 ElseIf m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
-                    If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or hdg(1).ShootThrees = 1 Then
-                        hdg(1).PlayCalled = 3
+                    If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or m_Teams(1).ShootThrees = 1 Then
+                        m_Teams(1).PlayCalled = 3
                     ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
                         If Shotroll2 > 50 Then
-                            hdg(1).PlayCalled = 1
+                            m_Teams(1).PlayCalled = 1
                         Else
-                            hdg(1).PlayCalled = 2
+                            m_Teams(1).PlayCalled = 2
                         End If
                     Else
                         If Shotroll2 > 60 Then
-                            hdg(1).PlayCalled = 1
+                            m_Teams(1).PlayCalled = 1
                         ElseIf Shotroll2 > 20 Then
-                            hdg(1).PlayCalled = 2
+                            m_Teams(1).PlayCalled = 2
                         Else
-                            hdg(1).PlayCalled = 3
+                            m_Teams(1).PlayCalled = 3
                         End If
                     End If
                 Else
                     If Shotroll2 > 60 Then
-                        hdg(1).PlayCalled = 1
+                        m_Teams(1).PlayCalled = 1
                     ElseIf Shotroll2 > 20 Then
-                        hdg(1).PlayCalled = 2
+                        m_Teams(1).PlayCalled = 2
                     Else
-                        hdg(1).PlayCalled = 3
+                        m_Teams(1).PlayCalled = 3
                     End If
                 End If
 
                 TempTotal2 = 0
                 Shotroll2 = Int(100 * Rnd()) + 1
-                If hdg(1).PlayCalled < 3 Then
+                If m_Teams(1).PlayCalled < 3 Then
                     For i = 1 To 5
-                        ' Players come from hde(m_GameStatus.Possession, ...), the side with the ball, even
-                        ' while filling hdg(1).
-                        CalcArray(i) = hde(m_GameStatus.Possession, i).Rating_Scoring
+                        ' Players come from m_OnCourt(m_GameStatus.Possession, ...), the side with the ball, even
+                        ' while filling m_Teams(1).
+                        CalcArray(i) = m_OnCourt(m_GameStatus.Possession, i).Rating_Scoring
                         TempTotal2 = TempTotal2 + CalcArray(i)
                     Next
                 Else
                     For i = 1 To 5
-                        CalcArray(i) = hde(m_GameStatus.Possession, i).Rating_PrefPerim
+                        CalcArray(i) = m_OnCourt(m_GameStatus.Possession, i).Rating_PrefPerim
                         TempTotal2 = TempTotal2 + CalcArray(i)
                     Next
                 End If
@@ -287,26 +287,26 @@ Partial Public Class CSimEngine
                     CalcArray2(i) = Int(CalcArray(i) / TempTotal2 * 100)
                 Next
                 If Shotroll2 <= CalcArray2(1) Then
-                    hdg(1).PlayerCalled(2) = 1
+                    m_Teams(1).PlayerCalled(2) = 1
                 ElseIf Shotroll2 <= CalcArray2(1) + CalcArray2(2) Then
-                    hdg(1).PlayerCalled(2) = 2
+                    m_Teams(1).PlayerCalled(2) = 2
                 ElseIf Shotroll2 <= CalcArray2(1) + CalcArray2(2) + CalcArray2(3) Then
-                    hdg(1).PlayerCalled(2) = 3
+                    m_Teams(1).PlayerCalled(2) = 3
                 ElseIf Shotroll2 <= CalcArray2(1) + CalcArray2(2) + CalcArray2(3) + CalcArray2(4) Then
-                    hdg(1).PlayerCalled(2) = 4
+                    m_Teams(1).PlayerCalled(2) = 4
                 Else
-                    hdg(1).PlayerCalled(2) = 5
+                    m_Teams(1).PlayerCalled(2) = 5
                 End If
                 BestPass = 0
                 BestPass2 = 0
                 For i = 1 To 5
-                    If hde(m_GameStatus.Possession, i).Rating_Passing > BestPass And i <> hdg(1).PlayerCalled(2) Then
-                        BestPass = hde(m_GameStatus.Possession, i).Rating_Passing
+                    If m_OnCourt(m_GameStatus.Possession, i).Rating_Passing > BestPass And i <> m_Teams(1).PlayerCalled(2) Then
+                        BestPass = m_OnCourt(m_GameStatus.Possession, i).Rating_Passing
                         BestPass2 = i
                     End If
                 Next
-                hdg(1).PlayerCalled(1) = hde(m_GameStatus.Possession, BestPass2).PlayerID
-                hdg(1).PlayerCalled(2) = hde(m_GameStatus.Possession, hdg(1).PlayerCalled(2)).PlayerID
+                m_Teams(1).PlayerCalled(1) = m_OnCourt(m_GameStatus.Possession, BestPass2).PlayerID
+                m_Teams(1).PlayerCalled(2) = m_OnCourt(m_GameStatus.Possession, m_Teams(1).PlayerCalled(2)).PlayerID
             End If
         End If
         ' Resetting to -1 keeps the play-calling block from running on a later call until a new
@@ -325,7 +325,7 @@ Partial Public Class CSimEngine
     ''' cleared. Positions 1 and 16 or above, or an undoubled handler, leave both arrays untouched.
     ''' </summary>
     Private Sub HandleTrap()
-        If hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Doubled = 1 Then
+        If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Doubled = 1 Then
             If m_GameStatus.BallPosition > 1 And m_GameStatus.BallPosition < 16 Then
                 If m_GameStatus.BallPosition = 2 Then
                     If m_GameStatus.DefenseLocation(1) > 0 Then
@@ -462,19 +462,19 @@ Partial Public Class CSimEngine
                         ' endurance 50 and factor 1.1: 9 × (0.075 - 0.0333) × 1.1 ≈ 0.41. Once
                         ' CurrentEnergy × Rating_Endurance passes 11250 the bracket turns negative
                         ' and the subtraction adds energy.
-                        hde(i, y).Rating_CurrentEnergy = hde(i, y).Rating_CurrentEnergy - 9 * (0.075 - hde(i, y).Rating_CurrentEnergy * hde(i, y).Rating_Endurance / 150000) * 1.1
-                        If hde(i, y).Rating_CurrentEnergy < 0 Then hde(i, y).Rating_CurrentEnergy = 0
+                        m_OnCourt(i, y).Rating_CurrentEnergy = m_OnCourt(i, y).Rating_CurrentEnergy - 9 * (0.075 - m_OnCourt(i, y).Rating_CurrentEnergy * m_OnCourt(i, y).Rating_Endurance / 150000) * 1.1
+                        If m_OnCourt(i, y).Rating_CurrentEnergy < 0 Then m_OnCourt(i, y).Rating_CurrentEnergy = 0
                     Else
-                        hde(i, y).Rating_CurrentEnergy = hde(i, y).Rating_CurrentEnergy - 9 * (0.075 - hde(i, y).Rating_CurrentEnergy * hde(i, y).Rating_Endurance / 150000) * 1.15
-                        If hde(i, y).Rating_CurrentEnergy < 0 Then hde(i, y).Rating_CurrentEnergy = 0
+                        m_OnCourt(i, y).Rating_CurrentEnergy = m_OnCourt(i, y).Rating_CurrentEnergy - 9 * (0.075 - m_OnCourt(i, y).Rating_CurrentEnergy * m_OnCourt(i, y).Rating_Endurance / 150000) * 1.15
+                        If m_OnCourt(i, y).Rating_CurrentEnergy < 0 Then m_OnCourt(i, y).Rating_CurrentEnergy = 0
                     End If
                 Else
                     If y < 5 Then
-                        hde(i, y).Rating_CurrentEnergy = hde(i, y).Rating_CurrentEnergy - 9 * (0.075 - hde(i, y).Rating_CurrentEnergy * hde(i, y).Rating_Endurance / 150000) * 1.6
-                        If hde(i, y).Rating_CurrentEnergy < 0 Then hde(i, y).Rating_CurrentEnergy = 0
+                        m_OnCourt(i, y).Rating_CurrentEnergy = m_OnCourt(i, y).Rating_CurrentEnergy - 9 * (0.075 - m_OnCourt(i, y).Rating_CurrentEnergy * m_OnCourt(i, y).Rating_Endurance / 150000) * 1.6
+                        If m_OnCourt(i, y).Rating_CurrentEnergy < 0 Then m_OnCourt(i, y).Rating_CurrentEnergy = 0
                     Else
-                        hde(i, y).Rating_CurrentEnergy = hde(i, y).Rating_CurrentEnergy - 9 * (0.075 - hde(i, y).Rating_CurrentEnergy * hde(i, y).Rating_Endurance / 150000) * 1.65
-                        If hde(i, y).Rating_CurrentEnergy < 0 Then hde(i, y).Rating_CurrentEnergy = 0
+                        m_OnCourt(i, y).Rating_CurrentEnergy = m_OnCourt(i, y).Rating_CurrentEnergy - 9 * (0.075 - m_OnCourt(i, y).Rating_CurrentEnergy * m_OnCourt(i, y).Rating_Endurance / 150000) * 1.65
+                        If m_OnCourt(i, y).Rating_CurrentEnergy < 0 Then m_OnCourt(i, y).Rating_CurrentEnergy = 0
                     End If
                 End If
             Next
@@ -486,26 +486,26 @@ Partial Public Class CSimEngine
                 ' 2.5. It is positive only when CurrentEnergy × Rating_Endurance exceeds about
                 ' 4583. With 100 and 50 the player gains about 0.06; with 50 and 50 he loses about
                 ' 0.31. All 12 slots are processed.
-                hdh(i, y).Rating_CurrentEnergy = hdh(i, y).Rating_CurrentEnergy + (1 - 9 * (0.075 - hdh(i, y).Rating_CurrentEnergy * hdh(i, y).Rating_Endurance / 150000) * 2.5)
+                m_Roster(i, y).Rating_CurrentEnergy = m_Roster(i, y).Rating_CurrentEnergy + (1 - 9 * (0.075 - m_Roster(i, y).Rating_CurrentEnergy * m_Roster(i, y).Rating_Endurance / 150000) * 2.5)
                 ' The MaxHealth cap runs before the 0-100 clamp, so the clamp has the last word.
-                If hdh(i, y).Rating_CurrentEnergy > hdh(i, y).Rating_MaxHealth Then hdh(i, y).Rating_CurrentEnergy = hdh(i, y).Rating_MaxHealth
-                If hdh(i, y).Rating_CurrentEnergy > 100 Then
-                    hdh(i, y).Rating_CurrentEnergy = 100
-                ElseIf hdh(i, y).Rating_CurrentEnergy < 0 Then
-                    hdh(i, y).Rating_CurrentEnergy = 0
+                If m_Roster(i, y).Rating_CurrentEnergy > m_Roster(i, y).Rating_MaxHealth Then m_Roster(i, y).Rating_CurrentEnergy = m_Roster(i, y).Rating_MaxHealth
+                If m_Roster(i, y).Rating_CurrentEnergy > 100 Then
+                    m_Roster(i, y).Rating_CurrentEnergy = 100
+                ElseIf m_Roster(i, y).Rating_CurrentEnergy < 0 Then
+                    m_Roster(i, y).Rating_CurrentEnergy = 0
                 End If
             Next
         Next
 
         For i = 0 To 1
             For y = 1 To 12
-                If hdh(i, y).InjuryID > 0 Then
-                    If hdh(i, y).Rating_CurrentEnergy > hdh(i, y).Rating_MaxHealth Then hdh(i, y).Rating_CurrentEnergy = hdh(i, y).Rating_MaxHealth
+                If m_Roster(i, y).InjuryID > 0 Then
+                    If m_Roster(i, y).Rating_CurrentEnergy > m_Roster(i, y).Rating_MaxHealth Then m_Roster(i, y).Rating_CurrentEnergy = m_Roster(i, y).Rating_MaxHealth
                 End If
-                If hdh(i, y).Rating_CurrentEnergy > 100 Then
-                    hdh(i, y).Rating_CurrentEnergy = 100
-                ElseIf hdh(i, y).Rating_CurrentEnergy < 0 Then
-                    hdh(i, y).Rating_CurrentEnergy = 0
+                If m_Roster(i, y).Rating_CurrentEnergy > 100 Then
+                    m_Roster(i, y).Rating_CurrentEnergy = 100
+                ElseIf m_Roster(i, y).Rating_CurrentEnergy < 0 Then
+                    m_Roster(i, y).Rating_CurrentEnergy = 0
                 End If
             Next
         Next
@@ -521,33 +521,33 @@ Partial Public Class CSimEngine
         Dim PotAsRt As Short
 
         If z = 1 Then
-            If hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
+            If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
                 PotAsRt = 5
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
                 PotAsRt = 15
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
                 PotAsRt = 20
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
                 PotAsRt = 25
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
                 PotAsRt = 30
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
                 PotAsRt = 35
             Else
                 PotAsRt = 40
             End If
         Else
-            If hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
+            If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
                 PotAsRt = 10
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 80 Then
                 PotAsRt = 16
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 70 Then
                 PotAsRt = 20
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 60 Then
                 PotAsRt = 24
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 50 Then
                 PotAsRt = 27
-            ElseIf hde(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
+            ElseIf m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 40 Then
                 PotAsRt = 30
             Else
                 PotAsRt = 32

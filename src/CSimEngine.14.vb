@@ -2,27 +2,27 @@ Partial Public Class CSimEngine
 
     Private ReadOnly Property GameStats As BoxscoreStats(,)
         Get
-            Return B6AAA
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property GameTeams As TeamBasic()
         Get
-            Return hdg
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property GamePlayers As PlayerInfo(,)
         Get
-            Return hdh
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property FSubs As PlayerInfo(,)
         Get
-            Return hde
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property FSubsStats As BoxscoreStats(,)
         Get
-            Return hdf
+            Return m_OnCourtStats
         End Get
     End Property
 

@@ -2,7 +2,7 @@ Partial Public Class CSimEngine
 
     ''' <summary>
     ''' Runs after a final score is in: x1 0 is the home side and 1 the away side, and slots 1 to 12
-    ''' are read from hdh and B6AAA, so slot 0 is never touched.
+    ''' are read from m_Roster and m_RosterStats, so slot 0 is never touched.
     ''' </summary>
     Private Sub Incident3()
         'There will be no validation for this Incident
@@ -31,7 +31,7 @@ Partial Public Class CSimEngine
                 '** PLAYING TIME ALLOTMENT
                 '*****************************
                 '*****************************
-                With PlayerList.Item(hdh(x1, y1).PlayerID)
+                With PlayerList.Item(m_Roster(x1, y1).PlayerID)
                     ' Players with Credits below 930 skip the whole reaction but are still clamped
                     ' in the second loop.
                     If .Credits >= 930 Then
@@ -61,13 +61,13 @@ Partial Public Class CSimEngine
                         'If the team lost and the player did not get enough time on the court
                         If x1 = 0 Then
                             If m_GameStatus.ScoreHome < m_GameStatus.ScoreAway Then
-                                If B6AAA(x1, y1).SecondsPlayed < Minutes Then
+                                If m_RosterStats(x1, y1).SecondsPlayed < Minutes Then
                                     FoundPlayer = True
                                 End If
                             End If
                         Else
                             If m_GameStatus.ScoreAway < m_GameStatus.ScoreHome Then
-                                If B6AAA(x1, y1).SecondsPlayed < Minutes Then
+                                If m_RosterStats(x1, y1).SecondsPlayed < Minutes Then
                                     FoundPlayer = True
                                 End If
                             End If
@@ -79,55 +79,55 @@ Partial Public Class CSimEngine
                             ' The lower the Personality, the likelier the story. Personality 20
                             ' gives Int(80 / 4) = 20, so a 20 in 100 chance, and Personality 100
                             ' gives 0, so never.
-                            If Chance <= Int((100 - PlayerList.Item(hdh(x1, y1).PlayerID).Personality) / 4) Then
+                            If Chance <= Int((100 - PlayerList.Item(m_Roster(x1, y1).PlayerID).Personality) / 4) Then
                                 'Create a press conference story
-                                GenMedia(hdh(x1, y1).PlayerID, 7)
+                                GenMedia(m_Roster(x1, y1).PlayerID, 7)
                             End If
                             ' Nothing happens when the player is himself the one in slot 1 of the
                             ' sub matrix for his position.
-                            If hdh(x1, y1).PlayerID <> TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1) Then
+                            If m_Roster(x1, y1).PlayerID <> TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1) Then
                                 ' Equal Destiny leads to the open confrontation, which costs both
                                 ' players. Otherwise only a grumble is possible.
-                                If .Destiny = PlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1)).Destiny Then
+                                If .Destiny = PlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1)).Destiny Then
                                     ' For example, AttitudeT 50 becomes Int(48.5) - 3 = 45, while
                                     ' the other player's 50 becomes 48.
                                     .AttitudeT = Int(.AttitudeT * 0.97) - 3
-                                    PlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1)).AttitudeT = Int(PlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1)).AttitudeT * 0.97)
-                                    If TeamList.Item(hdg(x1).TeamID).HumanOwned Then
+                                    PlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1)).AttitudeT = Int(PlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1)).AttitudeT * 0.97)
+                                    If TeamList.Item(m_Teams(x1).TeamID).HumanOwned Then
                                         CoachMail = ""
 
                                         ' The GM's save file is preferred over coach 1's. If
                                         ' neither is human, CoachMail stays empty.
-                                        If NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).IsHuman Then
-                                            CoachMail = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).GetFirstName & "_" & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).GetLastName & ".coa"
-                                        ElseIf NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(1)).IsHuman Then
-                                            CoachMail = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(1)).GetFirstName & "_" & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(1)).GetLastName & ".coa"
+                                        If NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).IsHuman Then
+                                            CoachMail = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).GetFirstName & "_" & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).GetLastName & ".coa"
+                                        ElseIf NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(1)).IsHuman Then
+                                            CoachMail = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(1)).GetFirstName & "_" & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(1)).GetLastName & ".coa"
                                         End If
 
                                         DAODBEngine_definst.SetOption(62, 15000)
                                         x = DAODBEngine_definst.OpenDatabase(CoachMail, True, False, ";pwd=YOUR_DB_PASSWORD")
                                         aRecordset = x.OpenRecordset("Emails")
                                         aRecordset.AddNew()
-                                        aRecordset.Fields("From").Value = "Coach " & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(2)).GetLastName
+                                        aRecordset.Fields("From").Value = "Coach " & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(2)).GetLastName
                                         aRecordset.Fields("Subject").Value = "Post Game Incident Report"
                                         aRecordset.Fields("Message").Value =
                                         "I think you need to know about something that happened after you left the locker room. Apparently " &
                                         .GetFirstName & " " & .GetLastName &
-                                        " started yelling at " & PlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1)).GetFirstName & " " &
-                                        PlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1)).GetLastName &
+                                        " started yelling at " & PlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1)).GetFirstName & " " &
+                                        PlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1)).GetLastName &
                                         ". He accused him of costing us this game and claimed he could do a far better job if given the chance. " &
                                         "I'll leave it up to you to handle this one but be careful, this probably won't be the only instance like this."
                                         aRecordset.Fields("Day").Value = League.GameDate
 
                                         ' UserID is always the GMID, even when the mail goes to
                                         ' coach 1's file.
-                                        aRecordset.Fields("UserID").Value = TeamList.Item(hdg(x1).TeamID).GMID
+                                        aRecordset.Fields("UserID").Value = TeamList.Item(m_Teams(x1).TeamID).GMID
 
                                         aRecordset.Fields("ActionNeeded").Value = 1
                                         aRecordset.Fields("ActionTaken").Value = 0
                                         aRecordset.Fields("Read").Value = 0
                                         aRecordset.Fields("Player").Value = 0
-                                        aRecordset.Fields("TeamID").Value = NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).TeamID
+                                        aRecordset.Fields("TeamID").Value = NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).TeamID
                                         aRecordset.Fields("Type").Value = "incident3"
                                         aRecordset.Update(1, False)
                                         aRecordset.Close()
@@ -140,7 +140,7 @@ Partial Public Class CSimEngine
 
                                         ' The sound plays only when the loaded user is this team's
                                         ' coach 1 or GM.
-                                        If NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(1)).NonPlayerID = UserLoaded Or NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).NonPlayerID = UserLoaded Then PlayNonLoopSound(True, "\audio\interface\email.wav")
+                                        If NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(1)).NonPlayerID = UserLoaded Or NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).NonPlayerID = UserLoaded Then PlayNonLoopSound(True, "\audio\interface\email.wav")
                                     End If
                                 Else
                                     Dim TotalPerso As Short
@@ -148,40 +148,40 @@ Partial Public Class CSimEngine
                                     ' RandomNum runs from 1 to 200 and must beat TotalPerso + 100.
                                     ' A combined Personality of 40 needs more than 140, a 60 in
                                     ' 200 chance, and 100 or more never triggers.
-                                    TotalPerso = .Personality + PlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1)).Personality
+                                    TotalPerso = .Personality + PlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1)).Personality
                                     RandomNum = Int(Rnd * 200) + 1
                                     If RandomNum > TotalPerso + 100 Then
                                         .AttitudeT = Int(.AttitudeT * 0.97)
 
-                                        If TeamList.Item(hdg(x1).TeamID).HumanOwned Then
+                                        If TeamList.Item(m_Teams(x1).TeamID).HumanOwned Then
                                             CoachMail = ""
 
-                                            If NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).IsHuman Then
-                                                CoachMail = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).GetFirstName & "_" & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).GetLastName & ".coa"
-                                            ElseIf NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(1)).IsHuman Then
-                                                CoachMail = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(1)).GetFirstName & "_" & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(1)).GetLastName & ".coa"
+                                            If NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).IsHuman Then
+                                                CoachMail = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).GetFirstName & "_" & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).GetLastName & ".coa"
+                                            ElseIf NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(1)).IsHuman Then
+                                                CoachMail = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(1)).GetFirstName & "_" & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(1)).GetLastName & ".coa"
                                             End If
 
                                             DAODBEngine_definst.SetOption(62, 15000)
                                             x = DAODBEngine_definst.OpenDatabase(CoachMail, True, False, ";pwd=YOUR_DB_PASSWORD")
                                             aRecordset = x.OpenRecordset("Emails")
                                             aRecordset.AddNew()
-                                            aRecordset.Fields("From").Value = "Coach " & NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(2)).GetLastName
+                                            aRecordset.Fields("From").Value = "Coach " & NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(2)).GetLastName
                                             aRecordset.Fields("Subject").Value = "Post Game Incident Report"
                                             aRecordset.Fields("Message").Value =
                                             "I think you need to know about something that happened after you left the locker room. A couple of the guys came to me and said that " &
                                             .GetFirstName & " " & .GetLastName & " was mouthing off about " &
-                                            PlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1)).GetFirstName & " " &
-                                            PlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetSubMatrix(hdh(x1, y1).Position, 1)).GetLastName &
+                                            PlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1)).GetFirstName & " " &
+                                            PlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetSubMatrix(m_Roster(x1, y1).Position, 1)).GetLastName &
                                             ". He was saying the usual stuff about how you don't like him and we would be so much better if you played him instead. I'll leave it up to you to handle this one but be careful, this probably won't be the only instance like this."
                                             aRecordset.Fields("Day").Value = League.GameDate
 
-                                            aRecordset.Fields("UserID").Value = TeamList.Item(hdg(x1).TeamID).GMID
+                                            aRecordset.Fields("UserID").Value = TeamList.Item(m_Teams(x1).TeamID).GMID
                                             aRecordset.Fields("ActionNeeded").Value = 1
                                             aRecordset.Fields("ActionTaken").Value = 0
                                             aRecordset.Fields("Read").Value = 0
                                             aRecordset.Fields("Player").Value = 0
-                                            aRecordset.Fields("TeamID").Value = NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).TeamID 'Send to GM
+                                            aRecordset.Fields("TeamID").Value = NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).TeamID 'Send to GM
                                             aRecordset.Fields("Type").Value = "incident3"
                                             aRecordset.Update(1, False)
                                             aRecordset.Close()
@@ -189,7 +189,7 @@ Partial Public Class CSimEngine
                                             x.Close()
                                             Runtime.InteropServices.Marshal.ReleaseComObject(x)
 
-                                            If NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GetCoachID(1)).NonPlayerID = UserLoaded Or NonPlayerList.Item(TeamList.Item(hdg(x1).TeamID).GMID).NonPlayerID = UserLoaded Then PlayNonLoopSound(True, "\audio\interface\email.wav")
+                                            If NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GetCoachID(1)).NonPlayerID = UserLoaded Or NonPlayerList.Item(TeamList.Item(m_Teams(x1).TeamID).GMID).NonPlayerID = UserLoaded Then PlayNonLoopSound(True, "\audio\interface\email.wav")
                                         End If
                                     End If
                                 End If
@@ -207,26 +207,26 @@ Partial Public Class CSimEngine
                                 If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
                                     ' A winner already at AttitudeC 100 who played enough falls
                                     ' through both tests and keeps Atti 0.
-                                    If B6AAA(x1, y1).SecondsPlayed >= Minutes And .AttitudeC < 100 Then
+                                    If m_RosterStats(x1, y1).SecondsPlayed >= Minutes And .AttitudeC < 100 Then
                                         Atti = Int(Rnd * 2) + 1
-                                    ElseIf B6AAA(x1, y1).SecondsPlayed < Minutes Then
+                                    ElseIf m_RosterStats(x1, y1).SecondsPlayed < Minutes Then
                                         Atti = Int(Rnd * 2) - 1
                                     End If
-                                ElseIf B6AAA(x1, y1).SecondsPlayed < Minutes And .AttitudeC > 0 Then
+                                ElseIf m_RosterStats(x1, y1).SecondsPlayed < Minutes And .AttitudeC > 0 Then
                                     Atti = Int(Rnd * 2) - 2
-                                ElseIf B6AAA(x1, y1).SecondsPlayed >= Minutes And .AttitudeC > 0 Then
+                                ElseIf m_RosterStats(x1, y1).SecondsPlayed >= Minutes And .AttitudeC > 0 Then
                                     Atti = Int(Rnd * 2) - 1
                                 End If
                             Else
                                 If m_GameStatus.ScoreAway > m_GameStatus.ScoreHome Then
-                                    If B6AAA(x1, y1).SecondsPlayed >= Minutes And .AttitudeC < 100 Then
+                                    If m_RosterStats(x1, y1).SecondsPlayed >= Minutes And .AttitudeC < 100 Then
                                         Atti = Int(Rnd * 2) + 1
-                                    ElseIf B6AAA(x1, y1).SecondsPlayed < Minutes Then
+                                    ElseIf m_RosterStats(x1, y1).SecondsPlayed < Minutes Then
                                         Atti = Int(Rnd * 2) - 1
                                     End If
-                                ElseIf B6AAA(x1, y1).SecondsPlayed < Minutes And .AttitudeC > 0 Then
+                                ElseIf m_RosterStats(x1, y1).SecondsPlayed < Minutes And .AttitudeC > 0 Then
                                     Atti = Int(Rnd * 2) - 2
-                                ElseIf B6AAA(x1, y1).SecondsPlayed >= Minutes And .AttitudeC > 0 Then
+                                ElseIf m_RosterStats(x1, y1).SecondsPlayed >= Minutes And .AttitudeC > 0 Then
                                     Atti = Int(Rnd * 2) - 1
                                 End If
                             End If
@@ -262,32 +262,32 @@ Partial Public Class CSimEngine
         For x1 = 0 To 1
             For y1 = 1 To 12
                 'Dont let it exceed 100!
-                If PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeT > 100 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeT = 100
-                ElseIf PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeT <= 0 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeT = 1
-                ElseIf PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeT <= 30 And PlayerList.Item(hdh(x1, y1).PlayerID).Credits <= 1230 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeT = 30
+                If PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeT > 100 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeT = 100
+                ElseIf PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeT <= 0 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeT = 1
+                ElseIf PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeT <= 30 And PlayerList.Item(m_Roster(x1, y1).PlayerID).Credits <= 1230 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeT = 30
                 End If
                 'Dont let it exceed 100!
-                If PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeC > 100 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeC = 100
-                ElseIf PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeC <= 0 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeC = 1
-                ElseIf PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeC <= 30 And PlayerList.Item(hdh(x1, y1).PlayerID).Credits <= 1230 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeC = 30
+                If PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeC > 100 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeC = 100
+                ElseIf PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeC <= 0 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeC = 1
+                ElseIf PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeC <= 30 And PlayerList.Item(m_Roster(x1, y1).PlayerID).Credits <= 1230 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeC = 30
                 End If
                 'Dont let it exceed 100!
-                If PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeO > 100 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeO = 100
-                ElseIf PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeO <= 0 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeO = 1
-                ElseIf PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeO <= 25 And PlayerList.Item(hdh(x1, y1).PlayerID).Credits <= 930 Then
-                    PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeO = 25
+                If PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeO > 100 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeO = 100
+                ElseIf PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeO <= 0 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeO = 1
+                ElseIf PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeO <= 25 And PlayerList.Item(m_Roster(x1, y1).PlayerID).Credits <= 930 Then
+                    PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeO = 25
                 End If
                 'if the players overall attitude is 20 or lower, he thinks about asking for a trade
-                If PlayerList.Item(hdh(x1, y1).PlayerID).AttitudeO <= 20 Then
-                    GenMedia(hdh(x1, y1).PlayerID, 1)
+                If PlayerList.Item(m_Roster(x1, y1).PlayerID).AttitudeO <= 20 Then
+                    GenMedia(m_Roster(x1, y1).PlayerID, 1)
                 End If
 
             Next y1

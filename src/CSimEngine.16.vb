@@ -8,17 +8,17 @@ Partial Public Class CSimEngine
 
     Private ReadOnly Property GameRatings As TeamBasic()
         Get
-            Return hdg
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property PlayerStats As BoxscoreStats(,)
         Get
-            Return B6AAA
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property RosterArray As PlayerInfo(,)
         Get
-            Return hdh
+            Return m_Roster
         End Get
     End Property
     ''' <summary>

@@ -23,122 +23,122 @@ Partial Public Class CSimEngine
 		' Sides 0 and 1 are checked, over roster slots 1 to 12. Slot 0 is never read here.
 		For i = 0 To 1
             For z = 1 To 12
-                statValue = B6AAA(i, z).FGM
+                statValue = m_RosterStats(i, z).FGM
                 ' Item(30) is the last of the 30 ranked entries. A value must be strictly greater
                 ' than it to enter, so a tie with the lowest entry adds nothing.
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("FGM") Then
-                    her("FGM", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FGM") Then
+                    her("FGM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FGM") Then
-                    her("FGM", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("FGM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).FGA
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("FGA") Then
-                    her("FGA", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).FGA
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FGA") Then
+                    her("FGA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FGA") Then
-                    her("FGA", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("FGA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).FTM
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("FTM") Then
-                    her("FTM", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).FTM
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FTM") Then
+                    her("FTM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FTM") Then
-                    her("FTM", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("FTM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).FTA
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("FTA") Then
-                    her("FTA", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).FTA
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FTA") Then
+                    her("FTA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FTA") Then
-                    her("FTA", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("FTA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).FGM3
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("3PM") Then
-                    her("3PM", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).FGM3
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("3PM") Then
+                    her("3PM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("3PM") Then
-                    her("3PM", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("3PM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).FGA3
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("3PA") Then
-                    her("3PA", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).FGA3
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("3PA") Then
+                    her("3PA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("3PA") Then
-                    her("3PA", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("3PA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 ' A percentage counts only above 10 field-goal attempts, 5 free-throw attempts or
                 ' 5 three-point attempts. Below that it is 0, which can never be strictly greater
                 ' than a stored percentage of 0 or more. This also keeps zero attempts from
                 ' dividing. For example, 7 of 11 gives 0.636.
-                If B6AAA(i, z).FGA > 10 Then
-                    statValue = B6AAA(i, z).FGM / B6AAA(i, z).FGA
+                If m_RosterStats(i, z).FGA > 10 Then
+                    statValue = m_RosterStats(i, z).FGM / m_RosterStats(i, z).FGA
                 Else
                     statValue = 0
                 End If
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("FG%") Then
-                    her("FG%", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FG%") Then
+                    her("FG%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FG%") Then
-                    her("FG%", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("FG%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                If B6AAA(i, z).FTA > 5 Then
-                    statValue = B6AAA(i, z).FTM / B6AAA(i, z).FTA
+                If m_RosterStats(i, z).FTA > 5 Then
+                    statValue = m_RosterStats(i, z).FTM / m_RosterStats(i, z).FTA
                 Else
                     statValue = 0
                 End If
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("FT%") Then
-                    her("FT%", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FT%") Then
+                    her("FT%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FT%") Then
-                    her("FT%", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("FT%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                If B6AAA(i, z).FGA3 > 5 Then
-                    statValue = B6AAA(i, z).FGM3 / B6AAA(i, z).FGA3
+                If m_RosterStats(i, z).FGA3 > 5 Then
+                    statValue = m_RosterStats(i, z).FGM3 / m_RosterStats(i, z).FGA3
                 Else
                     statValue = 0
                 End If
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("3P%") Then
-                    her("3P%", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("3P%") Then
+                    her("3P%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("3P%") Then
-                    her("3P%", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("3P%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).Points
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("Points") Then
-                    her("Points", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).Points
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Points") Then
+                    her("Points", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Points") Then
-                    her("Points", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("Points", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).Assists
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("Assists") Then
-                    her("Assists", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).Assists
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Assists") Then
+                    her("Assists", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Assists") Then
-                    her("Assists", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("Assists", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 ' The rebound record uses defensive plus offensive rebounds together.
-                statValue = B6AAA(i, z).DRebs + B6AAA(i, z).ORebs
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("Rebounds") Then
-                    her("Rebounds", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).DRebs + m_RosterStats(i, z).ORebs
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Rebounds") Then
+                    her("Rebounds", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Rebounds") Then
-                    her("Rebounds", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("Rebounds", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).Steals
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("Steals") Then
-                    her("Steals", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).Steals
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Steals") Then
+                    her("Steals", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Steals") Then
-                    her("Steals", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("Steals", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
-                statValue = B6AAA(i, z).Blocks
-                If statValue > modGlobal.TeamGameRecordList.Item(CStr(hdg(i).TeamID)).Item(30).GetRecordValue("Blocks") Then
-                    her("Blocks", hdh(i, z).PlayerID, hdg(i).TeamID, statValue, "game", "team")
+                statValue = m_RosterStats(i, z).Blocks
+                If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Blocks") Then
+                    her("Blocks", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Blocks") Then
-                    her("Blocks", hdh(i, z).PlayerID, CShort(modGlobal.TeamList.Item(hdg(i).TeamID).ConferenceID), statValue, "game", "league")
+                    her("Blocks", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
 
             Next z
@@ -180,12 +180,12 @@ Partial Public Class CSimEngine
 
 				' homeTeam is side 0's team on both branches, and oppTeam is whichever side is not
 				' the record holder's.
-				If hdg(0).TeamID = teamID Then
-					oppTeam = hdg(1).TeamID
-					homeTeam = hdg(0).TeamID
+				If m_Teams(0).TeamID = teamID Then
+					oppTeam = m_Teams(1).TeamID
+					homeTeam = m_Teams(0).TeamID
 				Else
-					oppTeam = hdg(0).TeamID
-					homeTeam = hdg(0).TeamID
+					oppTeam = m_Teams(0).TeamID
+					homeTeam = m_Teams(0).TeamID
 				End If
 
                 With modGlobal.PlayerList.Item(CStr(playerID))
@@ -217,12 +217,12 @@ Partial Public Class CSimEngine
 
 				' The holder's side is found from the player's own TeamID in PlayerList, not from
 				' the teamID argument.
-				If hdg(0).TeamID = modGlobal.PlayerList.Item(CStr(playerID)).TeamID Then
-					oppTeam = hdg(1).TeamID
-					homeTeam = hdg(0).TeamID
+				If m_Teams(0).TeamID = modGlobal.PlayerList.Item(CStr(playerID)).TeamID Then
+					oppTeam = m_Teams(1).TeamID
+					homeTeam = m_Teams(0).TeamID
 				Else
-					oppTeam = hdg(0).TeamID
-					homeTeam = hdg(0).TeamID
+					oppTeam = m_Teams(0).TeamID
+					homeTeam = m_Teams(0).TeamID
 				End If
 
                 With modGlobal.PlayerList.Item(CStr(playerID))
@@ -286,17 +286,17 @@ Partial Public Class CSimEngine
 		Dim actionnum As Short
 
 		'Determine winner of jump ball, IF USING CENTERS ratings
-		If CShort(hde(0, 5).Height - hde(1, 5).Height) > 6 Then
+		If CShort(m_OnCourt(0, 5).Height - m_OnCourt(1, 5).Height) > 6 Then
 			' A gap of more than 6 in the slot 5 heights gives the taller side the ball outright.
 			' A gap of 4 to 6 gives the taller side 2 chances in 3, since k runs from 0 to 2.
 			actionnum = 0
-		ElseIf CShort(hde(1, 5).Height - hde(0, 5).Height) > 6 Then 
+		ElseIf CShort(m_OnCourt(1, 5).Height - m_OnCourt(0, 5).Height) > 6 Then 
 			actionnum = 1
-		ElseIf CShort(hde(0, 5).Height - hde(1, 5).Height) > 3 And CShort(hde(0, 5).Height - hde(1, 5).Height) <= 6 Then 
+		ElseIf CShort(m_OnCourt(0, 5).Height - m_OnCourt(1, 5).Height) > 3 And CShort(m_OnCourt(0, 5).Height - m_OnCourt(1, 5).Height) <= 6 Then 
 			'B home team jumper has size advantage
 			k = CShort(Int(3 * Rnd()))
 			If k = 2 Then actionnum = 1 Else actionnum = CShort(0)
-		ElseIf CShort(hde(1, 5).Height - hde(0, 5).Height) > 3 And CShort(hde(1, 5).Height - hde(0, 5).Height) <= 6 Then 
+		ElseIf CShort(m_OnCourt(1, 5).Height - m_OnCourt(0, 5).Height) > 3 And CShort(m_OnCourt(1, 5).Height - m_OnCourt(0, 5).Height) <= 6 Then 
 			'B home team jumper has size disadvantage
 			k = CShort(Int(3 * Rnd()))
 			If k = 2 Then actionnum = 0 Else actionnum = CShort(1)
@@ -390,7 +390,7 @@ Partial Public Class CSimEngine
             Else
                 prob2 = CShort(Int(100 * Rnd()) + 1)
                 'Consider reversion to type
-                If prob2 <= 20 Or hdg(m_GameStatus.Defenders).LastDefense = 0 Then
+                If prob2 <= 20 Or m_Teams(m_GameStatus.Defenders).LastDefense = 0 Then
                     'Base Percentage: 20
                     If probreversion <= ZoneVal Then
                         actionnum = eDefenseSetNum.Zone23
@@ -398,10 +398,10 @@ Partial Public Class CSimEngine
                         actionnum = eDefenseSetNum.ManToMan
                     End If
                 Else
-                    If hdg(m_GameStatus.Defenders).LastDefense = 3 Then
+                    If m_Teams(m_GameStatus.Defenders).LastDefense = 3 Then
                         actionnum = eDefenseSetNum.ManToMan
                     Else
-                        actionnum = hdg(m_GameStatus.Defenders).LastDefense
+                        actionnum = m_Teams(m_GameStatus.Defenders).LastDefense
                     End If
                 End If
             End If
@@ -410,7 +410,7 @@ Partial Public Class CSimEngine
 
 		' When this side's control flag is 0 and IntFoul is 1, a set below 3 is forced to 3, but
 		' only in the same ball-position and inbounds state that allows full court.
-		If actionnum < 3 And hdg(m_GameStatus.Defenders).IntFoul = 1 And m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds Then
+		If actionnum < 3 And m_Teams(m_GameStatus.Defenders).IntFoul = 1 And m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds Then
 			If m_GameStatus.Defenders = 0 And HomeControl = 0 Then
 				actionnum = 3
 			ElseIf m_GameStatus.Defenders = 1 And VisitorControl = 0 Then 
@@ -420,7 +420,7 @@ Partial Public Class CSimEngine
 
 		' The set is stored after the override, so a forced 3 comes back as man-to-man the next
 		' time the last set is repeated.
-		hdg(m_GameStatus.Defenders).LastDefense = actionnum
+		m_Teams(m_GameStatus.Defenders).LastDefense = actionnum
 		GetDefenseSet = actionnum
 
 	End Function

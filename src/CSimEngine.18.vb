@@ -14,17 +14,17 @@ Partial Public Class CSimEngine
 
     Private ReadOnly Property HomePlayers As PlayerInfo(,)
         Get
-            Return hde
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property PlayBook As TeamBasic()
         Get
-            Return hdg
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property TeamLineups As PlayerInfo(,)
         Get
-            Return hdh
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property Strategy As CoachBasic()
@@ -44,7 +44,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property HomeTeamStats As BoxscoreStats(,)
         Get
-            Return B6AAA
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property GameAction As Controls

@@ -5,17 +5,17 @@ Partial Public Class CSimEngine
     Private HoldOffenseLocation As Short
     Private ReadOnly Property EnginePlayer As PlayerInfo(,)
         Get
-            Return hde
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property EnginePlayerStats As BoxscoreStats(,)
         Get
-            Return hdf
+            Return m_OnCourtStats
         End Get
     End Property
     Private ReadOnly Property TeamPlaybook As TeamBasic()
         Get
-            Return hdg
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property DOEOffensiveAdvanced As CoachBasic()

@@ -10,17 +10,17 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property sim_teams As TeamBasic()
         Get
-            Return hdg
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property sim_depth As PlayerInfo(,)
         Get
-            Return hdh
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property clone_stats As BoxscoreStats(,)
         Get
-            Return B6AAA
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property nba_coaches As CoachBasic()
@@ -30,12 +30,12 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property DefenseAB As PlayerInfo(,)
         Get
-            Return hde
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property DefenseAB_Stats As BoxscoreStats(,)
         Get
-            Return hdf
+            Return m_OnCourtStats
         End Get
     End Property
 

@@ -27,7 +27,7 @@ Partial Public Class CSimEngine
                 Else
                     ' The weight is 0.9 of scoring plus 0.1 of passing, floored. Scoring 80 and
                     ' Passing 60 give (288 + 24) / 4 = 78.
-                    intPlayerPreference(P1) = Int((hde(m_GameStatus.Possession, P1).Rating_Scoring * 3.6 + hde(m_GameStatus.Possession, P1).Rating_Passing * 0.4) / 4)
+                    intPlayerPreference(P1) = Int((m_OnCourt(m_GameStatus.Possession, P1).Rating_Scoring * 3.6 + m_OnCourt(m_GameStatus.Possession, P1).Rating_Passing * 0.4) / 4)
                 End If
 
                 'Adjust pass option chances based on coverage
@@ -39,7 +39,7 @@ Partial Public Class CSimEngine
                             ' Spots 12 and up cut the weight, more sharply when the passer's
                             ' rating is below 65. Spots 1 to 5 raise it, and 6 to 11 leave it.
                             If i >= 12 Then
-                                If hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 65 Then
+                                If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 65 Then
                                     intPlayerPreference(P1) = Int(intPlayerPreference(P1) * 0.75)
                                 Else
                                     intPlayerPreference(P1) = Int(intPlayerPreference(P1) * 0.95)
@@ -313,7 +313,7 @@ Partial Public Class CSimEngine
             ' no slot matches, ReturnVal stays 0 and 0 is returned, because the final guard tests
             ' only for the holder. Sets 3 and 4 work the same way.
             For i2 = 1 To 5
-                If hde(m_GameStatus.Possession, i2).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+                If m_OnCourt(m_GameStatus.Possession, i2).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
                     ReturnVal = i2
                 End If
             Next i2
@@ -321,7 +321,7 @@ Partial Public Class CSimEngine
         ElseIf C6AA1.OffenseSet = 3 Then
 
             For i2 = 1 To 5
-                If hde(m_GameStatus.Possession, i2).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+                If m_OnCourt(m_GameStatus.Possession, i2).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
                     ReturnVal = i2
                 End If
             Next i2
@@ -329,7 +329,7 @@ Partial Public Class CSimEngine
         ElseIf C6AA1.OffenseSet = 4 Then
 
             For i2 = 1 To 5
-                If hde(m_GameStatus.Possession, i2).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(2) Then
+                If m_OnCourt(m_GameStatus.Possession, i2).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
                     ReturnVal = i2
                 End If
             Next i2
@@ -337,7 +337,7 @@ Partial Public Class CSimEngine
         ElseIf C6AA1.OffenseSet > 4 Then
 
             ' The play index is OffenseSet - 4, so set 5 uses the first entry of PlayIDs.
-            ReturnVal = PlayList(hdg(m_GameStatus.Possession).PlayIDs(C6AA1.OffenseSet - 4)).GetTarget(C6AA1.PlayStage)
+            ReturnVal = PlayList(m_Teams(m_GameStatus.Possession).PlayIDs(C6AA1.OffenseSet - 4)).GetTarget(C6AA1.PlayStage)
 
         End If
 
@@ -376,16 +376,16 @@ Partial Public Class CSimEngine
 		' Spots 1-5 are threes. Spots 6-11 and 14 use FGJ, 12, 13 and 15 use FGI, and 16 uses FGD
 		' only for a player with PrefDunk above 0. Any other spot leaves the base at 0.
 		If m_GameStatus.BallPosition <= 5 Then
-			RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_3PT
+			RunningTotal = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_3PT
 		ElseIf (m_GameStatus.BallPosition < 12 Or m_GameStatus.BallPosition = 14) Then
-			RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGJ
+			RunningTotal = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGJ
 		ElseIf m_GameStatus.BallPosition < 16 Then 
-			RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGI
+			RunningTotal = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGI
 		ElseIf m_GameStatus.BallPosition = 16 Then
-			If hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
-				RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGD
+			If m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
+				RunningTotal = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGD
 			Else
-				RunningTotal = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGI
+				RunningTotal = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_FGI
 			End If
 		End If
 		
@@ -398,39 +398,39 @@ Partial Public Class CSimEngine
 		
 		If GameType <> 6 Then
 			' With a 20-point margin as tested, weak defense adds up to 25%, and TeamDefense 85+
-			' adds nothing. Here hdg is indexed by Defenders.
+			' adds nothing. Here m_Teams is indexed by Defenders.
 			If m_GameStatus.Defenders = 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway >= 20 Then
-				If hdg(m_GameStatus.Defenders).TeamDefense >= 85 Then
+				If m_Teams(m_GameStatus.Defenders).TeamDefense >= 85 Then
 					RunningTotal = Int(RunningTotal * 1)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 80 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 80 Then 
 					RunningTotal = Int(RunningTotal * 1.02)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 75 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 75 Then 
 					RunningTotal = Int(RunningTotal * 1.04)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 70 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 70 Then 
 					RunningTotal = Int(RunningTotal * 1.06)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 65 Then
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 65 Then
 					RunningTotal = Int(RunningTotal * 1.08)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 60 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 60 Then 
 					RunningTotal = Int(RunningTotal * 1.1)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 55 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 55 Then 
 					RunningTotal = Int(RunningTotal * 1.15)
 				Else
 					RunningTotal = Int(RunningTotal * 1.25)
 				End If
 			ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome >= 20 Then
-				If hdg(m_GameStatus.Defenders).TeamDefense >= 85 Then
+				If m_Teams(m_GameStatus.Defenders).TeamDefense >= 85 Then
 					RunningTotal = Int(RunningTotal * 1)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 80 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 80 Then 
 					RunningTotal = Int(RunningTotal * 1.02)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 75 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 75 Then 
 					RunningTotal = Int(RunningTotal * 1.04)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 70 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 70 Then 
 					RunningTotal = Int(RunningTotal * 1.06)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 65 Then
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 65 Then
 					RunningTotal = Int(RunningTotal * 1.08)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 60 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 60 Then 
 					RunningTotal = Int(RunningTotal * 1.1)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 55 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 55 Then 
 					RunningTotal = Int(RunningTotal * 1.15)
 				Else
 					RunningTotal = Int(RunningTotal * 1.25)
@@ -438,19 +438,19 @@ Partial Public Class CSimEngine
 			Else
 				' Normal case: 85+ cuts 5%, 70-74 is neutral and below 55 adds 20%. FGJ 60 against
 				' TeamDefense 62 gives Int(60 * 1.075) = 64.
-				If hdg(m_GameStatus.Defenders).TeamDefense >= 85 Then
+				If m_Teams(m_GameStatus.Defenders).TeamDefense >= 85 Then
 					RunningTotal = Int(RunningTotal * .95)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 80 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 80 Then 
 					RunningTotal = Int(RunningTotal * .97)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 75 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 75 Then 
 					RunningTotal = Int(RunningTotal * .99)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 70 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 70 Then 
 					RunningTotal = Int(RunningTotal * 1)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 65 Then
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 65 Then
 					RunningTotal = Int(RunningTotal * 1.025)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 60 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 60 Then 
 					RunningTotal = Int(RunningTotal * 1.075)
-				ElseIf hdg(m_GameStatus.Defenders).TeamDefense >= 55 Then 
+				ElseIf m_Teams(m_GameStatus.Defenders).TeamDefense >= 55 Then 
 					RunningTotal = Int(RunningTotal * 1.1)
 				Else
 					RunningTotal = Int(RunningTotal * 1.2)
@@ -462,15 +462,15 @@ Partial Public Class CSimEngine
 		
 		' Fatigue penalty. Energy 65 gives Int(2.5) = 2 off. Int rounds down, so energy 95 gives
 		' -1 and adds a point.
-		OffenseScore = Int((90 - (hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy)) / 10)
+		OffenseScore = Int((90 - (m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy)) / 10)
 		RunningTotal = RunningTotal - OffenseScore
 		
-		' Passer ratings come from hdh, not hde. A rating of 90+ adds a point, and 45 or less
+		' Passer ratings come from m_Roster, not m_OnCourt. A rating of 90+ adds a point, and 45 or less
 		' takes one away.
 		If m_GameStatus.PotentialAssistBy <> 0 Then
-			If hdh(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
+			If m_Roster(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing >= 90 Then
 				RunningTotal = RunningTotal + 1
-			ElseIf hdh(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing <= 45 Then 
+			ElseIf m_Roster(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Passing <= 45 Then 
 				RunningTotal = RunningTotal - 1
 			End If
 		End If
@@ -481,11 +481,11 @@ Partial Public Class CSimEngine
         DefHighScore = 0
 
         For i As Int16 = 1 To 5
-            If hde(m_GameStatus.Possession, i).Rating_Scoring > OffHighScore Then
-                OffHighScore = hde(m_GameStatus.Possession, i).Rating_Scoring
+            If m_OnCourt(m_GameStatus.Possession, i).Rating_Scoring > OffHighScore Then
+                OffHighScore = m_OnCourt(m_GameStatus.Possession, i).Rating_Scoring
             End If
-            If hde(m_GameStatus.Defenders, i).Rating_Scoring > DefHighScore Then
-                DefHighScore = hde(m_GameStatus.Defenders, i).Rating_Scoring
+            If m_OnCourt(m_GameStatus.Defenders, i).Rating_Scoring > DefHighScore Then
+                DefHighScore = m_OnCourt(m_GameStatus.Defenders, i).Rating_Scoring
             End If
         Next i
 
@@ -515,15 +515,15 @@ Partial Public Class CSimEngine
         Else
             ' Flat penalty per defender, negative below 75. Block 87 gives 2, and Block 60 gives
             ' Int(-2.5) = -3.
-            BlockAmt = Int((hde(m_GameStatus.Defenders, hby).Rating_Block - 75) / 6)
+            BlockAmt = Int((m_OnCourt(m_GameStatus.Defenders, hby).Rating_Block - 75) / 6)
 
             ' Block chance in percent. Block 80 gives Int(32.5) = 32, which is then scaled by
             ' spot. The dunk test comes first, so a dunker at 16 gets 5% of it and a non-dunker at
             ' 16 takes the 1.35 branch.
-            LowerI = Int((hde(m_GameStatus.Defenders, hby).Rating_Block - 30) * 0.65)
+            LowerI = Int((m_OnCourt(m_GameStatus.Defenders, hby).Rating_Block - 30) * 0.65)
 
             If m_GameStatus.BallPosition = 16 And _
-                hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
+                m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
                 LowerI = Int(LowerI * 0.05)
             ElseIf m_GameStatus.BallPosition <= 5 Then
                 LowerI = Int(LowerI * 0.35)
@@ -542,12 +542,12 @@ Partial Public Class CSimEngine
             b2block = 0
             B2LowerI = 0
         Else
-            b2block = Int((hde(m_GameStatus.Defenders, hbz).Rating_Block - 75) / 6)
+            b2block = Int((m_OnCourt(m_GameStatus.Defenders, hbz).Rating_Block - 75) / 6)
 
-            B2LowerI = Int((hde(m_GameStatus.Defenders, hbz).Rating_Block - 30) * 0.65)
+            B2LowerI = Int((m_OnCourt(m_GameStatus.Defenders, hbz).Rating_Block - 30) * 0.65)
 
             If m_GameStatus.BallPosition = 16 And _
-              hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
+              m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
                 B2LowerI = Int(B2LowerI * 0.05)
             ElseIf m_GameStatus.BallPosition <= 5 Then
                 B2LowerI = Int(B2LowerI * 0.35)
@@ -697,9 +697,9 @@ Partial Public Class CSimEngine
         ' Searches roster slots 1 to 12. An ID that is not found leaves intFouls at 0, giving
         ' False. A player marked IsOutOfGame counts as six fouls.
         For i = 1 To 12
-            If hdh(intTeam, i).PlayerID = intPlayer Then
-                intFouls = B6AAA(intTeam, i).Fouls
-                If hdh(intTeam, i).IsOutOfGame = True Then
+            If m_Roster(intTeam, i).PlayerID = intPlayer Then
+                intFouls = m_RosterStats(intTeam, i).Fouls
+                If m_Roster(intTeam, i).IsOutOfGame = True Then
                     intFouls = 6
                 End If
             End If
@@ -733,8 +733,8 @@ Partial Public Class CSimEngine
         IsPlayerTired = False
 
         For i = 1 To 12
-            If hdh(intTeam, i).PlayerID = intPlayer Then
-                If hdh(intTeam, i).Rating_CurrentEnergy <= hdh(intTeam, i).SubOut Then
+            If m_Roster(intTeam, i).PlayerID = intPlayer Then
+                If m_Roster(intTeam, i).Rating_CurrentEnergy <= m_Roster(intTeam, i).SubOut Then
                     IsPlayerTired = True
                 End If
             End If

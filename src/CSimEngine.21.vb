@@ -8,7 +8,7 @@ Partial Public Class CSimEngine
     ''' </summary>
     Private ReadOnly Property Player As PlayerInfo(,)
         Get
-            Return hdh
+            Return m_Roster
         End Get
     End Property
 

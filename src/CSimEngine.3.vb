@@ -10,31 +10,31 @@ Partial Public Class CSimEngine
         'Home team
         total = 0
         For index = 1 To 5
-            total = total + hde(0, index).Rating_Defender
+            total = total + m_OnCourt(0, index).Rating_Defender
         Next
         ' Team defense is the truncated mean of the five on-court defender ratings: 50+60+70+80+85
         ' = 345 gives 69. The total is a Short.
-        hdg(0).TeamDefense = Int(total / 5)
+        m_Teams(0).TeamDefense = Int(total / 5)
 
         'Visitor team
         total = 0
         For index = 1 To 5
-            total = total + hde(1, index).Rating_Defender
+            total = total + m_OnCourt(1, index).Rating_Defender
         Next
-        hdg(1).TeamDefense = Int(total / 5)
+        m_Teams(1).TeamDefense = Int(total / 5)
     End Sub
 
     Private Sub hdl(ByRef points As Short)
         ' Only two-point baskets from BallPosition 12 or more count as paint points.
         If m_GameStatus.BallPosition >= 12 And points = 2 Then
-            hdg(m_GameStatus.Possession).PointsInPaint = hdg(m_GameStatus.Possession).PointsInPaint + points
+            m_Teams(m_GameStatus.Possession).PointsInPaint = m_Teams(m_GameStatus.Possession).PointsInPaint + points
         End If
         If C6AA1.SecondChance = True Then
-            hdg(m_GameStatus.Possession).SecondChancePoints = hdg(m_GameStatus.Possession).SecondChancePoints + points
+            m_Teams(m_GameStatus.Possession).SecondChancePoints = m_Teams(m_GameStatus.Possession).SecondChancePoints + points
         End If
         If m_GameStatus.Possession = 0 Then
             If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then
-                If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > hdg(0).BiggestLead Then hdg(0).BiggestLead = m_GameStatus.ScoreHome - m_GameStatus.ScoreAway
+                If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > m_Teams(0).BiggestLead Then m_Teams(0).BiggestLead = m_GameStatus.ScoreHome - m_GameStatus.ScoreAway
                 ' Runs after the points are already in the score, so subtracting them gives the
                 ' score before this basket. A lead change is counted when that earlier score was
                 ' level or behind: home 50-52 scoring 3 reaches 53-52 and counts. Going from a tie
@@ -43,7 +43,7 @@ Partial Public Class CSimEngine
             End If
         Else
             If m_GameStatus.ScoreAway > m_GameStatus.ScoreHome Then
-                If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > hdg(1).BiggestLead Then hdg(1).BiggestLead = m_GameStatus.ScoreAway - m_GameStatus.ScoreHome
+                If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > m_Teams(1).BiggestLead Then m_Teams(1).BiggestLead = m_GameStatus.ScoreAway - m_GameStatus.ScoreHome
                 If (m_GameStatus.ScoreAway - points) <= m_GameStatus.ScoreHome Then m_GameStatus.LeadChanges = m_GameStatus.LeadChanges + 1
             End If
         End If
@@ -109,13 +109,13 @@ Partial Public Class CSimEngine
         'Get lineup for both teams
         leadingTeam = 100
         For teamIndex = 0 To 1
-            lineup(teamIndex, 1) = hdg(teamIndex).Depth_PG1
-            lineup(teamIndex, 2) = hdg(teamIndex).Depth_SG1
-            lineup(teamIndex, 3) = hdg(teamIndex).Depth_SF1
-            lineup(teamIndex, 4) = hdg(teamIndex).Depth_PF1
-            lineup(teamIndex, 5) = hdg(teamIndex).Depth_C1
+            lineup(teamIndex, 1) = m_Teams(teamIndex).Depth_PG1
+            lineup(teamIndex, 2) = m_Teams(teamIndex).Depth_SG1
+            lineup(teamIndex, 3) = m_Teams(teamIndex).Depth_SF1
+            lineup(teamIndex, 4) = m_Teams(teamIndex).Depth_PF1
+            lineup(teamIndex, 5) = m_Teams(teamIndex).Depth_C1
             For slot = 6 To 12
-                lineup(teamIndex, slot) = hdg(teamIndex).Depth_Bench(slot - 5)
+                lineup(teamIndex, slot) = m_Teams(teamIndex).Depth_Bench(slot - 5)
             Next
         Next
 
@@ -130,9 +130,9 @@ Partial Public Class CSimEngine
         For teamIndex = 0 To 1
             For slot = 1 To 12
                 For candidate = 1 To 5
-                    If hdh(teamIndex, slot).PlayerID = hde(teamIndex, candidate).PlayerID Then
-                        hdh(teamIndex, slot) = hde(teamIndex, candidate)
-                        B6AAA(teamIndex, slot) = hdf(teamIndex, candidate)
+                    If m_Roster(teamIndex, slot).PlayerID = m_OnCourt(teamIndex, candidate).PlayerID Then
+                        m_Roster(teamIndex, slot) = m_OnCourt(teamIndex, candidate)
+                        m_RosterStats(teamIndex, slot) = m_OnCourtStats(teamIndex, candidate)
                     End If
                 Next
             Next
@@ -204,16 +204,16 @@ Partial Public Class CSimEngine
                 matrixColumn = ((m_GameStatus.Quarter - 1) * 6) + fatiguePeriod
             End If
             For teamIndex = 1 To 5
-                If hdg(ShootingTeam).SubMatrix(teamIndex, matrixColumn) = hde(ShootingTeam, ShootingPlayer).PlayerID Then
+                If m_Teams(ShootingTeam).SubMatrix(teamIndex, matrixColumn) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID Then
                     isInMatrix = True
-                    hcb(ShootingTeam, teamIndex) = hde(ShootingTeam, ShootingPlayer).PlayerID
+                    hcb(ShootingTeam, teamIndex) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = teamIndex
                     m_GameStatus.PlayerWithBall = ShootingPlayer
                     Exit For
                 End If
             Next
             If isInMatrix = False Then
-                hcb(ShootingTeam, ShootingPlayer) = hde(ShootingTeam, ShootingPlayer).PlayerID
+                hcb(ShootingTeam, ShootingPlayer) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
             End If
         End If
 
@@ -231,9 +231,9 @@ Partial Public Class CSimEngine
                     If hcb(teamIndex, slot) = 0 Then
                         ' A matrix player is placed only when he is neither in foul trouble nor
                         ' tired. Otherwise the slot is left for the bench passes.
-                        If IsInFoulTrouble(teamIndex, hdg(teamIndex).SubMatrix(slot, matrixColumn)) = False Then
-                            If IsPlayerTired(teamIndex, hdg(teamIndex).SubMatrix(slot, matrixColumn)) = False Then
-                                hcb(teamIndex, slot) = hdg(teamIndex).SubMatrix(slot, matrixColumn)
+                        If IsInFoulTrouble(teamIndex, m_Teams(teamIndex).SubMatrix(slot, matrixColumn)) = False Then
+                            If IsPlayerTired(teamIndex, m_Teams(teamIndex).SubMatrix(slot, matrixColumn)) = False Then
+                                hcb(teamIndex, slot) = m_Teams(teamIndex).SubMatrix(slot, matrixColumn)
                             End If
                         End If
                     End If
@@ -312,11 +312,11 @@ Partial Public Class CSimEngine
                             If CanPlayPosition(teamIndex, lineup(teamIndex, candidate), slot) = True Then
                                 If IsInGameAlready(teamIndex, lineup(teamIndex, candidate)) = False Then
                                     For rosterIndex = 1 To 12
-                                        If hdh(teamIndex, rosterIndex).PlayerID = lineup(teamIndex, candidate) Then
-                                            fouls = B6AAA(teamIndex, rosterIndex).Fouls
+                                        If m_Roster(teamIndex, rosterIndex).PlayerID = lineup(teamIndex, candidate) Then
+                                            fouls = m_RosterStats(teamIndex, rosterIndex).Fouls
                                             ' A player marked out of the game is treated as fouled
                                             ' out.
-                                            If hdh(teamIndex, rosterIndex).IsOutOfGame = True Then fouls = 6
+                                            If m_Roster(teamIndex, rosterIndex).IsOutOfGame = True Then fouls = 6
                                         End If
                                     Next
                                     If fouls < 6 Then
@@ -341,9 +341,9 @@ Partial Public Class CSimEngine
                         For candidate = 1 To 12
                             If IsInGameAlready(teamIndex, lineup(teamIndex, candidate)) = False Then
                                 For rosterIndex = 1 To 12
-                                    If hdh(teamIndex, rosterIndex).PlayerID = lineup(teamIndex, candidate) Then
-                                        fouls = B6AAA(teamIndex, rosterIndex).Fouls
-                                        If hdh(teamIndex, rosterIndex).IsOutOfGame = True Then fouls = 6
+                                    If m_Roster(teamIndex, rosterIndex).PlayerID = lineup(teamIndex, candidate) Then
+                                        fouls = m_RosterStats(teamIndex, rosterIndex).Fouls
+                                        If m_Roster(teamIndex, rosterIndex).IsOutOfGame = True Then fouls = 6
                                     End If
                                 Next
                                 If fouls < 6 Then
@@ -379,11 +379,11 @@ Partial Public Class CSimEngine
         For teamIndex = 0 To 1
             For slot = 1 To 5
                 For candidate = 1 To 12
-                    If hdh(teamIndex, candidate).PlayerID = hcb(teamIndex, slot) Then
-                        defendedBy = hde(teamIndex, slot).DefendedBy
-                        hde(teamIndex, slot) = hdh(teamIndex, candidate)
-                        hdf(teamIndex, slot) = B6AAA(teamIndex, candidate)
-                        hde(teamIndex, slot).DefendedBy = defendedBy
+                    If m_Roster(teamIndex, candidate).PlayerID = hcb(teamIndex, slot) Then
+                        defendedBy = m_OnCourt(teamIndex, slot).DefendedBy
+                        m_OnCourt(teamIndex, slot) = m_Roster(teamIndex, candidate)
+                        m_OnCourtStats(teamIndex, slot) = m_RosterStats(teamIndex, candidate)
+                        m_OnCourt(teamIndex, slot).DefendedBy = defendedBy
                         candidate = 12
                     End If
                 Next

@@ -56,10 +56,10 @@ Partial Public Class CSimEngine
             If m_GameStatus.Minutes = 0 Then
                 If HomeControl = 0 And m_GameStatus.Possession = 0 And m_GameStatus.FoulOnPlay = False Then
                     If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 9 Then
-                        ' Possession is 0 in this branch, so hdg(m_GameStatus.Possession) is the home
+                        ' Possession is 0 in this branch, so m_Teams(m_GameStatus.Possession) is the home
                         ' entry. The timeout is only called before a play is called and with
                         ' OffenseSet at 1 or less.
-                        If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And hdg(m_GameStatus.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
+                        If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
                             TimeOutFlag = True
                             TimeOutTeam = 0
                         End If
@@ -67,7 +67,7 @@ Partial Public Class CSimEngine
                 End If
                 If VisitorControl = 0 And m_GameStatus.Possession = 1 And m_GameStatus.FoulOnPlay = False Then
                     If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 9 Then
-                        If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And hdg(m_GameStatus.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
+                        If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
                             TimeOutFlag = True
                             TimeOutTeam = 1
                         End If
@@ -78,110 +78,110 @@ Partial Public Class CSimEngine
 
         ' Flags are cleared on every call. In the single-line If below, Else belongs to the inner
         ' If, so a user-controlled team keeps the cleared 0.
-        hdg(0).IntFoul = 0
-        hdg(1).IntFoul = 0
+        m_Teams(0).IntFoul = 0
+        m_Teams(1).IntFoul = 0
         If m_GameStatus.Quarter >= 4 Then
             If m_GameStatus.Minutes = 0 Then
                 If m_GameStatus.Seconds <= 30 Then
                     ' Final 30 seconds: trailing by 1 to 6 sets the intentional-foul flag.
-                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 6 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
-                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 6 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 6 Then m_Teams(0).IntFoul = 1 Else m_Teams(0).IntFoul = 0
+                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 6 Then m_Teams(1).IntFoul = 1 Else m_Teams(1).IntFoul = 0
                 Else
                     ' From 31 to 59 seconds left: trailing by 4 to 9.
-                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 3 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < 10 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
-                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 3 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < 10 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 3 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < 10 Then m_Teams(0).IntFoul = 1 Else m_Teams(0).IntFoul = 0
+                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 3 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < 10 Then m_Teams(1).IntFoul = 1 Else m_Teams(1).IntFoul = 0
                 End If
             ElseIf m_GameStatus.Minutes = 1 Then
                 If m_GameStatus.Seconds <= 30 Then
                     ' From 1:00 to 1:30 left: trailing by 7 to 12. With Minutes = 1 and more than
                     ' 30 seconds left, no change is made.
-                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 6 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 12 Then hdg(0).IntFoul = 1 Else hdg(0).IntFoul = 0
-                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 6 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 12 Then hdg(1).IntFoul = 1 Else hdg(1).IntFoul = 0
+                    If HomeControl = 0 Then If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 6 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 12 Then m_Teams(0).IntFoul = 1 Else m_Teams(0).IntFoul = 0
+                    If VisitorControl = 0 Then If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 6 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 12 Then m_Teams(1).IntFoul = 1 Else m_Teams(1).IntFoul = 0
                 End If
             End If
         End If
-        hdg(0).ShootThrees = 0
-        hdg(1).ShootThrees = 0
+        m_Teams(0).ShootThrees = 0
+        m_Teams(1).ShootThrees = 0
         If m_GameStatus.Quarter >= 4 Then
             ' Checks run from closest to the end outward. Within 24 seconds a 3-point deficit sets
             ' ShootThrees, later in the final minute 8 points, and with 6 minutes or less in Q4
             ' only 15 points.
             If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 24 Then
                 If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -3 And VisitorControl = 0 Then
-                    hdg(1).ShootThrees = 1
+                    m_Teams(1).ShootThrees = 1
                 ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -3 And VisitorControl = 0 Then
-                    hdg(1).ShootThrees = 0
+                    m_Teams(1).ShootThrees = 0
                 End If
                 If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -3 And HomeControl = 0 Then
-                    hdg(0).ShootThrees = 1
+                    m_Teams(0).ShootThrees = 1
                 ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -3 And HomeControl = 0 Then
-                    hdg(0).ShootThrees = 0
+                    m_Teams(0).ShootThrees = 0
                 End If
             ElseIf m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 75 Then
                 If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -8 And VisitorControl = 0 Then
-                    hdg(1).ShootThrees = 1
+                    m_Teams(1).ShootThrees = 1
                 ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -8 And VisitorControl = 0 Then
-                    hdg(1).ShootThrees = 0
+                    m_Teams(1).ShootThrees = 0
                 End If
                 If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -8 And HomeControl = 0 Then
-                    hdg(0).ShootThrees = 1
+                    m_Teams(0).ShootThrees = 1
                 ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -8 And HomeControl = 0 Then
-                    hdg(0).ShootThrees = 0
+                    m_Teams(0).ShootThrees = 0
                 End If
             ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 6 Then
                 If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -15 And VisitorControl = 0 Then
-                    hdg(1).ShootThrees = 1
+                    m_Teams(1).ShootThrees = 1
                 ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -15 And VisitorControl = 0 Then
-                    hdg(1).ShootThrees = 0
+                    m_Teams(1).ShootThrees = 0
                 End If
                 If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -15 And HomeControl = 0 Then
-                    hdg(0).ShootThrees = 1
+                    m_Teams(0).ShootThrees = 1
                 ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -15 And HomeControl = 0 Then
-                    hdg(0).ShootThrees = 0
+                    m_Teams(0).ShootThrees = 0
                 End If
             End If
         End If
-        hdg(0).TwoForOne = 0
-        hdg(1).TwoForOne = 0
+        m_Teams(0).TwoForOne = 0
+        m_Teams(1).TwoForOne = 0
         ' This has no quarter check, so it applies in the 31 to 50 second window of every quarter
         ' when trailing by 4 or more.
         If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds > 30 And m_GameStatus.Seconds <= 50 Then
             If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < -3 And VisitorControl = 0 Then
-                hdg(1).TwoForOne = 1
+                m_Teams(1).TwoForOne = 1
             ElseIf VisitorControl = 0 Then
-                hdg(1).TwoForOne = 0
+                m_Teams(1).TwoForOne = 0
             End If
             If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < -3 And HomeControl = 0 Then
-                hdg(0).TwoForOne = 1
+                m_Teams(0).TwoForOne = 1
             ElseIf HomeControl = 0 Then
-                hdg(0).TwoForOne = 0
+                m_Teams(0).TwoForOne = 0
             End If
         End If
-        hdg(0).LastShot = 0
-        hdg(1).LastShot = 0
+        m_Teams(0).LastShot = 0
+        m_Teams(1).LastShot = 0
         ' The final 25 seconds of any quarter with any lead sets LastShot. In Q4 and later, with 1
         ' minute or less, a lead of 10 or more also sets it.
         If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 25 Then
             If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And VisitorControl = 0 Then
-                hdg(1).LastShot = 1
+                m_Teams(1).LastShot = 1
             ElseIf VisitorControl = 0 Then
-                hdg(1).LastShot = 0
+                m_Teams(1).LastShot = 0
             End If
             If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And HomeControl = 0 Then
-                hdg(0).LastShot = 1
+                m_Teams(0).LastShot = 1
             ElseIf HomeControl = 0 Then
-                hdg(0).LastShot = 0
+                m_Teams(0).LastShot = 0
             End If
         ElseIf m_GameStatus.Minutes <= 1 And m_GameStatus.Quarter >= 4 Then
             If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 9 And VisitorControl = 0 Then
-                hdg(1).LastShot = 1
+                m_Teams(1).LastShot = 1
             ElseIf VisitorControl = 0 Then
-                hdg(1).LastShot = 0
+                m_Teams(1).LastShot = 0
             End If
             If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 9 And HomeControl = 0 Then
-                hdg(0).LastShot = 1
+                m_Teams(0).LastShot = 1
             ElseIf HomeControl = 0 Then
-                hdg(0).LastShot = 0
+                m_Teams(0).LastShot = 0
             End If
         End If
 
@@ -189,36 +189,36 @@ Partial Public Class CSimEngine
 
         If HomeControl = 0 Then
             For ALOOP = 1 To 5
-                If hde(1, ALOOP).Rating_Scoring >= 80 Then 'Player is dominant
+                If m_OnCourt(1, ALOOP).Rating_Scoring >= 80 Then 'Player is dominant
                     Checked = Int(100 * Rnd()) + 1
                     ' The roll is 1 to 100. The chance is 20% under 5 fouls, 10% at exactly 5, and
                     ' never above 5. Fouls are read from the home slot with the same index.
-                    If Checked <= 20 And hdf(0, ALOOP).Fouls < 5 Then
-                        hde(1, ALOOP).Doubled = 1
-                    ElseIf Checked <= 10 And hdf(0, ALOOP).Fouls = 5 Then
-                        hde(1, ALOOP).Doubled = 1
+                    If Checked <= 20 And m_OnCourtStats(0, ALOOP).Fouls < 5 Then
+                        m_OnCourt(1, ALOOP).Doubled = 1
+                    ElseIf Checked <= 10 And m_OnCourtStats(0, ALOOP).Fouls = 5 Then
+                        m_OnCourt(1, ALOOP).Doubled = 1
                     Else
-                        hde(1, ALOOP).Doubled = 0
+                        m_OnCourt(1, ALOOP).Doubled = 0
                     End If
                 Else
-                    hde(1, ALOOP).Doubled = 0
+                    m_OnCourt(1, ALOOP).Doubled = 0
                 End If
             Next ALOOP
         End If
 
         If VisitorControl = 0 Then
             For ALOOP = 1 To 5
-                If hde(0, ALOOP).Rating_Scoring >= 80 Then 'Player is dominant
+                If m_OnCourt(0, ALOOP).Rating_Scoring >= 80 Then 'Player is dominant
                     Checked = Int(100 * Rnd()) + 1
-                    If Checked <= 20 And hdf(1, ALOOP).Fouls < 5 Then
-                        hde(0, ALOOP).Doubled = 1
-                    ElseIf Checked <= 10 And hdf(1, ALOOP).Fouls = 5 Then
-                        hde(0, ALOOP).Doubled = 1
+                    If Checked <= 20 And m_OnCourtStats(1, ALOOP).Fouls < 5 Then
+                        m_OnCourt(0, ALOOP).Doubled = 1
+                    ElseIf Checked <= 10 And m_OnCourtStats(1, ALOOP).Fouls = 5 Then
+                        m_OnCourt(0, ALOOP).Doubled = 1
                     Else
-                        hde(0, ALOOP).Doubled = 0
+                        m_OnCourt(0, ALOOP).Doubled = 0
                     End If
                 Else
-                    hde(0, ALOOP).Doubled = 0
+                    m_OnCourt(0, ALOOP).Doubled = 0
                 End If
             Next ALOOP
         End If
@@ -228,21 +228,21 @@ Partial Public Class CSimEngine
         ' defenders trade assignments.
         If HomeControl = 0 Then
             For ALOOP = 1 To 5
-                If hde(1, ALOOP).Rating_Scoring >= 80 Then
-                    If hde(0, hde(1, ALOOP).DefendedBy).Rating_Defender < 85 Then
+                If m_OnCourt(1, ALOOP).Rating_Scoring >= 80 Then
+                    If m_OnCourt(0, m_OnCourt(1, ALOOP).DefendedBy).Rating_Defender < 85 Then
                         Found = False
                         For HomeSearch = 1 To 5
-                            If hde(0, HomeSearch).Rating_Defender >= 85 And hde(0, HomeSearch).Rating_Scoring < 84 Then
+                            If m_OnCourt(0, HomeSearch).Rating_Defender >= 85 And m_OnCourt(0, HomeSearch).Rating_Scoring < 84 Then
                                 For VisitorSearch = 1 To 5
-                                    If hde(1, VisitorSearch).DefendedBy = HomeSearch Then
+                                    If m_OnCourt(1, VisitorSearch).DefendedBy = HomeSearch Then
                                         ' W is the star's current defender and S is the stopper. S
                                         ' may be at most 2 height units taller than W, and W at
                                         ' most 20 weight units heavier than S. Example: W 78 and
                                         ' 230, S 80 and 215 passes the check.
-                                        If hde(1, VisitorSearch).Rating_Scoring < 85 And hde(0, hde(1, ALOOP).DefendedBy).Height - hde(0, hde(1, VisitorSearch).DefendedBy).Height >= -2 And hde(0, hde(1, ALOOP).DefendedBy).Weight - hde(0, hde(1, VisitorSearch).DefendedBy).Weight <= 20 Then
-                                            Switch1 = hde(1, ALOOP).DefendedBy
-                                            hde(1, ALOOP).DefendedBy = hde(1, VisitorSearch).DefendedBy
-                                            hde(1, VisitorSearch).DefendedBy = Switch1
+                                        If m_OnCourt(1, VisitorSearch).Rating_Scoring < 85 And m_OnCourt(0, m_OnCourt(1, ALOOP).DefendedBy).Height - m_OnCourt(0, m_OnCourt(1, VisitorSearch).DefendedBy).Height >= -2 And m_OnCourt(0, m_OnCourt(1, ALOOP).DefendedBy).Weight - m_OnCourt(0, m_OnCourt(1, VisitorSearch).DefendedBy).Weight <= 20 Then
+                                            Switch1 = m_OnCourt(1, ALOOP).DefendedBy
+                                            m_OnCourt(1, ALOOP).DefendedBy = m_OnCourt(1, VisitorSearch).DefendedBy
+                                            m_OnCourt(1, VisitorSearch).DefendedBy = Switch1
                                             ' Setting the loop variable to its upper bound makes
                                             ' Next step past 5, which ends the inner search after
                                             ' the first swap.
@@ -263,17 +263,17 @@ Partial Public Class CSimEngine
 
         If VisitorControl = 0 Then
             For ALOOP = 1 To 5
-                If hde(0, ALOOP).Rating_Scoring >= 80 Then
-                    If hde(1, hde(0, ALOOP).DefendedBy).Rating_Defender < 85 Then
+                If m_OnCourt(0, ALOOP).Rating_Scoring >= 80 Then
+                    If m_OnCourt(1, m_OnCourt(0, ALOOP).DefendedBy).Rating_Defender < 85 Then
                         Found = False
                         For HomeSearch = 1 To 5
-                            If hde(1, HomeSearch).Rating_Defender >= 85 And hde(1, HomeSearch).Rating_Scoring < 84 Then
+                            If m_OnCourt(1, HomeSearch).Rating_Defender >= 85 And m_OnCourt(1, HomeSearch).Rating_Scoring < 84 Then
                                 For VisitorSearch = 1 To 5
-                                    If hde(0, VisitorSearch).DefendedBy = HomeSearch Then
-                                        If hde(0, VisitorSearch).Rating_Scoring < 85 And hde(1, hde(0, ALOOP).DefendedBy).Height - hde(1, hde(0, VisitorSearch).DefendedBy).Height >= -2 And hde(1, hde(0, ALOOP).DefendedBy).Weight - hde(1, hde(0, VisitorSearch).DefendedBy).Weight <= 20 Then
-                                            Switch1 = hde(0, ALOOP).DefendedBy
-                                            hde(0, ALOOP).DefendedBy = hde(0, VisitorSearch).DefendedBy
-                                            hde(0, VisitorSearch).DefendedBy = Switch1
+                                    If m_OnCourt(0, VisitorSearch).DefendedBy = HomeSearch Then
+                                        If m_OnCourt(0, VisitorSearch).Rating_Scoring < 85 And m_OnCourt(1, m_OnCourt(0, ALOOP).DefendedBy).Height - m_OnCourt(1, m_OnCourt(0, VisitorSearch).DefendedBy).Height >= -2 And m_OnCourt(1, m_OnCourt(0, ALOOP).DefendedBy).Weight - m_OnCourt(1, m_OnCourt(0, VisitorSearch).DefendedBy).Weight <= 20 Then
+                                            Switch1 = m_OnCourt(0, ALOOP).DefendedBy
+                                            m_OnCourt(0, ALOOP).DefendedBy = m_OnCourt(0, VisitorSearch).DefendedBy
+                                            m_OnCourt(0, VisitorSearch).DefendedBy = Switch1
                                             VisitorSearch = 5
                                             Found = True
                                         End If
@@ -291,26 +291,26 @@ Partial Public Class CSimEngine
 
         If HomeControl = 0 Then
             For ALOOP = 1 To 5
-                If hde(1, ALOOP).Rating_Scoring >= 80 Then
+                If m_OnCourt(1, ALOOP).Rating_Scoring >= 80 Then
                     ' Only defenders with 2000 or more credits are moved off a star when in foul
                     ' trouble.
-                    If PlayerList.Item(hde(0, hde(1, ALOOP).DefendedBy).PlayerID).Credits >= 2000 Then
+                    If PlayerList.Item(m_OnCourt(0, m_OnCourt(1, ALOOP).DefendedBy).PlayerID).Credits >= 2000 Then
                         ' VB And binds before Or, so each term pairs a foul count with a quarter:
                         ' 2 fouls in Q1, 3 in Q2, 4 in Q3, or 5 in Q4 and later with 5 or more
                         ' minutes left.
-                        If hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3 Or hdf(0, hde(1, ALOOP).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5 Then
+                        If m_OnCourtStats(0, m_OnCourt(1, ALOOP).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1 Or m_OnCourtStats(0, m_OnCourt(1, ALOOP).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2 Or m_OnCourtStats(0, m_OnCourt(1, ALOOP).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3 Or m_OnCourtStats(0, m_OnCourt(1, ALOOP).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5 Then
                             Found = False
                             For HomeSearch = 1 To 5
-                                If hde(0, HomeSearch).Rating_Defender >= 65 Then
+                                If m_OnCourt(0, HomeSearch).Rating_Defender >= 65 Then
                                     For VisitorSearch = 1 To 5
-                                        If hde(1, VisitorSearch).DefendedBy = HomeSearch Then
+                                        If m_OnCourt(1, VisitorSearch).DefendedBy = HomeSearch Then
                                             ' Any defender rated 65 or more is eligible if he
                                             ' guards someone scoring less than the star. The same
                                             ' size limits as the hard rule apply.
-                                            If hde(1, VisitorSearch).Rating_Scoring < hde(1, ALOOP).Rating_Scoring And hde(0, hde(1, ALOOP).DefendedBy).Height - hde(0, hde(1, VisitorSearch).DefendedBy).Height >= -2 And hde(0, hde(1, ALOOP).DefendedBy).Weight - hde(0, hde(1, VisitorSearch).DefendedBy).Weight <= 20 Then
-                                                Switch1 = hde(1, ALOOP).DefendedBy
-                                                hde(1, ALOOP).DefendedBy = hde(1, VisitorSearch).DefendedBy
-                                                hde(1, VisitorSearch).DefendedBy = Switch1
+                                            If m_OnCourt(1, VisitorSearch).Rating_Scoring < m_OnCourt(1, ALOOP).Rating_Scoring And m_OnCourt(0, m_OnCourt(1, ALOOP).DefendedBy).Height - m_OnCourt(0, m_OnCourt(1, VisitorSearch).DefendedBy).Height >= -2 And m_OnCourt(0, m_OnCourt(1, ALOOP).DefendedBy).Weight - m_OnCourt(0, m_OnCourt(1, VisitorSearch).DefendedBy).Weight <= 20 Then
+                                                Switch1 = m_OnCourt(1, ALOOP).DefendedBy
+                                                m_OnCourt(1, ALOOP).DefendedBy = m_OnCourt(1, VisitorSearch).DefendedBy
+                                                m_OnCourt(1, VisitorSearch).DefendedBy = Switch1
                                                 VisitorSearch = 5
                                                 Found = True
                                             End If
@@ -327,18 +327,18 @@ Partial Public Class CSimEngine
 
         If VisitorControl = 0 Then
             For ALOOP = 1 To 5
-                If hde(0, ALOOP).Rating_Scoring >= 80 Then
-                    If PlayerList.Item(hde(1, hde(0, ALOOP).DefendedBy).PlayerID).Credits >= 2000 Then
-                        If hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3 Or hdf(1, hde(0, ALOOP).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5 Then
+                If m_OnCourt(0, ALOOP).Rating_Scoring >= 80 Then
+                    If PlayerList.Item(m_OnCourt(1, m_OnCourt(0, ALOOP).DefendedBy).PlayerID).Credits >= 2000 Then
+                        If m_OnCourtStats(1, m_OnCourt(0, ALOOP).DefendedBy).Fouls >= 2 And m_GameStatus.Quarter = 1 Or m_OnCourtStats(1, m_OnCourt(0, ALOOP).DefendedBy).Fouls >= 3 And m_GameStatus.Quarter = 2 Or m_OnCourtStats(1, m_OnCourt(0, ALOOP).DefendedBy).Fouls >= 4 And m_GameStatus.Quarter = 3 Or m_OnCourtStats(1, m_OnCourt(0, ALOOP).DefendedBy).Fouls >= 5 And m_GameStatus.Quarter >= 4 And m_GameStatus.Minutes >= 5 Then
                             Found = False
                             For HomeSearch = 1 To 5
-                                If hde(1, HomeSearch).Rating_Defender >= 65 Then
+                                If m_OnCourt(1, HomeSearch).Rating_Defender >= 65 Then
                                     For VisitorSearch = 1 To 5
-                                        If hde(0, VisitorSearch).DefendedBy = HomeSearch Then
-                                            If hde(0, VisitorSearch).Rating_Scoring < hde(0, ALOOP).Rating_Scoring And hde(1, hde(0, ALOOP).DefendedBy).Height - hde(1, hde(0, VisitorSearch).DefendedBy).Height >= -2 And hde(1, hde(0, ALOOP).DefendedBy).Weight - hde(1, hde(0, VisitorSearch).DefendedBy).Weight <= 20 Then
-                                                Switch1 = hde(0, ALOOP).DefendedBy
-                                                hde(0, ALOOP).DefendedBy = hde(0, VisitorSearch).DefendedBy
-                                                hde(0, VisitorSearch).DefendedBy = Switch1
+                                        If m_OnCourt(0, VisitorSearch).DefendedBy = HomeSearch Then
+                                            If m_OnCourt(0, VisitorSearch).Rating_Scoring < m_OnCourt(0, ALOOP).Rating_Scoring And m_OnCourt(1, m_OnCourt(0, ALOOP).DefendedBy).Height - m_OnCourt(1, m_OnCourt(0, VisitorSearch).DefendedBy).Height >= -2 And m_OnCourt(1, m_OnCourt(0, ALOOP).DefendedBy).Weight - m_OnCourt(1, m_OnCourt(0, VisitorSearch).DefendedBy).Weight <= 20 Then
+                                                Switch1 = m_OnCourt(0, ALOOP).DefendedBy
+                                                m_OnCourt(0, ALOOP).DefendedBy = m_OnCourt(0, VisitorSearch).DefendedBy
+                                                m_OnCourt(0, VisitorSearch).DefendedBy = Switch1
                                                 VisitorSearch = 5
                                                 Found = True
                                             End If
@@ -422,18 +422,18 @@ Partial Public Class CSimEngine
         Dim ALOOP, BLOOP As Short
 
         For ALOOP = 0 To 1
-            hdg(ALOOP).TwoForOne = 0
-            hdg(ALOOP).ShootThrees = 0
-            hdg(ALOOP).LastShot = 0
-            hdg(ALOOP).TwoForOne = 0
+            m_Teams(ALOOP).TwoForOne = 0
+            m_Teams(ALOOP).ShootThrees = 0
+            m_Teams(ALOOP).LastShot = 0
+            m_Teams(ALOOP).TwoForOne = 0
         Next ALOOP
 
         For ALOOP = 0 To 1
             For BLOOP = 1 To 12
                 ' Quarter has already been incremented. Entering Q3, players with 12 or more whole
                 ' minutes (SecondsPlayed / 60) lose 1 endurance. Entering Q2 the threshold is 6.
-                If Int(B6AAA(ALOOP, BLOOP).SecondsPlayed / 60) >= 6 * (m_GameStatus.Quarter - 1) Then
-                    hdh(ALOOP, BLOOP).Rating_Endurance -= 1
+                If Int(m_RosterStats(ALOOP, BLOOP).SecondsPlayed / 60) >= 6 * (m_GameStatus.Quarter - 1) Then
+                    m_Roster(ALOOP, BLOOP).Rating_Endurance -= 1
                 End If
             Next BLOOP
         Next ALOOP
@@ -442,17 +442,17 @@ Partial Public Class CSimEngine
         TimeOutTeam = -1
         Call TimeOut()
 
-        ' Quarter 3 follows halftime. Energy is refilled to MaxHealth in both hdh (1 to 12) and
-        ' hde (1 to 5), so the two stay equal before CheckForSubs runs.
+        ' Quarter 3 follows halftime. Energy is refilled to MaxHealth in both m_Roster (1 to 12) and
+        ' m_OnCourt (1 to 5), so the two stay equal before CheckForSubs runs.
         If m_GameStatus.Quarter = 3 Then
             For ALOOP = 0 To 1
                 For BLOOP = 1 To 12
-                    hdh(ALOOP, BLOOP).Rating_CurrentEnergy = hdh(ALOOP, BLOOP).Rating_MaxHealth
+                    m_Roster(ALOOP, BLOOP).Rating_CurrentEnergy = m_Roster(ALOOP, BLOOP).Rating_MaxHealth
                 Next BLOOP
             Next ALOOP
             For ALOOP = 0 To 1
                 For BLOOP = 1 To 5
-                    hde(ALOOP, BLOOP).Rating_CurrentEnergy = hde(ALOOP, BLOOP).Rating_MaxHealth
+                    m_OnCourt(ALOOP, BLOOP).Rating_CurrentEnergy = m_OnCourt(ALOOP, BLOOP).Rating_MaxHealth
                 Next BLOOP
             Next ALOOP
         End If
@@ -484,10 +484,10 @@ Partial Public Class CSimEngine
             ' On the second technical, the coach is replaced by the team's coach ID 2 and the team
             ' is handed to the computer.
             If hdj.HomeTechs = 2 Then
-                hdi(0).CoachName = NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).GetLastName()
+                hdi(0).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetLastName()
                 ' Personality 10 gives temper 1, and personality 1 gives temper 10.
-                hdi(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).Personality
-                hdi(0).Strategy = NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).GetStrategy(1)
+                hdi(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).Personality
+                hdi(0).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetStrategy(1)
                 ' Strategy of 90 or more adds 2, 80 to 89 adds 1, and anything lower adds 0.
                 If hdi(0).Strategy >= 90 Then
                     hdi(0).StrategyAddition = 2
@@ -496,7 +496,7 @@ Partial Public Class CSimEngine
                 Else
                     hdi(0).StrategyAddition = 0
                 End If
-                hdi(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(hdg(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
+                hdi(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
                 HomeControl = 0
                 hdj.HomeFavor = -2
             ElseIf hdj.HomeTechs < 2 Then
@@ -514,9 +514,9 @@ Partial Public Class CSimEngine
             m_GameStatus.BallPosition = 1
             hdj.VisitorTechs += 1
             If hdj.VisitorTechs = 2 Then
-                hdi(1).CoachName = NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetLastName()
-                hdi(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).Personality
-                hdi(1).Strategy = NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetStrategy(1)
+                hdi(1).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetLastName()
+                hdi(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).Personality
+                hdi(1).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetStrategy(1)
                 If hdi(1).Strategy >= 90 Then
                     hdi(1).StrategyAddition = 2
                 ElseIf hdi(1).Strategy >= 80 Then
@@ -524,7 +524,7 @@ Partial Public Class CSimEngine
                 Else
                     hdi(1).StrategyAddition = 0
                 End If
-                hdi(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(hdg(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
+                hdi(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
 
                 VisitorControl = 0
                 hdj.VisitorFavor = -2
@@ -547,7 +547,7 @@ Partial Public Class CSimEngine
                         Temper = Int(95 * Rnd()) + 1
                         ' Threshold is 55% attitude plus 45% personality. Example: attitude 80 and
                         ' personality 60 give 44 + 27 = 71, so rolls 71 to 95 (25 of 95) call hdn.
-                        If Temper >= Int(hde(BLOOP, BLOOP2).Attitude * 0.55 + PlayerList.Item(hde(BLOOP, BLOOP2).PlayerID).Personality * 0.45) Then
+                        If Temper >= Int(m_OnCourt(BLOOP, BLOOP2).Attitude * 0.55 + PlayerList.Item(m_OnCourt(BLOOP, BLOOP2).PlayerID).Personality * 0.45) Then
                             Call hdn(BLOOP, BLOOP2)
                         End If
                     End If

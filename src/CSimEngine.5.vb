@@ -164,7 +164,7 @@ Partial Public Class CSimEngine
             ' each call adds another technical to the player.
             If hdj.HomeFavor <= -10 Then
                 m_GameStatus.HomeTech = True
-                hdf(intTeam, intPlayer).Techs = hdf(intTeam, intPlayer).Techs + 1
+                m_OnCourtStats(intTeam, intPlayer).Techs = m_OnCourtStats(intTeam, intPlayer).Techs + 1
             End If
 
         Else
@@ -185,7 +185,7 @@ Partial Public Class CSimEngine
 
             If hdj.VisitorFavor <= -10 Then
                 m_GameStatus.VisitorTech = True
-                hdf(intTeam, intPlayer).Techs = hdf(intTeam, intPlayer).Techs + 1
+                m_OnCourtStats(intTeam, intPlayer).Techs = m_OnCourtStats(intTeam, intPlayer).Techs + 1
             End If
 
         End If
@@ -224,8 +224,8 @@ Partial Public Class CSimEngine
 
             For intTeam = 0 To 1
                 For intPlayer = 1 To 5
-                    hdf(intTeam, intPlayer).GamesStarted = 1
-                    hdf(intTeam, intPlayer).StartingPosition = intPlayer
+                    m_OnCourtStats(intTeam, intPlayer).GamesStarted = 1
+                    m_OnCourtStats(intTeam, intPlayer).StartingPosition = intPlayer
                 Next
             Next
         End If
@@ -341,14 +341,14 @@ Partial Public Class CSimEngine
             For i = 1 To 5
                 ' If no slot matches the called player, the ball stays with slot 1. If several
                 ' match, the last one wins.
-                If hde(m_GameStatus.Possession, i).PlayerID = hdg(m_GameStatus.Possession).PlayerCalled(1) Then
+                If m_OnCourt(m_GameStatus.Possession, i).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(1) Then
                     m_GameStatus.PlayerWithBall = i
                 End If
             Next i
         End If
 
         ' The touch is counted only after the inbounder is final.
-        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+        m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
 
         If m_GameStatus.BallPosition = 0 Then
             If C6AA1.DefenseSet = 3 Then
@@ -356,8 +356,8 @@ Partial Public Class CSimEngine
                 ' defense.
                 m_GameStatus.BasketScored = True
                 intTotal = 0
-                intPct(1) = hde(m_GameStatus.Possession, 1).Rating_Handling * 2
-                intPct(2) = hde(m_GameStatus.Possession, 2).Rating_Handling
+                intPct(1) = m_OnCourt(m_GameStatus.Possession, 1).Rating_Handling * 2
+                intPct(2) = m_OnCourt(m_GameStatus.Possession, 2).Rating_Handling
                 intTotal = intPct(1) + intPct(2)
                 If intTotal <= 0 Then
                     intTotal = 1
@@ -406,7 +406,7 @@ Partial Public Class CSimEngine
                 C6AA1.OffenseSet = GetOffenseSet()
             End If
             C6AA1.PlayFlag = "ContinuePossession"
-            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+            m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         Else
             m_GameStatus.BasketScored = False
             ' After a score, a press is run only against DefenseSet 3 or higher, and only from the
@@ -438,7 +438,7 @@ Partial Public Class CSimEngine
         Dim strResult As String
 
         ' Fouls are checked only for a defense whose IntFoul is 1.
-        If hdg(m_GameStatus.Defenders).IntFoul = 1 Then
+        If m_Teams(m_GameStatus.Defenders).IntFoul = 1 Then
             m_GameStatus.FoulOnPlay = CheckForFoul()
         Else
             m_GameStatus.FoulOnPlay = False
@@ -605,7 +605,7 @@ Partial Public Class CSimEngine
             End If
         ElseIf m_GameStatus.ShotClock <= 0 And C6AA1.PlayerDecision <> "Shot" Then
             ' hby is set to the handler's defender before HandleTurnOver and MoveToNewBasket run.
-            hby = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+            hby = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
             C6AA1.PlayerDecision = "Dribble"
             HandleTurnOver()
             MoveToNewBasket()
@@ -695,7 +695,7 @@ Partial Public Class CSimEngine
             C6AA1.PlayFlag = "ContinuePossession"
         Else
 
-            If hdg(m_GameStatus.Defenders).IntFoul = 1 And Stolen = False Then
+            If m_Teams(m_GameStatus.Defenders).IntFoul = 1 And Stolen = False Then
                 m_GameStatus.FoulOnPlay = CheckForFoul()
                 If m_GameStatus.FoulOnPlay = True Then
                     m_GameStatus.IsDeadball = True
@@ -727,7 +727,7 @@ Partial Public Class CSimEngine
                             Me.WaitAFew(howThisPlayEnded)
                             C6AA1.PlayResult = "PassOK"
                             C6AA1.PlayFlag = "DetermineAction"
-                            hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+                            m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                             hei()
                         Else
                             ' A stopped pass makes the ball dead with an inbound pending and
@@ -753,7 +753,7 @@ Partial Public Class CSimEngine
                         Me.WaitAFew("PassHelp")
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
-                        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+                        m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                     ElseIf C6AA1.PassedOffDouble = True Then
                         For i = 1 To 16
                             If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
@@ -763,7 +763,7 @@ Partial Public Class CSimEngine
                         Me.WaitAFew("PassOK")
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
-                        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+                        m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                     End If
                 End If
             Else
@@ -776,7 +776,7 @@ Partial Public Class CSimEngine
                         Me.WaitAFew(howThisPlayEnded)
                         C6AA1.PlayResult = "PassOK"
                         C6AA1.PlayFlag = "DetermineAction"
-                        hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+                        m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                         hei()
                     Else
                         howThisPlayEnded = "PassStop"
@@ -798,7 +798,7 @@ Partial Public Class CSimEngine
                     Me.WaitAFew("PassHelp")
                     C6AA1.PlayResult = "PassOK"
                     C6AA1.PlayFlag = "DetermineAction"
-                    hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+                    m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                 ElseIf C6AA1.PassedOffDouble = True Then
                     For i = 1 To 16
                         If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
@@ -808,7 +808,7 @@ Partial Public Class CSimEngine
                     Me.WaitAFew("PassOK")
                     C6AA1.PlayResult = "PassOK"
                     C6AA1.PlayFlag = "DetermineAction"
-                    hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+                    m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                 End If
             End If
         End If

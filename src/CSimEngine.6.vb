@@ -7,7 +7,7 @@ Partial Public Class CSimEngine
 
     Private ReadOnly Property TeamData As TeamBasic()
         Get
-            Return hdg
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property GameEngineObj As CoreInfo

@@ -15,14 +15,14 @@ Partial Public Class CSimEngine
 		Dim bPlaced As Boolean
 		Dim FastBreakRand, DrivePct, DunkPct, HelpFrom, DriveRand, SpotRand As Short
 		' PrefTotal is the base for splitting a winning drive between the side spots and 16.
-		Dim PrefTotal As Short = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk
+		Dim PrefTotal As Short = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive + m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk
 
 		' If both preferences are 0, the division would be by zero. DrivePct 0 then makes DunkPct
 		' 100, so a winning drive always ends at 16.
 		If PrefTotal > 0 Then
 			' / is floating division and Int truncates, so the remainder goes to DunkPct. Example:
 			' PrefDrive 1 and PrefDunk 2 give DrivePct 33 and DunkPct 67.
-			DrivePct = VB.Int(hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive / PrefTotal * 100)
+			DrivePct = VB.Int(m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDrive / PrefTotal * 100)
 		Else
 			DrivePct = 0
 		End If
@@ -47,7 +47,7 @@ Partial Public Class CSimEngine
 					If C6AA1.DefenseSet <> 2 Then
 						Dim OneOnOneResult As String = CheckOneonOne()
 						If hby > 0 Then
-							hdf(m_GameStatus.Defenders, hby).DrivesFaced = hdf(m_GameStatus.Defenders, hby).DrivesFaced + 1
+							m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesFaced = m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesFaced + 1
 						End If
 						If OneOnOneResult = "Offense" Then
 							' Drives from odd spots go toward 13 and from even spots toward 12; 15
@@ -89,75 +89,75 @@ Partial Public Class CSimEngine
 							' help, bHelpDefense stays False and the decision below is a shot.
 							If Not C6AA1.PassedOffDrive Then
 								If m_GameStatus.BallPosition = 16 Then
-									' And and Or do not short-circuit here, so hde is indexed with
-									' DefenseLocation(15) even when that spot holds 0, and hde
+									' And and Or do not short-circuit here, so m_OnCourt is indexed with
+									' DefenseLocation(15) even when that spot holds 0, and m_OnCourt
 									' needs a player slot 0. A helper qualifies with Block of 60
 									' or more or Defender of 70 or more. Spots are checked in the
 									' order 15, 12, 13, and only the first match moves.
-									If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+									If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(15)
 										m_GameStatus.DefenseLocation(15) = 0
 										bHelpDefense = True
 										' HelpFrom records the spot the helper left; the offensive
 										' player on it becomes the pass target below.
 										HelpFrom = 15
-									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(12)
 										m_GameStatus.DefenseLocation(12) = 0
 										bHelpDefense = True
 										HelpFrom = 12
-									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(13)
 										m_GameStatus.DefenseLocation(13) = 0
 										bHelpDefense = True
 										HelpFrom = 13
 									End If
 								ElseIf m_GameStatus.BallPosition = 15 Then
-									If m_GameStatus.DefenseLocation(16) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
+									If m_GameStatus.DefenseLocation(16) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(16)
 										m_GameStatus.DefenseLocation(16) = 0
 										bHelpDefense = True
 										HelpFrom = 16
-									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(12)
 										m_GameStatus.DefenseLocation(12) = 0
 										bHelpDefense = True
 										HelpFrom = 12
-									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(13)
 										m_GameStatus.DefenseLocation(13) = 0
 										bHelpDefense = True
 										HelpFrom = 13
 									End If
 								ElseIf m_GameStatus.BallPosition = 12 Then
-									If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+									If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(15)
 										m_GameStatus.DefenseLocation(15) = 0
 										bHelpDefense = True
 										HelpFrom = 15
-									ElseIf m_GameStatus.DefenseLocation(8) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
+									ElseIf m_GameStatus.DefenseLocation(8) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(8)
 										m_GameStatus.DefenseLocation(8) = 0
 										bHelpDefense = True
 										HelpFrom = 8
-									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+									ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(12) = m_GameStatus.DefenseLocation(13)
 										m_GameStatus.DefenseLocation(13) = 0
 										bHelpDefense = True
 										HelpFrom = 13
 									End If
 								ElseIf m_GameStatus.BallPosition = 13 Then
-									If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+									If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(15)
 										m_GameStatus.DefenseLocation(15) = 0
 										bHelpDefense = True
 										HelpFrom = 15
-									ElseIf m_GameStatus.DefenseLocation(9) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
+									ElseIf m_GameStatus.DefenseLocation(9) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(9)
 										m_GameStatus.DefenseLocation(9) = 0
 										bHelpDefense = True
 										HelpFrom = 9
-									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+									ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
 										m_GameStatus.DefenseLocation(13) = m_GameStatus.DefenseLocation(12)
 										m_GameStatus.DefenseLocation(12) = 0
 										bHelpDefense = True
@@ -172,7 +172,7 @@ Partial Public Class CSimEngine
 							End If
 						Else
 							If hby > 0 Then
-								hdf(m_GameStatus.Defenders, hby).DrivesStopped = hdf(m_GameStatus.Defenders, hby).DrivesStopped + 1
+								m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesStopped = m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesStopped + 1
 							End If
 							' A stopped drive always gets the offensive foul check, with or
 							' without help.
@@ -191,34 +191,34 @@ Partial Public Class CSimEngine
 									If SpotRand = 1 Then
 										If m_GameStatus.OffenseLocation(7) = 0 Then
 											m_GameStatus.OffenseLocation(7) = m_GameStatus.PlayerWithBall
-											m_GameStatus.DefenseLocation(7) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.DefenseLocation(7) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 											m_GameStatus.BallPosition = 7
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 2 Then
 										If m_GameStatus.OffenseLocation(11) = 0 Then
 											m_GameStatus.OffenseLocation(11) = m_GameStatus.PlayerWithBall
-											m_GameStatus.DefenseLocation(11) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.DefenseLocation(11) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 											m_GameStatus.BallPosition = 11
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 3 Then
 										If m_GameStatus.OffenseLocation(9) = 0 Then
 											m_GameStatus.OffenseLocation(9) = m_GameStatus.PlayerWithBall
-											m_GameStatus.DefenseLocation(9) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.DefenseLocation(9) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 											m_GameStatus.BallPosition = 9
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 4 Then
 										If m_GameStatus.OffenseLocation(13) = 0 Then
 											m_GameStatus.OffenseLocation(13) = m_GameStatus.PlayerWithBall
-											m_GameStatus.DefenseLocation(13) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.DefenseLocation(13) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 											m_GameStatus.BallPosition = 13
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 5 AndAlso m_GameStatus.OffenseLocation(15) = 0 Then
 										m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
-										m_GameStatus.DefenseLocation(15) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+										m_GameStatus.DefenseLocation(15) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 										m_GameStatus.BallPosition = 15
 										bPlaced = True
 									End If
@@ -232,34 +232,34 @@ Partial Public Class CSimEngine
 									If SpotRand = 1 Then
 										If m_GameStatus.OffenseLocation(6) = 0 Then
 											m_GameStatus.OffenseLocation(6) = m_GameStatus.PlayerWithBall
-											m_GameStatus.DefenseLocation(6) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.DefenseLocation(6) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 											m_GameStatus.BallPosition = 6
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 2 Then
 										If m_GameStatus.OffenseLocation(10) = 0 Then
 											m_GameStatus.OffenseLocation(10) = m_GameStatus.PlayerWithBall
-											m_GameStatus.DefenseLocation(10) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.DefenseLocation(10) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 											m_GameStatus.BallPosition = 10
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 3 Then
 										If m_GameStatus.OffenseLocation(8) = 0 Then
 											m_GameStatus.OffenseLocation(8) = m_GameStatus.PlayerWithBall
-											m_GameStatus.DefenseLocation(8) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.DefenseLocation(8) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 											m_GameStatus.BallPosition = 8
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 4 Then
 										If m_GameStatus.OffenseLocation(12) = 0 Then
 											m_GameStatus.OffenseLocation(12) = m_GameStatus.PlayerWithBall
-											m_GameStatus.DefenseLocation(12) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+											m_GameStatus.DefenseLocation(12) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 											m_GameStatus.BallPosition = 12
 											bPlaced = True
 										End If
 									ElseIf SpotRand = 5 AndAlso m_GameStatus.OffenseLocation(15) = 0 Then
 										m_GameStatus.OffenseLocation(15) = m_GameStatus.PlayerWithBall
-										m_GameStatus.DefenseLocation(15) = hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+										m_GameStatus.DefenseLocation(15) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 										m_GameStatus.BallPosition = 15
 										bPlaced = True
 									End If
@@ -267,7 +267,7 @@ Partial Public Class CSimEngine
 							End If
 								If Not C6AA1.PassedOffDrive Then
 									If m_GameStatus.BallPosition = 16 Then
-										If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+										If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 											' In this branch the helper is written to
 											' DefenseLocation2, while the spot it leaves is
 											' cleared in DefenseLocation.
@@ -275,63 +275,63 @@ Partial Public Class CSimEngine
 											m_GameStatus.DefenseLocation(15) = 0
 											bHelpDefense = True
 											HelpFrom = 15
-										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(12)
 											m_GameStatus.DefenseLocation(12) = 0
 											bHelpDefense = True
 											HelpFrom = 12
-										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(13)
 											m_GameStatus.DefenseLocation(13) = 0
 											bHelpDefense = True
 											HelpFrom = 13
 										End If
 									ElseIf m_GameStatus.BallPosition = 15 Then
-										If m_GameStatus.DefenseLocation(16) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
+										If m_GameStatus.DefenseLocation(16) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(16)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(16)
 											m_GameStatus.DefenseLocation(16) = 0
 											bHelpDefense = True
 											HelpFrom = 16
-										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(12)
 											m_GameStatus.DefenseLocation(12) = 0
 											bHelpDefense = True
 											HelpFrom = 12
-										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(15) = m_GameStatus.DefenseLocation(13)
 											m_GameStatus.DefenseLocation(13) = 0
 											bHelpDefense = True
 											HelpFrom = 13
 										End If
 									ElseIf m_GameStatus.BallPosition = 12 Then
-										If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+										If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(15)
 											m_GameStatus.DefenseLocation(15) = 0
 											bHelpDefense = True
 											HelpFrom = 15
-										ElseIf m_GameStatus.DefenseLocation(8) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
+										ElseIf m_GameStatus.DefenseLocation(8) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(8)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(8)
 											m_GameStatus.DefenseLocation(8) = 0
 											bHelpDefense = True
 											HelpFrom = 8
-										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+										ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(12) = m_GameStatus.DefenseLocation(13)
 											m_GameStatus.DefenseLocation(13) = 0
 											bHelpDefense = True
 											HelpFrom = 13
 										End If
 									ElseIf m_GameStatus.BallPosition = 13 Then
-										If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+										If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(15)
 											m_GameStatus.DefenseLocation(15) = 0
 											bHelpDefense = True
 											HelpFrom = 15
-										ElseIf m_GameStatus.DefenseLocation(9) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
+										ElseIf m_GameStatus.DefenseLocation(9) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(9)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(9)
 											m_GameStatus.DefenseLocation(9) = 0
 											bHelpDefense = True
 											HelpFrom = 9
-										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+										ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
 											m_GameStatus.DefenseLocation2(13) = m_GameStatus.DefenseLocation(12)
 											m_GameStatus.DefenseLocation(12) = 0
 											bHelpDefense = True
@@ -444,21 +444,21 @@ Partial Public Class CSimEngine
 						' The defender follows the driver to 16 with a chance of Rating_Defender
 						' minus 10 percent. Example: a rating of 75 accepts draws 1 to 65, a 65
 						' percent chance; a rating of 10 or less never follows.
-						If SpotRand <= hde(m_GameStatus.Defenders, hby).Rating_Defender - 10 Then
+						If SpotRand <= m_OnCourt(m_GameStatus.Defenders, hby).Rating_Defender - 10 Then
 							m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
 							m_GameStatus.DefenseLocation(16) = hby
 							If Not C6AA1.PassedOffDrive Then
-								If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
+								If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 									m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
 									m_GameStatus.DefenseLocation(15) = 0
 									bHelpDefense = True
 									HelpFrom = 15
-								ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
+								ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) Then
 									m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(12)
 									m_GameStatus.DefenseLocation(12) = 0
 									bHelpDefense = True
 									HelpFrom = 12
-								ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
+								ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) Then
 									m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(13)
 									m_GameStatus.DefenseLocation(13) = 0
 									bHelpDefense = True
@@ -468,17 +468,17 @@ Partial Public Class CSimEngine
 						ElseIf Not C6AA1.PassedOffDrive Then
 							' Here the helper may not come from the spot the ball is on, since the
 							' driver leaves that spot for 16 below.
-							If m_GameStatus.DefenseLocation(15) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 15 Then
+							If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 15 Then
 								m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(15)
 								m_GameStatus.DefenseLocation(15) = 0
 								bHelpDefense = True
 								HelpFrom = 15
-							ElseIf m_GameStatus.DefenseLocation(12) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 12 Then
+							ElseIf m_GameStatus.DefenseLocation(12) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(12)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 12 Then
 								m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(12)
 								m_GameStatus.DefenseLocation(12) = 0
 								bHelpDefense = True
 								HelpFrom = 12
-							ElseIf m_GameStatus.DefenseLocation(13) > 0 And (hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or hde(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 13 Then
+							ElseIf m_GameStatus.DefenseLocation(13) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(13)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 13 Then
 								m_GameStatus.DefenseLocation(16) = m_GameStatus.DefenseLocation(13)
 								m_GameStatus.DefenseLocation(13) = 0
 								bHelpDefense = True
@@ -499,7 +499,7 @@ Partial Public Class CSimEngine
 					' index 0. A pass is only considered when help came, the driver's Passing is
 					' at least 85, a teammate stands on the spot the helper left, and the shot
 					' clock is at 5 or more.
-					If Not bHelpDefense Or hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 85 Or m_GameStatus.OffenseLocation(HelpFrom) = 0 Or m_GameStatus.ShotClock < 5 Then
+					If Not bHelpDefense Or m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 85 Or m_GameStatus.OffenseLocation(HelpFrom) = 0 Or m_GameStatus.ShotClock < 5 Then
 						AddPotentialAssistEffect(1)
 						C6AA1.PlayerDecision = "Shot"
 						C6AA1.PlayFlag = "CarryOutAction"
@@ -507,7 +507,7 @@ Partial Public Class CSimEngine
 						SpotRand = VB.Int(100 * VB.Rnd()) + 1
 						' The pass chance is Passing over Passing plus Scoring, truncated.
 						' Example: Passing 90 and Scoring 60 give 60, so draws 1 to 60 pass.
-						If SpotRand <= VB.Int(hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing / (hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing + hde(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Scoring) * 100) Then
+						If SpotRand <= VB.Int(m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing / (m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing + m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Scoring) * 100) Then
 							' While this stays True, no help rotation is simulated on a drive, so
 							' the decision after such a drive is always a shot.
 							C6AA1.PassedOffDrive = True

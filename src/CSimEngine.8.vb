@@ -14,22 +14,22 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property Players As PlayerInfo(,)
         Get
-            Return hde
+            Return m_OnCourt
         End Get
     End Property
     Private ReadOnly Property Statistics As BoxscoreStats(,)
         Get
-            Return hdf
+            Return m_OnCourtStats
         End Get
     End Property
     Private ReadOnly Property Teams As TeamBasic()
         Get
-            Return hdg
+            Return m_Teams
         End Get
     End Property
     Private ReadOnly Property TeamPlayers As PlayerInfo(,)
         Get
-            Return hdh
+            Return m_Roster
         End Get
     End Property
     Private ReadOnly Property GameInfo As CoreInfo
@@ -40,7 +40,7 @@ Partial Public Class CSimEngine
 
     Private ReadOnly Property maybes As BoxscoreStats(,)
         Get
-            Return B6AAA
+            Return m_RosterStats
         End Get
     End Property
     Private ReadOnly Property potentials As Controls

@@ -53,7 +53,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.OffenseLocation(i) = x Then
                             If i = 12 Or i = 13 Or i > 14 Then
                                 'Offensive Players can rebound from these positions.
-                                OffReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
+                                OffReboundChance(x) = Int(m_OnCourt(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 OffReboundChance(x) = 0
@@ -68,7 +68,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If (i = 12) Or (i = 13) Or (i > 14) Then
-                                DefReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
+                                DefReboundChance(x) = Int(m_OnCourt(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 DefReboundChance(x) = 0
                             End If
@@ -80,7 +80,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.OffenseLocation(i) = x Then
                             If i >= 12 And i <> 14 Then
                                 'Offensive Players can rebound from these positions.
-                                OffReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
+                                OffReboundChance(x) = Int(m_OnCourt(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 OffReboundChance(x) = 0
@@ -94,7 +94,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If i >= 12 Then
-                                DefReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
+                                DefReboundChance(x) = Int(m_OnCourt(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 DefReboundChance(x) = 0
                             End If
@@ -107,7 +107,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.OffenseLocation(i) = x Then
                             If i > 5 Then
                                 'Offensive Players can rebound from these positions.
-                                OffReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
+                                OffReboundChance(x) = Int(m_OnCourt(m_GameStatus.Possession, x).Rating_OReb / 2.5)
 
                             Else
                                 'Players not at full court get no offensive rebounds.
@@ -122,7 +122,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If i > 5 Then
-                                DefReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
+                                DefReboundChance(x) = Int(m_OnCourt(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 DefReboundChance(x) = 0
                             End If
@@ -136,7 +136,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.OffenseLocation(i) = x Then
                             If i > 5 Then
                                 'Offensive Players can rebound from these positions.
-                                OffReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
+                                OffReboundChance(x) = Int(m_OnCourt(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 OffReboundChance(x) = 0
@@ -151,7 +151,7 @@ Partial Public Class CSimEngine
                         ' With the ball at spot 5 or below, a defender at any spot can rebound.
                         If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
-                            DefReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
+                            DefReboundChance(x) = Int(m_OnCourt(m_GameStatus.Defenders, x).Rating_DReb)
                             i = 16
                         End If
                     Next
@@ -164,7 +164,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.OffenseLocation(i) = x Then
                             If i = 12 Or i = 13 Or i > 14 Then
                                 'Offensive Players can rebound from these positions.
-                                DefReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
+                                DefReboundChance(x) = Int(m_OnCourt(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 DefReboundChance(x) = 0
@@ -181,7 +181,7 @@ Partial Public Class CSimEngine
                             If (i = 12) Or (i = 13) Or (i > 14) Then
                                 ' The home team is defending here, so its defensive chances go
                                 ' into OffReboundChance, which always holds the home team.
-                                OffReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
+                                OffReboundChance(x) = Int(m_OnCourt(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 OffReboundChance(x) = 0
                             End If
@@ -194,7 +194,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.OffenseLocation(i) = x Then
                             If i >= 12 And i <> 14 Then
                                 'Offensive Players can rebound from these positions.
-                                DefReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
+                                DefReboundChance(x) = Int(m_OnCourt(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 DefReboundChance(x) = 0
@@ -209,7 +209,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If i >= 12 Then
-                                OffReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
+                                OffReboundChance(x) = Int(m_OnCourt(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 OffReboundChance(x) = 0
                             End If
@@ -223,7 +223,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.OffenseLocation(i) = x Then
                             If i > 5 Then
                                 'Offensive Players can rebound from these positions.
-                                DefReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
+                                DefReboundChance(x) = Int(m_OnCourt(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 DefReboundChance(x) = 0
@@ -238,7 +238,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
                             If i > 5 Then
-                                OffReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
+                                OffReboundChance(x) = Int(m_OnCourt(m_GameStatus.Defenders, x).Rating_DReb)
                             Else
                                 OffReboundChance(x) = 0
                             End If
@@ -251,7 +251,7 @@ Partial Public Class CSimEngine
                         If m_GameStatus.OffenseLocation(i) = x Then
                             If i > 5 Then
                                 'Offensive Players can rebound from these positions.
-                                DefReboundChance(x) = Int(hde(m_GameStatus.Possession, x).Rating_OReb / 2.5)
+                                DefReboundChance(x) = Int(m_OnCourt(m_GameStatus.Possession, x).Rating_OReb / 2.5)
                             Else
                                 'Players not at full court get no offensive rebounds.
                                 DefReboundChance(x) = 0
@@ -265,7 +265,7 @@ Partial Public Class CSimEngine
                     For i = 1 To 16
                         If m_GameStatus.DefenseLocation(i) = x Or m_GameStatus.DefenseLocation2(i) = x Then
                             'Players not in front get to rebound.
-                            OffReboundChance(x) = Int(hde(m_GameStatus.Defenders, x).Rating_DReb)
+                            OffReboundChance(x) = Int(m_OnCourt(m_GameStatus.Defenders, x).Rating_DReb)
                             i = 16
                         End If
                     Next
@@ -399,13 +399,13 @@ Partial Public Class CSimEngine
             ' below.
             If m_GameStatus.FoulOnPlay = False Or (C6AA1.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True) Then
                 If (ReboundingTeam = "Home" And WhoReb1 = "Defensive") Then
-                    hdf(0, m_GameStatus.PlayerWithBall).DRebs = hdf(0, m_GameStatus.PlayerWithBall).DRebs + 1
+                    m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs = m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs + 1
                 ElseIf (ReboundingTeam = "Home" And WhoReb1 = "Offensive") Then
-                    hdf(0, m_GameStatus.PlayerWithBall).ORebs = hdf(0, m_GameStatus.PlayerWithBall).ORebs + 1
+                    m_OnCourtStats(0, m_GameStatus.PlayerWithBall).ORebs = m_OnCourtStats(0, m_GameStatus.PlayerWithBall).ORebs + 1
                 ElseIf (ReboundingTeam = "Away" And WhoReb1 = "Defensive") Then
-                    hdf(1, m_GameStatus.PlayerWithBall).DRebs = hdf(1, m_GameStatus.PlayerWithBall).DRebs + 1
+                    m_OnCourtStats(1, m_GameStatus.PlayerWithBall).DRebs = m_OnCourtStats(1, m_GameStatus.PlayerWithBall).DRebs + 1
                 ElseIf (ReboundingTeam = "Away" And WhoReb1 = "Offensive") Then
-                    hdf(1, m_GameStatus.PlayerWithBall).ORebs = hdf(1, m_GameStatus.PlayerWithBall).ORebs + 1
+                    m_OnCourtStats(1, m_GameStatus.PlayerWithBall).ORebs = m_OnCourtStats(1, m_GameStatus.PlayerWithBall).ORebs + 1
                 End If
             End If
             ' After a block, RestartShotClock runs only on a defensive rebound. Otherwise it runs on every
@@ -429,7 +429,7 @@ Partial Public Class CSimEngine
                     'Set Defensive Locations if team is on defense
                     For i = 1 To 16
                         If m_GameStatus.OffenseLocation(i) > 0 Then
-                            m_GameStatus.DefenseLocation(i) = hde(m_GameStatus.Possession, m_GameStatus.OffenseLocation(i)).DefendedBy
+                            m_GameStatus.DefenseLocation(i) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.OffenseLocation(i)).DefendedBy
                         End If
                     Next i
                     'defense didn't switch off of an offensive rebound.
@@ -523,7 +523,7 @@ Partial Public Class CSimEngine
                 C6AA1.SecondChance = True
                 ' Possession does not change on an offensive rebound, so the touch is credited to
                 ' the shooting team.
-                hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = hdf(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
+                m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                 Call WaitAFew("OffRebound")
             End If
         Else

@@ -17,17 +17,17 @@ Partial Public Class CSimEngine
     Dim B3AAA, C3AA1, hch, hci, hcj, hck, hcl, hcm, hcn, hco, hcp, hcq As Short
     Dim B4AAA, C4AA1, hcr, hcs, hct, hcu, hcv, hcw, hcx, hcy, hcz, hda As Short
     Dim B5AAA, C5AA1, hdb, hdc, hdd As Short
-    Dim hde(1, 5) As PlayerInfo
-    Dim hdf(1, 5) As BoxscoreStats
-    Dim hdg(1) As TeamBasic
-    Dim hdh(1, 12) As PlayerInfo
+    Dim m_OnCourt(1, 5) As PlayerInfo
+    Dim m_OnCourtStats(1, 5) As BoxscoreStats
+    Dim m_Teams(1) As TeamBasic
+    Dim m_Roster(1, 12) As PlayerInfo
     Dim hdi(1) As CoachBasic
     Dim hdj As Referee
     Dim m_GameStatus As New CoreInfo
     ''' <summary>
-    ''' Same 2 x 13 shape as hdh; writing 0 To changes nothing, since arrays start at zero.
+    ''' Same 2 x 13 shape as m_Roster; writing 0 To changes nothing, since arrays start at zero.
     ''' </summary>
-    Dim B6AAA(0 To 1, 0 To 12) As BoxscoreStats
+    Dim m_RosterStats(0 To 1, 0 To 12) As BoxscoreStats
     Dim C6AA1 As New Controls
     Public HomeID As Short
     Public VisitorID As Short
