@@ -9,7 +9,7 @@ Partial Public Class CGameEngine
 #Region " MISC GLOBAL FUNCTIONS "
     ''' <summary>
     ''' Resolves one drive by the ball handler: steal, offensive mistake, one-on-one, help rotation,
-    ''' then shot or pass. It leaves gvc.PlayFlag as CarryOutAction, FastBreak, ContinuePossession
+    ''' then shot or pass. It leaves m_Play.PlayFlag as CarryOutAction, FastBreak, ContinuePossession
     ''' or ShootFreeThrow.
     ''' </summary>
     Private Sub gxi()
@@ -63,7 +63,7 @@ Partial Public Class CGameEngine
                 If m_GameStatus.BallPosition < 12 Or m_GameStatus.BallPosition = 14 Then
 
                     '//CHECK IF DEFENSE IS NOT ON INBOUND, IF SO, ISIX CAN'T BE DONE
-                    If gvc.DefenseSet <> 2 Then
+                    If m_Play.DefenseSet <> 2 Then
 
                         '//if Defense isn't on inbounds or time out ... then move on
                         Dim TempStr As String = CheckOneonOne()
@@ -124,7 +124,7 @@ Partial Public Class CGameEngine
                             End If
 
                             ' Help rotation happens only while no pass has come off a drive.
-                            If gvc.PassedOffDrive = False Then
+                            If m_Play.PassedOffDrive = False Then
                                 '//offense moves into low post
                                 If m_GameStatus.BallPosition = 16 Then
                                     '//Check if Anyone Can Block At Lane
@@ -319,7 +319,7 @@ Partial Public Class CGameEngine
                             End If
                                 ' This help step stores the helper in DefenseLocation2 while
                                 ' clearing his old spot in DefenseLocation.
-                                If gvc.PassedOffDrive = False Then
+                                If m_Play.PassedOffDrive = False Then
                                     '//offense moves into low post
                                     If m_GameStatus.BallPosition = 16 Then
                                         '//Check if Anyone Can Block At Lane
@@ -508,7 +508,7 @@ Partial Public Class CGameEngine
                     End If
                 Else
                     '// BALL HANDLER IS ON OFFENCE SIDE OF THE LANE
-                    If gvc.DefenseSet <> 2 Then
+                    If m_Play.DefenseSet <> 2 Then
                         ' With no recovering defender recorded, nobody helps on this side and the
                         ' handler goes straight to 16.
                         If gtq > 0 Then
@@ -522,7 +522,7 @@ Partial Public Class CGameEngine
                                 '//if on play covered by defense, if defense wins ISOX then covers lane 16
                                 m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
                                 m_GameStatus.DefenseLocation(16) = gtq
-                                If gvc.PassedOffDrive = False Then
+                                If m_Play.PassedOffDrive = False Then
                                     ' The helper goes to DefenseLocation2 because
                                     ' DefenseLocation(16) now holds gtq, and writing there would
                                     ' overwrite him.
@@ -545,7 +545,7 @@ Partial Public Class CGameEngine
                                 End If
                             Else
                                 '//defense fast break recovery fails the ISOX roll and ball handler has beaten it
-                                If gvc.PassedOffDrive = False Then
+                                If m_Play.PassedOffDrive = False Then
                                     ' A helper already standing on the ball's spot is skipped, so
                                     ' the defender on the ball is never the one pulled to 16.
                                     If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 15 Then
@@ -582,8 +582,8 @@ Partial Public Class CGameEngine
                     If CanMakeOffPass = False Or m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 85 Or m_GameStatus.OffenseLocation(Lane) = 0 Or m_GameStatus.ShotClock < 5 Then
                         '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
                         CheckIfPass(1)
-                        gvc.PlayerDecision = "Shot"
-                        gvc.PlayFlag = "CarryOutAction"
+                        m_Play.PlayerDecision = "Shot"
+                        m_Play.PlayFlag = "CarryOutAction"
                         gtt = "HC"
                         frmGameScreen.MoveTimer.Enabled = True
                     Else
@@ -592,19 +592,19 @@ Partial Public Class CGameEngine
                             ' On a later call with this still True, each help-defense step is
                             ' skipped. CanMakeOffPass then stays False and the drive ends in a
                             ' shot, not a second pass.
-                            gvc.PassedOffDrive = True
+                            m_Play.PassedOffDrive = True
                             ' The target is whoever stands on the spot the helper vacated. The
                             ' shot-or-pass test already required that spot to hold a player.
-                            gvc.PassTarget = m_GameStatus.OffenseLocation(Lane)
-                            gvc.PlayerDecision = "Pass"
-                            gvc.PlayFlag = "CarryOutAction"
+                            m_Play.PassTarget = m_GameStatus.OffenseLocation(Lane)
+                            m_Play.PlayerDecision = "Pass"
+                            m_Play.PlayFlag = "CarryOutAction"
                             gtt = "HC"
                             frmGameScreen.MoveTimer.Enabled = True
                         Else
                             '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
                             CheckIfPass(1)
-                            gvc.PlayerDecision = "Shot"
-                            gvc.PlayFlag = "CarryOutAction"
+                            m_Play.PlayerDecision = "Shot"
+                            m_Play.PlayFlag = "CarryOutAction"
                             gtt = "HC"
                             frmGameScreen.MoveTimer.Enabled = True
                         End If
@@ -615,7 +615,7 @@ Partial Public Class CGameEngine
                     FastBreakVerdict()
                     StatusEndPlay()
                     CheckForSubs()
-                    gvc.PlayFlag = "ContinuePossession"
+                    m_Play.PlayFlag = "ContinuePossession"
                 End If
 
                 '//IF THERE'S A STEAL OR IF INTERCEPT > STEAL DO THIS
@@ -652,13 +652,13 @@ Partial Public Class CGameEngine
                 '//DETERMINE IF OFFENSE IS ON FAST BREAK
                 If x >= 20 And (m_GameStatus.BallPosition <= 3 Or m_GameStatus.BallPosition = 6 Or m_GameStatus.BallPosition = 7) Then
                     '//FAST BREAK
-                    gvc.PlayFlag = "FastBreak"
+                    m_Play.PlayFlag = "FastBreak"
                 Else
                     ' A fast break needs x of 20 or more (81 of 100 rolls) and the ball at 3 or
                     ' below, 6 or 7. Any other steal restarts the ball at pocket spot 1.
                     m_GameStatus.BallPosition = 1
                     '//CONTINUE POSSESSION IN 1 VS 1 SITUATION
-                    gvc.PlayFlag = "ContinuePossession"
+                    m_Play.PlayFlag = "ContinuePossession"
                 End If
             End If
             '// OFFENSE AND DEFENSIVE FOUL
@@ -672,7 +672,7 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsInbounds = False
                 m_GameStatus.BallPosition = 0
                 CheckForSubs()
-                gvc.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             ElseIf m_GameStatus.FoulOnPlay = True And IsOffensiveTurnover = False Then
                 ' The dead ball and substitutions come before the bonus check.
                 m_GameStatus.IsDeadball = True
@@ -680,18 +680,18 @@ Partial Public Class CGameEngine
                 ' Defenders 0 is checked against home team fouls and Defenders 1 against away team
                 ' fouls. Five or more gives two free throws; fewer just continues the possession.
                 If m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome >= 5 Then
-                    gvc.IsShootingFoul = True
-                    gvc.FoulShotsLeft = 2
-                    gvc.PlayFlag = "ShootFreeThrow"
+                    m_Play.IsShootingFoul = True
+                    m_Play.FoulShotsLeft = 2
+                    m_Play.PlayFlag = "ShootFreeThrow"
                 ElseIf m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome < 5 Then
-                    gvc.PlayFlag = "ContinuePossession"
+                    m_Play.PlayFlag = "ContinuePossession"
                 End If
                 If m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway >= 5 Then
-                    gvc.IsShootingFoul = True
-                    gvc.FoulShotsLeft = 2
-                    gvc.PlayFlag = "ShootFreeThrow"
+                    m_Play.IsShootingFoul = True
+                    m_Play.FoulShotsLeft = 2
+                    m_Play.PlayFlag = "ShootFreeThrow"
                 ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway < 5 Then
-                    gvc.PlayFlag = "ContinuePossession"
+                    m_Play.PlayFlag = "ContinuePossession"
                 End If
             End If
         End If

@@ -174,7 +174,7 @@ Partial Public Class CGameEngine
 				frmGameScreen.PopupTimer.Enabled = True
 			End If
 			
-			gvc.PlayResult = player
+			m_Play.PlayResult = player
 			
 			If player = "2 Points" Then
 				Call gxs("Made2")
@@ -188,11 +188,11 @@ Partial Public Class CGameEngine
 				Call gxs("Blocked2")
 			End If
 			
-			gvc.PlayStage = gvc.PlayStage + 1
+			m_Play.PlayStage = m_Play.PlayStage + 1
 			' Only a plain Miss starts MoveTimer; blocked shots go to the rebound without setting
 			' gtt.
 			If ((player = "Block") Or (player = "Block2") Or (player = "Miss")) And (Not m_GameStatus.FoulOnPlay) Then
-				gvc.PlayFlag = "ReboundBall"
+				m_Play.PlayFlag = "ReboundBall"
 				If player = "Miss" Then
 					gtt = "ShotMiss"
 					frmGameScreen.MoveTimer.Enabled = True
@@ -201,7 +201,7 @@ Partial Public Class CGameEngine
 				' Subs are checked before free throws are set up. A made fouled shot uses the
 				' ShotMake2 move.
 				CheckForSubs() '3-7-02
-				gvc.PlayFlag = "ShootFreeThrow"
+				m_Play.PlayFlag = "ShootFreeThrow"
 				If player = "Miss" Then
 					gtt = "ShotMiss"
 					frmGameScreen.MoveTimer.Enabled = True
@@ -213,7 +213,7 @@ Partial Public Class CGameEngine
 				' BasketScored is set before StatusEndPlay runs.
 				m_GameStatus.BasketScored = True
 				Call StatusEndPlay()
-				gvc.PlayFlag = "ContinuePossession"
+				m_Play.PlayFlag = "ContinuePossession"
 				gtt = "ShotMake"
 				frmGameScreen.MoveTimer.Enabled = True
 			End If
@@ -227,7 +227,7 @@ Partial Public Class CGameEngine
 			m_GameStatus.IsInbounds = False
 			m_GameStatus.BallPosition = 0
 			Call CheckForSubs()
-			gvc.PlayFlag = "ContinuePossession"
+			m_Play.PlayFlag = "ContinuePossession"
 		End If
 		
 	End Sub

@@ -349,7 +349,7 @@ Partial Public Class CGameEngine
         If teamRebound = False Then
             ' A player is credited only when no foul was on the play, or when the miss was a free
             ' throw. Team rebounds never credit a player.
-            If m_GameStatus.FoulOnPlay = False Or (gvc.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True) Then
+            If m_GameStatus.FoulOnPlay = False Or (m_Play.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True) Then
                 If rebTeam = "Home" And rebType = "Defensive" Then
                     m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs = CShort(m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs + 1)
                 ElseIf rebTeam = "Home" And rebType = "Offensive" Then
@@ -374,7 +374,7 @@ Partial Public Class CGameEngine
                 ' StatusEndPlay runs before gxs and the popup, both of which read m_GameStatus.Possession. Keep
                 ' this order.
                 StatusEndPlay()
-                gvc.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
                 gxs("DefRebound")
                 ' Only "Block" hides the popup, and "Block2" still shows it.
                 If gtw <> "Block" Then
@@ -391,7 +391,7 @@ Partial Public Class CGameEngine
             Else
                 ' With DefenseSet = 1, each defender is put back on the spot of the man they
                 ' guard. The second defense layer is then cleared.
-                If gvc.DefenseSet = 1 Then
+                If m_Play.DefenseSet = 1 Then
                     For idx = 1 To 16
                         If m_GameStatus.OffenseLocation(idx) > 0 Then
                             m_GameStatus.DefenseLocation(idx) = m_OnCourt(m_GameStatus.Possession, m_GameStatus.OffenseLocation(idx)).DefendedBy
@@ -464,16 +464,16 @@ Partial Public Class CGameEngine
                 If m_GameStatus.BallPosition = 12 Or m_GameStatus.BallPosition = 13 Or m_GameStatus.BallPosition >= 15 Then
                     shotRoll = CShort(System.Math.Round(Int(100 * Rnd()) + 1))
                     If shotRoll >= 10 Then
-                        gvc.PlayerDecision = "Shot"
-                        gvc.PlayFlag = "CarryOutAction"
+                        m_Play.PlayerDecision = "Shot"
+                        m_Play.PlayFlag = "CarryOutAction"
                     Else
-                        gvc.PlayFlag = "ContinuePossession"
+                        m_Play.PlayFlag = "ContinuePossession"
                     End If
                 Else
-                    gvc.PlayFlag = "ContinuePossession"
+                    m_Play.PlayFlag = "ContinuePossession"
                 End If
                 ' Marks the possession as a second chance and counts a touch for the rebounder.
-                gvc.SecondChance = True
+                m_Play.SecondChance = True
                 m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = CShort(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1)
                 gxs("OffRebound")
                 If gtw <> "Block" Then
@@ -494,7 +494,7 @@ Partial Public Class CGameEngine
                 gxs(teamRebPlay)
                 m_GameStatus.IsInbounds = False
                 CheckForSubs()
-                gvc.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
                 gtt = "ShotOB"
                 frmGameScreen.MoveTimer.Enabled = True
             Else
@@ -508,7 +508,7 @@ Partial Public Class CGameEngine
                 gxs(teamRebPlay)
                 m_GameStatus.IsInbounds = False
                 CheckForSubs()
-                gvc.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
                 gtt = "ShotOB"
                 frmGameScreen.MoveTimer.Enabled = True
             End If

@@ -67,7 +67,7 @@ Partial Public Class CGameEngine
 	End Property
 	Private ReadOnly Property MyPlayType As g_UGame
 	    Get
-	        Return gvc
+	        Return m_Play
 	    End Get
 	End Property
 	

@@ -44,7 +44,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property CoachDecision As g_UGame
         Get
-            Return gvc
+            Return m_Play
         End Get
     End Property
 

@@ -6,7 +6,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property DrawStyle As g_UGame
         Get
-            Return gvc
+            Return m_Play
         End Get
     End Property
     Private Sub SetPlayerLocations()

@@ -139,7 +139,7 @@ Partial Public Class CGameEngine
             ' The team with the ball, and the defending team while DefensePressure is below 4,
             ' use the low factors 1.1 and 1.15. A defense at pressure 4 or more falls to the
             ' else branch and drains at 1.6 and 1.65.
-            If m_GameStatus.Possession = BBB1 Or (m_GameStatus.Defenders = BBB1 And gvc.DefensePressure < 4) Then
+            If m_GameStatus.Possession = BBB1 Or (m_GameStatus.Defenders = BBB1 And m_Play.DefensePressure < 4) Then
                 For AAA1 = 1 To 5
                     ' Slot 5 drains a little faster than slots 1 to 4: 1.15 against 1.1 here,
                     ' and 1.65 against 1.6 below.

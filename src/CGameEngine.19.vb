@@ -30,7 +30,7 @@ Partial Public Class CGameEngine
         gvf(5).Left = 425
         gvf(5).Top = 100
         ' Set computer defense in offense position
-        If (gvc.DefenseSet <= 2) Then
+        If (m_Play.DefenseSet <= 2) Then
           B7AAA(1).Left = 711
           B7AAA(1).Top = 367
 
@@ -45,7 +45,7 @@ Partial Public Class CGameEngine
 
           B7AAA(5).Left = 794
           B7AAA(5).Top = 297
-        ElseIf (gvc.DefenseSet = 3) Then
+        ElseIf (m_Play.DefenseSet = 3) Then
           ' Set zone defense in corresponding "offense" position
           B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Left = 177
           B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Top = 429
@@ -79,7 +79,7 @@ Partial Public Class CGameEngine
         B7AAA(5).Top = 504
 
         ' Set computer defense in appropriate position
-        If (gvc.DefenseSet <= 2) Then
+        If (m_Play.DefenseSet <= 2) Then
           gvf(1).Left = 288
           gvf(1).Top = 237
 
@@ -94,7 +94,7 @@ Partial Public Class CGameEngine
 
           gvf(5).Left = 205
           gvf(5).Top = 307
-        ElseIf (gvc.DefenseSet = 3) Then
+        ElseIf (m_Play.DefenseSet = 3) Then
           ' set zone defense in computer offense position
           gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Left = 822
           gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Top = 175
@@ -132,7 +132,7 @@ Partial Public Class CGameEngine
         B7AAA(5).Left = 425
         B7AAA(5).Top = 100
         ' Set computer defense in offense position
-        If (gvc.DefenseSet <= 2) Then
+        If (m_Play.DefenseSet <= 2) Then
           gvf(1).Left = 711
           gvf(1).Top = 367
 
@@ -147,7 +147,7 @@ Partial Public Class CGameEngine
 
           gvf(5).Left = 794
           gvf(5).Top = 297
-        ElseIf (gvc.DefenseSet = 3) Then
+        ElseIf (m_Play.DefenseSet = 3) Then
           ' Set zone defense in corresponding "offense" position
           gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Left = 177
           gvf(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Top = 429
@@ -181,7 +181,7 @@ Partial Public Class CGameEngine
         gvf(5).Top = 504
 
         ' Set computer defense in appropriate position
-        If (gvc.DefenseSet <= 2) Then
+        If (m_Play.DefenseSet <= 2) Then
           B7AAA(1).Left = 288
           B7AAA(1).Top = 237
 
@@ -196,7 +196,7 @@ Partial Public Class CGameEngine
 
           B7AAA(5).Left = 205
           B7AAA(5).Top = 307
-        ElseIf (gvc.DefenseSet = 3) Then
+        ElseIf (m_Play.DefenseSet = 3) Then
           ' set zone defense in computer offense position
           B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Left = 822
           B7AAA(Convert.ToInt32(m_OnCourt(m_GameStatus.Possession, 1).DefendedBy)).Top = 175

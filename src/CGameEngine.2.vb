@@ -67,24 +67,24 @@ Partial Public Class CGameEngine
         ShootingTeam = 0
         ShootingPlayer = 0
 
-        guz.RefID = 0
-        guz.RefName = "Referee"
+        m_Referee.RefID = 0
+        m_Referee.RefName = "Referee"
         ' A team with fan support of 90 percent or more gets HomeFavor 2 instead of 1, and the
         ' visitor always gets 0.
         If TeamList.Item(HomeID).TeamFansPct >= 90 Then
-            guz.HomeFavor = 2
+            m_Referee.HomeFavor = 2
         Else
-            guz.HomeFavor = 1
+            m_Referee.HomeFavor = 1
         End If
-        guz.VisitorFavor = 0
+        m_Referee.VisitorFavor = 0
         ' Tolerance is drawn from 70 to 89.
-        guz.Tolerance = CShort(Int(Rnd() * 20) + 70)
+        m_Referee.Tolerance = CShort(Int(Rnd() * 20) + 70)
         ' FoulRate is drawn from 7 to 12.
-        guz.FoulRate = CShort(Int(Rnd() * 6) + 7)
-        guz.HomeTimesWorked = 0
-        guz.VisitorTimesWorked = 0
-        guz.HomeTechs = 0
-        guz.VisitorTechs = 0
+        m_Referee.FoulRate = CShort(Int(Rnd() * 6) + 7)
+        m_Referee.HomeTimesWorked = 0
+        m_Referee.VisitorTimesWorked = 0
+        m_Referee.HomeTechs = 0
+        m_Referee.VisitorTechs = 0
         '-------------- SET UP TEAM VALUES ----------------
 
         m_Teams(0).TeamID = HomeID
@@ -349,43 +349,43 @@ Partial Public Class CGameEngine
         End If
 
         '-------------- SET UP COACH VALUES AND SUB MATRICES ----------------
-        guy(0).TeamID = HomeID
-        guy(1).TeamID = VisitorID
+        m_Coaches(0).TeamID = HomeID
+        m_Coaches(1).TeamID = VisitorID
         For x = 0 To 1
             'set coach name, strategies and attitude
-            guy(x).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetFirstName & " " & _
+            m_Coaches(x).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetFirstName & " " & _
               NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetLastName
             ' StrategyAddition is 2 for a strategy of 90 or more, 1 for 80-89 and 0 below that.
-            guy(x).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetStrategy(1)
+            m_Coaches(x).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetStrategy(1)
             ' Attitude and temper both come from Personality and move in opposite directions.
             ' Example: Personality 3 gives CoachAttitude 2 and Temper 8.
-            guy(x).CoachAttitude = CShort(NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).Personality - 1)
-            If guy(x).Strategy >= 90 Then
-                guy(x).StrategyAddition = 2
-            ElseIf guy(x).Strategy >= 80 Then
-                guy(x).StrategyAddition = 1
+            m_Coaches(x).CoachAttitude = CShort(NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).Personality - 1)
+            If m_Coaches(x).Strategy >= 90 Then
+                m_Coaches(x).StrategyAddition = 2
+            ElseIf m_Coaches(x).Strategy >= 80 Then
+                m_Coaches(x).StrategyAddition = 1
             Else
-                guy(x).StrategyAddition = 0
+                m_Coaches(x).StrategyAddition = 0
             End If
             'coach picture, temper, and sub patterns
-            guy(x).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetNonPlayerPhoto
-            guy(x).Temper = CShort(11 - NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).Personality)
+            m_Coaches(x).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).GetNonPlayerPhoto
+            m_Coaches(x).Temper = CShort(11 - NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).Personality)
             ' When UseCoachSetting is off, the rebounding, defense and pace tendencies come from
             ' the team's GM entry in NonPlayerList instead of the head coach.
             If m_Teams(x).UseCoachSetting = True Then
-                guy(x).CrashDefReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).CrashDefReb
-                guy(x).CrashOffReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).CrashOffReb
-                guy(x).DefIntensity = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).DefIntesity
-                guy(x).FullCtD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).FullCtD
-                guy(x).OffPace = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).OffPace
-                guy(x).ZoneD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).ZoneD
+                m_Coaches(x).CrashDefReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).CrashDefReb
+                m_Coaches(x).CrashOffReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).CrashOffReb
+                m_Coaches(x).DefIntensity = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).DefIntesity
+                m_Coaches(x).FullCtD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).FullCtD
+                m_Coaches(x).OffPace = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).OffPace
+                m_Coaches(x).ZoneD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GetCoachID(1)).ZoneD
             Else
-                guy(x).CrashDefReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).CrashDefReb
-                guy(x).CrashOffReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).CrashOffReb
-                guy(x).DefIntensity = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).DefIntesity
-                guy(x).FullCtD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).FullCtD
-                guy(x).OffPace = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).OffPace
-                guy(x).ZoneD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).ZoneD
+                m_Coaches(x).CrashDefReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).CrashDefReb
+                m_Coaches(x).CrashOffReb = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).CrashOffReb
+                m_Coaches(x).DefIntensity = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).DefIntesity
+                m_Coaches(x).FullCtD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).FullCtD
+                m_Coaches(x).OffPace = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).OffPace
+                m_Coaches(x).ZoneD = NonPlayerList.Item(TeamList.Item(m_Teams(x).TeamID).GMID).ZoneD
             End If
         Next x
 

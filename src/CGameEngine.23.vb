@@ -10,7 +10,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property TeamStrategy As g_UCoach()
         Get
-            Return guy
+            Return m_Coaches
         End Get
     End Property
     Private ReadOnly Property GameSituation As g_UGameStatus
@@ -30,7 +30,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property GameSets As g_UGame
         Get
-            Return gvc
+            Return m_Play
         End Get
     End Property
 

@@ -277,7 +277,7 @@ Partial Public Class CGameEngine
 				chance3 = 15
 				chance4 = 20
 				chance5 = 40
-			ElseIf guy(m_GameStatus.Possession).OffPace >= 10 Then
+			ElseIf m_Coaches(m_GameStatus.Possession).OffPace >= 10 Then
 				chance1 = 5
 				chance2 = 10
 				chance3 = 15
@@ -310,7 +310,7 @@ Partial Public Class CGameEngine
 		Dim useset As Boolean = True
 		Dim tempset As Short
 		If useset Then
-			If gvc.DefenseSet <> 2 Then
+			If m_Play.DefenseSet <> 2 Then
 				If m_Teams(m_GameStatus.Possession).NumPlays > 0 And (m_GameStatus.Possession = 0 And HomeControl = 0 Or m_GameStatus.Possession = 1 And VisitorControl = 0) Then
 					Dim tempplay As Short = VB.Int(Rnd * 100) + 1
 					If tempplay <= 15 Then
@@ -332,16 +332,16 @@ Partial Public Class CGameEngine
 			tempset = 0
 		End If
 		If m_Teams(m_GameStatus.Possession).PlayCalled > 0 Then
-			gvc.SpecificPlay = True
+			m_Play.SpecificPlay = True
 		Else
-			gvc.SpecificPlay = False
+			m_Play.SpecificPlay = False
 		End If
 		' Two teams with no play called and equal PlayerCalled(2) also count as a match. Both
 		' flags must be set before PlayCalled is cleared below.
 		If m_Teams(m_GameStatus.Possession).PlayCalled = m_Teams(m_GameStatus.Defenders).PlayCalled And m_Teams(m_GameStatus.Possession).PlayerCalled(2) = m_Teams(m_GameStatus.Defenders).PlayerCalled(2) Then
-			gvc.MatchedPlay = True
+			m_Play.MatchedPlay = True
 		Else
-			gvc.MatchedPlay = False
+			m_Play.MatchedPlay = False
 		End If
 		' A called play overrides both the playbook roll and the inbound reset above, giving set
 		' PlayCalled + 1.
@@ -351,12 +351,12 @@ Partial Public Class CGameEngine
 		' Both teams are cleared here, so a called play is used for one possession only.
 		m_Teams(m_GameStatus.Possession).PlayCalled = 0
 		m_Teams(m_GameStatus.Defenders).PlayCalled = 0
-		gvc.PlayStage = 1
+		m_Play.PlayStage = 1
 		If tempset = 1 Then
 			' Only set 1 gets a version, from 1 to 4.
-			gvc.PlayVersion = VB.Int(4 * Rnd) + 1
+			m_Play.PlayVersion = VB.Int(4 * Rnd) + 1
 		Else
-			gvc.PlayVersion = 0
+			m_Play.PlayVersion = 0
 		End If
 		GetOffenseSet = tempset
 	End Function
@@ -369,13 +369,13 @@ Partial Public Class CGameEngine
 		temproll = VB.Int(45 * Rnd) + 1
 		tempdefense = VB.Int(m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal / 2) + VB.Int(m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Defender / 2) + temproll
 		' Pressure 5 and 1 shift the total by 15, 4 and 2 by 5, and 3 leaves it unchanged.
-		If gvc.DefensePressure = 5 Then
+		If m_Play.DefensePressure = 5 Then
 			tempdefense = tempdefense + 15
-		ElseIf gvc.DefensePressure = 4 Then
+		ElseIf m_Play.DefensePressure = 4 Then
 			tempdefense = tempdefense + 5
-		ElseIf gvc.DefensePressure = 2 Then
+		ElseIf m_Play.DefensePressure = 2 Then
 			tempdefense = tempdefense - 5
-		ElseIf gvc.DefensePressure = 1 Then
+		ElseIf m_Play.DefensePressure = 1 Then
 			tempdefense = tempdefense - 15
 		End If
 		' A defender more than 40 heavier than the ball handler loses 60 from his total.
@@ -412,9 +412,9 @@ Partial Public Class CGameEngine
 		Dim tempenergy As Short
 		Dim tempoffense As Short = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling
 		tempdefense = VB.Int(tempdefense * 0.55)
-		If gvc.DefensePressure <= 2 Then
+		If m_Play.DefensePressure <= 2 Then
 			tempdefense = tempdefense - 5
-		ElseIf gvc.DefensePressure >= 4 Then
+		ElseIf m_Play.DefensePressure >= 4 Then
 			tempdefense = tempdefense + 5
 		End If
 		' Energy costs one point per 10 missing, rounded down, so energy 75 costs 2.
@@ -428,7 +428,7 @@ Partial Public Class CGameEngine
 		tempoffense = tempoffense + temproll
 		' The zeroing comes after the roll, so under set 2 a steal needs a negative offense total.
 		' The foul check is skipped as well.
-		If gvc.DefenseSet = 2 Then
+		If m_Play.DefenseSet = 2 Then
 			tempdefense = 0
 		End If
 		If tempdefense > tempoffense Then
@@ -436,7 +436,7 @@ Partial Public Class CGameEngine
 		Else
 			tempstolen = False
 		End If
-		If gvc.DefenseSet = 2 Then
+		If m_Play.DefenseSet = 2 Then
 			m_GameStatus.FoulOnPlay = False
 		Else
 			m_GameStatus.FoulOnPlay = CheckForFoul()
@@ -455,7 +455,7 @@ Partial Public Class CGameEngine
 	Public Function CheckForStolenPass() As Boolean
 		Dim tempstolen As Boolean
 		Dim tempdefense As Short
-		If gvc.DefenseSet <> 2 Then
+		If m_Play.DefenseSet <> 2 Then
 			' Assigning to Short rounds. Steal 70 gives 21 + 39 = 60, and the 0.61 factor below
 			' then makes 36.
 			tempdefense = m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal * 0.3 + 39
@@ -480,12 +480,12 @@ Partial Public Class CGameEngine
 		Else
 			tempdefense = VB.Int(tempdefense * 0.65)
 		End If
-		If gvc.DefensePressure <= 2 Then
+		If m_Play.DefensePressure <= 2 Then
 			tempdefense = tempdefense - 2
-		ElseIf gvc.DefensePressure >= 4 Then
+		ElseIf m_Play.DefensePressure >= 4 Then
 			tempdefense = tempdefense + 2
 		End If
-		If gvc.DefenseSet = 2 Then
+		If m_Play.DefenseSet = 2 Then
 			tempdefense = tempdefense + 2
 			tempoffense = tempoffense - 2
 		End If
@@ -545,16 +545,16 @@ Partial Public Class CGameEngine
 		' The roll is out of 1000, so tempchance is in tenths of a percent. Handling 60 on a shot
 		' gives 20, a 2 percent mistake.
 		Dim temproll As Short = VB.Int(1000 * Rnd) + 1
-		If gvc.PlayerDecision = "Shot" Then
+		If m_Play.PlayerDecision = "Shot" Then
 			tempchance = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling) * 0.5)
-		ElseIf gvc.PlayerDecision = "Pass" Then
+		ElseIf m_Play.PlayerDecision = "Pass" Then
 			tempchance = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).Rating_Handling) * 0.4)
 		Else
 			tempchance = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling) * 0.45)
 		End If
-		If gvc.DefensePressure <= 2 Then
+		If m_Play.DefensePressure <= 2 Then
 			tempchance = tempchance - 2
-		ElseIf gvc.DefensePressure >= 4 Then
+		ElseIf m_Play.DefensePressure >= 4 Then
 			tempchance = tempchance + 2
 		End If
 		tempenergy = VB.Int((100 - m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10)
@@ -566,9 +566,9 @@ Partial Public Class CGameEngine
 			m_GameStatus.IsInbounds = False
 			m_GameStatus.IsTimeout = False
 			ResetShotClock()
-			If gvc.PlayerDecision = "Shot" Then
+			If m_Play.PlayerDecision = "Shot" Then
 				gxs("BadShotDribble")
-			ElseIf gvc.PlayerDecision = "Pass" Then
+			ElseIf m_Play.PlayerDecision = "Pass" Then
 				gxs("BadPass")
 			Else
 				gxs("BadDribble")

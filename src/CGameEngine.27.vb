@@ -27,12 +27,12 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property _CoachingSkills As g_UCoach()
         Get
-            Return guy
+            Return m_Coaches
         End Get
     End Property
     Private ReadOnly Property _Officials As g_UReferee
         Get
-            Return guz
+            Return m_Referee
         End Get
     End Property
     Private ReadOnly Property _GameState As g_UGameStatus
@@ -42,7 +42,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property _CurrentAction As g_UGame
         Get
-            Return gvc
+            Return m_Play
         End Get
     End Property
 

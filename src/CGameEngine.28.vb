@@ -45,7 +45,7 @@ Partial Public Class CGameEngine
         End If
 
         ' adjust preference based on whether they have room
-        If gvc.DefenseSet <> 2 Then
+        If m_Play.DefenseSet <> 2 Then
             If m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0 Then
                 ' An unguarded ball spot sets OpenAdj to the full preference, which doubles it at
                 ' the open-man stage.
@@ -167,21 +167,21 @@ Partial Public Class CGameEngine
         ' compound. The first stage that drops the preference below the roll names the pass
         ' reason. Preference 60 with DefenderAdj -10 becomes 54, so a roll of 55 gives PassDef.
         If WillShoot = True Then
-            gvc.PlayerDecision = "Shot"
+            m_Play.PlayerDecision = "Shot"
             ' determine if I will pass instead
             ' 12.3.01 changed adjustment to double
             ShotPref = VB.Int(ShotPref * ((100 + DefenderAdj) / 100))
             ' based on being defended
             If TempDesire > ShotPref Then
                 WillShoot = False
-                gvc.PlayerDecision = "PassDef"
+                m_Play.PlayerDecision = "PassDef"
             End If
             ' based on player height
             If WillShoot Then
                 ShotPref = VB.Int(ShotPref * ((100 + HeightAdj) / 100))
                 If TempDesire > ShotPref Then
                     WillShoot = False
-                    gvc.PlayerDecision = "PassHt"
+                    m_Play.PlayerDecision = "PassHt"
                 End If
             End If
             ' based on player weight
@@ -189,7 +189,7 @@ Partial Public Class CGameEngine
                 ShotPref = VB.Int(ShotPref * ((100 + WeightAdj) / 100))
                 If TempDesire > ShotPref Then
                     WillShoot = False
-                    gvc.PlayerDecision = "PassWt"
+                    m_Play.PlayerDecision = "PassWt"
                 End If
             End If
             ' based on open man
@@ -199,7 +199,7 @@ Partial Public Class CGameEngine
                 ShotPref = ShotPref + OpenAdj
                 If TempDesire > ShotPref Then
                     WillShoot = False
-                    gvc.PlayerDecision = "PassDoubled"
+                    m_Play.PlayerDecision = "PassDoubled"
                 End If
             End If
             ' determine ultimate action
@@ -214,14 +214,14 @@ Partial Public Class CGameEngine
                 ' This mirrors the branch above with the same roll. A stage can turn the pass into
                 ' a shot only where its factor or OpenAdj raises the preference.
                 WillShoot = True
-                gvc.PlayerDecision = "ShotDef"
+                m_Play.PlayerDecision = "ShotDef"
             End If
             ' based on player height
             If WillShoot = False Then
                 ShotPref = VB.Int(ShotPref * ((100 + HeightAdj) / 100))
                 If TempDesire <= ShotPref Then
                     WillShoot = True
-                    gvc.PlayerDecision = "ShotHt"
+                    m_Play.PlayerDecision = "ShotHt"
                 End If
             End If
             ' based on player weight
@@ -229,7 +229,7 @@ Partial Public Class CGameEngine
                 ShotPref = VB.Int(ShotPref * ((100 + WeightAdj) / 100))
                 If TempDesire <= ShotPref Then
                     WillShoot = True
-                    gvc.PlayerDecision = "ShotWt"
+                    m_Play.PlayerDecision = "ShotWt"
                 End If
             End If
             ' based on open man
@@ -237,14 +237,14 @@ Partial Public Class CGameEngine
                 ShotPref = ShotPref + OpenAdj
                 If TempDesire <= ShotPref Then
                     WillShoot = True
-                    gvc.PlayerDecision = "ShotOpen"
+                    m_Play.PlayerDecision = "ShotOpen"
                 End If
             End If
             ' determine ultimate action
             ' pass based on desire
             If WillShoot Then
                 Desire = WillShoot
-                gvc.PlayerDecision = "Shot"
+                m_Play.PlayerDecision = "Shot"
                 ' shot based on desire not to pass
             Else
                 ' This is reached only when TempDesire exceeded ShotPref, so ShotPref is below 100
@@ -296,13 +296,13 @@ Partial Public Class CGameEngine
 
                 If TempDesire > ShotPref Then
                     WillShoot = False
-                    gvc.PlayerDecision = "Pass"
+                    m_Play.PlayerDecision = "Pass"
                 Else
-                    gvc.PlayerDecision = "Drive"
+                    m_Play.PlayerDecision = "Drive"
                 End If
                 ' A second defender at the ball spot forces a pass even after Drive was chosen.
                 If m_GameStatus.DefenseLocation2(m_GameStatus.BallPosition) > 0 Then
-                    gvc.PlayerDecision = "Pass"
+                    m_Play.PlayerDecision = "Pass"
                     WillShoot = False
                 End If
                 ' True is returned for a drive as well as a shot. PlayerDecision is what tells
@@ -391,7 +391,7 @@ Partial Public Class CGameEngine
         PrefTotal = 0
 
         ' DDSP Stock Offense
-        If gvc.OffenseSet = 0 Or gvc.OffenseSet <= 4 And gvc.PlayStage >= 4 Then
+        If m_Play.OffenseSet = 0 Or m_Play.OffenseSet <= 4 And m_Play.PlayStage >= 4 Then
             For PlayerNum = 1 To 5
                 ' assign preference totals for current location by directions set
                 ' current setting assigns starting point as shooting prefs
@@ -402,7 +402,7 @@ Partial Public Class CGameEngine
                     sumArray(PlayerNum) = VB.Int(((m_OnCourt(m_GameStatus.Possession, PlayerNum).Rating_Scoring * 3.6) + (m_OnCourt(m_GameStatus.Possession, PlayerNum).Rating_Passing * 0.4)) / 4)
                 End If
                 ' see if the person is defended
-                If gvc.DefenseSet = 1 Then
+                If m_Play.DefenseSet = 1 Then
                     ' adjust for location of open man
                     For Spot = 1 To 16
                         ' A player listed at more than one spot gets these adjustments once per
@@ -472,8 +472,8 @@ Partial Public Class CGameEngine
                 End If
             End If
 
-        ElseIf gvc.OffenseSet = 1 Then  ' if ball is being passed
-            If gvc.PlayVersion = 1 Or gvc.PlayVersion = 2 Then
+        ElseIf m_Play.OffenseSet = 1 Then  ' if ball is being passed
+            If m_Play.PlayVersion = 1 Or m_Play.PlayVersion = 2 Then
                 If m_GameStatus.PlayerWithBall = 1 Then
                     If staySet Then
                         PassOption = 5
@@ -595,7 +595,7 @@ Partial Public Class CGameEngine
                         End If
                     End If
                 End If
-            ElseIf gvc.PlayVersion = 3 Or gvc.PlayVersion = 4 Then
+            ElseIf m_Play.PlayVersion = 3 Or m_Play.PlayVersion = 4 Then
                 If m_GameStatus.PlayerWithBall = 1 Then
                     If staySet Then
                         PassOption = 5
@@ -667,24 +667,24 @@ Partial Public Class CGameEngine
                     End If ' ball position
                 End If
             End If
-        ElseIf gvc.OffenseSet = 2 Then
+        ElseIf m_Play.OffenseSet = 2 Then
             ' pnr: first guard screens for ball
             For PlayerNum = 1 To 5
                 ' The last teammate whose PlayerID matches PlayerCalled(2) wins. With no match,
                 ' PassOption stays 0.
                 If m_OnCourt(m_GameStatus.Possession, PlayerNum).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
-        ElseIf gvc.OffenseSet = 3 Then ' 3 PLAY
+        ElseIf m_Play.OffenseSet = 3 Then ' 3 PLAY
             For PlayerNum = 1 To 5
                 If m_OnCourt(m_GameStatus.Possession, PlayerNum).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
-        ElseIf gvc.OffenseSet = 4 Then
+        ElseIf m_Play.OffenseSet = 4 Then
             For PlayerNum = 1 To 5
                 If m_OnCourt(m_GameStatus.Possession, PlayerNum).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then PassOption = PlayerNum
             Next PlayerNum
-        ElseIf gvc.OffenseSet > 4 Then    ' playlist
+        ElseIf m_Play.OffenseSet > 4 Then    ' playlist
             ' play that player has called 2nd is option to pass to
-            PassOption = PlayList.Item(m_Teams(m_GameStatus.Possession).PlayIDs(gvc.OffenseSet - 4)).GetTarget((gvc.PlayStage))
+            PassOption = PlayList.Item(m_Teams(m_GameStatus.Possession).PlayIDs(m_Play.OffenseSet - 4)).GetTarget((m_Play.PlayStage))
         End If
 
 

@@ -46,7 +46,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property OnTheBoardWhat As g_UGame
         Get
-            Return gvc
+            Return m_Play
         End Get
     End Property
 

@@ -3,8 +3,8 @@ Partial Public Class CGameEngine
     Private m_OnCourtStats(1, 5) As g_UPlayerGameLog
     Private m_Teams(1) As g_UTeamGameInfo
     Private m_Roster(1, 12) As g_UPlayerBox
-    Private guy(1) As g_UCoach
-    Private guz As g_UReferee
+    Private m_Coaches(1) As g_UCoach
+    Private m_Referee As g_UReferee
     Private m_GameStatus As New g_UGameStatus
     Private m_RosterStats(1, 12) As g_UPlayerGameLog
 
@@ -81,7 +81,7 @@ Partial Public Class CGameEngine
         ShootingPlayer = 0
 
         FileGet(1, GameValues)
-        guz = GameValues
+        m_Referee = GameValues
 
         m_Teams(0).Initialize()
         m_Teams(1).Initialize()
@@ -93,12 +93,12 @@ Partial Public Class CGameEngine
             m_Teams(intCounter) = Team
         Next intCounter
 
-        guy(0).TeamID = HomeID
-        guy(1).TeamID = VisitorID
+        m_Coaches(0).TeamID = HomeID
+        m_Coaches(1).TeamID = VisitorID
 
         For intCounter As Short = 0 To 1
             FileGet(1, Depth)
-            guy(intCounter) = Depth
+            m_Coaches(intCounter) = Depth
         Next intCounter
 
         For intCounter As Short = 0 To 1
@@ -146,8 +146,8 @@ Partial Public Class CGameEngine
         Next intCounter
 
         'new code to generate team values
-        guz.Tolerance = Int(Rnd() * 20) + 70
-        guz.FoulRate = Int(Rnd() * 6) + 7
+        m_Referee.Tolerance = Int(Rnd() * 20) + 70
+        m_Referee.FoulRate = Int(Rnd() * 6) + 7
 
         'new code to physically alter FT skills: -2 to +2
         For intCounter As Short = 0 To 1

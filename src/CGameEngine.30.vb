@@ -608,7 +608,7 @@ Partial Public Class CGameEngine
     End Function
 
     ''' <summary>
-    ''' Checks only lineup slots 1 to 5 of C3AA1 for the team, and slot 0 is never read. C3AA1 must
+    ''' Checks only lineup slots 1 to 5 of m_Lineup for the team, and slot 0 is never read. m_Lineup must
     ''' already be allocated. A Short element that was never set holds 0, so a player ID of 0
     ''' matches any empty slot.
     ''' </summary>
@@ -616,7 +616,7 @@ Partial Public Class CGameEngine
         Dim i As Short, tempinGame As Boolean
         tempinGame = False
         For i = 1 To 5
-            If intPlayer = C3AA1(intTeam, i) Then
+            If intPlayer = m_Lineup(intTeam, i) Then
                 ' Assigning 1 to a Boolean stores True. The loop keeps going after a match.
                 tempinGame = 1
             End If

@@ -27,7 +27,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property RebTmp As g_UGame
         Get
-            Return gvc
+            Return m_Play
         End Get
     End Property
 #End Region

@@ -5,9 +5,9 @@ Partial Public Class CGameEngine
     '=            variables local to this class module
     '=
     '================================================================================================================
-    Private C3AA1(1, 5) As Short   ' [homevisitor, 1-5] = player index of lineup on the court
+    Private m_Lineup(1, 5) As Short   ' [homevisitor, 1-5] = player index of lineup on the court
     Private gtv As Boolean        ' used to determine if live game is paused before a half time report or if pause playbutton was clicked
-    Private gvc As New g_UGame
+    Private m_Play As New g_UGame
 
     '================================================================================================================
     '=
@@ -70,7 +70,7 @@ Partial Public Class CGameEngine
             For kVar = 1 To 5
                 ' A zero slot means still open. Every pass below fills only zero slots, so
                 ' earlier passes take priority over later ones.
-                C3AA1(jVar, kVar) = 0
+                m_Lineup(jVar, kVar) = 0
             Next
             jVar = jVar + 1
         Loop
@@ -166,7 +166,7 @@ Partial Public Class CGameEngine
                 ' slot, and ShootingPlayer and PlayerWithBall follow him to the new index.
                 If m_Teams(ShootingTeam).SubMatrix(jVar, nVar) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID Then
                     oVar = True
-                    C3AA1(ShootingTeam, jVar) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
+                    m_Lineup(ShootingTeam, jVar) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = jVar
                     m_GameStatus.PlayerWithBall = ShootingPlayer
                     jVar = 5 'exit loop
@@ -174,7 +174,7 @@ Partial Public Class CGameEngine
                 jVar = jVar + 1
             Loop
             ' insert the original shooter
-            If oVar = False Then C3AA1(ShootingTeam, ShootingPlayer) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
+            If oVar = False Then m_Lineup(ShootingTeam, ShootingPlayer) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
 
         End If
 
@@ -193,12 +193,12 @@ Partial Public Class CGameEngine
                 End If
                 kVar = 1
                 Do While kVar <= 5
-                    If C3AA1(jVar, kVar) = 0 Then
+                    If m_Lineup(jVar, kVar) = 0 Then
                         ' First choice is the player the SubMatrix lists for this slot, unless
                         ' he is in foul trouble or tired.
                         If IsInFoulTrouble(jVar, m_Teams(jVar).SubMatrix(kVar, nVar)) = False Then
                             If IsPlayerTired(jVar, m_Teams(jVar).SubMatrix(kVar, nVar)) = False Then
-                                C3AA1(jVar, kVar) = m_Teams(jVar).SubMatrix(kVar, nVar)
+                                m_Lineup(jVar, kVar) = m_Teams(jVar).SubMatrix(kVar, nVar)
                             End If
 
                         End If
@@ -220,7 +220,7 @@ Partial Public Class CGameEngine
                 End If
                 kVar = 1
                 Do While kVar <= 5  'find what position is empty
-                    If C3AA1(jVar, kVar) = 0 Then
+                    If m_Lineup(jVar, kVar) = 0 Then
                         ' Second choice is the first bench player (6-12) in depth order who
                         ' can play this position, is not already on the court, and is neither
                         ' in foul trouble nor tired.
@@ -230,7 +230,7 @@ Partial Public Class CGameEngine
                                 If IsInGameAlready(jVar, uVar(jVar, mVar)) = False Then
                                     If IsInFoulTrouble(jVar, uVar(jVar, mVar)) = False Then
                                         If IsPlayerTired(jVar, uVar(jVar, mVar)) = False Then
-                                            C3AA1(jVar, kVar) = uVar(jVar, mVar)
+                                            m_Lineup(jVar, kVar) = uVar(jVar, mVar)
                                             ' Setting the counter to its last value ends the
                                             ' loop after the increment below.
                                             mVar = 12       'exit loop
@@ -258,7 +258,7 @@ Partial Public Class CGameEngine
                 End If
                 kVar = 1
                 Do While kVar <= 5  'find what position is empty
-                    If C3AA1(jVar, kVar) = 0 Then
+                    If m_Lineup(jVar, kVar) = 0 Then
                         ' Third choice is the starters. Only foul trouble is checked here, not
                         ' tiredness.
                         mVar = 1
@@ -266,7 +266,7 @@ Partial Public Class CGameEngine
                             If CanPlayPosition(jVar, uVar(jVar, mVar), kVar) = True Then
                                 If IsInGameAlready(jVar, uVar(jVar, mVar)) = False Then
                                     If IsInFoulTrouble(jVar, uVar(jVar, mVar)) = False Then
-                                        C3AA1(jVar, kVar) = uVar(jVar, mVar)
+                                        m_Lineup(jVar, kVar) = uVar(jVar, mVar)
                                         mVar = 5    'exit loop
                                     End If
                                 End If
@@ -293,7 +293,7 @@ Partial Public Class CGameEngine
                 End If
                 kVar = 1
                 Do While kVar <= 5  'find what position is empty
-                    If C3AA1(jVar, kVar) = 0 Then
+                    If m_Lineup(jVar, kVar) = 0 Then
                         mVar = 6
                         Do While mVar <= 12
                             If CanPlayPosition(jVar, uVar(jVar, mVar), kVar) = True Then
@@ -314,7 +314,7 @@ Partial Public Class CGameEngine
                                     ' Six fouls is the foul-out limit here. Foul trouble is
                                     ' ignored in this pass.
                                     If rVar < 6 Then
-                                        C3AA1(jVar, kVar) = uVar(jVar, mVar)
+                                        m_Lineup(jVar, kVar) = uVar(jVar, mVar)
                                         mVar = 12
                                     End If
                                 End If
@@ -336,7 +336,7 @@ Partial Public Class CGameEngine
                 zVar = False
                 kVar = 1
                 Do While kVar <= 5  'find what position is empty
-                    If C3AA1(jVar, kVar) = 0 Then
+                    If m_Lineup(jVar, kVar) = 0 Then
                         ' Last resort ignores position and takes anyone from the depth chart
                         ' who is not on the court and not fouled out. zVar records that this
                         ' happened.
@@ -353,7 +353,7 @@ Partial Public Class CGameEngine
                                     nVar = nVar + 1
                                 Loop
                                 If rVar < 6 Then
-                                    C3AA1(jVar, kVar) = uVar(jVar, mVar)
+                                    m_Lineup(jVar, kVar) = uVar(jVar, mVar)
                                     mVar = 12
                                     zVar = True
                                 End If
@@ -375,10 +375,10 @@ Partial Public Class CGameEngine
                     Do While kVar <= 5
                         mVar = 1
                         Do While mVar <= 5 - 1
-                            If PlayerList.Item(C3AA1(jVar, mVar)).Position > PlayerList.Item(C3AA1(jVar, (mVar + 1))).Position Then
-                                wVar = C3AA1(jVar, mVar)
-                                C3AA1(jVar, mVar) = C3AA1(jVar, mVar + 1)
-                                C3AA1(jVar, mVar + 1) = wVar
+                            If PlayerList.Item(m_Lineup(jVar, mVar)).Position > PlayerList.Item(m_Lineup(jVar, (mVar + 1))).Position Then
+                                wVar = m_Lineup(jVar, mVar)
+                                m_Lineup(jVar, mVar) = m_Lineup(jVar, mVar + 1)
+                                m_Lineup(jVar, mVar + 1) = wVar
                             End If
                             mVar = mVar + 1
                         Loop
@@ -401,7 +401,7 @@ Partial Public Class CGameEngine
                     Do While mVar <= 5
                         ' A slot counts as a substitution only when its player is nowhere in
                         ' the current live lineup. Empty slots are never logged.
-                        If C3AA1(jVar, kVar) = m_OnCourt(jVar, mVar).PlayerID Or C3AA1(jVar, kVar) = 0 Then zVar = False
+                        If m_Lineup(jVar, kVar) = m_OnCourt(jVar, mVar).PlayerID Or m_Lineup(jVar, kVar) = 0 Then zVar = False
                         mVar = mVar + 1
                     Loop
                     If zVar Then
@@ -414,7 +414,7 @@ Partial Public Class CGameEngine
                             frmGameScreenMod.txtPBP.ScrollToCaret()
                             fVar = True
                         End If
-                        frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "#" & PlayerList.Item(C3AA1(jVar, kVar)).JerseyNum & " " & PlayerList.Item(C3AA1(jVar, kVar)).GetFirstName & " " & PlayerList.Item(C3AA1(jVar, kVar)).GetLastName
+                        frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "#" & PlayerList.Item(m_Lineup(jVar, kVar)).JerseyNum & " " & PlayerList.Item(m_Lineup(jVar, kVar)).GetFirstName & " " & PlayerList.Item(m_Lineup(jVar, kVar)).GetLastName
                         frmGameScreenMod.txtPBP.Select(Len(frmGameScreenMod.txtPBP.Text), 0)
                         frmGameScreenMod.txtPBP.ScrollToCaret()
                     End If
@@ -437,15 +437,15 @@ Partial Public Class CGameEngine
                 Do While kVar <= 5
                     mVar = 1
                     Do While mVar <= 12
-                        If m_Roster(jVar, mVar).PlayerID = C3AA1(jVar, kVar) Then
+                        If m_Roster(jVar, mVar).PlayerID = m_Lineup(jVar, kVar) Then
                             ' DefendedBy belongs to the slot, not the player, so the incoming
                             ' player keeps the outgoing player's matchup.
                             rVar = m_OnCourt(jVar, kVar).DefendedBy
                             m_OnCourt(jVar, kVar) = m_Roster(jVar, mVar)
                             m_OnCourtStats(jVar, kVar) = m_RosterStats(jVar, mVar)
                             m_OnCourt(jVar, kVar).DefendedBy = rVar
-                            If jVar = 0 Then frmGameScreen.SetHomeLineup(C3AA1(jVar, kVar), kVar) ' just to set eyes/ defense
-                            If jVar = 1 Then frmGameScreen.SetAwayLineup(C3AA1(jVar, kVar), kVar) ' just to set eyes/ defense
+                            If jVar = 0 Then frmGameScreen.SetHomeLineup(m_Lineup(jVar, kVar), kVar) ' just to set eyes/ defense
+                            If jVar = 1 Then frmGameScreen.SetAwayLineup(m_Lineup(jVar, kVar), kVar) ' just to set eyes/ defense
 
                             mVar = 12 'exit loop
                         End If
@@ -518,17 +518,17 @@ Partial Public Class CGameEngine
         Select Case m_GameStatus.Minutes ' if minutes is below zero, we will still have 0 on the clock
             Case 12            ' start of a quarter; the first quarter opens with a jump ball
                 frmGameScreenMod.txtPBP.Text = " "  ' Reset Play-by-Play
-                If m_GameStatus.Quarter = 1 Then gvc.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter = 1 Then m_Play.PlayFlag = "JumpBall"
             Case 10     ' quarter play opens the game with 10 minutes on the clock
                 ' Only quarter play (GameType 7 and up) starts at 10. A game with 12-minute
                 ' quarters passes 10 minutes mid-quarter and must not get a jump ball there.
                 If m_GameStatus.Quarter = 1 And GameType >= 7 Then
-                    gvc.PlayFlag = "JumpBall"
+                    m_Play.PlayFlag = "JumpBall"
                 End If
             Case 5      'the only jump balls are in the 5th+ quarters
                 ' Overtime periods start at 5 minutes, so a 5 on the clock in regulation is
                 ' ignored.
-                If m_GameStatus.Quarter > 4 Then gvc.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter > 4 Then m_Play.PlayFlag = "JumpBall"
             Case Is < 1
                 If m_GameStatus.Minutes <= 0 Then m_GameStatus.Minutes = 0
                 ' The period ends only when both minutes and seconds have run out.
@@ -574,14 +574,14 @@ Partial Public Class CGameEngine
                         End If
                         frmGameScreenMod.txtPBP.Select(Len(frmGameScreenMod.txtPBP.Text), 0)
                         frmGameScreenMod.txtPBP.ScrollToCaret()
-                        gvc.PlayFlag = "NewQ"
+                        m_Play.PlayFlag = "NewQ"
 
                     Else
                         frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "That's the end of the game." & vbNewLine & "The final score is " & m_Teams(0).CityName & " " & m_GameStatus.ScoreHome & " and " & m_Teams(1).CityName & " " & m_GameStatus.ScoreAway & vbNewLine & vbNewLine & "<< Press the play button to continue to post-game wrap-up >>"
                         frmGameScreenMod.txtPBP.Select(Len(frmGameScreenMod.txtPBP.Text), 0)
                         frmGameScreenMod.txtPBP.ScrollToCaret()
                         frmGameScreen.labPBP.Text = "End Of Game - Press Play Button"
-                        gvc.PlayFlag = "EndGame"
+                        m_Play.PlayFlag = "EndGame"
                     End If
                 End If
         End Select
@@ -620,12 +620,12 @@ ScoringQuarterTime:
         End If
 
         'set where the program will proceed to continue the play
-        Select Case gvc.PlayFlag
+        Select Case m_Play.PlayFlag
             Case "NewQ"
                 ' A new period rebuilds the lineups and flags the next run to continue. No
                 ' possession is played on this tick.
                 BAAAA()
-                gvc.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             Case "EndGame"
                 C2AA1()
             Case Else

@@ -26,7 +26,7 @@ Partial Public Class CGameEngine
 			Do 
 				RN = CInt(Int((50 * Rnd()) + 1))
 				' Only tempers 9 and 10 can trigger this, at 1 in 50 and 2 in 50.
-				If (guy(S).Temper = 9 And RN = 1) Or (guy(S).Temper = 10 And RN <= 2) Then
+				If (m_Coaches(S).Temper = 9 And RN = 1) Or (m_Coaches(S).Temper = 10 And RN <= 2) Then
 					' A team already at 2 technicals, or not under computer control, is skipped.
 					If S = 0 And m_GameStatus.HomeTech < 2 And HomeControl = 0 Then
 						YellRef(0)
@@ -41,7 +41,7 @@ Partial Public Class CGameEngine
 			Do 
 				RN = CInt(Int((15 * Rnd()) + 1))
 				' The chance is Temper in 15; for example, Temper 6 gives 6 in 15.
-				If RN <= guy(S).Temper Then
+				If RN <= m_Coaches(S).Temper Then
 					If S = 0 And m_GameStatus.HomeTech < 2 And HomeControl = 0 Then
 						WorkRef(0)
 					ElseIf S = 1 And m_GameStatus.VisitorTech < 2 And VisitorControl = 0 Then 
@@ -59,7 +59,7 @@ Partial Public Class CGameEngine
 				' PlayCalled 0 and OffenseSet at most 1.
 				If HomeControl = 0 And m_GameStatus.Possession = 0 And m_GameStatus.FoulOnPlay = False Then
 					If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 9 Then
-						If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
+						If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And m_Play.OffenseSet <= 1 Then
 							TimeOutFlag = True
 							TimeOutTeam = 0
 						End If
@@ -67,7 +67,7 @@ Partial Public Class CGameEngine
 				End If
 				If VisitorControl = 0 And m_GameStatus.Possession = 1 And m_GameStatus.FoulOnPlay = False Then
 					If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 9 Then
-						If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And gvc.OffenseSet <= 1 Then
+						If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And m_Play.OffenseSet <= 1 Then
 							TimeOutFlag = True
 							TimeOutTeam = 1
 						End If

@@ -17,14 +17,14 @@ Partial Public Class CGameEngine
         Dim i, j, X As Short
 
         ' A technical already charged before a timeout waits in ShootTech and is not charged again.
-        If m_GameStatus.HomeTech = True And gvc.PlayFlag <> "ShootTech" Then
+        If m_GameStatus.HomeTech = True And m_Play.PlayFlag <> "ShootTech" Then
             SetSoundFile("whistle")
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
             frmGameScreen.imgRef.Visible = True
-            frmGameScreenMod.txtPBP.Text = "The ref has called a technical foul on " & guy(0).CoachName & "."
+            frmGameScreenMod.txtPBP.Text = "The ref has called a technical foul on " & m_Coaches(0).CoachName & "."
             frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
             frmGameScreenMod.txtPBP.ScrollToCaret()
-            frmGameScreen.labPBP.Text = "Technical Foul - " & guy(0).CoachName
+            frmGameScreen.labPBP.Text = "Technical Foul - " & m_Coaches(0).CoachName
             ' gts keeps the possession as it stood before the technical shot.
             gts = m_GameStatus.Possession
             m_GameStatus.Possession = 1 'Home team gets the ball shot.
@@ -33,51 +33,51 @@ Partial Public Class CGameEngine
             m_GameStatus.IsInbounds = False
             m_GameStatus.IsTimeout = False
             m_GameStatus.BallPosition = 1
-            guz.HomeTechs = guz.HomeTechs + 1
+            m_Referee.HomeTechs = m_Referee.HomeTechs + 1
             ' Ejection fires only when the count reaches exactly 2; a later technical takes the
             ' Else path.
-            If guz.HomeTechs = 2 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & guz.RefName & " has ejected " & guy(0).CoachName & " from the game."
+            If m_Referee.HomeTechs = 2 Then
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_Referee.RefName & " has ejected " & m_Coaches(0).CoachName & " from the game."
                 frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
                 frmGameScreenMod.txtPBP.ScrollToCaret()
                 If HomeControl = 1 Then
                     MsgBox("ATTENTION : You have been ejected from the game." & vbNewLine & "You no longer have control over your team for the remainder of this game.", , "Ejection")
                 End If
                 ' The coach from GetCoachID(2) takes over the name, temper, strategy and photo.
-                guy(0).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetLastName
+                m_Coaches(0).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetLastName
                 ' Temper is the inverse of personality; for example, Personality 8 gives Temper 3.
-                guy(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).Personality
-                guy(0).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetStrategy(1)
+                m_Coaches(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).Personality
+                m_Coaches(0).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetStrategy(1)
                 ' 90 or higher gives a bonus of 2, 80 to 89 gives 1, and anything lower gives 0.
-                If guy(0).Strategy >= 90 Then
-                    guy(0).StrategyAddition = 2
-                ElseIf guy(0).Strategy >= 80 Then
-                    guy(0).StrategyAddition = 1
+                If m_Coaches(0).Strategy >= 90 Then
+                    m_Coaches(0).StrategyAddition = 2
+                ElseIf m_Coaches(0).Strategy >= 80 Then
+                    m_Coaches(0).StrategyAddition = 1
                 Else
-                    guy(0).StrategyAddition = 0
+                    m_Coaches(0).StrategyAddition = 0
                 End If
-                guy(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto
+                m_Coaches(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto
                 ' Zero stops the user from controlling this team for the rest of the game.
                 HomeControl = 0
                 ' Favour is set back to -2, so WorkRef needs more complaints to reach the -8
                 ' technical threshold again.
-                guz.HomeFavor = -2
+                m_Referee.HomeFavor = -2
             Else
                 ' After a third or later technical the favour is left unchanged.
-                If guz.HomeTechs < 2 Then
-                    guz.HomeFavor = -2
+                If m_Referee.HomeTechs < 2 Then
+                    m_Referee.HomeFavor = -2
                 End If
             End If
             gtx = 1
-            gvc.PlayFlag = "ShootTech"
-        ElseIf m_GameStatus.VisitorTech = True And gvc.PlayFlag <> "ShootTech" Then
+            m_Play.PlayFlag = "ShootTech"
+        ElseIf m_GameStatus.VisitorTech = True And m_Play.PlayFlag <> "ShootTech" Then
             SetSoundFile("whistle")
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_tech.Image
             frmGameScreen.imgRef.Visible = True
-            frmGameScreenMod.txtPBP.Text = "The ref has called a technical foul on " & guy(1).CoachName & "."
+            frmGameScreenMod.txtPBP.Text = "The ref has called a technical foul on " & m_Coaches(1).CoachName & "."
             frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
             frmGameScreenMod.txtPBP.ScrollToCaret()
-            frmGameScreen.labPBP.Text = "Technical Foul - " & guy(1).CoachName
+            frmGameScreen.labPBP.Text = "Technical Foul - " & m_Coaches(1).CoachName
             gts = m_GameStatus.Possession
             m_GameStatus.Possession = 0 'Visitor team gets the ball shot.
             m_GameStatus.Defenders = 1
@@ -85,34 +85,34 @@ Partial Public Class CGameEngine
             m_GameStatus.IsInbounds = False
             m_GameStatus.IsTimeout = False
             m_GameStatus.BallPosition = 1
-            guz.VisitorTechs = guz.VisitorTechs + 1
-            If guz.VisitorTechs = 2 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & guz.RefName & " has ejected " & guy(1).CoachName & " from the game."
+            m_Referee.VisitorTechs = m_Referee.VisitorTechs + 1
+            If m_Referee.VisitorTechs = 2 Then
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_Referee.RefName & " has ejected " & m_Coaches(1).CoachName & " from the game."
                 frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
                 frmGameScreenMod.txtPBP.ScrollToCaret()
                 If VisitorControl = 1 Then
                     MsgBox("ATTENTION : You have been ejected from the game." & vbNewLine & "You no longer have control over your team for the remainder of this game.", , "Ejection")
                 End If
-                guy(1).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetLastName
-                guy(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).Personality
-                guy(1).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetStrategy(1)
-                If guy(1).Strategy >= 90 Then
-                    guy(1).StrategyAddition = 2
-                ElseIf guy(1).Strategy >= 80 Then
-                    guy(1).StrategyAddition = 1
+                m_Coaches(1).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetFirstName & " " & NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetLastName
+                m_Coaches(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).Personality
+                m_Coaches(1).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetStrategy(1)
+                If m_Coaches(1).Strategy >= 90 Then
+                    m_Coaches(1).StrategyAddition = 2
+                ElseIf m_Coaches(1).Strategy >= 80 Then
+                    m_Coaches(1).StrategyAddition = 1
                 Else
-                    guy(1).StrategyAddition = 0
+                    m_Coaches(1).StrategyAddition = 0
                 End If
-                guy(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto
+                m_Coaches(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto
                 VisitorControl = 0
-                guz.VisitorFavor = -2
+                m_Referee.VisitorFavor = -2
             Else
-                If guz.VisitorTechs < 2 Then
-                    guz.VisitorFavor = -2
+                If m_Referee.VisitorTechs < 2 Then
+                    m_Referee.VisitorFavor = -2
                 End If
             End If
             gtx = 1
-            gvc.PlayFlag = "ShootTech"
+            m_Play.PlayFlag = "ShootTech"
         End If
 
         ' The temper roll runs only when no coach technical was pending on entry to this call.
@@ -147,9 +147,9 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsInbounds = False
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.BallPosition = 1
-                guz.HomeFavor = -2
+                m_Referee.HomeFavor = -2
                 gtx = 1
-                gvc.PlayFlag = "ShootTech"
+                m_Play.PlayFlag = "ShootTech"
             ElseIf m_GameStatus.VisitorTech Then
                 gts = m_GameStatus.Possession
                 m_GameStatus.Possession = 0 'Visitor team gets the ball shot.
@@ -158,9 +158,9 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsInbounds = False
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.BallPosition = 1
-                guz.VisitorFavor = -2
+                m_Referee.VisitorFavor = -2
                 gtx = 1
-                gvc.PlayFlag = "ShootTech"
+                m_Play.PlayFlag = "ShootTech"
             End If
         End If
 
@@ -168,7 +168,7 @@ Partial Public Class CGameEngine
         If TimeOutFlag = True Then
             ' During free throws and technical shots PlayFlag is kept so the shooting resumes
             ' after the timeout; otherwise the possession restarts.
-            If gvc.PlayFlag = "ShootFreeThrow" Or gvc.PlayFlag = "ShootTech" Then
+            If m_Play.PlayFlag = "ShootFreeThrow" Or m_Play.PlayFlag = "ShootTech" Then
                 m_GameStatus.IsTimeout = True
             Else
                 m_GameStatus.IsNewPossession = True
@@ -176,39 +176,39 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsDeadball = True
                 m_GameStatus.IsTimeout = True
                 m_GameStatus.BallPosition = 1
-                gvc.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             End If
             TimeOut()
             Exit Sub
-        ElseIf gvc.PlayFlag = "JumpBall" Then
+        ElseIf m_Play.PlayFlag = "JumpBall" Then
             gwz()
-        ElseIf gvc.PlayFlag = "ContinuePossession" Then
+        ElseIf m_Play.PlayFlag = "ContinuePossession" Then
             gxa()
-        ElseIf gvc.PlayFlag = "InboundBall" Then
+        ElseIf m_Play.PlayFlag = "InboundBall" Then
             gxc()
-        ElseIf gvc.PlayFlag = "RunPress" Then
+        ElseIf m_Play.PlayFlag = "RunPress" Then
             CheckBasicPlayStarters()
-        ElseIf gvc.PlayFlag = "BringBallUp" Then
+        ElseIf m_Play.PlayFlag = "BringBallUp" Then
             gxd()
-        ElseIf gvc.PlayFlag = "DetermineAction" Then
+        ElseIf m_Play.PlayFlag = "DetermineAction" Then
             SetBallUpPlayers()
-        ElseIf gvc.PlayFlag = "DetermineAction2" Then
+        ElseIf m_Play.PlayFlag = "DetermineAction2" Then
             CheckForPlayCompletion()
-        ElseIf gvc.PlayFlag = "CarryOutAction" Then
+        ElseIf m_Play.PlayFlag = "CarryOutAction" Then
             CarryOutPlay()
-        ElseIf gvc.PlayFlag = "ReboundBall" Then
+        ElseIf m_Play.PlayFlag = "ReboundBall" Then
             gxk()
-        ElseIf gvc.PlayFlag = "ReboundBallFT" Then
+        ElseIf m_Play.PlayFlag = "ReboundBallFT" Then
             ReboundDefense()
-        ElseIf gvc.PlayFlag = "ShootFreeThrow" Then
+        ElseIf m_Play.PlayFlag = "ShootFreeThrow" Then
             FreeThrowOne()
-        ElseIf gvc.PlayFlag = "ShootTech" Then
+        ElseIf m_Play.PlayFlag = "ShootTech" Then
             FreeThrow2()
-        ElseIf gvc.PlayFlag = "FastBreak" Then
+        ElseIf m_Play.PlayFlag = "FastBreak" Then
             PassToPutback()
-        ElseIf gvc.PlayFlag = "FastBreakShot" Then
+        ElseIf m_Play.PlayFlag = "FastBreakShot" Then
             FastBreakResult()
-        ElseIf gvc.PlayFlag = "PassStealFastBreak" Then
+        ElseIf m_Play.PlayFlag = "PassStealFastBreak" Then
             FastBreakShot()
         End If
 
@@ -226,11 +226,11 @@ Partial Public Class CGameEngine
         Dim Random_Renamed As Short
 
         If intTeam = 0 Then
-            guz.HomeTimesWorked = guz.HomeTimesWorked + 1
+            m_Referee.HomeTimesWorked = m_Referee.HomeTimesWorked + 1
             ' Each complaint adds 1, so every 20th complaint lowers the tolerance by 5.
-            If guz.HomeTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
-                guz.Tolerance = guz.Tolerance - 5
-                guz.HomeTimesWorked = 0
+            If m_Referee.HomeTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.HomeTimesWorked = 0
             End If
 
             ' Home rolls 1 to 100 and visitor rolls 1 to 130, so a visitor roll exceeds the
@@ -239,13 +239,13 @@ Partial Public Class CGameEngine
 
             ' With Tolerance 70, a home roll of 71 to 100 warns (30%), 1 to 9 wins favour (under
             ' Int(70 / 7) = 10), and the rest is ignored.
-            If Random_Renamed > guz.Tolerance Then
-                guz.HomeFavor = guz.HomeFavor - 1
+            If Random_Renamed > m_Referee.Tolerance Then
+                m_Referee.HomeFavor = m_Referee.HomeFavor - 1
                 frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee warns the coach."
                 SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
-            ElseIf Random_Renamed < Int(guz.Tolerance / 7) Then
-                guz.HomeFavor = guz.HomeFavor + 1
+            ElseIf Random_Renamed < Int(m_Referee.Tolerance / 7) Then
+                m_Referee.HomeFavor = m_Referee.HomeFavor + 1
                 frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee considers the complaint."
                 SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
@@ -255,25 +255,25 @@ Partial Public Class CGameEngine
                 frmGameScreen.PopupTimer.Enabled = True
             End If
             ' At -8 or lower a technical is flagged, and CAAA1 calls it on its next run.
-            If guz.HomeFavor <= -8 And guz.HomeTechs <= 2 Then
+            If m_Referee.HomeFavor <= -8 And m_Referee.HomeTechs <= 2 Then
                 m_GameStatus.HomeTech = True
             End If
         Else
-            guz.VisitorTimesWorked = guz.VisitorTimesWorked + 1
-            If guz.VisitorTimesWorked >= 20 Then
-                guz.Tolerance = guz.Tolerance - 5
-                guz.VisitorTimesWorked = 0
+            m_Referee.VisitorTimesWorked = m_Referee.VisitorTimesWorked + 1
+            If m_Referee.VisitorTimesWorked >= 20 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.VisitorTimesWorked = 0
             End If
 
             Random_Renamed = Int(130 * Rnd()) + 1
 
-            If Random_Renamed > guz.Tolerance Then
-                guz.VisitorFavor = guz.VisitorFavor - 1
+            If Random_Renamed > m_Referee.Tolerance Then
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor - 1
                 frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee warns the coach."
                 SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
-            ElseIf Random_Renamed < Int(guz.Tolerance / 7) Then
-                guz.VisitorFavor = guz.VisitorFavor + 1
+            ElseIf Random_Renamed < Int(m_Referee.Tolerance / 7) Then
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor + 1
                 frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee considers the complaint."
                 SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
@@ -282,7 +282,7 @@ Partial Public Class CGameEngine
                 SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
-            If guz.VisitorFavor <= -8 And guz.VisitorTechs <= 2 Then
+            If m_Referee.VisitorFavor <= -8 And m_Referee.VisitorTechs <= 2 Then
                 m_GameStatus.VisitorTech = True
             End If
         End If
@@ -302,25 +302,25 @@ Partial Public Class CGameEngine
 
         If intTeam = 0 Then
             ' Steps of 10 can carry the count past 20, so the check is for 20 or more.
-            guz.HomeTimesWorked = guz.HomeTimesWorked + 10
-            If guz.HomeTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
-                guz.Tolerance = guz.Tolerance - 5
-                guz.HomeTimesWorked = 0
+            m_Referee.HomeTimesWorked = m_Referee.HomeTimesWorked + 10
+            If m_Referee.HomeTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.HomeTimesWorked = 0
             End If
 
             Random_Renamed = Int(100 * Rnd()) + 1
 
             ' With Tolerance 70, a home roll of 1 to 34 gives a stern warning (-2 favour, no
             ' technical), 35 to 98 is a threat, and 99 to 100 is ignored.
-            If Random_Renamed < Int(guz.Tolerance / 2) Then
-                guz.HomeFavor = guz.HomeFavor - 2
+            If Random_Renamed < Int(m_Referee.Tolerance / 2) Then
+                m_Referee.HomeFavor = m_Referee.HomeFavor - 2
                 frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee sternly warns the coach."
                 SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             ElseIf Random_Renamed < 99 Then
                 ' Int(Rnd() * 7) - 3 moves the favour by anywhere from -3 to +3.
-                guz.HomeFavor = guz.HomeFavor + Int(Rnd() * 7) - 3
+                m_Referee.HomeFavor = m_Referee.HomeFavor + Int(Rnd() * 7) - 3
                 frmGameScreen.labPopUp1.Text = m_Teams(0).TeamName & " - The referee threatens the coach!"
                 SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
@@ -332,28 +332,28 @@ Partial Public Class CGameEngine
                 ReturnValue = False
             End If
             ' A threat flags a technical whatever the favour is.
-            If ReturnValue = True And guz.HomeTechs <= 2 Then
+            If ReturnValue = True And m_Referee.HomeTechs <= 2 Then
                 m_GameStatus.HomeTech = True
             End If
         Else
-            guz.VisitorTimesWorked = guz.VisitorTimesWorked + 10
-            If guz.VisitorTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
-                guz.Tolerance = guz.Tolerance - 5
-                guz.VisitorTimesWorked = 0
+            m_Referee.VisitorTimesWorked = m_Referee.VisitorTimesWorked + 10
+            If m_Referee.VisitorTimesWorked >= 20 Then 'Reset times worked and lower tolerance of referees every 20 complaints.
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.VisitorTimesWorked = 0
             End If
 
             ' A visitor roll from 99 to 130 lands in the ignore branch, so visitors are ignored
             ' far more often than home coaches.
             Random_Renamed = Int(130 * Rnd()) + 1
 
-            If Random_Renamed < Int(guz.Tolerance / 2) Then
-                guz.VisitorFavor = guz.VisitorFavor - 2
+            If Random_Renamed < Int(m_Referee.Tolerance / 2) Then
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor - 2
                 frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee sternly warns the coach."
                 SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             ElseIf Random_Renamed < 99 Then
-                guz.VisitorFavor = guz.VisitorFavor + Int(Rnd() * 7) - 3
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor + Int(Rnd() * 7) - 3
                 frmGameScreen.labPopUp1.Text = m_Teams(1).TeamName & " - The referee threatens the coach!"
                 SetLogos(League.GetLogoPath & m_Teams(1).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
@@ -364,7 +364,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.PopupTimer.Enabled = True
                 ReturnValue = False
             End If
-            If ReturnValue = True And guz.VisitorTechs <= 2 Then
+            If ReturnValue = True And m_Referee.VisitorTechs <= 2 Then
                 m_GameStatus.VisitorTech = True
             End If
         End If

@@ -22,27 +22,27 @@ Partial Public Class CGameEngine
 
         'First increase number of Times referee has worked for the team
         If e = 0 Then
-            guz.HomeTimesWorked = guz.HomeTimesWorked + 1
+            m_Referee.HomeTimesWorked = m_Referee.HomeTimesWorked + 1
             ' Tolerance is shared by both teams. Every 25th call for either side lowers it by 5,
             ' which widens the warn band (k > Tolerance) for both teams.
-            If guz.HomeTimesWorked = 25 Then
-                guz.Tolerance = guz.Tolerance - 5
-                guz.HomeTimesWorked = 0
+            If m_Referee.HomeTimesWorked = 25 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.HomeTimesWorked = 0
             End If
 
             'Identify how leanient the referee is for each team
             k = Int(100 * Rnd()) + 1
             ' k runs 1 to 100. With Tolerance 80, rolls 81-100 warn (20%), rolls 1-7 listen
             ' because Int(80/10) = 8, and rolls 8-80 ignore.
-            If k > guz.Tolerance Then
+            If k > m_Referee.Tolerance Then
                 'FOUL CALLED
-                guz.HomeFavor = guz.HomeFavor - 1
+                m_Referee.HomeFavor = m_Referee.HomeFavor - 1
                 frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee warns " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
                 SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
-            ElseIf k < Int(guz.Tolerance / 10) Then
+            ElseIf k < Int(m_Referee.Tolerance / 10) Then
                 'NO FOUL CALLED EVEN FOUL IS DESERVED
-                guz.HomeFavor = guz.HomeFavor + 1
+                m_Referee.HomeFavor = m_Referee.HomeFavor + 1
                 frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee listens to " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
                 SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
@@ -56,7 +56,7 @@ Partial Public Class CGameEngine
             ' Favor is never reset here and this check runs on every call, so while it stays at
             ' -10 or below, each call adds another technical to player i. Only a "listens" result
             ' raises it.
-            If guz.HomeFavor <= -10 Then
+            If m_Referee.HomeFavor <= -10 Then
                 'TECHNICAL FOUL
                 m_GameStatus.HomeTech = True
                 m_OnCourtStats(e, i).Techs = m_OnCourtStats(e, i).Techs + 1
@@ -70,23 +70,23 @@ Partial Public Class CGameEngine
 
         Else
             'SIMILARLY FOR VISITORS
-            guz.VisitorTimesWorked = guz.VisitorTimesWorked + 1
-            If guz.VisitorTimesWorked = 25 Then
-                guz.Tolerance = guz.Tolerance - 5
-                guz.VisitorTimesWorked = 0
+            m_Referee.VisitorTimesWorked = m_Referee.VisitorTimesWorked + 1
+            If m_Referee.VisitorTimesWorked = 25 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.VisitorTimesWorked = 0
             End If
 
             k = Int(100 * Rnd()) + 1
 
-            If k > guz.Tolerance Then
+            If k > m_Referee.Tolerance Then
                 'FOUL CALLED
-                guz.VisitorFavor = guz.VisitorFavor - 1
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor - 1
                 frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee warns " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
                 SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
-            ElseIf k < Int(guz.Tolerance / 10) Then
+            ElseIf k < Int(m_Referee.Tolerance / 10) Then
                 'NO FOUL CALLED EVEN FOUL IS DESERVED
-                guz.VisitorFavor = guz.VisitorFavor + 1
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor + 1
                 frmGameScreen.labPopUp1.Text = m_Teams(e).TeamName & " - The referee listens to " & Trim(Mid(m_OnCourt(e, i).FirstName, 1, 1)) & ". " & m_OnCourt(e, i).LastName
                 SetLogos(modGlobal.League.GetLogoPath() & m_Teams(e).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
@@ -98,7 +98,7 @@ Partial Public Class CGameEngine
             End If
 
             ' Same rule as the home side, using the visitor counters.
-            If guz.VisitorFavor <= -10 Then
+            If m_Referee.VisitorFavor <= -10 Then
                 'TECHNICAL FOUL
                 m_GameStatus.VisitorTech = True
                 m_OnCourtStats(e, i).Techs = m_OnCourtStats(e, i).Techs + 1
@@ -156,7 +156,7 @@ Partial Public Class CGameEngine
         ShortETime = GetTimeOffClock(1, 2)
         TakeTimeOff(ShortETime)
 
-        gvc.PlayFlag = "ContinuePossession"
+        m_Play.PlayFlag = "ContinuePossession"
         ' imgArrow1 is shown when team 0 has the ball, matching PossessionArrow = 1.
         If m_GameStatus.Possession = 0 Then
             frmGameScreen.imgArrow1.Visible = True
@@ -207,17 +207,17 @@ Partial Public Class CGameEngine
     ''' </summary>
     Private Sub gxa()
 
-        gvc.PlayerDecision = ""
-        gvc.DesiredLocation = ""
-        gvc.PlayResult = ""
-        gvc.PassTarget = 0
-        gvc.IsShootingFoul = False
-        gvc.FoulShotsLeft = 0
-        gvc.PassesNeeded = 0
-        gvc.NewPlayStarted = True
-        gvc.PassedOffDrive = False
-        gvc.PassedOffDouble = False
-        gvc.MadeRightPass = False
+        m_Play.PlayerDecision = ""
+        m_Play.DesiredLocation = ""
+        m_Play.PlayResult = ""
+        m_Play.PassTarget = 0
+        m_Play.IsShootingFoul = False
+        m_Play.FoulShotsLeft = 0
+        m_Play.PassesNeeded = 0
+        m_Play.NewPlayStarted = True
+        m_Play.PassedOffDrive = False
+        m_Play.PassedOffDouble = False
+        m_Play.MadeRightPass = False
         m_GameStatus.FoulOnPlay = False
         ShootingTeam = 0
         ShootingPlayer = 0
@@ -230,11 +230,11 @@ Partial Public Class CGameEngine
         If m_GameStatus.IsNewPossession = True Then gxb()
 
         If m_GameStatus.IsInbounds = False Then
-            gvc.PlayFlag = "InboundBall"
+            m_Play.PlayFlag = "InboundBall"
         ElseIf m_GameStatus.BallPosition = 0 Then
-            gvc.PlayFlag = "BringBallUp"
+            m_Play.PlayFlag = "BringBallUp"
         Else
-            gvc.PlayFlag = "DetermineAction"
+            m_Play.PlayFlag = "DetermineAction"
         End If
 
     End Sub
@@ -247,9 +247,9 @@ Partial Public Class CGameEngine
 
         Dim ShortETime As Short
 
-        gvc.NewPlayStarted = True
+        m_Play.NewPlayStarted = True
         m_GameStatus.IsDeadball = False
-        gvc.DefenseSet = GetDefenseSet()   '0 = Press; 1 = 2-3; 2 = 3 Quarter; 3 = Man In the Back
+        m_Play.DefenseSet = GetDefenseSet()   '0 = Press; 1 = 2-3; 2 = 3 Quarter; 3 = Man In the Back
 
         If m_GameStatus.Quarter = 1 Then
             ' Seconds pad to two digits, so 3 minutes 5 seconds logs as 3:05.
@@ -272,15 +272,15 @@ Partial Public Class CGameEngine
         frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
         frmGameScreenMod.txtPBP.ScrollToCaret()
 
-        gvc.DefensePressure = GetDefensePressure()
-        gvc.OffensePace = GetOffensePace()
+        m_Play.DefensePressure = GetDefensePressure()
+        m_Play.OffensePace = GetOffensePace()
         'Check for last possession of game
         If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
             ' This test looks only at the clock, so pace 4 is forced in the last 30 seconds of
             ' every period, not only the last one.
-            gvc.OffensePace = 4
+            m_Play.OffensePace = 4
         End If
-        gvc.OffenseSet = GetOffenseSet()    '0 = Motion; 1 = Dribble Drive; 2 = Shuffle
+        m_Play.OffenseSet = GetOffenseSet()    '0 = Motion; 1 = Dribble Drive; 2 = Shuffle
 
         ' Cleared here so gxa does not rerun this setup on later plays of the same possession.
         m_GameStatus.IsNewPossession = False
@@ -290,13 +290,13 @@ Partial Public Class CGameEngine
         ' 2-4.
         If m_GameStatus.ShotClock >= 15 And m_GameStatus.Minutes >= 1 Then
             'TAKE TIME OFF CLOCK BASED ON OFFENSIVE PACE
-            If gvc.OffensePace = 1 Then
+            If m_Play.OffensePace = 1 Then
                 ShortETime = Int(Rnd() * 4) + 4
-            ElseIf gvc.OffensePace = 2 Then
+            ElseIf m_Play.OffensePace = 2 Then
                 ShortETime = Int(Rnd() * 3) + 4
-            ElseIf gvc.OffensePace = 3 Then
+            ElseIf m_Play.OffensePace = 3 Then
                 ShortETime = Int(Rnd() * 4) + 3
-            ElseIf gvc.OffensePace = 4 Then
+            ElseIf m_Play.OffensePace = 4 Then
                 ShortETime = Int(Rnd() * 2) + 3
             Else
                 'VERY SLOW PACE
@@ -335,7 +335,7 @@ Partial Public Class CGameEngine
 #If True Then
         ' For a called play, the slot whose PlayerID matches PlayerCalled(1) takes the ball. If
         ' none of slots 1-5 match, slot 1 keeps it.
-        If gvc.SpecificPlay = True Then
+        If m_Play.SpecificPlay = True Then
             For C9 = 1 To 5
                 If m_OnCourt(m_GameStatus.Possession, C9).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.PlayerWithBall = C9
             Next C9
@@ -349,7 +349,7 @@ Partial Public Class CGameEngine
         ' 1 and goes through gxx to DetermineAction.
         If m_GameStatus.BallPosition = 0 Then
             'THUS THE PLAY STARTED WITH THE BALL IN THE FRONT COURT
-            If gvc.DefenseSet = 3 Then     'MAN IN THE BACK
+            If m_Play.DefenseSet = 3 Then     'MAN IN THE BACK
                 'THE BALL GOAL TENDING DEFENSE
                 '1) REVERSE THE BASKET SCORED
                 '2) REPERFORM THE INBOUND
@@ -378,12 +378,12 @@ Partial Public Class CGameEngine
 
             End If
             gxw()
-            gvc.PlayFlag = "BringBallUp"
+            m_Play.PlayFlag = "BringBallUp"
         Else
             'THUS THE PLAY STARTED WITH THE BALL IN THE BACK COURT
             m_GameStatus.BallPosition = 1
             gxx()
-            gvc.PlayFlag = "DetermineAction"
+            m_Play.PlayFlag = "DetermineAction"
         End If
 
         gxs("Inbound")
@@ -418,7 +418,7 @@ Partial Public Class CGameEngine
                 m_GameStatus.PlayerWithBall = Outlet
                 gxs("Outlet")
                 m_GameStatus.PotentialAssistBy = 0
-                gvc.OffenseSet = GetOffenseSet() '0=Motion;1=Dribble Drive;2=Shuffle
+                m_Play.OffenseSet = GetOffenseSet() '0=Motion;1=Dribble Drive;2=Shuffle
                 ' Court sides switch after quarter 2. Each team's ball offset flips between -18
                 ' (left of the player image) and +30 (right of it).
                 If m_GameStatus.Quarter <= 2 Then
@@ -439,7 +439,7 @@ Partial Public Class CGameEngine
                     End If
                 End If
             End If
-            gvc.PlayFlag = "ContinuePossession"
+            m_Play.PlayFlag = "ContinuePossession"
             ' The touch goes to the outlet receiver, after the reassignment above.
             m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         Else
@@ -449,17 +449,17 @@ Partial Public Class CGameEngine
             If m_GameStatus.BallPosition = 0 Then
                 ' DefenseSet 3 (Man In the Back in the list in gxb) skips the runoff and ball-up
                 ' and hands over to CheckBasicPlayStarters at PressStage 1.
-                If gvc.DefenseSet < 3 Then     'NOT MAN IN THE BACK
+                If m_Play.DefenseSet < 3 Then     'NOT MAN IN THE BACK
                     m_GameStatus.BallPosition = 1
                     C2 = GetTimeOffClock(2, 5)
                     TakeTimeOff(C2)
                     gxs("BallUp")
-                    gvc.PlayFlag = "DetermineAction"
+                    m_Play.PlayFlag = "DetermineAction"
 
                     gtt = "BallUp"
                     frmGameScreen.MoveTimer.Enabled = True
                 Else
-                    gvc.PressStage = 1
+                    m_Play.PressStage = 1
                     CheckBasicPlayStarters()
                 End If
             End If

@@ -33,7 +33,7 @@ Partial Public Class CGameEngine
     End Property
     Private ReadOnly Property Play As g_UGame
         Get
-            Return gvc
+            Return m_Play
         End Get
     End Property
     Private imgLabA() As PictureBox

@@ -168,7 +168,7 @@ Partial Public Class CSimEngine
         Loop
         ' And binds tighter than Or. Rebounds are credited either with no block and no foul on the
         ' play, or after a missed free throw that came from a foul.
-        If C6AA1.PlayResult <> "Block" And C6AA1.PlayResult <> "Block2" And m_GameStatus.FoulOnPlay = False Or C6AA1.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True Then
+        If m_Play.PlayResult <> "Block" And m_Play.PlayResult <> "Block2" And m_GameStatus.FoulOnPlay = False Or m_Play.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True Then
             If LabelSide = "Home" And LabelSide2 = "Defensive" Then
                 m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs = m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs + 1
             ElseIf LabelSide = "Home" And LabelSide2 = "Offensive" Then
@@ -188,7 +188,7 @@ Partial Public Class CSimEngine
         m_GameStatus.FoulOnPlay = False
         If LabelSide2 = "Defensive" Then
             MoveToNewBasket()
-            C6AA1.PlayFlag = "ContinuePossession"
+            m_Play.PlayFlag = "ContinuePossession"
             WaitAFew("DefRebound")
         Else
             ' An offensive rebound at a spot below 10 starts a new possession.
@@ -200,15 +200,15 @@ Partial Public Class CSimEngine
                 ' shot. The rest reset the possession.
                 BallAttempt = Int(100 * Rnd()) + 1 '<-- random roll 1 - 100
                 If BallAttempt >= 10 Then   'TSK130619
-                    C6AA1.PlayerDecision = "Shot"
-                    C6AA1.PlayFlag = "CarryOutAction"
+                    m_Play.PlayerDecision = "Shot"
+                    m_Play.PlayFlag = "CarryOutAction"
                 Else
-                    C6AA1.PlayFlag = "ContinuePossession"
+                    m_Play.PlayFlag = "ContinuePossession"
                 End If
             Else
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             End If
-            C6AA1.SecondChance = True
+            m_Play.SecondChance = True
             m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
             WaitAFew("OffRebound")
         End If
@@ -251,13 +251,13 @@ Partial Public Class CSimEngine
             hdl(1)
             FreeThrowPointsScored = 1
             m_GameStatus.BasketScored = True
-            C6AA1.PlayResult = "1 Point"
+            m_Play.PlayResult = "1 Point"
         Else
-            C6AA1.PlayResult = "FT Miss"
+            m_Play.PlayResult = "FT Miss"
             m_GameStatus.BasketScored = False
         End If
         ' The trip ends when this reaches 0. It drops by one per call, whatever the result.
-        C6AA1.FoulShotsLeft = C6AA1.FoulShotsLeft - 1
+        m_Play.FoulShotsLeft = m_Play.FoulShotsLeft - 1
         Vh1 = Int(3 * Rnd()) + 1
         If FreeThrowPointsScored > 0 Then
             For tempInt0 = 1 To 5
@@ -291,7 +291,7 @@ Partial Public Class CSimEngine
                 End If
             Next tempInt0
         End If
-        If C6AA1.FoulShotsLeft = 0 Then
+        If m_Play.FoulShotsLeft = 0 Then
             ShootingPlayer = 0
             ShootingTeam = 0
             ' After a missed last shot the ball stays live for a rebound. After a made one, subs
@@ -299,12 +299,12 @@ Partial Public Class CSimEngine
             If m_GameStatus.BasketScored = False Then
                 m_GameStatus.IsInbounds = True
                 m_GameStatus.IsDeadball = False  '         SRH180523Add
-                C6AA1.PlayFlag = "ReboundBallFT"
+                m_Play.PlayFlag = "ReboundBallFT"
             Else
                 CheckForSubs()
                 m_GameStatus.IsInbounds = False
                 MoveToNewBasket()
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             End If
         End If
     End Sub
@@ -377,7 +377,7 @@ Partial Public Class CSimEngine
         ' Play restarts from spot 1 as a fresh possession, whether or not the shot went in.
         m_GameStatus.BallPosition = 1
         m_GameStatus.IsNewPossession = True
-        C6AA1.PlayFlag = "ContinuePossession"
+        m_Play.PlayFlag = "ContinuePossession"
 
     End Sub
 
@@ -399,7 +399,7 @@ Partial Public Class CSimEngine
         ' With DefenseSet at 2 or below, hca is the first nonzero player number found in
         ' OffenseLocation. Otherwise it is the defender whose DefendedBy is the ball handler, and
         ' the last match wins. Either way it falls back to 1.
-        If C6AA1.DefenseSet <= 2 Then
+        If m_Play.DefenseSet <= 2 Then
             hca = 0
             For gm = 1 To 16
                 If m_GameStatus.OffenseLocation(gm) > 0 Then
@@ -471,7 +471,7 @@ Partial Public Class CSimEngine
         m_GameStatus.DefenseLocation(1) = PossibleGuys(4)
 
         'COMMENTS: Create the new FastBreakShot holding area here.
-        C6AA1.PlayFlag = "FastBreakShot"
+        m_Play.PlayFlag = "FastBreakShot"
 
     End Sub
 

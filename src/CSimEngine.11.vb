@@ -28,7 +28,7 @@ Partial Public Class CSimEngine
             HandleTurnOver()
             MoveToNewBasket()
             CheckForSubs()
-            C6AA1.PlayFlag = "ContinuePossession"
+            m_Play.PlayFlag = "ContinuePossession"
         Else
 
             rndNum = Int(100 * Rnd()) + 1
@@ -42,7 +42,7 @@ Partial Public Class CSimEngine
                 m_GameStatus.IsInbounds = False
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.IsNewPossession = True
-                C6AA1.NewPlayStarted = True
+                m_Play.NewPlayStarted = True
                 With m_OnCourtStats(m_GameStatus.Defenders, hca)
                     .Fouls = .Fouls + 1
                 End With
@@ -216,7 +216,7 @@ Partial Public Class CSimEngine
 
             ' Blocked shots also land here, since they leave both flags False.
             If m_GameStatus.BasketScored = False And m_GameStatus.FoulOnPlay = False Then          'shot is missed, let a rebound be attempted
-                C6AA1.PlayFlag = "ReboundBall"
+                m_Play.PlayFlag = "ReboundBall"
             Else                            'not a missed shot     
                 If m_GameStatus.FoulOnPlay = True Then
                     ShootingPlayer = m_GameStatus.PlayerWithBall
@@ -224,19 +224,19 @@ Partial Public Class CSimEngine
                     CheckForSubs()
                     ' A made shot with a foul gives one free throw, and a missed one gives two.
                     If m_GameStatus.BasketScored Then
-                        C6AA1.IsShootingFoul = True
-                        C6AA1.FoulShotsLeft = 1            'make 1
-                        C6AA1.PlayFlag = "ShootFreeThrow"
+                        m_Play.IsShootingFoul = True
+                        m_Play.FoulShotsLeft = 1            'make 1
+                        m_Play.PlayFlag = "ShootFreeThrow"
                     Else
-                        C6AA1.IsShootingFoul = True
-                        C6AA1.FoulShotsLeft = 2            'get two shots 
-                        C6AA1.PlayFlag = "ShootFreeThrow"
+                        m_Play.IsShootingFoul = True
+                        m_Play.FoulShotsLeft = 2            'get two shots 
+                        m_Play.PlayFlag = "ShootFreeThrow"
                     End If
                 Else
                     ' A made basket with no foul hands the ball to the other team.
                     MoveToNewBasket()
-                    C6AA1.PlayResult = "2 Points"
-                    C6AA1.PlayFlag = "ContinuePossession"
+                    m_Play.PlayResult = "2 Points"
+                    m_Play.PlayFlag = "ContinuePossession"
                 End If          'foul on play false check
             End If              'foul on play check
 
@@ -271,7 +271,7 @@ Partial Public Class CSimEngine
         If hca = 0 Then hca = 1
 
         m_GameStatus.BallPosition = 16
-        C6AA1.PlayFlag = "FastBreakShot"
+        m_Play.PlayFlag = "FastBreakShot"
 
         rndNum = Int(100 * Rnd()) + 1
         ' Rolls 1 to 84 hand the ball to another player before the shot, and the former ball
@@ -359,7 +359,7 @@ Partial Public Class CSimEngine
         ' Without a foul, a turnover after a pass is charged to PotentialAssistBy, and otherwise
         ' to the ball handler. In both cases hby gets the forced turnover and a touch.
         If m_GameStatus.FoulOnPlay = False Then                 'let a new possession start and give the D a touch
-            If C6AA1.PlayerDecision = "Pass" Then
+            If m_Play.PlayerDecision = "Pass" Then
                 With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy)
                     .Turnovers = .Turnovers + 1
                 End With
@@ -410,18 +410,18 @@ Partial Public Class CSimEngine
         ' After a made basket the ball must be inbounded; otherwise IsInbounds keeps its value.
         If m_GameStatus.BasketScored Then m_GameStatus.IsInbounds = False
 
-        C6AA1.PlayerDecision = ""
-        C6AA1.DesiredLocation = ""
-        C6AA1.PlayResult = ""
-        C6AA1.PassTarget = 0
-        C6AA1.IsShootingFoul = False
-        C6AA1.FoulShotsLeft = 0
-        C6AA1.PassesNeeded = 0
-        C6AA1.NewPlayStarted = True
-        C6AA1.PassedOffDrive = False
-        C6AA1.PassedOffDouble = False
-        C6AA1.SecondChance = False
-        C6AA1.MadeRightPass = False
+        m_Play.PlayerDecision = ""
+        m_Play.DesiredLocation = ""
+        m_Play.PlayResult = ""
+        m_Play.PassTarget = 0
+        m_Play.IsShootingFoul = False
+        m_Play.FoulShotsLeft = 0
+        m_Play.PassesNeeded = 0
+        m_Play.NewPlayStarted = True
+        m_Play.PassedOffDrive = False
+        m_Play.PassedOffDouble = False
+        m_Play.SecondChance = False
+        m_Play.MadeRightPass = False
         m_GameStatus.FoulOnPlay = False
         ' Nothing assigned to a Short stores 0.
         ShootingTeam = Nothing

@@ -19,15 +19,15 @@ Partial Public Class CSimEngine
 		Dim RelocateIt(16) As Short
 		
 		'Determine What Stage Of The Play We Are In (Initial Setup, Offensive Patterns, Defensive Patterns)
-		If C6AA1.OffenseSet > 4 Then
+		If m_Play.OffenseSet > 4 Then
 			' Sets above 4 are playbook plays indexed by OffenseSet - 4. Once PlayStage reaches
 			' the play's TotalStages, the team falls back to set 0 and gets a fresh formation
 			' below.
-			If C6AA1.PlayStage >= PlayList.Item(m_Teams(m_GameStatus.Possession).PlayIDs(C6AA1.OffenseSet - 4)).TotalStages Then
-				C6AA1.OffenseSet = 0
+			If m_Play.PlayStage >= PlayList.Item(m_Teams(m_GameStatus.Possession).PlayIDs(m_Play.OffenseSet - 4)).TotalStages Then
+				m_Play.OffenseSet = 0
 			Else
 				I = Int(Rnd * 15) + 2
-				If I < m_Teams(m_GameStatus.Possession).PlaybookUse(C6AA1.OffenseSet - 4) Then C6AA1.OffenseSet = 0
+				If I < m_Teams(m_GameStatus.Possession).PlaybookUse(m_Play.OffenseSet - 4) Then m_Play.OffenseSet = 0
 			End If
 		End If
 		
@@ -36,7 +36,7 @@ Partial Public Class CSimEngine
 			SwitchPlayer(x) = m_GameStatus.DefenseLocation(x)
 			
 			'If We're Still Using The Same Offense Set From The Last Time An Offense Set Was Used By Our Team
-			If (C6AA1.OffenseSet > 1 And C6AA1.OffenseSet <= 4) And C6AA1.PlayStage = 2 Then
+			If (m_Play.OffenseSet > 1 And m_Play.OffenseSet <= 4) And m_Play.PlayStage = 2 Then
 				'Set Old Location Rates To: Old Location Rates
 				m_GameStatus.OffenseLocation(x) = m_GameStatus.OffenseLocation(x)
 				' At stage 2, sets 2 to 4 leave all location arrays as they were. The later
@@ -46,7 +46,7 @@ Partial Public Class CSimEngine
 				m_GameStatus.DefenseLocation2(x) = m_GameStatus.DefenseLocation2(x)
 				
 				'If We're Starting A New Position Set Up - Setting Initial Formations Or Finished Running A Play
-			ElseIf C6AA1.OffenseSet = 0 And C6AA1.PlayStage >= 2 Then 
+			ElseIf m_Play.OffenseSet = 0 And m_Play.PlayStage >= 2 Then 
 				'Save The Old Offensive Set Location
 				RelocateIt(x) = m_GameStatus.OffenseLocation(x)
 				'Set New Location Rates To: No One On Court
@@ -64,9 +64,9 @@ Partial Public Class CSimEngine
 		Next x
 		
 		'Setting Initial Formations After A Run Or Reset
-		If C6AA1.OffenseSet = 0 Then
+		If m_Play.OffenseSet = 0 Then
 			'If We Are Setting Up The Initial Offense
-			If C6AA1.PlayStage = 1 Then
+			If m_Play.PlayStage = 1 Then
 				'Position Team Members Randomly (No Logic - This Is Just To Initially Set Up A Formation)
 				m_GameStatus.OffenseLocation(1) = m_GameStatus.PlayerWithBall
 				For I = 1 To 5
@@ -318,12 +318,12 @@ Partial Public Class CSimEngine
 			End If
 			
 			'If We're Using The 5 Out Offense
-		ElseIf C6AA1.OffenseSet = 1 Then 
+		ElseIf m_Play.OffenseSet = 1 Then 
 			y = Int(Rnd * 100) + 1
 			' In these tables the index is the court spot and the value the lineup number 1 to 5.
 			' Each table is chosen by BallPosition alone, and the real ball spot is found again
 			' after placement.
-			If C6AA1.PlayVersion = 1 Or C6AA1.PlayVersion = 2 Then
+			If m_Play.PlayVersion = 1 Or m_Play.PlayVersion = 2 Then
 				If m_GameStatus.BallPosition = 1 Then
 					m_GameStatus.OffenseLocation(1) = 1
 					m_GameStatus.OffenseLocation(2) = 2
@@ -450,7 +450,7 @@ Partial Public Class CSimEngine
 						End If
 					Next I
 				End If
-			ElseIf C6AA1.PlayVersion = 3 Or C6AA1.PlayVersion = 4 Then 
+			ElseIf m_Play.PlayVersion = 3 Or m_Play.PlayVersion = 4 Then 
 				If m_GameStatus.BallPosition = 1 Or m_GameStatus.BallPosition = 12 Or m_GameStatus.BallPosition = 13 Then
 					m_GameStatus.OffenseLocation(1) = 1
 					m_GameStatus.OffenseLocation(2) = 2
@@ -506,9 +506,9 @@ Partial Public Class CSimEngine
 			End If
 			
 			'If We're Using The 5 Low Offense
-		ElseIf C6AA1.OffenseSet = 2 Then 
+		ElseIf m_Play.OffenseSet = 2 Then 
 			'Always Position The Shooter First
-			If C6AA1.PlayStage <> 2 Then
+			If m_Play.PlayStage <> 2 Then
 				' Stage 2 is skipped because the earlier branch kept the last formation.
 				' PlayerCalled(1) goes to spot 1 before anyone else is placed, so the screener
 				' always finds a free spot.
@@ -629,8 +629,8 @@ Partial Public Class CSimEngine
 			End If
 			
 			'If We're Using The 3 Out - 2 In Offense
-		ElseIf C6AA1.OffenseSet = 3 Then 
-			If C6AA1.PlayStage <> 2 Then
+		ElseIf m_Play.OffenseSet = 3 Then 
+			If m_Play.PlayStage <> 2 Then
 				For I = 1 To 5
 					If m_OnCourt(m_GameStatus.Possession, I).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(1) Then
 						m_GameStatus.OffenseLocation(6) = I
@@ -665,8 +665,8 @@ Partial Public Class CSimEngine
 			End If
 			
 			'If We're Using The Big Offense
-		ElseIf C6AA1.OffenseSet = 4 Then 
-			If C6AA1.PlayStage <> 2 Then
+		ElseIf m_Play.OffenseSet = 4 Then 
+			If m_Play.PlayStage <> 2 Then
 				For I = 1 To 5
 					
 					If m_OnCourt(m_GameStatus.Possession, I).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(1) Then m_GameStatus.OffenseLocation(1) = I
@@ -706,10 +706,10 @@ Partial Public Class CSimEngine
 			If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(x) Then m_GameStatus.BallPosition = x
 		Next x
 		
-		If C6AA1.DefenseSet = 1 Then
+		If m_Play.DefenseSet = 1 Then
 			' Man-to-man matchups are rebuilt in every case except sets 2 to 4 at stage 2, where
 			' the offense kept its formation and the defense arrays were left as they were.
-			If C6AA1.OffenseSet <= 1 Or C6AA1.OffenseSet > 4 Or (C6AA1.OffenseSet > 1 And Not (C6AA1.PlayStage = 2)) Then
+			If m_Play.OffenseSet <= 1 Or m_Play.OffenseSet > 4 Or (m_Play.OffenseSet > 1 And Not (m_Play.PlayStage = 2)) Then
 				For x = 1 To 16
 					If m_GameStatus.OffenseLocation(x) > 0 Then
 						' Each defender takes the spot of the offensive player he guards, read
@@ -722,7 +722,7 @@ Partial Public Class CSimEngine
 				HandleTrap()
 			End If
 			
-		ElseIf C6AA1.DefenseSet = 2 Then 
+		ElseIf m_Play.DefenseSet = 2 Then 
 			' The zone is always rebuilt from scratch, and DefenseLocation2 stays empty in a zone.
 			For x = 1 To 16
 				m_GameStatus.DefenseLocation(x) = 0

@@ -455,7 +455,7 @@ Partial Public Class CSimEngine
                 ' The lower factors (1.1, 1.15) apply to the side in possession, and to the
                 ' defenders when DefensePressure is below 4. Defenders at pressure 4 or more drain
                 ' with 1.6 and 1.65. Slot 5 always drains slightly faster than slots 1-4.
-                If m_GameStatus.Possession = i Or (m_GameStatus.Defenders = i And C6AA1.DefensePressure < 4) Then
+                If m_GameStatus.Possession = i Or (m_GameStatus.Defenders = i And m_Play.DefensePressure < 4) Then
                     If y < 5 Then
                         ' Drain is 9 × (0.075 - CurrentEnergy × Rating_Endurance / 150000) ×
                         ' factor, so it shrinks as energy and endurance rise. With energy 100,

@@ -329,7 +329,7 @@ Partial Public Class CSimEngine
             ' being inbounded. A FullCtD above 10 matches no case and leaves FullCountVal at 0.
             If m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds Then
                 'Determine whether AI should make a defensive change, according to settings vs. opponent's ratings
-                Select Case hdi(m_GameStatus.Defenders).FullCtD
+                Select Case m_Coaches(m_GameStatus.Defenders).FullCtD
                     Case 10
                         FullCountVal = 90
                     Case 9
@@ -357,7 +357,7 @@ Partial Public Class CSimEngine
             End If
 
             ' A ZoneD above 10 matches no case and leaves ZoneVal at 0, so no zone is picked.
-            Select Case hdi(m_GameStatus.Defenders).ZoneD
+            Select Case m_Coaches(m_GameStatus.Defenders).ZoneD
                 Case 10
                     ZoneVal = 90
                 Case 9
@@ -433,7 +433,7 @@ Partial Public Class CSimEngine
 		Dim Soft, Normal, Tight As Short
 
         If CAN_CHANGE Then
-            Select Case hdi(m_GameStatus.Defenders).DefIntensity
+            Select Case m_Coaches(m_GameStatus.Defenders).DefIntensity
                 Case Is <= 1
                     Soft = 80
                     Normal = 20

@@ -29,12 +29,12 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property Strategy As CoachBasic()
         Get
-            Return hdi
+            Return m_Coaches
         End Get
     End Property
     Private ReadOnly Property Referees As Referee
         Get
-            Return hdj
+            Return m_Referee
         End Get
     End Property
     Private ReadOnly Property HomeTeam As CoreInfo
@@ -49,7 +49,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property GameAction As Controls
         Get
-            Return C6AA1
+            Return m_Play
         End Get
     End Property
 

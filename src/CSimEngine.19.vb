@@ -20,12 +20,12 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property DOEOffensiveAdvanced As CoachBasic()
         Get
-            Return hdi
+            Return m_Coaches
         End Get
     End Property
     Private ReadOnly Property GameRates As Referee
         Get
-            Return hdj
+            Return m_Referee
         End Get
     End Property
     Private ReadOnly Property GameState As CoreInfo
@@ -35,7 +35,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property PlayState As Controls
         Get
-            Return C6AA1
+            Return m_Play
         End Get
     End Property
 

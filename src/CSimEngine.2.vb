@@ -25,7 +25,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property nba_coaches As CoachBasic()
         Get
-            Return hdi
+            Return m_Coaches
         End Get
     End Property
     Private ReadOnly Property DefenseAB As PlayerInfo(,)
@@ -149,25 +149,25 @@ Partial Public Class CSimEngine
         ShootingPlayer = 0 'Used in subsequent functions
 
         'Setup Referee
-        hdj.RefID = 0
-        hdj.RefName = "Referee"
+        m_Referee.RefID = 0
+        m_Referee.RefName = "Referee"
 
         ' A home team with a fan percentage of 90 or more gets a HomeFavor of 2 instead of 1. The
         ' visitor's favor is always 0.
         If modGlobal.TeamList.Item(HomeID).TeamFansPct >= 90 Then
-            hdj.HomeFavor = 2
+            m_Referee.HomeFavor = 2
         Else
-            hdj.HomeFavor = 1
+            m_Referee.HomeFavor = 1
         End If
-        hdj.VisitorFavor = 0
+        m_Referee.VisitorFavor = 0
         ' Tolerance is rolled fresh each game and lands between 70 and 89.
-        hdj.Tolerance = Int(Rnd() * 20) + 70
+        m_Referee.Tolerance = Int(Rnd() * 20) + 70
         ' FoulRate lands between 7 and 12.
-        hdj.FoulRate = Int(Rnd() * 6) + 7
-        hdj.HomeTimesWorked = 0
-        hdj.VisitorTimesWorked = 0
-        hdj.HomeTechs = 0
-        hdj.VisitorTechs = 0
+        m_Referee.FoulRate = Int(Rnd() * 6) + 7
+        m_Referee.HomeTimesWorked = 0
+        m_Referee.VisitorTimesWorked = 0
+        m_Referee.HomeTechs = 0
+        m_Referee.VisitorTechs = 0
 
         'setup team stats for updating to DB and ratings shifting
         sim_teams(0).TeamID = HomeID
@@ -708,7 +708,7 @@ Partial Public Class CSimEngine
         FilePut(1, Temp_GameLog)
 
         'Ref
-        Game_Ref = hdj
+        Game_Ref = m_Referee
         FilePut(1, Game_Ref)
 
         'Main Team Info

@@ -18,7 +18,7 @@ Partial Public Class CSimEngine
         ' VB's And binds tighter than Or, so this reads OffenseSet = 0 Or (OffenseSet <= 4 And
         ' PlayStage >= 4). Sets 1 to 4 fall back to rating-weighted passing once PlayStage reaches
         ' 4. Both sides are always evaluated.
-        If C6AA1.OffenseSet = 0 Or C6AA1.OffenseSet <= 4 And C6AA1.PlayStage >= 4 Then
+        If m_Play.OffenseSet = 0 Or m_Play.OffenseSet <= 4 And m_Play.PlayStage >= 4 Then
 
             For P1 = 1 To 5
                 'Set scoring rating (ignoring those with ball)
@@ -31,7 +31,7 @@ Partial Public Class CSimEngine
                 End If
 
                 'Adjust pass option chances based on coverage
-                If C6AA1.DefenseSet = 1 Then
+                If m_Play.DefenseSet = 1 Then
                     For i = 1 To 16
                         ' Not (x <> P1) is x = P1. Every spot the player holds applies its factor
                         ' again, so factors compound across spots.
@@ -102,11 +102,11 @@ Partial Public Class CSimEngine
                 End If
             End If
 
-        ElseIf C6AA1.OffenseSet = 1 Then
+        ElseIf m_Play.OffenseSet = 1 Then
 
             ' OffenseSet 1 follows fixed routes keyed on the holder and BallPosition. Each Rnd
             ' draw splits between the listed receivers.
-            If C6AA1.PlayVersion = 1 Or C6AA1.PlayVersion = 2 Then
+            If m_Play.PlayVersion = 1 Or m_Play.PlayVersion = 2 Then
                 If m_GameStatus.PlayerWithBall = 1 Then
                     If GoToPO = True Then
                         ReturnVal = 5
@@ -233,7 +233,7 @@ Partial Public Class CSimEngine
                         End If
                     End If
                 End If
-            ElseIf C6AA1.PlayVersion = 3 Or C6AA1.PlayVersion = 4 Then
+            ElseIf m_Play.PlayVersion = 3 Or m_Play.PlayVersion = 4 Then
                 If m_GameStatus.PlayerWithBall = 1 Then
                     If GoToPO = True Then
                         ReturnVal = 5
@@ -307,7 +307,7 @@ Partial Public Class CSimEngine
                 End If
             End If
 
-        ElseIf C6AA1.OffenseSet = 2 Then
+        ElseIf m_Play.OffenseSet = 2 Then
 
             ' The called player's court slot is found by PlayerID, and a later duplicate wins. If
             ' no slot matches, ReturnVal stays 0 and 0 is returned, because the final guard tests
@@ -318,7 +318,7 @@ Partial Public Class CSimEngine
                 End If
             Next i2
 
-        ElseIf C6AA1.OffenseSet = 3 Then
+        ElseIf m_Play.OffenseSet = 3 Then
 
             For i2 = 1 To 5
                 If m_OnCourt(m_GameStatus.Possession, i2).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
@@ -326,7 +326,7 @@ Partial Public Class CSimEngine
                 End If
             Next i2
 
-        ElseIf C6AA1.OffenseSet = 4 Then
+        ElseIf m_Play.OffenseSet = 4 Then
 
             For i2 = 1 To 5
                 If m_OnCourt(m_GameStatus.Possession, i2).PlayerID = m_Teams(m_GameStatus.Possession).PlayerCalled(2) Then
@@ -334,10 +334,10 @@ Partial Public Class CSimEngine
                 End If
             Next i2
 
-        ElseIf C6AA1.OffenseSet > 4 Then
+        ElseIf m_Play.OffenseSet > 4 Then
 
             ' The play index is OffenseSet - 4, so set 5 uses the first entry of PlayIDs.
-            ReturnVal = PlayList(m_Teams(m_GameStatus.Possession).PlayIDs(C6AA1.OffenseSet - 4)).GetTarget(C6AA1.PlayStage)
+            ReturnVal = PlayList(m_Teams(m_GameStatus.Possession).PlayIDs(m_Play.OffenseSet - 4)).GetTarget(m_Play.PlayStage)
 
         End If
 
@@ -651,16 +651,16 @@ Partial Public Class CSimEngine
 
 
         If m_GameStatus.FoulOnPlay = True Then
-            C6AA1.IsShootingFoul = True
+            m_Play.IsShootingFoul = True
             If m_GameStatus.BallPosition <= 5 And (ReturnVal = "Miss" Or ReturnVal = "Block" Or ReturnVal = "Block2") Then
                 'three point
-                C6AA1.FoulShotsLeft = 3
+                m_Play.FoulShotsLeft = 3
             ElseIf m_GameStatus.BallPosition > 5 And (ReturnVal = "Miss" Or ReturnVal = "Block" Or ReturnVal = "Block2") Then
                 'two point
-                C6AA1.FoulShotsLeft = 2
+                m_Play.FoulShotsLeft = 2
             Else
                 'and one
-                C6AA1.FoulShotsLeft = 1
+                m_Play.FoulShotsLeft = 1
             End If
             ' ShootingPlayer and ShootingTeam change only on a foul; otherwise they keep their
             ' previous values.
@@ -673,7 +673,7 @@ Partial Public Class CSimEngine
     End Function
 
     ''' <summary>
-    ''' True when intPlayer matches one of the five entries hcb holds for intTeam. The ByRef
+    ''' True when intPlayer matches one of the five entries m_Lineup holds for intTeam. The ByRef
     ''' arguments are only read.
     ''' </summary>
     Public Function IsInGameAlready(ByRef intTeam As Short, ByRef intPlayer As Short) As Boolean
@@ -682,7 +682,7 @@ Partial Public Class CSimEngine
         IsInGameAlready = False
 
         For i = 1 To 5
-            If intPlayer = hcb(intTeam, i) Then
+            If intPlayer = m_Lineup(intTeam, i) Then
                 IsInGameAlready = True
             End If
         Next i

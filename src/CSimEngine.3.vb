@@ -29,7 +29,7 @@ Partial Public Class CSimEngine
         If m_GameStatus.BallPosition >= 12 And points = 2 Then
             m_Teams(m_GameStatus.Possession).PointsInPaint = m_Teams(m_GameStatus.Possession).PointsInPaint + points
         End If
-        If C6AA1.SecondChance = True Then
+        If m_Play.SecondChance = True Then
             m_Teams(m_GameStatus.Possession).SecondChancePoints = m_Teams(m_GameStatus.Possession).SecondChancePoints + points
         End If
         If m_GameStatus.Possession = 0 Then
@@ -122,7 +122,7 @@ Partial Public Class CSimEngine
         'Reset Lineup
         For teamIndex = 0 To 1
             For slot = 1 To 5
-                hcb(teamIndex, slot) = 0
+                m_Lineup(teamIndex, slot) = 0
             Next
         Next
 
@@ -206,14 +206,14 @@ Partial Public Class CSimEngine
             For teamIndex = 1 To 5
                 If m_Teams(ShootingTeam).SubMatrix(teamIndex, matrixColumn) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID Then
                     isInMatrix = True
-                    hcb(ShootingTeam, teamIndex) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
+                    m_Lineup(ShootingTeam, teamIndex) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = teamIndex
                     m_GameStatus.PlayerWithBall = ShootingPlayer
                     Exit For
                 End If
             Next
             If isInMatrix = False Then
-                hcb(ShootingTeam, ShootingPlayer) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
+                m_Lineup(ShootingTeam, ShootingPlayer) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
             End If
         End If
 
@@ -228,12 +228,12 @@ Partial Public Class CSimEngine
                 End If
 
                 For slot = 1 To 5
-                    If hcb(teamIndex, slot) = 0 Then
+                    If m_Lineup(teamIndex, slot) = 0 Then
                         ' A matrix player is placed only when he is neither in foul trouble nor
                         ' tired. Otherwise the slot is left for the bench passes.
                         If IsInFoulTrouble(teamIndex, m_Teams(teamIndex).SubMatrix(slot, matrixColumn)) = False Then
                             If IsPlayerTired(teamIndex, m_Teams(teamIndex).SubMatrix(slot, matrixColumn)) = False Then
-                                hcb(teamIndex, slot) = m_Teams(teamIndex).SubMatrix(slot, matrixColumn)
+                                m_Lineup(teamIndex, slot) = m_Teams(teamIndex).SubMatrix(slot, matrixColumn)
                             End If
                         End If
                     End If
@@ -251,13 +251,13 @@ Partial Public Class CSimEngine
                 End If
 
                 For slot = 1 To 5
-                    If hcb(teamIndex, slot) = 0 Then
+                    If m_Lineup(teamIndex, slot) = 0 Then
                         For candidate = 6 To 12
                             If CanPlayPosition(teamIndex, lineup(teamIndex, candidate), slot) = True Then
                                 If IsInGameAlready(teamIndex, lineup(teamIndex, candidate)) = False Then
                                     If IsInFoulTrouble(teamIndex, lineup(teamIndex, candidate)) = False Then
                                         If IsPlayerTired(teamIndex, lineup(teamIndex, candidate)) = False Then
-                                            hcb(teamIndex, slot) = lineup(teamIndex, candidate)
+                                            m_Lineup(teamIndex, slot) = lineup(teamIndex, candidate)
                                             ' Setting the counter to the loop limit ends the
                                             ' candidate search after this iteration.
                                             candidate = 12
@@ -281,12 +281,12 @@ Partial Public Class CSimEngine
                 End If
 
                 For slot = 1 To 5
-                    If hcb(teamIndex, slot) = 0 Then
+                    If m_Lineup(teamIndex, slot) = 0 Then
                         For candidate = 1 To 5
                             If CanPlayPosition(teamIndex, lineup(teamIndex, candidate), slot) = True Then
                                 If IsInGameAlready(teamIndex, lineup(teamIndex, candidate)) = False Then
                                     If IsInFoulTrouble(teamIndex, lineup(teamIndex, candidate)) = False Then
-                                        hcb(teamIndex, slot) = lineup(teamIndex, candidate)
+                                        m_Lineup(teamIndex, slot) = lineup(teamIndex, candidate)
                                         candidate = 5
                                     End If
                                 End If
@@ -307,7 +307,7 @@ Partial Public Class CSimEngine
                 End If
 
                 For slot = 1 To 5
-                    If hcb(teamIndex, slot) = 0 Then
+                    If m_Lineup(teamIndex, slot) = 0 Then
                         For candidate = 6 To 12
                             If CanPlayPosition(teamIndex, lineup(teamIndex, candidate), slot) = True Then
                                 If IsInGameAlready(teamIndex, lineup(teamIndex, candidate)) = False Then
@@ -320,7 +320,7 @@ Partial Public Class CSimEngine
                                         End If
                                     Next
                                     If fouls < 6 Then
-                                        hcb(teamIndex, slot) = lineup(teamIndex, candidate)
+                                        m_Lineup(teamIndex, slot) = lineup(teamIndex, candidate)
                                         candidate = 12
                                     End If
                                 End If
@@ -337,7 +337,7 @@ Partial Public Class CSimEngine
             If teamIndex = 0 And HomeControl = 0 Or teamIndex = 1 And VisitorControl = 0 Then
                 sortNeeded = False
                 For slot = 1 To 5
-                    If hcb(teamIndex, slot) = 0 Then
+                    If m_Lineup(teamIndex, slot) = 0 Then
                         For candidate = 1 To 12
                             If IsInGameAlready(teamIndex, lineup(teamIndex, candidate)) = False Then
                                 For rosterIndex = 1 To 12
@@ -347,7 +347,7 @@ Partial Public Class CSimEngine
                                     End If
                                 Next
                                 If fouls < 6 Then
-                                    hcb(teamIndex, slot) = lineup(teamIndex, candidate)
+                                    m_Lineup(teamIndex, slot) = lineup(teamIndex, candidate)
                                     candidate = 12
                                     sortNeeded = True
                                 End If
@@ -363,11 +363,11 @@ Partial Public Class CSimEngine
                     swapTemp = 0
                     For slot = 1 To 5
                         For candidate = 1 To 4
-                            If PlayerList.Item(hcb(teamIndex, candidate)).Position > PlayerList.Item(hcb(teamIndex, candidate + 1)).Position Then
+                            If PlayerList.Item(m_Lineup(teamIndex, candidate)).Position > PlayerList.Item(m_Lineup(teamIndex, candidate + 1)).Position Then
                                 '<<<switch array elements
-                                swapTemp = hcb(teamIndex, candidate)
-                                hcb(teamIndex, candidate) = hcb(teamIndex, candidate + 1)
-                                hcb(teamIndex, candidate + 1) = swapTemp
+                                swapTemp = m_Lineup(teamIndex, candidate)
+                                m_Lineup(teamIndex, candidate) = m_Lineup(teamIndex, candidate + 1)
+                                m_Lineup(teamIndex, candidate + 1) = swapTemp
                             End If
                         Next
                     Next
@@ -379,7 +379,7 @@ Partial Public Class CSimEngine
         For teamIndex = 0 To 1
             For slot = 1 To 5
                 For candidate = 1 To 12
-                    If m_Roster(teamIndex, candidate).PlayerID = hcb(teamIndex, slot) Then
+                    If m_Roster(teamIndex, candidate).PlayerID = m_Lineup(teamIndex, slot) Then
                         defendedBy = m_OnCourt(teamIndex, slot).DefendedBy
                         m_OnCourt(teamIndex, slot) = m_Roster(teamIndex, candidate)
                         m_OnCourtStats(teamIndex, slot) = m_RosterStats(teamIndex, candidate)
@@ -409,11 +409,11 @@ NextStep:
         ' each overtime period at 5.
         Select Case m_GameStatus.Minutes
             Case 12
-                If m_GameStatus.Quarter = 1 Then C6AA1.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter = 1 Then m_Play.PlayFlag = "JumpBall"
             Case 10
-                If m_GameStatus.Quarter = 1 And GameType >= 7 Then C6AA1.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter = 1 And GameType >= 7 Then m_Play.PlayFlag = "JumpBall"
             Case 5
-                If m_GameStatus.Quarter > 4 Then C6AA1.PlayFlag = "JumpBall"
+                If m_GameStatus.Quarter > 4 Then m_Play.PlayFlag = "JumpBall"
             Case Is < 1
                 If m_GameStatus.Minutes <= 0 Then m_GameStatus.Minutes = 0
                 If m_GameStatus.Seconds <= 0 Then
@@ -422,9 +422,9 @@ NextStep:
                     If m_GameStatus.Quarter >= 4 And (m_GameStatus.ScoreAway <> m_GameStatus.ScoreHome) Then m_GameStatus.IsEndOfGame = True
 
                     If m_GameStatus.IsEndOfGame = False Then
-                        C6AA1.PlayFlag = "NewQ"
+                        m_Play.PlayFlag = "NewQ"
                     Else
-                        C6AA1.PlayFlag = "EndGame"
+                        m_Play.PlayFlag = "EndGame"
                     End If
                 End If
         End Select
@@ -484,11 +484,11 @@ NextStep:
         End If
 
         'Check if it's time for New Quarter
-        If C6AA1.PlayFlag = "NewQ" Then
+        If m_Play.PlayFlag = "NewQ" Then
             BAAAA()
             ' Once the new quarter is set up, play goes on with a normal possession.
-            C6AA1.PlayFlag = "ContinuePossession"
-        ElseIf C6AA1.PlayFlag = "EndGame" Then
+            m_Play.PlayFlag = "ContinuePossession"
+        ElseIf m_Play.PlayFlag = "EndGame" Then
             CompleteGame()
         Else
             CAAA1()

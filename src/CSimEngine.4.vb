@@ -29,7 +29,7 @@ Partial Public Class CSimEngine
                 ' VB binds And tighter than Or, so this reads as (temper 9 and a roll of 1) or
                 ' (temper 10 and a roll of 2 or less). The roll is 1 to 50, which gives a 1/50 or
                 ' 2/50 chance.
-                If hdi(ALOOP).Temper = 9 And Temper = 1 Or hdi(ALOOP).Temper = 10 And Temper <= 2 Then
+                If m_Coaches(ALOOP).Temper = 9 And Temper = 1 Or m_Coaches(ALOOP).Temper = 10 And Temper <= 2 Then
                     ' Only computer-coached teams with fewer than 2 technicals are eligible.
                     If ALOOP = 0 And m_GameStatus.HomeTech < 2 And HomeControl = 0 Then
                         Call YellRef(0)
@@ -42,7 +42,7 @@ Partial Public Class CSimEngine
             For ALOOP = 0 To 1
                 Temper = Int(15 * Rnd()) + 1
                 ' The roll is 1 to 15, so a temper of 9 triggers on 9/15 of tries.
-                If Temper <= hdi(ALOOP).Temper Then
+                If Temper <= m_Coaches(ALOOP).Temper Then
                     If ALOOP = 0 And m_GameStatus.HomeTech < 2 And HomeControl = 0 Then
                         Call WorkRef(0)
                     ElseIf ALOOP = 1 And m_GameStatus.VisitorTech < 2 And VisitorControl = 0 Then
@@ -59,7 +59,7 @@ Partial Public Class CSimEngine
                         ' Possession is 0 in this branch, so m_Teams(m_GameStatus.Possession) is the home
                         ' entry. The timeout is only called before a play is called and with
                         ' OffenseSet at 1 or less.
-                        If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
+                        If m_GameStatus.HomeTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And m_Play.OffenseSet <= 1 Then
                             TimeOutFlag = True
                             TimeOutTeam = 0
                         End If
@@ -67,7 +67,7 @@ Partial Public Class CSimEngine
                 End If
                 If VisitorControl = 0 And m_GameStatus.Possession = 1 And m_GameStatus.FoulOnPlay = False Then
                     If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 9 Then
-                        If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And C6AA1.OffenseSet <= 1 Then
+                        If m_GameStatus.AwayTimeOuts > 0 And m_GameStatus.BallPosition = 0 And m_Teams(m_GameStatus.Possession).PlayCalled = 0 And m_Play.OffenseSet <= 1 Then
                             TimeOutFlag = True
                             TimeOutTeam = 1
                         End If
@@ -472,7 +472,7 @@ Partial Public Class CSimEngine
         ' HomeTech is tested as a Boolean, so any nonzero value counts. hcc keeps the prior
         ' possession before the ball goes to the other team.
         ' A technical already charged before a timeout waits in ShootTech and is not charged again.
-        If m_GameStatus.HomeTech And C6AA1.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
+        If m_GameStatus.HomeTech And m_Play.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
             hcc = m_GameStatus.Possession
             m_GameStatus.Possession = 1
             m_GameStatus.Defenders = 0
@@ -480,31 +480,31 @@ Partial Public Class CSimEngine
             m_GameStatus.IsInbounds = False
             m_GameStatus.IsTimeout = False
             m_GameStatus.BallPosition = 1
-            hdj.HomeTechs += 1
+            m_Referee.HomeTechs += 1
             ' On the second technical, the coach is replaced by the team's coach ID 2 and the team
             ' is handed to the computer.
-            If hdj.HomeTechs = 2 Then
-                hdi(0).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetLastName()
+            If m_Referee.HomeTechs = 2 Then
+                m_Coaches(0).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetLastName()
                 ' Personality 10 gives temper 1, and personality 1 gives temper 10.
-                hdi(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).Personality
-                hdi(0).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetStrategy(1)
+                m_Coaches(0).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).Personality
+                m_Coaches(0).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetStrategy(1)
                 ' Strategy of 90 or more adds 2, 80 to 89 adds 1, and anything lower adds 0.
-                If hdi(0).Strategy >= 90 Then
-                    hdi(0).StrategyAddition = 2
-                ElseIf hdi(0).Strategy >= 80 Then
-                    hdi(0).StrategyAddition = 1
+                If m_Coaches(0).Strategy >= 90 Then
+                    m_Coaches(0).StrategyAddition = 2
+                ElseIf m_Coaches(0).Strategy >= 80 Then
+                    m_Coaches(0).StrategyAddition = 1
                 Else
-                    hdi(0).StrategyAddition = 0
+                    m_Coaches(0).StrategyAddition = 0
                 End If
-                hdi(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
+                m_Coaches(0).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(0).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
                 HomeControl = 0
-                hdj.HomeFavor = -2
-            ElseIf hdj.HomeTechs < 2 Then
-                hdj.HomeFavor = -2
+                m_Referee.HomeFavor = -2
+            ElseIf m_Referee.HomeTechs < 2 Then
+                m_Referee.HomeFavor = -2
             End If
             B3AAA = 1
-            C6AA1.PlayFlag = "ShootTech"
-        ElseIf m_GameStatus.VisitorTech And C6AA1.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
+            m_Play.PlayFlag = "ShootTech"
+        ElseIf m_GameStatus.VisitorTech And m_Play.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
             hcc = m_GameStatus.Possession
             m_GameStatus.Possession = 0
             m_GameStatus.Defenders = 1
@@ -512,27 +512,27 @@ Partial Public Class CSimEngine
             m_GameStatus.IsInbounds = False
             m_GameStatus.IsTimeout = False
             m_GameStatus.BallPosition = 1
-            hdj.VisitorTechs += 1
-            If hdj.VisitorTechs = 2 Then
-                hdi(1).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetLastName()
-                hdi(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).Personality
-                hdi(1).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetStrategy(1)
-                If hdi(1).Strategy >= 90 Then
-                    hdi(1).StrategyAddition = 2
-                ElseIf hdi(1).Strategy >= 80 Then
-                    hdi(1).StrategyAddition = 1
+            m_Referee.VisitorTechs += 1
+            If m_Referee.VisitorTechs = 2 Then
+                m_Coaches(1).CoachName = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetLastName()
+                m_Coaches(1).Temper = 11 - NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).Personality
+                m_Coaches(1).Strategy = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetStrategy(1)
+                If m_Coaches(1).Strategy >= 90 Then
+                    m_Coaches(1).StrategyAddition = 2
+                ElseIf m_Coaches(1).Strategy >= 80 Then
+                    m_Coaches(1).StrategyAddition = 1
                 Else
-                    hdi(1).StrategyAddition = 0
+                    m_Coaches(1).StrategyAddition = 0
                 End If
-                hdi(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
+                m_Coaches(1).CoachPhoto = NonPlayerList.Item(TeamList.Item(m_Teams(1).TeamID).GetCoachID(2)).GetNonPlayerPhoto()
 
                 VisitorControl = 0
-                hdj.VisitorFavor = -2
-            ElseIf hdj.VisitorTechs < 2 Then
-                hdj.VisitorFavor = -2
+                m_Referee.VisitorFavor = -2
+            ElseIf m_Referee.VisitorTechs < 2 Then
+                m_Referee.VisitorFavor = -2
             End If
             B3AAA = 1
-            C6AA1.PlayFlag = "ShootTech"
+            m_Play.PlayFlag = "ShootTech"
         End If
 
         If m_GameStatus.HomeTech = 0 And m_GameStatus.VisitorTech = 0 Then
@@ -561,9 +561,9 @@ Partial Public Class CSimEngine
                 m_GameStatus.IsInbounds = False
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.BallPosition = 1
-                hdj.HomeFavor = -2
+                m_Referee.HomeFavor = -2
                 B3AAA = 1
-                C6AA1.PlayFlag = "ShootTech"
+                m_Play.PlayFlag = "ShootTech"
             ElseIf m_GameStatus.VisitorTech Then
                 hcc = m_GameStatus.Possession
                 m_GameStatus.Possession = 0
@@ -572,16 +572,16 @@ Partial Public Class CSimEngine
                 m_GameStatus.IsInbounds = False
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.BallPosition = 1
-                hdj.VisitorFavor = -2
+                m_Referee.VisitorFavor = -2
                 B3AAA = 1
-                C6AA1.PlayFlag = "ShootTech"
+                m_Play.PlayFlag = "ShootTech"
             End If
         End If
 
         If TimeOutFlag Then
             ' A pending free throw keeps its flag and only marks the timeout. Otherwise the
             ' possession restarts from a dead ball.
-            If C6AA1.PlayFlag = "ShootFreeThrow" Or C6AA1.PlayFlag = "ShootTech" Then
+            If m_Play.PlayFlag = "ShootFreeThrow" Or m_Play.PlayFlag = "ShootTech" Then
                 m_GameStatus.IsTimeout = True
             Else
                 m_GameStatus.IsNewPossession = True
@@ -589,7 +589,7 @@ Partial Public Class CSimEngine
                 m_GameStatus.IsDeadball = True
                 m_GameStatus.IsTimeout = True
                 m_GameStatus.BallPosition = 1
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             End If
             Call TimeOut()
             ' No play step runs on a call that takes a timeout.
@@ -597,35 +597,35 @@ Partial Public Class CSimEngine
         End If
 
         ' An unrecognised PlayFlag runs nothing.
-        If C6AA1.PlayFlag = "JumpBall" Then
+        If m_Play.PlayFlag = "JumpBall" Then
             Call hdo()
-        ElseIf C6AA1.PlayFlag = "ContinuePossession" Then
+        ElseIf m_Play.PlayFlag = "ContinuePossession" Then
             Call hdp()
-        ElseIf C6AA1.PlayFlag = "InboundBall" Then
+        ElseIf m_Play.PlayFlag = "InboundBall" Then
             Call hdr()
-        ElseIf C6AA1.PlayFlag = "RunPress" Then
+        ElseIf m_Play.PlayFlag = "RunPress" Then
             Call hdt()
-        ElseIf C6AA1.PlayFlag = "BringBallUp" Then
+        ElseIf m_Play.PlayFlag = "BringBallUp" Then
             Call hds()
-        ElseIf C6AA1.PlayFlag = "DetermineAction" Then
+        ElseIf m_Play.PlayFlag = "DetermineAction" Then
             Call hdu()
-        ElseIf C6AA1.PlayFlag = "DetermineAction2" Then
+        ElseIf m_Play.PlayFlag = "DetermineAction2" Then
             Call hdv()
-        ElseIf C6AA1.PlayFlag = "CarryOutAction" Then
+        ElseIf m_Play.PlayFlag = "CarryOutAction" Then
             Call hdw()
-        ElseIf C6AA1.PlayFlag = "ReboundBall" Then
+        ElseIf m_Play.PlayFlag = "ReboundBall" Then
             Call hdz()
-        ElseIf C6AA1.PlayFlag = "ReboundBallFT" Then
+        ElseIf m_Play.PlayFlag = "ReboundBallFT" Then
             Call hea()
-        ElseIf C6AA1.PlayFlag = "ShootFreeThrow" Then
+        ElseIf m_Play.PlayFlag = "ShootFreeThrow" Then
             Call heb()
-        ElseIf C6AA1.PlayFlag = "ShootTech" Then
+        ElseIf m_Play.PlayFlag = "ShootTech" Then
             Call hec()
-        ElseIf C6AA1.PlayFlag = "FastBreak" Then
+        ElseIf m_Play.PlayFlag = "FastBreak" Then
             Call hed()
-        ElseIf C6AA1.PlayFlag = "FastBreakShot" Then
+        ElseIf m_Play.PlayFlag = "FastBreakShot" Then
             Call HandleBasketScored()
-        ElseIf C6AA1.PlayFlag = "PassStealFastBreak" Then
+        ElseIf m_Play.PlayFlag = "PassStealFastBreak" Then
             Call FastBreakShot()
         End If
 

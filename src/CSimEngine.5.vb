@@ -14,10 +14,10 @@ Partial Public Class CSimEngine
         Dim intRoll As Short
 
         If intTeam = 0 Then
-            hdj.HomeTimesWorked = hdj.HomeTimesWorked + 1
-            If hdj.HomeTimesWorked = 20 Then
-                hdj.Tolerance = hdj.Tolerance - 5
-                hdj.HomeTimesWorked = 0
+            m_Referee.HomeTimesWorked = m_Referee.HomeTimesWorked + 1
+            If m_Referee.HomeTimesWorked = 20 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.HomeTimesWorked = 0
             End If
 
             ' With Tolerance 70, rolls 71 to 100 cost a point of favor and rolls 1 to 9 (below
@@ -25,24 +25,24 @@ Partial Public Class CSimEngine
             ' losing band.
             intRoll = Int(100 * Rnd()) + 1
 
-            If intRoll > hdj.Tolerance Then
-                hdj.HomeFavor = hdj.HomeFavor - 1
-            ElseIf intRoll < Int(hdj.Tolerance / 7) Then
-                hdj.HomeFavor = hdj.HomeFavor + 1
+            If intRoll > m_Referee.Tolerance Then
+                m_Referee.HomeFavor = m_Referee.HomeFavor - 1
+            ElseIf intRoll < Int(m_Referee.Tolerance / 7) Then
+                m_Referee.HomeFavor = m_Referee.HomeFavor + 1
             End If
 
             ' The flag is set here but never cleared, and favor is not reset, so every later call
             ' at -8 or below sets it again while HomeTechs is 2 or less.
-            If hdj.HomeFavor <= -8 And hdj.HomeTechs <= 2 Then
+            If m_Referee.HomeFavor <= -8 And m_Referee.HomeTechs <= 2 Then
                 m_GameStatus.HomeTech = True
             End If
 
         Else
 
-            hdj.VisitorTimesWorked = hdj.VisitorTimesWorked + 1
-            If hdj.VisitorTimesWorked = 20 Then
-                hdj.Tolerance = hdj.Tolerance - 5
-                hdj.VisitorTimesWorked = 0
+            m_Referee.VisitorTimesWorked = m_Referee.VisitorTimesWorked + 1
+            If m_Referee.VisitorTimesWorked = 20 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.VisitorTimesWorked = 0
             End If
 
             ' The visitor roll runs 1 to 130 against the same Tolerance, so visitors lose favor
@@ -50,13 +50,13 @@ Partial Public Class CSimEngine
             ' 130.
             intRoll = Int(130 * Rnd()) + 1
 
-            If intRoll > hdj.Tolerance Then
-                hdj.VisitorFavor = hdj.VisitorFavor - 1
-            ElseIf intRoll < Int(hdj.Tolerance / 7) Then
-                hdj.VisitorFavor = hdj.VisitorFavor + 1
+            If intRoll > m_Referee.Tolerance Then
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor - 1
+            ElseIf intRoll < Int(m_Referee.Tolerance / 7) Then
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor + 1
             End If
 
-            If hdj.VisitorFavor <= -8 And hdj.VisitorTechs <= 2 Then
+            If m_Referee.VisitorFavor <= -8 And m_Referee.VisitorTechs <= 2 Then
                 m_GameStatus.VisitorTech = True
             End If
 
@@ -80,53 +80,53 @@ Partial Public Class CSimEngine
 
             ' Adds 10 toward the same limit of 20 that WorkRef counts by 1, so Tolerance drops 5
             ' on every second yell.
-            hdj.HomeTimesWorked = hdj.HomeTimesWorked + 10
-            If hdj.HomeTimesWorked >= 20 Then
-                hdj.Tolerance = hdj.Tolerance - 5
-                hdj.HomeTimesWorked = 0
+            m_Referee.HomeTimesWorked = m_Referee.HomeTimesWorked + 10
+            If m_Referee.HomeTimesWorked >= 20 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.HomeTimesWorked = 0
             End If
 
             intRoll = Int(100 * Rnd()) + 1
 
-            If intRoll < Int(hdj.Tolerance / 2) Then
-                hdj.HomeFavor = hdj.HomeFavor - 2
+            If intRoll < Int(m_Referee.Tolerance / 2) Then
+                m_Referee.HomeFavor = m_Referee.HomeFavor - 2
                 blnTech = False
             ElseIf intRoll < 99 Then
                 ' Rolls 1 to 98 outside the low band always draw a technical flag, and favor moves
                 ' by a random -3 to +3. Only 99 and up escape both.
-                hdj.HomeFavor = hdj.HomeFavor + (Int(Rnd() * 7) - 3)
+                m_Referee.HomeFavor = m_Referee.HomeFavor + (Int(Rnd() * 7) - 3)
                 blnTech = True
             Else
                 blnTech = False
             End If
 
-            If blnTech = True And hdj.HomeTechs <= 2 Then
+            If blnTech = True And m_Referee.HomeTechs <= 2 Then
                 m_GameStatus.HomeTech = True
             End If
 
         Else
 
-            hdj.VisitorTimesWorked = hdj.VisitorTimesWorked + 10
-            If hdj.VisitorTimesWorked >= 20 Then
-                hdj.Tolerance = hdj.Tolerance - 5
-                hdj.VisitorTimesWorked = 0
+            m_Referee.VisitorTimesWorked = m_Referee.VisitorTimesWorked + 10
+            If m_Referee.VisitorTimesWorked >= 20 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.VisitorTimesWorked = 0
             End If
 
             ' The visitor roll runs 1 to 130, so rolls 99 to 130 take no technical and no favor
             ' change. That is about a quarter of visitor yells against 2 in 100 for home.
             intRoll = Int(130 * Rnd()) + 1
 
-            If intRoll < Int(hdj.Tolerance / 2) Then
-                hdj.VisitorFavor = hdj.VisitorFavor - 2
+            If intRoll < Int(m_Referee.Tolerance / 2) Then
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor - 2
                 blnTech = False
             ElseIf intRoll < 99 Then
-                hdj.VisitorFavor = hdj.VisitorFavor + (Int(Rnd() * 7) - 3)
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor + (Int(Rnd() * 7) - 3)
                 blnTech = True
             Else
                 blnTech = False
             End If
 
-            If blnTech = True And hdj.VisitorTechs <= 2 Then
+            If blnTech = True And m_Referee.VisitorTechs <= 2 Then
                 m_GameStatus.VisitorTech = True
             End If
 
@@ -144,46 +144,46 @@ Partial Public Class CSimEngine
 
         If intTeam = 0 Then
 
-            hdj.HomeTimesWorked = hdj.HomeTimesWorked + 1
+            m_Referee.HomeTimesWorked = m_Referee.HomeTimesWorked + 1
             ' This counts to 25 and uses Tolerance/10, so it lowers Tolerance more slowly than
             ' WorkRef and gives fewer favorable rolls.
-            If hdj.HomeTimesWorked = 25 Then
-                hdj.Tolerance = hdj.Tolerance - 5
-                hdj.HomeTimesWorked = 0
+            If m_Referee.HomeTimesWorked = 25 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.HomeTimesWorked = 0
             End If
 
             intRoll = Int(100 * Rnd()) + 1
 
-            If intRoll > hdj.Tolerance Then
-                hdj.HomeFavor = hdj.HomeFavor - 1
-            ElseIf intRoll < Int(hdj.Tolerance / 10) Then
-                hdj.HomeFavor = hdj.HomeFavor + 1
+            If intRoll > m_Referee.Tolerance Then
+                m_Referee.HomeFavor = m_Referee.HomeFavor - 1
+            ElseIf intRoll < Int(m_Referee.Tolerance / 10) Then
+                m_Referee.HomeFavor = m_Referee.HomeFavor + 1
             End If
 
             ' This has no cap on technicals, unlike WorkRef. While favor stays at -10 or below,
             ' each call adds another technical to the player.
-            If hdj.HomeFavor <= -10 Then
+            If m_Referee.HomeFavor <= -10 Then
                 m_GameStatus.HomeTech = True
                 m_OnCourtStats(intTeam, intPlayer).Techs = m_OnCourtStats(intTeam, intPlayer).Techs + 1
             End If
 
         Else
 
-            hdj.VisitorTimesWorked = hdj.VisitorTimesWorked + 1
-            If hdj.VisitorTimesWorked = 25 Then
-                hdj.Tolerance = hdj.Tolerance - 5
-                hdj.VisitorTimesWorked = 0
+            m_Referee.VisitorTimesWorked = m_Referee.VisitorTimesWorked + 1
+            If m_Referee.VisitorTimesWorked = 25 Then
+                m_Referee.Tolerance = m_Referee.Tolerance - 5
+                m_Referee.VisitorTimesWorked = 0
             End If
 
             intRoll = Int(100 * Rnd()) + 1
 
-            If intRoll > hdj.Tolerance Then
-                hdj.VisitorFavor = hdj.VisitorFavor - 1
-            ElseIf intRoll < Int(hdj.Tolerance / 10) Then
-                hdj.VisitorFavor = hdj.VisitorFavor + 1
+            If intRoll > m_Referee.Tolerance Then
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor - 1
+            ElseIf intRoll < Int(m_Referee.Tolerance / 10) Then
+                m_Referee.VisitorFavor = m_Referee.VisitorFavor + 1
             End If
 
-            If hdj.VisitorFavor <= -10 Then
+            If m_Referee.VisitorFavor <= -10 Then
                 m_GameStatus.VisitorTech = True
                 m_OnCourtStats(intTeam, intPlayer).Techs = m_OnCourtStats(intTeam, intPlayer).Techs + 1
             End If
@@ -237,24 +237,24 @@ Partial Public Class CSimEngine
 
         j = Me.GetTimeOffClock(1, 2)
         TakeTimeOff(j)
-        C6AA1.PlayFlag = "ContinuePossession"
+        m_Play.PlayFlag = "ContinuePossession"
         Me.WaitAFew("JumpBall")
 
     End Sub
 
     Private Sub hdp()
 
-        C6AA1.PlayerDecision = ""
-        C6AA1.DesiredLocation = ""
-        C6AA1.PlayResult = ""
-        C6AA1.PassTarget = 0
-        C6AA1.IsShootingFoul = False
-        C6AA1.FoulShotsLeft = 0
-        C6AA1.PassesNeeded = 0
-        C6AA1.NewPlayStarted = True
-        C6AA1.PassedOffDrive = False
-        C6AA1.PassedOffDouble = False
-        C6AA1.MadeRightPass = False
+        m_Play.PlayerDecision = ""
+        m_Play.DesiredLocation = ""
+        m_Play.PlayResult = ""
+        m_Play.PassTarget = 0
+        m_Play.IsShootingFoul = False
+        m_Play.FoulShotsLeft = 0
+        m_Play.PassesNeeded = 0
+        m_Play.NewPlayStarted = True
+        m_Play.PassedOffDrive = False
+        m_Play.PassedOffDouble = False
+        m_Play.MadeRightPass = False
         m_GameStatus.FoulOnPlay = False
         Me.ShootingTeam = 0
         Me.ShootingPlayer = 0
@@ -270,11 +270,11 @@ Partial Public Class CSimEngine
         ' Order matters. An inbound still pending comes first, then a ball in the backcourt
         ' (position 0), then a half-court action.
         If m_GameStatus.IsInbounds = False Then
-            C6AA1.PlayFlag = "InboundBall"
+            m_Play.PlayFlag = "InboundBall"
         ElseIf m_GameStatus.BallPosition = 0 Then
-            C6AA1.PlayFlag = "BringBallUp"
+            m_Play.PlayFlag = "BringBallUp"
         Else
-            C6AA1.PlayFlag = "DetermineAction"
+            m_Play.PlayFlag = "DetermineAction"
         End If
 
     End Sub
@@ -283,15 +283,15 @@ Partial Public Class CSimEngine
 
         Dim intRoll As Short
 
-        C6AA1.NewPlayStarted = True
+        m_Play.NewPlayStarted = True
 
         m_GameStatus.IsDeadball = False
-        C6AA1.DefenseSet = GetDefenseSet()
-        C6AA1.DefensePressure = GetDefensePressure()
-        C6AA1.OffensePace = GetOffensePace()
+        m_Play.DefenseSet = GetDefenseSet()
+        m_Play.DefensePressure = GetDefensePressure()
+        m_Play.OffensePace = GetOffensePace()
         ' Pace 4 is forced in the last 30 seconds of a period, whatever GetOffensePace chose.
-        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then C6AA1.OffensePace = 4
-        C6AA1.OffenseSet = GetOffenseSet()
+        If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then m_Play.OffensePace = 4
+        m_Play.OffenseSet = GetOffenseSet()
 
         ' Cleared before any time is taken, so hdp does not start the same possession twice.
         m_GameStatus.IsNewPossession = False
@@ -299,16 +299,16 @@ Partial Public Class CSimEngine
         'UPGRADED
         If m_GameStatus.ShotClock >= 15 And m_GameStatus.Minutes >= 1 Then
 
-            If C6AA1.OffensePace = 1 Then
+            If m_Play.OffensePace = 1 Then
                 ' Seconds taken by pace: 1 gives 4 to 7, 2 gives 4 to 6, 3 gives 3 to 6, 4 gives 3
                 ' or 4, any other gives 2 to 4. No time is taken under 15 on the shot clock or in
                 ' the last minute.
                 intRoll = Int(Rnd() * 4) + 4
-            ElseIf C6AA1.OffensePace = 2 Then
+            ElseIf m_Play.OffensePace = 2 Then
                 intRoll = Int(Rnd() * 3) + 4
-            ElseIf C6AA1.OffensePace = 3 Then
+            ElseIf m_Play.OffensePace = 3 Then
                 intRoll = Int(Rnd() * 4) + 3
-            ElseIf C6AA1.OffensePace = 4 Then
+            ElseIf m_Play.OffensePace = 4 Then
                 intRoll = Int(Rnd() * 2) + 3
             Else
                 intRoll = Int(Rnd() * 3) + 2
@@ -337,7 +337,7 @@ Partial Public Class CSimEngine
         m_GameStatus.IsInbounds = True
         m_GameStatus.IsDeadball = False
 
-        If C6AA1.SpecificPlay = True Then
+        If m_Play.SpecificPlay = True Then
             For i = 1 To 5
                 ' If no slot matches the called player, the ball stays with slot 1. If several
                 ' match, the last one wins.
@@ -351,7 +351,7 @@ Partial Public Class CSimEngine
         m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
 
         If m_GameStatus.BallPosition = 0 Then
-            If C6AA1.DefenseSet = 3 Then
+            If m_Play.DefenseSet = 3 Then
                 ' Setting BasketScored sends hds down the press path against this full-court
                 ' defense.
                 m_GameStatus.BasketScored = True
@@ -373,11 +373,11 @@ Partial Public Class CSimEngine
                 Else : m_GameStatus.PlayerWithBall = 2
                 End If
             End If
-            C6AA1.PlayFlag = "BringBallUp"
+            m_Play.PlayFlag = "BringBallUp"
         Else
             f = 1               'Reset ball position after inbounding ball after halfcourt
             m_GameStatus.BallPosition = f   'shoot by defense
-            C6AA1.PlayFlag = "DetermineAction"
+            m_Play.PlayFlag = "DetermineAction"
         End If
         Me.WaitAFew("Inbound")
 
@@ -403,23 +403,23 @@ Partial Public Class CSimEngine
                 m_GameStatus.PlayerWithBall = intOutlet
                 Me.WaitAFew("Outlet")
                 m_GameStatus.PotentialAssistBy = 0
-                C6AA1.OffenseSet = GetOffenseSet()
+                m_Play.OffenseSet = GetOffenseSet()
             End If
-            C6AA1.PlayFlag = "ContinuePossession"
+            m_Play.PlayFlag = "ContinuePossession"
             m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         Else
             m_GameStatus.BasketScored = False
             ' After a score, a press is run only against DefenseSet 3 or higher, and only from the
             ' backcourt.
             If m_GameStatus.BallPosition = 0 Then
-                If C6AA1.DefenseSet < 3 Then
+                If m_Play.DefenseSet < 3 Then
                     m_GameStatus.BallPosition = 1
                     t = Me.GetTimeOffClock(2, 5)
                     TakeTimeOff(t)
                     Me.WaitAFew("BallUp")
-                    C6AA1.PlayFlag = "DetermineAction"
+                    m_Play.PlayFlag = "DetermineAction"
                 Else
-                    C6AA1.PressStage = 1
+                    m_Play.PressStage = 1
                     Call hdt()
                 End If
             End If
@@ -448,12 +448,12 @@ Partial Public Class CSimEngine
 
             ' Stage 1 only hands control to RunPress and moves to stage 2. No clock runs and
             ' nothing is resolved.
-            If C6AA1.PressStage = 1 Then
+            If m_Play.PressStage = 1 Then
                 m_GameStatus.FoulOnPlay = False
                 blnStolen = False
                 blnMistake = False
-                C6AA1.PlayFlag = "RunPress"
-                C6AA1.PressStage = 2
+                m_Play.PlayFlag = "RunPress"
+                m_Play.PressStage = 2
             Else
                 t = Me.GetTimeOffClock(5, 7)
                 TakeTimeOff(t)
@@ -461,14 +461,14 @@ Partial Public Class CSimEngine
                 strResult = CheckOneonOne()
                 If strResult = "Offense" Then
                     m_GameStatus.BallPosition = 1
-                    C6AA1.PlayFlag = "DetermineAction"
+                    m_Play.PlayFlag = "DetermineAction"
                     blnBallUp = True
                     Me.WaitAFew("BallUp")
                 Else
                     ' Each check runs only when the ones before it failed: a steal first, then a
                     ' mistake, then eight seconds.
                     blnStolen = CheckForStolenDribble()
-                    C6AA1.PlayerDecision = "Drive"
+                    m_Play.PlayerDecision = "Drive"
                     If blnStolen = False And m_GameStatus.FoulOnPlay = False Then
                         blnMistake = CheckForOffenseMistake()
                         If blnMistake = False Then
@@ -481,59 +481,59 @@ Partial Public Class CSimEngine
                         ' A steal becomes a fast break on rolls 11 to 100, so 90 in 100 times.
                         intRoll = Int(100 * Rnd()) + 1
                         If intRoll > 10 Then
-                            C6AA1.PlayFlag = "FastBreak"
+                            m_Play.PlayFlag = "FastBreak"
                         Else
                             m_GameStatus.BallPosition = 1
-                            C6AA1.PlayFlag = "ContinuePossession"
+                            m_Play.PlayFlag = "ContinuePossession"
                         End If
                         MoveToNewBasket()
                     ElseIf blnStolen = False And blnMistake = True And m_GameStatus.FoulOnPlay = False Then
                         HandleTurnOver()
                         MoveToNewBasket()
                         m_GameStatus.BallPosition = 1
-                        C6AA1.PlayFlag = "ContinuePossession"
+                        m_Play.PlayFlag = "ContinuePossession"
                     ElseIf blnStolen = False And blnEightSeconds = True And m_GameStatus.FoulOnPlay = False Then
                         HandleTurnOver()
                         MoveToNewBasket()
                         m_GameStatus.BallPosition = 1
-                        C6AA1.PlayFlag = "ContinuePossession"
+                        m_Play.PlayFlag = "ContinuePossession"
                     ElseIf blnStolen = False And blnMistake = False And blnEightSeconds = False And m_GameStatus.FoulOnPlay = False Then
                         m_GameStatus.BallPosition = 1
-                        C6AA1.PlayFlag = "DetermineAction"
+                        m_Play.PlayFlag = "DetermineAction"
                         Me.WaitAFew("BallUp")
                         blnBallUp = True
                     ElseIf m_GameStatus.FoulOnPlay = True Then
                         ' Two free throws are given when the defending team has 5 or more team
                         ' fouls. Otherwise the offense keeps the ball with no shots.
                         If m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome >= 5 Then
-                            C6AA1.IsShootingFoul = True
-                            C6AA1.FoulShotsLeft = 2
-                            C6AA1.PlayFlag = "ShootFreeThrow"
+                            m_Play.IsShootingFoul = True
+                            m_Play.FoulShotsLeft = 2
+                            m_Play.PlayFlag = "ShootFreeThrow"
                         ElseIf m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome < 5 Then
-                            C6AA1.PlayFlag = "ContinuePossession"
+                            m_Play.PlayFlag = "ContinuePossession"
                         End If
                         If m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway >= 5 Then
-                            C6AA1.IsShootingFoul = True
-                            C6AA1.FoulShotsLeft = 2
-                            C6AA1.PlayFlag = "ShootFreeThrow"
+                            m_Play.IsShootingFoul = True
+                            m_Play.FoulShotsLeft = 2
+                            m_Play.PlayFlag = "ShootFreeThrow"
                         ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway < 5 Then
-                            C6AA1.PlayFlag = "ContinuePossession"
+                            m_Play.PlayFlag = "ContinuePossession"
                         End If
                     End If
                 End If
             End If
 
             If blnBallUp = True Then
-                C6AA1.DefenseSet = GetDefenseSet()
+                m_Play.DefenseSet = GetDefenseSet()
                 ' A ball brought up by someone other than slot 1 under set 0 or 1 resets the play
                 ' to set 0, stage 1.
-                If m_GameStatus.PlayerWithBall > 1 And C6AA1.OffenseSet <= 1 Then
-                    C6AA1.OffenseSet = 0
-                    C6AA1.PlayStage = 1
-                ElseIf C6AA1.DefenseSet > 1 Then
-                    C6AA1.OffenseSet = GetOffenseSet()
-                ElseIf C6AA1.OffenseSet = 1 And C6AA1.DefenseSet = 1 Then
-                    C6AA1.OffenseSet = GetOffenseSet()
+                If m_GameStatus.PlayerWithBall > 1 And m_Play.OffenseSet <= 1 Then
+                    m_Play.OffenseSet = 0
+                    m_Play.PlayStage = 1
+                ElseIf m_Play.DefenseSet > 1 Then
+                    m_Play.OffenseSet = GetOffenseSet()
+                ElseIf m_Play.OffenseSet = 1 And m_Play.DefenseSet = 1 Then
+                    m_Play.OffenseSet = GetOffenseSet()
                 End If
             End If
 
@@ -546,18 +546,18 @@ Partial Public Class CSimEngine
             m_GameStatus.IsDeadball = True
             CheckForSubs()
             If m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome >= 5 Then
-                C6AA1.IsShootingFoul = True
-                C6AA1.FoulShotsLeft = 2
-                C6AA1.PlayFlag = "ShootFreeThrow"
+                m_Play.IsShootingFoul = True
+                m_Play.FoulShotsLeft = 2
+                m_Play.PlayFlag = "ShootFreeThrow"
             ElseIf m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome < 5 Then
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             End If
             If m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway >= 5 Then
-                C6AA1.IsShootingFoul = True
-                C6AA1.FoulShotsLeft = 2
-                C6AA1.PlayFlag = "ShootFreeThrow"
+                m_Play.IsShootingFoul = True
+                m_Play.FoulShotsLeft = 2
+                m_Play.PlayFlag = "ShootFreeThrow"
             ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway < 5 Then
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             End If
 
         End If
@@ -570,15 +570,15 @@ Partial Public Class CSimEngine
         If m_GameStatus.BallPosition > 0 Then
             hei()
         End If
-        C6AA1.PlayFlag = "DetermineAction2"
+        m_Play.PlayFlag = "DetermineAction2"
 
     End Sub
 
     Private Sub hdv()
 
-        C6AA1.PlayerDecision = GetPlayerDecision()
+        m_Play.PlayerDecision = GetPlayerDecision()
         ' Only a pass decision is checked for a foul here.
-        If C6AA1.PlayerDecision = "Pass" Then
+        If m_Play.PlayerDecision = "Pass" Then
             m_GameStatus.FoulOnPlay = CheckForFoul()
         End If
 
@@ -587,26 +587,26 @@ Partial Public Class CSimEngine
             CheckForSubs()
             ' The bonus flags decide the shots here, not the team-foul counts that hdt uses.
             If m_GameStatus.Defenders = 0 And m_GameStatus.BonusAway = True Then
-                C6AA1.IsShootingFoul = True
-                C6AA1.FoulShotsLeft = 2
-                C6AA1.PlayFlag = "ShootFreeThrow"
+                m_Play.IsShootingFoul = True
+                m_Play.FoulShotsLeft = 2
+                m_Play.PlayFlag = "ShootFreeThrow"
                 Exit Sub
             ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.BonusHome = True Then
-                C6AA1.IsShootingFoul = True
-                C6AA1.FoulShotsLeft = 2
-                C6AA1.PlayFlag = "ShootFreeThrow"
+                m_Play.IsShootingFoul = True
+                m_Play.FoulShotsLeft = 2
+                m_Play.PlayFlag = "ShootFreeThrow"
                 Exit Sub
             Else
-                C6AA1.IsShootingFoul = False
-                C6AA1.FoulShotsLeft = 0
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.IsShootingFoul = False
+                m_Play.FoulShotsLeft = 0
+                m_Play.PlayFlag = "ContinuePossession"
                 RestartShotClock()
                 Exit Sub
             End If
-        ElseIf m_GameStatus.ShotClock <= 0 And C6AA1.PlayerDecision <> "Shot" Then
+        ElseIf m_GameStatus.ShotClock <= 0 And m_Play.PlayerDecision <> "Shot" Then
             ' hby is set to the handler's defender before HandleTurnOver and MoveToNewBasket run.
             hby = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
-            C6AA1.PlayerDecision = "Dribble"
+            m_Play.PlayerDecision = "Dribble"
             HandleTurnOver()
             MoveToNewBasket()
             m_GameStatus.BasketScored = False
@@ -614,26 +614,26 @@ Partial Public Class CSimEngine
             m_GameStatus.IsInbounds = False
             m_GameStatus.IsTimeout = False
             m_GameStatus.BallPosition = 0
-            C6AA1.PlayFlag = "ContinuePossession"
+            m_Play.PlayFlag = "ContinuePossession"
             m_GameStatus.IsNewPossession = True
-            C6AA1.NewPlayStarted = True
+            m_Play.NewPlayStarted = True
             CheckForSubs()
             Exit Sub
         End If
 
-        C6AA1.PlayFlag = "CarryOutAction"
+        m_Play.PlayFlag = "CarryOutAction"
 
     End Sub
 
     Private Sub hdw()
 
-        If C6AA1.PlayerDecision = "Pass" Then
+        If m_Play.PlayerDecision = "Pass" Then
             B0AAA()
-        ElseIf C6AA1.PlayerDecision = "Drive" Then
+        ElseIf m_Play.PlayerDecision = "Drive" Then
             ExecuteDrive()
-        ElseIf C6AA1.PlayerDecision = "Dribble" Then
+        ElseIf m_Play.PlayerDecision = "Dribble" Then
             GiveTheBall()
-        ElseIf C6AA1.PlayerDecision = "Shot" Then
+        ElseIf m_Play.PlayerDecision = "Shot" Then
             Play24GB1()
         End If
 
@@ -656,7 +656,7 @@ Partial Public Class CSimEngine
         TakeTimeOff(t)
         ' The passer is kept as the potential assister before the ball moves.
         m_GameStatus.PotentialAssistBy = m_GameStatus.PlayerWithBall
-        m_GameStatus.PlayerWithBall = C6AA1.PassTarget
+        m_GameStatus.PlayerWithBall = m_Play.PassTarget
         ' This scans all 16 spots and the last match wins. If the receiver is in none,
         ' BallPosition keeps its old value.
         For i = 1 To 16
@@ -666,7 +666,7 @@ Partial Public Class CSimEngine
         Next i
 
         ' Passes out of a drive or a double team are never checked for a steal.
-        If C6AA1.PassedOffDrive = False And C6AA1.PassedOffDouble = False Then
+        If m_Play.PassedOffDrive = False And m_Play.PassedOffDouble = False Then
             Stolen = CheckForStolenPass()
         End If
 
@@ -675,15 +675,15 @@ Partial Public Class CSimEngine
         If Stolen = True Then
             HandleTurnOver()
             MoveToNewBasket()
-            C6AA1.PlayResult = "PassStolen"
+            m_Play.PlayResult = "PassStolen"
             intRoll = Int(100 * Rnd()) + 1
             ' A stolen pass becomes a fast break on rolls 55 to 100, so 46 in 100 times. Otherwise
             ' the ball is placed at position 0.
             If intRoll >= 55 Then
-                C6AA1.PlayFlag = "PassStealFastBreak"
+                m_Play.PlayFlag = "PassStealFastBreak"
             Else
                 m_GameStatus.BallPosition = 0
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             End If
         ElseIf Stolen = False And Mistake = True Then
             HandleTurnOver()
@@ -692,7 +692,7 @@ Partial Public Class CSimEngine
             m_GameStatus.IsInbounds = False
             m_GameStatus.BallPosition = 0
             CheckForSubs()
-            C6AA1.PlayFlag = "ContinuePossession"
+            m_Play.PlayFlag = "ContinuePossession"
         Else
 
             If m_Teams(m_GameStatus.Defenders).IntFoul = 1 And Stolen = False Then
@@ -701,32 +701,32 @@ Partial Public Class CSimEngine
                     m_GameStatus.IsDeadball = True
                     CheckForSubs()
                     If m_GameStatus.Defenders = 0 And m_GameStatus.BonusAway = True Then
-                        C6AA1.IsShootingFoul = True
-                        C6AA1.FoulShotsLeft = 2
-                        C6AA1.PlayFlag = "ShootFreeThrow"
+                        m_Play.IsShootingFoul = True
+                        m_Play.FoulShotsLeft = 2
+                        m_Play.PlayFlag = "ShootFreeThrow"
                     ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.BonusHome = True Then
-                        C6AA1.IsShootingFoul = True
-                        C6AA1.FoulShotsLeft = 2
-                        C6AA1.PlayFlag = "ShootFreeThrow"
+                        m_Play.IsShootingFoul = True
+                        m_Play.FoulShotsLeft = 2
+                        m_Play.PlayFlag = "ShootFreeThrow"
                     Else
-                        C6AA1.IsShootingFoul = False
-                        C6AA1.FoulShotsLeft = 0
-                        C6AA1.PlayFlag = "ContinuePossession"
+                        m_Play.IsShootingFoul = False
+                        m_Play.FoulShotsLeft = 0
+                        m_Play.PlayFlag = "ContinuePossession"
                         RestartShotClock()
                     End If
                 Else
-                    If C6AA1.PassedOffDrive = False And C6AA1.PassedOffDouble = False Then
+                    If m_Play.PassedOffDrive = False And m_Play.PassedOffDouble = False Then
                         intCheck = Int(100 * Rnd()) + 1
                         ' DefenseSet 2 forces 100, so that defense never stops a pass.
-                        If C6AA1.DefenseSet = 2 Then intCheck = 100
+                        If m_Play.DefenseSet = 2 Then intCheck = 100
                         ' Otherwise rolls 1 to 2 stop the pass, which is 2 in 100. On the
                         ' no-foul-check path below the threshold is 3, which is 3 in 100.
                         If intCheck > 2 Then
-                            C6AA1.PlayStage = C6AA1.PlayStage + 1
+                            m_Play.PlayStage = m_Play.PlayStage + 1
                             howThisPlayEnded = "PassOK"
                             Me.WaitAFew(howThisPlayEnded)
-                            C6AA1.PlayResult = "PassOK"
-                            C6AA1.PlayFlag = "DetermineAction"
+                            m_Play.PlayResult = "PassOK"
+                            m_Play.PlayFlag = "DetermineAction"
                             m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                             hei()
                         Else
@@ -738,11 +738,11 @@ Partial Public Class CSimEngine
                             m_GameStatus.IsInbounds = False
                             m_GameStatus.IsTimeout = False
                             m_GameStatus.IsNewPossession = True
-                            C6AA1.NewPlayStarted = True
+                            m_Play.NewPlayStarted = True
                             CheckForSubs()
-                            C6AA1.PlayFlag = "ContinuePossession"
+                            m_Play.PlayFlag = "ContinuePossession"
                         End If
-                    ElseIf C6AA1.PassedOffDrive = True Then
+                    ElseIf m_Play.PassedOffDrive = True Then
                         ' The position is found again after the receiver changed, and the pass off
                         ' a drive is announced as PassHelp.
                         For i = 1 To 16
@@ -751,31 +751,31 @@ Partial Public Class CSimEngine
                             End If
                         Next i
                         Me.WaitAFew("PassHelp")
-                        C6AA1.PlayResult = "PassOK"
-                        C6AA1.PlayFlag = "DetermineAction"
+                        m_Play.PlayResult = "PassOK"
+                        m_Play.PlayFlag = "DetermineAction"
                         m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
-                    ElseIf C6AA1.PassedOffDouble = True Then
+                    ElseIf m_Play.PassedOffDouble = True Then
                         For i = 1 To 16
                             If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
                                 m_GameStatus.BallPosition = i
                             End If
                         Next i
                         Me.WaitAFew("PassOK")
-                        C6AA1.PlayResult = "PassOK"
-                        C6AA1.PlayFlag = "DetermineAction"
+                        m_Play.PlayResult = "PassOK"
+                        m_Play.PlayFlag = "DetermineAction"
                         m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                     End If
                 End If
             Else
-                If C6AA1.PassedOffDrive = False And C6AA1.PassedOffDouble = False Then
+                If m_Play.PassedOffDrive = False And m_Play.PassedOffDouble = False Then
                     intCheck = Int(100 * Rnd()) + 1
-                    If C6AA1.DefenseSet = 2 Then intCheck = 100
+                    If m_Play.DefenseSet = 2 Then intCheck = 100
                     If intCheck > 3 Then
-                        C6AA1.PlayStage = C6AA1.PlayStage + 1
+                        m_Play.PlayStage = m_Play.PlayStage + 1
                         howThisPlayEnded = "PassOK"
                         Me.WaitAFew(howThisPlayEnded)
-                        C6AA1.PlayResult = "PassOK"
-                        C6AA1.PlayFlag = "DetermineAction"
+                        m_Play.PlayResult = "PassOK"
+                        m_Play.PlayFlag = "DetermineAction"
                         m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                         hei()
                     Else
@@ -785,29 +785,29 @@ Partial Public Class CSimEngine
                         m_GameStatus.IsInbounds = False
                         m_GameStatus.IsTimeout = False
                         m_GameStatus.IsNewPossession = True
-                        C6AA1.NewPlayStarted = True
+                        m_Play.NewPlayStarted = True
                         CheckForSubs()
-                        C6AA1.PlayFlag = "ContinuePossession"
+                        m_Play.PlayFlag = "ContinuePossession"
                     End If
-                ElseIf C6AA1.PassedOffDrive = True Then
+                ElseIf m_Play.PassedOffDrive = True Then
                     For i = 1 To 16
                         If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
                             m_GameStatus.BallPosition = i
                         End If
                     Next i
                     Me.WaitAFew("PassHelp")
-                    C6AA1.PlayResult = "PassOK"
-                    C6AA1.PlayFlag = "DetermineAction"
+                    m_Play.PlayResult = "PassOK"
+                    m_Play.PlayFlag = "DetermineAction"
                     m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
-                ElseIf C6AA1.PassedOffDouble = True Then
+                ElseIf m_Play.PassedOffDouble = True Then
                     For i = 1 To 16
                         If m_GameStatus.PlayerWithBall = m_GameStatus.OffenseLocation(i) Then
                             m_GameStatus.BallPosition = i
                         End If
                     Next i
                     Me.WaitAFew("PassOK")
-                    C6AA1.PlayResult = "PassOK"
-                    C6AA1.PlayFlag = "DetermineAction"
+                    m_Play.PlayResult = "PassOK"
+                    m_Play.PlayFlag = "DetermineAction"
                     m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
                 End If
             End If

@@ -18,7 +18,7 @@ Partial Public Class CSimEngine
 
     Private ReadOnly Property GameSituationData As Controls
         Get
-            Return C6AA1
+            Return m_Play
         End Get
     End Property
 

@@ -44,7 +44,7 @@ Partial Public Class CSimEngine
 				If m_GameStatus.BallPosition < 12 Or m_GameStatus.BallPosition = 14 Then
 					' With DefenseSet 2 there is no one-on-one and no DrivesFaced count; the
 					' driver only moves to another outer spot.
-					If C6AA1.DefenseSet <> 2 Then
+					If m_Play.DefenseSet <> 2 Then
 						Dim OneOnOneResult As String = CheckOneonOne()
 						If hby > 0 Then
 							m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesFaced = m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesFaced + 1
@@ -87,7 +87,7 @@ Partial Public Class CSimEngine
 							End If
 							' Help rotates only when no pass off a drive has happened. Without
 							' help, bHelpDefense stays False and the decision below is a shot.
-							If Not C6AA1.PassedOffDrive Then
+							If Not m_Play.PassedOffDrive Then
 								If m_GameStatus.BallPosition = 16 Then
 									' And and Or do not short-circuit here, so m_OnCourt is indexed with
 									' DefenseLocation(15) even when that spot holds 0, and m_OnCourt
@@ -265,7 +265,7 @@ Partial Public Class CSimEngine
 									End If
 								Loop
 							End If
-								If Not C6AA1.PassedOffDrive Then
+								If Not m_Play.PassedOffDrive Then
 									If m_GameStatus.BallPosition = 16 Then
 										If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 											' In this branch the helper is written to
@@ -439,7 +439,7 @@ Partial Public Class CSimEngine
 						End If
 					End If
 				Else
-					If C6AA1.DefenseSet <> 2 AndAlso hby > 0 Then
+					If m_Play.DefenseSet <> 2 AndAlso hby > 0 Then
 						SpotRand = VB.Int(VB.Rnd() * 100) + 1
 						' The defender follows the driver to 16 with a chance of Rating_Defender
 						' minus 10 percent. Example: a rating of 75 accepts draws 1 to 65, a 65
@@ -447,7 +447,7 @@ Partial Public Class CSimEngine
 						If SpotRand <= m_OnCourt(m_GameStatus.Defenders, hby).Rating_Defender - 10 Then
 							m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
 							m_GameStatus.DefenseLocation(16) = hby
-							If Not C6AA1.PassedOffDrive Then
+							If Not m_Play.PassedOffDrive Then
 								If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 									m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
 									m_GameStatus.DefenseLocation(15) = 0
@@ -465,7 +465,7 @@ Partial Public Class CSimEngine
 									HelpFrom = 13
 								End If
 							End If
-						ElseIf Not C6AA1.PassedOffDrive Then
+						ElseIf Not m_Play.PassedOffDrive Then
 							' Here the helper may not come from the spot the ball is on, since the
 							' driver leaves that spot for 16 below.
 							If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) And m_GameStatus.BallPosition <> 15 Then
@@ -501,8 +501,8 @@ Partial Public Class CSimEngine
 					' clock is at 5 or more.
 					If Not bHelpDefense Or m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing < 85 Or m_GameStatus.OffenseLocation(HelpFrom) = 0 Or m_GameStatus.ShotClock < 5 Then
 						AddPotentialAssistEffect(1)
-						C6AA1.PlayerDecision = "Shot"
-						C6AA1.PlayFlag = "CarryOutAction"
+						m_Play.PlayerDecision = "Shot"
+						m_Play.PlayFlag = "CarryOutAction"
 					Else
 						SpotRand = VB.Int(100 * VB.Rnd()) + 1
 						' The pass chance is Passing over Passing plus Scoring, truncated.
@@ -510,21 +510,21 @@ Partial Public Class CSimEngine
 						If SpotRand <= VB.Int(m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing / (m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Passing + m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Scoring) * 100) Then
 							' While this stays True, no help rotation is simulated on a drive, so
 							' the decision after such a drive is always a shot.
-							C6AA1.PassedOffDrive = True
-							C6AA1.PassTarget = m_GameStatus.OffenseLocation(HelpFrom)
-							C6AA1.PlayerDecision = "Pass"
-							C6AA1.PlayFlag = "CarryOutAction"
+							m_Play.PassedOffDrive = True
+							m_Play.PassTarget = m_GameStatus.OffenseLocation(HelpFrom)
+							m_Play.PlayerDecision = "Pass"
+							m_Play.PlayFlag = "CarryOutAction"
 						Else
 							AddPotentialAssistEffect(1)
-							C6AA1.PlayerDecision = "Shot"
-							C6AA1.PlayFlag = "CarryOutAction"
+							m_Play.PlayerDecision = "Shot"
+							m_Play.PlayFlag = "CarryOutAction"
 						End If
 					End If
 				Else
 					HandleTurnOver()
 					MoveToNewBasket()
 					CheckForSubs()
-					C6AA1.PlayFlag = "ContinuePossession"
+					m_Play.PlayFlag = "ContinuePossession"
 				End If
 			Else
 				HandleTurnOver()
@@ -533,10 +533,10 @@ Partial Public Class CSimEngine
 				' Draws 20 to 100 give a fast break, an 81 percent chance, but only with the ball
 				' at 3 or below, 6 or 7. Otherwise the ball goes back to 1.
 				If FastBreakRand >= 20 And (m_GameStatus.BallPosition <= 3 Or m_GameStatus.BallPosition = 6 Or m_GameStatus.BallPosition = 7) Then
-					C6AA1.PlayFlag = "FastBreak"
+					m_Play.PlayFlag = "FastBreak"
 				Else
 					m_GameStatus.BallPosition = 1
-					C6AA1.PlayFlag = "ContinuePossession"
+					m_Play.PlayFlag = "ContinuePossession"
 				End If
 			End If
 		ElseIf Not m_GameStatus.FoulOnPlay And bMistake Then
@@ -546,25 +546,25 @@ Partial Public Class CSimEngine
 			m_GameStatus.IsInbounds = False
 			m_GameStatus.BallPosition = 0
 			CheckForSubs()
-			C6AA1.PlayFlag = "ContinuePossession"
+			m_Play.PlayFlag = "ContinuePossession"
 		ElseIf m_GameStatus.FoulOnPlay And Not bMistake Then
 			m_GameStatus.IsDeadball = True
 			CheckForSubs()
 			' Defenders 0 checks home fouls and 1 checks away fouls. Five or more team fouls give
 			' two free throws; fewer keep the possession going.
 			If m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome >= 5 Then
-				C6AA1.IsShootingFoul = True
-				C6AA1.FoulShotsLeft = 2
-				C6AA1.PlayFlag = "ShootFreeThrow"
+				m_Play.IsShootingFoul = True
+				m_Play.FoulShotsLeft = 2
+				m_Play.PlayFlag = "ShootFreeThrow"
 			ElseIf m_GameStatus.Defenders = 0 And m_GameStatus.TeamFoulsHome < 5 Then
-				C6AA1.PlayFlag = "ContinuePossession"
+				m_Play.PlayFlag = "ContinuePossession"
 			End If
 			If m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway >= 5 Then
-				C6AA1.IsShootingFoul = True
-				C6AA1.FoulShotsLeft = 2
-				C6AA1.PlayFlag = "ShootFreeThrow"
+				m_Play.IsShootingFoul = True
+				m_Play.FoulShotsLeft = 2
+				m_Play.PlayFlag = "ShootFreeThrow"
 			ElseIf m_GameStatus.Defenders = 1 And m_GameStatus.TeamFoulsAway < 5 Then
-				C6AA1.PlayFlag = "ContinuePossession"
+				m_Play.PlayFlag = "ContinuePossession"
 			End If
 		End If
 	End Sub

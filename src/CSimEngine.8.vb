@@ -45,7 +45,7 @@ Partial Public Class CSimEngine
     End Property
     Private ReadOnly Property potentials As Controls
         Get
-            Return C6AA1
+            Return m_Play
         End Get
     End Property
 

@@ -281,22 +281,22 @@ Partial Public Class CSimEngine
         'Here we will add in a modifier , for crash ratings
         If m_GameStatus.Possession = 0 Then
             'Home off v Away def.
-            If hdi(1).CrashDefReb > hdi(0).CrashOffReb Then
+            If m_Coaches(1).CrashDefReb > m_Coaches(0).CrashOffReb Then
                 'Away crashing too much
-                DefReb = DefReb + Int((DefReb * (((hdi(1).CrashDefReb - hdi(0).CrashOffReb)) / 100)))
-            ElseIf (hdi(0).CrashOffReb > hdi(1).CrashDefReb) Then
+                DefReb = DefReb + Int((DefReb * (((m_Coaches(1).CrashDefReb - m_Coaches(0).CrashOffReb)) / 100)))
+            ElseIf (m_Coaches(0).CrashOffReb > m_Coaches(1).CrashDefReb) Then
                 'Home Crashing
-                OffReb = OffReb + Int((OffReb * (((hdi(0).CrashOffReb - hdi(1).CrashDefReb)) / 60)))
+                OffReb = OffReb + Int((OffReb * (((m_Coaches(0).CrashOffReb - m_Coaches(1).CrashDefReb)) / 60)))
             End If
         Else
             'Away off v Home def.
-            If hdi(0).CrashDefReb > hdi(1).CrashOffReb Then
+            If m_Coaches(0).CrashDefReb > m_Coaches(1).CrashOffReb Then
                 ' Home is defending here, and OffReb is the home total, so the home defensive
                 ' crash bonus goes to OffReb.
-                OffReb = OffReb + Int((OffReb * (((hdi(0).CrashDefReb - hdi(1).CrashOffReb)) / 100)))
-            ElseIf (hdi(1).CrashOffReb > hdi(0).CrashDefReb) Then
+                OffReb = OffReb + Int((OffReb * (((m_Coaches(0).CrashDefReb - m_Coaches(1).CrashOffReb)) / 100)))
+            ElseIf (m_Coaches(1).CrashOffReb > m_Coaches(0).CrashDefReb) Then
                 'Away off crashing the boards.
-                DefReb = DefReb + Int((DefReb * (((hdi(1).CrashOffReb - hdi(0).CrashDefReb)) / 60)))
+                DefReb = DefReb + Int((DefReb * (((m_Coaches(1).CrashOffReb - m_Coaches(0).CrashDefReb)) / 60)))
             End If
         End If
 
@@ -397,7 +397,7 @@ Partial Public Class CSimEngine
             ' A rebound is credited only when no foul was flagged, or when the play was a missed
             ' free throw. FoulOnPlay must still be set at this point, because it is cleared just
             ' below.
-            If m_GameStatus.FoulOnPlay = False Or (C6AA1.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True) Then
+            If m_GameStatus.FoulOnPlay = False Or (m_Play.PlayResult = "FT Miss" And m_GameStatus.FoulOnPlay = True) Then
                 If (ReboundingTeam = "Home" And WhoReb1 = "Defensive") Then
                     m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs = m_OnCourtStats(0, m_GameStatus.PlayerWithBall).DRebs + 1
                 ElseIf (ReboundingTeam = "Home" And WhoReb1 = "Offensive") Then
@@ -421,11 +421,11 @@ Partial Public Class CSimEngine
             m_GameStatus.FoulOnPlay = False
             If WhoReb1 = "Defensive" Then
                 Call MoveToNewBasket()
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
                 Call WaitAFew("DefRebound")
             Else
                 'Switch the defenders.
-                If C6AA1.DefenseSet = 1 Then
+                If m_Play.DefenseSet = 1 Then
                     'Set Defensive Locations if team is on defense
                     For i = 1 To 16
                         If m_GameStatus.OffenseLocation(i) > 0 Then
@@ -450,7 +450,7 @@ Partial Public Class CSimEngine
                                     ' Roll4 runs from 1 to 10, so the chance to crash is
                                     ' CrashOffReb in 10. For example, 3 gives 30%, 0 never crashes
                                     ' and 10 always does.
-                                    If Roll4 <= hdi(m_GameStatus.Possession).CrashOffReb Then
+                                    If Roll4 <= m_Coaches(m_GameStatus.Possession).CrashOffReb Then
                                         'Try to crash the boards
                                         'reassign the offense again
                                         m_GameStatus.OffenseLocation(i + 4) = m_GameStatus.OffenseLocation(i)
@@ -458,7 +458,7 @@ Partial Public Class CSimEngine
                                     End If
                                 ElseIf m_GameStatus.OffenseLocation(15) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(m_GameStatus.Possession).CrashOffReb Then
+                                    If Roll4 <= m_Coaches(m_GameStatus.Possession).CrashOffReb Then
                                         'Try to crash the boards
                                         'reassign the offense again
                                         m_GameStatus.OffenseLocation(15) = m_GameStatus.OffenseLocation(i)
@@ -466,7 +466,7 @@ Partial Public Class CSimEngine
                                     End If
                                 ElseIf m_GameStatus.OffenseLocation(14) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(m_GameStatus.Possession).CrashOffReb Then
+                                    If Roll4 <= m_Coaches(m_GameStatus.Possession).CrashOffReb Then
                                         'Try to crash the boards
                                         'reassign the offense again
                                         m_GameStatus.OffenseLocation(14) = m_GameStatus.OffenseLocation(i)
@@ -479,7 +479,7 @@ Partial Public Class CSimEngine
                             If m_GameStatus.DefenseLocation(i) > 0 Then
                                 If m_GameStatus.DefenseLocation(i + 4) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(m_GameStatus.Defenders).CrashDefReb Then
+                                    If Roll4 <= m_Coaches(m_GameStatus.Defenders).CrashDefReb Then
                                         'Try to crash the boards
                                         'reassign the defense again
                                         m_GameStatus.DefenseLocation(i + 4) = m_GameStatus.DefenseLocation(i)
@@ -487,7 +487,7 @@ Partial Public Class CSimEngine
                                     End If
                                 ElseIf m_GameStatus.DefenseLocation(15) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(m_GameStatus.Defenders).CrashDefReb Then
+                                    If Roll4 <= m_Coaches(m_GameStatus.Defenders).CrashDefReb Then
                                         'Try to crash the boards
                                         'reassign the defense again
                                         m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(i)
@@ -495,7 +495,7 @@ Partial Public Class CSimEngine
                                     End If
                                 ElseIf m_GameStatus.DefenseLocation(14) = 0 Then
                                     Roll4 = Int(Rnd() * 10) + 1
-                                    If Roll4 <= hdi(m_GameStatus.Defenders).CrashDefReb Then
+                                    If Roll4 <= m_Coaches(m_GameStatus.Defenders).CrashDefReb Then
                                         'Try to crash the boards
                                         'reassign the defense again
                                         m_GameStatus.DefenseLocation(14) = m_GameStatus.DefenseLocation(i)
@@ -512,15 +512,15 @@ Partial Public Class CSimEngine
                     YesNo = Int(100 * Rnd()) + 1
                     If YesNo >= 10 Then
                         'Figure out which shot to go to next.
-                        C6AA1.PlayerDecision = "Shot"
-                        C6AA1.PlayFlag = "CarryOutAction"
+                        m_Play.PlayerDecision = "Shot"
+                        m_Play.PlayFlag = "CarryOutAction"
                     Else
-                        C6AA1.PlayFlag = "ContinuePossession"
+                        m_Play.PlayFlag = "ContinuePossession"
                     End If
                 Else
-                    C6AA1.PlayFlag = "ContinuePossession"
+                    m_Play.PlayFlag = "ContinuePossession"
                 End If
-                C6AA1.SecondChance = True
+                m_Play.SecondChance = True
                 ' Possession does not change on an offensive rebound, so the touch is credited to
                 ' the shooting team.
                 m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
@@ -538,7 +538,7 @@ Partial Public Class CSimEngine
                 ' The dead ball comes before CheckForSubs, so substitutions can happen before the
                 ' inbound.
                 CheckForSubs()
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             Else
                 RestartShotClock()
                 'Reset the foul flag.
@@ -549,7 +549,7 @@ Partial Public Class CSimEngine
                 WaitAFew(NewRebounderWho)
                 m_GameStatus.IsInbounds = False
                 CheckForSubs()
-                C6AA1.PlayFlag = "ContinuePossession"
+                m_Play.PlayFlag = "ContinuePossession"
             End If
         End If
     End Sub

@@ -8,7 +8,7 @@ Partial Public Class CSimEngine
     ''' <summary>
     ''' Bounds are inclusive upper bounds, so (1, 5) holds 2 x 6 = 12 elements, indexed 0-1 by 0-5.
     ''' </summary>
-    Dim hcb(1, 5) As Short
+    Dim m_Lineup(1, 5) As Short
     Dim hcc As Short
     Dim hcd As String
     Dim hce As Boolean
@@ -21,14 +21,14 @@ Partial Public Class CSimEngine
     Dim m_OnCourtStats(1, 5) As BoxscoreStats
     Dim m_Teams(1) As TeamBasic
     Dim m_Roster(1, 12) As PlayerInfo
-    Dim hdi(1) As CoachBasic
-    Dim hdj As Referee
+    Dim m_Coaches(1) As CoachBasic
+    Dim m_Referee As Referee
     Dim m_GameStatus As New CoreInfo
     ''' <summary>
     ''' Same 2 x 13 shape as m_Roster; writing 0 To changes nothing, since arrays start at zero.
     ''' </summary>
     Dim m_RosterStats(0 To 1, 0 To 12) As BoxscoreStats
-    Dim C6AA1 As New Controls
+    Dim m_Play As New Controls
     Public HomeID As Short
     Public VisitorID As Short
     Public HomeJersey As Short
