@@ -12,7 +12,7 @@ Partial Public Class CGameEngine
     ''' then shot or pass. It leaves m_Play.PlayFlag as CarryOutAction, FastBreak, ContinuePossession
     ''' or ShootFreeThrow.
     ''' </summary>
-    Private Sub gxi()
+    Private Sub ExecuteDrive()
 
         Dim CanMakeOffPass As Boolean       '// can the offense pass if the ball isn't stolen
         Dim IsOffensiveTurnover As Boolean  '// turnover

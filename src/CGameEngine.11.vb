@@ -10,7 +10,7 @@ Partial Public Class CGameEngine
 	Private gtr As Short
 	
 
-	Private Sub gxj()
+	Private Sub TakeShot()
 		
 		Dim fGoals As Boolean
 		Dim lFound As Boolean
@@ -177,15 +177,15 @@ Partial Public Class CGameEngine
 			m_Play.PlayResult = player
 			
 			If player = "2 Points" Then
-				Call gxs("Made2")
+				Call WritePlayByPlay("Made2")
 			ElseIf player = "3 Points" Then 
-				Call gxs("Made3")
+				Call WritePlayByPlay("Made3")
 			ElseIf player = "Miss" Then 
-				Call gxs("Missed")
+				Call WritePlayByPlay("Missed")
 			ElseIf player = "Block" Then 
-				Call gxs("Blocked")
+				Call WritePlayByPlay("Blocked")
 			ElseIf player = "Block2" Then
-				Call gxs("Blocked2")
+				Call WritePlayByPlay("Blocked2")
 			End If
 			
 			m_Play.PlayStage = m_Play.PlayStage + 1

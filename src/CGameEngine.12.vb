@@ -14,7 +14,7 @@ Partial Public Class CGameEngine
     ''' draws the rebounding team, then the player. Then it credits the stat, runs the clock and
     ''' sets the next play. Some misses end as a team rebound with a dead ball instead.
     ''' </summary>
-    Private Sub gxk()
+    Private Sub ReboundBall()
         Dim pick As Short
         Dim homeReb() As Short
         Dim awayReb() As Short
@@ -371,11 +371,11 @@ Partial Public Class CGameEngine
             End If
             m_GameStatus.FoulOnPlay = False
             If rebType = "Defensive" Then
-                ' StatusEndPlay runs before gxs and the popup, both of which read m_GameStatus.Possession. Keep
+                ' StatusEndPlay runs before WritePlayByPlay and the popup, both of which read m_GameStatus.Possession. Keep
                 ' this order.
                 StatusEndPlay()
                 m_Play.PlayFlag = "ContinuePossession"
-                gxs("DefRebound")
+                WritePlayByPlay("DefRebound")
                 ' Only "Block" hides the popup, and "Block2" still shows it.
                 If gtw <> "Block" Then
                     ' + binds tighter than &, so the popup shows the sum of DRebs and ORebs. For
@@ -475,7 +475,7 @@ Partial Public Class CGameEngine
                 ' Marks the possession as a second chance and counts a touch for the rebounder.
                 m_Play.SecondChance = True
                 m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = CShort(m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1)
-                gxs("OffRebound")
+                WritePlayByPlay("OffRebound")
                 If gtw <> "Block" Then
                     frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " (" & m_Teams(m_GameStatus.Possession).TeamAbbrev & ") - " & m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DRebs + m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).ORebs & " REB"
                     SetLogos(League.GetLogoPath() & m_Teams(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
@@ -491,7 +491,7 @@ Partial Public Class CGameEngine
                 m_GameStatus.FoulOnPlay = False
                 m_GameStatus.IsDeadball = True
                 m_GameStatus.BallPosition = 1
-                gxs(teamRebPlay)
+                WritePlayByPlay(teamRebPlay)
                 m_GameStatus.IsInbounds = False
                 CheckForSubs()
                 m_Play.PlayFlag = "ContinuePossession"
@@ -505,7 +505,7 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsDeadball = True
                 StatusEndPlay()
                 m_GameStatus.BallPosition = 0
-                gxs(teamRebPlay)
+                WritePlayByPlay(teamRebPlay)
                 m_GameStatus.IsInbounds = False
                 CheckForSubs()
                 m_Play.PlayFlag = "ContinuePossession"

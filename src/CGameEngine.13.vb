@@ -303,7 +303,7 @@ Partial Public Class CGameEngine
 			MyPlayType.PlayFlag = "ContinuePossession"
 			
 			'Move played based on the rebound (see RunPlayBallHandler for details)'
-			gxs("DefRebound")
+			WritePlayByPlay("DefRebound")
 			
 			'Set speed flag'
 			CurrentPlayIs = "DefReb"
@@ -341,7 +341,7 @@ Partial Public Class CGameEngine
 			MyPlayerStats(MyState.Possession, MyState.PlayerWithBall).Touches = MyPlayerStats(MyState.Possession, MyState.PlayerWithBall).Touches + 1
 			
 			'Move the played based on OR (See run play handler for details)'
-			gxs("OffRebound")
+			WritePlayByPlay("OffRebound")
 			
 			'Speed flag'
 			CurrentPlayIs = "HC"
@@ -373,7 +373,7 @@ Partial Public Class CGameEngine
 		ThePoints = 0
 		
 		'This sub holds all logic about Free Throw 1 execution'
-		gxy()
+		SetFreeThrowLayout()
 		
 		'Determine ball position for return pass'
 		MyState.BallPosition = 14
@@ -586,7 +586,7 @@ Partial Public Class CGameEngine
 			End If
 		Next 
 		
-		gxz()
+		SetFreeThrow2Layout()
 		
 		'Determine ball position for return pass'
 		MyState.BallPosition = 14

@@ -230,7 +230,7 @@ Partial Public Class CGameEngine
                 End If
             End If
 
-            Call gxs(strPlayText)
+            Call WritePlayByPlay(strPlayText)
 
             'Adjust plus/minus for players on and off the floor
             If intTimeOnFloor > 0 Then

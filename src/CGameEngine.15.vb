@@ -12,7 +12,7 @@ Partial Public Class CGameEngine
     ''' mode that matches no branch writes nothing but still scrolls the log. mode is only read,
     ''' never changed.
     ''' </summary>
-    Private Sub gxs(ByRef mode As String)
+    Private Sub WritePlayByPlay(ByRef mode As String)
         ' The roll that picks which line of a mode is used.
         Dim sev As Short
         ' Made2, Made3 and Missed have 20 variants and every other mode has five. A mode given

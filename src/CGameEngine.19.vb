@@ -4,7 +4,7 @@ Partial Public Class CGameEngine
   ''' Play 1 uses one fixed formation. Slots 1 to 5 always get the same spots, and PlayerWithBall is
   ''' not read. Every path sets all positions and the ball before setupsubs runs once at the end.
   ''' </summary>
-  Private Sub gxw()
+  Private Sub SetBackcourtInboundLayout()
 
     ' Purpose : Run play 1 which is a quick slant pass play - really
     '           a screen pass to a fast wr.
@@ -223,7 +223,7 @@ Partial Public Class CGameEngine
   ''' Play 2 moves the carrier and two wide players to one side of the field, with slots 4 and 5
   ''' deeper. The defenders are placed by the coverage table.
   ''' </summary>
-  Private Sub gxx()
+  Private Sub SetFrontcourtInboundLayout()
 
     Dim TheTarget() As Short
     ' ReDim(5) gives indices 0 to 5. Slot 0 is unused so that target numbers line up with player
@@ -409,7 +409,7 @@ Partial Public Class CGameEngine
   ''' Play 3 uses a fixed defensive set that ignores DefenseSet and the coverage table. Its second
   ''' layout is the first turned half a turn: Left pairs sum to 999 and Top pairs sum to 604.
   ''' </summary>
-  Private Sub gxy()
+  Private Sub SetFreeThrowLayout()
 
     Dim TheTargetOne, TheTargetTwo, TheTargetThree, TheTargetFour As Short
 
@@ -606,7 +606,7 @@ Partial Public Class CGameEngine
   ' Runs Play 4
 
   '   *****************************************************************
-  Private Sub gxz()
+  Private Sub SetFreeThrow2Layout()
 
     ' Play 4 leaves the carrier on the back spot and groups the four outlet receivers close
     ' together. The defenders get fixed spots that ignore DefenseSet.
@@ -781,12 +781,12 @@ Partial Public Class CGameEngine
   End Sub
 
   ''' <summary>
-  ''' The halftime content is filled and gya runs before the form is made visible, so it never
+  ''' The halftime content is filled and FillPostGame runs before the form is made visible, so it never
   ''' appears with content that has not been filled in yet.
   ''' </summary>
   Public Sub ShowHalftime()
     frmPostGame.DisplayHalf()
-    gya()
+    FillPostGame()
     frmPostGame.Visible = True
   End Sub
 
@@ -796,7 +796,7 @@ Partial Public Class CGameEngine
   ''' </summary>
   Public Sub ShowPostGame()
     frmPostGame.DisplayEnd()
-    gya()
+    FillPostGame()
     frmPostGame.Visible = True
   End Sub
 End Class

@@ -46,7 +46,7 @@ Partial Public Class CGameEngine
     Private BCAAA As DataTable
     Private CCAA1 As DataTable
 
-    Private Sub gya()
+    Private Sub FillPostGame()
         Dim I As Short
         Dim POTPlayer(2) As Short
 

@@ -3,7 +3,7 @@ Partial Public Class CGameEngine
     ''' Post-game bookkeeping for the game in m_GameStatus, m_Roster, m_RosterStats and m_Teams. It runs at most once per game,
     ''' guarded by EndGameCalled.
     ''' </summary>
-    Private Sub C2AA1()
+    Private Sub CompleteGame()
 
         Dim updateattendance As Boolean
         Dim ctr2 As Short

@@ -447,7 +447,7 @@ Partial Public Class CGameEngine
 		ElseIf tempstolen And Not m_GameStatus.FoulOnPlay Then
 			m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals = m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals + 1
 			m_GameStatus.BasketScored = False
-			gxs("DribbleStolen")
+			WritePlayByPlay("DribbleStolen")
 		End If
 		CheckForStolenDribble = tempstolen
 	End Function
@@ -513,9 +513,9 @@ Partial Public Class CGameEngine
 			m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals = m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals + 1
 			m_GameStatus.BasketScored = False
 			Dim tempplayer As Short = m_GameStatus.PlayerWithBall
-			' The ball goes to the stealing defender's index before gxs runs.
+			' The ball goes to the stealing defender's index before WritePlayByPlay runs.
 			m_GameStatus.PlayerWithBall = gtq
-			gxs("PassStolen")
+			WritePlayByPlay("PassStolen")
 		End If
 		CheckForStolenPass = tempstolen
 	End Function
@@ -531,7 +531,7 @@ Partial Public Class CGameEngine
 		' rolls 90 to 100 pass, which is 11 percent.
 		If temproll > 99 Then
 			tempeight = True
-			gxs("EightSeconds")
+			WritePlayByPlay("EightSeconds")
 		Else
 			tempeight = False
 		End If
@@ -561,17 +561,17 @@ Partial Public Class CGameEngine
 		tempchance = tempchance + tempenergy
 		If tempchance >= temproll Then
 			tempmistake = True
-			' The dead ball state is set before ResetShotClock and gxs run.
+			' The dead ball state is set before ResetShotClock and WritePlayByPlay run.
 			m_GameStatus.IsDeadball = True
 			m_GameStatus.IsInbounds = False
 			m_GameStatus.IsTimeout = False
 			ResetShotClock()
 			If m_Play.PlayerDecision = "Shot" Then
-				gxs("BadShotDribble")
+				WritePlayByPlay("BadShotDribble")
 			ElseIf m_Play.PlayerDecision = "Pass" Then
-				gxs("BadPass")
+				WritePlayByPlay("BadPass")
 			Else
-				gxs("BadDribble")
+				WritePlayByPlay("BadDribble")
 			End If
 			gtq = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		Else

@@ -412,7 +412,7 @@ Partial Public Class CGameEngine
             End If
 
             _CheckingPlayer = x
-            gxs("Foul")
+            WritePlayByPlay("Foul")
 
         End If
 
@@ -500,7 +500,7 @@ Partial Public Class CGameEngine
             End If
 
             _CheckingPlayer = DefGuy
-            gxs("OffFoul")
+            WritePlayByPlay("OffFoul")
 
         End If
 
@@ -531,7 +531,7 @@ Partial Public Class CGameEngine
 
         If InjuryNumber = 1 Then
             CheckForInjury = True
-            gxs("Injury")
+            WritePlayByPlay("Injury")
         Else
             CheckForInjury = False
         End If
@@ -762,45 +762,45 @@ Partial Public Class CGameEngine
         If PlayerDecision = "Pass" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            gxs("PassNormal")
+            WritePlayByPlay("PassNormal")
         ElseIf PlayerDecision = "PassDef" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            gxs("PassDef")
+            WritePlayByPlay("PassDef")
             PlayerDecision = "Pass"
         ElseIf PlayerDecision = "PassHt" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            gxs("PassHt")
+            WritePlayByPlay("PassHt")
             PlayerDecision = "Pass"
         ElseIf PlayerDecision = "PassWt" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            gxs("PassWt")
+            WritePlayByPlay("PassWt")
             PlayerDecision = "Pass"
         ElseIf PlayerDecision = "PassDoubled" Then
             dice = GetPassOption()
             _CurrentAction.PassTarget = dice
-            gxs("PassDoubled")
+            WritePlayByPlay("PassDoubled")
             PlayerDecision = "Pass"
         ElseIf PlayerDecision = "Shot" Then
-            gxs("ShotNormal")
+            WritePlayByPlay("ShotNormal")
         ElseIf PlayerDecision = "ShotDef" Then
-            gxs("ShotDef")
+            WritePlayByPlay("ShotDef")
             PlayerDecision = "Shot"
         ElseIf PlayerDecision = "ShotHt" Then
-            gxs("ShotHt")
+            WritePlayByPlay("ShotHt")
             PlayerDecision = "Shot"
         ElseIf PlayerDecision = "ShotWt" Then
-            gxs("ShotWt")
+            WritePlayByPlay("ShotWt")
             PlayerDecision = "Shot"
         ElseIf PlayerDecision = "ShotOpen" Then
-            gxs("ShotOpen")
+            WritePlayByPlay("ShotOpen")
             PlayerDecision = "Shot"
         ElseIf PlayerDecision = "Drive" Then
-            gxs("DriveNormal")
+            WritePlayByPlay("DriveNormal")
         ElseIf PlayerDecision = "Dribble" Then
-            gxs("Dribble")
+            WritePlayByPlay("Dribble")
         End If
 
 

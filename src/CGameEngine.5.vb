@@ -513,7 +513,7 @@ Partial Public Class CGameEngine
         ' modfiy the scoreboard array and display what quarter the game is
         Call UpdateScoreboard()
         ' see if a player has fouled out
-        Call gwx()
+        Call RunComputerCoach()
 
         Select Case m_GameStatus.Minutes ' if minutes is below zero, we will still have 0 on the clock
             Case 12            ' start of a quarter; the first quarter opens with a jump ball
@@ -624,12 +624,12 @@ ScoringQuarterTime:
             Case "NewQ"
                 ' A new period rebuilds the lineups and flags the next run to continue. No
                 ' possession is played on this tick.
-                BAAAA()
+                EndPeriod()
                 m_Play.PlayFlag = "ContinuePossession"
             Case "EndGame"
-                C2AA1()
+                CompleteGame()
             Case Else
-                CAAA1()
+                RunPlayStep()
         End Select
 
     End Sub

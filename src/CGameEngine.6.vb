@@ -8,7 +8,7 @@ Partial Public Class CGameEngine
 	Dim gvz() As CheckBox
 	Dim B9AAA() As CheckBox
 	
-	Private Sub gwx()
+	Private Sub RunComputerCoach()
 		
 		Dim TEMPRND As Short
 		Dim RN As Short
@@ -390,7 +390,7 @@ Partial Public Class CGameEngine
 		End With
 	End Sub
 	
-	Private Sub BAAAA()
+	Private Sub EndPeriod()
 		
 		' The closing score is stored before Quarter advances. Quarter 2 goes to slot 8, quarter 4
 		' to slot 16 and Quarter 6 to slot 18, and every period after 7 shares slot 20.

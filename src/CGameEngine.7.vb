@@ -11,7 +11,7 @@ Partial Public Class CGameEngine
     ''' one per call), then rolls player tempers, then either handles a timeout or runs the play
     ''' step named by PlayFlag.
     ''' </summary>
-    Private Sub CAAA1()
+    Private Sub RunPlayStep()
 
         Dim Random_Renamed As Short
         Dim i, j, X As Short
@@ -132,7 +132,7 @@ Partial Public Class CGameEngine
                         ' (27 of 95).
                         j = Int(95 * Rnd()) + 1
                         If j >= Int((m_OnCourt(i, X).Attitude * 0.55) + (PlayerList.Item(m_OnCourt(i, X).PlayerID).Personality * 0.45)) Then
-                            gwy(i, X)
+                            RollRefereeResponse(i, X)
                         End If
                     End If
                 Next X
@@ -181,15 +181,15 @@ Partial Public Class CGameEngine
             TimeOut()
             Exit Sub
         ElseIf m_Play.PlayFlag = "JumpBall" Then
-            gwz()
+            RunJumpBall()
         ElseIf m_Play.PlayFlag = "ContinuePossession" Then
-            gxa()
+            ContinuePossession()
         ElseIf m_Play.PlayFlag = "InboundBall" Then
-            gxc()
+            InboundBall()
         ElseIf m_Play.PlayFlag = "RunPress" Then
             CheckBasicPlayStarters()
         ElseIf m_Play.PlayFlag = "BringBallUp" Then
-            gxd()
+            BringBallUp()
         ElseIf m_Play.PlayFlag = "DetermineAction" Then
             SetBallUpPlayers()
         ElseIf m_Play.PlayFlag = "DetermineAction2" Then
@@ -197,7 +197,7 @@ Partial Public Class CGameEngine
         ElseIf m_Play.PlayFlag = "CarryOutAction" Then
             CarryOutPlay()
         ElseIf m_Play.PlayFlag = "ReboundBall" Then
-            gxk()
+            ReboundBall()
         ElseIf m_Play.PlayFlag = "ReboundBallFT" Then
             ReboundDefense()
         ElseIf m_Play.PlayFlag = "ShootFreeThrow" Then
@@ -254,7 +254,7 @@ Partial Public Class CGameEngine
                 SetLogos(League.GetLogoPath & m_Teams(0).LogoPath, frmGameScreen.imgPopupLogo)
                 frmGameScreen.PopupTimer.Enabled = True
             End If
-            ' At -8 or lower a technical is flagged, and CAAA1 calls it on its next run.
+            ' At -8 or lower a technical is flagged, and RunPlayStep calls it on its next run.
             If m_Referee.HomeFavor <= -8 And m_Referee.HomeTechs <= 2 Then
                 m_GameStatus.HomeTech = True
             End If

@@ -10,7 +10,7 @@ Partial Public Class CGameEngine
     ''' Rolls the referee's response for player i of team e (0 = home, any other value = visitor),
     ''' updates that team's favor count and may call a technical.
     ''' </summary>
-    Private Sub gwy(ByRef e As Short, ByRef i As Short)
+    Private Sub RollRefereeResponse(ByRef e As Short, ByRef i As Short)
 
         Dim k As Short
         'CHANGE FOR 24 SECOND GAME
@@ -117,7 +117,7 @@ Partial Public Class CGameEngine
     ''' Sets up the opening tip. The jump-ball winner gets possession, and the arrow and Defenders
     ''' go to the other team.
     ''' </summary>
-    Private Sub gwz()
+    Private Sub RunJumpBall()
 
         Dim ShortETime As Short
         Dim JumpBall As Short
@@ -193,7 +193,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.butTimeout0.Enabled = False
         End Select
 
-        gxs("JumpBall")
+        WritePlayByPlay("JumpBall")
 
         gtt = "JumpBall"
 
@@ -205,7 +205,7 @@ Partial Public Class CGameEngine
     ''' Clears per-play state before the next play. TimeOutTeam -1 means no team, since 0 and 1 are
     ''' teams.
     ''' </summary>
-    Private Sub gxa()
+    Private Sub ContinuePossession()
 
         m_Play.PlayerDecision = ""
         m_Play.DesiredLocation = ""
@@ -225,9 +225,9 @@ Partial Public Class CGameEngine
         TimeOutTeam = -1
 
 
-        ' gxb runs first so a new possession is set up before PlayFlag is chosen from IsInbounds
+        ' StartNewPossession runs first so a new possession is set up before PlayFlag is chosen from IsInbounds
         ' and BallPosition.
-        If m_GameStatus.IsNewPossession = True Then gxb()
+        If m_GameStatus.IsNewPossession = True Then StartNewPossession()
 
         If m_GameStatus.IsInbounds = False Then
             m_Play.PlayFlag = "InboundBall"
@@ -243,7 +243,7 @@ Partial Public Class CGameEngine
     ''' Starts a possession. It picks the defense, logs a score line, sets pace and offense, and may
     ''' run clock before play begins.
     ''' </summary>
-    Private Sub gxb()
+    Private Sub StartNewPossession()
 
         Dim ShortETime As Short
 
@@ -282,7 +282,7 @@ Partial Public Class CGameEngine
         End If
         m_Play.OffenseSet = GetOffenseSet()    '0 = Motion; 1 = Dribble Drive; 2 = Shuffle
 
-        ' Cleared here so gxa does not rerun this setup on later plays of the same possession.
+        ' Cleared here so ContinuePossession does not rerun this setup on later plays of the same possession.
         m_GameStatus.IsNewPossession = False
 
         ' Runoff happens only with 15 or more on the shot clock and at least a minute left.
@@ -309,7 +309,7 @@ Partial Public Class CGameEngine
 
     End Sub
     'COMPLETE - THIS IS COMPLETE
-    Private Sub gxc()
+    Private Sub InboundBall()
 
         'THIS FUNCTION HANDLES THE INBOUND PLAY; IN ALL UN-TOUCH SITUATIONS THE PLAYER
         'INBOUNDING IS RANDOMIZED; THE BALL POSITION IS SET TO 1 IF THE INBOUND IS FROM
@@ -345,8 +345,8 @@ Partial Public Class CGameEngine
         'DETERMINE WHICHEVER TEAM RECOVERES THE LOOSE BALL AFTER A MADE BASKET
         m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
         ' The touch above goes to the holder chosen so far, and a reassignment in the branch below
-        ' adds no touch. BallPosition 0 goes through gxw to BringBallUp. Any other value is set to
-        ' 1 and goes through gxx to DetermineAction.
+        ' adds no touch. BallPosition 0 goes through SetBackcourtInboundLayout to BringBallUp. Any other value is set to
+        ' 1 and goes through SetFrontcourtInboundLayout to DetermineAction.
         If m_GameStatus.BallPosition = 0 Then
             'THUS THE PLAY STARTED WITH THE BALL IN THE FRONT COURT
             If m_Play.DefenseSet = 3 Then     'MAN IN THE BACK
@@ -377,16 +377,16 @@ Partial Public Class CGameEngine
                 End If
 
             End If
-            gxw()
+            SetBackcourtInboundLayout()
             m_Play.PlayFlag = "BringBallUp"
         Else
             'THUS THE PLAY STARTED WITH THE BALL IN THE BACK COURT
             m_GameStatus.BallPosition = 1
-            gxx()
+            SetFrontcourtInboundLayout()
             m_Play.PlayFlag = "DetermineAction"
         End If
 
-        gxs("Inbound")
+        WritePlayByPlay("Inbound")
 
         gtt = "Pass"
 
@@ -394,7 +394,7 @@ Partial Public Class CGameEngine
 
     End Sub
     'COMPLETE
-    Private Sub gxd()
+    Private Sub BringBallUp()
 
         Dim Outlet As Short
         Dim C28 As Short
@@ -410,13 +410,13 @@ Partial Public Class CGameEngine
             Outlet = GetOutlet()
             ' If GetOutlet picks the current holder, no pass is shown and no assist is pending.
             If m_GameStatus.PlayerWithBall = Outlet Then
-                gxs("BallUp")
+                WritePlayByPlay("BallUp")
             Else
                 ' The passer is the potential assister only for the Outlet play. It is reset to 0
                 ' afterwards so it does not carry into later plays.
                 m_GameStatus.PotentialAssistBy = m_GameStatus.PlayerWithBall
                 m_GameStatus.PlayerWithBall = Outlet
-                gxs("Outlet")
+                WritePlayByPlay("Outlet")
                 m_GameStatus.PotentialAssistBy = 0
                 m_Play.OffenseSet = GetOffenseSet() '0=Motion;1=Dribble Drive;2=Shuffle
                 ' Court sides switch after quarter 2. Each team's ball offset flips between -18
@@ -447,13 +447,13 @@ Partial Public Class CGameEngine
             ' After a made basket only BallPosition 0 is handled. Otherwise clearing BasketScored
             ' is all that happens.
             If m_GameStatus.BallPosition = 0 Then
-                ' DefenseSet 3 (Man In the Back in the list in gxb) skips the runoff and ball-up
+                ' DefenseSet 3 (Man In the Back in the list in StartNewPossession) skips the runoff and ball-up
                 ' and hands over to CheckBasicPlayStarters at PressStage 1.
                 If m_Play.DefenseSet < 3 Then     'NOT MAN IN THE BACK
                     m_GameStatus.BallPosition = 1
                     C2 = GetTimeOffClock(2, 5)
                     TakeTimeOff(C2)
-                    gxs("BallUp")
+                    WritePlayByPlay("BallUp")
                     m_Play.PlayFlag = "DetermineAction"
 
                     gtt = "BallUp"

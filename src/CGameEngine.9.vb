@@ -75,7 +75,7 @@ Partial Public Class CGameEngine
                         Game.BallPosition = 1
                         Play.PlayFlag = "DetermineAction"
                         BallUp = True
-                        gxs("BallUp")
+                        WritePlayByPlay("BallUp")
                         tmAction = "HalfUp"
                         frmGameScreen.MoveTimer.Enabled = True
 
@@ -137,7 +137,7 @@ Partial Public Class CGameEngine
                         ElseIf Stolen = False And MadeMiss = False And EightSeconds = False And Game.FoulOnPlay = False Then
                             Game.BallPosition = 1
                             Play.PlayFlag = "DetermineAction"
-                            gxs("BallUp")
+                            WritePlayByPlay("BallUp")
                             BallUp = True
                             tmAction = "BallUp"
                             frmGameScreen.MoveTimer.Enabled = True
@@ -276,13 +276,13 @@ Partial Public Class CGameEngine
                 PassBall()
 
             Case "Drive"
-                gxi()
+                ExecuteDrive()
 
             Case "Dribble"
                 DribbleForward()
 
             Case "Shot"
-                gxj()
+                TakeShot()
         End Select
     End Sub
 
@@ -381,13 +381,13 @@ Partial Public Class CGameEngine
                             ' PlayStage advances only on ordinary passes. Passes off a drive or a
                             ' double leave the stage unchanged.
                             Play.PlayStage = Play.PlayStage + 1
-                            gxs("PassOK")
+                            WritePlayByPlay("PassOK")
                             Play.PlayResult = "PassOK"
                             Play.PlayFlag = "DetermineAction"
                             m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                             SetPlayerLocations()
                         Case Else
-                            gxs("PassStop")
+                            WritePlayByPlay("PassStop")
                             Game.IsDeadball = True
                             Game.IsInbounds = False
                             Game.IsTimeout = False
@@ -402,7 +402,7 @@ Partial Public Class CGameEngine
                     For I As Short = 1 To 16
                         If Game.PlayerWithBall = Game.OffenseLocation(I) Then Game.BallPosition = I
                     Next I
-                    gxs("PassHelp")
+                    WritePlayByPlay("PassHelp")
                     Play.PlayResult = "PassOK"
                     Play.PlayFlag = "DetermineAction"
                     m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
@@ -412,7 +412,7 @@ Partial Public Class CGameEngine
                     For I As Short = 1 To 16
                         If Game.PlayerWithBall = Game.OffenseLocation(I) Then Game.BallPosition = I
                     Next I
-                    gxs("PassOK")
+                    WritePlayByPlay("PassOK")
                     Play.PlayResult = "PassOK"
                     Play.PlayFlag = "DetermineAction"
                     m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
@@ -432,14 +432,14 @@ Partial Public Class CGameEngine
                     Case Is > 3
                         'PASS WAS OK
                         Play.PlayStage = Play.PlayStage + 1
-                        gxs("PassOK")
+                        WritePlayByPlay("PassOK")
                         Play.PlayResult = "PassOK"
                         Play.PlayFlag = "DetermineAction"
                         m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                         SetPlayerLocations()
                     Case Else
                         'PASS WAS COMPLETED...IT RESULTED IN A TURNOVER... SET IT UP FOR A TURNOVER
-                        gxs("PassStop")
+                        WritePlayByPlay("PassStop")
                         Game.IsDeadball = True
                         Game.IsInbounds = False
                         Game.IsTimeout = False
@@ -454,7 +454,7 @@ Partial Public Class CGameEngine
                 For I As Short = 1 To 16
                     If Game.PlayerWithBall = Game.OffenseLocation(I) Then Game.BallPosition = I
                 Next I
-                gxs("PassHelp")
+                WritePlayByPlay("PassHelp")
                 Play.PlayResult = "PassOK"
                 Play.PlayFlag = "DetermineAction"
                 m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
@@ -464,7 +464,7 @@ Partial Public Class CGameEngine
                 For I As Short = 1 To 16
                     If Game.PlayerWithBall = Game.OffenseLocation(I) Then Game.BallPosition = I
                 Next I
-                gxs("PassOK")
+                WritePlayByPlay("PassOK")
                 Play.PlayResult = "PassOK"
                 Play.PlayFlag = "DetermineAction"
                 m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1

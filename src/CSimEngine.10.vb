@@ -14,7 +14,7 @@ Partial Public Class CSimEngine
     ''' Decides who gets a missed shot. Each side's five slots get weights, one roll picks the side,
     ''' and a second roll picks the player on that side.
     ''' </summary>
-    Private Sub hea()
+    Private Sub ReboundDefense()
 
         Dim HomeReboundOdds(5) As Short
         Dim AwayReboundOdds(5) As Short
@@ -221,7 +221,7 @@ Partial Public Class CSimEngine
     ''' plus-minus. After the last shot of the trip it sets up either a rebound or the change of
     ''' possession.
     ''' </summary>
-    Private Sub heb()
+    Private Sub FreeThrowOne()
         Dim V3 As Boolean
         Dim iLooper, Vh1 As Short
         Dim tempInt0, RoleValue, FreeThrowLotto, DeadBallCode As Short    '         ENG171008Edit
@@ -248,7 +248,7 @@ Partial Public Class CSimEngine
             ElseIf m_GameStatus.Possession = 1 Then
                 m_GameStatus.ScoreAway = m_GameStatus.ScoreAway + 1
             End If
-            hdl(1)
+            Increment_Score(1)
             FreeThrowPointsScored = 1
             m_GameStatus.BasketScored = True
             m_Play.PlayResult = "1 Point"
@@ -313,7 +313,7 @@ Partial Public Class CSimEngine
     ''' Shoots a single technical free throw. There is no rebound either way, and possession then
     ''' always goes to the team stored in hcc.
     ''' </summary>
-    Private Sub hec()
+    Private Sub FreeThrow2()
 
         m_GameStatus.IsDeadball = True
         m_GameStatus.IsInbounds = False
@@ -356,7 +356,7 @@ Partial Public Class CSimEngine
             ElseIf m_GameStatus.Possession = 1 Then
                 m_GameStatus.ScoreAway = m_GameStatus.ScoreAway + 1
             End If
-            hdl(1)
+            Increment_Score(1)
             FreeThrowPointsScored = 1
         End If
         B3AAA = B3AAA - 1
@@ -385,7 +385,7 @@ Partial Public Class CSimEngine
     ''' Moves everyone into fast-break spots: the ball handler at 16 and up to four others at 15, 6,
     ''' 11 and 1. It then flags a fast-break shot.
     ''' </summary>
-    Private Sub hed()
+    Private Sub PassToPutback()
 
         m_GameStatus.PotentialAssistBy = 0   '         ENG171224Add
 

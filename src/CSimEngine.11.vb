@@ -88,7 +88,7 @@ Partial Public Class CSimEngine
                     End With
 
                     m_Teams(m_GameStatus.Possession).FastBreakPoints = m_Teams(m_GameStatus.Possession).FastBreakPoints + 2
-                    hdl(2)
+                    Increment_Score(2)
 
                     strResult = "FBMake"
                     ' Only a made basket swings the floor tallies, by its 2 points.
@@ -139,7 +139,7 @@ Partial Public Class CSimEngine
                     End With
 
                     m_Teams(m_GameStatus.Possession).FastBreakPoints = m_Teams(m_GameStatus.Possession).FastBreakPoints + 2
-                    hdl(2)
+                    Increment_Score(2)
 
                     strResult = "FBMake"
                     intSwingThePlayers = 2

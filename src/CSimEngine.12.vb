@@ -9,7 +9,7 @@ Partial Public Class CSimEngine
 	''' 2). OffenseLocation is indexed by spot and holds a lineup number 1 to 5, with 0 meaning
 	''' empty.
 	''' </summary>
-	Private Sub hei()
+	Private Sub SetPlayerLocations()
 		
 		Dim TestIt As Boolean
 		Dim x, y As Short

@@ -790,7 +790,7 @@ Partial Public Class CSimEngine
                         End If
                     End If
                     ' These two calls run before this game's wins and losses are added below.
-                    C2AA1()
+                    RecordHighGameStats()
                     MatchStats()
                     If GameState.ScoreHome > GameState.ScoreAway Then
                         TeamList.Item(GameTeams(0).TeamID).Wins = TeamList.Item(GameTeams(0).TeamID).Wins + 1

@@ -5,7 +5,7 @@ Partial Public Class CSimEngine
 
 
 	'Check each player's game stats against the team and league single-game records
-	Private Sub C2AA1()
+	Private Sub RecordHighGameStats()
 		Dim i, z, recordGroup As Short
         Dim statValue As Double
 
@@ -27,45 +27,45 @@ Partial Public Class CSimEngine
                 ' Item(30) is the last of the 30 ranked entries. A value must be strictly greater
                 ' than it to enter, so a tie with the lowest entry adds nothing.
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FGM") Then
-                    her("FGM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("FGM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FGM") Then
-                    her("FGM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("FGM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).FGA
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FGA") Then
-                    her("FGA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("FGA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FGA") Then
-                    her("FGA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("FGA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).FTM
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FTM") Then
-                    her("FTM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("FTM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FTM") Then
-                    her("FTM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("FTM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).FTA
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FTA") Then
-                    her("FTA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("FTA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FTA") Then
-                    her("FTA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("FTA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).FGM3
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("3PM") Then
-                    her("3PM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("3PM", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("3PM") Then
-                    her("3PM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("3PM", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).FGA3
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("3PA") Then
-                    her("3PA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("3PA", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("3PA") Then
-                    her("3PA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("3PA", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 ' A percentage counts only above 10 field-goal attempts, 5 free-throw attempts or
                 ' 5 three-point attempts. Below that it is 0, which can never be strictly greater
@@ -77,10 +77,10 @@ Partial Public Class CSimEngine
                     statValue = 0
                 End If
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FG%") Then
-                    her("FG%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("FG%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FG%") Then
-                    her("FG%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("FG%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 If m_RosterStats(i, z).FTA > 5 Then
                     statValue = m_RosterStats(i, z).FTM / m_RosterStats(i, z).FTA
@@ -88,10 +88,10 @@ Partial Public Class CSimEngine
                     statValue = 0
                 End If
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("FT%") Then
-                    her("FT%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("FT%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("FT%") Then
-                    her("FT%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("FT%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 If m_RosterStats(i, z).FGA3 > 5 Then
                     statValue = m_RosterStats(i, z).FGM3 / m_RosterStats(i, z).FGA3
@@ -99,46 +99,46 @@ Partial Public Class CSimEngine
                     statValue = 0
                 End If
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("3P%") Then
-                    her("3P%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("3P%", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("3P%") Then
-                    her("3P%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("3P%", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).Points
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Points") Then
-                    her("Points", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("Points", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Points") Then
-                    her("Points", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("Points", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).Assists
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Assists") Then
-                    her("Assists", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("Assists", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Assists") Then
-                    her("Assists", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("Assists", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 ' The rebound record uses defensive plus offensive rebounds together.
                 statValue = m_RosterStats(i, z).DRebs + m_RosterStats(i, z).ORebs
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Rebounds") Then
-                    her("Rebounds", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("Rebounds", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Rebounds") Then
-                    her("Rebounds", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("Rebounds", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).Steals
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Steals") Then
-                    her("Steals", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("Steals", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Steals") Then
-                    her("Steals", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("Steals", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
                 statValue = m_RosterStats(i, z).Blocks
                 If statValue > modGlobal.TeamGameRecordList.Item(CStr(m_Teams(i).TeamID)).Item(30).GetRecordValue("Blocks") Then
-                    her("Blocks", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
+                    SetHighRec("Blocks", m_Roster(i, z).PlayerID, m_Teams(i).TeamID, statValue, "game", "team")
                 End If
                 If statValue > modGlobal.LeagueGameRecordList.Item(CStr(recordGroup)).Item(30).GetRecordValue("Blocks") Then
-                    her("Blocks", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
+                    SetHighRec("Blocks", m_Roster(i, z).PlayerID, CShort(modGlobal.TeamList.Item(m_Teams(i).TeamID).ConferenceID), statValue, "game", "league")
                 End If
 
             Next z
@@ -150,7 +150,7 @@ Partial Public Class CSimEngine
 	''' Adds one player's single-game value to either a team's or a record group's list, filling the
 	''' holder's names, teams, value and season.
 	''' </summary>
-	Private Sub her(ByRef statName As String, ByRef playerID As Short, ByRef teamID As Short, ByRef statValue As Double, ByRef recordType As String, ByRef scope As String)
+	Private Sub SetHighRec(ByRef statName As String, ByRef playerID As Short, ByRef teamID As Short, ByRef statValue As Double, ByRef recordType As String, ByRef scope As String)
 		Dim recordValue As Double
 		Dim rank, homeTeam As Short
 		Dim cascadeFrom, oppTeam As Short

@@ -24,7 +24,7 @@ Partial Public Class CSimEngine
         m_Teams(1).TeamDefense = Int(total / 5)
     End Sub
 
-    Private Sub hdl(ByRef points As Short)
+    Private Sub Increment_Score(ByRef points As Short)
         ' Only two-point baskets from BallPosition 12 or more count as paint points.
         If m_GameStatus.BallPosition >= 12 And points = 2 Then
             m_Teams(m_GameStatus.Possession).PointsInPaint = m_Teams(m_GameStatus.Possession).PointsInPaint + points
@@ -403,7 +403,7 @@ Partial Public Class CSimEngine
     Public Sub RunPossession()
 NextStep:
         UpdateScoreboard()
-        hdm()
+        RunComputerCoach()
 
         ' Jump balls open the first quarter at 12 minutes, or at 10 for GameType 7 and up, and
         ' each overtime period at 5.
@@ -485,13 +485,13 @@ NextStep:
 
         'Check if it's time for New Quarter
         If m_Play.PlayFlag = "NewQ" Then
-            BAAAA()
+            EndPeriod()
             ' Once the new quarter is set up, play goes on with a normal possession.
             m_Play.PlayFlag = "ContinuePossession"
         ElseIf m_Play.PlayFlag = "EndGame" Then
             CompleteGame()
         Else
-            CAAA1()
+            RunPlayStep()
         End If
 
         '--- Master Loop CODE

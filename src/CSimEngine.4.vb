@@ -10,7 +10,7 @@ Partial Public Class CSimEngine
     ''' late timeouts, intentional fouls, three-point and clock strategy flags, and defensive
     ''' switches.
     ''' </summary>
-    Private Sub hdm()
+    Private Sub RunComputerCoach()
 
         Dim ALOOP As Short
         Dim CurrentPerson As Short
@@ -359,7 +359,7 @@ Partial Public Class CSimEngine
     ''' Ends the current period. It records the score, resets period state, starts the next period
     ''' with the arrow team in possession, applies fatigue, and calls a break.
     ''' </summary>
-    Private Sub BAAAA()
+    Private Sub EndPeriod()
 
         If m_GameStatus.Quarter <= 4 Then
             ' The score snapshot must be taken before Quarter is incremented. Regulation quarters
@@ -465,7 +465,7 @@ Partial Public Class CSimEngine
     ''' Resolves a pending coach technical, then lets random players drift, honours a pending
     ''' timeout, and finally runs the step named by PlayFlag.
     ''' </summary>
-    Private Sub CAAA1()
+    Private Sub RunPlayStep()
 
         Dim BLOOP, BLOOP2, Temper, DriftedPlayer As Short
 
@@ -546,9 +546,9 @@ Partial Public Class CSimEngine
                     If DriftedPlayer = 1 Then
                         Temper = Int(95 * Rnd()) + 1
                         ' Threshold is 55% attitude plus 45% personality. Example: attitude 80 and
-                        ' personality 60 give 44 + 27 = 71, so rolls 71 to 95 (25 of 95) call hdn.
+                        ' personality 60 give 44 + 27 = 71, so rolls 71 to 95 (25 of 95) call RollRefereeResponse.
                         If Temper >= Int(m_OnCourt(BLOOP, BLOOP2).Attitude * 0.55 + PlayerList.Item(m_OnCourt(BLOOP, BLOOP2).PlayerID).Personality * 0.45) Then
-                            Call hdn(BLOOP, BLOOP2)
+                            Call RollRefereeResponse(BLOOP, BLOOP2)
                         End If
                     End If
                 Next BLOOP2
@@ -598,31 +598,31 @@ Partial Public Class CSimEngine
 
         ' An unrecognised PlayFlag runs nothing.
         If m_Play.PlayFlag = "JumpBall" Then
-            Call hdo()
+            Call RunJumpBall()
         ElseIf m_Play.PlayFlag = "ContinuePossession" Then
-            Call hdp()
+            Call ContinuePossession()
         ElseIf m_Play.PlayFlag = "InboundBall" Then
-            Call hdr()
+            Call InboundBall()
         ElseIf m_Play.PlayFlag = "RunPress" Then
-            Call hdt()
+            Call CheckBasicPlayStarters()
         ElseIf m_Play.PlayFlag = "BringBallUp" Then
-            Call hds()
+            Call BringBallUp()
         ElseIf m_Play.PlayFlag = "DetermineAction" Then
-            Call hdu()
+            Call SetBallUpPlayers()
         ElseIf m_Play.PlayFlag = "DetermineAction2" Then
-            Call hdv()
+            Call CheckForPlayCompletion()
         ElseIf m_Play.PlayFlag = "CarryOutAction" Then
-            Call hdw()
+            Call CarryOutPlay()
         ElseIf m_Play.PlayFlag = "ReboundBall" Then
-            Call hdz()
+            Call ReboundBall()
         ElseIf m_Play.PlayFlag = "ReboundBallFT" Then
-            Call hea()
+            Call ReboundDefense()
         ElseIf m_Play.PlayFlag = "ShootFreeThrow" Then
-            Call heb()
+            Call FreeThrowOne()
         ElseIf m_Play.PlayFlag = "ShootTech" Then
-            Call hec()
+            Call FreeThrow2()
         ElseIf m_Play.PlayFlag = "FastBreak" Then
-            Call hed()
+            Call PassToPutback()
         ElseIf m_Play.PlayFlag = "FastBreakShot" Then
             Call HandleBasketScored()
         ElseIf m_Play.PlayFlag = "PassStealFastBreak" Then

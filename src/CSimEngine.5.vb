@@ -134,7 +134,7 @@ Partial Public Class CSimEngine
 
     End Sub
 
-    Private Sub hdn(ByRef intTeam As Short, ByRef intPlayer As Short)
+    Private Sub RollRefereeResponse(ByRef intTeam As Short, ByRef intPlayer As Short)
 
         If GameType = 6 Then Exit Sub
         'UPGRADED
@@ -192,11 +192,11 @@ Partial Public Class CSimEngine
 
     End Sub
 
-    Private Sub hdo()
+    Private Sub RunJumpBall()
 
         Dim i As Short
 
-        ' IsInbounds is set True so hdp goes straight to play rather than to an inbound.
+        ' IsInbounds is set True so ContinuePossession goes straight to play rather than to an inbound.
         m_GameStatus.IsNewPossession = True
         m_GameStatus.BasketScored = False
         m_GameStatus.IsInbounds = True
@@ -242,7 +242,7 @@ Partial Public Class CSimEngine
 
     End Sub
 
-    Private Sub hdp()
+    Private Sub ContinuePossession()
 
         m_Play.PlayerDecision = ""
         m_Play.DesiredLocation = ""
@@ -261,10 +261,10 @@ Partial Public Class CSimEngine
         Me.TimeOutFlag = False
         Me.TimeOutTeam = -1
 
-        ' hdq runs before the routing below because it may use up clock and resets the defensive
+        ' StartNewPossession runs before the routing below because it may use up clock and resets the defensive
         ' and offensive sets for the new possession.
         If m_GameStatus.IsNewPossession = True Then
-            hdq()
+            StartNewPossession()
         End If
 
         ' Order matters. An inbound still pending comes first, then a ball in the backcourt
@@ -279,7 +279,7 @@ Partial Public Class CSimEngine
 
     End Sub
 
-    Private Sub hdq()
+    Private Sub StartNewPossession()
 
         Dim intRoll As Short
 
@@ -293,7 +293,7 @@ Partial Public Class CSimEngine
         If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then m_Play.OffensePace = 4
         m_Play.OffenseSet = GetOffenseSet()
 
-        ' Cleared before any time is taken, so hdp does not start the same possession twice.
+        ' Cleared before any time is taken, so ContinuePossession does not start the same possession twice.
         m_GameStatus.IsNewPossession = False
 
         'UPGRADED
@@ -322,7 +322,7 @@ Partial Public Class CSimEngine
 
     End Sub
 
-    Private Sub hdr()
+    Private Sub InboundBall()
 
         Dim intPct(2) As Short
         Dim intRoll As Short
@@ -352,7 +352,7 @@ Partial Public Class CSimEngine
 
         If m_GameStatus.BallPosition = 0 Then
             If m_Play.DefenseSet = 3 Then
-                ' Setting BasketScored sends hds down the press path against this full-court
+                ' Setting BasketScored sends BringBallUp down the press path against this full-court
                 ' defense.
                 m_GameStatus.BasketScored = True
                 intTotal = 0
@@ -383,7 +383,7 @@ Partial Public Class CSimEngine
 
     End Sub
 
-    Private Sub hds()
+    Private Sub BringBallUp()
 
         Dim intOutlet As Short
         Dim t As Short
@@ -420,14 +420,14 @@ Partial Public Class CSimEngine
                     m_Play.PlayFlag = "DetermineAction"
                 Else
                     m_Play.PressStage = 1
-                    Call hdt()
+                    Call CheckBasicPlayStarters()
                 End If
             End If
         End If
 
     End Sub
 
-    Private Sub hdt()
+    Private Sub CheckBasicPlayStarters()
 
         Dim blnStolen As Boolean
         Dim blnMistake As Boolean = False
@@ -564,17 +564,17 @@ Partial Public Class CSimEngine
 
     End Sub
 
-    Private Sub hdu()
+    Private Sub SetBallUpPlayers()
 
-        ' Position 0 is the backcourt, so hei is skipped until the ball is past it.
+        ' Position 0 is the backcourt, so SetPlayerLocations is skipped until the ball is past it.
         If m_GameStatus.BallPosition > 0 Then
-            hei()
+            SetPlayerLocations()
         End If
         m_Play.PlayFlag = "DetermineAction2"
 
     End Sub
 
-    Private Sub hdv()
+    Private Sub CheckForPlayCompletion()
 
         m_Play.PlayerDecision = GetPlayerDecision()
         ' Only a pass decision is checked for a foul here.
@@ -585,7 +585,7 @@ Partial Public Class CSimEngine
         If m_GameStatus.FoulOnPlay = True Then
             m_GameStatus.IsDeadball = True
             CheckForSubs()
-            ' The bonus flags decide the shots here, not the team-foul counts that hdt uses.
+            ' The bonus flags decide the shots here, not the team-foul counts that CheckBasicPlayStarters uses.
             If m_GameStatus.Defenders = 0 And m_GameStatus.BonusAway = True Then
                 m_Play.IsShootingFoul = True
                 m_Play.FoulShotsLeft = 2
@@ -625,21 +625,21 @@ Partial Public Class CSimEngine
 
     End Sub
 
-    Private Sub hdw()
+    Private Sub CarryOutPlay()
 
         If m_Play.PlayerDecision = "Pass" Then
-            B0AAA()
+            PassBall()
         ElseIf m_Play.PlayerDecision = "Drive" Then
             ExecuteDrive()
         ElseIf m_Play.PlayerDecision = "Dribble" Then
             GiveTheBall()
         ElseIf m_Play.PlayerDecision = "Shot" Then
-            Play24GB1()
+            TakeShot()
         End If
 
     End Sub
 
-    Private Sub B0AAA()
+    Private Sub PassBall()
 
         Dim intRoll As Short
         Dim intCheck As Short
@@ -728,7 +728,7 @@ Partial Public Class CSimEngine
                             m_Play.PlayResult = "PassOK"
                             m_Play.PlayFlag = "DetermineAction"
                             m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
-                            hei()
+                            SetPlayerLocations()
                         Else
                             ' A stopped pass makes the ball dead with an inbound pending and
                             ' starts a new possession. Possession is not changed here.
@@ -777,7 +777,7 @@ Partial Public Class CSimEngine
                         m_Play.PlayResult = "PassOK"
                         m_Play.PlayFlag = "DetermineAction"
                         m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Touches + 1
-                        hei()
+                        SetPlayerLocations()
                     Else
                         howThisPlayEnded = "PassStop"
                         Me.WaitAFew(howThisPlayEnded)

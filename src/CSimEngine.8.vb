@@ -50,7 +50,7 @@ Partial Public Class CSimEngine
     End Property
 
 
-    Private Sub Play24GB1()
+    Private Sub TakeShot()
 
         Dim fouloccured As Boolean = False
         GameInfo.FoulOnPlay = False
@@ -110,7 +110,7 @@ Partial Public Class CSimEngine
                 If GameInfo.SecondsOff >= 19 Then
                     Teams(GameInfo.Possession).FastBreakPoints += 2
                 End If
-                hdl(2)
+                Increment_Score(2)
             ElseIf ar = "3 Points" Then
                 'Credit points and assist
                 Statistics(GameInfo.Possession, GameInfo.PlayerWithBall).FGM += 1
@@ -127,7 +127,7 @@ Partial Public Class CSimEngine
                     Teams(GameInfo.Possession).FastBreakPoints += 3
                 End If
 
-                hdl(3)
+                Increment_Score(3)
             ElseIf (ar = "Miss" Or ar = "Block" Or ar = "Block2") And GameInfo.BallPosition <= 5 And GameInfo.FoulOnPlay = False Then
                 Statistics(GameInfo.Possession, GameInfo.PlayerWithBall).FGA3 += 1
             End If

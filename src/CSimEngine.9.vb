@@ -7,7 +7,7 @@ Partial Public Class CSimEngine
     ''' and DefReboundChance and DefReb always hold the away team. The Possession = 1 branch fills
     ''' them crosswise to keep this mapping.
     ''' </summary>
-    Private Sub hdz()
+    Private Sub ReboundBall()
         Dim i As Short
         Dim x As Short
         Dim OffReboundChance() As Short

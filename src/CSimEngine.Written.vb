@@ -26,8 +26,8 @@ Partial Public Class CSimEngine
     ''' <summary>
     ''' Called by MoveToNewBasket where the game engine refreshes its court display at the end of
     ''' a play. The sim draws no court, and the spots must survive the change of possession: the
-    ''' fast-break steps that follow a steal (hed, FastBreakShot) read the old OffenseLocation and
-    ''' DefenseLocation to place both teams, and hei clears them when the next set is placed.
+    ''' fast-break steps that follow a steal (PassToPutback, FastBreakShot) read the old OffenseLocation and
+    ''' DefenseLocation to place both teams, and SetPlayerLocations clears them when the next set is placed.
     ''' </summary>
     Private Sub ClearAll_OffenseDefenseLocs()
     End Sub
