@@ -3,8 +3,8 @@ Option Explicit On
 
 Partial Public Class CGameEngine
 
-    Private gtq As Short  '// holds defensive player in a fast break situation
-    Private gtt As String '//fast break flag
+    Private m_BallDefender As Short  '// holds defensive player in a fast break situation
+    Private m_MoveType As String '//fast break flag
 
 #Region " MISC GLOBAL FUNCTIONS "
     ''' <summary>
@@ -67,10 +67,10 @@ Partial Public Class CGameEngine
 
                         '//if Defense isn't on inbounds or time out ... then move on
                         Dim TempStr As String = CheckOneonOne()
-                        ' The drive is counted against gtq only when it is above zero, and before
+                        ' The drive is counted against m_BallDefender only when it is above zero, and before
                         ' the outcome is known.
-                        If gtq > 0 Then
-                            m_OnCourtStats(m_GameStatus.Defenders, gtq).DrivesFaced = CShort(m_OnCourtStats(m_GameStatus.Defenders, gtq).DrivesFaced + 1)
+                        If m_BallDefender > 0 Then
+                            m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).DrivesFaced = CShort(m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).DrivesFaced + 1)
                         End If
                         ' Any result other than "Offense" counts as a stop by the defense.
                         If TempStr = "Offense" Then
@@ -210,9 +210,9 @@ Partial Public Class CGameEngine
                                 End If
                             End If
                         Else
-                            ' Like DrivesFaced, this counter is updated only when gtq is above zero.
-                            If gtq > 0 Then
-                                m_OnCourtStats(m_GameStatus.Defenders, gtq).DrivesStopped = CShort(m_OnCourtStats(m_GameStatus.Defenders, gtq).DrivesStopped + 1)
+                            ' Like DrivesFaced, this counter is updated only when m_BallDefender is above zero.
+                            If m_BallDefender > 0 Then
+                                m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).DrivesStopped = CShort(m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).DrivesStopped + 1)
                             End If
                             ' A stopped drive always gets an offensive-foul check before the
                             ' handler is pushed back out.
@@ -511,20 +511,20 @@ Partial Public Class CGameEngine
                     If m_Play.DefenseSet <> 2 Then
                         ' With no recovering defender recorded, nobody helps on this side and the
                         ' handler goes straight to 16.
-                        If gtq > 0 Then
+                        If m_BallDefender > 0 Then
                             '//if Defense isn't on inbounds or time out ... then move on
                             '//if defense recovers in fast break, they check ISOX
                             Dim R As Short = CShort(Int(Rnd() * 100) + 1)
                             ' The recovering defender wins on a roll of at most Rating_Defender
                             ' minus 10. Example: a rating of 75 wins on 1 to 65, or 65 percent. A
                             ' rating of 10 or less never wins.
-                            If R <= m_OnCourt(m_GameStatus.Defenders, gtq).Rating_Defender - 10 Then
+                            If R <= m_OnCourt(m_GameStatus.Defenders, m_BallDefender).Rating_Defender - 10 Then
                                 '//if on play covered by defense, if defense wins ISOX then covers lane 16
                                 m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
-                                m_GameStatus.DefenseLocation(16) = gtq
+                                m_GameStatus.DefenseLocation(16) = m_BallDefender
                                 If m_Play.PassedOffDrive = False Then
                                     ' The helper goes to DefenseLocation2 because
-                                    ' DefenseLocation(16) now holds gtq, and writing there would
+                                    ' DefenseLocation(16) now holds m_BallDefender, and writing there would
                                     ' overwrite him.
                                     If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
                                         m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)
@@ -584,7 +584,7 @@ Partial Public Class CGameEngine
                         CheckIfPass(1)
                         m_Play.PlayerDecision = "Shot"
                         m_Play.PlayFlag = "CarryOutAction"
-                        gtt = "HC"
+                        m_MoveType = "HC"
                         frmGameScreen.MoveTimer.Enabled = True
                     Else
                         Dim R As Short = CShort(Int(100 * Rnd()) + 1)
@@ -598,14 +598,14 @@ Partial Public Class CGameEngine
                             m_Play.PassTarget = m_GameStatus.OffenseLocation(Lane)
                             m_Play.PlayerDecision = "Pass"
                             m_Play.PlayFlag = "CarryOutAction"
-                            gtt = "HC"
+                            m_MoveType = "HC"
                             frmGameScreen.MoveTimer.Enabled = True
                         Else
                             '//MAN IN THE LOW POST SHOOTS AND RECEIVES ASSIST
                             CheckIfPass(1)
                             m_Play.PlayerDecision = "Shot"
                             m_Play.PlayFlag = "CarryOutAction"
-                            gtt = "HC"
+                            m_MoveType = "HC"
                             frmGameScreen.MoveTimer.Enabled = True
                         End If
                     End If

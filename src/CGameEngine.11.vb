@@ -7,7 +7,7 @@ Partial Public Class CGameEngine
 	''' <summary>
 	''' Defender credited on a Block2 result.
 	''' </summary>
-	Private gtr As Short
+	Private m_HelpDefender As Short
 	
 
 	Private Sub TakeShot()
@@ -51,8 +51,8 @@ Partial Public Class CGameEngine
 				ElseIf (m_GameStatus.BallPosition > 5) And (m_GameStatus.BallPosition <> 16) Then 
 					m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJA = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJA + 1
 				End If
-				If gtq > 0 Then
-					m_OnCourtStats(m_GameStatus.Defenders, gtq).ShotsFaced = m_OnCourtStats(m_GameStatus.Defenders, gtq).ShotsFaced + 1
+				If m_BallDefender > 0 Then
+					m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).ShotsFaced = m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).ShotsFaced + 1
 				End If
 			End If
 			
@@ -118,8 +118,8 @@ Partial Public Class CGameEngine
 				ElseIf (m_GameStatus.BallPosition > 5) And (m_GameStatus.BallPosition <> 16) Then 
 					m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJM = m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).FGJM + 1
 				End If
-				If gtq > 0 Then
-					m_OnCourtStats(m_GameStatus.Defenders, gtq).PointsAllowed = m_OnCourtStats(m_GameStatus.Defenders, gtq).PointsAllowed + lAmount
+				If m_BallDefender > 0 Then
+					m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).PointsAllowed = m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).PointsAllowed + lAmount
 				End If
 			End If
 			
@@ -163,13 +163,13 @@ Partial Public Class CGameEngine
 			
 			'add blocks
 			If (player = "Block") And (Not m_GameStatus.FoulOnPlay) Then
-				m_OnCourtStats(m_GameStatus.Defenders, gtq).Blocks = m_OnCourtStats(m_GameStatus.Defenders, gtq).Blocks + 1
-				frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " (" & m_Teams(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(m_OnCourtStats(m_GameStatus.Defenders, gtq).Blocks) & " BLKS"
+				m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Blocks = m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Blocks + 1
+				frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & " (" & m_Teams(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Blocks) & " BLKS"
 				SetLogos(League.GetLogoPath & m_Teams(m_GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 			ElseIf (player = "Block2") And (Not m_GameStatus.FoulOnPlay) Then 
-				m_OnCourtStats(m_GameStatus.Defenders, gtr).Blocks = m_OnCourtStats(m_GameStatus.Defenders, gtr).Blocks + 1
-				frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Defenders, gtr).PlayerName & " (" & m_Teams(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(m_OnCourtStats(m_GameStatus.Defenders, gtr).Blocks) & " BLKS"
+				m_OnCourtStats(m_GameStatus.Defenders, m_HelpDefender).Blocks = m_OnCourtStats(m_GameStatus.Defenders, m_HelpDefender).Blocks + 1
+				frmGameScreen.labPopUp1.Text = m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).PlayerName & " (" & m_Teams(m_GameStatus.Defenders).TeamAbbrev & ") - " & CStr(m_OnCourtStats(m_GameStatus.Defenders, m_HelpDefender).Blocks) & " BLKS"
 				SetLogos(League.GetLogoPath & m_Teams(m_GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
 				frmGameScreen.PopupTimer.Enabled = True
 			End If
@@ -190,11 +190,11 @@ Partial Public Class CGameEngine
 			
 			m_Play.PlayStage = m_Play.PlayStage + 1
 			' Only a plain Miss starts MoveTimer; blocked shots go to the rebound without setting
-			' gtt.
+			' m_MoveType.
 			If ((player = "Block") Or (player = "Block2") Or (player = "Miss")) And (Not m_GameStatus.FoulOnPlay) Then
 				m_Play.PlayFlag = "ReboundBall"
 				If player = "Miss" Then
-					gtt = "ShotMiss"
+					m_MoveType = "ShotMiss"
 					frmGameScreen.MoveTimer.Enabled = True
 				End If
 			ElseIf m_GameStatus.FoulOnPlay Then 
@@ -203,10 +203,10 @@ Partial Public Class CGameEngine
 				CheckForSubs() '3-7-02
 				m_Play.PlayFlag = "ShootFreeThrow"
 				If player = "Miss" Then
-					gtt = "ShotMiss"
+					m_MoveType = "ShotMiss"
 					frmGameScreen.MoveTimer.Enabled = True
 				ElseIf (player = "2 Points") Or (player = "3 Points") Then 
-					gtt = "ShotMake2"
+					m_MoveType = "ShotMake2"
 					frmGameScreen.MoveTimer.Enabled = True
 				End If
 			Else 'Scored basket, ContinuePossession
@@ -214,7 +214,7 @@ Partial Public Class CGameEngine
 				m_GameStatus.BasketScored = True
 				Call StatusEndPlay()
 				m_Play.PlayFlag = "ContinuePossession"
-				gtt = "ShotMake"
+				m_MoveType = "ShotMake"
 				frmGameScreen.MoveTimer.Enabled = True
 			End If
 			

@@ -385,8 +385,8 @@ Partial Public Class CGameEngine
                     SetLogos(League.GetLogoPath() & m_Teams(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
-                gtt = "DefReb"
-                ' gtt is set before MoveTimer is enabled so the move step sees the new state.
+                m_MoveType = "DefReb"
+                ' m_MoveType is set before MoveTimer is enabled so the move step sees the new state.
                 frmGameScreen.MoveTimer.Enabled = True
             Else
                 ' With DefenseSet = 1, each defender is put back on the spot of the man they
@@ -481,7 +481,7 @@ Partial Public Class CGameEngine
                     SetLogos(League.GetLogoPath() & m_Teams(m_GameStatus.Possession).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
-                gtt = "HC"
+                m_MoveType = "HC"
                 frmGameScreen.MoveTimer.Enabled = True
             End If
         Else
@@ -495,7 +495,7 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsInbounds = False
                 CheckForSubs()
                 m_Play.PlayFlag = "ContinuePossession"
-                gtt = "ShotOB"
+                m_MoveType = "ShotOB"
                 frmGameScreen.MoveTimer.Enabled = True
             Else
                 ' Defensive team rebounds, from TeamReb1 or TeamReb2, run ResetShotClock and StatusEndPlay and
@@ -509,7 +509,7 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsInbounds = False
                 CheckForSubs()
                 m_Play.PlayFlag = "ContinuePossession"
-                gtt = "ShotOB"
+                m_MoveType = "ShotOB"
                 frmGameScreen.MoveTimer.Enabled = True
             End If
         End If

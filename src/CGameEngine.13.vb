@@ -5,34 +5,34 @@ Partial Public Class CGameEngine
 	
 	Private Property MyDefender As Short
 	    Get
-	        Return intFastBreakDefender
+	        Return m_FastBreakDefender
 	    End Get
 	    Set(ByVal value As Short)
-	        intFastBreakDefender = value
+	        m_FastBreakDefender = value
 	    End Set
 	End Property
 	Private Property NextToBeScored As Short
 	    Get
-	        Return gts
+	        Return m_PossessionAfterTech
 	    End Get
 	    Set(ByVal value As Short)
-	        gts = value
+	        m_PossessionAfterTech = value
 	    End Set
 	End Property
 	Private Property CurrentPlayIs As String
 	    Get
-	        Return gtt
+	        Return m_MoveType
 	    End Get
 	    Set(ByVal value As String)
-	        gtt = value
+	        m_MoveType = value
 	    End Set
 	End Property
 	Private Property EndGameFoulShots As Short
 	    Get
-	        Return gtx
+	        Return m_TechShotsLeft
 	    End Get
 	    Set(ByVal value As Short)
-	        gtx = value
+	        m_TechShotsLeft = value
 	    End Set
 	End Property
 	Private ReadOnly Property MyPlayers As g_UPlayerBox(,)

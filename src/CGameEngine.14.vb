@@ -2,19 +2,19 @@ Partial Public Class CGameEngine
 
     Private Property intBlockedBy As Short
         Get
-            Return gtq
+            Return m_BallDefender
         End Get
         Set(ByVal value As Short)
-            gtq = value
+            m_BallDefender = value
         End Set
     End Property
-    Private intFastBreakDefender As Int16
+    Private m_FastBreakDefender As Int16
     Private Property strMoveType As String
         Get
-            Return gtt
+            Return m_MoveType
         End Get
         Set(ByVal value As String)
-            gtt = value
+            m_MoveType = value
         End Set
     End Property
     Private ReadOnly Property GamePlayers As g_UPlayerBox(,)
@@ -76,7 +76,7 @@ Partial Public Class CGameEngine
         intFoulRoll = CShort(Int(Rnd() * 10) + 1)
         ' The roll runs 1 to 10, so the offensive foul check runs on 6 of 10 rolls. It always runs
         ' when the defender index is above 1.
-        If intFoulRoll >= 5 Or intFastBreakDefender > 1 Then
+        If intFoulRoll >= 5 Or m_FastBreakDefender > 1 Then
             GameStatus.FoulOnPlay = CheckForOffFoul()
         Else
             GameStatus.FoulOnPlay = False
@@ -95,7 +95,7 @@ Partial Public Class CGameEngine
             intRoll = CShort(Int(100 * Rnd()) + 1)
             ' The shooter draws a foul when the roll (1 to 100) is at or under Rating_DrawFoul.
             ' The defender's count in RosterBoxScore must also be under 5.
-            If intRoll <= GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).Rating_DrawFoul And RosterBoxScore(GameStatus.Defenders, GetRosterSlot(GameStatus.Defenders, intFastBreakDefender)).Fouls < 5 Then
+            If intRoll <= GamePlayers(GameStatus.Possession, GameStatus.PlayerWithBall).Rating_DrawFoul And RosterBoxScore(GameStatus.Defenders, GetRosterSlot(GameStatus.Defenders, m_FastBreakDefender)).Fouls < 5 Then
                 'Defensive foul on the shot
                 GameStatus.FoulOnPlay = True
                 Call ResetShotClock()
@@ -104,7 +104,7 @@ Partial Public Class CGameEngine
                 GameStatus.IsTimeout = False
                 GameStatus.IsNewPossession = True
                 CoachDecision.NewPlayStarted = True
-                GameBoxScore(GameStatus.Defenders, intFastBreakDefender).Fouls = GameBoxScore(GameStatus.Defenders, intFastBreakDefender).Fouls + 1
+                GameBoxScore(GameStatus.Defenders, m_FastBreakDefender).Fouls = GameBoxScore(GameStatus.Defenders, m_FastBreakDefender).Fouls + 1
                 ' Defenders 0 is the home side, so a foul by team 0 is a home team foul.
                 If GameStatus.Defenders = 0 Then
                     GameStatus.TeamFoulsHome = GameStatus.TeamFoulsHome + 1
@@ -167,7 +167,7 @@ Partial Public Class CGameEngine
                 intRoll = CShort(Int(100 * Rnd()) + 1)
 
                 'Check for a block
-                intBlockChance = Int((GamePlayers(GameStatus.Defenders, intFastBreakDefender).Rating_Block - 25) * 0.1)
+                intBlockChance = Int((GamePlayers(GameStatus.Defenders, m_FastBreakDefender).Rating_Block - 25) * 0.1)
                 intBlockRoll = CShort(Int(Rnd() * 100) + 1)
                 If intBlockRoll <= intBlockChance Then
                     ' 500 lies outside every make or miss band below, so a block always reaches
@@ -206,13 +206,13 @@ Partial Public Class CGameEngine
                 Else
                     GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA = GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGA + 1
                     GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGIA = GameBoxScore(GameStatus.Possession, GameStatus.PlayerWithBall).FGIA + 1
-                    GameBoxScore(GameStatus.Defenders, intFastBreakDefender).Blocks = GameBoxScore(GameStatus.Defenders, intFastBreakDefender).Blocks + 1
+                    GameBoxScore(GameStatus.Defenders, m_FastBreakDefender).Blocks = GameBoxScore(GameStatus.Defenders, m_FastBreakDefender).Blocks + 1
                     GameStatus.BasketScored = False
                     GameStatus.IsInbounds = True
-                    intBlockedBy = intFastBreakDefender
+                    intBlockedBy = m_FastBreakDefender
                     strPlayText = "Blocked"
                     'Creates Popup
-                    frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Defenders, intFastBreakDefender).PlayerName & " (" & gsmTeamList(GameStatus.Defenders).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Defenders, intFastBreakDefender).Blocks & " BLKS"
+                    frmGameScreen.labPopUp1.Text = GamePlayers(GameStatus.Defenders, m_FastBreakDefender).PlayerName & " (" & gsmTeamList(GameStatus.Defenders).TeamAbbrev & ") - " & GameBoxScore(GameStatus.Defenders, m_FastBreakDefender).Blocks & " BLKS"
                     SetLogos(League.GetLogoPath() & gsmTeamList(GameStatus.Defenders).LogoPath, frmGameScreen.imgPopupLogo)
                     frmGameScreen.PopupTimer.Enabled = True
                 End If
@@ -322,19 +322,19 @@ Partial Public Class CGameEngine
         GameStatus.PotentialAssistBy = 0
 
         'Find the defender on the play
-        intFastBreakDefender = 0
+        m_FastBreakDefender = 0
         TotalBallPositions = 1
         ' The defender on the play is the first nonzero entry of OffenseLocation in slots 1 to 16.
         ' If every slot is empty it falls back to player 1.
         Do
             If GameStatus.OffenseLocation(TotalBallPositions) > 0 Then
-                If intFastBreakDefender = 0 Then
-                    intFastBreakDefender = GameStatus.OffenseLocation(TotalBallPositions)
+                If m_FastBreakDefender = 0 Then
+                    m_FastBreakDefender = GameStatus.OffenseLocation(TotalBallPositions)
                 End If
             End If
             TotalBallPositions = TotalBallPositions + 1
         Loop While (TotalBallPositions <= 16)
-        If intFastBreakDefender = 0 Then intFastBreakDefender = 1
+        If m_FastBreakDefender = 0 Then m_FastBreakDefender = 1
 
         'Set Status Variables to Rim Position
         GameStatus.BallPosition = 16
@@ -383,7 +383,7 @@ Partial Public Class CGameEngine
             ' Only slots 1 to 15 are scanned. Slot 16 is the rim spot that is rebuilt below.
             For intEmptyArrayCounter = 1 To 15
                 If GameStatus.Defenders = TotalBallPositions Then
-                    If GameStatus.OffenseLocation(intEmptyArrayCounter) > 0 And GameStatus.OffenseLocation(intEmptyArrayCounter) <> intFastBreakDefender Then
+                    If GameStatus.OffenseLocation(intEmptyArrayCounter) > 0 And GameStatus.OffenseLocation(intEmptyArrayCounter) <> m_FastBreakDefender Then
                         ' boolArray keeps each player index from being added twice. Players are
                         ' indexed 1 to 5 and one is always excluded, so at most 4 are collected,
                         ' which fits IntArray(1 To 4).
@@ -415,7 +415,7 @@ Partial Public Class CGameEngine
         ' The shooter and the defender both go to the rim, slot 16. The others fill slots 15, 6,
         ' 11 and 1 in order, and any unfilled slot stays 0.
         GameStatus.OffenseLocation(16) = GameStatus.PlayerWithBall
-        GameStatus.DefenseLocation(16) = intFastBreakDefender
+        GameStatus.DefenseLocation(16) = m_FastBreakDefender
         GameStatus.OffenseLocation(15) = IntArray(1)
         GameStatus.OffenseLocation(6) = IntArray(2)
         GameStatus.OffenseLocation(11) = IntArray(3)

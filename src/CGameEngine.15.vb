@@ -1,7 +1,7 @@
 Partial Public Class CGameEngine
     Private ReadOnly Property B3AAA As Short
         Get
-            Return intFastBreakDefender
+            Return m_FastBreakDefender
         End Get
     End Property
 
@@ -114,19 +114,19 @@ Partial Public Class CGameEngine
                 SetSoundFile("ohh")
             End If
             If sev = 1 Then
-                ' gtq must point at the defender who made the steal. The summary label below reads
+                ' m_BallDefender must point at the defender who made the steal. The summary label below reads
                 ' the same slot.
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " rips the ball from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & "!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " rips the ball from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & "!"
             ElseIf sev = 2 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " steals the dribble!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & " steals the dribble!"
             ElseIf sev = 3 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " makes a great defensive play and takes the ball from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & "!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " makes a great defensive play and takes the ball from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & "!"
             ElseIf sev = 4 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & " has the ball stripped by " & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & "!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & " has the ball stripped by " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & "!"
             Else
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " steals the ball from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & "!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " steals the ball from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & "!"
             End If
-            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " steals the dribble"
+            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " steals the dribble"
         ElseIf mode = "PassStolen" Then
             If m_GameStatus.Defenders = 0 Then
                 SetSoundFile("cheer")
@@ -136,17 +136,17 @@ Partial Public Class CGameEngine
             If sev = 1 Then
                 ' The pass came from PotentialAssistBy, so it must still name the passer after the
                 ' steal.
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " steals the pass from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).PlayerName & "!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " steals the pass from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).PlayerName & "!"
             ElseIf sev = 2 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " intercepts the pass!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & " intercepts the pass!"
             ElseIf sev = 3 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " steps in and picks off the pass from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).LastName & "!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & " steps in and picks off the pass from " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).LastName & "!"
             ElseIf sev = 4 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).LastName & "'s pass was stolen by " & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & "!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy).LastName & "'s pass was stolen by " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & "!"
             Else
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " picks off the bad pass!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & " picks off the bad pass!"
             End If
-            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " steals the pass"
+            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " steals the pass"
         ElseIf mode = "TenSeconds" Then
             ' The referee image is set and shown. It stays visible after this call, since nothing
             ' in this method hides it.
@@ -248,17 +248,17 @@ Partial Public Class CGameEngine
             If sev = 1 Then
                 ' The foul count is printed as stored at call time. Whether it includes this foul
                 ' depends on when the caller updates m_OnCourtStats.
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, gtq).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Fouls & " on him"
             ElseIf sev = 2 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " commits the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, gtq).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " commits the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Fouls & " on him"
             ElseIf sev = 3 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, gtq).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Fouls & " on him"
             ElseIf sev = 4 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " commits the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, gtq).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & " commits the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Fouls & " on him"
             Else
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " is going to be charged with that foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, gtq).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " is going to be charged with that foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Fouls & " on him"
             End If
-            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, gtq).Fouls & ")"
+            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Fouls & ")"
         ElseIf mode = "OffFoul" Then
             frmGameScreen.imgRef.Image = frmGameScreen.imgRef_offfoul.Image
             frmGameScreen.imgRef.Visible = True
@@ -271,12 +271,12 @@ Partial Public Class CGameEngine
             End If
             If sev = 1 Then
                 ' Offensive fouls read the count from the ball handler's entry in m_OnCourtStats, not from
-                ' gtq.
+                ' m_BallDefender.
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & " is whistled for the offensive foul! " & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Fouls & " on him"
             ElseIf sev = 2 Then
-                ' This variant names gtq as the defender drawing the charge. The foul count still
+                ' This variant names m_BallDefender as the defender drawing the charge. The foul count still
                 ' belongs to the ball handler.
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " draws the charge! " & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Fouls & " on " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " draws the charge! " & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Fouls & " on " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName
             ElseIf sev = 3 Then
                 frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).PlayerName & " is whistled for the charge! " & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Fouls & " on him"
             ElseIf sev = 4 Then
@@ -656,19 +656,19 @@ Partial Public Class CGameEngine
                 SetSoundFile("ohh")
             End If
             If sev = 1 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & " with the block!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & " with the block!"
             ElseIf sev = 2 Then
-                frmGameScreenMod.txtPBP.Text &= vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " got a piece of that shot!"
+                frmGameScreenMod.txtPBP.Text &= vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " got a piece of that shot!"
             ElseIf sev = 3 Then
-                frmGameScreenMod.txtPBP.Text &= vbNewLine & "The shot is rejected by " & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName
+                frmGameScreenMod.txtPBP.Text &= vbNewLine & "The shot is rejected by " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName
             ElseIf sev = 4 Then
-                frmGameScreenMod.txtPBP.Text &= vbNewLine & "What a fantastic block by " & m_OnCourt(m_GameStatus.Defenders, gtq).PlayerName & "!"
+                frmGameScreenMod.txtPBP.Text &= vbNewLine & "What a fantastic block by " & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).PlayerName & "!"
             Else
-                frmGameScreenMod.txtPBP.Text &= vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " says get that stuff outta here!"
+                frmGameScreenMod.txtPBP.Text &= vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " says get that stuff outta here!"
             End If
-            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, gtq).LastName & " blocks the shot"
+            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, m_BallDefender).LastName & " blocks the shot"
         ElseIf mode = "Blocked2" Then
-            ' Blocked2 names the defender in slot gtr instead of gtq. Otherwise it matches
+            ' Blocked2 names the defender in slot m_HelpDefender instead of m_BallDefender. Otherwise it matches
             ' Blocked, including the crowd sound.
             If m_GameStatus.Defenders = 0 Then
                 SetSoundFile("cheer")
@@ -676,17 +676,17 @@ Partial Public Class CGameEngine
                 SetSoundFile("ohh")
             End If
             If sev = 1 Then
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtr).PlayerName & " with the block!"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).PlayerName & " with the block!"
             ElseIf sev = 2 Then
-                frmGameScreenMod.txtPBP.Text &= vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtr).LastName & " got a piece of that shot!"
+                frmGameScreenMod.txtPBP.Text &= vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).LastName & " got a piece of that shot!"
             ElseIf sev = 3 Then
-                frmGameScreenMod.txtPBP.Text &= vbNewLine & "The shot is rejected by " & m_OnCourt(m_GameStatus.Defenders, gtr).PlayerName
+                frmGameScreenMod.txtPBP.Text &= vbNewLine & "The shot is rejected by " & m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).PlayerName
             ElseIf sev = 4 Then
-                frmGameScreenMod.txtPBP.Text &= vbNewLine & "What a fantastic block by " & m_OnCourt(m_GameStatus.Defenders, gtr).PlayerName & "!"
+                frmGameScreenMod.txtPBP.Text &= vbNewLine & "What a fantastic block by " & m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).PlayerName & "!"
             Else
-                frmGameScreenMod.txtPBP.Text &= vbNewLine & m_OnCourt(m_GameStatus.Defenders, gtr).LastName & " says get that stuff outta here!"
+                frmGameScreenMod.txtPBP.Text &= vbNewLine & m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).LastName & " says get that stuff outta here!"
             End If
-            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, gtr).LastName & " blocks the shot"
+            frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).LastName & " blocks the shot"
         ElseIf mode = "DefRebound" Then
             ' DefRebound reads the rebounder from Possession, so possession must already have
             ' changed to the rebounding team.
@@ -777,7 +777,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & " makes the layup"
             End If
             ' The foul line is appended after the shot line, so the log reads shot, then whistle.
-            ' The fouler comes from B3AAA here, not gtq.
+            ' The fouler comes from B3AAA here, not m_BallDefender.
             If m_GameStatus.FoulOnPlay = True Then
                 frmGameScreen.imgRef.Image = frmGameScreen.imgRef_deffoul.Image
                 frmGameScreen.imgRef.Visible = True

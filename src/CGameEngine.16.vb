@@ -708,7 +708,7 @@ Partial Public Class CGameEngine
             End If
         End If
 
-        gtt = "HC"
+        m_MoveType = "HC"
         ' The timer drives the on-screen movement, so it is enabled only after both sides have
         ' been placed.
         frmGameScreen.MoveTimer.Enabled = True

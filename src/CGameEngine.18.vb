@@ -1,6 +1,6 @@
 Partial Public Class CGameEngine
     ''' <summary>
-    ''' Advances one frame of the current court animation, chosen by gtt. iStep is read but never
+    ''' Advances one frame of the current court animation, chosen by m_MoveType. iStep is read but never
     ''' changed here. Frame 1 stops Timer1, and the frame where iStep equals iSimSpeed ends the move
     ''' and hands control back to the game clock.
     ''' </summary>
@@ -17,11 +17,11 @@ Partial Public Class CGameEngine
         iSimSpeed = CShort((11 - Val(frmGameScreen.labSimSpeed.Text)) * 2)
 
         'Set shottype for movement
-        If gtt = "HCFB" Then
+        If m_MoveType = "HCFB" Then
             ' HCFB is rewritten to plain HC after one call. Only the first frame snaps the ball
             ' onto its holder, and later frames glide it like any HC move.
             blnShotType = True
-            gtt = "HC"
+            m_MoveType = "HC"
         Else
             blnShotType = False
         End If
@@ -55,7 +55,7 @@ Partial Public Class CGameEngine
 
         ' The ball stays at top 312 and glides sideways. The possession value alone picks which
         ' side it heads for.
-        If gtt = "JumpBall" Then
+        If m_MoveType = "JumpBall" Then
             If m_GameStatus.Possession = 0 Then
                 frmGameScreen.imgBall.Top = 312
                 frmGameScreen.imgBall.Left = CInt(frmGameScreen.imgBall.Left + Int((673 - frmGameScreen.imgBall.Left) * (iStep / iSimSpeed)))
@@ -65,7 +65,7 @@ Partial Public Class CGameEngine
                 ' iStep 3, it moves 500 - Int(159 * 0.25) = 461.
                 frmGameScreen.imgBall.Left = CInt(frmGameScreen.imgBall.Left - Int((frmGameScreen.imgBall.Left - 341) * (iStep / iSimSpeed)))
             End If
-        ElseIf gtt = "HC" Then 'Half Court Setup then
+        ElseIf m_MoveType = "HC" Then 'Half Court Setup then
             ' The first argument to the coordinate lookups is 1 in quarters 1-2 and 2 afterwards,
             ' so the layout mirrors at halftime.
             If m_GameStatus.Quarter <= 2 Then
@@ -253,7 +253,7 @@ Partial Public Class CGameEngine
                 End If
             End If
 
-        ElseIf gtt = "Pass" Then
+        ElseIf m_MoveType = "Pass" Then
             ' Ball target beside the receiver. Team 0 uses +30 in the first half and -18 in the
             ' second, and team 1 uses the reverse, both 8 px below the sprite top.
             If m_GameStatus.Quarter <= 2 Then
@@ -284,7 +284,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.imgBall.Top = CInt(frmGameScreen.imgBall.Top - Int((frmGameScreen.imgBall.Top - iBallTop) * (iStep / iSimSpeed)))
             End If
 
-        ElseIf gtt = "PassOB" Then
+        ElseIf m_MoveType = "PassOB" Then
             ' Inbound passes use smaller offsets (-12/+16, +3) than Pass and swap which sprite set
             ' each Possession value selects.
             If m_GameStatus.Quarter <= 2 Then
@@ -323,7 +323,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.imgBall.Visible = True
             End If
 
-        ElseIf gtt = "ShotOB" Then
+        ElseIf m_MoveType = "ShotOB" Then
             ' This moves the ball off-court in one frame with no glide. The end-of-move code below
             ' then hides it on the last frame as usual.
             frmGameScreen.imgBall.Visible = False
@@ -331,7 +331,7 @@ Partial Public Class CGameEngine
             frmGameScreen.imgBall.Left = -1000
             frmGameScreen.imgBall.Visible = True
 
-        ElseIf gtt = "ShotMiss" Then
+        ElseIf m_MoveType = "ShotMiss" Then
             ' The shot target is one of two fixed points at top 312. ShotMiss and ShotMake2 share
             ' this Possession-to-side mapping, and ShotMake uses the opposite mapping.
             If m_GameStatus.Quarter <= 2 Then
@@ -371,7 +371,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.imgRedBox.Visible = True
             End If
 
-        ElseIf gtt = "ShotMake" Then
+        ElseIf m_MoveType = "ShotMake" Then
             ' This mapping is the mirror of ShotMiss: team 1 in the first half, or team 0 in the
             ' second, goes to 79.
             If m_GameStatus.Quarter <= 2 Then
@@ -408,7 +408,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.imgGreenBox.Visible = True
             End If
 
-        ElseIf gtt = "ShotMake2" Then
+        ElseIf m_MoveType = "ShotMake2" Then
             ' This has the same green marker as ShotMake but the ShotMiss side mapping.
             If m_GameStatus.Quarter <= 2 Then
                 If m_GameStatus.Possession = 0 Then
@@ -443,7 +443,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.imgGreenBox.Visible = True
             End If
 
-        ElseIf gtt = "DefReb" Then
+        ElseIf m_MoveType = "DefReb" Then
             If m_GameStatus.Quarter <= 2 Then
                 If m_GameStatus.Possession = 1 Then
                     iBallLeft = B7AAA(m_GameStatus.PlayerWithBall).Left - 18
@@ -472,7 +472,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.imgBall.Top = CInt(frmGameScreen.imgBall.Top - Int((frmGameScreen.imgBall.Top - iBallTop) * (iStep / iSimSpeed)))
             End If
 
-        ElseIf gtt = "BallUp" Then
+        ElseIf m_MoveType = "BallUp" Then
             ' The team in possession gets a fixed five-player formation, mirrored by half. Only
             ' that team's targets are filled here, and the opponents' targets are derived from
             ' them below.
@@ -633,7 +633,7 @@ Partial Public Class CGameEngine
                     Next
                 End If
             End If
-        ElseIf gtt = "HalfUp" Then
+        ElseIf m_MoveType = "HalfUp" Then
             ' Targets are relative to the current sprite position, so they are recomputed every
             ' frame. Each frame moves Int(11 * iStep / iSimSpeed) px sideways, which with
             ' iSimSpeed 12 is 0 px at iStep 1, 5 px at iStep 6 and 11 px on the last frame.
@@ -779,7 +779,7 @@ Partial Public Class CGameEngine
         'Show players and ball
         setupsubs()
 
-        ' Every sprite is shown again on every frame, including the ones this gtt value never
+        ' Every sprite is shown again on every frame, including the ones this m_MoveType value never
         ' moved.
         For x = 1 To 5
             gvf(x).Visible = True
@@ -802,7 +802,7 @@ Partial Public Class CGameEngine
             ' place.
             frmGameScreen.imgBall.Visible = False
             ' After a miss no one holds the ball, so no ring is drawn.
-            If m_GameStatus.IsInbounds = True And gtt <> "ShotMiss" Then
+            If m_GameStatus.IsInbounds = True And m_MoveType <> "ShotMiss" Then
                 If m_GameStatus.Possession = 0 Then
                     ' The ring is 8 px larger than the holder's sprite and shifted 4 px up and
                     ' left, so it surrounds the sprite with 4 px on every side.

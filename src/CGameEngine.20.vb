@@ -341,7 +341,7 @@ Partial Public Class CGameEngine
             End If
         End With
         ' The pause box is cleared only when pausing on demand is enabled.
-        If gtv Then
+        If m_bPausedForHalftime Then
             frmGameScreen.chkPause.CheckState = CheckState.Unchecked
         End If
     End Sub

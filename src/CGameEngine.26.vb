@@ -399,15 +399,15 @@ Partial Public Class CGameEngine
 		Dim tempdefense As Short
 		If m_GameStatus.BallPosition = 0 Then
 			tempdefense = m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal
-			' gtq holds the defender who gets the Steals credit below.
-			gtq = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+			' m_BallDefender holds the defender who gets the Steals credit below.
+			m_BallDefender = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		ElseIf m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) > 0 Then
 			tempdefense = m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)).Rating_Steal
-			gtq = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
+			m_BallDefender = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
 		Else
 			' With no defender at that spot, -1000 leaves no chance of a steal.
 			tempdefense = -1000
-			gtq = 0
+			m_BallDefender = 0
 		End If
 		Dim tempenergy As Short
 		Dim tempoffense As Short = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_Handling
@@ -445,7 +445,7 @@ Partial Public Class CGameEngine
 		If m_GameStatus.FoulOnPlay Then
 			tempstolen = False
 		ElseIf tempstolen And Not m_GameStatus.FoulOnPlay Then
-			m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals = m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals + 1
+			m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Steals = m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Steals + 1
 			m_GameStatus.BasketScored = False
 			WritePlayByPlay("DribbleStolen")
 		End If
@@ -459,16 +459,16 @@ Partial Public Class CGameEngine
 			' Assigning to Short rounds. Steal 70 gives 21 + 39 = 60, and the 0.61 factor below
 			' then makes 36.
 			tempdefense = m_OnCourt(m_GameStatus.Defenders, m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy).Rating_Steal * 0.3 + 39
-			gtq = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+			m_BallDefender = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		Else
-			gtq = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
-			If gtq > 0 Then
-				tempdefense = m_OnCourt(m_GameStatus.Defenders, gtq).Rating_Steal * 0.25 + 39
+			m_BallDefender = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
+			If m_BallDefender > 0 Then
+				tempdefense = m_OnCourt(m_GameStatus.Defenders, m_BallDefender).Rating_Steal * 0.25 + 39
 			Else
-				' -100 keeps the defense total far below normal offense totals. gtq 0 only fills
+				' -100 keeps the defense total far below normal offense totals. m_BallDefender 0 only fills
 				' the stat index.
 				tempdefense = -100
-				gtq = 0
+				m_BallDefender = 0
 			End If
 		End If
 		Dim tempenergy As Short
@@ -510,11 +510,11 @@ Partial Public Class CGameEngine
 			tempstolen = False
 		End If
 		If tempstolen Then
-			m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals = m_OnCourtStats(m_GameStatus.Defenders, gtq).Steals + 1
+			m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Steals = m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).Steals + 1
 			m_GameStatus.BasketScored = False
 			Dim tempplayer As Short = m_GameStatus.PlayerWithBall
 			' The ball goes to the stealing defender's index before WritePlayByPlay runs.
-			m_GameStatus.PlayerWithBall = gtq
+			m_GameStatus.PlayerWithBall = m_BallDefender
 			WritePlayByPlay("PassStolen")
 		End If
 		CheckForStolenPass = tempstolen
@@ -573,7 +573,7 @@ Partial Public Class CGameEngine
 			Else
 				WritePlayByPlay("BadDribble")
 			End If
-			gtq = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+			m_BallDefender = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
 		Else
 			tempmistake = False
 		End If

@@ -52,10 +52,10 @@ Partial Public Class CGameEngine
     ''' </summary>
     Private Property _CheckingPlayer As Short
         Get
-            Return gtq
+            Return m_BallDefender
         End Get
         Set(ByVal value As Short)
-            gtq = value
+            m_BallDefender = value
         End Set
     End Property
 

@@ -6,18 +6,18 @@ Partial Public Class CGameEngine
     ''' </summary>
     Private Property CheckPlayerLocation As Short
         Get
-            Return gtq
+            Return m_BallDefender
         End Get
         Set(ByVal value As Short)
-            gtq = value
+            m_BallDefender = value
         End Set
     End Property
     Private Property CheckPlayerLocation2 As Short
         Get
-            Return gtr
+            Return m_HelpDefender
         End Get
         Set(ByVal value As Short)
-            gtr = value
+            m_HelpDefender = value
         End Set
     End Property
     ''' <summary>

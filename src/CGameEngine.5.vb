@@ -6,7 +6,7 @@ Partial Public Class CGameEngine
     '=
     '================================================================================================================
     Private m_Lineup(1, 5) As Short   ' [homevisitor, 1-5] = player index of lineup on the court
-    Private gtv As Boolean        ' used to determine if live game is paused before a half time report or if pause playbutton was clicked
+    Private m_bPausedForHalftime As Boolean        ' used to determine if live game is paused before a half time report or if pause playbutton was clicked
     Private m_Play As New g_UGame
 
     '================================================================================================================
@@ -551,12 +551,12 @@ Partial Public Class CGameEngine
                             frmGameScreen.labPBP.Text = "End Of Quarter"
                         ElseIf m_GameStatus.Quarter = 2 Then ' end of half...
                             If frmGameScreen.chkHalf.CheckState = CheckState.Checked Then
-                                ' gtv is True only when the pause is turned on here. False
+                                ' m_bPausedForHalftime is True only when the pause is turned on here. False
                                 ' means the user had already paused.
                                 If frmGameScreen.chkPause.CheckState = CheckState.Checked Then
-                                    gtv = False
+                                    m_bPausedForHalftime = False
                                 Else
-                                    gtv = True
+                                    m_bPausedForHalftime = True
                                 End If
                                 ' Pause is forced on so play stops while HalfTimer runs the
                                 ' halftime report.

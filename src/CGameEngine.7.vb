@@ -3,8 +3,8 @@ Option Explicit On
 
 Partial Public Class CGameEngine
 
-    Private gts As Short
-    Private gtx As Short
+    Private m_PossessionAfterTech As Short
+    Private m_TechShotsLeft As Short
 
     ''' <summary>
     ''' Each call first settles a pending coach technical (home is checked before visitor, so only
@@ -25,8 +25,8 @@ Partial Public Class CGameEngine
             frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
             frmGameScreenMod.txtPBP.ScrollToCaret()
             frmGameScreen.labPBP.Text = "Technical Foul - " & m_Coaches(0).CoachName
-            ' gts keeps the possession as it stood before the technical shot.
-            gts = m_GameStatus.Possession
+            ' m_PossessionAfterTech keeps the possession as it stood before the technical shot.
+            m_PossessionAfterTech = m_GameStatus.Possession
             m_GameStatus.Possession = 1 'Home team gets the ball shot.
             m_GameStatus.Defenders = 0
             m_GameStatus.IsDeadball = True
@@ -68,7 +68,7 @@ Partial Public Class CGameEngine
                     m_Referee.HomeFavor = -2
                 End If
             End If
-            gtx = 1
+            m_TechShotsLeft = 1
             m_Play.PlayFlag = "ShootTech"
         ElseIf m_GameStatus.VisitorTech = True And m_Play.PlayFlag <> "ShootTech" Then
             SetSoundFile("whistle")
@@ -78,7 +78,7 @@ Partial Public Class CGameEngine
             frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
             frmGameScreenMod.txtPBP.ScrollToCaret()
             frmGameScreen.labPBP.Text = "Technical Foul - " & m_Coaches(1).CoachName
-            gts = m_GameStatus.Possession
+            m_PossessionAfterTech = m_GameStatus.Possession
             m_GameStatus.Possession = 0 'Visitor team gets the ball shot.
             m_GameStatus.Defenders = 1
             m_GameStatus.IsDeadball = True
@@ -111,7 +111,7 @@ Partial Public Class CGameEngine
                     m_Referee.VisitorFavor = -2
                 End If
             End If
-            gtx = 1
+            m_TechShotsLeft = 1
             m_Play.PlayFlag = "ShootTech"
         End If
 
@@ -140,7 +140,7 @@ Partial Public Class CGameEngine
             ' A technical raised during the loop is handled here in the same call; this path
             ' neither adds to HomeTechs or VisitorTechs nor ejects anyone.
             If m_GameStatus.HomeTech Then
-                gts = m_GameStatus.Possession
+                m_PossessionAfterTech = m_GameStatus.Possession
                 m_GameStatus.Possession = 1 'Home team gets the ball shot.
                 m_GameStatus.Defenders = 0
                 m_GameStatus.IsDeadball = True
@@ -148,10 +148,10 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.BallPosition = 1
                 m_Referee.HomeFavor = -2
-                gtx = 1
+                m_TechShotsLeft = 1
                 m_Play.PlayFlag = "ShootTech"
             ElseIf m_GameStatus.VisitorTech Then
-                gts = m_GameStatus.Possession
+                m_PossessionAfterTech = m_GameStatus.Possession
                 m_GameStatus.Possession = 0 'Visitor team gets the ball shot.
                 m_GameStatus.Defenders = 1
                 m_GameStatus.IsDeadball = True
@@ -159,7 +159,7 @@ Partial Public Class CGameEngine
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.BallPosition = 1
                 m_Referee.VisitorFavor = -2
-                gtx = 1
+                m_TechShotsLeft = 1
                 m_Play.PlayFlag = "ShootTech"
             End If
         End If

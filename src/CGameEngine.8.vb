@@ -195,7 +195,7 @@ Partial Public Class CGameEngine
 
         WritePlayByPlay("JumpBall")
 
-        gtt = "JumpBall"
+        m_MoveType = "JumpBall"
 
         frmGameScreen.MoveTimer.Enabled = True
 
@@ -388,7 +388,7 @@ Partial Public Class CGameEngine
 
         WritePlayByPlay("Inbound")
 
-        gtt = "Pass"
+        m_MoveType = "Pass"
 
         frmGameScreen.MoveTimer.Enabled = True
 
@@ -456,7 +456,7 @@ Partial Public Class CGameEngine
                     WritePlayByPlay("BallUp")
                     m_Play.PlayFlag = "DetermineAction"
 
-                    gtt = "BallUp"
+                    m_MoveType = "BallUp"
                     frmGameScreen.MoveTimer.Enabled = True
                 Else
                     m_Play.PressStage = 1

@@ -2,18 +2,18 @@ Partial Public Class CGameEngine
 
     Private Property TempString As Short
         Get
-            Return gtq
+            Return m_BallDefender
         End Get
         Set(ByVal value As Short)
-            gtq = value
+            m_BallDefender = value
         End Set
     End Property
     Private Property tmAction As String
         Get
-            Return gtt
+            Return m_MoveType
         End Get
         Set(ByVal value As String)
-            gtt = value
+            m_MoveType = value
         End Set
     End Property
     Private ReadOnly Property PlayerCard As g_UPlayerBox(,)

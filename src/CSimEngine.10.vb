@@ -311,7 +311,7 @@ Partial Public Class CSimEngine
 
     ''' <summary>
     ''' Shoots a single technical free throw. There is no rebound either way, and possession then
-    ''' always goes to the team stored in hcc.
+    ''' always goes to the team stored in m_PossessionAfterTech.
     ''' </summary>
     Private Sub FreeThrow2()
 
@@ -359,17 +359,17 @@ Partial Public Class CSimEngine
             Increment_Score(1)
             FreeThrowPointsScored = 1
         End If
-        B3AAA = B3AAA - 1
+        m_TechShotsLeft = m_TechShotsLeft - 1
 
-        ' hcc must hold 0 or 1 here. Defenders is always set to the other side. hcc is cleared to
+        ' m_PossessionAfterTech must hold 0 or 1 here. Defenders is always set to the other side. m_PossessionAfterTech is cleared to
         ' 0 for the next technical.
-        m_GameStatus.Possession = hcc
+        m_GameStatus.Possession = m_PossessionAfterTech
         If m_GameStatus.Possession = 0 Then
             m_GameStatus.Defenders = 1
         Else
             m_GameStatus.Defenders = 0
         End If
-        hcc = 0
+        m_PossessionAfterTech = 0
 
         CheckForSubs()
 
@@ -396,27 +396,27 @@ Partial Public Class CSimEngine
         Dim TempAttackPosition As Short
         Dim FastBreakOffRating As Short
         Dim gm, GuyCount As Short
-        ' With DefenseSet at 2 or below, hca is the first nonzero player number found in
+        ' With DefenseSet at 2 or below, m_FastBreakDefender is the first nonzero player number found in
         ' OffenseLocation. Otherwise it is the defender whose DefendedBy is the ball handler, and
         ' the last match wins. Either way it falls back to 1.
         If m_Play.DefenseSet <= 2 Then
-            hca = 0
+            m_FastBreakDefender = 0
             For gm = 1 To 16
                 If m_GameStatus.OffenseLocation(gm) > 0 Then
-                    If hca = 0 Then
-                        hca = m_GameStatus.OffenseLocation(gm)
+                    If m_FastBreakDefender = 0 Then
+                        m_FastBreakDefender = m_GameStatus.OffenseLocation(gm)
                     End If
                 End If
             Next gm
         Else
             For gm = 1 To 5
                 If m_OnCourt(m_GameStatus.Defenders, gm).DefendedBy = m_GameStatus.PlayerWithBall Then  '<-- If this defender guards the current ballhandler
-                    hca = gm
+                    m_FastBreakDefender = gm
                 End If
             Next gm
         End If
-        If hca = 0 Then
-            hca = 1
+        If m_FastBreakDefender = 0 Then
+            m_FastBreakDefender = 1
         End If
         For gm = 1 To 4 '<-- Resets the AvoidedGuys and PossibleGuys arrays
             AvoidedGuys(gm) = 0
@@ -426,13 +426,13 @@ Partial Public Class CSimEngine
             DontPickAnyMoreGuys(gm) = False  '<-- Resets the DontPickAnyMoreGuys Array
         Next gm
         ' Of the two passes, the one equal to Defenders collects OffenseLocation entries other
-        ' than hca. The other pass collects DefenseLocation entries other than the ball handler,
+        ' than m_FastBreakDefender. The other pass collects DefenseLocation entries other than the ball handler,
         ' each player only once. Only spots 1 to 15 are read.
         For TempAttackPosition = 0 To 1
             GuyCount = 0
             For FastBreakOffRating = 1 To 15
                 If m_GameStatus.Defenders = TempAttackPosition Then  '<-- m_GameStatus.Possession(0=Home,1=Away) '
-                    If m_GameStatus.OffenseLocation(FastBreakOffRating) > 0 And m_GameStatus.OffenseLocation(FastBreakOffRating) <> hca Then
+                    If m_GameStatus.OffenseLocation(FastBreakOffRating) > 0 And m_GameStatus.OffenseLocation(FastBreakOffRating) <> m_FastBreakDefender Then
                         GuyCount = GuyCount + 1
                         PossibleGuys(GuyCount) = m_GameStatus.OffenseLocation(FastBreakOffRating)
                     End If
@@ -458,7 +458,7 @@ Partial Public Class CSimEngine
         'COMMENTS: Assign the locations for this possession.
         m_GameStatus.BallPosition = 16
         m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
-        m_GameStatus.DefenseLocation(16) = hca
+        m_GameStatus.DefenseLocation(16) = m_FastBreakDefender
         ' The two lists cross over: AvoidedGuys fill the offense spots and PossibleGuys fill the
         ' defense spots, in the order collected. Spots stay 0 where fewer than four were found.
         m_GameStatus.OffenseLocation(15) = AvoidedGuys(1)

@@ -11,9 +11,9 @@ Partial Public Class CSimEngine
 
         'determine blocked shot condition
         Dim blockreason As Short = Int(Rnd() * 10) + 1
-        ' The roll is 1 to 10, so 5 to 10 (six chances in ten), or hca above 1, leads to the
+        ' The roll is 1 to 10, so 5 to 10 (six chances in ten), or m_FastBreakDefender above 1, leads to the
         ' offensive-foul check. Otherwise no offensive foul is called.
-        If blockreason >= 5 Or hca > 1 Then
+        If blockreason >= 5 Or m_FastBreakDefender > 1 Then
             m_GameStatus.FoulOnPlay = CheckForOffFoul()
         Else
             m_GameStatus.FoulOnPlay = False
@@ -34,7 +34,7 @@ Partial Public Class CSimEngine
             rndNum = Int(100 * Rnd()) + 1
             ' The draw-foul rating acts as a percent chance against a 1 to 100 roll. No foul is
             ' drawn once the defender has five or more fouls in m_RosterStats.
-            If rndNum <= m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_DrawFoul And m_OnCourtStats(m_GameStatus.Defenders, hca).Fouls < 5 Then
+            If rndNum <= m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_DrawFoul And m_OnCourtStats(m_GameStatus.Defenders, m_FastBreakDefender).Fouls < 5 Then
 
                 m_GameStatus.FoulOnPlay = True
                 RestartShotClock()
@@ -43,7 +43,7 @@ Partial Public Class CSimEngine
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.IsNewPossession = True
                 m_Play.NewPlayStarted = True
-                With m_OnCourtStats(m_GameStatus.Defenders, hca)
+                With m_OnCourtStats(m_GameStatus.Defenders, m_FastBreakDefender)
                     .Fouls = .Fouls + 1
                 End With
 
@@ -114,7 +114,7 @@ Partial Public Class CSimEngine
                 ' Block chance in percent is a tenth of the rating above 25, truncated. A rating
                 ' of 75 gives 5 and 100 gives 7. A rating of 25 or less gives zero or less, so no
                 ' block can happen.
-                Dim defenderBlock As Short = Int((m_OnCourt(m_GameStatus.Defenders, hca).Rating_Block - 25) * 0.1)
+                Dim defenderBlock As Short = Int((m_OnCourt(m_GameStatus.Defenders, m_FastBreakDefender).Rating_Block - 25) * 0.1)
                 Dim defenderBlockAttempt As Short = Int(Rnd() * 100) + 1
                 If defenderBlockAttempt <= defenderBlock Then
                     ' 500 lies past both the make and miss ranges, so it forces the blocked-shot
@@ -158,13 +158,13 @@ Partial Public Class CSimEngine
                             .FGA = .FGA + 1
                             .FGIA = .FGIA + 1
                         End With
-                        With m_OnCourtStats(m_GameStatus.Defenders, hca)
+                        With m_OnCourtStats(m_GameStatus.Defenders, m_FastBreakDefender)
                             .Blocks = .Blocks + 1
                         End With
                         m_GameStatus.BasketScored = False
                         m_GameStatus.IsInbounds = True
-                        ' The blocker is stored in hby, the defender HandleTurnOver credits.
-                        hby = hca
+                        ' The blocker is stored in m_BallDefender, the defender HandleTurnOver credits.
+                        m_BallDefender = m_FastBreakDefender
                         strResult = "Blocked"
                     End If
                 End If
@@ -256,19 +256,19 @@ Partial Public Class CSimEngine
         Dim assignedDefense As Boolean()
         assignedDefense = New Boolean(5) {}
         m_GameStatus.PotentialAssistBy = 0
-        hca = 0
+        m_FastBreakDefender = 0
 
-        ' hca becomes the first nonzero OffenseLocation value in slots 1 to 16, or 1 when all are
+        ' m_FastBreakDefender becomes the first nonzero OffenseLocation value in slots 1 to 16, or 1 when all are
         ' zero.
         For shtPlayerIndex = 1 To 16
             If m_GameStatus.OffenseLocation(shtPlayerIndex) > 0 Then
-                If hca = 0 Then
-                    hca = m_GameStatus.OffenseLocation(shtPlayerIndex)
+                If m_FastBreakDefender = 0 Then
+                    m_FastBreakDefender = m_GameStatus.OffenseLocation(shtPlayerIndex)
                 End If
             End If
         Next
 
-        If hca = 0 Then hca = 1
+        If m_FastBreakDefender = 0 Then m_FastBreakDefender = 1
 
         m_GameStatus.BallPosition = 16
         m_Play.PlayFlag = "FastBreakShot"
@@ -298,7 +298,7 @@ Partial Public Class CSimEngine
             arrBasket(shtPossessingPlayer) = 0
         Next shtPossessingPlayer
 
-        ' Only one branch runs for each team. Distinct OffenseLocation values other than hca fill
+        ' Only one branch runs for each team. Distinct OffenseLocation values other than m_FastBreakDefender fill
         ' arrBasket, and distinct DefenseLocation values other than the ball handler fill sFB.
         ' Values must be 1 to 5 to index assignedDefense, and with one value excluded at most four
         ' remain, which fits slots 1 to 4.
@@ -310,7 +310,7 @@ Partial Public Class CSimEngine
             For shtPlayerIndex = 1 To 15
                 If m_GameStatus.Defenders = shtTeam Then
 
-                    If m_GameStatus.OffenseLocation(shtPlayerIndex) > 0 And m_GameStatus.OffenseLocation(shtPlayerIndex) <> hca Then
+                    If m_GameStatus.OffenseLocation(shtPlayerIndex) > 0 And m_GameStatus.OffenseLocation(shtPlayerIndex) <> m_FastBreakDefender Then
                         If assignedDefense(m_GameStatus.OffenseLocation(shtPlayerIndex)) = False Then
                             assignedDefense(m_GameStatus.OffenseLocation(shtPlayerIndex)) = True
                             availDefToCover = availDefToCover + 1
@@ -339,7 +339,7 @@ Partial Public Class CSimEngine
         ' The ball handler goes to slot 16, the same slot as BallPosition.
         m_GameStatus.OffenseLocation(16) = m_GameStatus.PlayerWithBall
 
-        m_GameStatus.DefenseLocation(16) = hca
+        m_GameStatus.DefenseLocation(16) = m_FastBreakDefender
         ' The gathered lists are written crosswise: values taken from DefenseLocation go to
         ' OffenseLocation slots, and values from OffenseLocation go to DefenseLocation slots. A
         ' zero left in a list leaves that slot empty.
@@ -357,13 +357,13 @@ Partial Public Class CSimEngine
 
     Private Sub HandleTurnOver()
         ' Without a foul, a turnover after a pass is charged to PotentialAssistBy, and otherwise
-        ' to the ball handler. In both cases hby gets the forced turnover and a touch.
+        ' to the ball handler. In both cases m_BallDefender gets the forced turnover and a touch.
         If m_GameStatus.FoulOnPlay = False Then                 'let a new possession start and give the D a touch
             If m_Play.PlayerDecision = "Pass" Then
                 With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PotentialAssistBy)
                     .Turnovers = .Turnovers + 1
                 End With
-                With m_OnCourtStats(m_GameStatus.Defenders, hby)
+                With m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender)
                     .TOForced = .TOForced + 1
                     .Touches = .Touches + 1
                 End With
@@ -371,19 +371,19 @@ Partial Public Class CSimEngine
                 With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                     .Turnovers = .Turnovers + 1
                 End With
-                With m_OnCourtStats(m_GameStatus.Defenders, hby)
+                With m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender)
                     .TOForced = .TOForced + 1
                     .Touches = .Touches + 1
                 End With
             End If
             m_GameStatus.IsNewPossession = True
         Else                                'charging foul on Offense
-            ' A charge costs the ball handler a turnover and credits hby with a forced turnover
+            ' A charge costs the ball handler a turnover and credits m_BallDefender with a forced turnover
             ' and a charge.
             With m_OnCourtStats(m_GameStatus.Possession, m_GameStatus.PlayerWithBall)
                 .Turnovers = .Turnovers + 1
             End With
-            With m_OnCourtStats(m_GameStatus.Defenders, hby)
+            With m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender)
                 .TOForced = .TOForced + 1
                 .Charges = .Charges + 1
             End With

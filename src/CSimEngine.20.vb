@@ -507,20 +507,20 @@ Partial Public Class CSimEngine
         Dim b2block As Short
         Dim B2LowerI As Short
 
-        hby = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
+        m_BallDefender = m_GameStatus.DefenseLocation(m_GameStatus.BallPosition)
 
-        If hby = 0 Then
+        If m_BallDefender = 0 Then
             BlockAmt = 0
             LowerI = 0
         Else
             ' Flat penalty per defender, negative below 75. Block 87 gives 2, and Block 60 gives
             ' Int(-2.5) = -3.
-            BlockAmt = Int((m_OnCourt(m_GameStatus.Defenders, hby).Rating_Block - 75) / 6)
+            BlockAmt = Int((m_OnCourt(m_GameStatus.Defenders, m_BallDefender).Rating_Block - 75) / 6)
 
             ' Block chance in percent. Block 80 gives Int(32.5) = 32, which is then scaled by
             ' spot. The dunk test comes first, so a dunker at 16 gets 5% of it and a non-dunker at
             ' 16 takes the 1.35 branch.
-            LowerI = Int((m_OnCourt(m_GameStatus.Defenders, hby).Rating_Block - 30) * 0.65)
+            LowerI = Int((m_OnCourt(m_GameStatus.Defenders, m_BallDefender).Rating_Block - 30) * 0.65)
 
             If m_GameStatus.BallPosition = 16 And _
                 m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
@@ -536,15 +536,15 @@ Partial Public Class CSimEngine
             End If
         End If
 
-        hbz = m_GameStatus.DefenseLocation2(m_GameStatus.BallPosition)
+        m_HelpDefender = m_GameStatus.DefenseLocation2(m_GameStatus.BallPosition)
 
-        If hbz = 0 Then
+        If m_HelpDefender = 0 Then
             b2block = 0
             B2LowerI = 0
         Else
-            b2block = Int((m_OnCourt(m_GameStatus.Defenders, hbz).Rating_Block - 75) / 6)
+            b2block = Int((m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).Rating_Block - 75) / 6)
 
-            B2LowerI = Int((m_OnCourt(m_GameStatus.Defenders, hbz).Rating_Block - 30) * 0.65)
+            B2LowerI = Int((m_OnCourt(m_GameStatus.Defenders, m_HelpDefender).Rating_Block - 30) * 0.65)
 
             If m_GameStatus.BallPosition = 16 And _
               m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).Rating_PrefDunk > 0 Then
@@ -604,7 +604,7 @@ Partial Public Class CSimEngine
 
         ' CheckForFoul runs only with a defender at the ball's spot. Otherwise m_GameStatus.FoulOnPlay
         ' keeps its prior value and still drives the result below.
-        If hby > 0 Then
+        If m_BallDefender > 0 Then
             m_GameStatus.FoulOnPlay = CheckForFoul()
 
             If m_GameStatus.FoulOnPlay = True Then

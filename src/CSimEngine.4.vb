@@ -469,11 +469,11 @@ Partial Public Class CSimEngine
 
         Dim BLOOP, BLOOP2, Temper, DriftedPlayer As Short
 
-        ' HomeTech is tested as a Boolean, so any nonzero value counts. hcc keeps the prior
+        ' HomeTech is tested as a Boolean, so any nonzero value counts. m_PossessionAfterTech keeps the prior
         ' possession before the ball goes to the other team.
         ' A technical already charged before a timeout waits in ShootTech and is not charged again.
         If m_GameStatus.HomeTech And m_Play.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
-            hcc = m_GameStatus.Possession
+            m_PossessionAfterTech = m_GameStatus.Possession
             m_GameStatus.Possession = 1
             m_GameStatus.Defenders = 0
             m_GameStatus.IsDeadball = True
@@ -502,10 +502,10 @@ Partial Public Class CSimEngine
             ElseIf m_Referee.HomeTechs < 2 Then
                 m_Referee.HomeFavor = -2
             End If
-            B3AAA = 1
+            m_TechShotsLeft = 1
             m_Play.PlayFlag = "ShootTech"
         ElseIf m_GameStatus.VisitorTech And m_Play.PlayFlag <> "ShootTech" Then ' Generate a technical foul against the coach
-            hcc = m_GameStatus.Possession
+            m_PossessionAfterTech = m_GameStatus.Possession
             m_GameStatus.Possession = 0
             m_GameStatus.Defenders = 1
             m_GameStatus.IsDeadball = True
@@ -531,7 +531,7 @@ Partial Public Class CSimEngine
             ElseIf m_Referee.VisitorTechs < 2 Then
                 m_Referee.VisitorFavor = -2
             End If
-            B3AAA = 1
+            m_TechShotsLeft = 1
             m_Play.PlayFlag = "ShootTech"
         End If
 
@@ -554,7 +554,7 @@ Partial Public Class CSimEngine
                 Next BLOOP2
             Next BLOOP
             If m_GameStatus.HomeTech Then
-                hcc = m_GameStatus.Possession
+                m_PossessionAfterTech = m_GameStatus.Possession
                 m_GameStatus.Possession = 1
                 m_GameStatus.Defenders = 0
                 m_GameStatus.IsDeadball = True
@@ -562,10 +562,10 @@ Partial Public Class CSimEngine
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.BallPosition = 1
                 m_Referee.HomeFavor = -2
-                B3AAA = 1
+                m_TechShotsLeft = 1
                 m_Play.PlayFlag = "ShootTech"
             ElseIf m_GameStatus.VisitorTech Then
-                hcc = m_GameStatus.Possession
+                m_PossessionAfterTech = m_GameStatus.Possession
                 m_GameStatus.Possession = 0
                 m_GameStatus.Defenders = 1
                 m_GameStatus.IsDeadball = True
@@ -573,7 +573,7 @@ Partial Public Class CSimEngine
                 m_GameStatus.IsTimeout = False
                 m_GameStatus.BallPosition = 1
                 m_Referee.VisitorFavor = -2
-                B3AAA = 1
+                m_TechShotsLeft = 1
                 m_Play.PlayFlag = "ShootTech"
             End If
         End If

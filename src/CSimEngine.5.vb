@@ -604,8 +604,8 @@ Partial Public Class CSimEngine
                 Exit Sub
             End If
         ElseIf m_GameStatus.ShotClock <= 0 And m_Play.PlayerDecision <> "Shot" Then
-            ' hby is set to the handler's defender before HandleTurnOver and MoveToNewBasket run.
-            hby = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
+            ' m_BallDefender is set to the handler's defender before HandleTurnOver and MoveToNewBasket run.
+            m_BallDefender = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).DefendedBy
             m_Play.PlayerDecision = "Dribble"
             HandleTurnOver()
             MoveToNewBasket()

@@ -46,8 +46,8 @@ Partial Public Class CSimEngine
 					' driver only moves to another outer spot.
 					If m_Play.DefenseSet <> 2 Then
 						Dim OneOnOneResult As String = CheckOneonOne()
-						If hby > 0 Then
-							m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesFaced = m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesFaced + 1
+						If m_BallDefender > 0 Then
+							m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).DrivesFaced = m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).DrivesFaced + 1
 						End If
 						If OneOnOneResult = "Offense" Then
 							' Drives from odd spots go toward 13 and from even spots toward 12; 15
@@ -171,8 +171,8 @@ Partial Public Class CSimEngine
 								End If
 							End If
 						Else
-							If hby > 0 Then
-								m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesStopped = m_OnCourtStats(m_GameStatus.Defenders, hby).DrivesStopped + 1
+							If m_BallDefender > 0 Then
+								m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).DrivesStopped = m_OnCourtStats(m_GameStatus.Defenders, m_BallDefender).DrivesStopped + 1
 							End If
 							' A stopped drive always gets the offensive foul check, with or
 							' without help.
@@ -439,14 +439,14 @@ Partial Public Class CSimEngine
 						End If
 					End If
 				Else
-					If m_Play.DefenseSet <> 2 AndAlso hby > 0 Then
+					If m_Play.DefenseSet <> 2 AndAlso m_BallDefender > 0 Then
 						SpotRand = VB.Int(VB.Rnd() * 100) + 1
 						' The defender follows the driver to 16 with a chance of Rating_Defender
 						' minus 10 percent. Example: a rating of 75 accepts draws 1 to 65, a 65
 						' percent chance; a rating of 10 or less never follows.
-						If SpotRand <= m_OnCourt(m_GameStatus.Defenders, hby).Rating_Defender - 10 Then
+						If SpotRand <= m_OnCourt(m_GameStatus.Defenders, m_BallDefender).Rating_Defender - 10 Then
 							m_GameStatus.DefenseLocation(m_GameStatus.BallPosition) = 0
-							m_GameStatus.DefenseLocation(16) = hby
+							m_GameStatus.DefenseLocation(16) = m_BallDefender
 							If Not m_Play.PassedOffDrive Then
 								If m_GameStatus.DefenseLocation(15) > 0 And (m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Block >= 60 Or m_OnCourt(m_GameStatus.Defenders, m_GameStatus.DefenseLocation(15)).Rating_Defender >= 70) Then
 									m_GameStatus.DefenseLocation2(16) = m_GameStatus.DefenseLocation(15)

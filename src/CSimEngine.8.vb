@@ -4,12 +4,12 @@ Partial Public Class CSimEngine
     ' GetShotResult sets them.
     Private ReadOnly Property ShotDefender As Short
         Get
-            Return hby
+            Return m_BallDefender
         End Get
     End Property
     Private ReadOnly Property HelpDefender As Short
         Get
-            Return hbz
+            Return m_HelpDefender
         End Get
     End Property
     Private ReadOnly Property Players As PlayerInfo(,)

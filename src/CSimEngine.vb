@@ -2,19 +2,19 @@ Option Explicit On
 
 Partial Public Class CSimEngine
 
-    Dim hby As Short
-    Dim hbz As Short
-    Dim hca As Short
+    Dim m_BallDefender As Short
+    Dim m_HelpDefender As Short
+    Dim m_FastBreakDefender As Short
     ''' <summary>
     ''' Bounds are inclusive upper bounds, so (1, 5) holds 2 x 6 = 12 elements, indexed 0-1 by 0-5.
     ''' </summary>
     Dim m_Lineup(1, 5) As Short
-    Dim hcc As Short
+    Dim m_PossessionAfterTech As Short
     Dim hcd As String
     Dim hce As Boolean
     Dim hcf As Boolean
     Dim hcg As String
-    Dim B3AAA, C3AA1, hch, hci, hcj, hck, hcl, hcm, hcn, hco, hcp, hcq As Short
+    Dim m_TechShotsLeft, C3AA1, hch, hci, hcj, hck, hcl, hcm, hcn, hco, hcp, hcq As Short
     Dim B4AAA, C4AA1, hcr, hcs, hct, hcu, hcv, hcw, hcx, hcy, hcz, hda As Short
     Dim B5AAA, C5AA1, hdb, hdc, hdd As Short
     Dim m_OnCourt(1, 5) As PlayerInfo
