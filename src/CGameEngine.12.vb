@@ -6,8 +6,8 @@ Partial Public Class CGameEngine
 	
 	Dim gtw As String
 	
-	Dim gwa() As System.Windows.Forms.TextBox
-	Dim gwb() As System.Windows.Forms.TextBox
+	Dim m_txtCrashOffReb() As System.Windows.Forms.TextBox
+	Dim m_txtCrashDefReb() As System.Windows.Forms.TextBox
 
     ''' <summary>
     ''' Resolves a missed shot. Weights each player on the floor by rebounding rating and spot,
@@ -246,21 +246,21 @@ Partial Public Class CGameEngine
             homeTotal = CShort(homeTotal + homeReb(idx))
             awayTotal = CShort(awayTotal + awayReb(idx))
         Next idx
-        ' Team text values from gwa and gwb tilt the totals. A defensive edge adds diff/100 of the
+        ' Team text values from m_txtCrashOffReb and m_txtCrashDefReb tilt the totals. A defensive edge adds diff/100 of the
         ' defense total, and an offensive edge adds diff/60 of the offense total. Defense total
         ' 200 with edge 3 becomes 206; offense total 80 with edge 3 becomes 84. Non-numeric text
         ' reads as 0 through Val.
         If m_GameStatus.Possession = 0 Then
-            If Val(gwb(1).Text) > Val(gwa(0).Text) Then
-                awayTotal = CShort(System.Math.Round(awayTotal + Int(awayTotal * ((Val(gwb(1).Text) - Val(gwa(0).Text)) / 100))))
-            ElseIf Val(gwa(0).Text) > Val(gwb(1).Text) Then
-                homeTotal = CShort(System.Math.Round(homeTotal + Int(homeTotal * ((Val(gwa(0).Text) - Val(gwb(1).Text)) / 60))))
+            If Val(m_txtCrashDefReb(1).Text) > Val(m_txtCrashOffReb(0).Text) Then
+                awayTotal = CShort(System.Math.Round(awayTotal + Int(awayTotal * ((Val(m_txtCrashDefReb(1).Text) - Val(m_txtCrashOffReb(0).Text)) / 100))))
+            ElseIf Val(m_txtCrashOffReb(0).Text) > Val(m_txtCrashDefReb(1).Text) Then
+                homeTotal = CShort(System.Math.Round(homeTotal + Int(homeTotal * ((Val(m_txtCrashOffReb(0).Text) - Val(m_txtCrashDefReb(1).Text)) / 60))))
             End If
         Else
-            If Val(gwb(0).Text) > Val(gwa(1).Text) Then
-                homeTotal = CShort(System.Math.Round(homeTotal + Int(homeTotal * ((Val(gwb(0).Text) - Val(gwa(1).Text)) / 100))))
-            ElseIf Val(gwa(1).Text) > Val(gwb(0).Text) Then
-                awayTotal = CShort(System.Math.Round(awayTotal + Int(awayTotal * ((Val(gwa(1).Text) - Val(gwb(0).Text)) / 60))))
+            If Val(m_txtCrashDefReb(0).Text) > Val(m_txtCrashOffReb(1).Text) Then
+                homeTotal = CShort(System.Math.Round(homeTotal + Int(homeTotal * ((Val(m_txtCrashDefReb(0).Text) - Val(m_txtCrashOffReb(1).Text)) / 100))))
+            ElseIf Val(m_txtCrashOffReb(1).Text) > Val(m_txtCrashDefReb(0).Text) Then
+                awayTotal = CShort(System.Math.Round(awayTotal + Int(awayTotal * ((Val(m_txtCrashOffReb(1).Text) - Val(m_txtCrashDefReb(0).Text)) / 60))))
             End If
         End If
         total = CShort(homeTotal + awayTotal)
@@ -404,26 +404,26 @@ Partial Public Class CGameEngine
                         ' Runs from 9 down to 2 so a player pushed forward to idx+4 is not moved a
                         ' second time in the same pass. Each occupied spot tries idx+4, then 15,
                         ' then 14, taking the first free one. The move happens when a 1 to 10 roll
-                        ' is at or below the team's gwa (offense) or gwb (defense) value.
+                        ' is at or below the team's m_txtCrashOffReb (offense) or m_txtCrashDefReb (defense) value.
                         For idx = 9 To 2 Step -1
                             If m_GameStatus.OffenseLocation(idx) > 0 Then
                                 If m_GameStatus.OffenseLocation(idx + 4) = 0 Then
                                     chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                    If chance <= Val(gwa(m_GameStatus.Possession).Text) Then
+                                    If chance <= Val(m_txtCrashOffReb(m_GameStatus.Possession).Text) Then
                                         m_GameStatus.OffenseLocation(idx + 4) = m_GameStatus.OffenseLocation(idx)
                                         m_GameStatus.OffenseLocation(idx) = 0
                                     End If
                                 Else
                                     If m_GameStatus.OffenseLocation(15) = 0 Then
                                         chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                        If chance <= Val(gwa(m_GameStatus.Possession).Text) Then
+                                        If chance <= Val(m_txtCrashOffReb(m_GameStatus.Possession).Text) Then
                                             m_GameStatus.OffenseLocation(15) = m_GameStatus.OffenseLocation(idx)
                                             m_GameStatus.OffenseLocation(idx) = 0
                                         End If
                                     Else
                                         If m_GameStatus.OffenseLocation(14) = 0 Then
                                             chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                            If chance <= Val(gwa(m_GameStatus.Possession).Text) Then
+                                            If chance <= Val(m_txtCrashOffReb(m_GameStatus.Possession).Text) Then
                                                 m_GameStatus.OffenseLocation(14) = m_GameStatus.OffenseLocation(idx)
                                                 m_GameStatus.OffenseLocation(idx) = 0
                                             End If
@@ -434,21 +434,21 @@ Partial Public Class CGameEngine
                             If m_GameStatus.DefenseLocation(idx) > 0 Then
                                 If m_GameStatus.DefenseLocation(idx + 4) = 0 Then
                                     chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                    If chance <= Val(gwb(m_GameStatus.Defenders).Text) Then
+                                    If chance <= Val(m_txtCrashDefReb(m_GameStatus.Defenders).Text) Then
                                         m_GameStatus.DefenseLocation(idx + 4) = m_GameStatus.DefenseLocation(idx)
                                         m_GameStatus.DefenseLocation(idx) = 0
                                     End If
                                 Else
                                     If m_GameStatus.DefenseLocation(15) = 0 Then
                                         chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                        If chance <= Val(gwb(m_GameStatus.Defenders).Text) Then
+                                        If chance <= Val(m_txtCrashDefReb(m_GameStatus.Defenders).Text) Then
                                             m_GameStatus.DefenseLocation(15) = m_GameStatus.DefenseLocation(idx)
                                             m_GameStatus.DefenseLocation(idx) = 0
                                         End If
                                     Else
                                         If m_GameStatus.DefenseLocation(14) = 0 Then
                                             chance = CShort(System.Math.Round(Int(Rnd() * 10) + 1))
-                                            If chance <= Val(gwb(m_GameStatus.Defenders).Text) Then
+                                            If chance <= Val(m_txtCrashDefReb(m_GameStatus.Defenders).Text) Then
                                                 m_GameStatus.DefenseLocation(14) = m_GameStatus.DefenseLocation(idx)
                                                 m_GameStatus.DefenseLocation(idx) = 0
                                             End If

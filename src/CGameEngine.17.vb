@@ -337,9 +337,9 @@ Partial Public Class CGameEngine
                     ' The late rule applies only with 0 minutes and under 30 seconds left; the
                     ' quarter is not checked.
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
-                        ' This team's gvy checkbox also forces play 3, but only inside those
+                        ' This team's m_chkShootThrees checkbox also forces play 3, but only inside those
                         ' final 30 seconds.
-                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or gvy(0).CheckState = CheckState.Checked Then
+                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or m_chkShootThrees(0).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
                             m_Teams(0).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
@@ -369,7 +369,7 @@ Partial Public Class CGameEngine
                     End If
                 Else
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
-                        If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or gvy(0).CheckState = CheckState.Checked Then
+                        If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or m_chkShootThrees(0).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
                             m_Teams(0).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then
@@ -458,10 +458,10 @@ Partial Public Class CGameEngine
 
             '**************VISITOR****************
             If VisitorControl = 0 Then
-                ' Same rules as the home block, with gvy(1) as this team's checkbox.
+                ' Same rules as the home block, with m_chkShootThrees(1) as this team's checkbox.
                 If m_GameStatus.Possession = 0 Then
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
-                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or gvy(1).CheckState = CheckState.Checked Then
+                        If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 3 Or m_chkShootThrees(1).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
                             m_Teams(1).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome = 2 Then
@@ -490,7 +490,7 @@ Partial Public Class CGameEngine
                     End If
                 Else
                     If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds < 30 Then
-                        If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or gvy(1).CheckState = CheckState.Checked Then
+                        If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 3 Or m_chkShootThrees(1).CheckState = CheckState.Checked Then
                             'HURRY UP IF DOWN BY 3
                             m_Teams(1).PlayCalled = 3
                         ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway = 2 Then

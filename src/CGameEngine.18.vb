@@ -39,8 +39,8 @@ Partial Public Class CGameEngine
             ' all of them have moved.
             gvf(x).Visible = False
             B7AAA(x).Visible = False
-            gvh(x).Visible = False
-            gvi(x).Visible = False
+            m_imgHomeEN(x).Visible = False
+            m_imgAwayEN(x).Visible = False
         Next
 
         'Set player movement for ball
@@ -784,8 +784,8 @@ Partial Public Class CGameEngine
         For x = 1 To 5
             gvf(x).Visible = True
             B7AAA(x).Visible = True
-            gvh(x).Visible = True
-            gvi(x).Visible = True
+            m_imgHomeEN(x).Visible = True
+            m_imgAwayEN(x).Visible = True
         Next
 
         frmGameScreen.imgBall.Visible = True

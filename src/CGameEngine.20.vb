@@ -39,12 +39,12 @@ Partial Public Class CGameEngine
 
 
     '---shortcuts to the picture boxes
-    Private gvh() As PictureBox
-    Private gvi() As PictureBox
+    Private m_imgHomeEN() As PictureBox
+    Private m_imgAwayEN() As PictureBox
 
 
-    Private BCAAA As DataTable
-    Private CCAA1 As DataTable
+    Private m_HomeBoxTable As DataTable
+    Private m_AwayBoxTable As DataTable
 
     Private Sub FillPostGame()
         Dim I As Short
@@ -184,10 +184,10 @@ Partial Public Class CGameEngine
             .labTeamStat37.Text = CStr(m_Teams(0).BiggestLead)
 
 
-            .HomeSource.DataSource = BCAAA
+            .HomeSource.DataSource = m_HomeBoxTable
             .HomeStatsGrid.DataSource = .HomeSource
 
-            .AwaySource.DataSource = CCAA1
+            .AwaySource.DataSource = m_AwayBoxTable
             .AwayStatsGrid.DataSource = .AwaySource
 
             Dim J As Short
@@ -369,11 +369,11 @@ Partial Public Class CGameEngine
 
         'Visitors Subs
         For Index = 1 To 5
-            gvh(Index).Left = gvf(Index).Left + 8
-            gvh(Index).Top = gvf(Index).Top + 68
+            m_imgHomeEN(Index).Left = gvf(Index).Left + 8
+            m_imgHomeEN(Index).Top = gvf(Index).Top + 68
 
-            gvi(Index).Left = B7AAA(Index).Left + 8
-            gvi(Index).Top = B7AAA(Index).Top + 68
+            m_imgAwayEN(Index).Left = B7AAA(Index).Left + 8
+            m_imgAwayEN(Index).Top = B7AAA(Index).Top + 68
         Next Index
 
 

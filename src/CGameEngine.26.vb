@@ -8,10 +8,10 @@ Partial Public Class CGameEngine
 	''' Team index 0 is home and 1 is visitor, as the control and score checks pair them. These text
 	''' boxes are indexed by team and read with Val.
 	''' </summary>
-	Private C9AA1() As TextBox
-	Private gwc() As TextBox
-	Private gwd() As TextBox
-	Private gwe() As TextBox
+	Private m_txtOffPace() As TextBox
+	Private m_txtZoneD() As TextBox
+	Private m_txtFullCtD() As TextBox
+	Private m_txtDefIntensity() As TextBox
 
 	Public Function GetJumpBall(ByVal low As Short, ByVal high As Short) As Short
 		Dim chosenplayer As Short
@@ -62,49 +62,49 @@ Partial Public Class CGameEngine
 			If m_GameStatus.BallPosition = 0 And Not m_GameStatus.IsInbounds Then
 				' Val reads non-numeric text as 0, which falls to the lowest step. Values above 10
 				' match no branch and leave 0.
-				If Val(gwd(m_GameStatus.Defenders).Text) = 10 Then
+				If Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 10 Then
 					temppressure = 90
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 9 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 9 Then
 					temppressure = 75
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 8 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 8 Then
 					temppressure = 50
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 7 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 7 Then
 					temppressure = 30
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 6 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 6 Then
 					temppressure = 20
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 5 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 5 Then
 					temppressure = 15
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 4 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 4 Then
 					temppressure = 10
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 3 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 3 Then
 					temppressure = 5
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) = 2 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) = 2 Then
 					temppressure = 3
-				ElseIf Val(gwd(m_GameStatus.Defenders).Text) <= 1 Then
+				ElseIf Val(m_txtFullCtD(m_GameStatus.Defenders).Text) <= 1 Then
 					temppressure = 0
 				End If
 			Else
 				temppressure = 0
 			End If
-			If Val(gwc(m_GameStatus.Defenders).Text) = 10 Then
+			If Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 10 Then
 				tempzone = 90
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 9 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 9 Then
 				tempzone = 75
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 8 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 8 Then
 				tempzone = 60
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 7 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 7 Then
 				tempzone = 50
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 6 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 6 Then
 				tempzone = 35
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 5 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 5 Then
 				tempzone = 25
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 4 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 4 Then
 				tempzone = 15
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 3 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 3 Then
 				tempzone = 10
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) = 2 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) = 2 Then
 				tempzone = 5
-			ElseIf Val(gwc(m_GameStatus.Defenders).Text) <= 1 Then
+			ElseIf Val(m_txtZoneD(m_GameStatus.Defenders).Text) <= 1 Then
 				tempzone = 0
 			End If
 			tempsteal = VB.Int(100 * Rnd) + 1
@@ -158,43 +158,43 @@ Partial Public Class CGameEngine
 		Dim templow As Short
 		Dim tempmid As Short
 		If useset Then
-			If Val(gwe(m_GameStatus.Defenders).Text) <= 1 Then
+			If Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) <= 1 Then
 				templow = 80
 				tempmid = 20
 				tempfull = 0
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 2 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) = 2 Then
 				templow = 60
 				tempmid = 30
 				tempfull = 10
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 3 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) = 3 Then
 				templow = 40
 				tempmid = 40
 				tempfull = 20
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 4 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) = 4 Then
 				templow = 30
 				tempmid = 50
 				tempfull = 20
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 5 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) = 5 Then
 				templow = 25
 				tempmid = 55
 				tempfull = 20
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 6 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) = 6 Then
 				templow = 20
 				tempmid = 55
 				tempfull = 25
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 7 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) = 7 Then
 				templow = 20
 				tempmid = 40
 				tempfull = 40
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 8 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) = 8 Then
 				templow = 20
 				tempmid = 50
 				tempfull = 30
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) = 9 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) = 9 Then
 				templow = 10
 				tempmid = 30
 				tempfull = 60
-			ElseIf Val(gwe(m_GameStatus.Defenders).Text) <= 10 Then
+			ElseIf Val(m_txtDefIntensity(m_GameStatus.Defenders).Text) <= 10 Then
 				templow = 0
 				tempmid = 20
 				tempfull = 80
@@ -223,55 +223,55 @@ Partial Public Class CGameEngine
 		Dim chance2 As Short
 		Dim chance4 As Short
 		If useset Then
-			If Val(C9AA1(m_GameStatus.Possession).Text) <= 1 Then
+			If Val(m_txtOffPace(m_GameStatus.Possession).Text) <= 1 Then
 				chance1 = 60
 				chance2 = 35
 				chance3 = 5
 				chance4 = 0
 				chance5 = 0
-			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 2 Then
+			ElseIf Val(m_txtOffPace(m_GameStatus.Possession).Text) = 2 Then
 				chance1 = 50
 				chance2 = 35
 				chance3 = 10
 				chance4 = 5
 				chance5 = 0
-			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 3 Then
+			ElseIf Val(m_txtOffPace(m_GameStatus.Possession).Text) = 3 Then
 				chance1 = 40
 				chance2 = 35
 				chance3 = 15
 				chance4 = 5
 				chance5 = 5
-			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 4 Then
+			ElseIf Val(m_txtOffPace(m_GameStatus.Possession).Text) = 4 Then
 				chance1 = 35
 				chance2 = 30
 				chance3 = 20
 				chance4 = 10
 				chance5 = 5
-			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 5 Then
+			ElseIf Val(m_txtOffPace(m_GameStatus.Possession).Text) = 5 Then
 				chance1 = 30
 				chance2 = 30
 				chance3 = 20
 				chance4 = 10
 				chance5 = 10
-			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 6 Then
+			ElseIf Val(m_txtOffPace(m_GameStatus.Possession).Text) = 6 Then
 				chance1 = 25
 				chance2 = 25
 				chance3 = 20
 				chance4 = 15
 				chance5 = 15
-			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 7 Then
+			ElseIf Val(m_txtOffPace(m_GameStatus.Possession).Text) = 7 Then
 				chance1 = 20
 				chance2 = 25
 				chance3 = 15
 				chance4 = 15
 				chance5 = 25
-			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 8 Then
+			ElseIf Val(m_txtOffPace(m_GameStatus.Possession).Text) = 8 Then
 				chance1 = 15
 				chance2 = 20
 				chance3 = 15
 				chance4 = 15
 				chance5 = 35
-			ElseIf Val(C9AA1(m_GameStatus.Possession).Text) = 9 Then
+			ElseIf Val(m_txtOffPace(m_GameStatus.Possession).Text) = 9 Then
 				chance1 = 10
 				chance2 = 15
 				chance3 = 15

@@ -17,8 +17,8 @@ Partial Public Class CGameEngine
 
     Private gvf() As PictureBox
     Private B7AAA() As PictureBox
-    Private C7AA1() As Label
-    Private gvg() As Label
+    Private m_labHomeNumber() As Label
+    Private m_labAwayNumber() As Label
 
     '================================================================================================================
     '=
@@ -458,12 +458,12 @@ Partial Public Class CGameEngine
         Loop
 
         ' Lineup new graphics
-        'C7AA1, gvg
+        'm_labHomeNumber, m_labAwayNumber
         If GameType = 6 Then
             With frmGameScreen
                 For jVar = 1 To 5
                     ' do home
-                    C7AA1(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(m_OnCourt(0, jVar).PlayerID).TeamID).HomeNoColor)
+                    m_labHomeNumber(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(m_OnCourt(0, jVar).PlayerID).TeamID).HomeNoColor)
                     ' A missing jersey file leaves the box empty instead of failing the load.
                     Dim pVar As System.Drawing.Image = gvf(jVar).Image
                     If fileExists(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(m_OnCourt(0, jVar).PlayerID).TeamID).GetHomeJerseyPath()) Then
@@ -473,10 +473,10 @@ Partial Public Class CGameEngine
                     End If
                     If pVar IsNot Nothing Then pVar.Dispose()
                     gvf(jVar).Visible = True
-                    C7AA1(jVar).Visible = True
+                    m_labHomeNumber(jVar).Visible = True
 
                     ' do away
-                    gvg(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(m_OnCourt(1, jVar).PlayerID).TeamID).AwayNoColor)
+                    m_labAwayNumber(jVar).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(PlayerList.Item(m_OnCourt(1, jVar).PlayerID).TeamID).AwayNoColor)
                     pVar = B7AAA(jVar).Image
                     If fileExists(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(m_OnCourt(1, jVar).PlayerID).TeamID).GetAwayJerseyPath()) Then
                         B7AAA(jVar).Image = System.Drawing.Bitmap.FromFile(League.GetJerseyPath() & TeamList.Item(PlayerList.Item(m_OnCourt(1, jVar).PlayerID).TeamID).GetAwayJerseyPath())
@@ -485,7 +485,7 @@ Partial Public Class CGameEngine
                     End If
                     If pVar IsNot Nothing Then pVar.Dispose()
                     B7AAA(jVar).Visible = True
-                    gvg(jVar).Visible = True
+                    m_labAwayNumber(jVar).Visible = True
                 Next jVar
 
             End With

@@ -3,10 +3,10 @@ Option Explicit On
 
 Partial Public Class CGameEngine
 	
-	Dim gvx() As CheckBox
-	Dim gvy() As CheckBox
-	Dim gvz() As CheckBox
-	Dim B9AAA() As CheckBox
+	Dim m_chkFoul() As CheckBox
+	Dim m_chkShootThrees() As CheckBox
+	Dim m_chk2For1() As CheckBox
+	Dim m_chkLastShot() As CheckBox
 	
 	Private Sub RunComputerCoach()
 		
@@ -78,8 +78,8 @@ Partial Public Class CGameEngine
 		
 		' Computer teams' boxes are cleared first, so a window that no longer applies leaves them
 		' off.
-		If HomeControl = 0 Then gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
-		If VisitorControl = 0 Then gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If HomeControl = 0 Then m_chkFoul(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If VisitorControl = 0 Then m_chkFoul(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 		' A trailing team fouls when down 1 to 6 inside 30 seconds, or down 4 to 9 with more
 		' seconds left while Minutes is 0. With Minutes at 1 and 30 seconds or fewer, it fouls
 		' when down 7 to 12.
@@ -88,31 +88,31 @@ Partial Public Class CGameEngine
 				If m_GameStatus.Seconds <= 30 Then
 					If HomeControl = 0 Then
 						If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 6 Then
-							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
+							m_chkFoul(0).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
-							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+							m_chkFoul(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 					If VisitorControl = 0 Then
 						If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 6 Then
-							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
+							m_chkFoul(1).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
-							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+							m_chkFoul(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 				Else
 					If HomeControl = 0 Then
 						If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 3 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < 10 Then
-							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
+							m_chkFoul(0).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
-							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+							m_chkFoul(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 					If VisitorControl = 0 Then
 						If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 3 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < 10 Then
-							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
+							m_chkFoul(1).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
-							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+							m_chkFoul(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 				End If
@@ -120,106 +120,106 @@ Partial Public Class CGameEngine
 				If m_GameStatus.Seconds <= 30 Then
 					If HomeControl = 0 Then
 						If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 6 And m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= 12 Then
-							gvx(0).CheckState = System.Windows.Forms.CheckState.Checked
+							m_chkFoul(0).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
-							gvx(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+							m_chkFoul(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 					If VisitorControl = 0 Then
 						If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 6 And m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= 12 Then
-							gvx(1).CheckState = System.Windows.Forms.CheckState.Checked
+							m_chkFoul(1).CheckState = System.Windows.Forms.CheckState.Checked
 						Else
-							gvx(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+							m_chkFoul(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 						End If
 					End If
 				End If
 			End If
 		End If
 		
-		If HomeControl = 0 Then gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
-		If VisitorControl = 0 Then gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If HomeControl = 0 Then m_chkShootThrees(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If VisitorControl = 0 Then m_chkShootThrees(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 		If m_GameStatus.Quarter >= 4 Then
 			' A team shoots threes when trailing by 3 or more inside 24 seconds, or by 8 or more
 			' with Seconds up to 75. In quarter 4 only, with Minutes at 6 or less, the margin is
 			' 15 or more. The first matching window decides.
 			If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 24 Then
 				If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -3 And VisitorControl = 0 Then
-					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
+					m_chkShootThrees(1).CheckState = System.Windows.Forms.CheckState.Checked
 				ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -3 And VisitorControl = 0 Then 
-					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+					m_chkShootThrees(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
 				If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -3 And HomeControl = 0 Then
-					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
+					m_chkShootThrees(0).CheckState = System.Windows.Forms.CheckState.Checked
 				ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -3 And HomeControl = 0 Then 
-					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+					m_chkShootThrees(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
 			ElseIf m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 75 Then 
 				If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -8 And VisitorControl = 0 Then
-					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
+					m_chkShootThrees(1).CheckState = System.Windows.Forms.CheckState.Checked
 				ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -8 And VisitorControl = 0 Then 
-					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+					m_chkShootThrees(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
 				If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -8 And HomeControl = 0 Then
-					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
+					m_chkShootThrees(0).CheckState = System.Windows.Forms.CheckState.Checked
 				ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -8 And HomeControl = 0 Then 
-					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+					m_chkShootThrees(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
 			ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 6 Then 
 				If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome <= -15 And VisitorControl = 0 Then
-					gvy(1).CheckState = System.Windows.Forms.CheckState.Checked
+					m_chkShootThrees(1).CheckState = System.Windows.Forms.CheckState.Checked
 				ElseIf m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > -15 And VisitorControl = 0 Then 
-					gvy(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+					m_chkShootThrees(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
 				If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway <= -15 And HomeControl = 0 Then
-					gvy(0).CheckState = System.Windows.Forms.CheckState.Checked
+					m_chkShootThrees(0).CheckState = System.Windows.Forms.CheckState.Checked
 				ElseIf m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > -15 And HomeControl = 0 Then 
-					gvy(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+					m_chkShootThrees(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 				End If
 			End If
 		End If
 		
-		If HomeControl = 0 Then gvz(0).CheckState = System.Windows.Forms.CheckState.Unchecked
-		If VisitorControl = 0 Then gvz(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If HomeControl = 0 Then m_chk2For1(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If VisitorControl = 0 Then m_chk2For1(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 		' Two-for-one has no quarter check. It applies with 31 to 50 seconds left, and only to a
 		' team trailing by 4 or more.
 		If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds > 30 And m_GameStatus.Seconds <= 50 Then
 			If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome < -3 And VisitorControl = 0 Then
-				gvz(1).CheckState = System.Windows.Forms.CheckState.Checked
+				m_chk2For1(1).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf VisitorControl = 0 Then 
-				gvz(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+				m_chk2For1(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
 			If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway < -3 And HomeControl = 0 Then
-				gvz(0).CheckState = System.Windows.Forms.CheckState.Checked
+				m_chk2For1(0).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf HomeControl = 0 Then 
-				gvz(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+				m_chk2For1(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
 		End If
 		
-		If HomeControl = 0 Then B9AAA(0).CheckState = System.Windows.Forms.CheckState.Unchecked
-		If VisitorControl = 0 Then B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If HomeControl = 0 Then m_chkLastShot(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+		If VisitorControl = 0 Then m_chkLastShot(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 		' Last shot goes to the leading team inside 25 seconds of any quarter. Otherwise, with
 		' Minutes at 1 or less from quarter 4 on, it needs a lead of 10 or more.
 		If m_GameStatus.Minutes = 0 And m_GameStatus.Seconds <= 25 Then
 			If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 0 And VisitorControl = 0 Then
-				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Checked
+				m_chkLastShot(1).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf VisitorControl = 0 Then 
-				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+				m_chkLastShot(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
 			If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 0 And HomeControl = 0 Then
-				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Checked
+				m_chkLastShot(0).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf HomeControl = 0 Then 
-				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+				m_chkLastShot(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
 		ElseIf m_GameStatus.Minutes <= 1 And m_GameStatus.Quarter >= 4 Then
 			If m_GameStatus.ScoreAway - m_GameStatus.ScoreHome > 9 And VisitorControl = 0 Then
-				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Checked
+				m_chkLastShot(1).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf VisitorControl = 0 Then 
-				B9AAA(1).CheckState = System.Windows.Forms.CheckState.Unchecked
+				m_chkLastShot(1).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
 			If m_GameStatus.ScoreHome - m_GameStatus.ScoreAway > 9 And HomeControl = 0 Then
-				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Checked
+				m_chkLastShot(0).CheckState = System.Windows.Forms.CheckState.Checked
 			ElseIf HomeControl = 0 Then 
-				B9AAA(0).CheckState = System.Windows.Forms.CheckState.Unchecked
+				m_chkLastShot(0).CheckState = System.Windows.Forms.CheckState.Unchecked
 			End If
 		End If
 		
@@ -382,10 +382,10 @@ Partial Public Class CGameEngine
 			For S = 0 To 1
 				' CheckState converts to 0 for Unchecked and 1 for Checked. Boxes of
 				' human-controlled teams are copied as well.
-				m_Teams(S).ShootThrees = CShort(gvy(S).CheckState)
-				m_Teams(S).IntFoul = CShort(gvx(S).CheckState)
-				m_Teams(S).TwoForOne = CShort(gvz(S).CheckState)
-				m_Teams(S).LastShot = CShort(B9AAA(S).CheckState)
+				m_Teams(S).ShootThrees = CShort(m_chkShootThrees(S).CheckState)
+				m_Teams(S).IntFoul = CShort(m_chkFoul(S).CheckState)
+				m_Teams(S).TwoForOne = CShort(m_chk2For1(S).CheckState)
+				m_Teams(S).LastShot = CShort(m_chkLastShot(S).CheckState)
 			Next 
 		End With
 	End Sub
@@ -452,10 +452,10 @@ Partial Public Class CGameEngine
 		Dim S As Short
 		For S = 0 To 1
 			' All four tactic boxes are cleared for both teams, human-controlled teams included.
-			gvy(S).CheckState = System.Windows.Forms.CheckState.Unchecked
-			gvz(S).CheckState = System.Windows.Forms.CheckState.Unchecked
-			gvx(S).CheckState = System.Windows.Forms.CheckState.Unchecked
-			B9AAA(S).CheckState = System.Windows.Forms.CheckState.Unchecked
+			m_chkShootThrees(S).CheckState = System.Windows.Forms.CheckState.Unchecked
+			m_chk2For1(S).CheckState = System.Windows.Forms.CheckState.Unchecked
+			m_chkFoul(S).CheckState = System.Windows.Forms.CheckState.Unchecked
+			m_chkLastShot(S).CheckState = System.Windows.Forms.CheckState.Unchecked
 		Next 
 		
 		For S = 0 To 1

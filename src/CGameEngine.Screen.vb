@@ -20,18 +20,18 @@ Partial Public Class CGameEngine
         'players on the court, their jersey numbers and energy bars
         gvf = getControlArray(frmGameScreen, "imgHome", "")
         B7AAA = getControlArray(frmGameScreen, "imgAway", "")
-        C7AA1 = getControlArray(frmGameScreen, "labHomeNumber", "")
-        gvg = getControlArray(frmGameScreen, "labAwayNumber", "")
-        gvh = getControlArray(frmGameScreen, "imgHomeEN", "")
-        gvi = getControlArray(frmGameScreen, "imgAwayEN", "")
+        m_labHomeNumber = getControlArray(frmGameScreen, "labHomeNumber", "")
+        m_labAwayNumber = getControlArray(frmGameScreen, "labAwayNumber", "")
+        m_imgHomeEN = getControlArray(frmGameScreen, "imgHomeEN", "")
+        m_imgAwayEN = getControlArray(frmGameScreen, "imgAwayEN", "")
         HomePlayerGrid = gvf
         AwayPlayerGrid = B7AAA
         imgLabA = gvf
         imgLabB = B7AAA
-        HomePlayerJersey = C7AA1
-        AwayPlayerJersey = gvg
-        HomeEnergyBar = gvh
-        AwayEnergyBar = gvi
+        HomePlayerJersey = m_labHomeNumber
+        AwayPlayerJersey = m_labAwayNumber
+        HomeEnergyBar = m_imgHomeEN
+        AwayEnergyBar = m_imgAwayEN
 
         'team totals on the stats window
         PlayerTeamROReb = getControlArray(frmGameScreenMod, "labOffRebs", "")
@@ -52,27 +52,27 @@ Partial Public Class CGameEngine
         frmGameScreenMod.AwayStatsGrid.RowCount = 5
 
         'strategy page: team settings (0 home, 1 visitor)
-        gvx = getControlArray(frmGameScreen, "chkFoul", "")
-        gvy = getControlArray(frmGameScreen, "chkShootThrees", "")
-        gvz = getControlArray(frmGameScreen, "chk2For1", "")
-        B9AAA = getControlArray(frmGameScreen, "chkLastShot", "")
-        chkCheckFoul = gvx
-        chkInOutIntFoul = gvx
-        chkInOutShootThrees = gvy
-        chkInOutTwoForOne = gvz
-        chkLastShot = B9AAA
-        C9AA1 = getControlArray(frmGameScreen, "txtOffPace", "")
-        gwa = getControlArray(frmGameScreen, "txtCrashOffReb", "")
-        gwb = getControlArray(frmGameScreen, "txtCrashDefReb", "")
-        gwc = getControlArray(frmGameScreen, "txtZoneD", "")
-        gwd = getControlArray(frmGameScreen, "txtFullCtD", "")
-        gwe = getControlArray(frmGameScreen, "txtDefIntensity", "")
-        txtOffPace = C9AA1
-        txtCrashOffReb = gwa
-        txtCrashDefReb = gwb
-        txtZoneDef = gwc
-        txtFullCtDef = gwd
-        txtDefIntensity = gwe
+        m_chkFoul = getControlArray(frmGameScreen, "chkFoul", "")
+        m_chkShootThrees = getControlArray(frmGameScreen, "chkShootThrees", "")
+        m_chk2For1 = getControlArray(frmGameScreen, "chk2For1", "")
+        m_chkLastShot = getControlArray(frmGameScreen, "chkLastShot", "")
+        chkCheckFoul = m_chkFoul
+        chkInOutIntFoul = m_chkFoul
+        chkInOutShootThrees = m_chkShootThrees
+        chkInOutTwoForOne = m_chk2For1
+        chkLastShot = m_chkLastShot
+        m_txtOffPace = getControlArray(frmGameScreen, "txtOffPace", "")
+        m_txtCrashOffReb = getControlArray(frmGameScreen, "txtCrashOffReb", "")
+        m_txtCrashDefReb = getControlArray(frmGameScreen, "txtCrashDefReb", "")
+        m_txtZoneD = getControlArray(frmGameScreen, "txtZoneD", "")
+        m_txtFullCtD = getControlArray(frmGameScreen, "txtFullCtD", "")
+        m_txtDefIntensity = getControlArray(frmGameScreen, "txtDefIntensity", "")
+        txtOffPace = m_txtOffPace
+        txtCrashOffReb = m_txtCrashOffReb
+        txtCrashDefReb = m_txtCrashDefReb
+        txtZoneDef = m_txtZoneD
+        txtFullCtDef = m_txtFullCtD
+        txtDefIntensity = m_txtDefIntensity
         picTeamStats0 = getControlArray(frmGameScreen, "imgHSlider", "")
         picTeamStats1 = getControlArray(frmGameScreen, "imgVSlider", "")
 
@@ -146,7 +146,7 @@ Partial Public Class CGameEngine
     ''' <summary>
     ''' Fills the sub page from the game: the coach board and frmGameScreen's lineups from the
     ''' players on the court, the ratings and box-score grids of both teams (the box-score tables
-    ''' BCAAA and CCAA1 are also the post-game grids) and the team totals gty to guv.
+    ''' m_HomeBoxTable and m_AwayBoxTable are also the post-game grids) and the team totals gty to guv.
     ''' </summary>
     Public Sub UpdateToSubPage()
         Dim t, s, r, k As Short
@@ -242,16 +242,16 @@ Partial Public Class CGameEngine
                 End If
             Next r
             If t = 0 Then
-                BCAAA = tBox
+                m_HomeBoxTable = tBox
                 frmGameScreen.HomeRosterSource.DataSource = tRoster
                 frmGameScreen.HomeRosterGrid.DataSource = frmGameScreen.HomeRosterSource
-                frmGameScreen.HomeStatsSource.DataSource = BCAAA
+                frmGameScreen.HomeStatsSource.DataSource = m_HomeBoxTable
                 frmGameScreen.HomeStatsGrid.DataSource = frmGameScreen.HomeStatsSource
             Else
-                CCAA1 = tBox
+                m_AwayBoxTable = tBox
                 frmGameScreen.AwayRosterSource.DataSource = tRoster
                 frmGameScreen.VisitorRosterGrid.DataSource = frmGameScreen.AwayRosterSource
-                frmGameScreen.AwayStatsSource.DataSource = CCAA1
+                frmGameScreen.AwayStatsSource.DataSource = m_AwayBoxTable
                 frmGameScreen.VisitorStatsGrid.DataSource = frmGameScreen.AwayStatsSource
             End If
         Next t
