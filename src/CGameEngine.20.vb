@@ -2,35 +2,35 @@ Partial Public Class CGameEngine
 
 
     '---value and counter variables
-    Private gty As Short
-    Private gtz As Short
-    Private gua As Short
-    Private gub As Short
-    Private B4AAA As Short
-    Private C4AA1 As Short
-    Private guc As Short
-    Private gud As Short
-    Private gue As Short
-    Private guf As Short
-    Private gug As Short
-    Private guh As Short
-    Private gui As Short
-    Private guj As Short
+    Private m_HomePoints As Short
+    Private m_HomeFGM As Short
+    Private m_HomeFGA As Short
+    Private m_HomeFGM3 As Short
+    Private m_HomeFGA3 As Short
+    Private m_HomeFTM As Short
+    Private m_HomeFTA As Short
+    Private m_HomeAssists As Short
+    Private m_HomeORebs As Short
+    Private m_HomeDRebs As Short
+    Private m_HomeSteals As Short
+    Private m_HomeBlocks As Short
+    Private m_HomeTurnovers As Short
+    Private m_HomeFouls As Short
     '---------------
-    Private guk As Short
-    Private gul As Short
-    Private B5AAA As Short
-    Private C5AA1 As Short
-    Private gum As Short
-    Private gun As Short
-    Private guo As Short
-    Private gup As Short
-    Private guq As Short
-    Private gur As Short
-    Private gus As Short
-    Private gut As Short
-    Private guu As Short
-    Private guv As Short
+    Private m_AwayPoints As Short
+    Private m_AwayFGM As Short
+    Private m_AwayFGA As Short
+    Private m_AwayFGM3 As Short
+    Private m_AwayFGA3 As Short
+    Private m_AwayFTM As Short
+    Private m_AwayFTA As Short
+    Private m_AwayAssists As Short
+    Private m_AwayORebs As Short
+    Private m_AwayDRebs As Short
+    Private m_AwaySteals As Short
+    Private m_AwayBlocks As Short
+    Private m_AwayTurnovers As Short
+    Private m_AwayFouls As Short
     '---player arrays
     '---a game object that summarizes the game 
     '---box scores
@@ -115,32 +115,32 @@ Partial Public Class CGameEngine
 
             ' Labels 0 to 18 belong to the away side (m_Teams(1), AwayTimeOuts). Labels 19 to 37
             ' belong to the home side (m_Teams(0), HomeTimeOuts).
-            .labTeamStat0.Text = CStr(guk)
-            .labTeamStat1.Text = CStr(guv)
+            .labTeamStat0.Text = CStr(m_AwayPoints)
+            .labTeamStat1.Text = CStr(m_AwayFouls)
 
             .labTeamStat2.Text = CStr(m_GameStatus.AwayTimeOuts)
 
-            .labTeamStat3.Text = CStr(guq)
-            .labTeamStat4.Text = CStr(guq + gur)
+            .labTeamStat3.Text = CStr(m_AwayORebs)
+            .labTeamStat4.Text = CStr(m_AwayORebs + m_AwayDRebs)
 
-            .labTeamStat5.Text = CStr(gut)
-            .labTeamStat6.Text = CStr(gus)
-            .labTeamStat7.Text = CStr(gup)
-            .labTeamStat8.Text = CStr(guu)
-            .labTeamStat9.Text = CStr(gul) & "-" & CStr(B5AAA)
+            .labTeamStat5.Text = CStr(m_AwayBlocks)
+            .labTeamStat6.Text = CStr(m_AwaySteals)
+            .labTeamStat7.Text = CStr(m_AwayAssists)
+            .labTeamStat8.Text = CStr(m_AwayTurnovers)
+            .labTeamStat9.Text = CStr(m_AwayFGM) & "-" & CStr(m_AwayFGA)
             ' Format ".000" gives three decimals, e.g. 7 of 20 shows ".350".
-            .labTeamStat10.Text = Format(gul / B5AAA, ".000")
-            .labTeamStat11.Text = CStr(C5AA1) & "-" & CStr(gum)
+            .labTeamStat10.Text = Format(m_AwayFGM / m_AwayFGA, ".000")
+            .labTeamStat11.Text = CStr(m_AwayFGM3) & "-" & CStr(m_AwayFGA3)
 
             ' Zero attempts shows ".000" rather than dividing by zero.
-            If gum > 0 Then
-                .labTeamStat12.Text = Format(C5AA1 / gum, ".000")
+            If m_AwayFGA3 > 0 Then
+                .labTeamStat12.Text = Format(m_AwayFGM3 / m_AwayFGA3, ".000")
             Else
                 .labTeamStat12.Text = ".000"
             End If
-            .labTeamStat13.Text = CStr(gun) & "-" & CStr(guo)
-            If guo > 0 Then
-                .labTeamStat14.Text = Format(gun / guo, ".000")
+            .labTeamStat13.Text = CStr(m_AwayFTM) & "-" & CStr(m_AwayFTA)
+            If m_AwayFTA > 0 Then
+                .labTeamStat14.Text = Format(m_AwayFTM / m_AwayFTA, ".000")
             Else
                 .labTeamStat14.Text = ".000"
             End If
@@ -149,32 +149,32 @@ Partial Public Class CGameEngine
             .labTeamStat17.Text = CStr(m_Teams(1).FastBreakPoints)
             .labTeamStat18.Text = CStr(m_Teams(1).BiggestLead)
 
-            .labTeamStat19.Text = CStr(gty)
-            .labTeamStat20.Text = CStr(guj)
+            .labTeamStat19.Text = CStr(m_HomePoints)
+            .labTeamStat20.Text = CStr(m_HomeFouls)
 
             .labTeamStat21.Text = CStr(m_GameStatus.HomeTimeOuts)
 
-            .labTeamStat22.Text = CStr(gue)
-            .labTeamStat23.Text = CStr(gue + guf)
-            .labTeamStat24.Text = CStr(guh)
-            .labTeamStat25.Text = CStr(gug)
-            .labTeamStat26.Text = CStr(gud)
-            .labTeamStat27.Text = CStr(gui)
-            .labTeamStat28.Text = CStr(gtz) & "-" & CStr(gua)
-            .labTeamStat29.Text = Format(gtz / gua, ".000")
-            .labTeamStat30.Text = CStr(gub) & "-" & CStr(B4AAA)
+            .labTeamStat22.Text = CStr(m_HomeORebs)
+            .labTeamStat23.Text = CStr(m_HomeORebs + m_HomeDRebs)
+            .labTeamStat24.Text = CStr(m_HomeBlocks)
+            .labTeamStat25.Text = CStr(m_HomeSteals)
+            .labTeamStat26.Text = CStr(m_HomeAssists)
+            .labTeamStat27.Text = CStr(m_HomeTurnovers)
+            .labTeamStat28.Text = CStr(m_HomeFGM) & "-" & CStr(m_HomeFGA)
+            .labTeamStat29.Text = Format(m_HomeFGM / m_HomeFGA, ".000")
+            .labTeamStat30.Text = CStr(m_HomeFGM3) & "-" & CStr(m_HomeFGA3)
 
             ' Zero attempts shows ".000" rather than dividing by zero.
-            If B4AAA > 0 Then
-                .labTeamStat31.Text = Format(gub / B4AAA, ".000")
+            If m_HomeFGA3 > 0 Then
+                .labTeamStat31.Text = Format(m_HomeFGM3 / m_HomeFGA3, ".000")
             Else
                 .labTeamStat31.Text = ".000"
             End If
 
-            .labTeamStat32.Text = CStr(C4AA1) & "-" & CStr(guc)
+            .labTeamStat32.Text = CStr(m_HomeFTM) & "-" & CStr(m_HomeFTA)
 
-            If guc > 0 Then
-                .labTeamStat33.Text = Format(C4AA1 / guc, ".000")
+            If m_HomeFTA > 0 Then
+                .labTeamStat33.Text = Format(m_HomeFTM / m_HomeFTA, ".000")
             Else
                 .labTeamStat33.Text = ".000"
             End If

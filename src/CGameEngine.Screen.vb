@@ -146,7 +146,7 @@ Partial Public Class CGameEngine
     ''' <summary>
     ''' Fills the sub page from the game: the coach board and frmGameScreen's lineups from the
     ''' players on the court, the ratings and box-score grids of both teams (the box-score tables
-    ''' m_HomeBoxTable and m_AwayBoxTable are also the post-game grids) and the team totals gty to guv.
+    ''' m_HomeBoxTable and m_AwayBoxTable are also the post-game grids) and the team totals m_HomePoints to m_AwayFouls.
     ''' </summary>
     Public Sub UpdateToSubPage()
         Dim t, s, r, k As Short
@@ -257,13 +257,13 @@ Partial Public Class CGameEngine
         Next t
 
         'team totals: points, FG, 3P, FT made and attempted, assists, offensive and defensive
-        'rebounds, steals, blocks, turnovers and fouls (home gty to guj, visitor guk to guv)
-        gty = iTotal(0, 0) : gtz = iTotal(0, 1) : gua = iTotal(0, 2) : gub = iTotal(0, 3) : B4AAA = iTotal(0, 4)
-        C4AA1 = iTotal(0, 5) : guc = iTotal(0, 6) : gud = iTotal(0, 7) : gue = iTotal(0, 8) : guf = iTotal(0, 9)
-        gug = iTotal(0, 10) : guh = iTotal(0, 11) : gui = iTotal(0, 12) : guj = iTotal(0, 13)
-        guk = iTotal(1, 0) : gul = iTotal(1, 1) : B5AAA = iTotal(1, 2) : C5AA1 = iTotal(1, 3) : gum = iTotal(1, 4)
-        gun = iTotal(1, 5) : guo = iTotal(1, 6) : gup = iTotal(1, 7) : guq = iTotal(1, 8) : gur = iTotal(1, 9)
-        gus = iTotal(1, 10) : gut = iTotal(1, 11) : guu = iTotal(1, 12) : guv = iTotal(1, 13)
+        'rebounds, steals, blocks, turnovers and fouls (home m_HomePoints to m_HomeFouls, visitor m_AwayPoints to m_AwayFouls)
+        m_HomePoints = iTotal(0, 0) : m_HomeFGM = iTotal(0, 1) : m_HomeFGA = iTotal(0, 2) : m_HomeFGM3 = iTotal(0, 3) : m_HomeFGA3 = iTotal(0, 4)
+        m_HomeFTM = iTotal(0, 5) : m_HomeFTA = iTotal(0, 6) : m_HomeAssists = iTotal(0, 7) : m_HomeORebs = iTotal(0, 8) : m_HomeDRebs = iTotal(0, 9)
+        m_HomeSteals = iTotal(0, 10) : m_HomeBlocks = iTotal(0, 11) : m_HomeTurnovers = iTotal(0, 12) : m_HomeFouls = iTotal(0, 13)
+        m_AwayPoints = iTotal(1, 0) : m_AwayFGM = iTotal(1, 1) : m_AwayFGA = iTotal(1, 2) : m_AwayFGM3 = iTotal(1, 3) : m_AwayFGA3 = iTotal(1, 4)
+        m_AwayFTM = iTotal(1, 5) : m_AwayFTA = iTotal(1, 6) : m_AwayAssists = iTotal(1, 7) : m_AwayORebs = iTotal(1, 8) : m_AwayDRebs = iTotal(1, 9)
+        m_AwaySteals = iTotal(1, 10) : m_AwayBlocks = iTotal(1, 11) : m_AwayTurnovers = iTotal(1, 12) : m_AwayFouls = iTotal(1, 13)
     End Sub
 
 End Class
