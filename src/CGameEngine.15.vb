@@ -1,5 +1,5 @@
 Partial Public Class CGameEngine
-    Private ReadOnly Property B3AAA As Short
+    Private ReadOnly Property FastBreakDefender As Short
         Get
             Return m_FastBreakDefender
         End Get
@@ -777,15 +777,15 @@ Partial Public Class CGameEngine
                 frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & " makes the layup"
             End If
             ' The foul line is appended after the shot line, so the log reads shot, then whistle.
-            ' The fouler comes from B3AAA here, not m_BallDefender.
+            ' The fouler comes from FastBreakDefender here, not m_BallDefender.
             If m_GameStatus.FoulOnPlay = True Then
                 frmGameScreen.imgRef.Image = frmGameScreen.imgRef_deffoul.Image
                 frmGameScreen.imgRef.Visible = True
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, B3AAA).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, B3AAA).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, FastBreakDefender).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, FastBreakDefender).Fouls & " on him"
                 ' PSDoevents runs between the log update and the label update. The log shows the
                 ' foul before the summary label changes to it.
                 PSDoevents()
-                frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, B3AAA).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, B3AAA).Fouls & ")"
+                frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, FastBreakDefender).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, FastBreakDefender).Fouls & ")"
             End If
         ElseIf mode = "FBMiss" Then
             ' The miss sound plays before the remap. The remap below only picks the text.
@@ -824,13 +824,13 @@ Partial Public Class CGameEngine
             Else
                 frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Possession, m_GameStatus.PlayerWithBall).LastName & " misses the layup"
             End If
-            ' Same foul append as the made fast break, using B3AAA as the fouler.
+            ' Same foul append as the made fast break, using FastBreakDefender as the fouler.
             If m_GameStatus.FoulOnPlay = True Then
                 frmGameScreen.imgRef.Image = frmGameScreen.imgRef_deffoul.Image
                 frmGameScreen.imgRef.Visible = True
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, B3AAA).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, B3AAA).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, FastBreakDefender).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, FastBreakDefender).Fouls & " on him"
                 PSDoevents()
-                frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, B3AAA).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, B3AAA).Fouls & ")"
+                frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, FastBreakDefender).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, FastBreakDefender).Fouls & ")"
             End If
         ElseIf mode = "FBMakewPass" Then
             ' Same remap as FBMake. The text also needs PotentialAssistBy set to the passer.
@@ -875,9 +875,9 @@ Partial Public Class CGameEngine
             If m_GameStatus.FoulOnPlay = True Then
                 frmGameScreen.imgRef.Image = frmGameScreen.imgRef_deffoul.Image
                 frmGameScreen.imgRef.Visible = True
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, B3AAA).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, B3AAA).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, FastBreakDefender).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, FastBreakDefender).Fouls & " on him"
                 PSDoevents()
-                frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, B3AAA).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, B3AAA).Fouls & ")"
+                frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, FastBreakDefender).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, FastBreakDefender).Fouls & ")"
             End If
         ElseIf mode = "FBMisswPass" Then
             SetSoundFile("miss")
@@ -918,9 +918,9 @@ Partial Public Class CGameEngine
             If m_GameStatus.FoulOnPlay = True Then
                 frmGameScreen.imgRef.Image = frmGameScreen.imgRef_deffoul.Image
                 frmGameScreen.imgRef.Visible = True
-                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, B3AAA).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, B3AAA).Fouls & " on him"
+                frmGameScreenMod.txtPBP.Text = frmGameScreenMod.txtPBP.Text & vbNewLine & "FOUL! " & m_OnCourt(m_GameStatus.Defenders, FastBreakDefender).LastName & " is whistled for the foul" & vbNewLine & "That is foul number " & m_OnCourtStats(m_GameStatus.Defenders, FastBreakDefender).Fouls & " on him"
                 PSDoevents()
-                frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, B3AAA).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, B3AAA).Fouls & ")"
+                frmGameScreen.labPBP.Text = m_OnCourt(m_GameStatus.Defenders, FastBreakDefender).LastName & " is called for a foul (" & m_OnCourtStats(m_GameStatus.Defenders, FastBreakDefender).Fouls & ")"
             End If
         ElseIf mode = "PassStop" Then
             ' The whistle plays for both outcomes, before the position is checked.
