@@ -612,7 +612,7 @@ Partial Public Class CGameEngine
                 Else
                     ' A foul flagged during the drive ends it here with no shot or pass, and the
                     ' possession continues.
-                    FastBreakVerdict()
+                    HandleTurnOver()
                     StatusEndPlay()
                     CheckForSubs()
                     m_Play.PlayFlag = "ContinuePossession"
@@ -622,7 +622,7 @@ Partial Public Class CGameEngine
 
             Else
                 Dim x As Short
-                FastBreakVerdict()
+                HandleTurnOver()
 
                 If m_GameStatus.Quarter <= 2 Then
                     '// dealing with the basket on the left
@@ -667,7 +667,7 @@ Partial Public Class CGameEngine
             ' both a foul and a turnover were flagged, neither branch runs and PlayFlag keeps its
             ' prior value.
             If m_GameStatus.FoulOnPlay <> True And IsOffensiveTurnover = True Then
-                FastBreakVerdict()
+                HandleTurnOver()
                 StatusEndPlay()
                 m_GameStatus.IsInbounds = False
                 m_GameStatus.BallPosition = 0

@@ -222,7 +222,7 @@ Partial Public Class CGameEngine
 			
 			' Turnover path: the ball is reset to position 0 out of bounds, and no clock comes off
 			' here.
-			Call FastBreakVerdict()
+			Call HandleTurnOver()
 			Call StatusEndPlay()
 			m_GameStatus.IsInbounds = False
 			m_GameStatus.BallPosition = 0

@@ -87,7 +87,7 @@ Partial Public Class CGameEngine
         ' The offensive foul ends the play here. StatusEndPlay swaps possession, so
         ' ContinuePossession applies to the team that was defending.
         If GameStatus.FoulOnPlay = True Then
-            Call FastBreakVerdict()
+            Call HandleTurnOver()
             Call StatusEndPlay()
             Call CheckForSubs()
             CoachDecision.PlayFlag = "ContinuePossession"
@@ -435,13 +435,13 @@ Partial Public Class CGameEngine
     End Sub
 
     '**************************************************************************
-    'NAME: FastBreakVerdict()
+    'NAME: HandleTurnOver()
     '
     'Modification History
     '2005.11.26: Converted to VB.NET, all options declarations added.
     '
     '**************************************************************************
-    Private Sub FastBreakVerdict()
+    Private Sub HandleTurnOver()
 
         'If Charge, adjust stats and outcome
         If GameStatus.FoulOnPlay = True Then

@@ -92,7 +92,7 @@ Partial Public Class CGameEngine
                         End If
 
                         If Stolen = True And Game.FoulOnPlay = False Then
-                            FastBreakVerdict()
+                            HandleTurnOver()
                             ' A roll of 1 to 10 (10%) sends the stealing side into a half-court
                             ' possession. Rolls of 11 to 100 (90%) start a fast break.
                             Select Case Int(100 * Rnd()) + 1
@@ -125,12 +125,12 @@ Partial Public Class CGameEngine
                             End If
                             StatusEndPlay()
                         ElseIf Stolen = False And MadeMiss = True And Game.FoulOnPlay = False Then
-                            FastBreakVerdict()
+                            HandleTurnOver()
                             StatusEndPlay()
                             Game.BallPosition = 1
                             Play.PlayFlag = "ContinuePossession"
                         ElseIf Stolen = False And EightSeconds = True And Game.FoulOnPlay = False Then
-                            FastBreakVerdict()
+                            HandleTurnOver()
                             StatusEndPlay()
                             Game.BallPosition = 1
                             Play.PlayFlag = "ContinuePossession"
@@ -250,7 +250,7 @@ Partial Public Class CGameEngine
                 frmGameScreen.labPBP.Text = "Shot Clock violation"
                 TempString = PlayerCard(Game.Possession, Game.PlayerWithBall).DefendedBy
                 Play.PlayerDecision = "Dribble"
-                FastBreakVerdict()
+                HandleTurnOver()
                 StatusEndPlay()
                 Game.BasketScored = False
                 Game.IsDeadball = True
@@ -317,7 +317,7 @@ Partial Public Class CGameEngine
 
         If PassStolen = True Then
             'PASS WAS STOLEN...DEADBALL BEFORE SO SET A FEW THINGS
-            FastBreakVerdict()
+            HandleTurnOver()
             StatusEndPlay()
             Play.PlayResult = "PassStolen"
 
@@ -337,7 +337,7 @@ Partial Public Class CGameEngine
         ElseIf PassStolen = False And Mistake = True Then
 
             'A MISTAKE WAS MADE...SET A FEW THINGS
-            FastBreakVerdict()
+            HandleTurnOver()
             StatusEndPlay()
             Game.IsInbounds = False
             Game.BallPosition = 0

@@ -537,7 +537,7 @@ Partial Public Class CSimEngine
 
                 If GameType <> 5 Then
                     PlayerList.Item(potgID).PlayerOfGame += 1
-                    Incident3()
+                    ProcessAttitude()
                 End If
 
                 ' Season totals go to CurrentStatsList when HomeID is 32 or less or above 48. All
@@ -1022,7 +1022,7 @@ Partial Public Class CSimEngine
                                 Next
                                 If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
                                 ' The winner is passed first and the loser second.
-                                USE_Champions(homeTeamID, visitorTeamID)
+                                SaveChampion(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
                                 TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                                 If visitorTeamID <= 32 Then
@@ -1036,7 +1036,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                                USE_Champions(visitorTeamID, homeTeamID)
+                                SaveChampion(visitorTeamID, homeTeamID)
                             End If
                         End If
                     ElseIf League.GetPlayoffType = "7-7-7" Then
@@ -1054,7 +1054,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
-                                USE_Champions(homeTeamID, visitorTeamID)
+                                SaveChampion(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
                                 TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                                 If visitorTeamID <= 32 Then
@@ -1068,7 +1068,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                                USE_Champions(visitorTeamID, homeTeamID)
+                                SaveChampion(visitorTeamID, homeTeamID)
                             End If
                         End If
                     ElseIf League.GetPlayoffType = "7-7-7-7" Then
@@ -1086,7 +1086,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
-                                USE_Champions(homeTeamID, visitorTeamID)
+                                SaveChampion(homeTeamID, visitorTeamID)
                             ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 4 Then
                                 TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                                 If visitorTeamID <= 32 Then
@@ -1100,7 +1100,7 @@ Partial Public Class CSimEngine
                                     PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                                 Next
                                 If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                                USE_Champions(visitorTeamID, homeTeamID)
+                                SaveChampion(visitorTeamID, homeTeamID)
                             End If
                         End If
                     End If
@@ -1113,7 +1113,7 @@ Partial Public Class CSimEngine
                                 PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
                             If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
-                            USE_Champions(homeTeamID, visitorTeamID)
+                            SaveChampion(homeTeamID, visitorTeamID)
                         ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 2 Then
                             TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                             NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).GetTitles(2) + 1, 2)
@@ -1121,7 +1121,7 @@ Partial Public Class CSimEngine
                                 PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
                             If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                            USE_Champions(visitorTeamID, homeTeamID)
+                            SaveChampion(visitorTeamID, homeTeamID)
                         End If
                     End If
                 Else
@@ -1134,7 +1134,7 @@ Partial Public Class CSimEngine
                                 PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(homeTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
                             If TeamList.Item(homeTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(homeTeamID).GMID).GMTitles + 1
-                            USE_Champions(homeTeamID, visitorTeamID)
+                            SaveChampion(homeTeamID, visitorTeamID)
                         ElseIf TeamList.Item(visitorTeamID).PlayoffWins = 3 Then
                             TeamList.Item(visitorTeamID).TeamChampionships = TeamList.Item(visitorTeamID).TeamChampionships + 1
                             NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).SetTitles(NonPlayerList.Item(TeamList.Item(visitorTeamID).GetCoachID(1)).GetTitles(3) + 1, 3)
@@ -1142,7 +1142,7 @@ Partial Public Class CSimEngine
                                 PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon = PlayerList.Item(TeamList.Item(visitorTeamID).GetCurrentPlayers(j)).TitlesWon + 1
                             Next
                             If TeamList.Item(visitorTeamID).GMID > 0 Then NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles = NonPlayerList.Item(TeamList.Item(visitorTeamID).GMID).GMTitles + 1
-                            USE_Champions(visitorTeamID, homeTeamID)
+                            SaveChampion(visitorTeamID, homeTeamID)
                         End If
                     End If
                 End If

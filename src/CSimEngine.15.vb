@@ -4,7 +4,7 @@ Partial Public Class CSimEngine
     ''' Runs after a final score is in: x1 0 is the home side and 1 the away side, and slots 1 to 12
     ''' are read from m_Roster and m_RosterStats, so slot 0 is never touched.
     ''' </summary>
-    Private Sub Incident3()
+    Private Sub ProcessAttitude()
         'There will be no validation for this Incident
         ' they have already ensured that it was qualified
 
@@ -297,7 +297,7 @@ Partial Public Class CSimEngine
     ''' <summary>
     ''' The two IDs are only read, never changed, despite ByRef.
     ''' </summary>
-    Private Sub USE_Champions(ByRef WinnerID As Short, ByRef LoserID As Short)
+    Private Sub SaveChampion(ByRef WinnerID As Short, ByRef LoserID As Short)
 
         'Record the champion and the loser of the final series
         Dim x As DAO.Database

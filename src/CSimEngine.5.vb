@@ -632,7 +632,7 @@ Partial Public Class CSimEngine
         ElseIf m_Play.PlayerDecision = "Drive" Then
             ExecuteDrive()
         ElseIf m_Play.PlayerDecision = "Dribble" Then
-            GiveTheBall()
+            DribbleForward()
         ElseIf m_Play.PlayerDecision = "Shot" Then
             TakeShot()
         End If

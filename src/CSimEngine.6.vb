@@ -22,7 +22,7 @@ Partial Public Class CSimEngine
         End Get
     End Property
 
-    Private Sub GiveTheBall()
+    Private Sub DribbleForward()
 
         Dim PlayStage As Short = GetTimeOffClock(1, 2)
 
