@@ -26,40 +26,40 @@ Partial Public Class CGameEngine
     '=
     '================================================================================================================
     Public Sub CheckForSubs()
-        Dim cVar As Boolean
+        Dim bBlowout As Boolean
         Dim fVar As Boolean
-        Dim iVar As Short
+        Dim iLeadingTeam As Short
         Dim jVar As Short
         Dim kVar As Short
         Dim lVar As Short
         Dim mVar As Short
         Dim nVar As Short
-        Dim oVar As Boolean ' shooter found in the new lineup
+        Dim bShooterFound As Boolean ' shooter found in the new lineup
         Dim rVar As Short
 
-        Dim uVar(1, 12) As Short
+        Dim iDepthChart(1, 12) As Short
 
         Dim wVar As Short
         Dim zVar As Boolean
 
 
 
-        ' store depth chart positions to uVar
-        cVar = False
-        ' iVar 100 matches neither team (0 or 1), so no team goes to garbage time unless a
+        ' store depth chart positions to iDepthChart
+        bBlowout = False
+        ' iLeadingTeam 100 matches neither team (0 or 1), so no team goes to garbage time unless a
         ' blowout below sets it.
-        iVar = 100
+        iLeadingTeam = 100
         jVar = 0
         Do While jVar <= 1
             ' Slots 1-5 hold the depth chart starters by position (PG to C), and slots 6-12
             ' hold the seven bench players.
-            uVar(jVar, 1) = m_Teams(jVar).Depth_PG1
-            uVar(jVar, 2) = m_Teams(jVar).Depth_SG1
-            uVar(jVar, 3) = m_Teams(jVar).Depth_SF1
-            uVar(jVar, 4) = m_Teams(jVar).Depth_PF1
-            uVar(jVar, 5) = m_Teams(jVar).Depth_C1
+            iDepthChart(jVar, 1) = m_Teams(jVar).Depth_PG1
+            iDepthChart(jVar, 2) = m_Teams(jVar).Depth_SG1
+            iDepthChart(jVar, 3) = m_Teams(jVar).Depth_SF1
+            iDepthChart(jVar, 4) = m_Teams(jVar).Depth_PF1
+            iDepthChart(jVar, 5) = m_Teams(jVar).Depth_C1
             For kVar = 6 To 12
-                uVar(jVar, kVar) = m_Teams(jVar).Depth_Bench(kVar - 5)
+                iDepthChart(jVar, kVar) = m_Teams(jVar).Depth_Bench(kVar - 5)
             Next
             jVar = jVar + 1
         Loop
@@ -130,34 +130,34 @@ Partial Public Class CGameEngine
 
         ' Column 25 is the overtime lineup and column 26 the garbage time lineup. In the last
         ' 4 minutes a 25-point margin sends both teams to 26. Earlier, a 40-point margin in
-        ' the fourth or 55 in the third only sets cVar, so below just the leading team (iVar)
+        ' the fourth or 55 in the third only sets bBlowout, so below just the leading team (iLeadingTeam)
         ' goes to 26.
         If m_GameStatus.Quarter > 4 Then
             nVar = 25
         ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes <= 4 Then
             If CShort(m_GameStatus.ScoreHome - m_GameStatus.ScoreAway) >= 25 Or CShort(m_GameStatus.ScoreAway - m_GameStatus.ScoreHome) >= 25 Then
                 nVar = 26 ' sub into the garbage time lineup
-                cVar = False
+                bBlowout = False
             End If
         ElseIf m_GameStatus.Quarter = 4 And m_GameStatus.Minutes > 4 Then
             If CShort(m_GameStatus.ScoreHome - m_GameStatus.ScoreAway) >= 40 Or CShort(m_GameStatus.ScoreAway - m_GameStatus.ScoreHome) >= 40 Then
-                cVar = True
-                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then iVar = 0 Else iVar = 1
+                bBlowout = True
+                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then iLeadingTeam = 0 Else iLeadingTeam = 1
             End If
         ElseIf m_GameStatus.Quarter = 3 Then
             If CShort(m_GameStatus.ScoreHome - m_GameStatus.ScoreAway) >= 55 Or CShort(m_GameStatus.ScoreAway - m_GameStatus.ScoreHome) >= 55 Then
-                cVar = True
-                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then iVar = 0 Else iVar = 1
+                bBlowout = True
+                If m_GameStatus.ScoreHome > m_GameStatus.ScoreAway Then iLeadingTeam = 0 Else iLeadingTeam = 1
             End If
         End If
 
         ' insert the shooting player back into the lineup if he substituted during his possession
         'shooting player is the player index (1-5) on the lineup on the court
         If ShootingPlayer > 0 And ((ShootingTeam = 0 And HomeControl = 0) Or (ShootingTeam = 1 And VisitorControl = 0) Or frmGameScreen.chkAutoSub.CheckState = CheckState.Checked) Then
-            oVar = False ' shooter sub back in
-            If cVar And (iVar = ShootingTeam) Then
+            bShooterFound = False ' shooter sub back in
+            If bBlowout And (iLeadingTeam = ShootingTeam) Then
                 nVar = 26 ' substitute means everyone goes to garbage time
-            ElseIf cVar And (iVar <> ShootingTeam) Then
+            ElseIf bBlowout And (iLeadingTeam <> ShootingTeam) Then
                 nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
             End If
             jVar = 1
@@ -165,7 +165,7 @@ Partial Public Class CGameEngine
                 ' Keep the shooter on the floor. If the new column lists him, he takes that
                 ' slot, and ShootingPlayer and PlayerWithBall follow him to the new index.
                 If m_Teams(ShootingTeam).SubMatrix(jVar, nVar) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID Then
-                    oVar = True
+                    bShooterFound = True
                     m_Lineup(ShootingTeam, jVar) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
                     ShootingPlayer = jVar
                     m_GameStatus.PlayerWithBall = ShootingPlayer
@@ -174,7 +174,7 @@ Partial Public Class CGameEngine
                 jVar = jVar + 1
             Loop
             ' insert the original shooter
-            If oVar = False Then m_Lineup(ShootingTeam, ShootingPlayer) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
+            If bShooterFound = False Then m_Lineup(ShootingTeam, ShootingPlayer) = m_OnCourt(ShootingTeam, ShootingPlayer).PlayerID
 
         End If
 
@@ -186,9 +186,9 @@ Partial Public Class CGameEngine
             If (jVar = 0 And HomeControl = 0) Or (jVar = 1 And VisitorControl = 0) Or frmGameScreen.chkAutoSub.CheckState = CheckState.Checked Then
                 ' nVar is set again for each team because the previous team may have left it
                 ' at 26. The trailing team in a blowout keeps its normal column.
-                If cVar And (iVar = jVar) Then
+                If bBlowout And (iLeadingTeam = jVar) Then
                     nVar = 26   ' substitute means everyone goes to garbage time
-                ElseIf cVar And (iVar <> jVar) Then
+                ElseIf bBlowout And (iLeadingTeam <> jVar) Then
                     nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
                 End If
                 kVar = 1
@@ -213,9 +213,9 @@ Partial Public Class CGameEngine
         jVar = 0
         Do While jVar <= 1
             If (jVar = 0 And HomeControl = 0) Or (jVar = 1 And VisitorControl = 0) Or frmGameScreen.chkAutoSub.CheckState = CheckState.Checked Then
-                If cVar And (iVar = jVar) Then
+                If bBlowout And (iLeadingTeam = jVar) Then
                     nVar = 26   ' substitute means everyone goes to garbage time
-                ElseIf cVar And (iVar <> jVar) Then
+                ElseIf bBlowout And (iLeadingTeam <> jVar) Then
                     nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
                 End If
                 kVar = 1
@@ -226,11 +226,11 @@ Partial Public Class CGameEngine
                         ' in foul trouble nor tired.
                         mVar = 6    'look for prime candidate to fill this position
                         Do While mVar <= 12
-                            If CanPlayPosition(jVar, uVar(jVar, mVar), kVar) = True Then
-                                If IsInGameAlready(jVar, uVar(jVar, mVar)) = False Then
-                                    If IsInFoulTrouble(jVar, uVar(jVar, mVar)) = False Then
-                                        If IsPlayerTired(jVar, uVar(jVar, mVar)) = False Then
-                                            m_Lineup(jVar, kVar) = uVar(jVar, mVar)
+                            If CanPlayPosition(jVar, iDepthChart(jVar, mVar), kVar) = True Then
+                                If IsInGameAlready(jVar, iDepthChart(jVar, mVar)) = False Then
+                                    If IsInFoulTrouble(jVar, iDepthChart(jVar, mVar)) = False Then
+                                        If IsPlayerTired(jVar, iDepthChart(jVar, mVar)) = False Then
+                                            m_Lineup(jVar, kVar) = iDepthChart(jVar, mVar)
                                             ' Setting the counter to its last value ends the
                                             ' loop after the increment below.
                                             mVar = 12       'exit loop
@@ -251,9 +251,9 @@ Partial Public Class CGameEngine
         jVar = 0
         Do While jVar <= 1
             If (jVar = 0 And HomeControl = 0) Or (jVar = 1 And VisitorControl = 0) Or frmGameScreen.chkAutoSub.CheckState = CheckState.Checked Then
-                If cVar And (iVar = jVar) Then
+                If bBlowout And (iLeadingTeam = jVar) Then
                     nVar = 26   ' substitute means everyone goes to garbage time
-                ElseIf cVar And (iVar <> jVar) Then
+                ElseIf bBlowout And (iLeadingTeam <> jVar) Then
                     nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
                 End If
                 kVar = 1
@@ -263,10 +263,10 @@ Partial Public Class CGameEngine
                         ' tiredness.
                         mVar = 1
                         Do While mVar <= 5
-                            If CanPlayPosition(jVar, uVar(jVar, mVar), kVar) = True Then
-                                If IsInGameAlready(jVar, uVar(jVar, mVar)) = False Then
-                                    If IsInFoulTrouble(jVar, uVar(jVar, mVar)) = False Then
-                                        m_Lineup(jVar, kVar) = uVar(jVar, mVar)
+                            If CanPlayPosition(jVar, iDepthChart(jVar, mVar), kVar) = True Then
+                                If IsInGameAlready(jVar, iDepthChart(jVar, mVar)) = False Then
+                                    If IsInFoulTrouble(jVar, iDepthChart(jVar, mVar)) = False Then
+                                        m_Lineup(jVar, kVar) = iDepthChart(jVar, mVar)
                                         mVar = 5    'exit loop
                                     End If
                                 End If
@@ -286,9 +286,9 @@ Partial Public Class CGameEngine
         jVar = 0
         Do While jVar <= 1
             If (jVar = 0 And HomeControl = 0) Or (jVar = 1 And VisitorControl = 0) Or frmGameScreen.chkAutoSub.CheckState = CheckState.Checked Then
-                If cVar And (iVar = jVar) Then
+                If bBlowout And (iLeadingTeam = jVar) Then
                     nVar = 26   ' substitute means everyone goes to garbage time
-                ElseIf cVar And (iVar <> jVar) Then
+                ElseIf bBlowout And (iLeadingTeam <> jVar) Then
                     nVar = ((m_GameStatus.Quarter - 1) * 6) + wVar ' sub out of garbage time
                 End If
                 kVar = 1
@@ -296,13 +296,13 @@ Partial Public Class CGameEngine
                     If m_Lineup(jVar, kVar) = 0 Then
                         mVar = 6
                         Do While mVar <= 12
-                            If CanPlayPosition(jVar, uVar(jVar, mVar), kVar) = True Then
-                                If IsInGameAlready(jVar, uVar(jVar, mVar)) = False Then
+                            If CanPlayPosition(jVar, iDepthChart(jVar, mVar), kVar) = True Then
+                                If IsInGameAlready(jVar, iDepthChart(jVar, mVar)) = False Then
                                     ' nVar is reused as a counter here. The SubMatrix column
                                     ' is not read again after the previous pass.
                                     nVar = 1
                                     Do While nVar <= 12
-                                        If m_Roster(jVar, nVar).PlayerID = uVar(jVar, mVar) Then
+                                        If m_Roster(jVar, nVar).PlayerID = iDepthChart(jVar, mVar) Then
 
                                             rVar = m_RosterStats(jVar, nVar).Fouls
                                             ' A player out of the game is given 6 fouls so he is
@@ -314,7 +314,7 @@ Partial Public Class CGameEngine
                                     ' Six fouls is the foul-out limit here. Foul trouble is
                                     ' ignored in this pass.
                                     If rVar < 6 Then
-                                        m_Lineup(jVar, kVar) = uVar(jVar, mVar)
+                                        m_Lineup(jVar, kVar) = iDepthChart(jVar, mVar)
                                         mVar = 12
                                     End If
                                 End If
@@ -342,10 +342,10 @@ Partial Public Class CGameEngine
                         ' happened.
                         mVar = 1
                         Do While mVar <= 12
-                            If IsInGameAlready(jVar, uVar(jVar, mVar)) = False Then
+                            If IsInGameAlready(jVar, iDepthChart(jVar, mVar)) = False Then
                                 nVar = 1
                                 Do While nVar <= 12
-                                    If m_Roster(jVar, nVar).PlayerID = uVar(jVar, mVar) Then
+                                    If m_Roster(jVar, nVar).PlayerID = iDepthChart(jVar, mVar) Then
                                         rVar = m_RosterStats(jVar, nVar).Fouls
                                         If m_Roster(jVar, nVar).IsOutOfGame Then rVar = 6
 
@@ -353,7 +353,7 @@ Partial Public Class CGameEngine
                                     nVar = nVar + 1
                                 Loop
                                 If rVar < 6 Then
-                                    m_Lineup(jVar, kVar) = uVar(jVar, mVar)
+                                    m_Lineup(jVar, kVar) = iDepthChart(jVar, mVar)
                                     mVar = 12
                                     zVar = True
                                 End If
