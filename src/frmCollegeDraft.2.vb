@@ -231,8 +231,8 @@ Partial Public Class frmCollegeDraft
         ' Indices 1 to 5 are used, so both control arrays must reach index 5 and need one control
         ' per position.
         For counter = 1 To 5
-            AddHandler SugLabel(counter).Click, AddressOf wt
-            AddHandler PosChk(counter).Click, AddressOf ws
+            AddHandler SugLabel(counter).Click, AddressOf labSuggested_Click
+            AddHandler PosChk(counter).Click, AddressOf chkPosition_Click
         Next
 
 
@@ -406,7 +406,7 @@ Partial Public Class frmCollegeDraft
         setupGrids()
         ' temp2 is one past the last filled FAList slot, so this passes the prospect count. With
         ' no prospects it passes 0.
-        B2AAA(temp2 - 1)
+        RankRookiesByCredits(temp2 - 1)
         FillBestAvailable()
 
         'bubble sort by lastname

@@ -42,7 +42,7 @@ Partial Public Class frmCollegeDraft
     ''' Fills the draft grid with the undrafted players whose position box is checked, and rebuilds
     ''' PlayerOrder from the grid's row order.
     ''' </summary>
-    Private Sub wi()
+    Private Sub FillDraftGrid()
         Dim i As Short
 
         vr.Clear()
@@ -127,7 +127,7 @@ Partial Public Class frmCollegeDraft
     ''' With vk at 0, or a roster already at 20, no player is recorded but the pick is still used
     ''' up.
     ''' </summary>
-    Private Sub wj()
+    Private Sub MakePick()
         Dim Db As DAO.Database
         Dim j As Short
         Dim k As Boolean
@@ -203,7 +203,7 @@ Partial Public Class frmCollegeDraft
                             End If
                             PlayerList.Item(vk).DraftRound = C00A1
                             PlayerList.Item(vk).DraftYear = League.SeasonID
-                            ' vl is set True whenever wl enables the selection buttons.
+                            ' vl is set True whenever SetPickButtons enables the selection buttons.
                             PlayerList.Item(vk).TradeBlock = vl
                             ' A college value with no CollegeList entry is looked up as a country.
                             ' If it is in neither list, no draft counts are kept.
@@ -352,16 +352,16 @@ Partial Public Class frmCollegeDraft
                 ut = 2
                 us = 0
             End If
-            wi()
+            FillDraftGrid()
             runTickerTape()
-            wk()
+            UpdateDraftBoard()
         End If
     End Sub
     ''' <summary>
     ''' Redraws the round board, handles the move to the next round or the end of the draft, and
     ''' shows the team on the clock and the next two teams.
     ''' </summary>
-    Private Sub wk()
+    Private Sub UpdateDraftBoard()
         Dim j, k As Integer
         Dim i(30) As Short
 
@@ -454,15 +454,15 @@ Partial Public Class frmCollegeDraft
             labNext1.Text = ""
         End If
         If C20A1 = True Then
-            wl()
-            wy()
+            SetPickButtons()
+            ChooseCPUPick()
         End If
     End Sub
     ''' <summary>
     ''' Sets the button state for the team on the clock. Skip is offered only in rounds 1–2 and only
     ''' in the first branch, and round 3 always disables picking.
     ''' </summary>
-    Private Sub wl()
+    Private Sub SetPickButtons()
         Dim i As Short
         If va(intOrder(uo)) = False And vi = False Then
             butSelectPlayer.Enabled = False

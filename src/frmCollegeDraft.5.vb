@@ -10,7 +10,7 @@ Partial Public Class frmCollegeDraft
     Private vp() As System.Windows.Forms.Label
     Private B30AA As System.Data.DataTable
 
-    Private Sub wq(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labMediaGuide.Click
+    Private Sub labMediaGuide_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labMediaGuide.Click
         Dim Y As Short
         Dim ZZ(20) As Short
         fraRoster.Visible = False
@@ -75,7 +75,7 @@ Partial Public Class frmCollegeDraft
         fraRoster.Visible = True
 
     End Sub
-    Private Sub B1AAA(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labMediaGuide.MouseEnter
+    Private Sub labMediaGuide_MouseEnter(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labMediaGuide.MouseEnter
         imgIcon.Top = labMediaGuide.Top - 10
         imgIcon.Left = labMediaGuide.Left + ((((labMediaGuide.Width / 2)) - 15))
         imgIcon.Visible = True
@@ -83,22 +83,22 @@ Partial Public Class frmCollegeDraft
     ''' <summary>
     ''' Only the countdown stops; ShowTimer keeps the ticker running while paused.
     ''' </summary>
-    Private Sub C1AA1(ByVal e As System.Object, ByVal i As System.EventArgs) Handles chkPause.CheckedChanged
+    Private Sub chkPause_CheckedChanged(ByVal e As System.Object, ByVal i As System.EventArgs) Handles chkPause.CheckedChanged
         If chkPause.CheckState = CheckState.Unchecked Then
             Timer1.Enabled = True
         Else
             Timer1.Enabled = False
         End If
     End Sub
-    Private Sub wr(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labPhone.MouseEnter
+    Private Sub labPhone_MouseEnter(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labPhone.MouseEnter
         imgIcon.Top = labPhone.Top - 10
         imgIcon.Left = labPhone.Left + ((((labPhone.Width / 2)) - 15))
         imgIcon.Visible = True
     End Sub
-    Private Sub ws()
-        wi()
+    Private Sub chkPosition_Click()
+        FillDraftGrid()
     End Sub
-    Private Sub wt(ByVal e As System.Object, ByVal i As System.EventArgs)
+    Private Sub labSuggested_Click(ByVal e As System.Object, ByVal i As System.EventArgs)
         Dim Y As Short
         Dim X As Short
 
@@ -125,19 +125,19 @@ Partial Public Class frmCollegeDraft
 
     End Sub
 
-    Private Sub wu(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labRookieGuide.Click
+    Private Sub labRookieGuide_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labRookieGuide.Click
         frmRookieGuide.Visible = False
         frmRookieGuide.ShowGuide()
     End Sub
 
 
-    Private Sub wv(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labRookieGuide.MouseEnter
+    Private Sub labRookieGuide_MouseEnter(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labRookieGuide.MouseEnter
         imgIcon.Top = labRookieGuide.Top - 10
         imgIcon.Left = labRookieGuide.Left + ((((labRookieGuide.Width / 2)) - 15))
         imgIcon.Visible = True
     End Sub
 
-    Private Sub ww(ByVal e As System.Object, ByVal i As System.EventArgs) Handles ShowTimer.Tick
+    Private Sub ShowTimer_Tick(ByVal e As System.Object, ByVal i As System.EventArgs) Handles ShowTimer.Tick
         Dim tDraftSpot(20) As Short
         Dim X As Short
         Dim Y As Short
@@ -265,13 +265,13 @@ Partial Public Class frmCollegeDraft
 
                     labShowPlayer.Text = C10A1(tDraftSpot(uc), 1)
                     labShowPlayer.Text = labShowPlayer.Text & " / " & uy(tDraftSpot(uc), 1)
-                    labShowComment.Text = xc(iShowTeamIDs(ub), ux(tDraftSpot(uc), 1))
+                    labShowComment.Text = GetDraftFact(iShowTeamIDs(ub), ux(tDraftSpot(uc), 1))
 
 
                 Else
                     labShowPlayer.Text = C10A1(tDraftSpot(uc) - League.NumTeams, 2)
                     labShowPlayer.Text = labShowPlayer.Text & " / " & uy(tDraftSpot(uc) - League.NumTeams, 2)
-                    labShowComment.Text = xc(iShowTeamIDs(ub), ux(tDraftSpot(uc) - League.NumTeams, 2))
+                    labShowComment.Text = GetDraftFact(iShowTeamIDs(ub), ux(tDraftSpot(uc) - League.NumTeams, 2))
 
 
                 End If
@@ -280,7 +280,7 @@ Partial Public Class frmCollegeDraft
     End Sub
 
 
-    Private Sub wx(ByVal e As System.Object, ByVal i As System.EventArgs) Handles Timer1.Tick
+    Private Sub Timer1_Tick(ByVal e As System.Object, ByVal i As System.EventArgs) Handles Timer1.Tick
         System.Windows.Forms.Application.DoEvents()
 
         ur = ur - 1
@@ -296,17 +296,17 @@ Partial Public Class frmCollegeDraft
 
         labClock.Text = CStr(ut) & ":" & Format(us, "00")
         ' ur drops by exactly 1 per tick, so it equals un on one tick only; that tick commits the
-        ' player wy stored in B00AA. With un = 0 the pick lands when the clock reads 0:00.
+        ' player ChooseCPUPick stored in B00AA. With un = 0 the pick lands when the clock reads 0:00.
         If ur = un And C00A1 <= 2 Then
             'Processes a new pick, changes timer to length setting
 
             vk = B00AA
 
-            wj()
+            MakePick()
         End If
 
     End Sub
-    Private Sub wy()
+    Private Sub ChooseCPUPick()
         'Large sub that records the pick of an AI team
         Dim tSelected As Boolean
         Dim HighBidder As Object
@@ -539,7 +539,7 @@ Partial Public Class frmCollegeDraft
         B00AA = CShort(HighBidder)
         If tSelected = False Then
             ' With no player chosen, the whole evaluation runs again.
-            wy()
+            ChooseCPUPick()
         End If
 
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class frmCollegeDraft
     ''' BA0AA and starts CommentTimer. A ui value outside 1 to 3 writes nothing and leaves the
     ''' labels and their visibility as they were.
     ''' </summary>
-    Private Sub wz()
+    Private Sub ShowCommentary()
         Dim found, asked As Boolean
         Dim db As DAO.Database
         Dim bestPID(5) As Short

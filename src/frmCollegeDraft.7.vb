@@ -108,7 +108,7 @@ Partial Public Class frmCollegeDraft
     ''' Ranks the first Selection entries of TMC by their Credits in the Rookies table and stores
     ''' the PIDs in DP from index 1. TMC and DP must both reach index Selection.
     ''' </summary>
-    Private Sub B2AAA(ByVal Selection As Short)
+    Private Sub RankRookiesByCredits(ByVal Selection As Short)
 
         Dim J As Short
         Dim I, X As Integer
@@ -158,7 +158,7 @@ Partial Public Class frmCollegeDraft
     ''' Every player is visited once: this season's picks are signed or given rights, earlier rights
     ''' may be exercised, and contract value is totalled.
     ''' </summary>
-    Private Sub C2AA1()
+    Private Sub SignDraftedPlayers()
         'Purpose: To assign players on the draft card to the team that drafted them, set contract values, change injuries, etc
 
         Dim A As clsTransaction = New clsTransaction()

@@ -7,7 +7,7 @@ Partial Public Class frmCollegeDraft
     ''' Returns one random draft-day fact about the player at index i just taken by the team at
     ''' index e; i also indexes CurrentStatsList.
     ''' </summary>
-    Private Function xc(ByRef e As Short, ByRef i As Short) As String
+    Private Function GetDraftFact(ByRef e As Short, ByRef i As Short) As String
 
         Dim ss As Short
         Dim SS1, SS2 As Short
@@ -345,7 +345,7 @@ Partial Public Class frmCollegeDraft
         Loop
 
         ' Empty when ss came up 1 or 2.
-        xc = NewStatStr
+        GetDraftFact = NewStatStr
 
     End Function
 

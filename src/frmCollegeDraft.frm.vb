@@ -7,7 +7,7 @@ Partial Public Class frmCollegeDraft
 	' This module uses the scout module to simulate scouting under the AI's
 	' control.  It generates the draft ballot list (which ALL teams functions from).
 	
-	Private Sub xb()
+	Private Sub BuildFreeAgentList()
 
 		' Purpose of this routine is to setup the "FreeAgency" list.  This list contains the
 		' players signed during FA and participatees in the UFA draft process.  The AI behaves

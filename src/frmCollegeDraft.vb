@@ -190,7 +190,7 @@ Partial Public Class frmCollegeDraft
         ' Each pass makes one pick with the default player.
         For A = CurrentPickIndex To (League.NumTeams * 2)
             CurrentPlayerID = DefaultPlayerID
-            Call wj()
+            Call MakePick()
             ' Lets the timers and the screen update between picks.
             Application.DoEvents()
         Next A
@@ -198,8 +198,8 @@ Partial Public Class frmCollegeDraft
     Private Sub butCPUPick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCPUPick.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         CurrentPlayerID = DefaultPlayerID
-        Call wj()
-        Call wi()
+        Call MakePick()
+        Call FillDraftGrid()
     End Sub
     Private Sub butDraftControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butDraftControl.Click
         Dim DrafterGroup As CRosterSetup = New CRosterSetup
@@ -217,7 +217,7 @@ Partial Public Class frmCollegeDraft
             DraftStage = 1
             CurrentMovement = "start"
             CurrentPickIndex = 1
-            Call wz()
+            Call ShowCommentary()
             butDraftControl.Text = "Exit Draft"
             butDraftControl.Enabled = False
             butCPUPick.Enabled = True
@@ -226,8 +226,8 @@ Partial Public Class frmCollegeDraft
             butSuggest.Enabled = True
             butSkipPick.Enabled = True
             butOfferTrade.Enabled = True
-            Call wk()
-            Call wi()
+            Call UpdateDraftBoard()
+            Call FillDraftGrid()
             Timer1.Enabled = True
             ShowTimer.Enabled = True
         Else
@@ -265,9 +265,9 @@ Partial Public Class frmCollegeDraft
                 UpdateDB.Close()
                 Marshal.ReleaseComObject(UpdateDB)
             End If
-            xb()
+            BuildFreeAgentList()
             RosterSetup()
-            C2AA1()
+            SignDraftedPlayers()
             For i2 = 1 To NumPlayers
                 Call DrafterGroup.Initialize(i2, False)
             Next i2
@@ -326,7 +326,7 @@ Partial Public Class frmCollegeDraft
     End Sub
     Private Sub butSelectPlayer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSelectPlayer.Click
         ' Makes the pick, then closes the war room through the stage button's handler.
-        Call wj()
+        Call MakePick()
         Call butStage_Click(butStage, New System.EventArgs)
     End Sub
     Private Sub butSkipPick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butSkipPick.Click
@@ -342,7 +342,7 @@ Partial Public Class frmCollegeDraft
             ' CurrentPickIndex.
             If Suggested(intOrder(CurrentPickIndex)) = False And fraTradeOffer.Visible = False Then
                 CurrentPlayerID = DefaultPlayerID
-                Call wj()
+                Call MakePick()
                 Application.DoEvents()
             Else
                 butCPUFinish.Enabled = True
@@ -457,7 +457,7 @@ Partial Public Class frmCollegeDraft
             CardTimer.Enabled = False
             DraftStage = 1
             CurrentMovement = "postpick"
-            Call wz()
+            Call ShowCommentary()
         End If
     End Sub
     Private Sub CommentTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CommentTimer.Tick
@@ -479,20 +479,20 @@ Partial Public Class frmCollegeDraft
                 labHostComment.Visible = False
                 If CurrentMovement = "start" Then
                     CurrentMovement = "prepick"
-                    Call wz()
+                    Call ShowCommentary()
                 ElseIf CurrentMovement = "postpick" Then
                     CurrentMovement = "secondpost"
-                    Call wz()
+                    Call ShowCommentary()
                 ElseIf CurrentMovement = "secondpost" Then
                     If CurrentRound <= 2 Then
                         CurrentMovement = "prepick"
                     Else
                         CurrentMovement = "end"
                     End If
-                    Call wz()
+                    Call ShowCommentary()
                 End If
             Else
-                Call wz()
+                Call ShowCommentary()
             End If
         End If
     End Sub

@@ -63,14 +63,14 @@ Partial Public Class UiDriver
 
     ' A pre-draft league with the human GM sManager of team 1, entered as him and brought to the first
     ' day of off-season free agency: the free-agent list the college draft's end makes (frmCollegeDraft
-    ' xb, as its finish runs it), then the calendar's arrival on day 27 (its demands and interest).
+    ' BuildFreeAgentList, as its finish runs it), then the calendar's arrival on day 27 (its demands and interest).
     ' Ends with the top bar's action button open on frmFreeAgentsOffseason.
     Public Sub FreeAgencyLeague(Optional ByVal sManager As String = "Pat Season")
         Dim F = TORMETIX.My.MyProject.Forms
         CreateLeague("30", False, False, sManager, 1)
         LoadUser(sManager)
         TORMETIX.modGlobal.League.GameDate = 26
-        GetType(TORMETIX.frmCollegeDraft).GetMethod("xb", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.frmCollegeDraft, Nothing)
+        GetType(TORMETIX.frmCollegeDraft).GetMethod("BuildFreeAgentList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.frmCollegeDraft, Nothing)
         TORMETIX.modGlobal.AdvanceDate(1)
         Press(F.frmTopBar.butAction)
         WaitFor(Function() F.frmFreeAgentsOffseason.Visible)
