@@ -31,51 +31,51 @@ Partial Public Class frmCollegeDraft
     ' The Load names of the draft state kept in the fields of frmCollegeDraft.3.vb/.5.vb/.9.vb.
     Private Property currRound As Int16
         Get
-            Return C00A1
+            Return iCurrentDraftRound
         End Get
         Set(ByVal value As Int16)
-            C00A1 = value
+            iCurrentDraftRound = value
         End Set
     End Property
     Dim currPick As Int16
     Private Property numRounds As Int16
         Get
-            Return uq
+            Return iPicksPerRound
         End Get
         Set(ByVal value As Int16)
-            uq = value
+            iPicksPerRound = value
         End Set
     End Property
     Private Property intTimeLeft As Int16
         Get
-            Return ur
+            Return iSecondsLeft
         End Get
         Set(ByVal value As Int16)
-            ur = value
+            iSecondsLeft = value
         End Set
     End Property
     Private Property overallPick As Int16
         Get
-            Return uo
+            Return iOverallPick
         End Get
         Set(ByVal value As Int16)
-            uo = value
+            iOverallPick = value
         End Set
     End Property
     Private Property intTimeStep As Int16
         Get
-            Return ut
+            Return iClockMinutes
         End Get
         Set(ByVal value As Int16)
-            ut = value
+            iClockMinutes = value
         End Set
     End Property
     Private Property OpenPicks As Int16
         Get
-            Return uu
+            Return iNumProspects
         End Get
         Set(ByVal value As Int16)
-            uu = value
+            iNumProspects = value
         End Set
     End Property
 

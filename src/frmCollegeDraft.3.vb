@@ -1,21 +1,21 @@
 Partial Public Class frmCollegeDraft
     Inherits System.Windows.Forms.Form
-    Dim ud As Short
-    Dim BA0AA As Short
-    Dim ui As Short
-    Dim uj As Short
+    Dim iAnnounceTicks As Short
+    Dim iCommentTicks As Short
+    Dim iSpeaker As Short
+    Dim iHostQuestion As Short
     Dim ul As Short
-    Dim um As Short
-    Dim un As Short
-    Dim B00AA As Short
-    Dim C00A1 As Short
-    Dim uo As Short
+    Dim iBestOnBoardPID As Short
+    Dim iCPUPickTime As Short
+    Dim iCPUPickPID As Short
+    Dim iCurrentDraftRound As Short
+    Dim iOverallPick As Short
     Dim up As Short
-    Dim uq As Short
-    Dim ur As Short
-    Dim us As Short
-    Dim ut As Short
-    Dim uu As Short
+    Dim iPicksPerRound As Short
+    Dim iSecondsLeft As Short
+    Dim iClockSeconds As Short
+    Dim iClockMinutes As Short
+    Dim iNumProspects As Short
     Dim uw(33) As String
     Dim ux(33, 2) As Short
     Dim B10AA(33, 2) As String
@@ -30,7 +30,7 @@ Partial Public Class frmCollegeDraft
     Dim C20A1 As Boolean
     Dim vi As Boolean
     Dim vj As Boolean
-    Dim vk As Short
+    Dim iSelectedPID As Short
     Dim vl As Boolean
     Dim vn() As PictureBox
     Dim vo() As Label
@@ -49,7 +49,7 @@ Partial Public Class frmCollegeDraft
         up = 0
         ' up is counted before any row is added. Only a nonzero count causes the grid to be
         ' filled.
-        For i = 1 To uu
+        For i = 1 To iNumProspects
             With vc(i)
                 If .PID > 0 And Not .Drafted And vq(.PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
                     up = up + 1
@@ -60,7 +60,7 @@ Partial Public Class frmCollegeDraft
             Dim j As Short
 
             j = 0
-            For i = 1 To uu
+            For i = 1 To iNumProspects
                 With vc(i)
                     If Not .Drafted And _
                     Not (.FirstName = "") And _
@@ -70,18 +70,18 @@ Partial Public Class frmCollegeDraft
                         ' defence and work-ethic factors below are applied in turn, and Int drops
                         ' the fraction after each one. Example: base 100, DPressure 9, Defender 75
                         ' gives Int(90) = 90; WorkEthic 85 then gives Int(94.5) = 94.
-                        .CoachCredits = CreateCHARACTERN(.PID, intOrder(uo))
+                        .CoachCredits = CreateCHARACTERN(.PID, intOrder(iOverallPick))
                         ' Higher DPressure raises the Defender rating needed to avoid the 10% cut:
                         ' 80 at 9 and up, 70 at 7–8, 60 at 4–6. Below 4 there is no cut.
-                        If vd(intOrder(uo)).DPressure >= 9 Then
+                        If vd(intOrder(iOverallPick)).DPressure >= 9 Then
                             If .Defender < 80 Then
                                 .CoachCredits = Int(.CoachCredits * 0.9)
                             End If
-                        ElseIf vd(intOrder(uo)).DPressure >= 7 Then
+                        ElseIf vd(intOrder(iOverallPick)).DPressure >= 7 Then
                             If .Defender < 70 Then
                                 .CoachCredits = Int(.CoachCredits * 0.9)
                             End If
-                        ElseIf vd(intOrder(uo)).DPressure >= 4 Then
+                        ElseIf vd(intOrder(iOverallPick)).DPressure >= 4 Then
                             If .Defender < 60 Then
                                 .CoachCredits = Int(.CoachCredits * 0.9)
                             End If
@@ -123,8 +123,8 @@ Partial Public Class frmCollegeDraft
         Next i
     End Sub
     ''' <summary>
-    ''' Records the pick in vk for the team on the clock, then always moves on to the next pick.
-    ''' With vk at 0, or a roster already at 20, no player is recorded but the pick is still used
+    ''' Records the pick in iSelectedPID for the team on the clock, then always moves on to the next pick.
+    ''' With iSelectedPID at 0, or a roster already at 20, no player is recorded but the pick is still used
     ''' up.
     ''' </summary>
     Private Sub MakePick()
@@ -143,96 +143,96 @@ Partial Public Class frmCollegeDraft
         imgHostComment.Visible = False
         labHostComment.Visible = False
 
-        BA0AA = 0
-        ui = 1
+        iCommentTicks = 0
+        iSpeaker = 1
         If vi = False And vj = False Then
             PlayNonLoopSound(True, "\audio\interface\chime.wav")
             picCurrentCover.Visible = True
-            ud = 0
+            iAnnounceTicks = 0
             Dim oldShowLogo As Image = imgShowTeamLogo.Image
             imgShowTeamLogo.Image = Nothing
             If oldShowLogo IsNot Nothing Then oldShowLogo.Dispose()
             CurrentPickTimer.Enabled = True
-            ' vo is zero-based and uo is one-based. In round 2 the slot is uo minus NumTeams, so
+            ' vo is zero-based and iOverallPick is one-based. In round 2 the slot is iOverallPick minus NumTeams, so
             ' with 30 teams, overall pick 35 hides label 4.
-            If C00A1 = 1 Then
-                vo(uo - 1).Visible = False
-            ElseIf C00A1 = 2 Then
-                vo((uo - League.NumTeams) - 1).Visible = False
+            If iCurrentDraftRound = 1 Then
+                vo(iOverallPick - 1).Visible = False
+            ElseIf iCurrentDraftRound = 2 Then
+                vo((iOverallPick - League.NumTeams) - 1).Visible = False
             End If
         End If
-        If vk Then
-            If TeamList.Item(intOrder(uo)).NumPlayers < 20 Then
-                For l = 1 To uu
+        If iSelectedPID Then
+            If TeamList.Item(intOrder(iOverallPick)).NumPlayers < 20 Then
+                For l = 1 To iNumProspects
                     With vc(l)
-                        If .PID = vk Then
+                        If .PID = iSelectedPID Then
                             m = Trim(Mid(.FirstName, 1, 1)) & ". " & .LastName
                             ' Round-board arrays are indexed by the pick within the round, not the
                             ' overall pick. Example with 30 teams: overall pick 35 is stored as
                             ' round 2, slot 5.
-                            If C00A1 = 1 Then
-                                B10AA(uo, 1) = m
-                                uy(uo, 1) = .College
-                                C10A1(uo, 1) = .FirstName & " " & .LastName & " " & .Position
-                                ux(uo, 1) = .PID
+                            If iCurrentDraftRound = 1 Then
+                                B10AA(iOverallPick, 1) = m
+                                uy(iOverallPick, 1) = .College
+                                C10A1(iOverallPick, 1) = .FirstName & " " & .LastName & " " & .Position
+                                ux(iOverallPick, 1) = .PID
                             Else
-                                B10AA(uo - League.NumTeams, 2) = m
-                                uy(uo - League.NumTeams, 2) = .College
-                                C10A1(uo - League.NumTeams, 2) = .FirstName & " " & .LastName & " " & .Position
-                                ux(uo - League.NumTeams, 2) = .PID
+                                B10AA(iOverallPick - League.NumTeams, 2) = m
+                                uy(iOverallPick - League.NumTeams, 2) = .College
+                                C10A1(iOverallPick - League.NumTeams, 2) = .FirstName & " " & .LastName & " " & .Position
+                                ux(iOverallPick - League.NumTeams, 2) = .PID
                             End If
-                            uz(uo) = .FirstName & " " & .LastName
+                            uz(iOverallPick) = .FirstName & " " & .LastName
                             .Drafted = True
-                            .Team = intOrder(uo)
-                            TeamList.Item(intOrder(uo)).NumPlayers += 1
-                            TeamList.Item(intOrder(uo)).SetCurrentPlayers(.PID, TeamList.Item(intOrder(uo)).NumPlayers)
-                            n = CreateCHARACTERN(.PID, intOrder(uo))
+                            .Team = intOrder(iOverallPick)
+                            TeamList.Item(intOrder(iOverallPick)).NumPlayers += 1
+                            TeamList.Item(intOrder(iOverallPick)).SetCurrentPlayers(.PID, TeamList.Item(intOrder(iOverallPick)).NumPlayers)
+                            n = CreateCHARACTERN(.PID, intOrder(iOverallPick))
                             ' Raises the team's credit for this position only when the new
                             ' player's CreateCHARACTERN value is higher than the current one.
-                            If n > vb(intOrder(uo)).OtherPosCred(.PositionNumber) Then
-                                vb(intOrder(uo)).OtherPosCred(.PositionNumber) = n
+                            If n > vb(intOrder(iOverallPick)).OtherPosCred(.PositionNumber) Then
+                                vb(intOrder(iOverallPick)).OtherPosCred(.PositionNumber) = n
                             End If
-                            vb(intOrder(uo)).NumAtPos(.PositionNumber) = vb(intOrder(uo)).NumAtPos(.PositionNumber) + 1
-                            PlayerList.Item(vk).TeamID = intOrder(uo)
+                            vb(intOrder(iOverallPick)).NumAtPos(.PositionNumber) = vb(intOrder(iOverallPick)).NumAtPos(.PositionNumber) + 1
+                            PlayerList.Item(iSelectedPID).TeamID = intOrder(iOverallPick)
                             ' 500 is the LastTeamID written for every drafted player.
-                            PlayerList.Item(vk).LastTeamID = 500
-                            If C00A1 = 1 Then
-                                PlayerList.Item(vk).DraftPick = uo
+                            PlayerList.Item(iSelectedPID).LastTeamID = 500
+                            If iCurrentDraftRound = 1 Then
+                                PlayerList.Item(iSelectedPID).DraftPick = iOverallPick
                             Else
-                                PlayerList.Item(vk).DraftPick = uo - League.NumTeams
+                                PlayerList.Item(iSelectedPID).DraftPick = iOverallPick - League.NumTeams
                             End If
-                            PlayerList.Item(vk).DraftRound = C00A1
-                            PlayerList.Item(vk).DraftYear = League.SeasonID
+                            PlayerList.Item(iSelectedPID).DraftRound = iCurrentDraftRound
+                            PlayerList.Item(iSelectedPID).DraftYear = League.SeasonID
                             ' vl is set True whenever SetPickButtons enables the selection buttons.
-                            PlayerList.Item(vk).TradeBlock = vl
+                            PlayerList.Item(iSelectedPID).TradeBlock = vl
                             ' A college value with no CollegeList entry is looked up as a country.
                             ' If it is in neither list, no draft counts are kept.
-                            If CollegeList.Item(PlayerList.Item(vk).GetCollege) Is Nothing Then
-                                If CountryList.Item(PlayerList.Item(vk).GetCollege) IsNot Nothing Then
-                                    CountryList.Item(PlayerList.Item(vk).GetCollege).NumDrafted += 1
+                            If CollegeList.Item(PlayerList.Item(iSelectedPID).GetCollege) Is Nothing Then
+                                If CountryList.Item(PlayerList.Item(iSelectedPID).GetCollege) IsNot Nothing Then
+                                    CountryList.Item(PlayerList.Item(iSelectedPID).GetCollege).NumDrafted += 1
                                     ' HighestDrafted and the top-five and first-pick counts use
-                                    ' the overall pick uo. So only round-one picks can reach the
+                                    ' the overall pick iOverallPick. So only round-one picks can reach the
                                     ' top-five and first-pick counts, and a smaller number means a
                                     ' higher pick.
-                                    If uo < CountryList.Item(PlayerList.Item(vk).GetCollege).HighestDrafted Then
-                                        CountryList.Item(PlayerList.Item(vk).GetCollege).HighestDrafted = uo
+                                    If iOverallPick < CountryList.Item(PlayerList.Item(iSelectedPID).GetCollege).HighestDrafted Then
+                                        CountryList.Item(PlayerList.Item(iSelectedPID).GetCollege).HighestDrafted = iOverallPick
                                     End If
-                                    If uo <= 5 Then
-                                        CountryList.Item(PlayerList.Item(vk).GetCollege).NumTopFivePicks += 1
-                                        If uo = 1 Then
-                                            CountryList.Item(PlayerList.Item(vk).GetCollege).NumFirstPicks += 1
+                                    If iOverallPick <= 5 Then
+                                        CountryList.Item(PlayerList.Item(iSelectedPID).GetCollege).NumTopFivePicks += 1
+                                        If iOverallPick = 1 Then
+                                            CountryList.Item(PlayerList.Item(iSelectedPID).GetCollege).NumFirstPicks += 1
                                         End If
                                     End If
                                 End If
                             Else
-                                CollegeList.Item(PlayerList.Item(vk).GetCollege).NumDrafted += 1
-                                If uo < CollegeList.Item(PlayerList.Item(vk).GetCollege).HighestDrafted Then
-                                    CollegeList.Item(PlayerList.Item(vk).GetCollege).HighestDrafted = uo
+                                CollegeList.Item(PlayerList.Item(iSelectedPID).GetCollege).NumDrafted += 1
+                                If iOverallPick < CollegeList.Item(PlayerList.Item(iSelectedPID).GetCollege).HighestDrafted Then
+                                    CollegeList.Item(PlayerList.Item(iSelectedPID).GetCollege).HighestDrafted = iOverallPick
                                 End If
-                                If uo <= 5 Then
-                                    CollegeList.Item(PlayerList.Item(vk).GetCollege).NumTopFivePicks += 1
-                                    If uo = 1 Then
-                                        CollegeList.Item(PlayerList.Item(vk).GetCollege).NumFirstPicks += 1
+                                If iOverallPick <= 5 Then
+                                    CollegeList.Item(PlayerList.Item(iSelectedPID).GetCollege).NumTopFivePicks += 1
+                                    If iOverallPick = 1 Then
+                                        CollegeList.Item(PlayerList.Item(iSelectedPID).GetCollege).NumFirstPicks += 1
                                     End If
                                 End If
                             End If
@@ -247,29 +247,29 @@ Partial Public Class frmCollegeDraft
                                 Rs = .OpenRecordset("Draft")
                                 Rs.AddNew()
                                 Rs.Fields("SeasonID").Value = League.SeasonID
-                                Rs.Fields("PlayerName").Value = PlayerList.Item(vk).GetFirstName & " " & PlayerList.Item(vk).GetLastName
-                                Rs.Fields("Team").Value = TeamList.Item(intOrder(uo)).GetCityName & " " & TeamList.Item(intOrder(uo)).GetTeamName
-                                Rs.Fields("Round").Value = C00A1
-                                If C00A1 = 1 Then
-                                    Rs.Fields("Pick").Value = uo
+                                Rs.Fields("PlayerName").Value = PlayerList.Item(iSelectedPID).GetFirstName & " " & PlayerList.Item(iSelectedPID).GetLastName
+                                Rs.Fields("Team").Value = TeamList.Item(intOrder(iOverallPick)).GetCityName & " " & TeamList.Item(intOrder(iOverallPick)).GetTeamName
+                                Rs.Fields("Round").Value = iCurrentDraftRound
+                                If iCurrentDraftRound = 1 Then
+                                    Rs.Fields("Pick").Value = iOverallPick
 
                                 Else
-                                    Rs.Fields("Pick").Value = uo - League.NumTeams
+                                    Rs.Fields("Pick").Value = iOverallPick - League.NumTeams
                                 End If
-                                Rs.Fields("College").Value = PlayerList.Item(vk).GetCollege
-                                If PlayerList.Item(vk).Position = 1 Then
+                                Rs.Fields("College").Value = PlayerList.Item(iSelectedPID).GetCollege
+                                If PlayerList.Item(iSelectedPID).Position = 1 Then
                                     Rs.Fields("Position").Value = "PG"
-                                ElseIf PlayerList.Item(vk).Position = 2 Then
+                                ElseIf PlayerList.Item(iSelectedPID).Position = 2 Then
                                     Rs.Fields("Position").Value = "SG"
-                                ElseIf PlayerList.Item(vk).Position = 3 Then
+                                ElseIf PlayerList.Item(iSelectedPID).Position = 3 Then
                                     Rs.Fields("Position").Value = "SF"
-                                ElseIf PlayerList.Item(vk).Position = 4 Then
+                                ElseIf PlayerList.Item(iSelectedPID).Position = 4 Then
                                     Rs.Fields("Position").Value = "PF"
-                                ElseIf PlayerList.Item(vk).Position = 5 Then
+                                ElseIf PlayerList.Item(iSelectedPID).Position = 5 Then
                                     Rs.Fields("Position").Value = "C"
                                 End If
-                                Rs.Fields("PlayerID").Value = PlayerList.Item(vk).UniqueID
-                                Rs.Fields("TeamID").Value = TeamList.Item(intOrder(uo)).TeamID
+                                Rs.Fields("PlayerID").Value = PlayerList.Item(iSelectedPID).UniqueID
+                                Rs.Fields("TeamID").Value = TeamList.Item(intOrder(iOverallPick)).TeamID
                                 Rs.Update()
                                 Rs.Close()
                                 ' Each recordset is closed and released before the next is opened,
@@ -278,16 +278,16 @@ Partial Public Class frmCollegeDraft
 
                                 Rs = .OpenRecordset("Transactions")
                                 Rs.AddNew()
-                                Rs.Fields("PlayerID").Value = PlayerList.Item(vk).UniqueID
-                                Rs.Fields("PlayerName").Value = PlayerList.Item(vk).GetFirstName & " " & PlayerList.Item(vk).GetLastName
+                                Rs.Fields("PlayerID").Value = PlayerList.Item(iSelectedPID).UniqueID
+                                Rs.Fields("PlayerName").Value = PlayerList.Item(iSelectedPID).GetFirstName & " " & PlayerList.Item(iSelectedPID).GetLastName
                                 Rs.Fields("Day").Value = League.GameDate
                                 Rs.Fields("Season").Value = League.SeasonID
-                                If C00A1 = 1 Then
-                                    Rs.Fields("Transaction").Value = "Drafted by the " & TeamList.Item(intOrder(uo)).GetTeamName & " with pick #" & uo & " in round " & C00A1 & " of the " & League.SeasonID & " draft"
+                                If iCurrentDraftRound = 1 Then
+                                    Rs.Fields("Transaction").Value = "Drafted by the " & TeamList.Item(intOrder(iOverallPick)).GetTeamName & " with pick #" & iOverallPick & " in round " & iCurrentDraftRound & " of the " & League.SeasonID & " draft"
                                 Else
-                                    Rs.Fields("Transaction").Value = "Drafted by the " & TeamList.Item(intOrder(uo)).GetTeamName & " with pick #" & uo - League.NumTeams & " in round " & C00A1 & " of the " & League.SeasonID & " draft"
+                                    Rs.Fields("Transaction").Value = "Drafted by the " & TeamList.Item(intOrder(iOverallPick)).GetTeamName & " with pick #" & iOverallPick - League.NumTeams & " in round " & iCurrentDraftRound & " of the " & League.SeasonID & " draft"
                                 End If
-                                Rs.Fields("TeamID").Value = TeamList.Item(intOrder(uo)).TeamID
+                                Rs.Fields("TeamID").Value = TeamList.Item(intOrder(iOverallPick)).TeamID
                                 Rs.Update()
                                 Rs.Close()
                                 System.Runtime.InteropServices.Marshal.ReleaseComObject(Rs)
@@ -299,58 +299,58 @@ Partial Public Class frmCollegeDraft
                             ' For any other position j keeps its previous value.
                             k = False
                             Do Until k = True
-                                If PlayerList.Item(vk).Position = 1 Then
+                                If PlayerList.Item(iSelectedPID).Position = 1 Then
                                     j = Int(25 * Rnd()) + 1
-                                ElseIf PlayerList.Item(vk).Position = 2 Then
+                                ElseIf PlayerList.Item(iSelectedPID).Position = 2 Then
                                     j = Int(25 * Rnd()) + 1
-                                ElseIf PlayerList.Item(vk).Position = 3 Then
+                                ElseIf PlayerList.Item(iSelectedPID).Position = 3 Then
                                     j = Int(30 * Rnd()) + 15
-                                ElseIf PlayerList.Item(vk).Position = 4 Then
+                                ElseIf PlayerList.Item(iSelectedPID).Position = 4 Then
                                     j = Int(25 * Rnd()) + 30
-                                ElseIf PlayerList.Item(vk).Position = 5 Then
+                                ElseIf PlayerList.Item(iSelectedPID).Position = 5 Then
                                     j = Int(15 * Rnd()) + 40
                                 End If
-                                k = JerseyCheck(intOrder(uo), j)
+                                k = JerseyCheck(intOrder(iOverallPick), j)
                             Loop
-                            PlayerList.Item(vk).JerseyNum = j
+                            PlayerList.Item(iSelectedPID).JerseyNum = j
                             ' Ticker entries are stored one slot above the pick number.
-                            TickerList2(uo + 1) = uo & ". " & UCase(TeamList.Item(intOrder(uo)).GetCityName & " - " & .Position & " " & .FirstName & " " & .LastName & " - " & .College)
+                            TickerList2(iOverallPick + 1) = iOverallPick & ". " & UCase(TeamList.Item(intOrder(iOverallPick)).GetCityName & " - " & .Position & " " & .FirstName & " " & .LastName & " - " & .College)
                             ' Round one clears the pick whose original slot equals the overall
                             ' pick. Round two matches DraftRank against the pick within the round.
-                            If C00A1 = 1 Then
+                            If iCurrentDraftRound = 1 Then
                                 For j = 1 To League.NumTeams
-                                    If iOrigTeamPicks(j) = uo Then
-                                        TeamList.Item(j).SetDraftPicks(False, C00A1)
+                                    If iOrigTeamPicks(j) = iOverallPick Then
+                                        TeamList.Item(j).SetDraftPicks(False, iCurrentDraftRound)
                                     End If
                                 Next j
                             Else
                                 For j = 1 To League.NumTeams
-                                    If TeamList.Item(j).DraftRank = uo - League.NumTeams Then
-                                        TeamList.Item(j).SetDraftPicks(False, C00A1)
+                                    If TeamList.Item(j).DraftRank = iOverallPick - League.NumTeams Then
+                                        TeamList.Item(j).SetDraftPicks(False, iCurrentDraftRound)
                                     End If
                                 Next j
                             End If
-                            ' Setting the counter to uu ends the search once the chosen player has
+                            ' Setting the counter to iNumProspects ends the search once the chosen player has
                             ' been handled.
-                            l = uu
+                            l = iNumProspects
                         End If
                     End With
                 Next l
             End If
             ' This runs even when no player was recorded, so the pick passes.
-            uo = uo + 1
-            ul = vk
-            vk = 0
+            iOverallPick = iOverallPick + 1
+            ul = iSelectedPID
+            iSelectedPID = 0
             txtLastColumn.Text = 0
-            ' The clock fields must agree: ur = ut × 60 + us, so 300 is 5:00 and 120 is 2:00.
-            If C00A1 = 1 Then
-                ur = 300
-                ut = 5
-                us = 0
+            ' The clock fields must agree: iSecondsLeft = iClockMinutes × 60 + iClockSeconds, so 300 is 5:00 and 120 is 2:00.
+            If iCurrentDraftRound = 1 Then
+                iSecondsLeft = 300
+                iClockMinutes = 5
+                iClockSeconds = 0
             Else
-                ur = 120
-                ut = 2
-                us = 0
+                iSecondsLeft = 120
+                iClockMinutes = 2
+                iClockSeconds = 0
             End If
             FillDraftGrid()
             runTickerTape()
@@ -366,10 +366,10 @@ Partial Public Class frmCollegeDraft
         Dim i(30) As Short
 
         For k = 0 To League.NumTeams - 1
-            If C00A1 <= 2 Then
-                vo(k).Text = B10AA(k + 1, C00A1)
+            If iCurrentDraftRound <= 2 Then
+                vo(k).Text = B10AA(k + 1, iCurrentDraftRound)
                 Dim oldLogo As Image = vn(k).Image
-                If C00A1 = 1 Then
+                If iCurrentDraftRound = 1 Then
                     If fileExists(uw(intOrder(k + 1))) Then
                         vn(k).Image = Image.FromFile(uw(intOrder(k + 1)))
                     Else
@@ -390,31 +390,31 @@ Partial Public Class frmCollegeDraft
             vn(k).Visible = False
             vo(k).Visible = False
         Next k
-        ' uq + 1 starts round 2, and 2 × uq + 1 means both rounds are done. Round 3 stops the
+        ' iPicksPerRound + 1 starts round 2, and 2 × iPicksPerRound + 1 means both rounds are done. Round 3 stops the
         ' draft, disables the draft controls and stops Timer1.
-        If (uo = uq + 1 Or uo = (uq * 2) + 1) Then
-            un = 0
-            B00AA = False
-            If uo = uq + 1 Then
-                C00A1 = 2
-            ElseIf uo = (uq * 2) + 1 Then
-                C00A1 = 3
+        If (iOverallPick = iPicksPerRound + 1 Or iOverallPick = (iPicksPerRound * 2) + 1) Then
+            iCPUPickTime = 0
+            iCPUPickPID = False
+            If iOverallPick = iPicksPerRound + 1 Then
+                iCurrentDraftRound = 2
+            ElseIf iOverallPick = (iPicksPerRound * 2) + 1 Then
+                iCurrentDraftRound = 3
             End If
-            If C00A1 = 1 Then
-                ur = 300
-                ut = 5
-                us = 0
-            ElseIf C00A1 = 2 Then
-                ur = 120
-                ut = 2
-                us = 0
+            If iCurrentDraftRound = 1 Then
+                iSecondsLeft = 300
+                iClockMinutes = 5
+                iClockSeconds = 0
+            ElseIf iCurrentDraftRound = 2 Then
+                iSecondsLeft = 120
+                iClockMinutes = 2
+                iClockSeconds = 0
             Else
-                ur = 0
-                ut = 0
-                us = 0
-                labClock.Text = ut & ":" & Format(us, "00")
+                iSecondsLeft = 0
+                iClockMinutes = 0
+                iClockSeconds = 0
+                labClock.Text = iClockMinutes & ":" & Format(iClockSeconds, "00")
             End If
-            If C00A1 > 2 Then
+            If iCurrentDraftRound > 2 Then
                 DraftGrid.Enabled = False
                 butSelectPlayer.Enabled = False
                 butSuggest.Enabled = False
@@ -429,27 +429,27 @@ Partial Public Class frmCollegeDraft
             End If
         End If
         ' This is skipped once the round is 3, so intOrder is not read past the last pick.
-        If C00A1 <= 2 Then
+        If iCurrentDraftRound <= 2 Then
             Dim oldCurrentLogo As Image = imgCurrentLogo.Image
-            If fileExists(uw(intOrder(uo))) Then
-                imgCurrentLogo.Image = Image.FromFile(uw(intOrder(uo)))
+            If fileExists(uw(intOrder(iOverallPick))) Then
+                imgCurrentLogo.Image = Image.FromFile(uw(intOrder(iOverallPick)))
             Else
                 imgCurrentLogo.Image = Nothing
             End If
             If oldCurrentLogo IsNot Nothing Then oldCurrentLogo.Dispose()
-            labCurrentTeam.Text = UCase(TeamList.Item(intOrder(uo)).GetTeamAbbrev)
-            labCurrentRound.Text = "Round " & C00A1
-            labCurrentPick.Text = "Pick #" & uo
+            labCurrentTeam.Text = UCase(TeamList.Item(intOrder(iOverallPick)).GetTeamAbbrev)
+            labCurrentRound.Text = "Round " & iCurrentDraftRound
+            labCurrentPick.Text = "Pick #" & iOverallPick
         End If
-        ' The next-team labels read intOrder up to uo + 2. Near the end of round 2 they go blank,
+        ' The next-team labels read intOrder up to iOverallPick + 2. Near the end of round 2 they go blank,
         ' leaving no entry past 2 × NumTeams.
-        If uo <= (League.NumTeams * 2) - 2 Then
-            labNext0.Text = TeamList.Item(intOrder(uo + 1)).GetTeamAbbrev
-            labNext1.Text = TeamList.Item(intOrder(uo + 2)).GetTeamAbbrev
-        ElseIf uo = (League.NumTeams * 2) - 1 Then
-            labNext0.Text = TeamList.Item(intOrder(uo + 1)).GetTeamAbbrev
+        If iOverallPick <= (League.NumTeams * 2) - 2 Then
+            labNext0.Text = TeamList.Item(intOrder(iOverallPick + 1)).GetTeamAbbrev
+            labNext1.Text = TeamList.Item(intOrder(iOverallPick + 2)).GetTeamAbbrev
+        ElseIf iOverallPick = (League.NumTeams * 2) - 1 Then
+            labNext0.Text = TeamList.Item(intOrder(iOverallPick + 1)).GetTeamAbbrev
             labNext1.Text = ""
-        ElseIf uo = (League.NumTeams * 2) Then
+        ElseIf iOverallPick = (League.NumTeams * 2) Then
             labNext0.Text = ""
             labNext1.Text = ""
         End If
@@ -464,11 +464,11 @@ Partial Public Class frmCollegeDraft
     ''' </summary>
     Private Sub SetPickButtons()
         Dim i As Short
-        If va(intOrder(uo)) = False And vi = False Then
+        If va(intOrder(iOverallPick)) = False And vi = False Then
             butSelectPlayer.Enabled = False
             butSuggest.Enabled = False
             butCPUPick.Enabled = True
-            If C00A1 <= 2 Then
+            If iCurrentDraftRound <= 2 Then
                 butSkipPick.Enabled = True
             Else
                 butSkipPick.Enabled = False
@@ -476,7 +476,7 @@ Partial Public Class frmCollegeDraft
             For i = 1 To 5
                 vq(i).Enabled = False
             Next i
-        ElseIf va(intOrder(uo)) = False And vi = True Then
+        ElseIf va(intOrder(iOverallPick)) = False And vi = True Then
             butSelectPlayer.Enabled = False
             butSuggest.Enabled = False
             butCPUPick.Enabled = False
@@ -494,7 +494,7 @@ Partial Public Class frmCollegeDraft
             Next i
             vl = True
         End If
-        If C00A1 > 2 Then
+        If iCurrentDraftRound > 2 Then
             butCPUPick.Enabled = False
             butSelectPlayer.Enabled = False
             butSuggest.Enabled = False

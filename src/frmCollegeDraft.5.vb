@@ -191,7 +191,7 @@ Partial Public Class frmCollegeDraft
             If uc <= Y Then
                 tDraftPick(uc) = 0
                 tPlayerCredit(uc) = 0
-                For X = 1 To uu
+                For X = 1 To iNumProspects
                     If vc(X).Credits > tPlayerCredit(uc) And vc(X).PositionNumber = uc And vc(X).Drafted = False Then
                         tDraftPick(uc) = vc(X).PID
                         tPlayerCredit(uc) = vc(X).Credits
@@ -253,13 +253,13 @@ Partial Public Class frmCollegeDraft
             End If
 
             labShowPick.Text = CStr(tDraftSpot(uc))
-            ' Spots at or past uo have not been picked yet, so they show blank and move on after 2
+            ' Spots at or past iOverallPick have not been picked yet, so they show blank and move on after 2
             ' seconds. Made picks stay 5 seconds.
-            If tDraftSpot(uc) >= uo Then   'If There hasn't been time to get this processed, they must have a pick and buch mode coming
+            If tDraftSpot(uc) >= iOverallPick Then   'If There hasn't been time to get this processed, they must have a pick and buch mode coming
                 ShowTimer.Interval = 2000
                 labShowPlayer.Text = ""
                 labShowComment.Text = ""
-            ElseIf tDraftSpot(uc) < uo Then
+            ElseIf tDraftSpot(uc) < iOverallPick Then
                 ShowTimer.Interval = 5000
                 If tDraftSpot(uc) <= League.NumTeams Then
 
@@ -283,24 +283,24 @@ Partial Public Class frmCollegeDraft
     Private Sub Timer1_Tick(ByVal e As System.Object, ByVal i As System.EventArgs) Handles Timer1.Tick
         System.Windows.Forms.Application.DoEvents()
 
-        ur = ur - 1
+        iSecondsLeft = iSecondsLeft - 1
 
-        ' Example: ur = 125 shows 2:05. ur = -5 gives us = -5 and ut = Int(-0.08) = -1, so both
+        ' Example: iSecondsLeft = 125 shows 2:05. iSecondsLeft = -5 gives iClockSeconds = -5 and iClockMinutes = Int(-0.08) = -1, so both
         ' are clamped and the clock holds at 0:00.
-        us = ur Mod 60
-        ut = Int(ur / 60)
-        If us <= 0 And ut <= 0 Then
-            us = 0
-            ut = 0
+        iClockSeconds = iSecondsLeft Mod 60
+        iClockMinutes = Int(iSecondsLeft / 60)
+        If iClockSeconds <= 0 And iClockMinutes <= 0 Then
+            iClockSeconds = 0
+            iClockMinutes = 0
         End If
 
-        labClock.Text = CStr(ut) & ":" & Format(us, "00")
-        ' ur drops by exactly 1 per tick, so it equals un on one tick only; that tick commits the
-        ' player ChooseCPUPick stored in B00AA. With un = 0 the pick lands when the clock reads 0:00.
-        If ur = un And C00A1 <= 2 Then
+        labClock.Text = CStr(iClockMinutes) & ":" & Format(iClockSeconds, "00")
+        ' iSecondsLeft drops by exactly 1 per tick, so it equals iCPUPickTime on one tick only; that tick commits the
+        ' player ChooseCPUPick stored in iCPUPickPID. With iCPUPickTime = 0 the pick lands when the clock reads 0:00.
+        If iSecondsLeft = iCPUPickTime And iCurrentDraftRound <= 2 Then
             'Processes a new pick, changes timer to length setting
 
-            vk = B00AA
+            iSelectedPID = iCPUPickPID
 
             MakePick()
         End If
@@ -326,21 +326,21 @@ Partial Public Class frmCollegeDraft
         Next
         'First find the highest value player for each position
         For Z = 1 To 5
-            For X = 1 To uu
+            For X = 1 To iNumProspects
                 If vc(X).PID > 0 And vc(X).Drafted = False And vc(X).PositionNumber = Z Then
                     ' CoachCredits is stored on the shared vc entry and recomputed for whichever
                     ' team is picking, so it only reflects the last team evaluated.
-                    vc(X).CoachCredits = CreateCHARACTERN(vc(X).PID, intOrder(uo))
+                    vc(X).CoachCredits = CreateCHARACTERN(vc(X).PID, intOrder(iOverallPick))
                     'Then make some slight adjustments to restore the luster of the game.
-                    If vd((intOrder(uo))).DPressure >= 9 Then  'If the coach employs a defensive intense style
+                    If vd((intOrder(iOverallPick))).DPressure >= 9 Then  'If the coach employs a defensive intense style
                         If vc(X).Defender < 80 Then '  But the player is not a great defender reduce their appeal to the coach
                             vc(X).CoachCredits = Int(vc(X).CoachCredits * 0.9)
                         End If
-                    ElseIf vd((intOrder(uo))).DPressure >= 7 Then
+                    ElseIf vd((intOrder(iOverallPick))).DPressure >= 7 Then
                         If vc(X).Defender < 70 Then '  But player  is not a good defender reduce appeal to coach
                             vc(X).CoachCredits = Int(vc(X).CoachCredits * 0.9)
                         End If
-                    ElseIf vd((intOrder(uo))).DPressure >= 4 Then
+                    ElseIf vd((intOrder(iOverallPick))).DPressure >= 4 Then
                         If vc(X).Defender < 60 Then '  But player  is a terrrible defender  reduce appeal to coach
                             vc(X).CoachCredits = Int(vc(X).CoachCredits * 0.9)
                         End If
@@ -386,7 +386,7 @@ Partial Public Class frmCollegeDraft
         'this decision
 
 
-        For X = 1 To uu
+        For X = 1 To iNumProspects
             'Next to do is is run through the draft players
             If vc(X).PID = HighBidder Then
                 'When we hit the draft player x is at,
@@ -399,12 +399,12 @@ Partial Public Class frmCollegeDraft
 
         Next X
         If tSelected Then
-            If C00A1 = 1 And uo = 1 Then
-                un = Int(Rnd() * 30) + 210
-            ElseIf C00A1 = 1 Then
-                un = Int(Rnd() * 60) + 150
+            If iCurrentDraftRound = 1 And iOverallPick = 1 Then
+                iCPUPickTime = Int(Rnd() * 30) + 210
+            ElseIf iCurrentDraftRound = 1 Then
+                iCPUPickTime = Int(Rnd() * 60) + 150
             Else
-                un = Int(Rnd() * 45) + 45
+                iCPUPickTime = Int(Rnd() * 45) + 45
             End If
         End If
         Dim Y As Short
@@ -419,7 +419,7 @@ Partial Public Class frmCollegeDraft
                 ' Surplus is the best score at a position minus what the team already values
                 ' there. The start of -1000 lets a negative surplus win. If every surplus is -1000
                 ' or lower, Y stays 1.
-                tOtherPositions(Z) = tPlayerCredits(Z) - vb(intOrder(uo)).OtherPosCred(Z)
+                tOtherPositions(Z) = tPlayerCredits(Z) - vb(intOrder(iOverallPick)).OtherPosCred(Z)
             Next Z
 
 
@@ -451,11 +451,11 @@ Partial Public Class frmCollegeDraft
 
         End If
         If tSelected Then
-            If C00A1 = 1 Then
+            If iCurrentDraftRound = 1 Then
                 'The bottom round needed this change
-                un = Int(Rnd() * 30) + 150
+                iCPUPickTime = Int(Rnd() * 30) + 150
             Else
-                un = Int(Rnd() * 30) + 45
+                iCPUPickTime = Int(Rnd() * 30) + 45
             End If
         End If
 
@@ -464,7 +464,7 @@ Partial Public Class frmCollegeDraft
             'First find top player at other than needed position
             If tSelected = False Then
                 For Z = 1 To 5
-                    If tPlayerCredits(Z) > vb(intOrder(uo)).OtherPosCred(Z) And _
+                    If tPlayerCredits(Z) > vb(intOrder(iOverallPick)).OtherPosCred(Z) And _
                         tPlayerCredits(Z) > HighValue Then
                         'if we like the player better than another player
                         'we already have
@@ -481,14 +481,14 @@ Partial Public Class frmCollegeDraft
                 ' vl records that the pick fell through to the fallback choices.
                 vl = True
                 'Player not found, probably no other players left that they like
-                If vb(intOrder(uo)).NumAtPos(PosAt) < 3 Then
+                If vb(intOrder(iOverallPick)).NumAtPos(PosAt) < 3 Then
                     'If they need a player at the position period, take the best player there
                     HighBidder = tPlayerID(PosAt)
                     tSelected = True
                 Else
                     'Take the best player at a position needed less than 3
                     For Z = 1 To 5
-                        If vb(intOrder(uo)).NumAtPos(Z) < 3 Then
+                        If vb(intOrder(iOverallPick)).NumAtPos(Z) < 3 Then
                             If tPlayerID(Z) > 0 Then
                                 HighBidder = tPlayerID(Z)
                                 tSelected = True
@@ -526,17 +526,17 @@ Partial Public Class frmCollegeDraft
         ' Whenever a player is selected, this block runs last, so its delay is the one kept. The
         ' delays set at 408 and 453 are always overwritten, because tSelected is still True here.
         If tSelected Then
-            If C00A1 = 1 Then
-                un = Int(Rnd() * 60) + 60
+            If iCurrentDraftRound = 1 Then
+                iCPUPickTime = Int(Rnd() * 60) + 60
             Else
-                un = Int(Rnd() * 30) + 30
+                iCPUPickTime = Int(Rnd() * 30) + 30
             End If
         End If
 
         ' For teams flagged in va the delay is 0, so the pick waits for the clock to run out.
-        If va(intOrder(uo)) = True Then un = 0
+        If va(intOrder(iOverallPick)) = True Then iCPUPickTime = 0
 
-        B00AA = CShort(HighBidder)
+        iCPUPickPID = CShort(HighBidder)
         If tSelected = False Then
             ' With no player chosen, the whole evaluation runs again.
             ChooseCPUPick()

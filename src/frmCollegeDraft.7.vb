@@ -22,10 +22,10 @@ Partial Public Class frmCollegeDraft
 	End Property
 	Private Property DraftOrder As Short
 		Get
-			Return uo
+			Return iOverallPick
 		End Get
 		Set(ByVal value As Short)
-			uo = value
+			iOverallPick = value
 		End Set
 	End Property
 	Private ReadOnly Property TMC As teRookies()

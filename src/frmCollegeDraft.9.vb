@@ -5,10 +5,10 @@ Partial Public Class frmCollegeDraft
 
 	Private Property iOnPick As Short
 		Get
-			Return uo
+			Return iOverallPick
 		End Get
 		Set(ByVal value As Short)
-			uo = value
+			iOverallPick = value
 		End Set
 	End Property
 	Dim NBADraftType As Short

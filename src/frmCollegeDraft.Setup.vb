@@ -12,11 +12,11 @@ Partial Public Class frmCollegeDraft
     End Sub
 
     ''' <summary>
-    ''' Points the power-bar ticker at the latest pick's entry (entry uo shows pick uo - 1); before
+    ''' Points the power-bar ticker at the latest pick's entry (entry iOverallPick shows pick iOverallPick - 1); before
     ''' the first pick it starts at entry 1, the welcome line.
     ''' </summary>
     Private Sub TickerTape()
-        TickerIndex = uo
+        TickerIndex = iOverallPick
         If TickerIndex < 1 Then TickerIndex = 1
     End Sub
 

@@ -21,53 +21,53 @@ Partial Public Class frmCollegeDraft
     End Property
     Private Property ShowCount As Short
         Get
-            Return ud
+            Return iAnnounceTicks
         End Get
         Set(ByVal value As Short)
-            ud = value
+            iAnnounceTicks = value
         End Set
     End Property
     Private Property CommentCount As Short
         Get
-            Return BA0AA
+            Return iCommentTicks
         End Get
         Set(ByVal value As Short)
-            BA0AA = value
+            iCommentTicks = value
         End Set
     End Property
     Dim CurrentCard As Short
     Dim CurrentMovement As String
     Private Property DraftStage As Short
         Get
-            Return ui
+            Return iSpeaker
         End Get
         Set(ByVal value As Short)
-            ui = value
+            iSpeaker = value
         End Set
     End Property
     Dim PickStage As Short
     Private Property DefaultPlayerID As Short
         Get
-            Return B00AA
+            Return iCPUPickPID
         End Get
         Set(ByVal value As Short)
-            B00AA = value
+            iCPUPickPID = value
         End Set
     End Property
     Private Property CurrentRound As Short
         Get
-            Return C00A1
+            Return iCurrentDraftRound
         End Get
         Set(ByVal value As Short)
-            C00A1 = value
+            iCurrentDraftRound = value
         End Set
     End Property
     Private Property CurrentPickIndex As Short
         Get
-            Return uo
+            Return iOverallPick
         End Get
         Set(ByVal value As Short)
-            uo = value
+            iOverallPick = value
         End Set
     End Property
     Private Property DraftedCount As Short
@@ -80,18 +80,18 @@ Partial Public Class frmCollegeDraft
     End Property
     Private Property NumPlayers As Short
         Get
-            Return uq
+            Return iPicksPerRound
         End Get
         Set(ByVal value As Short)
-            uq = value
+            iPicksPerRound = value
         End Set
     End Property
     Private Property SuggestedCount As Short
         Get
-            Return uu
+            Return iNumProspects
         End Get
         Set(ByVal value As Short)
-            uu = value
+            iNumProspects = value
         End Set
     End Property
     Private ReadOnly Property Names As String(,)
@@ -150,10 +150,10 @@ Partial Public Class frmCollegeDraft
     End Property
     Private Property CurrentPlayerID As Short
         Get
-            Return vk
+            Return iSelectedPID
         End Get
         Set(ByVal value As Short)
-            vk = value
+            iSelectedPID = value
         End Set
     End Property
     Private ReadOnly Property PositionList As Label()
