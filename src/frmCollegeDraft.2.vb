@@ -9,18 +9,18 @@ Partial Public Class frmCollegeDraft
     Dim TickerTimer As System.Windows.Forms.Timer
     Private Property CurPlayer As Int16
         Get
-            Return ub
+            Return iShowTeam
         End Get
         Set(ByVal value As Int16)
-            ub = value
+            iShowTeam = value
         End Set
     End Property
     Private Property CurTeam As Int16
         Get
-            Return uc
+            Return iShowStep
         End Get
         Set(ByVal value As Int16)
-            uc = value
+            iShowStep = value
         End Set
     End Property
 
@@ -28,7 +28,7 @@ Partial Public Class frmCollegeDraft
     Dim intHoldNum As Int16
 
     'ChangeVersion 2.16.03
-    ' The Load names of the draft state kept in the fields of frmCollegeDraft.3.vb/.5.vb/.9.vb.
+    ' The Load names of the draft state kept in the fields of frmCollegeDraft.3.tTeamNeeds/.5.tTeamNeeds/.9.tTeamNeeds.
     Private Property currRound As Int16
         Get
             Return iCurrentDraftRound
@@ -82,48 +82,48 @@ Partial Public Class frmCollegeDraft
     Dim strEmptyArray(33) As Object
     Private ReadOnly Property strTeamLogos As String()
         Get
-            Return uw
+            Return sTeamLogoFiles
         End Get
     End Property
 
     Private ReadOnly Property intAges As Short(,)
         Get
-            Return ux
+            Return iPickPIDs
         End Get
     End Property
     Private ReadOnly Property strNames As String(,)
         Get
-            Return B10AA
+            Return sPickShortNames
         End Get
     End Property
     Private ReadOnly Property strUnAssigned As String(,)
         Get
-            Return C10A1
+            Return sPickFullNames
         End Get
     End Property
     Private ReadOnly Property strTradeQuote As String()
         Get
-            Return uz
+            Return sDraftedNames
         End Get
     End Property
     Private ReadOnly Property bIsHuman As Boolean() 'is team human controlled?
         Get
-            Return va
+            Return bHumanTeam
         End Get
     End Property
     Private ReadOnly Property tmCredits As teNeed() 'credits given to each position
         Get
-            Return vb
+            Return tTeamNeeds
         End Get
     End Property
     Private ReadOnly Property FAList As teRookies() 'array of free agents to be drafted
         Get
-            Return vc
+            Return tProspects
         End Get
     End Property
     Private ReadOnly Property tmStyles As teValue()
         Get
-            Return vd
+            Return tTeamStyles
         End Get
     End Property
     Private ReadOnly Property Trades As teTradePool()
@@ -134,45 +134,45 @@ Partial Public Class frmCollegeDraft
 
     Private Property ImgPick As PictureBox() 'pick logo images array
         Get
-            Return vn
+            Return imgPickLogos
         End Get
         Set(ByVal value As PictureBox())
-            vn = value
+            imgPickLogos = value
         End Set
     End Property
     Private Property labPick As Label() 'pick label array to refresh with each pick
         Get
-            Return vo
+            Return labPicks
         End Get
         Set(ByVal value As Label())
-            vo = value
+            labPicks = value
         End Set
     End Property
     Private Property SugLabel As Label() 'suggested label array
         Get
-            Return vp
+            Return labSuggestions
         End Get
         Set(ByVal value As Label())
-            vp = value
+            labSuggestions = value
         End Set
     End Property
     Private Property PosChk As CheckBox() 'position checkbox array
         Get
-            Return vq
+            Return chkPositions
         End Get
         Set(ByVal value As CheckBox())
-            vq = value
+            chkPositions = value
         End Set
     End Property
 
     Private ReadOnly Property vwFA As DataTable
         Get
-            Return vr
+            Return dtDraftPool
         End Get
     End Property
     Private ReadOnly Property vwRoster As DataTable
         Get
-            Return B30AA
+            Return dtMediaGuideRoster
         End Get
     End Property
     Private ReadOnly Property vwTradeOffer As DataTable
@@ -633,10 +633,10 @@ Partial Public Class frmCollegeDraft
 
         SortTeams() 'sort teams by draft position (DraftRank)
 
-        ' Renumbers DraftRank 1 to NumTeams in ve order. Round 1 was filled above with
+        ' Renumbers DraftRank 1 to NumTeams in sTeamsInDraftOrder order. Round 1 was filled above with
         ' the old ranks, and round 2 below uses the new ones.
         For teamcnt = 1 To League.NumTeams
-            TeamList.Item(ve(teamcnt)).DraftRank = teamcnt
+            TeamList.Item(sTeamsInDraftOrder(teamcnt)).DraftRank = teamcnt
         Next teamcnt
 
         For teamcnt = 1 To League.NumTeams

@@ -16,26 +16,26 @@ Partial Public Class frmCollegeDraft
     Dim iClockSeconds As Short
     Dim iClockMinutes As Short
     Dim iNumProspects As Short
-    Dim uw(33) As String
-    Dim ux(33, 2) As Short
-    Dim B10AA(33, 2) As String
-    Dim C10A1(33, 2) As String
-    Dim uy(33, 2) As String
-    Dim uz(64) As String
-    Dim va(33) As Boolean
-    Dim vb(33) As teNeed
-    Dim vc(1000) As teRookies
-    Dim vd(33) As teValue
-    Dim ve(32) As String
-    Dim C20A1 As Boolean
-    Dim vi As Boolean
-    Dim vj As Boolean
+    Dim sTeamLogoFiles(33) As String
+    Dim iPickPIDs(33, 2) As Short
+    Dim sPickShortNames(33, 2) As String
+    Dim sPickFullNames(33, 2) As String
+    Dim sPickColleges(33, 2) As String
+    Dim sDraftedNames(64) As String
+    Dim bHumanTeam(33) As Boolean
+    Dim tTeamNeeds(33) As teNeed
+    Dim tProspects(1000) As teRookies
+    Dim tTeamStyles(33) As teValue
+    Dim sTeamsInDraftOrder(32) As String
+    Dim bDraftRunning As Boolean
+    Dim bCPUFinishing As Boolean
+    Dim bSkippingPicks As Boolean
     Dim iSelectedPID As Short
     Dim vl As Boolean
-    Dim vn() As PictureBox
-    Dim vo() As Label
-    Dim vq() As System.Windows.Forms.CheckBox
-    Dim vr As DataTable
+    Dim imgPickLogos() As PictureBox
+    Dim labPicks() As Label
+    Dim chkPositions() As System.Windows.Forms.CheckBox
+    Dim dtDraftPool As DataTable
 #Region "Windows Designer Generated Code "
 #End Region
     ''' <summary>
@@ -45,13 +45,13 @@ Partial Public Class frmCollegeDraft
     Private Sub FillDraftGrid()
         Dim i As Short
 
-        vr.Clear()
+        dtDraftPool.Clear()
         up = 0
         ' up is counted before any row is added. Only a nonzero count causes the grid to be
         ' filled.
         For i = 1 To iNumProspects
-            With vc(i)
-                If .PID > 0 And Not .Drafted And vq(.PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
+            With tProspects(i)
+                If .PID > 0 And Not .Drafted And chkPositions(.PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
                     up = up + 1
                 End If
             End With
@@ -61,10 +61,10 @@ Partial Public Class frmCollegeDraft
 
             j = 0
             For i = 1 To iNumProspects
-                With vc(i)
+                With tProspects(i)
                     If Not .Drafted And _
                     Not (.FirstName = "") And _
-                    vq(.PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
+                    chkPositions(.PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
                         j = j + 1
                         ' CreateCHARACTERN's value for this player and the team on the clock is the base. The
                         ' defence and work-ethic factors below are applied in turn, and Int drops
@@ -73,15 +73,15 @@ Partial Public Class frmCollegeDraft
                         .CoachCredits = CreateCHARACTERN(.PID, intOrder(iOverallPick))
                         ' Higher DPressure raises the Defender rating needed to avoid the 10% cut:
                         ' 80 at 9 and up, 70 at 7–8, 60 at 4–6. Below 4 there is no cut.
-                        If vd(intOrder(iOverallPick)).DPressure >= 9 Then
+                        If tTeamStyles(intOrder(iOverallPick)).DPressure >= 9 Then
                             If .Defender < 80 Then
                                 .CoachCredits = Int(.CoachCredits * 0.9)
                             End If
-                        ElseIf vd(intOrder(iOverallPick)).DPressure >= 7 Then
+                        ElseIf tTeamStyles(intOrder(iOverallPick)).DPressure >= 7 Then
                             If .Defender < 70 Then
                                 .CoachCredits = Int(.CoachCredits * 0.9)
                             End If
-                        ElseIf vd(intOrder(iOverallPick)).DPressure >= 4 Then
+                        ElseIf tTeamStyles(intOrder(iOverallPick)).DPressure >= 4 Then
                             If .Defender < 60 Then
                                 .CoachCredits = Int(.CoachCredits * 0.9)
                             End If
@@ -100,7 +100,7 @@ Partial Public Class frmCollegeDraft
                         ' Column order matters. Column 13 holds the PID, which PlayerOrder is read
                         ' from below. The raw numeric copies at the end sit beside the formatted
                         ' text columns.
-                        vr.Rows.Add(New Object() { .Position, .FirstName & " " & .LastName, .College, _
+                        dtDraftPool.Rows.Add(New Object() { .Position, .FirstName & " " & .LastName, .College, _
                             .Age, .DisplayHeight, .Weight, Format(.PPG, "0.0"), Format(.APG, "0.0"), _
                             Format(.RPG, "0.0"), Format(.SPG, "0.0"), Format(.BPG, "0.0"), _
                             .WSSNRank, .TeamRank, .PID, .PositionNumber, _
@@ -145,7 +145,7 @@ Partial Public Class frmCollegeDraft
 
         iCommentTicks = 0
         iSpeaker = 1
-        If vi = False And vj = False Then
+        If bCPUFinishing = False And bSkippingPicks = False Then
             PlayNonLoopSound(True, "\audio\interface\chime.wav")
             picCurrentCover.Visible = True
             iAnnounceTicks = 0
@@ -153,35 +153,35 @@ Partial Public Class frmCollegeDraft
             imgShowTeamLogo.Image = Nothing
             If oldShowLogo IsNot Nothing Then oldShowLogo.Dispose()
             CurrentPickTimer.Enabled = True
-            ' vo is zero-based and iOverallPick is one-based. In round 2 the slot is iOverallPick minus NumTeams, so
+            ' labPicks is zero-based and iOverallPick is one-based. In round 2 the slot is iOverallPick minus NumTeams, so
             ' with 30 teams, overall pick 35 hides label 4.
             If iCurrentDraftRound = 1 Then
-                vo(iOverallPick - 1).Visible = False
+                labPicks(iOverallPick - 1).Visible = False
             ElseIf iCurrentDraftRound = 2 Then
-                vo((iOverallPick - League.NumTeams) - 1).Visible = False
+                labPicks((iOverallPick - League.NumTeams) - 1).Visible = False
             End If
         End If
         If iSelectedPID Then
             If TeamList.Item(intOrder(iOverallPick)).NumPlayers < 20 Then
                 For l = 1 To iNumProspects
-                    With vc(l)
+                    With tProspects(l)
                         If .PID = iSelectedPID Then
                             m = Trim(Mid(.FirstName, 1, 1)) & ". " & .LastName
                             ' Round-board arrays are indexed by the pick within the round, not the
                             ' overall pick. Example with 30 teams: overall pick 35 is stored as
                             ' round 2, slot 5.
                             If iCurrentDraftRound = 1 Then
-                                B10AA(iOverallPick, 1) = m
-                                uy(iOverallPick, 1) = .College
-                                C10A1(iOverallPick, 1) = .FirstName & " " & .LastName & " " & .Position
-                                ux(iOverallPick, 1) = .PID
+                                sPickShortNames(iOverallPick, 1) = m
+                                sPickColleges(iOverallPick, 1) = .College
+                                sPickFullNames(iOverallPick, 1) = .FirstName & " " & .LastName & " " & .Position
+                                iPickPIDs(iOverallPick, 1) = .PID
                             Else
-                                B10AA(iOverallPick - League.NumTeams, 2) = m
-                                uy(iOverallPick - League.NumTeams, 2) = .College
-                                C10A1(iOverallPick - League.NumTeams, 2) = .FirstName & " " & .LastName & " " & .Position
-                                ux(iOverallPick - League.NumTeams, 2) = .PID
+                                sPickShortNames(iOverallPick - League.NumTeams, 2) = m
+                                sPickColleges(iOverallPick - League.NumTeams, 2) = .College
+                                sPickFullNames(iOverallPick - League.NumTeams, 2) = .FirstName & " " & .LastName & " " & .Position
+                                iPickPIDs(iOverallPick - League.NumTeams, 2) = .PID
                             End If
-                            uz(iOverallPick) = .FirstName & " " & .LastName
+                            sDraftedNames(iOverallPick) = .FirstName & " " & .LastName
                             .Drafted = True
                             .Team = intOrder(iOverallPick)
                             TeamList.Item(intOrder(iOverallPick)).NumPlayers += 1
@@ -189,10 +189,10 @@ Partial Public Class frmCollegeDraft
                             n = CreateCHARACTERN(.PID, intOrder(iOverallPick))
                             ' Raises the team's credit for this position only when the new
                             ' player's CreateCHARACTERN value is higher than the current one.
-                            If n > vb(intOrder(iOverallPick)).OtherPosCred(.PositionNumber) Then
-                                vb(intOrder(iOverallPick)).OtherPosCred(.PositionNumber) = n
+                            If n > tTeamNeeds(intOrder(iOverallPick)).OtherPosCred(.PositionNumber) Then
+                                tTeamNeeds(intOrder(iOverallPick)).OtherPosCred(.PositionNumber) = n
                             End If
-                            vb(intOrder(iOverallPick)).NumAtPos(.PositionNumber) = vb(intOrder(iOverallPick)).NumAtPos(.PositionNumber) + 1
+                            tTeamNeeds(intOrder(iOverallPick)).NumAtPos(.PositionNumber) = tTeamNeeds(intOrder(iOverallPick)).NumAtPos(.PositionNumber) + 1
                             PlayerList.Item(iSelectedPID).TeamID = intOrder(iOverallPick)
                             ' 500 is the LastTeamID written for every drafted player.
                             PlayerList.Item(iSelectedPID).LastTeamID = 500
@@ -367,19 +367,19 @@ Partial Public Class frmCollegeDraft
 
         For k = 0 To League.NumTeams - 1
             If iCurrentDraftRound <= 2 Then
-                vo(k).Text = B10AA(k + 1, iCurrentDraftRound)
-                Dim oldLogo As Image = vn(k).Image
+                labPicks(k).Text = sPickShortNames(k + 1, iCurrentDraftRound)
+                Dim oldLogo As Image = imgPickLogos(k).Image
                 If iCurrentDraftRound = 1 Then
-                    If fileExists(uw(intOrder(k + 1))) Then
-                        vn(k).Image = Image.FromFile(uw(intOrder(k + 1)))
+                    If fileExists(sTeamLogoFiles(intOrder(k + 1))) Then
+                        imgPickLogos(k).Image = Image.FromFile(sTeamLogoFiles(intOrder(k + 1)))
                     Else
-                        vn(k).Image = Nothing
+                        imgPickLogos(k).Image = Nothing
                     End If
                 Else
-                    If fileExists(uw(intOrder(k + 1 + League.NumTeams))) Then
-                        vn(k).Image = Image.FromFile(uw(intOrder(k + 1 + League.NumTeams)))
+                    If fileExists(sTeamLogoFiles(intOrder(k + 1 + League.NumTeams))) Then
+                        imgPickLogos(k).Image = Image.FromFile(sTeamLogoFiles(intOrder(k + 1 + League.NumTeams)))
                     Else
-                        vn(k).Image = Nothing
+                        imgPickLogos(k).Image = Nothing
                     End If
                 End If
                 If oldLogo IsNot Nothing Then oldLogo.Dispose()
@@ -387,8 +387,8 @@ Partial Public Class frmCollegeDraft
         Next k
         ' The board holds 32 slots, 0 to 31. Slots from NumTeams up are hidden.
         For k = League.NumTeams To 31
-            vn(k).Visible = False
-            vo(k).Visible = False
+            imgPickLogos(k).Visible = False
+            labPicks(k).Visible = False
         Next k
         ' iPicksPerRound + 1 starts round 2, and 2 × iPicksPerRound + 1 means both rounds are done. Round 3 stops the
         ' draft, disables the draft controls and stops Timer1.
@@ -422,17 +422,17 @@ Partial Public Class frmCollegeDraft
                 butSkipPick.Enabled = False
                 butCPUFinish.Enabled = False
                 butDraftControl.Enabled = True
-                vi = False
-                vj = False
+                bCPUFinishing = False
+                bSkippingPicks = False
                 Timer1.Enabled = False
-                C20A1 = False
+                bDraftRunning = False
             End If
         End If
         ' This is skipped once the round is 3, so intOrder is not read past the last pick.
         If iCurrentDraftRound <= 2 Then
             Dim oldCurrentLogo As Image = imgCurrentLogo.Image
-            If fileExists(uw(intOrder(iOverallPick))) Then
-                imgCurrentLogo.Image = Image.FromFile(uw(intOrder(iOverallPick)))
+            If fileExists(sTeamLogoFiles(intOrder(iOverallPick))) Then
+                imgCurrentLogo.Image = Image.FromFile(sTeamLogoFiles(intOrder(iOverallPick)))
             Else
                 imgCurrentLogo.Image = Nothing
             End If
@@ -453,7 +453,7 @@ Partial Public Class frmCollegeDraft
             labNext0.Text = ""
             labNext1.Text = ""
         End If
-        If C20A1 = True Then
+        If bDraftRunning = True Then
             SetPickButtons()
             ChooseCPUPick()
         End If
@@ -464,7 +464,7 @@ Partial Public Class frmCollegeDraft
     ''' </summary>
     Private Sub SetPickButtons()
         Dim i As Short
-        If va(intOrder(iOverallPick)) = False And vi = False Then
+        If bHumanTeam(intOrder(iOverallPick)) = False And bCPUFinishing = False Then
             butSelectPlayer.Enabled = False
             butSuggest.Enabled = False
             butCPUPick.Enabled = True
@@ -474,15 +474,15 @@ Partial Public Class frmCollegeDraft
                 butSkipPick.Enabled = False
             End If
             For i = 1 To 5
-                vq(i).Enabled = False
+                chkPositions(i).Enabled = False
             Next i
-        ElseIf va(intOrder(iOverallPick)) = False And vi = True Then
+        ElseIf bHumanTeam(intOrder(iOverallPick)) = False And bCPUFinishing = True Then
             butSelectPlayer.Enabled = False
             butSuggest.Enabled = False
             butCPUPick.Enabled = False
             butSkipPick.Enabled = False
             For i = 1 To 5
-                vq(i).Enabled = False
+                chkPositions(i).Enabled = False
             Next i
         Else
             butSelectPlayer.Enabled = True
@@ -490,7 +490,7 @@ Partial Public Class frmCollegeDraft
             butCPUPick.Enabled = True
             butSkipPick.Enabled = False
             For i = 1 To 5
-                vq(i).Enabled = True
+                chkPositions(i).Enabled = True
             Next i
             vl = True
         End If
@@ -501,7 +501,7 @@ Partial Public Class frmCollegeDraft
         End If
     End Sub
     ''' <summary>
-    ''' Builds ve: teams without a playoff seed first, then seeded teams, each group read from the
+    ''' Builds sTeamsInDraftOrder: teams without a playoff seed first, then seeded teams, each group read from the
     ''' end of its sorted list.
     ''' </summary>
     Sub SortTeams()
@@ -511,7 +511,7 @@ Partial Public Class frmCollegeDraft
         Dim m As clsSortedList
 
         m = New clsSortedList
-        Array.Clear(ve, 0, ve.Length)
+        Array.Clear(sTeamsInDraftOrder, 0, sTeamsInDraftOrder.Length)
         m.Clear()
         j = 1
         For i = 1 To League.NumTeams
@@ -531,13 +531,13 @@ Partial Public Class frmCollegeDraft
         m.Sort()
         Dim p As Integer
         For p = 1 To League.NumTeams
-            ve(p) = 0
+            sTeamsInDraftOrder(p) = 0
         Next p
         i = m.Count
         ' k keeps the number of unseeded teams so the seeded teams are placed right after them.
         k = m.Count
         For p = 1 To m.Count
-            ve(p) = m.Item(i)
+            sTeamsInDraftOrder(p) = m.Item(i)
             i = i - 1
         Next p
         m.Clear()
@@ -553,7 +553,7 @@ Partial Public Class frmCollegeDraft
         m.Sort()
         i = m.Count
         For p = 1 To m.Count
-            ve(k + p) = m.Item(i)
+            sTeamsInDraftOrder(k + p) = m.Item(i)
             i = i - 1
         Next p
     End Sub

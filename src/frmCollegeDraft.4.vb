@@ -1,7 +1,7 @@
 Partial Public Class frmCollegeDraft
 	Inherits System.Windows.Forms.Form
 
-	Private vm(20) As Short
+	Private iMediaGuidePIDs(20) As Short
 
 	''' <summary>
 	''' Fills rating slots 3 and 4 of PlayerList item CHARACTERN_Renamed with the team's scouted
@@ -455,12 +455,12 @@ Partial Public Class frmCollegeDraft
 			' card's player ID.
 			If GeneralGrid.Item(8, e.RowIndex).Value > 0 Then
 				' The whole 1800-entry order is zeroed first, so entries past the 20 copied from
-				' vm cannot carry over from an earlier list. vm must have indexes 1 to 20.
+				' iMediaGuidePIDs cannot carry over from an earlier list. iMediaGuidePIDs must have indexes 1 to 20.
 				For I = 1 To 1800
 					PlayerOrder(I) = 0
 				Next I
 				For I = 1 To 20
-					PlayerOrder(I) = vm(I)
+					PlayerOrder(I) = iMediaGuidePIDs(I)
 				Next I
 				intSGWAR = e.RowIndex
 				intProspect = GeneralGrid.Item(8, e.RowIndex).Value

@@ -3,12 +3,12 @@ Option Explicit On
 Partial Public Class frmCollegeDraft
     Inherits System.Windows.Forms.Form
 
-    Private ub As Short
-    Private uc As Short
+    Private iShowTeam As Short
+    Private iShowStep As Short
     'Timer used for time between picks if desired
-    Private vg(5) As Short
-    Private vp() As System.Windows.Forms.Label
-    Private B30AA As System.Data.DataTable
+    Private iSuggestedPIDs(5) As Short
+    Private labSuggestions() As System.Windows.Forms.Label
+    Private dtMediaGuideRoster As System.Data.DataTable
 
     Private Sub labMediaGuide_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles labMediaGuide.Click
         Dim Y As Short
@@ -16,7 +16,7 @@ Partial Public Class frmCollegeDraft
         fraRoster.Visible = False
 
         ' The table is cleared first so repeated clicks do not stack duplicate rows.
-        B30AA.Clear()
+        dtMediaGuideRoster.Clear()
 
         labMGCity.Text = TeamList.Item(League.TeamLoaded).GetCityName
         labMGTeam.Text = TeamList.Item(League.TeamLoaded).GetTeamName
@@ -33,22 +33,22 @@ Partial Public Class frmCollegeDraft
         If tOldLogo1 IsNot Nothing AndAlso tOldLogo1 IsNot tOldLogo0 Then tOldLogo1.Dispose()
 
         For Y = 1 To TeamList.Item(League.TeamLoaded).NumPlayers
-            vm(Y) = TeamList.Item(League.TeamLoaded).GetCurrentPlayers(Y)
-            ZZ(Y) = PlayerList.Item(vm(Y)).Position
+            iMediaGuidePIDs(Y) = TeamList.Item(League.TeamLoaded).GetCurrentPlayers(Y)
+            ZZ(Y) = PlayerList.Item(iMediaGuidePIDs(Y)).Position
         Next
 
         ' Empty slots get position 100 so the sort moves them after real players, and ID 0 so they
         ' are not added as rows.
         If TeamList.Item(League.TeamLoaded).NumPlayers < 15 Then
             For Y = TeamList.Item(League.TeamLoaded).NumPlayers + 1 To 15
-                vm(Y) = 0
+                iMediaGuidePIDs(Y) = 0
                 ZZ(Y) = 100
             Next
         End If
 
         Dim X As Short
         Dim Temp As Short
-        ' Fifteen passes over the 14 adjacent pairs fully sort 15 entries. vm is swapped with ZZ
+        ' Fifteen passes over the 14 adjacent pairs fully sort 15 entries. iMediaGuidePIDs is swapped with ZZ
         ' so each ID stays with its position.
         For Y = 1 To 15
             For X = 1 To 14
@@ -56,18 +56,18 @@ Partial Public Class frmCollegeDraft
                     Temp = ZZ(X)
                     ZZ(X) = ZZ(X + 1)
                     ZZ(X + 1) = Temp
-                    Temp = vm(X)
-                    vm(X) = vm(X + 1)
-                    vm(X + 1) = Temp
+                    Temp = iMediaGuidePIDs(X)
+                    iMediaGuidePIDs(X) = iMediaGuidePIDs(X + 1)
+                    iMediaGuidePIDs(X + 1) = Temp
                 End If
             Next X
         Next Y
 
         For Y = 1 To 15
-            If vm(Y) > 0 Then
-                With PlayerList.Item(vm(Y))
-                    ' The values must follow the column order of B30AA.
-                    B30AA.Rows.Add(.JerseyNum, ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, .GetDisplayHeight, CStr(.Weight) & " lbs", .Age, .GetCollege, .GetExperience(1), .PlayerID, .Position, .Height, .Weight)
+            If iMediaGuidePIDs(Y) > 0 Then
+                With PlayerList.Item(iMediaGuidePIDs(Y))
+                    ' The values must follow the column order of dtMediaGuideRoster.
+                    dtMediaGuideRoster.Rows.Add(.JerseyNum, ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, .GetDisplayHeight, CStr(.Weight) & " lbs", .Age, .GetCollege, .GetExperience(1), .PlayerID, .Position, .Height, .Weight)
                 End With
             End If
         Next
@@ -105,18 +105,18 @@ Partial Public Class frmCollegeDraft
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         For X = 1 To 5
-            ' The clicked label is matched by name against vp. Only slots holding a player (vg >
+            ' The clicked label is matched by name against labSuggestions. Only slots holding a player (iSuggestedPIDs >
             ' 0) open a card.
-            If vp(X).Name = e.Name AndAlso vg(X) > 0 Then
+            If labSuggestions(X).Name = e.Name AndAlso iSuggestedPIDs(X) > 0 Then
                 ' PlayerOrder is wiped and then loaded with just the five players on show, for the
                 ' card view.
                 For Y = 1 To 1800
                     PlayerOrder(Y) = 0
                 Next Y
                 For Y = 1 To 5
-                    PlayerOrder(Y) = vg(Y)
+                    PlayerOrder(Y) = iSuggestedPIDs(Y)
                 Next Y
-                frmRookieCard.txtPID.Text = CStr(vg(X))
+                frmRookieCard.txtPID.Text = CStr(iSuggestedPIDs(X))
                 frmRookieCard.Visible = False
                 frmRookieCard.ShowCard(X, True)
             End If
@@ -144,27 +144,27 @@ Partial Public Class frmCollegeDraft
         Dim Z As Short
         Dim tDraftPick(5) As Short
         Dim tPlayerCredit(5) As Integer
-        uc = uc + 1
-        ' ub runs from 1 to NumTeams + 1. The next two labels wrap to 1 and 2, so sShowTeams needs
+        iShowStep = iShowStep + 1
+        ' iShowTeam runs from 1 to NumTeams + 1. The next two labels wrap to 1 and 2, so sShowTeams needs
         ' an entry at NumTeams + 1.
-        If ub <= League.NumTeams - 1 Then
-            labShowTeam0.Text = sShowTeams(ub)
-            labShowTeam1.Text = sShowTeams(ub + 1)
-            labShowTeam2.Text = sShowTeams(ub + 2)
-        ElseIf ub = League.NumTeams Then
-            labShowTeam0.Text = sShowTeams(ub)
-            labShowTeam1.Text = sShowTeams(ub + 1)
+        If iShowTeam <= League.NumTeams - 1 Then
+            labShowTeam0.Text = sShowTeams(iShowTeam)
+            labShowTeam1.Text = sShowTeams(iShowTeam + 1)
+            labShowTeam2.Text = sShowTeams(iShowTeam + 2)
+        ElseIf iShowTeam = League.NumTeams Then
+            labShowTeam0.Text = sShowTeams(iShowTeam)
+            labShowTeam1.Text = sShowTeams(iShowTeam + 1)
             labShowTeam2.Text = sShowTeams(1)
         Else
-            labShowTeam0.Text = sShowTeams(ub)
+            labShowTeam0.Text = sShowTeams(iShowTeam)
             labShowTeam1.Text = sShowTeams(1)
             labShowTeam2.Text = sShowTeams(2)
         End If
 
         Dim tOldShowLogo As System.Drawing.Image = imgShowTeamLogo.Image
-        If ub <= League.NumTeams Then    'If normal team
-            If fileExists(League.GetLogoPath & TeamList.Item(iShowTeamIDs(ub)).GetLogoPath) = True Then
-                imgShowTeamLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath & (TeamList.Item(iShowTeamIDs(ub)).GetLogoPath))
+        If iShowTeam <= League.NumTeams Then    'If normal team
+            If fileExists(League.GetLogoPath & TeamList.Item(iShowTeamIDs(iShowTeam)).GetLogoPath) = True Then
+                imgShowTeamLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath & (TeamList.Item(iShowTeamIDs(iShowTeam)).GetLogoPath))
             Else
                 imgShowTeamLogo.Image = Nothing
             End If
@@ -184,17 +184,17 @@ Partial Public Class frmCollegeDraft
 
 
         ' Slot NumTeams + 1 of the ticker is the best-available segment. It has five steps, with
-        ' uc as position number 1 to 5 matching the comments below. Each tick shows the
+        ' iShowStep as position number 1 to 5 matching the comments below. Each tick shows the
         ' highest-credit undrafted player at that position, or a blank if there is none.
-        If ub = League.NumTeams + 1 Then 'This is a show for J.P.'s best plays
+        If iShowTeam = League.NumTeams + 1 Then 'This is a show for J.P.'s best plays
             Y = 5
-            If uc <= Y Then
-                tDraftPick(uc) = 0
-                tPlayerCredit(uc) = 0
+            If iShowStep <= Y Then
+                tDraftPick(iShowStep) = 0
+                tPlayerCredit(iShowStep) = 0
                 For X = 1 To iNumProspects
-                    If vc(X).Credits > tPlayerCredit(uc) And vc(X).PositionNumber = uc And vc(X).Drafted = False Then
-                        tDraftPick(uc) = vc(X).PID
-                        tPlayerCredit(uc) = vc(X).Credits
+                    If tProspects(X).Credits > tPlayerCredit(iShowStep) And tProspects(X).PositionNumber = iShowStep And tProspects(X).Drafted = False Then
+                        tDraftPick(iShowStep) = tProspects(X).PID
+                        tPlayerCredit(iShowStep) = tProspects(X).Credits
                     End If
                 Next X
             End If
@@ -205,7 +205,7 @@ Partial Public Class frmCollegeDraft
             ' This collects every overall pick this team holds across both rounds. Y is the
             ' segment length, so a team with no picks moves on at once.
             For X = 1 To League.NumTeams * 2
-                If intOrder(X) = iShowTeamIDs(ub) Then
+                If intOrder(X) = iShowTeamIDs(iShowTeam) Then
                     Y = Y + 1
                     Z = Z + 1
                     tDraftSpot(Z) = X
@@ -213,32 +213,32 @@ Partial Public Class frmCollegeDraft
             Next X
 
         End If
-        ' Past the last step, move to the next team, wrapping after the best-available slot. uc
+        ' Past the last step, move to the next team, wrapping after the best-available slot. iShowStep
         ' resets so the next tick shows step 1.
-        If uc > Y Then       'Run through players in each round, last player flush timer
-            ub = ub + 1
-            If ub > League.NumTeams + 1 Then
-                ub = 1
+        If iShowStep > Y Then       'Run through players in each round, last player flush timer
+            iShowTeam = iShowTeam + 1
+            If iShowTeam > League.NumTeams + 1 Then
+                iShowTeam = 1
             End If
-            uc = 0
-        ElseIf ub = League.NumTeams + 1 Then  'This is a show for J.P.'s best plays
+            iShowStep = 0
+        ElseIf iShowTeam = League.NumTeams + 1 Then  'This is a show for J.P.'s best plays
             ShowTimer.Interval = 5000
             labShowRound.Text = ""
             labShowPick.Text = ""
-            If tDraftPick(uc) > 0 Then
-                labShowPlayer.Text = PlayerList.Item(tDraftPick(uc)).GetFirstName & " " & PlayerList.Item(tDraftPick(uc)).GetLastName & " (" & PlayerList.Item(tDraftPick(uc)).GetCollege & ")"
+            If tDraftPick(iShowStep) > 0 Then
+                labShowPlayer.Text = PlayerList.Item(tDraftPick(iShowStep)).GetFirstName & " " & PlayerList.Item(tDraftPick(iShowStep)).GetLastName & " (" & PlayerList.Item(tDraftPick(iShowStep)).GetCollege & ")"
             Else
                 labShowPlayer.Text = " "
             End If
-            If uc = 1 Then
+            If iShowStep = 1 Then
                 labShowComment.Text = "J.P.'s Best Point Guard Available"
-            ElseIf uc = 2 Then
+            ElseIf iShowStep = 2 Then
                 labShowComment.Text = "J.P.'s Best Shooting Guard Available"
-            ElseIf uc = 3 Then
+            ElseIf iShowStep = 3 Then
                 labShowComment.Text = "J.P.'s Best Small Forward Available"
-            ElseIf uc = 4 Then
+            ElseIf iShowStep = 4 Then
                 labShowComment.Text = "J.P.'s Best Power Forward Available"
-            ElseIf uc = 5 Then
+            ElseIf iShowStep = 5 Then
                 labShowComment.Text = "J.P.'s Best Center Available"
             End If
 
@@ -246,32 +246,32 @@ Partial Public Class frmCollegeDraft
 
             ' Spots above NumTeams are round 2 and are stored by round position in column 2.
             ' Example with 30 teams: spot 37 is row 7, round 2.
-            If tDraftSpot(uc) <= League.NumTeams Then
+            If tDraftSpot(iShowStep) <= League.NumTeams Then
                 labShowRound.Text = "RD 1"
             Else
                 labShowRound.Text = "RD 2"
             End If
 
-            labShowPick.Text = CStr(tDraftSpot(uc))
+            labShowPick.Text = CStr(tDraftSpot(iShowStep))
             ' Spots at or past iOverallPick have not been picked yet, so they show blank and move on after 2
             ' seconds. Made picks stay 5 seconds.
-            If tDraftSpot(uc) >= iOverallPick Then   'If There hasn't been time to get this processed, they must have a pick and buch mode coming
+            If tDraftSpot(iShowStep) >= iOverallPick Then   'If There hasn't been time to get this processed, they must have a pick and buch mode coming
                 ShowTimer.Interval = 2000
                 labShowPlayer.Text = ""
                 labShowComment.Text = ""
-            ElseIf tDraftSpot(uc) < iOverallPick Then
+            ElseIf tDraftSpot(iShowStep) < iOverallPick Then
                 ShowTimer.Interval = 5000
-                If tDraftSpot(uc) <= League.NumTeams Then
+                If tDraftSpot(iShowStep) <= League.NumTeams Then
 
-                    labShowPlayer.Text = C10A1(tDraftSpot(uc), 1)
-                    labShowPlayer.Text = labShowPlayer.Text & " / " & uy(tDraftSpot(uc), 1)
-                    labShowComment.Text = GetDraftFact(iShowTeamIDs(ub), ux(tDraftSpot(uc), 1))
+                    labShowPlayer.Text = sPickFullNames(tDraftSpot(iShowStep), 1)
+                    labShowPlayer.Text = labShowPlayer.Text & " / " & sPickColleges(tDraftSpot(iShowStep), 1)
+                    labShowComment.Text = GetDraftFact(iShowTeamIDs(iShowTeam), iPickPIDs(tDraftSpot(iShowStep), 1))
 
 
                 Else
-                    labShowPlayer.Text = C10A1(tDraftSpot(uc) - League.NumTeams, 2)
-                    labShowPlayer.Text = labShowPlayer.Text & " / " & uy(tDraftSpot(uc) - League.NumTeams, 2)
-                    labShowComment.Text = GetDraftFact(iShowTeamIDs(ub), ux(tDraftSpot(uc) - League.NumTeams, 2))
+                    labShowPlayer.Text = sPickFullNames(tDraftSpot(iShowStep) - League.NumTeams, 2)
+                    labShowPlayer.Text = labShowPlayer.Text & " / " & sPickColleges(tDraftSpot(iShowStep) - League.NumTeams, 2)
+                    labShowComment.Text = GetDraftFact(iShowTeamIDs(iShowTeam), iPickPIDs(tDraftSpot(iShowStep) - League.NumTeams, 2))
 
 
                 End If
@@ -327,41 +327,41 @@ Partial Public Class frmCollegeDraft
         'First find the highest value player for each position
         For Z = 1 To 5
             For X = 1 To iNumProspects
-                If vc(X).PID > 0 And vc(X).Drafted = False And vc(X).PositionNumber = Z Then
-                    ' CoachCredits is stored on the shared vc entry and recomputed for whichever
+                If tProspects(X).PID > 0 And tProspects(X).Drafted = False And tProspects(X).PositionNumber = Z Then
+                    ' CoachCredits is stored on the shared tProspects entry and recomputed for whichever
                     ' team is picking, so it only reflects the last team evaluated.
-                    vc(X).CoachCredits = CreateCHARACTERN(vc(X).PID, intOrder(iOverallPick))
+                    tProspects(X).CoachCredits = CreateCHARACTERN(tProspects(X).PID, intOrder(iOverallPick))
                     'Then make some slight adjustments to restore the luster of the game.
-                    If vd((intOrder(iOverallPick))).DPressure >= 9 Then  'If the coach employs a defensive intense style
-                        If vc(X).Defender < 80 Then '  But the player is not a great defender reduce their appeal to the coach
-                            vc(X).CoachCredits = Int(vc(X).CoachCredits * 0.9)
+                    If tTeamStyles((intOrder(iOverallPick))).DPressure >= 9 Then  'If the coach employs a defensive intense style
+                        If tProspects(X).Defender < 80 Then '  But the player is not a great defender reduce their appeal to the coach
+                            tProspects(X).CoachCredits = Int(tProspects(X).CoachCredits * 0.9)
                         End If
-                    ElseIf vd((intOrder(iOverallPick))).DPressure >= 7 Then
-                        If vc(X).Defender < 70 Then '  But player  is not a good defender reduce appeal to coach
-                            vc(X).CoachCredits = Int(vc(X).CoachCredits * 0.9)
+                    ElseIf tTeamStyles((intOrder(iOverallPick))).DPressure >= 7 Then
+                        If tProspects(X).Defender < 70 Then '  But player  is not a good defender reduce appeal to coach
+                            tProspects(X).CoachCredits = Int(tProspects(X).CoachCredits * 0.9)
                         End If
-                    ElseIf vd((intOrder(iOverallPick))).DPressure >= 4 Then
-                        If vc(X).Defender < 60 Then '  But player  is a terrrible defender  reduce appeal to coach
-                            vc(X).CoachCredits = Int(vc(X).CoachCredits * 0.9)
+                    ElseIf tTeamStyles((intOrder(iOverallPick))).DPressure >= 4 Then
+                        If tProspects(X).Defender < 60 Then '  But player  is a terrrible defender  reduce appeal to coach
+                            tProspects(X).CoachCredits = Int(tProspects(X).CoachCredits * 0.9)
                         End If
                     End If
                     'Then adjust based on the work ethic of the player
                     'And work ethic has less of an impact the worse it gets
-                    If vc(X).WorkEthic >= 80 Then
-                        vc(X).CoachCredits = Int(vc(X).CoachCredits * 1.05)
-                    ElseIf vc(X).WorkEthic >= 60 Then
-                        vc(X).CoachCredits = Int(vc(X).CoachCredits * 1.025)
-                    ElseIf vc(X).WorkEthic >= 40 Then
-                        vc(X).CoachCredits = Int(vc(X).CoachCredits * 1)
-                    ElseIf vc(X).WorkEthic >= 20 Then
-                        vc(X).CoachCredits = Int(vc(X).CoachCredits * 0.975)
+                    If tProspects(X).WorkEthic >= 80 Then
+                        tProspects(X).CoachCredits = Int(tProspects(X).CoachCredits * 1.05)
+                    ElseIf tProspects(X).WorkEthic >= 60 Then
+                        tProspects(X).CoachCredits = Int(tProspects(X).CoachCredits * 1.025)
+                    ElseIf tProspects(X).WorkEthic >= 40 Then
+                        tProspects(X).CoachCredits = Int(tProspects(X).CoachCredits * 1)
+                    ElseIf tProspects(X).WorkEthic >= 20 Then
+                        tProspects(X).CoachCredits = Int(tProspects(X).CoachCredits * 0.975)
                     Else
-                        vc(X).CoachCredits = Int(vc(X).CoachCredits * 0.95)
+                        tProspects(X).CoachCredits = Int(tProspects(X).CoachCredits * 0.95)
                     End If
                     'Then save the value
-                    If vc(X).CoachCredits > tPlayerCredits(Z) Then
-                        tPlayerCredits(Z) = vc(X).CoachCredits
-                        tPlayerID(Z) = vc(X).PID
+                    If tProspects(X).CoachCredits > tPlayerCredits(Z) Then
+                        tPlayerCredits(Z) = tProspects(X).CoachCredits
+                        tPlayerID(Z) = tProspects(X).PID
                     End If
                 End If
             Next X
@@ -388,10 +388,10 @@ Partial Public Class frmCollegeDraft
 
         For X = 1 To iNumProspects
             'Next to do is is run through the draft players
-            If vc(X).PID = HighBidder Then
+            If tProspects(X).PID = HighBidder Then
                 'When we hit the draft player x is at,
                 'get his/her value
-                If vc(X).CoachCredits >= 2000 Then
+                If tProspects(X).CoachCredits >= 2000 Then
                     tSelected = True
                 End If
 
@@ -419,7 +419,7 @@ Partial Public Class frmCollegeDraft
                 ' Surplus is the best score at a position minus what the team already values
                 ' there. The start of -1000 lets a negative surplus win. If every surplus is -1000
                 ' or lower, Y stays 1.
-                tOtherPositions(Z) = tPlayerCredits(Z) - vb(intOrder(iOverallPick)).OtherPosCred(Z)
+                tOtherPositions(Z) = tPlayerCredits(Z) - tTeamNeeds(intOrder(iOverallPick)).OtherPosCred(Z)
             Next Z
 
 
@@ -464,7 +464,7 @@ Partial Public Class frmCollegeDraft
             'First find top player at other than needed position
             If tSelected = False Then
                 For Z = 1 To 5
-                    If tPlayerCredits(Z) > vb(intOrder(iOverallPick)).OtherPosCred(Z) And _
+                    If tPlayerCredits(Z) > tTeamNeeds(intOrder(iOverallPick)).OtherPosCred(Z) And _
                         tPlayerCredits(Z) > HighValue Then
                         'if we like the player better than another player
                         'we already have
@@ -481,14 +481,14 @@ Partial Public Class frmCollegeDraft
                 ' vl records that the pick fell through to the fallback choices.
                 vl = True
                 'Player not found, probably no other players left that they like
-                If vb(intOrder(iOverallPick)).NumAtPos(PosAt) < 3 Then
+                If tTeamNeeds(intOrder(iOverallPick)).NumAtPos(PosAt) < 3 Then
                     'If they need a player at the position period, take the best player there
                     HighBidder = tPlayerID(PosAt)
                     tSelected = True
                 Else
                     'Take the best player at a position needed less than 3
                     For Z = 1 To 5
-                        If vb(intOrder(iOverallPick)).NumAtPos(Z) < 3 Then
+                        If tTeamNeeds(intOrder(iOverallPick)).NumAtPos(Z) < 3 Then
                             If tPlayerID(Z) > 0 Then
                                 HighBidder = tPlayerID(Z)
                                 tSelected = True
@@ -533,8 +533,8 @@ Partial Public Class frmCollegeDraft
             End If
         End If
 
-        ' For teams flagged in va the delay is 0, so the pick waits for the clock to run out.
-        If va(intOrder(iOverallPick)) = True Then iCPUPickTime = 0
+        ' For teams flagged in bHumanTeam the delay is 0, so the pick waits for the clock to run out.
+        If bHumanTeam(intOrder(iOverallPick)) = True Then iCPUPickTime = 0
 
         iCPUPickPID = CShort(HighBidder)
         If tSelected = False Then

@@ -31,18 +31,18 @@ Partial Public Class frmCollegeDraft
         pickRating = ""
         comment = ""
 
-        ' The team's need is worked out only when C20A1 holds and iOverallPick is at most twice
+        ' The team's need is worked out only when bDraftRunning holds and iOverallPick is at most twice
         ' NumTeams; with 30 teams, that covers picks 1 to 60. Otherwise needName is fixed to
         ' "center" but needPos stays 0. Every later bestPID(needPos) then names the overall
         ' best player rather than the best center.
-        If C20A1 And iOverallPick <= League.NumTeams * 2 Then
+        If bDraftRunning And iOverallPick <= League.NumTeams * 2 Then
             For n = 1 To 5
                 ' The position with the fewest OtherPosCred credits is taken as the need. The
                 ' strict < keeps the lowest-numbered position on a tie. Positions at 10000
                 ' credits or more can never be picked. If all five are, needPos stays 0 and
                 ' needName stays empty, so the expert lines print a blank position.
-                If vb(intOrder(iOverallPick)).OtherPosCred(n) < lowestCredits Then
-                    lowestCredits = vb(intOrder(iOverallPick)).OtherPosCred(n)
+                If tTeamNeeds(intOrder(iOverallPick)).OtherPosCred(n) < lowestCredits Then
+                    lowestCredits = tTeamNeeds(intOrder(iOverallPick)).OtherPosCred(n)
                     needPos = n
                 End If
             Next
@@ -61,20 +61,20 @@ Partial Public Class frmCollegeDraft
             needName = "center"
         End If
 
-        ' Scans undrafted players vc(1) to vc(iNumProspects). Slot 0 tracks the best overall by Credits,
+        ' Scans undrafted players tProspects(1) to tProspects(iNumProspects). Slot 0 tracks the best overall by Credits,
         ' and slots 1 to 5 track the best at each PositionNumber. PositionNumber must
         ' therefore be 1 to 5, or the array index fails. The strict > keeps the earlier player
         ' on a tie. A player with 0 credits is never recorded, so a slot with no candidate
         ' keeps PID 0.
         For n = 1 To iNumProspects
-            If Not vc(n).Drafted Then
-                If vc(n).Credits > bestCredits(0) Then
-                    bestPID(0) = vc(n).PID
-                    bestCredits(0) = vc(n).Credits
+            If Not tProspects(n).Drafted Then
+                If tProspects(n).Credits > bestCredits(0) Then
+                    bestPID(0) = tProspects(n).PID
+                    bestCredits(0) = tProspects(n).Credits
                 End If
-                If vc(n).Credits > bestCredits(vc(n).PositionNumber) Then
-                    bestPID(vc(n).PositionNumber) = vc(n).PID
-                    bestCredits(vc(n).PositionNumber) = vc(n).Credits
+                If tProspects(n).Credits > bestCredits(tProspects(n).PositionNumber) Then
+                    bestPID(tProspects(n).PositionNumber) = tProspects(n).PID
+                    bestCredits(tProspects(n).PositionNumber) = tProspects(n).Credits
                 End If
             End If
         Next

@@ -30,7 +30,7 @@ Partial Public Class frmCollegeDraft
 	End Property
 	Private ReadOnly Property TMC As teRookies()
 		Get
-			Return vc
+			Return tProspects
 		End Get
 	End Property
 	Dim DP(1000) As Short

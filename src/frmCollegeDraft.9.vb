@@ -34,7 +34,7 @@ Partial Public Class frmCollegeDraft
 	
 	Private ReadOnly Property CPUNeed As teNeed()
 		Get
-			Return vb
+			Return tTeamNeeds
 		End Get
 	End Property
 	
@@ -91,7 +91,7 @@ Partial Public Class frmCollegeDraft
 	
 	Private ReadOnly Property RoundLabel As System.Windows.Forms.Label()
 		Get
-			Return vo
+			Return labPicks
 		End Get
 	End Property
 

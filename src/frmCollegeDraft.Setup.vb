@@ -6,8 +6,8 @@ Partial Public Class frmCollegeDraft
     ''' grid. Load adds their columns right after.
     ''' </summary>
     Private Sub setupGrids()
-        vr = New DataTable
-        B30AA = New DataTable
+        dtDraftPool = New DataTable
+        dtMediaGuideRoster = New DataTable
         TradeOfferDT = New DataTable
     End Sub
 

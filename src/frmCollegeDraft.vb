@@ -10,13 +10,13 @@ Partial Public Class frmCollegeDraft
     Friend WithEvents butClose As System.Windows.Forms.Button
     Friend WithEvents DraftGrid As System.Windows.Forms.DataGridView
     Friend WithEvents GeneralGrid As System.Windows.Forms.DataGridView
-    ' The handlers' names of the draft state kept in the fields of frmCollegeDraft.3.vb/.5.vb.
+    ' The handlers' names of the draft state kept in the fields of frmCollegeDraft.3.tTeamNeeds/.5.tTeamNeeds.
     Private Property CardCount As Short
         Get
-            Return uc
+            Return iShowStep
         End Get
         Set(ByVal value As Short)
-            uc = value
+            iShowStep = value
         End Set
     End Property
     Private Property ShowCount As Short
@@ -96,56 +96,56 @@ Partial Public Class frmCollegeDraft
     End Property
     Private ReadOnly Property Names As String(,)
         Get
-            Return C10A1
+            Return sPickFullNames
         End Get
     End Property
     Private ReadOnly Property RookieData As String(,)
         Get
-            Return uy
+            Return sPickColleges
         End Get
     End Property
     Private ReadOnly Property DraftedNames As String()
         Get
-            Return uz
+            Return sDraftedNames
         End Get
     End Property
     Private ReadOnly Property Suggested As Boolean()
         Get
-            Return va
+            Return bHumanTeam
         End Get
     End Property
     Private ReadOnly Property SuggestedPlayerDetails As teRookies()
         Get
-            Return vc
+            Return tProspects
         End Get
     End Property
     Private ReadOnly Property SuggestedPIDs As Short()
         Get
-            Return vg
+            Return iSuggestedPIDs
         End Get
     End Property
     Private Property IsDraftFrom As Boolean
         Get
-            Return C20A1
+            Return bDraftRunning
         End Get
         Set(ByVal value As Boolean)
-            C20A1 = value
+            bDraftRunning = value
         End Set
     End Property
     Private Property LoopDraft As Boolean
         Get
-            Return vi
+            Return bCPUFinishing
         End Get
         Set(ByVal value As Boolean)
-            vi = value
+            bCPUFinishing = value
         End Set
     End Property
     Private Property SkipToUserPick As Boolean
         Get
-            Return vj
+            Return bSkippingPicks
         End Get
         Set(ByVal value As Boolean)
-            vj = value
+            bSkippingPicks = value
         End Set
     End Property
     Private Property CurrentPlayerID As Short
@@ -158,12 +158,12 @@ Partial Public Class frmCollegeDraft
     End Property
     Private ReadOnly Property PositionList As Label()
         Get
-            Return vo
+            Return labPicks
         End Get
     End Property
     Private ReadOnly Property PositionNameList As Label()
         Get
-            Return vp
+            Return labSuggestions
         End Get
     End Property
 #End Region
