@@ -31,7 +31,7 @@ Partial Public Class frmOtherDraft
     ''' Sets up one of two draft modes, chosen by League.GameDate: 0 drafts from players on teams
     ''' 1-32, anything else drafts free agents among teams 33-48.
     ''' </summary>
-    Private Sub doy(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOtherDraft_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = frmBackground
         Me.BackgroundImage = Bitmap.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/otherdraft.res")
         ' Panels are centred horizontally on frmBackground's width but vertically on this form's
@@ -55,15 +55,15 @@ Partial Public Class frmOtherDraft
         ' The suggestion labels and position checkboxes are used as slots 1 to 5, so any element 0
         ' in these arrays gets no handler.
         For suggestIndex = 1 To 5
-            AddHandler C00A1(suggestIndex).Click, AddressOf dpv
-            AddHandler dov(suggestIndex).Click, AddressOf dpw
+            AddHandler C00A1(suggestIndex).Click, AddressOf labSuggested_Click
+            AddHandler dov(suggestIndex).Click, AddressOf chkPosition_Click
         Next suggestIndex
 
         Dim orderIndex As Integer
         ' All 32 order labels get a click handler here, even though the first dog of them are
         ' disabled further down.
         For orderIndex = 1 To 32
-            AddHandler dou(orderIndex).Click, AddressOf dpx
+            AddHandler dou(orderIndex).Click, AddressOf labTeamOrder_Click
         Next orderIndex
 
         Dim humanIndex As Integer
@@ -399,7 +399,7 @@ Partial Public Class frmOtherDraft
 
 
         ' These counters and the doi table are reset only after the players, teams and grid are
-        ' fully set up, just before dpl and DraftListMake run.
+        ' fully set up, just before MakeRandomOrder and DraftListMake run.
         dod = 1
         doe = 0
         Dim pickTeamIndex As Integer
@@ -418,8 +418,8 @@ Partial Public Class frmOtherDraft
             B00AA(rosterIndex).Text = rosterIndex & "."
         Next rosterIndex
 
-        ' dpl and DraftListMake are called last, after the player list is sorted and the grid columns exist.
-        dpl()
+        ' MakeRandomOrder and DraftListMake are called last, after the player list is sorted and the grid columns exist.
+        MakeRandomOrder()
         DraftListMake()
 
         ' The form is positioned only once loading has finished.
@@ -427,19 +427,19 @@ Partial Public Class frmOtherDraft
         Me.Left = 3
     End Sub
 
-    Private Sub doz(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCloseDraftOrder.Click
+    Private Sub butCloseDraftOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCloseDraftOrder.Click
         modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
         fraDraftInfo.Visible = False
     End Sub
-    Private Sub dpa(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCloseSuggest.Click
+    Private Sub butCloseSuggest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCloseSuggest.Click
         modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
         fraSuggest.Visible = False
     End Sub
     ''' <summary>
-    ''' Finishes the draft by computer. From this point every team's pick is made by dpr, and the
+    ''' Finishes the draft by computer. From this point every team's pick is made by MakeDraftPick, and the
     ''' pick buttons stay disabled for the rest of the draft.
     ''' </summary>
-    Private Sub dpb(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCPUFinish.Click
+    Private Sub butCPUFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCPUFinish.Click
         modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
         dop = True
         txtCPUFinish.Text = "Yes"
@@ -452,16 +452,16 @@ Partial Public Class frmOtherDraft
         For teamIndex = 1 To 32
             dol(teamIndex) = False
         Next
-        ' The loop ends only when txtIsDraftGoing.Text becomes "No". Each pass calls dpr once on
+        ' The loop ends only when txtIsDraftGoing.Text becomes "No". Each pass calls MakeDraftPick once on
         ' the UI thread, so the form does not respond until the loop exits.
         Do Until txtIsDraftGoing.Text = "No"
-            dpr()
+            MakeDraftPick()
         Loop
     End Sub
     ''' <summary>
     ''' Makes a single computer pick, for the team currently on the clock.
     ''' </summary>
-    Private Sub dpc(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCPUPick.Click
-        Call dpr()
+    Private Sub butCPUPick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCPUPick.Click
+        Call MakeDraftPick()
     End Sub
 End Class

@@ -89,7 +89,7 @@ Partial Public Class frmOtherDraft
             butSelectPlayer.Enabled = True
             butSuggest.Enabled = True
             butSkipPick.Enabled = True
-            dpm()
+            PlaceInOrder()
             DraftListMake()
             DraftSetup()
         Else
@@ -299,10 +299,10 @@ Partial Public Class frmOtherDraft
         For DoPos = 1 To 33
             PickList(DoPos) = 0
         Next
-        Call dpl()
+        Call MakeRandomOrder()
     End Sub
     Private Sub butSelectPlayer_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles butSelectPlayer.Click
-        Call dpr()
+        Call MakeDraftPick()
     End Sub
 
     Private Sub butSkipPick_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles butSkipPick.Click
@@ -318,7 +318,7 @@ Partial Public Class frmOtherDraft
             butSkipPick.Enabled = False
             If PickDoneList(PickList(DPick)) = False Then
                 txtCPUFinish.Text = "Yes"
-                Call dpr()
+                Call MakeDraftPick()
                 System.Windows.Forms.Application.DoEvents()
             Else
                 CPUControl = False
@@ -389,16 +389,16 @@ Partial Public Class frmOtherDraft
     Private Sub DraftListMake()
         'automatically set draft order based in numdrafted
         Draftee.Clear()
-        dpk()
+        ListAvailablePlayers()
 
     End Sub
 
     ''' <summary>
-    ''' Shows the first team on the clock: the round's ticker entries (dpn), then the pick slots,
-    ''' the team, its roster and the suggested pick (B0AAA).
+    ''' Shows the first team on the clock: the round's ticker entries (AddRoundToTicker), then the pick slots,
+    ''' the team, its roster and the suggested pick (ShowDraftBoard).
     ''' </summary>
     Private Sub DraftSetup()
-        dpn()
-        B0AAA()
+        AddRoundToTicker()
+        ShowDraftBoard()
     End Sub
 End Class

@@ -5,13 +5,13 @@ Partial Public Class frmOtherDraft
     Private dof As Short
 
     ''' <summary>
-    ''' dpk: Rebuilds the list of available players for the team on the clock, doi(doe). It scores
+    ''' Rebuilds the list of available players for the team on the clock, doi(doe). It scores
     ''' each player into CoachCredits and refills PlayerOrder from the grid. When dol is set for
     ''' that team, only players whose position checkbox is checked are listed, and the score is the
     ''' plain SCOUTPlayer value. Otherwise the round, patience, defense, spend and cap rules below adjust
     ''' it.
     ''' </summary>
-    Private Sub dpk()
+    Private Sub ListAvailablePlayers()
 
         Dim TempInt As Integer
         Dim i As Integer
@@ -376,12 +376,12 @@ Partial Public Class frmOtherDraft
     End Sub
 
     ''' <summary>
-    ''' dpl: Fills every empty slot of doi(1..dog) with a random team number from 1 to dog that is
+    ''' Fills every empty slot of doi(1..dog) with a random team number from 1 to dog that is
     ''' not already used, redrawing until a free value comes up. Slots that are already nonzero are
     ''' kept. The loop always ends because empty slots never outnumber unused values, though the
     ''' last slots may take many draws. The order labels are then rewritten.
     ''' </summary>
-    Private Sub dpl()
+    Private Sub MakeRandomOrder()
 
         Dim i As Integer
         Dim j As Short
@@ -403,15 +403,15 @@ Partial Public Class frmOtherDraft
             Loop
         Next i
 
-        dpm()
+        PlaceInOrder()
 
     End Sub
 
     ''' <summary>
-    ''' dpm: Writes "n. name" into the 32 order labels and hides those with no team. A label hidden
+    ''' Writes "n. name" into the 32 order labels and hides those with no team. A label hidden
     ''' here is not shown again by this method. doi and dou must reach index 32.
     ''' </summary>
-    Private Sub dpm()
+    Private Sub PlaceInOrder()
 
         Dim i As Integer
 
@@ -426,13 +426,13 @@ Partial Public Class frmOtherDraft
     End Sub
 
     ''' <summary>
-    ''' dpn: Extends the news ticker with the current round, but only when GameDate is 0. Entry 1 is
+    ''' Extends the news ticker with the current round, but only when GameDate is 0. Entry 1 is
     ''' the welcome line. Round dod fills entries NumTeams*(dod-1)+2 through NumTeams*dod+1, and the
     ''' closing line sits at TickerCount. For example, 30 teams in round 2 gives entries 32 to 61,
     ''' numbered 31 to 60, with TickerCount 62. Earlier rounds' entries stay, and the previous
     ''' closing line is overwritten by this round's first pick.
     ''' </summary>
-    Private Sub dpn()
+    Private Sub AddRoundToTicker()
 
         If League.GameDate = 0 Then
             TickerCount = CShort(League.NumTeams * dod + 2)
@@ -458,10 +458,10 @@ Partial Public Class frmOtherDraft
     End Sub
 
     ''' <summary>
-    ''' B0AAA: Refreshes the pick slots. Once doe has passed the last team, it starts the next round
+    ''' Refreshes the pick slots. Once doe has passed the last team, it starts the next round
     ''' or ends the draft. It then shows the team on the clock and calls SortPlayers.
     ''' </summary>
-    Private Sub B0AAA()
+    Private Sub ShowDraftBoard()
 
         Dim i As Integer
         Dim j As Integer
@@ -511,7 +511,7 @@ Partial Public Class frmOtherDraft
                 txtCPUFinish.Text = "No"
                 txtIsDraftGoing.Text = "No"
             Else
-                dpn()
+                AddRoundToTicker()
             End If
             ' Snake order reverses doi(1..dog) after every round, so the team that picked last
             ' picks first next round. This also runs after the final round.

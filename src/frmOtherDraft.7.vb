@@ -5,7 +5,7 @@ Partial Public Class frmOtherDraft
 
     'positions 1-5 will be top five
 
-    Private Sub dpr()
+    Private Sub MakeDraftPick()
 
         Dim jersey As Integer
         Dim newplayer As String = ""
@@ -118,17 +118,17 @@ Partial Public Class frmOtherDraft
             txtSelectedPlayer.Text = 0
             txtLastColumn.Text = 0
             DraftListMake()
-            B0AAA()
+            ShowDraftBoard()
         Else
             doe = doe + 1
             txtSelectedPlayer.Text = 0
             txtLastColumn.Text = 0
             DraftListMake()
-            B0AAA()
+            ShowDraftBoard()
         End If
     End Sub
 
-    Private Sub dps(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DraftGrid.CellDoubleClick
+    Private Sub DraftGrid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DraftGrid.CellDoubleClick
 
         If e.RowIndex <= -1 Then Exit Sub
 
@@ -156,7 +156,7 @@ Partial Public Class frmOtherDraft
 
     End Sub
 
-    Private Sub dpt(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DraftGrid.ColumnHeaderMouseClick
+    Private Sub DraftGrid_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DraftGrid.ColumnHeaderMouseClick
         If e.ColumnIndex = 0 Then
             DraftGrid.Sort(DraftGrid.Columns.Item("posid"), System.ComponentModel.ListSortDirection.Ascending)
         ElseIf e.ColumnIndex = 1 Then
@@ -172,14 +172,14 @@ Partial Public Class frmOtherDraft
         End If
     End Sub
 
-    Private Sub dpu(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DraftGrid.CellClick
+    Private Sub DraftGrid_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DraftGrid.CellClick
         If e.RowIndex > -1 Then
             ' Header clicks give a row index of -1 and are ignored.
             txtSelectedPlayer.Text = DraftGrid.Item(22, e.RowIndex).Value
         End If
     End Sub
 
-    Private Sub dpv(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub labSuggested_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
@@ -207,11 +207,11 @@ Partial Public Class frmOtherDraft
 
     End Sub
 
-    Private Sub dpw(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkPosition_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         DraftListMake()
     End Sub
 
-    Private Sub dpx(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub labTeamOrder_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         For j As Short = 1 To 32
             If dou(j).Name = sender.Name Then
@@ -238,7 +238,7 @@ Partial Public Class frmOtherDraft
                         dou(k).ForeColor = Color.Gray
                     Next k
 
-                    dpm()
+                    PlaceInOrder()
                 End If
             End If
         Next j
