@@ -3,28 +3,28 @@ Option Explicit On
 Partial Public Class frmOtherDraft
     Inherits System.Windows.Forms.Form
 
-    Private dod As Short
-    Private doe As Short
-    Private dog As Short
-    Private doh As Short
-    Private doi(33) As Short
-    Private doj(33) As String
-    Private dok(33) As String
-    Private BA0AA(33, 12) As String
-    Private CA0A1(33, 12) As String
-    Dim dol(33) As Boolean
-    Dim dom(1500) As ae
-    Dim don(33) As ad
-    Dim dop As Boolean
-    Private doq As Short
-    Dim dor() As PictureBox
-    Dim dos() As Label
-    Dim dot() As Label
-    Dim dou() As Label
-    Dim B00AA() As Label
-    Dim C00A1() As Label
-    Dim dov() As CheckBox
-    Dim dow As New DataTable
+    Private iCurrentRound As Short
+    Private iPickInRound As Short
+    Private iNumDraftTeams As Short
+    Private iPoolSize As Short
+    Private iPickOrder(33) As Short
+    Private sTeamNames(33) As String
+    Private sTeamLogoFiles(33) As String
+    Private sPickedNames(33, 12) As String
+    Private sPickedColleges(33, 12) As String
+    Dim bPicksByHand(33) As Boolean
+    Dim tDraftPool(1500) As teDraftee
+    Dim tTeamTraits(33) As teTeamTraits
+    Dim bCPUFinishing As Boolean
+    Private iTeamIDOffset As Short
+    Dim imgPickLogos() As PictureBox
+    Dim labPickNames() As Label
+    Dim labPickColleges() As Label
+    Dim labTeamOrders() As Label
+    Dim labRosterLines() As Label
+    Dim labSuggestions() As Label
+    Dim chkPositions() As CheckBox
+    Dim dtAvailable As New DataTable
 
 
     ''' <summary>
@@ -41,75 +41,75 @@ Partial Public Class frmOtherDraft
         fraSuggest.Left = (frmBackground.Width / 2) - (fraSuggest.Width / 2)
         fraSuggest.Top = (Me.Height / 2) - (fraSuggest.Height / 2)
 
-        dor = CType(ControlArrayUtils.getControlArray(Me, "imgPickLogo", ""), PictureBox())
-        dos = CType(ControlArrayUtils.getControlArray(Me, "labPick", ""), Label())
-        dot = CType(ControlArrayUtils.getControlArray(Me, "labPickCollege", ""), Label())
-        dou = CType(ControlArrayUtils.getControlArrayPanel(Me, fraDraftInfo, "labTeamOrder", ""), Label())
-        B00AA = CType(ControlArrayUtils.getControlArray(Me, "labPlayer", ""), Label())
-        C00A1 = CType(ControlArrayUtils.getControlArrayPanel(Me, fraSuggest, "labSuggested", ""), Label())
-        dov = CType(ControlArrayUtils.getControlArray(Me, "chkPosition", ""), CheckBox())
+        imgPickLogos = CType(ControlArrayUtils.getControlArray(Me, "imgPickLogo", ""), PictureBox())
+        labPickNames = CType(ControlArrayUtils.getControlArray(Me, "labPick", ""), Label())
+        labPickColleges = CType(ControlArrayUtils.getControlArray(Me, "labPickCollege", ""), Label())
+        labTeamOrders = CType(ControlArrayUtils.getControlArrayPanel(Me, fraDraftInfo, "labTeamOrder", ""), Label())
+        labRosterLines = CType(ControlArrayUtils.getControlArray(Me, "labPlayer", ""), Label())
+        labSuggestions = CType(ControlArrayUtils.getControlArrayPanel(Me, fraSuggest, "labSuggested", ""), Label())
+        chkPositions = CType(ControlArrayUtils.getControlArray(Me, "chkPosition", ""), CheckBox())
 
         Dim nextSlot As Short
-        Dim tempPlayer As ae
+        Dim tempPlayer As teDraftee
         Dim suggestIndex As Integer
         ' The suggestion labels and position checkboxes are used as slots 1 to 5, so any element 0
         ' in these arrays gets no handler.
         For suggestIndex = 1 To 5
-            AddHandler C00A1(suggestIndex).Click, AddressOf labSuggested_Click
-            AddHandler dov(suggestIndex).Click, AddressOf chkPosition_Click
+            AddHandler labSuggestions(suggestIndex).Click, AddressOf labSuggested_Click
+            AddHandler chkPositions(suggestIndex).Click, AddressOf chkPosition_Click
         Next suggestIndex
 
         Dim orderIndex As Integer
-        ' All 32 order labels get a click handler here, even though the first dog of them are
+        ' All 32 order labels get a click handler here, even though the first iNumDraftTeams of them are
         ' disabled further down.
         For orderIndex = 1 To 32
-            AddHandler dou(orderIndex).Click, AddressOf labTeamOrder_Click
+            AddHandler labTeamOrders(orderIndex).Click, AddressOf labTeamOrder_Click
         Next orderIndex
 
         Dim humanIndex As Integer
         ' Human flags are cleared for slots 1 to 33 before the team loop. In free-agent mode only
         ' slots 1 to 16 are refilled, so the rest stay False.
         For humanIndex = 1 To 33
-            dol(humanIndex) = False
+            bPicksByHand(humanIndex) = False
         Next humanIndex
 
-        Array.Clear(dom, 0, dom.Length)
-        Array.Clear(BA0AA, 0, BA0AA.Length)
-        Array.Clear(CA0A1, 0, CA0A1.Length)
+        Array.Clear(tDraftPool, 0, tDraftPool.Length)
+        Array.Clear(sPickedNames, 0, sPickedNames.Length)
+        Array.Clear(sPickedColleges, 0, sPickedColleges.Length)
 
         'Used to find how many available players there are.
-        doh = 0
+        iPoolSize = 0
         If League.GameDate = 0 Then
-            ' dou holds the 32 order labels wired above, so League.NumTeams must not exceed 32 or
+            ' labTeamOrders holds the 32 order labels wired above, so League.NumTeams must not exceed 32 or
             ' the disabling loop below runs past the array.
-            dog = League.NumTeams
+            iNumDraftTeams = League.NumTeams
 
             Dim countIndex As Integer
             For countIndex = 1 To PlayerList.Count()
-                ' This filter must match the one in the player-loading loop, so that doh equals
-                ' the number of dom slots actually filled.
-                If PlayerList.Item(countIndex).TeamID <= 32 Then doh = doh + 1
+                ' This filter must match the one in the player-loading loop, so that iPoolSize equals
+                ' the number of tDraftPool slots actually filled.
+                If PlayerList.Item(countIndex).TeamID <= 32 Then iPoolSize = iPoolSize + 1
             Next countIndex
             chkRegular.CheckState = System.Windows.Forms.CheckState.Checked
             chkSnaked.CheckState = System.Windows.Forms.CheckState.Unchecked
             butViewOrder.Enabled = True
-            doq = 0
+            iTeamIDOffset = 0
         Else
             ' Free-agent mode always works with exactly 16 teams, league IDs 33 to 48.
-            dog = 16
+            iNumDraftTeams = 16
             ' Every free agent is loaded below, so the count is simply the list size.
-            doh = FAList.Count()
+            iPoolSize = FAList.Count()
             chkRegular.CheckState = System.Windows.Forms.CheckState.Unchecked
             chkSnaked.CheckState = System.Windows.Forms.CheckState.Checked
             butViewOrder.Enabled = False
             ' 32 is the same offset subtracted from team IDs 33-48 below, so team 33 lands in slot
             ' 1.
-            doq = 32
+            iTeamIDOffset = 32
         End If
 
         Dim teamOrderIndex As Integer
-        For teamOrderIndex = 1 To dog
-            dou(teamOrderIndex).Enabled = False
+        For teamOrderIndex = 1 To iNumDraftTeams
+            labTeamOrders(teamOrderIndex).Enabled = False
         Next teamOrderIndex
 
         If League.GameDate = 0 Then
@@ -118,41 +118,41 @@ Partial Public Class frmOtherDraft
                 ' A team without a first coach gets defaults: pressure 5 with normal spending and
                 ' patience.
                 If TeamList.Item(teamIndex).GetCoachID(1) > 0 Then
-                    don(teamIndex).DPressure = NonPlayerList.Item(TeamList.Item(teamIndex).GetCoachID(1)).DefIntesity
-                    doj(teamIndex) = TeamList.Item(teamIndex).GetCityName & " " & TeamList.Item(teamIndex).GetTeamName
-                    dok(teamIndex) = TeamList.Item(teamIndex).GetLogoPath
-                    dol(teamIndex) = NonPlayerList.Item(TeamList.Item(teamIndex).GMID).IsHuman
+                    tTeamTraits(teamIndex).DPressure = NonPlayerList.Item(TeamList.Item(teamIndex).GetCoachID(1)).DefIntesity
+                    sTeamNames(teamIndex) = TeamList.Item(teamIndex).GetCityName & " " & TeamList.Item(teamIndex).GetTeamName
+                    sTeamLogoFiles(teamIndex) = TeamList.Item(teamIndex).GetLogoPath
+                    bPicksByHand(teamIndex) = NonPlayerList.Item(TeamList.Item(teamIndex).GMID).IsHuman
                     ' Only values 1 to 5 are mapped. Any other value leaves Spend as it was in
                     ' that slot. The patience mapping below follows the same rule.
                     If TeamList.Item(teamIndex).OwnerSpend = 1 Then
-                        don(teamIndex).Spend = "very low"
+                        tTeamTraits(teamIndex).Spend = "very low"
                     ElseIf TeamList.Item(teamIndex).OwnerSpend = 2 Then
-                        don(teamIndex).Spend = "low"
+                        tTeamTraits(teamIndex).Spend = "low"
                     ElseIf TeamList.Item(teamIndex).OwnerSpend = 3 Then
-                        don(teamIndex).Spend = "normal"
+                        tTeamTraits(teamIndex).Spend = "normal"
                     ElseIf TeamList.Item(teamIndex).OwnerSpend = 4 Then
-                        don(teamIndex).Spend = "high"
+                        tTeamTraits(teamIndex).Spend = "high"
                     ElseIf TeamList.Item(teamIndex).OwnerSpend = 5 Then
-                        don(teamIndex).Spend = "very high"
+                        tTeamTraits(teamIndex).Spend = "very high"
                     End If
                     If TeamList.Item(teamIndex).OwnerPatience = 1 Then
-                        don(teamIndex).Patience = "very low"
+                        tTeamTraits(teamIndex).Patience = "very low"
                     ElseIf TeamList.Item(teamIndex).OwnerPatience = 2 Then
-                        don(teamIndex).Patience = "low"
+                        tTeamTraits(teamIndex).Patience = "low"
                     ElseIf TeamList.Item(teamIndex).OwnerPatience = 3 Then
-                        don(teamIndex).Patience = "normal"
+                        tTeamTraits(teamIndex).Patience = "normal"
                     ElseIf TeamList.Item(teamIndex).OwnerPatience = 4 Then
-                        don(teamIndex).Patience = "high"
+                        tTeamTraits(teamIndex).Patience = "high"
                     ElseIf TeamList.Item(teamIndex).OwnerPatience = 5 Then
-                        don(teamIndex).Patience = "very high"
+                        tTeamTraits(teamIndex).Patience = "very high"
                     End If
                 Else
-                    don(teamIndex).DPressure = 5
-                    doj(teamIndex) = TeamList.Item(teamIndex).GetCityName & " " & TeamList.Item(teamIndex).GetTeamName
-                    dok(teamIndex) = TeamList.Item(teamIndex).GetLogoPath
-                    dol(teamIndex) = NonPlayerList.Item(TeamList.Item(teamIndex).GMID).IsHuman
-                    don(teamIndex).Spend = "normal"
-                    don(teamIndex).Patience = "normal"
+                    tTeamTraits(teamIndex).DPressure = 5
+                    sTeamNames(teamIndex) = TeamList.Item(teamIndex).GetCityName & " " & TeamList.Item(teamIndex).GetTeamName
+                    sTeamLogoFiles(teamIndex) = TeamList.Item(teamIndex).GetLogoPath
+                    bPicksByHand(teamIndex) = NonPlayerList.Item(TeamList.Item(teamIndex).GMID).IsHuman
+                    tTeamTraits(teamIndex).Spend = "normal"
+                    tTeamTraits(teamIndex).Patience = "normal"
                 End If
             Next teamIndex
         Else
@@ -160,31 +160,31 @@ Partial Public Class frmOtherDraft
             For teamIndex = 33 To 48
                 ' Team IDs 33-48 are stored in slots 1-16: team 33 goes to slot 1 and team 48 to
                 ' slot 16.
-                don(teamIndex - 32).DPressure = NonPlayerList.Item(TeamList.Item(teamIndex).GetCoachID(1)).DefIntesity
-                doj(teamIndex - 32) = TeamList.Item(teamIndex).GetCityName & " " & TeamList.Item(teamIndex).GetTeamName
-                dok(teamIndex - 32) = TeamList.Item(teamIndex).GetLogoPath
-                dol(teamIndex - 32) = NonPlayerList.Item(TeamList.Item(teamIndex).GMID).IsHuman
+                tTeamTraits(teamIndex - 32).DPressure = NonPlayerList.Item(TeamList.Item(teamIndex).GetCoachID(1)).DefIntesity
+                sTeamNames(teamIndex - 32) = TeamList.Item(teamIndex).GetCityName & " " & TeamList.Item(teamIndex).GetTeamName
+                sTeamLogoFiles(teamIndex - 32) = TeamList.Item(teamIndex).GetLogoPath
+                bPicksByHand(teamIndex - 32) = NonPlayerList.Item(TeamList.Item(teamIndex).GMID).IsHuman
                 If TeamList.Item(teamIndex).OwnerSpend = 1 Then
-                    don(teamIndex - 32).Spend = "very low"
+                    tTeamTraits(teamIndex - 32).Spend = "very low"
                 ElseIf TeamList.Item(teamIndex).OwnerSpend = 2 Then
-                    don(teamIndex - 32).Spend = "low"
+                    tTeamTraits(teamIndex - 32).Spend = "low"
                 ElseIf TeamList.Item(teamIndex).OwnerSpend = 3 Then
-                    don(teamIndex - 32).Spend = "normal"
+                    tTeamTraits(teamIndex - 32).Spend = "normal"
                 ElseIf TeamList.Item(teamIndex).OwnerSpend = 4 Then
-                    don(teamIndex - 32).Spend = "high"
+                    tTeamTraits(teamIndex - 32).Spend = "high"
                 ElseIf TeamList.Item(teamIndex).OwnerSpend = 5 Then
-                    don(teamIndex - 32).Spend = "very high"
+                    tTeamTraits(teamIndex - 32).Spend = "very high"
                 End If
                 If TeamList.Item(teamIndex).OwnerPatience = 1 Then
-                    don(teamIndex - 32).Patience = "very low"
+                    tTeamTraits(teamIndex - 32).Patience = "very low"
                 ElseIf TeamList.Item(teamIndex).OwnerPatience = 2 Then
-                    don(teamIndex - 32).Patience = "low"
+                    tTeamTraits(teamIndex - 32).Patience = "low"
                 ElseIf TeamList.Item(teamIndex).OwnerPatience = 3 Then
-                    don(teamIndex - 32).Patience = "normal"
+                    tTeamTraits(teamIndex - 32).Patience = "normal"
                 ElseIf TeamList.Item(teamIndex).OwnerPatience = 4 Then
-                    don(teamIndex - 32).Patience = "high"
+                    tTeamTraits(teamIndex - 32).Patience = "high"
                 ElseIf TeamList.Item(teamIndex).OwnerPatience = 5 Then
-                    don(teamIndex - 32).Patience = "very high"
+                    tTeamTraits(teamIndex - 32).Patience = "very high"
                 End If
             Next teamIndex
         End If
@@ -196,54 +196,54 @@ Partial Public Class frmOtherDraft
             Dim playerIndex As Integer
             For playerIndex = 1 To PlayerList.Count()
                 If PlayerList.Item(playerIndex).TeamID <= 32 Then
-                    dom(nextSlot).PID = PlayerList.Item(playerIndex).PlayerID
-                    dom(nextSlot).FirstName = PlayerList.Item(playerIndex).GetFirstName
-                    dom(nextSlot).LastName = PlayerList.Item(playerIndex).GetLastName
-                    dom(nextSlot).PositionNumber = PlayerList.Item(playerIndex).Position
-                    dom(nextSlot).College = PlayerList.Item(playerIndex).GetCollege
+                    tDraftPool(nextSlot).PID = PlayerList.Item(playerIndex).PlayerID
+                    tDraftPool(nextSlot).FirstName = PlayerList.Item(playerIndex).GetFirstName
+                    tDraftPool(nextSlot).LastName = PlayerList.Item(playerIndex).GetLastName
+                    tDraftPool(nextSlot).PositionNumber = PlayerList.Item(playerIndex).Position
+                    tDraftPool(nextSlot).College = PlayerList.Item(playerIndex).GetCollege
                     ' Position numbers 1 to 5 map to PG, SG, SF, PF and C. Any other number leaves
                     ' Position unset for that slot.
                     If PlayerList.Item(playerIndex).Position = 1 Then
-                        dom(nextSlot).Position = "PG"
+                        tDraftPool(nextSlot).Position = "PG"
                     ElseIf PlayerList.Item(playerIndex).Position = 2 Then
-                        dom(nextSlot).Position = "SG"
+                        tDraftPool(nextSlot).Position = "SG"
                     ElseIf PlayerList.Item(playerIndex).Position = 3 Then
-                        dom(nextSlot).Position = "SF"
+                        tDraftPool(nextSlot).Position = "SF"
                     ElseIf PlayerList.Item(playerIndex).Position = 4 Then
-                        dom(nextSlot).Position = "PF"
+                        tDraftPool(nextSlot).Position = "PF"
                     ElseIf PlayerList.Item(playerIndex).Position = 5 Then
-                        dom(nextSlot).Position = "C"
+                        tDraftPool(nextSlot).Position = "C"
                     End If
-                    dom(nextSlot).DepthPG = PlayerList.Item(playerIndex).DepthPG
-                    dom(nextSlot).DepthSG = PlayerList.Item(playerIndex).DepthSG
-                    dom(nextSlot).DepthSF = PlayerList.Item(playerIndex).DepthSF
-                    dom(nextSlot).DepthPF = PlayerList.Item(playerIndex).DepthPF
-                    dom(nextSlot).DepthC = PlayerList.Item(playerIndex).DepthC
-                    dom(nextSlot).Age = PlayerList.Item(playerIndex).Age
-                    dom(nextSlot).Experience = PlayerList.Item(playerIndex).GetExperience(1)
-                    dom(nextSlot).JerseyNum = PlayerList.Item(playerIndex).JerseyNum
-                    dom(nextSlot).DisplayHeight = PlayerList.Item(playerIndex).GetDisplayHeight
-                    dom(nextSlot).Height = PlayerList.Item(playerIndex).Height
-                    dom(nextSlot).Weight = PlayerList.Item(playerIndex).Weight
-                    dom(nextSlot).FGI = PlayerList.Item(playerIndex).GetFGI(3)
-                    dom(nextSlot).FT = PlayerList.Item(playerIndex).GetFT(3)
-                    dom(nextSlot).FGJ = PlayerList.Item(playerIndex).GetFGJ(3)
-                    dom(nextSlot).Scoring = PlayerList.Item(playerIndex).GetScoring(3)
-                    dom(nextSlot).Passing = PlayerList.Item(playerIndex).GetPassing(3)
-                    dom(nextSlot).Handling = PlayerList.Item(playerIndex).GetHandling(3)
-                    dom(nextSlot).OReb = PlayerList.Item(playerIndex).GetOReb(3)
-                    dom(nextSlot).DReb = PlayerList.Item(playerIndex).GetDReb(3)
-                    dom(nextSlot).Block = PlayerList.Item(playerIndex).GetBlock(3)
-                    dom(nextSlot).Steal = PlayerList.Item(playerIndex).GetSteal(3)
-                    dom(nextSlot).Defender = PlayerList.Item(playerIndex).GetDefender(3)
-                    dom(nextSlot).DrawFoul = PlayerList.Item(playerIndex).GetDrawFoul(3)
-                    dom(nextSlot).Discipline = PlayerList.Item(playerIndex).GetDiscipline(3)
-                    dom(nextSlot).IQ = PlayerList.Item(playerIndex).GetBballIQ(3)
-                    dom(nextSlot).Contract = PlayerList.Item(playerIndex).GetContractYear(1)
-                    dom(nextSlot).Credits = PlayerList.Item(playerIndex).Credits
-                    dom(nextSlot).CoachCredits = PlayerList.Item(playerIndex).Credits
-                    dom(nextSlot).Drafted = False
-                    dom(nextSlot).Team = 0
+                    tDraftPool(nextSlot).DepthPG = PlayerList.Item(playerIndex).DepthPG
+                    tDraftPool(nextSlot).DepthSG = PlayerList.Item(playerIndex).DepthSG
+                    tDraftPool(nextSlot).DepthSF = PlayerList.Item(playerIndex).DepthSF
+                    tDraftPool(nextSlot).DepthPF = PlayerList.Item(playerIndex).DepthPF
+                    tDraftPool(nextSlot).DepthC = PlayerList.Item(playerIndex).DepthC
+                    tDraftPool(nextSlot).Age = PlayerList.Item(playerIndex).Age
+                    tDraftPool(nextSlot).Experience = PlayerList.Item(playerIndex).GetExperience(1)
+                    tDraftPool(nextSlot).JerseyNum = PlayerList.Item(playerIndex).JerseyNum
+                    tDraftPool(nextSlot).DisplayHeight = PlayerList.Item(playerIndex).GetDisplayHeight
+                    tDraftPool(nextSlot).Height = PlayerList.Item(playerIndex).Height
+                    tDraftPool(nextSlot).Weight = PlayerList.Item(playerIndex).Weight
+                    tDraftPool(nextSlot).FGI = PlayerList.Item(playerIndex).GetFGI(3)
+                    tDraftPool(nextSlot).FT = PlayerList.Item(playerIndex).GetFT(3)
+                    tDraftPool(nextSlot).FGJ = PlayerList.Item(playerIndex).GetFGJ(3)
+                    tDraftPool(nextSlot).Scoring = PlayerList.Item(playerIndex).GetScoring(3)
+                    tDraftPool(nextSlot).Passing = PlayerList.Item(playerIndex).GetPassing(3)
+                    tDraftPool(nextSlot).Handling = PlayerList.Item(playerIndex).GetHandling(3)
+                    tDraftPool(nextSlot).OReb = PlayerList.Item(playerIndex).GetOReb(3)
+                    tDraftPool(nextSlot).DReb = PlayerList.Item(playerIndex).GetDReb(3)
+                    tDraftPool(nextSlot).Block = PlayerList.Item(playerIndex).GetBlock(3)
+                    tDraftPool(nextSlot).Steal = PlayerList.Item(playerIndex).GetSteal(3)
+                    tDraftPool(nextSlot).Defender = PlayerList.Item(playerIndex).GetDefender(3)
+                    tDraftPool(nextSlot).DrawFoul = PlayerList.Item(playerIndex).GetDrawFoul(3)
+                    tDraftPool(nextSlot).Discipline = PlayerList.Item(playerIndex).GetDiscipline(3)
+                    tDraftPool(nextSlot).IQ = PlayerList.Item(playerIndex).GetBballIQ(3)
+                    tDraftPool(nextSlot).Contract = PlayerList.Item(playerIndex).GetContractYear(1)
+                    tDraftPool(nextSlot).Credits = PlayerList.Item(playerIndex).Credits
+                    tDraftPool(nextSlot).CoachCredits = PlayerList.Item(playerIndex).Credits
+                    tDraftPool(nextSlot).Drafted = False
+                    tDraftPool(nextSlot).Team = 0
                     nextSlot = nextSlot + 1
                 End If
             Next playerIndex
@@ -251,73 +251,73 @@ Partial Public Class frmOtherDraft
             Dim agentIndex As Integer
             For agentIndex = 1 To FAList.Count()
                 With PlayerList.Item(FAList.Item(agentIndex).PlayerID)
-                    dom(nextSlot).PID = .PlayerID
-                    dom(nextSlot).FirstName = .GetFirstName
-                    dom(nextSlot).LastName = .GetLastName
-                    dom(nextSlot).PositionNumber = .Position
-                    dom(nextSlot).College = .GetCollege
+                    tDraftPool(nextSlot).PID = .PlayerID
+                    tDraftPool(nextSlot).FirstName = .GetFirstName
+                    tDraftPool(nextSlot).LastName = .GetLastName
+                    tDraftPool(nextSlot).PositionNumber = .Position
+                    tDraftPool(nextSlot).College = .GetCollege
                     If .Position = 1 Then
-                        dom(nextSlot).Position = "PG"
+                        tDraftPool(nextSlot).Position = "PG"
                     ElseIf .Position = 2 Then
-                        dom(nextSlot).Position = "SG"
+                        tDraftPool(nextSlot).Position = "SG"
                     ElseIf .Position = 3 Then
-                        dom(nextSlot).Position = "SF"
+                        tDraftPool(nextSlot).Position = "SF"
                     ElseIf .Position = 4 Then
-                        dom(nextSlot).Position = "PF"
+                        tDraftPool(nextSlot).Position = "PF"
                     ElseIf .Position = 5 Then
-                        dom(nextSlot).Position = "C"
+                        tDraftPool(nextSlot).Position = "C"
                     End If
-                    dom(nextSlot).DepthPG = .DepthPG
-                    dom(nextSlot).DepthSG = .DepthSG
-                    dom(nextSlot).DepthSF = .DepthSF
-                    dom(nextSlot).DepthPF = .DepthPF
-                    dom(nextSlot).DepthC = .DepthC
-                    dom(nextSlot).Age = .Age
-                    dom(nextSlot).Experience = .GetExperience(1)
-                    dom(nextSlot).JerseyNum = .JerseyNum
-                    dom(nextSlot).DisplayHeight = .GetDisplayHeight
-                    dom(nextSlot).Height = .Height
-                    dom(nextSlot).Weight = .Weight
+                    tDraftPool(nextSlot).DepthPG = .DepthPG
+                    tDraftPool(nextSlot).DepthSG = .DepthSG
+                    tDraftPool(nextSlot).DepthSF = .DepthSF
+                    tDraftPool(nextSlot).DepthPF = .DepthPF
+                    tDraftPool(nextSlot).DepthC = .DepthC
+                    tDraftPool(nextSlot).Age = .Age
+                    tDraftPool(nextSlot).Experience = .GetExperience(1)
+                    tDraftPool(nextSlot).JerseyNum = .JerseyNum
+                    tDraftPool(nextSlot).DisplayHeight = .GetDisplayHeight
+                    tDraftPool(nextSlot).Height = .Height
+                    tDraftPool(nextSlot).Weight = .Weight
                     ' Hiding ratings only applies to free agents. In the other mode, ratings are
                     ' always copied.
                     If League.NoRatings = True Then
-                        dom(nextSlot).FGI = 0
-                        dom(nextSlot).FT = 0
-                        dom(nextSlot).FGJ = 0
-                        dom(nextSlot).Scoring = 0
-                        dom(nextSlot).Passing = 0
-                        dom(nextSlot).Handling = 0
-                        dom(nextSlot).OReb = 0
-                        dom(nextSlot).DReb = 0
-                        dom(nextSlot).Block = 0
-                        dom(nextSlot).Steal = 0
-                        dom(nextSlot).Defender = 0
-                        dom(nextSlot).DrawFoul = 0
-                        dom(nextSlot).Discipline = 0
-                        dom(nextSlot).IQ = 0
+                        tDraftPool(nextSlot).FGI = 0
+                        tDraftPool(nextSlot).FT = 0
+                        tDraftPool(nextSlot).FGJ = 0
+                        tDraftPool(nextSlot).Scoring = 0
+                        tDraftPool(nextSlot).Passing = 0
+                        tDraftPool(nextSlot).Handling = 0
+                        tDraftPool(nextSlot).OReb = 0
+                        tDraftPool(nextSlot).DReb = 0
+                        tDraftPool(nextSlot).Block = 0
+                        tDraftPool(nextSlot).Steal = 0
+                        tDraftPool(nextSlot).Defender = 0
+                        tDraftPool(nextSlot).DrawFoul = 0
+                        tDraftPool(nextSlot).Discipline = 0
+                        tDraftPool(nextSlot).IQ = 0
                     Else
-                        dom(nextSlot).FGI = .GetFGI(3)
-                        dom(nextSlot).FT = .GetFT(3)
-                        dom(nextSlot).FGJ = .GetFGJ(3)
-                        dom(nextSlot).Scoring = .GetScoring(3)
-                        dom(nextSlot).Passing = .GetPassing(3)
-                        dom(nextSlot).Handling = .GetHandling(3)
-                        dom(nextSlot).OReb = .GetOReb(3)
-                        dom(nextSlot).DReb = .GetDReb(3)
-                        dom(nextSlot).Block = .GetBlock(3)
-                        dom(nextSlot).Steal = .GetSteal(3)
-                        dom(nextSlot).Defender = .GetDefender(3)
-                        dom(nextSlot).DrawFoul = .GetDrawFoul(3)
-                        dom(nextSlot).Discipline = .GetDiscipline(3)
-                        dom(nextSlot).IQ = .GetBballIQ(3)
+                        tDraftPool(nextSlot).FGI = .GetFGI(3)
+                        tDraftPool(nextSlot).FT = .GetFT(3)
+                        tDraftPool(nextSlot).FGJ = .GetFGJ(3)
+                        tDraftPool(nextSlot).Scoring = .GetScoring(3)
+                        tDraftPool(nextSlot).Passing = .GetPassing(3)
+                        tDraftPool(nextSlot).Handling = .GetHandling(3)
+                        tDraftPool(nextSlot).OReb = .GetOReb(3)
+                        tDraftPool(nextSlot).DReb = .GetDReb(3)
+                        tDraftPool(nextSlot).Block = .GetBlock(3)
+                        tDraftPool(nextSlot).Steal = .GetSteal(3)
+                        tDraftPool(nextSlot).Defender = .GetDefender(3)
+                        tDraftPool(nextSlot).DrawFoul = .GetDrawFoul(3)
+                        tDraftPool(nextSlot).Discipline = .GetDiscipline(3)
+                        tDraftPool(nextSlot).IQ = .GetBballIQ(3)
                     End If
                     ' Free agents carry no contract year, unlike the other mode, which copies
                     ' GetContractYear(1).
-                    dom(nextSlot).Contract = 0
-                    dom(nextSlot).Credits = .Credits
-                    dom(nextSlot).CoachCredits = .Credits
-                    dom(nextSlot).Drafted = False
-                    dom(nextSlot).Team = 0
+                    tDraftPool(nextSlot).Contract = 0
+                    tDraftPool(nextSlot).Credits = .Credits
+                    tDraftPool(nextSlot).CoachCredits = .Credits
+                    tDraftPool(nextSlot).Drafted = False
+                    tDraftPool(nextSlot).Team = 0
                     nextSlot = nextSlot + 1
                 End With
             Next agentIndex
@@ -331,10 +331,10 @@ Partial Public Class frmOtherDraft
         For sortPass = 1 To nextSlot - 1
             Dim sortIndex As Integer
             For sortIndex = 1 To nextSlot - 2
-                If dom(sortIndex).LastName > dom(sortIndex + 1).LastName Then
-                    tempPlayer = dom(sortIndex)
-                    dom(sortIndex) = dom(sortIndex + 1)
-                    dom(sortIndex + 1) = tempPlayer
+                If tDraftPool(sortIndex).LastName > tDraftPool(sortIndex + 1).LastName Then
+                    tempPlayer = tDraftPool(sortIndex)
+                    tDraftPool(sortIndex) = tDraftPool(sortIndex + 1)
+                    tDraftPool(sortIndex + 1) = tempPlayer
                 End If
             Next sortIndex
         Next sortPass
@@ -342,34 +342,34 @@ Partial Public Class frmOtherDraft
         ' Column order matters, because widths and alignment below are set by index. Columns 0-20
         ' are shown. Columns 21-25 (posid, id, cred, lname, dht) carry lookup values beside each
         ' row. Adding, removing or reordering columns shifts every index used below.
-        dow.Columns.Add("Pos", GetType(String))
-        dow.Columns.Add("Name", GetType(String))
-        dow.Columns.Add("College", GetType(String))
-        dow.Columns.Add("Age", GetType(Short))
-        dow.Columns.Add("Exp", GetType(Short))
-        dow.Columns.Add("HT", GetType(String))
-        dow.Columns.Add("WT", GetType(Short))
-        dow.Columns.Add("FGI", GetType(Short))
-        dow.Columns.Add("FGJ", GetType(Short))
-        dow.Columns.Add("FT", GetType(Short))
-        dow.Columns.Add("SCR", GetType(Short))
-        dow.Columns.Add("PAS", GetType(Short))
-        dow.Columns.Add("HDL", GetType(Short))
-        dow.Columns.Add("ORB", GetType(Short))
-        dow.Columns.Add("DRB", GetType(Short))
-        dow.Columns.Add("DEF", GetType(Short))
-        dow.Columns.Add("BLK", GetType(Short))
-        dow.Columns.Add("STL", GetType(Short))
-        dow.Columns.Add("DRFL", GetType(Short))
-        dow.Columns.Add("DI", GetType(Short))
-        dow.Columns.Add("IQ", GetType(Short))
-        dow.Columns.Add("posid", GetType(Short))
-        dow.Columns.Add("id", GetType(Integer))
-        dow.Columns.Add("cred", GetType(Short))
-        dow.Columns.Add("lname", GetType(String))
-        dow.Columns.Add("dht", GetType(Short))
+        dtAvailable.Columns.Add("Pos", GetType(String))
+        dtAvailable.Columns.Add("Name", GetType(String))
+        dtAvailable.Columns.Add("College", GetType(String))
+        dtAvailable.Columns.Add("Age", GetType(Short))
+        dtAvailable.Columns.Add("Exp", GetType(Short))
+        dtAvailable.Columns.Add("HT", GetType(String))
+        dtAvailable.Columns.Add("WT", GetType(Short))
+        dtAvailable.Columns.Add("FGI", GetType(Short))
+        dtAvailable.Columns.Add("FGJ", GetType(Short))
+        dtAvailable.Columns.Add("FT", GetType(Short))
+        dtAvailable.Columns.Add("SCR", GetType(Short))
+        dtAvailable.Columns.Add("PAS", GetType(Short))
+        dtAvailable.Columns.Add("HDL", GetType(Short))
+        dtAvailable.Columns.Add("ORB", GetType(Short))
+        dtAvailable.Columns.Add("DRB", GetType(Short))
+        dtAvailable.Columns.Add("DEF", GetType(Short))
+        dtAvailable.Columns.Add("BLK", GetType(Short))
+        dtAvailable.Columns.Add("STL", GetType(Short))
+        dtAvailable.Columns.Add("DRFL", GetType(Short))
+        dtAvailable.Columns.Add("DI", GetType(Short))
+        dtAvailable.Columns.Add("IQ", GetType(Short))
+        dtAvailable.Columns.Add("posid", GetType(Short))
+        dtAvailable.Columns.Add("id", GetType(Integer))
+        dtAvailable.Columns.Add("cred", GetType(Short))
+        dtAvailable.Columns.Add("lname", GetType(String))
+        dtAvailable.Columns.Add("dht", GetType(Short))
 
-        DraftGridSource.DataSource = dow
+        DraftGridSource.DataSource = dtAvailable
         DraftGrid.DataSource = DraftGridSource
         DraftGrid.Columns(0).Width = 28
         DraftGrid.Columns(1).Width = 116
@@ -398,24 +398,24 @@ Partial Public Class frmOtherDraft
         DraftGrid.Columns(2).CellTemplate.Style.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
 
 
-        ' These counters and the doi table are reset only after the players, teams and grid are
+        ' These counters and the iPickOrder table are reset only after the players, teams and grid are
         ' fully set up, just before MakeRandomOrder and DraftListMake run.
-        dod = 1
-        doe = 0
+        iCurrentRound = 1
+        iPickInRound = 0
         Dim pickTeamIndex As Integer
         For pickTeamIndex = 1 To 33
-            doi(pickTeamIndex) = 0
+            iPickOrder(pickTeamIndex) = 0
         Next pickTeamIndex
         Dim pickIndex As Integer
         For pickIndex = 1 To 32
             ' A single space clears the pick labels for all 32 picks.
-            dos(pickIndex).Text = " "
-            dot(pickIndex).Text = " "
+            labPickNames(pickIndex).Text = " "
+            labPickColleges(pickIndex).Text = " "
         Next pickIndex
         Dim rosterIndex As Integer
         For rosterIndex = 1 To 15
             ' Roster lines are numbered 1 to 15.
-            B00AA(rosterIndex).Text = rosterIndex & "."
+            labRosterLines(rosterIndex).Text = rosterIndex & "."
         Next rosterIndex
 
         ' MakeRandomOrder and DraftListMake are called last, after the player list is sorted and the grid columns exist.
@@ -441,7 +441,7 @@ Partial Public Class frmOtherDraft
     ''' </summary>
     Private Sub butCPUFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCPUFinish.Click
         modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        dop = True
+        bCPUFinishing = True
         txtCPUFinish.Text = "Yes"
         butCPUFinish.Enabled = False
         butCPUPick.Enabled = False
@@ -450,7 +450,7 @@ Partial Public Class frmOtherDraft
         ' Clearing the human flags for teams 1-32 means no team is left waiting for a human
         ' choice.
         For teamIndex = 1 To 32
-            dol(teamIndex) = False
+            bPicksByHand(teamIndex) = False
         Next
         ' The loop ends only when txtIsDraftGoing.Text becomes "No". Each pass calls MakeDraftPick once on
         ' the UI thread, so the form does not respond until the loop exits.

@@ -7,56 +7,56 @@ Partial Public Class frmOtherDraft
     ' The readable names of the draft state that Load (frmOtherDraft.2.vb) fills.
     Private Property DPick As Short
         Get
-            Return doe
+            Return iPickInRound
         End Get
         Set(ByVal value As Short)
-            doe = value
+            iPickInRound = value
         End Set
     End Property
     Private ReadOnly Property DTeams As Short
         Get
-            Return dog
+            Return iNumDraftTeams
         End Get
     End Property
     Private ReadOnly Property DCount As Short
         Get
-            Return doh
+            Return iPoolSize
         End Get
     End Property
     Private ReadOnly Property PickList As Short() 'hold player number of pick
         Get
-            Return doi
+            Return iPickOrder
         End Get
     End Property
     Private ReadOnly Property PickDoneList As Boolean() ' flags if the team's picks are made by hand
         Get
-            Return dol
+            Return bPicksByHand
         End Get
     End Property
-    Private ReadOnly Property DraftList As ae()
+    Private ReadOnly Property DraftList As teDraftee()
         Get
-            Return dom
+            Return tDraftPool
         End Get
     End Property
     Private ReadOnly Property LastOrder As Short()
         Get
-            Return doo
+            Return iTopFivePIDs
         End Get
     End Property
     Private CPUControl As Boolean
     Private ReadOnly Property SelectLabels As Label()
         Get
-            Return dou
+            Return labTeamOrders
         End Get
     End Property
     Private ReadOnly Property LabelCont As Label()
         Get
-            Return C00A1
+            Return labSuggestions
         End Get
     End Property
     Private ReadOnly Property Draftee As DataTable
         Get
-            Return dow
+            Return dtAvailable
         End Get
     End Property
 

@@ -2,11 +2,11 @@ Option Strict Off
 Option Explicit On
 Partial Public Class frmOtherDraft
     Inherits System.Windows.Forms.Form
-    Private dof As Short
+    Private iNumListed As Short
 
     ''' <summary>
-    ''' Rebuilds the list of available players for the team on the clock, doi(doe). It scores
-    ''' each player into CoachCredits and refills PlayerOrder from the grid. When dol is set for
+    ''' Rebuilds the list of available players for the team on the clock, iPickOrder(iPickInRound). It scores
+    ''' each player into CoachCredits and refills PlayerOrder from the grid. When bPicksByHand is set for
     ''' that team, only players whose position checkbox is checked are listed, and the score is the
     ''' plain SCOUTPlayer value. Otherwise the round, patience, defense, spend and cap rules below adjust
     ''' it.
@@ -18,55 +18,55 @@ Partial Public Class frmOtherDraft
         Dim j As Integer
         Dim k As Integer
 
-        ' PlayerOrder below reads dof grid rows, so this count must not exceed the number of rows
+        ' PlayerOrder below reads iNumListed grid rows, so this count must not exceed the number of rows
         ' the listing loops add.
-        dof = 0
-        If dol(doi(doe)) Then
-            For i = 1 To doh
-                If dom(i).PID > 0 And dom(i).Drafted = False And dov(dom(i).PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
-                    dof = dof + 1
+        iNumListed = 0
+        If bPicksByHand(iPickOrder(iPickInRound)) Then
+            For i = 1 To iPoolSize
+                If tDraftPool(i).PID > 0 And tDraftPool(i).Drafted = False And chkPositions(tDraftPool(i).PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
+                    iNumListed = iNumListed + 1
                 End If
             Next i
         Else
-            For i = 1 To doh
-                If dom(i).PID > 0 And dom(i).Drafted = False Then
-                    dof = dof + 1
+            For i = 1 To iPoolSize
+                If tDraftPool(i).PID > 0 And tDraftPool(i).Drafted = False Then
+                    iNumListed = iNumListed + 1
                 End If
             Next i
         End If
-        If dof > 0 Then
+        If iNumListed > 0 Then
 
             TempInt = 0
-            If dol(doi(doe)) = True Then
+            If bPicksByHand(iPickOrder(iPickInRound)) = True Then
 
-                For i = 1 To doh
+                For i = 1 To iPoolSize
                     j = i
-                    If dom(j).Drafted = False And dom(j).FirstName <> "" And dov(dom(j).PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
+                    If tDraftPool(j).Drafted = False And tDraftPool(j).FirstName <> "" And chkPositions(tDraftPool(j).PositionNumber).CheckState = System.Windows.Forms.CheckState.Checked Then
 
                         TempInt = TempInt + 1
-                        ' When GameDate is nonzero, the team id passed to SCOUTPlayer is offset by doq.
+                        ' When GameDate is nonzero, the team id passed to SCOUTPlayer is offset by iTeamIDOffset.
                         If League.GameDate = 0 Then
-                            dom(j).CoachCredits = SCOUTPlayer(dom(j).PID, doi(doe))
+                            tDraftPool(j).CoachCredits = SCOUTPlayer(tDraftPool(j).PID, iPickOrder(iPickInRound))
                         Else
-                            dom(j).CoachCredits = SCOUTPlayer(dom(j).PID, CShort(doi(doe) + doq))
+                            tDraftPool(j).CoachCredits = SCOUTPlayer(tDraftPool(j).PID, CShort(iPickOrder(iPickInRound) + iTeamIDOffset))
                         End If
 
-                        dow.Rows.Add(dom(j).Position, dom(j).FirstName & " " & dom(j).LastName, dom(j).College, dom(j).Age, dom(j).Experience, dom(j).DisplayHeight, dom(j).Weight, dom(j).FGI, dom(j).FGJ, dom(j).FT, dom(j).Scoring, dom(j).Passing, dom(j).Handling, dom(j).OReb, dom(j).DReb, dom(j).Defender, dom(j).Block, dom(j).Steal, dom(j).DrawFoul, dom(j).Discipline, dom(j).IQ, dom(j).PositionNumber, dom(j).PID, dom(j).CoachCredits, dom(j).LastName, dom(j).Height)
+                        dtAvailable.Rows.Add(tDraftPool(j).Position, tDraftPool(j).FirstName & " " & tDraftPool(j).LastName, tDraftPool(j).College, tDraftPool(j).Age, tDraftPool(j).Experience, tDraftPool(j).DisplayHeight, tDraftPool(j).Weight, tDraftPool(j).FGI, tDraftPool(j).FGJ, tDraftPool(j).FT, tDraftPool(j).Scoring, tDraftPool(j).Passing, tDraftPool(j).Handling, tDraftPool(j).OReb, tDraftPool(j).DReb, tDraftPool(j).Defender, tDraftPool(j).Block, tDraftPool(j).Steal, tDraftPool(j).DrawFoul, tDraftPool(j).Discipline, tDraftPool(j).IQ, tDraftPool(j).PositionNumber, tDraftPool(j).PID, tDraftPool(j).CoachCredits, tDraftPool(j).LastName, tDraftPool(j).Height)
                     End If
                 Next i
 
             Else
 
-                For i = 1 To doh
+                For i = 1 To iPoolSize
 
                     k = i
-                    If dom(k).Drafted = False And dom(k).FirstName <> "" Then
+                    If tDraftPool(k).Drafted = False And tDraftPool(k).FirstName <> "" Then
 
                         TempInt = TempInt + 1
                         If League.GameDate = 0 Then
-                            dom(k).CoachCredits = SCOUTPlayer(dom(k).PID, doi(doe))
+                            tDraftPool(k).CoachCredits = SCOUTPlayer(tDraftPool(k).PID, iPickOrder(iPickInRound))
                         Else
-                            dom(k).CoachCredits = SCOUTPlayer(dom(k).PID, CShort(doi(doe) + doq))
+                            tDraftPool(k).CoachCredits = SCOUTPlayer(tDraftPool(k).PID, CShort(iPickOrder(iPickInRound) + iTeamIDOffset))
                         End If
 
                         ' Patience tiers are rounds 1-4, 5-8, and 9 and later, and only players
@@ -74,59 +74,59 @@ Partial Public Class frmOtherDraft
                         ' Credits plus or minus the bonus, so the SCOUTPlayer value above is replaced for
                         ' that player. For example, Credits 300 with "very high" patience in round
                         ' 6 gives 400. "normal" patience changes nothing before round 9.
-                        If dod <= 4 Then
+                        If iCurrentRound <= 4 Then
 
-                            If don(doi(doe)).Patience = "very high" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits + 75
+                            If tTeamTraits(iPickOrder(iPickInRound)).Patience = "very high" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits + 75
                                 End If
-                            ElseIf don(doi(doe)).Patience = "high" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits + 25
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).Patience = "high" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits + 25
                                 End If
                             End If
 
-                        ElseIf dod > 4 And dod <= 8 Then
+                        ElseIf iCurrentRound > 4 And iCurrentRound <= 8 Then
 
-                            If don(doi(doe)).Patience = "very high" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits + 100
+                            If tTeamTraits(iPickOrder(iPickInRound)).Patience = "very high" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits + 100
                                 End If
-                            ElseIf don(doi(doe)).Patience = "high" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits + 50
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).Patience = "high" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits + 50
                                 End If
-                            ElseIf don(doi(doe)).Patience = "low" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits - 25
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).Patience = "low" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits - 25
                                 End If
-                            ElseIf don(doi(doe)).Patience = "very low" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits - 50
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).Patience = "very low" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits - 50
                                 End If
                             End If
 
-                        ElseIf dod > 8 Then
+                        ElseIf iCurrentRound > 8 Then
 
-                            If don(doi(doe)).Patience = "very high" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits + 150
+                            If tTeamTraits(iPickOrder(iPickInRound)).Patience = "very high" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits + 150
                                 End If
-                            ElseIf don(doi(doe)).Patience = "high" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits + 100
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).Patience = "high" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits + 100
                                 End If
-                            ElseIf don(doi(doe)).Patience = "normal" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits + 50
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).Patience = "normal" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits + 50
                                 End If
-                            ElseIf don(doi(doe)).Patience = "low" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits - 50
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).Patience = "low" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits - 50
                                 End If
-                            ElseIf don(doi(doe)).Patience = "very low" Then
-                                If dom(k).Age <= 25 Then
-                                    dom(k).CoachCredits = dom(k).Credits - 100
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).Patience = "very low" Then
+                                If tDraftPool(k).Age <= 25 Then
+                                    tDraftPool(k).CoachCredits = tDraftPool(k).Credits - 100
                                 End If
                             End If
 
@@ -136,47 +136,47 @@ Partial Public Class frmOtherDraft
                         ' DPressure keeps a tenth of his score, truncated by Int. For example, 437
                         ' becomes 43, and any score under 10 becomes 0. Thresholds fall by round.
                         ' DPressure 3 has no effect from round 9, and values below 3 never cut.
-                        If dod <= 4 Then
+                        If iCurrentRound <= 4 Then
 
-                            If don(doi(doe)).DPressure = 5 Then
-                                If dom(k).Defender < 80 Then
-                                    dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            If tTeamTraits(iPickOrder(iPickInRound)).DPressure = 5 Then
+                                If tDraftPool(k).Defender < 80 Then
+                                    tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                 End If
-                            ElseIf don(doi(doe)).DPressure = 4 Then
-                                If dom(k).Defender < 70 Then
-                                    dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).DPressure = 4 Then
+                                If tDraftPool(k).Defender < 70 Then
+                                    tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                 End If
-                            ElseIf don(doi(doe)).DPressure = 3 Then
-                                If dom(k).Defender < 60 Then
-                                    dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).DPressure = 3 Then
+                                If tDraftPool(k).Defender < 60 Then
+                                    tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                 End If
                             End If
 
-                        ElseIf dod > 4 And dod <= 8 Then
+                        ElseIf iCurrentRound > 4 And iCurrentRound <= 8 Then
 
-                            If don(doi(doe)).DPressure = 5 Then
-                                If dom(k).Defender < 75 Then
-                                    dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            If tTeamTraits(iPickOrder(iPickInRound)).DPressure = 5 Then
+                                If tDraftPool(k).Defender < 75 Then
+                                    tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                 End If
-                            ElseIf don(doi(doe)).DPressure = 4 Then
-                                If dom(k).Defender < 65 Then
-                                    dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).DPressure = 4 Then
+                                If tDraftPool(k).Defender < 65 Then
+                                    tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                 End If
-                            ElseIf don(doi(doe)).DPressure = 3 Then
-                                If dom(k).Defender < 55 Then
-                                    dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).DPressure = 3 Then
+                                If tDraftPool(k).Defender < 55 Then
+                                    tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                 End If
                             End If
 
-                        ElseIf dod > 8 Then
+                        ElseIf iCurrentRound > 8 Then
 
-                            If don(doi(doe)).DPressure = 5 Then
-                                If dom(k).Defender < 65 Then
-                                    dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            If tTeamTraits(iPickOrder(iPickInRound)).DPressure = 5 Then
+                                If tDraftPool(k).Defender < 65 Then
+                                    tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                 End If
-                            ElseIf don(doi(doe)).DPressure = 4 Then
-                                If dom(k).Defender < 55 Then
-                                    dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf tTeamTraits(iPickOrder(iPickInRound)).DPressure = 4 Then
+                                If tDraftPool(k).Defender < 55 Then
+                                    tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                 End If
                             End If
 
@@ -189,134 +189,134 @@ Partial Public Class frmOtherDraft
                         ' hundredth.
                         If League.GameDate = 0 Then
 
-                            If dod = 1 Then
-                                If don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 15000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            If iCurrentRound = 1 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 15000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 10000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
-                                    End If
-                                End If
-                            ElseIf dod = 2 Then
-                                If don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 12000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
-                                    End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 7000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 10000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
                                 End If
-                            ElseIf dod = 3 Then
-                                If don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 9000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf iCurrentRound = 2 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 12000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 5000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
-                                    End If
-                                End If
-                            ElseIf dod = 4 Then
-                                If don(doi(doe)).Spend = "normal" Then
-                                    If dom(k).Contract > 10000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
-                                    End If
-                                ElseIf don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 7000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
-                                    End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 4000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 7000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
                                 End If
-                            ElseIf dod = 5 Then
-                                If don(doi(doe)).Spend = "normal" Then
-                                    If dom(k).Contract > 8000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf iCurrentRound = 3 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 9000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 5000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
-                                    End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 3000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 5000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
                                 End If
-                            ElseIf dod = 6 Then
-                                If don(doi(doe)).Spend = "high" Then
-                                    If dom(k).Contract > 10000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf iCurrentRound = 4 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "normal" Then
+                                    If tDraftPool(k).Contract > 10000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "normal" Then
-                                    If dom(k).Contract > 6000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 7000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 4000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
-                                    End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 2000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 4000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
                                 End If
-                            ElseIf dod = 7 Then
-                                If don(doi(doe)).Spend = "high" Then
-                                    If dom(k).Contract > 8000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf iCurrentRound = 5 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "normal" Then
+                                    If tDraftPool(k).Contract > 8000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "normal" Then
-                                    If dom(k).Contract > 5000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 5000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 3000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
-                                    End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 1000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 3000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
                                 End If
-                            ElseIf dod = 8 Then
-                                If don(doi(doe)).Spend = "high" Then
-                                    If dom(k).Contract > 6000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf iCurrentRound = 6 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "high" Then
+                                    If tDraftPool(k).Contract > 10000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "normal" Then
-                                    If dom(k).Contract > 4000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "normal" Then
+                                    If tDraftPool(k).Contract > 6000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 2000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 4000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 750000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 2000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
                                 End If
-                            ElseIf dod > 8 Then
-                                If don(doi(doe)).Spend = "high" Then
-                                    If dom(k).Contract > 4000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                            ElseIf iCurrentRound = 7 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "high" Then
+                                    If tDraftPool(k).Contract > 8000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "normal" Then
-                                    If dom(k).Contract > 3000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "normal" Then
+                                    If tDraftPool(k).Contract > 5000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "low" Then
-                                    If dom(k).Contract > 1000000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 3000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
-                                ElseIf don(doi(doe)).Spend = "very low" Then
-                                    If dom(k).Contract > 500000 Then
-                                        dom(k).CoachCredits = Int(dom(k).CoachCredits * 0.1R)
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 1000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
+                                    End If
+                                End If
+                            ElseIf iCurrentRound = 8 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "high" Then
+                                    If tDraftPool(k).Contract > 6000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
+                                    End If
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "normal" Then
+                                    If tDraftPool(k).Contract > 4000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
+                                    End If
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 2000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
+                                    End If
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 750000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
+                                    End If
+                                End If
+                            ElseIf iCurrentRound > 8 Then
+                                If tTeamTraits(iPickOrder(iPickInRound)).Spend = "high" Then
+                                    If tDraftPool(k).Contract > 4000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
+                                    End If
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "normal" Then
+                                    If tDraftPool(k).Contract > 3000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
+                                    End If
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "low" Then
+                                    If tDraftPool(k).Contract > 1000000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
+                                    End If
+                                ElseIf tTeamTraits(iPickOrder(iPickInRound)).Spend = "very low" Then
+                                    If tDraftPool(k).Contract > 500000 Then
+                                        tDraftPool(k).CoachCredits = Int(tDraftPool(k).CoachCredits * 0.1R)
                                     End If
                                 End If
                             End If
@@ -326,26 +326,26 @@ Partial Public Class frmOtherDraft
                             ' and 5 also zero contracts above 25%, 20% and 15% of CapStatus. From
                             ' round 6 the limit is a seventh; for example, CapStatus 21,000,000
                             ' allows 3,000,000. Rounds 1 and 2 use only the full-cap test.
-                            If League.FinanceModel = 1 And doe > 0 Then
-                                If dom(k).Contract > TeamList.Item(doi(doe)).CapStatus Then
-                                    dom(k).CoachCredits = 0
-                                ElseIf dod >= 3 And dod <= 5 Then
-                                    If dod = 3 Then
-                                        If dom(k).Contract > Int(TeamList.Item(doi(doe)).CapStatus * 0.25R) Then
-                                            dom(k).CoachCredits = 0
+                            If League.FinanceModel = 1 And iPickInRound > 0 Then
+                                If tDraftPool(k).Contract > TeamList.Item(iPickOrder(iPickInRound)).CapStatus Then
+                                    tDraftPool(k).CoachCredits = 0
+                                ElseIf iCurrentRound >= 3 And iCurrentRound <= 5 Then
+                                    If iCurrentRound = 3 Then
+                                        If tDraftPool(k).Contract > Int(TeamList.Item(iPickOrder(iPickInRound)).CapStatus * 0.25R) Then
+                                            tDraftPool(k).CoachCredits = 0
                                         End If
-                                    ElseIf dod = 4 Then
-                                        If dom(k).Contract > Int(TeamList.Item(doi(doe)).CapStatus * 0.2R) Then
-                                            dom(k).CoachCredits = 0
+                                    ElseIf iCurrentRound = 4 Then
+                                        If tDraftPool(k).Contract > Int(TeamList.Item(iPickOrder(iPickInRound)).CapStatus * 0.2R) Then
+                                            tDraftPool(k).CoachCredits = 0
                                         End If
-                                    ElseIf dod = 5 Then
-                                        If dom(k).Contract > Int(TeamList.Item(doi(doe)).CapStatus * 0.15R) Then
-                                            dom(k).CoachCredits = 0
+                                    ElseIf iCurrentRound = 5 Then
+                                        If tDraftPool(k).Contract > Int(TeamList.Item(iPickOrder(iPickInRound)).CapStatus * 0.15R) Then
+                                            tDraftPool(k).CoachCredits = 0
                                         End If
                                     End If
-                                ElseIf dod >= 6 Then
-                                    If dom(k).Contract > Int(TeamList.Item(doi(doe)).CapStatus / 7) Then
-                                        dom(k).CoachCredits = 0
+                                ElseIf iCurrentRound >= 6 Then
+                                    If tDraftPool(k).Contract > Int(TeamList.Item(iPickOrder(iPickInRound)).CapStatus / 7) Then
+                                        tDraftPool(k).CoachCredits = 0
                                     End If
                                 End If
                             End If
@@ -354,7 +354,7 @@ Partial Public Class frmOtherDraft
 
                         ' Column order matters. PlayerOrder below reads column 22, which is PID in
                         ' this row layout, and column 23 carries the score.
-                        dow.Rows.Add(dom(k).Position, dom(k).FirstName & " " & dom(k).LastName, dom(k).College, dom(k).Age, dom(k).Experience, dom(k).DisplayHeight, dom(k).Weight, dom(k).FGI, dom(k).FGJ, dom(k).FT, dom(k).Scoring, dom(k).Passing, dom(k).Handling, dom(k).OReb, dom(k).DReb, dom(k).Defender, dom(k).Block, dom(k).Steal, dom(k).DrawFoul, dom(k).Discipline, dom(k).IQ, dom(k).PositionNumber, dom(k).PID, dom(k).CoachCredits, dom(k).LastName, dom(k).Height)
+                        dtAvailable.Rows.Add(tDraftPool(k).Position, tDraftPool(k).FirstName & " " & tDraftPool(k).LastName, tDraftPool(k).College, tDraftPool(k).Age, tDraftPool(k).Experience, tDraftPool(k).DisplayHeight, tDraftPool(k).Weight, tDraftPool(k).FGI, tDraftPool(k).FGJ, tDraftPool(k).FT, tDraftPool(k).Scoring, tDraftPool(k).Passing, tDraftPool(k).Handling, tDraftPool(k).OReb, tDraftPool(k).DReb, tDraftPool(k).Defender, tDraftPool(k).Block, tDraftPool(k).Steal, tDraftPool(k).DrawFoul, tDraftPool(k).Discipline, tDraftPool(k).IQ, tDraftPool(k).PositionNumber, tDraftPool(k).PID, tDraftPool(k).CoachCredits, tDraftPool(k).LastName, tDraftPool(k).Height)
 
                     End If
 
@@ -363,20 +363,20 @@ Partial Public Class frmOtherDraft
 
         End If
 
-        ' Only indexes 1 to 1800 are cleared, so index 0 keeps its old value unless dof is above
+        ' Only indexes 1 to 1800 are cleared, so index 0 keeps its old value unless iNumListed is above
         ' zero. Entries follow the grid's current row order, so a sorted grid gives a ranked list
         ' starting at index 0.
         For i = 1 To 1800
             PlayerOrder(i) = 0
         Next i
-        For i = 0 To dof - 1
+        For i = 0 To iNumListed - 1
             PlayerOrder(i) = CShort(DraftGrid.Item(22, i).Value)
         Next i
 
     End Sub
 
     ''' <summary>
-    ''' Fills every empty slot of doi(1..dog) with a random team number from 1 to dog that is
+    ''' Fills every empty slot of iPickOrder(1..iNumDraftTeams) with a random team number from 1 to iNumDraftTeams that is
     ''' not already used, redrawing until a free value comes up. Slots that are already nonzero are
     ''' kept. The loop always ends because empty slots never outnumber unused values, though the
     ''' last slots may take many draws. The order labels are then rewritten.
@@ -388,17 +388,17 @@ Partial Public Class frmOtherDraft
         Dim TempShort As Short
         Dim DoContinue As Boolean
 
-        For i = 1 To dog
-            Do While doi(i) = 0
+        For i = 1 To iNumDraftTeams
+            Do While iPickOrder(i) = 0
                 DoContinue = True
-                TempShort = CShort(Int(dog * Rnd()) + 1)
-                For j = 1 To dog
-                    If TempShort = doi(j) Then
+                TempShort = CShort(Int(iNumDraftTeams * Rnd()) + 1)
+                For j = 1 To iNumDraftTeams
+                    If TempShort = iPickOrder(j) Then
                         DoContinue = False
                     End If
                 Next j
                 If DoContinue = True Then
-                    doi(i) = TempShort
+                    iPickOrder(i) = TempShort
                 End If
             Loop
         Next i
@@ -409,17 +409,17 @@ Partial Public Class frmOtherDraft
 
     ''' <summary>
     ''' Writes "n. name" into the 32 order labels and hides those with no team. A label hidden
-    ''' here is not shown again by this method. doi and dou must reach index 32.
+    ''' here is not shown again by this method. iPickOrder and labTeamOrders must reach index 32.
     ''' </summary>
     Private Sub PlaceInOrder()
 
         Dim i As Integer
 
         For i = 1 To 32
-            If doi(i) = 0 Then
-                dou(i).Visible = False
+            If iPickOrder(i) = 0 Then
+                labTeamOrders(i).Visible = False
             Else
-                dou(i).Text = i & ". " & doj(doi(i))
+                labTeamOrders(i).Text = i & ". " & sTeamNames(iPickOrder(i))
             End If
         Next i
 
@@ -427,7 +427,7 @@ Partial Public Class frmOtherDraft
 
     ''' <summary>
     ''' Extends the news ticker with the current round, but only when GameDate is 0. Entry 1 is
-    ''' the welcome line. Round dod fills entries NumTeams*(dod-1)+2 through NumTeams*dod+1, and the
+    ''' the welcome line. Round iCurrentRound fills entries NumTeams*(iCurrentRound-1)+2 through NumTeams*iCurrentRound+1, and the
     ''' closing line sits at TickerCount. For example, 30 teams in round 2 gives entries 32 to 61,
     ''' numbered 31 to 60, with TickerCount 62. Earlier rounds' entries stay, and the previous
     ''' closing line is overwritten by this round's first pick.
@@ -435,17 +435,17 @@ Partial Public Class frmOtherDraft
     Private Sub AddRoundToTicker()
 
         If League.GameDate = 0 Then
-            TickerCount = CShort(League.NumTeams * dod + 2)
+            TickerCount = CShort(League.NumTeams * iCurrentRound + 2)
             TickerList1(1) = " "
             TickerList2(1) = UCase("Welcome to the " & League.SeasonID & " " & League.GetLeagueName(1) & " Fantasy Draft!")
             TickerList3(1) = " "
             TickerList4(1) = " "
             Dim j As Short
-            For j = CShort(League.NumTeams * (dod - 1) + 2) To CShort(League.NumTeams * dod + 1)
-                TickerList1(j) = "ROUND " & dod & ": "
-                ' j - NumTeams*(dod-1) - 1 runs from 1 to NumTeams, so doi is indexed by pick
-                ' within the round. NumTeams must not exceed the size of doi.
-                TickerList2(j) = (j - 1) & ". " & UCase(TeamList.Item(doi(j - League.NumTeams * (dod - 1) - 1)).GetCityName & " " & TeamList.Item(doi(j - League.NumTeams * (dod - 1) - 1)).GetTeamName)
+            For j = CShort(League.NumTeams * (iCurrentRound - 1) + 2) To CShort(League.NumTeams * iCurrentRound + 1)
+                TickerList1(j) = "ROUND " & iCurrentRound & ": "
+                ' j - NumTeams*(iCurrentRound-1) - 1 runs from 1 to NumTeams, so iPickOrder is indexed by pick
+                ' within the round. NumTeams must not exceed the size of iPickOrder.
+                TickerList2(j) = (j - 1) & ". " & UCase(TeamList.Item(iPickOrder(j - League.NumTeams * (iCurrentRound - 1) - 1)).GetCityName & " " & TeamList.Item(iPickOrder(j - League.NumTeams * (iCurrentRound - 1) - 1)).GetTeamName)
                 TickerList3(j) = " "
                 TickerList4(j) = " "
             Next j
@@ -458,7 +458,7 @@ Partial Public Class frmOtherDraft
     End Sub
 
     ''' <summary>
-    ''' Refreshes the pick slots. Once doe has passed the last team, it starts the next round
+    ''' Refreshes the pick slots. Once iPickInRound has passed the last team, it starts the next round
     ''' or ends the draft. It then shows the team on the clock and calls SortPlayers.
     ''' </summary>
     Private Sub ShowDraftBoard()
@@ -469,38 +469,38 @@ Partial Public Class frmOtherDraft
         Dim TempShortArray(32) As Short
 
         For i = 1 To 32
-            If doi(i) = 0 Then
-                dor(i).Visible = False
-                dos(i).Visible = False
-                dot(i).Visible = False
+            If iPickOrder(i) = 0 Then
+                imgPickLogos(i).Visible = False
+                labPickNames(i).Visible = False
+                labPickColleges(i).Visible = False
             Else
-                dor(i).Visible = True
-                dos(i).Visible = True
-                dot(i).Visible = True
+                imgPickLogos(i).Visible = True
+                labPickNames(i).Visible = True
+                labPickColleges(i).Visible = True
                 ' And binds tighter than Or, so this is true for rounds up to 12 when GameDate is
                 ' 0, up to 10 when it is 108, and false for any other GameDate. The slots are
                 ' filled before the round advances below, so on the call that closes a round they
                 ' still show that round.
-                If dod <= 12 And League.GameDate = 0 Or dod <= 10 And League.GameDate = 108 Then
-                    dos(i).Text = BA0AA(doi(i), dod)
-                    dot(i).Text = CA0A1(doi(i), dod)
-                    Dim OldSlotImage As System.Drawing.Image = dor(i).Image
-                    If fileExists(League.GetLogoPath() & dok(doi(i))) Then
-                        dor(i).Image = System.Drawing.Image.FromFile(League.GetLogoPath() & dok(doi(i)))
+                If iCurrentRound <= 12 And League.GameDate = 0 Or iCurrentRound <= 10 And League.GameDate = 108 Then
+                    labPickNames(i).Text = sPickedNames(iPickOrder(i), iCurrentRound)
+                    labPickColleges(i).Text = sPickedColleges(iPickOrder(i), iCurrentRound)
+                    Dim OldSlotImage As System.Drawing.Image = imgPickLogos(i).Image
+                    If fileExists(League.GetLogoPath() & sTeamLogoFiles(iPickOrder(i))) Then
+                        imgPickLogos(i).Image = System.Drawing.Image.FromFile(League.GetLogoPath() & sTeamLogoFiles(iPickOrder(i)))
                     Else
-                        dor(i).Image = Nothing
+                        imgPickLogos(i).Image = Nothing
                     End If
                     If OldSlotImage IsNot Nothing Then OldSlotImage.Dispose()
                 End If
             End If
         Next i
 
-        ' doe past dog means the last pick of the round has been made.
-        If doe > dog Then
+        ' iPickInRound past iNumDraftTeams means the last pick of the round has been made.
+        If iPickInRound > iNumDraftTeams Then
             PSDoevents()
-            doe = 1
-            dod = dod + 1
-            If dod > 12 And League.GameDate = 0 Or dod > 10 And League.GameDate = 108 Then
+            iPickInRound = 1
+            iCurrentRound = iCurrentRound + 1
+            If iCurrentRound > 12 And League.GameDate = 0 Or iCurrentRound > 10 And League.GameDate = 108 Then
                 DraftGrid.Enabled = False
                 butSelectPlayer.Enabled = False
                 butSuggest.Enabled = False
@@ -513,36 +513,36 @@ Partial Public Class frmOtherDraft
             Else
                 AddRoundToTicker()
             End If
-            ' Snake order reverses doi(1..dog) after every round, so the team that picked last
+            ' Snake order reverses iPickOrder(1..iNumDraftTeams) after every round, so the team that picked last
             ' picks first next round. This also runs after the final round.
             If chkSnaked.CheckState = System.Windows.Forms.CheckState.Checked Then
-                For j = 1 To dog
-                    k = CShort(dog - j + 1)
-                    TempShortArray(j) = doi(k)
+                For j = 1 To iNumDraftTeams
+                    k = CShort(iNumDraftTeams - j + 1)
+                    TempShortArray(j) = iPickOrder(k)
                 Next j
-                For j = 1 To dog
-                    doi(j) = TempShortArray(j)
+                For j = 1 To iNumDraftTeams
+                    iPickOrder(j) = TempShortArray(j)
                 Next j
             End If
         End If
 
         ' Skipped once the round limit is passed, which leaves the last team on display and avoids
-        ' further doi(doe) lookups.
-        If dod <= 12 And League.GameDate = 0 Or dod <= 10 And League.GameDate = 108 Then
+        ' further iPickOrder(iPickInRound) lookups.
+        If iCurrentRound <= 12 And League.GameDate = 0 Or iCurrentRound <= 10 And League.GameDate = 108 Then
             Dim OldCurrentImage As System.Drawing.Image = imgCurrentLogo.Image
-            If fileExists(League.GetLogoPath() & dok(doi(doe))) Then
-                imgCurrentLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & dok(doi(doe)))
+            If fileExists(League.GetLogoPath() & sTeamLogoFiles(iPickOrder(iPickInRound))) Then
+                imgCurrentLogo.Image = System.Drawing.Image.FromFile(League.GetLogoPath() & sTeamLogoFiles(iPickOrder(iPickInRound)))
             Else
                 imgCurrentLogo.Image = Nothing
             End If
             If OldCurrentImage IsNot Nothing Then OldCurrentImage.Dispose()
             If League.GameDate = 0 Then
-                lblCurrentTeam.Text = TeamList.Item(doi(doe)).GetCityName & " " & TeamList.Item(doi(doe)).GetTeamName
+                lblCurrentTeam.Text = TeamList.Item(iPickOrder(iPickInRound)).GetCityName & " " & TeamList.Item(iPickOrder(iPickInRound)).GetTeamName
             Else
-                ' Outside GameDate 0, the team list index is doi's value plus 32.
-                lblCurrentTeam.Text = TeamList.Item(doi(doe) + 32).GetCityName & " " & TeamList.Item(doi(doe) + 32).GetTeamName
+                ' Outside GameDate 0, the team list index is iPickOrder's value plus 32.
+                lblCurrentTeam.Text = TeamList.Item(iPickOrder(iPickInRound) + 32).GetCityName & " " & TeamList.Item(iPickOrder(iPickInRound) + 32).GetTeamName
             End If
-            labCurrPickLabel.Text = "Round #" & dod & " - Pick #" & doe
+            labCurrPickLabel.Text = "Round #" & iCurrentRound & " - Pick #" & iPickInRound
         End If
         SortPlayers()
 

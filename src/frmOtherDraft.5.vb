@@ -4,47 +4,47 @@ Partial Public Class frmOtherDraft
     ' The readable names of the draft state that Load (frmOtherDraft.2.vb) fills.
     Private ReadOnly Property Pick As Short
         Get
-            Return dod
+            Return iCurrentRound
         End Get
     End Property
     Private ReadOnly Property PickInRound As Short
         Get
-            Return doe
+            Return iPickInRound
         End Get
     End Property
     Private ReadOnly Property PicksMade As Short
         Get
-            Return doh
+            Return iPoolSize
         End Get
     End Property
     Private ReadOnly Property Team As Short()
         Get
-            Return doi
+            Return iPickOrder
         End Get
     End Property
     Private ReadOnly Property TeamName As String(,)
         Get
-            Return BA0AA
+            Return sPickedNames
         End Get
     End Property
     Private ReadOnly Property SkipOwner As Boolean()
         Get
-            Return dol
+            Return bPicksByHand
         End Get
     End Property
-    Private ReadOnly Property PickArray As ae()
+    Private ReadOnly Property PickArray As teDraftee()
         Get
-            Return dom
+            Return tDraftPool
         End Get
     End Property
     Private ReadOnly Property DraftLabel As Label()
         Get
-            Return B00AA
+            Return labRosterLines
         End Get
     End Property
     Private ReadOnly Property DraftCheck As CheckBox()
         Get
-            Return dov
+            Return chkPositions
         End Get
     End Property
 

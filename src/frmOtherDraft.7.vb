@@ -1,7 +1,7 @@
 Partial Public Class frmOtherDraft
     Inherits System.Windows.Forms.Form
 
-    Private doo(5) As Short
+    Private iTopFivePIDs(5) As Short
 
     'positions 1-5 will be top five
 
@@ -12,61 +12,61 @@ Partial Public Class frmOtherDraft
 
         If txtIsDraftGoing.Text = "No" Then Exit Sub
 
-        If dop = False Then
+        If bCPUFinishing = False Then
             PlayNonLoopSound(True, "\audio\interface\beep.wav")
         End If
 
         Dim DraftingPast As Boolean = False
         ' When GameDate is 108, a team whose record at index +32 already holds 15 or more players
         ' gets no player. The pick still counts and the turn still advances.
-        If League.GameDate = 108 AndAlso TeamList(doi(doe) + 32).NumPlayers >= 15 Then
+        If League.GameDate = 108 AndAlso TeamList(iPickOrder(iPickInRound) + 32).NumPlayers >= 15 Then
             DraftingPast = True
         End If
 
         ' A selected PID of 0 means nothing was chosen, so the pick passes. Both branches advance
-        ' doe and clear the selection before refreshing.
+        ' iPickInRound and clear the selection before refreshing.
         If txtSelectedPlayer.Text <> 0 Then
             'assign player to place here
             If DraftingPast = False Then
-                For j As Integer = 1 To doh
-                    If dom(j).PID = CDbl(txtSelectedPlayer.Text) Then
+                For j As Integer = 1 To iPoolSize
+                    If tDraftPool(j).PID = CDbl(txtSelectedPlayer.Text) Then
 
-                        newplayer = dom(j).FirstName & " " & dom(j).LastName
+                        newplayer = tDraftPool(j).FirstName & " " & tDraftPool(j).LastName
 
                         ' Names longer than 16 characters in total are cut to an initial. For
                         ' example, 11 + 10 letters gives "C. Washington".
-                        If Len(dom(j).FirstName) + Len(dom(j).LastName) > 16 Then
-                            newplayer = Trim(Mid$(dom(j).FirstName, 1, 1)) & ". " & dom(j).LastName
+                        If Len(tDraftPool(j).FirstName) + Len(tDraftPool(j).LastName) > 16 Then
+                            newplayer = Trim(Mid$(tDraftPool(j).FirstName, 1, 1)) & ". " & tDraftPool(j).LastName
                         End If
 
-                        BA0AA(doi(doe), dod) = dom(j).Position & " " & newplayer
-                        CA0A1(doi(doe), dod) = dom(j).College
-                        dom(j).Drafted = True
-                        dom(j).Team = doi(doe)
+                        sPickedNames(iPickOrder(iPickInRound), iCurrentRound) = tDraftPool(j).Position & " " & newplayer
+                        sPickedColleges(iPickOrder(iPickInRound), iCurrentRound) = tDraftPool(j).College
+                        tDraftPool(j).Drafted = True
+                        tDraftPool(j).Team = iPickOrder(iPickInRound)
 
                         ' At GameDate 0 the team is charged the prospect's own Contract. Otherwise
                         ' the record at index +32 gets a fixed one-year 35000 deal, and its cap
                         ' status is measured against 420000.
                         If League.GameDate = 0 Then
-                            TeamList(doi(doe)).TeamSalary = TeamList(doi(doe)).TeamSalary + dom(j).Contract
-                            TeamList(doi(doe)).CapStatus = League.SalaryCap - TeamList(doi(doe)).TeamSalary
+                            TeamList(iPickOrder(iPickInRound)).TeamSalary = TeamList(iPickOrder(iPickInRound)).TeamSalary + tDraftPool(j).Contract
+                            TeamList(iPickOrder(iPickInRound)).CapStatus = League.SalaryCap - TeamList(iPickOrder(iPickInRound)).TeamSalary
                         Else
-                            TeamList(doi(doe) + 32).TeamSalary = TeamList(doi(doe) + 32).TeamSalary + 35000
-                            TeamList(doi(doe) + 32).CapStatus = 420000 - TeamList(doi(doe) + 32).TeamSalary
-                            PlayerList(dom(j).PID).SetContractYear(35000, 1)
+                            TeamList(iPickOrder(iPickInRound) + 32).TeamSalary = TeamList(iPickOrder(iPickInRound) + 32).TeamSalary + 35000
+                            TeamList(iPickOrder(iPickInRound) + 32).CapStatus = 420000 - TeamList(iPickOrder(iPickInRound) + 32).TeamSalary
+                            PlayerList(tDraftPool(j).PID).SetContractYear(35000, 1)
 
-                            PlayerList(dom(j).PID).ContractYears = 1
-                            PlayerList(dom(j).PID).ContractYearsLeft = 1
-                            PlayerList(dom(j).PID).ContractValue = 35000
+                            PlayerList(tDraftPool(j).PID).ContractYears = 1
+                            PlayerList(tDraftPool(j).PID).ContractYearsLeft = 1
+                            PlayerList(tDraftPool(j).PID).ContractValue = 35000
 
-                            PlayerList(dom(j).PID).TeamID = doi(doe) + 32
+                            PlayerList(tDraftPool(j).PID).TeamID = iPickOrder(iPickInRound) + 32
                         End If
 
                         'jersey
-                        Dim okay As Boolean = JerseyCheck(doi(doe) + doq, dom(j).JerseyNum)
+                        Dim okay As Boolean = JerseyCheck(iPickOrder(iPickInRound) + iTeamIDOffset, tDraftPool(j).JerseyNum)
 
                         If okay = True Then
-                            jersey = dom(j).JerseyNum
+                            jersey = tDraftPool(j).JerseyNum
                         End If
 
                         ' This retries until JerseyCheck accepts a number. The range depends on
@@ -74,53 +74,53 @@ Partial Public Class frmOtherDraft
                         ' draws 40-54. For any other PositionNumber the same jersey is checked
                         ' again on each pass.
                         Do While okay = False
-                            If dom(j).PositionNumber = 1 Then
+                            If tDraftPool(j).PositionNumber = 1 Then
                                 jersey = CInt(Int(25 * Rnd()) + 1)
-                            ElseIf dom(j).PositionNumber = 2 Then
+                            ElseIf tDraftPool(j).PositionNumber = 2 Then
                                 jersey = CInt(Int(25 * Rnd()) + 1)
-                            ElseIf dom(j).PositionNumber = 3 Then
+                            ElseIf tDraftPool(j).PositionNumber = 3 Then
                                 jersey = CInt(Int(30 * Rnd()) + 15)
-                            ElseIf dom(j).PositionNumber = 4 Then
+                            ElseIf tDraftPool(j).PositionNumber = 4 Then
                                 jersey = CInt(Int(25 * Rnd()) + 30)
-                            ElseIf dom(j).PositionNumber = 5 Then
+                            ElseIf tDraftPool(j).PositionNumber = 5 Then
                                 jersey = CInt(Int(15 * Rnd()) + 40)
                             End If
 
-                            okay = JerseyCheck(doi(doe) + doq, jersey)
+                            okay = JerseyCheck(iPickOrder(iPickInRound) + iTeamIDOffset, jersey)
                         Loop
 
-                        dom(j).JerseyNum = jersey
+                        tDraftPool(j).JerseyNum = jersey
 
                         If League.GameDate = 0 Then
-                            ' In this branch the roster slot equals the round number dod, so
-                            ' NumPlayers is set to dod rather than incremented.
-                            TeamList(doi(doe)).NumPlayers = dod
-                            TeamList(doi(doe)).SetCurrentPlayers(dom(j).PID, dod)
-                            ' The ticker slot is NumTeams*(dod-1)+doe+1, and the label shows one
-                            ' less. For example, with 30 teams, round 2 and doe 4, the slot is 35
+                            ' In this branch the roster slot equals the round number iCurrentRound, so
+                            ' NumPlayers is set to iCurrentRound rather than incremented.
+                            TeamList(iPickOrder(iPickInRound)).NumPlayers = iCurrentRound
+                            TeamList(iPickOrder(iPickInRound)).SetCurrentPlayers(tDraftPool(j).PID, iCurrentRound)
+                            ' The ticker slot is NumTeams*(iCurrentRound-1)+iPickInRound+1, and the label shows one
+                            ' less. For example, with 30 teams, round 2 and iPickInRound 4, the slot is 35
                             ' and the text starts "34.".
-                            TickerList2(League.NumTeams * (dod - 1) + doe + 1) = CStr(League.NumTeams * (dod - 1) + doe) & ". " & UCase(TeamList(doi(doe)).GetCityName & " - " & dom(j).Position & " " & dom(j).FirstName & " " & dom(j).LastName & " - " & dom(j).College)
+                            TickerList2(League.NumTeams * (iCurrentRound - 1) + iPickInRound + 1) = CStr(League.NumTeams * (iCurrentRound - 1) + iPickInRound) & ". " & UCase(TeamList(iPickOrder(iPickInRound)).GetCityName & " - " & tDraftPool(j).Position & " " & tDraftPool(j).FirstName & " " & tDraftPool(j).LastName & " - " & tDraftPool(j).College)
                         Else
-                            TeamList(doi(doe) + 32).NumPlayers = TeamList(doi(doe) + 32).NumPlayers + 1
-                            TeamList(doi(doe) + 32).SetCurrentPlayers(dom(j).PID, TeamList(doi(doe) + 32).NumPlayers)
+                            TeamList(iPickOrder(iPickInRound) + 32).NumPlayers = TeamList(iPickOrder(iPickInRound) + 32).NumPlayers + 1
+                            TeamList(iPickOrder(iPickInRound) + 32).SetCurrentPlayers(tDraftPool(j).PID, TeamList(iPickOrder(iPickInRound) + 32).NumPlayers)
                         End If
 
-                        ' Setting j to doh ends the loop after the first prospect whose PID
+                        ' Setting j to iPoolSize ends the loop after the first prospect whose PID
                         ' matches.
-                        j = doh
+                        j = iPoolSize
 
                     End If
                 Next j
             End If
 
             'player drafted, let's move on
-            doe = doe + 1
+            iPickInRound = iPickInRound + 1
             txtSelectedPlayer.Text = 0
             txtLastColumn.Text = 0
             DraftListMake()
             ShowDraftBoard()
         Else
-            doe = doe + 1
+            iPickInRound = iPickInRound + 1
             txtSelectedPlayer.Text = 0
             txtLastColumn.Text = 0
             DraftListMake()
@@ -184,9 +184,9 @@ Partial Public Class frmOtherDraft
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         For j As Short = 1 To 5
-            If C00A1(j).Name = sender.Name Then
+            If labSuggestions(j).Name = sender.Name Then
 
-                If doo(j) > 0 Then
+                If iTopFivePIDs(j) > 0 Then
                     For jz As Short = 1 To 1800
                         PlayerOrder(jz) = 0
                     Next jz
@@ -194,10 +194,10 @@ Partial Public Class frmOtherDraft
                     ' PlayerOrder is filled with the five top players so the card can step through
                     ' them.
                     For jz As Short = 1 To 5
-                        PlayerOrder(jz) = doo(jz)
+                        PlayerOrder(jz) = iTopFivePIDs(jz)
                     Next jz
 
-                    frmPlayerCard.txtPID.Text = CStr(doo(j))
+                    frmPlayerCard.txtPID.Text = CStr(iTopFivePIDs(j))
                     frmPlayerCard.Visible = False
                     frmPlayerCard.FormatCard()
                     frmPlayerCard.ShowCard(j, True)
@@ -214,8 +214,8 @@ Partial Public Class frmOtherDraft
     Private Sub labTeamOrder_Click(ByVal sender As Object, ByVal e As System.EventArgs)
 
         For j As Short = 1 To 32
-            If dou(j).Name = sender.Name Then
-                dou(j).ForeColor = Color.Orange
+            If labTeamOrders(j).Name = sender.Name Then
+                labTeamOrders(j).ForeColor = Color.Orange
                 txtTeamsPicked.Text = Val(txtTeamsPicked.Text) + 1
 
                 If Val(txtTeamsPicked.Text) = 1 Then
@@ -225,17 +225,17 @@ Partial Public Class frmOtherDraft
 
                     ' The second click swaps the two teams' entries in the pick order. Choosing
                     ' the same team twice leaves the order unchanged.
-                    Dim qr As Short = doi(CInt(Val(txtTeam1.Text)))
-                    doi(CInt(Val(txtTeam1.Text))) = doi(CInt(Val(txtTeam2.Text)))
-                    doi(CInt(Val(txtTeam2.Text))) = qr
+                    Dim qr As Short = iPickOrder(CInt(Val(txtTeam1.Text)))
+                    iPickOrder(CInt(Val(txtTeam1.Text))) = iPickOrder(CInt(Val(txtTeam2.Text)))
+                    iPickOrder(CInt(Val(txtTeam2.Text))) = qr
 
                     txtTeamsPicked.Text = 0
                     txtTeam1.Text = 0
                     txtTeam2.Text = 0
 
                     'change colors back
-                    For k As Short = 1 To dog
-                        dou(k).ForeColor = Color.Gray
+                    For k As Short = 1 To iNumDraftTeams
+                        labTeamOrders(k).ForeColor = Color.Gray
                     Next k
 
                     PlaceInOrder()
@@ -245,13 +245,13 @@ Partial Public Class frmOtherDraft
 
     End Sub
 
-    Private Structure ad
+    Private Structure teTeamTraits
         Public Patience As String
         Public Spend As String
         Public DPressure As Short
     End Structure
 
-    Private Structure ae
+    Private Structure teDraftee
         Public PID As Short
         Public FirstName As String
         Public LastName As String

@@ -220,8 +220,8 @@ Partial Public Class frmOtherDraft
     ''' This array has 1501 slots (0 through 1500), far more than the 34-slot arrays around it. Do
     ''' not index it with the same bound as those arrays.
     ''' </summary>
-    Private IsBond(1500) As ae '检查内容文本否
-    Private Isdraft(33) As ad '检查内容文本否
+    Private IsBond(1500) As teDraftee '检查内容文本否
+    Private Isdraft(33) As teTeamTraits '检查内容文本否
     ''' <summary>
     ''' CheckBs has 6 slots (0 through 5). Short elements start at 0 until something is assigned.
     ''' </summary>
