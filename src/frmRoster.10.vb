@@ -352,7 +352,7 @@ Partial Public Class frmRoster
 
         ' The first argument names the matching label array: 1 for etc, 2 ete, 3 etg, 4 eti, 5
         ' etk.
-        ewt(1, intPosition)
+        PlaceInSubMatrix(1, intPosition)
 
     End Sub
 
@@ -385,7 +385,7 @@ Partial Public Class frmRoster
 
         Next
 
-        ewt(2, intPosition)
+        PlaceInSubMatrix(2, intPosition)
 
     End Sub
 
@@ -417,7 +417,7 @@ Partial Public Class frmRoster
 
         Next
 
-        ewt(3, intPosition)
+        PlaceInSubMatrix(3, intPosition)
 
     End Sub
 
@@ -450,7 +450,7 @@ Partial Public Class frmRoster
 
         Next
 
-        ewt(4, intPosition)
+        PlaceInSubMatrix(4, intPosition)
 
     End Sub
 
@@ -482,7 +482,7 @@ Partial Public Class frmRoster
 
         Next
 
-        ewt(5, intPosition)
+        PlaceInSubMatrix(5, intPosition)
 
     End Sub
 

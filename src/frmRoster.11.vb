@@ -8,7 +8,7 @@ Partial Public Class frmRoster
 	''' appearing twice in a column. Slot n shows its name and jersey in one label pair: 1 etd/etc,
 	''' 2 etf/ete, 3 eth/etg, 4 etj/eti, 5 etl/etk.
 	''' </summary>
-	Private Sub ewt(ByVal slot As Short, ByVal column As Short)
+	Private Sub PlaceInSubMatrix(ByVal slot As Short, ByVal column As Short)
 		Dim found As Boolean
         Dim foundSlot As Short
         Dim k As Short
@@ -207,7 +207,7 @@ Partial Public Class frmRoster
 	''' Opens the player card for the depth chart label that was clicked. The label is matched by
 	''' Name against B21AA(1 to 15). If nothing matches, index stays 0.
 	''' </summary>
-	Private Sub ewu(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub labPlayer_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim index As Short
 		Dim k As Short
 
@@ -241,9 +241,9 @@ Partial Public Class frmRoster
     End Sub
 
 	''' <summary>
-	''' Accepts a drag over a depth chart label as a move. The drop itself is handled in eww.
+	''' Accepts a drag over a depth chart label as a move. The drop itself is handled in labPlayer_DragDrop.
 	''' </summary>
-	Private Sub ewv(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+	Private Sub labPlayer_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
 		Dim index As Short
 		Dim k As Short
 
@@ -260,7 +260,7 @@ Partial Public Class frmRoster
     ''' Swaps the dragged player eru with whoever holds the depth chart slot of the label dropped
     ''' on. The swap updates both the label texts and the depth chart.
     ''' </summary>
-    Private Sub eww(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub labPlayer_DragDrop(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim allowed As Boolean
         Dim target As Short
         Dim k As Short
@@ -317,8 +317,8 @@ Partial Public Class frmRoster
 				SummerTeamList.Item(League.TeamLoaded).SetDepthChart(temp, target)
 			End If
 
-            ' C1AA1 runs only after a swap that was allowed.
-            C1AA1()
+            ' ShowDepthChart runs only after a swap that was allowed.
+            ShowDepthChart()
         End If
 
     End Sub
@@ -327,7 +327,7 @@ Partial Public Class frmRoster
     ''' Saves the sub-out value typed for depth chart slot 1 to 15 into that player's SubOut.
     ''' Nothing is written while esc is False.
     ''' </summary>
-    Private Sub ewx(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtSubOut_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim index As Short
         Dim k As Short
 
@@ -363,7 +363,7 @@ Partial Public Class frmRoster
 	''' the player in depth chart slot k. Checkbox k maps to slot k. Nothing is written while esc is
 	''' False.
 	''' </summary>
-	Private Sub ewy(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub chkPG_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim index As Short
 		Dim k As Short
 
@@ -381,7 +381,7 @@ Partial Public Class frmRoster
 		End If
 	End Sub
 
-	Private Sub ewz(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub chkSG_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim index As Short
 		Dim k As Short
 
@@ -399,7 +399,7 @@ Partial Public Class frmRoster
 		End If
 	End Sub
 
-	Private Sub exa(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub chkSF_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim index As Short
 		Dim k As Short
 
@@ -417,7 +417,7 @@ Partial Public Class frmRoster
 		End If
 	End Sub
 
-	Private Sub exb(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub chkPF_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim index As Short
 		Dim k As Short
 
@@ -435,7 +435,7 @@ Partial Public Class frmRoster
 		End If
 	End Sub
 
-	Private Sub exc(ByVal sender As Object, ByVal e As System.EventArgs)
+	Private Sub chkC_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 		Dim index As Short
 		Dim k As Short
 
@@ -518,10 +518,10 @@ Partial Public Class frmRoster
             Next i
         End If
 
-		C1AA1()
-		' B1AAA is run with cmbSituation as the sender, but only while fraSubMatrix is hidden.
+		ShowDepthChart()
+		' cmbSituation_SelectedIndexChanged is run with cmbSituation as the sender, but only while fraSubMatrix is hidden.
 		If Not fraSubMatrix.Visible Then
-            B1AAA(cmbSituation, New System.EventArgs())
+            cmbSituation_SelectedIndexChanged(cmbSituation, New System.EventArgs())
 		End If
 		ShowRosterOption()
 	End Sub

@@ -290,8 +290,8 @@ Partial Public Class frmRoster
 		If (TeamList.Item(League.TeamLoaded).GetCoachID(1) <> UserLoaded And League.LocalMode = True) Or (TeamList.Item(League.TeamLoaded).GMID <> UserLoaded And League.LocalMode = False) Or League.AutoDepth = True Then
 			RosterSetup.Initialize(League.TeamLoaded, False)
 		End If
-		C1AA1()
-		euv()
+		ShowDepthChart()
+		ClearSubMatrix()
 		' Empty slots get position 100 so they sort to the end. The bubble sort swaps only on a
 		' strict greater-than, so players at the same position keep their current order.
 		For frm = 1 To TeamList.Item(League.TeamLoaded).NumPlayers

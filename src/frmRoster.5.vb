@@ -94,22 +94,22 @@ Partial Public Class frmRoster
         For i = 1 To 15
             ' All 15 depth chart slots share one handler per event. The handler has to work out
             ' which slot raised the event from its sender.
-            AddHandler B21AA(i).DoubleClick, AddressOf ewu
-            AddHandler B21AA(i).DragOver, AddressOf ewv
-            AddHandler B21AA(i).DragDrop, AddressOf eww
+            AddHandler B21AA(i).DoubleClick, AddressOf labPlayer_DoubleClick
+            AddHandler B21AA(i).DragOver, AddressOf labPlayer_DragOver
+            AddHandler B21AA(i).DragDrop, AddressOf labPlayer_DragDrop
 
-            ' TextChanged also fires when Text is set from code, so filling these boxes runs ewx
+            ' TextChanged also fires when Text is set from code, so filling these boxes runs txtSubOut_TextChanged
             ' for each one.
-            AddHandler etq(i).TextChanged, AddressOf ewx
+            AddHandler etq(i).TextChanged, AddressOf txtSubOut_TextChanged
 
             ' CheckedChanged also fires when Checked is set from code, so loading a depth chart
             ' runs these handlers as well.
-            AddHandler C21A1(i).CheckedChanged, AddressOf ewy
-            AddHandler etm(i).CheckedChanged, AddressOf ewz
-            AddHandler etn(i).CheckedChanged, AddressOf exa
-            AddHandler eto(i).CheckedChanged, AddressOf exb
+            AddHandler C21A1(i).CheckedChanged, AddressOf chkPG_CheckedChanged
+            AddHandler etm(i).CheckedChanged, AddressOf chkSG_CheckedChanged
+            AddHandler etn(i).CheckedChanged, AddressOf chkSF_CheckedChanged
+            AddHandler eto(i).CheckedChanged, AddressOf chkPF_CheckedChanged
 
-            AddHandler etp(i).CheckedChanged, AddressOf exc
+            AddHandler etp(i).CheckedChanged, AddressOf chkC_CheckedChanged
 
         Next
 

@@ -213,12 +213,12 @@ Partial Public Class frmRoster
                 txtRosterOption.Text = "1"
             End If
         End If
-        ' The option view is redrawn before the depth chart (C1AA1) and the sub matrix (euv).
+        ' The option view is redrawn before the depth chart (ShowDepthChart) and the sub matrix (ClearSubMatrix).
         ShowRosterOption()
 
-        C1AA1()
+        ShowDepthChart()
 
-        euv()
+        ClearSubMatrix()
 
     End Sub
     ''' <summary>
@@ -490,7 +490,7 @@ Partial Public Class frmRoster
                 TeamList.Item(League.TeamLoaded).SetSubMatrix(TeamList.Item(League.TeamLoaded).GetLockedMatrix(Temp, Temp2), Temp, Temp2)
             Next Temp2
         Next Temp
-        euv()
+        ClearSubMatrix()
     End Sub
 
     Public Sub ShowRosterOption()
@@ -516,7 +516,7 @@ Partial Public Class frmRoster
                 If chkSummer.CheckState = CheckState.Checked Then
                     RulesSummer()
                 Else
-                    euw()
+                    FillGeneralGrid()
                 End If
 
             ElseIf txtRosterOption.Text = "2" Then  'Ratings option
@@ -550,7 +550,7 @@ Partial Public Class frmRoster
         ' the situation handler directly.
         If fraDepthChart.Visible = True Then
         ElseIf fraSubMatrix.Visible = True Then
-            B1AAA(cmbSituation, New System.EventArgs())
+            cmbSituation_SelectedIndexChanged(cmbSituation, New System.EventArgs())
         End If
 
     End Sub

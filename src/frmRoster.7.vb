@@ -25,14 +25,14 @@ Partial Public Class frmRoster
     ''' </summary>
     Dim esu As New ArrayList
 
-    Private Sub B1AAA(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbSituation.SelectedIndexChanged
+    Private Sub cmbSituation_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbSituation.SelectedIndexChanged
         Dim i As Short
 
         'Loads Submatrix
 
         DummyTeamList = Nothing
         ' When esp is True the summer roster is read instead of the regular one. The same choice
-        ' is made in C1AA1.
+        ' is made in ShowDepthChart.
         If esp = False Then
             DummyTeamList = TeamList
         Else
@@ -253,7 +253,7 @@ Partial Public Class frmRoster
 
     End Sub
 
-    Private Sub C1AA1()
+    Private Sub ShowDepthChart()
         Dim i As Short
         Dim notOnAffiliate As Boolean
         Dim j As Short
@@ -358,7 +358,7 @@ Partial Public Class frmRoster
 
     End Sub
 
-    Private Sub euv()
+    Private Sub ClearSubMatrix()
         Dim i As Short
         Dim j As Short
 
@@ -410,7 +410,7 @@ Partial Public Class frmRoster
         esu.Add(New ValueDescriptionPair(3, "4th Quarter"))
         esu.Add(New ValueDescriptionPair(4, "Special"))
         ' DisplayMember and ValueMember are set before DataSource because binding and the
-        ' SelectedIndex assignment raise SelectedIndexChanged. B1AAA multiplies SelectedValue, so
+        ' SelectedIndex assignment raise SelectedIndexChanged. cmbSituation_SelectedIndexChanged multiplies SelectedValue, so
         ' that value must already be the Value number.
         With cmbSituation
             .DisplayMember = "Description"
@@ -452,7 +452,7 @@ Partial Public Class frmRoster
 
         esc = True
     End Sub
-    Private Sub euw()
+    Private Sub FillGeneralGrid()
         Dim experience As Short
         Dim i As Short
         Dim fullName As String

@@ -10,7 +10,7 @@ Partial Public Class frmRoster
 
     ''' <summary>
     ''' Roster view of the summer roster. chkSummer has already put the summer players into esa, in
-    ''' position order; the list is built like the regular one (euw) but keeps esp set.
+    ''' position order; the list is built like the regular one (FillGeneralGrid) but keeps esp set.
     ''' </summary>
     Private Sub RulesSummer()
         Dim i As Short

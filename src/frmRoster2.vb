@@ -52,7 +52,7 @@ Partial Public Class frmRoster
 		Else
 			CRosterSetup.UpdateSubMatrix(League.TeamLoaded)
 		End If
-		euv()
+		ClearSubMatrix()
 	End Sub
 	
 	Private Sub butAssign_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butAssign.Click
@@ -91,10 +91,10 @@ Partial Public Class frmRoster
 							CRosterSummerSetup.Initialize((League.TeamLoaded), False)
 						End If
 						If fraDepthChart.Visible = True Then
-							C1AA1()
+							ShowDepthChart()
 						End If
 						If fraSubMatrix.Visible = True Then
-							euv()
+							ClearSubMatrix()
 						End If
 					End If
 				ElseIf TeamList.Item((TeamList.Item((League.TeamLoaded)).AffilID)).NumPlayers < 15 Then
@@ -184,7 +184,7 @@ Partial Public Class frmRoster
                                     PPosition = 15
                                 End If
                             Next PPosition
-                            C1AA1()
+                            ShowDepthChart()
                         End If
                     End If
                 End If
