@@ -10,7 +10,7 @@ Partial Public Class frmRoster
     Private Sub butRookieOption_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butRookieOption.Click
         modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        If eru > 0 Then
+        If iSelectedPID > 0 Then
             If butRookieOption.Text = "Rookie Option" Then
                 ComputeDemands()
                 ' Horizontal centring uses the background form's width but vertical centring uses
@@ -19,24 +19,24 @@ Partial Public Class frmRoster
                 fraRookieOption.Left = frmBackground.Width / 2 - fraRookieOption.Width / 2
                 fraRookieOption.Top = Me.Height / 2 - fraRookieOption.Height / 2
                 ' erx is set only on paths that show a panel, to the player that panel describes.
-                erx = eru
+                erx = iSelectedPID
                 ' Outside multiplayer, or when UserLoaded is 0, the option can be exercised here.
                 ' Otherwise the button is disabled and the text tells the user to email the
                 ' commissioner.
                 If Not League.IsMPLeague Or UserLoaded = 0 Then
                     ' A player with 2 contract years gains a 3rd season from the option; any other
                     ' count is treated as gaining the 4th and final one.
-                    If PlayerList.Item(eru).ContractYears = 2 Then
-                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". This will give him a 3rd season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 3rd year of the contract and you will be able to add a 4th year as well. If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. Remember that this option can only be picked up before October 1st of the player's second season."
+                    If PlayerList.Item(iSelectedPID).ContractYears = 2 Then
+                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 3rd season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 3rd year of the contract and you will be able to add a 4th year as well. If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. Remember that this option can only be picked up before October 1st of the player's second season."
                     Else
-                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". This will give him a 4th season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 4th and final year of this contract. If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. Remember that this option can only be picked up before October 1st of the player's third season."
+                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 4th season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 4th and final year of this contract. If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. Remember that this option can only be picked up before October 1st of the player's third season."
                     End If
                     butSignOption.Enabled = True
                 Else
-                    If PlayerList.Item(eru).ContractYears = 2 Then
-                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". This will give him a 3rd season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 3rd year of the contract and you will be able to add a 4th year as well. If you wish to pickup this option email your commissioner. Remember that this option can only be picked up before October 1st of the player's second season."
+                    If PlayerList.Item(iSelectedPID).ContractYears = 2 Then
+                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 3rd season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 3rd year of the contract and you will be able to add a 4th year as well. If you wish to pickup this option email your commissioner. Remember that this option can only be picked up before October 1st of the player's second season."
                     Else
-                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". This will give him a 4th season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 4th and final year of this contract. If you wish to pickup this option email your commissioner. Remember that this option can only be picked up before October 1st of the player's third season."
+                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 4th season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 4th and final year of this contract. If you wish to pickup this option email your commissioner. Remember that this option can only be picked up before October 1st of the player's third season."
                     End If
                     butSignOption.Enabled = False
                 End If
@@ -44,12 +44,12 @@ Partial Public Class frmRoster
             ElseIf butRookieOption.Text = "Team Option" Then
                 fraRookieOption.Left = frmBackground.Width / 2 - fraRookieOption.Width / 2
                 fraRookieOption.Top = Me.Height / 2 - fraRookieOption.Height / 2
-                erx = eru
+                erx = iSelectedPID
                 If Not League.IsMPLeague Or UserLoaded = 0 Then
-                    labRookieOption.Text = "You are about to pickup your team option on " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". This will cause him to play the final season of his contract for you this year for a salary of $" + Format(PlayerList.Item(eru).GetContractYear(1), "0,000") + ". If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. If you do not pick up the option now he will become a free agent after the day is processed."
+                    labRookieOption.Text = "You are about to pickup your team option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will cause him to play the final season of his contract for you this year for a salary of $" + Format(PlayerList.Item(iSelectedPID).GetContractYear(1), "0,000") + ". If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. If you do not pick up the option now he will become a free agent after the day is processed."
                     butSignOption.Enabled = True
                 Else
-                    labRookieOption.Text = "You are about to pickup your team option on " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". This will cause him to play the final season of his contract for you this year for a salary of $" + Format(PlayerList.Item(eru).GetContractYear(1), "0,000") + ". If you wish to pickup this option email your commissioner. If you do not pick up the option now he will become a free agent after the day is processed."
+                    labRookieOption.Text = "You are about to pickup your team option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will cause him to play the final season of his contract for you this year for a salary of $" + Format(PlayerList.Item(iSelectedPID).GetContractYear(1), "0,000") + ". If you wish to pickup this option email your commissioner. If you do not pick up the option now he will become a free agent after the day is processed."
                     butSignOption.Enabled = False
                 End If
                 fraRookieOption.Visible = True
@@ -63,7 +63,7 @@ Partial Public Class frmRoster
         ' The box is cleared on every click, even with no player selected, so a tick from an
         ' earlier offer does not carry over.
         chkRights.Checked = False
-        If eru > 0 Then
+        If iSelectedPID > 0 Then
             Dim savedSalary As Integer
             If butSignDraftPick.Text = "Sign Rookie" Then
                 ' Teams 1 to 32 get the 2nd round pick panel and teams above 48 get the Euro
@@ -74,12 +74,12 @@ Partial Public Class frmRoster
                     chkRights.Visible = True
                     fraSignPick.Left = frmBackground.Width / 2 - fraSignPick.Width / 2
                     fraSignPick.Top = Me.Height / 2 - fraSignPick.Height / 2
-                    erx = eru
+                    erx = iSelectedPID
                     If Not League.IsMPLeague Or UserLoaded = 0 Then
-                        labSignPick.Text = "You are about to sign your 2nd round draft choice " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". The contract will be worth $" + Format(League.GetLeagueMin(0), "0,000") + " for the first season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, click the 'Make Offer' button or press 'Cancel' to not sign the player at this time. You do not have to sign 2nd round picks. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned. You can also check the box and then click the 'Make Offer' button to allow the player to play overseas while you retain his rights."
+                        labSignPick.Text = "You are about to sign your 2nd round draft choice " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". The contract will be worth $" + Format(League.GetLeagueMin(0), "0,000") + " for the first season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, click the 'Make Offer' button or press 'Cancel' to not sign the player at this time. You do not have to sign 2nd round picks. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned. You can also check the box and then click the 'Make Offer' button to allow the player to play overseas while you retain his rights."
                         butSignPick.Enabled = True
                     Else
-                        labSignPick.Text = "You are about to sign your 2nd round draft choice " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". The contract will be worth $" + Format(League.GetLeagueMin(0), "0,000") + " for the first season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, email your commissioner the details of your contract offer. You do not have to sign 2nd round picks. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned."
+                        labSignPick.Text = "You are about to sign your 2nd round draft choice " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". The contract will be worth $" + Format(League.GetLeagueMin(0), "0,000") + " for the first season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, email your commissioner the details of your contract offer. You do not have to sign 2nd round picks. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned."
                         butSignPick.Enabled = False
                     End If
                     fraSignPick.Visible = True
@@ -89,18 +89,18 @@ Partial Public Class frmRoster
                     chkRights.Visible = False
                     fraSignPick.Left = frmBackground.Width / 2 - fraSignPick.Width / 2
                     fraSignPick.Top = Me.Height / 2 - fraSignPick.Height / 2
-                    erx = eru
+                    erx = iSelectedPID
                     ' The Euro offer is Credits times 3000 with a floor of 50,000. For example, 10
                     ' credits gives 30,000, which is raised to 50,000, and 25 credits gives
                     ' 75,000.
-                    offerAmount = Int(PlayerList.Item(eru).Credits * 3000)
+                    offerAmount = Int(PlayerList.Item(iSelectedPID).Credits * 3000)
                     If offerAmount < 50000 Then offerAmount = 50000
 
                     If Not League.IsMPLeague Or UserLoaded = 0 Then
-                        labSignPick.Text = "You are about to sign  " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " per season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, click the 'Make Offer' button or press 'Cancel' to not sign the player at this time. You do not have to sign this player. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned."
+                        labSignPick.Text = "You are about to sign  " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " per season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, click the 'Make Offer' button or press 'Cancel' to not sign the player at this time. You do not have to sign this player. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned."
                         butSignPick.Enabled = True
                     Else
-                        labSignPick.Text = "You are about to sign  " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " per season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, email your commissioner the details of your contract offer. You do not have to sign this player. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned."
+                        labSignPick.Text = "You are about to sign  " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " per season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, email your commissioner the details of your contract offer. You do not have to sign this player. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned."
                         butSignPick.Enabled = False
                     End If
                     ' esr is written only on the Euro path. The 2nd round and qualifying offer
@@ -115,26 +115,26 @@ Partial Public Class frmRoster
                 chkRights.Visible = False
                 fraSignPick.Left = frmBackground.Width / 2 - fraSignPick.Width / 2
                 fraSignPick.Top = Me.Height / 2 - fraSignPick.Height / 2
-                erx = eru
-                If PlayerList.Item(eru).BirdYears = 4 Then
-                    savedSalary = PlayerList.Item(eru).GetContractYear(1)
+                erx = iSelectedPID
+                If PlayerList.Item(iSelectedPID).BirdYears = 4 Then
+                    savedSalary = PlayerList.Item(iSelectedPID).GetContractYear(1)
                     ' The first contract year is lowered to 1/2.5 of itself only while
                     ' GetQualifyingOffer runs, then restored from savedSalary. For example,
                     ' 2,500,000 becomes 1,000,000 for the call. There is no Try, so if the call
                     ' throws, the lowered value stays on the player.
-                    PlayerList.Item(eru).SetContractYear(Int(PlayerList.Item(eru).GetContractYear(1) / 2.5), 1)
-                    offerAmount = GetQualifyingOffer(PlayerList.Item(eru).PlayerID)
-                    PlayerList.Item(eru).SetContractYear(savedSalary, 1)
+                    PlayerList.Item(iSelectedPID).SetContractYear(Int(PlayerList.Item(iSelectedPID).GetContractYear(1) / 2.5), 1)
+                    offerAmount = GetQualifyingOffer(PlayerList.Item(iSelectedPID).PlayerID)
+                    PlayerList.Item(iSelectedPID).SetContractYear(savedSalary, 1)
                 Else
                     ' Players whose BirdYears is not 4 get 96% of the current salary, truncated by
                     ' Int. For example, 1,000,000 gives 960,000.
-                    offerAmount = Int(PlayerList.Item(eru).GetContractYear(1) * 0.96)
+                    offerAmount = Int(PlayerList.Item(iSelectedPID).GetContractYear(1) * 0.96)
                 End If
                 If Not League.IsMPLeague Or UserLoaded = 0 Then
-                    labSignPick.Text = "You are about to sign make a qualifying offer to " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " and would be a one year contract if accepted. By making a qualifying offer this player will become a restricted free agent giving you the right to match any offer he receives. You also retain the right to negotiate a contract yourself with him or the player can accept this offer and become an unrestricted free agent next season. If you wish to proceed, click the 'Make Offer' button or press 'Cancel' to not sign the player at this time. If you do not make the qualifying offer the player will become an unrestricted free agent after the day is processed."
+                    labSignPick.Text = "You are about to sign make a qualifying offer to " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " and would be a one year contract if accepted. By making a qualifying offer this player will become a restricted free agent giving you the right to match any offer he receives. You also retain the right to negotiate a contract yourself with him or the player can accept this offer and become an unrestricted free agent next season. If you wish to proceed, click the 'Make Offer' button or press 'Cancel' to not sign the player at this time. If you do not make the qualifying offer the player will become an unrestricted free agent after the day is processed."
                     butSignPick.Enabled = True
                 Else
-                    labSignPick.Text = "You are about to sign make a qualifying offer to " + PlayerList.Item(eru).GetFirstName + " " + PlayerList.Item(eru).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " and would be a one year contract if accepted. By making a qualifying offer this player will become a restricted free agent giving you the right to match any offer he receives. You also retain the right to negotiate a contract yourself with him or the player can accept this offer and become an unrestricted free agent next season. If you wish to proceed, email your commissioner. If you do not make the qualifying offer the player will become an unrestricted free agent after the day is processed."
+                    labSignPick.Text = "You are about to sign make a qualifying offer to " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " and would be a one year contract if accepted. By making a qualifying offer this player will become a restricted free agent giving you the right to match any offer he receives. You also retain the right to negotiate a contract yourself with him or the player can accept this offer and become an unrestricted free agent next season. If you wish to proceed, email your commissioner. If you do not make the qualifying offer the player will become an unrestricted free agent after the day is processed."
                     butSignPick.Enabled = False
                 End If
                 fraSignPick.Visible = True
@@ -169,7 +169,7 @@ Partial Public Class frmRoster
     End Sub
 
     Private Sub frmRoster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        esd = False : esp = False
+        esd = False : bShowSummer = False
         MdiParent = frmBackground
         ' Image.FromFile throws if the file is missing, and it keeps the file open while the image
         ' is in use.

@@ -4,7 +4,7 @@ Option Explicit On
 Partial Public Class frmRoster
     Inherits System.Windows.Forms.Form
 
-    Private eru As Short
+    Private iSelectedPID As Short
     Private erx As Short
     Private BH0AA As Integer
     Private esr As Integer
@@ -17,7 +17,7 @@ Partial Public Class frmRoster
 
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         'get the selected player
-        eru = erx
+        iSelectedPID = erx
 
         Dim rc As DAO.Recordset
         Dim strTransaction As String
@@ -28,7 +28,7 @@ Partial Public Class frmRoster
 
             'picked up rookie option
 
-            With PlayerList(eru)
+            With PlayerList(iSelectedPID)
 
                 ' The new salary goes into the slot one past the remaining years. With 2 years
                 ' left it lands in year 3, then the count rises to 3. With any count other than 1
@@ -85,7 +85,7 @@ Partial Public Class frmRoster
             End With
 
             'add to transactions
-            strTransaction = "The " & TeamList(League.TeamLoaded).GetTeamName & " have picked up the rookie option on " & PlayerList(eru).GetFirstName & " " & PlayerList(eru).GetLastName
+            strTransaction = "The " & TeamList(League.TeamLoaded).GetTeamName & " have picked up the rookie option on " & PlayerList(iSelectedPID).GetFirstName & " " & PlayerList(iSelectedPID).GetLastName
 
             ' A separate in-memory record, alongside the database row written above.
             TransactionObj = New clsTransaction
@@ -98,13 +98,13 @@ Partial Public Class frmRoster
         ElseIf butRookieOption.Text = "Team Option" Then
 
             'pick up fourth year team option
-            With PlayerList(eru)
+            With PlayerList(iSelectedPID)
 
                 ' This branch writes no Transactions row, only the in-memory record.
                 .SetOptionType(0, 1)
 
                 'add to transactions
-                strTransaction = "The " & TeamList(League.TeamLoaded).GetTeamName & " have picked up the option on " & PlayerList(eru).GetFirstName & " " & PlayerList(eru).GetLastName & " for the final year of his contract"
+                strTransaction = "The " & TeamList(League.TeamLoaded).GetTeamName & " have picked up the option on " & PlayerList(iSelectedPID).GetFirstName & " " & PlayerList(iSelectedPID).GetLastName & " for the final year of his contract"
 
                 TransactionObj = New clsTransaction
                 TransactionObj.GameDate = League.GameDate
@@ -119,7 +119,7 @@ Partial Public Class frmRoster
 
         ' The selection is copied from erx at the start of each handler and cleared after the
         ' move.
-        eru = 0
+        iSelectedPID = 0
 
         Call ShowRosterOption()
 
@@ -136,7 +136,7 @@ Partial Public Class frmRoster
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         'get the selected player
-        eru = erx
+        iSelectedPID = erx
 
         If butSignDraftPick.Text = "Sign Rookie" Then
 
@@ -148,56 +148,56 @@ Partial Public Class frmRoster
 
                     ' Val reads leading digits only. Text like "abc" gives 0 years, and only year
                     ' 1 is still set.
-                    PlayerList(eru).ContractYears = Val(txtDraftPickYears.Text)
-                    PlayerList(eru).ContractYearsLeft = Val(txtDraftPickYears.Text)
-                    PlayerList(eru).SetContractYear(League.GetLeagueMin(0), 1)
+                    PlayerList(iSelectedPID).ContractYears = Val(txtDraftPickYears.Text)
+                    PlayerList(iSelectedPID).ContractYearsLeft = Val(txtDraftPickYears.Text)
+                    PlayerList(iSelectedPID).SetContractYear(League.GetLeagueMin(0), 1)
 
-                    If PlayerList(eru).ContractYears > 1 Then
+                    If PlayerList(iSelectedPID).ContractYears > 1 Then
 
                         ' Truncated 4% raise. A minimum of 500,000 gives 520,000. Year 3 uses the
                         ' second league minimum, not year 2's.
-                        PlayerList(eru).SetContractYear(Int(League.GetLeagueMin(0) * 1.04), 2)
+                        PlayerList(iSelectedPID).SetContractYear(Int(League.GetLeagueMin(0) * 1.04), 2)
 
-                        If PlayerList(eru).ContractYears > 2 Then
-                            PlayerList(eru).SetContractYear(Int(League.GetLeagueMin(1) * 1.04), 3)
+                        If PlayerList(iSelectedPID).ContractYears > 2 Then
+                            PlayerList(iSelectedPID).SetContractYear(Int(League.GetLeagueMin(1) * 1.04), 3)
                         End If
 
                     End If
 
                     ' Only the first three slots are summed, matching the most this code sets.
-                    PlayerList(eru).ContractValue = PlayerList(eru).GetContractYear(1) + PlayerList(eru).GetContractYear(2) + PlayerList(eru).GetContractYear(3)
-                    PlayerList(eru).RightsHeld = 0
+                    PlayerList(iSelectedPID).ContractValue = PlayerList(iSelectedPID).GetContractYear(1) + PlayerList(iSelectedPID).GetContractYear(2) + PlayerList(iSelectedPID).GetContractYear(3)
+                    PlayerList(iSelectedPID).RightsHeld = 0
 
                     ' Only the first season's salary counts toward the team total.
-                    TeamList(League.TeamLoaded).TeamSalary = TeamList(League.TeamLoaded).TeamSalary + PlayerList(eru).GetContractYear(1)
+                    TeamList(League.TeamLoaded).TeamSalary = TeamList(League.TeamLoaded).TeamSalary + PlayerList(iSelectedPID).GetContractYear(1)
                     TeamList(League.TeamLoaded).CapStatus = League.SalaryCap - TeamList(League.TeamLoaded).TeamSalary
 
                 Else
                     'retained rights
-                    PlayerList(eru).RightsHeld = League.TeamLoaded
+                    PlayerList(iSelectedPID).RightsHeld = League.TeamLoaded
 
                 End If
             ElseIf League.TeamLoaded > 48 Then
 
                 'D league
-                PlayerList(eru).ContractYears = Val(txtDraftPickYears.Text)
-                PlayerList(eru).ContractYearsLeft = Val(txtDraftPickYears.Text)
+                PlayerList(iSelectedPID).ContractYears = Val(txtDraftPickYears.Text)
+                PlayerList(iSelectedPID).ContractYearsLeft = Val(txtDraftPickYears.Text)
 
-                PlayerList(eru).SetContractYear(esr, 1)
+                PlayerList(iSelectedPID).SetContractYear(esr, 1)
 
-                If PlayerList(eru).ContractYears > 1 Then
+                If PlayerList(iSelectedPID).ContractYears > 1 Then
 
-                    PlayerList(eru).SetContractYear(esr, 2)
+                    PlayerList(iSelectedPID).SetContractYear(esr, 2)
 
-                    If PlayerList(eru).ContractYears > 2 Then
-                        PlayerList(eru).SetContractYear(esr, 3)
+                    If PlayerList(iSelectedPID).ContractYears > 2 Then
+                        PlayerList(iSelectedPID).SetContractYear(esr, 3)
                     End If
 
                 End If
 
-                PlayerList(eru).ContractValue = PlayerList(eru).GetContractYear(1) + PlayerList(eru).GetContractYear(2) + PlayerList(eru).GetContractYear(3)
+                PlayerList(iSelectedPID).ContractValue = PlayerList(iSelectedPID).GetContractYear(1) + PlayerList(iSelectedPID).GetContractYear(2) + PlayerList(iSelectedPID).GetContractYear(3)
 
-                TeamList(League.TeamLoaded).TeamSalary = TeamList(League.TeamLoaded).TeamSalary + PlayerList(eru).GetContractYear(1)
+                TeamList(League.TeamLoaded).TeamSalary = TeamList(League.TeamLoaded).TeamSalary + PlayerList(iSelectedPID).GetContractYear(1)
                 ' Cap room here is measured against the team's cash, not the league salary cap.
                 TeamList(League.TeamLoaded).CapStatus = TeamList(League.TeamLoaded).Cash - TeamList(League.TeamLoaded).TeamSalary
 
@@ -206,25 +206,25 @@ Partial Public Class frmRoster
         ElseIf butSignDraftPick.Text = "Qualifying Offer" Then
 
             'is it raised bird rights?
-            If PlayerList(eru).BirdYears = 4 Then
+            If PlayerList(iSelectedPID).BirdYears = 4 Then
 
                 ' Keep the old first-year salary so the team total can swap it for the new one.
                 ' For example, 1,000,000 becomes 400,000 at the 40% step before the offer replaces
                 ' it.
-                intBirdSalary = PlayerList(eru).GetContractYear(1)
+                intBirdSalary = PlayerList(iSelectedPID).GetContractYear(1)
 
                 'raised bird rights
-                PlayerList(eru).IsRFA = True
+                PlayerList(iSelectedPID).IsRFA = True
 
                 'set to conditional value; 40% (or 1/2.5)
-                PlayerList(eru).SetContractYear(Int(PlayerList(eru).GetContractYear(1) / 2.5), 1)
+                PlayerList(iSelectedPID).SetContractYear(Int(PlayerList(iSelectedPID).GetContractYear(1) / 2.5), 1)
 
                 ' The 40% value is already stored when the offer is looked up by PlayerID, and the
                 ' result then overwrites it.
-                intNewAmount = CInt(GetQualifyingOffer(PlayerList(eru).PlayerID))
+                intNewAmount = CInt(GetQualifyingOffer(PlayerList(iSelectedPID).PlayerID))
 
                 'set salary to the qualifying rate
-                PlayerList(eru).SetContractYear(intNewAmount, 1)
+                PlayerList(iSelectedPID).SetContractYear(intNewAmount, 1)
 
                 'add to the team salary and check salary cap status
                 TeamList(League.TeamLoaded).TeamSalary = TeamList(League.TeamLoaded).TeamSalary - intBirdSalary + intNewAmount
@@ -233,20 +233,20 @@ Partial Public Class frmRoster
                 ' cap.
                 TeamList(League.TeamLoaded).CapStatus = League.SalaryCap - TeamList(League.TeamLoaded).TeamSalary
 
-            ElseIf PlayerList(eru).BirdYears = 2 Then
+            ElseIf PlayerList(iSelectedPID).BirdYears = 2 Then
 
                 ' 96% truncated. For example, 1,000,000 becomes 960,000. For BirdYears other than
                 ' 4 or 2, no salary or IsRFA change is made, but the transaction below is still
                 ' recorded.
-                intBirdSalary = PlayerList(eru).GetContractYear(1)
+                intBirdSalary = PlayerList(iSelectedPID).GetContractYear(1)
 
                 'set to conditional value; 96% of previous year
-                intNewAmount = Int(PlayerList(eru).GetContractYear(1) * 0.96)
+                intNewAmount = Int(PlayerList(iSelectedPID).GetContractYear(1) * 0.96)
 
-                PlayerList(eru).IsRFA = True
+                PlayerList(iSelectedPID).IsRFA = True
 
                 'set salary to the qualifying rate
-                PlayerList(eru).SetContractYear(intNewAmount, 1)
+                PlayerList(iSelectedPID).SetContractYear(intNewAmount, 1)
 
                 'add to the team salary and check salary cap status
                 TeamList(League.TeamLoaded).TeamSalary = TeamList(League.TeamLoaded).TeamSalary - intBirdSalary + intNewAmount
@@ -257,18 +257,18 @@ Partial Public Class frmRoster
             'add to transactions
             Dim strTransaction As String
             ' Credited to the player's last team, not the loaded team.
-            strTransaction = "The " & TeamList(PlayerList(eru).LastTeamID).GetTeamName & " have extended a qualifying offer to restricted free agent " & PlayerList(eru).GetFirstName & " " & PlayerList(eru).GetLastName
+            strTransaction = "The " & TeamList(PlayerList(iSelectedPID).LastTeamID).GetTeamName & " have extended a qualifying offer to restricted free agent " & PlayerList(iSelectedPID).GetFirstName & " " & PlayerList(iSelectedPID).GetLastName
 
             TransactionObj = New clsTransaction
             TransactionObj.GameDate = League.GameDate
-            TransactionObj.TeamID = PlayerList(eru).LastTeamID
+            TransactionObj.TeamID = PlayerList(iSelectedPID).LastTeamID
             TransactionObj.Season = League.SeasonID
             TransactionObj.SetAction(strTransaction)
             TransactionList.Add(TransactionObj)
 
         End If
 
-        eru = 0
+        iSelectedPID = 0
         Call ShowRosterOption()
         fraSignPick.Visible = False
 
@@ -344,14 +344,14 @@ Partial Public Class frmRoster
         ' match, position 0 is passed on.
         For loopCounter As Short = 1 To 6
 
-            If etc(loopCounter).Name = e.name Then
+            If labPGNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
         Next
 
-        ' The first argument names the matching label array: 1 for etc, 2 ete, 3 etg, 4 eti, 5
-        ' etk.
+        ' The first argument names the matching label array: 1 for labPGNums, 2 labSGNums, 3 labSFNums, 4 labPFNums, 5
+        ' labCNums.
         PlaceInSubMatrix(1, intPosition)
 
     End Sub
@@ -362,7 +362,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If etc(loopCounter).Name = e.name Then
+            If labPGNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
@@ -379,7 +379,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If ete(loopCounter).Name = e.name Then
+            If labSGNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
@@ -395,7 +395,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If ete(loopCounter).Name = e.name Then
+            If labSGNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
@@ -411,7 +411,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If etg(loopCounter).Name = e.name Then
+            If labSFNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
@@ -427,7 +427,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If etg(loopCounter).Name = e.name Then
+            If labSFNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
@@ -444,7 +444,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If eti(loopCounter).Name = e.name Then
+            If labPFNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
@@ -460,7 +460,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If eti(loopCounter).Name = e.name Then
+            If labPFNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
@@ -476,7 +476,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If etk(loopCounter).Name = e.name Then
+            If labCNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 
@@ -492,7 +492,7 @@ Partial Public Class frmRoster
 
         For loopCounter As Short = 1 To 6
 
-            If etk(loopCounter).Name = e.name Then
+            If labCNums(loopCounter).Name = e.name Then
                 intPosition = loopCounter
             End If
 

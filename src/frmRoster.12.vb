@@ -8,7 +8,7 @@ Partial Public Class frmRoster
     ''' </summary>
     Private ReadOnly Property prevSortedcolumn As Short()
         Get
-            Return esa
+            Return iRosterPIDs
         End Get
     End Property
     ''' <summary>

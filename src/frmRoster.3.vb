@@ -10,10 +10,10 @@ Partial Public Class frmRoster
     ''' </summary>
     Private Property tn As Short
         Get
-            Return eru
+            Return iSelectedPID
         End Get
         Set(ByVal value As Short)
-            eru = value
+            iSelectedPID = value
         End Set
     End Property
     ''' <summary>
@@ -26,7 +26,7 @@ Partial Public Class frmRoster
     ''' </summary>
     Private ReadOnly Property TempID As Short()
         Get
-            Return esa
+            Return iRosterPIDs
         End Get
     End Property
 

@@ -12,10 +12,10 @@ Partial Public Class frmRoster
     ''' </summary>
     Private Property intPlayer As Short
         Get
-            Return eru
+            Return iSelectedPID
         End Get
         Set(ByVal value As Short)
-            eru = value
+            iSelectedPID = value
         End Set
     End Property
     Private Property intRenounced As Short

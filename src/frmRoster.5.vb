@@ -1,24 +1,24 @@
 Partial Public Class frmRoster
     Inherits System.Windows.Forms.Form
 
-    Dim esx As New DataTable
-    Dim esy As New DataTable
-    Dim esz As New DataTable
-    Dim eta As New DataTable
-    Dim etb As New DataTable
-    Dim B11AA As New DataTable
-    Dim C11A1 As New DataTable
+    Dim dtGeneral As New DataTable
+    Dim dtRatings As New DataTable
+    Dim dtStats1 As New DataTable
+    Dim dtStats2 As New DataTable
+    Dim dtStats3 As New DataTable
+    Dim dtContracts As New DataTable
+    Dim dtTeamStats As New DataTable
 
 
-    Dim etc() As Label, etd() As Label, ete() As Label, etf() As Label, etg() As Label, eth() As Label, eti() As Label, etj() As Label, etk() As Label, etl() As Label
-    Dim B21AA() As Label
-    Dim C21A1() As CheckBox 'the "Primary" That Can Play PG Checkbox
-    Dim etm() As CheckBox
-    Dim etn() As CheckBox
-    Dim eto() As CheckBox
-    Dim etp() As CheckBox
-    Dim etq() As TextBox
-    Dim etr() As Label
+    Dim labPGNums() As Label, labPGNames() As Label, labSGNums() As Label, labSGNames() As Label, labSFNums() As Label, labSFNames() As Label, labPFNums() As Label, labPFNames() As Label, labCNums() As Label, labCNames() As Label
+    Dim labDepthPlayers() As Label
+    Dim chkPGs() As CheckBox 'the "Primary" That Can Play PG Checkbox
+    Dim chkSGs() As CheckBox
+    Dim chkSFs() As CheckBox
+    Dim chkPFs() As CheckBox
+    Dim chkCs() As CheckBox
+    Dim txtSubOuts() As TextBox
+    Dim labCurrentInstructions() As Label
 
 
     ''' <summary>
@@ -31,43 +31,43 @@ Partial Public Class frmRoster
         Dim i As Short
         ' The loops below use indexes 1 to 6 for the matrix arrays and 1 to 15 for the depth chart
         ' arrays, and never touch index 0. Each array therefore needs at least 7 or 16 elements.
-        etc = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labPGNum", "")
-        etd = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labPGName", "")
-        ete = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labSGNum", "")
-        etf = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labSGName", "")
-        etg = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labSFNum", "")
-        eth = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labSFName", "")
-        eti = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labPFNum", "")
-        etj = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labPFName", "")
-        etk = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labCNum", "")
-        etl = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labCName", "")
-        B21AA = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "labPlayer", "")
-        C21A1 = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkPG", "")
-        etm = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkSG", "")
-        etn = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkSF", "")
-        eto = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkPF", "")
-        etp = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkC", "")
-        etq = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "txtSubOut", "")
-        etr = ControlArrayUtils.getControlArrayPanel(Me, fraStrategies, "labCurrentInstruction", "")
+        labPGNums = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labPGNum", "")
+        labPGNames = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labPGName", "")
+        labSGNums = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labSGNum", "")
+        labSGNames = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labSGName", "")
+        labSFNums = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labSFNum", "")
+        labSFNames = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labSFName", "")
+        labPFNums = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labPFNum", "")
+        labPFNames = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labPFName", "")
+        labCNums = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labCNum", "")
+        labCNames = ControlArrayUtils.getControlArrayPanel(Me, fraSubMatrix, "labCName", "")
+        labDepthPlayers = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "labPlayer", "")
+        chkPGs = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkPG", "")
+        chkSGs = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkSG", "")
+        chkSFs = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkSF", "")
+        chkPFs = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkPF", "")
+        chkCs = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "chkC", "")
+        txtSubOuts = ControlArrayUtils.getControlArrayPanel(Me, fraDepthChart, "txtSubOut", "")
+        labCurrentInstructions = ControlArrayUtils.getControlArrayPanel(Me, fraStrategies, "labCurrentInstruction", "")
 
 
         REM Change Locations of Label Arrays
         REM The loop is changing the labels from Panel to Form coordinants
         For i = 1 To 6
             ' The Location is assigned before the Parent, so after the move the same numbers are
-            ' read relative to fraSubMatrix's client area. Only the "Num" labels (etc, ete, etg,
-            ' eti, etk) are given fraSubMatrix as their parent here; the "Name" labels keep the
+            ' read relative to fraSubMatrix's client area. Only the "Num" labels (labPGNums, labSGNums, labSFNums,
+            ' labPFNums, labCNums) are given fraSubMatrix as their parent here; the "Name" labels keep the
             ' parent they already have.
-            etc(i).Location = Me.PointToClient(Me.PointToScreen(etc(i).Location))
-            etc(i).Parent = Me.fraSubMatrix
-            ete(i).Location = Me.PointToClient(Me.PointToScreen(ete(i).Location))
-            ete(i).Parent = Me.fraSubMatrix
-            etg(i).Location = Me.PointToClient(Me.PointToScreen(etg(i).Location))
-            etg(i).Parent = Me.fraSubMatrix
-            eti(i).Location = Me.PointToClient(Me.PointToScreen(eti(i).Location))
-            eti(i).Parent = Me.fraSubMatrix
-            etk(i).Location = Me.PointToClient(Me.PointToScreen(etk(i).Location))
-            etk(i).Parent = Me.fraSubMatrix
+            labPGNums(i).Location = Me.PointToClient(Me.PointToScreen(labPGNums(i).Location))
+            labPGNums(i).Parent = Me.fraSubMatrix
+            labSGNums(i).Location = Me.PointToClient(Me.PointToScreen(labSGNums(i).Location))
+            labSGNums(i).Parent = Me.fraSubMatrix
+            labSFNums(i).Location = Me.PointToClient(Me.PointToScreen(labSFNums(i).Location))
+            labSFNums(i).Parent = Me.fraSubMatrix
+            labPFNums(i).Location = Me.PointToClient(Me.PointToScreen(labPFNums(i).Location))
+            labPFNums(i).Parent = Me.fraSubMatrix
+            labCNums(i).Location = Me.PointToClient(Me.PointToScreen(labCNums(i).Location))
+            labCNums(i).Parent = Me.fraSubMatrix
         Next
 
         REM Add Drag_Over and Drag_Drop Events to the Play Locators
@@ -76,16 +76,16 @@ Partial Public Class frmRoster
         For i = 1 To 6
             ' Only the five "Num" label arrays receive drag handlers. Each position has its own
             ' DragOver and DragDrop handler, and all six slots of that position share them.
-            AddHandler etc(i).DragOver, AddressOf lblC1_DragOver
-            AddHandler ete(i).DragOver, AddressOf lblI1_DragOver
-            AddHandler etg(i).DragOver, AddressOf lblR1_DragOver
-            AddHandler eti(i).DragOver, AddressOf lblO1_DragOver
-            AddHandler etk(i).DragOver, AddressOf lblW1_DragOver
-            AddHandler etc(i).DragDrop, AddressOf lblC1_MouseDown
-            AddHandler ete(i).DragDrop, AddressOf lblI1_MouseDown
-            AddHandler etg(i).DragDrop, AddressOf lblR1_MouseDown
-            AddHandler eti(i).DragDrop, AddressOf lblO1_MouseDown
-            AddHandler etk(i).DragDrop, AddressOf lblW1_MouseDown
+            AddHandler labPGNums(i).DragOver, AddressOf lblC1_DragOver
+            AddHandler labSGNums(i).DragOver, AddressOf lblI1_DragOver
+            AddHandler labSFNums(i).DragOver, AddressOf lblR1_DragOver
+            AddHandler labPFNums(i).DragOver, AddressOf lblO1_DragOver
+            AddHandler labCNums(i).DragOver, AddressOf lblW1_DragOver
+            AddHandler labPGNums(i).DragDrop, AddressOf lblC1_MouseDown
+            AddHandler labSGNums(i).DragDrop, AddressOf lblI1_MouseDown
+            AddHandler labSFNums(i).DragDrop, AddressOf lblR1_MouseDown
+            AddHandler labPFNums(i).DragDrop, AddressOf lblO1_MouseDown
+            AddHandler labCNums(i).DragDrop, AddressOf lblW1_MouseDown
 
         Next
 
@@ -94,47 +94,47 @@ Partial Public Class frmRoster
         For i = 1 To 15
             ' All 15 depth chart slots share one handler per event. The handler has to work out
             ' which slot raised the event from its sender.
-            AddHandler B21AA(i).DoubleClick, AddressOf labPlayer_DoubleClick
-            AddHandler B21AA(i).DragOver, AddressOf labPlayer_DragOver
-            AddHandler B21AA(i).DragDrop, AddressOf labPlayer_DragDrop
+            AddHandler labDepthPlayers(i).DoubleClick, AddressOf labPlayer_DoubleClick
+            AddHandler labDepthPlayers(i).DragOver, AddressOf labPlayer_DragOver
+            AddHandler labDepthPlayers(i).DragDrop, AddressOf labPlayer_DragDrop
 
             ' TextChanged also fires when Text is set from code, so filling these boxes runs txtSubOut_TextChanged
             ' for each one.
-            AddHandler etq(i).TextChanged, AddressOf txtSubOut_TextChanged
+            AddHandler txtSubOuts(i).TextChanged, AddressOf txtSubOut_TextChanged
 
             ' CheckedChanged also fires when Checked is set from code, so loading a depth chart
             ' runs these handlers as well.
-            AddHandler C21A1(i).CheckedChanged, AddressOf chkPG_CheckedChanged
-            AddHandler etm(i).CheckedChanged, AddressOf chkSG_CheckedChanged
-            AddHandler etn(i).CheckedChanged, AddressOf chkSF_CheckedChanged
-            AddHandler eto(i).CheckedChanged, AddressOf chkPF_CheckedChanged
+            AddHandler chkPGs(i).CheckedChanged, AddressOf chkPG_CheckedChanged
+            AddHandler chkSGs(i).CheckedChanged, AddressOf chkSG_CheckedChanged
+            AddHandler chkSFs(i).CheckedChanged, AddressOf chkSF_CheckedChanged
+            AddHandler chkPFs(i).CheckedChanged, AddressOf chkPF_CheckedChanged
 
-            AddHandler etp(i).CheckedChanged, AddressOf chkC_CheckedChanged
+            AddHandler chkCs(i).CheckedChanged, AddressOf chkC_CheckedChanged
 
         Next
 
 
-        ' Every Columns.Add below throws if its table is still Nothing, so esx, esy, esz, eta,
-        ' etb, B11AA and C11A1 must already hold DataTables. Adding a name the table already has
+        ' Every Columns.Add below throws if its table is still Nothing, so dtGeneral, dtRatings, dtStats1, dtStats2,
+        ' dtStats3, dtContracts and dtTeamStats must already hold DataTables. Adding a name the table already has
         ' throws DuplicateNameException, so this setup can run only once per set of tables.
-        esx.Columns.Add("Num", GetType(Int16)) 'columnnumber 0
-        esx.Columns.Add("Pos", GetType(String)) 'columnnumber 1
-        esx.Columns.Add("Name", GetType(String)) 'columnnumber 2
-        esx.Columns.Add("HT", GetType(String)) 'columnnumber 3
-        esx.Columns.Add("WT", GetType(String)) 'columnnumber 4
-        esx.Columns.Add("Age", GetType(Int16))
-        esx.Columns.Add("Exp", GetType(Int16))
-        esx.Columns.Add("College", GetType(String))
-        esx.Columns.Add("id", GetType(Int32))
-        esx.Columns.Add("posid", GetType(Int16))
-        esx.Columns.Add("dht", GetType(Int16))
-        esx.Columns.Add("dwt", GetType(Int16))
-        esx.Columns.Add("lname", GetType(String))
+        dtGeneral.Columns.Add("Num", GetType(Int16)) 'columnnumber 0
+        dtGeneral.Columns.Add("Pos", GetType(String)) 'columnnumber 1
+        dtGeneral.Columns.Add("Name", GetType(String)) 'columnnumber 2
+        dtGeneral.Columns.Add("HT", GetType(String)) 'columnnumber 3
+        dtGeneral.Columns.Add("WT", GetType(String)) 'columnnumber 4
+        dtGeneral.Columns.Add("Age", GetType(Int16))
+        dtGeneral.Columns.Add("Exp", GetType(Int16))
+        dtGeneral.Columns.Add("College", GetType(String))
+        dtGeneral.Columns.Add("id", GetType(Int32))
+        dtGeneral.Columns.Add("posid", GetType(Int16))
+        dtGeneral.Columns.Add("dht", GetType(Int16))
+        dtGeneral.Columns.Add("dwt", GetType(Int16))
+        dtGeneral.Columns.Add("lname", GetType(String))
 
         ' The grids generate their columns from the bound table, so Columns(n) follows the order
         ' of the Add calls above. Inserting or reordering an Add shifts every width, visibility
         ' and alignment index that follows.
-        GeneralGridSource.DataSource = esx
+        GeneralGridSource.DataSource = dtGeneral
         GeneralGrid.DataSource = GeneralGridSource
         ' Indexes 0 to 7 are Num, Pos, Name, HT, WT, Age, Exp and College.
         GeneralGrid.Columns(0).Width = 30
@@ -159,37 +159,37 @@ Partial Public Class frmRoster
         GeneralGrid.Columns(6).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
         REM Now the Ratings Grid (Namely the Stats)
-        esy.Columns.Add("Pos", GetType(String))
-        esy.Columns.Add("Name", GetType(String))
-        esy.Columns.Add("FGI", GetType(Int16))
-        esy.Columns.Add("FGJ", GetType(Int16))
-        esy.Columns.Add("FT", GetType(Int16))
-        esy.Columns.Add("SCR", GetType(Int16))
-        esy.Columns.Add("PAS", GetType(Int16))
-        esy.Columns.Add("HDL", GetType(Int16))
-        esy.Columns.Add("ORB", GetType(Int16))
-        esy.Columns.Add("DRB", GetType(Int16))
-        esy.Columns.Add("DEF", GetType(Int16))
-        esy.Columns.Add("BLK", GetType(Int16))
-        esy.Columns.Add("STL", GetType(Int16))
-        esy.Columns.Add("DRFL", GetType(Int16))
-        esy.Columns.Add("DI", GetType(Int16))
-        esy.Columns.Add("IQ", GetType(Int16))
-        esy.Columns.Add("EN", GetType(Int16))
-        esy.Columns.Add("pid", GetType(Int16))
-        esy.Columns.Add("posid", GetType(Int16))
-        esy.Columns.Add("lname", GetType(String))
-        esy.Columns.Add("OVR", GetType(String))
-        esy.Columns.Add("rating", GetType(Int16))
+        dtRatings.Columns.Add("Pos", GetType(String))
+        dtRatings.Columns.Add("Name", GetType(String))
+        dtRatings.Columns.Add("FGI", GetType(Int16))
+        dtRatings.Columns.Add("FGJ", GetType(Int16))
+        dtRatings.Columns.Add("FT", GetType(Int16))
+        dtRatings.Columns.Add("SCR", GetType(Int16))
+        dtRatings.Columns.Add("PAS", GetType(Int16))
+        dtRatings.Columns.Add("HDL", GetType(Int16))
+        dtRatings.Columns.Add("ORB", GetType(Int16))
+        dtRatings.Columns.Add("DRB", GetType(Int16))
+        dtRatings.Columns.Add("DEF", GetType(Int16))
+        dtRatings.Columns.Add("BLK", GetType(Int16))
+        dtRatings.Columns.Add("STL", GetType(Int16))
+        dtRatings.Columns.Add("DRFL", GetType(Int16))
+        dtRatings.Columns.Add("DI", GetType(Int16))
+        dtRatings.Columns.Add("IQ", GetType(Int16))
+        dtRatings.Columns.Add("EN", GetType(Int16))
+        dtRatings.Columns.Add("pid", GetType(Int16))
+        dtRatings.Columns.Add("posid", GetType(Int16))
+        dtRatings.Columns.Add("lname", GetType(String))
+        dtRatings.Columns.Add("OVR", GetType(String))
+        dtRatings.Columns.Add("rating", GetType(Int16))
 
-        RatingsGridSource.DataSource = esy
+        RatingsGridSource.DataSource = dtRatings
         RatingsGrid.DataSource = RatingsGridSource
         RatingsGrid.Columns(0).Width = 25
         RatingsGrid.Columns(1).Width = 110
         RatingsGrid.Columns(2).Width = 34
         RatingsGrid.Columns(3).Width = 34
 
-        ' Indexes 4 to 16 run from FT through EN in esy's column order.
+        ' Indexes 4 to 16 run from FT through EN in dtRatings's column order.
         For i = 4 To 16
             RatingsGrid.Columns(i).Width = 32
         Next
@@ -208,42 +208,42 @@ Partial Public Class frmRoster
         RatingsGrid.Columns(20).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
 
-        REM StatsGrid 1 (esz) THE "GAME BY GAME" STATS
-        esz.Columns.Add("Name", GetType(String))
-        esz.Columns.Add("GP", GetType(Int16))
-        esz.Columns.Add("GS", GetType(Int16))
-        esz.Columns.Add("MIN", GetType(String))
-        esz.Columns.Add("PTS", GetType(String))
-        esz.Columns.Add("ORB", GetType(String))
-        esz.Columns.Add("DRB", GetType(String))
-        esz.Columns.Add("TOT", GetType(String))
-        esz.Columns.Add("AST", GetType(String))
-        esz.Columns.Add("STL", GetType(String))
-        esz.Columns.Add("BLK", GetType(String))
-        esz.Columns.Add("TO", GetType(String))
-        esz.Columns.Add("A/TO", GetType(String))
-        esz.Columns.Add("PF", GetType(String))
-        esz.Columns.Add("CHRG", GetType(String))
-        esz.Columns.Add("TECH", GetType(String))
-        esz.Columns.Add("pid", GetType(Int16))
+        REM StatsGrid 1 (dtStats1) THE "GAME BY GAME" STATS
+        dtStats1.Columns.Add("Name", GetType(String))
+        dtStats1.Columns.Add("GP", GetType(Int16))
+        dtStats1.Columns.Add("GS", GetType(Int16))
+        dtStats1.Columns.Add("MIN", GetType(String))
+        dtStats1.Columns.Add("PTS", GetType(String))
+        dtStats1.Columns.Add("ORB", GetType(String))
+        dtStats1.Columns.Add("DRB", GetType(String))
+        dtStats1.Columns.Add("TOT", GetType(String))
+        dtStats1.Columns.Add("AST", GetType(String))
+        dtStats1.Columns.Add("STL", GetType(String))
+        dtStats1.Columns.Add("BLK", GetType(String))
+        dtStats1.Columns.Add("TO", GetType(String))
+        dtStats1.Columns.Add("A/TO", GetType(String))
+        dtStats1.Columns.Add("PF", GetType(String))
+        dtStats1.Columns.Add("CHRG", GetType(String))
+        dtStats1.Columns.Add("TECH", GetType(String))
+        dtStats1.Columns.Add("pid", GetType(Int16))
         ' Each String display column from MIN to TECH has a Double partner of the same name with a
         ' "d" prefix, in the same order. Keep the two lists aligned when adding a stat.
-        esz.Columns.Add("dMIN", GetType(Double))
-        esz.Columns.Add("dPTS", GetType(Double))
-        esz.Columns.Add("dORB", GetType(Double))
-        esz.Columns.Add("dDRB", GetType(Double))
-        esz.Columns.Add("dTOT", GetType(Double))
-        esz.Columns.Add("dAST", GetType(Double))
-        esz.Columns.Add("dSTL", GetType(Double))
-        esz.Columns.Add("dBLK", GetType(Double))
-        esz.Columns.Add("dTO", GetType(Double))
-        esz.Columns.Add("dA/TO", GetType(Double))
-        esz.Columns.Add("dPF", GetType(Double))
-        esz.Columns.Add("dCHRG", GetType(Double))
-        esz.Columns.Add("dTECH", GetType(Double))
-        esz.Columns.Add("lname", GetType(String))
+        dtStats1.Columns.Add("dMIN", GetType(Double))
+        dtStats1.Columns.Add("dPTS", GetType(Double))
+        dtStats1.Columns.Add("dORB", GetType(Double))
+        dtStats1.Columns.Add("dDRB", GetType(Double))
+        dtStats1.Columns.Add("dTOT", GetType(Double))
+        dtStats1.Columns.Add("dAST", GetType(Double))
+        dtStats1.Columns.Add("dSTL", GetType(Double))
+        dtStats1.Columns.Add("dBLK", GetType(Double))
+        dtStats1.Columns.Add("dTO", GetType(Double))
+        dtStats1.Columns.Add("dA/TO", GetType(Double))
+        dtStats1.Columns.Add("dPF", GetType(Double))
+        dtStats1.Columns.Add("dCHRG", GetType(Double))
+        dtStats1.Columns.Add("dTECH", GetType(Double))
+        dtStats1.Columns.Add("lname", GetType(String))
 
-        StatsGrid1Source.DataSource = esz
+        StatsGrid1Source.DataSource = dtStats1
         StatsGrid1.DataSource = StatsGrid1Source
 
         ' Indexes 0 to 15 are Name, then GP through TECH. TECH, the last visible column, is
@@ -276,47 +276,47 @@ Partial Public Class frmRoster
         StatsGrid1.Columns(15).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
 
-        REM StatsGrid 2 (eta) FIELD GOAL STATS
-        eta.Columns.Add("Name", GetType(String))
-        eta.Columns.Add("FGM", GetType(String))
-        eta.Columns.Add("FGA", GetType(String))
-        eta.Columns.Add("FG%", GetType(String))
-        eta.Columns.Add("3PM", GetType(String))
-        eta.Columns.Add("3PA", GetType(String))
-        eta.Columns.Add("3P%", GetType(String))
-        eta.Columns.Add("FTM", GetType(String))
-        eta.Columns.Add("FTA", GetType(String))
-        eta.Columns.Add("FT%", GetType(String))
+        REM StatsGrid 2 (dtStats2) FIELD GOAL STATS
+        dtStats2.Columns.Add("Name", GetType(String))
+        dtStats2.Columns.Add("FGM", GetType(String))
+        dtStats2.Columns.Add("FGA", GetType(String))
+        dtStats2.Columns.Add("FG%", GetType(String))
+        dtStats2.Columns.Add("3PM", GetType(String))
+        dtStats2.Columns.Add("3PA", GetType(String))
+        dtStats2.Columns.Add("3P%", GetType(String))
+        dtStats2.Columns.Add("FTM", GetType(String))
+        dtStats2.Columns.Add("FTA", GetType(String))
+        dtStats2.Columns.Add("FT%", GetType(String))
 
-        eta.Columns.Add("FGIM", GetType(String))
-        eta.Columns.Add("FGIA", GetType(String))
-        eta.Columns.Add("FGI%", GetType(String))
-        eta.Columns.Add("FGJM", GetType(String))
-        eta.Columns.Add("FGJA", GetType(String))
-        eta.Columns.Add("FGJ%", GetType(String))
+        dtStats2.Columns.Add("FGIM", GetType(String))
+        dtStats2.Columns.Add("FGIA", GetType(String))
+        dtStats2.Columns.Add("FGI%", GetType(String))
+        dtStats2.Columns.Add("FGJM", GetType(String))
+        dtStats2.Columns.Add("FGJA", GetType(String))
+        dtStats2.Columns.Add("FGJ%", GetType(String))
 
-        eta.Columns.Add("pid", GetType(Int16))
+        dtStats2.Columns.Add("pid", GetType(Int16))
 
         ' The d-prefixed Doubles repeat the fifteen String columns from FGM to FGJ% in the same
         ' order.
-        eta.Columns.Add("dFGM", GetType(Double))
-        eta.Columns.Add("dFGA", GetType(Double))
-        eta.Columns.Add("dFG%", GetType(Double))
-        eta.Columns.Add("d3PM", GetType(Double))
-        eta.Columns.Add("d3PA", GetType(Double))
-        eta.Columns.Add("d3P%", GetType(Double))
-        eta.Columns.Add("dFTM", GetType(Double))
-        eta.Columns.Add("dFTA", GetType(Double))
-        eta.Columns.Add("dFT%", GetType(Double))
-        eta.Columns.Add("dFGIM", GetType(Double))
-        eta.Columns.Add("dFGIA", GetType(Double))
-        eta.Columns.Add("dFGI%", GetType(Double))
-        eta.Columns.Add("dFGJM", GetType(Double))
-        eta.Columns.Add("dFGJA", GetType(Double))
-        eta.Columns.Add("dFGJ%", GetType(Double))
-        eta.Columns.Add("lname", GetType(String))
+        dtStats2.Columns.Add("dFGM", GetType(Double))
+        dtStats2.Columns.Add("dFGA", GetType(Double))
+        dtStats2.Columns.Add("dFG%", GetType(Double))
+        dtStats2.Columns.Add("d3PM", GetType(Double))
+        dtStats2.Columns.Add("d3PA", GetType(Double))
+        dtStats2.Columns.Add("d3P%", GetType(Double))
+        dtStats2.Columns.Add("dFTM", GetType(Double))
+        dtStats2.Columns.Add("dFTA", GetType(Double))
+        dtStats2.Columns.Add("dFT%", GetType(Double))
+        dtStats2.Columns.Add("dFGIM", GetType(Double))
+        dtStats2.Columns.Add("dFGIA", GetType(Double))
+        dtStats2.Columns.Add("dFGI%", GetType(Double))
+        dtStats2.Columns.Add("dFGJM", GetType(Double))
+        dtStats2.Columns.Add("dFGJA", GetType(Double))
+        dtStats2.Columns.Add("dFGJ%", GetType(Double))
+        dtStats2.Columns.Add("lname", GetType(String))
 
-        StatsGrid2Source.DataSource = eta
+        StatsGrid2Source.DataSource = dtStats2
         StatsGrid2.DataSource = StatsGrid2Source
 
         ' Indexes 0 to 15 are Name, then FGM through FGJ%.
@@ -348,38 +348,38 @@ Partial Public Class frmRoster
         StatsGrid2.Columns(15).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
 
-        REM StatsGrid 3 (etb) ADVANCED STATISTICS
-        etb.Columns.Add("Name", GetType(String))
-        etb.Columns.Add("ON", GetType(String))
-        etb.Columns.Add("OFF", GetType(String))
-        etb.Columns.Add("NET", GetType(String))
-        etb.Columns.Add("DRVS", GetType(String))
-        etb.Columns.Add("DRVF", GetType(String))
-        etb.Columns.Add("STP%", GetType(String))
-        etb.Columns.Add("TOFC", GetType(String))
-        etb.Columns.Add("PTAL", GetType(String))
-        etb.Columns.Add("SHTF", GetType(String))
-        etb.Columns.Add("PA/SF", GetType(String))
-        etb.Columns.Add("TCHS", GetType(String))
-        etb.Columns.Add("TO/TCH", GetType(String))
-        etb.Columns.Add("A/TCH", GetType(String))
-        etb.Columns.Add("pid", GetType(Int16))
-        etb.Columns.Add("dON", GetType(Double))
-        etb.Columns.Add("dOFF", GetType(Double))
-        etb.Columns.Add("dNET", GetType(Double))
-        etb.Columns.Add("dDRVS", GetType(Double))
-        etb.Columns.Add("dDRVF", GetType(Double))
-        etb.Columns.Add("dSTP%", GetType(Double))
-        etb.Columns.Add("dTOFC", GetType(Double))
-        etb.Columns.Add("dPTAL", GetType(Double))
-        etb.Columns.Add("dSHTF", GetType(Double))
-        etb.Columns.Add("dPA/SF", GetType(Double))
-        etb.Columns.Add("dTCHS", GetType(Double))
-        etb.Columns.Add("dTO/TCH", GetType(Double))
-        etb.Columns.Add("dA/TCH", GetType(Double))
-        etb.Columns.Add("lname", GetType(String))
+        REM StatsGrid 3 (dtStats3) ADVANCED STATISTICS
+        dtStats3.Columns.Add("Name", GetType(String))
+        dtStats3.Columns.Add("ON", GetType(String))
+        dtStats3.Columns.Add("OFF", GetType(String))
+        dtStats3.Columns.Add("NET", GetType(String))
+        dtStats3.Columns.Add("DRVS", GetType(String))
+        dtStats3.Columns.Add("DRVF", GetType(String))
+        dtStats3.Columns.Add("STP%", GetType(String))
+        dtStats3.Columns.Add("TOFC", GetType(String))
+        dtStats3.Columns.Add("PTAL", GetType(String))
+        dtStats3.Columns.Add("SHTF", GetType(String))
+        dtStats3.Columns.Add("PA/SF", GetType(String))
+        dtStats3.Columns.Add("TCHS", GetType(String))
+        dtStats3.Columns.Add("TO/TCH", GetType(String))
+        dtStats3.Columns.Add("A/TCH", GetType(String))
+        dtStats3.Columns.Add("pid", GetType(Int16))
+        dtStats3.Columns.Add("dON", GetType(Double))
+        dtStats3.Columns.Add("dOFF", GetType(Double))
+        dtStats3.Columns.Add("dNET", GetType(Double))
+        dtStats3.Columns.Add("dDRVS", GetType(Double))
+        dtStats3.Columns.Add("dDRVF", GetType(Double))
+        dtStats3.Columns.Add("dSTP%", GetType(Double))
+        dtStats3.Columns.Add("dTOFC", GetType(Double))
+        dtStats3.Columns.Add("dPTAL", GetType(Double))
+        dtStats3.Columns.Add("dSHTF", GetType(Double))
+        dtStats3.Columns.Add("dPA/SF", GetType(Double))
+        dtStats3.Columns.Add("dTCHS", GetType(Double))
+        dtStats3.Columns.Add("dTO/TCH", GetType(Double))
+        dtStats3.Columns.Add("dA/TCH", GetType(Double))
+        dtStats3.Columns.Add("lname", GetType(String))
 
-        StatsGrid3Source.DataSource = etb
+        StatsGrid3Source.DataSource = dtStats3
         StatsGrid3.DataSource = StatsGrid3Source
 
         ' Indexes 0 to 13 are Name, then ON through A/TCH.
@@ -418,22 +418,22 @@ Partial Public Class frmRoster
         yr(3) = CStr(League.SeasonID + 2)
         yr(4) = CStr(League.SeasonID + 3)
 
-        B11AA.Columns.Add("Pos", GetType(String))
-        B11AA.Columns.Add("Name", GetType(String))
-        B11AA.Columns.Add("FAYR", GetType(String))
+        dtContracts.Columns.Add("Pos", GetType(String))
+        dtContracts.Columns.Add("Name", GetType(String))
+        dtContracts.Columns.Add("FAYR", GetType(String))
         ' These four column names are built at run time, so code elsewhere that looks up a
         ' contract column by name has to build the name from SeasonID the same way.
-        B11AA.Columns.Add(yr(1), GetType(String))
-        B11AA.Columns.Add(yr(2), GetType(String))
-        B11AA.Columns.Add(yr(3), GetType(String))
-        B11AA.Columns.Add(yr(4), GetType(String))
-        B11AA.Columns.Add("Total Value", GetType(String))
-        B11AA.Columns.Add("Bird", GetType(String))
-        B11AA.Columns.Add("pid", GetType(Int16))
-        B11AA.Columns.Add("posid", GetType(Int16))
-        B11AA.Columns.Add("lname", GetType(String))
+        dtContracts.Columns.Add(yr(1), GetType(String))
+        dtContracts.Columns.Add(yr(2), GetType(String))
+        dtContracts.Columns.Add(yr(3), GetType(String))
+        dtContracts.Columns.Add(yr(4), GetType(String))
+        dtContracts.Columns.Add("Total Value", GetType(String))
+        dtContracts.Columns.Add("Bird", GetType(String))
+        dtContracts.Columns.Add("pid", GetType(Int16))
+        dtContracts.Columns.Add("posid", GetType(Int16))
+        dtContracts.Columns.Add("lname", GetType(String))
 
-        ContractsGridSource.DataSource = B11AA
+        ContractsGridSource.DataSource = dtContracts
         ContractsGrid.DataSource = ContractsGridSource
 
         ' Indexes 3 to 6 are the four season columns and index 7 is "Total Value", all 88 wide.
@@ -459,50 +459,50 @@ Partial Public Class frmRoster
         ContractsGrid.Columns(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Dim z As Short
         ' This loop reads the live column count, so it also covers the hidden pid, posid and lname
-        ' columns and any column added to B11AA later.
+        ' columns and any column added to dtContracts later.
         For z = 0 To ContractsGrid.Columns.Count - 1
             ContractsGrid.Columns(z).SortMode = DataGridViewColumnSortMode.NotSortable
         Next z
 
         REM *****TEAM STATS GRID STUFF
-        C11A1.Columns.Add("Team", GetType(String))
-        C11A1.Columns.Add("PPG", GetType(String))
-        C11A1.Columns.Add("FGM", GetType(String))
-        C11A1.Columns.Add("FGA", GetType(String))
-        C11A1.Columns.Add("FG%", GetType(String))
-        C11A1.Columns.Add("3PM", GetType(String))
-        C11A1.Columns.Add("3PA", GetType(String))
-        C11A1.Columns.Add("3P%", GetType(String))
-        C11A1.Columns.Add("FTM", GetType(String))
-        C11A1.Columns.Add("FTA", GetType(String))
-        C11A1.Columns.Add("FT%", GetType(String))
-        C11A1.Columns.Add("APG", GetType(String))
-        C11A1.Columns.Add("RPG", GetType(String))
-        C11A1.Columns.Add("BPG", GetType(String))
-        C11A1.Columns.Add("SPG", GetType(String))
-        C11A1.Columns.Add("TOPG", GetType(String))
-        C11A1.Columns.Add("PTS/100 POSS", GetType(String))
+        dtTeamStats.Columns.Add("Team", GetType(String))
+        dtTeamStats.Columns.Add("PPG", GetType(String))
+        dtTeamStats.Columns.Add("FGM", GetType(String))
+        dtTeamStats.Columns.Add("FGA", GetType(String))
+        dtTeamStats.Columns.Add("FG%", GetType(String))
+        dtTeamStats.Columns.Add("3PM", GetType(String))
+        dtTeamStats.Columns.Add("3PA", GetType(String))
+        dtTeamStats.Columns.Add("3P%", GetType(String))
+        dtTeamStats.Columns.Add("FTM", GetType(String))
+        dtTeamStats.Columns.Add("FTA", GetType(String))
+        dtTeamStats.Columns.Add("FT%", GetType(String))
+        dtTeamStats.Columns.Add("APG", GetType(String))
+        dtTeamStats.Columns.Add("RPG", GetType(String))
+        dtTeamStats.Columns.Add("BPG", GetType(String))
+        dtTeamStats.Columns.Add("SPG", GetType(String))
+        dtTeamStats.Columns.Add("TOPG", GetType(String))
+        dtTeamStats.Columns.Add("PTS/100 POSS", GetType(String))
 
         ' The d-prefixed Doubles repeat the sixteen String stat columns from PPG to "PTS/100 POSS"
         ' in the same order.
-        C11A1.Columns.Add("dPPG", GetType(Double))
-        C11A1.Columns.Add("dFGM", GetType(Double))
-        C11A1.Columns.Add("dFGA", GetType(Double))
-        C11A1.Columns.Add("dFG%", GetType(Double))
-        C11A1.Columns.Add("d3PM", GetType(Double))
-        C11A1.Columns.Add("d3PA", GetType(Double))
-        C11A1.Columns.Add("d3P%", GetType(Double))
-        C11A1.Columns.Add("dFTM", GetType(Double))
-        C11A1.Columns.Add("dFTA", GetType(Double))
-        C11A1.Columns.Add("dFT%", GetType(Double))
-        C11A1.Columns.Add("dAPG", GetType(Double))
-        C11A1.Columns.Add("dRPG", GetType(Double))
-        C11A1.Columns.Add("dBPG", GetType(Double))
-        C11A1.Columns.Add("dSPG", GetType(Double))
-        C11A1.Columns.Add("dTOPG", GetType(Double))
-        C11A1.Columns.Add("dPTS/100 POSS", GetType(Double))
+        dtTeamStats.Columns.Add("dPPG", GetType(Double))
+        dtTeamStats.Columns.Add("dFGM", GetType(Double))
+        dtTeamStats.Columns.Add("dFGA", GetType(Double))
+        dtTeamStats.Columns.Add("dFG%", GetType(Double))
+        dtTeamStats.Columns.Add("d3PM", GetType(Double))
+        dtTeamStats.Columns.Add("d3PA", GetType(Double))
+        dtTeamStats.Columns.Add("d3P%", GetType(Double))
+        dtTeamStats.Columns.Add("dFTM", GetType(Double))
+        dtTeamStats.Columns.Add("dFTA", GetType(Double))
+        dtTeamStats.Columns.Add("dFT%", GetType(Double))
+        dtTeamStats.Columns.Add("dAPG", GetType(Double))
+        dtTeamStats.Columns.Add("dRPG", GetType(Double))
+        dtTeamStats.Columns.Add("dBPG", GetType(Double))
+        dtTeamStats.Columns.Add("dSPG", GetType(Double))
+        dtTeamStats.Columns.Add("dTOPG", GetType(Double))
+        dtTeamStats.Columns.Add("dPTS/100 POSS", GetType(Double))
 
-        TeamStatsGridSource.DataSource = C11A1
+        TeamStatsGridSource.DataSource = dtTeamStats
         TeamStatsGrid.DataSource = TeamStatsGridSource
 
         ' Indexes 0 to 16 are Team, then PPG through "PTS/100 POSS".

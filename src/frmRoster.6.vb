@@ -5,53 +5,53 @@ Partial Public Class frmRoster
     Inherits System.Windows.Forms.Form
 
     Private erv As Short
-    Private esa(20) As Short
-    Private esb(20) As Short
+    Private iRosterPIDs(20) As Short
+    Private iRosterPositions(20) As Short
     Private esd As Boolean
     Private esi(32) As Short
     Private esm(32) As Double
-    Private esn As Boolean
-    Private eso As Boolean
-    Private esp As Boolean
-    Private est As New System.Collections.ArrayList
+    Private bCoachRights As Boolean
+    Private bGMRights As Boolean
+    Private bShowSummer As Boolean
+    Private alTeamChoices As New System.Collections.ArrayList
 
     ''' <summary>
-    ''' Sets eso and esn from ownership. With no user loaded (UserLoaded = 0) both are True. The GM
-    ''' gets eso, and also esn unless in local mode, where esn needs the GM to also be coach 1.
-    ''' Anyone else never gets eso, and gets esn only as coach 1.
+    ''' Sets bGMRights and bCoachRights from ownership. With no user loaded (UserLoaded = 0) both are True. The GM
+    ''' gets bGMRights, and also bCoachRights unless in local mode, where bCoachRights needs the GM to also be coach 1.
+    ''' Anyone else never gets bGMRights, and gets bCoachRights only as coach 1.
     ''' </summary>
     Public Sub FillForm()
         Dim Temp As Short
         'Backup check to ensure proper database ownership.
         If UserLoaded = 0 Then
-            eso = True
-            esn = True
+            bGMRights = True
+            bCoachRights = True
         ElseIf TeamList.Item(League.TeamLoaded).GMID = UserLoaded And League.LocalMode = False Then
-            eso = True
-            esn = True
+            bGMRights = True
+            bCoachRights = True
         ElseIf TeamList.Item(League.TeamLoaded).GMID = UserLoaded And League.LocalMode = True Then
-            eso = True
+            bGMRights = True
             If TeamList.Item(League.TeamLoaded).GetCoachID(1) > 0 Then
                 If TeamList.Item(League.TeamLoaded).GetCoachID(1) = UserLoaded Then
-                    esn = True
+                    bCoachRights = True
                 Else
-                    esn = False
+                    bCoachRights = False
                 End If
             Else
-                esn = False
+                bCoachRights = False
             End If
         Else
             If TeamList.Item(League.TeamLoaded).GetCoachID(1) > 0 Then
                 If TeamList.Item(League.TeamLoaded).GetCoachID(1) = UserLoaded Then
-                    eso = False
-                    esn = True
+                    bGMRights = False
+                    bCoachRights = True
                 Else
-                    eso = False
-                    esn = False
+                    bGMRights = False
+                    bCoachRights = False
                 End If
             Else
-                eso = False
-                esn = False
+                bGMRights = False
+                bCoachRights = False
             End If
         End If
 
@@ -65,19 +65,19 @@ Partial Public Class frmRoster
             imgTeamLogo1.Image = Nothing
         End If
 
-        ' Assumes NumPlayers is at most 20 and that esa/esb hold indexes 1 to 20. esa gets player
-        ' IDs and esb their positions.
+        ' Assumes NumPlayers is at most 20 and that iRosterPIDs/iRosterPositions hold indexes 1 to 20. iRosterPIDs gets player
+        ' IDs and iRosterPositions their positions.
         For Temp = 1 To TeamList.Item(League.TeamLoaded).NumPlayers
-            esa(Temp) = TeamList.Item(League.TeamLoaded).GetCurrentPlayers(Temp)
-            esb(Temp) = PlayerList.Item(esa(Temp)).Position
+            iRosterPIDs(Temp) = TeamList.Item(League.TeamLoaded).GetCurrentPlayers(Temp)
+            iRosterPositions(Temp) = PlayerList.Item(iRosterPIDs(Temp)).Position
         Next Temp
 
         If TeamList.Item(League.TeamLoaded).NumPlayers < 20 Then
             ' Empty slots get position 100, so the sort below moves them after every lower
             ' position code.
             For Temp = TeamList.Item(League.TeamLoaded).NumPlayers + 1 To 20
-                esa(Temp) = 0
-                esb(Temp) = 100
+                iRosterPIDs(Temp) = 0
+                iRosterPositions(Temp) = 100
             Next Temp
         End If
 
@@ -86,17 +86,17 @@ Partial Public Class frmRoster
         Dim i As Short
         Dim wrk As Short
         ' Bubble sort of 20 passes over 19 pairs. It only swaps on strict greater-than, so players
-        ' at the same position keep their roster order. esa moves with esb so each ID stays paired
+        ' at the same position keep their roster order. iRosterPIDs moves with iRosterPositions so each ID stays paired
         ' with its position.
         For x = 1 To 20
             For i = 1 To 19
-                If esb(i) > esb(i + 1) Then
-                    wrk = esb(i)
-                    esb(i) = esb(i + 1)
-                    esb(i + 1) = wrk
-                    wrk = esa(i)
-                    esa(i) = esa(i + 1)
-                    esa(i + 1) = wrk
+                If iRosterPositions(i) > iRosterPositions(i + 1) Then
+                    wrk = iRosterPositions(i)
+                    iRosterPositions(i) = iRosterPositions(i + 1)
+                    iRosterPositions(i + 1) = wrk
+                    wrk = iRosterPIDs(i)
+                    iRosterPIDs(i) = iRosterPIDs(i + 1)
+                    iRosterPIDs(i + 1) = wrk
                 End If
             Next i
         Next x
@@ -170,7 +170,7 @@ Partial Public Class frmRoster
             End If
         End With
 
-        If eso = True Then
+        If bGMRights = True Then
             ' Free-agent signing opens for GameDate 134 through 304, both ends included.
             If League.GameDate >= 134 And League.GameDate <= 304 Then
                 butSignFA.Enabled = True
@@ -275,7 +275,7 @@ Partial Public Class frmRoster
         League.LeagueLoaded = (cmbLeague.SelectedValue)
         ' The list is emptied and the data source dropped before refilling, so the combo binds to
         ' the new entries.
-        est.Clear()
+        alTeamChoices.Clear()
         cmbTeams.DataSource = Nothing
         cmbTeams.Items.Clear()
 
@@ -304,7 +304,7 @@ Partial Public Class frmRoster
 
             For Temp = 1 To League.NumTeams
                 tempstr = TeamNames(Temp)
-                est.Add(New ValueDescriptionPair(TeamIDs(Temp), tempstr))
+                alTeamChoices.Add(New ValueDescriptionPair(TeamIDs(Temp), tempstr))
             Next Temp
 
             With cmbTeams
@@ -312,13 +312,13 @@ Partial Public Class frmRoster
                 .ValueMember = "Value"
                 ' Binding the data source can raise cmbTeams.SelectedIndexChanged, which is
                 ' ignored unless esd is True.
-                .DataSource = est
+                .DataSource = alTeamChoices
             End With
 
             ' Selects the loaded team only if it is in this list. Otherwise the selection stays
             ' where the binding left it.
             For Temp = 0 To League.NumTeams - 1
-                If est.Item(Temp).value = League.TeamLoaded Then
+                If alTeamChoices.Item(Temp).value = League.TeamLoaded Then
                     cmbTeams.SelectedIndex = Temp
                 End If
             Next Temp
@@ -345,17 +345,17 @@ Partial Public Class frmRoster
 
             For Temp = 1 To 16
                 tempstr = TeamNames(Temp)
-                est.Add(New ValueDescriptionPair(TeamIDs(Temp), tempstr))
+                alTeamChoices.Add(New ValueDescriptionPair(TeamIDs(Temp), tempstr))
             Next Temp
 
             With cmbTeams
                 .DisplayMember = "Description"
                 .ValueMember = "Value"
-                .DataSource = est
+                .DataSource = alTeamChoices
             End With
 
             For Temp = 0 To 15
-                If est.Item(Temp).value = League.TeamLoaded Then
+                If alTeamChoices.Item(Temp).value = League.TeamLoaded Then
                     cmbTeams.SelectedIndex = Temp
                 End If
             Next Temp
@@ -387,18 +387,18 @@ Partial Public Class frmRoster
 
             For Temp = 1 To 8
                 tempstr = TeamNames(Temp)
-                est.Add(New ValueDescriptionPair(TeamIDs(Temp), tempstr))
+                alTeamChoices.Add(New ValueDescriptionPair(TeamIDs(Temp), tempstr))
             Next Temp
 
             With cmbTeams
                 .DisplayMember = "Description"
                 .ValueMember = "Value"
-                .DataSource = est
+                .DataSource = alTeamChoices
             End With
 
 
             For Temp = 0 To 7
-                If est.Item(Temp).value = League.TeamLoaded Then
+                If alTeamChoices.Item(Temp).value = League.TeamLoaded Then
                     cmbTeams.SelectedIndex = Temp
                 End If
             Next Temp
@@ -520,22 +520,22 @@ Partial Public Class frmRoster
                 End If
 
             ElseIf txtRosterOption.Text = "2" Then  'Ratings option
-                ' esp decides whether the check routine runs or the display is drawn straight
-                ' away. For Contracts, a True esp draws nothing here.
-                If esp = False Then
+                ' bShowSummer decides whether the check routine runs or the display is drawn straight
+                ' away. For Contracts, a True bShowSummer draws nothing here.
+                If bShowSummer = False Then
                     RatingsCheck()
                 Else
                     DisplayRatings()
                 End If
 
             ElseIf txtRosterOption.Text = "3" Then  'Stats option
-                If esp = False Then
+                If bShowSummer = False Then
                     StatCheck()
                 Else
                     DisplayStats()
                 End If
             ElseIf txtRosterOption.Text = "4" Then  'Contracts option
-                If esp = False Then
+                If bShowSummer = False Then
                     ContractCheck()
                 End If
             ElseIf txtRosterOption.Text = "5" Then  'Strategy option

@@ -12,18 +12,18 @@ Partial Public Class frmRoster
 
     'Depth
 
-    Dim esc As Boolean
+    Dim bDepthReady As Boolean
 
-    Dim ese As Short
+    Dim iLoadedSituation As Short
     ''' <summary>
     ''' Indexed as (column 1 to 5, row 1 to 6) and holding player IDs, with zero for an empty slot.
     ''' </summary>
-    Dim esf(5, 6) As Short 'Submatrix IDs
+    Dim iSubMatrixPIDs(5, 6) As Short 'Submatrix IDs
 
     ''' <summary>
     ''' The backing list bound to cmbSituation. It is rebuilt on every reset.
     ''' </summary>
-    Dim esu As New ArrayList
+    Dim alSituations As New ArrayList
 
     Private Sub cmbSituation_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbSituation.SelectedIndexChanged
         Dim i As Short
@@ -31,9 +31,9 @@ Partial Public Class frmRoster
         'Loads Submatrix
 
         DummyTeamList = Nothing
-        ' When esp is True the summer roster is read instead of the regular one. The same choice
+        ' When bShowSummer is True the summer roster is read instead of the regular one. The same choice
         ' is made in ShowDepthChart.
-        If esp = False Then
+        If bShowSummer = False Then
             DummyTeamList = TeamList
         Else
             DummyTeamList = SummerTeamList
@@ -50,50 +50,50 @@ Partial Public Class frmRoster
                         ' Slot index is SelectedValue * 6 + row, so each situation owns six slots.
                         ' For example, the 3rd quarter (value 2), row 4 reads slot 16, and Special
                         ' (value 4) reads slots 25 and 26.
-                        esf(1, i) = .GetSubMatrix(1, CShort(cmbSituation.SelectedValue * 6 + i))
-                        esf(2, i) = .GetSubMatrix(2, CShort(cmbSituation.SelectedValue * 6 + i))
-                        esf(3, i) = .GetSubMatrix(3, CShort(cmbSituation.SelectedValue * 6 + i))
-                        esf(4, i) = .GetSubMatrix(4, CShort(cmbSituation.SelectedValue * 6 + i))
-                        esf(5, i) = .GetSubMatrix(5, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(1, i) = .GetSubMatrix(1, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(2, i) = .GetSubMatrix(2, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(3, i) = .GetSubMatrix(3, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(4, i) = .GetSubMatrix(4, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(5, i) = .GetSubMatrix(5, CShort(cmbSituation.SelectedValue * 6 + i))
                     Next i
 
                     For i = 1 To 6
                         ' A value above zero is a player ID. Zero or below shows <EMPTY> with no
                         ' jersey number.
-                        If esf(1, i) > 0 Then
-                            etd(i).Text = PlayerList.Item(esf(1, i)).GetLastName()
-                            etc(i).Text = CStr(PlayerList.Item(esf(1, i)).JerseyNum)
+                        If iSubMatrixPIDs(1, i) > 0 Then
+                            labPGNames(i).Text = PlayerList.Item(iSubMatrixPIDs(1, i)).GetLastName()
+                            labPGNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(1, i)).JerseyNum)
                         Else
-                            etd(i).Text = "<EMPTY>"
-                            etc(i).Text = ""
+                            labPGNames(i).Text = "<EMPTY>"
+                            labPGNums(i).Text = ""
                         End If
-                        If esf(2, i) > 0 Then
-                            etf(i).Text = PlayerList.Item(esf(2, i)).GetLastName()
-                            ete(i).Text = CStr(PlayerList.Item(esf(2, i)).JerseyNum)
+                        If iSubMatrixPIDs(2, i) > 0 Then
+                            labSGNames(i).Text = PlayerList.Item(iSubMatrixPIDs(2, i)).GetLastName()
+                            labSGNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(2, i)).JerseyNum)
                         Else
-                            etf(i).Text = "<EMPTY>"
-                            ete(i).Text = ""
+                            labSGNames(i).Text = "<EMPTY>"
+                            labSGNums(i).Text = ""
                         End If
-                        If esf(3, i) > 0 Then
-                            eth(i).Text = PlayerList.Item(esf(3, i)).GetLastName()
-                            etg(i).Text = CStr(PlayerList.Item(esf(3, i)).JerseyNum)
+                        If iSubMatrixPIDs(3, i) > 0 Then
+                            labSFNames(i).Text = PlayerList.Item(iSubMatrixPIDs(3, i)).GetLastName()
+                            labSFNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(3, i)).JerseyNum)
                         Else
-                            eth(i).Text = "<EMPTY>"
-                            etg(i).Text = ""
+                            labSFNames(i).Text = "<EMPTY>"
+                            labSFNums(i).Text = ""
                         End If
-                        If esf(4, i) > 0 Then
-                            etj(i).Text = PlayerList.Item(esf(4, i)).GetLastName()
-                            eti(i).Text = CStr(PlayerList.Item(esf(4, i)).JerseyNum)
+                        If iSubMatrixPIDs(4, i) > 0 Then
+                            labPFNames(i).Text = PlayerList.Item(iSubMatrixPIDs(4, i)).GetLastName()
+                            labPFNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(4, i)).JerseyNum)
                         Else
-                            etj(i).Text = "<EMPTY>"
-                            eti(i).Text = ""
+                            labPFNames(i).Text = "<EMPTY>"
+                            labPFNums(i).Text = ""
                         End If
-                        If esf(5, i) > 0 Then
-                            etl(i).Text = PlayerList.Item(esf(5, i)).GetLastName()
-                            etk(i).Text = CStr(PlayerList.Item(esf(5, i)).JerseyNum)
+                        If iSubMatrixPIDs(5, i) > 0 Then
+                            labCNames(i).Text = PlayerList.Item(iSubMatrixPIDs(5, i)).GetLastName()
+                            labCNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(5, i)).JerseyNum)
                         Else
-                            etl(i).Text = "<EMPTY>"
-                            etk(i).Text = ""
+                            labCNames(i).Text = "<EMPTY>"
+                            labCNums(i).Text = ""
                         End If
                     Next i
                 Else
@@ -101,119 +101,119 @@ Partial Public Class frmRoster
                     ' entry from an earlier team does not linger.
                     fraSubMatrix.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/matrixe.res")
                     For i = 1 To 5
-                        esf(1, i) = .GetSubMatrix(1, CShort(cmbSituation.SelectedValue * 6 + i))
-                        esf(2, i) = .GetSubMatrix(2, CShort(cmbSituation.SelectedValue * 6 + i))
-                        esf(3, i) = .GetSubMatrix(3, CShort(cmbSituation.SelectedValue * 6 + i))
-                        esf(4, i) = .GetSubMatrix(4, CShort(cmbSituation.SelectedValue * 6 + i))
-                        esf(5, i) = .GetSubMatrix(5, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(1, i) = .GetSubMatrix(1, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(2, i) = .GetSubMatrix(2, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(3, i) = .GetSubMatrix(3, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(4, i) = .GetSubMatrix(4, CShort(cmbSituation.SelectedValue * 6 + i))
+                        iSubMatrixPIDs(5, i) = .GetSubMatrix(5, CShort(cmbSituation.SelectedValue * 6 + i))
                     Next i
                     For i = 1 To 5
-                        If esf(1, i) > 0 Then
-                            etd(i).Text = PlayerList.Item(esf(1, i)).GetLastName()
-                            etc(i).Text = CStr(PlayerList.Item(esf(1, i)).JerseyNum)
+                        If iSubMatrixPIDs(1, i) > 0 Then
+                            labPGNames(i).Text = PlayerList.Item(iSubMatrixPIDs(1, i)).GetLastName()
+                            labPGNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(1, i)).JerseyNum)
                         Else
-                            etd(i).Text = "<EMPTY>"
-                            etc(i).Text = ""
+                            labPGNames(i).Text = "<EMPTY>"
+                            labPGNums(i).Text = ""
                         End If
-                        If esf(2, i) > 0 Then
-                            etf(i).Text = PlayerList.Item(esf(2, i)).GetLastName()
-                            ete(i).Text = CStr(PlayerList.Item(esf(2, i)).JerseyNum)
+                        If iSubMatrixPIDs(2, i) > 0 Then
+                            labSGNames(i).Text = PlayerList.Item(iSubMatrixPIDs(2, i)).GetLastName()
+                            labSGNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(2, i)).JerseyNum)
                         Else
-                            etf(i).Text = "<EMPTY>"
-                            ete(i).Text = ""
+                            labSGNames(i).Text = "<EMPTY>"
+                            labSGNums(i).Text = ""
                         End If
-                        If esf(3, i) > 0 Then
-                            eth(i).Text = PlayerList.Item(esf(3, i)).GetLastName()
-                            etg(i).Text = CStr(PlayerList.Item(esf(3, i)).JerseyNum)
+                        If iSubMatrixPIDs(3, i) > 0 Then
+                            labSFNames(i).Text = PlayerList.Item(iSubMatrixPIDs(3, i)).GetLastName()
+                            labSFNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(3, i)).JerseyNum)
                         Else
-                            eth(i).Text = "<EMPTY>"
-                            etg(i).Text = ""
+                            labSFNames(i).Text = "<EMPTY>"
+                            labSFNums(i).Text = ""
                         End If
-                        If esf(4, i) > 0 Then
-                            etj(i).Text = PlayerList.Item(esf(4, i)).GetLastName()
-                            eti(i).Text = CStr(PlayerList.Item(esf(4, i)).JerseyNum)
+                        If iSubMatrixPIDs(4, i) > 0 Then
+                            labPFNames(i).Text = PlayerList.Item(iSubMatrixPIDs(4, i)).GetLastName()
+                            labPFNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(4, i)).JerseyNum)
                         Else
-                            etj(i).Text = "<EMPTY>"
-                            eti(i).Text = ""
+                            labPFNames(i).Text = "<EMPTY>"
+                            labPFNums(i).Text = ""
                         End If
-                        If esf(5, i) > 0 Then
-                            etl(i).Text = PlayerList.Item(esf(5, i)).GetLastName()
-                            etk(i).Text = CStr(PlayerList.Item(esf(5, i)).JerseyNum)
+                        If iSubMatrixPIDs(5, i) > 0 Then
+                            labCNames(i).Text = PlayerList.Item(iSubMatrixPIDs(5, i)).GetLastName()
+                            labCNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(5, i)).JerseyNum)
                         Else
-                            etl(i).Text = "<EMPTY>"
-                            etk(i).Text = ""
+                            labCNames(i).Text = "<EMPTY>"
+                            labCNums(i).Text = ""
                         End If
                     Next i
-                    etd(6).Text = ""
-                    etc(6).Text = ""
-                    etf(6).Text = ""
-                    ete(6).Text = ""
-                    eth(6).Text = ""
-                    etg(6).Text = ""
-                    etj(6).Text = ""
-                    eti(6).Text = ""
-                    etl(6).Text = ""
-                    etk(6).Text = ""
+                    labPGNames(6).Text = ""
+                    labPGNums(6).Text = ""
+                    labSGNames(6).Text = ""
+                    labSGNums(6).Text = ""
+                    labSFNames(6).Text = ""
+                    labSFNums(6).Text = ""
+                    labPFNames(6).Text = ""
+                    labPFNums(6).Text = ""
+                    labCNames(6).Text = ""
+                    labCNums(6).Text = ""
                 End If
             Else
                 ' Special uses only the first two rows. Rows 3 to 6 are blanked and their number
                 ' labels disabled further down.
                 fraSubMatrix.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/matrixo.res")
                 For i = 1 To 2
-                    esf(1, i) = .GetSubMatrix(1, CShort(cmbSituation.SelectedValue * 6 + i))
-                    esf(2, i) = .GetSubMatrix(2, CShort(cmbSituation.SelectedValue * 6 + i))
-                    esf(3, i) = .GetSubMatrix(3, CShort(cmbSituation.SelectedValue * 6 + i))
-                    esf(4, i) = .GetSubMatrix(4, CShort(cmbSituation.SelectedValue * 6 + i))
-                    esf(5, i) = .GetSubMatrix(5, CShort(cmbSituation.SelectedValue * 6 + i))
+                    iSubMatrixPIDs(1, i) = .GetSubMatrix(1, CShort(cmbSituation.SelectedValue * 6 + i))
+                    iSubMatrixPIDs(2, i) = .GetSubMatrix(2, CShort(cmbSituation.SelectedValue * 6 + i))
+                    iSubMatrixPIDs(3, i) = .GetSubMatrix(3, CShort(cmbSituation.SelectedValue * 6 + i))
+                    iSubMatrixPIDs(4, i) = .GetSubMatrix(4, CShort(cmbSituation.SelectedValue * 6 + i))
+                    iSubMatrixPIDs(5, i) = .GetSubMatrix(5, CShort(cmbSituation.SelectedValue * 6 + i))
                 Next i
                 For i = 1 To 2
-                    If esf(1, i) > 0 Then
-                        etd(i).Text = PlayerList.Item(esf(1, i)).GetLastName()
-                        etc(i).Text = CStr(PlayerList.Item(esf(1, i)).JerseyNum)
+                    If iSubMatrixPIDs(1, i) > 0 Then
+                        labPGNames(i).Text = PlayerList.Item(iSubMatrixPIDs(1, i)).GetLastName()
+                        labPGNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(1, i)).JerseyNum)
                     Else
-                        etd(i).Text = "<EMPTY>"
-                        etc(i).Text = ""
+                        labPGNames(i).Text = "<EMPTY>"
+                        labPGNums(i).Text = ""
                     End If
-                    If esf(2, i) > 0 Then
-                        etf(i).Text = PlayerList.Item(esf(2, i)).GetLastName()
-                        ete(i).Text = CStr(PlayerList.Item(esf(2, i)).JerseyNum)
+                    If iSubMatrixPIDs(2, i) > 0 Then
+                        labSGNames(i).Text = PlayerList.Item(iSubMatrixPIDs(2, i)).GetLastName()
+                        labSGNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(2, i)).JerseyNum)
                     Else
-                        etf(i).Text = "<EMPTY>"
-                        ete(i).Text = ""
+                        labSGNames(i).Text = "<EMPTY>"
+                        labSGNums(i).Text = ""
                     End If
-                    If esf(3, i) > 0 Then
-                        eth(i).Text = PlayerList.Item(esf(3, i)).GetLastName()
-                        etg(i).Text = CStr(PlayerList.Item(esf(3, i)).JerseyNum)
+                    If iSubMatrixPIDs(3, i) > 0 Then
+                        labSFNames(i).Text = PlayerList.Item(iSubMatrixPIDs(3, i)).GetLastName()
+                        labSFNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(3, i)).JerseyNum)
                     Else
-                        eth(i).Text = "<EMPTY>"
-                        etg(i).Text = ""
+                        labSFNames(i).Text = "<EMPTY>"
+                        labSFNums(i).Text = ""
                     End If
-                    If esf(4, i) > 0 Then
-                        etj(i).Text = PlayerList.Item(esf(4, i)).GetLastName()
-                        eti(i).Text = CStr(PlayerList.Item(esf(4, i)).JerseyNum)
+                    If iSubMatrixPIDs(4, i) > 0 Then
+                        labPFNames(i).Text = PlayerList.Item(iSubMatrixPIDs(4, i)).GetLastName()
+                        labPFNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(4, i)).JerseyNum)
                     Else
-                        etj(i).Text = "<EMPTY>"
-                        eti(i).Text = ""
+                        labPFNames(i).Text = "<EMPTY>"
+                        labPFNums(i).Text = ""
                     End If
-                    If esf(5, i) > 0 Then
-                        etl(i).Text = PlayerList.Item(esf(5, i)).GetLastName()
-                        etk(i).Text = CStr(PlayerList.Item(esf(5, i)).JerseyNum)
+                    If iSubMatrixPIDs(5, i) > 0 Then
+                        labCNames(i).Text = PlayerList.Item(iSubMatrixPIDs(5, i)).GetLastName()
+                        labCNums(i).Text = CStr(PlayerList.Item(iSubMatrixPIDs(5, i)).JerseyNum)
                     Else
-                        etl(i).Text = "<EMPTY>"
-                        etk(i).Text = ""
+                        labCNames(i).Text = "<EMPTY>"
+                        labCNums(i).Text = ""
                     End If
                 Next i
                 For i = 3 To 6
-                    etd(i).Text = " "
-                    etf(i).Text = " "
-                    eth(i).Text = " "
-                    etj(i).Text = " "
-                    etl(i).Text = " "
-                    etc(i).Text = " "
-                    ete(i).Text = " "
-                    etg(i).Text = " "
-                    eti(i).Text = " "
-                    etk(i).Text = " "
+                    labPGNames(i).Text = " "
+                    labSGNames(i).Text = " "
+                    labSFNames(i).Text = " "
+                    labPFNames(i).Text = " "
+                    labCNames(i).Text = " "
+                    labPGNums(i).Text = " "
+                    labSGNums(i).Text = " "
+                    labSFNums(i).Text = " "
+                    labPFNums(i).Text = " "
+                    labCNums(i).Text = " "
                 Next i
 
             End If
@@ -222,34 +222,34 @@ Partial Public Class frmRoster
         ' Rows 1 and 2 are used by every situation, so their number labels are always enabled.
         ' Rows 3 to 6 follow the situation index.
         For i = 1 To 2
-            etc(i).Enabled = True
-            ete(i).Enabled = True
-            etg(i).Enabled = True
-            eti(i).Enabled = True
-            etk(i).Enabled = True
+            labPGNums(i).Enabled = True
+            labSGNums(i).Enabled = True
+            labSFNums(i).Enabled = True
+            labPFNums(i).Enabled = True
+            labCNums(i).Enabled = True
         Next i
 
         If cmbSituation.SelectedIndex < 4 Then
             For i = 3 To 6
-                etc(i).Enabled = True
-                ete(i).Enabled = True
-                etg(i).Enabled = True
-                eti(i).Enabled = True
-                etk(i).Enabled = True
+                labPGNums(i).Enabled = True
+                labSGNums(i).Enabled = True
+                labSFNums(i).Enabled = True
+                labPFNums(i).Enabled = True
+                labCNums(i).Enabled = True
             Next i
         Else
             For i = 3 To 6
-                etc(i).Enabled = False
-                ete(i).Enabled = False
-                etg(i).Enabled = False
-                eti(i).Enabled = False
-                etk(i).Enabled = False
+                labPGNums(i).Enabled = False
+                labSGNums(i).Enabled = False
+                labSFNums(i).Enabled = False
+                labPFNums(i).Enabled = False
+                labCNums(i).Enabled = False
             Next i
         End If
 
-        ' Recorded after the grid is filled, so ese still holds the previous situation while the
+        ' Recorded after the grid is filled, so iLoadedSituation still holds the previous situation while the
         ' new one loads.
-        ese = cmbSituation.SelectedIndex
+        iLoadedSituation = cmbSituation.SelectedIndex
 
     End Sub
 
@@ -258,35 +258,35 @@ Partial Public Class frmRoster
         Dim notOnAffiliate As Boolean
         Dim j As Short
 
-        ' esc stays False while the depth rows are reset and refilled, and is set True only at the
+        ' bDepthReady stays False while the depth rows are reset and refilled, and is set True only at the
         ' end.
-        esc = False
+        bDepthReady = False
         ' Every row is cleared and disabled first, so slots that are empty for this team show
         ' nothing from a team loaded before.
         For i = 1 To 15
-            B21AA(i).Text = " "
-            B21AA(i).Enabled = False
-            C21A1(i).CheckState = System.Windows.Forms.CheckState.Unchecked
-            etm(i).CheckState = System.Windows.Forms.CheckState.Unchecked
-            etn(i).CheckState = System.Windows.Forms.CheckState.Unchecked
-            eto(i).CheckState = System.Windows.Forms.CheckState.Unchecked
-            etp(i).CheckState = System.Windows.Forms.CheckState.Unchecked
-            C21A1(i).Enabled = False
-            etm(i).Enabled = False
-            etn(i).Enabled = False
-            eto(i).Enabled = False
-            etp(i).Enabled = False
-            C21A1(i).Visible = True
-            etm(i).Visible = True
-            etn(i).Visible = True
-            eto(i).Visible = True
-            etp(i).Visible = True
-            etq(i).Text = " "
-            etq(i).Enabled = False
+            labDepthPlayers(i).Text = " "
+            labDepthPlayers(i).Enabled = False
+            chkPGs(i).CheckState = System.Windows.Forms.CheckState.Unchecked
+            chkSGs(i).CheckState = System.Windows.Forms.CheckState.Unchecked
+            chkSFs(i).CheckState = System.Windows.Forms.CheckState.Unchecked
+            chkPFs(i).CheckState = System.Windows.Forms.CheckState.Unchecked
+            chkCs(i).CheckState = System.Windows.Forms.CheckState.Unchecked
+            chkPGs(i).Enabled = False
+            chkSGs(i).Enabled = False
+            chkSFs(i).Enabled = False
+            chkPFs(i).Enabled = False
+            chkCs(i).Enabled = False
+            chkPGs(i).Visible = True
+            chkSGs(i).Visible = True
+            chkSFs(i).Visible = True
+            chkPFs(i).Visible = True
+            chkCs(i).Visible = True
+            txtSubOuts(i).Text = " "
+            txtSubOuts(i).Enabled = False
         Next i
 
         DummyTeamList = Nothing
-        If esp = False Then
+        If bShowSummer = False Then
             DummyTeamList = TeamList
         Else
             DummyTeamList = SummerTeamList
@@ -294,48 +294,48 @@ Partial Public Class frmRoster
         With DummyTeamList.Item(League.TeamLoaded)
             For i = 1 To 15
                 If .GetDepthChart(i) > 0 Then
-                    B21AA(i).Text = PlayerList.Item(.GetDepthChart(i)).GetFirstName & " " & PlayerList.Item(.GetDepthChart(i)).GetLastName
-                    B21AA(i).Enabled = True
+                    labDepthPlayers(i).Text = PlayerList.Item(.GetDepthChart(i)).GetFirstName & " " & PlayerList.Item(.GetDepthChart(i)).GetLastName
+                    labDepthPlayers(i).Enabled = True
 
-                    If PlayerList.Item(.GetDepthChart(i)).DepthPG = True Then C21A1(i).CheckState = System.Windows.Forms.CheckState.Checked
-                    If PlayerList.Item(.GetDepthChart(i)).DepthSG = True Then etm(i).CheckState = System.Windows.Forms.CheckState.Checked
-                    If PlayerList.Item(.GetDepthChart(i)).DepthSF = True Then etn(i).CheckState = System.Windows.Forms.CheckState.Checked
-                    If PlayerList.Item(.GetDepthChart(i)).DepthPF = True Then eto(i).CheckState = System.Windows.Forms.CheckState.Checked
-                    If PlayerList.Item(.GetDepthChart(i)).DepthC = True Then etp(i).CheckState = System.Windows.Forms.CheckState.Checked
+                    If PlayerList.Item(.GetDepthChart(i)).DepthPG = True Then chkPGs(i).CheckState = System.Windows.Forms.CheckState.Checked
+                    If PlayerList.Item(.GetDepthChart(i)).DepthSG = True Then chkSGs(i).CheckState = System.Windows.Forms.CheckState.Checked
+                    If PlayerList.Item(.GetDepthChart(i)).DepthSF = True Then chkSFs(i).CheckState = System.Windows.Forms.CheckState.Checked
+                    If PlayerList.Item(.GetDepthChart(i)).DepthPF = True Then chkPFs(i).CheckState = System.Windows.Forms.CheckState.Checked
+                    If PlayerList.Item(.GetDepthChart(i)).DepthC = True Then chkCs(i).CheckState = System.Windows.Forms.CheckState.Checked
 
-                    C21A1(i).Enabled = True
-                    etm(i).Enabled = True
-                    etn(i).Enabled = True
-                    eto(i).Enabled = True
-                    etp(i).Enabled = True
+                    chkPGs(i).Enabled = True
+                    chkSGs(i).Enabled = True
+                    chkSFs(i).Enabled = True
+                    chkPFs(i).Enabled = True
+                    chkCs(i).Enabled = True
 
-                    etq(i).Text = PlayerList.Item(.GetDepthChart(i)).SubOut
-                    etq(i).Enabled = True
+                    txtSubOuts(i).Text = PlayerList.Item(.GetDepthChart(i)).SubOut
+                    txtSubOuts(i).Enabled = True
                 Else
                     ' An empty slot keeps its name label enabled, but its position boxes and
                     ' SubOut field stay disabled.
-                    B21AA(i).Text = "<empty>"
-                    B21AA(i).Enabled = True
+                    labDepthPlayers(i).Text = "<empty>"
+                    labDepthPlayers(i).Enabled = True
                 End If
             Next i
         End With
 
-        ' Without esn, every row is made read-only, including the empty slots enabled above.
-        If esn = False Then
+        ' Without bCoachRights, every row is made read-only, including the empty slots enabled above.
+        If bCoachRights = False Then
             For i = 1 To 15
-                B21AA(i).Enabled = False
-                C21A1(i).Enabled = False
-                etm(i).Enabled = False
-                etn(i).Enabled = False
-                eto(i).Enabled = False
-                etp(i).Enabled = False
-                etq(i).Enabled = False
+                labDepthPlayers(i).Enabled = False
+                chkPGs(i).Enabled = False
+                chkSGs(i).Enabled = False
+                chkSFs(i).Enabled = False
+                chkPFs(i).Enabled = False
+                chkCs(i).Enabled = False
+                txtSubOuts(i).Enabled = False
             Next i
         End If
 
         ' Only for the regular roster of teams 1 to 32. The loop stops at 15 because there are
         ' only 15 depth rows, even when NumPlayers is larger.
-        If esp = False And League.TeamLoaded <= 32 Then
+        If bShowSummer = False And League.TeamLoaded <= 32 Then
             For i = 1 To TeamList.Item(League.TeamLoaded).NumPlayers
                 If i <= 15 Then
                     If TeamList.Item(League.TeamLoaded).GetDepthChart(i) > 0 Then
@@ -348,13 +348,13 @@ Partial Public Class frmRoster
                             End If
                         Next j
                         If notOnAffiliate = False Then
-                            B21AA(i).Enabled = False
+                            labDepthPlayers(i).Enabled = False
                         End If
                     End If
                 End If
             Next i
         End If
-        esc = True
+        bDepthReady = True
 
     End Sub
 
@@ -363,11 +363,11 @@ Partial Public Class frmRoster
         Dim j As Short
 
         ' -1 marks that no situation has been loaded since the reset.
-        ese = -1
-        esc = False
+        iLoadedSituation = -1
+        bDepthReady = False
         For i = 1 To 5
             For j = 1 To 6
-                esf(i, j) = 0
+                iSubMatrixPIDs(i, j) = 0
             Next j
         Next i
 
@@ -375,21 +375,21 @@ Partial Public Class frmRoster
         cmbSituation.Enabled = False
 
         For i = 1 To 6
-            etd(i).Text = " "
-            etf(i).Text = " "
-            eth(i).Text = " "
-            etj(i).Text = " "
-            etl(i).Text = " "
-            etc(i).Text = " "
-            ete(i).Text = " "
-            etg(i).Text = " "
-            eti(i).Text = " "
-            etk(i).Text = " "
-            etc(i).Enabled = False
-            ete(i).Enabled = False
-            etg(i).Enabled = False
-            eti(i).Enabled = False
-            etk(i).Enabled = False
+            labPGNames(i).Text = " "
+            labSGNames(i).Text = " "
+            labSFNames(i).Text = " "
+            labPFNames(i).Text = " "
+            labCNames(i).Text = " "
+            labPGNums(i).Text = " "
+            labSGNums(i).Text = " "
+            labSFNums(i).Text = " "
+            labPFNums(i).Text = " "
+            labCNums(i).Text = " "
+            labPGNums(i).Enabled = False
+            labSGNums(i).Enabled = False
+            labSFNums(i).Enabled = False
+            labPFNums(i).Enabled = False
+            labCNums(i).Enabled = False
         Next i
 
         butAISuggest.Enabled = False
@@ -397,25 +397,25 @@ Partial Public Class frmRoster
         butRestore.Enabled = False
         cmbSituation.Enabled = True
 
-        esu.Clear()
+        alSituations.Clear()
         ' The DataSource must be released first, because Items cannot be changed while the combo
         ' box is bound.
         cmbSituation.DataSource = Nothing
         cmbSituation.Items.Clear()
 
         'Add Items to the comboBox
-        esu.Add(New ValueDescriptionPair(0, "1st Quarter"))
-        esu.Add(New ValueDescriptionPair(1, "2nd Quarter"))
-        esu.Add(New ValueDescriptionPair(2, "3rd Quarter"))
-        esu.Add(New ValueDescriptionPair(3, "4th Quarter"))
-        esu.Add(New ValueDescriptionPair(4, "Special"))
+        alSituations.Add(New ValueDescriptionPair(0, "1st Quarter"))
+        alSituations.Add(New ValueDescriptionPair(1, "2nd Quarter"))
+        alSituations.Add(New ValueDescriptionPair(2, "3rd Quarter"))
+        alSituations.Add(New ValueDescriptionPair(3, "4th Quarter"))
+        alSituations.Add(New ValueDescriptionPair(4, "Special"))
         ' DisplayMember and ValueMember are set before DataSource because binding and the
         ' SelectedIndex assignment raise SelectedIndexChanged. cmbSituation_SelectedIndexChanged multiplies SelectedValue, so
         ' that value must already be the Value number.
         With cmbSituation
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = esu
+            .DataSource = alSituations
         End With
         cmbSituation.SelectedIndex = 0
 
@@ -443,14 +443,14 @@ Partial Public Class frmRoster
         'away games, only
         For i = 1 To 6
             ' AwayNoColor is stored as an OLE color value, hence FromOle.
-            etc(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
-            ete(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
-            etg(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
-            eti(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
-            etk(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
+            labPGNums(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
+            labSGNums(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
+            labSFNums(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
+            labPFNums(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
+            labCNums(i).ForeColor = System.Drawing.ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
         Next i
 
-        esc = True
+        bDepthReady = True
     End Sub
     Private Sub FillGeneralGrid()
         Dim experience As Short
@@ -459,15 +459,15 @@ Partial Public Class frmRoster
         Dim player As clsPlayer
         ' The list always shows the regular roster, so the summer flag is cleared before anything
         ' else reads it.
-        esp = False
+        bShowSummer = False
         'Clear Rows
-        esx.Clear()
+        dtGeneral.Clear()
 
-        ' esa is read from index 1 up to NumPlayers. Entries of zero or below are skipped, so gaps
+        ' iRosterPIDs is read from index 1 up to NumPlayers. Entries of zero or below are skipped, so gaps
         ' leave no blank rows.
         For i = 1 To TeamList.Item(League.TeamLoaded).NumPlayers
-            If esa(i) > 0 Then
-                player = PlayerList.Item(esa(i))
+            If iRosterPIDs(i) > 0 Then
+                player = PlayerList.Item(iRosterPIDs(i))
                 fullName = player.GetFirstName & " " & player.GetLastName
                 ' Injured players are marked by a " (+)" suffix on the name.
                 If player.InjuryID > 0 Then fullName = fullName & " (+)"
@@ -478,9 +478,9 @@ Partial Public Class frmRoster
                 Else
                     experience = player.GetExperience(2)
                 End If
-                ' The values must follow esx's column order. The trailing raw ID, position,
+                ' The values must follow dtGeneral's column order. The trailing raw ID, position,
                 ' height, weight and last name sit after the display text.
-                esx.Rows.Add(player.JerseyNum, ConvertPosition(player.Position), fullName, player.GetDisplayHeight(), CStr(player.Weight) & " lbs", player.Age, experience, player.GetCollege(), player.PlayerID, player.Position, player.Height, player.Weight, player.GetLastName)
+                dtGeneral.Rows.Add(player.JerseyNum, ConvertPosition(player.Position), fullName, player.GetDisplayHeight(), CStr(player.Weight) & " lbs", player.Age, experience, player.GetCollege(), player.PlayerID, player.Position, player.Height, player.Weight, player.GetLastName)
                 player = Nothing
             End If
         Next i

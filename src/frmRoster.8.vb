@@ -5,23 +5,23 @@ Partial Public Class frmRoster
 	
     Private Property TeamRosterPlayer As Short
         Get
-            Return eru
+            Return iSelectedPID
         End Get
         Set(ByVal value As Short)
-            eru = value
+            iSelectedPID = value
         End Set
     End Property
     Private Property RightClickPlayer As Short
         Get
-            Return eru
+            Return iSelectedPID
         End Get
         Set(ByVal value As Short)
-            eru = value
+            iSelectedPID = value
         End Set
     End Property
     Private ReadOnly Property SchedulePlayer As Short()
         Get
-            Return esa
+            Return iRosterPIDs
         End Get
     End Property
     Private Property statsTab As Short

@@ -4,10 +4,10 @@ Partial Public Class frmRoster
 
     Private Property MPlayerLoaded As Short
         Get
-            Return eru
+            Return iSelectedPID
         End Get
         Set(ByVal value As Short)
-            eru = value
+            iSelectedPID = value
         End Set
     End Property
     ''' <summary>
@@ -44,7 +44,7 @@ Partial Public Class frmRoster
     End Property
     Private ReadOnly Property TempPlayerOrder As Short()
         Get
-            Return esa
+            Return iRosterPIDs
         End Get
     End Property
     ''' <summary>
@@ -55,7 +55,7 @@ Partial Public Class frmRoster
     Dim CDList As New ArrayList
     Private ReadOnly Property ShopItem As System.Windows.Forms.Label()
         Get
-            Return etr
+            Return labCurrentInstructions
         End Get
     End Property
 

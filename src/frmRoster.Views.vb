@@ -9,18 +9,18 @@ Partial Public Class frmRoster
     Private PlayerItems As New ArrayList
 
     ''' <summary>
-    ''' Roster view of the summer roster. chkSummer has already put the summer players into esa, in
-    ''' position order; the list is built like the regular one (FillGeneralGrid) but keeps esp set.
+    ''' Roster view of the summer roster. chkSummer has already put the summer players into iRosterPIDs, in
+    ''' position order; the list is built like the regular one (FillGeneralGrid) but keeps bShowSummer set.
     ''' </summary>
     Private Sub RulesSummer()
         Dim i As Short
         Dim player As clsPlayer
 
-        esx.Clear()
+        dtGeneral.Clear()
         For i = 1 To 20
-            If esa(i) > 0 Then
-                player = PlayerList.Item(esa(i))
-                esx.Rows.Add(player.JerseyNum, ConvertPosition(player.Position), player.GetFirstName & " " & player.GetLastName, player.GetDisplayHeight(), CStr(player.Weight) & " lbs", player.Age, player.GetExperience(1), player.GetCollege(), player.PlayerID, player.Position, player.Height, player.Weight, player.GetLastName)
+            If iRosterPIDs(i) > 0 Then
+                player = PlayerList.Item(iRosterPIDs(i))
+                dtGeneral.Rows.Add(player.JerseyNum, ConvertPosition(player.Position), player.GetFirstName & " " & player.GetLastName, player.GetDisplayHeight(), CStr(player.Weight) & " lbs", player.Age, player.GetExperience(1), player.GetCollege(), player.PlayerID, player.Position, player.Height, player.Weight, player.GetLastName)
                 player = Nothing
             End If
         Next i
@@ -43,16 +43,16 @@ Partial Public Class frmRoster
     End Sub
 
     ''' <summary>
-    ''' Fills esy (RatingsGrid) with the current ratings of the players in esa, in esa order.
+    ''' Fills dtRatings (RatingsGrid) with the current ratings of the players in iRosterPIDs, in iRosterPIDs order.
     ''' </summary>
     Private Sub DisplayRatings()
         Dim i As Short
         Dim endurance As Short
 
-        esy.Clear()
+        dtRatings.Clear()
         For i = 1 To 20
-            If esa(i) > 0 Then
-                With PlayerList.Item(esa(i))
+            If iRosterPIDs(i) > 0 Then
+                With PlayerList.Item(iRosterPIDs(i))
                     ' Stamina on the 10 scale is shown as on the player card.
                     If League.DisplayMode = 0 Then
                         endurance = Int((.Endurance - 80) / 2)
@@ -60,7 +60,7 @@ Partial Public Class frmRoster
                     Else
                         endurance = .Endurance
                     End If
-                    esy.Rows.Add(ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, .GetFGI(3), .GetFGJ(3), .GetFT(3), .GetScoring(3), .GetPassing(3), .GetHandling(3), .GetOReb(3), .GetDReb(3), .GetDefender(3), .GetBlock(3), .GetSteal(3), .GetDrawFoul(3), .GetDiscipline(3), .GetBballIQ(3), endurance, .PlayerID, .Position, .GetLastName, Format(GetRating(.PlayerID) / 2, "0.0") & "/" & Format(GetRatingPot(.PlayerID) / 2, "0.0"), GetRating(.PlayerID))
+                    dtRatings.Rows.Add(ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, .GetFGI(3), .GetFGJ(3), .GetFT(3), .GetScoring(3), .GetPassing(3), .GetHandling(3), .GetOReb(3), .GetDReb(3), .GetDefender(3), .GetBlock(3), .GetSteal(3), .GetDrawFoul(3), .GetDiscipline(3), .GetBballIQ(3), endurance, .PlayerID, .Position, .GetLastName, Format(GetRating(.PlayerID) / 2, "0.0") & "/" & Format(GetRatingPot(.PlayerID) / 2, "0.0"), GetRating(.PlayerID))
                 End With
             End If
         Next i
@@ -83,7 +83,7 @@ Partial Public Class frmRoster
     End Sub
 
     ''' <summary>
-    ''' Fills the three stats tables for the players in esa and shows the grid of statsTab.
+    ''' Fills the three stats tables for the players in iRosterPIDs and shows the grid of statsTab.
     ''' statsType 1 is the season (the development league's list for teams 33 to 48), 2 the
     ''' post-season. statsTypeTab 1 shows per-game figures, 2 totals, 3 figures per 48 minutes.
     ''' </summary>
@@ -94,9 +94,9 @@ Partial Public Class frmRoster
         Dim sFormat As String
         Dim dValues(15) As Double
 
-        esz.Clear()
-        eta.Clear()
-        etb.Clear()
+        dtStats1.Clear()
+        dtStats2.Clear()
+        dtStats3.Clear()
 
         If statsType = 2 Then
             DummyStatsList = PlayoffStatsList
@@ -107,10 +107,10 @@ Partial Public Class frmRoster
         End If
 
         For i = 1 To 20
-            If esa(i) > 0 Then
+            If iRosterPIDs(i) > 0 Then
                 ' The lists are keyed by CStr(PlayerID); a player with no line in the list (no
                 ' post-season games) shows zeros, so every grid lists the whole roster.
-                stats = DummyStatsList.Item(CStr(esa(i)))
+                stats = DummyStatsList.Item(CStr(iRosterPIDs(i)))
                 If stats Is Nothing Then stats = New clsStat
                 ' Counting stats are divided by dFactor: games, 1 for totals, or minutes / 48.
                 If statsTypeTab = 2 Then
@@ -140,7 +140,7 @@ Partial Public Class frmRoster
                     dValues(11) = .Fouls / dFactor
                     dValues(12) = .Charges / dFactor
                     dValues(13) = .Techs / dFactor
-                    esz.Rows.Add(PlayerList.Item(esa(i)).GetFirstName & " " & PlayerList.Item(esa(i)).GetLastName, .G, .GS, Format(dValues(1), sFormat), Format(dValues(2), sFormat), Format(dValues(3), sFormat), Format(dValues(4), sFormat), Format(dValues(5), sFormat), Format(dValues(6), sFormat), Format(dValues(7), sFormat), Format(dValues(8), sFormat), Format(dValues(9), sFormat), Format(dValues(10), "0.00"), Format(dValues(11), sFormat), Format(dValues(12), sFormat), Format(dValues(13), sFormat), esa(i), dValues(1), dValues(2), dValues(3), dValues(4), dValues(5), dValues(6), dValues(7), dValues(8), dValues(9), dValues(10), dValues(11), dValues(12), dValues(13), PlayerList.Item(esa(i)).GetLastName)
+                    dtStats1.Rows.Add(PlayerList.Item(iRosterPIDs(i)).GetFirstName & " " & PlayerList.Item(iRosterPIDs(i)).GetLastName, .G, .GS, Format(dValues(1), sFormat), Format(dValues(2), sFormat), Format(dValues(3), sFormat), Format(dValues(4), sFormat), Format(dValues(5), sFormat), Format(dValues(6), sFormat), Format(dValues(7), sFormat), Format(dValues(8), sFormat), Format(dValues(9), sFormat), Format(dValues(10), "0.00"), Format(dValues(11), sFormat), Format(dValues(12), sFormat), Format(dValues(13), sFormat), iRosterPIDs(i), dValues(1), dValues(2), dValues(3), dValues(4), dValues(5), dValues(6), dValues(7), dValues(8), dValues(9), dValues(10), dValues(11), dValues(12), dValues(13), PlayerList.Item(iRosterPIDs(i)).GetLastName)
 
                     ' Field goal stats: makes and attempts follow the type, percentages do not.
                     dValues(1) = .FGM / dFactor
@@ -158,7 +158,7 @@ Partial Public Class frmRoster
                     dValues(13) = .FGJM / dFactor
                     dValues(14) = .FGJA / dFactor
                     dValues(15) = .FGJM / IIf(.FGJA > 0, .FGJA, 1)
-                    eta.Rows.Add(PlayerList.Item(esa(i)).GetFirstName & " " & PlayerList.Item(esa(i)).GetLastName, Format(dValues(1), sFormat), Format(dValues(2), sFormat), Format(dValues(3), ".000"), Format(dValues(4), sFormat), Format(dValues(5), sFormat), Format(dValues(6), ".000"), Format(dValues(7), sFormat), Format(dValues(8), sFormat), Format(dValues(9), ".000"), Format(dValues(10), sFormat), Format(dValues(11), sFormat), Format(dValues(12), ".000"), Format(dValues(13), sFormat), Format(dValues(14), sFormat), Format(dValues(15), ".000"), esa(i), dValues(1), dValues(2), dValues(3), dValues(4), dValues(5), dValues(6), dValues(7), dValues(8), dValues(9), dValues(10), dValues(11), dValues(12), dValues(13), dValues(14), dValues(15), PlayerList.Item(esa(i)).GetLastName)
+                    dtStats2.Rows.Add(PlayerList.Item(iRosterPIDs(i)).GetFirstName & " " & PlayerList.Item(iRosterPIDs(i)).GetLastName, Format(dValues(1), sFormat), Format(dValues(2), sFormat), Format(dValues(3), ".000"), Format(dValues(4), sFormat), Format(dValues(5), sFormat), Format(dValues(6), ".000"), Format(dValues(7), sFormat), Format(dValues(8), sFormat), Format(dValues(9), ".000"), Format(dValues(10), sFormat), Format(dValues(11), sFormat), Format(dValues(12), ".000"), Format(dValues(13), sFormat), Format(dValues(14), sFormat), Format(dValues(15), ".000"), iRosterPIDs(i), dValues(1), dValues(2), dValues(3), dValues(4), dValues(5), dValues(6), dValues(7), dValues(8), dValues(9), dValues(10), dValues(11), dValues(12), dValues(13), dValues(14), dValues(15), PlayerList.Item(iRosterPIDs(i)).GetLastName)
 
                     ' Advanced stats
                     dValues(1) = .OnFloor / dFactor
@@ -174,7 +174,7 @@ Partial Public Class frmRoster
                     dValues(11) = .Touches / dFactor
                     dValues(12) = .Turnovers / IIf(.Touches > 0, .Touches, 1)
                     dValues(13) = .Assists / IIf(.Touches > 0, .Touches, 1)
-                    etb.Rows.Add(PlayerList.Item(esa(i)).GetFirstName & " " & PlayerList.Item(esa(i)).GetLastName, Format(dValues(1), sFormat), Format(dValues(2), sFormat), Format(dValues(3), sFormat), Format(dValues(4), sFormat), Format(dValues(5), sFormat), Format(dValues(6), ".000"), Format(dValues(7), sFormat), Format(dValues(8), sFormat), Format(dValues(9), sFormat), Format(dValues(10), "0.00"), Format(dValues(11), sFormat), Format(dValues(12), ".000"), Format(dValues(13), ".000"), esa(i), dValues(1), dValues(2), dValues(3), dValues(4), dValues(5), dValues(6), dValues(7), dValues(8), dValues(9), dValues(10), dValues(11), dValues(12), dValues(13), PlayerList.Item(esa(i)).GetLastName)
+                    dtStats3.Rows.Add(PlayerList.Item(iRosterPIDs(i)).GetFirstName & " " & PlayerList.Item(iRosterPIDs(i)).GetLastName, Format(dValues(1), sFormat), Format(dValues(2), sFormat), Format(dValues(3), sFormat), Format(dValues(4), sFormat), Format(dValues(5), sFormat), Format(dValues(6), ".000"), Format(dValues(7), sFormat), Format(dValues(8), sFormat), Format(dValues(9), sFormat), Format(dValues(10), "0.00"), Format(dValues(11), sFormat), Format(dValues(12), ".000"), Format(dValues(13), ".000"), iRosterPIDs(i), dValues(1), dValues(2), dValues(3), dValues(4), dValues(5), dValues(6), dValues(7), dValues(8), dValues(9), dValues(10), dValues(11), dValues(12), dValues(13), PlayerList.Item(iRosterPIDs(i)).GetLastName)
                 End With
                 stats = Nothing
             End If
@@ -222,7 +222,7 @@ Partial Public Class frmRoster
     End Sub
 
     ''' <summary>
-    ''' Fills B11AA (ContractsGrid) with the contracts of the players in esa: free-agent year, the
+    ''' Fills dtContracts (ContractsGrid) with the contracts of the players in iRosterPIDs: free-agent year, the
     ''' four seasons from SeasonID on (option years marked as on the player card), total value and
     ''' Bird years. The players whose rights the team holds (no team, last with this one) follow, so
     ''' their qualifying offer or renouncing can be chosen (SetPlayerOptions).
@@ -235,13 +235,13 @@ Partial Public Class frmRoster
         Dim oIDs As New List(Of Short)
 
         For i = 1 To 20
-            If esa(i) > 0 Then oIDs.Add(esa(i))
+            If iRosterPIDs(i) > 0 Then oIDs.Add(iRosterPIDs(i))
         Next i
         For i = 1 To PlayerList.Count
             If PlayerList.Item(i).TeamID = 0 And PlayerList.Item(i).LastTeamID = League.TeamLoaded Then oIDs.Add(i)
         Next i
 
-        B11AA.Clear()
+        dtContracts.Clear()
         For Each iPlayer As Short In oIDs
             With PlayerList.Item(iPlayer)
                 lTotal = 0
@@ -262,7 +262,7 @@ Partial Public Class frmRoster
                         yr(j) = ""
                     End If
                 Next j
-                B11AA.Rows.Add(ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, CStr(League.SeasonID + .ContractYearsLeft), yr(1), yr(2), yr(3), yr(4), "$" & Format(lTotal, "0,000"), CStr(.BirdYears), .PlayerID, .Position, .GetLastName)
+                dtContracts.Rows.Add(ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, CStr(League.SeasonID + .ContractYearsLeft), yr(1), yr(2), yr(3), yr(4), "$" & Format(lTotal, "0,000"), CStr(.BirdYears), .PlayerID, .Position, .GetLastName)
             End With
         Next
 
@@ -295,8 +295,8 @@ Partial Public Class frmRoster
         cmbPlayer.DataSource = Nothing
         cmbPlayer.Items.Clear()
         For i = 1 To 20
-            If esa(i) > 0 Then
-                PlayerItems.Add(New ValueDescriptionPair(esa(i), PlayerList.Item(esa(i)).GetFirstName & " " & PlayerList.Item(esa(i)).GetLastName))
+            If iRosterPIDs(i) > 0 Then
+                PlayerItems.Add(New ValueDescriptionPair(iRosterPIDs(i), PlayerList.Item(iRosterPIDs(i)).GetFirstName & " " & PlayerList.Item(iRosterPIDs(i)).GetLastName))
             End If
         Next i
         With cmbPlayer
@@ -316,7 +316,7 @@ Partial Public Class frmRoster
     End Sub
 
     ''' <summary>
-    ''' Fills C11A1 (TeamStatsGrid) with the per-game team stats of every team in the league that
+    ''' Fills dtTeamStats (TeamStatsGrid) with the per-game team stats of every team in the league that
     ''' cmbLeague shows (the team ranges of cmbLeague_SelectedIndexChanged).
     ''' </summary>
     Private Sub ShowTeams()
@@ -337,7 +337,7 @@ Partial Public Class frmRoster
             iLast = iFirst + 7
         End If
 
-        C11A1.Clear()
+        dtTeamStats.Clear()
         For i = iFirst To iLast
             With TeamStatsList.Item(CStr(i))
                 g = .TeamG
@@ -345,7 +345,7 @@ Partial Public Class frmRoster
                 ' Possessions are estimated from shots, free throws and turnovers.
                 dPoss = .TeamFGA + 0.44 * .TeamFTA + .TeamTurnovers
                 If dPoss = 0 Then dPoss = 1
-                C11A1.Rows.Add(TeamList.Item(i).GetTeamName, Format(.TeamPoints / g, "0.0"), Format(.TeamFGM / g, "0.0"), Format(.TeamFGA / g, "0.0"), Format(.TeamFGM / IIf(.TeamFGA > 0, .TeamFGA, 1), ".000"), Format(.TeamFG3PM / g, "0.0"), Format(.TeamFG3PA / g, "0.0"), Format(.TeamFG3PM / IIf(.TeamFG3PA > 0, .TeamFG3PA, 1), ".000"), Format(.TeamFTM / g, "0.0"), Format(.TeamFTA / g, "0.0"), Format(.TeamFTM / IIf(.TeamFTA > 0, .TeamFTA, 1), ".000"), Format(.TeamAssists / g, "0.0"), Format(.TeamRebounds / g, "0.0"), Format(.TeamBlocks / g, "0.0"), Format(.TeamSteals / g, "0.0"), Format(.TeamTurnovers / g, "0.0"), Format(.TeamPoints * 100 / dPoss, "0.0"),
+                dtTeamStats.Rows.Add(TeamList.Item(i).GetTeamName, Format(.TeamPoints / g, "0.0"), Format(.TeamFGM / g, "0.0"), Format(.TeamFGA / g, "0.0"), Format(.TeamFGM / IIf(.TeamFGA > 0, .TeamFGA, 1), ".000"), Format(.TeamFG3PM / g, "0.0"), Format(.TeamFG3PA / g, "0.0"), Format(.TeamFG3PM / IIf(.TeamFG3PA > 0, .TeamFG3PA, 1), ".000"), Format(.TeamFTM / g, "0.0"), Format(.TeamFTA / g, "0.0"), Format(.TeamFTM / IIf(.TeamFTA > 0, .TeamFTA, 1), ".000"), Format(.TeamAssists / g, "0.0"), Format(.TeamRebounds / g, "0.0"), Format(.TeamBlocks / g, "0.0"), Format(.TeamSteals / g, "0.0"), Format(.TeamTurnovers / g, "0.0"), Format(.TeamPoints * 100 / dPoss, "0.0"),
                     .TeamPoints / g, .TeamFGM / g, .TeamFGA / g, .TeamFGM / IIf(.TeamFGA > 0, .TeamFGA, 1), .TeamFG3PM / g, .TeamFG3PA / g, .TeamFG3PM / IIf(.TeamFG3PA > 0, .TeamFG3PA, 1), .TeamFTM / g, .TeamFTA / g, .TeamFTM / IIf(.TeamFTA > 0, .TeamFTA, 1), .TeamAssists / g, .TeamRebounds / g, .TeamBlocks / g, .TeamSteals / g, .TeamTurnovers / g, .TeamPoints * 100 / dPoss)
             End With
         Next i

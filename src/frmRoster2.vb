@@ -22,10 +22,10 @@ Partial Public Class frmRoster
 
 	Private Property Player_Renamed As Short
 		Get
-			Return eru
+			Return iSelectedPID
 		End Get
 		Set(ByVal value As Short)
-			eru = value
+			iSelectedPID = value
 		End Set
 	End Property
 	Private Property temp_contract As Integer
