@@ -4,7 +4,7 @@ Partial Public Class frmCollegeDraft
     Dim iCommentTicks As Short
     Dim iSpeaker As Short
     Dim iHostQuestion As Short
-    Dim ul As Short
+    Dim iLastPickPID As Short
     Dim iBestOnBoardPID As Short
     Dim iCPUPickTime As Short
     Dim iCPUPickPID As Short
@@ -339,7 +339,7 @@ Partial Public Class frmCollegeDraft
             End If
             ' This runs even when no player was recorded, so the pick passes.
             iOverallPick = iOverallPick + 1
-            ul = iSelectedPID
+            iLastPickPID = iSelectedPID
             iSelectedPID = 0
             txtLastColumn.Text = 0
             ' The clock fields must agree: iSecondsLeft = iClockMinutes × 60 + iClockSeconds, so 300 is 5:00 and 120 is 2:00.

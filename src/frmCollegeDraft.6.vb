@@ -338,13 +338,13 @@ Partial Public Class frmCollegeDraft
                 CommentTimer.Enabled = True
             End If
         ElseIf CurrentMovement = "postpick" Then
-            ' Finds the index n at which the drafted player ul appears in DP, then compares it
+            ' Finds the index n at which the drafted player iLastPickPID appears in DP, then compares it
             ' with iOverallPick - 1, the pick number announced in the postpick text. DP must be
-            ' indexable up to 1000. If ul is not found, pickRating stays empty. Every reply in
+            ' indexable up to 1000. If iLastPickPID is not found, pickRating stays empty. Every reply in
             ' the iSpeaker = 2 and iSpeaker = 3 branches is keyed on a rating, so neither analyst label is
             ' rewritten and the previous text stays on screen.
             For n = 1 To 1000
-                If ul = DP(n) Then
+                If iLastPickPID = DP(n) Then
                     If iOverallPick - 1 = n Then
                         pickRating = "exact"
                     ElseIf iOverallPick - 1 < n Then
@@ -377,7 +377,7 @@ Partial Public Class frmCollegeDraft
                         End If
                     End If
                     ' Setting n to 1000 makes Next step it to 1001, which ends the search
-                    ' after this pass. If ul appears more than once, the first index wins.
+                    ' after this pass. If iLastPickPID appears more than once, the first index wins.
                     n = 1000
                 End If
             Next
@@ -385,22 +385,22 @@ Partial Public Class frmCollegeDraft
                 roll = CShort(Int(Rnd() * 10) + 1)
                 iHostQuestion = roll
                 If roll <= 2 Then
-                    labHostComment.Text = "So " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " goes with " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & ", a " & PlayerList.Item(ul).GetDisplayHeight() & " " & LCase(ConvertFullPosition(PlayerList.Item(ul).Position)) & " out of " & PlayerList.Item(ul).GetCollege() & ". J.P., what do you think about this pick?"
+                    labHostComment.Text = "So " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " goes with " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & ", a " & PlayerList.Item(iLastPickPID).GetDisplayHeight() & " " & LCase(ConvertFullPosition(PlayerList.Item(iLastPickPID).Position)) & " out of " & PlayerList.Item(iLastPickPID).GetCollege() & ". J.P., what do you think about this pick?"
                 ElseIf roll <= 4 Then
-                    labHostComment.Text = PlayerList.Item(ul).GetLastName() & " goes to the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & ". Your thoughts, J.P.?"
+                    labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " goes to the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & ". Your thoughts, J.P.?"
                 ElseIf roll <= 6 Then
-                    labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & ", a " & PlayerList.Item(ul).GetDisplayHeight() & " " & LCase(ConvertFullPosition(PlayerList.Item(ul).Position)) & " goes to " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " at pick number " & (iOverallPick - 1) & ". J.P. are you happy with the selection?"
+                    labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & ", a " & PlayerList.Item(iLastPickPID).GetDisplayHeight() & " " & LCase(ConvertFullPosition(PlayerList.Item(iLastPickPID).Position)) & " goes to " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " at pick number " & (iOverallPick - 1) & ". J.P. are you happy with the selection?"
                 ElseIf roll <= 8 Then
-                    ' iBestOnBoardPID differs from ul when the team passed on the player who led the board
+                    ' iBestOnBoardPID differs from iLastPickPID when the team passed on the player who led the board
                     ' before the pick. The host's remark about the expert's reaction follows
                     ' from that comparison.
-                    If iBestOnBoardPID <> ul Then
-                        labHostComment.Text = TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " elects to go with " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " out of " & PlayerList.Item(ul).GetCollege() & ". You don't look like that's the guy you would have gone with, J.P."
+                    If iBestOnBoardPID <> iLastPickPID Then
+                        labHostComment.Text = TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " elects to go with " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " out of " & PlayerList.Item(iLastPickPID).GetCollege() & ". You don't look like that's the guy you would have gone with, J.P."
                     Else
-                        labHostComment.Text = TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " elects to go with " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " out of " & PlayerList.Item(ul).GetCollege() & ". You seem really pleased with that choice, J.P."
+                        labHostComment.Text = TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " elects to go with " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " out of " & PlayerList.Item(iLastPickPID).GetCollege() & ". You seem really pleased with that choice, J.P."
                     End If
                 Else
-                    labHostComment.Text = TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " takes " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " here at number " & (iOverallPick - 1) & ". J.P. are you surprised at all by that pick?"
+                    labHostComment.Text = TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " takes " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " here at number " & (iOverallPick - 1) & ". J.P. are you surprised at all by that pick?"
                 End If
                 ' After a pick, the host always puts the question to the expert, so PickStage is
                 ' always 3 here. The roll saved in iHostQuestion only chooses the host's wording. It is
@@ -413,7 +413,7 @@ Partial Public Class frmCollegeDraft
                     If iHostQuestion = 1 Then
                         labExPlayerComment.Text = "I'm going to agree with you there, J.P. Based on what I know about this guy I think this was the right spot for him to go."
                     ElseIf iHostQuestion = 2 Then
-                        labExPlayerComment.Text = "I spoke to a couple of my sources about " & PlayerList.Item(ul).GetLastName() & " and got some mixed responses on him. This might have been just a little early for him."
+                        labExPlayerComment.Text = "I spoke to a couple of my sources about " & PlayerList.Item(iLastPickPID).GetLastName() & " and got some mixed responses on him. This might have been just a little early for him."
                     ElseIf iHostQuestion = 3 Then
                         labExPlayerComment.Text = "I couldn't agree with you more, J.P. Every single person I talked to pegged him right in this area so I think this is a solid pick."
                     ElseIf iHostQuestion = 4 Then
@@ -430,7 +430,7 @@ Partial Public Class frmCollegeDraft
                     If iHostQuestion = 1 Then
                         labExPlayerComment.Text = "I could see that J.P. but like you said, its not that bad of a pick. Look back at the history of the draft and you'll find far worse guesses than this one."
                     ElseIf iHostQuestion = 2 Then
-                        labExPlayerComment.Text = "I disagree. I've watched the film on " & PlayerList.Item(ul).GetLastName() & " and I think he's got the talent to play in the league. I like this pick here."
+                        labExPlayerComment.Text = "I disagree. I've watched the film on " & PlayerList.Item(iLastPickPID).GetLastName() & " and I think he's got the talent to play in the league. I like this pick here."
                     ElseIf iHostQuestion = 3 Then
                         labExPlayerComment.Text = "I'm going to have to defer to your expertise here J.P. because I haven't seen enough of this kid to peg him quite as accurately as you can."
                     ElseIf iHostQuestion = 4 Then
@@ -468,7 +468,7 @@ Partial Public Class frmCollegeDraft
                     ElseIf iHostQuestion = 2 Then
                         labExPlayerComment.Text = "Well I know I can think of a few worse picks but not many. Is Zeke running this team?"
                     ElseIf iHostQuestion = 3 Then
-                        labExPlayerComment.Text = "I'm sure they scouted the players but I don't think they did a very good job of it. They have much higher appreciation of " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " than we do, that's for sure."
+                        labExPlayerComment.Text = "I'm sure they scouted the players but I don't think they did a very good job of it. They have much higher appreciation of " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " than we do, that's for sure."
                     ElseIf iHostQuestion = 4 Then
                         labExPlayerComment.Text = "There you go again with calling for someone's job. If it were up to you everyone would be fired. Then again, if he keeps making picks like this one he probably will end up fired."
                     ElseIf iHostQuestion = 5 Then
@@ -480,7 +480,7 @@ Partial Public Class frmCollegeDraft
                     ElseIf iHostQuestion = 2 Then
                         labExPlayerComment.Text = "I'm not so sure about that. A number of teams seemed to cool on him in the last week or so. I think that once they worked him out maybe he wasn't living up to the hype."
                     ElseIf iHostQuestion = 3 Then
-                        labExPlayerComment.Text = "It's a bit of a surprise to me as well. I really like this pick and I think " & PlayerList.Item(ul).GetLastName() & " is going to have a nice career."
+                        labExPlayerComment.Text = "It's a bit of a surprise to me as well. I really like this pick and I think " & PlayerList.Item(iLastPickPID).GetLastName() & " is going to have a nice career."
                     ElseIf iHostQuestion = 4 Then
                         labExPlayerComment.Text = "Yeah there's no doubt about that. The fans in " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " will be happy about this pick."
                     ElseIf iHostQuestion = 5 Then
@@ -504,7 +504,7 @@ Partial Public Class frmCollegeDraft
                     ElseIf iHostQuestion = 2 Then
                         labExPlayerComment.Text = "I won't go as far as to say he'll be the steal of the draft but I think he's an underrated player and that the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " are going to be really happy once they see what they got."
                     ElseIf iHostQuestion = 3 Then
-                        labExPlayerComment.Text = PlayerList.Item(ul).GetFirstName() & "  " & PlayerList.Item(ul).GetLastName() & " has always had some injury problems and there was that incident at that nightclub earlier this month. I think he's a high risk pick but the potential for a high reward as well."
+                        labExPlayerComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & "  " & PlayerList.Item(iLastPickPID).GetLastName() & " has always had some injury problems and there was that incident at that nightclub earlier this month. I think he's a high risk pick but the potential for a high reward as well."
                     ElseIf iHostQuestion = 4 Then
                         labExPlayerComment.Text = NonPlayerList.Item(TeamList.Item(intOrder(iOverallPick - 1)).GMID).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(intOrder(iOverallPick - 1)).GMID).GetLastName() & " is one of the best GMs in the business. He's an expert when it comes to finding diamonds in the rough and I think he has a gem here."
                     ElseIf iHostQuestion = 5 Then
@@ -514,13 +514,13 @@ Partial Public Class frmCollegeDraft
                     If iHostQuestion = 1 Then
                         labExPlayerComment.Text = "I think it's a numbers game. Teams are looking to fill certain needs and often times a player falls a few spots because he plays a position that teams already have players at."
                     ElseIf iHostQuestion = 2 Then
-                        labExPlayerComment.Text = "I checked those rumors with my sources and none of them gave and credibility to them so I don't think teams would pass on him simply for that reason alone. " & PlayerList.Item(ul).GetFirstName() & " might just not be ready for this level and wasn't worth a higher pick."
+                        labExPlayerComment.Text = "I checked those rumors with my sources and none of them gave and credibility to them so I don't think teams would pass on him simply for that reason alone. " & PlayerList.Item(iLastPickPID).GetFirstName() & " might just not be ready for this level and wasn't worth a higher pick."
                     ElseIf iHostQuestion = 3 Then
                         labExPlayerComment.Text = "Don't forget overrated by expert analysts, J.P. I think this is just a case of the hype being far greater than the performance. I did not hear many impressive things about his workouts."
                     ElseIf iHostQuestion = 4 Then
-                        labExPlayerComment.Text = "J.P. I think " & PlayerList.Item(ul).GetLastName() & " is just one of those guys that nobody can really get a feel for yet. We'll have to watch and see how he pans out."
+                        labExPlayerComment.Text = "J.P. I think " & PlayerList.Item(iLastPickPID).GetLastName() & " is just one of those guys that nobody can really get a feel for yet. We'll have to watch and see how he pans out."
                     ElseIf iHostQuestion = 5 Then
-                        labExPlayerComment.Text = "You never know what the reason is for a player falling in the draft. All I know is that " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is relieved to finally hear his name called."
+                        labExPlayerComment.Text = "You never know what the reason is for a player falling in the draft. All I know is that " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is relieved to finally hear his name called."
                     End If
                 End If
                 PickStage = 4
@@ -531,11 +531,11 @@ Partial Public Class frmCollegeDraft
                 roll = CShort(Int(Rnd() * 5) + 1)
                 If pickRating = "exact" Then
                     If roll = 1 Then
-                        labExpertComment.Text = "Well I can't say I'm the least bit surprised by this pick. This is just about exactly where I felt " & PlayerList.Item(ul).GetLastName() & " would be taken."
+                        labExpertComment.Text = "Well I can't say I'm the least bit surprised by this pick. This is just about exactly where I felt " & PlayerList.Item(iLastPickPID).GetLastName() & " would be taken."
                     ElseIf roll = 2 Then
                         labExpertComment.Text = "I'll tell you what. The " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " are really on the ball here. This is exactly who I would have picked in this situation."
                     ElseIf roll = 3 Then
-                        labExpertComment.Text = "Now this...this is a good pick. I had " & PlayerList.Item(ul).GetLastName() & " pegged exactly at this spot in my mock draft and I'm rarely ever wrong."
+                        labExpertComment.Text = "Now this...this is a good pick. I had " & PlayerList.Item(iLastPickPID).GetLastName() & " pegged exactly at this spot in my mock draft and I'm rarely ever wrong."
                     ElseIf roll = 4 Then
                         labExpertComment.Text = "You have to like this pick by the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " here. If I was picking, he's the guy I would have taken with this pick. No doubt about it."
                     ElseIf roll = 5 Then
@@ -545,19 +545,19 @@ Partial Public Class frmCollegeDraft
                     If roll = 1 Then
                         labExpertComment.Text = "Well, if it was me personally, I think I would have taken one of the couple other better players on the board but this isn't that bad of a pick or anything."
                     ElseIf roll = 2 Then
-                        labExpertComment.Text = "In this league, it's so hard to tell with these kids nowadays. In my opinion, there were a few players better than " & PlayerList.Item(ul).GetLastName() & " left but who knows."
+                        labExpertComment.Text = "In this league, it's so hard to tell with these kids nowadays. In my opinion, there were a few players better than " & PlayerList.Item(iLastPickPID).GetLastName() & " left but who knows."
                     ElseIf roll = 3 Then
                         labExpertComment.Text = "Hmm, not sure if I agree with that pick. I think the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " may have jumped the gun a little in selecting him with this pick."
                     ElseIf roll = 4 Then
-                        labExpertComment.Text = "Hey, I have to tell you, there have been worse picks in draft history. I thought " & PlayerList.Item(ul).GetLastName() & " would go a little later but hey, so be it."
+                        labExpertComment.Text = "Hey, I have to tell you, there have been worse picks in draft history. I thought " & PlayerList.Item(iLastPickPID).GetLastName() & " would go a little later but hey, so be it."
                     ElseIf roll = 5 Then
-                        labExpertComment.Text = "Scouting these players is far from an exact science. Frankly, I think it's a bit early for " & PlayerList.Item(ul).GetLastName() & " but I guess the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " felt otherwise."
+                        labExpertComment.Text = "Scouting these players is far from an exact science. Frankly, I think it's a bit early for " & PlayerList.Item(iLastPickPID).GetLastName() & " but I guess the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " felt otherwise."
                     End If
                 ElseIf pickRating = "too early" Then
                     If roll = 1 Then
                         labExpertComment.Text = "Whoa! Easy there fellas. I obviously don't see what the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " see in this guy. Maybe they need to get their eyes examined."
                     ElseIf roll = 2 Then
-                        labExpertComment.Text = "Yikes! I can't say I'm a fan of this pick. Nothing against " & PlayerList.Item(ul).GetLastName() & " personally but I think there were far better options left."
+                        labExpertComment.Text = "Yikes! I can't say I'm a fan of this pick. Nothing against " & PlayerList.Item(iLastPickPID).GetLastName() & " personally but I think there were far better options left."
                     ElseIf roll = 3 Then
                         labExpertComment.Text = "It's picks like these that make fans scratch their heads and call for the general manager to be fired. In my opinion, way too early for this guy to go in this draft."
                     ElseIf roll = 4 Then
@@ -573,7 +573,7 @@ Partial Public Class frmCollegeDraft
                     ElseIf roll = 3 Then
                         labExpertComment.Text = "You know...there are good picks, bad picks...and THIS pick. I know Coach " & NonPlayerList.Item(TeamList.Item(intOrder(iOverallPick - 1)).GetCoachID(1)).GetLastName() & " had him in for a workout but he must have shown something in that workout nobody else saw."
                     ElseIf roll = 4 Then
-                        labExpertComment.Text = "Now this pick just doesn't make sense to me. Why take " & PlayerList.Item(ul).GetLastName() & " now when he surely would have been a player they could have gotten later on?"
+                        labExpertComment.Text = "Now this pick just doesn't make sense to me. Why take " & PlayerList.Item(iLastPickPID).GetLastName() & " now when he surely would have been a player they could have gotten later on?"
                     ElseIf roll = 5 Then
                         labExpertComment.Text = "I'm shocked by this pick. You would think that at this level SOMEBODY in the organization would know how to scout a good player from a bad player."
                     End If
@@ -587,15 +587,15 @@ Partial Public Class frmCollegeDraft
                     ElseIf roll = 4 Then
                         labExpertComment.Text = "Who called this pick in? It's not April 1st so I'm guessing they aren't joking. Someone should lose their job over this one. Simply horrible pick."
                     ElseIf roll = 5 Then
-                        labExpertComment.Text = "Alright, now I've heard about taking a flyer on a player...but taking " & PlayerList.Item(ul).GetLastName() & " now is like a leap off the Empire State Building."
+                        labExpertComment.Text = "Alright, now I've heard about taking a flyer on a player...but taking " & PlayerList.Item(iLastPickPID).GetLastName() & " now is like a leap off the Empire State Building."
                     End If
                 ElseIf pickRating = "little late" Then
                     If roll = 1 Then
                         labExpertComment.Text = "I like what the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " did with this pick. Personally, I thought this kid could have gone earlier so this is a nice pickup here."
                     ElseIf roll = 2 Then
-                        labExpertComment.Text = "In my book, " & PlayerList.Item(ul).GetLastName() & " should have been off the board by now. I wouldn't call him a steal at this pick but still, a great choice."
+                        labExpertComment.Text = "In my book, " & PlayerList.Item(iLastPickPID).GetLastName() & " should have been off the board by now. I wouldn't call him a steal at this pick but still, a great choice."
                     ElseIf roll = 3 Then
-                        labExpertComment.Text = "I have to admit that I'm surprised " & PlayerList.Item(ul).GetLastName() & " was still available. I was wondering how long it would take before some team grabbed him."
+                        labExpertComment.Text = "I have to admit that I'm surprised " & PlayerList.Item(iLastPickPID).GetLastName() & " was still available. I was wondering how long it would take before some team grabbed him."
                     ElseIf roll = 4 Then
                         labExpertComment.Text = "I think " & NonPlayerList.Item(TeamList.Item(intOrder(iOverallPick - 1)).GMID).GetFirstName() & " " & NonPlayerList.Item(TeamList.Item(intOrder(iOverallPick - 1)).GMID).GetLastName() & " is going to be very happy with being able to get this player at this pick."
                     ElseIf roll = 5 Then
@@ -605,11 +605,11 @@ Partial Public Class frmCollegeDraft
                     If roll = 1 Then
                         labExpertComment.Text = "Hey, hey. Look what the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " found here. This guy slipped a bit - at least I think he did."
                     ElseIf roll = 2 Then
-                        labExpertComment.Text = "I was starting to wonder if " & PlayerList.Item(ul).GetLastName() & " was ever going to be picked. Why was he still on the board at this point?"
+                        labExpertComment.Text = "I was starting to wonder if " & PlayerList.Item(iLastPickPID).GetLastName() & " was ever going to be picked. Why was he still on the board at this point?"
                     ElseIf roll = 3 Then
                         labExpertComment.Text = "Let me tell you, I had this kid much higher on my draft board. Maybe he had some bad workouts and scared off some potential suitors."
                     ElseIf roll = 4 Then
-                        labExpertComment.Text = "Some people would consider " & PlayerList.Item(ul).GetLastName() & " a risk at this pick. Personally, I think at this point in the draft he's a great choice."
+                        labExpertComment.Text = "Some people would consider " & PlayerList.Item(iLastPickPID).GetLastName() & " a risk at this pick. Personally, I think at this point in the draft he's a great choice."
                     ElseIf roll = 5 Then
                         labExpertComment.Text = "I applaud the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " for making this pick. Some teams were shying away from this kid but at this pick, you've got nothing to lose on him."
                     End If
@@ -618,11 +618,11 @@ Partial Public Class frmCollegeDraft
                         ' NumTeams - 1 counts every team except the one that just picked.
                         labExpertComment.Text = "Tell me, what are these other " & (League.NumTeams - 1) & " teams thinking allowing this guy to still be on the board at this pick?"
                     ElseIf roll = 2 Then
-                        labExpertComment.Text = "Hey, I love this pick. " & PlayerList.Item(ul).GetLastName() & " should have gone well before now. In my opinion, this could be the steal of the draft."
+                        labExpertComment.Text = "Hey, I love this pick. " & PlayerList.Item(iLastPickPID).GetLastName() & " should have gone well before now. In my opinion, this could be the steal of the draft."
                     ElseIf roll = 3 Then
                         labExpertComment.Text = "Either alot of teams know something about this kid that we don't or everyone else did a lousy job scouting him. I was sure he would be taken by now."
                     ElseIf roll = 4 Then
-                        labExpertComment.Text = "Quick, somebody call the cops. The " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " just got a major steal by grabbing " & PlayerList.Item(ul).GetLastName() & " at this pick."
+                        labExpertComment.Text = "Quick, somebody call the cops. The " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " just got a major steal by grabbing " & PlayerList.Item(iLastPickPID).GetLastName() & " at this pick."
                     ElseIf roll = 5 Then
                         labExpertComment.Text = "I know a thing or two about basketball and I know that this kid should have been taken well before this pick. How did everyone let him slip this far?"
                     End If
@@ -630,7 +630,7 @@ Partial Public Class frmCollegeDraft
                     If roll = 1 Then
                         labExpertComment.Text = "All I know is someone is very wrong here. This kid should have been taken ages ago so tell me, why was he still on the board at this point in the draft?"
                     ElseIf roll = 2 Then
-                        labExpertComment.Text = "There were some rumors floating around about " & PlayerList.Item(ul).GetLastName() & " prior to the draft and that's the only explanation I can see for him dropping this far."
+                        labExpertComment.Text = "There were some rumors floating around about " & PlayerList.Item(iLastPickPID).GetLastName() & " prior to the draft and that's the only explanation I can see for him dropping this far."
                     ElseIf roll = 3 Then
                         labExpertComment.Text = "When a player drops this far from his projected pick then something is wrong. Could it be injuries? Bad workouts? Legal troubles? Or maybe it's just that teams need to scout better."
                     ElseIf roll = 4 Then
@@ -677,234 +677,234 @@ Partial Public Class frmCollegeDraft
                         ' The high-points test (PPG 10 or more) and the low-points test at
                         ' roll 11 (under 10) are complements. One of the two points questions
                         ' can always be asked.
-                        If CurrentStatsList.Item(ul).PPG >= 10 Then
+                        If CurrentStatsList.Item(iLastPickPID).PPG >= 10 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " put up " & Format(CurrentStatsList.Item(ul).PPG, "0.0") & " points per game last season. What kind of offensive impact will he have in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " put up " & Format(CurrentStatsList.Item(iLastPickPID).PPG, "0.0") & " points per game last season. What kind of offensive impact will he have in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).PPG, "0.0") & " points per game for " & PlayerList.Item(ul).GetCollege() & ". Will he find a role as an offensive impact player in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).PPG, "0.0") & " points per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Will he find a role as an offensive impact player in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " scored " & Format(CurrentStatsList.Item(ul).PPG, "0.0") & " points per game last season for " & PlayerList.Item(ul).GetCollege() & " so he has some offensive capabilities. How will those translate to this level, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " scored " & Format(CurrentStatsList.Item(iLastPickPID).PPG, "0.0") & " points per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & " so he has some offensive capabilities. How will those translate to this level, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 2 Then
-                        If CurrentStatsList.Item(ul).APG >= 8 Then
+                        If CurrentStatsList.Item(iLastPickPID).APG >= 8 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " dished out " & Format(CurrentStatsList.Item(ul).APG, "0.0") & " assists per game last season. Will he be as big of a playmaker in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " dished out " & Format(CurrentStatsList.Item(iLastPickPID).APG, "0.0") & " assists per game last season. Will he be as big of a playmaker in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).APG, "0.0") & " assists per game for " & PlayerList.Item(ul).GetCollege() & ". What kind of floor general is he going to be in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).APG, "0.0") & " assists per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". What kind of floor general is he going to be in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " dropped " & Format(CurrentStatsList.Item(ul).APG, "0.0") & " assists per game last season for " & PlayerList.Item(ul).GetCollege() & " so he obviously can distribute the ball. Will that get him some playing time at this level, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " dropped " & Format(CurrentStatsList.Item(iLastPickPID).APG, "0.0") & " assists per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & " so he obviously can distribute the ball. Will that get him some playing time at this level, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 3 Then
-                        If CurrentStatsList.Item(ul).RPG >= 10 Then
+                        If CurrentStatsList.Item(iLastPickPID).RPG >= 10 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).RPG, "0.0") & " rebounds per game last season. He's going to get to the glass, isn't he, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).RPG, "0.0") & " rebounds per game last season. He's going to get to the glass, isn't he, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " pulled down " & Format(CurrentStatsList.Item(ul).RPG, "0.0") & " boards a night for " & PlayerList.Item(ul).GetCollege() & ". How's he going to do against the bigger and stronger players in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " pulled down " & Format(CurrentStatsList.Item(iLastPickPID).RPG, "0.0") & " boards a night for " & PlayerList.Item(iLastPickPID).GetCollege() & ". How's he going to do against the bigger and stronger players in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " grabbed " & Format(CurrentStatsList.Item(ul).RPG, "0.0") & " rebounds per game last season for " & PlayerList.Item(ul).GetCollege() & " so we know he can hit the boards. Can we expect similar results from him in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " grabbed " & Format(CurrentStatsList.Item(iLastPickPID).RPG, "0.0") & " rebounds per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & " so we know he can hit the boards. Can we expect similar results from him in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 4 Then
-                        If CurrentStatsList.Item(ul).BPG >= 2 Then
+                        If CurrentStatsList.Item(iLastPickPID).BPG >= 2 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).BPG, "0.0") & " rejections per game last season. Do you think " & League.GetSaveName(1) & " players will be careful of going to the hoop on him, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).BPG, "0.0") & " rejections per game last season. Do you think " & League.GetSaveName(1) & " players will be careful of going to the hoop on him, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " swatted " & Format(CurrentStatsList.Item(ul).BPG, "0.0") & " shots per game for " & PlayerList.Item(ul).GetCollege() & ". Is he going to be a dominant inside force in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " swatted " & Format(CurrentStatsList.Item(iLastPickPID).BPG, "0.0") & " shots per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Is he going to be a dominant inside force in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " put up " & Format(CurrentStatsList.Item(ul).BPG, "0.0") & " blocks per game last season for " & PlayerList.Item(ul).GetCollege() & " and he has outstanding leaping ability. Will that allow him for be a force to be reckoned with inside defensively, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " put up " & Format(CurrentStatsList.Item(iLastPickPID).BPG, "0.0") & " blocks per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & " and he has outstanding leaping ability. Will that allow him for be a force to be reckoned with inside defensively, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 5 Then
-                        If CurrentStatsList.Item(ul).SPG >= 2 Then
+                        If CurrentStatsList.Item(iLastPickPID).SPG >= 2 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " had " & Format(CurrentStatsList.Item(ul).SPG, "0.0") & " steals per game last season. This guy can play some D can't he, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " had " & Format(CurrentStatsList.Item(iLastPickPID).SPG, "0.0") & " steals per game last season. This guy can play some D can't he, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " stole the ball " & Format(CurrentStatsList.Item(ul).SPG, "0.0") & " times per game for " & PlayerList.Item(ul).GetCollege() & ". Is he going to be a defensive stud in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " stole the ball " & Format(CurrentStatsList.Item(iLastPickPID).SPG, "0.0") & " times per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Is he going to be a defensive stud in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).SPG, "0.0") & " steals per game last season for " & PlayerList.Item(ul).GetCollege() & " so we know he's a hard working and smart defender. How will those skills on the defensive end translate to this level, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).SPG, "0.0") & " steals per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & " so we know he's a hard working and smart defender. How will those skills on the defensive end translate to this level, " & analyst & "?"
                             End If
                         End If
-                    ElseIf roll = 6 And PlayerList.Item(ul).Position <= 2 Then
-                        If CurrentStatsList.Item(ul).TOPG < 2 Then
+                    ElseIf roll = 6 And PlayerList.Item(iLastPickPID).Position <= 2 Then
+                        If CurrentStatsList.Item(iLastPickPID).TOPG < 2 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " only had " & Format(CurrentStatsList.Item(ul).TOPG, "0.0") & " turnovers per game last season. That's got to be something that impressed the " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " coaching staff right, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " only had " & Format(CurrentStatsList.Item(iLastPickPID).TOPG, "0.0") & " turnovers per game last season. That's got to be something that impressed the " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " coaching staff right, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged only " & Format(CurrentStatsList.Item(ul).TOPG, "0.0") & " turnovers per game for " & PlayerList.Item(ul).GetCollege() & ". Teams love guards who can handle the ball, isn't that right, " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged only " & Format(CurrentStatsList.Item(iLastPickPID).TOPG, "0.0") & " turnovers per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Teams love guards who can handle the ball, isn't that right, " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " only turned the ball over " & Format(CurrentStatsList.Item(ul).TOPG, "0.0") & " times per game last season for " & PlayerList.Item(ul).GetCollege() & ". He was obviously very good at taking care of the basketball. Will he be just as comfortable at this level, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " only turned the ball over " & Format(CurrentStatsList.Item(iLastPickPID).TOPG, "0.0") & " times per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & ". He was obviously very good at taking care of the basketball. Will he be just as comfortable at this level, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 7 Then
-                        If PlayerList.Item(ul).WorkEthic >= 60 Then
+                        If PlayerList.Item(iLastPickPID).WorkEthic >= 60 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "Well you saw the stats on " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & ". The question is does he have the work ethic to become a player in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Well you saw the stats on " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & ". The question is does he have the work ethic to become a player in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & "'s coach spoke very highly about his work habits. What is your opinion on them from watching his workouts, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & "'s coach spoke very highly about his work habits. What is your opinion on them from watching his workouts, " & analyst & "?"
                             Else
-                                labHostComment.Text = "By all accounts, " & PlayerList.Item(ul).GetLastName() & " is an extremely hard worker and very dedicated to the game. How do you feel about him, " & analyst & "?"
+                                labHostComment.Text = "By all accounts, " & PlayerList.Item(iLastPickPID).GetLastName() & " is an extremely hard worker and very dedicated to the game. How do you feel about him, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 8 Then
-                        If PlayerList.Item(ul).Personality >= 60 Then
+                        If PlayerList.Item(iLastPickPID).Personality >= 60 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "Let's talk about " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " off of the court. Is he the kind of guy that " & League.GetSaveName(1) & " teams want in their locker room, " & analyst & "?"
+                                labHostComment.Text = "Let's talk about " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " off of the court. Is he the kind of guy that " & League.GetSaveName(1) & " teams want in their locker room, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & "'s coach mentioned in a recent interview about what a great kid he is. These are the types of players organizations love to have right, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & "'s coach mentioned in a recent interview about what a great kid he is. These are the types of players organizations love to have right, " & analyst & "?"
                             Else
-                                labHostComment.Text = "I know you both had a chance to sit down and meet with " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " as did I and boy was I impressed with just the type of person he is. What did you think of him, " & analyst & "?"
+                                labHostComment.Text = "I know you both had a chance to sit down and meet with " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " as did I and boy was I impressed with just the type of person he is. What did you think of him, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 9 Then
-                        If PlayerList.Item(ul).Durability >= 60 Then
+                        If PlayerList.Item(iLastPickPID).Durability >= 60 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "One thing that hasn't been mentioned much is " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & "'s injury history. Is he going to be able to withstand the long " & League.GetSaveName(1) & " season, " & analyst & "?"
+                                labHostComment.Text = "One thing that hasn't been mentioned much is " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & "'s injury history. Is he going to be able to withstand the long " & League.GetSaveName(1) & " season, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " seems to have rarely been injured in his career so far. He must be a very durable player right, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " seems to have rarely been injured in his career so far. He must be a very durable player right, " & analyst & "?"
                             Else
-                                labHostComment.Text = "I had the opportunity to see some of " & PlayerList.Item(ul).GetFirstName() & "'s games and I'm shocked with the bumps he takes that he doesn't end up injured more often. Do you think " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " is going to be concerned about that, " & analyst & "?"
+                                labHostComment.Text = "I had the opportunity to see some of " & PlayerList.Item(iLastPickPID).GetFirstName() & "'s games and I'm shocked with the bumps he takes that he doesn't end up injured more often. Do you think " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " is going to be concerned about that, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 10 Then
-                        If PlayerList.Item(ul).Consistency >= 60 Then
+                        If PlayerList.Item(iLastPickPID).Consistency >= 60 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "Now obviously " & PlayerList.Item(ul).GetLastName() & " is used to a shorter season. Is he going to have difficulty maintaining his game in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Now obviously " & PlayerList.Item(iLastPickPID).GetLastName() & " is used to a shorter season. Is he going to have difficulty maintaining his game in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " was nicknamed Mr. Consistent by his coaches. He's going to bring his game every night isn't he, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " was nicknamed Mr. Consistent by his coaches. He's going to bring his game every night isn't he, " & analyst & "?"
                             Else
-                                labHostComment.Text = "I read that " & PlayerList.Item(ul).GetFirstName() & "'s coach said he was one of the most consistent players he's ever coached. " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " has to be looking forward to getting a player they can have expectations of right, " & analyst & "?"
+                                labHostComment.Text = "I read that " & PlayerList.Item(iLastPickPID).GetFirstName() & "'s coach said he was one of the most consistent players he's ever coached. " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " has to be looking forward to getting a player they can have expectations of right, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 11 Or roll = 25 Then
-                        If CurrentStatsList.Item(ul).PPG < 10 Then
+                        If CurrentStatsList.Item(iLastPickPID).PPG < 10 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " only put up " & Format(CurrentStatsList.Item(ul).PPG, "0.0") & " points per game last season. Will he be any kind of offensive threat in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " only put up " & Format(CurrentStatsList.Item(iLastPickPID).PPG, "0.0") & " points per game last season. Will he be any kind of offensive threat in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).PPG, "0.0") & " points per game for " & PlayerList.Item(ul).GetCollege() & ". Do you think he'll find any more success offensively in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).PPG, "0.0") & " points per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Do you think he'll find any more success offensively in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " scored " & Format(CurrentStatsList.Item(ul).PPG, "0.0") & " points per game last season for " & PlayerList.Item(ul).GetCollege() & ". Let's just say he wasn't their main offensive option. Is he going to be productive at this level, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " scored " & Format(CurrentStatsList.Item(iLastPickPID).PPG, "0.0") & " points per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Let's just say he wasn't their main offensive option. Is he going to be productive at this level, " & analyst & "?"
                             End If
                         End If
-                    ElseIf roll = 12 And PlayerList.Item(ul).Position = 1 Then
-                        If CurrentStatsList.Item(ul).APG < 5 Then
+                    ElseIf roll = 12 And PlayerList.Item(iLastPickPID).Position = 1 Then
+                        If CurrentStatsList.Item(iLastPickPID).APG < 5 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " only dished out " & Format(CurrentStatsList.Item(ul).APG, "0.0") & " assists per game last season. Can we expect him to become more of a playmaker in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " only dished out " & Format(CurrentStatsList.Item(iLastPickPID).APG, "0.0") & " assists per game last season. Can we expect him to become more of a playmaker in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).APG, "0.0") & " assists per game for " & PlayerList.Item(ul).GetCollege() & ". Not exactly the kind of assist numbers teams like to see right " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).APG, "0.0") & " assists per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Not exactly the kind of assist numbers teams like to see right " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " only averaged " & Format(CurrentStatsList.Item(ul).APG, "0.0") & " assists per game last season for " & PlayerList.Item(ul).GetCollege() & " Is this guy going to be able to effectively run an offense, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " only averaged " & Format(CurrentStatsList.Item(iLastPickPID).APG, "0.0") & " assists per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & " Is this guy going to be able to effectively run an offense, " & analyst & "?"
                             End If
                         End If
-                    ElseIf roll = 13 And PlayerList.Item(ul).Position >= 4 Then
-                        If CurrentStatsList.Item(ul).RPG < 8 Then
+                    ElseIf roll = 13 And PlayerList.Item(iLastPickPID).Position >= 4 Then
+                        If CurrentStatsList.Item(iLastPickPID).RPG < 8 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).RPG, "0.0") & " rebounds per game last season. Not a very high number for a big man, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).RPG, "0.0") & " rebounds per game last season. Not a very high number for a big man, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " only pulled down " & Format(CurrentStatsList.Item(ul).RPG, "0.0") & " boards a night for " & PlayerList.Item(ul).GetCollege() & ". Will he be even less effective on the glass in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " only pulled down " & Format(CurrentStatsList.Item(iLastPickPID).RPG, "0.0") & " boards a night for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Will he be even less effective on the glass in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " grabbed only " & Format(CurrentStatsList.Item(ul).RPG, "0.0") & " rebounds per game last season for " & PlayerList.Item(ul).GetCollege() & ". He's going to struggle on the glass in the " & League.GetSaveName(1) & " isn't he, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " grabbed only " & Format(CurrentStatsList.Item(iLastPickPID).RPG, "0.0") & " rebounds per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & ". He's going to struggle on the glass in the " & League.GetSaveName(1) & " isn't he, " & analyst & "?"
                             End If
                         End If
-                    ElseIf roll = 14 And PlayerList.Item(ul).Position = 5 Then
-                        If CurrentStatsList.Item(ul).BPG < 1 Then
+                    ElseIf roll = 14 And PlayerList.Item(iLastPickPID).Position = 5 Then
+                        If CurrentStatsList.Item(iLastPickPID).BPG < 1 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged less than a block per game last season. I don't think " & League.GetSaveName(1) & " players are going to be intimidated by him in the lane, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged less than a block per game last season. I don't think " & League.GetSaveName(1) & " players are going to be intimidated by him in the lane, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " didn't even muster a block per game for " & PlayerList.Item(ul).GetCollege() & ". Not exactly someone we expect to be a dominant inside presence in the " & League.GetSaveName(1) & " at least on the defensive end right, " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " didn't even muster a block per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Not exactly someone we expect to be a dominant inside presence in the " & League.GetSaveName(1) & " at least on the defensive end right, " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " blocked fewer than a shot per game last season for " & PlayerList.Item(ul).GetCollege() & ". He's not much of a leaper, " & analyst & ". Can he play the five spot at this level?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " blocked fewer than a shot per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & ". He's not much of a leaper, " & analyst & ". Can he play the five spot at this level?"
                             End If
                         End If
                     ElseIf roll = 15 Then
-                        If CurrentStatsList.Item(ul).SPG < 1 And CurrentStatsList.Item(ul).BPG < 1 Then
+                        If CurrentStatsList.Item(iLastPickPID).SPG < 1 And CurrentStatsList.Item(iLastPickPID).BPG < 1 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "Just looking at " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & "'s stats you would assume this guy doesn't play much defense. Is that an accurate assessment, " & analyst & "?"
+                                labHostComment.Text = "Just looking at " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & "'s stats you would assume this guy doesn't play much defense. Is that an accurate assessment, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " put up fewer than a block and a steal per game for " & PlayerList.Item(ul).GetCollege() & ". Will he be able to guard anyone in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " put up fewer than a block and a steal per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Will he be able to guard anyone in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " did not put up impressive defensive statistical numbers for " & PlayerList.Item(ul).GetCollege() & " last season. Just how suspect is his defense, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " did not put up impressive defensive statistical numbers for " & PlayerList.Item(iLastPickPID).GetCollege() & " last season. Just how suspect is his defense, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 16 Then
-                        If CurrentStatsList.Item(ul).TOPG >= 3.5 Then
+                        If CurrentStatsList.Item(iLastPickPID).TOPG >= 3.5 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " had " & Format(CurrentStatsList.Item(ul).TOPG, "0.0") & " turnovers per game last season. Is the " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " coaching staff not worried that this guy seems to be a turnover machine, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " had " & Format(CurrentStatsList.Item(iLastPickPID).TOPG, "0.0") & " turnovers per game last season. Is the " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " coaching staff not worried that this guy seems to be a turnover machine, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Last season " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " averaged " & Format(CurrentStatsList.Item(ul).TOPG, "0.0") & " turnovers per game for " & PlayerList.Item(ul).GetCollege() & ". Sounds like he could be even more turnover prone at this level, " & analyst & "?"
+                                labHostComment.Text = "Last season " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " averaged " & Format(CurrentStatsList.Item(iLastPickPID).TOPG, "0.0") & " turnovers per game for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Sounds like he could be even more turnover prone at this level, " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetLastName() & " turned the ball over " & Format(CurrentStatsList.Item(ul).TOPG, "0.0") & " times per game last season for " & PlayerList.Item(ul).GetCollege() & ". How is he going to react to defense at this level, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetLastName() & " turned the ball over " & Format(CurrentStatsList.Item(iLastPickPID).TOPG, "0.0") & " times per game last season for " & PlayerList.Item(iLastPickPID).GetCollege() & ". How is he going to react to defense at this level, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 17 Then
-                        If PlayerList.Item(ul).WorkEthic <= 40 Then
+                        If PlayerList.Item(iLastPickPID).WorkEthic <= 40 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "One of the most prevalent knocks on " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " has been his questionable work habits. What do you think about him, " & analyst & "?"
+                                labHostComment.Text = "One of the most prevalent knocks on " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " has been his questionable work habits. What do you think about him, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "Well you saw the stats on " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & ". The question is does he have the work ethic to become a player in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Well you saw the stats on " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & ". The question is does he have the work ethic to become a player in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             Else
-                                labHostComment.Text = "One thing we haven't heard much about in regards to " & PlayerList.Item(ul).GetLastName() & " is his work ethic. What do you know about him, " & analyst & "?"
+                                labHostComment.Text = "One thing we haven't heard much about in regards to " & PlayerList.Item(iLastPickPID).GetLastName() & " is his work ethic. What do you know about him, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 18 Then
-                        If PlayerList.Item(ul).Personality <= 40 Then
+                        If PlayerList.Item(iLastPickPID).Personality <= 40 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "Let's talk about " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " off of the court. Is he the kind of guy that " & League.GetSaveName(1) & " teams want in their locker room, " & analyst & "?"
+                                labHostComment.Text = "Let's talk about " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " off of the court. Is he the kind of guy that " & League.GetSaveName(1) & " teams want in their locker room, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = "There were some discipline issues that " & PlayerList.Item(ul).GetFirstName() & " faced while playing for " & PlayerList.Item(ul).GetCollege() & ". Is this guy going to be trouble in the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " locker room, " & analyst & "?"
+                                labHostComment.Text = "There were some discipline issues that " & PlayerList.Item(iLastPickPID).GetFirstName() & " faced while playing for " & PlayerList.Item(iLastPickPID).GetCollege() & ". Is this guy going to be trouble in the " & TeamList.Item(intOrder(iOverallPick - 1)).GetTeamName() & " locker room, " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " wasn't exactly viewed as a great teammate. Do you think that's the case or has he gotten a bad rap, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " wasn't exactly viewed as a great teammate. Do you think that's the case or has he gotten a bad rap, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 19 Then
-                        If PlayerList.Item(ul).Durability <= 40 Then
+                        If PlayerList.Item(iLastPickPID).Durability <= 40 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "One thing that hasn't been mentioned much is " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & "'s injury history. Is he going to be able to withstand the long " & League.GetSaveName(1) & " season, " & analyst & "?"
+                                labHostComment.Text = "One thing that hasn't been mentioned much is " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & "'s injury history. Is he going to be able to withstand the long " & League.GetSaveName(1) & " season, " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " seems to have some difficulty staying healthy. Is that a legitimate concern, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " seems to have some difficulty staying healthy. Is that a legitimate concern, " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & "'s got a reputation for being injured often. Do you think " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " is going to be concerned about that, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & "'s got a reputation for being injured often. Do you think " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " is going to be concerned about that, " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 20 Then
-                        If PlayerList.Item(ul).Consistency <= 40 Then
+                        If PlayerList.Item(iLastPickPID).Consistency <= 40 Then
                             asked = True
                             If phrasing = 1 Then
-                                labHostComment.Text = "Now obviously " & PlayerList.Item(ul).GetLastName() & " is used to a shorter season. Is he going to have difficulty maintaining his game in the " & League.GetSaveName(1) & ", " & analyst & "?"
+                                labHostComment.Text = "Now obviously " & PlayerList.Item(iLastPickPID).GetLastName() & " is used to a shorter season. Is he going to have difficulty maintaining his game in the " & League.GetSaveName(1) & ", " & analyst & "?"
                             ElseIf phrasing = 2 Then
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & "'s game by game stats look like a roller coaster. It seems like you never know what you might get from him, " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & "'s game by game stats look like a roller coaster. It seems like you never know what you might get from him, " & analyst & "?"
                             Else
-                                labHostComment.Text = PlayerList.Item(ul).GetFirstName() & "'s coach had to be frustrated not knowing which " & PlayerList.Item(ul).GetFirstName() & " was going to show up that night. Should this be a concern for " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & ", " & analyst & "?"
+                                labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & "'s coach had to be frustrated not knowing which " & PlayerList.Item(iLastPickPID).GetFirstName() & " was going to show up that night. Should this be a concern for " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & ", " & analyst & "?"
                             End If
                         End If
                     ElseIf roll = 21 Then
                         asked = True
-                        labHostComment.Text = "What kind of offensive player is " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & ", " & analyst & "?"
+                        labHostComment.Text = "What kind of offensive player is " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & ", " & analyst & "?"
                     ElseIf roll = 22 Then
                         asked = True
-                        labHostComment.Text = "One thing that many times does not show up in the box scores is a player's ability to play solid defense. How does " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " fare in that department, " & analyst & "?"
+                        labHostComment.Text = "One thing that many times does not show up in the box scores is a player's ability to play solid defense. How does " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " fare in that department, " & analyst & "?"
                     ElseIf roll = 23 Then
                         asked = True
-                        labHostComment.Text = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " seems to be one of those guys that just doesn't stand out. Is there anything particularly noteworthy about him, " & analyst & "?"
+                        labHostComment.Text = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " seems to be one of those guys that just doesn't stand out. Is there anything particularly noteworthy about him, " & analyst & "?"
                     End If
                 Loop
                 iCommentTicks = 0
@@ -921,114 +921,114 @@ Partial Public Class frmCollegeDraft
                 ' answer is chosen from the rating alone, independent of the stat that
                 ' prompted the question.
                 If iHostQuestion = 1 Or iHostQuestion = 24 Or iHostQuestion = 11 Or iHostQuestion = 25 Then
-                    If PlayerList.Item(ul).GetScoring(2) + roll >= 90 Then
-                        comment = "I think that " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is going to have no problem being one of the top scoring threats in the league at some point."
-                    ElseIf PlayerList.Item(ul).GetScoring(2) + roll >= 70 Then
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " has all the tools necessary to one day be a potent offensive threat in the league."
-                    ElseIf PlayerList.Item(ul).GetScoring(2) + roll >= 50 Then
-                        comment = "Well looking at how he played last season I think that " & PlayerList.Item(ul).GetLastName() & " will be an average offensive threat. He doesn't possess a great ability to create his own shot and may be just a step slow."
+                    If PlayerList.Item(iLastPickPID).GetScoring(2) + roll >= 90 Then
+                        comment = "I think that " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is going to have no problem being one of the top scoring threats in the league at some point."
+                    ElseIf PlayerList.Item(iLastPickPID).GetScoring(2) + roll >= 70 Then
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " has all the tools necessary to one day be a potent offensive threat in the league."
+                    ElseIf PlayerList.Item(iLastPickPID).GetScoring(2) + roll >= 50 Then
+                        comment = "Well looking at how he played last season I think that " & PlayerList.Item(iLastPickPID).GetLastName() & " will be an average offensive threat. He doesn't possess a great ability to create his own shot and may be just a step slow."
                     Else
-                        comment = "If " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " selected " & PlayerList.Item(ul).GetLastName() & " in the hopes that he'll be putting up a lot of points they're going to be dissapointed. He just doesn't have the skills to be a scorer."
+                        comment = "If " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " selected " & PlayerList.Item(iLastPickPID).GetLastName() & " in the hopes that he'll be putting up a lot of points they're going to be dissapointed. He just doesn't have the skills to be a scorer."
                     End If
                 ElseIf iHostQuestion = 2 Or iHostQuestion = 12 Then
-                    If PlayerList.Item(ul).GetPassing(2) + roll >= 90 Then
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " has the ability to become one of the premiere playmakers in this league. Did you watch the highlights and see this kid pass? Wow."
-                    ElseIf PlayerList.Item(ul).GetPassing(2) + roll >= 70 Then
-                        comment = PlayerList.Item(ul).GetLastName() & " isn't going to make spectacular plays but he does a good job moving the offense along and should be an asset on the court."
-                    ElseIf PlayerList.Item(ul).GetPassing(2) + roll >= 50 Then
-                        comment = "In my opinion, " & PlayerList.Item(ul).GetLastName() & " is pretty average in this area. He's not going to hurt you probably but he also won't make enough plays where coaches want him on the floor simply for his passing ability."
+                    If PlayerList.Item(iLastPickPID).GetPassing(2) + roll >= 90 Then
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " has the ability to become one of the premiere playmakers in this league. Did you watch the highlights and see this kid pass? Wow."
+                    ElseIf PlayerList.Item(iLastPickPID).GetPassing(2) + roll >= 70 Then
+                        comment = PlayerList.Item(iLastPickPID).GetLastName() & " isn't going to make spectacular plays but he does a good job moving the offense along and should be an asset on the court."
+                    ElseIf PlayerList.Item(iLastPickPID).GetPassing(2) + roll >= 50 Then
+                        comment = "In my opinion, " & PlayerList.Item(iLastPickPID).GetLastName() & " is pretty average in this area. He's not going to hurt you probably but he also won't make enough plays where coaches want him on the floor simply for his passing ability."
                     Else
-                        comment = "If " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " selected " & PlayerList.Item(ul).GetLastName() & " in the hopes that he'll be setting up his teammates they're going to be dissapointed. He just doesn't have the vision to be a playmaker."
+                        comment = "If " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " selected " & PlayerList.Item(iLastPickPID).GetLastName() & " in the hopes that he'll be setting up his teammates they're going to be dissapointed. He just doesn't have the vision to be a playmaker."
                     End If
                 ElseIf iHostQuestion = 3 Or iHostQuestion = 13 Then
-                    If PlayerList.Item(ul).GetDReb(2) + roll >= 90 Then
-                        comment = "I'll say this much for " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & ". The kid is a beast on the boards. There aren't many players that have the knack for rebounding that he does."
-                    ElseIf PlayerList.Item(ul).GetDReb(2) + roll >= 70 Then
-                        comment = PlayerList.Item(ul).GetLastName() & " is going to be a pretty decent rebounder. He's not going to be known as a rebounding machine but he should do a solid job. He seems to have a nose for the ball as we say."
-                    ElseIf PlayerList.Item(ul).GetDReb(2) + roll >= 50 Then
-                        comment = "I think that " & PlayerList.Item(ul).GetLastName() & " is going to have some struggles in this area. " & League.GetSaveName(1) & " players are bigger, faster and stronger and he's really going to have to work on his technique to compete with them."
+                    If PlayerList.Item(iLastPickPID).GetDReb(2) + roll >= 90 Then
+                        comment = "I'll say this much for " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & ". The kid is a beast on the boards. There aren't many players that have the knack for rebounding that he does."
+                    ElseIf PlayerList.Item(iLastPickPID).GetDReb(2) + roll >= 70 Then
+                        comment = PlayerList.Item(iLastPickPID).GetLastName() & " is going to be a pretty decent rebounder. He's not going to be known as a rebounding machine but he should do a solid job. He seems to have a nose for the ball as we say."
+                    ElseIf PlayerList.Item(iLastPickPID).GetDReb(2) + roll >= 50 Then
+                        comment = "I think that " & PlayerList.Item(iLastPickPID).GetLastName() & " is going to have some struggles in this area. " & League.GetSaveName(1) & " players are bigger, faster and stronger and he's really going to have to work on his technique to compete with them."
                     Else
-                        comment = "There may be some things that " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " does well but rebounding certainly isn't one of them."
+                        comment = "There may be some things that " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " does well but rebounding certainly isn't one of them."
                     End If
                 ElseIf iHostQuestion = 4 Or iHostQuestion = 14 Then
-                    If PlayerList.Item(ul).GetBlock(2) + roll >= 90 Then
-                        comment = "My advice to players looking to drive the lane on " & PlayerList.Item(ul).GetLastName() & "..don't do it. The fans in the first ten rows better pay attention for balls this guy will be swatting left and right."
-                    ElseIf PlayerList.Item(ul).GetBlock(2) + roll >= 70 Then
-                        comment = "Shot blocking isn't an easy skill to master but " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " seems to have a decent handle on it. He's not an outstanding shot blocker today but he has the potential to be an intimidating presence."
-                    ElseIf PlayerList.Item(ul).GetBlock(2) + roll >= 50 Then
-                        comment = PlayerList.Item(ul).GetLastName() & " isn't really much of a shot blocker. Don't get me wrong, he's not incapable of blocking shots but its a special skill that requires great leaping ability and timing and he excels in neither of those."
+                    If PlayerList.Item(iLastPickPID).GetBlock(2) + roll >= 90 Then
+                        comment = "My advice to players looking to drive the lane on " & PlayerList.Item(iLastPickPID).GetLastName() & "..don't do it. The fans in the first ten rows better pay attention for balls this guy will be swatting left and right."
+                    ElseIf PlayerList.Item(iLastPickPID).GetBlock(2) + roll >= 70 Then
+                        comment = "Shot blocking isn't an easy skill to master but " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " seems to have a decent handle on it. He's not an outstanding shot blocker today but he has the potential to be an intimidating presence."
+                    ElseIf PlayerList.Item(iLastPickPID).GetBlock(2) + roll >= 50 Then
+                        comment = PlayerList.Item(iLastPickPID).GetLastName() & " isn't really much of a shot blocker. Don't get me wrong, he's not incapable of blocking shots but its a special skill that requires great leaping ability and timing and he excels in neither of those."
                     Else
-                        comment = "I honestly don't think many players are going to be scared to take it to the rack on " & PlayerList.Item(ul).GetLastName() & ". In fact, look for him to be on a poster soon. He'll be the guy with his arms over his face watching somebody throwing down a dunk on him."
+                        comment = "I honestly don't think many players are going to be scared to take it to the rack on " & PlayerList.Item(iLastPickPID).GetLastName() & ". In fact, look for him to be on a poster soon. He'll be the guy with his arms over his face watching somebody throwing down a dunk on him."
                     End If
                 ElseIf iHostQuestion = 5 Or iHostQuestion = 15 Then
-                    If PlayerList.Item(ul).GetSteal(2) + roll >= 90 Then
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is just a hawk. This guy can swoop in out of nowhere and take the ball before you even blink. He's gonna give some teams nightmares with his defense."
-                    ElseIf PlayerList.Item(ul).GetSteal(2) + roll >= 70 Then
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is known to have some pretty quick hands. He's probably not worthy of a nickname like 'the glove' but he'll be able to force his share of turnovers."
-                    ElseIf PlayerList.Item(ul).GetSteal(2) + roll >= 50 Then
-                        comment = "There's a couple of things about " & PlayerList.Item(ul).GetLastName() & " that I like but this part of his game isn't one of them. It's not that he's a bad defender but he just doesn't have the timing and knack for coming up with a lot of steals."
+                    If PlayerList.Item(iLastPickPID).GetSteal(2) + roll >= 90 Then
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is just a hawk. This guy can swoop in out of nowhere and take the ball before you even blink. He's gonna give some teams nightmares with his defense."
+                    ElseIf PlayerList.Item(iLastPickPID).GetSteal(2) + roll >= 70 Then
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is known to have some pretty quick hands. He's probably not worthy of a nickname like 'the glove' but he'll be able to force his share of turnovers."
+                    ElseIf PlayerList.Item(iLastPickPID).GetSteal(2) + roll >= 50 Then
+                        comment = "There's a couple of things about " & PlayerList.Item(iLastPickPID).GetLastName() & " that I like but this part of his game isn't one of them. It's not that he's a bad defender but he just doesn't have the timing and knack for coming up with a lot of steals."
                     Else
                         comment = "This guy is not a good defender. Sometimes he looks flat out lost out there and unless he's putting up a ton of points on the other end he probably won't see the floor much since he'll be a huge minus in the plus/minus category."
                     End If
                 ElseIf iHostQuestion = 6 Or iHostQuestion = 16 Then
-                    If PlayerList.Item(ul).GetHandling(2) + roll >= 90 Then
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " does a terrific job taking care of the ball. He doesn't get nervous under pressure and does not make many mistakes with the ball."
-                    ElseIf PlayerList.Item(ul).GetHandling(2) + roll >= 70 Then
-                        comment = "I like " & PlayerList.Item(ul).GetLastName() & "'s ability to take care of the rock. He forces a bad pass now and then and is prone to making an error or two under high pressure but all in all he's pretty solid with the ball."
-                    ElseIf PlayerList.Item(ul).GetHandling(2) + roll >= 50 Then
-                        comment = "Players like " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " are the norm. He's going to make his share of mistakes with the basketball and some will be more costly than others."
+                    If PlayerList.Item(iLastPickPID).GetHandling(2) + roll >= 90 Then
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " does a terrific job taking care of the ball. He doesn't get nervous under pressure and does not make many mistakes with the ball."
+                    ElseIf PlayerList.Item(iLastPickPID).GetHandling(2) + roll >= 70 Then
+                        comment = "I like " & PlayerList.Item(iLastPickPID).GetLastName() & "'s ability to take care of the rock. He forces a bad pass now and then and is prone to making an error or two under high pressure but all in all he's pretty solid with the ball."
+                    ElseIf PlayerList.Item(iLastPickPID).GetHandling(2) + roll >= 50 Then
+                        comment = "Players like " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " are the norm. He's going to make his share of mistakes with the basketball and some will be more costly than others."
                     Else
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is what we call a turnover machine. He'll pump them out like there's no tomorrow if given enough chances."
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is what we call a turnover machine. He'll pump them out like there's no tomorrow if given enough chances."
                     End If
                 ElseIf iHostQuestion = 7 Or iHostQuestion = 17 Then
                     ' Trait tiers use fixed cuts at 80, 60, 40 and 20 with no random roll, so
                     ' the same player always gets the same trait answer.
-                    If PlayerList.Item(ul).WorkEthic >= 80 Then
-                        comment = PlayerList.Item(ul).GetLastName() & " is a coach's dream. First one in the gym, last one to go home. He's a hard worker and they're going to love him in " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & "."
-                    ElseIf PlayerList.Item(ul).WorkEthic >= 60 Then
-                        comment = "The one comment I've heard over and over is that " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " puts in the effort to make himself better. He's not the hardcore gym rat that some of these guys are but he's not lazy either."
-                    ElseIf PlayerList.Item(ul).WorkEthic >= 40 Then
-                        comment = "Nobody has said much about that regarding " & PlayerList.Item(ul).GetLastName() & ". That leads me to believe that he's pretty much just does what he's asked to do and not a whole lot more. That's better than being a slacker though at least."
-                    ElseIf PlayerList.Item(ul).WorkEthic >= 20 Then
-                        comment = "As much as his coach tried to avoid the subject, it has been an issue and it's believed that " & PlayerList.Item(ul).GetLastName() & " has a bit of a lazy streak in him. I don't think it's to the point where he's going to be disruptive but he is one of those cases where you wonder what he could be with some hard work."
+                    If PlayerList.Item(iLastPickPID).WorkEthic >= 80 Then
+                        comment = PlayerList.Item(iLastPickPID).GetLastName() & " is a coach's dream. First one in the gym, last one to go home. He's a hard worker and they're going to love him in " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & "."
+                    ElseIf PlayerList.Item(iLastPickPID).WorkEthic >= 60 Then
+                        comment = "The one comment I've heard over and over is that " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " puts in the effort to make himself better. He's not the hardcore gym rat that some of these guys are but he's not lazy either."
+                    ElseIf PlayerList.Item(iLastPickPID).WorkEthic >= 40 Then
+                        comment = "Nobody has said much about that regarding " & PlayerList.Item(iLastPickPID).GetLastName() & ". That leads me to believe that he's pretty much just does what he's asked to do and not a whole lot more. That's better than being a slacker though at least."
+                    ElseIf PlayerList.Item(iLastPickPID).WorkEthic >= 20 Then
+                        comment = "As much as his coach tried to avoid the subject, it has been an issue and it's believed that " & PlayerList.Item(iLastPickPID).GetLastName() & " has a bit of a lazy streak in him. I don't think it's to the point where he's going to be disruptive but he is one of those cases where you wonder what he could be with some hard work."
                     Else
-                        comment = PlayerList.Item(ul).GetLastName() & " is thought to be as lazy as the day is long. The only basketball he plays when he doesn't have to is on the XBox and that's a shame because with some work he could really take his game to another level."
+                        comment = PlayerList.Item(iLastPickPID).GetLastName() & " is thought to be as lazy as the day is long. The only basketball he plays when he doesn't have to is on the XBox and that's a shame because with some work he could really take his game to another level."
                     End If
                 ElseIf iHostQuestion = 8 Or iHostQuestion = 18 Then
-                    If PlayerList.Item(ul).Personality >= 80 Then
-                        comment = "Every single person I have talked to has said what a great guy " & PlayerList.Item(ul).GetLastName() & " is. He's never in trouble with the law and a great teammate and has outstanding leadership qualities."
-                    ElseIf PlayerList.Item(ul).Personality >= 60 Then
-                        comment = "Nobody seems to have anything bad to say about " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & ". He's pretty quiet and reserved and stays out of trouble."
-                    ElseIf PlayerList.Item(ul).Personality >= 40 Then
-                        comment = "Nobody has said much about that regarding " & PlayerList.Item(ul).GetLastName() & ". That leads me to believe that he's pretty much just fits in well and is one of the guys."
-                    ElseIf PlayerList.Item(ul).Personality >= 20 Then
-                        comment = "We've all read and talked about the issues he had while playing for " & PlayerList.Item(ul).GetCollege() & ". The fact is that he's a bit of a head case and they're going to need to keep a close eye on him in " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " because if he gets unhappy he could cause some problems in the locker room."
+                    If PlayerList.Item(iLastPickPID).Personality >= 80 Then
+                        comment = "Every single person I have talked to has said what a great guy " & PlayerList.Item(iLastPickPID).GetLastName() & " is. He's never in trouble with the law and a great teammate and has outstanding leadership qualities."
+                    ElseIf PlayerList.Item(iLastPickPID).Personality >= 60 Then
+                        comment = "Nobody seems to have anything bad to say about " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & ". He's pretty quiet and reserved and stays out of trouble."
+                    ElseIf PlayerList.Item(iLastPickPID).Personality >= 40 Then
+                        comment = "Nobody has said much about that regarding " & PlayerList.Item(iLastPickPID).GetLastName() & ". That leads me to believe that he's pretty much just fits in well and is one of the guys."
+                    ElseIf PlayerList.Item(iLastPickPID).Personality >= 20 Then
+                        comment = "We've all read and talked about the issues he had while playing for " & PlayerList.Item(iLastPickPID).GetCollege() & ". The fact is that he's a bit of a head case and they're going to need to keep a close eye on him in " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & " because if he gets unhappy he could cause some problems in the locker room."
                     Else
-                        comment = "For as much talent as this guy might have he's trouble with a capital T. If " & PlayerList.Item(ul).GetLastName() & " doesn't get his way he tends to just shut down and become an anchor and that was a big concern to teams in this draft."
+                        comment = "For as much talent as this guy might have he's trouble with a capital T. If " & PlayerList.Item(iLastPickPID).GetLastName() & " doesn't get his way he tends to just shut down and become an anchor and that was a big concern to teams in this draft."
                     End If
                 ElseIf iHostQuestion = 9 Or iHostQuestion = 19 Then
-                    If PlayerList.Item(ul).Durability >= 80 Then
-                        comment = "They don't come much tougher than " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & ". He's as tough as nails, shows up every day and manages to keep himself in shape and off of the injured list."
-                    ElseIf PlayerList.Item(ul).Durability >= 60 Then
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & "'s had his fair share of bumps and bruises but he seems to be able to play through them. It takes something pretty serious to keep him out of a lineup."
-                    ElseIf PlayerList.Item(ul).Durability >= 40 Then
-                        comment = "That's not really an issue for " & PlayerList.Item(ul).GetLastName() & ". He doesn't seem to get hurt more than the average guy does."
-                    ElseIf PlayerList.Item(ul).Durability >= 20 Then
-                        comment = "There were some questions raised about " & PlayerList.Item(ul).GetLastName() & "'s toughness. This isn't me saying it but some people have said that he tends to overexaggerate injuries and really misses more time than he should. That's going to be a definite concern for " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & "."
+                    If PlayerList.Item(iLastPickPID).Durability >= 80 Then
+                        comment = "They don't come much tougher than " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & ". He's as tough as nails, shows up every day and manages to keep himself in shape and off of the injured list."
+                    ElseIf PlayerList.Item(iLastPickPID).Durability >= 60 Then
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & "'s had his fair share of bumps and bruises but he seems to be able to play through them. It takes something pretty serious to keep him out of a lineup."
+                    ElseIf PlayerList.Item(iLastPickPID).Durability >= 40 Then
+                        comment = "That's not really an issue for " & PlayerList.Item(iLastPickPID).GetLastName() & ". He doesn't seem to get hurt more than the average guy does."
+                    ElseIf PlayerList.Item(iLastPickPID).Durability >= 20 Then
+                        comment = "There were some questions raised about " & PlayerList.Item(iLastPickPID).GetLastName() & "'s toughness. This isn't me saying it but some people have said that he tends to overexaggerate injuries and really misses more time than he should. That's going to be a definite concern for " & TeamList.Item(intOrder(iOverallPick - 1)).GetCityName() & "."
                     Else
-                        comment = "I don't know what the trouble seems to be with " & PlayerList.Item(ul).GetLastName() & " but he misses a lot of time. I don't know if it's just bad luck or he's injury prone or what but he is not known to be a durable player."
+                        comment = "I don't know what the trouble seems to be with " & PlayerList.Item(iLastPickPID).GetLastName() & " but he misses a lot of time. I don't know if it's just bad luck or he's injury prone or what but he is not known to be a durable player."
                     End If
                 ElseIf iHostQuestion = 10 Or iHostQuestion = 20 Then
-                    If PlayerList.Item(ul).Consistency >= 80 Then
-                        comment = "One of the most likable things about " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is that you know what you will get out of him every night. He never takes a night off and that has to be a comforting thought for his coach."
-                    ElseIf PlayerList.Item(ul).Consistency >= 60 Then
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " from what I'm told is a very even-keeled player. He doesn't get too high or low and gives his best effort just about every night."
-                    ElseIf PlayerList.Item(ul).Consistency >= 40 Then
-                        comment = "That's not really an issue for " & PlayerList.Item(ul).GetLastName() & ". He seems to play pretty much the same every night. He appears to have his off nights just like everyone else but I don't think its any sort of problem."
-                    ElseIf PlayerList.Item(ul).Consistency >= 20 Then
-                        comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is consistently inconsistent and that's about the best way to describe it. He seems to be a very streaky player and you never quite know what you'll get out of him each night."
+                    If PlayerList.Item(iLastPickPID).Consistency >= 80 Then
+                        comment = "One of the most likable things about " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is that you know what you will get out of him every night. He never takes a night off and that has to be a comforting thought for his coach."
+                    ElseIf PlayerList.Item(iLastPickPID).Consistency >= 60 Then
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " from what I'm told is a very even-keeled player. He doesn't get too high or low and gives his best effort just about every night."
+                    ElseIf PlayerList.Item(iLastPickPID).Consistency >= 40 Then
+                        comment = "That's not really an issue for " & PlayerList.Item(iLastPickPID).GetLastName() & ". He seems to play pretty much the same every night. He appears to have his off nights just like everyone else but I don't think its any sort of problem."
+                    ElseIf PlayerList.Item(iLastPickPID).Consistency >= 20 Then
+                        comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is consistently inconsistent and that's about the best way to describe it. He seems to be a very streaky player and you never quite know what you'll get out of him each night."
                     Else
-                        comment = "I definitely think that the lack of consistency in " & PlayerList.Item(ul).GetLastName() & "'s game is something to be concerned about. It's hard to depend on a guy who shows up and looks great one night and then seems to take the next night off."
+                        comment = "I definitely think that the lack of consistency in " & PlayerList.Item(iLastPickPID).GetLastName() & "'s game is something to be concerned about. It's hard to depend on a guy who shows up and looks great one night and then seems to take the next night off."
                     End If
                 ElseIf iHostQuestion <= 23 Then
                     If iHostQuestion = 21 Then
@@ -1036,40 +1036,40 @@ Partial Public Class frmCollegeDraft
                         ' reaches 75 gets the jump-shot line even if the post-plus-dunk sum
                         ' also reaches 75. Drive at 30 or more is checked before perimeter at
                         ' 30 or more.
-                        If PlayerList.Item(ul).GetPrefJumper(1) + PlayerList.Item(ul).GetPrefPerim(1) >= 75 Then
-                            comment = "Well this much we know, " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " has never met a jump shot he didn't like. He's going to put up jumper after jumper and has little interest in doing much else with the ball."
-                        ElseIf PlayerList.Item(ul).GetPrefPost(1) + PlayerList.Item(ul).GetPrefDunk(1) >= 75 Then
-                            comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is your typical back to the basket post player. He's going to need to improve on playing facing the basket to be more effective and will have to learn to mix in a jumper here and there."
-                        ElseIf PlayerList.Item(ul).GetPrefDrive(1) >= 30 Then
-                            comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " loves to attack the basket off the dribble. His ability to penetrate defenses frees up open jumpers for teammates and he's plenty capable of finishing it at the rack himself."
-                        ElseIf PlayerList.Item(ul).GetPrefPerim(1) >= 30 Then
-                            comment = "Two words can describe " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " offensive style. Bombs Away! He's in love with the three point shot and looks for that above anything else."
+                        If PlayerList.Item(iLastPickPID).GetPrefJumper(1) + PlayerList.Item(iLastPickPID).GetPrefPerim(1) >= 75 Then
+                            comment = "Well this much we know, " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " has never met a jump shot he didn't like. He's going to put up jumper after jumper and has little interest in doing much else with the ball."
+                        ElseIf PlayerList.Item(iLastPickPID).GetPrefPost(1) + PlayerList.Item(iLastPickPID).GetPrefDunk(1) >= 75 Then
+                            comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is your typical back to the basket post player. He's going to need to improve on playing facing the basket to be more effective and will have to learn to mix in a jumper here and there."
+                        ElseIf PlayerList.Item(iLastPickPID).GetPrefDrive(1) >= 30 Then
+                            comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " loves to attack the basket off the dribble. His ability to penetrate defenses frees up open jumpers for teammates and he's plenty capable of finishing it at the rack himself."
+                        ElseIf PlayerList.Item(iLastPickPID).GetPrefPerim(1) >= 30 Then
+                            comment = "Two words can describe " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " offensive style. Bombs Away! He's in love with the three point shot and looks for that above anything else."
                         Else
-                            comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " is pretty much your protypical " & LCase(ConvertFullPosition(PlayerList.Item(ul).Position)) & " and has a pretty balanced attack."
+                            comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " is pretty much your protypical " & LCase(ConvertFullPosition(PlayerList.Item(iLastPickPID).Position)) & " and has a pretty balanced attack."
                         End If
                     ElseIf iHostQuestion = 22 Then
                         ' Defense uses tiers at 80, 60 and 40, lower than the 90, 70 and 50
                         ' used for the other ratings.
-                        If PlayerList.Item(ul).GetDefender(2) + roll >= 80 Then
-                            comment = "Coaches love how hard " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " works on defense. He's a hard-nosed, in your face defender that is capable of more than holding his own against good scorers."
-                        ElseIf PlayerList.Item(ul).GetDefender(2) + roll >= 60 Then
-                            comment = PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & " isn't a bad defender. He's not going to be someone that Coach " & NonPlayerList.Item(TeamList.Item(intOrder(iOverallPick - 1)).GetCoachID(1)).GetLastName() & " can send out there to lock down the best player but he won't hurt them on the floor either."
-                        ElseIf PlayerList.Item(ul).GetDefender(2) + roll >= 40 Then
-                            comment = "Defense is not a strong area of " & PlayerList.Item(ul).GetLastName() & "'s game. He does an OK job of staying with his man but he doesn't help well and he's not going to force many turnovers."
+                        If PlayerList.Item(iLastPickPID).GetDefender(2) + roll >= 80 Then
+                            comment = "Coaches love how hard " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " works on defense. He's a hard-nosed, in your face defender that is capable of more than holding his own against good scorers."
+                        ElseIf PlayerList.Item(iLastPickPID).GetDefender(2) + roll >= 60 Then
+                            comment = PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & " isn't a bad defender. He's not going to be someone that Coach " & NonPlayerList.Item(TeamList.Item(intOrder(iOverallPick - 1)).GetCoachID(1)).GetLastName() & " can send out there to lock down the best player but he won't hurt them on the floor either."
+                        ElseIf PlayerList.Item(iLastPickPID).GetDefender(2) + roll >= 40 Then
+                            comment = "Defense is not a strong area of " & PlayerList.Item(iLastPickPID).GetLastName() & "'s game. He does an OK job of staying with his man but he doesn't help well and he's not going to force many turnovers."
                         Else
-                            comment = "It's easy to break down " & PlayerList.Item(ul).GetLastName() & "'s defensive play...easy because he doesn't play any. He has no concept of help defense and he routinely gets beaten off the dribble."
+                            comment = "It's easy to break down " & PlayerList.Item(iLastPickPID).GetLastName() & "'s defensive play...easy because he doesn't play any. He has no concept of help defense and he routinely gets beaten off the dribble."
                         End If
                     ElseIf iHostQuestion = 23 Then
                         ' The opening is an unfinished sentence that the free-throw and
                         ' popularity branches complete. Free-throw percentage is tested first,
                         ' so popularity is mentioned only when GetFT(1) is 60 to 84. The final
                         ' Else assigns a whole new sentence and drops the opening.
-                        comment = "Well one thing that we didn't mention is " & PlayerList.Item(ul).GetFirstName() & " " & PlayerList.Item(ul).GetLastName() & "'s "
-                        If PlayerList.Item(ul).GetFT(1) >= 85 Then
+                        comment = "Well one thing that we didn't mention is " & PlayerList.Item(iLastPickPID).GetFirstName() & " " & PlayerList.Item(iLastPickPID).GetLastName() & "'s "
+                        If PlayerList.Item(iLastPickPID).GetFT(1) >= 85 Then
                             comment &= "very good free throw shooting abilities. He definitely is a reliable shooter from the free throw line."
-                        ElseIf PlayerList.Item(ul).GetFT(1) < 60 Then
-                            comment = comment & "poor free throw shooting abilities. He really needs to get in the gym this summer and shoot some free throws before teams start employing the hack-a-" & PlayerList.Item(ul).GetFirstName() & " technique."
-                        ElseIf PlayerList.Item(ul).Popularity >= 70 Then
+                        ElseIf PlayerList.Item(iLastPickPID).GetFT(1) < 60 Then
+                            comment = comment & "poor free throw shooting abilities. He really needs to get in the gym this summer and shoot some free throws before teams start employing the hack-a-" & PlayerList.Item(iLastPickPID).GetFirstName() & " technique."
+                        ElseIf PlayerList.Item(iLastPickPID).Popularity >= 70 Then
                             comment &= "popularity with the crowd and communities he has been in. He helps at local shelters and wants to start a charity."
                         Else
                             comment = "To be honest there's really not much more to say about him. He's just not the kind of guy who really stands out all that much."

@@ -14,10 +14,10 @@ Partial Public Class frmCollegeDraft
 	End Property
 	Private Property RookieID As Short
 		Get
-			Return ul
+			Return iLastPickPID
 		End Get
 		Set(ByVal value As Short)
-			ul = value
+			iLastPickPID = value
 		End Set
 	End Property
 	Private Property DraftOrder As Short
