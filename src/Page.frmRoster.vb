@@ -4,7 +4,7 @@ Partial Public Class frmRoster
     Dim [end] As System.Windows.Forms.CheckBox
 #End Region
 
-    Dim ery As Int16
+    Dim iOfferYears As Int16
     Dim ess As New System.Collections.ArrayList
 
     Private Sub butRookieOption_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butRookieOption.Click
@@ -27,16 +27,16 @@ Partial Public Class frmRoster
                     ' A player with 2 contract years gains a 3rd season from the option; any other
                     ' count is treated as gaining the 4th and final one.
                     If PlayerList.Item(iSelectedPID).ContractYears = 2 Then
-                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 3rd season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 3rd year of the contract and you will be able to add a 4th year as well. If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. Remember that this option can only be picked up before October 1st of the player's second season."
+                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 3rd season under contract with your team. The option is worth $" + Format(lngOfferAmount, "0,000") + " for the 3rd year of the contract and you will be able to add a 4th year as well. If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. Remember that this option can only be picked up before October 1st of the player's second season."
                     Else
-                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 4th season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 4th and final year of this contract. If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. Remember that this option can only be picked up before October 1st of the player's third season."
+                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 4th season under contract with your team. The option is worth $" + Format(lngOfferAmount, "0,000") + " for the 4th and final year of this contract. If you wish to pickup this option click the 'Exercise Option' button or if you wish to wait click 'Cancel'. Remember that this option can only be picked up before October 1st of the player's third season."
                     End If
                     butSignOption.Enabled = True
                 Else
                     If PlayerList.Item(iSelectedPID).ContractYears = 2 Then
-                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 3rd season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 3rd year of the contract and you will be able to add a 4th year as well. If you wish to pickup this option email your commissioner. Remember that this option can only be picked up before October 1st of the player's second season."
+                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 3rd season under contract with your team. The option is worth $" + Format(lngOfferAmount, "0,000") + " for the 3rd year of the contract and you will be able to add a 4th year as well. If you wish to pickup this option email your commissioner. Remember that this option can only be picked up before October 1st of the player's second season."
                     Else
-                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 4th season under contract with your team. The option is worth $" + Format(BH0AA, "0,000") + " for the 4th and final year of this contract. If you wish to pickup this option email your commissioner. Remember that this option can only be picked up before October 1st of the player's third season."
+                        labRookieOption.Text = "You are about to pickup the rookie option on " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". This will give him a 4th season under contract with your team. The option is worth $" + Format(lngOfferAmount, "0,000") + " for the 4th and final year of this contract. If you wish to pickup this option email your commissioner. Remember that this option can only be picked up before October 1st of the player's third season."
                     End If
                     butSignOption.Enabled = False
                 End If
@@ -103,9 +103,9 @@ Partial Public Class frmRoster
                         labSignPick.Text = "You are about to sign  " + PlayerList.Item(iSelectedPID).GetFirstName + " " + PlayerList.Item(iSelectedPID).GetLastName + ". The contract will be worth $" + Format(offerAmount, "0,000") + " per season and you can choose from 1-3 years in the box below for the length of the contract. If you wish to proceed, email your commissioner the details of your contract offer. You do not have to sign this player. You may cut him with no penalty now or he will automatically be released at the end of the free agent period if he is still unsigned."
                         butSignPick.Enabled = False
                     End If
-                    ' esr is written only on the Euro path. The 2nd round and qualifying offer
+                    ' lngEuroOffer is written only on the Euro path. The 2nd round and qualifying offer
                     ' paths leave it unchanged.
-                    esr = offerAmount
+                    lngEuroOffer = offerAmount
                     fraSignPick.Visible = True
                 End If
             ElseIf butSignDraftPick.Text = "Qualifying Offer" Then
@@ -165,11 +165,11 @@ Partial Public Class frmRoster
         labYears.Text = txtYears.Text + " years"
         ' Val gives 0 for text that is not a number, while the label still shows the raw text. A
         ' value above 32767 overflows Int16 and throws.
-        ery = Val(txtYears.Text)
+        iOfferYears = Val(txtYears.Text)
     End Sub
 
     Private Sub frmRoster_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-        esd = False : bShowSummer = False
+        bFormLoaded = False : bShowSummer = False
         MdiParent = frmBackground
         ' Image.FromFile throws if the file is missing, and it keeps the file open while the image
         ' is in use.
@@ -212,9 +212,9 @@ Partial Public Class frmRoster
             ' False; otherwise setting SelectedIndex throws.
             cmbLeague.SelectedIndex = GetEuroDivision(League.TeamLoaded) - 10
         End If
-        ' esd stays False from the start of Load until the combo is filled and its index set. Any
-        ' check of esd during those steps sees False.
-        esd = True
+        ' bFormLoaded stays False from the start of Load until the combo is filled and its index set. Any
+        ' check of bFormLoaded during those steps sees False.
+        bFormLoaded = True
 
         ' The roster view is reset to option 1 each time the form loads, as it is before free
         ' agency opens.

@@ -6,8 +6,8 @@ Partial Public Class frmRoster
 
     Private iSelectedPID As Short
     Private erx As Short
-    Private BH0AA As Integer
-    Private esr As Integer
+    Private lngOfferAmount As Integer
+    Private lngEuroOffer As Integer
 
 
     Private Sub butSignOption_Click(ByVal e As System.Object, ByVal i As System.EventArgs) Handles butSignOption.Click
@@ -34,17 +34,17 @@ Partial Public Class frmRoster
                 ' left it lands in year 3, then the count rises to 3. With any count other than 1
                 ' to 3, no slot is written, but the counts and value below still grow.
                 If .ContractYearsLeft = 3 Then
-                    .SetContractYear(BH0AA, 4)
+                    .SetContractYear(lngOfferAmount, 4)
                 ElseIf .ContractYearsLeft = 2 Then
-                    .SetContractYear(BH0AA, 3)
+                    .SetContractYear(lngOfferAmount, 3)
                 ElseIf .ContractYearsLeft = 1 Then
-                    .SetContractYear(BH0AA, 2)
+                    .SetContractYear(lngOfferAmount, 2)
                 End If
 
                 .ContractYears = .ContractYears + 1
                 .ContractYearsLeft = .ContractYearsLeft + 1
 
-                .ContractValue = .ContractValue + BH0AA
+                .ContractValue = .ContractValue + lngOfferAmount
 
                 ' Flags flip only when the total reaches exactly 4 years.
                 If .ContractYears = 4 Then
@@ -69,7 +69,7 @@ Partial Public Class frmRoster
                 rc.Fields("Season").Value = League.SeasonID
                 ' The "0,000" format pads to four digits. 500 shows as "0,500", and 1500000 as
                 ' "1,500,000".
-                rc.Fields("Transaction").Value = "Had rookie option picked up by the " & TeamList(League.TeamLoaded).GetTeamName & " for $" & Format(BH0AA, "0,000") & " (" & ConvertDate(League.GameDate) & ")"
+                rc.Fields("Transaction").Value = "Had rookie option picked up by the " & TeamList(League.TeamLoaded).GetTeamName & " for $" & Format(lngOfferAmount, "0,000") & " (" & ConvertDate(League.GameDate) & ")"
                 rc.Fields("TeamID").Value = TeamList(League.TeamLoaded).TeamID
                 rc.Update(1, False)
                 rc.Close()
@@ -183,14 +183,14 @@ Partial Public Class frmRoster
                 PlayerList(iSelectedPID).ContractYears = Val(txtDraftPickYears.Text)
                 PlayerList(iSelectedPID).ContractYearsLeft = Val(txtDraftPickYears.Text)
 
-                PlayerList(iSelectedPID).SetContractYear(esr, 1)
+                PlayerList(iSelectedPID).SetContractYear(lngEuroOffer, 1)
 
                 If PlayerList(iSelectedPID).ContractYears > 1 Then
 
-                    PlayerList(iSelectedPID).SetContractYear(esr, 2)
+                    PlayerList(iSelectedPID).SetContractYear(lngEuroOffer, 2)
 
                     If PlayerList(iSelectedPID).ContractYears > 2 Then
-                        PlayerList(iSelectedPID).SetContractYear(esr, 3)
+                        PlayerList(iSelectedPID).SetContractYear(lngEuroOffer, 3)
                     End If
 
                 End If

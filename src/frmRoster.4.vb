@@ -29,19 +29,19 @@ Partial Public Class frmRoster
     Dim intOfferPlayer As Short
     Private Property lngOffer As Integer
         Get
-            Return BH0AA
+            Return lngOfferAmount
         End Get
         Set(ByVal value As Integer)
-            BH0AA = value
+            lngOfferAmount = value
         End Set
     End Property
     Dim lngDemand As Integer
     Private Property intOffer As Short
         Get
-            Return ery
+            Return iOfferYears
         End Get
         Set(ByVal value As Short)
-            ery = value
+            iOfferYears = value
         End Set
     End Property
     Dim intRaise As Short

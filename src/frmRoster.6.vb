@@ -7,7 +7,7 @@ Partial Public Class frmRoster
     Private erv As Short
     Private iRosterPIDs(20) As Short
     Private iRosterPositions(20) As Short
-    Private esd As Boolean
+    Private bFormLoaded As Boolean
     Private esi(32) As Short
     Private esm(32) As Double
     Private bCoachRights As Boolean
@@ -311,7 +311,7 @@ Partial Public Class frmRoster
                 .DisplayMember = "Description"
                 .ValueMember = "Value"
                 ' Binding the data source can raise cmbTeams.SelectedIndexChanged, which is
-                ' ignored unless esd is True.
+                ' ignored unless bFormLoaded is True.
                 .DataSource = alTeamChoices
             End With
 
@@ -409,8 +409,8 @@ Partial Public Class frmRoster
 
 
     Private Sub cmbTeams_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbTeams.SelectedIndexChanged
-        ' Reloads only when esd is True and the combo has a value. Neither holds during rebinding.
-        If esd And (cmbTeams.SelectedValue <> Nothing) Then
+        ' Reloads only when bFormLoaded is True and the combo has a value. Neither holds during rebinding.
+        If bFormLoaded And (cmbTeams.SelectedValue <> Nothing) Then
             League.TeamLoaded = (cmbTeams.SelectedValue)
             FillForm()
         End If
@@ -508,8 +508,8 @@ Partial Public Class frmRoster
         butRookieOption.Enabled = False
         butRecall.Enabled = False
         butRecall.Enabled = False
-        ' When esd is False only this reset happens and no option is drawn.
-        If esd = True Then
+        ' When bFormLoaded is False only this reset happens and no option is drawn.
+        If bFormLoaded = True Then
             If txtRosterOption.Text = "1" Then
                 ' The Roster view applies summer rules instead of the normal roster check while
                 ' the summer box is ticked.

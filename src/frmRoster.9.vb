@@ -16,10 +16,10 @@ Partial Public Class frmRoster
     Dim MClickedRenounce As Short
     Private Property MOfferAmt As Integer
         Get
-            Return BH0AA
+            Return lngOfferAmount
         End Get
         Set(ByVal value As Integer)
-            BH0AA = value
+            lngOfferAmount = value
         End Set
     End Property
     ''' <summary>
@@ -28,10 +28,10 @@ Partial Public Class frmRoster
     Dim MOldOffer As Integer
     Private Property MOfferYears As Short
         Get
-            Return ery
+            Return iOfferYears
         End Get
         Set(ByVal value As Short)
-            ery = value
+            iOfferYears = value
         End Set
     End Property
     Private Property MOfferRaise As Short

@@ -30,10 +30,10 @@ Partial Public Class frmRoster
 	End Property
 	Private Property temp_contract As Integer
 		Get
-			Return BH0AA
+			Return lngOfferAmount
 		End Get
 		Set(ByVal value As Integer)
-			BH0AA = value
+			lngOfferAmount = value
 		End Set
 	End Property
 	Private autoset As Boolean
