@@ -147,11 +147,11 @@ Partial Public Class frmOtherDraft
         Next j
 
         ' ShowCard takes a 1-based position, so the row index is shifted by one.
-        Dim ay As Short = e.RowIndex + 1
+        Dim iCardPosition As Short = e.RowIndex + 1
         frmPlayerCard.txtPID.Text = DraftGrid.Item(22, e.RowIndex).Value
         frmPlayerCard.Visible = False
         frmPlayerCard.FormatCard()
-        frmPlayerCard.ShowCard(ay, True)
+        frmPlayerCard.ShowCard(iCardPosition, True)
 
 
     End Sub
@@ -225,9 +225,9 @@ Partial Public Class frmOtherDraft
 
                     ' The second click swaps the two teams' entries in the pick order. Choosing
                     ' the same team twice leaves the order unchanged.
-                    Dim qr As Short = iPickOrder(CInt(Val(txtTeam1.Text)))
+                    Dim iHeldTeam As Short = iPickOrder(CInt(Val(txtTeam1.Text)))
                     iPickOrder(CInt(Val(txtTeam1.Text))) = iPickOrder(CInt(Val(txtTeam2.Text)))
-                    iPickOrder(CInt(Val(txtTeam2.Text))) = qr
+                    iPickOrder(CInt(Val(txtTeam2.Text))) = iHeldTeam
 
                     txtTeamsPicked.Text = 0
                     txtTeam1.Text = 0
