@@ -8,7 +8,7 @@ Partial Public Class frmRoster
     ''' Index of the selected player in PlayerList; 0 means none is selected and the cut button does
     ''' nothing.
     ''' </summary>
-    Private Property tn As Short
+    Private Property SelectedPlayer As Short
         Get
             Return iSelectedPID
         End Get
@@ -18,9 +18,9 @@ Partial Public Class frmRoster
     End Property
     ''' <summary>
     ''' Holds the player chosen when the warning opened, so butCut_Click releases that player even
-    ''' if tn changes meanwhile.
+    ''' if SelectedPlayer changes meanwhile.
     ''' </summary>
-    Private tx As Short
+    Private iPlayerToCut As Short
     ''' <summary>
     ''' Filled at indexes 1 to 20 by butCut_Click with current-player IDs in position order.
     ''' </summary>
@@ -55,20 +55,20 @@ Partial Public Class frmRoster
 		Else
 			MPCut = False
 		End If
-		tn = tx
+		SelectedPlayer = iPlayerToCut
 		
 		' Only position codes 1 to 5 get a prefix; any other code leaves the name out, and the log
 		' line ends in "release ".
-		If PlayerList.Item(tn).Position = 1 Then
-			tTrans = "PG " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName
-		ElseIf PlayerList.Item(tn).Position = 2 Then 
-			tTrans = "SG " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName
-		ElseIf PlayerList.Item(tn).Position = 3 Then 
-			tTrans = "SF " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName
-		ElseIf PlayerList.Item(tn).Position = 4 Then 
-			tTrans = "PF " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName
-		ElseIf PlayerList.Item(tn).Position = 5 Then 
-			tTrans = "C " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName
+		If PlayerList.Item(SelectedPlayer).Position = 1 Then
+			tTrans = "PG " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName
+		ElseIf PlayerList.Item(SelectedPlayer).Position = 2 Then 
+			tTrans = "SG " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName
+		ElseIf PlayerList.Item(SelectedPlayer).Position = 3 Then 
+			tTrans = "SF " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName
+		ElseIf PlayerList.Item(SelectedPlayer).Position = 4 Then 
+			tTrans = "PF " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName
+		ElseIf PlayerList.Item(SelectedPlayer).Position = 5 Then 
+			tTrans = "C " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName
 		End If
 		tTrans = TeamList.Item(League.TeamLoaded).GetTeamName & " release " & tTrans
 		trans.GameDate = League.GameDate
@@ -81,8 +81,8 @@ Partial Public Class frmRoster
 		db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, False)
 		tRec = db.OpenRecordset("Transactions")
 		tRec.AddNew()
-		tRec.Fields("PlayerID").Value = PlayerList.Item(tn).UniqueID
-		tRec.Fields("PlayerName").Value = PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName
+		tRec.Fields("PlayerID").Value = PlayerList.Item(SelectedPlayer).UniqueID
+		tRec.Fields("PlayerName").Value = PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName
 		tRec.Fields("Day").Value = League.GameDate
 		tRec.Fields("Season").Value = League.SeasonID
 		tRec.Fields("Transaction").Value = "Released by the " & TeamList.Item(League.TeamLoaded).GetTeamName & " (" & ConvertDate(League.GameDate) & ")"
@@ -93,26 +93,26 @@ Partial Public Class frmRoster
 		' Rows already stored for this season are subtracted from the running totals, so the new
 		' row holds only the stretch not yet recorded. With a current G of 40 and stored rows
 		' summing to 25, the new row gets G = 15.
-		tRec = db.OpenRecordset("SELECT * FROM SeasonStats WHERE PlayerID = " & PlayerList.Item(tn).UniqueID & " AND SeasonID = " & CStr(League.SeasonID) & " AND (LeagueID = 1 OR LeagueID >= 3)")
-		Games = CurrentStatsList.Item(tn).G
-		Starts = CurrentStatsList.Item(tn).GS
-		Minutes = CurrentStatsList.Item(tn).Minutes
-		FGA = CurrentStatsList.Item(tn).FGA
-		FGM = CurrentStatsList.Item(tn).FGM
-		FTA = CurrentStatsList.Item(tn).FTA
-		FTM = CurrentStatsList.Item(tn).FTM
-		FG3PA = CurrentStatsList.Item(tn).FG3PA
-		FG3PM = CurrentStatsList.Item(tn).FG3PM
-		Points = CurrentStatsList.Item(tn).Points
-		Assists = CurrentStatsList.Item(tn).Assists
-		ORebs = CurrentStatsList.Item(tn).ORebs
-		DRebs = CurrentStatsList.Item(tn).DRebs
-		Stl = CurrentStatsList.Item(tn).Steals
-		Blk = CurrentStatsList.Item(tn).Blocks
-		Turn = CurrentStatsList.Item(tn).Turnovers
-		DQ = CurrentStatsList.Item(tn).DQ
-		DblDbl = CurrentStatsList.Item(tn).DoubleDoubles
-		TrpDbl = CurrentStatsList.Item(tn).TripleDoubles
+		tRec = db.OpenRecordset("SELECT * FROM SeasonStats WHERE PlayerID = " & PlayerList.Item(SelectedPlayer).UniqueID & " AND SeasonID = " & CStr(League.SeasonID) & " AND (LeagueID = 1 OR LeagueID >= 3)")
+		Games = CurrentStatsList.Item(SelectedPlayer).G
+		Starts = CurrentStatsList.Item(SelectedPlayer).GS
+		Minutes = CurrentStatsList.Item(SelectedPlayer).Minutes
+		FGA = CurrentStatsList.Item(SelectedPlayer).FGA
+		FGM = CurrentStatsList.Item(SelectedPlayer).FGM
+		FTA = CurrentStatsList.Item(SelectedPlayer).FTA
+		FTM = CurrentStatsList.Item(SelectedPlayer).FTM
+		FG3PA = CurrentStatsList.Item(SelectedPlayer).FG3PA
+		FG3PM = CurrentStatsList.Item(SelectedPlayer).FG3PM
+		Points = CurrentStatsList.Item(SelectedPlayer).Points
+		Assists = CurrentStatsList.Item(SelectedPlayer).Assists
+		ORebs = CurrentStatsList.Item(SelectedPlayer).ORebs
+		DRebs = CurrentStatsList.Item(SelectedPlayer).DRebs
+		Stl = CurrentStatsList.Item(SelectedPlayer).Steals
+		Blk = CurrentStatsList.Item(SelectedPlayer).Blocks
+		Turn = CurrentStatsList.Item(SelectedPlayer).Turnovers
+		DQ = CurrentStatsList.Item(SelectedPlayer).DQ
+		DblDbl = CurrentStatsList.Item(SelectedPlayer).DoubleDoubles
+		TrpDbl = CurrentStatsList.Item(SelectedPlayer).TripleDoubles
 		Do Until tRec.EOF
             Games = Games - tRec.Fields("G").Value
             Starts = Starts - tRec.Fields("GS").Value
@@ -144,13 +144,13 @@ Partial Public Class frmRoster
 			tRec.AddNew()
 			tRec.Fields("SeasonID").Value = League.SeasonID
 			' Team IDs up to 32 are stored as LeagueID 1; others use GetEuroDivision minus 9.
-			If PlayerList.Item(tn).TeamID <= 32 Then
+			If PlayerList.Item(SelectedPlayer).TeamID <= 32 Then
 				tRec.Fields("LeagueID").Value = 1
 			Else
-                tRec.Fields("LeagueID").Value = GetEuroDivision(PlayerList.Item(tn).TeamID) - 9
+                tRec.Fields("LeagueID").Value = GetEuroDivision(PlayerList.Item(SelectedPlayer).TeamID) - 9
 			End If
-			tRec.Fields("PlayerID").Value = PlayerList.Item(tn).UniqueID
-			tRec.Fields("PlayerName").Value = PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName
+			tRec.Fields("PlayerID").Value = PlayerList.Item(SelectedPlayer).UniqueID
+			tRec.Fields("PlayerName").Value = PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName
 			tRec.Fields("Team").Value = TeamList.Item(League.TeamLoaded).GetTeamName
 			tRec.Fields("TeamID").Value = League.TeamLoaded
 			tRec.Fields("G").Value = Games
@@ -207,14 +207,14 @@ Partial Public Class frmRoster
 		db.Close()
 		System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
 		For frm = 1 To 15
-			If TeamList.Item(League.TeamLoaded).GetDepthChart(frm) = tn Then
+			If TeamList.Item(League.TeamLoaded).GetDepthChart(frm) = SelectedPlayer Then
 				TeamList.Item(League.TeamLoaded).SetDepthChart(0, frm)
 			End If
 		Next frm
 		' The player is removed from the current list by shifting later entries up one and zeroing
 		' slot 20; setting frm to 20 stops after the first match.
 		For frm = 1 To 20
-			If TeamList.Item(League.TeamLoaded).GetCurrentPlayers(frm) = tn Then
+			If TeamList.Item(League.TeamLoaded).GetCurrentPlayers(frm) = SelectedPlayer Then
 				For I = frm To 19
 					TeamList.Item(League.TeamLoaded).SetCurrentPlayers(TeamList.Item(League.TeamLoaded).GetCurrentPlayers(I + 1), I)
 				Next I
@@ -223,34 +223,34 @@ Partial Public Class frmRoster
 			End If
 		Next frm
 		TeamList.Item(League.TeamLoaded).NumPlayers = TeamList.Item(League.TeamLoaded).NumPlayers - 1
-		If PlayerList.Item(tn).Inactive = True Then
+		If PlayerList.Item(SelectedPlayer).Inactive = True Then
 			TeamList.Item(League.TeamLoaded).NumInactive = TeamList.Item(League.TeamLoaded).NumInactive - 1
 		End If
 		' FinanceModel 0 adds every contract year in full to cut salary. FinanceModel 1 drops year
 		' 1 from team salary and recomputes cap room, then charges half of years 2 to 7.
 		For frm = 1 To 7
 			If League.FinanceModel = 0 Then
-				TeamList.Item(League.TeamLoaded).TotalCutSalary = TeamList.Item(League.TeamLoaded).TotalCutSalary + PlayerList.Item(tn).GetContractYear(frm)
-				TeamList.Item(League.TeamLoaded).SetCutSalary(TeamList.Item(League.TeamLoaded).GetCutSalary(frm) + PlayerList.Item(tn).GetContractYear(frm), frm)
-				PlayerList.Item(tn).SetContractYear(0, frm)
-				PlayerList.Item(tn).SetOptionType(0, frm)
+				TeamList.Item(League.TeamLoaded).TotalCutSalary = TeamList.Item(League.TeamLoaded).TotalCutSalary + PlayerList.Item(SelectedPlayer).GetContractYear(frm)
+				TeamList.Item(League.TeamLoaded).SetCutSalary(TeamList.Item(League.TeamLoaded).GetCutSalary(frm) + PlayerList.Item(SelectedPlayer).GetContractYear(frm), frm)
+				PlayerList.Item(SelectedPlayer).SetContractYear(0, frm)
+				PlayerList.Item(SelectedPlayer).SetOptionType(0, frm)
 			ElseIf League.FinanceModel = 1 Then 
 				If frm > 1 Then
 					' Int truncates the half, so a year worth 1,000,001 adds 500,000.
-					TeamList.Item(League.TeamLoaded).TotalCutSalary = CInt(TeamList.Item(League.TeamLoaded).TotalCutSalary + Int(PlayerList.Item(tn).GetContractYear(frm) / 2))
-					TeamList.Item(League.TeamLoaded).SetCutSalary(CInt(TeamList.Item(League.TeamLoaded).GetCutSalary(frm) + Int(PlayerList.Item(tn).GetContractYear(frm) / 2)), frm)
+					TeamList.Item(League.TeamLoaded).TotalCutSalary = CInt(TeamList.Item(League.TeamLoaded).TotalCutSalary + Int(PlayerList.Item(SelectedPlayer).GetContractYear(frm) / 2))
+					TeamList.Item(League.TeamLoaded).SetCutSalary(CInt(TeamList.Item(League.TeamLoaded).GetCutSalary(frm) + Int(PlayerList.Item(SelectedPlayer).GetContractYear(frm) / 2)), frm)
 				Else
-					TeamList.Item(League.TeamLoaded).TeamSalary = TeamList.Item(League.TeamLoaded).TeamSalary - PlayerList.Item(tn).GetContractYear(1)
+					TeamList.Item(League.TeamLoaded).TeamSalary = TeamList.Item(League.TeamLoaded).TeamSalary - PlayerList.Item(SelectedPlayer).GetContractYear(1)
 					TeamList.Item(League.TeamLoaded).CapStatus = League.SalaryCap - TeamList.Item(League.TeamLoaded).TeamSalary
 				End If
-				PlayerList.Item(tn).SetContractYear(0, frm)
-				PlayerList.Item(tn).SetOptionType(0, frm)
+				PlayerList.Item(SelectedPlayer).SetContractYear(0, frm)
+				PlayerList.Item(SelectedPlayer).SetOptionType(0, frm)
 				FillForm()
 			End If
 		Next frm
 		For frm = 1 To 5
 			For I = 1 To 26
-				If TeamList.Item(League.TeamLoaded).GetSubMatrix(frm, I) = tn Then
+				If TeamList.Item(League.TeamLoaded).GetSubMatrix(frm, I) = SelectedPlayer Then
 					TeamList.Item(League.TeamLoaded).SetSubMatrix(0, frm, I)
 				End If
 			Next I
@@ -262,14 +262,14 @@ Partial Public Class frmRoster
 		End If
 		' The contract is cleared first. If the team ID is 32 or less and the player is on the
 		' affiliate's current list, he moves there on a one-year 35000 deal.
-		With PlayerList.Item(tn)
+		With PlayerList.Item(SelectedPlayer)
 			.TeamID = 0
 			.ContractValue = 0
 			.ContractYears = 0
 			.ContractYearsLeft = 0
 			If TeamList.Item(League.TeamLoaded).TeamID <= 32 Then
 				For frm = 1 To 20
-					If TeamList.Item(TeamList.Item(League.TeamLoaded).AffilID).GetCurrentPlayers(frm) = tn Then
+					If TeamList.Item(TeamList.Item(League.TeamLoaded).AffilID).GetCurrentPlayers(frm) = SelectedPlayer Then
 						.TeamID = TeamList.Item(League.TeamLoaded).AffilID
 						.ContractValue = 35000
 						.ContractYears = 1
@@ -317,35 +317,35 @@ Partial Public Class frmRoster
 			Next I
 		Next frm
 		' Clears the selection so another release needs a new pick.
-		tn = 0
+		SelectedPlayer = 0
 		ShowRosterOption()
 		
 	End Sub
 	
 	Private Sub butCutPlayer_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butCutPlayer.Click
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
-		If tn > 0 Then
+		If SelectedPlayer > 0 Then
             ' Centred horizontally on frmBackground but vertically on this form.
             fraCutWarning.Left = CInt(frmBackground.Width / 2 - fraCutWarning.Width / 2)
             fraCutWarning.Top = CInt(Me.Height / 2 - fraCutWarning.Height / 2)
 			fraCutWarning.Visible = True
-			tx = tn
+			iPlayerToCut = SelectedPlayer
 			If League.FinanceModel = 0 Then
 				' In a multiplayer league with a nonzero UserLoaded, continue is disabled and the
 				' text sends the request to the commissioner.
 				If League.IsMPLeague = False Or UserLoaded = 0 Then
-					labCut.Text = "Your team will still be responsible for the entire length and current value of this player's contract if he is cut. If you wish to release " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName & ", press the 'continue' button. If you wish to cancel this transaction, press 'cancel'."
+					labCut.Text = "Your team will still be responsible for the entire length and current value of this player's contract if he is cut. If you wish to release " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName & ", press the 'continue' button. If you wish to cancel this transaction, press 'cancel'."
 					butCut.Enabled = True
 				Else
-					labCut.Text = "Your team will still be responsible for the entire length and current value of this player's contract if he is cut. If you wish to release " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName & ", email your commissioner and ask him to do so. Click 'cancel' to go back."
+					labCut.Text = "Your team will still be responsible for the entire length and current value of this player's contract if he is cut. If you wish to release " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName & ", email your commissioner and ask him to do so. Click 'cancel' to go back."
 					butCut.Enabled = False
 				End If
 			ElseIf League.FinanceModel = 1 Then 
 				If League.IsMPLeague = False Or UserLoaded = 0 Then
-					labCut.Text = "Your team will get cap relief now but still be responsible for the remaining length and half value of this player's contract if he is cut. If you wish to release " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName & ", press the 'continue' button. If you wish to cancel this transaction, press 'cancel'."
+					labCut.Text = "Your team will get cap relief now but still be responsible for the remaining length and half value of this player's contract if he is cut. If you wish to release " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName & ", press the 'continue' button. If you wish to cancel this transaction, press 'cancel'."
 					butCut.Enabled = True
 				Else
-					labCut.Text = "Your team will get cap relief now but still be responsible for the remaining length and half value of this player's contract if he is cut. If you wish to release " & PlayerList.Item(tn).GetFirstName & " " & PlayerList.Item(tn).GetLastName & ", email your commissioner and ask him to do so. Click 'cancel' to go back."
+					labCut.Text = "Your team will get cap relief now but still be responsible for the remaining length and half value of this player's contract if he is cut. If you wish to release " & PlayerList.Item(SelectedPlayer).GetFirstName & " " & PlayerList.Item(SelectedPlayer).GetLastName & ", email your commissioner and ask him to do so. Click 'cancel' to go back."
 					butCut.Enabled = False
 				End If
 			End If
