@@ -7,7 +7,7 @@ Partial Public Class frmCollegeDraft
     Inherits System.Windows.Forms.Form
 
     Dim TickerTimer As System.Windows.Forms.Timer
-    Private Property CurPlayer As Int16
+    Private Property ShowTeamIndex As Int16
         Get
             Return iShowTeam
         End Get
@@ -38,7 +38,7 @@ Partial Public Class frmCollegeDraft
         End Set
     End Property
     Dim currPick As Int16
-    Private Property numRounds As Int16
+    Private Property intPicksPerRound As Int16
         Get
             Return iPicksPerRound
         End Get
@@ -70,7 +70,7 @@ Partial Public Class frmCollegeDraft
             iClockMinutes = value
         End Set
     End Property
-    Private Property OpenPicks As Int16
+    Private Property ProspectCount As Int16
         Get
             Return iNumProspects
         End Get
@@ -86,7 +86,7 @@ Partial Public Class frmCollegeDraft
         End Get
     End Property
 
-    Private ReadOnly Property intAges As Short(,)
+    Private ReadOnly Property intPickPIDs As Short(,)
         Get
             Return iPickPIDs
         End Get
@@ -96,7 +96,7 @@ Partial Public Class frmCollegeDraft
             Return sPickShortNames
         End Get
     End Property
-    Private ReadOnly Property strUnAssigned As String(,)
+    Private ReadOnly Property strPickFullNames As String(,)
         Get
             Return sPickFullNames
         End Get
@@ -262,23 +262,23 @@ Partial Public Class frmCollegeDraft
 
         For counter = 1 To 33
             strNames(counter, 1) = ""
-            strUnAssigned(counter, 1) = ""
+            strPickFullNames(counter, 1) = ""
             strNames(counter, 2) = ""
-            strUnAssigned(counter, 2) = ""
-            intAges(counter, 1) = 0
-            intAges(counter, 2) = 0
+            strPickFullNames(counter, 2) = ""
+            intPickPIDs(counter, 1) = 0
+            intPickPIDs(counter, 2) = 0
         Next
 
-        numRounds = League.NumTeams
+        intPicksPerRound = League.NumTeams
 
         'changeVersion 2.16.03
 
         'count # of players
-        OpenPicks = 0
+        ProspectCount = 0
         For pickcnt = 1 To PlayerList.Count
-            ' This test matches the one that fills FAList, so OpenPicks ends up equal to the
+            ' This test matches the one that fills FAList, so ProspectCount ends up equal to the
             ' number of prospects loaded there.
-            If PlayerList.Item(pickcnt).TeamID = 500 Then OpenPicks = OpenPicks + 1
+            If PlayerList.Item(pickcnt).TeamID = 500 Then ProspectCount = ProspectCount + 1
         Next pickcnt
 
         'set names of each team
@@ -540,7 +540,7 @@ Partial Public Class frmCollegeDraft
 
         'end 2.16.03
 
-        CurPlayer = 1
+        ShowTeamIndex = 1
         CurTeam = 0
 
         For teamcnt = 1 To League.NumTeams

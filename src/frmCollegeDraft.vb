@@ -11,7 +11,7 @@ Partial Public Class frmCollegeDraft
     Friend WithEvents DraftGrid As System.Windows.Forms.DataGridView
     Friend WithEvents GeneralGrid As System.Windows.Forms.DataGridView
     ' The handlers' names of the draft state kept in the fields of frmCollegeDraft.3.tTeamNeeds/.5.tTeamNeeds.
-    Private Property CardCount As Short
+    Private Property ShowStep As Short
         Get
             Return iShowStep
         End Get
@@ -37,7 +37,7 @@ Partial Public Class frmCollegeDraft
     End Property
     Dim CurrentCard As Short
     Dim CurrentMovement As String
-    Private Property DraftStage As Short
+    Private Property CommentSpeaker As Short
         Get
             Return iSpeaker
         End Get
@@ -46,7 +46,7 @@ Partial Public Class frmCollegeDraft
         End Set
     End Property
     Dim PickStage As Short
-    Private Property DefaultPlayerID As Short
+    Private Property CPUPickPlayerID As Short
         Get
             Return iCPUPickPID
         End Get
@@ -78,7 +78,7 @@ Partial Public Class frmCollegeDraft
             up = value
         End Set
     End Property
-    Private Property NumPlayers As Short
+    Private Property PicksPerRound As Short
         Get
             Return iPicksPerRound
         End Get
@@ -86,7 +86,7 @@ Partial Public Class frmCollegeDraft
             iPicksPerRound = value
         End Set
     End Property
-    Private Property SuggestedCount As Short
+    Private Property ProspectTotal As Short
         Get
             Return iNumProspects
         End Get
@@ -109,12 +109,12 @@ Partial Public Class frmCollegeDraft
             Return sDraftedNames
         End Get
     End Property
-    Private ReadOnly Property Suggested As Boolean()
+    Private ReadOnly Property HumanTeams As Boolean()
         Get
             Return bHumanTeam
         End Get
     End Property
-    Private ReadOnly Property SuggestedPlayerDetails As teRookies()
+    Private ReadOnly Property ProspectDetails As teRookies()
         Get
             Return tProspects
         End Get
@@ -156,12 +156,12 @@ Partial Public Class frmCollegeDraft
             iSelectedPID = value
         End Set
     End Property
-    Private ReadOnly Property PositionList As Label()
+    Private ReadOnly Property PickLabels As Label()
         Get
             Return labPicks
         End Get
     End Property
-    Private ReadOnly Property PositionNameList As Label()
+    Private ReadOnly Property SuggestionLabels As Label()
         Get
             Return labSuggestions
         End Get
@@ -183,13 +183,13 @@ Partial Public Class frmCollegeDraft
         butCPUFinish.Enabled = False
         ' Clears the flags that would stop a skip, so the computer makes every remaining pick.
         For A = 1 To 30
-            Suggested(A) = False
+            HumanTeams(A) = False
         Next A
         butSkipPick.Enabled = False
         butCPUPick.Enabled = False
         ' Each pass makes one pick with the default player.
         For A = CurrentPickIndex To (League.NumTeams * 2)
-            CurrentPlayerID = DefaultPlayerID
+            CurrentPlayerID = CPUPickPlayerID
             Call MakePick()
             ' Lets the timers and the screen update between picks.
             Application.DoEvents()
@@ -197,7 +197,7 @@ Partial Public Class frmCollegeDraft
     End Sub
     Private Sub butCPUPick_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butCPUPick.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        CurrentPlayerID = DefaultPlayerID
+        CurrentPlayerID = CPUPickPlayerID
         Call MakePick()
         Call FillDraftGrid()
     End Sub
@@ -214,7 +214,7 @@ Partial Public Class frmCollegeDraft
         ' The button text holds the draft state: "Start Draft" begins the draft and "Exit Draft"
         ' saves and leaves.
         If butDraftControl.Text = "Start Draft" Then
-            DraftStage = 1
+            CommentSpeaker = 1
             CurrentMovement = "start"
             CurrentPickIndex = 1
             Call ShowCommentary()
@@ -268,7 +268,7 @@ Partial Public Class frmCollegeDraft
             BuildFreeAgentList()
             RosterSetup()
             SignDraftedPlayers()
-            For i2 = 1 To NumPlayers
+            For i2 = 1 To PicksPerRound
                 Call DrafterGroup.Initialize(i2, False)
             Next i2
             For i2 = 1 To NonPlayerList.Count
@@ -337,11 +337,11 @@ Partial Public Class frmCollegeDraft
         butCPUFinish.Enabled = False
         butCPUPick.Enabled = False
         For A = CurrentPickIndex To (League.NumTeams * 2)
-            ' Skipping stops at the first team flagged in Suggested, or while a trade offer is
+            ' Skipping stops at the first team flagged in HumanTeams, or while a trade offer is
             ' open. A only bounds the number of passes; the team checked is the one at
             ' CurrentPickIndex.
-            If Suggested(intOrder(CurrentPickIndex)) = False And fraTradeOffer.Visible = False Then
-                CurrentPlayerID = DefaultPlayerID
+            If HumanTeams(intOrder(CurrentPickIndex)) = False And fraTradeOffer.Visible = False Then
+                CurrentPlayerID = CPUPickPlayerID
                 Call MakePick()
                 Application.DoEvents()
             Else
@@ -373,14 +373,14 @@ Partial Public Class frmCollegeDraft
         For POS = 1 To 5 'pick the best players (in my humble opinion)
             HolderBest = 0
             HolderPID = 0
-            For SuggestedNumber = 1 To SuggestedCount Step 1
-                If SuggestedPlayerDetails(SuggestedNumber).PositionNumber = POS And SuggestedPlayerDetails(SuggestedNumber).Drafted = False Then
+            For SuggestedNumber = 1 To ProspectTotal Step 1
+                If ProspectDetails(SuggestedNumber).PositionNumber = POS And ProspectDetails(SuggestedNumber).Drafted = False Then
                     ' The comparison is strict, so ties keep the earliest entry. A player with 0
                     ' CoachCredits never beats the starting 0, which leaves PID 0 and shows
                     ' "none".
-                    If SuggestedPlayerDetails(SuggestedNumber).CoachCredits > HolderBest Then
-                        HolderBest = SuggestedPlayerDetails(SuggestedNumber).CoachCredits
-                        HolderPID = SuggestedPlayerDetails(SuggestedNumber).PID
+                    If ProspectDetails(SuggestedNumber).CoachCredits > HolderBest Then
+                        HolderBest = ProspectDetails(SuggestedNumber).CoachCredits
+                        HolderPID = ProspectDetails(SuggestedNumber).PID
                     End If
                 End If
             Next SuggestedNumber
@@ -399,9 +399,9 @@ Partial Public Class frmCollegeDraft
                 SuggestedPosition = "C"
             End If
             If SuggestedPIDs(POS) > 0 Then
-                PositionNameList(POS).Text = SuggestedPosition & " - " & PlayerList.Item(SuggestedPIDs(POS)).GetFirstName & " " & PlayerList.Item(SuggestedPIDs(POS)).GetLastName & " (" & PlayerList.Item(SuggestedPIDs(POS)).GetCollege & ")"
+                SuggestionLabels(POS).Text = SuggestedPosition & " - " & PlayerList.Item(SuggestedPIDs(POS)).GetFirstName & " " & PlayerList.Item(SuggestedPIDs(POS)).GetLastName & " (" & PlayerList.Item(SuggestedPIDs(POS)).GetCollege & ")"
             Else
-                PositionNameList(POS).Text = SuggestedPosition & " - none"
+                SuggestionLabels(POS).Text = SuggestedPosition & " - none"
             End If
         Next POS
         fraSuggest.Visible = True
@@ -455,7 +455,7 @@ Partial Public Class frmCollegeDraft
             fraCard.Visible = False
             CurrentCard = 0
             CardTimer.Enabled = False
-            DraftStage = 1
+            CommentSpeaker = 1
             CurrentMovement = "postpick"
             Call ShowCommentary()
         End If
@@ -467,10 +467,10 @@ Partial Public Class frmCollegeDraft
         ' secondpost to prepick while the round is 1 or 2, otherwise to end.
         If CommentCount = 10 Then
             CommentCount = 0
-            DraftStage = PickStage
+            CommentSpeaker = PickStage
             CommentTimer.Enabled = False
-            If DraftStage > 3 Then
-                DraftStage = 1 'reset it
+            If CommentSpeaker > 3 Then
+                CommentSpeaker = 1 'reset it
                 imgExpertComment.Visible = False
                 labExpertComment.Visible = False
                 imgExPlayerComment.Visible = False
@@ -539,11 +539,11 @@ Partial Public Class frmCollegeDraft
             labShowComment.Text = ""
             picCurrentCover.Visible = False
             If (CurrentPickIndex - 1) <= League.NumTeams Then
-                ' PositionList is zero-based, so pick 1 (CurrentPickIndex 2) reveals label 0. With
+                ' PickLabels is zero-based, so pick 1 (CurrentPickIndex 2) reveals label 0. With
                 ' 30 teams, pick 35 reveals label 4.
-                PositionList(CurrentPickIndex - 2).Visible = True
+                PickLabels(CurrentPickIndex - 2).Visible = True
             Else
-                PositionList(CurrentPickIndex - League.NumTeams - 2).Visible = True
+                PickLabels(CurrentPickIndex - League.NumTeams - 2).Visible = True
             End If
         ElseIf ShowCount = 10 Then
             SetLogo(imgShowTeamLogo, Nothing)
@@ -551,7 +551,7 @@ Partial Public Class frmCollegeDraft
             labShowPick.Text = ""
             labShowPlayer.Text = ""
             labShowComment.Text = ""
-            CardCount = 0
+            ShowStep = 0
             ShowTimer.Enabled = True
             CurrentPickTimer.Enabled = False
             imgCommishCover.Visible = True
