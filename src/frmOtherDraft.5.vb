@@ -2,7 +2,7 @@ Partial Public Class frmOtherDraft
     Inherits Form
 
     ' The readable names of the draft state that Load (frmOtherDraft.2.vb) fills.
-    Private ReadOnly Property Pick As Short
+    Private ReadOnly Property RoundNumber As Short
         Get
             Return iCurrentRound
         End Get
@@ -12,7 +12,7 @@ Partial Public Class frmOtherDraft
             Return iPickInRound
         End Get
     End Property
-    Private ReadOnly Property PicksMade As Short
+    Private ReadOnly Property PoolCount As Short
         Get
             Return iPoolSize
         End Get
@@ -22,7 +22,7 @@ Partial Public Class frmOtherDraft
             Return iPickOrder
         End Get
     End Property
-    Private ReadOnly Property TeamName As String(,)
+    Private ReadOnly Property PickedNames As String(,)
         Get
             Return sPickedNames
         End Get
@@ -54,13 +54,13 @@ Partial Public Class frmOtherDraft
         If League.GameDate = 0 Then
             ' With GameDate 0, the needs list is drawn only up to pick 12. Later picks leave the
             ' labels as they were.
-            If Pick <= 12 Then
+            If RoundNumber <= 12 Then
                 For Counter As Integer = 1 To 12
-                    If TeamName(Team(PickInRound), Counter) = "" Then
+                    If PickedNames(Team(PickInRound), Counter) = "" Then
                         DraftLabel(Counter).Visible = False
                     Else
                         DraftLabel(Counter).Visible = True
-                        DraftLabel(Counter).Text = CStr(Counter) & ". " & TeamName(Team(PickInRound), Counter)
+                        DraftLabel(Counter).Text = CStr(Counter) & ". " & PickedNames(Team(PickInRound), Counter)
                     End If
                 Next
                 For Counter As Integer = 13 To 15
@@ -95,9 +95,9 @@ Partial Public Class frmOtherDraft
             butSelectPlayer.Enabled = False
             butSuggest.Enabled = False
             butCPUPick.Enabled = True
-            ' And binds tighter than Or, so this reads (Pick <= 12 with GameDate 0) or (Pick <= 10
+            ' And binds tighter than Or, so this reads (RoundNumber <= 12 with GameDate 0) or (RoundNumber <= 10
             ' with GameDate 108). Skipping is offered only inside those pick limits.
-            If Pick <= 12 And League.GameDate = 0 Or Pick <= 10 And League.GameDate = 108 Then
+            If RoundNumber <= 12 And League.GameDate = 0 Or RoundNumber <= 10 And League.GameDate = 108 Then
                 butSkipPick.Enabled = True
             Else
                 butSkipPick.Enabled = False
@@ -124,9 +124,9 @@ Partial Public Class frmOtherDraft
                 DraftCheck(Counter).Enabled = True
             Next
         End If
-        ' This runs after all three branches and overrides them. Once Pick passes the limit for
+        ' This runs after all three branches and overrides them. Once RoundNumber passes the limit for
         ' the current GameDate, the pick, select and suggest buttons stay off.
-        If Pick > 12 And League.GameDate = 0 Or Pick > 10 And League.GameDate = 108 Then
+        If RoundNumber > 12 And League.GameDate = 0 Or RoundNumber > 10 And League.GameDate = 108 Then
             butCPUPick.Enabled = False
             butSelectPlayer.Enabled = False
             butSuggest.Enabled = False
@@ -179,8 +179,8 @@ Partial Public Class frmOtherDraft
             End If
         Next
 
-        ' Pick 1, pick 6 and picks above 10 take the highest-rated position with no filtering.
-        Select Case Pick
+        ' RoundNumber 1, 6 and above 10 take the highest-rated position with no filtering.
+        Select Case RoundNumber
             Case 1 'Top 5 First
                 LeadInPosition = 0
                 For Counter = 1 To 5
@@ -193,7 +193,7 @@ Partial Public Class frmOtherDraft
                 LeadInPosition = 0
                 ' For picks 2 to 5, any position this team has already drafted is left out of the
                 ' suggestion.
-                For Counter = 1 To PicksMade
+                For Counter = 1 To PoolCount
                     If PickArray(Counter).Team = Team(PickInRound) Then
                         If PickArray(Counter).PositionNumber = 1 Then Suggested(1) = 0
                         If PickArray(Counter).PositionNumber = 2 Then Suggested(2) = 0
@@ -219,7 +219,7 @@ Partial Public Class frmOtherDraft
             Case 7 To 10 ' Skip Top Position
                 If CanBePlayed = True Then
                     LeadInPosition = 0
-                    For Counter = 1 To PicksMade
+                    For Counter = 1 To PoolCount
                         If PickArray(Counter).Team = Team(PickInRound) Then
                             If PickArray(Counter).PositionNumber = 1 Then
                                 SuggestCounter(1) = SuggestCounter(1) + 1
