@@ -6,7 +6,7 @@ Partial Public Class frmRoster
     ''' slot 0 is never written. All five Sorted handlers write here, so the most recent sort on any
     ''' of them wins.
     ''' </summary>
-    Private ReadOnly Property prevSortedcolumn As Short()
+    Private ReadOnly Property SortedPlayerIDs As Short()
         Get
             Return iRosterPIDs
         End Get
@@ -89,14 +89,14 @@ Partial Public Class frmRoster
         ' last row, not values from the previous sort.
         Dim X As Short
         For X = 1 To 20
-            prevSortedcolumn(X) = 0
+            SortedPlayerIDs(X) = 0
         Next
         ' Array slot X takes grid row X - 1. The top row after sorting lands in
-        ' prevSortedcolumn(1), and a 12-row grid fills slots 1 to 12.
+        ' SortedPlayerIDs(1), and a 12-row grid fills slots 1 to 12.
         For X = 1 To StatsGrid1.RowCount
             ' Column 16 is the source for this grid. The cell value is converted to Short on
             ' assignment.
-            prevSortedcolumn(X) = StatsGrid1(16, X - 1).Value
+            SortedPlayerIDs(X) = StatsGrid1(16, X - 1).Value
         Next
     End Sub
 
@@ -115,11 +115,11 @@ Partial Public Class frmRoster
     Private Sub GeneralGrid_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles GeneralGrid.Sorted
         Dim X As Short
         For X = 1 To 20
-            prevSortedcolumn(X) = 0
+            SortedPlayerIDs(X) = 0
         Next
         For X = 1 To GeneralGrid.RowCount
             ' This grid keeps its per-row value in column 8, unlike the stats grids.
-            prevSortedcolumn(X) = GeneralGrid(8, X - 1).Value
+            SortedPlayerIDs(X) = GeneralGrid(8, X - 1).Value
         Next
     End Sub
 
@@ -137,12 +137,12 @@ Partial Public Class frmRoster
     Private Sub RatingsGrid_Sorted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RatingsGrid.Sorted
         Dim X As Short
         For X = 1 To 20
-            prevSortedcolumn(X) = 0
+            SortedPlayerIDs(X) = 0
         Next
         For X = 1 To RatingsGrid.RowCount
             ' Column 17 is the source for this grid. The order-saving loop is otherwise the same
             ' as for the other grids.
-            prevSortedcolumn(X) = RatingsGrid(17, X - 1).Value
+            SortedPlayerIDs(X) = RatingsGrid(17, X - 1).Value
         Next
     End Sub
 
@@ -190,11 +190,11 @@ Partial Public Class frmRoster
     Private Sub StatsGrid2_Sorted(ByVal sender As Object, ByVal e As System.EventArgs) Handles StatsGrid2.Sorted
         Dim X As Short
         For X = 1 To 20
-            prevSortedcolumn(X) = 0
+            SortedPlayerIDs(X) = 0
         Next
         For X = 1 To StatsGrid2.RowCount
             ' Uses column 16, as StatsGrid1 does.
-            prevSortedcolumn(X) = StatsGrid2(16, X - 1).Value
+            SortedPlayerIDs(X) = StatsGrid2(16, X - 1).Value
         Next
     End Sub
 
@@ -236,19 +236,19 @@ Partial Public Class frmRoster
     Private Sub StatsGrid3_Sorted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StatsGrid3.Sorted
         Dim X As Short
         For X = 1 To 20
-            prevSortedcolumn(X) = 0
+            SortedPlayerIDs(X) = 0
         Next
         For X = 1 To StatsGrid3.RowCount
             ' Column 14 is the source for this grid, because it has fewer stat columns than
             ' StatsGrid1 and StatsGrid2.
-            prevSortedcolumn(X) = StatsGrid3(14, X - 1).Value
+            SortedPlayerIDs(X) = StatsGrid3(14, X - 1).Value
         Next
     End Sub
 
 
     Private Sub TeamStatsGrid_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles TeamStatsGrid.ColumnHeaderMouseClick
         ' Header 0 and headers past 16 give no sort here. This grid has no Sorted handler, so
-        ' sorting team stats never changes prevSortedcolumn.
+        ' sorting team stats never changes SortedPlayerIDs.
         If e.ColumnIndex = 1 Then
             TeamStatsGrid.Sort(TeamStatsGrid.Columns("dPPG"), System.ComponentModel.ListSortDirection.Descending)
         ElseIf e.ColumnIndex = 2 Then

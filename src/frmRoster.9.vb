@@ -53,7 +53,7 @@ Partial Public Class frmRoster
     Dim MouseDownX As Short
     Dim MouseDownY As Short
     Dim CDList As New ArrayList
-    Private ReadOnly Property ShopItem As System.Windows.Forms.Label()
+    Private ReadOnly Property InstructionLabels As System.Windows.Forms.Label()
         Get
             Return labCurrentInstructions
         End Get
@@ -264,7 +264,7 @@ Partial Public Class frmRoster
 
         ' Clear all four slots so that a player with fewer suggestions shows no leftover text.
         For i = 0 To 3
-            ShopItem(i).Text = ""
+            InstructionLabels(i).Text = ""
 
         Next i
 
@@ -278,7 +278,7 @@ Partial Public Class frmRoster
             If SuggestionList.Item(i).Player = cmbPlayer.SelectedValue And SuggestionList.Item(i).Length > SuggestionList.Item(i).TimeExpired Then
                 ItemCount += 1
                 If ItemCount <= 3 Then
-                    ShopItem(ItemCount).Text = GetSuggestionName(SuggestionList.Item(i).SuggestionID) & " - ends " & ConvertDate(League.GameDate + SuggestionList.Item(i).Length - SuggestionList.Item(i).TimeExpired)
+                    InstructionLabels(ItemCount).Text = GetSuggestionName(SuggestionList.Item(i).SuggestionID) & " - ends " & ConvertDate(League.GameDate + SuggestionList.Item(i).Length - SuggestionList.Item(i).TimeExpired)
                 End If
 
             End If
