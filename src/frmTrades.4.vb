@@ -21,9 +21,9 @@ Partial Public Class frmTrades
 			''''''''''''''''''''''''''''''''
 			
 			'Clear the table so we don't have any duplicate rows
-			ggy.Clear()
-			gha.Clear()
-			ggz.Clear()
+			dtTeam1.Clear()
+			dtTeam1Trade.Clear()
+			dtTeam1Block.Clear()
 			'Put the new teams salary into the label.
 			labTeam1Salary.Text = "-----"
 			
@@ -50,17 +50,17 @@ Partial Public Class frmTrades
 				UserPlayer = PlayerList.Item(TeamList.Item(i1).GetCurrentPlayers(i))
 				
 				TradeBlock = "N"
-				' ggk holds League.NinetyDayRule as copied in FormatPage, so while the two still
+				' bNinetyDayRule holds League.NinetyDayRule as copied in FormatPage, so while the two still
 				' agree this marks the player only when his own ninety-day flag is True.
-				If UserPlayer.NinetyDayNoTrade = ggk And League.NinetyDayRule = True Then
+				If UserPlayer.NinetyDayNoTrade = bNinetyDayRule And League.NinetyDayRule = True Then
 					TradeBlock = "Y"
 				End If
 				
-				If UserPlayer.SixtyDayNoTrade = ggl And League.SixtyDayRule = True Then
+				If UserPlayer.SixtyDayNoTrade = bSixtyDayRule And League.SixtyDayRule = True Then
 					TradeBlock = "Y"
 				End If
 				
-				If UserPlayer.ThirtyDayNoTrade = ggm And League.ThirtyDayRule = True Then
+				If UserPlayer.ThirtyDayNoTrade = bThirtyDayRule And League.ThirtyDayRule = True Then
 					TradeBlock = "Y"
 				End If
 				
@@ -79,12 +79,12 @@ Partial Public Class frmTrades
 				
 				' Player rows have these columns: position, name with "*" when barred, first
 				' contract year, PlayerID, the Y/N no-trade flag, and the trade score.
-				ggy.Rows.Add(New Object(){ConvertPosition(UserPlayer.Position), PlayerName, Format(UserPlayer.GetContractYear(1), "0,000"), UserPlayer.PlayerID, TradeBlock, modCPUTradeAI.GetScore(UserPlayer.PlayerID)})
+				dtTeam1.Rows.Add(New Object(){ConvertPosition(UserPlayer.Position), PlayerName, Format(UserPlayer.GetContractYear(1), "0,000"), UserPlayer.PlayerID, TradeBlock, modCPUTradeAI.GetScore(UserPlayer.PlayerID)})
 				If UserPlayer.TradeBlock = True Then
-					' k is the zero-based index of the row just added to ggy, so ggr points at
-					' this player when BAAAA runs.
-					ggr = k
-					BAAAA()
+					' k is the zero-based index of the row just added to dtTeam1, so iSelectedRow points at
+					' this player when AddToTradeBlock runs.
+					iSelectedRow = k
+					AddToTradeBlock()
 				End If
 				
 				UserPlayer = Nothing
@@ -117,15 +117,15 @@ Partial Public Class frmTrades
 								'players.
 								If TeamList.Item(i2).DraftRank = 1 Then
 									lPick = 110
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) <= 0.17 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.17 Then 
 									lPick = 100
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.17 And (TeamList.Item(i2).DraftRank / ggo) <= 0.34 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.17 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.34 Then 
 									lPick = 80
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.34 And (TeamList.Item(i2).DraftRank / ggo) <= 0.51 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.34 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.51 Then 
 									lPick = 65
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.51 And (TeamList.Item(i2).DraftRank / ggo) <= 0.68 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.51 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.68 Then 
 									lPick = 50
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.68 And (TeamList.Item(i2).DraftRank / ggo) <= 0.85 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.68 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.85 Then 
 									lPick = 40
 								Else
 									lPick = 35
@@ -135,15 +135,15 @@ Partial Public Class frmTrades
 								PlayerName = "2nd round pick(" & TeamList.Item(i2).GetTeamAbbrev & ")"
 								' Second-round picks use the same bands but are worth far less,
 								' and the worst band is worth 0.
-								If (TeamList.Item(i2).DraftRank / ggo) <= 0.17 Then 
+								If (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.17 Then 
 									lPick = 8
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.17 And (TeamList.Item(i2).DraftRank / ggo) <= 0.34 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.17 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.34 Then 
 									lPick = 6
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.34 And (TeamList.Item(i2).DraftRank / ggo) <= 0.51 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.34 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.51 Then 
 									lPick = 4
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.51 And (TeamList.Item(i2).DraftRank / ggo) <= 0.68 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.51 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.68 Then 
 									lPick = 3
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.68 And (TeamList.Item(i2).DraftRank / ggo) <= 0.85 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.68 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.85 Then 
 									lPick = 2
 								Else
 									lPick = 0
@@ -213,7 +213,7 @@ Partial Public Class frmTrades
 						' Pick rows reuse the player columns: the year goes in the position
 						' column, salary is 0, slot plus 10000 goes in the ID column, and the
 						' original team's number goes in the no-trade column.
-						ggy.Rows.Add(New Object(){strYear, PlayerName, 0, i + 10000, i2, lPick})
+						dtTeam1.Rows.Add(New Object(){strYear, PlayerName, 0, i + 10000, i2, lPick})
 
 					End If
 				Next i2
@@ -233,9 +233,9 @@ Partial Public Class frmTrades
 			''''''''''''''''''''''''''''''''
 			
 			'Clear the table so we don't have any duplicate rows
-			ghb.Clear()
-			ghd.Clear()
-			ghc.Clear()
+			dtTeam2.Clear()
+			dtTeam2Trade.Clear()
+			dtTeam2Block.Clear()
 			
 			'Put the new teams salary into the label.
 			labTeam2Salary.Text = "-----"
@@ -260,14 +260,14 @@ Partial Public Class frmTrades
 				UserPlayer = PlayerList.Item(TeamList.Item(i1).GetCurrentPlayers(i))
 				
 				TradeBlock = "N"
-				If UserPlayer.NinetyDayNoTrade = ggk And League.NinetyDayRule = True Then
+				If UserPlayer.NinetyDayNoTrade = bNinetyDayRule And League.NinetyDayRule = True Then
 					TradeBlock = "Y"
 				End If
-				If UserPlayer.SixtyDayNoTrade = ggl And League.SixtyDayRule = True Then
+				If UserPlayer.SixtyDayNoTrade = bSixtyDayRule And League.SixtyDayRule = True Then
 					TradeBlock = "Y"
 				End If
 				
-				If UserPlayer.ThirtyDayNoTrade = ggm And League.ThirtyDayRule = True Then
+				If UserPlayer.ThirtyDayNoTrade = bThirtyDayRule And League.ThirtyDayRule = True Then
 					TradeBlock = "Y"
 				End If
 				
@@ -283,10 +283,10 @@ Partial Public Class frmTrades
 				
 				' The columns here match the team 1 table. Only this team's tables and labels
 				' change; team 1's side is untouched.
-				ghb.Rows.Add(New Object(){ConvertPosition(UserPlayer.Position), PlayerName, Format(UserPlayer.GetContractYear(1), "0,000"), UserPlayer.PlayerID, TradeBlock, modCPUTradeAI.GetScore(UserPlayer.PlayerID)})
+				dtTeam2.Rows.Add(New Object(){ConvertPosition(UserPlayer.Position), PlayerName, Format(UserPlayer.GetContractYear(1), "0,000"), UserPlayer.PlayerID, TradeBlock, modCPUTradeAI.GetScore(UserPlayer.PlayerID)})
 				
 				If UserPlayer.TradeBlock = True Then
-					ggr = k
+					iSelectedRow = k
 					butTeam2AddTradeBlock_Click()
 				End If
 				
@@ -313,15 +313,15 @@ Partial Public Class frmTrades
 								PlayerName = "1st round pick(" & TeamList.Item(i2).GetTeamAbbrev & ")"
 								If TeamList.Item(i2).DraftRank = 1 Then
 									lPick = 110
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) <= 0.17 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.17 Then 
 									lPick = 100
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.17 And (TeamList.Item(i2).DraftRank / ggo) <= 0.34 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.17 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.34 Then 
 									lPick = 80
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.34 And (TeamList.Item(i2).DraftRank / ggo) <= 0.51 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.34 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.51 Then 
 									lPick = 65
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.51 And (TeamList.Item(i2).DraftRank / ggo) <= 0.68 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.51 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.68 Then 
 									lPick = 50
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.68 And (TeamList.Item(i2).DraftRank / ggo) <= 0.85 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.68 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.85 Then 
 									lPick = 40
 								Else
 									lPick = 35
@@ -329,15 +329,15 @@ Partial Public Class frmTrades
 								
 							Else
 								PlayerName = "2nd round pick(" & TeamList.Item(i2).GetTeamAbbrev & ")"
-								If (TeamList.Item(i2).DraftRank / ggo) <= 0.17 Then 
+								If (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.17 Then 
 									lPick = 8
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.17 And (TeamList.Item(i2).DraftRank / ggo) <= 0.34 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.17 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.34 Then 
 									lPick = 6
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.34 And (TeamList.Item(i2).DraftRank / ggo) <= 0.51 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.34 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.51 Then 
 									lPick = 4
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.51 And (TeamList.Item(i2).DraftRank / ggo) <= 0.68 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.51 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.68 Then 
 									lPick = 3
-								ElseIf (TeamList.Item(i2).DraftRank / ggo) > 0.68 And (TeamList.Item(i2).DraftRank / ggo) <= 0.85 Then 
+								ElseIf (TeamList.Item(i2).DraftRank / iTeamCount) > 0.68 And (TeamList.Item(i2).DraftRank / iTeamCount) <= 0.85 Then 
 									lPick = 2
 								Else
 									lPick = 0
@@ -391,7 +391,7 @@ Partial Public Class frmTrades
 							End If
 						End If
 						
-						ghb.Rows.Add(New Object(){strYear, PlayerName, 0, i + 10000, i2, lPick})
+						dtTeam2.Rows.Add(New Object(){strYear, PlayerName, 0, i + 10000, i2, lPick})
 					End If
 				Next i2
 			Next i
@@ -477,8 +477,8 @@ Partial Public Class frmTrades
 			Next i1
 		Next d
 		
-		CDAA1.Clear()
-		ggx.Clear()
+		Team1Items.Clear()
+		Team2Items.Clear()
 		' Items.Clear throws while a DataSource is bound, so the bindings are dropped first.
 		cmbTeam1.DataSource = Nothing
 		cmbTeam2.DataSource = Nothing
@@ -495,9 +495,9 @@ Partial Public Class frmTrades
 			
 			If (TeamList.Item(ITeams(j)).GMID = UserLoaded) Or (UserLoaded = 0) Then
 				i = i + 1
-				CDAA1.Add(New ValueDescriptionPair(ITeams(j), strTeamName))
+				Team1Items.Add(New ValueDescriptionPair(ITeams(j), strTeamName))
 			End If
-			ggx.Add(New ValueDescriptionPair(ITeams(j), strTeamName))
+			Team2Items.Add(New ValueDescriptionPair(ITeams(j), strTeamName))
 		Next j
 		
 		' Once these members are set, SelectedValue is the team ID that DoTeamSelected passes to
@@ -505,22 +505,22 @@ Partial Public Class frmTrades
 		With cmbTeam1
 			.DisplayMember = "Description"
 			.ValueMember = "Value"
-			.DataSource = CDAA1
+			.DataSource = Team1Items
 		End With
 		
 		With cmbTeam2
 			.DisplayMember = "Description"
 			.ValueMember = "Value"
-			.DataSource = ggx
+			.DataSource = Team2Items
 		End With
 		
-		' DoTeamSelected compares players' no-trade flags against these copies and uses ggo to
+		' DoTeamSelected compares players' no-trade flags against these copies and uses iTeamCount to
 		' scale draft ranks, so they must be set before any team is shown.
-		ggo = League.NumTeams
-		ggk = League.NinetyDayRule
-		ggl = League.SixtyDayRule
-		ggm = League.ThirtyDayRule
-		BCAAA = League.ConsecutivePicksRule
+		iTeamCount = League.NumTeams
+		bNinetyDayRule = League.NinetyDayRule
+		bSixtyDayRule = League.SixtyDayRule
+		bThirtyDayRule = League.ThirtyDayRule
+		bConsecutivePicksRule = League.ConsecutivePicksRule
 		
 		' In a multiplayer league with a user loaded, the trade button stays disabled.
 		If (League.IsMPLeague = True) And (UserLoaded <> 0) Then

@@ -11,18 +11,18 @@ Partial Public Class frmTrades
 
     Private Sub GetGrids()
 
-        ' ggy is built together with the other five tables, so its column count guards the whole
+        ' dtTeam1 is built together with the other five tables, so its column count guards the whole
         ' method; a second run would add duplicate column names, which DataTable rejects.
-        If ggy.Columns.Count > 0 Then Exit Sub
+        If dtTeam1.Columns.Count > 0 Then Exit Sub
         ' Code elsewhere reads cells by index: 0 Pos, 1 Name, 2 Salary, 3 pid, 4 elig. Reordering
         ' these columns breaks every trade check.
-        ggy.Columns.Add("Pos", GetType(String))
-        ggy.Columns.Add("Name", GetType(String))
-        ggy.Columns.Add("Salary", GetType(String))
-        ggy.Columns.Add("pid", GetType(Short))
-        ggy.Columns.Add("elig", GetType(String))
-        ggy.Columns.Add("score", GetType(Short))
-        Team1GridSource.DataSource = ggy
+        dtTeam1.Columns.Add("Pos", GetType(String))
+        dtTeam1.Columns.Add("Name", GetType(String))
+        dtTeam1.Columns.Add("Salary", GetType(String))
+        dtTeam1.Columns.Add("pid", GetType(Short))
+        dtTeam1.Columns.Add("elig", GetType(String))
+        dtTeam1.Columns.Add("score", GetType(Short))
+        Team1GridSource.DataSource = dtTeam1
         Team1Grid.DataSource = Team1GridSource
         Team1Grid.Columns(0).Width = 35
         Team1Grid.Columns(1).Width = 110
@@ -38,13 +38,13 @@ Partial Public Class frmTrades
         Team1Grid.Columns(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
         ' All six tables share one schema so ImportRow can copy rows between them by column name.
-        ggz.Columns.Add("Pos", GetType(String))
-        ggz.Columns.Add("Name", GetType(String))
-        ggz.Columns.Add("Salary", GetType(String))
-        ggz.Columns.Add("pid", GetType(Short))
-        ggz.Columns.Add("elig", GetType(String))
-        ggz.Columns.Add("score", GetType(Short))
-        Team1TradeBlockSource.DataSource = ggz
+        dtTeam1Block.Columns.Add("Pos", GetType(String))
+        dtTeam1Block.Columns.Add("Name", GetType(String))
+        dtTeam1Block.Columns.Add("Salary", GetType(String))
+        dtTeam1Block.Columns.Add("pid", GetType(Short))
+        dtTeam1Block.Columns.Add("elig", GetType(String))
+        dtTeam1Block.Columns.Add("score", GetType(Short))
+        Team1TradeBlockSource.DataSource = dtTeam1Block
         Team1TradeBlock.DataSource = Team1TradeBlockSource
         Team1TradeBlock.Columns(0).Width = 35
         Team1TradeBlock.Columns(1).Width = 110
@@ -57,13 +57,13 @@ Partial Public Class frmTrades
         Team1TradeBlock.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team1TradeBlock.Columns(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-        gha.Columns.Add("Pos", GetType(String))
-        gha.Columns.Add("Name", GetType(String))
-        gha.Columns.Add("Salary", GetType(String))
-        gha.Columns.Add("pid", GetType(Short))
-        gha.Columns.Add("elig", GetType(String))
-        gha.Columns.Add("score", GetType(Short))
-        Team1TradeGridSource.DataSource = gha
+        dtTeam1Trade.Columns.Add("Pos", GetType(String))
+        dtTeam1Trade.Columns.Add("Name", GetType(String))
+        dtTeam1Trade.Columns.Add("Salary", GetType(String))
+        dtTeam1Trade.Columns.Add("pid", GetType(Short))
+        dtTeam1Trade.Columns.Add("elig", GetType(String))
+        dtTeam1Trade.Columns.Add("score", GetType(Short))
+        Team1TradeGridSource.DataSource = dtTeam1Trade
         Team1TradeGrid.DataSource = Team1TradeGridSource
         Team1TradeGrid.Columns(0).Width = 35
         Team1TradeGrid.Columns(1).Width = 110
@@ -76,13 +76,13 @@ Partial Public Class frmTrades
         Team1TradeGrid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team1TradeGrid.Columns(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-        ghb.Columns.Add("Pos", GetType(String))
-        ghb.Columns.Add("Name", GetType(String))
-        ghb.Columns.Add("Salary", GetType(String))
-        ghb.Columns.Add("pid", GetType(Short))
-        ghb.Columns.Add("elig", GetType(String))
-        ghb.Columns.Add("score", GetType(Short))
-        Team2GridSource.DataSource = ghb
+        dtTeam2.Columns.Add("Pos", GetType(String))
+        dtTeam2.Columns.Add("Name", GetType(String))
+        dtTeam2.Columns.Add("Salary", GetType(String))
+        dtTeam2.Columns.Add("pid", GetType(Short))
+        dtTeam2.Columns.Add("elig", GetType(String))
+        dtTeam2.Columns.Add("score", GetType(Short))
+        Team2GridSource.DataSource = dtTeam2
         Team2Grid.DataSource = Team2GridSource
         Team2Grid.Columns(0).Width = 35
         Team2Grid.Columns(1).Width = 110
@@ -95,13 +95,13 @@ Partial Public Class frmTrades
         Team2Grid.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team2Grid.Columns(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-        ghc.Columns.Add("Pos", GetType(String))
-        ghc.Columns.Add("Name", GetType(String))
-        ghc.Columns.Add("Salary", GetType(String))
-        ghc.Columns.Add("pid", GetType(Short))
-        ghc.Columns.Add("elig", GetType(String))
-        ghc.Columns.Add("score", GetType(Short))
-        Team2TradeBlockSource.DataSource = ghc
+        dtTeam2Block.Columns.Add("Pos", GetType(String))
+        dtTeam2Block.Columns.Add("Name", GetType(String))
+        dtTeam2Block.Columns.Add("Salary", GetType(String))
+        dtTeam2Block.Columns.Add("pid", GetType(Short))
+        dtTeam2Block.Columns.Add("elig", GetType(String))
+        dtTeam2Block.Columns.Add("score", GetType(Short))
+        Team2TradeBlockSource.DataSource = dtTeam2Block
         Team2TradeBlock.DataSource = Team2TradeBlockSource
         Team2TradeBlock.Columns(0).Width = 35
         Team2TradeBlock.Columns(1).Width = 110
@@ -114,13 +114,13 @@ Partial Public Class frmTrades
         Team2TradeBlock.Columns(2).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
         Team2TradeBlock.Columns(2).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
 
-        ghd.Columns.Add("Pos", GetType(String))
-        ghd.Columns.Add("Name", GetType(String))
-        ghd.Columns.Add("Salary", GetType(String))
-        ghd.Columns.Add("pid", GetType(Short))
-        ghd.Columns.Add("elig", GetType(String))
-        ghd.Columns.Add("score", GetType(Short))
-        Team2TradeGridSource.DataSource = ghd
+        dtTeam2Trade.Columns.Add("Pos", GetType(String))
+        dtTeam2Trade.Columns.Add("Name", GetType(String))
+        dtTeam2Trade.Columns.Add("Salary", GetType(String))
+        dtTeam2Trade.Columns.Add("pid", GetType(Short))
+        dtTeam2Trade.Columns.Add("elig", GetType(String))
+        dtTeam2Trade.Columns.Add("score", GetType(Short))
+        Team2TradeGridSource.DataSource = dtTeam2Trade
         Team2TradeGrid.DataSource = Team2TradeGridSource
         Team2TradeGrid.Columns(0).Width = 35
         Team2TradeGrid.Columns(1).Width = 110
@@ -143,7 +143,7 @@ Partial Public Class frmTrades
 
         If txtWord.Text = "roster" Then
             For GFFF = 0 To cmbTeam1.Items.Count - 1
-                If League.TeamLoaded = CDAA1.Item(GFFF).value Then
+                If League.TeamLoaded = Team1Items.Item(GFFF).value Then
                     cmbTeam1.SelectedIndex = GFFF
                     GFFF = League.NumTeams - 1
                 End If
@@ -154,7 +154,7 @@ Partial Public Class frmTrades
             End If
         ElseIf txtWord.Text = "draft" Then
             For GFFF = 0 To cmbTeam1.Items.Count - 1
-                If League.TeamLoaded = CDAA1.Item(GFFF).value Then
+                If League.TeamLoaded = Team1Items.Item(GFFF).value Then
                     cmbTeam1.SelectedIndex = GFFF
                     GFFF = League.NumTeams - 1
                 End If
@@ -196,8 +196,8 @@ Partial Public Class frmTrades
 
         iTradeO = Team1TradeGrid.RowCount
         iTradeT = Team2TradeGrid.RowCount
-        ggi = TeamList.Item(Temp1).HumanOwned
-        ggj = TeamList.Item(Temp2).HumanOwned
+        bTeam1Human = TeamList.Item(Temp1).HumanOwned
+        bTeam2Human = TeamList.Item(Temp2).HumanOwned
 
         ' Only the exact text "YES" in labSalaryCheck lets the trade continue; any other text
         ' stops it.
@@ -227,7 +227,7 @@ Partial Public Class frmTrades
                 End If
 
                 ' Is it a two-way human trade
-                If ggi = True And ggj = True Then
+                If bTeam1Human = True And bTeam2Human = True Then
                     Sure = MsgBox("Both teams are human owned. Do both teams agree to this trade?", _
                             MsgBoxStyle.OkCancel)
                     If Sure = DialogResult.OK Then
@@ -235,11 +235,11 @@ Partial Public Class frmTrades
                     End If
 
                     ' Can't offer trades for CPU owned teams
-                ElseIf ggi = False Then
+                ElseIf bTeam1Human = False Then
                     MsgBox("You cannot propose trades for a computer owned team.")
 
                     ' A user has to agree to offer a trade
-                ElseIf ggi = True And ggj = False Then
+                ElseIf bTeam1Human = True And bTeam2Human = False Then
                     Sure = MsgBox("Are you sure you want to propose this trade?", _
                             MsgBoxStyle.OkCancel)
                     If Sure = DialogResult.OK Then
@@ -258,7 +258,7 @@ Partial Public Class frmTrades
     End Sub
 
     ''' <summary>
-    ''' Adds row ggr of Team1Grid to the trade after the eligibility and draft-pick checks, then
+    ''' Adds row iSelectedRow of Team1Grid to the trade after the eligibility and draft-pick checks, then
     ''' updates the salary total.
     ''' </summary>
     Private Sub AddToTrade() Handles butTeam1AddTrade.Click
@@ -271,19 +271,19 @@ Partial Public Class frmTrades
         Dim BAI As Short
 
         txtCPUOffer.Text = "N"
-        ' ggr holds the row index the action applies to.
-        gge = ggr
+        ' iSelectedRow holds the row index the action applies to.
+        Team1SelRow = iSelectedRow
 
         ' Trading a player you don't want to. 
-        If Team1Grid.Item(4, gge).Value = "Y" Then
+        If Team1Grid.Item(4, Team1SelRow).Value = "Y" Then
             MsgBox("This player is not currently eligible to be traded.")
             Exit Sub
         End If
 
         ' Is the player in question a 1st round draft pick and trading a consecutive
         ' year first round draft pick?
-        If BCAAA And Team1Grid.Item(3, gge).Value > 10000 AndAlso _
-        Mid((Team1Grid.Item(1, gge).Value), 1, 1) = 1 Then
+        If bConsecutivePicksRule And Team1Grid.Item(3, Team1SelRow).Value > 10000 AndAlso _
+        Mid((Team1Grid.Item(1, Team1SelRow).Value), 1, 1) = 1 Then
             BAF = False
             ' Now look at each draft pick in the trade and compare years. If there is a draft pick 
             ' of n-1 or n+1, set the check variable to true
@@ -294,9 +294,9 @@ Partial Public Class frmTrades
                     ' For picks, the Pos column holds the year, so a pick one year before or after
                     ' the selected one counts as consecutive.
                     If Team1TradeGrid.Item(3, BBD).Value > 10000 AndAlso _
-                    ((Team1TradeGrid.Item(0, BBD).Value = Team1Grid.Item(0, gge).Value - 1) _
-                    Or (Team1TradeGrid.Item(0, BBD).Value = Team1Grid.Item(0, gge).Value + 1)) _
-                    AndAlso Trim$(Mid$(Team1TradeGrid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, gge).Value, 1)) Then
+                    ((Team1TradeGrid.Item(0, BBD).Value = Team1Grid.Item(0, Team1SelRow).Value - 1) _
+                    Or (Team1TradeGrid.Item(0, BBD).Value = Team1Grid.Item(0, Team1SelRow).Value + 1)) _
+                    AndAlso Trim$(Mid$(Team1TradeGrid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
                         BAF = True
                     End If
 
@@ -308,9 +308,9 @@ Partial Public Class frmTrades
                 BAE = False
                 BAH = False
                 For BBD = 0 To Team1Grid.RowCount - 1
-                    If Not BBD = gge And Team1Grid.Item(3, BBD).Value > 10000 Then
-                        If Team1Grid.Item(0, BBD).Value = Team1Grid.Item(0, gge).Value - 1 AndAlso _
-                        Trim$(Mid$(Team1Grid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, gge).Value, 1)) Then
+                    If Not BBD = Team1SelRow And Team1Grid.Item(3, BBD).Value > 10000 Then
+                        If Team1Grid.Item(0, BBD).Value = Team1Grid.Item(0, Team1SelRow).Value - 1 AndAlso _
+                        Trim$(Mid$(Team1Grid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
 
                             BAE = True
                             For BAI = 0 To Team1TradeGrid.RowCount - 1
@@ -322,8 +322,8 @@ Partial Public Class frmTrades
 
                         End If
 
-                        If Team1Grid.Item(0, BBD).Value = Team1Grid.Item(0, gge).Value + 1 AndAlso _
-                        Trim$(Mid$(Team1Grid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, gge).Value, 1)) Then
+                        If Team1Grid.Item(0, BBD).Value = Team1Grid.Item(0, Team1SelRow).Value + 1 AndAlso _
+                        Trim$(Mid$(Team1Grid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
 
                             BAH = True
                             For BAI = 0 To Team1TradeGrid.RowCount - 1
@@ -355,9 +355,9 @@ Partial Public Class frmTrades
         ' value matches too; for a player a pid match is enough.
         BAE = False
         For BBD = 0 To Team1TradeGrid.RowCount - 1
-            If Team1TradeGrid.Item(3, BBD).Value = Team1Grid.Item(3, gge).Value Then
-                If Team1Grid.Item(3, gge).Value > 10000 Then
-                    If Team1TradeGrid.Item(4, BBD).Value = Team1Grid.Item(4, gge).Value Then
+            If Team1TradeGrid.Item(3, BBD).Value = Team1Grid.Item(3, Team1SelRow).Value Then
+                If Team1Grid.Item(3, Team1SelRow).Value > 10000 Then
+                    If Team1TradeGrid.Item(4, BBD).Value = Team1Grid.Item(4, Team1SelRow).Value Then
                         BAE = True
                     End If
                 Else
@@ -368,7 +368,7 @@ Partial Public Class frmTrades
         If BAE = False Then
             ' The Team 1 trade grid takes at most 5 rows.
             If Team1TradeGrid.RowCount < 5 Then
-                gha.ImportRow(ggy.Rows(gge))
+                dtTeam1Trade.ImportRow(dtTeam1.Rows(Team1SelRow))
                 txtTeam1NumTrade.Text = Val(txtTeam1NumTrade.Text) + 1
             End If
         End If
@@ -394,23 +394,23 @@ Partial Public Class frmTrades
 
 
     ''' <summary>
-    ''' Puts row ggr of Team1Grid on the trading block if it is an eligible player not already
+    ''' Puts row iSelectedRow of Team1Grid on the trading block if it is an eligible player not already
     ''' listed.
     ''' </summary>
-    Private Sub BAAAA() Handles butTeam1AddBlock.Click
+    Private Sub AddToTradeBlock() Handles butTeam1AddBlock.Click
 
         Dim BAE As Boolean
         Dim BAD As Short
 
-        gge = ggr
+        Team1SelRow = iSelectedRow
         ' Trading a player you don't want to. 
-        If Team1Grid.Item(4, gge).Value = "Y" Then
+        If Team1Grid.Item(4, Team1SelRow).Value = "Y" Then
             MsgBox("This player is not currently eligible to be traded.")
             Exit Sub
         End If
 
         ' Only players can be added to the trading block
-        If Team1Grid.Item(3, gge).Value >= 10000 Then
+        If Team1Grid.Item(3, Team1SelRow).Value >= 10000 Then
             MsgBox("Only players can be placed on the trading block.")
             Exit Sub
         End If
@@ -418,9 +418,9 @@ Partial Public Class frmTrades
         BAE = False
         For BAD = 0 To Team1TradeBlock.RowCount - 1
             ' Can't add players that are already on the trading block
-            If Team1TradeBlock.Item(3, BAD).Value = Team1Grid.Item(3, gge).Value Then
-                If Team1Grid.Item(3, gge).Value > 10000 Then
-                    If Team1TradeBlock.Item(4, BAD).Value = Team1Grid.Item(4, gge).Value Then
+            If Team1TradeBlock.Item(3, BAD).Value = Team1Grid.Item(3, Team1SelRow).Value Then
+                If Team1Grid.Item(3, Team1SelRow).Value > 10000 Then
+                    If Team1TradeBlock.Item(4, BAD).Value = Team1Grid.Item(4, Team1SelRow).Value Then
                         BAE = True
                     End If
                 Else
@@ -430,33 +430,33 @@ Partial Public Class frmTrades
         Next
 
         If BAE = False Then
-            ggz.ImportRow(ggy.Rows(gge))
+            dtTeam1Block.ImportRow(dtTeam1.Rows(Team1SelRow))
             ' PlayerList is keyed by pid, and the flag is set only when a new row was added.
-            PlayerList.Item(Team1Grid.Item(3, gge).Value).TradeBlock = True
+            PlayerList.Item(Team1Grid.Item(3, Team1SelRow).Value).TradeBlock = True
         End If
 
     End Sub
 
     ''' <summary>
-    ''' Removes row ggr from the Team 1 trade list and recalculates the salary.
+    ''' Removes row iSelectedRow from the Team 1 trade list and recalculates the salary.
     ''' </summary>
-    Private Sub CAAA1() Handles butTeam1RemoveTrade.Click
+    Private Sub RemoveFromTrade() Handles butTeam1RemoveTrade.Click
 
         Dim BAD As Short
         Dim BAE As Integer
 
 
-        ggg = ggr
+        Team1TradeSelRow = iSelectedRow
 
         ' Only rows with a nonzero pid were counted when added, so only those lower the count.
-        If ggg >= 0 AndAlso Team1TradeGrid.Item(3, ggg).Value <> 0 Then
+        If Team1TradeSelRow >= 0 AndAlso Team1TradeGrid.Item(3, Team1TradeSelRow).Value <> 0 Then
             txtTeam1NumTrade.Text = Val(txtTeam1NumTrade.Text) - 1
         End If
 
-        If ggg >= 0 Then
-            ' Removing from gha also updates Team1TradeGrid through its BindingSource, so the
+        If Team1TradeSelRow >= 0 Then
+            ' Removing from dtTeam1Trade also updates Team1TradeGrid through its BindingSource, so the
             ' salary loop below no longer sees the row.
-            gha.Rows.RemoveAt(ggg)
+            dtTeam1Trade.Rows.RemoveAt(Team1TradeSelRow)
         End If
 
         ' Calculate Salary
@@ -475,11 +475,11 @@ Partial Public Class frmTrades
 
     Private Sub RemoveFromTradeBlock() Handles butTeam1RemoveBlock.Click
 
-        ggg = ggr
-        If ggg >= 0 Then
+        Team1TradeSelRow = iSelectedRow
+        If Team1TradeSelRow >= 0 Then
             ' The flag is cleared before the row is removed because the pid is read from that row.
-            PlayerList.Item(Team1TradeBlock.Item(3, ggg).Value).TradeBlock = False
-            ggz.Rows.RemoveAt(ggg)
+            PlayerList.Item(Team1TradeBlock.Item(3, Team1TradeSelRow).Value).TradeBlock = False
+            dtTeam1Block.Rows.RemoveAt(Team1TradeSelRow)
         End If
     End Sub
 

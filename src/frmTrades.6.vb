@@ -12,10 +12,10 @@ Partial Public Class frmTrades
 
         txtCPUOffer.Text = "N"
 
-        ggf = ggr
+        Team2SelRow = iSelectedRow
 
         ' Rows marked "Y" in column 4 are refused before any other check.
-        If Team2Grid(4, ggf).Value = "Y" Then
+        If Team2Grid(4, Team2SelRow).Value = "Y" Then
             MsgBox("This player is not currently eligible to be traded.")
             Exit Sub
         End If
@@ -26,10 +26,10 @@ Partial Public Class frmTrades
         Dim k1, k2 As Short
         Dim consecutivePick As Boolean
 
-        ' The consecutive-pick rule runs only when BCAAA is True, the ID is above 10000, and
+        ' The consecutive-pick rule runs only when bConsecutivePicksRule is True, the ID is above 10000, and
         ' column 1 starts with 1.
-        If Me.BCAAA = True And Team2Grid(3, ggf).Value > 10000 Then
-            If Microsoft.VisualBasic.Mid(Team2Grid(1, ggf).Value, 1, 1) = 1 Then
+        If Me.bConsecutivePicksRule = True And Team2Grid(3, Team2SelRow).Value > 10000 Then
+            If Microsoft.VisualBasic.Mid(Team2Grid(1, Team2SelRow).Value, 1, 1) = 1 Then
 
                 'check for existing pick
                 consecutivePick = False
@@ -39,8 +39,8 @@ Partial Public Class frmTrades
                             ' A row already in the trade is consecutive when its column 0 differs
                             ' by one from the selected row's and its trimmed column 1 text
                             ' matches.
-                            If Team2TradeGrid(0, j2).Value = Team2Grid(0, ggf).Value - 1 Or Team2TradeGrid(0, j2).Value = Team2Grid(0, ggf).Value + 1 Then
-                                If Trim(Microsoft.VisualBasic.Mid(Team2TradeGrid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, ggf).Value, 1)) Then
+                            If Team2TradeGrid(0, j2).Value = Team2Grid(0, Team2SelRow).Value - 1 Or Team2TradeGrid(0, j2).Value = Team2Grid(0, Team2SelRow).Value + 1 Then
+                                If Trim(Microsoft.VisualBasic.Mid(Team2TradeGrid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, Team2SelRow).Value, 1)) Then
                                     consecutivePick = True
                                 End If
                             End If
@@ -53,10 +53,10 @@ Partial Public Class frmTrades
                     j = False
                     k = False
                     For j2 = 0 To Team2Grid.RowCount - 1
-                        If j2 <> ggf And Team2Grid(3, j2).Value > 10000 Then
+                        If j2 <> Team2SelRow And Team2Grid(3, j2).Value > 10000 Then
 
-                            If Team2Grid(0, j2).Value = Team2Grid(0, ggf).Value - 1 Then
-                                If Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, ggf).Value, 1)) Then
+                            If Team2Grid(0, j2).Value = Team2Grid(0, Team2SelRow).Value - 1 Then
+                                If Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, Team2SelRow).Value, 1)) Then
                                     j = True
                                     For k1 = 0 To Team2TradeGrid.RowCount - 1
                                         If Team2TradeGrid(3, k1).Value = Team2Grid(3, j2).Value Then
@@ -66,8 +66,8 @@ Partial Public Class frmTrades
                                 End If
                             End If
 
-                            If Team2Grid(0, j2).Value = Team2Grid(0, ggf).Value + 1 Then
-                                If Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, ggf).Value, 1)) Then
+                            If Team2Grid(0, j2).Value = Team2Grid(0, Team2SelRow).Value + 1 Then
+                                If Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, Team2SelRow).Value, 1)) Then
                                     k = True
                                     For k2 = 0 To Team2TradeGrid.RowCount - 1
                                         If Team2TradeGrid(3, k2).Value = Team2Grid(3, j2).Value Then
@@ -98,9 +98,9 @@ Partial Public Class frmTrades
         For i2 = 0 To Team2TradeGrid.RowCount - 1
             ' An ID match alone counts as a duplicate for rows up to 10000. Rows above 10000 must
             ' also match in column 4, so two such rows sharing an ID can both be added.
-            If Team2TradeGrid(3, i2).Value = Team2Grid(3, ggf).Value Then
-                If Team2Grid(3, ggf).Value > 10000 Then
-                    If Team2TradeGrid(4, i2).Value = Team2Grid(4, ggf).Value Then
+            If Team2TradeGrid(3, i2).Value = Team2Grid(3, Team2SelRow).Value Then
+                If Team2Grid(3, Team2SelRow).Value > 10000 Then
+                    If Team2TradeGrid(4, i2).Value = Team2Grid(4, Team2SelRow).Value Then
                         p1 = True
                     End If
                 Else
@@ -116,9 +116,9 @@ Partial Public Class frmTrades
             ' Team 2's IDs within L2.
             If Team2TradeGrid.RowCount < 5 Then
                 txtTeam2NumTrade.Text = Val(txtTeam2NumTrade.Text) + 1
-                ' ggf indexes both Team2Grid and ghb.Rows, so the grid rows must stay in the same
+                ' Team2SelRow indexes both Team2Grid and dtTeam2.Rows, so the grid rows must stay in the same
                 ' order as the table rows.
-                ghd.ImportRow(ghb.Rows(ggf))
+                dtTeam2Trade.ImportRow(dtTeam2.Rows(Team2SelRow))
             End If
         End If
 
@@ -142,14 +142,14 @@ Partial Public Class frmTrades
 
     Private Sub butTeam2AddTradeBlock_Click() Handles butTeam2AddBlock.Click
 
-        ggf = ggr
-        If Team2Grid(4, ggf).Value = "Y" Then
+        Team2SelRow = iSelectedRow
+        If Team2Grid(4, Team2SelRow).Value = "Y" Then
             MsgBox("This player is not currently eligible to be traded.")
             Exit Sub
         End If
 
         'this makes sure you cant add a coach to the block
-        If Team2Grid(3, ggf).Value >= 10000 Then
+        If Team2Grid(3, Team2SelRow).Value >= 10000 Then
             MsgBox("Only players can be placed on the trading block.")
             Exit Sub
         End If
@@ -159,10 +159,10 @@ Partial Public Class frmTrades
         Dim p1 As Boolean = False
 
         For i2 As Short = 0 To Team2TradeBlock.RowCount - 1
-            If Team2TradeBlock(3, i2).Value = Team2Grid(3, ggf).Value Then
+            If Team2TradeBlock(3, i2).Value = Team2Grid(3, Team2SelRow).Value Then
 
-                If Team2Grid(3, ggf).Value > 10000 Then
-                    If Team2TradeBlock(4, i2).Value = Team2Grid(4, ggf).Value Then
+                If Team2Grid(3, Team2SelRow).Value > 10000 Then
+                    If Team2TradeBlock(4, i2).Value = Team2Grid(4, Team2SelRow).Value Then
                         p1 = True
                     End If
                 Else
@@ -175,10 +175,10 @@ Partial Public Class frmTrades
         'add the player to the trade block
         If p1 = False Then
 
-            ghc.ImportRow(ghb.Rows(ggf))
+            dtTeam2Block.ImportRow(dtTeam2.Rows(Team2SelRow))
             ' The player's TradeBlock flag is keyed by the column 3 ID and set only when the row
             ' was not already on the block.
-            PlayerList.Item(Team2Grid(3, ggf).Value).TradeBlock = True
+            PlayerList.Item(Team2Grid(3, Team2SelRow).Value).TradeBlock = True
 
         End If
 
@@ -186,14 +186,14 @@ Partial Public Class frmTrades
 
     Private Sub butTeam2RemoveTrade_Click() Handles butTeam2RemoveTrade.Click
 
-        ggh = ggr
+        Team2TradeSelRow = iSelectedRow
 
-        If ggh >= 0 Then
+        If Team2TradeSelRow >= 0 Then
             'adjust number traded
-            If Team2TradeGrid(3, ggh).Value <> 0 Then
+            If Team2TradeGrid(3, Team2TradeSelRow).Value <> 0 Then
                 txtTeam2NumTrade.Text = Val(txtTeam2NumTrade.Text) - 1
             End If
-            ghd.Rows.RemoveAt(ggh)
+            dtTeam2Trade.Rows.RemoveAt(Team2TradeSelRow)
         End If
 
         Dim i2 As Short
@@ -215,14 +215,14 @@ Partial Public Class frmTrades
 
     Private Sub butTeam2RemoveTradeBlock_Click() Handles butTeam2RemoveBlock.Click
 
-        ggh = ggr
+        Team2TradeSelRow = iSelectedRow
 
         'removes item from trade block
-        If ggh >= 0 Then
+        If Team2TradeSelRow >= 0 Then
             ' The TradeBlock flag is cleared before the row is removed, since the ID comes from
             ' that row.
-            PlayerList.Item(Team2TradeBlock(3, ggh).Value).TradeBlock = False
-            ghc.Rows.RemoveAt(ggh)
+            PlayerList.Item(Team2TradeBlock(3, Team2TradeSelRow).Value).TradeBlock = False
+            dtTeam2Block.Rows.RemoveAt(Team2TradeSelRow)
         End If
 
     End Sub

@@ -10,9 +10,9 @@ Partial Public Class frmTrades
 		Dim PID As Short
 		
 		If Team = 1 Then
-			PID = Team1Grid.Item(3, ggr).Value
+			PID = Team1Grid.Item(3, iSelectedRow).Value
 		Else
-			PID = Team2Grid.Item(3, ggr).Value
+			PID = Team2Grid.Item(3, iSelectedRow).Value
 		End If
 		
 		' IDs of 10000 and above are not players. They get no card, and only the add-to-trade
@@ -309,7 +309,7 @@ Partial Public Class frmTrades
 		Dim Salary As Integer
 		
 		For Team = 0 To League.NumTeams - 1
-			If CDAA1(Team).value = Trade1(0) Then
+			If Team1Items(Team).value = Trade1(0) Then
 				cmbTeam1.SelectedIndex = Team
 				' Setting the counter to the last index makes Next step past it, ending the search
 				' at the first match.
@@ -317,7 +317,7 @@ Partial Public Class frmTrades
 			End If
 		Next 
 		
-		gha.Clear()
+		dtTeam1Trade.Clear()
 		
 		Salary = 0
 		For Team = 1 To 5
@@ -325,7 +325,7 @@ Partial Public Class frmTrades
 				For i = 0 To Team1Grid.RowCount - 1
 					If Team1Grid.Item(3, i).Value = Trade1(Team) Then
 						txtTeam1NumTrade.Text = Val(txtTeam1NumTrade.Text) + 1
-						gha.ImportRow(ggy.Rows.Item(i))
+						dtTeam1Trade.ImportRow(dtTeam1.Rows.Item(i))
 						' Ends the row search after the first matching row, so each ID is imported
 						' at most once.
 						i = Team1Grid.RowCount
@@ -346,13 +346,13 @@ Partial Public Class frmTrades
 		labTeam1Salary.Text = Format(Salary, "0,000")
 		
 		For Team = 0 To League.NumTeams - 1
-			If ggx(Team).value = Trade2(0) Then
+			If Team2Items(Team).value = Trade2(0) Then
 				cmbTeam2.SelectedIndex = Team
 				Team = League.NumTeams - 1
 			End If
 		Next 
 		
-		ghd.Clear()
+		dtTeam2Trade.Clear()
 		
 		Salary = 0
 		For Team = 1 To 5
@@ -360,7 +360,7 @@ Partial Public Class frmTrades
 				For i = 0 To Team2Grid.RowCount - 1
 					If Team2Grid.Item(3, i).Value = Trade2(Team) Then
 						txtTeam2NumTrade.Text = Val(txtTeam2NumTrade.Text) + 1
-						ghd.ImportRow(ghb.Rows.Item(i))
+						dtTeam2Trade.ImportRow(dtTeam2.Rows.Item(i))
 						i = Team2Grid.RowCount
 					End If
 				Next 
@@ -387,15 +387,15 @@ Partial Public Class frmTrades
 	End Function
 	
 	Private Sub Team1Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team1Grid.MouseDown
-		' ggv tags the drag source. Each drop target checks it, so it only accepts drags from
+		' sDragFrom tags the drag source. Each drop target checks it, so it only accepts drags from
 		' the grid it pairs with.
-		ggv = "t1"
-		gge = Team1Grid.HitTest(e.X, e.Y).RowIndex
+		sDragFrom = "t1"
+		Team1SelRow = Team1Grid.HitTest(e.X, e.Y).RowIndex
 		If Team1Grid.HitTest(e.X, e.Y).RowIndex >= 0 Then
 			' A second press at exactly the same point as the last recorded press acts as a
 			' double-click and opens a full card. Any other press records the point, fills the
 			' side card and starts a drag.
-			If ggw = e.X And BDAAA = e.Y Then
+			If LastMouseX = e.X And LastMouseY = e.Y Then
 				If Team1Grid.Item(3, Team1Grid.HitTest(e.X, e.Y).RowIndex).Value < 10000 Then
 					txtSelectedPlayer.Text = Team1Grid.Item(3, Team1Grid.HitTest(e.X, e.Y).RowIndex).Value
 					' The rookie card is used only on GameDate 9, and only for a player drafted
@@ -424,13 +424,13 @@ Partial Public Class frmTrades
 					End If
 				End If
 			Else
-				ggw = e.X
-				BDAAA = e.Y
-				ggr = Team1Grid.HitTest(e.X, e.Y).RowIndex
+				LastMouseX = e.X
+				LastMouseY = e.Y
+				iSelectedRow = Team1Grid.HitTest(e.X, e.Y).RowIndex
 				PopulatePlayerCard(1)
 				' DoDragDrop blocks until the drop finishes. That is why the card is filled before
 				' it.
-				Team1Grid.DoDragDrop(gge, DragDropEffects.Move)
+				Team1Grid.DoDragDrop(Team1SelRow, DragDropEffects.Move)
 			End If
 		End If
 	End Sub
@@ -440,7 +440,7 @@ Partial Public Class frmTrades
 	End Sub
 	
 	Private Sub Team1TradeGrid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team1TradeGrid.DragDrop
-		If ggv = "t1" Then
+		If sDragFrom = "t1" Then
 			AddToTrade()
 		End If
 	End Sub
@@ -451,8 +451,8 @@ Partial Public Class frmTrades
 	
 	Private Sub Team1TradeBlock_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team1TradeBlock.DragDrop
 		' Only a human-owned team can put players on its trading block.
-		If TeamList.Item(cmbTeam1.SelectedValue).HumanOwned And ggv = "t1" Then
-			BAAAA()
+		If TeamList.Item(cmbTeam1.SelectedValue).HumanOwned And sDragFrom = "t1" Then
+			AddToTradeBlock()
 		End If
 	End Sub
 	
@@ -460,20 +460,20 @@ Partial Public Class frmTrades
 		' Mono raises SelectionChanged while a cleared table's rows are still listed but no row is
 		' current, so the handlers here test for a current row.
 		If Team1Grid.CurrentRow IsNot Nothing Then
-			gge = Team1Grid.CurrentRow.Index
+			Team1SelRow = Team1Grid.CurrentRow.Index
 			If Team1Grid.CurrentRow.Index >= 0 Then
-				ggr = Team1Grid.CurrentRow.Index
+				iSelectedRow = Team1Grid.CurrentRow.Index
 				PopulatePlayerCard(1)
 			End If
 		End If
 	End Sub
 	
 	Private Sub Team1TradeGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team1TradeGrid.MouseDown
-		ggv = "trade"
-		ggg = Team1TradeGrid.HitTest(e.X, e.Y).RowIndex
+		sDragFrom = "trade"
+		Team1TradeSelRow = Team1TradeGrid.HitTest(e.X, e.Y).RowIndex
 		If Team1TradeGrid.HitTest(e.X, e.Y).RowIndex >= 0 Then
-			ggr = Team1TradeGrid.HitTest(e.X, e.Y).RowIndex
-			Team1TradeGrid.DoDragDrop(ggg, DragDropEffects.Move)
+			iSelectedRow = Team1TradeGrid.HitTest(e.X, e.Y).RowIndex
+			Team1TradeGrid.DoDragDrop(Team1TradeSelRow, DragDropEffects.Move)
 		End If
 	End Sub
 	
@@ -482,44 +482,44 @@ Partial Public Class frmTrades
 	End Sub
 	
 	Private Sub Team1Grid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team1Grid.DragDrop
-		If ggv = "trade" Then
-			CAAA1()
-		ElseIf ggv = "block" AndAlso TeamList.Item(cmbTeam1.SelectedValue).HumanOwned Then
+		If sDragFrom = "trade" Then
+			RemoveFromTrade()
+		ElseIf sDragFrom = "block" AndAlso TeamList.Item(cmbTeam1.SelectedValue).HumanOwned Then
 			RemoveFromTradeBlock()
 		End If
-		' Only this target clears ggv. The other drop targets leave it set until the next
+		' Only this target clears sDragFrom. The other drop targets leave it set until the next
 		' MouseDown.
-		ggv = ""
+		sDragFrom = ""
 	End Sub
 	
 	Private Sub Team1TradeGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team1TradeGrid.SelectionChanged
 		If Team1TradeGrid.CurrentRow IsNot Nothing Then
-			ggg = Team1TradeGrid.CurrentRow.Index
+			Team1TradeSelRow = Team1TradeGrid.CurrentRow.Index
 			If Team1TradeGrid.CurrentRow.Index >= 0 Then
-				ggr = Team1TradeGrid.CurrentRow.Index
+				iSelectedRow = Team1TradeGrid.CurrentRow.Index
 			End If
 		End If
 	End Sub
 	
 	Private Sub Team1TradeBlock_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team1TradeBlock.MouseDown
-		ggv = "block"
+		sDragFrom = "block"
 		If Team1TradeBlock.HitTest(e.X, e.Y).RowIndex >= 0 Then
-			ggr = Team1TradeBlock.HitTest(e.X, e.Y).RowIndex
+			iSelectedRow = Team1TradeBlock.HitTest(e.X, e.Y).RowIndex
 			Team1TradeBlock.DoDragDrop(Team1TradeBlock.HitTest(e.X, e.Y).RowIndex, DragDropEffects.Move)
 		End If
 	End Sub
 	
 	Private Sub Team1TradeBlock_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team1TradeBlock.SelectionChanged
 		If Team1TradeBlock.CurrentRow IsNot Nothing AndAlso Team1TradeBlock.CurrentRow.Index >= 0 Then
-			ggr = Team1TradeBlock.CurrentRow.Index
+			iSelectedRow = Team1TradeBlock.CurrentRow.Index
 		End If
 	End Sub
 	
 	Private Sub Team2Grid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team2Grid.MouseDown
-		ggv = "t2"
-		ggf = Team2Grid.HitTest(e.X, e.Y).RowIndex
+		sDragFrom = "t2"
+		Team2SelRow = Team2Grid.HitTest(e.X, e.Y).RowIndex
 		If Team2Grid.HitTest(e.X, e.Y).RowIndex >= 0 Then
-			If ggw = e.X And BDAAA = e.Y Then
+			If LastMouseX = e.X And LastMouseY = e.Y Then
 				If Team2Grid.Item(3, Team2Grid.HitTest(e.X, e.Y).RowIndex).Value < 10000 Then
 					txtSelectedPlayer.Text = Team2Grid.Item(3, Team2Grid.HitTest(e.X, e.Y).RowIndex).Value
 					If League.GameDate = 9 Then
@@ -545,11 +545,11 @@ Partial Public Class frmTrades
 					End If
 				End If
 			Else
-				ggw = e.X
-				BDAAA = e.Y
-				ggr = Team2Grid.HitTest(e.X, e.Y).RowIndex
+				LastMouseX = e.X
+				LastMouseY = e.Y
+				iSelectedRow = Team2Grid.HitTest(e.X, e.Y).RowIndex
 				PopulatePlayerCard(2)
-				Team2Grid.DoDragDrop(ggf, DragDropEffects.Move)
+				Team2Grid.DoDragDrop(Team2SelRow, DragDropEffects.Move)
 			End If
 		End If
 	End Sub

@@ -6,7 +6,7 @@ Partial Public Class frmTrades
 
     Private Sub Team2TradeGrid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team2TradeGrid.DragDrop
 
-        If ggv = "t2" Then
+        If sDragFrom = "t2" Then
 
             butTeam2AddTrade_Click()
 
@@ -22,7 +22,7 @@ Partial Public Class frmTrades
 
         ' Dropping onto the trading block changes it only when a human owns the team in cmbTeam2
         ' and the drag began at "t2".
-        If TeamList(cmbTeam2.SelectedValue).HumanOwned And ggv = "t2" Then
+        If TeamList(cmbTeam2.SelectedValue).HumanOwned And sDragFrom = "t2" Then
 
             butTeam2AddTradeBlock_Click()
 
@@ -35,11 +35,11 @@ Partial Public Class frmTrades
         ' current, so the handlers here test for a current row.
         If Team2Grid.CurrentRow IsNot Nothing Then
 
-            ggf = Team2Grid.CurrentRow.Index
+            Team2SelRow = Team2Grid.CurrentRow.Index
             If Team2Grid.CurrentRow.Index >= 0 Then
 
-                ' ggr holds the last selected row from whichever grid set it most recently.
-                ggr = Team2Grid.CurrentRow.Index
+                ' iSelectedRow holds the last selected row from whichever grid set it most recently.
+                iSelectedRow = Team2Grid.CurrentRow.Index
                 PopulatePlayerCard(2)
 
             End If
@@ -49,16 +49,16 @@ Partial Public Class frmTrades
     End Sub
     Private Sub Team2TradeGrid_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team2TradeGrid.MouseDown
 
-        ggv = "trade2"
+        sDragFrom = "trade2"
 
-        ' HitTest gives -1 outside a row, so ggh can hold -1 while no drag starts.
-        ggh = Team2TradeGrid.HitTest(e.X, e.Y).RowIndex
+        ' HitTest gives -1 outside a row, so Team2TradeSelRow can hold -1 while no drag starts.
+        Team2TradeSelRow = Team2TradeGrid.HitTest(e.X, e.Y).RowIndex
         If Team2TradeGrid.HitTest(e.X, e.Y).RowIndex >= 0 Then
 
-            ggr = Team2TradeGrid.HitTest(e.X, e.Y).RowIndex
-            ' DoDragDrop runs until the drop finishes, so ggv must be set above first: the drop
+            iSelectedRow = Team2TradeGrid.HitTest(e.X, e.Y).RowIndex
+            ' DoDragDrop runs until the drop finishes, so sDragFrom must be set above first: the drop
             ' handlers read it to tell where the drag began.
-            Team2TradeGrid.DoDragDrop(ggh, DragDropEffects.Move)
+            Team2TradeGrid.DoDragDrop(Team2TradeSelRow, DragDropEffects.Move)
 
         End If
 
@@ -68,11 +68,11 @@ Partial Public Class frmTrades
     End Sub
     Private Sub Team2Grid_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles Team2Grid.DragDrop
 
-        If ggv = "trade2" Then
+        If sDragFrom = "trade2" Then
 
             butTeam2RemoveTrade_Click()
 
-        ElseIf ggv = "block2" Then
+        ElseIf sDragFrom = "block2" Then
 
             ' Moving a player off the trading block follows the same human-owner rule.
             If TeamList(cmbTeam2.SelectedValue).HumanOwned Then
@@ -84,17 +84,17 @@ Partial Public Class frmTrades
         End If
 
         ' Clearing the source tag means a later drop is not read as coming from the last list.
-        ggv = ""
+        sDragFrom = ""
 
     End Sub
     Private Sub Team2TradeGrid_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Team2TradeGrid.SelectionChanged
 
         If Team2TradeGrid.CurrentRow IsNot Nothing Then
 
-            ggh = Team2TradeGrid.CurrentRow.Index
+            Team2TradeSelRow = Team2TradeGrid.CurrentRow.Index
             If Team2TradeGrid.CurrentRow.Index >= 0 Then
 
-                ggr = Team2TradeGrid.CurrentRow.Index
+                iSelectedRow = Team2TradeGrid.CurrentRow.Index
 
             End If
 
@@ -103,11 +103,11 @@ Partial Public Class frmTrades
     End Sub
     Private Sub Team2TradeBlock_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Team2TradeBlock.MouseDown
 
-        ggv = "block2"
+        sDragFrom = "block2"
 
         If Team2TradeBlock.HitTest(e.X, e.Y).RowIndex >= 0 Then
 
-            ggr = Team2TradeBlock.HitTest(e.X, e.Y).RowIndex
+            iSelectedRow = Team2TradeBlock.HitTest(e.X, e.Y).RowIndex
             Team2TradeBlock.DoDragDrop(Team2TradeBlock.HitTest(e.X, e.Y).RowIndex, DragDropEffects.Move)
 
         End If
@@ -119,7 +119,7 @@ Partial Public Class frmTrades
 
             If Team2TradeBlock.CurrentRow.Index >= 0 Then
 
-                ggr = Team2TradeBlock.CurrentRow.Index
+                iSelectedRow = Team2TradeBlock.CurrentRow.Index
 
             End If
 

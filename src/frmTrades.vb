@@ -131,45 +131,45 @@ Partial Public Class frmTrades
     ''' <summary>
     ''' At class level, Dim means Private. Each line declares two Short fields.
     ''' </summary>
-    Dim gge, ggf As Short
-    Dim ggg, ggh As Short
-    Private ggi As Boolean
-    Private ggj As Boolean
-    Private ggk As Boolean
-    Private ggl As Boolean
-    Private ggm As Boolean
-    Private BCAAA As Boolean
+    Dim Team1SelRow, Team2SelRow As Short
+    Dim Team1TradeSelRow, Team2TradeSelRow As Short
+    Private bTeam1Human As Boolean
+    Private bTeam2Human As Boolean
+    Private bNinetyDayRule As Boolean
+    Private bSixtyDayRule As Boolean
+    Private bThirtyDayRule As Boolean
+    Private bConsecutivePicksRule As Boolean
     Private CCAA1 As Short
     Private ggn As Short
-    Private ggo As Short
+    Private iTeamCount As Short
     ''' <summary>
     ''' A VB array bound is the upper index, so ggp and ggq each hold 33 elements, indexed 0 to 32.
     ''' </summary>
     Private ggp(32) As Short
     Private ggq(32) As String
-    Private ggr As Short
+    Private iSelectedRow As Short
     Private ggs As Short
     Private ggt As String
     Private ggu As Boolean
-    Private ggv As String
-    Private ggw As Short
-    Private BDAAA As Short
+    Private sDragFrom As String
+    Private LastMouseX As Short
+    Private LastMouseY As Short
     ''' <summary>
     ''' Each form instance gets its own ArrayList, and none of these lists starts out as Nothing.
     ''' </summary>
-    Private CDAA1 As New ArrayList
-    Dim ggx As New ArrayList
+    Private Team1Items As New ArrayList
+    Dim Team2Items As New ArrayList
 
     ''' <summary>
     ''' These tables are created by field initializers. Those run before the constructor body, so
     ''' the tables already exist when InitializeComponent() is called.
     ''' </summary>
-    Private ggy As New DataTable
-    Private ggz As New DataTable
-    Private gha As New DataTable
-    Private ghb As New DataTable
-    Private ghc As New DataTable
-    Private ghd As New DataTable
+    Private dtTeam1 As New DataTable
+    Private dtTeam1Block As New DataTable
+    Private dtTeam1Trade As New DataTable
+    Private dtTeam2 As New DataTable
+    Private dtTeam2Block As New DataTable
+    Private dtTeam2Trade As New DataTable
 
     ''' <summary>
     ''' The implicit MyBase.New and all field initializers run before InitializeComponent(). Code placed
