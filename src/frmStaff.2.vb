@@ -62,13 +62,13 @@ Partial Public Class frmStaff
         For x = 0 To 3
             AddHandler butMoveDown(x).Click, AddressOf butDemote_Click
             AddHandler butMoveUp(x).Click, AddressOf butPromoteCoach_Click
-            AddHandler butHireCoach(x).Click, AddressOf cmdHire_Click
-            AddHandler butFire(x).Click, AddressOf cmdFence_Click
+            AddHandler butHireCoach(x).Click, AddressOf butHireCoach_Click
+            AddHandler butFire(x).Click, AddressOf butFire_Click
 
         Next x
 
         For x = 0 To 4
-            AddHandler labName(x).DoubleClick, AddressOf seefile
+            AddHandler labName(x).DoubleClick, AddressOf labName_DoubleClick
 
         Next x
 
@@ -492,7 +492,7 @@ Partial Public Class frmStaff
                 ' ends talks by setting chances to 0.
                 If NonPlayerList.Item(SelectedCoachID).GetChancesLeft(League.TeamLoaded) > 1 Then
                     If NewSalary < NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) Or ContractYears < NonPlayerList.Item(SelectedCoachID).GetYearsDemand(League.TeamLoaded) Then
-                        fnc()
+                        ShowCounterOffer()
                         AcceptOffer = False
                     Else
                         AcceptOffer = True
@@ -502,7 +502,7 @@ Partial Public Class frmStaff
                         AcceptOffer = False
                         NonPlayerList.Item(SelectedCoachID).SetChancesLeft(0, League.TeamLoaded)
                         labReply.Text = "Sorry, that offer just isn't acceptable."
-                        fnb()
+                        ShowCoachDemand()
                     Else
                         AcceptOffer = True
                     End If

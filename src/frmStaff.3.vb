@@ -4,7 +4,7 @@ Option Explicit On
 Partial Public Class frmStaff
 	Inherits System.Windows.Forms.Form
 	
-	Private Sub cmdFence_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub butFire_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		
 		Dim clickedIndex As Short
@@ -16,7 +16,7 @@ Partial Public Class frmStaff
 			buttonIndex = buttonIndex + 1
 		Loop Until buttonIndex > 3
 		
-		flx = clickedIndex + 1
+		iCoachSlot = clickedIndex + 1
 		SelectedCoachID = TeamList.Item((League.TeamLoaded)).GetCoachID((clickedIndex + 1))
 		
 		
@@ -83,10 +83,10 @@ Partial Public Class frmStaff
 			NonPlayerList.Item(SelectedCoachID).IsCoach = False
 		End If
 		
-		TeamList.Item((League.TeamLoaded)).SetCoachID(0, flx)
+		TeamList.Item((League.TeamLoaded)).SetCoachID(0, iCoachSlot)
 		
 		' Only firing the head coach, in slot 1, costs the GM fire rating and writes a news story.
-		If flx = 1 Then
+		If iCoachSlot = 1 Then
 			NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).FireRating = NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).FireRating - 1
 			
 			Dim story As String = TeamList.Item((League.TeamLoaded)).GetTeamName & " general manager " & NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).GetFirstName & " " & NonPlayerList.Item(TeamList.Item((League.TeamLoaded)).GMID).GetLastName & " fired head coach " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName & " earlier today. He commented 'This was not an easy decision to make. " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " worked very hard with this team and we appreciate the effort but we felt it was time to go in another direction'." & vbNewLine & vbNewLine
@@ -210,7 +210,7 @@ Partial Public Class frmStaff
 		
 		fraAvailable.Visible = False
 	End Sub
-	Private Sub cmdHire_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub butHireCoach_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		PlayNonLoopSound(True, "\audio\interface\beep.wav")
 		
 		Dim salary As Integer
@@ -227,14 +227,14 @@ Partial Public Class frmStaff
 		
 		' A slot tagged "Hire Coach" opens hiring, and any other tag opens extension talks.
 		If butHireCoach(clickedIndex).Tag = "Hire Coach" Then
-			flx = clickedIndex + 1
+			iCoachSlot = clickedIndex + 1
 			
 			' The position is only preselected after day 8, by matching each position value against the
 			' slot number.
 			If League.GameDate > 8 Then
 				butViewCoaches_Click(butViewCoaches, New System.EventArgs())
 				For buttonIndex = 0 To cmbPosition.Items.Count - 1
-					If ValueDescriptionListPosition(buttonIndex).value = flx Then
+					If ValueDescriptionListPosition(buttonIndex).value = iCoachSlot Then
 						cmbPosition.SelectedIndex = buttonIndex
 					End If
 				Next buttonIndex
@@ -243,7 +243,7 @@ Partial Public Class frmStaff
 			
 			PlayNonLoopSound(True, "\audio\interface\beep.wav")
 			SelectedCoachID = TeamList.Item((League.TeamLoaded)).GetCoachID((clickedIndex + 1))
-			flx = clickedIndex + 1
+			iCoachSlot = clickedIndex + 1
 			
 			
 			If NonPlayerList.Item(SelectedCoachID).IsHuman = True Then
@@ -330,12 +330,12 @@ Partial Public Class frmStaff
 				End If
 				
 			Else
-				fnb()
+				ShowCoachDemand()
 				labReply.Text = " "
 				txtContract.Text = " "
 				txtYears.Text = " "
-				' Clearing fma lets the first offer pass the 10% raise check in fnc.
-				fma = 0
+				' Clearing iLastOffer lets the first offer pass the 10% raise check in ShowCounterOffer.
+				iLastOffer = 0
 				NewSalary = 0
 				ContractYears = 0
 				labOffer.Text = "$0"
@@ -352,7 +352,7 @@ Partial Public Class frmStaff
 		End If
 	End Sub
 	
-	Private Sub fnb()
+	Private Sub ShowCoachDemand()
 		labCoachSign.Text = NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName
 		' A negative count, such as the -1 set on firing, matches no branch and leaves the mood
 		' label unchanged.
@@ -391,7 +391,7 @@ Partial Public Class frmStaff
 		
 	End Sub
 	
-	Private Sub fnc()
+	Private Sub ShowCounterOffer()
 		
 		Dim score As Short = 0
 		If NewSalary < NonPlayerList.Item(SelectedCoachID).GetCurrentDemand(League.TeamLoaded) Then
@@ -415,11 +415,11 @@ Partial Public Class frmStaff
 				score = 2
 			End If
 			' Any offer that is not at least 10% above the previous one counts as poor. On the
-			' first offer fma is 0, so this never triggers then.
-			If NewSalary < (fma * 1.1) Then
+			' first offer iLastOffer is 0, so this never triggers then.
+			If NewSalary < (iLastOffer * 1.1) Then
 				score = 2
 			End If
-			fma = NewSalary
+			iLastOffer = NewSalary
 		Else
 			' An offer at or above the demand becomes the new demand, and the score of -1 can
 			' soften a penalty for too few years.
@@ -476,6 +476,6 @@ Partial Public Class frmStaff
 
 
 		' This refreshes the mood and demand. At 0 chances it disables further offers.
-		fnb()
+		ShowCoachDemand()
 	End Sub
 End Class

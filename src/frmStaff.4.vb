@@ -289,7 +289,7 @@ Partial Public Class frmStaff
 			cmbPosition.Items.Clear()
 			cmbPosition.Enabled = False
 		End If
-		findoutofwORK()
+		ListUnemployedCoaches()
 		fraAvailable.Visible = True
 	End Sub
 	
@@ -301,7 +301,7 @@ Partial Public Class frmStaff
 	End Sub
 	
 	Private Sub txtSelfYears_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
-		findoutofwORK()
+		ListUnemployedCoaches()
 	End Sub
 	
 	Private Sub cmbLeague_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbLeague.SelectedIndexChanged

@@ -243,7 +243,7 @@ Partial Public Class frmStaff
         ShowGM()
     End Sub
 
-    Private Sub findoutofwORK()
+    Private Sub ListUnemployedCoaches()
         ' The list is rebuilt from scratch on each call, so stale rows from a previous filter
         ' never remain.
         CoachTable.Clear()
@@ -288,10 +288,10 @@ Partial Public Class frmStaff
     End Sub
 
     Private Sub chkPosition_Click(ByVal Sender As Object, ByVal e As System.EventArgs)
-        findoutofwORK()
+        ListUnemployedCoaches()
     End Sub
 
-    Private Sub seefile(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub labName_DoubleClick(ByVal Sender As Object, ByVal e As System.EventArgs)
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         'open up the right coach
         Dim coachnum As Short

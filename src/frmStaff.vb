@@ -186,10 +186,10 @@ Partial Public Class frmStaff
     ''' </summary>
     Private flv As Short
     Private flw As Short
-    Private flx As Short
+    Private iCoachSlot As Short
     Private fly As Integer
     Private flz As Integer
-    Private fma As Integer
+    Private iLastOffer As Integer
     Private fmb As Short
     Private fmc As Short
     Private fmd As Short
