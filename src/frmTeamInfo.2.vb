@@ -4,18 +4,18 @@ Partial Public Class frmTeamInfo
     Inherits System.Windows.Forms.Form
 
     'Jersey Variables
-    Dim fxv As Short 'Number of retired jerseys for the team
+    Dim mNumJerseys As Short 'Number of retired jerseys for the team
     Dim fxw As Short 'Index of the first award or retired jersey shown
-    Dim fxx(500) As String 'Text shown for each award or retired jersey
-    Dim fxy(500) As Short 'Stores the jersey number for each retired jersey
+    Dim mEntryText(500) As String 'Text shown for each award or retired jersey
+    Dim mJerseyNumbers(500) As Short 'Stores the jersey number for each retired jersey
     ''' <summary>
-    ''' When True, fzl reloads the retired jerseys and fzi reloads an award tab even when it is
+    ''' When True, LoadRetiredJerseys reloads the retired jerseys and butHeader_Click reloads an award tab even when it is
     ''' already selected.
     ''' </summary>
-    Dim fxz As Boolean
+    Dim mForceReload As Boolean
 
-    Dim fya As Short 'Stores the index of the last award tab shown
-    Dim fyb As Short 'Number of awards won for the team
+    Dim mAwardTab As Short 'Stores the index of the last award tab shown
+    Dim mNumAwards As Short 'Number of awards won for the team
     Dim mState As Short
     Dim mLoading As Boolean
     Private Property mCurrentTrophy As Short
@@ -29,17 +29,17 @@ Partial Public Class frmTeamInfo
     Dim cmbTeamsItems As System.Collections.ArrayList = New System.Collections.ArrayList
     Dim cmbLeagueItems As System.Collections.ArrayList = New System.Collections.ArrayList
 
-    Dim fye As System.Collections.ArrayList = New System.Collections.ArrayList
-    Dim fyf As System.Collections.ArrayList = New System.Collections.ArrayList
+    Dim cmbAwardsItems As System.Collections.ArrayList = New System.Collections.ArrayList
+    Dim cmbJerseysItems As System.Collections.ArrayList = New System.Collections.ArrayList
 
-    Dim fyg() As Label 'Labels that list the affiliated teams
-    Dim fyh() As Button 'Buttons that form the award tabs
-    Dim fyi() As PictureBox 'Pictureboxes that hold the award pictures
-    Dim fyj() As Label 'Labels that describe the displayed awards
+    Dim labAffiliates() As Label 'Labels that list the affiliated teams
+    Dim butHeader() As Button 'Buttons that form the award tabs
+    Dim imgAward() As PictureBox 'Pictureboxes that hold the award pictures
+    Dim labAward() As Label 'Labels that describe the displayed awards
 
-    Dim BCAAA() As PictureBox 'Pictureboxes that display the jerseys
-    Dim CCAA1() As Label 'Labels that describe the retired jerseys
-    Dim fyk() As Label 'Labels that hold the jersey number
+    Dim imgJersey() As PictureBox 'Pictureboxes that display the jerseys
+    Dim labJersey() As Label 'Labels that describe the retired jerseys
+    Dim labJerseyNumber() As Label 'Labels that hold the jersey number
 
     'MAIN TEAM INFO ROUTINE
     '***********************************************
@@ -172,20 +172,20 @@ Partial Public Class frmTeamInfo
 
         'Display affiliate
         For i = 0 To 4
-            fyg(i).Text = ""
+            labAffiliates(i).Text = ""
         Next
         ' Teams 1 to 32 show the single team named by AffilID. Teams 33 to 48 list every team
         ' whose AffilID points back to them. Higher IDs show none.
         If cTeam.TeamID <= 32 Then 'Find affiliate
-            fyg(0).Text = TeamList.Item(cTeam.AffilID).GetCityName & " " & TeamList.Item(cTeam.AffilID).GetTeamName
+            labAffiliates(0).Text = TeamList.Item(cTeam.AffilID).GetCityName & " " & TeamList.Item(cTeam.AffilID).GetTeamName
         ElseIf cTeam.TeamID <= 48 Then 'Find Minor League Teams
             num = -1
             For i = 1 To League.NumTeams
                 If TeamList.Item(i).AffilID = cTeam.TeamID Then
                     num = num + 1
                     ' At most five teams may name this team as affiliate, because a sixth would
-                    ' index past fyg(4).
-                    fyg(num).Text = TeamList.Item(i).GetCityName & " " & TeamList.Item(i).GetTeamName
+                    ' index past labAffiliates(4).
+                    labAffiliates(num).Text = TeamList.Item(i).GetCityName & " " & TeamList.Item(i).GetTeamName
                 End If
             Next
         End If
@@ -218,16 +218,16 @@ Partial Public Class frmTeamInfo
 
     'TEXT EVENTS
     '***********************************************
-    Private Sub fzd(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTeamAbbrev.TextChanged
+    Private Sub txtTeamAbbrev_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTeamAbbrev.TextChanged
         ' Each keystroke writes straight to the loaded team, so there is no separate save or undo.
         TeamList.Item(League.TeamLoaded).SetTeamAbbrev(txtTeamAbbrev.Text)
     End Sub
 
-    Private Sub B0AAA(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTeamName.TextChanged
+    Private Sub txtTeamName_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTeamName.TextChanged
         TeamList.Item(League.TeamLoaded).SetTeamName(txtTeamName.Text)
     End Sub
 
-    Private Sub C0AA1(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHomeJ.Click
+    Private Sub txtHomeJ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtHomeJ.Click
         With ColorDialog1
             ' The dialog starts at the stored colour. On Cancel, neither the box nor the team
             ' changes.
@@ -239,7 +239,7 @@ Partial Public Class frmTeamInfo
         End With
     End Sub
 
-    Private Sub fze(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAwayJ.Click
+    Private Sub txtAwayJ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAwayJ.Click
         With ColorDialog1
             .Color = ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AwayNoColor)
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -249,7 +249,7 @@ Partial Public Class frmTeamInfo
         End With
     End Sub
 
-    Private Sub fzf(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAltJ.Click
+    Private Sub txtAltJ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAltJ.Click
         With ColorDialog1
             .Color = ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).AltNoColor)
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -259,7 +259,7 @@ Partial Public Class frmTeamInfo
         End With
     End Sub
 
-    Private Sub fzg(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrimaryColor.Click
+    Private Sub txtPrimaryColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrimaryColor.Click
         With ColorDialog1
             .Color = ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).PrimeColor)
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -269,7 +269,7 @@ Partial Public Class frmTeamInfo
         End With
     End Sub
 
-    Private Sub fzh(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSecondaryColor.Click
+    Private Sub txtSecondaryColor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtSecondaryColor.Click
         With ColorDialog1
             .Color = ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).SecondColor)
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -283,30 +283,30 @@ Partial Public Class frmTeamInfo
     '********************************************************
 
     'Event that resets the controls to clicked award screen
-    Private Sub fzi(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub butHeader_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim num As Short
 
         Call modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         Dim butIndex As Short
         ' The tab is matched by Name, so each award button needs a unique name. If none matches,
-        ' butIndex stays 0 and fzj gets a tab number outside 1 to 13.
+        ' butIndex stays 0 and ShowAwardTab gets a tab number outside 1 to 13.
         For num = 1 To 13 'Find index of button pressed
-            If fyh(num).Name = sender.name Then
+            If butHeader(num).Name = sender.name Then
                 butIndex = num
 
             End If
         Next num
 
         'Shows the awards if another tab was pressed
-        If fya <> butIndex Or fxz = True Then
-            Call fzj(butIndex)
+        If mAwardTab <> butIndex Or mForceReload = True Then
+            Call ShowAwardTab(butIndex)
         End If
 
     End Sub
 
     'Shows the awards for that particular tab
-    Private Sub fzj(ByVal i As Short)
+    Private Sub ShowAwardTab(ByVal i As Short)
         Dim num As Short
         Dim k As Short
         Dim j As Short
@@ -317,17 +317,17 @@ Partial Public Class frmTeamInfo
         'Resets the button
         For num = 1 To 13
             If num = i Then
-                fyh(num).ForeColor = Color.Yellow
+                butHeader(num).ForeColor = Color.Yellow
             Else
-                fyh(num).ForeColor = Color.White
+                butHeader(num).ForeColor = Color.White
             End If
         Next num
 
-        fya = i
+        mAwardTab = i
 
         'Erases the awards
         For k = 1 To 500
-            fxx(k) = ""
+            mEntryText(k) = ""
         Next
 
         'GET AWARD LIST
@@ -349,7 +349,7 @@ Partial Public Class frmTeamInfo
         End Select
 
         j = 0
-        fyb = 0
+        mNumAwards = 0
         If i > 1 Then  'Awards Query
             ' The save file is opened read-only, and the first True asks for exclusive access.
             ' Each tab click opens and closes the file again.
@@ -361,7 +361,7 @@ Partial Public Class frmTeamInfo
                 ' never matches.
                 If rs.Fields("TeamID").Value = League.TeamLoaded And rs.Fields("AwardName").Value = temp Then
                     j = j + 1
-                    fxx(j) = rs.Fields("Season").Value & " - " & rs.Fields("PlayerName").Value
+                    mEntryText(j) = rs.Fields("Season").Value & " - " & rs.Fields("PlayerName").Value
 
                 End If
                 rs.MoveNext()
@@ -383,7 +383,7 @@ Partial Public Class frmTeamInfo
             Do Until rs.EOF
                 If rs.Fields("ChampID").Value = League.TeamLoaded Then
                     j = j + 1
-                    fxx(j) = rs.Fields("SeasonID").Value & " - " & rs.Fields("Champs").Value
+                    mEntryText(j) = rs.Fields("SeasonID").Value & " - " & rs.Fields("Champs").Value
                 End If
                 rs.MoveNext()
             Loop
@@ -396,29 +396,29 @@ Partial Public Class frmTeamInfo
 
         'SET UP AWARD PAGES
         '********************************************
-        fyb = j 'Set up container
-        fye.Clear()
+        mNumAwards = j 'Set up container
+        cmbAwardsItems.Clear()
         ' The DataSource is cleared before Items.Clear, because WinForms does not allow editing
         ' Items while a data source is bound.
         cmbAwards.DataSource = Nothing
         cmbAwards.Items.Clear()
-        fye.Add(New ValueDescriptionPair(1, "1-5"))
+        cmbAwardsItems.Add(New ValueDescriptionPair(1, "1-5"))
 
-        If fyb > 5 Then
+        If mNumAwards > 5 Then
             j = 0
-            ' Each page entry holds its first row index as Value. With fyb = 12 the pages are
-            ' "1-5", "6-10" and "11-15", so the last label can name rows past fyb.
-            For num = 6 To fyb Step 5
+            ' Each page entry holds its first row index as Value. With mNumAwards = 12 the pages are
+            ' "1-5", "6-10" and "11-15", so the last label can name rows past mNumAwards.
+            For num = 6 To mNumAwards Step 5
                 j = j + 1
                 temp = CStr(num) & "-" & CStr(num + 4)
-                fye.Add(New ValueDescriptionPair(num, temp))
+                cmbAwardsItems.Add(New ValueDescriptionPair(num, temp))
             Next
         End If
 
         With cmbAwards
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = fye
+            .DataSource = cmbAwardsItems
         End With
 
         cmbAwards.SelectedIndex = 0
@@ -432,23 +432,23 @@ Partial Public Class frmTeamInfo
         Dim temp As String
 
         For num = 0 To 4
-            If fyi(num).Image IsNot Nothing Then fyi(num).Image.Dispose()
-            fyi(num).Image = Nothing
-            fyj(num).Text = " "
+            If imgAward(num).Image IsNot Nothing Then imgAward(num).Image.Dispose()
+            imgAward(num).Image = Nothing
+            labAward(num).Text = " "
         Next
 
         For num = 0 To 4
             ' A slot is filled only when its row has text, so a short last page leaves the
             ' trailing slots blank.
-            If fxx(fxw + num) <> "" Then
-                fyj(num).Text = fxx(fxw + num)
+            If mEntryText(fxw + num) <> "" Then
+                labAward(num).Text = mEntryText(fxw + num)
                 ' The trophy picture depends only on the tab. For example, tab 3 loads
                 ' "trophy3.res" for every row.
-                temp = "trophy" & CStr(fya) & ".res"
+                temp = "trophy" & CStr(mAwardTab) & ".res"
                 If fileExists(My.Application.Info.DirectoryPath & "/graphics/resource/" & temp) Then
-                    fyi(num).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/" & temp)
+                    imgAward(num).Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/" & temp)
                 Else
-                    fyi(num).Image = Nothing
+                    imgAward(num).Image = Nothing
                 End If
             End If
         Next
@@ -459,10 +459,10 @@ Partial Public Class frmTeamInfo
             butPrevAward.Enabled = False
         End If
 
-        ' Next stays enabled while rows remain past the current five. With fyb = 12, fxw = 6 gives
+        ' Next stays enabled while rows remain past the current five. With mNumAwards = 12, fxw = 6 gives
         ' 6 < 8, so Next is on, and fxw = 11 turns it off. With no rows, fxw = 1 is already past
         ' -4.
-        If fxw >= fyb - 4 Then
+        If fxw >= mNumAwards - 4 Then
             butNextAward.Enabled = False
         Else
             butNextAward.Enabled = True
@@ -473,22 +473,22 @@ Partial Public Class frmTeamInfo
 
     'RETIRED JERSEY ROUTINES
     '****************************************************
-    Private Sub fzl()
+    Private Sub LoadRetiredJerseys()
         Dim num As Short
         Dim num2 As Short
         Dim db As DAO.Database
         Dim rs As DAO.Recordset
         Dim temp As String
-        If fxz = True Then
+        If mForceReload = True Then
             ' Only entries 1 to 100 are cleared. num2 is not capped, so more matching rows are
             ' written past that range.
             For num = 1 To 100 'Holds jersey description - 100 is just a placeholder for retired jerseys
-                fxx(num) = ""
-                fxy(num) = 0
+                mEntryText(num) = ""
+                mJerseyNumbers(num) = 0
             Next num
 
             num2 = 0
-            fxv = 0
+            mNumJerseys = 0
 
             'Search for retired jerseys
             db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
@@ -497,9 +497,9 @@ Partial Public Class frmTeamInfo
             Do Until rs.EOF
                 If rs.Fields("TeamID").Value = League.TeamLoaded Then
                     num2 = num2 + 1
-                    fxx(num2) = "#" & rs.Fields("JerseyNumber").Value & " - " & rs.Fields("Player").Value & " (" & rs.Fields("YearRetired").Value & ")"
+                    mEntryText(num2) = "#" & rs.Fields("JerseyNumber").Value & " - " & rs.Fields("Player").Value & " (" & rs.Fields("YearRetired").Value & ")"
                     ' CShort throws if JerseyNumber is Null or not numeric.
-                    fxy(num2) = CShort(rs.Fields("JerseyNumber").Value)
+                    mJerseyNumbers(num2) = CShort(rs.Fields("JerseyNumber").Value)
                 End If
                 rs.MoveNext()
             Loop
@@ -510,27 +510,27 @@ Partial Public Class frmTeamInfo
             db.Close()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
 
-            fxv = num2 'Sets up container
+            mNumJerseys = num2 'Sets up container
             ' Paging restarts at the first jersey each time the list is reloaded.
             fxw = 1
-            fyf.Clear()
+            cmbJerseysItems.Clear()
             cmbJerseys.DataSource = Nothing
             cmbJerseys.Items.Clear()
-            fyf.Add(New ValueDescriptionPair(1, "1-5"))
+            cmbJerseysItems.Add(New ValueDescriptionPair(1, "1-5"))
 
-            If fxv > 5 Then
+            If mNumJerseys > 5 Then
                 num2 = 0
-                For num = 6 To fxv Step 5
+                For num = 6 To mNumJerseys Step 5
                     num2 = num2 + 1
                     temp = CStr(num) & "-" & CStr(num + 4)
-                    fyf.Add(New ValueDescriptionPair(num, temp))
+                    cmbJerseysItems.Add(New ValueDescriptionPair(num, temp))
                 Next
             End If
 
             With cmbJerseys
                 .DisplayMember = "Description"
                 .ValueMember = "Value"
-                .DataSource = fyf
+                .DataSource = cmbJerseysItems
             End With
 
             cmbJerseys.SelectedIndex = 0
@@ -545,24 +545,24 @@ Partial Public Class frmTeamInfo
         Dim num As Short
 
         For num = 0 To 4
-            If BCAAA(num).Image IsNot Nothing Then BCAAA(num).Image.Dispose()
-            BCAAA(num).Image = Nothing
-            CCAA1(num).Text = " "
-            fyk(num).Text = " "
+            If imgJersey(num).Image IsNot Nothing Then imgJersey(num).Image.Dispose()
+            imgJersey(num).Image = Nothing
+            labJersey(num).Text = " "
+            labJerseyNumber(num).Text = " "
             ' Jersey numbers are drawn in the home number colour.
-            fyk(num).ForeColor = ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).HomeNoColor)
+            labJerseyNumber(num).ForeColor = ColorTranslator.FromOle(TeamList.Item(League.TeamLoaded).HomeNoColor)
         Next
 
         For num = 0 To 4
-            If fxx(fxw + num) <> "" Then
-                CCAA1(num).Text = fxx(fxw + num)
-                fyk(num).Text = CStr(fxy(fxw + num))
+            If mEntryText(fxw + num) <> "" Then
+                labJersey(num).Text = mEntryText(fxw + num)
+                labJerseyNumber(num).Text = CStr(mJerseyNumbers(fxw + num))
                 ' Every slot uses the team's one retired jersey picture. default.gif is loaded
                 ' without a check, so Image.FromFile throws if it is missing.
                 If fileExists(League.GetJerseyPath & "retired/" & TeamList.Item(League.TeamLoaded).GetRetiredJerseyPath) Then
-                    BCAAA(num).Image = Image.FromFile(League.GetJerseyPath & "retired/" & TeamList.Item(League.TeamLoaded).GetRetiredJerseyPath)
+                    imgJersey(num).Image = Image.FromFile(League.GetJerseyPath & "retired/" & TeamList.Item(League.TeamLoaded).GetRetiredJerseyPath)
                 Else
-                    BCAAA(num).Image = Image.FromFile(League.GetJerseyPath & "retired/default.gif")
+                    imgJersey(num).Image = Image.FromFile(League.GetJerseyPath & "retired/default.gif")
                 End If
             End If
         Next
@@ -573,7 +573,7 @@ Partial Public Class frmTeamInfo
             butPrevJersey.Enabled = False
         End If
 
-        If fxw >= fxv - 4 Then
+        If fxw >= mNumJerseys - 4 Then
             butNextJersey.Enabled = False
         Else
             butNextJersey.Enabled = True
@@ -581,7 +581,7 @@ Partial Public Class frmTeamInfo
     End Sub
 
     'Toggles the city and arena edit boxes and saves the changes
-    Private Sub fzn(ByVal sender As Object, ByVal e As System.EventArgs) Handles butEdit.Click
+    Private Sub butEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butEdit.Click
         Dim cTeam As clsTeam
         ' The same button both opens and saves. Visible edit boxes mean this click saves them and
         ' hides them.

@@ -53,21 +53,21 @@ Partial Public Class frmTeamInfo
         ' True only after the league is selected.
         mLoading = False
         mState = 0
-        fya = 1
+        mAwardTab = 1
 
-        fyg = ControlArrayUtils.getControlArray(Me, "labAffiliate", "")
-        fyh = ControlArrayUtils.getControlArrayPanel((Me), fraAwards, "butHeader", "")
-        fyi = ControlArrayUtils.getControlArrayPanel((Me), fraAwards, "imgAward", "")
-        fyj = ControlArrayUtils.getControlArrayPanel((Me), fraAwards, "labAward", "")
-        BCAAA = ControlArrayUtils.getControlArrayPanel((Me), fraJerseys, "imgJersey", "")
-        CCAA1 = ControlArrayUtils.getControlArrayPanel((Me), fraJerseys, "labJersey", "")
-        fyk = ControlArrayUtils.getControlArrayPanel((Me), fraJerseys, "labJerseyNumber", "")
+        labAffiliates = ControlArrayUtils.getControlArray(Me, "labAffiliate", "")
+        butHeader = ControlArrayUtils.getControlArrayPanel((Me), fraAwards, "butHeader", "")
+        imgAward = ControlArrayUtils.getControlArrayPanel((Me), fraAwards, "imgAward", "")
+        labAward = ControlArrayUtils.getControlArrayPanel((Me), fraAwards, "labAward", "")
+        imgJersey = ControlArrayUtils.getControlArrayPanel((Me), fraJerseys, "imgJersey", "")
+        labJersey = ControlArrayUtils.getControlArrayPanel((Me), fraJerseys, "labJersey", "")
+        labJerseyNumber = ControlArrayUtils.getControlArrayPanel((Me), fraJerseys, "labJerseyNumber", "")
 
         'Arrange awards for header clicking
         For Ndx = 1 To 13
             ' The award header buttons are indexed 1 to 13, so the control array must contain all
             ' of them.
-            AddHandler fyh(Ndx).Click, AddressOf fzi
+            AddHandler butHeader(Ndx).Click, AddressOf butHeader_Click
         Next Ndx
 
         'Arrange images and labels onto same positions as jersey
@@ -76,10 +76,10 @@ Partial Public Class frmTeamInfo
             ' position through screen coordinates into the frame's own coordinates. That keeps it
             ' at the same spot on screen once it is reparented. The conversion must happen before
             ' the Parent change, while Location is still relative to the form.
-            fyi(Ndx).Location = fraAwards.PointToClient(PointToScreen(fyi(Ndx).Location))
-            fyi(Ndx).Parent = fraAwards
-            fyj(Ndx).Location = fraAwards.PointToClient(PointToScreen(fyj(Ndx).Location))
-            fyj(Ndx).Parent = fraAwards
+            imgAward(Ndx).Location = fraAwards.PointToClient(PointToScreen(imgAward(Ndx).Location))
+            imgAward(Ndx).Parent = fraAwards
+            labAward(Ndx).Location = fraAwards.PointToClient(PointToScreen(labAward(Ndx).Location))
+            labAward(Ndx).Parent = fraAwards
         Next Ndx
 
         'Load lists of leagues
@@ -247,7 +247,7 @@ Partial Public Class frmTeamInfo
     Private Sub butNextAward_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butNextAward.Click
 
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        ' Moves one page, which is the five award slots fyi 0 to 4. Nothing here limits the
+        ' Moves one page, which is the five award slots imgAward 0 to 4. Nothing here limits the
         ' value.
         mCurrentTrophy = mCurrentTrophy + 5
         DisplayAwards()
@@ -473,17 +473,17 @@ Partial Public Class frmTeamInfo
             fraJerseys.Visible = False
         ElseIf mState = 1 Then
             'display trophies
-            If fya > 0 Then
+            If mAwardTab > 0 Then
                 butPrevAward.Enabled = True
                 butNextAward.Enabled = True
                 cmbAwards.Enabled = True
-                ' fxz stays True for the whole refill of the award controls and is cleared
+                ' mForceReload stays True for the whole refill of the award controls and is cleared
                 ' right after.
-                fxz = True
+                mForceReload = True
 
-                fzj(fya)
+                ShowAwardTab(mAwardTab)
                 DisplayAwards()
-                fxz = False
+                mForceReload = False
             Else
                 butPrevAward.Enabled = False
                 butNextAward.Enabled = False
@@ -495,10 +495,10 @@ Partial Public Class frmTeamInfo
             butNextJersey.Enabled = True
             butPrevJersey.Enabled = True
             cmbJerseys.Enabled = True
-            fxz = True
-            fzl()
+            mForceReload = True
+            LoadRetiredJerseys()
             DisplayJerseys()
-            fxz = False
+            mForceReload = False
             fraAwards.Visible = False
             fraJerseys.Visible = True
         End If
