@@ -33,27 +33,27 @@ Partial Public Class frmCommishOffice
         Me.aea(2) = False
         ' Both lists are emptied and both combos unbound before refilling, so the DataSource
         ' assignments below bind again to the refreshed contents.
-        Call Me.adp.Clear()
-        Call Me.adq.Clear()
+        Call Me.cmbAffiliate1Items.Clear()
+        Call Me.cmbAffiliate2Items.Clear()
         Me.cmbAffiliate1.DataSource = Nothing
         Me.cmbAffiliate2.DataSource = Nothing
-        ' Each affiliate combo gets its own list (adp, adq). If both combos were bound to one
+        ' Each affiliate combo gets its own list (cmbAffiliate1Items, cmbAffiliate2Items). If both combos were bound to one
         ' shared list, they would share a single position under the form's binding context and any
         ' selection in one would move the other. IDs 33 to 48 give exactly sixteen entries, which
         ' the random pick at the end relies on.
         For t = 33 To 48
-            Call Me.adp.Add(New ValueDescriptionPair(t, TeamList.Item(t).GetCityName() & " " & TeamList.Item(t).GetTeamName))
-            Call Me.adq.Add(New ValueDescriptionPair(t, TeamList.Item(t).GetCityName() & " " & TeamList.Item(t).GetTeamName))
+            Call Me.cmbAffiliate1Items.Add(New ValueDescriptionPair(t, TeamList.Item(t).GetCityName() & " " & TeamList.Item(t).GetTeamName))
+            Call Me.cmbAffiliate2Items.Add(New ValueDescriptionPair(t, TeamList.Item(t).GetCityName() & " " & TeamList.Item(t).GetTeamName))
         Next t
         With Me.cmbAffiliate1
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = Me.adp
+            .DataSource = Me.cmbAffiliate1Items
         End With
         With Me.cmbAffiliate2
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = Me.adq
+            .DataSource = Me.cmbAffiliate2Items
         End With
         ' w counts the human managers and ends as the number of filled slots in GM and Rank. It
         ' starts at 0, so with no humans the manager lists below hold only the AI CONTROL entry.
@@ -81,8 +81,8 @@ Partial Public Class frmCommishOffice
                 End If
             Next x
         Next t
-        Call Me.adr.Clear()
-        Call Me.ads.Clear()
+        Call Me.cmbTeam1GMItems.Clear()
+        Call Me.cmbTeam2GMItems.Clear()
         Me.cmbTeam1GM.DataSource = Nothing
         Me.cmbTeam2GM.DataSource = Nothing
         Me.cmbTeam1GM.Items.Clear()
@@ -90,21 +90,21 @@ Partial Public Class frmCommishOffice
         ' Value 0 stands for AI control and is added first, so it sits at index 0, which both
         ' manager combos select at the end. The human entries that follow carry NonPlayerID as
         ' their value and the full name as their text.
-        Call Me.adr.Add(New ValueDescriptionPair(0, "AI CONTROL"))
-        Call Me.ads.Add(New ValueDescriptionPair(0, "AI CONTROL"))
+        Call Me.cmbTeam1GMItems.Add(New ValueDescriptionPair(0, "AI CONTROL"))
+        Call Me.cmbTeam2GMItems.Add(New ValueDescriptionPair(0, "AI CONTROL"))
         For t = 1 To w
-            Call Me.adr.Add(New ValueDescriptionPair(Rank(t), GM(t)))
-            Call Me.ads.Add(New ValueDescriptionPair(Rank(t), GM(t)))
+            Call Me.cmbTeam1GMItems.Add(New ValueDescriptionPair(Rank(t), GM(t)))
+            Call Me.cmbTeam2GMItems.Add(New ValueDescriptionPair(Rank(t), GM(t)))
         Next t
         With Me.cmbTeam1GM
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = Me.adr
+            .DataSource = Me.cmbTeam1GMItems
         End With
         With Me.cmbTeam2GM
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = Me.ads
+            .DataSource = Me.cmbTeam2GMItems
         End With
         ' Defaults are keyed on the current team count. Counts 22 and 29 fill team 1 only, while
         ' 23, 25, 27 and 30 fill both teams. Any other count leaves every field as it was, and for

@@ -6,20 +6,20 @@ Partial Public Class frmCommishOffice
 
     Private CurrentEvent As String
     Private adm As Boolean
-    Private C20A1 As ArrayList = New ArrayList
-    Private ado As ArrayList = New ArrayList
-    Private adp As ArrayList = New ArrayList
-    Private adq As ArrayList = New ArrayList
-    Private adr As ArrayList = New ArrayList
-    Private ads As ArrayList = New ArrayList
-    Private adt As ArrayList = New ArrayList
-    Private adu As ArrayList = New ArrayList
-    Private adv As ArrayList = New ArrayList
-    Private adw As ArrayList = New ArrayList
-    Private adx As ArrayList = New ArrayList
-    Private B30AA As ArrayList = New ArrayList
-    Private C30A1 As ArrayList = New ArrayList
-    Private ady As ArrayList = New ArrayList
+    Private cmbGMsItems As ArrayList = New ArrayList
+    Private cmbChangeTeamsItems As ArrayList = New ArrayList
+    Private cmbAffiliate1Items As ArrayList = New ArrayList
+    Private cmbAffiliate2Items As ArrayList = New ArrayList
+    Private cmbTeam1GMItems As ArrayList = New ArrayList
+    Private cmbTeam2GMItems As ArrayList = New ArrayList
+    Private cmbTeamsItems As ArrayList = New ArrayList
+    Private cmbCountryItems As ArrayList = New ArrayList
+    Private cmbDifficultyItems As ArrayList = New ArrayList
+    Private cmbAmbitionItems As ArrayList = New ArrayList
+    Private cmbGreedItems As ArrayList = New ArrayList
+    Private cmbDisciplineItems As ArrayList = New ArrayList
+    Private cmbIntegrityItems As ArrayList = New ArrayList
+    Private cmbPersonalityItems As ArrayList = New ArrayList
     Private aea(2) As Boolean
 
     Private Sub butNoExpand_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butNoExpand.Click
@@ -111,7 +111,7 @@ Partial Public Class frmCommishOffice
 
 #Disable Warning BC42016 ' Conversion from 'Short' to 'Object' implied.
         For a = 1 To i
-            C20A1.Add(New ValueDescriptionPair(persona(a), persons(a)))
+            cmbGMsItems.Add(New ValueDescriptionPair(persona(a), persons(a)))
         Next a
 #Enable Warning BC42016 ' Conversion from 'Short' to 'Object' implied.
 
@@ -119,7 +119,7 @@ Partial Public Class frmCommishOffice
         With cmbGMs
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = C20A1
+            .DataSource = cmbGMsItems
         End With
 
         ' Populates the teams.  List box is sorted name for name wise
@@ -170,24 +170,24 @@ Partial Public Class frmCommishOffice
 #Disable Warning BC42016 ' Conversion from 'Short' to 'Object' implied.
             ' Two separate lists with the same pairs, so cmbChangeTeams and cmbTeams do not share
             ' one binding position and their selections move on their own.
-            ado.Add(New ValueDescriptionPair(teams(a), teama(a)))
-            adt.Add(New ValueDescriptionPair(teams(a), teama(a)))
+            cmbChangeTeamsItems.Add(New ValueDescriptionPair(teams(a), teama(a)))
+            cmbTeamsItems.Add(New ValueDescriptionPair(teams(a), teama(a)))
 #Enable Warning BC42016 ' Conversion from 'Short' to 'Object' implied.
         Next a
 
         With cmbChangeTeams
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ado
+            .DataSource = cmbChangeTeamsItems
         End With
 
         With cmbTeams
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = adt
+            .DataSource = cmbTeamsItems
         End With
 
-        adw.Clear()
+        cmbAmbitionItems.Clear()
         ' DataSource is cleared first because Items.Clear cannot be called on a combo box that is
         ' still data-bound.
         cmbAmbition.DataSource = Nothing
@@ -195,114 +195,114 @@ Partial Public Class frmCommishOffice
 
         ' Scale runs from 10 down to 1, so the first entry, 10, is what the combo shows once
         ' bound; 6 and 5 both read "Average" but keep distinct values.
-        adw.Add(New ValueDescriptionPair(10, "Highest"))
-        adw.Add(New ValueDescriptionPair(9, "Very High"))
-        adw.Add(New ValueDescriptionPair(8, "High"))
-        adw.Add(New ValueDescriptionPair(7, "Above Avg"))
-        adw.Add(New ValueDescriptionPair(6, "Average"))
-        adw.Add(New ValueDescriptionPair(5, "Average"))
-        adw.Add(New ValueDescriptionPair(4, "Below Avg"))
-        adw.Add(New ValueDescriptionPair(3, "Low"))
-        adw.Add(New ValueDescriptionPair(2, "Very Low"))
-        adw.Add(New ValueDescriptionPair(1, "Lowest"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(10, "Highest"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(9, "Very High"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(8, "High"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(7, "Above Avg"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(6, "Average"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(5, "Average"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(4, "Below Avg"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(3, "Low"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(2, "Very Low"))
+        cmbAmbitionItems.Add(New ValueDescriptionPair(1, "Lowest"))
 
         With cmbAmbition
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = adw
+            .DataSource = cmbAmbitionItems
         End With
 
         ' Each trait combo gets its own list for the same reason as the team lists: a shared list
         ' would tie their selections together.
-        adx.Clear()
+        cmbGreedItems.Clear()
         cmbGreed.DataSource = Nothing
         cmbGreed.Items.Clear()
 
-        adx.Add(New ValueDescriptionPair(10, "Highest"))
-        adx.Add(New ValueDescriptionPair(9, "Very High"))
-        adx.Add(New ValueDescriptionPair(8, "High"))
-        adx.Add(New ValueDescriptionPair(7, "Above Avg"))
-        adx.Add(New ValueDescriptionPair(6, "Average"))
-        adx.Add(New ValueDescriptionPair(5, "Average"))
-        adx.Add(New ValueDescriptionPair(4, "Below Avg"))
-        adx.Add(New ValueDescriptionPair(3, "Low"))
-        adx.Add(New ValueDescriptionPair(2, "Very Low"))
-        adx.Add(New ValueDescriptionPair(1, "Lowest"))
+        cmbGreedItems.Add(New ValueDescriptionPair(10, "Highest"))
+        cmbGreedItems.Add(New ValueDescriptionPair(9, "Very High"))
+        cmbGreedItems.Add(New ValueDescriptionPair(8, "High"))
+        cmbGreedItems.Add(New ValueDescriptionPair(7, "Above Avg"))
+        cmbGreedItems.Add(New ValueDescriptionPair(6, "Average"))
+        cmbGreedItems.Add(New ValueDescriptionPair(5, "Average"))
+        cmbGreedItems.Add(New ValueDescriptionPair(4, "Below Avg"))
+        cmbGreedItems.Add(New ValueDescriptionPair(3, "Low"))
+        cmbGreedItems.Add(New ValueDescriptionPair(2, "Very Low"))
+        cmbGreedItems.Add(New ValueDescriptionPair(1, "Lowest"))
 
         With cmbGreed
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = adx
+            .DataSource = cmbGreedItems
         End With
 
-        B30AA.Clear()
+        cmbDisciplineItems.Clear()
         cmbDiscipline.DataSource = Nothing
         cmbDiscipline.Items.Clear()
 
-        B30AA.Add(New ValueDescriptionPair(10, "Highest"))
-        B30AA.Add(New ValueDescriptionPair(9, "Very High"))
-        B30AA.Add(New ValueDescriptionPair(8, "High"))
-        B30AA.Add(New ValueDescriptionPair(7, "Above Avg"))
-        B30AA.Add(New ValueDescriptionPair(6, "Average"))
-        B30AA.Add(New ValueDescriptionPair(5, "Average"))
-        B30AA.Add(New ValueDescriptionPair(4, "Below Avg"))
-        B30AA.Add(New ValueDescriptionPair(3, "Low"))
-        B30AA.Add(New ValueDescriptionPair(2, "Very Low"))
-        B30AA.Add(New ValueDescriptionPair(1, "Lowest"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(10, "Highest"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(9, "Very High"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(8, "High"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(7, "Above Avg"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(6, "Average"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(5, "Average"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(4, "Below Avg"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(3, "Low"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(2, "Very Low"))
+        cmbDisciplineItems.Add(New ValueDescriptionPair(1, "Lowest"))
 
         With cmbDiscipline
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = B30AA
+            .DataSource = cmbDisciplineItems
         End With
 
-        C30A1.Clear()
+        cmbIntegrityItems.Clear()
         cmbIntegrity.DataSource = Nothing
         cmbIntegrity.Items.Clear()
 
-        C30A1.Add(New ValueDescriptionPair(10, "Highest"))
-        C30A1.Add(New ValueDescriptionPair(9, "Very High"))
-        C30A1.Add(New ValueDescriptionPair(8, "High"))
-        C30A1.Add(New ValueDescriptionPair(7, "Above Avg"))
-        C30A1.Add(New ValueDescriptionPair(6, "Average"))
-        C30A1.Add(New ValueDescriptionPair(5, "Average"))
-        C30A1.Add(New ValueDescriptionPair(4, "Below Avg"))
-        C30A1.Add(New ValueDescriptionPair(3, "Low"))
-        C30A1.Add(New ValueDescriptionPair(2, "Very Low"))
-        C30A1.Add(New ValueDescriptionPair(1, "Lowest"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(10, "Highest"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(9, "Very High"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(8, "High"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(7, "Above Avg"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(6, "Average"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(5, "Average"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(4, "Below Avg"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(3, "Low"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(2, "Very Low"))
+        cmbIntegrityItems.Add(New ValueDescriptionPair(1, "Lowest"))
 
         With cmbIntegrity
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = C30A1
+            .DataSource = cmbIntegrityItems
         End With
 
-        ady.Clear()
+        cmbPersonalityItems.Clear()
         cmbPersonality.DataSource = Nothing
         cmbPersonality.Items.Clear()
 
-        ady.Add(New ValueDescriptionPair(10, "Highest"))
-        ady.Add(New ValueDescriptionPair(9, "Very High"))
-        ady.Add(New ValueDescriptionPair(8, "High"))
-        ady.Add(New ValueDescriptionPair(7, "Above Avg"))
-        ady.Add(New ValueDescriptionPair(6, "Average"))
-        ady.Add(New ValueDescriptionPair(5, "Average"))
-        ady.Add(New ValueDescriptionPair(4, "Below Avg"))
-        ady.Add(New ValueDescriptionPair(3, "Low"))
-        ady.Add(New ValueDescriptionPair(2, "Very Low"))
-        ady.Add(New ValueDescriptionPair(1, "Lowest"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(10, "Highest"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(9, "Very High"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(8, "High"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(7, "Above Avg"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(6, "Average"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(5, "Average"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(4, "Below Avg"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(3, "Low"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(2, "Very Low"))
+        cmbPersonalityItems.Add(New ValueDescriptionPair(1, "Lowest"))
 
         With cmbPersonality
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ady
+            .DataSource = cmbPersonalityItems
         End With
 
         ' Populates the countries from the setup database
         person = 0
         ' Country values are a running count from 1 in ID order, not the table's ID column;
         ' tmpCountryCode keeps each logo at the same index, so it needs a slot for every row.
-        adu.Clear()
+        cmbCountryItems.Clear()
         cmbCountry.DataSource = Nothing
         cmbCountry.Items.Clear()
         datasource = My.Application.Info.DirectoryPath & "\setup\default.dat"
@@ -311,7 +311,7 @@ Partial Public Class frmCommishOffice
         Reloadset = InfoDB.OpenRecordset("SELECT * FROM Countries ORDER BY ID")
         Do While Not Reloadset.EOF
             person = CShort(person + 1)
-            adu.Add(New ValueDescriptionPair(person, CStr(Reloadset.Fields("Country").Value)))
+            cmbCountryItems.Add(New ValueDescriptionPair(person, CStr(Reloadset.Fields("Country").Value)))
             tmpCountryCode(person) = CStr(Reloadset.Fields("logo").Value)
             Reloadset.MoveNext()
         Loop
@@ -325,25 +325,25 @@ Partial Public Class frmCommishOffice
         With cmbCountry
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = adu
+            .DataSource = cmbCountryItems
         End With
 
-        adv.Clear()
+        cmbDifficultyItems.Clear()
         cmbDifficulty.DataSource = Nothing
         cmbDifficulty.Items.Clear()
 
         ' Difficulty values start at 0, unlike the trait scales, which start at 1.
-        adv.Add(New ValueDescriptionPair(0, "Rookie"))
-        adv.Add(New ValueDescriptionPair(1, "Semi-Pro"))
-        adv.Add(New ValueDescriptionPair(2, "Professional"))
-        adv.Add(New ValueDescriptionPair(3, "Veteran"))
-        adv.Add(New ValueDescriptionPair(4, "All-Star"))
-        adv.Add(New ValueDescriptionPair(5, "MVP"))
+        cmbDifficultyItems.Add(New ValueDescriptionPair(0, "Rookie"))
+        cmbDifficultyItems.Add(New ValueDescriptionPair(1, "Semi-Pro"))
+        cmbDifficultyItems.Add(New ValueDescriptionPair(2, "Professional"))
+        cmbDifficultyItems.Add(New ValueDescriptionPair(3, "Veteran"))
+        cmbDifficultyItems.Add(New ValueDescriptionPair(4, "All-Star"))
+        cmbDifficultyItems.Add(New ValueDescriptionPair(5, "MVP"))
 
         With cmbDifficulty
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = adv
+            .DataSource = cmbDifficultyItems
         End With
 
         ' Four text columns and a fifth Short column feed the mail grid; the widths below depend
