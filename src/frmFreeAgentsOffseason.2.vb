@@ -33,7 +33,7 @@ Partial Public Class frmFreeAgentsOffseason
     Private CurrentPlayer As Short
     Private CurrentException As Boolean
     Private TempTeamLoaded As Short
-    Private AllFAsSigned As Boolean
+    Private bSettingChecks As Boolean
     Private SalaryAvailable As Boolean
     Private TotalCapAvailable As Integer
     Private NewSalary(6) As Integer
@@ -171,11 +171,11 @@ Partial Public Class frmFreeAgentsOffseason
         labHigh = ControlArrayUtils.getControlArrayPanel(Me, fraOffer, "labHigh", "")
 
         For i = 1 To 5
-            AddHandler chkPosition(i).Click, AddressOf buv
+            AddHandler chkPosition(i).Click, AddressOf chkPosition_Click
         Next i
 
         For i = 3 To 32
-            AddHandler chkItem(i).Click, AddressOf buw
+            AddHandler chkItem(i).Click, AddressOf chkItem_Click
         Next i
 
         For i = 1 To 6
@@ -183,7 +183,7 @@ Partial Public Class frmFreeAgentsOffseason
             AddHandler txtContract(i).LostFocus, AddressOf txtSalary
         Next i
 
-        AllFAsSigned = False
+        bSettingChecks = False
         TotalCapAvailable = 1
 
         If League.GameDate <= 46 Then
@@ -192,7 +192,7 @@ Partial Public Class frmFreeAgentsOffseason
             labSession.Text = "Session ends on August 19"
         End If
 
-        Call C0AA1()
+        Call BuildGrids()
         UpdateCap()
 
         Leagues.Clear()
@@ -297,9 +297,9 @@ Partial Public Class frmFreeAgentsOffseason
     Private Sub butClearAll_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butClearAll.Click
         Dim i As Short
 
-        ' AllFAsSigned is True only while the filter boxes are being unchecked. The lists are then
+        ' bSettingChecks is True only while the filter boxes are being unchecked. The lists are then
         ' redrawn once.
-        AllFAsSigned = True
+        bSettingChecks = True
 
         For i = 3 To 32
             chkItem(i).Checked = False
@@ -309,7 +309,7 @@ Partial Public Class frmFreeAgentsOffseason
             chkPosition(i).Checked = False
         Next i
 
-        AllFAsSigned = False
+        bSettingChecks = False
 
         ShowPlayers()
         ShowTeam()

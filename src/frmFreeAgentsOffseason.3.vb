@@ -6,14 +6,14 @@ Partial Public Class frmFreeAgentsOffseason
 
     Dim btq As Boolean
     Dim btr As Boolean
-    Dim CCAA1 As New DataTable
-    Dim bua As New ArrayList
+    Dim dtRoster As New DataTable
+    Dim cmbTeamsItems As New ArrayList
 
 #Region "Load"
 
 #Region "Control Events"
 
-    Private Sub bus(ByVal e As Object, ByVal i As System.EventArgs) Handles butOffer.Click
+    Private Sub butOffer_Click(ByVal e As Object, ByVal i As System.EventArgs) Handles butOffer.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         ' Only acts when a player is selected; CurrentPlayer 0 means none is.
@@ -91,7 +91,7 @@ Partial Public Class frmFreeAgentsOffseason
             End With
         End If
     End Sub
-    Private Sub but(ByVal e As Object, ByVal i As System.EventArgs) Handles butRemoveTarget.Click
+    Private Sub butRemoveTarget_Click(ByVal e As Object, ByVal i As System.EventArgs) Handles butRemoveTarget.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         Dim q As Short
         Dim Found As Boolean
@@ -113,10 +113,10 @@ Partial Public Class frmFreeAgentsOffseason
         ' The player list is refreshed even when no player is selected.
         ShowPlayers()
     End Sub
-    Private Sub buu(ByVal e As Object, ByVal i As System.EventArgs) Handles butSelectAll.Click
-        ' While AllFAsSigned is True, the checkbox handlers skip their refresh, so the grids are rebuilt
+    Private Sub butSelectAll_Click(ByVal e As Object, ByVal i As System.EventArgs) Handles butSelectAll.Click
+        ' While bSettingChecks is True, the checkbox handlers skip their refresh, so the grids are rebuilt
         ' once at the end and not once per checkbox.
-        AllFAsSigned = True
+        bSettingChecks = True
         Dim q As Short
         For q = 3 To 32
             ' Disabled boxes, such as the rating columns when ratings are hidden, stay unchecked.
@@ -127,30 +127,30 @@ Partial Public Class frmFreeAgentsOffseason
         For q = 1 To 5
             chkPosition(q).Checked = True
         Next q
-        AllFAsSigned = False
+        bSettingChecks = False
         ShowPlayers()
         ShowTeam()
     End Sub
     ''' <summary>
-    ''' Skips the refresh while a bulk checkbox change has AllFAsSigned set.
+    ''' Skips the refresh while a bulk checkbox change has bSettingChecks set.
     ''' </summary>
-    Private Sub buv(ByVal e As Object, ByVal i As System.EventArgs)
-        If AllFAsSigned = False Then
+    Private Sub chkPosition_Click(ByVal e As Object, ByVal i As System.EventArgs)
+        If bSettingChecks = False Then
             ShowPlayers()
             ShowTeam()
         End If
     End Sub
     ''' <summary>
-    ''' Skips the refresh while a bulk checkbox change has AllFAsSigned set.
+    ''' Skips the refresh while a bulk checkbox change has bSettingChecks set.
     ''' </summary>
-    Private Sub buw(ByVal e As Object, ByVal i As System.EventArgs)
-        If AllFAsSigned = False Then
+    Private Sub chkItem_Click(ByVal e As Object, ByVal i As System.EventArgs)
+        If bSettingChecks = False Then
             ShowPlayers()
             ShowTeam()
         End If
     End Sub
 
-    Private Sub bux(ByVal e As Object, ByVal i As System.EventArgs) Handles cmbLeagues.SelectedIndexChanged
+    Private Sub cmbLeagues_SelectedIndexChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles cmbLeagues.SelectedIndexChanged
         Dim q As Short
         ' Index 0 is unused and the last index is 32, so the first league can hold at most 32
         ' teams.
@@ -163,7 +163,7 @@ Partial Public Class frmFreeAgentsOffseason
         Dim j As Short
         League.LeagueLoaded = cmbLeagues.SelectedValue
 
-        bua.Clear()
+        cmbTeamsItems.Clear()
 
         ' The data source must be cleared before Items.Clear, because a bound ComboBox does not
         ' allow its Items collection to be changed.
@@ -194,19 +194,19 @@ Partial Public Class frmFreeAgentsOffseason
 
             For q = 1 To League.NumTeams
                 strtemp = Temp(q)
-                bua.Add(New ValueDescriptionPair(City(q), strtemp))
+                cmbTeamsItems.Add(New ValueDescriptionPair(City(q), strtemp))
             Next
 
             With cmbTeams
                 .DisplayMember = "Description"
                 .ValueMember = "Value"
-                .DataSource = bua
+                .DataSource = cmbTeamsItems
             End With
 
             ' Selects the loaded team if it is in this list. If it is not, the selection left by
             ' the binding stays in place.
             For q = 0 To League.NumTeams - 1
-                If bua.Item(q).value = League.TeamLoaded Then
+                If cmbTeamsItems.Item(q).value = League.TeamLoaded Then
                     cmbTeams.SelectedIndex = q
                 End If
             Next
@@ -232,16 +232,16 @@ Partial Public Class frmFreeAgentsOffseason
 
             For q = 1 To 16
                 strtemp = Temp(q)
-                bua.Add(New ValueDescriptionPair(City(q), strtemp))
+                cmbTeamsItems.Add(New ValueDescriptionPair(City(q), strtemp))
             Next
             With cmbTeams
                 .DisplayMember = "Description"
                 .ValueMember = "Value"
-                .DataSource = bua
+                .DataSource = cmbTeamsItems
             End With
 
             For q = 0 To 15
-                If bua.Item(q).value = League.TeamLoaded Then
+                If cmbTeamsItems.Item(q).value = League.TeamLoaded Then
                     cmbTeams.SelectedIndex = q
                 End If
             Next
@@ -271,23 +271,23 @@ Partial Public Class frmFreeAgentsOffseason
 
             For q = 1 To 8
                 strtemp = Temp(q)
-                bua.Add(New ValueDescriptionPair(City(q), strtemp))
+                cmbTeamsItems.Add(New ValueDescriptionPair(City(q), strtemp))
             Next
 
             With cmbTeams
                 .DisplayMember = "Description"
                 .ValueMember = "Value"
-                .DataSource = bua
+                .DataSource = cmbTeamsItems
             End With
 
             For q = 0 To 7
-                If bua.Item(q).value = League.TeamLoaded Then
+                If cmbTeamsItems.Item(q).value = League.TeamLoaded Then
                     cmbTeams.SelectedIndex = q
                 End If
             Next
         End If
     End Sub
-    Private Sub buy(ByVal e As Object, ByVal i As System.EventArgs) Handles cmbTeams.SelectedIndexChanged
+    Private Sub cmbTeams_SelectedIndexChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles cmbTeams.SelectedIndexChanged
         'shows what is needed for selecting a team
         If IsLoading = True And cmbTeams.SelectedValue <> Nothing Then
             ' The combo value is the team ID, not the list position, because the names were
@@ -297,7 +297,7 @@ Partial Public Class frmFreeAgentsOffseason
         End If
     End Sub
 
-    Private Sub B0AAA(ByVal e As Object, ByVal i As System.EventArgs) Handles chkShowTargets.CheckedChanged
+    Private Sub chkShowTargets_CheckedChanged(ByVal e As Object, ByVal i As System.EventArgs) Handles chkShowTargets.CheckedChanged
         ShowPlayers()
     End Sub
 
@@ -309,7 +309,7 @@ Partial Public Class frmFreeAgentsOffseason
     ''' Builds both grid tables once. Later calls only reset the selected player, because PlayerGrid
     ''' already has columns.
     ''' </summary>
-    Private Sub C0AA1()
+    Private Sub BuildGrids()
         Dim i As Short
 
         ' Cleared before the early exit so that no player stays selected across reloads.
@@ -406,47 +406,47 @@ Partial Public Class frmFreeAgentsOffseason
 
         ' These are added without a guard and rely on the PlayerGrid check above, so both tables must
         ' always be built together.
-        CCAA1.Columns.Add("Pos", GetType(String))
-        CCAA1.Columns.Add("Player", GetType(String))
-        CCAA1.Columns.Add("HT", GetType(String))
-        CCAA1.Columns.Add("WT", GetType(Short))
-        CCAA1.Columns.Add("Age", GetType(Short))
-        CCAA1.Columns.Add("Exp", GetType(Short))
-        CCAA1.Columns.Add("FGI", GetType(Short))
-        CCAA1.Columns.Add("FGJ", GetType(Short))
-        CCAA1.Columns.Add("FT", GetType(Short))
-        CCAA1.Columns.Add("SCR", GetType(Short))
-        CCAA1.Columns.Add("PAS", GetType(Short))
-        CCAA1.Columns.Add("HDL", GetType(Short))
-        CCAA1.Columns.Add("ORB", GetType(Short))
-        CCAA1.Columns.Add("DRB", GetType(Short))
-        CCAA1.Columns.Add("DEF", GetType(Short))
-        CCAA1.Columns.Add("BLK", GetType(Short))
-        CCAA1.Columns.Add("STL", GetType(Short))
-        CCAA1.Columns.Add("DRFL", GetType(Short))
-        CCAA1.Columns.Add("DI", GetType(Short))
-        CCAA1.Columns.Add("IQ", GetType(Short))
-        CCAA1.Columns.Add("G", GetType(Short))
-        CCAA1.Columns.Add("GS", GetType(Short))
-        CCAA1.Columns.Add("MPG", GetType(String))
-        CCAA1.Columns.Add("PPG", GetType(String))
-        CCAA1.Columns.Add("APG", GetType(String))
-        CCAA1.Columns.Add("RPG", GetType(String))
-        CCAA1.Columns.Add("BPG", GetType(String))
-        CCAA1.Columns.Add("SPG", GetType(String))
-        CCAA1.Columns.Add("TOPG", GetType(String))
-        CCAA1.Columns.Add("FG%", GetType(String))
-        CCAA1.Columns.Add("3P%", GetType(String))
-        CCAA1.Columns.Add("FT%", GetType(String))
-        CCAA1.Columns.Add("LAST", GetType(String))
-        CCAA1.Columns.Add("pid", GetType(Short))
-        CCAA1.Columns.Add("dpos", GetType(Short))
-        CCAA1.Columns.Add("dht", GetType(Short))
-        CCAA1.Columns.Add("cred", GetType(Short))
-        CCAA1.Columns.Add("OVR", GetType(String))
-        CCAA1.Columns.Add("rating", GetType(Short))
+        dtRoster.Columns.Add("Pos", GetType(String))
+        dtRoster.Columns.Add("Player", GetType(String))
+        dtRoster.Columns.Add("HT", GetType(String))
+        dtRoster.Columns.Add("WT", GetType(Short))
+        dtRoster.Columns.Add("Age", GetType(Short))
+        dtRoster.Columns.Add("Exp", GetType(Short))
+        dtRoster.Columns.Add("FGI", GetType(Short))
+        dtRoster.Columns.Add("FGJ", GetType(Short))
+        dtRoster.Columns.Add("FT", GetType(Short))
+        dtRoster.Columns.Add("SCR", GetType(Short))
+        dtRoster.Columns.Add("PAS", GetType(Short))
+        dtRoster.Columns.Add("HDL", GetType(Short))
+        dtRoster.Columns.Add("ORB", GetType(Short))
+        dtRoster.Columns.Add("DRB", GetType(Short))
+        dtRoster.Columns.Add("DEF", GetType(Short))
+        dtRoster.Columns.Add("BLK", GetType(Short))
+        dtRoster.Columns.Add("STL", GetType(Short))
+        dtRoster.Columns.Add("DRFL", GetType(Short))
+        dtRoster.Columns.Add("DI", GetType(Short))
+        dtRoster.Columns.Add("IQ", GetType(Short))
+        dtRoster.Columns.Add("G", GetType(Short))
+        dtRoster.Columns.Add("GS", GetType(Short))
+        dtRoster.Columns.Add("MPG", GetType(String))
+        dtRoster.Columns.Add("PPG", GetType(String))
+        dtRoster.Columns.Add("APG", GetType(String))
+        dtRoster.Columns.Add("RPG", GetType(String))
+        dtRoster.Columns.Add("BPG", GetType(String))
+        dtRoster.Columns.Add("SPG", GetType(String))
+        dtRoster.Columns.Add("TOPG", GetType(String))
+        dtRoster.Columns.Add("FG%", GetType(String))
+        dtRoster.Columns.Add("3P%", GetType(String))
+        dtRoster.Columns.Add("FT%", GetType(String))
+        dtRoster.Columns.Add("LAST", GetType(String))
+        dtRoster.Columns.Add("pid", GetType(Short))
+        dtRoster.Columns.Add("dpos", GetType(Short))
+        dtRoster.Columns.Add("dht", GetType(Short))
+        dtRoster.Columns.Add("cred", GetType(Short))
+        dtRoster.Columns.Add("OVR", GetType(String))
+        dtRoster.Columns.Add("rating", GetType(Short))
 
-        RosterGridSource.DataSource = CCAA1
+        RosterGridSource.DataSource = dtRoster
         RosterGrid.DataSource = RosterGridSource
 
         RosterGrid.Columns(0).Width = 40
@@ -482,7 +482,7 @@ Partial Public Class frmFreeAgentsOffseason
 
         ' The refresh is suppressed while the rating checkboxes change. Boxes 7 to 20 map to
         ' roster columns 6 to 19, FGI through IQ.
-        AllFAsSigned = True
+        bSettingChecks = True
         If League.NoRatings = False Then
             For i = 7 To 20
                 chkItem(i).Checked = True
@@ -495,7 +495,7 @@ Partial Public Class frmFreeAgentsOffseason
             Next i
         End If
 
-        AllFAsSigned = False
+        bSettingChecks = False
 
         ' Each item's position is its SelectedIndex, so changing the order changes the index read
         ' for each option.
@@ -523,7 +523,7 @@ Partial Public Class frmFreeAgentsOffseason
             imgLogo.Image = Nothing
         End If
 
-        CCAA1.Clear()
+        dtRoster.Clear()
 
         For z = 1 To TeamList.Item(TempTeamLoaded).NumPlayers
             UsePlayer(z) = TeamList.Item(TempTeamLoaded).GetCurrentPlayers(z)
@@ -603,9 +603,9 @@ Partial Public Class frmFreeAgentsOffseason
                 ' "3.5/4.5".
                 ctemp = Format(ptemp / 2, "0.0") & "/" & Format(ftemp / 2, "0.0")
 
-                ' Argument order must match the CCAA1 columns built in C0AA1, ending with the
+                ' Argument order must match the dtRoster columns built in BuildGrids, ending with the
                 ' blank LAST text, then pid, dpos, dht, cred, OVR and rating.
-                CCAA1.Rows.Add(ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, .GetDisplayHeight, .Weight, .Age, i, .GetFGI(3), .GetFGJ(3), .GetFT(3), .GetScoring(3), .GetPassing(3), .GetHandling(3), .GetOReb(3), .GetDReb(3), .GetDefender(3), .GetBlock(3), .GetSteal(3), .GetDrawFoul(3), .GetDiscipline(3), .GetBballIQ(3), stats(1), stats(2), stats(3), stats(4), stats(5), stats(6), stats(7), stats(8), stats(9), stats(10), stats(11), stats(12), " ", .PlayerID, .Position, .Height, .Credits, ctemp, ptemp)
+                dtRoster.Rows.Add(ConvertPosition(.Position), .GetFirstName & " " & .GetLastName, .GetDisplayHeight, .Weight, .Age, i, .GetFGI(3), .GetFGJ(3), .GetFT(3), .GetScoring(3), .GetPassing(3), .GetHandling(3), .GetOReb(3), .GetDReb(3), .GetDefender(3), .GetBlock(3), .GetSteal(3), .GetDrawFoul(3), .GetDiscipline(3), .GetBballIQ(3), stats(1), stats(2), stats(3), stats(4), stats(5), stats(6), stats(7), stats(8), stats(9), stats(10), stats(11), stats(12), " ", .PlayerID, .Position, .Height, .Credits, ctemp, ptemp)
             End With
         Next z
 
