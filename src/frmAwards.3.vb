@@ -10,7 +10,7 @@ Partial Public Class frmAwards
 	''' An mlAward of 0 or less, or above 12, matches no branch, so every frame stays hidden and
 	''' AwardTimer stays off.
 	''' </summary>
-	Private Sub js()
+	Private Sub DisplayData()
 		
 		'***************************************
 		'this block necessary for phase 2 of dleague
@@ -27,9 +27,9 @@ Partial Public Class frmAwards
 		'***************************************
 		
 		AwardTimer.Enabled = False
-		' jl is zeroed on every call before the branch is picked, including calls that show no
+		' iFeaturedStep is zeroed on every call before the branch is picked, including calls that show no
 		' card.
-		jl = 0
+		iFeaturedStep = 0
 		
 		' Team cards fill slots 0 through 4 only, and nothing in this method ever writes slot 5.
 		' Blanking it on every call means it shows nothing rather than whatever was put there

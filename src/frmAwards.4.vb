@@ -191,7 +191,7 @@ Partial Public Class frmAwards
 	Private Sub cmbAward_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbAward.SelectedIndexChanged
 		' This is the pair's Value code, not the list position.
 		mlAward = CShort(Me.cmbAward.SelectedValue)
-		js()
+		DisplayData()
 	End Sub
 
 	Private Sub cmbLeague_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbLeague.SelectedIndexChanged

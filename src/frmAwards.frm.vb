@@ -4,11 +4,11 @@ Partial Public Class frmAwards
     ''' <summary>
     ''' Featured-panel step, from 0 to 5.
     ''' </summary>
-    Dim jl As Short
+    Dim iFeaturedStep As Short
     ''' <summary>
     ''' Value and description pairs bound to cmbLeague.
     ''' </summary>
-    Dim jm As New ArrayList
+    Dim cmbLeagueItems As New ArrayList
 #End Region
 #Region "Auto-Developed Code"
     Friend WithEvents labAPG2_0 As System.Windows.Forms.Label
@@ -22,8 +22,8 @@ Partial Public Class frmAwards
     Private Sub AwardTimer_Tick(ByVal e As System.Object, ByVal i As System.EventArgs) Handles AwardTimer.Tick
         ' Each tick copies the next of the five winner panels (slots 0 to 4) into the featured
         ' panel, slot 5.
-        jl = jl + 1
-        If jl = 1 Then
+        iFeaturedStep = iFeaturedStep + 1
+        If iFeaturedStep = 1 Then
             Me.labPlayerName2_5.Text = Me.labPlayerName2_0.Text
             Me.labTeamName2_5.Text = Me.labTeamName2_0.Text
             Me.labInfo2_5.Text = Me.labInfo2_0.Text
@@ -34,7 +34,7 @@ Partial Public Class frmAwards
             Me.labBPG2_5.Text = Me.labBPG2_0.Text
             Me.imgPlayer2_5.Image = Me.imgPlayer2_0.Image
             Me.imgTeamLogo2_5.Image = Me.imgTeamLogo2_0.Image
-        ElseIf jl = 2 Then
+        ElseIf iFeaturedStep = 2 Then
             Me.labPlayerName2_5.Text = Me.labPlayerName2_1.Text
             Me.labTeamName2_5.Text = Me.labTeamName2_1.Text
             Me.labInfo2_5.Text = Me.labInfo2_1.Text
@@ -45,7 +45,7 @@ Partial Public Class frmAwards
             Me.labBPG2_5.Text = Me.labBPG2_1.Text
             Me.imgPlayer2_5.Image = Me.imgPlayer2_1.Image
             Me.imgTeamLogo2_5.Image = Me.imgTeamLogo2_1.Image
-        ElseIf jl = 3 Then
+        ElseIf iFeaturedStep = 3 Then
             Me.labPlayerName2_5.Text = Me.labPlayerName2_2.Text
             Me.labTeamName2_5.Text = Me.labTeamName2_2.Text
             Me.labInfo2_5.Text = Me.labInfo2_2.Text
@@ -56,7 +56,7 @@ Partial Public Class frmAwards
             Me.labBPG2_5.Text = Me.labBPG2_2.Text
             Me.imgPlayer2_5.Image = Me.imgPlayer2_2.Image
             Me.imgTeamLogo2_5.Image = Me.imgTeamLogo2_2.Image
-        ElseIf jl = 4 Then
+        ElseIf iFeaturedStep = 4 Then
             Me.labPlayerName2_5.Text = Me.labPlayerName2_3.Text
             Me.labTeamName2_5.Text = Me.labTeamName2_3.Text
             Me.labInfo2_5.Text = Me.labInfo2_3.Text
@@ -67,7 +67,7 @@ Partial Public Class frmAwards
             Me.labBPG2_5.Text = Me.labBPG2_3.Text
             Me.imgPlayer2_5.Image = Me.imgPlayer2_3.Image
             Me.imgTeamLogo2_5.Image = Me.imgTeamLogo2_3.Image
-        ElseIf jl = 5 Then
+        ElseIf iFeaturedStep = 5 Then
             Me.labPlayerName2_5.Text = Me.labPlayerName2_4.Text
             Me.labTeamName2_5.Text = Me.labTeamName2_4.Text
             Me.labInfo2_5.Text = Me.labInfo2_4.Text
@@ -80,21 +80,21 @@ Partial Public Class frmAwards
             Me.imgTeamLogo2_5.Image = Me.imgTeamLogo2_4.Image
         End If
         ' After the fifth panel the step goes back to 0, so the next tick shows slot 0 again.
-        If jl >= 5 Then jl = 0
+        If iFeaturedStep >= 5 Then iFeaturedStep = 0
     End Sub
 #End Region
 #Region "Form load/close"
     Private Sub frmAwards_Load(ByVal e As System.Object, ByVal i As System.EventArgs) Handles MyBase.Load
         Me.MdiParent = frmBackground
         Me.BackgroundImage = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/resource/awards.res")
-        jm.Clear()
+        cmbLeagueItems.Clear()
         ' The data source is cleared first because Items cannot be changed while the ComboBox is
         ' bound.
         cmbLeague.DataSource = Nothing
         cmbLeague.Items.Clear()
         Dim x As Short
         For x = 1 To 2
-            jm.Add(New ValueDescriptionPair(x, League.GetLeagueName(x)))
+            cmbLeagueItems.Add(New ValueDescriptionPair(x, League.GetLeagueName(x)))
         Next x
         ' Conferences are listed only when foreign leagues are not ignored. LoadAwards sets d from
         ' the same flag.
@@ -102,13 +102,13 @@ Partial Public Class frmAwards
             For x = 3 To 11
                 ' Conferences 3 to 11 get values 12 to 20, so they never clash with league values
                 ' 1 and 2.
-                jm.Add(New ValueDescriptionPair(x + 9, League.GetConfName(x)))
+                cmbLeagueItems.Add(New ValueDescriptionPair(x + 9, League.GetConfName(x)))
             Next
         End If
         With cmbLeague
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = jm
+            .DataSource = cmbLeagueItems
         End With
         cmbLeague.SelectedIndex = 0
         LoadAwards()
