@@ -1,9 +1,9 @@
 Partial Public Class frmAlmanac
     Inherits System.Windows.Forms.Form
 
-    Private C7AA1 As Boolean
+    Private bFormLoaded As Boolean
 
-    Private C8AA1 As New DataTable
+    Private PlayerDataTable1 As New DataTable
 
     ''' <summary>
     ''' Every navigation handler follows the same pattern: it plays the beep, hides its own button,
@@ -160,9 +160,9 @@ Partial Public Class frmAlmanac
             imgLeagueLogo1.Image = Nothing
         End If
 
-        ' A league change refills the grid only while C7AA1 is True. A category change refills it
+        ' A league change refills the grid only while bFormLoaded is True. A category change refills it
         ' every time.
-        If C7AA1 = True Then
+        If bFormLoaded = True Then
             fillPlayerRecordsGrid()
         End If
     End Sub
@@ -246,7 +246,7 @@ Partial Public Class frmAlmanac
 
         ' Old rows are removed first, so switching type or category replaces the list instead of
         ' adding to it.
-        C8AA1.Clear()
+        PlayerDataTable1.Clear()
 
         If cmbPlayerRecordsType.SelectedIndex = 0 Then 'display game leaders
             For intTempcount = 1 To 30
@@ -266,7 +266,7 @@ Partial Public Class frmAlmanac
                     ' Column order is rank label, player name, team name, value, year, opponent
                     ' name, rank number. Game records are the only type that fills the opponent
                     ' column.
-                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordTeam(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, strTest, LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordOpp(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, intTempcount})
+                    PlayerDataTable1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordTeam(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, strTest, LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueGameRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordOpp(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, intTempcount})
                 End If
             Next intTempcount
         ElseIf cmbPlayerRecordsType.SelectedIndex = 1 Then 'display season leaders
@@ -279,7 +279,7 @@ Partial Public Class frmAlmanac
                     End If
 
                     ' Season records have no opponent, so that column gets a single space.
-                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordTeam(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, strTest, LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", intTempcount})
+                    PlayerDataTable1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), TeamList.Item(LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordTeam(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1))).GetTeamName, strTest, LeagueSeasonRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", intTempcount})
                 End If
             Next intTempcount
         ElseIf cmbPlayerRecordsType.SelectedIndex = 2 Then 'display career leaders
@@ -293,7 +293,7 @@ Partial Public Class frmAlmanac
 
                     ' Career records have no team or opponent. Team is left empty and opponent
                     ' gets a single space.
-                    C8AA1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), "", strTest, LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", intTempcount})
+                    PlayerDataTable1.Rows.Add(New Object() {"  " & CStr(intTempcount) & ".", LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordFullName(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), "", strTest, LeagueCareerRecordList.Item(League.LeagueLoaded).Item(CShort(intTempcount)).GetRecordYear(getRecName(cmbPlayerRecordsCategory.SelectedIndex + 1)), " ", intTempcount})
                 End If
             Next intTempcount
         End If
@@ -322,8 +322,8 @@ Partial Public Class frmAlmanac
             imgLeagueLogo2.Image = Nothing
         End If
 
-        ' A league change refills the coach grid only while C7AA1 is True.
-        If C7AA1 = True Then
+        ' A league change refills the coach grid only while bFormLoaded is True.
+        If bFormLoaded = True Then
             ChangeCoachRecordsCategory()
         End If
     End Sub

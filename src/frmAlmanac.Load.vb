@@ -11,7 +11,7 @@ Partial Public Class frmAlmanac
         Dim DraftYears As New ArrayList
 
         Me.MdiParent = frmBackground
-        C7AA1 = False
+        bFormLoaded = False
         firstLoad_awards = False
         loadedaward = False
 
@@ -26,14 +26,14 @@ Partial Public Class frmAlmanac
         fraPlayerQuery.Left = 0 : fraPlayerQuery.Top = 0
 
         ' Column order follows the Rows.Add calls that fill each table.
-        C8AA1.Columns.Add("Rank", GetType(String))
-        C8AA1.Columns.Add("Name", GetType(String))
-        C8AA1.Columns.Add("Team", GetType(String))
-        C8AA1.Columns.Add("Stat", GetType(String))
-        C8AA1.Columns.Add("Year", GetType(String))
-        C8AA1.Columns.Add("Opponent", GetType(String))
-        C8AA1.Columns.Add("order", GetType(Short))
-        PlayerRecordsGridSource.DataSource = C8AA1 : PlayerRecordsGrid.DataSource = PlayerRecordsGridSource
+        PlayerDataTable1.Columns.Add("Rank", GetType(String))
+        PlayerDataTable1.Columns.Add("Name", GetType(String))
+        PlayerDataTable1.Columns.Add("Team", GetType(String))
+        PlayerDataTable1.Columns.Add("Stat", GetType(String))
+        PlayerDataTable1.Columns.Add("Year", GetType(String))
+        PlayerDataTable1.Columns.Add("Opponent", GetType(String))
+        PlayerDataTable1.Columns.Add("order", GetType(Short))
+        PlayerRecordsGridSource.DataSource = PlayerDataTable1 : PlayerRecordsGrid.DataSource = PlayerRecordsGridSource
         PlayerRecordsGrid.Columns(6).Visible = False
 
         CoachDataTable1.Columns.Add("Rank", GetType(String))
@@ -168,7 +168,7 @@ Partial Public Class frmAlmanac
         ' The lists are filled; from here on a selection fills its grid.
         firstLoad_awards = True
         loadedaward = True
-        C7AA1 = True
+        bFormLoaded = True
 
         cmbStandingsLeagues.SelectedIndex = 0
         cmbChampionsLeagues.SelectedIndex = 0
