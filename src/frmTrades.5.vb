@@ -136,16 +136,16 @@ Partial Public Class frmTrades
 
     Public Sub Initialize()
 
-        Dim GFFF As Short
+        Dim iItem As Short
 
         ggt = "Roster"
         txtCPUOffer.Text = "N"
 
         If txtWord.Text = "roster" Then
-            For GFFF = 0 To cmbTeam1.Items.Count - 1
-                If League.TeamLoaded = Team1Items.Item(GFFF).value Then
-                    cmbTeam1.SelectedIndex = GFFF
-                    GFFF = League.NumTeams - 1
+            For iItem = 0 To cmbTeam1.Items.Count - 1
+                If League.TeamLoaded = Team1Items.Item(iItem).value Then
+                    cmbTeam1.SelectedIndex = iItem
+                    iItem = League.NumTeams - 1
                 End If
             Next
             ' If no combo entry matches the loaded team, the first team is selected.
@@ -153,10 +153,10 @@ Partial Public Class frmTrades
                 cmbTeam1.SelectedIndex = 0
             End If
         ElseIf txtWord.Text = "draft" Then
-            For GFFF = 0 To cmbTeam1.Items.Count - 1
-                If League.TeamLoaded = Team1Items.Item(GFFF).value Then
-                    cmbTeam1.SelectedIndex = GFFF
-                    GFFF = League.NumTeams - 1
+            For iItem = 0 To cmbTeam1.Items.Count - 1
+                If League.TeamLoaded = Team1Items.Item(iItem).value Then
+                    cmbTeam1.SelectedIndex = iItem
+                    iItem = League.NumTeams - 1
                 End If
             Next
             If cmbTeam1.SelectedIndex = -1 Then
@@ -176,7 +176,7 @@ Partial Public Class frmTrades
     ''' Checks salaries and roster size, then either executes the trade, asks both human owners to
     ''' agree, or offers it to a computer-owned team.
     ''' </summary>
-    Private Sub MakeTrade(ByVal BAA As Object, ByVal e As System.EventArgs) Handles butMakeTrade.Click
+    Private Sub MakeTrade(ByVal sender As Object, ByVal e As System.EventArgs) Handles butMakeTrade.Click
 
 
         Dim Sure As DialogResult
@@ -263,12 +263,12 @@ Partial Public Class frmTrades
     ''' </summary>
     Private Sub AddToTrade() Handles butTeam1AddTrade.Click
 
-        Dim BAE As Boolean
-        Dim BAF As Boolean
-        Dim BAH As Boolean
-        Dim BAG As Integer
-        Dim BBD As Short
-        Dim BAI As Short
+        Dim bFound As Boolean
+        Dim bConsecutivePick As Boolean
+        Dim bFoundNext As Boolean
+        Dim team1Sal As Integer
+        Dim iRow As Short
+        Dim iTradeRow As Short
 
         txtCPUOffer.Text = "N"
         ' iSelectedRow holds the row index the action applies to.
@@ -284,51 +284,51 @@ Partial Public Class frmTrades
         ' year first round draft pick?
         If bConsecutivePicksRule And Team1Grid.Item(3, Team1SelRow).Value > 10000 AndAlso _
         Mid((Team1Grid.Item(1, Team1SelRow).Value), 1, 1) = 1 Then
-            BAF = False
+            bConsecutivePick = False
             ' Now look at each draft pick in the trade and compare years. If there is a draft pick 
             ' of n-1 or n+1, set the check variable to true
-            For BBD = 0 To Team1TradeGrid.RowCount - 1
+            For iRow = 0 To Team1TradeGrid.RowCount - 1
                 ' Rows with a blank Pos or a pid of 0 are skipped, so empty rows never count as
                 ' picks.
-                If Team1TradeGrid.Item(0, BBD).Value <> "" And Team1TradeGrid.Item(3, BBD).Value <> 0 Then
+                If Team1TradeGrid.Item(0, iRow).Value <> "" And Team1TradeGrid.Item(3, iRow).Value <> 0 Then
                     ' For picks, the Pos column holds the year, so a pick one year before or after
                     ' the selected one counts as consecutive.
-                    If Team1TradeGrid.Item(3, BBD).Value > 10000 AndAlso _
-                    ((Team1TradeGrid.Item(0, BBD).Value = Team1Grid.Item(0, Team1SelRow).Value - 1) _
-                    Or (Team1TradeGrid.Item(0, BBD).Value = Team1Grid.Item(0, Team1SelRow).Value + 1)) _
-                    AndAlso Trim$(Mid$(Team1TradeGrid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
-                        BAF = True
+                    If Team1TradeGrid.Item(3, iRow).Value > 10000 AndAlso _
+                    ((Team1TradeGrid.Item(0, iRow).Value = Team1Grid.Item(0, Team1SelRow).Value - 1) _
+                    Or (Team1TradeGrid.Item(0, iRow).Value = Team1Grid.Item(0, Team1SelRow).Value + 1)) _
+                    AndAlso Trim$(Mid$(Team1TradeGrid.Item(1, iRow).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
+                        bConsecutivePick = True
                     End If
 
                 End If
             Next
 
-            If BAF Then
+            If bConsecutivePick Then
                 ' Now make sure the draft pick to be added is not n-1 or n+1
-                BAE = False
-                BAH = False
-                For BBD = 0 To Team1Grid.RowCount - 1
-                    If Not BBD = Team1SelRow And Team1Grid.Item(3, BBD).Value > 10000 Then
-                        If Team1Grid.Item(0, BBD).Value = Team1Grid.Item(0, Team1SelRow).Value - 1 AndAlso _
-                        Trim$(Mid$(Team1Grid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
+                bFound = False
+                bFoundNext = False
+                For iRow = 0 To Team1Grid.RowCount - 1
+                    If Not iRow = Team1SelRow And Team1Grid.Item(3, iRow).Value > 10000 Then
+                        If Team1Grid.Item(0, iRow).Value = Team1Grid.Item(0, Team1SelRow).Value - 1 AndAlso _
+                        Trim$(Mid$(Team1Grid.Item(1, iRow).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
 
-                            BAE = True
-                            For BAI = 0 To Team1TradeGrid.RowCount - 1
-                                If Team1TradeGrid.Item(3, BAI).Value = Team1Grid.Item(3, BBD).Value Then
-                                    BAE = False
+                            bFound = True
+                            For iTradeRow = 0 To Team1TradeGrid.RowCount - 1
+                                If Team1TradeGrid.Item(3, iTradeRow).Value = Team1Grid.Item(3, iRow).Value Then
+                                    bFound = False
                                 End If
 
                             Next
 
                         End If
 
-                        If Team1Grid.Item(0, BBD).Value = Team1Grid.Item(0, Team1SelRow).Value + 1 AndAlso _
-                        Trim$(Mid$(Team1Grid.Item(1, BBD).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
+                        If Team1Grid.Item(0, iRow).Value = Team1Grid.Item(0, Team1SelRow).Value + 1 AndAlso _
+                        Trim$(Mid$(Team1Grid.Item(1, iRow).Value, 1)) = Trim$(Mid$(Team1Grid.Item(1, Team1SelRow).Value, 1)) Then
 
-                            BAH = True
-                            For BAI = 0 To Team1TradeGrid.RowCount - 1
-                                If Team1TradeGrid.Item(3, BAI).Value = Team1Grid.Item(3, BBD).Value Then
-                                    BAH = False
+                            bFoundNext = True
+                            For iTradeRow = 0 To Team1TradeGrid.RowCount - 1
+                                If Team1TradeGrid.Item(3, iTradeRow).Value = Team1Grid.Item(3, iRow).Value Then
+                                    bFoundNext = False
                                 End If
                             Next
 
@@ -337,14 +337,14 @@ Partial Public Class frmTrades
 
                     End If
                 Next
-                ' The ban is lifted only when both BAE and BAH end True; one flag alone leaves BAF
+                ' The ban is lifted only when both bFound and bFoundNext end True; one flag alone leaves bConsecutivePick
                 ' set.
-                If BAE And BAH Then
-                    BAF = False
+                If bFound And bFoundNext Then
+                    bConsecutivePick = False
                 End If
             End If
 
-            If BAF Then
+            If bConsecutivePick Then
                 MsgBox("You cannot trade consecutive years 1st round draft picks.")
                 Exit Sub
             End If
@@ -353,19 +353,19 @@ Partial Public Class frmTrades
 
         ' Draft picks can share a pid, so a pick counts as already in the trade only if its elig
         ' value matches too; for a player a pid match is enough.
-        BAE = False
-        For BBD = 0 To Team1TradeGrid.RowCount - 1
-            If Team1TradeGrid.Item(3, BBD).Value = Team1Grid.Item(3, Team1SelRow).Value Then
+        bFound = False
+        For iRow = 0 To Team1TradeGrid.RowCount - 1
+            If Team1TradeGrid.Item(3, iRow).Value = Team1Grid.Item(3, Team1SelRow).Value Then
                 If Team1Grid.Item(3, Team1SelRow).Value > 10000 Then
-                    If Team1TradeGrid.Item(4, BBD).Value = Team1Grid.Item(4, Team1SelRow).Value Then
-                        BAE = True
+                    If Team1TradeGrid.Item(4, iRow).Value = Team1Grid.Item(4, Team1SelRow).Value Then
+                        bFound = True
                     End If
                 Else
-                    BAE = True
+                    bFound = True
                 End If
             End If
         Next
-        If BAE = False Then
+        If bFound = False Then
             ' The Team 1 trade grid takes at most 5 rows.
             If Team1TradeGrid.RowCount < 5 Then
                 dtTeam1Trade.ImportRow(dtTeam1.Rows(Team1SelRow))
@@ -375,17 +375,17 @@ Partial Public Class frmTrades
 
 
         ' Calculate Salary
-        BAG = 0
+        team1Sal = 0
         ' Salary is a String column and is summed through implicit conversion, with blanks counted
         ' as 0; "1500" + "2500" gives 4000, shown as "4,000", and 500 shows as "0,500".
-        For BBD = 0 To Team1TradeGrid.RowCount - 1
-            If Team1TradeGrid.Item(2, BBD).Value <> "" Then
-                BAG = BAG + Team1TradeGrid.Item(2, BBD).Value
+        For iRow = 0 To Team1TradeGrid.RowCount - 1
+            If Team1TradeGrid.Item(2, iRow).Value <> "" Then
+                team1Sal = team1Sal + Team1TradeGrid.Item(2, iRow).Value
             Else
-                BAG = BAG + 0
+                team1Sal = team1Sal + 0
             End If
         Next
-        labTeam1Salary.Text = Format$(BAG, "0,000")
+        labTeam1Salary.Text = Format$(team1Sal, "0,000")
         ' SalaryCheck runs after every change to the trade list so the result matches the current
         ' total.
         SalaryCheck()
@@ -399,8 +399,8 @@ Partial Public Class frmTrades
     ''' </summary>
     Private Sub AddToTradeBlock() Handles butTeam1AddBlock.Click
 
-        Dim BAE As Boolean
-        Dim BAD As Short
+        Dim bFound As Boolean
+        Dim iRow As Short
 
         Team1SelRow = iSelectedRow
         ' Trading a player you don't want to. 
@@ -415,21 +415,21 @@ Partial Public Class frmTrades
             Exit Sub
         End If
 
-        BAE = False
-        For BAD = 0 To Team1TradeBlock.RowCount - 1
+        bFound = False
+        For iRow = 0 To Team1TradeBlock.RowCount - 1
             ' Can't add players that are already on the trading block
-            If Team1TradeBlock.Item(3, BAD).Value = Team1Grid.Item(3, Team1SelRow).Value Then
+            If Team1TradeBlock.Item(3, iRow).Value = Team1Grid.Item(3, Team1SelRow).Value Then
                 If Team1Grid.Item(3, Team1SelRow).Value > 10000 Then
-                    If Team1TradeBlock.Item(4, BAD).Value = Team1Grid.Item(4, Team1SelRow).Value Then
-                        BAE = True
+                    If Team1TradeBlock.Item(4, iRow).Value = Team1Grid.Item(4, Team1SelRow).Value Then
+                        bFound = True
                     End If
                 Else
-                    BAE = True
+                    bFound = True
                 End If
             End If
         Next
 
-        If BAE = False Then
+        If bFound = False Then
             dtTeam1Block.ImportRow(dtTeam1.Rows(Team1SelRow))
             ' PlayerList is keyed by pid, and the flag is set only when a new row was added.
             PlayerList.Item(Team1Grid.Item(3, Team1SelRow).Value).TradeBlock = True
@@ -442,8 +442,8 @@ Partial Public Class frmTrades
     ''' </summary>
     Private Sub RemoveFromTrade() Handles butTeam1RemoveTrade.Click
 
-        Dim BAD As Short
-        Dim BAE As Integer
+        Dim iRow As Short
+        Dim team1Sal As Integer
 
 
         Team1TradeSelRow = iSelectedRow
@@ -460,15 +460,15 @@ Partial Public Class frmTrades
         End If
 
         ' Calculate Salary
-        BAE = 0
-        For BAD = 0 To Team1TradeGrid.RowCount - 1
-            If Team1TradeGrid.Item(2, BAD).Value <> "" Then
-                BAE = BAE + Team1TradeGrid.Item(2, BAD).Value
+        team1Sal = 0
+        For iRow = 0 To Team1TradeGrid.RowCount - 1
+            If Team1TradeGrid.Item(2, iRow).Value <> "" Then
+                team1Sal = team1Sal + Team1TradeGrid.Item(2, iRow).Value
             Else
-                BAE = BAE + 0
+                team1Sal = team1Sal + 0
             End If
         Next
-        labTeam1Salary.Text = Format$(BAE, "0,000")
+        labTeam1Salary.Text = Format$(team1Sal, "0,000")
         SalaryCheck()
 
     End Sub
