@@ -5,7 +5,7 @@ Partial Public Class frmRoster
 #End Region
 
     Dim iOfferYears As Int16
-    Dim ess As New System.Collections.ArrayList
+    Dim cmbLeagueItems As New System.Collections.ArrayList
 
     Private Sub butRookieOption_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butRookieOption.Click
         modAudio.PlayNonLoopSound(True, "\audio\interface\beep.wav")
@@ -180,25 +180,25 @@ Partial Public Class frmRoster
         err = 1 : ers = 1 : ert = 1
         SetupPage()
         FillForm()
-        ess.Clear()
+        cmbLeagueItems.Clear()
 
         ' Items.Clear throws while a DataSource is bound, so the binding is removed first.
         cmbLeague.DataSource = Nothing : cmbLeague.Items.Clear()
         Dim i As Int16
         For i = 1 To 2
-            ess.Add(New ValueDescriptionPair(i, League.GetLeagueName(i)))
+            cmbLeagueItems.Add(New ValueDescriptionPair(i, League.GetLeagueName(i)))
         Next i
         ' When IgnoreForeign is True, only the two league entries exist.
         If Not League.IgnoreForeign Then
             ' The nine conference entries for values 3 to 11 follow the two leagues.
             For i = 3 To 11
-                ess.Add(New ValueDescriptionPair(i, League.GetConfName(i)))
+                cmbLeagueItems.Add(New ValueDescriptionPair(i, League.GetConfName(i)))
             Next i
         End If
         With cmbLeague
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ess
+            .DataSource = cmbLeagueItems
         End With
 
         If League.TeamLoaded <= 32 Then
@@ -206,7 +206,7 @@ Partial Public Class frmRoster
         ElseIf League.TeamLoaded <= 48 Then
             cmbLeague.SelectedIndex = 1
         Else
-            ' ess holds league 1 at index 0, league 2 at index 1 and conference 3 at index 2, so
+            ' cmbLeagueItems holds league 1 at index 0, league 2 at index 1 and conference 3 at index 2, so
             ' an index is its value minus one. A division of 12 selects index 2, conference 3.
             ' Division 12 to 20 is the only range with an entry, and only when IgnoreForeign is
             ' False; otherwise setting SelectedIndex throws.
