@@ -410,7 +410,7 @@ Public Class frmCoachHireFA
         '* This code repopulates the grid
         '***************************************************
         Dim j As Short 'loop counters etc
-        Dim oq As clsNonPlayer 'temp object declaration
+        Dim oCoach As clsNonPlayer 'temp object declaration
         Dim isCoach As Boolean 'flag to see if this guy is eligible to be a coach
         Dim pctValue As Double
         Dim pct As String
@@ -442,13 +442,13 @@ Public Class frmCoachHireFA
             'if this guy passes the test, add him to the grid
             isCoach = CanShowCoach(j)
             If isCoach = True Then
-                oq = NonPlayerList.Item(j) 'This is the only time that the object is assigned, NOT CHANGED
-                If oq.GetLosses(statLevel) + oq.GetWins(statLevel) > 0 Then
+                oCoach = NonPlayerList.Item(j) 'This is the only time that the object is assigned, NOT CHANGED
+                If oCoach.GetLosses(statLevel) + oCoach.GetWins(statLevel) > 0 Then
                     ' pct is the display text and pctValue is the sort key. For example, 30 wins
                     ' and 10 losses give ".750" and 0.75. A coach with no games gets ".000" and 0,
                     ' which avoids dividing by zero.
-                    pct = Format(oq.GetWins(statLevel) / (oq.GetWins(statLevel) + oq.GetLosses(statLevel)), ".000")
-                    pctValue = oq.GetWins(statLevel) / (oq.GetWins(statLevel) + oq.GetLosses(statLevel))
+                    pct = Format(oCoach.GetWins(statLevel) / (oCoach.GetWins(statLevel) + oCoach.GetLosses(statLevel)), ".000")
+                    pctValue = oCoach.GetWins(statLevel) / (oCoach.GetWins(statLevel) + oCoach.GetLosses(statLevel))
                 Else
                     pct = ".000"
                     pctValue = 0
@@ -464,55 +464,55 @@ Public Class frmCoachHireFA
                 Dim sEvalPot As String
                 ' The ratings always use index 1, whatever statLevel is. The bands are: 90 and up
                 ' excellent, 75 to 89 very good, 55 to 74 good, 40 to 54 average, below 40 poor.
-                If oq.GetEvalOff(1) >= 90 Then sEvalOff = "excellent"
-                If oq.GetEvalOff(1) < 90 And oq.GetEvalOff(1) >= 75 Then sEvalOff = "very good"
-                If oq.GetEvalOff(1) < 75 And oq.GetEvalOff(1) >= 55 Then sEvalOff = "good"
-                If oq.GetEvalOff(1) < 55 And oq.GetEvalOff(1) >= 40 Then sEvalOff = "average"
-                If oq.GetEvalOff(1) < 40 Then sEvalOff = "poor"
+                If oCoach.GetEvalOff(1) >= 90 Then sEvalOff = "excellent"
+                If oCoach.GetEvalOff(1) < 90 And oCoach.GetEvalOff(1) >= 75 Then sEvalOff = "very good"
+                If oCoach.GetEvalOff(1) < 75 And oCoach.GetEvalOff(1) >= 55 Then sEvalOff = "good"
+                If oCoach.GetEvalOff(1) < 55 And oCoach.GetEvalOff(1) >= 40 Then sEvalOff = "average"
+                If oCoach.GetEvalOff(1) < 40 Then sEvalOff = "poor"
                 'defensive eval
-                If oq.GetEvalDef(1) >= 90 Then sEvalDef = "excellent"
-                If oq.GetEvalDef(1) < 90 And oq.GetEvalDef(1) >= 75 Then sEvalDef = "very good"
-                If oq.GetEvalDef(1) < 75 And oq.GetEvalDef(1) >= 55 Then sEvalDef = "good"
-                If oq.GetEvalDef(1) < 55 And oq.GetEvalDef(1) >= 40 Then sEvalDef = "average"
-                If oq.GetEvalDef(1) < 40 Then sEvalDef = "poor"
+                If oCoach.GetEvalDef(1) >= 90 Then sEvalDef = "excellent"
+                If oCoach.GetEvalDef(1) < 90 And oCoach.GetEvalDef(1) >= 75 Then sEvalDef = "very good"
+                If oCoach.GetEvalDef(1) < 75 And oCoach.GetEvalDef(1) >= 55 Then sEvalDef = "good"
+                If oCoach.GetEvalDef(1) < 55 And oCoach.GetEvalDef(1) >= 40 Then sEvalDef = "average"
+                If oCoach.GetEvalDef(1) < 40 Then sEvalDef = "poor"
                 'potential eval
-                If oq.GetEvalPot(1) >= 90 Then sEvalPot = "excellent"
-                If oq.GetEvalPot(1) < 90 And oq.GetEvalPot(1) >= 75 Then sEvalPot = "very good"
-                If oq.GetEvalPot(1) < 75 And oq.GetEvalPot(1) >= 55 Then sEvalPot = "good"
-                If oq.GetEvalPot(1) < 55 And oq.GetEvalPot(1) >= 40 Then sEvalPot = "average"
-                If oq.GetEvalPot(1) < 40 Then sEvalPot = "poor"
+                If oCoach.GetEvalPot(1) >= 90 Then sEvalPot = "excellent"
+                If oCoach.GetEvalPot(1) < 90 And oCoach.GetEvalPot(1) >= 75 Then sEvalPot = "very good"
+                If oCoach.GetEvalPot(1) < 75 And oCoach.GetEvalPot(1) >= 55 Then sEvalPot = "good"
+                If oCoach.GetEvalPot(1) < 55 And oCoach.GetEvalPot(1) >= 40 Then sEvalPot = "average"
+                If oCoach.GetEvalPot(1) < 40 Then sEvalPot = "poor"
                 'player dev
-                If oq.GetDevPlayer(1) >= 90 Then sPlayerDev = "excellent"
-                If oq.GetDevPlayer(1) < 90 And oq.GetDevPlayer(1) >= 75 Then sPlayerDev = "very good"
-                If oq.GetDevPlayer(1) < 75 And oq.GetDevPlayer(1) >= 55 Then sPlayerDev = "good"
-                If oq.GetDevPlayer(1) < 55 And oq.GetDevPlayer(1) >= 40 Then sPlayerDev = "average"
-                If oq.GetDevPlayer(1) < 40 Then sPlayerDev = "poor"
+                If oCoach.GetDevPlayer(1) >= 90 Then sPlayerDev = "excellent"
+                If oCoach.GetDevPlayer(1) < 90 And oCoach.GetDevPlayer(1) >= 75 Then sPlayerDev = "very good"
+                If oCoach.GetDevPlayer(1) < 75 And oCoach.GetDevPlayer(1) >= 55 Then sPlayerDev = "good"
+                If oCoach.GetDevPlayer(1) < 55 And oCoach.GetDevPlayer(1) >= 40 Then sPlayerDev = "average"
+                If oCoach.GetDevPlayer(1) < 40 Then sPlayerDev = "poor"
                 'strategy
-                If oq.GetStrategy(1) >= 90 Then sStrategy = "excellent"
-                If oq.GetStrategy(1) < 90 And oq.GetStrategy(1) >= 75 Then sStrategy = "very good"
-                If oq.GetStrategy(1) < 75 And oq.GetStrategy(1) >= 55 Then sStrategy = "good"
-                If oq.GetStrategy(1) < 55 And oq.GetStrategy(1) >= 40 Then sStrategy = "average"
-                If oq.GetStrategy(1) < 40 Then sStrategy = "poor"
+                If oCoach.GetStrategy(1) >= 90 Then sStrategy = "excellent"
+                If oCoach.GetStrategy(1) < 90 And oCoach.GetStrategy(1) >= 75 Then sStrategy = "very good"
+                If oCoach.GetStrategy(1) < 75 And oCoach.GetStrategy(1) >= 55 Then sStrategy = "good"
+                If oCoach.GetStrategy(1) < 55 And oCoach.GetStrategy(1) >= 40 Then sStrategy = "average"
+                If oCoach.GetStrategy(1) < 40 Then sStrategy = "poor"
                 'personality
-                If oq.Personality >= 8 Then sPersonality = "very high"
-                If oq.Personality < 8 And oq.Personality >= 6 Then sPersonality = "high"
-                If oq.Personality < 6 And oq.Personality >= 4 Then sPersonality = "average"
-                If oq.Personality < 4 And oq.Personality >= 2 Then sPersonality = "low"
-                If oq.Personality < 2 Then sPersonality = "very low"
+                If oCoach.Personality >= 8 Then sPersonality = "very high"
+                If oCoach.Personality < 8 And oCoach.Personality >= 6 Then sPersonality = "high"
+                If oCoach.Personality < 6 And oCoach.Personality >= 4 Then sPersonality = "average"
+                If oCoach.Personality < 4 And oCoach.Personality >= 2 Then sPersonality = "low"
+                If oCoach.Personality < 2 Then sPersonality = "very low"
                 'greed
-                If oq.Greed >= 8 Then sGreed = "very high"
-                If oq.Greed < 8 And oq.Greed >= 6 Then sGreed = "high"
-                If oq.Greed < 6 And oq.Greed >= 4 Then sGreed = "average"
-                If oq.Greed < 4 And oq.Greed >= 2 Then sGreed = "low"
-                If oq.Greed < 2 Then sGreed = "very low"
+                If oCoach.Greed >= 8 Then sGreed = "very high"
+                If oCoach.Greed < 8 And oCoach.Greed >= 6 Then sGreed = "high"
+                If oCoach.Greed < 6 And oCoach.Greed >= 4 Then sGreed = "average"
+                If oCoach.Greed < 4 And oCoach.Greed >= 2 Then sGreed = "low"
+                If oCoach.Greed < 2 Then sGreed = "very low"
 
                 With coachTable.Rows
                     ' The argument order must match the column order built in LoadCoachGrid. The
                     ' click handlers read the coach ID from cell 15, and the header sort reads the
                     ' hidden columns 16 to 24 by name.
-                    .Add(oq.GetFirstName & " " & oq.GetLastName, oq.Age, oq.GetExperience(statLevel), oq.GetWins(statLevel), oq.GetLosses(statLevel), pct, oq.GetPlayoffs(statLevel), oq.GetTitles(statLevel), sEvalOff, sEvalDef, sEvalPot, sPlayerDev, sStrategy, sPersonality, sGreed, oq.NonPlayerID, oq.GetEvalOff(1), oq.GetEvalDef(1), oq.GetEvalPot(1), oq.GetDevPlayer(1), oq.GetStrategy(1), oq.Personality, oq.Greed, oq.GetLastName(), pctValue)
+                    .Add(oCoach.GetFirstName & " " & oCoach.GetLastName, oCoach.Age, oCoach.GetExperience(statLevel), oCoach.GetWins(statLevel), oCoach.GetLosses(statLevel), pct, oCoach.GetPlayoffs(statLevel), oCoach.GetTitles(statLevel), sEvalOff, sEvalDef, sEvalPot, sPlayerDev, sStrategy, sPersonality, sGreed, oCoach.NonPlayerID, oCoach.GetEvalOff(1), oCoach.GetEvalDef(1), oCoach.GetEvalPot(1), oCoach.GetDevPlayer(1), oCoach.GetStrategy(1), oCoach.Personality, oCoach.Greed, oCoach.GetLastName(), pctValue)
                 End With
-                oq = Nothing
+                oCoach = Nothing
             End If
         Next
 
@@ -589,15 +589,15 @@ Public Class frmCoachHireFA
         'Checks to see if a coach in the nonplayer list can be shown on the grid
         CanShowCoach = True
         Dim j As Short
-        Dim oq As clsNonPlayer
-        oq = NonPlayerList.Item(index)
+        Dim oCoach As clsNonPlayer
+        oCoach = NonPlayerList.Item(index)
 
         ' A CoachLevel above 0 indexes positionFilters directly, so it must be between 1 and 4.
-        If oq.CoachLevel > 0 Then
+        If oCoach.CoachLevel > 0 Then
             'If position is filtered out
-            If positionFilters(oq.CoachLevel).CheckState = CheckState.Unchecked Then
+            If positionFilters(oCoach.CoachLevel).CheckState = CheckState.Unchecked Then
                 CanShowCoach = False
-                For j = 1 To oq.CoachLevel - 1
+                For j = 1 To oCoach.CoachLevel - 1
                     'still show if higher positions are filtered
                     If positionFilters(j).CheckState = CheckState.Checked Then CanShowCoach = True
                 Next
@@ -606,64 +606,64 @@ Public Class frmCoachHireFA
 
         ' The checks below only ever set False. Any one failing rule hides the coach, even if the
         ' position check above set True.
-        If oq.TeamID > 0 Then CanShowCoach = False
-        If Not oq.IsCoach Then CanShowCoach = False
+        If oCoach.TeamID > 0 Then CanShowCoach = False
+        If Not oCoach.IsCoach Then CanShowCoach = False
         ' Team IDs 33 to 48 get no coach whose CoachLevel is 2 or lower, which includes level 0
         ' and level 1.
         If selectedTeamID > 32 And selectedTeamID <= 48 Then
-            If oq.CoachLevel <= 2 Then CanShowCoach = False 'don't show 1st assts for college
+            If oCoach.CoachLevel <= 2 Then CanShowCoach = False 'don't show 1st assts for college
         End If
-        If oq.IsHuman Then CanShowCoach = False 'otherwise gm's could make themselves an assistant coach and hire themselves
+        If oCoach.IsHuman Then CanShowCoach = False 'otherwise gm's could make themselves an assistant coach and hire themselves
         'foreign teams cannot get US coaches
-        If oq.Country = 1 And TeamList.Item(selectedTeamID).Country > 1 Then
+        If oCoach.Country = 1 And TeamList.Item(selectedTeamID).Country > 1 Then
             CanShowCoach = False
-        ElseIf oq.Country > 1 And TeamList.Item(selectedTeamID).Country = 1 Then
+        ElseIf oCoach.Country > 1 And TeamList.Item(selectedTeamID).Country = 1 Then
             'US teams cannot get foreign coaches
             CanShowCoach = False
         End If
 
         'Apply Filters to the list. 
         If philosophyFilters(0).CheckState = CheckState.Checked Then
-            If oq.Rotation < Val(philosophyValues(0).Text) Then
+            If oCoach.Rotation < Val(philosophyValues(0).Text) Then
                 CanShowCoach = False
             End If
         End If
         If philosophyFilters(1).CheckState = CheckState.Checked Then
-            If oq.PlayerPref < Val(philosophyValues(1).Text) Then
+            If oCoach.PlayerPref < Val(philosophyValues(1).Text) Then
                 CanShowCoach = False
             End If
         End If
         If philosophyFilters(2).CheckState = CheckState.Checked Then
-            If oq.DefIntesity < Val(philosophyValues(2).Text) Then
+            If oCoach.DefIntesity < Val(philosophyValues(2).Text) Then
                 CanShowCoach = False
             End If
         End If
         If philosophyFilters(3).CheckState = CheckState.Checked Then
-            If oq.CrashDefReb < Val(philosophyValues(3).Text) Then
+            If oCoach.CrashDefReb < Val(philosophyValues(3).Text) Then
                 CanShowCoach = False
             End If
         End If
         If philosophyFilters(4).CheckState = CheckState.Checked Then
-            If oq.FullCtD < Val(philosophyValues(4).Text) Then
+            If oCoach.FullCtD < Val(philosophyValues(4).Text) Then
                 CanShowCoach = False
             End If
         End If
         If philosophyFilters(5).CheckState = CheckState.Checked Then
-            If oq.ZoneD < Val(philosophyValues(5).Text) Then
+            If oCoach.ZoneD < Val(philosophyValues(5).Text) Then
                 CanShowCoach = False
             End If
         End If
         If philosophyFilters(6).CheckState = CheckState.Checked Then
-            If oq.CrashOffReb < Val(philosophyValues(6).Text) Then
+            If oCoach.CrashOffReb < Val(philosophyValues(6).Text) Then
                 CanShowCoach = False
             End If
         End If
         If philosophyFilters(7).CheckState = CheckState.Checked Then
-            If oq.OffPace < Val(philosophyValues(7).Text) Then
+            If oCoach.OffPace < Val(philosophyValues(7).Text) Then
                 CanShowCoach = False
             End If
         End If
-        oq = Nothing
+        oCoach = Nothing
     End Function
 
     Private Sub CoachGrid_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles CoachGrid.ColumnHeaderMouseClick
