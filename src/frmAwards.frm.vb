@@ -236,7 +236,7 @@ Partial Public Class frmAwards
         SortPlayerLeaders("RookieLeagueC", 1)
         mlAllRookie1(5) = PlayerListSorted(1)
         mlAllRookie2(5) = PlayerListSorted(2)
-        Dim y As Boolean, z As Boolean, f As Short, g As Short
+        Dim bPlaysPosition As Boolean, bAlreadyPicked As Boolean, f As Short, g As Short
         For x = 1 To 5
             ' A rookie first-team slot the sort left at 0 is filled with the first player who has
             ' no experience, plays position x by Position or the matching depth flag, is on
@@ -244,22 +244,22 @@ Partial Public Class frmAwards
             ' qualifies, the slot stays 0.
             If mlAllRookie1(x) = 0 Then
                 For f = 1 To PlayerList.Count
-                    y = False
-                    If x = 1 And PlayerList.Item(f).DepthPG = True Then : y = True
-                    ElseIf x = 2 And PlayerList.Item(f).DepthSG = True Then : y = True
-                    ElseIf x = 3 And PlayerList.Item(f).DepthSF = True Then : y = True
-                    ElseIf x = 4 And PlayerList.Item(f).DepthPF = True Then : y = True
-                    ElseIf x = 5 And PlayerList.Item(f).DepthC = True Then : y = True
+                    bPlaysPosition = False
+                    If x = 1 And PlayerList.Item(f).DepthPG = True Then : bPlaysPosition = True
+                    ElseIf x = 2 And PlayerList.Item(f).DepthSG = True Then : bPlaysPosition = True
+                    ElseIf x = 3 And PlayerList.Item(f).DepthSF = True Then : bPlaysPosition = True
+                    ElseIf x = 4 And PlayerList.Item(f).DepthPF = True Then : bPlaysPosition = True
+                    ElseIf x = 5 And PlayerList.Item(f).DepthC = True Then : bPlaysPosition = True
                     End If
-                    z = False
-                    ' z marks a player already on either rookie team, so one player never fills
+                    bAlreadyPicked = False
+                    ' bAlreadyPicked marks a player already on either rookie team, so one player never fills
                     ' two slots.
                     For g = 1 To 5
-                        If mlAllRookie1(g) = PlayerList.Item(f).PlayerID Then : z = True
-                        ElseIf mlAllRookie2(g) = PlayerList.Item(f).PlayerID Then : z = True
+                        If mlAllRookie1(g) = PlayerList.Item(f).PlayerID Then : bAlreadyPicked = True
+                        ElseIf mlAllRookie2(g) = PlayerList.Item(f).PlayerID Then : bAlreadyPicked = True
                         End If
                     Next g
-                    If PlayerList.Item(f).GetExperience(1) = 0 And (PlayerList.Item(f).Position = x Or y = True) And z = False And PlayerList.Item(f).TeamID > 0 And PlayerList.Item(f).TeamID <= League.NumTeams Then
+                    If PlayerList.Item(f).GetExperience(1) = 0 And (PlayerList.Item(f).Position = x Or bPlaysPosition = True) And bAlreadyPicked = False And PlayerList.Item(f).TeamID > 0 And PlayerList.Item(f).TeamID <= League.NumTeams Then
                         mlAllRookie1(x) = PlayerList.Item(f).PlayerID
                         ' Setting f to the count ends the For after this pass, so the first
                         ' qualifying player in PlayerList order takes the slot.
@@ -271,20 +271,20 @@ Partial Public Class frmAwards
             ' and is skipped here.
             If mlAllRookie2(x) = 0 Then
                 For f = 1 To PlayerList.Count
-                    y = False
-                    If x = 1 And PlayerList.Item(f).DepthPG = True Then : y = True
-                    ElseIf x = 2 And PlayerList.Item(f).DepthSG = True Then : y = True
-                    ElseIf x = 3 And PlayerList.Item(f).DepthSF = True Then : y = True
-                    ElseIf x = 4 And PlayerList.Item(f).DepthPF = True Then : y = True
-                    ElseIf x = 5 And PlayerList.Item(f).DepthC = True Then : y = True
+                    bPlaysPosition = False
+                    If x = 1 And PlayerList.Item(f).DepthPG = True Then : bPlaysPosition = True
+                    ElseIf x = 2 And PlayerList.Item(f).DepthSG = True Then : bPlaysPosition = True
+                    ElseIf x = 3 And PlayerList.Item(f).DepthSF = True Then : bPlaysPosition = True
+                    ElseIf x = 4 And PlayerList.Item(f).DepthPF = True Then : bPlaysPosition = True
+                    ElseIf x = 5 And PlayerList.Item(f).DepthC = True Then : bPlaysPosition = True
                     End If
-                    z = False
+                    bAlreadyPicked = False
                     For g = 1 To 5
-                        If mlAllRookie1(g) = PlayerList.Item(f).PlayerID Then : z = True
-                        ElseIf mlAllRookie2(g) = PlayerList.Item(f).PlayerID Then : z = True
+                        If mlAllRookie1(g) = PlayerList.Item(f).PlayerID Then : bAlreadyPicked = True
+                        ElseIf mlAllRookie2(g) = PlayerList.Item(f).PlayerID Then : bAlreadyPicked = True
                         End If
                     Next g
-                    If PlayerList.Item(f).GetExperience(1) = 0 And (PlayerList.Item(f).Position = x Or y = True) And z = False And PlayerList.Item(f).TeamID > 0 And PlayerList.Item(f).TeamID <= League.NumTeams Then
+                    If PlayerList.Item(f).GetExperience(1) = 0 And (PlayerList.Item(f).Position = x Or bPlaysPosition = True) And bAlreadyPicked = False And PlayerList.Item(f).TeamID > 0 And PlayerList.Item(f).TeamID <= League.NumTeams Then
                         mlAllRookie2(x) = PlayerList.Item(f).PlayerID
                         ' Ends the scan on the first match, as in the first-team fill.
                         f = PlayerList.Count
