@@ -180,7 +180,7 @@ Partial Public Class frmFreeAgentsOffseason
 
         For i = 1 To 6
             AddHandler txtContract(i).TextChanged, AddressOf chkValue_Click
-            AddHandler txtContract(i).LostFocus, AddressOf txtSalary
+            AddHandler txtContract(i).LostFocus, AddressOf txtContract_LostFocus
         Next i
 
         bSettingChecks = False

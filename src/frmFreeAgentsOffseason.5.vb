@@ -12,7 +12,7 @@ Partial Public Class frmFreeAgentsOffseason
     ''' Shared handler for the six salary boxes. It finds the box by Name, turns a blank into 0 and
     ''' rounds any positive amount to a whole number.
     ''' </summary>
-    Private Sub txtSalary(sender As Object, e As EventArgs)
+    Private Sub txtContract_LostFocus(sender As Object, e As EventArgs)
         Dim i As Short
 
         For i = 1 To 6
@@ -352,7 +352,7 @@ Partial Public Class frmFreeAgentsOffseason
         End If
     End Sub
 
-    Private Sub DataGridView1_CellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles RosterGrid.CellDoubleClick
+    Private Sub RosterGrid_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles RosterGrid.CellDoubleClick
         Dim i As Integer
         Dim cRow As Integer
         If e.RowIndex > -1 Then
@@ -379,13 +379,13 @@ Partial Public Class frmFreeAgentsOffseason
     ''' A single click only selects the player an offer will be made to. The card opens on a double
     ''' click.
     ''' </summary>
-    Private Sub DataGridView2_CellMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PlayersGrid.CellClick
+    Private Sub PlayersGrid_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PlayersGrid.CellClick
         If e.RowIndex >= 0 Then
             CurrentPlayer = CShort(PlayersGrid.Item(33, e.RowIndex).Value)
         End If
     End Sub
 
-    Private Sub DataGridView2_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PlayersGrid.CellDoubleClick
+    Private Sub PlayersGrid_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles PlayersGrid.CellDoubleClick
         Dim i As Integer
         Dim cRow As Integer
 
