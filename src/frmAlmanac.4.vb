@@ -232,7 +232,7 @@ Partial Public Class frmAlmanac
         End If
     End Sub
 
-    Private Sub ChampsGridClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ChampsGrid.CellClick
+    Private Sub ChampsGrid_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ChampsGrid.CellClick
 
         ' Clicking a column header gives RowIndex -1, which has no champion to show.
         If e.RowIndex > -1 Then
@@ -241,7 +241,7 @@ Partial Public Class frmAlmanac
 
     End Sub
 
-    Private Sub ChampsGrid_click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChampsGrid.SelectionChanged
+    Private Sub ChampsGrid_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChampsGrid.SelectionChanged
         ' CurrentRow is read only after getChamps has filled the grid, because firstLoad_champs is
         ' false until then.
         If firstLoad_champs AndAlso Me.ChampsGrid.CurrentRow.Index >= 0 Then
@@ -426,7 +426,7 @@ Partial Public Class frmAlmanac
 
 
     End Sub
-    Private Sub AwardsGridClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles AwardsGrid.CellClick
+    Private Sub AwardsGrid_CellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles AwardsGrid.CellClick
 
         If e.RowIndex > -1 Then 'ensure a row is selected
             AwardNum = Me.AwardsGrid.Item(1, e.RowIndex).Value
@@ -484,7 +484,7 @@ Partial Public Class frmAlmanac
         End If
 
     End Sub
-    Private Sub AwardsGrid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AwardsGrid.SelectionChanged
+    Private Sub AwardsGrid_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AwardsGrid.SelectionChanged
 
         ' CurrentRow is Nothing while the grid has no rows, so the row count is checked first.
         If Me.AwardsGrid.RowCount > 0 Then
