@@ -58,7 +58,7 @@ Public Class frmLeagueLeaders
     ''' <summary>
     ''' Indexed by position number 1 to 5, the same value as a player's Position.
     ''' </summary>
-    Private statChecks As CheckBox()
+    Private chkPosition As CheckBox()
     ''' <summary>
     ''' Columns are No, Name, Stat and pid. pid carries the PlayerID or TeamID that the detail panel
     ''' and double-click read back.
@@ -95,7 +95,7 @@ Public Class frmLeagueLeaders
     ''' Attached in Load to the Click event of all five position boxes. Click is raised by user
     ''' clicks, not by code setting Checked, so only user changes refill.
     ''' </summary>
-    Private Sub chkPosition1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkPosition_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If bLoading Then FillLeadersDispatcher()
     End Sub
     Private Sub chkNonrookie_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkNonrookie.CheckedChanged
@@ -128,11 +128,11 @@ Public Class frmLeagueLeaders
 
         ' The loop below reads indices 1 to 5, so the returned array must hold chkPosition1..5 at
         ' those indices.
-        statChecks = ControlArrayUtils.getControlArray(Me, "chkPosition", "")
+        chkPosition = ControlArrayUtils.getControlArray(Me, "chkPosition", "")
 
         'hook up the position filters
         For intIndex = 1 To 5
-            AddHandler statChecks(intIndex).Click, AddressOf chkPosition1_Click
+            AddHandler chkPosition(intIndex).Click, AddressOf chkPosition_Click
         Next intIndex
 
         leagues.Clear()
@@ -601,8 +601,8 @@ Public Class frmLeagueLeaders
                     With PlayerList.Item(num)
                         If .TeamID > 0 Then
                             If .TeamID >= iMin And .TeamID <= iMax Then
-                                ' Position must be 1 to 5 to index statChecks.
-                                If statChecks(.Position).CheckState = System.Windows.Forms.CheckState.Checked Then
+                                ' Position must be 1 to 5 to index chkPosition.
+                                If chkPosition(.Position).CheckState = System.Windows.Forms.CheckState.Checked Then
                                     ' And binds tighter than Or, so veterans are counted when
                                     ' chkAll is checked and rookies when chkRookie is checked.
                                     If chkAll.CheckState = System.Windows.Forms.CheckState.Checked And .GetExperience(iExperience) > 0 Or chkRookie.CheckState = System.Windows.Forms.CheckState.Checked And .GetExperience(iExperience) = 0 Then
@@ -1168,7 +1168,7 @@ Public Class frmLeagueLeaders
                 If gWhatLeague = iPositions Then
                     ' Anything other than Unchecked counts as selected here, while the count in
                     ' FillPlayerLeaders needs Checked.
-                    If statChecks(PlayerList.Item(num2).Position).CheckState <> System.Windows.Forms.CheckState.Unchecked Then
+                    If chkPosition(PlayerList.Item(num2).Position).CheckState <> System.Windows.Forms.CheckState.Unchecked Then
                         'If we are not using veterans, and the player is a veteran, then skip them..
                         If ((chkNonrookie.CheckState = CheckState.Unchecked) And (PlayerList.Item(num2).GetExperience(teamlength) > 0)) Then
                             'or if we are not using rookies and the player is a rookie then skip them too.
