@@ -54,7 +54,7 @@ Partial Public Class frmStaff
         ' chkPosition is indexed from 1 to 4, while the coach buttons below use 0 to 3 and labName
         ' uses 0 to 4. Each loop must match the indices its control array actually has.
         For x = 1 To 4
-            AddHandler chkCoachLevel(x).Click, AddressOf chkPosition_Click
+            AddHandler chkCoachLevel(x).Click, AddressOf chkCoachLevel_Click
         Next x
         ' Joined here, once the arrays it reads exist (InitializeComponent sets the box's text).
         AddHandler txtSelfYears.TextChanged, AddressOf txtSelfYears_TextChanged

@@ -287,7 +287,7 @@ Partial Public Class frmStaff
 
     End Sub
 
-    Private Sub chkPosition_Click(ByVal Sender As Object, ByVal e As System.EventArgs)
+    Private Sub chkCoachLevel_Click(ByVal Sender As Object, ByVal e As System.EventArgs)
         ListUnemployedCoaches()
     End Sub
 
