@@ -67,8 +67,8 @@ Partial Public Class frmSeasonPreview
         ' Both conferences are expected to have 16 logo controls, indexed 0 to 15.
         For i As Short = 0 To 15
 
-            AddHandler imgConf1Team(i).Click, AddressOf imgTeamChkBx_Click
-            AddHandler imgConf2Team(i).Click, AddressOf imgTeamConfChkBx_Click
+            AddHandler imgConf1Team(i).Click, AddressOf imgConf1Team_Click
+            AddHandler imgConf2Team(i).Click, AddressOf imgConf2Team_Click
 
         Next i
 

@@ -18,7 +18,7 @@ Partial Public Class frmSeasonPreview
 		ShowTeamDetails()
 	End Sub
 	
-	Private Sub imgTeamChkBx_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub imgConf1Team_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		
         Dim Index As Short
         Dim i As Short
@@ -35,7 +35,7 @@ Partial Public Class frmSeasonPreview
 		ShowTeamDetails()
 	End Sub
 	
-	Private Sub imgTeamConfChkBx_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub imgConf2Team_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
 		
         Dim Index As Short
         Dim i As Short
