@@ -179,7 +179,7 @@ Partial Public Class frmFreeAgentsOffseason
         Next i
 
         For i = 1 To 6
-            AddHandler txtContract(i).TextChanged, AddressOf chkValue_Click
+            AddHandler txtContract(i).TextChanged, AddressOf txtContract_TextChanged
             AddHandler txtContract(i).LostFocus, AddressOf txtContract_LostFocus
         Next i
 

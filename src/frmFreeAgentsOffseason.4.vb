@@ -499,7 +499,7 @@ Partial Public Class frmFreeAgentsOffseason
     ''' Handler for all six offer boxes; the sender is matched by Name, so the boxes need distinct
     ''' names.
     ''' </summary>
-    Private Sub chkValue_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub txtContract_TextChanged(ByVal sender As Object, ByVal e As EventArgs)
         'this sub takes care of click events of the value texts
         Dim x As Short
         For x = 1 To 6
