@@ -233,10 +233,10 @@ Partial Public Class frmStaff
 
     ''' <summary>
     ''' Field initializers, including the ArrayLists and DataTable below, run before this body. They
-    ''' therefore already exist when fmr is called.
+    ''' therefore already exist when InitializeComponent is called.
     ''' </summary>
     Public Sub New()
-        ' Any control field or array that fmr does not assign stays Nothing after construction.
+        ' Any control field or array that InitializeComponent does not assign stays Nothing after construction.
         InitializeComponent()
     End Sub
 
