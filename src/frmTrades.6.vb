@@ -21,8 +21,8 @@ Partial Public Class frmTrades
         End If
 
         Dim i2, j2 As Short
-        Dim p1 As Boolean
-        Dim j, k As Boolean
+        Dim bFound As Boolean
+        Dim bFoundPrev, bFoundNext As Boolean
         Dim k1, k2 As Short
         Dim consecutivePick As Boolean
 
@@ -50,17 +50,17 @@ Partial Public Class frmTrades
 
                 If consecutivePick = True Then
                     'see if pick first or last of the year
-                    j = False
-                    k = False
+                    bFoundPrev = False
+                    bFoundNext = False
                     For j2 = 0 To Team2Grid.RowCount - 1
                         If j2 <> Team2SelRow And Team2Grid(3, j2).Value > 10000 Then
 
                             If Team2Grid(0, j2).Value = Team2Grid(0, Team2SelRow).Value - 1 Then
                                 If Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, Team2SelRow).Value, 1)) Then
-                                    j = True
+                                    bFoundPrev = True
                                     For k1 = 0 To Team2TradeGrid.RowCount - 1
                                         If Team2TradeGrid(3, k1).Value = Team2Grid(3, j2).Value Then
-                                            j = False
+                                            bFoundPrev = False
                                         End If
                                     Next k1
                                 End If
@@ -68,10 +68,10 @@ Partial Public Class frmTrades
 
                             If Team2Grid(0, j2).Value = Team2Grid(0, Team2SelRow).Value + 1 Then
                                 If Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, j2).Value, 1)) = Trim(Microsoft.VisualBasic.Mid(Team2Grid(1, Team2SelRow).Value, 1)) Then
-                                    k = True
+                                    bFoundNext = True
                                     For k2 = 0 To Team2TradeGrid.RowCount - 1
                                         If Team2TradeGrid(3, k2).Value = Team2Grid(3, j2).Value Then
-                                            k = False
+                                            bFoundNext = False
                                         End If
                                     Next k2
                                 End If
@@ -79,8 +79,8 @@ Partial Public Class frmTrades
 
                         End If
                     Next j2
-                    ' The consecutive-pick block is lifted only when both j and k are True.
-                    If j = True And k = True Then
+                    ' The consecutive-pick block is lifted only when both bFoundPrev and bFoundNext are True.
+                    If bFoundPrev = True And bFoundNext = True Then
                         consecutivePick = False
                     End If
                 End If
@@ -94,24 +94,24 @@ Partial Public Class frmTrades
         End If
 
         'this checks for double player adds
-        p1 = False
+        bFound = False
         For i2 = 0 To Team2TradeGrid.RowCount - 1
             ' An ID match alone counts as a duplicate for rows up to 10000. Rows above 10000 must
             ' also match in column 4, so two such rows sharing an ID can both be added.
             If Team2TradeGrid(3, i2).Value = Team2Grid(3, Team2SelRow).Value Then
                 If Team2Grid(3, Team2SelRow).Value > 10000 Then
                     If Team2TradeGrid(4, i2).Value = Team2Grid(4, Team2SelRow).Value Then
-                        p1 = True
+                        bFound = True
                     End If
                 Else
-                    p1 = True
+                    bFound = True
                 End If
 
             End If
         Next i2
 
         'add the player to the trade grid
-        If p1 = False Then
+        If bFound = False Then
             ' A row is imported only while the trade grid has fewer than five rows, which keeps
             ' Team 2's IDs within L2.
             If Team2TradeGrid.RowCount < 5 Then
@@ -156,24 +156,24 @@ Partial Public Class frmTrades
 
         'this checks for double player adds
 
-        Dim p1 As Boolean = False
+        Dim bFound As Boolean = False
 
         For i2 As Short = 0 To Team2TradeBlock.RowCount - 1
             If Team2TradeBlock(3, i2).Value = Team2Grid(3, Team2SelRow).Value Then
 
                 If Team2Grid(3, Team2SelRow).Value > 10000 Then
                     If Team2TradeBlock(4, i2).Value = Team2Grid(4, Team2SelRow).Value Then
-                        p1 = True
+                        bFound = True
                     End If
                 Else
-                    p1 = True
+                    bFound = True
                 End If
 
             End If
         Next i2
 
         'add the player to the trade block
-        If p1 = False Then
+        If bFound = False Then
 
             dtTeam2Block.ImportRow(dtTeam2.Rows(Team2SelRow))
             ' The player's TradeBlock flag is keyed by the column 3 ID and set only when the row
