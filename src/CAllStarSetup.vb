@@ -6,21 +6,21 @@ Imports System.Runtime.InteropServices
 ''' table of the working save and loads the game picks into summer teams 33 to 36.
 ''' </summary>
 Public Class CAllStarSetup
-    Private gme As DAO.Database
-    Private gmf As DAO.Recordset
+    Private dbAllStarSave As DAO.Database
+    Private rsAllStarAwards As DAO.Recordset
     ''' <summary>
     ''' Each pick array is filled from slot 1, and slot 0 is never written. Starters take slots 1 to
     ''' 5 by position and reserves follow.
     ''' </summary>
-    Private gmg(12) As Short
-    Private gmh(12) As Short
-    Private gmi(12) As Short
-    Private gmj(12) As Short
+    Private iRookieGamePicks(12) As Short
+    Private iSophomoreGamePicks(12) As Short
+    Private iConf1AllStars(12) As Short
+    Private iConf2AllStars(12) As Short
     ''' <summary>
-    ''' gmk holds the eight three-point entrants and gml the four dunk entrants.
+    ''' iThreePointField holds the eight three-point entrants and iDunkField the four dunk entrants.
     ''' </summary>
-    Private gmk(8) As Short
-    Private gml(4) As Short
+    Private iThreePointField(8) As Short
+    Private iDunkField(4) As Short
     ''' <summary>
     ''' This must run with PlayerList, CurrentStatsList and TeamList loaded for the current season,
     ''' since every pick reads them and each award row is stamped with League.SeasonID. Each row is
@@ -50,29 +50,29 @@ Public Class CAllStarSetup
         ' It applies to every database this engine opens afterwards.
         DAODBEngine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
         ' The file is opened exclusive and writable, so no other open of working.pbb can succeed
-        ' until gme is closed at the end.
-        gme = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & "working.pbb", True, False)
-        gmf = Nothing
+        ' until dbAllStarSave is closed at the end.
+        dbAllStarSave = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & "working.pbb", True, False)
+        rsAllStarAwards = Nothing
         Try
         ' Every honour lands here. Each AddNew/Update pair commits one row at once, with no
         ' transaction around the batch.
-        gmf = gme.OpenRecordset("Awards")
+        rsAllStarAwards = dbAllStarSave.OpenRecordset("Awards")
 
         ' The rookie and sophomore games, and the reset of all six pick arrays, happen only with
         ' 20 or more teams. With fewer teams the arrays keep what they held, which is all zero on
-        ' a new instance. gmg and gmh are still copied into teams 35 and 36 below.
+        ' a new instance. iRookieGamePicks and iSophomoreGamePicks are still copied into teams 35 and 36 below.
         If League.NumTeams >= 20 Then
             For k = 1 To 12
-                gmg(k) = 0 'rookie game
-                gmh(k) = 0 'sophomore game
-                gmi(k) = 0 'conf 1 all-star
-                gmj(k) = 0 'conf 2 all-star
+                iRookieGamePicks(k) = 0 'rookie game
+                iSophomoreGamePicks(k) = 0 'sophomore game
+                iConf1AllStars(k) = 0 'conf 1 all-star
+                iConf2AllStars(k) = 0 'conf 2 all-star
             Next k
             For k = 1 To 8
-                gmk(k) = 0
+                iThreePointField(k) = 0
             Next k
             For k = 1 To 4
-                gml(k) = 0
+                iDunkField(k) = 0
             Next k
 
             For tempShort = 1 To 5
@@ -99,19 +99,19 @@ Public Class CAllStarSetup
                         End If
                     End If
                 Next CurrentTeam
-                gmg(tempShort) = BestInConf
+                iRookieGamePicks(tempShort) = BestInConf
                 ' Starter and reserve flags are set as a pair, so a player carries only one of
                 ' them for this game.
                 PlayerList(BestInConf).RookieStarter = True
                 PlayerList(BestInConf).RookieReserve = False
-                gmf.AddNew()
+                rsAllStarAwards.AddNew()
                 ' The PlayerID column receives UniqueID, not the list index kept in the pick
                 ' arrays.
-                gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-                gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-                gmf.Fields("Season").Value = League.SeasonID
-                gmf.Fields("AwardName").Value = "Rookie Game Starter"
-                gmf.Update()
+                rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+                rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+                rsAllStarAwards.Fields("Season").Value = League.SeasonID
+                rsAllStarAwards.Fields("AwardName").Value = "Rookie Game Starter"
+                rsAllStarAwards.Update()
             Next tempShort
 
             For tempShort = 6 To 10
@@ -124,7 +124,7 @@ Public Class CAllStarSetup
                         DNP = True
                         ' This skips anyone already chosen in slots 1 to tempShort - 1.
                         For k = 1 To tempShort - 1
-                            If PlayerList(CurrentTeam).PlayerID = gmg(k) Then DNP = False
+                            If PlayerList(CurrentTeam).PlayerID = iRookieGamePicks(k) Then DNP = False
                         Next k
                         If DNP Then
                             CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -143,7 +143,7 @@ Public Class CAllStarSetup
                         If PlayerList(CurrentTeam).GetExperience(1) = 0 And PlayerList(CurrentTeam).Position = tempShort - 5 And PlayerList(CurrentTeam).TimeInjured = 0 Then
                             DNP = True
                             For k = 1 To tempShort - 1
-                                If PlayerList(CurrentTeam).PlayerID = gmg(k) Then DNP = False
+                                If PlayerList(CurrentTeam).PlayerID = iRookieGamePicks(k) Then DNP = False
                             Next k
                             If DNP Then
                                 CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -155,15 +155,15 @@ Public Class CAllStarSetup
                         End If
                     Next CurrentTeam
                 End If
-                gmg(tempShort) = BestInConf
+                iRookieGamePicks(tempShort) = BestInConf
                 PlayerList(BestInConf).RookieStarter = False
                 PlayerList(BestInConf).RookieReserve = True
-                gmf.AddNew()
-                gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-                gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-                gmf.Fields("Season").Value = League.SeasonID
-                gmf.Fields("AwardName").Value = "Rookie Game Reserve"
-                gmf.Update()
+                rsAllStarAwards.AddNew()
+                rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+                rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+                rsAllStarAwards.Fields("Season").Value = League.SeasonID
+                rsAllStarAwards.Fields("AwardName").Value = "Rookie Game Reserve"
+                rsAllStarAwards.Update()
             Next tempShort
 
             ' Slots 11 and 12 ignore position and take the best remaining rookies. Slot 11 checks
@@ -176,7 +176,7 @@ Public Class CAllStarSetup
                     If PlayerList(CurrentTeam).GetExperience(1) = 0 And PlayerList(CurrentTeam).TeamID > 0 And PlayerList(CurrentTeam).TeamID <= League.NumTeams And PlayerList(CurrentTeam).TimeInjured = 0 Then
                         DNP = True
                         For k = 1 To tempShort - 1
-                            If PlayerList(CurrentTeam).PlayerID = gmg(k) Then DNP = False
+                            If PlayerList(CurrentTeam).PlayerID = iRookieGamePicks(k) Then DNP = False
                         Next k
                         If DNP Then
                             CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -187,19 +187,19 @@ Public Class CAllStarSetup
                         End If
                     End If
                 Next CurrentTeam
-                gmg(tempShort) = BestInConf
+                iRookieGamePicks(tempShort) = BestInConf
                 PlayerList(BestInConf).RookieStarter = False
                 PlayerList(BestInConf).RookieReserve = True
-                gmf.AddNew()
-                gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-                gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-                gmf.Fields("Season").Value = League.SeasonID
-                gmf.Fields("AwardName").Value = "Rookie Game Reserve"
-                gmf.Update()
+                rsAllStarAwards.AddNew()
+                rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+                rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+                rsAllStarAwards.Fields("Season").Value = League.SeasonID
+                rsAllStarAwards.Fields("AwardName").Value = "Rookie Game Reserve"
+                rsAllStarAwards.Update()
             Next tempShort
 
             ' The sophomore game uses the same three-stage pick, with GetExperience(1) of 1 and
-            ' results stored in gmh.
+            ' results stored in iSophomoreGamePicks.
             For tempShort = 1 To 5
                 BestInConf = 0
                 BestValue = -1
@@ -212,15 +212,15 @@ Public Class CAllStarSetup
                         End If
                     End If
                 Next CurrentTeam
-                gmh(tempShort) = BestInConf
+                iSophomoreGamePicks(tempShort) = BestInConf
                 PlayerList(BestInConf).SophStarter = True
                 PlayerList(BestInConf).SophReserve = False
-                gmf.AddNew()
-                gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-                gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-                gmf.Fields("Season").Value = League.SeasonID
-                gmf.Fields("AwardName").Value = "Sophomore Game Starter"
-                gmf.Update()
+                rsAllStarAwards.AddNew()
+                rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+                rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+                rsAllStarAwards.Fields("Season").Value = League.SeasonID
+                rsAllStarAwards.Fields("AwardName").Value = "Sophomore Game Starter"
+                rsAllStarAwards.Update()
             Next tempShort
 
             For tempShort = 6 To 10
@@ -230,7 +230,7 @@ Public Class CAllStarSetup
                     If PlayerList(CurrentTeam).GetExperience(1) = 1 And PlayerList(CurrentTeam).Position = tempShort - 5 And PlayerList(CurrentTeam).TeamID > 0 And PlayerList(CurrentTeam).TeamID <= League.NumTeams And PlayerList(CurrentTeam).TimeInjured = 0 Then
                         DNP = True
                         For k = 1 To tempShort - 1
-                            If PlayerList(CurrentTeam).PlayerID = gmh(k) Then DNP = False
+                            If PlayerList(CurrentTeam).PlayerID = iSophomoreGamePicks(k) Then DNP = False
                         Next k
                         If DNP Then
                             CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -248,7 +248,7 @@ Public Class CAllStarSetup
                         If PlayerList(CurrentTeam).GetExperience(1) = 1 And PlayerList(CurrentTeam).Position = tempShort - 5 And PlayerList(CurrentTeam).TimeInjured = 0 Then
                             DNP = True
                             For k = 1 To tempShort - 1
-                                If PlayerList(CurrentTeam).PlayerID = gmh(k) Then DNP = False
+                                If PlayerList(CurrentTeam).PlayerID = iSophomoreGamePicks(k) Then DNP = False
                             Next k
                             If DNP Then
                                 CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -260,15 +260,15 @@ Public Class CAllStarSetup
                         End If
                     Next CurrentTeam
                 End If
-                gmh(tempShort) = BestInConf
+                iSophomoreGamePicks(tempShort) = BestInConf
                 PlayerList(BestInConf).SophStarter = False
                 PlayerList(BestInConf).SophReserve = True
-                gmf.AddNew()
-                gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-                gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-                gmf.Fields("Season").Value = League.SeasonID
-                gmf.Fields("AwardName").Value = "Sophomore Game Reserve"
-                gmf.Update()
+                rsAllStarAwards.AddNew()
+                rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+                rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+                rsAllStarAwards.Fields("Season").Value = League.SeasonID
+                rsAllStarAwards.Fields("AwardName").Value = "Sophomore Game Reserve"
+                rsAllStarAwards.Update()
             Next tempShort
 
             For tempShort = 11 To 12
@@ -278,7 +278,7 @@ Public Class CAllStarSetup
                     If PlayerList(CurrentTeam).GetExperience(1) = 1 And PlayerList(CurrentTeam).TeamID > 0 And PlayerList(CurrentTeam).TeamID <= League.NumTeams And PlayerList(CurrentTeam).TimeInjured = 0 Then
                         DNP = True
                         For k = 1 To tempShort - 1
-                            If PlayerList(CurrentTeam).PlayerID = gmh(k) Then DNP = False
+                            If PlayerList(CurrentTeam).PlayerID = iSophomoreGamePicks(k) Then DNP = False
                         Next k
                         If DNP Then
                             CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -289,15 +289,15 @@ Public Class CAllStarSetup
                         End If
                     End If
                 Next CurrentTeam
-                gmh(tempShort) = BestInConf
+                iSophomoreGamePicks(tempShort) = BestInConf
                 PlayerList(BestInConf).SophStarter = False
                 PlayerList(BestInConf).SophReserve = True
-                gmf.AddNew()
-                gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-                gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-                gmf.Fields("Season").Value = League.SeasonID
-                gmf.Fields("AwardName").Value = "Sophomore Game Reserve"
-                gmf.Update()
+                rsAllStarAwards.AddNew()
+                rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+                rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+                rsAllStarAwards.Fields("Season").Value = League.SeasonID
+                rsAllStarAwards.Fields("AwardName").Value = "Sophomore Game Reserve"
+                rsAllStarAwards.Update()
             Next tempShort
         End If
 
@@ -312,10 +312,10 @@ Public Class CAllStarSetup
                 ' earlier player.
                 If PlayerList(CurrentTeam).GetPrefDunk(1) > 0 And PlayerList(CurrentTeam).GetExperience(1) <= 4 And PlayerList(CurrentTeam).TimeInjured = 0 And PlayerList(CurrentTeam).TeamID > 0 And PlayerList(CurrentTeam).TeamID <= League.NumTeams And PlayerList(CurrentTeam).Position < 4 Then
                     DunkActive = True
-                    ' All four gml slots are checked. Slots not yet filled hold 0 from the reset,
+                    ' All four iDunkField slots are checked. Slots not yet filled hold 0 from the reset,
                     ' or whatever was there before when the reset above was skipped.
                     For k = 1 To 4
-                        If PlayerList(CurrentTeam).PlayerID = gml(k) Then DunkActive = False
+                        If PlayerList(CurrentTeam).PlayerID = iDunkField(k) Then DunkActive = False
                     Next k
                     If DunkActive Then
                         If PlayerList(CurrentTeam).GetPrefDunk(1) > BestRating Then
@@ -325,14 +325,14 @@ Public Class CAllStarSetup
                     End If
                 End If
             Next CurrentTeam
-            gml(tempShort) = BestInConf
+            iDunkField(tempShort) = BestInConf
             PlayerList(BestInConf).DunkContestant = True
-            gmf.AddNew()
-            gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-            gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-            gmf.Fields("Season").Value = League.SeasonID
-            gmf.Fields("AwardName").Value = "Slam Dunk Contest Participant"
-            gmf.Update()
+            rsAllStarAwards.AddNew()
+            rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+            rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+            rsAllStarAwards.Fields("Season").Value = League.SeasonID
+            rsAllStarAwards.Fields("AwardName").Value = "Slam Dunk Contest Participant"
+            rsAllStarAwards.Update()
         Next tempShort
 
         'ALL-STAR FG3M LEADERS
@@ -345,10 +345,10 @@ Public Class CAllStarSetup
             For CurrentTeam = 1 To PlayerList.Count
                 If CurrentStatsList(CurrentTeam).FG3PM >= MinMinutes And PlayerList(CurrentTeam).TimeInjured = 0 And PlayerList(CurrentTeam).TeamID > 0 And PlayerList(CurrentTeam).TeamID <= League.NumTeams Then
                     FG3Active = True
-                    ' All eight gmk slots are checked, filled or not, in the same way as the dunk
+                    ' All eight iThreePointField slots are checked, filled or not, in the same way as the dunk
                     ' field.
                     For k = 1 To 8
-                        If PlayerList(CurrentTeam).PlayerID = gmk(k) Then FG3Active = False
+                        If PlayerList(CurrentTeam).PlayerID = iThreePointField(k) Then FG3Active = False
                     Next k
                     If FG3Active Then
                         If CurrentStatsList(CurrentTeam).FG3PPct > BestRating Then
@@ -358,14 +358,14 @@ Public Class CAllStarSetup
                     End If
                 End If
             Next CurrentTeam
-            gmk(tempShort) = BestInConf
+            iThreePointField(tempShort) = BestInConf
             PlayerList(BestInConf).ThreeContestant = True
-            gmf.AddNew()
-            gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-            gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-            gmf.Fields("Season").Value = League.SeasonID
-            gmf.Fields("AwardName").Value = "Long Distance Shootout Participant"
-            gmf.Update()
+            rsAllStarAwards.AddNew()
+            rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+            rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+            rsAllStarAwards.Fields("Season").Value = League.SeasonID
+            rsAllStarAwards.Fields("AwardName").Value = "Long Distance Shootout Participant"
+            rsAllStarAwards.Update()
         Next tempShort
 
         'ALL-STAR GAME STARTERS / CONF 1
@@ -386,15 +386,15 @@ Public Class CAllStarSetup
                     End If
                 End If
             Next CurrentTeam
-            gmi(tempShort) = BestInConf
+            iConf1AllStars(tempShort) = BestInConf
             PlayerList(BestInConf).AllStarStarter = True
             PlayerList(BestInConf).AllStarReserve = False
-            gmf.AddNew()
-            gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-            gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-            gmf.Fields("Season").Value = League.SeasonID
-            gmf.Fields("AwardName").Value = "All-Star Game Starter"
-            gmf.Update()
+            rsAllStarAwards.AddNew()
+            rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+            rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+            rsAllStarAwards.Fields("Season").Value = League.SeasonID
+            rsAllStarAwards.Fields("AwardName").Value = "All-Star Game Starter"
+            rsAllStarAwards.Update()
         Next tempShort
 
         For tempShort = 1 To 5
@@ -405,9 +405,9 @@ Public Class CAllStarSetup
                     If TeamList(PlayerList(CurrentTeam).TeamID).ConferenceID = 1 Then
                         DNP = True
                         ' This excludes the five starters and the earlier reserves. For position 3
-                        ' it checks gmi(1) to gmi(7) and stores the pick in gmi(8).
+                        ' it checks iConf1AllStars(1) to iConf1AllStars(7) and stores the pick in iConf1AllStars(8).
                         For k = 1 To 4 + tempShort
-                            If PlayerList(CurrentTeam).PlayerID = gmi(k) Then DNP = False
+                            If PlayerList(CurrentTeam).PlayerID = iConf1AllStars(k) Then DNP = False
                         Next k
                         If DNP Then
                             CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -419,15 +419,15 @@ Public Class CAllStarSetup
                     End If
                 End If
             Next CurrentTeam
-            gmi(5 + tempShort) = BestInConf
+            iConf1AllStars(5 + tempShort) = BestInConf
             PlayerList(BestInConf).AllStarStarter = False
             PlayerList(BestInConf).AllStarReserve = True
-            gmf.AddNew()
-            gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-            gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-            gmf.Fields("Season").Value = League.SeasonID
-            gmf.Fields("AwardName").Value = "All-Star Game Reserve"
-            gmf.Update()
+            rsAllStarAwards.AddNew()
+            rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+            rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+            rsAllStarAwards.Fields("Season").Value = League.SeasonID
+            rsAllStarAwards.Fields("AwardName").Value = "All-Star Game Reserve"
+            rsAllStarAwards.Update()
         Next tempShort
 
         For tempShort = 11 To 12
@@ -439,7 +439,7 @@ Public Class CAllStarSetup
                     If TeamList(PlayerList(CurrentTeam).TeamID).ConferenceID = 1 Then
                         DNP = True
                         For k = 1 To tempShort - 1
-                            If PlayerList(CurrentTeam).PlayerID = gmi(k) Then DNP = False
+                            If PlayerList(CurrentTeam).PlayerID = iConf1AllStars(k) Then DNP = False
                         Next k
                         If DNP Then
                             CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -451,20 +451,20 @@ Public Class CAllStarSetup
                     End If
                 End If
             Next CurrentTeam
-            gmi(tempShort) = BestInConf
+            iConf1AllStars(tempShort) = BestInConf
             PlayerList(BestInConf).AllStarStarter = False
             PlayerList(BestInConf).AllStarReserve = True
-            gmf.AddNew()
-            gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-            gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-            gmf.Fields("Season").Value = League.SeasonID
-            gmf.Fields("AwardName").Value = "All-Star Game Reserve"
-            gmf.Update()
+            rsAllStarAwards.AddNew()
+            rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+            rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+            rsAllStarAwards.Fields("Season").Value = League.SeasonID
+            rsAllStarAwards.Fields("AwardName").Value = "All-Star Game Reserve"
+            rsAllStarAwards.Update()
         Next tempShort
 
         'ALL-STAR GAME STARTERS / CONF 2
         For tempShort = 1 To 5
-            ' Conference 2 mirrors the conference 1 picks into gmj. Picks in one conference never
+            ' Conference 2 mirrors the conference 1 picks into iConf2AllStars. Picks in one conference never
             ' check the other. No all-star pick checks the rookie, sophomore or contest arrays, so
             ' one player can hold several honours.
             BestInConf = 0
@@ -480,15 +480,15 @@ Public Class CAllStarSetup
                     End If
                 End If
             Next CurrentTeam
-            gmj(tempShort) = BestInConf
+            iConf2AllStars(tempShort) = BestInConf
             PlayerList(BestInConf).AllStarStarter = True
             PlayerList(BestInConf).AllStarReserve = False
-            gmf.AddNew()
-            gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-            gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-            gmf.Fields("Season").Value = League.SeasonID
-            gmf.Fields("AwardName").Value = "All-Star Game Starter"
-            gmf.Update()
+            rsAllStarAwards.AddNew()
+            rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+            rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+            rsAllStarAwards.Fields("Season").Value = League.SeasonID
+            rsAllStarAwards.Fields("AwardName").Value = "All-Star Game Starter"
+            rsAllStarAwards.Update()
         Next tempShort
 
 
@@ -500,7 +500,7 @@ Public Class CAllStarSetup
                     If TeamList(PlayerList(CurrentTeam).TeamID).ConferenceID = 2 Then
                         DNP = True
                         For k = 1 To 4 + tempShort
-                            If PlayerList(CurrentTeam).PlayerID = gmj(k) Then DNP = False
+                            If PlayerList(CurrentTeam).PlayerID = iConf2AllStars(k) Then DNP = False
                         Next k
                         If DNP Then
                             CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -512,15 +512,15 @@ Public Class CAllStarSetup
                     End If
                 End If
             Next CurrentTeam
-            gmj(5 + tempShort) = BestInConf
+            iConf2AllStars(5 + tempShort) = BestInConf
             PlayerList(BestInConf).AllStarStarter = False
             PlayerList(BestInConf).AllStarReserve = True
-            gmf.AddNew()
-            gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-            gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-            gmf.Fields("Season").Value = League.SeasonID
-            gmf.Fields("AwardName").Value = "All-Star Game Reserve"
-            gmf.Update()
+            rsAllStarAwards.AddNew()
+            rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+            rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+            rsAllStarAwards.Fields("Season").Value = League.SeasonID
+            rsAllStarAwards.Fields("AwardName").Value = "All-Star Game Reserve"
+            rsAllStarAwards.Update()
         Next tempShort
 
         For tempShort = 11 To 12
@@ -531,7 +531,7 @@ Public Class CAllStarSetup
                     If TeamList(PlayerList(CurrentTeam).TeamID).ConferenceID = 2 Then
                         DNP = True
                         For k = 1 To tempShort - 1
-                            If PlayerList(CurrentTeam).PlayerID = gmj(k) Then DNP = False
+                            If PlayerList(CurrentTeam).PlayerID = iConf2AllStars(k) Then DNP = False
                         Next k
                         If DNP Then
                             CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
@@ -543,30 +543,30 @@ Public Class CAllStarSetup
                     End If
                 End If
             Next CurrentTeam
-            gmj(tempShort) = BestInConf
+            iConf2AllStars(tempShort) = BestInConf
             PlayerList(BestInConf).AllStarStarter = False
             PlayerList(BestInConf).AllStarReserve = True
-            gmf.AddNew()
-            gmf.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
-            gmf.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
-            gmf.Fields("Season").Value = League.SeasonID
-            gmf.Fields("AwardName").Value = "All-Star Game Reserve"
-            gmf.Update()
+            rsAllStarAwards.AddNew()
+            rsAllStarAwards.Fields("PlayerID").Value = PlayerList(BestInConf).UniqueID
+            rsAllStarAwards.Fields("PlayerName").Value = PlayerList(BestInConf).GetFirstName & " " & PlayerList(BestInConf).GetLastName
+            rsAllStarAwards.Fields("Season").Value = League.SeasonID
+            rsAllStarAwards.Fields("AwardName").Value = "All-Star Game Reserve"
+            rsAllStarAwards.Update()
         Next tempShort
 
         ' Each game's picks are copied into the summer teams in slot order, so the starters by
         ' position head both the roster and the depth chart. Teams 33 and 34 get the conference
         ' all-stars, 35 the rookies and 36 the sophomores.
         For k = 1 To 12
-            SummerTeamList(33).SetCurrentPlayers(gmi(k), k)
-            SummerTeamList(34).SetCurrentPlayers(gmj(k), k)
-            SummerTeamList(35).SetCurrentPlayers(gmg(k), k)
-            SummerTeamList(36).SetCurrentPlayers(gmh(k), k)
+            SummerTeamList(33).SetCurrentPlayers(iConf1AllStars(k), k)
+            SummerTeamList(34).SetCurrentPlayers(iConf2AllStars(k), k)
+            SummerTeamList(35).SetCurrentPlayers(iRookieGamePicks(k), k)
+            SummerTeamList(36).SetCurrentPlayers(iSophomoreGamePicks(k), k)
 
-            SummerTeamList(33).SetDepthChart(gmi(k), k)
-            SummerTeamList(34).SetDepthChart(gmj(k), k)
-            SummerTeamList(35).SetDepthChart(gmg(k), k)
-            SummerTeamList(36).SetDepthChart(gmh(k), k)
+            SummerTeamList(33).SetDepthChart(iConf1AllStars(k), k)
+            SummerTeamList(34).SetDepthChart(iConf2AllStars(k), k)
+            SummerTeamList(35).SetDepthChart(iRookieGamePicks(k), k)
+            SummerTeamList(36).SetDepthChart(iSophomoreGamePicks(k), k)
         Next k
         ' Each roster is declared full at 12 even where a slot holds 0.
         SummerTeamList(33).NumPlayers = 12
@@ -609,13 +609,13 @@ Public Class CAllStarSetup
         Finally
         ' The recordset is closed and released before its database, and both are released before
         ' the roster setup runs.
-            If gmf IsNot Nothing Then
-                gmf.Close()
-                Marshal.ReleaseComObject(gmf)
+            If rsAllStarAwards IsNot Nothing Then
+                rsAllStarAwards.Close()
+                Marshal.ReleaseComObject(rsAllStarAwards)
             End If
 
-            gme.Close()
-            Marshal.ReleaseComObject(gme)
+            dbAllStarSave.Close()
+            Marshal.ReleaseComObject(dbAllStarSave)
         End Try
 
         With RosterSetup
