@@ -4,7 +4,7 @@ Partial Public Class CRookieGen
     ''' Loads every row of the Rookies table in the draft pool file into RookieList and advances the
     ''' progress bar once per rookie.
     ''' </summary>
-    Private Sub grs()
+    Private Sub ImportDDSCBRookieData()
         Dim rkfDB As DAO.Database
         Dim oRookie As New clsRookie
 

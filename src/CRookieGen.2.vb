@@ -196,7 +196,7 @@ Partial Public Class CRookieGen
         End If
 
         'calc gh and qpoints
-        grq(tempRookie)
+        RookieRatings(tempRookie)
 
         'develop the player once for each year of experience
         If tempRookie.Experience > 0 Then
@@ -415,7 +415,7 @@ Partial Public Class CRookieGen
         End If
 
         'calc gh and qpoints
-        grq(tempRookie)
+        RookieRatings(tempRookie)
 
         'develop the player once for each year of experience
         If tempRookie.Experience > 0 Then

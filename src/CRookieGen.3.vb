@@ -359,8 +359,8 @@ Partial Public Class CRookieGen
 
             'talents
             'talents are ability to score (scoring), shooting, passing, ball-handling
-            grk = 0
-            grl = 0
+            m_iCredits = 0
+            m_dSkillBudget = 0
 
             ' This reuses i with new offsets. The offset for position 2 is negative, so that
             ' position's scoring is raised by 3.
@@ -384,43 +384,43 @@ Partial Public Class CRookieGen
                         ' 16% of 5star players can reach 2340 to 2839 credits, and the rest stay
                         ' within 2340 to 2589.
                         If iBonusChance <= 16 Then
-                            grk = CInt(Int(Rnd() * 500 + 2340))
+                            m_iCredits = CInt(Int(Rnd() * 500 + 2340))
                         Else
-                            grk = CInt(Int(Rnd() * 250 + 2340))
+                            m_iCredits = CInt(Int(Rnd() * 250 + 2340))
                         End If
 
                     Case "4.5star" 'Extremely rare (0.08%) supremely good players
                         .SetScoring(CShort(Int(Rnd() * 13 + 75 - i)), 2)
-                        grk = CInt(Int(Rnd() * 199 + 2140))
+                        m_iCredits = CInt(Int(Rnd() * 199 + 2140))
 
                     Case "4star" 'rare (2.5%) great players
                         .SetScoring(CShort(Int(Rnd() * 10 + 70 - i)), 2)
-                        grk = CInt(Int(Rnd() * 189 + 1950))
+                        m_iCredits = CInt(Int(Rnd() * 189 + 1950))
 
                     Case "3.5star" 'allconf class (3%)
                         .SetScoring(CShort(Int(Rnd() * 10 + 65 - i)), 2)
-                        grk = CInt(Int(Rnd() * 349 + 1600))
+                        m_iCredits = CInt(Int(Rnd() * 349 + 1600))
 
                     Case "3star" '(5%) allconf class
                         .SetScoring(CShort(Int(Rnd() * 10 + 60 - i)), 2)
-                        grk = CInt(Int(Rnd() * 349 + 1250))
+                        m_iCredits = CInt(Int(Rnd() * 349 + 1250))
 
                     Case "2.5star"  'above average players (11%)
                         .SetScoring(CShort(Int(Rnd() * 10 + 50 - i)), 2)
-                        grk = CInt(Int(Rnd() * 319 + 930))
+                        m_iCredits = CInt(Int(Rnd() * 319 + 930))
 
                     Case "2star"     'Average (15%) players
                         .SetScoring(CShort(Int(Rnd() * 5 + 45 - i)), 2)
-                        grk = CInt(Int(Rnd() * 299 + 630))
+                        m_iCredits = CInt(Int(Rnd() * 299 + 630))
 
                     Case "1.5star"
                         .SetScoring(CShort(Int(Rnd() * 7 + 40 - i)), 2)
-                        grk = CInt(Int(Rnd() * 259 + 370))
+                        m_iCredits = CInt(Int(Rnd() * 259 + 370))
 
                     Case "1star"
                         ' 1star scoring takes no position offset.
                         .SetScoring(CShort(Int(Rnd() * 12 + 30)), 2)
-                        grk = CInt(Int(Rnd() * 369 + 1))
+                        m_iCredits = CInt(Int(Rnd() * 369 + 1))
                 End Select
             ElseIf temp > 5 Then
                 Select Case PotentialStars
@@ -428,42 +428,42 @@ Partial Public Class CRookieGen
                         .SetScoring(CShort(Int(Rnd() * 20 + 75 - i)), 2)
                         iBonusChance = CShort((Int(Rnd() * 100) + 1) / 1)
                         If iBonusChance <= 16 Then
-                            grk = CInt(Int(Rnd() * 500 + 2340))
+                            m_iCredits = CInt(Int(Rnd() * 500 + 2340))
                         Else
-                            grk = CInt(Int(Rnd() * 250 + 2340))
+                            m_iCredits = CInt(Int(Rnd() * 250 + 2340))
                         End If
 
                     Case "4.5star" 'Extremely rare (0.08%) supremely good players
                         .SetScoring(CShort(Int(Rnd() * 8 + 77 - i)), 2)
-                        grk = CInt(Int(Rnd() * 199 + 2140))
+                        m_iCredits = CInt(Int(Rnd() * 199 + 2140))
 
                     Case "4star" 'rare (2.5%) great players
                         .SetScoring(CShort(Int(Rnd() * 5 + 68 - i)), 2)
-                        grk = CInt(Int(Rnd() * 189 + 1950))
+                        m_iCredits = CInt(Int(Rnd() * 189 + 1950))
 
                     Case "3.5star" 'allconf class (3%)
                         .SetScoring(CShort(Int(Rnd() * 10 + 60 - i)), 2)
-                        grk = CInt(Int(Rnd() * 349 + 1600))
+                        m_iCredits = CInt(Int(Rnd() * 349 + 1600))
 
                     Case "3star" '(5%) allconf class
                         .SetScoring(CShort(Int(Rnd() * 8 + 55 - i)), 2)
-                        grk = CInt(Int(Rnd() * 349 + 1250))
+                        m_iCredits = CInt(Int(Rnd() * 349 + 1250))
 
                     Case "2.5star"  'above average players (11%)
                         .SetScoring(CShort(Int(Rnd() * 10 + 48 - i)), 2)
-                        grk = CInt(Int(Rnd() * 319 + 930))
+                        m_iCredits = CInt(Int(Rnd() * 319 + 930))
 
                     Case "2star"     'Average (15%) players
                         .SetScoring(CShort(Int(Rnd() * 5 + 42 - i)), 2)
-                        grk = CInt(Int(Rnd() * 299 + 630))
+                        m_iCredits = CInt(Int(Rnd() * 299 + 630))
 
                     Case "1.5star"
                         .SetScoring(CShort(Int(Rnd() * 5 + 40 - i)), 2)
-                        grk = CInt(Int(Rnd() * 259 + 370))
+                        m_iCredits = CInt(Int(Rnd() * 259 + 370))
 
                     Case "1star"
                         .SetScoring(CShort(Int(Rnd() * 10 + 30)), 2)
-                        grk = CInt(Int(Rnd() * 369 + 1))
+                        m_iCredits = CInt(Int(Rnd() * 369 + 1))
                 End Select
             Else
                 Select Case PotentialStars
@@ -471,49 +471,49 @@ Partial Public Class CRookieGen
                         .SetScoring(CShort(Int(Rnd() * 20 + 65 - i)), 2)
                         iBonusChance = CShort((Int(Rnd() * 100) + 1) / 1)
                         If iBonusChance <= 16 Then
-                            grk = CInt(Int(Rnd() * 500 + 2340))
+                            m_iCredits = CInt(Int(Rnd() * 500 + 2340))
                         Else
-                            grk = CInt(Int(Rnd() * 250 + 2340))
+                            m_iCredits = CInt(Int(Rnd() * 250 + 2340))
                         End If
 
                     Case "4.5star" 'Extremely rare (0.08%) supremely good players
                         .SetScoring(CShort(Int(Rnd() * 15 + 65 - i)), 2)
-                        grk = CInt(Int(Rnd() * 199 + 2140))
+                        m_iCredits = CInt(Int(Rnd() * 199 + 2140))
 
                     Case "4star" 'rare (2.5%) great players
                         .SetScoring(CShort(Int(Rnd() * 10 + 63 - i)), 2)
-                        grk = CInt(Int(Rnd() * 189 + 1950))
+                        m_iCredits = CInt(Int(Rnd() * 189 + 1950))
 
                     Case "3.5star" 'allconf class (3%)
                         .SetScoring(CShort(Int(Rnd() * 10 + 55 - i)), 2)
-                        grk = CInt(Int(Rnd() * 349 + 1600))
+                        m_iCredits = CInt(Int(Rnd() * 349 + 1600))
 
                     Case "3star" '(5%) allconf class
                         .SetScoring(CShort(Int(Rnd() * 10 + 50 - i)), 2)
-                        grk = CInt(Int(Rnd() * 349 + 1250))
+                        m_iCredits = CInt(Int(Rnd() * 349 + 1250))
 
                     Case "2.5star"  'above average players (11%)
                         .SetScoring(CShort(Int(Rnd() * 15 + 30 - i)), 2)
-                        grk = CInt(Int(Rnd() * 319 + 930))
+                        m_iCredits = CInt(Int(Rnd() * 319 + 930))
 
                     Case "2star"     'Average (15%) players
                         ' From 2star down, this tier takes no position offset.
                         .SetScoring(CShort(Int(Rnd() * 10 + 30)), 2)
-                        grk = CInt(Int(Rnd() * 299 + 630))
+                        m_iCredits = CInt(Int(Rnd() * 299 + 630))
 
                     Case "1.5star"
                         .SetScoring(CShort(Int(Rnd() * 8 + 30)), 2)
-                        grk = CInt(Int(Rnd() * 259 + 370))
+                        m_iCredits = CInt(Int(Rnd() * 259 + 370))
 
                     Case "1star"
                         .SetScoring(CShort(Int(Rnd() * 5 + 30)), 2)
-                        grk = CInt(Int(Rnd() * 369 + 1))
+                        m_iCredits = CInt(Int(Rnd() * 369 + 1))
                 End Select
             End If
 
             ' The credit bands do not overlap: 1 to 369 for 1star, rising to 2340 to 2839 for
             ' 5star.
-            .Credits = grk
+            .Credits = m_iCredits
 
             ' This rolls 1 to 10. A result of 7 to 10 (40%) gives age 17 plus years played, and
             ' the rest give 18 plus years played. For example, a two-year player is 19 or 20.

@@ -1,10 +1,10 @@
 Partial Public Class CRookieGen
 
-    Private grk As Integer
-    Private grl As Double
-    Private grn As Double
-    Private gro As Double
-    Private grp As Double
+    Private m_iCredits As Integer
+    Private m_dSkillBudget As Double
+    Private m_dFGAverage As Double
+    Private m_dWeightedFGPct As Double
+    Private m_dFTPenalty As Double
 
     Public Sub PGGenerator(ByVal oRookie As clsRookie)
         Dim nIdx As Short, nRoll As Short, nPrefTotal As Short
@@ -273,30 +273,30 @@ Partial Public Class CRookieGen
             '-----Overall-----
 
             'ANNUAL OFFENSIVE VALUE
-            grn = (.GetScoring(2) - 20) / 4
+            m_dFGAverage = (.GetScoring(2) - 20) / 4
 
             'FGD, FGI, FGJ, FG3 and PREFERENCES only
-            gro = .GetFGD(2) / 100 * .GetPrefDunk(1) + .GetFGI(2) / 100 * (.GetPrefPost(1) + .GetPrefDrive(1) / 2) + .GetFGJ(2) / 100 * (.GetPrefJumper(1) + .GetPrefDrive(1) / 2) + .GetFG3(2) / 100 * .GetPrefPerim(1)
+            m_dWeightedFGPct = .GetFGD(2) / 100 * .GetPrefDunk(1) + .GetFGI(2) / 100 * (.GetPrefPost(1) + .GetPrefDrive(1) / 2) + .GetFGJ(2) / 100 * (.GetPrefJumper(1) + .GetPrefDrive(1) / 2) + .GetFG3(2) / 100 * .GetPrefPerim(1)
 
             'Handling
             If .GetHandling(2) >= 30 Then
                 ' Handling rolled above is always 50-77, which gives about 1.65 at 50 and about
                 ' -0.09 at 77.
-                CAAA1 = 3 - (.GetHandling(2) - 29) / 70 * 4.5
+                m_dHandlingPenalty = 3 - (.GetHandling(2) - 29) / 70 * 4.5
             Else
-                CAAA1 = 3
+                m_dHandlingPenalty = 3
             End If
 
             'FT, DrawFoul
-            grp = (100 - .GetFT(2)) / 100 * ((.GetScoring(2) - 20) * 0.06 + .GetDrawFoul(2) * 0.22)
+            m_dFTPenalty = (100 - .GetFT(2)) / 100 * ((.GetScoring(2) - 20) * 0.06 + .GetDrawFoul(2) * 0.22)
 
             'Overall
-            BAAAA = (100 - gro) / 100 * grn
+            m_dMissedFGPenalty = (100 - m_dWeightedFGPct) / 100 * m_dFGAverage
 
-            ' grk is read here but never assigned in this method, so the overall uses whatever
+            ' m_iCredits is read here but never assigned in this method, so the overall uses whatever
             ' value the field holds at the time of the call. The scoring term takes off 30 at
             ' scoring 100, and 0 at scoring 30.
-            grl = grk / 82 - (.GetScoring(2) - 30) / 70 * 30 + (CAAA1 + grp + BAAAA)
+            m_dSkillBudget = m_iCredits / 82 - (.GetScoring(2) - 30) / 70 * 30 + (m_dHandlingPenalty + m_dFTPenalty + m_dMissedFGPenalty)
 
             '-----Other Yearly Stats-----
 
@@ -330,15 +330,15 @@ Partial Public Class CRookieGen
             Loop Until nIdx > 5
 
             'OReb 70
-            .SetOReb(Int(nShare(1) / 100 * grl / 4.5 * 70 + 30), 2)
+            .SetOReb(Int(nShare(1) / 100 * m_dSkillBudget / 4.5 * 70 + 30), 2)
             'DReb 70
-            .SetDReb(Int(nShare(2) / 100 * grl / 11 * 70 + 30), 2)
+            .SetDReb(Int(nShare(2) / 100 * m_dSkillBudget / 11 * 70 + 30), 2)
             'Blocks 70
-            .SetBlock(Int(nShare(3) / 100 * grl / 3.5 * 70 + 30), 2)
+            .SetBlock(Int(nShare(3) / 100 * m_dSkillBudget / 3.5 * 70 + 30), 2)
             'Steals 70
-            .SetSteal(Int(nShare(4) / 100 * grl / 3 * 70 + 30), 2)
+            .SetSteal(Int(nShare(4) / 100 * m_dSkillBudget / 3 * 70 + 30), 2)
             'Passing 70
-            .SetPassing(Int(nShare(5) / 100 * grl / 11 * 70 + 30), 2)
+            .SetPassing(Int(nShare(5) / 100 * m_dSkillBudget / 11 * 70 + 30), 2)
 
             'Max values
             'check oreb

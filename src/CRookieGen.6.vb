@@ -253,25 +253,25 @@ Partial Public Class CRookieGen
             End If
 
 
-            ' Scoring is only read here, so it must be set before this call. Draw foul and grl
+            ' Scoring is only read here, so it must be set before this call. Draw foul and m_dSkillBudget
             ' both depend on it.
-            grn = (.GetScoring(2) - 20) / 4
+            m_dFGAverage = (.GetScoring(2) - 20) / 4
             ' This is the expected FG% weighted by shot mix, with drives split half inside and
             ' half jumper. Because the preferences sum to 100, the result stays between 0 and 100.
-            gro = .GetFGD(2) / 100 * .GetPrefDunk(1) + .GetFGI(2) / 100 * (.GetPrefPost(1) + .GetPrefDrive(1) / 2) + .GetFGJ(2) / 100 * (.GetPrefJumper(1) + .GetPrefDrive(1) / 2) + .GetFG3(2) / 100 * .GetPrefPerim(1)
+            m_dWeightedFGPct = .GetFGD(2) / 100 * .GetPrefDunk(1) + .GetFGI(2) / 100 * (.GetPrefPost(1) + .GetPrefDrive(1) / 2) + .GetFGJ(2) / 100 * (.GetPrefJumper(1) + .GetPrefDrive(1) / 2) + .GetFG3(2) / 100 * .GetPrefPerim(1)
             If .GetHandling(2) >= 30 Then
                 ' Handling set above is at least 40, so this branch always applies here. Handling
                 ' 40 gives about 2.29, and 99 gives -1.5.
-                CAAA1 = 3 - ((.GetHandling(2) - 29) / 70 * 4.5)
+                m_dHandlingPenalty = 3 - ((.GetHandling(2) - 29) / 70 * 4.5)
             Else
-                CAAA1 = 3
+                m_dHandlingPenalty = 3
             End If
-            grp = ((100 - .GetFT(2)) / 100) * ((.GetScoring(2) - 20) * 0.06 + (.GetDrawFoul(2) * 0.22))
+            m_dFTPenalty = ((100 - .GetFT(2)) / 100) * ((.GetScoring(2) - 20) * 0.06 + (.GetDrawFoul(2) * 0.22))
 
-            BAAAA = ((100 - gro) / 100) * grn
-            ' grl is the skill budget shared out below. Higher scoring lowers it. grk is only read
-            ' in this sub. Int floors, so grl can be negative.
-            grl = Int(grk / 82 - (.GetScoring(2) - 30) / 70 * 30 + (CAAA1 + grp + BAAAA))
+            m_dMissedFGPenalty = ((100 - m_dWeightedFGPct) / 100) * m_dFGAverage
+            ' m_dSkillBudget is the skill budget shared out below. Higher scoring lowers it. m_iCredits is only read
+            ' in this sub. Int floors, so m_dSkillBudget can be negative.
+            m_dSkillBudget = Int(m_iCredits / 82 - (.GetScoring(2) - 30) / 70 * 30 + (m_dHandlingPenalty + m_dFTPenalty + m_dMissedFGPenalty))
 
             ' Index 0 is unused. gra(6) accumulates the total, so it must start at 0.
             Dim nums As Int16
@@ -293,14 +293,14 @@ Partial Public Class CRookieGen
                 gra(nums) = Int((gra(nums) / gra(6)) * 100)
             Next
 
-            ' Each rating is its share of grl over a per-stat divisor, scaled by 70 above a base
-            ' of 30. Example: share 20 and grl 10 give 20/100*10/4.5*70+30, which is 61.
-            .SetOReb(Int(gra(1) / 100 * grl / 4.5 * 70 + 30), 2)
-            .SetDReb(Int(gra(2) / 100 * grl / 11 * 70 + 30), 2)
-            .SetBlock(Int(gra(3) / 100 * grl / 3.5 * 70 + 30), 2)
-            .SetSteal(Int(gra(4) / 100 * grl / 3 * 70 + 30), 2)
-            .SetPassing(Int(gra(5) / 100 * grl / 11 * 70 + 30), 2)
-            ' Only upper caps are applied. A low or negative grl gives ratings at or below 30.
+            ' Each rating is its share of m_dSkillBudget over a per-stat divisor, scaled by 70 above a base
+            ' of 30. Example: share 20 and m_dSkillBudget 10 give 20/100*10/4.5*70+30, which is 61.
+            .SetOReb(Int(gra(1) / 100 * m_dSkillBudget / 4.5 * 70 + 30), 2)
+            .SetDReb(Int(gra(2) / 100 * m_dSkillBudget / 11 * 70 + 30), 2)
+            .SetBlock(Int(gra(3) / 100 * m_dSkillBudget / 3.5 * 70 + 30), 2)
+            .SetSteal(Int(gra(4) / 100 * m_dSkillBudget / 3 * 70 + 30), 2)
+            .SetPassing(Int(gra(5) / 100 * m_dSkillBudget / 11 * 70 + 30), 2)
+            ' Only upper caps are applied. A low or negative m_dSkillBudget gives ratings at or below 30.
             If .GetOReb(2) > 70 Then
                 .SetOReb(70, 2)
             End If

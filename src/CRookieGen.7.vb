@@ -296,24 +296,24 @@ Partial Public Class CRookieGen
 
         ' Now tweak the two main composite ratings
         ' Scoring
-        grn = (oPlayer.GetScoring(2) - 20) / 4
+        m_dFGAverage = (oPlayer.GetScoring(2) - 20) / 4
 
         ' Defense
-        gro = ((oPlayer.GetFGD(2) / 100) * (oPlayer.GetPrefDunk(1))) + ((oPlayer.GetFGI(2) / 100) * ((oPlayer.GetPrefPost(1)) + (oPlayer.GetPrefDrive(1) / 2))) + ((oPlayer.GetFGJ(2) / 100) * (oPlayer.GetPrefJumper(1) + oPlayer.GetPrefDrive(1) / 2)) + ((oPlayer.GetFG3(2) / 100) * (oPlayer.GetPrefPerim(1)))
+        m_dWeightedFGPct = ((oPlayer.GetFGD(2) / 100) * (oPlayer.GetPrefDunk(1))) + ((oPlayer.GetFGI(2) / 100) * ((oPlayer.GetPrefPost(1)) + (oPlayer.GetPrefDrive(1) / 2))) + ((oPlayer.GetFGJ(2) / 100) * (oPlayer.GetPrefJumper(1) + oPlayer.GetPrefDrive(1) / 2)) + ((oPlayer.GetFG3(2) / 100) * (oPlayer.GetPrefPerim(1)))
         If oPlayer.GetHandling(2) >= 30 Then
             ' Example: handling 64 gives 3 - 35/70*4.5 = 0.75; handling 99 gives -1.5.
-            CAAA1 = 3 - ((oPlayer.GetHandling(2) - 29) / 70 * 4.5)
-        Else : CAAA1 = 3
+            m_dHandlingPenalty = 3 - ((oPlayer.GetHandling(2) - 29) / 70 * 4.5)
+        Else : m_dHandlingPenalty = 3
         End If
         ' Example: FT 75, Scoring 50, DrawFoul 15 gives 0.25 * (30*0.06 + 15*0.22) = 1.275.
-        grp = ((100 - oPlayer.GetFT(2)) / 100 * ((oPlayer.GetScoring(2) - 20) * 0.06 + oPlayer.GetDrawFoul(2) * 0.22))
-        ' Because the preferences total 100, gro is a preference-weighted average of the four
+        m_dFTPenalty = ((100 - oPlayer.GetFT(2)) / 100 * ((oPlayer.GetScoring(2) - 20) * 0.06 + oPlayer.GetDrawFoul(2) * 0.22))
+        ' Because the preferences total 100, m_dWeightedFGPct is a preference-weighted average of the four
         ' field goal percentages, with drive split half inside and half jumper.
-        BAAAA = ((100 - gro) / 100) * grn
+        m_dMissedFGPenalty = ((100 - m_dWeightedFGPct) / 100) * m_dFGAverage
 
-        ' Each 70 points of Scoring above 30 lowers grl by 30, and a negative grl pulls every
+        ' Each 70 points of Scoring above 30 lowers m_dSkillBudget by 30, and a negative m_dSkillBudget pulls every
         ' attribute below 30.
-        grl = Int((grk / 82) - ((oPlayer.GetScoring(2) - 30) / 70) * 30 + (CAAA1 + grp + BAAAA))
+        m_dSkillBudget = Int((m_iCredits / 82) - ((oPlayer.GetScoring(2) - 30) / 70) * 30 + (m_dHandlingPenalty + m_dFTPenalty + m_dMissedFGPenalty))
 
         ' Now generate the Tendencies
 
@@ -351,13 +351,13 @@ Partial Public Class CRookieGen
         '*****************************
         '
         'Oreb
-        oPlayer.SetOReb(Int(Tend(1) / 100 * grl / 4.5 * 70 + 30), 2)
-        ' Each attribute is its tendency share of grl over a fixed divisor, mapped onto a 30-point
+        oPlayer.SetOReb(Int(Tend(1) / 100 * m_dSkillBudget / 4.5 * 70 + 30), 2)
+        ' Each attribute is its tendency share of m_dSkillBudget over a fixed divisor, mapped onto a 30-point
         ' base with a 70-point range.
-        oPlayer.SetDReb(Int(Tend(2) / 100 * grl / 11 * 70 + 30), 2)
-        oPlayer.SetBlock(Int(Tend(3) / 100 * grl / 3.5 * 70 + 30), 2)
-        oPlayer.SetSteal(Int(Tend(4) / 100 * grl / 3 * 70 + 30), 2)
-        oPlayer.SetPassing(Int(Tend(5) / 100 * grl / 11 * 70 + 30), 2)
+        oPlayer.SetDReb(Int(Tend(2) / 100 * m_dSkillBudget / 11 * 70 + 30), 2)
+        oPlayer.SetBlock(Int(Tend(3) / 100 * m_dSkillBudget / 3.5 * 70 + 30), 2)
+        oPlayer.SetSteal(Int(Tend(4) / 100 * m_dSkillBudget / 3 * 70 + 30), 2)
+        oPlayer.SetPassing(Int(Tend(5) / 100 * m_dSkillBudget / 11 * 70 + 30), 2)
 
         ' Place a cap on them
         If oPlayer.GetOReb(2) > 100 Then oPlayer.SetOReb(100, 2)

@@ -4,7 +4,7 @@ Partial Public Class CRookieGen
     ''' Derives current ratings (level 1) from potentials (level 2), then sets the playable
     ''' positions and the scouting cost in Credits. The Rnd draws make results differ between calls.
     ''' </summary>
-    Private Sub grq(ByVal oRookie As clsRookie)
+    Private Sub RookieRatings(ByVal oRookie As clsRookie)
         Dim scoreBase, shotPct, assistValue, blockValue, missedShotValue, pointsValue, reboundValue, stealValue, turnoverValue, foulValue As Double
         Dim factor(2) As Double
         Dim defenseBonus As Short
@@ -177,7 +177,7 @@ Partial Public Class CRookieGen
             i = 0
         End With
     End Sub
-    Private Sub grr()
+    Private Sub ImportRookieData()
         Dim db As Database
         Dim o As New clsRookie
         ' The draft pool file is opened exclusive and read-only.

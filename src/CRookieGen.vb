@@ -8,8 +8,8 @@ Private m_dValue2 As Double
 Private m_dValue3 As Double
 Private m_dValue4 As Double
 'local variable(s) to hold property value(s)
-Private BAAAA As Double
-Private CAAA1 As Double
+Private m_dMissedFGPenalty As Double
+Private m_dHandlingPenalty As Double
 ''' <summary>
 ''' Fills the draft pool by generating or importing rookies, adds foreign prospects, sets up
 ''' computer-run rosters and then starts the new season.
@@ -87,7 +87,7 @@ Public Sub Initialize(ByVal bImport As Boolean)
         iProgress = 0
 
         ' Only the record count is read here, as the progress total; the pool file is closed again
-        ' before grr runs.
+        ' before ImportRookieData runs.
         db1 = modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\DraftPool.rkf", True, True)
 
         rs1 = db1.OpenRecordset("Rookies")
@@ -109,7 +109,7 @@ Public Sub Initialize(ByVal bImport As Boolean)
         RookieList = Nothing
         RookieList = New clsRookieList
 
-        Call grr()
+        Call ImportRookieData()
 
         If League.UseForeign = True Then
             For iCount = 1 To 20
@@ -185,7 +185,7 @@ Public Sub InitDDSCB()
     RookieList = Nothing
     RookieList = New clsRookieList
 
-    Call grs()
+    Call ImportDDSCBRookieData()
 
     If League.GameDate = 364 Then
         If League.UseForeign = True Then
@@ -381,7 +381,7 @@ Public Sub CreateRookie(ByVal iPos As Short, ByVal iYear As Short)
     Else
         CGenerator(r)
     End If
-    Call grq(r)
+    Call RookieRatings(r)
 
     ' Develops once per year of experience, so older classes arrive further along.
     If r.Experience > 0 Then
