@@ -39,12 +39,12 @@ Partial Public Class CEuroGen
             ' for that team share one contract length.
             ContYears = CShort(Int(Rnd() * 4) + 1)
 
-            ' This loop runs once, so CoachID is 1 for the GM. Both gtn and the slot-2 scaling
+            ' This loop runs once, so CoachID is 1 for the GM. Both GetStaffLevel and the slot-2 scaling
             ' below see 1.
             For CoachID = 1 To 1
                 If (TeamList.Item(TeamID).GMID = 0) Then
                     ' Create a GM for TeamID
-                    LevelCL = gtn(TeamList.Item(TeamID).Overall, CoachID)
+                    LevelCL = GetStaffLevel(TeamList.Item(TeamID).Overall, CoachID)
                     ' The ID is the position this person will take once added to
                     ' NonPlayerList. It holds only while nothing else joins the list between
                     ' here and the Add at the end of this block.
@@ -204,7 +204,7 @@ Partial Public Class CEuroGen
                         .SetStrategy(20, 1)
                         .SetEvalPot(20, 1)
 
-                        ' Whatever gtn returned above 100 is the budget for the five skills. A
+                        ' Whatever GetStaffLevel returned above 100 is the budget for the five skills. A
                         ' result below 100 makes the budget negative: the branches below then
                         ' pull skills under 20, and the percentage split is skipped.
                         LevelCL -= 100
@@ -536,12 +536,12 @@ Partial Public Class CEuroGen
                 End If
             Next
 
-            ' Four coach slots. The slot number becomes CoachLevel and goes into gtn, so each
+            ' Four coach slots. The slot number becomes CoachLevel and goes into GetStaffLevel, so each
             ' slot is sized separately from the same team Overall.
             For CoachID = 1 To 4
                 If (TeamList.Item(TeamID).GetCoachID(CoachID) = 0) Then
                     ' Create a Coach for TeamID
-                    LevelCL = gtn(TeamList.Item(TeamID).Overall, CoachID)
+                    LevelCL = GetStaffLevel(TeamList.Item(TeamID).Overall, CoachID)
                     ' Same ID rule as for the GM: the position after this Add must equal CCur.
                     CCur = NonPlayerList.Count + 1
 
@@ -680,7 +680,7 @@ Partial Public Class CEuroGen
                             Marshal.ReleaseComObject(rsCountries)
                         End While
 
-                        ' Same budget scheme as for the GM. Only the gtn input and the slot-2
+                        ' Same budget scheme as for the GM. Only the GetStaffLevel input and the slot-2
                         ' range differ by slot.
                         .SetEvalDef(20, 1)
                         .SetDevPlayer(20, 1)
@@ -688,7 +688,7 @@ Partial Public Class CEuroGen
                         .SetStrategy(20, 1)
                         .SetEvalPot(20, 1)
 
-                        ' A lower-slot coach whose gtn result is under 100 goes negative here
+                        ' A lower-slot coach whose GetStaffLevel result is under 100 goes negative here
                         ' and ends with skills below 20.
                         LevelCL -= 100
                         iTest = CShort(Int(Rnd() * 100) + 1)
@@ -966,10 +966,10 @@ Partial Public Class CEuroGen
         ' Builds 48 unattached GMs. TeamID here only counts and picks the country by block. It
         ' is never stored, since the person's TeamID is set to 0.
         For TeamID = 1 To 48
-            ' The level input is −9 to 70. It goes to gtn in place of a team Overall, always
+            ' The level input is −9 to 70. It goes to GetStaffLevel in place of a team Overall, always
             ' with slot 2.
             iTest = CShort(Int(Rnd() * 80) + 1 - 10)
-            LevelCL = gtn(iTest, 2)
+            LevelCL = GetStaffLevel(iTest, 2)
 
             ' The blocks give each country 2 to 4 of the 48 GMs. Ids 1, 6, 10 and 21 to 24 are
             ' never used, so only the ids listed need name rows.
@@ -1142,7 +1142,7 @@ Partial Public Class CEuroGen
                 .SetStrategy(20, 1)
                 .SetEvalPot(20, 1)
 
-                ' A gtn result under 100 is likely for inputs near the bottom of −9 to 70.
+                ' A GetStaffLevel result under 100 is likely for inputs near the bottom of −9 to 70.
                 ' Those GMs end below 20 on several skills.
                 LevelCL -= 100
                 iTest = CShort(Int(Rnd() * 100) + 1)
@@ -1402,9 +1402,9 @@ Partial Public Class CEuroGen
         ' 1. Of 130, 44 get level 4 and 43 each get levels 2 and 3.
         CoachID = 4
         For TeamID = 1 To 130
-            ' Same −9 to 70 input as the pool GMs, but gtn gets the rotating level.
+            ' Same −9 to 70 input as the pool GMs, but GetStaffLevel gets the rotating level.
             iTest = CShort(Int(Rnd() * 80) + 1 - 10)
-            LevelCL = gtn(iTest, CoachID)
+            LevelCL = GetStaffLevel(iTest, CoachID)
 
             ' Weights per 1,000 rolls: Canada 14, Croatia 28, Czech 14, Denmark 28, Finland
             ' 111, France 69, Germany 83, Italy 42, Latvia 111, Lithuania 28, Netherlands 28,

@@ -257,7 +257,7 @@ Partial Public Class CEuroGen
         DB.Close()
         Marshal.ReleaseComObject(DB)
         ' The order is: base ratings from PlayerGenerator, then the position generator, then
-        ' gtm, then the yearly development passes. The first argument is Age - 17,
+        ' GetSkillsandAbilities, then the yearly development passes. The first argument is Age - 17,
         ' which ranges from -1 to 3 for non-veterans and 0 to 14 for veterans.
         GeneratorResult = PlayerGenerator(CShort(NewMember.Age - 17), NewMember, GenLevel)
         If PosID = 1 Then
@@ -270,7 +270,7 @@ Partial Public Class CEuroGen
             PFGenerator(NewMember)
         Else : CGenerator(NewMember)
         End If
-        gtm(NewMember)
+        GetSkillsandAbilities(NewMember)
         If NewMember.GetExperience(2) > 0 = True Then
             ' Development runs once per year of experience, up to five. For example, 12 years
             ' gives 5 passes. VarCollegeSearch can be reused as the counter because the jersey

@@ -406,10 +406,10 @@ Partial Public Class CEuroGen
                 .SetBballIQ(Int(Rnd() * 25) + 55 - iScoring, 2)
             End If
 
-            ' gth and gti are not declared in this function, so they keep their values between
+            ' m_iEuroCredits and m_dEuroSkillBudget are not declared in this function, so they keep their values between
             ' calls. Both start from 0 here.
-            gth = 0
-            gti = 0
+            m_iEuroCredits = 0
+            m_dEuroSkillBudget = 0
 
             ' iScoring now holds a per-position offset that is subtracted from scoring. Position 1
             ' loses 4, position 5 loses 8 and position 2 gains 3, and every other position gets 0.
@@ -436,7 +436,7 @@ Partial Public Class CEuroGen
 
 
             ' Rolls of 90-100 (11%) take the high scoring ranges, 6-89 (84%) the middle ones and
-            ' 1-5 (5%) the low ones. The gth range for a title is the same in all three branches.
+            ' 1-5 (5%) the low ones. The m_iEuroCredits range for a title is the same in all three branches.
             If iRndofStar >= 90 Then          'defines if the player scoring is qey to high
 
                 Select Case (sPlayerTitle)
@@ -444,60 +444,60 @@ Partial Public Class CEuroGen
                     Case "5star"
 
                         .SetScoring(CInt(Int(Rnd() * 20 + 80 - iScoring)), 2)
-                        ' A 5 star gets the wider gth range 2340-3599 with 16% chance, otherwise
+                        ' A 5 star gets the wider m_iEuroCredits range 2340-3599 with 16% chance, otherwise
                         ' 2340-2999.
                         iPer = Int(Rnd() * 100) + 1
 
                         If iPer <= 16 Then
 
-                            gth = CInt(Int(Rnd() * 1260 + 2340))
+                            m_iEuroCredits = CInt(Int(Rnd() * 1260 + 2340))
 
                         Else
 
-                            gth = CInt(Int(Rnd() * 660 + 2340))
+                            m_iEuroCredits = CInt(Int(Rnd() * 660 + 2340))
 
                         End If
 
                     Case "4.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 13 + 75 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 199 + 2140))
+                        m_iEuroCredits = CInt(Int(Rnd() * 199 + 2140))
 
                     Case "4star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 70 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 189 + 1950))
+                        m_iEuroCredits = CInt(Int(Rnd() * 189 + 1950))
 
                     Case "3.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 65 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 349 + 1600))
+                        m_iEuroCredits = CInt(Int(Rnd() * 349 + 1600))
 
                     Case "3star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 60 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 349 + 1250))
+                        m_iEuroCredits = CInt(Int(Rnd() * 349 + 1250))
 
                     Case "2.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 50 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 319 + 930))
+                        m_iEuroCredits = CInt(Int(Rnd() * 319 + 930))
 
                     Case "2star"
 
                         .SetScoring(CInt(Int(Rnd() * 5 + 45 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 299 + 630))
+                        m_iEuroCredits = CInt(Int(Rnd() * 299 + 630))
 
                     Case "1.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 7 + 40 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 259 + 370))
+                        m_iEuroCredits = CInt(Int(Rnd() * 259 + 370))
 
                     Case "1star"
 
                         ' "1star" scoring ignores the position offset in every branch.
                         .SetScoring(CInt(Int(Rnd() * 12 + 30)), 2)
-                        gth = CInt(Int(Rnd() * 369 + 1))
+                        m_iEuroCredits = CInt(Int(Rnd() * 369 + 1))
 
                 End Select
 
@@ -512,11 +512,11 @@ Partial Public Class CEuroGen
                         iPer = Int(Rnd() * 100) + 1
                         If iPer <= 16 Then
 
-                            gth = CInt(Int(Rnd() * 1260 + 2340))
+                            m_iEuroCredits = CInt(Int(Rnd() * 1260 + 2340))
 
                         Else
 
-                            gth = CInt(Int(Rnd() * 660 + 2340))
+                            m_iEuroCredits = CInt(Int(Rnd() * 660 + 2340))
 
                         End If
 
@@ -524,42 +524,42 @@ Partial Public Class CEuroGen
                     Case "4.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 8 + 77 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 199 + 2140))
+                        m_iEuroCredits = CInt(Int(Rnd() * 199 + 2140))
 
                     Case "4star"
 
                         .SetScoring(CInt(Int(Rnd() * 5 + 68 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 189 + 1950))
+                        m_iEuroCredits = CInt(Int(Rnd() * 189 + 1950))
 
                     Case "3.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 60 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 349 + 1600))
+                        m_iEuroCredits = CInt(Int(Rnd() * 349 + 1600))
 
                     Case "3star"
 
                         .SetScoring(CInt(Int(Rnd() * 8 + 55 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 349 + 1250))
+                        m_iEuroCredits = CInt(Int(Rnd() * 349 + 1250))
 
                     Case "2.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 48 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 319 + 930))
+                        m_iEuroCredits = CInt(Int(Rnd() * 319 + 930))
 
                     Case "2star"
 
                         .SetScoring(CInt(Int(Rnd() * 5 + 42 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 299 + 630))
+                        m_iEuroCredits = CInt(Int(Rnd() * 299 + 630))
 
                     Case "1.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 5 + 40 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 259 + 370))
+                        m_iEuroCredits = CInt(Int(Rnd() * 259 + 370))
 
                     Case "1star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 30)), 2)
-                        gth = CInt(Int(Rnd() * 369 + 1))
+                        m_iEuroCredits = CInt(Int(Rnd() * 369 + 1))
 
                 End Select
 
@@ -574,56 +574,56 @@ Partial Public Class CEuroGen
                         iPer = Int(Rnd() * 100) + 1
                         If iPer <= 16 Then
 
-                            gth = CInt(Int(Rnd() * 1260 + 2340))
+                            m_iEuroCredits = CInt(Int(Rnd() * 1260 + 2340))
 
                         Else
 
-                            gth = CInt(Int(Rnd() * 660 + 2340))
+                            m_iEuroCredits = CInt(Int(Rnd() * 660 + 2340))
 
                         End If
 
                     Case "4.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 15 + 65 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 199 + 2140))
+                        m_iEuroCredits = CInt(Int(Rnd() * 199 + 2140))
 
                     Case "4star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 63 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 189 + 1950))
+                        m_iEuroCredits = CInt(Int(Rnd() * 189 + 1950))
 
                     Case "3.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 55 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 349 + 1600))
+                        m_iEuroCredits = CInt(Int(Rnd() * 349 + 1600))
 
                     Case "3star"
 
                         .SetScoring(CInt(Int(Rnd() * 10 + 50 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 349 + 1250))
+                        m_iEuroCredits = CInt(Int(Rnd() * 349 + 1250))
 
                     Case "2.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 15 + 30 - iScoring)), 2)
-                        gth = CInt(Int(Rnd() * 319 + 930))
+                        m_iEuroCredits = CInt(Int(Rnd() * 319 + 930))
 
                     Case "2star"
 
                         ' In this low branch "2star" and "1.5star" also ignore the position
                         ' offset.
                         .SetScoring(CInt(Int(Rnd() * 10 + 30)), 2)
-                        gth = CInt(Int(Rnd() * 299 + 630))
+                        m_iEuroCredits = CInt(Int(Rnd() * 299 + 630))
 
 
                     Case "1.5star"
 
                         .SetScoring(CInt(Int(Rnd() * 8 + 30)), 2)
-                        gth = CInt(Int(Rnd() * 259 + 370))
+                        m_iEuroCredits = CInt(Int(Rnd() * 259 + 370))
 
                     Case "1star"
 
                         .SetScoring(CInt(Int(Rnd() * 5 + 30)), 2)
-                        gth = CInt(Int(Rnd() * 369 + 1))
+                        m_iEuroCredits = CInt(Int(Rnd() * 369 + 1))
 
                 End Select
 
@@ -632,24 +632,24 @@ Partial Public Class CEuroGen
 
             ' Only a 5 star draw can exceed 3000. Centres above it lose a flat 200, and the rest
             ' keep 93%, so 2000 becomes 1860. Right after this block the scoring value S is folded
-            ' in as gth - ((S-30)/70*2460 - (S/20+2.3)*82). S of 100 takes off 1861.4, S of 65
+            ' in as m_iEuroCredits - ((S-30)/70*2460 - (S/20+2.3)*82). S of 100 takes off 1861.4, S of 65
             ' takes off 774.9 and S of 30 adds 311.6, and CInt rounds the result. That step reads
             ' the scoring through GetScoring(2), so it must stay after the Select Case that calls
             ' SetScoring.
             If .Position = 5 Then        'defines the 3 points percentage for the centers
-                If gth > 3000 Then
-                    gth = gth - 200
+                If m_iEuroCredits > 3000 Then
+                    m_iEuroCredits = m_iEuroCredits - 200
                 Else
-                    gth = CInt(Int(gth * 0.93))
+                    m_iEuroCredits = CInt(Int(m_iEuroCredits * 0.93))
                 End If
             End If
 
             'now evaluates the percentage of the player based on his shooting skill.
             'it has endpoints of 2460 for 100 shooting and 82 for 1. the nonlinear 
-            'function is iqdif = gth - *((iqval -30)/70 *2460 - (iqval/20 +2.3) *82)
+            'function is iqdif = m_iEuroCredits - *((iqval -30)/70 *2460 - (iqval/20 +2.3) *82)
             '* currently "*" is 2 in order to have the above mentioned endpoints
 
-            gth = CInt(gth - (((.GetScoring(2) - 30) / 70 * 2460) - ((.GetScoring(2) / 20 + 2.3) * 82)))
+            m_iEuroCredits = CInt(m_iEuroCredits - (((.GetScoring(2) - 30) / 70 * 2460) - ((.GetScoring(2) / 20 + 2.3) * 82)))
 
             'now evaluates the percentage of the player based on his defense capabilities
             'each player that defence > 85 loses 15 3 point percentage for each point 
@@ -657,11 +657,11 @@ Partial Public Class CEuroGen
             If .GetDefender(2) >= 85 Then
                 ' The drop is a flat 200 plus 15 for each point over 85, so defence 85 costs 200
                 ' and defence 99 costs 410.
-                gth = gth - (200 + (.GetDefender(2) - 85) * 15)
+                m_iEuroCredits = m_iEuroCredits - (200 + (.GetDefender(2) - 85) * 15)
             End If
 
-            ' Scales the shooting value down by 82, so a gth of 1640 gives 20.
-            gti = gth / 82
+            ' Scales the shooting value down by 82, so a m_iEuroCredits of 1640 gives 20.
+            m_dEuroSkillBudget = m_iEuroCredits / 82
 
         End With
         ' The title is one of nine strings from "1star" to "5star" in half steps.

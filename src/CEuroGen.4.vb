@@ -1,6 +1,6 @@
 Imports Microsoft.VisualBasic
 Partial Public Class CEuroGen
-    Private gti As Double
+    Private m_dEuroSkillBudget As Double
 #Region " European Player Generator "
     Public Sub PGGenerator(ByVal oPlayer As clsPlayer)
 
@@ -228,14 +228,14 @@ Partial Public Class CEuroGen
             TotType(z) = Int((TotType(z) / TotType(6)) * 100)
         Next
 
-        ' Each rating is 30 plus its share of gti, divided by a per-stat constant and scaled by
-        ' 70. With share 10 and gti 45, OReb = Int(0.1*45/4.5*70 + 30) = 100. No upper bound is
-        ' applied here, and a gti of 0 leaves all five at 30.
-        Call x.SetOReb(Int(((TotType(1) / 100) * gti / 4.5 * 70) + 30), 2)
-        Call x.SetDReb(Int(((TotType(2) / 100) * gti / 11 * 70) + 30), 2)
-        Call x.SetBlock(Int(((TotType(3) / 100) * gti / 3.5 * 70) + 30), 2)
-        Call x.SetSteal(Int(((TotType(4) / 100) * gti / 3 * 70) + 30), 2)
-        Call x.SetPassing(Int(((TotType(5) / 100) * gti / 11 * 70) + 30), 2)
+        ' Each rating is 30 plus its share of m_dEuroSkillBudget, divided by a per-stat constant and scaled by
+        ' 70. With share 10 and m_dEuroSkillBudget 45, OReb = Int(0.1*45/4.5*70 + 30) = 100. No upper bound is
+        ' applied here, and a m_dEuroSkillBudget of 0 leaves all five at 30.
+        Call x.SetOReb(Int(((TotType(1) / 100) * m_dEuroSkillBudget / 4.5 * 70) + 30), 2)
+        Call x.SetDReb(Int(((TotType(2) / 100) * m_dEuroSkillBudget / 11 * 70) + 30), 2)
+        Call x.SetBlock(Int(((TotType(3) / 100) * m_dEuroSkillBudget / 3.5 * 70) + 30), 2)
+        Call x.SetSteal(Int(((TotType(4) / 100) * m_dEuroSkillBudget / 3 * 70) + 30), 2)
+        Call x.SetPassing(Int(((TotType(5) / 100) * m_dEuroSkillBudget / 11 * 70) + 30), 2)
         i = Int(Rnd() * 100) + 1
         If i <= 10 Then
             Call x.SetHandling(Int(Rnd() * 6) + 50, 2)

@@ -238,13 +238,13 @@ Partial Public Class CEuroGen
 			ByTemp(z) = CShort(Int(((ByTemp(z) / ByTemp(6)) * 100)))
 		Next z
 
-		' The rating is share/100 * gti / divisor * 70 + 30. For example, with a 20% share and gti
+		' The rating is share/100 * m_dEuroSkillBudget / divisor * 70 + 30. For example, with a 20% share and m_dEuroSkillBudget
 		' 4.5, Int(0.2 * 4.5 / 4.5 * 70 + 30) = 44.
-		Call p.SetOReb(CShort(Int(((ByTemp(1) / 100) * gti / 4.5 * 70 + 30))), 2)
-		Call p.SetDReb(CShort(Int(((ByTemp(2) / 100) * gti / 11 * 70 + 30))), 2)
-		Call p.SetBlock(CShort(Int(((ByTemp(3) / 100) * gti / 3.5 * 70 + 30))), 2)
-		Call p.SetSteal(CShort(Int(((ByTemp(4) / 100) * gti / 3 * 70 + 30))), 2)
-		Call p.SetPassing(CShort(Int(((ByTemp(5) / 100) * gti / 11 * 70 + 30))), 2)
+		Call p.SetOReb(CShort(Int(((ByTemp(1) / 100) * m_dEuroSkillBudget / 4.5 * 70 + 30))), 2)
+		Call p.SetDReb(CShort(Int(((ByTemp(2) / 100) * m_dEuroSkillBudget / 11 * 70 + 30))), 2)
+		Call p.SetBlock(CShort(Int(((ByTemp(3) / 100) * m_dEuroSkillBudget / 3.5 * 70 + 30))), 2)
+		Call p.SetSteal(CShort(Int(((ByTemp(4) / 100) * m_dEuroSkillBudget / 3 * 70 + 30))), 2)
+		Call p.SetPassing(CShort(Int(((ByTemp(5) / 100) * m_dEuroSkillBudget / 11 * 70 + 30))), 2)
 
 		i = CShort(Int(Rnd() * 100) + 1)
 		If i <= 5 Then

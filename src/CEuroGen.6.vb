@@ -237,14 +237,14 @@ Partial Public Class CEuroGen
                 RebCat(i) = Int(CDbl(RebCat(i)) / CDbl(RebCat(6)) * 100)
             Next i
 
-            ' Each rating is 30 plus 70 times the share times gti over a per-category divisor. For
-            ' example, with an offensive share of 20 and gti of 4.5, the result is 0.2 * 4.5 / 4.5
-            ' * 70 + 30 = 44. When gti is 0, all five ratings are 30.
-            .SetOReb(Int(RebCat(1) / 100 * gti / 4.5 * 70 + 30), Enum_Side.iAway)
-            .SetDReb(Int(RebCat(2) / 100 * gti / 11 * 70 + 30), Enum_Side.iAway)
-            .SetBlock(Int(RebCat(3) / 100 * gti / 3.5 * 70 + 30), Enum_Side.iAway)
-            .SetSteal(Int(RebCat(4) / 100 * gti / 3 * 70 + 30), Enum_Side.iAway)
-            .SetPassing(Int(RebCat(5) / 100 * gti / 11 * 70 + 30), Enum_Side.iAway)
+            ' Each rating is 30 plus 70 times the share times m_dEuroSkillBudget over a per-category divisor. For
+            ' example, with an offensive share of 20 and m_dEuroSkillBudget of 4.5, the result is 0.2 * 4.5 / 4.5
+            ' * 70 + 30 = 44. When m_dEuroSkillBudget is 0, all five ratings are 30.
+            .SetOReb(Int(RebCat(1) / 100 * m_dEuroSkillBudget / 4.5 * 70 + 30), Enum_Side.iAway)
+            .SetDReb(Int(RebCat(2) / 100 * m_dEuroSkillBudget / 11 * 70 + 30), Enum_Side.iAway)
+            .SetBlock(Int(RebCat(3) / 100 * m_dEuroSkillBudget / 3.5 * 70 + 30), Enum_Side.iAway)
+            .SetSteal(Int(RebCat(4) / 100 * m_dEuroSkillBudget / 3 * 70 + 30), Enum_Side.iAway)
+            .SetPassing(Int(RebCat(5) / 100 * m_dEuroSkillBudget / 11 * 70 + 30), Enum_Side.iAway)
             k = Int(Rnd * 100) + 1
             If k <= 10 Then
                 .SetHandling(Int(Rnd * 3) + 40, Enum_Side.iAway)

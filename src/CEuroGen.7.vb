@@ -277,15 +277,15 @@ Partial Public Class CEuroGen
 			qual(i) = CShort(Int(qual(i) / qual(6) * 100))
 		Next 
 		
-		'APPLY gti
-		curPlayer.SetOReb(CShort(Int(qual(1) / 100 * gti / 4.5 * 70 + 30) ), 2)
-		' Each rating is 30 plus up to 70, scaled by the share and by gti over a per-stat divisor.
-		' For example, qual(2) = 40 and gti = 11 gives 40/100*11/11*70+30 = 58. gti is not
-		' assigned in this method, and with gti 0 all five ratings are 30.
-		curPlayer.SetDReb(CShort(Int(qual(2) / 100 * gti / 11 * 70 + 30) ), 2)
-		curPlayer.SetBlock(CShort(Int(qual(3) / 100 * gti / 3.5 * 70 + 30) ), 2)
-		curPlayer.SetSteal(CShort(Int(qual(4) / 100 * gti / 3 * 70 + 30) ), 2)
-		curPlayer.SetPassing(CShort(Int(qual(5) / 100 * gti / 11 * 70 + 30) ), 2)
+		'APPLY m_dEuroSkillBudget
+		curPlayer.SetOReb(CShort(Int(qual(1) / 100 * m_dEuroSkillBudget / 4.5 * 70 + 30) ), 2)
+		' Each rating is 30 plus up to 70, scaled by the share and by m_dEuroSkillBudget over a per-stat divisor.
+		' For example, qual(2) = 40 and m_dEuroSkillBudget = 11 gives 40/100*11/11*70+30 = 58. m_dEuroSkillBudget is not
+		' assigned in this method, and with m_dEuroSkillBudget 0 all five ratings are 30.
+		curPlayer.SetDReb(CShort(Int(qual(2) / 100 * m_dEuroSkillBudget / 11 * 70 + 30) ), 2)
+		curPlayer.SetBlock(CShort(Int(qual(3) / 100 * m_dEuroSkillBudget / 3.5 * 70 + 30) ), 2)
+		curPlayer.SetSteal(CShort(Int(qual(4) / 100 * m_dEuroSkillBudget / 3 * 70 + 30) ), 2)
+		curPlayer.SetPassing(CShort(Int(qual(5) / 100 * m_dEuroSkillBudget / 11 * 70 + 30) ), 2)
 		
 		'HANDLING
 		temp = CShort(Int(Rnd(1) * 100) + 1)

@@ -228,14 +228,14 @@ Partial Public Class CEuroGen
                 ' under 100.
                 o(rese) = Int(o(rese) / o(6) * 100)
             Next rese
-            ' Each rating is 30 plus the weight's share of gti over a per-stat divisor, times 70.
-            ' For example, o(2) = 50 with gti 11 gives 50/100*11/11*70+30 = 65. With gti at zero,
+            ' Each rating is 30 plus the weight's share of m_dEuroSkillBudget over a per-stat divisor, times 70.
+            ' For example, o(2) = 50 with m_dEuroSkillBudget 11 gives 50/100*11/11*70+30 = 65. With m_dEuroSkillBudget at zero,
             ' all five ratings come out as 30.
-            .SetOReb(Int(o(1) / 100 * gti / 4.5 * 70 + 30), 2)
-            .SetDReb(Int(o(2) / 100 * gti / 11 * 70 + 30), 2)
-            .SetBlock(Int(o(3) / 100 * gti / 3.5 * 70 + 30), 2)
-            .SetSteal(Int(o(4) / 100 * gti / 3 * 70 + 30), 2)
-            .SetPassing(Int(o(5) / 100 * gti / 11 * 70 + 30), 2)
+            .SetOReb(Int(o(1) / 100 * m_dEuroSkillBudget / 4.5 * 70 + 30), 2)
+            .SetDReb(Int(o(2) / 100 * m_dEuroSkillBudget / 11 * 70 + 30), 2)
+            .SetBlock(Int(o(3) / 100 * m_dEuroSkillBudget / 3.5 * 70 + 30), 2)
+            .SetSteal(Int(o(4) / 100 * m_dEuroSkillBudget / 3 * 70 + 30), 2)
+            .SetPassing(Int(o(5) / 100 * m_dEuroSkillBudget / 11 * 70 + 30), 2)
             i = Int(Rnd() * 100) + 1
             If i <= 5 Then
                 .SetHandling(Int(Rnd() * 6) + 30, 2)

@@ -8,7 +8,7 @@ Partial Public Class CEuroGen
     ''' Assigns eligible positions, derives current ratings (slot 1) from potential (slot 2), then
     ''' sets Credits. Potential is the input and is capped and floored here too.
     ''' </summary>
-    Private Sub gtm(ByVal e As clsPlayer)
+    Private Sub GetSkillsandAbilities(ByVal oPlayer As clsPlayer)
         Dim i As Double
         Dim j As Double
         Dim x As Double
@@ -26,7 +26,7 @@ Partial Public Class CEuroGen
         Dim tp As Integer
         Dim ep As Clsplayer
 
-        ep = e 'just a smaller label to write
+        ep = oPlayer 'just a smaller label to write
 
 
         'set positions
@@ -299,7 +299,7 @@ Partial Public Class CEuroGen
             'calculate the contract value
 
             tp = 0
-            ' Same valuation as gtm, but it runs on the developed current ratings.
+            ' Same valuation as GetSkillsandAbilities, but it runs on the developed current ratings.
             rnd_Renamed = CShort(Int(Rnd() * 20) - 10)
 
             i = (.GetScoring(2) - 20) / 4

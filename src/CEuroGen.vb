@@ -1,5 +1,5 @@
 Partial Public Class CEuroGen
-    Private gth As Integer
+    Private m_iEuroCredits As Integer
     Private mRating As Double
     Private mIndex As Short
 
@@ -321,7 +321,7 @@ Partial Public Class CEuroGen
             CGenerator(p)
         End If
         ' Get Skills and Ability Ratings
-        gtm(p)
+        GetSkillsandAbilities(p)
 
         ' Get Player Development if experienced
         If p.GetExperience(2) > 0 Then
