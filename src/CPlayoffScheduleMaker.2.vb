@@ -1,11 +1,11 @@
 Partial Public Class CPlayoffScheduleMaker
 
     ''' <summary>
-    ''' Orders one group of tied teams that starts at position i. When e = 1 it works on
-    ''' TempAFCRank and TempAFCPodID; any other e uses TempNFCRank and TempNFCPodID. j chooses the
+    ''' Orders one group of tied teams that starts at position i. When iConf = 1 it works on
+    ''' TempAFCRank and TempAFCPodID; any other iConf uses TempNFCRank and TempNFCPodID. j chooses the
     ''' scope and the tiebreakers that follow. Any j other than 1, 2 or 3 changes nothing, not even a.
     ''' </summary>
-    Private Sub hat(ByVal e As Short, ByVal i As Short, ByVal j As Short)
+    Private Sub AFLTieBreaker(ByVal iConf As Short, ByVal i As Short, ByVal j As Short)
 
         Dim h As Short
         Dim f As Short
@@ -39,7 +39,7 @@ Partial Public Class CPlayoffScheduleMaker
         'Check to see whether there are teams still tied
         If j = 1 Then
             k = League.NumTeams
-            If e = 1 Then
+            If iConf = 1 Then
 
                 ' The scan covers entries 1 to NumTeams / 2. With 32 teams that is 1 to 16.
                 For b = 1 To (k / 2)
@@ -122,7 +122,7 @@ Partial Public Class CPlayoffScheduleMaker
                             End If
                         Next c
                     Next d
-                    ' Same head-to-head result handling as the e = 1 branch, applied to TempNFCPodID.
+                    ' Same head-to-head result handling as the iConf = 1 branch, applied to TempNFCPodID.
                     If h > g Then
                         switch = True
                     ElseIf h < g Then
@@ -139,7 +139,7 @@ Partial Public Class CPlayoffScheduleMaker
 
             'This will be used to break ties of division winners
 
-            If e = 1 Then
+            If iConf = 1 Then
                 ' Reached for groups of three or more and for a two-team tie that head-to-head
                 ' left even. It is also reached when f = 1, because switch starts False.
                 If f > 2 Or switch = False Then
@@ -284,7 +284,7 @@ Partial Public Class CPlayoffScheduleMaker
                 End If
             Else
 
-                ' Same stages as the e = 1 branch (conference wins, then division wins, then
+                ' Same stages as the iConf = 1 branch (conference wins, then division wins, then
                 ' points), applied to TempNFCPodID.
                 If f > 2 Or switch = False Then
                     For b = 0 To f - 1
@@ -416,11 +416,11 @@ Partial Public Class CPlayoffScheduleMaker
         ElseIf j = 2 Then
 
 
-            ' This scope always scans 16 entries. Only e = 1 is handled: head-to-head, then
-            ' division wins, then points, with conference wins not used. For any other e, f stays
+            ' This scope always scans 16 entries. Only iConf = 1 is handled: head-to-head, then
+            ' division wins, then points, with conference wins not used. For any other iConf, f stays
             ' 1 and a does not change.
             k = 16
-            If e = 1 Then
+            If iConf = 1 Then
                 For b = 1 To 16
                     If TempAFCRank(b) = TempAFCRank(i) And i <> b Then
                         f = f + 1
@@ -464,7 +464,7 @@ Partial Public Class CPlayoffScheduleMaker
             End If
 
 
-            If e = 1 Then
+            If iConf = 1 Then
                 If f > 2 Or switch = False Then
 
                     For b = 0 To f - 1
@@ -556,10 +556,10 @@ Partial Public Class CPlayoffScheduleMaker
             ' a grows by f - 1, so it is unchanged when there is no tie.
             a = a + f - 1
         ElseIf j = 3 Then
-            ' This scope scans 8 entries. For e = 1 it uses only head-to-head and then points
+            ' This scope scans 8 entries. For iConf = 1 it uses only head-to-head and then points
             ' scored.
             k = 8
-            If e = 1 Then
+            If iConf = 1 Then
                 For b = 1 To 8
                     If TempAFCRank(b) = TempAFCRank(i) And i <> b Then
                         f = f + 1
@@ -604,7 +604,7 @@ Partial Public Class CPlayoffScheduleMaker
                 End If
             End If
 
-            If e = 1 Then
+            If iConf = 1 Then
                 If f > 2 Or switch = False Then
 
                     ' Points scored are the only key after head-to-head in this scope.

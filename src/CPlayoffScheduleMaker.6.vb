@@ -1,6 +1,6 @@
 Partial Public Class CPlayoffScheduleMaker
     ''' <summary>
-    ''' Only days 206, 262, 282, 290 and 316 change the schedule, plus the hax call on days 287 and
+    ''' Only days 206, 262, 282, 290 and 316 change the schedule, plus the RemoveConfChampGames call on days 287 and
     ''' 289. Any other GameDate returns without change. Cup teams are TeamList items 49 to 120, and
     ''' EuroComp 1 and EuroComp 2 are drawn and scheduled separately.
     ''' </summary>
@@ -781,7 +781,7 @@ Partial Public Class CPlayoffScheduleMaker
         ' Days 287 and 289 match no branch and no reset above, so this call is the only effect on
         ' those days.
         If League.GameDate = 287 Or League.GameDate = 289 Then
-            hax()
+            RemoveConfChampGames()
             Exit Sub
         End If
 

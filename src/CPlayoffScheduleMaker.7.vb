@@ -3,7 +3,7 @@ Partial Public Class CPlayoffScheduleMaker
     ''' <summary>
     ''' Runs only on game dates 282, 287 and 289; on any other date the schedule is left unchanged.
     ''' </summary>
-    Private Sub hax()
+    Private Sub RemoveConfChampGames()
         Dim h, t As Short
         Dim i, j, k As Short
 

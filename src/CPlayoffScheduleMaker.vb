@@ -141,7 +141,7 @@ Partial Public Class CPlayoffScheduleMaker
                 max = -1
                 ' Starting at -1 lets a zero-win team still be picked, and taken entries are
                 ' marked -1 so they never win again. The strict comparison keeps the lower index
-                ' on equal wins, so TeamList order decides ties until hat runs.
+                ' on equal wins, so TeamList order decides ties until AFLTieBreaker runs.
                 For j = 1 To 16
                     If (TempRank(j) > max) Then
                         max = TempRank(j)
@@ -196,13 +196,13 @@ Partial Public Class CPlayoffScheduleMaker
                 ' ID 0 marks an empty slot, so no tie-break runs for it. Each check compares seed
                 ' i with seed i+1, so seed 8 is compared with seed 9.
                 If TempAFCPodID(i) <> 0 Then
-                    If TempAFCRank(i) = TempAFCRank(i + 1) Then Call hat(1, i, iLg)
+                    If TempAFCRank(i) = TempAFCRank(i + 1) Then Call AFLTieBreaker(1, i, iLg)
                 End If
             Next
 
             For i = 1 To 8
                 If TempNFCPodID(i) <> 0 Then
-                    If TempNFCRank(i) = TempNFCRank(i + 1) Then Call hat(2, i, iLg)
+                    If TempNFCRank(i) = TempNFCRank(i + 1) Then Call AFLTieBreaker(2, i, iLg)
                 End If
             Next
 
@@ -424,7 +424,7 @@ Partial Public Class CPlayoffScheduleMaker
             ' check for ties in all byes/top-seeds
             For i = 1 To 6
                 If (TempAFCPodID(i) <> 0) Then
-                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call hat(1, i, iLg)
+                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call AFLTieBreaker(1, i, iLg)
                 End If
             Next
 
@@ -529,7 +529,7 @@ Partial Public Class CPlayoffScheduleMaker
             ' check for ties in all byes/top-seeds
             For i = 1 To 4
                 If (TempAFCPodID(i) <> 0) Then
-                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call hat(1, i, iLg)
+                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call AFLTieBreaker(1, i, iLg)
                 End If
             Next
 
