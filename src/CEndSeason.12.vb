@@ -9,7 +9,7 @@ Partial Public Class CEndSeason
     ''' against league career records 1, 2 and 3. The totals come only from SeasonStats in the
     ''' working save, so every season row for the player is counted.
     ''' </summary>
-    Private Sub CAAA1(ByVal e As Short)
+    Private Sub EndPlayerCareerRecords(ByVal e As Short)
         Dim d1 As DAO.Database
         Dim i As Short
         Dim x As Double

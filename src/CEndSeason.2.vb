@@ -591,7 +591,7 @@ Partial Public Class CEndSeason
         SuggestionList = Nothing
         SuggestionList = New clsSuggestionList
 
-        CAA9()
+        ProcessRetirements()
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
         Mgr_Coach_moves()

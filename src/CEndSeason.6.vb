@@ -10,7 +10,7 @@ Partial Public Class CEndSeason
     ''' freed slot is refilled with a new random coach. Third, inactive flags and the rosters of
     ''' teams 33 to 48 are reset.
     ''' </summary>
-    Private Sub CAA9()
+    Private Sub ProcessRetirements()
         Dim FirstName As String
         Dim LastName As String
         Dim Country As String
@@ -363,7 +363,7 @@ Partial Public Class CEndSeason
                 db.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(db)
 
-                CAAA1(PlayerList.Item(X).PlayerID)
+                EndPlayerCareerRecords(PlayerList.Item(X).PlayerID)
 
                 ' The award lookup matches on the full name, so it must run before the name is
                 ' overwritten with "rookie" at 413.
