@@ -1,12 +1,12 @@
 Public Class clsTeamList
 
-    Private gmv As New Collection
+    Private colTeams As New Collection
 
     Default Public ReadOnly Property Item(ByVal Index As Object) As clsTeam
         Get
         ' Positions start at 1; an absent key or position yields Nothing, not an error.
         On Error GoTo L0
-        Item = gmv.Item(Index)
+        Item = colTeams.Item(Index)
 Fin:
         Exit Property
 L0:
@@ -18,16 +18,16 @@ L0:
     Public Sub Add(ByVal oTeam As clsTeam)
 
         ' Adding a duplicate TeamID raises an error.
-        gmv.Add(oTeam, oTeam.TeamID)
+        colTeams.Add(oTeam, oTeam.TeamID)
 
     End Sub
 
     Public Function Count() As Short
-        Count = gmv.Count
+        Count = colTeams.Count
     End Function
 
     Public Sub Delete(ByVal Index As Object)
-        gmv.Remove(Index)
+        colTeams.Remove(Index)
     End Sub
 
 End Class
