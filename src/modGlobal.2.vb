@@ -965,8 +965,8 @@ Partial Module modGlobal
             End If
 
         ElseIf League.GameDate = 6 Then
-            ' gmx runs before the day 6 notices on both paths.
-            gmx()
+            ' SetupMockDraft runs before the day 6 notices on both paths.
+            SetupMockDraft()
             If League.IsMPLeague Then
                 'coach hiring email
                 For iCounter = 1 To NonPlayerList.Count()
@@ -1644,8 +1644,8 @@ Partial Module modGlobal
             End If
 
         ElseIf League.GameDate = 13 Then
-            ' gmy runs before the day 13 notices.
-            gmy()
+            ' PrepareSummerLeague runs before the day 13 notices.
+            PrepareSummerLeague()
             strFileName = My.Application.Info.DirectoryPath & "\saves\commish.coa"
             DAODBEngine_definst.SetOption(62, 15000)
             MyCOAEndDB1 = DAODBEngine_definst.OpenDatabase(strFileName, True, False, ";pwd=YOUR_DB_PASSWORD")

@@ -6,7 +6,7 @@ Imports DAO
 Imports ESELLERATECONTROL365Lib
 Partial Module modGlobal
 
-    Private Sub gmx() 'do mock draft initialization
+    Private Sub SetupMockDraft() 'do mock draft initialization
         Dim ActiveDB As DAO.Database
         Dim MockRS As DAO.Recordset
         Dim x, i, y, z, gma, iRand As Short
@@ -105,7 +105,7 @@ Partial Module modGlobal
                                 ' are not changed here.
                                 ipt = CalcPOTCredits(y)
                                 iInCred = .Credits
-                                iRand = gna()
+                                iRand = RollPercent()
 
                                 'put in some variance
                                 If iInCred > 100 And ipt > 100 Then 'not a minimum guy
@@ -130,7 +130,7 @@ Partial Module modGlobal
                                         If iInCred >= 2340 Then
                                             .SetScoutedCredits(5, 2)
                                         ElseIf iInCred < 2340 And iInCred >= 1950 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             ' A lower roll means a correct read, so a larger i
                                             ' raises the hit rate. For example, with i = 70 the
                                             ' hit chance here is a roll of 90 or less.
@@ -140,28 +140,28 @@ Partial Module modGlobal
                                                 .SetScoutedCredits(5, 2)
                                             End If
                                         ElseIf iInCred < 1950 And iInCred >= 1250 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i + 10 Then
                                                 .SetScoutedCredits(3, 2)
                                             Else
                                                 .SetScoutedCredits(4, 2)
                                             End If
                                         ElseIf iInCred < 1250 And iInCred >= 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i Then
                                                 .SetScoutedCredits(2, 2)
                                             Else
                                                 .SetScoutedCredits(3, 2)
                                             End If
                                         ElseIf iInCred < 630 And iInCred >= 1 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i Then
                                                 .SetScoutedCredits(1, 2)
                                             Else
                                                 .SetScoutedCredits(2, 2)
                                             End If
                                         ElseIf iInCred < 1 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i - 5 Then
                                                 .SetScoutedCredits(0, 2)
                                             Else
@@ -171,35 +171,35 @@ Partial Module modGlobal
 
 
                                         If ipt >= 2340 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma + 20 Then
                                                 .SetScoutedPotential(5, 2)
                                             Else
                                                 .SetScoutedPotential(4, 2)
                                             End If
                                         ElseIf ipt < 2340 And ipt >= 1950 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma + 20 Then
                                                 .SetScoutedPotential(4, 2)
                                             Else
                                                 .SetScoutedPotential(5, 2)
                                             End If
                                         ElseIf ipt < 1950 And ipt >= 1250 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma + 10 Then
                                                 .SetScoutedPotential(3, 2)
                                             Else
                                                 .SetScoutedPotential(4, 2)
                                             End If
                                         ElseIf ipt < 1250 And ipt >= 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma Then
                                                 .SetScoutedPotential(2, 2)
                                             Else
                                                 .SetScoutedPotential(3, 2)
                                             End If
                                         ElseIf ipt < 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma - 5 Then
                                                 .SetScoutedPotential(1, 2)
                                             Else
@@ -210,35 +210,35 @@ Partial Module modGlobal
                                         If iInCred >= 2340 Then
                                             .SetScoutedCredits(5, 2)
                                         ElseIf iInCred < 2340 And iInCred >= 1950 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i + 10 Then
                                                 .SetScoutedCredits(4, 2)
                                             Else
                                                 .SetScoutedCredits(5, 2)
                                             End If
                                         ElseIf iInCred < 1950 And iInCred >= 1250 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i Then
                                                 .SetScoutedCredits(3, 2)
                                             Else
                                                 .SetScoutedCredits(4, 2)
                                             End If
                                         ElseIf iInCred < 1250 And iInCred >= 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i - 5 Then
                                                 .SetScoutedCredits(2, 2)
                                             Else
                                                 .SetScoutedCredits(3, 2)
                                             End If
                                         ElseIf iInCred < 630 And iInCred >= 1 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i - 5 Then
                                                 .SetScoutedCredits(1, 2)
                                             Else
                                                 .SetScoutedCredits(2, 2)
                                             End If
                                         ElseIf iInCred < 1 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= i - 5 Then
                                                 .SetScoutedCredits(0, 2)
                                             Else
@@ -248,35 +248,35 @@ Partial Module modGlobal
 
 
                                         If ipt >= 2340 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma + 20 Then
                                                 .SetScoutedPotential(5, 2)
                                             Else
                                                 .SetScoutedPotential(4, 2)
                                             End If
                                         ElseIf ipt < 2340 And ipt >= 1950 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma + 10 Then
                                                 .SetScoutedPotential(4, 2)
                                             Else
                                                 .SetScoutedPotential(5, 2)
                                             End If
                                         ElseIf ipt < 1950 And ipt >= 1250 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma Then
                                                 .SetScoutedPotential(3, 2)
                                             Else
                                                 .SetScoutedPotential(4, 2)
                                             End If
                                         ElseIf ipt < 1250 And ipt >= 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma Then
                                                 .SetScoutedPotential(2, 2)
                                             Else
                                                 .SetScoutedPotential(3, 2)
                                             End If
                                         ElseIf ipt < 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= gma - 5 Then
                                                 .SetScoutedPotential(1, 2)
                                             Else
@@ -288,35 +288,35 @@ Partial Module modGlobal
                                     If iInCred >= 2340 Then
                                         .SetScoutedCredits(5, 2)
                                     ElseIf iInCred < 2340 And iInCred >= 1950 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i + 25 Then
                                             .SetScoutedCredits(4, 2)
                                         Else
                                             .SetScoutedCredits(5, 2)
                                         End If
                                     ElseIf iInCred < 1950 And iInCred >= 1250 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i + 15 Then
                                             .SetScoutedCredits(3, 2)
                                         Else
                                             .SetScoutedCredits(4, 2)
                                         End If
                                     ElseIf iInCred < 1250 And iInCred >= 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i + 5 Then
                                             .SetScoutedCredits(2, 2)
                                         Else
                                             .SetScoutedCredits(3, 2)
                                         End If
                                     ElseIf iInCred < 630 And iInCred >= 1 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i Then
                                             .SetScoutedCredits(1, 2)
                                         Else
                                             .SetScoutedCredits(2, 2)
                                         End If
                                     ElseIf iInCred < 1 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i Then
                                             .SetScoutedCredits(0, 2)
                                         Else
@@ -326,35 +326,35 @@ Partial Module modGlobal
 
 
                                     If ipt >= 2340 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma + 25 Then
                                             .SetScoutedPotential(5, 2)
                                         Else
                                             .SetScoutedPotential(4, 2)
                                         End If
                                     ElseIf ipt < 2340 And ipt >= 1950 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma + 25 Then
                                             .SetScoutedPotential(4, 2)
                                         Else
                                             .SetScoutedPotential(5, 2)
                                         End If
                                     ElseIf ipt < 1950 And ipt >= 1250 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma + 15 Then
                                             .SetScoutedPotential(3, 2)
                                         Else
                                             .SetScoutedPotential(4, 2)
                                         End If
                                     ElseIf ipt < 1250 And ipt >= 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma + 5 Then
                                             .SetScoutedPotential(2, 2)
                                         Else
                                             .SetScoutedPotential(3, 2)
                                         End If
                                     ElseIf ipt < 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma Then
                                             .SetScoutedPotential(1, 2)
                                         Else
@@ -365,35 +365,35 @@ Partial Module modGlobal
                                     If iInCred >= 2340 Then
                                         .SetScoutedCredits(5, 2)
                                     ElseIf iInCred < 2340 And iInCred >= 1950 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i + 20 Then
                                             .SetScoutedCredits(4, 2)
                                         Else
                                             .SetScoutedCredits(5, 2)
                                         End If
                                     ElseIf iInCred < 1950 And iInCred >= 1250 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i + 10 Then
                                             .SetScoutedCredits(3, 2)
                                         Else
                                             .SetScoutedCredits(4, 2)
                                         End If
                                     ElseIf iInCred < 1250 And iInCred >= 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i Then
                                             .SetScoutedCredits(2, 2)
                                         Else
                                             .SetScoutedCredits(3, 2)
                                         End If
                                     ElseIf iInCred < 630 And iInCred >= 1 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i Then
                                             .SetScoutedCredits(1, 2)
                                         Else
                                             .SetScoutedCredits(2, 2)
                                         End If
                                     ElseIf iInCred < 1 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= i - 5 Then
                                             .SetScoutedCredits(0, 2)
                                         Else
@@ -403,35 +403,35 @@ Partial Module modGlobal
 
 
                                     If ipt >= 2340 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma + 20 Then
                                             .SetScoutedPotential(5, 2)
                                         Else
                                             .SetScoutedPotential(4, 2)
                                         End If
                                     ElseIf ipt < 2340 And ipt >= 1950 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma + 20 Then
                                             .SetScoutedPotential(4, 2)
                                         Else
                                             .SetScoutedPotential(5, 2)
                                         End If
                                     ElseIf ipt < 1950 And ipt >= 1250 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma + 10 Then
                                             .SetScoutedPotential(3, 2)
                                         Else
                                             .SetScoutedPotential(4, 2)
                                         End If
                                     ElseIf ipt < 1250 And ipt >= 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma Then
                                             .SetScoutedPotential(2, 2)
                                         Else
                                             .SetScoutedPotential(3, 2)
                                         End If
                                     ElseIf ipt < 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= gma - 5 Then
                                             .SetScoutedPotential(1, 2)
                                         Else
@@ -446,7 +446,7 @@ Partial Module modGlobal
                                 ' shift. These shifts feed only the index-1 ratings below, because
                                 ' the index-2 ratings are already set.
                                 If .BoomYear = 1 Then
-                                    iRand = gna()
+                                    iRand = RollPercent()
                                     If iRand <= 80 Then
                                         iInCred = iInCred - 200
                                         ipt = ipt - 200
@@ -455,7 +455,7 @@ Partial Module modGlobal
                                         ipt = ipt - 400
                                     End If
                                 ElseIf .BustYear = 1 Then
-                                    iRand = gna()
+                                    iRand = RollPercent()
                                     If iRand <= 80 Then
                                         iInCred = iInCred + 200
                                         ipt = ipt + 200
@@ -480,35 +480,35 @@ Partial Module modGlobal
                                         If iInCred >= 2340 Then
                                             .SetScoutedCredits(5, 1)
                                         ElseIf iInCred < 2340 And iInCred >= 1950 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 90 Then
                                                 .SetScoutedCredits(4, 1)
                                             Else
                                                 .SetScoutedCredits(5, 1)
                                             End If
                                         ElseIf iInCred < 1950 And iInCred >= 1250 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 80 Then
                                                 .SetScoutedCredits(3, 1)
                                             Else
                                                 .SetScoutedCredits(4, 1)
                                             End If
                                         ElseIf iInCred < 1250 And iInCred >= 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 70 Then
                                                 .SetScoutedCredits(2, 1)
                                             Else
                                                 .SetScoutedCredits(3, 1)
                                             End If
                                         ElseIf iInCred < 630 And iInCred >= 1 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 65 Then
                                                 .SetScoutedCredits(1, 1)
                                             Else
                                                 .SetScoutedCredits(2, 1)
                                             End If
                                         ElseIf iInCred < 1 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 55 Then
                                                 .SetScoutedCredits(0, 1)
                                             Else
@@ -520,28 +520,28 @@ Partial Module modGlobal
                                         If ipt >= 2340 Then
                                             .SetScoutedPotential(5, 1)
                                         ElseIf ipt < 2340 And ipt >= 1950 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 90 Then
                                                 .SetScoutedPotential(4, 1)
                                             Else
                                                 .SetScoutedPotential(5, 1)
                                             End If
                                         ElseIf ipt < 1950 And ipt >= 1250 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 80 Then
                                                 .SetScoutedPotential(3, 1)
                                             Else
                                                 .SetScoutedPotential(4, 1)
                                             End If
                                         ElseIf ipt < 1250 And ipt >= 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 70 Then
                                                 .SetScoutedPotential(2, 1)
                                             Else
                                                 .SetScoutedPotential(3, 1)
                                             End If
                                         ElseIf ipt < 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 60 Then
                                                 .SetScoutedPotential(1, 1)
                                             Else
@@ -552,35 +552,35 @@ Partial Module modGlobal
                                         If iInCred >= 2340 Then
                                             .SetScoutedCredits(5, 1)
                                         ElseIf iInCred < 2340 And iInCred >= 1950 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 80 Then
                                                 .SetScoutedCredits(4, 1)
                                             Else
                                                 .SetScoutedCredits(5, 1)
                                             End If
                                         ElseIf iInCred < 1950 And iInCred >= 1250 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 70 Then
                                                 .SetScoutedCredits(3, 1)
                                             Else
                                                 .SetScoutedCredits(4, 1)
                                             End If
                                         ElseIf iInCred < 1250 And iInCred >= 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 60 Then
                                                 .SetScoutedCredits(2, 1)
                                             Else
                                                 .SetScoutedCredits(3, 1)
                                             End If
                                         ElseIf iInCred < 630 And iInCred >= 1 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 55 Then
                                                 .SetScoutedCredits(1, 1)
                                             Else
                                                 .SetScoutedCredits(2, 1)
                                             End If
                                         ElseIf iInCred < 1 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 55 Then
                                                 .SetScoutedCredits(0, 1)
                                             Else
@@ -592,28 +592,28 @@ Partial Module modGlobal
                                         If ipt >= 2340 Then
                                             .SetScoutedPotential(5, 1)
                                         ElseIf ipt < 2340 And ipt >= 1950 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 80 Then
                                                 .SetScoutedPotential(4, 1)
                                             Else
                                                 .SetScoutedPotential(5, 1)
                                             End If
                                         ElseIf ipt < 1950 And ipt >= 1250 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 70 Then
                                                 .SetScoutedPotential(3, 1)
                                             Else
                                                 .SetScoutedPotential(4, 1)
                                             End If
                                         ElseIf ipt < 1250 And ipt >= 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 60 Then
                                                 .SetScoutedPotential(2, 1)
                                             Else
                                                 .SetScoutedPotential(3, 1)
                                             End If
                                         ElseIf ipt < 630 Then
-                                            iRand = gna()
+                                            iRand = RollPercent()
                                             If iRand <= 55 Then
                                                 .SetScoutedPotential(1, 1)
                                             Else
@@ -625,35 +625,35 @@ Partial Module modGlobal
                                     If iInCred >= 2340 Then
                                         .SetScoutedCredits(5, 1)
                                     ElseIf iInCred < 2340 And iInCred >= 1950 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 95 Then
                                             .SetScoutedCredits(4, 1)
                                         Else
                                             .SetScoutedCredits(5, 1)
                                         End If
                                     ElseIf iInCred < 1950 And iInCred >= 1250 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 85 Then
                                             .SetScoutedCredits(3, 1)
                                         Else
                                             .SetScoutedCredits(4, 1)
                                         End If
                                     ElseIf iInCred < 1250 And iInCred >= 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 75 Then
                                             .SetScoutedCredits(2, 1)
                                         Else
                                             .SetScoutedCredits(3, 1)
                                         End If
                                     ElseIf iInCred < 630 And iInCred >= 1 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 70 Then
                                             .SetScoutedCredits(1, 1)
                                         Else
                                             .SetScoutedCredits(2, 1)
                                         End If
                                     ElseIf iInCred < 1 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 60 Then
                                             .SetScoutedCredits(0, 1)
                                         Else
@@ -665,28 +665,28 @@ Partial Module modGlobal
                                     If ipt >= 2340 Then
                                         .SetScoutedPotential(5, 1)
                                     ElseIf ipt < 2340 And ipt >= 1950 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 95 Then
                                             .SetScoutedPotential(4, 1)
                                         Else
                                             .SetScoutedPotential(5, 1)
                                         End If
                                     ElseIf ipt < 1950 And ipt >= 1250 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 85 Then
                                             .SetScoutedPotential(3, 1)
                                         Else
                                             .SetScoutedPotential(4, 1)
                                         End If
                                     ElseIf ipt < 1250 And ipt >= 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 75 Then
                                             .SetScoutedPotential(2, 1)
                                         Else
                                             .SetScoutedPotential(3, 1)
                                         End If
                                     ElseIf ipt < 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 65 Then
                                             .SetScoutedPotential(1, 1)
                                         Else
@@ -697,35 +697,35 @@ Partial Module modGlobal
                                     If iInCred >= 2340 Then
                                         .SetScoutedCredits(5, 1)
                                     ElseIf iInCred < 2340 And iInCred >= 1950 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 90 Then
                                             .SetScoutedCredits(4, 1)
                                         Else
                                             .SetScoutedCredits(5, 1)
                                         End If
                                     ElseIf iInCred < 1950 And iInCred >= 1250 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 80 Then
                                             .SetScoutedCredits(3, 1)
                                         Else
                                             .SetScoutedCredits(4, 1)
                                         End If
                                     ElseIf iInCred < 1250 And iInCred >= 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 70 Then
                                             .SetScoutedCredits(2, 1)
                                         Else
                                             .SetScoutedCredits(3, 1)
                                         End If
                                     ElseIf iInCred < 630 And iInCred >= 1 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 65 Then
                                             .SetScoutedCredits(1, 1)
                                         Else
                                             .SetScoutedCredits(2, 1)
                                         End If
                                     ElseIf iInCred < 1 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 55 Then
                                             .SetScoutedCredits(0, 1)
                                         Else
@@ -737,28 +737,28 @@ Partial Module modGlobal
                                     If ipt >= 2340 Then
                                         .SetScoutedPotential(5, 1)
                                     ElseIf ipt < 2340 And ipt >= 1950 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 90 Then
                                             .SetScoutedPotential(4, 1)
                                         Else
                                             .SetScoutedPotential(5, 1)
                                         End If
                                     ElseIf ipt < 1950 And ipt >= 1250 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 80 Then
                                             .SetScoutedPotential(3, 1)
                                         Else
                                             .SetScoutedPotential(4, 1)
                                         End If
                                     ElseIf ipt < 1250 And ipt >= 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 70 Then
                                             .SetScoutedPotential(2, 1)
                                         Else
                                             .SetScoutedPotential(3, 1)
                                         End If
                                     ElseIf ipt < 630 Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 60 Then
                                             .SetScoutedPotential(1, 1)
                                         Else
@@ -773,7 +773,7 @@ Partial Module modGlobal
                                 ' as both 3 or both 4.
                                 For z = 1 To 2
                                     If .GetScoutedCredits(z) > .GetScoutedPotential(z) Then
-                                        iRand = gna()
+                                        iRand = RollPercent()
                                         If iRand <= 50 Then
                                             .SetScoutedCredits(.GetScoutedPotential(z), z)
                                         Else
@@ -831,7 +831,7 @@ Partial Module modGlobal
     ''' Clears every summer roster, then refills the teams run by the computer, or all teams when
     ''' AutoOffseason is on. Summer team x is paired with TeamList x by index.
     ''' </summary>
-    Private Sub gmy() 'summer league prep
+    Private Sub PrepareSummerLeague() 'summer league prep
         Dim x, y, z As Short
         Dim SetupTool As New CRosterSetup
         Dim LPlayer As Short

@@ -86,7 +86,7 @@ Partial Module modGlobal
 
     End Function
 
-    Private Function gna() As Short
+    Private Function RollPercent() As Short
         Return 100 * Rnd() + 1
     End Function
 
