@@ -707,7 +707,7 @@ Partial Module modProcesses
 #End Region
 
     ''' <summary>
-    ''' Picks the offer routine by finance model. Model 0 uses hbk (Bird years and exceptions) and
+    ''' Picks the offer routine by finance model. Model 0 uses CPUSignFreeAgentsFullFinance (Bird years and exceptions) and
     ''' any other model uses CPUSignFreeAgents.
     ''' </summary>
     Public Sub AIFAOffers()
@@ -715,7 +715,7 @@ Partial Module modProcesses
         'modified in v2040 to avoid repeating code
 
         If League.FinanceModel = 0 Then
-            hbk()
+            CPUSignFreeAgentsFullFinance()
         Else
             CPUSignFreeAgents()
         End If

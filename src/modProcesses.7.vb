@@ -5,7 +5,7 @@ Partial Module modProcesses
   ''' credits and writes salary, years, options and totals into FAList for each team. capRoom,
   ''' posCount and rosterCount carry over from round to round, so the order of the rounds matters.
   ''' </summary>
-  Private Sub hbk()
+  Private Sub CPUSignFreeAgentsFullFinance()
     ' Indexed by team 1 to 120 and position 1 to 5. A player Position outside 1 to 5 falls outside
     ' the array.
     Dim posCount(120, 5) As Short
