@@ -5,12 +5,12 @@ Imports VB = Microsoft.VisualBasic
 Partial Module modReports
 	
 	''' <summary>
-	''' Writes both box-score tables for game j of schedule list e, away team first and then home
+	''' Writes both box-score tables for game iGame of schedule list iGameDate, away team first and then home
 	''' team. Each player's line is read from the game-stats entry keyed by i. Output goes to file
 	''' number 5, which must already be open with the page head written. None of the ByRef arguments
 	''' are changed.
 	''' </summary>
-	Private Sub hex(ByRef e As Short, ByRef i As String, ByRef j As Short)
+	Private Sub WriteBoxToHTML(ByRef iGameDate As Short, ByRef i As String, ByRef iGame As Short)
 		
 		Dim t As Short
 		Dim n As Short
@@ -42,8 +42,8 @@ Partial Module modReports
 		' have a stats entry for this game. A 16th raises IndexOutOfRangeException.
 		ReDim CurAStats(15)
 		
-		c = ScheduleList(e).Item(j).Home
-		t = ScheduleList(e).Item(j).Visitor
+		c = ScheduleList(iGameDate).Item(iGame).Home
+		t = ScheduleList(iGameDate).Item(iGame).Visitor
 		
 		v = 1
 		i1A = 0
@@ -99,7 +99,7 @@ Partial Module modReports
 		For p = 1 To PlayerList.Count
 			If Not (PlayerList.Item(p).clsGameStatsList.Item(i) Is Nothing) Then
 				' Matches on the schedule's Visitor id, the same id t used for the heading above.
-				If PlayerList.Item(p).clsGameStatsList.Item(i).TeamID = ScheduleList(e).Item(j).Visitor Then
+				If PlayerList.Item(p).clsGameStatsList.Item(i).TeamID = ScheduleList(iGameDate).Item(iGame).Visitor Then
 					v = v + 1
 					CurAStats(v).lID = p
 					CurAStats(v).dValue = PlayerList.Item(p).clsGameStatsList.Item(i).Points
@@ -323,7 +323,7 @@ Partial Module modReports
 		v = 0
 		For p = 1 To PlayerList.Count
 			If Not (PlayerList.Item(p).clsGameStatsList.Item(i) Is Nothing) Then
-				If PlayerList.Item(p).clsGameStatsList.Item(i).TeamID = ScheduleList(e).Item(j).Home Then
+				If PlayerList.Item(p).clsGameStatsList.Item(i).TeamID = ScheduleList(iGameDate).Item(iGame).Home Then
 					v = v + 1
 					CurAStats(v).lID = p
 					CurAStats(v).dValue = PlayerList.Item(p).clsGameStatsList.Item(i).Points

@@ -383,7 +383,7 @@ Partial Module modReports
         PrintLine(5, "<br>")
 
         'START BOXSCORE
-        Call hex(GameDate, GameID, ii)
+        Call WriteBoxToHTML(GameDate, GameID, ii)
         'END BOXSCORE
 
         FileClose(5)
