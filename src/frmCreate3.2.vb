@@ -217,7 +217,7 @@ Partial Public Class frmCreate3
             ' The stored Value is the row's position in ID order, not the ID column itself. It
             ' equals the ID only when IDs run 1, 2, 3 without gaps.
             defaultids(intcounter) = intcounter
-            aoc(intcounter) = rdoDefault.Fields("logo").Value
+            sFlagFiles(intcounter) = rdoDefault.Fields("logo").Value
 
             rdoDefault.MoveNext()
         Loop
@@ -241,9 +241,9 @@ Partial Public Class frmCreate3
                     ' CountryLogo is swapped with the names, so after sorting it is indexed by
                     ' alphabetical list position, not by the id kept in the combo Value. Look
                     ' logos up by position.
-                    j = aoc(y1)
-                    aoc(y1) = aoc(y1 + 1)
-                    aoc(1 + y1) = j
+                    j = sFlagFiles(y1)
+                    sFlagFiles(y1) = sFlagFiles(y1 + 1)
+                    sFlagFiles(1 + y1) = j
                 End If
 
             Next y1
@@ -283,7 +283,7 @@ Partial Public Class frmCreate3
     Private Sub SetDefaultValues()
         ' Each reset starts from a fresh clsNonPlayer, so nothing carries over from earlier
         ' entries.
-        anw = New clsNonPlayer
+        oNewNonPlayer = New clsNonPlayer
         ClearForm()
     End Sub
     Private Sub ClearForm()
@@ -303,7 +303,7 @@ Partial Public Class frmCreate3
 
 
         txtAge.Text = "30"
-        anw.SetNonPlayerPhoto("default.jpg")
+        oNewNonPlayer.SetNonPlayerPhoto("default.jpg")
         imgUser.Image = Nothing
         chkGM.CheckState = System.Windows.Forms.CheckState.Checked
         chkCoach.CheckState = System.Windows.Forms.CheckState.Unchecked

@@ -1,15 +1,15 @@
 Partial Public Class frmCreate3
     Inherits System.Windows.Forms.Form
 
-    Private anw As clsNonPlayer
-    Private aoc(50) As String
+    Private oNewNonPlayer As clsNonPlayer
+    Private sFlagFiles(50) As String
 
     Private Sub cmbCountry_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCountry.SelectedIndexChanged
-        ' The flag names in aoc sit one slot after the matching combo entry. A missing file clears
+        ' The flag names in sFlagFiles sit one slot after the matching combo entry. A missing file clears
         ' the picture instead of throwing.
         Dim oldFlag As Image = imgFlag.Image
-        If fileExists(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & aoc(cmbCountry.SelectedIndex + 1)) Then
-            imgFlag.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & aoc(cmbCountry.SelectedIndex + 1))
+        If fileExists(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & sFlagFiles(cmbCountry.SelectedIndex + 1)) Then
+            imgFlag.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/flags/small/" & sFlagFiles(cmbCountry.SelectedIndex + 1))
         Else
             imgFlag.Image = Nothing
         End If
@@ -27,7 +27,7 @@ Partial Public Class frmCreate3
         Dim iCounter As Short
         '[ End of variables ]
 
-        With anw
+        With oNewNonPlayer
             '[ Fill in info details. ]
             .Age = Val(txtAge.Text)
             .Ambition = cmbAmbition.SelectedValue
@@ -199,7 +199,7 @@ Partial Public Class frmCreate3
         End With
 
         '[ Save player and clear variables ]
-        NonPlayerList.Add(anw)
+        NonPlayerList.Add(oNewNonPlayer)
 
         ' A further person can be added only when multiplayer was chosen on the first setup
         ' screen.

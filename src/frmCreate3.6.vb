@@ -6,7 +6,7 @@ Partial Public Class frmCreate3
     ''' owners, contracts, stats, record tables and coach files. It then stores the league, reloads
     ''' it and opens the loader.
     ''' </summary>
-    Private Sub B1AAA(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles butNext.MouseDown
+    Private Sub butNext_MouseDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.MouseEventArgs) Handles butNext.MouseDown
         Dim frmPop As frmPopup
         Dim x, y As Boolean
         Dim cESE As New CEndSeason
@@ -108,38 +108,38 @@ Partial Public Class frmCreate3
         iIncrements += 1
         frmPopup.MoveBar()
         SourceName = My.Application.Info.DirectoryPath & "\saves\working.pbb"
-        adb = daodbengine_definst.OpenDatabase(SourceName, True, False)
+        dbCurrent = daodbengine_definst.OpenDatabase(SourceName, True, False)
 
         'Import
         'Open rosters file as a backup
         If frmCreate.chkHistorical.Checked = True Then
             ' Historical rosters are opened with a connect string. Both branches open the roster
             ' file exclusive and writable.
-            bdb = daodbengine_definst.OpenDatabase(RosterName, True, False, ";pwd=YOUR_ROSTER_DB_PASSWORD")
+            dbRosterImport = daodbengine_definst.OpenDatabase(RosterName, True, False, ";pwd=YOUR_ROSTER_DB_PASSWORD")
         Else
-            bdb = daodbengine_definst.OpenDatabase(RosterName, True, False)
+            dbRosterImport = daodbengine_definst.OpenDatabase(RosterName, True, False)
         End If
 
         'Import tables
-        bdb.Execute("SELECT [Awards].*INTO[Awards]IN """ & SourceName & """" & " FROM [Awards]")
+        dbRosterImport.Execute("SELECT [Awards].*INTO[Awards]IN """ & SourceName & """" & " FROM [Awards]")
         ' Each query creates the table inside the working save from the roster file of the same
         ' name.
-        bdb.Execute("SELECT [CoachHistory].*INTO[CoachHistory]IN """ & SourceName & """" & " FROM [CoachHistory]")
-        bdb.Execute("SELECT [Champions].*INTO[Champions]IN """ & SourceName & """" & " FROM [Champions]")
-        bdb.Execute("SELECT [Draft].*INTO[Draft]IN """ & SourceName & """" & " FROM [Draft]")
-        bdb.Execute("SELECT [HallOfFame].*INTO[HallOfFame]IN """ & SourceName & """" & " FROM [HallOfFame]")
+        dbRosterImport.Execute("SELECT [CoachHistory].*INTO[CoachHistory]IN """ & SourceName & """" & " FROM [CoachHistory]")
+        dbRosterImport.Execute("SELECT [Champions].*INTO[Champions]IN """ & SourceName & """" & " FROM [Champions]")
+        dbRosterImport.Execute("SELECT [Draft].*INTO[Draft]IN """ & SourceName & """" & " FROM [Draft]")
+        dbRosterImport.Execute("SELECT [HallOfFame].*INTO[HallOfFame]IN """ & SourceName & """" & " FROM [HallOfFame]")
         ' Media is copied twice, once into MediaNews and once into MediaMag.
-        bdb.Execute("SELECT [Media].*INTO[MediaNews]IN """ & SourceName & """" & " FROM [Media]")
-        bdb.Execute("SELECT [Media].*INTO[MediaMag]IN """ & SourceName & """" & " FROM [Media]")
-        bdb.Execute("SELECT [PastStandings].*INTO[PastStandings]IN """ & SourceName & """" & " FROM [PastStandings]")
-        bdb.Execute("SELECT [SeasonStats].*INTO[SeasonStats]IN """ & SourceName & """" & " FROM [SeasonStats]")
-        bdb.Execute("SELECT [PlayoffRounds].*INTO[PlayoffRounds]IN """ & SourceName & """" & " FROM [PlayoffRounds]")
-        bdb.Execute("SELECT [PlayoffStats].*INTO[PlayoffStats]IN """ & SourceName & """" & " FROM [PlayoffStats]")
-        bdb.Execute("SELECT [RetiredCoaches].*INTO[RetiredCoaches]IN """ & SourceName & """" & " FROM [RetiredCoaches]")
-        bdb.Execute("SELECT [RetiredJerseys].*INTO[RetiredJerseys]IN """ & SourceName & """" & " FROM [RetiredJerseys]")
-        bdb.Execute("SELECT [Transactions].*INTO[Transactions]IN """ & SourceName & """" & " FROM [Transactions]")
-        bdb.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(bdb)
+        dbRosterImport.Execute("SELECT [Media].*INTO[MediaNews]IN """ & SourceName & """" & " FROM [Media]")
+        dbRosterImport.Execute("SELECT [Media].*INTO[MediaMag]IN """ & SourceName & """" & " FROM [Media]")
+        dbRosterImport.Execute("SELECT [PastStandings].*INTO[PastStandings]IN """ & SourceName & """" & " FROM [PastStandings]")
+        dbRosterImport.Execute("SELECT [SeasonStats].*INTO[SeasonStats]IN """ & SourceName & """" & " FROM [SeasonStats]")
+        dbRosterImport.Execute("SELECT [PlayoffRounds].*INTO[PlayoffRounds]IN """ & SourceName & """" & " FROM [PlayoffRounds]")
+        dbRosterImport.Execute("SELECT [PlayoffStats].*INTO[PlayoffStats]IN """ & SourceName & """" & " FROM [PlayoffStats]")
+        dbRosterImport.Execute("SELECT [RetiredCoaches].*INTO[RetiredCoaches]IN """ & SourceName & """" & " FROM [RetiredCoaches]")
+        dbRosterImport.Execute("SELECT [RetiredJerseys].*INTO[RetiredJerseys]IN """ & SourceName & """" & " FROM [RetiredJerseys]")
+        dbRosterImport.Execute("SELECT [Transactions].*INTO[Transactions]IN """ & SourceName & """" & " FROM [Transactions]")
+        dbRosterImport.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(dbRosterImport)
 
 
         'Roll up and delete the players not in the rs
@@ -148,7 +148,7 @@ Partial Public Class frmCreate3
             ' start year on, and a post-draft start keeps the start year. A new roster empties the
             ' table, and an import leaves it untouched. After Delete, MoveNext steps past the
             ' removed row.
-            rs = adb.OpenRecordset("Draft")
+            rs = dbCurrent.OpenRecordset("Draft")
             Do While rs.EOF = False
                 If frmCreate.chkPreDraft.Checked = True Then
                     If rs.Fields("SeasonID").Value >= Val(frmCreate.txtStartYear.Text) Then
@@ -167,7 +167,7 @@ Partial Public Class frmCreate3
             System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
         ElseIf frmCreate.chkNewRoster.CheckState = CheckState.Checked Then
             'Clear the draft table
-            rs = adb.OpenRecordset("Draft")
+            rs = dbCurrent.OpenRecordset("Draft")
             Do While rs.EOF = False
                 rs.Delete()
                 rs.MoveNext()
@@ -178,20 +178,20 @@ Partial Public Class frmCreate3
         ElseIf frmCreate.chkImport.CheckState = CheckState.Checked Then
         End If
 
-        'Close the adb
-        adb.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+        'Close the dbCurrent
+        dbCurrent.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
 
-        'Open the working save one more time, back into the adb
+        'Open the working save one more time, back into the dbCurrent
         'Make changes to the League setting table
         iIncrements = iIncrements + 1
         frmPopup.MoveBar()
-        ' From here adb holds the roster file, opened exclusive and read-only, not the working
+        ' From here dbCurrent holds the roster file, opened exclusive and read-only, not the working
         ' save. The player and team map tables below are read from it.
         If frmCreate.chkHistorical.Checked = True Then
-            adb = daodbengine_definst.OpenDatabase(RosterName, True, True, ";pwd=YOUR_ROSTER_DB_PASSWORD")
+            dbCurrent = daodbengine_definst.OpenDatabase(RosterName, True, True, ";pwd=YOUR_ROSTER_DB_PASSWORD")
         Else
-            adb = daodbengine_definst.OpenDatabase(RosterName, True, True)
+            dbCurrent = daodbengine_definst.OpenDatabase(RosterName, True, True)
         End If
 
         With League
@@ -429,9 +429,9 @@ Partial Public Class frmCreate3
         'Fill the playerlist and puid structures
         PlayerList = New clsPlayerList
         If frmCreate.chkPreDraft.CheckState = CheckState.Checked Then
-            rs = adb.OpenRecordset("SELECT * FROM Players_Pre ORDER BY PlayerID")
+            rs = dbCurrent.OpenRecordset("SELECT * FROM Players_Pre ORDER BY PlayerID")
         Else
-            rs = adb.OpenRecordset("SELECT * FROM Players_Post ORDER BY PlayerID")
+            rs = dbCurrent.OpenRecordset("SELECT * FROM Players_Post ORDER BY PlayerID")
         End If
 
         Do While rs.EOF = False
@@ -644,23 +644,23 @@ Partial Public Class frmCreate3
                         ' Each TeamsNN table maps the roster's team id (OrigID) to the id that
                         ' team gets in a league of that size. A roster team with no row there is
                         ' not in the league. If several rows match, the last one read sets TeamID.
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams32 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams32 ORDER BY OrigID")
                     ElseIf frmCreate.cmbNumTeams.SelectedItem = 30 Then
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams30 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams30 ORDER BY OrigID")
                     ElseIf frmCreate.cmbNumTeams.SelectedItem = 29 Then
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams29 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams29 ORDER BY OrigID")
                     ElseIf frmCreate.cmbNumTeams.SelectedItem = 27 Then
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams27 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams27 ORDER BY OrigID")
                     ElseIf frmCreate.cmbNumTeams.SelectedItem = 25 Then
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams25 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams25 ORDER BY OrigID")
                     ElseIf frmCreate.cmbNumTeams.SelectedItem = 23 Then
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams23 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams23 ORDER BY OrigID")
                     ElseIf frmCreate.cmbNumTeams.SelectedItem = 22 Then
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams22 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams22 ORDER BY OrigID")
                     ElseIf frmCreate.cmbNumTeams.SelectedItem = 16 Then
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams16 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams16 ORDER BY OrigID")
                     ElseIf frmCreate.cmbNumTeams.SelectedItem = 12 Then
-                        rs2 = adb.OpenRecordset("SELECT TeamID, OrigID FROM Teams12 ORDER BY OrigID")
+                        rs2 = dbCurrent.OpenRecordset("SELECT TeamID, OrigID FROM Teams12 ORDER BY OrigID")
                     End If
 
                     'Loop through the appropriate team id, roll up to find out if the person is on their original team
@@ -776,8 +776,8 @@ Partial Public Class frmCreate3
 
         'Close the ADB
         j = 0
-        adb.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+        dbCurrent.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
 
         'Set the team finances
         If League.IgnoreForeign = False Then
@@ -818,19 +818,19 @@ Partial Public Class frmCreate3
         CEG.CreateSalaries()
 
         'Open up the original database to work with the country information
-        adb = daodbengine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", True, True)
+        dbCurrent = daodbengine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", True, True)
 
         'Loop through each country, set up the name, photo, financial situation for the owner
         For i = 49 To iLow
             'Establish the name of the country
-            rs = adb.OpenRecordset("SELECT * FROM Countries WHERE Id = " & TeamList.Item(i).Country)
+            rs = dbCurrent.OpenRecordset("SELECT * FROM Countries WHERE Id = " & TeamList.Item(i).Country)
             Temp = rs.Fields("Country").Value
             rs.Close()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
 
             'Setup the first name
             x = False
-            rs = adb.OpenRecordset("NonUSFirstName")
+            rs = dbCurrent.OpenRecordset("NonUSFirstName")
             lowLimit = rs.RecordCount
             rs.Close()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
@@ -839,7 +839,7 @@ Partial Public Class frmCreate3
             ' also run from 1 to RecordCount without gaps, so that every draw finds a row.
             Do While x = False
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
-                rs = adb.OpenRecordset("SELECT FirstName, Country FROM NonUSFirstName WHERE Id = " & MaxPlayers)
+                rs = dbCurrent.OpenRecordset("SELECT FirstName, Country FROM NonUSFirstName WHERE Id = " & MaxPlayers)
                 If rs.Fields("Country").Value = Temp Then
                     TempFirst = rs.Fields("FirstName").Value
                     x = True
@@ -850,13 +850,13 @@ Partial Public Class frmCreate3
 
             'Setup the last name
             x = False
-            rs = adb.OpenRecordset("NonUSLastName")
+            rs = dbCurrent.OpenRecordset("NonUSLastName")
             lowLimit = rs.RecordCount
             rs.Close()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
             Do While x = False
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
-                rs = adb.OpenRecordset("SELECT LastName, Country FROM NonUSLastName WHERE Id = " & MaxPlayers)
+                rs = dbCurrent.OpenRecordset("SELECT LastName, Country FROM NonUSLastName WHERE Id = " & MaxPlayers)
                 If rs.Fields("Country").Value = Temp Then
                     TempLast = rs.Fields("LastName").Value
                     x = True
@@ -917,8 +917,8 @@ Partial Public Class frmCreate3
 
         Next i
 
-        adb.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+        dbCurrent.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
 
         End If 'End of Foreign country stuff
 
@@ -1003,12 +1003,12 @@ Partial Public Class frmCreate3
 
 
         SaveName = My.Application.Info.DirectoryPath & "\setup\default.dat"
-        adb = daodbengine_definst.OpenDatabase(SaveName, True, True)
+        dbCurrent = daodbengine_definst.OpenDatabase(SaveName, True, True)
 
         'Setup the injuryList
         InjuryList = New clsinjuryList
         With Inj
-            rs = adb.OpenRecordset("SELECT * FROM Injuries ORDER BY InjuryID")
+            rs = dbCurrent.OpenRecordset("SELECT * FROM Injuries ORDER BY InjuryID")
             Do While rs.EOF = False
                 Inj = New clsInjury
                 Inj.InjuryID = rs.Fields("InjuryID").Value
@@ -1038,7 +1038,7 @@ Partial Public Class frmCreate3
         'Setup the CollegeList
         CollegeList = New clsCollegeList
         With Coll
-            rs = adb.OpenRecordset("SELECT * FROM Colleges ORDER BY Prestige")
+            rs = dbCurrent.OpenRecordset("SELECT * FROM Colleges ORDER BY Prestige")
             Do While rs.EOF = False
                 Coll = New clsCollege
                 Coll.CollegeID = rs.Fields("Id").Value
@@ -1080,7 +1080,7 @@ Partial Public Class frmCreate3
         ' Countries reuse the college classes. CollegeName holds the country name, and Prestige is
         ' 1 when the country generates draft players, otherwise 0.
         With Coll
-            rs = adb.OpenRecordset("SELECT * FROM Countries ORDER BY Id")
+            rs = dbCurrent.OpenRecordset("SELECT * FROM Countries ORDER BY Id")
             Do While rs.EOF = False
                 Coll = New clsCollege
                 Coll.CollegeID = rs.Fields("Id").Value
@@ -1107,8 +1107,8 @@ Partial Public Class frmCreate3
 
         iIncrements += 1
         frmPopup.MoveBar()
-        adb.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+        dbCurrent.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
 
         'Give out the owner names here and do the default owners
         If frmCreate2.chkRandomOwner.CheckState = CheckState.Checked Then
@@ -1116,27 +1116,27 @@ Partial Public Class frmCreate3
             ' in this loop are replaced further down by a numbered photo.
             For iCapsule = 1 To League.NumTeams
                 'Open US names database
-                adb = daodbengine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", True, True)
-                rs = adb.OpenRecordset("USFirstName")
+                dbCurrent = daodbengine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", True, True)
+                rs = dbCurrent.OpenRecordset("USFirstName")
                 lowLimit = rs.RecordCount
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
-                rs = adb.OpenRecordset("SELECT FirstName FROM USFirstName WHERE Id = " & MaxPlayers)
+                rs = dbCurrent.OpenRecordset("SELECT FirstName FROM USFirstName WHERE Id = " & MaxPlayers)
                 TempFirst = rs.Fields("FirstName").Value
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
-                rs = adb.OpenRecordset("USLastName")
+                rs = dbCurrent.OpenRecordset("USLastName")
                 lowLimit = rs.RecordCount
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
-                rs = adb.OpenRecordset("SELECT LastName FROM USLastName WHERE Id = " & MaxPlayers)
+                rs = dbCurrent.OpenRecordset("SELECT LastName FROM USLastName WHERE Id = " & MaxPlayers)
                 TempLast = rs.Fields("LastName").Value
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
-                adb.Close()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+                dbCurrent.Close()
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
 
                 'Set the owner's name
                 TeamList.Item(iCapsule).SetOwnerName(TempFirst & " " & TempLast)
@@ -1190,27 +1190,27 @@ Partial Public Class frmCreate3
             'Open US names database
             For iCapsule = 33 To 48
                 ' Teams 33 to 48 get owners the same way, whatever the league size.
-                adb = daodbengine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", True, True)
-                rs = adb.OpenRecordset("USFirstName")
+                dbCurrent = daodbengine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", True, True)
+                rs = dbCurrent.OpenRecordset("USFirstName")
                 lowLimit = rs.RecordCount
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
-                rs = adb.OpenRecordset("SELECT FirstName FROM USFirstName WHERE Id = " & MaxPlayers)
+                rs = dbCurrent.OpenRecordset("SELECT FirstName FROM USFirstName WHERE Id = " & MaxPlayers)
                 TempFirst = rs.Fields("FirstName").Value
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
-                rs = adb.OpenRecordset("USLastName")
+                rs = dbCurrent.OpenRecordset("USLastName")
                 lowLimit = rs.RecordCount
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
                 MaxPlayers = Int((lowLimit * Rnd()) + 1)
-                rs = adb.OpenRecordset("SELECT LastName FROM USLastName WHERE Id = " & MaxPlayers)
+                rs = dbCurrent.OpenRecordset("SELECT LastName FROM USLastName WHERE Id = " & MaxPlayers)
                 TempLast = rs.Fields("LastName").Value
                 rs.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
-                adb.Close()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+                dbCurrent.Close()
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
 
                 'Set the owner's name
                 TeamList.Item(iCapsule).SetOwnerName(TempFirst & " " & TempLast)
@@ -1826,11 +1826,11 @@ Partial Public Class frmCreate3
             PL = New clsPlay
             'Open up the player .ply file
             SaveName = My.Application.Info.DirectoryPath & "\plays\" & z
-            adb = daodbengine_definst.OpenDatabase(SaveName, True, True)
+            dbCurrent = daodbengine_definst.OpenDatabase(SaveName, True, True)
 
             'Setup the play name variable
             PL.PlayID = PlayList.Count + 1
-            rs = adb.OpenRecordset("SELECT * FROM PlayInfo")
+            rs = dbCurrent.OpenRecordset("SELECT * FROM PlayInfo")
             PL.SetPlayName(rs.Fields("PlayName").Value)
             PL.TotalStages = rs.Fields("NumStages").Value
             rs.Close()
@@ -1840,7 +1840,7 @@ Partial Public Class frmCreate3
             ' NumStages. Play ids follow the order in which Dir returns the files.
             For TeamC = 1 To PL.TotalStages
                 z = "Stage" & TeamC
-                rs = adb.OpenRecordset("SELECT * FROM " & z)
+                rs = dbCurrent.OpenRecordset("SELECT * FROM " & z)
                 PL.SetLocation(rs.Fields("PGLoc").Value, 1, TeamC)
                 PL.SetLocation(rs.Fields("SGLoc").Value, 2, TeamC)
                 PL.SetLocation(rs.Fields("SFLoc").Value, 3, TeamC)
@@ -1852,8 +1852,8 @@ Partial Public Class frmCreate3
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
             Next TeamC
 
-            adb.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+            dbCurrent.Close()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
             PlayList.Add(PL)
             z = Dir()
         Loop
@@ -2067,7 +2067,7 @@ Partial Public Class frmCreate3
                 FileCopy(My.Application.Info.DirectoryPath & "\user.dat", My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\" & NonPlayerList.Item(i).GetFirstName & "_" & NonPlayerList.Item(i).GetLastName & ".coa")
 
                 SaveName = My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\" & NonPlayerList.Item(i).GetFirstName & "_" & NonPlayerList.Item(i).GetLastName & ".coa"
-                adb = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
+                dbCurrent = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
                 dds = daodbengine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", True, False)
                 'Shoehorn in the Email stuff
                 dds.Execute("SELECT [Emails].*INTO[Emails]IN """ & SaveName & """" & " FROM [Emails]")
@@ -2077,8 +2077,8 @@ Partial Public Class frmCreate3
                 dds.Execute("SELECT [Scouted].*INTO[Scouted]IN """ & SaveName & """" & " FROM [Scouted]")
                 dds.Close()
                 System.Runtime.InteropServices.Marshal.ReleaseComObject(dds)
-                adb.Close()
-                System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+                dbCurrent.Close()
+                System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
             End If
         Next i
 
@@ -2090,7 +2090,7 @@ Partial Public Class frmCreate3
         before = NonPlayerList.Count
 
         SaveName = My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\commish.coa"
-        adb = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
+        dbCurrent = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
         dds = daodbengine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\setup\default.dat", True, False)
         'Shoehorn in the Email stuff
         dds.Execute("SELECT [Emails].*INTO[Emails]IN """ & SaveName & """" & " FROM [Emails]")
@@ -2105,16 +2105,16 @@ Partial Public Class frmCreate3
         dds.Execute("SELECT [Rookies].*INTO[Players]IN """ & SaveName & """" & " FROM [Rookies]")
         dds.Close()
         System.Runtime.InteropServices.Marshal.ReleaseComObject(dds)
-        adb.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+        dbCurrent.Close()
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
 
         'Set up the emails and coach notes on each save file
         If League.IsMPLeague = True Then
             SaveName = My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\commish.coa"
             ' The lock limit is raised before each batch of writes to a coach file.
             daodbengine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
-            adb = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
-            rs = adb.OpenRecordset("Emails")
+            dbCurrent = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
+            rs = dbCurrent.OpenRecordset("Emails")
             rs.AddNew()
             rs.Fields("From").Value = "DDS:PB2 Developer"
             rs.Fields("Subject").Value = "Welcome To DDS: Pro Basketball 2!"
@@ -2139,14 +2139,14 @@ Partial Public Class frmCreate3
             rs.Update(1)
             rs.Close()
             System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
-            adb.Close()
-            System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+            dbCurrent.Close()
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
             For i = 1 To before
                 If NonPlayerList.Item(i).IsHuman = True Then
                     SaveName = My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\" & NonPlayerList.Item(i).GetFirstName & "_" & NonPlayerList.Item(i).GetLastName & ".coa"
                     daodbengine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
-                    adb = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
-                    rs = adb.OpenRecordset("Emails")
+                    dbCurrent = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
+                    rs = dbCurrent.OpenRecordset("Emails")
                     rs.AddNew()
                     rs.Fields("From").Value = "DDS:PB2 Developer"
                     rs.Fields("Subject").Value = "Welcome To DDS: Pro Basketball 2!"
@@ -2171,8 +2171,8 @@ Partial Public Class frmCreate3
                     rs.Update(1)
                     rs.Close()
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
-                    adb.Close()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+                    dbCurrent.Close()
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
                 End If
             Next i
         Else
@@ -2182,8 +2182,8 @@ Partial Public Class frmCreate3
                 If NonPlayerList.Item(i).IsHuman = True Then
                     SaveName = My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\" & NonPlayerList.Item(i).GetFirstName & "_" & NonPlayerList.Item(i).GetLastName & ".coa"
                     daodbengine_definst.SetOption(DAO.SetOptionEnum.dbMaxLocksPerFile, 15000)
-                    adb = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
-                    rs = adb.OpenRecordset("Emails")
+                    dbCurrent = daodbengine_definst.OpenDatabase(SaveName, True, False, ";pwd=YOUR_COACH_DB_PASSWORD")
+                    rs = dbCurrent.OpenRecordset("Emails")
                     rs.AddNew()
                     rs.Fields("From").Value = "DDS:PB2 Developer"
                     rs.Fields("Subject").Value = "Welcome To DDS: Pro Basketball 2!"
@@ -2229,8 +2229,8 @@ Partial Public Class frmCreate3
                     rs.Update(1)
                     rs.Close()
                     System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
-                    adb.Close()
-                    System.Runtime.InteropServices.Marshal.ReleaseComObject(adb)
+                    dbCurrent.Close()
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCurrent)
                 End If
             Next i
         End If

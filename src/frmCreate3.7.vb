@@ -30,7 +30,7 @@ Partial Public Class frmCreate3
 
         ' Only the bare file name, without its folder, is stored on the staff member; the preview
         ' below loads the full path the user picked.
-        Call anw.SetNonPlayerPhoto(CheckForFiles.SafeFileName)
+        Call oNewNonPlayer.SetNonPlayerPhoto(CheckForFiles.SafeFileName)
         imgUser.Image = Image.FromFile(CheckForFiles.FileName)
     End Sub
 End Class

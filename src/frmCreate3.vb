@@ -113,8 +113,8 @@ Partial Public Class frmCreate3
     ''' These DAO objects are COM objects held for the life of the form. Dispose below does not
     ''' touch them.
     ''' </summary>
-    Private adb As DAO.Database
-    Private bdb As DAO.Database
+    Private dbCurrent As DAO.Database
+    Private dbRosterImport As DAO.Database
     Private rdoDefault As DAO.Recordset
     Private rdsDefault As DAO.Database
 
