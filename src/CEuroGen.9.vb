@@ -9,21 +9,21 @@ Partial Public Class CEuroGen
     ''' sets Credits. Potential is the input and is capped and floored here too.
     ''' </summary>
     Private Sub GetSkillsandAbilities(ByVal oPlayer As clsPlayer)
-        Dim i As Double
-        Dim j As Double
-        Dim x As Double
-        Dim y As Double
-        Dim as_Renamed As Double
-        Dim z As Double
-        Dim by As Double
-        Dim dp As Double
-        Dim dopen As Double
-        Dim in_Renamed As Double
-        Dim is_Renamed As Short
+        Dim scoreBase As Double
+        Dim shotPct As Double
+        Dim blockValue As Double
+        Dim missedShotValue As Double
+        Dim foulValue As Double
+        Dim assistValue As Double
+        Dim pointsValue As Double
+        Dim reboundValue As Double
+        Dim stealValue As Double
+        Dim turnoverValue As Double
+        Dim defenseBonus As Short
         Dim ratio(2) As Double
-        Dim rnd_Renamed As Short
+        Dim roll As Short
         Dim count As Short
-        Dim tp As Integer
+        Dim credits As Integer
         Dim ep As Clsplayer
 
         ep = oPlayer 'just a smaller label to write
@@ -90,33 +90,33 @@ Partial Public Class CEuroGen
 
         ' Roll is 1..100. Lower rolls give higher ratios, so current ratings start closer to
         ' potential.
-        rnd_Renamed = CShort(Int(Rnd() * 100) + 1)
+        roll = CShort(Int(Rnd() * 100) + 1)
 
-        If rnd_Renamed <= 5 Then
+        If roll <= 5 Then
             ratio(1) = 0.99
             ratio(2) = 0.75
-        ElseIf rnd_Renamed <= 10 Then
+        ElseIf roll <= 10 Then
             ratio(1) = 0.98
             ratio(2) = 0.7
-        ElseIf rnd_Renamed <= 20 Then
+        ElseIf roll <= 20 Then
             ratio(1) = 0.97
             ratio(2) = 0.65
-        ElseIf rnd_Renamed <= 30 Then
+        ElseIf roll <= 30 Then
             ratio(1) = 0.96
             ratio(2) = 0.6
-        ElseIf rnd_Renamed <= 40 Then
+        ElseIf roll <= 40 Then
             ratio(1) = 0.95
             ratio(2) = 0.55
-        ElseIf rnd_Renamed <= 50 Then
+        ElseIf roll <= 50 Then
             ratio(1) = 0.94
             ratio(2) = 0.45
-        ElseIf rnd_Renamed <= 60 Then
+        ElseIf roll <= 60 Then
             ratio(1) = 0.93
             ratio(2) = 0.35
-        ElseIf rnd_Renamed <= 70 Then
+        ElseIf roll <= 70 Then
             ratio(1) = 0.92
             ratio(2) = 0.25
-        ElseIf rnd_Renamed <= 85 Then
+        ElseIf roll <= 85 Then
             ratio(1) = 0.91
             ratio(2) = 0.15
         Else
@@ -199,40 +199,40 @@ Partial Public Class CEuroGen
 
         'calculate the contract value
 
-        tp = 0
+        credits = 0
         ' Range is -10..9, which scales the final value by 0.90..1.09.
-        rnd_Renamed = CShort(Int(Rnd() * 20) - 10)
+        roll = CShort(Int(Rnd() * 20) - 10)
 
-        i = (ep.GetScoring(2) - 20) / 4
+        scoreBase = (ep.GetScoring(2) - 20) / 4
         ' Shot mix: each percentage is weighted by how often that shot is preferred. Drives count
         ' half toward inside and half toward jumpers.
-        j = ep.GetFGD(1) / 100 * ep.GetPrefDunk(1) + ep.GetFGI(1) / 100 * (ep.GetPrefPost(1) + ep.GetPrefDrive(1) / 2) + ep.GetFGJ(1) / 100 * (ep.GetPrefJumper(1) + ep.GetPrefDrive(1) / 2) + ep.GetFG3(1) / 100 * ep.GetPrefPerim(1)
-        by = (ep.GetScoring(2) - 30) / 70 * 30
-        z = (ep.GetPassing(2) - 30) / 70 * 11
-        dp = (ep.GetOReb(2) - 30) / 70 * 4.5 + (ep.GetDReb(2) - 30) / 70 * 11
-        x = (ep.GetBlock(2) - 30) / 70 * 3.5
-        dopen = (ep.GetSteal(2) - 30) / 70 * 2.5
-        in_Renamed = z / ((ep.GetHandling(2) - 29) / 70 * 4.5)
-        as_Renamed = (100 - ep.GetFT(1)) / 100 * ((ep.GetScoring(2) - 20) * 0.06 + ep.GetDrawFoul(1) * 0.22)
+        shotPct = ep.GetFGD(1) / 100 * ep.GetPrefDunk(1) + ep.GetFGI(1) / 100 * (ep.GetPrefPost(1) + ep.GetPrefDrive(1) / 2) + ep.GetFGJ(1) / 100 * (ep.GetPrefJumper(1) + ep.GetPrefDrive(1) / 2) + ep.GetFG3(1) / 100 * ep.GetPrefPerim(1)
+        pointsValue = (ep.GetScoring(2) - 30) / 70 * 30
+        assistValue = (ep.GetPassing(2) - 30) / 70 * 11
+        reboundValue = (ep.GetOReb(2) - 30) / 70 * 4.5 + (ep.GetDReb(2) - 30) / 70 * 11
+        blockValue = (ep.GetBlock(2) - 30) / 70 * 3.5
+        stealValue = (ep.GetSteal(2) - 30) / 70 * 2.5
+        turnoverValue = assistValue / ((ep.GetHandling(2) - 29) / 70 * 4.5)
+        foulValue = (100 - ep.GetFT(1)) / 100 * ((ep.GetScoring(2) - 20) * 0.06 + ep.GetDrawFoul(1) * 0.22)
         ' Penalty grows as the weighted shooting mix falls below 100.
-        y = (100 - j) / 100 * i
+        missedShotValue = (100 - shotPct) / 100 * scoreBase
 
         If ep.GetDefender(2) >= 85 Then
-            is_Renamed = 150
+            defenseBonus = 150
         Else
-            is_Renamed = 0
+            defenseBonus = 0
         End If
 
         ' The 150 defender bonus is added after the x82 scaling, but it is still scaled by the
         ' random factor.
-        tp = Int((by + z + dp + dopen + x - in_Renamed - as_Renamed - y) * 82) + is_Renamed
+        credits = Int((pointsValue + assistValue + reboundValue + stealValue + blockValue - turnoverValue - foulValue - missedShotValue) * 82) + defenseBonus
 
-        tp = Int(tp * (1 + rnd_Renamed / 100))
+        credits = Int(credits * (1 + roll / 100))
 
         ' Credits is always at least 1.
-        If tp <= 0 Then tp = 1
+        If credits <= 0 Then credits = 1
 
-        ep.Credits = tp
+        ep.Credits = credits
 
         ' Clears only the local reference. The player object is unchanged.
         ep = Nothing
@@ -240,90 +240,90 @@ Partial Public Class CEuroGen
     End Sub
 
     ''' <summary>
-    ''' Moves each current rating toward potential by 0.1 + 0.05 * experience + rnd/100 of the gap.
-    ''' One roll is shared by all ratings. For example, 50 toward 70 at experience 2 with rnd 0
+    ''' Moves each current rating toward potential by 0.1 + 0.05 * experience + roll/100 of the gap.
+    ''' One roll is shared by all ratings. For example, 50 toward 70 at experience 2 with roll 0
     ''' gives 50 + Int(20 * 0.2) = 54.
     ''' </summary>
     Public Sub DevelopPlayer(ByVal oPlayer As clsPlayer)
-        Dim i As Double
-        Dim j As Double
-        Dim o As Double
-        Dim x As Double
-        Dim y As Double
-        Dim z As Double
-        Dim as_Renamed As Double
-        Dim by As Double
-        Dim dp As Double
-        Dim in_Renamed As Double
-        Dim rnd_Renamed As Short
-        Dim tp As Integer
-        Dim is_Renamed As Short
+        Dim scoreBase As Double
+        Dim shotPct As Double
+        Dim assistValue As Double
+        Dim blockValue As Double
+        Dim foulValue As Double
+        Dim missedShotValue As Double
+        Dim pointsValue As Double
+        Dim reboundValue As Double
+        Dim stealValue As Double
+        Dim turnoverValue As Double
+        Dim roll As Short
+        Dim credits As Integer
+        Dim defenseBonus As Short
 
         ' Range is -10..9.
-        rnd_Renamed = CShort(Int(Rnd() * 20 - 10))
+        roll = CShort(Int(Rnd() * 20 - 10))
 
         With oPlayer
 
-            .SetFGD(CShort(.GetFGD(1) + Int((CShort((.GetFGD(2) - .GetFGD(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetFGD(CShort(.GetFGD(1) + Int((CShort((.GetFGD(2) - .GetFGD(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetFGI(CShort(.GetFGI(1) + Int((CShort((.GetFGI(2) - .GetFGI(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetFGI(CShort(.GetFGI(1) + Int((CShort((.GetFGI(2) - .GetFGI(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetFGJ(CShort(.GetFGJ(1) + Int((CShort((.GetFGJ(2) - .GetFGJ(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetFGJ(CShort(.GetFGJ(1) + Int((CShort((.GetFGJ(2) - .GetFGJ(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetFT(CShort(.GetFT(1) + Int((CShort((.GetFT(2) - .GetFT(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetFT(CShort(.GetFT(1) + Int((CShort((.GetFT(2) - .GetFT(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetFG3(CShort(.GetFG3(1) + Int((CShort((.GetFG3(2) - .GetFG3(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetFG3(CShort(.GetFG3(1) + Int((CShort((.GetFG3(2) - .GetFG3(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetScoring(CShort(.GetScoring(1) + Int((CShort((.GetScoring(2) - .GetScoring(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetScoring(CShort(.GetScoring(1) + Int((CShort((.GetScoring(2) - .GetScoring(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetPassing(CShort(.GetPassing(1) + Int((CShort((.GetPassing(2) - .GetPassing(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetPassing(CShort(.GetPassing(1) + Int((CShort((.GetPassing(2) - .GetPassing(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetHandling(CShort(.GetHandling(1) + Int((CShort((.GetHandling(2) - .GetHandling(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetHandling(CShort(.GetHandling(1) + Int((CShort((.GetHandling(2) - .GetHandling(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetOReb(CShort(.GetOReb(1) + Int((CShort((.GetOReb(2) - .GetOReb(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetOReb(CShort(.GetOReb(1) + Int((CShort((.GetOReb(2) - .GetOReb(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetDReb(CShort(.GetDReb(1) + Int((CShort((.GetDReb(2) - .GetDReb(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetDReb(CShort(.GetDReb(1) + Int((CShort((.GetDReb(2) - .GetDReb(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetBlock(CShort(.GetBlock(1) + Int((CShort((.GetBlock(2) - .GetBlock(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetBlock(CShort(.GetBlock(1) + Int((CShort((.GetBlock(2) - .GetBlock(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetSteal(CShort(.GetSteal(1) + Int((CShort((.GetSteal(2) - .GetSteal(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetSteal(CShort(.GetSteal(1) + Int((CShort((.GetSteal(2) - .GetSteal(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetDefender(CShort(.GetDefender(1) + Int((CShort((.GetDefender(2) - .GetDefender(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetDefender(CShort(.GetDefender(1) + Int((CShort((.GetDefender(2) - .GetDefender(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetDiscipline(CShort(.GetDiscipline(1) + Int((CShort((.GetDiscipline(2) - .GetDiscipline(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetDiscipline(CShort(.GetDiscipline(1) + Int((CShort((.GetDiscipline(2) - .GetDiscipline(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetDrawFoul(CShort(.GetDrawFoul(1) + Int((CShort((.GetDrawFoul(2) - .GetDrawFoul(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetDrawFoul(CShort(.GetDrawFoul(1) + Int((CShort((.GetDrawFoul(2) - .GetDrawFoul(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
-            .SetBballIQ(CShort(.GetBballIQ(1) + Int((CShort((.GetBballIQ(2) - .GetBballIQ(1))) * (0.1 + 0.05 * .GetExperience(2) + rnd_Renamed / 100)))), 1)
+            .SetBballIQ(CShort(.GetBballIQ(1) + Int((CShort((.GetBballIQ(2) - .GetBballIQ(1))) * (0.1 + 0.05 * .GetExperience(2) + roll / 100)))), 1)
 
             'calculate the contract value
 
-            tp = 0
+            credits = 0
             ' Same valuation as GetSkillsandAbilities, but it runs on the developed current ratings.
-            rnd_Renamed = CShort(Int(Rnd() * 20) - 10)
+            roll = CShort(Int(Rnd() * 20) - 10)
 
-            i = (.GetScoring(2) - 20) / 4
-            j = .GetFGD(1) / 100 * .GetPrefDunk(1) + .GetFGI(1) / 100 * (.GetPrefPost(1) + .GetPrefDrive(1) / 2) + .GetFGJ(1) / 100 * (.GetPrefJumper(1) + .GetPrefDrive(1) / 2) + .GetFG3(1) / 100 * .GetPrefPerim(1)
-            as_Renamed = (.GetScoring(2) - 30) / 70 * 30
-            o = (.GetPassing(2) - 30) / 70 * 11
-            by = (.GetOReb(2) - 30) / 70 * 4.5 + (.GetDReb(2) - 30) / 70 * 11
-            x = (.GetBlock(2) - 30) / 70 * 3.5
-            dp = (.GetSteal(2) - 30) / 70 * 2.5
-            in_Renamed = o / ((.GetHandling(2) - 29) / 70 * 4.5)
-            y = (100 - .GetFT(1)) / 100 * ((.GetScoring(2) - 20) * 0.06 + .GetDrawFoul(1) * 0.22)
-            z = (100 - j) / 100 * i
+            scoreBase = (.GetScoring(2) - 20) / 4
+            shotPct = .GetFGD(1) / 100 * .GetPrefDunk(1) + .GetFGI(1) / 100 * (.GetPrefPost(1) + .GetPrefDrive(1) / 2) + .GetFGJ(1) / 100 * (.GetPrefJumper(1) + .GetPrefDrive(1) / 2) + .GetFG3(1) / 100 * .GetPrefPerim(1)
+            pointsValue = (.GetScoring(2) - 30) / 70 * 30
+            assistValue = (.GetPassing(2) - 30) / 70 * 11
+            reboundValue = (.GetOReb(2) - 30) / 70 * 4.5 + (.GetDReb(2) - 30) / 70 * 11
+            blockValue = (.GetBlock(2) - 30) / 70 * 3.5
+            stealValue = (.GetSteal(2) - 30) / 70 * 2.5
+            turnoverValue = assistValue / ((.GetHandling(2) - 29) / 70 * 4.5)
+            foulValue = (100 - .GetFT(1)) / 100 * ((.GetScoring(2) - 20) * 0.06 + .GetDrawFoul(1) * 0.22)
+            missedShotValue = (100 - shotPct) / 100 * scoreBase
 
             If .GetDefender(2) >= 85 Then
-                is_Renamed = 150
+                defenseBonus = 150
             Else
-                is_Renamed = 0
+                defenseBonus = 0
             End If
 
-            tp = Int((as_Renamed + o + by + dp + x - in_Renamed - y - z) * 82) + is_Renamed
-            tp = Int(tp * (1 + rnd_Renamed / 100))
-            If tp <= 0 Then tp = 1
+            credits = Int((pointsValue + assistValue + reboundValue + stealValue + blockValue - turnoverValue - foulValue - missedShotValue) * 82) + defenseBonus
+            credits = Int(credits * (1 + roll / 100))
+            If credits <= 0 Then credits = 1
 
-            .Credits = tp
+            .Credits = credits
         End With
 
     End Sub
