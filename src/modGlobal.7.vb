@@ -9,7 +9,7 @@ Partial Module modGlobal
     Private Sub SetupMockDraft() 'do mock draft initialization
         Dim ActiveDB As DAO.Database
         Dim MockRS As DAO.Recordset
-        Dim x, i, y, z, gma, iRand As Short
+        Dim x, i, y, z, iPotScouting, iRand As Short
         Dim ipt As Integer
         Dim strPath As String
         Dim iInCred As Integer
@@ -51,10 +51,10 @@ Partial Module modGlobal
                 MockRS = ActiveDB.OpenRecordset("Scouted")
                 'determine the scouting knowledge of the GM
                 If NonPlayerList.Item(x).IsGM And NonPlayerList.Item(x).TeamID > 0 Then
-                    ' Reset per manager, because i and gma are summed across the four coach slots.
+                    ' Reset per manager, because i and iPotScouting are summed across the four coach slots.
                     i = 0
-                    gma = 0
-                    ' Builds the GM's scouting accuracy: i for current ratings, gma for potential.
+                    iPotScouting = 0
+                    ' Builds the GM's scouting accuracy: i for current ratings, iPotScouting for potential.
                     ' Slot weights are 0.5, 0.3, 0.1 and 0.1, and slots 3 and 4 share the Else
                     ' branch. An empty slot adds a flat 25, 15, 5 or 5, so an empty staff scores
                     ' 50. Coach IDs index NonPlayerList directly.
@@ -63,29 +63,29 @@ Partial Module modGlobal
                             If y = 1 Then
                                 ' Each product is truncated by Int before adding. Example: a head
                                 ' coach with off 80 and def 60 adds 28 + 9 = 37 to i. Four coaches
-                                ' at off 80, def 60 and pot 70 give i = 37+21+6+6 = 70 and gma =
+                                ' at off 80, def 60 and pot 70 give i = 37+21+6+6 = 70 and iPotScouting =
                                 ' 35+21+7+7 = 70.
                                 i = i + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalOff(1) * 0.35)) + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalDef(1) * 0.15))
-                                gma = gma + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalPot(1) * 0.5))
+                                iPotScouting = iPotScouting + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalPot(1) * 0.5))
                             ElseIf y = 2 Then
                                 i = i + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalOff(1) * 0.21)) + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalDef(1) * 0.09))
-                                gma = gma + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalPot(1) * 0.3))
+                                iPotScouting = iPotScouting + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalPot(1) * 0.3))
                             Else
                                 i = i + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalOff(1) * 0.07)) + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalDef(1) * 0.03))
-                                gma = gma + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalPot(1) * 0.1))
+                                iPotScouting = iPotScouting + (Int(NonPlayerList.Item(TeamList.Item(NonPlayerList.Item(x).TeamID).GetCoachID(y)).GetEvalPot(1) * 0.1))
                             End If
                         Else
                             If y = 1 Then
                                 ' Flat values for a vacant slot, so a missing coach is neither
                                 ' zero nor a penalty.
                                 i = i + 25
-                                gma = gma + 25
+                                iPotScouting = iPotScouting + 25
                             ElseIf y = 2 Then
                                 i = i + 15
-                                gma = gma + 15
+                                iPotScouting = iPotScouting + 15
                             Else
                                 i = i + 5
-                                gma = gma + 5
+                                iPotScouting = iPotScouting + 5
                             End If
                         End If
                     Next y
@@ -118,7 +118,7 @@ Partial Module modGlobal
                                     End If
                                 End If
 
-                                ' Index-2 ratings are the GM's estimate, blurred by i and gma. A
+                                ' Index-2 ratings are the GM's estimate, blurred by i and iPotScouting. A
                                 ' failed roll always reads one tier above the true band (current
                                 ' 1950-2339 gives 4 on a hit, 5 on a miss). The exceptions are
                                 ' current at 2340+, which is always 5, and potential at 2340+,
@@ -172,35 +172,35 @@ Partial Module modGlobal
 
                                         If ipt >= 2340 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma + 20 Then
+                                            If iRand <= iPotScouting + 20 Then
                                                 .SetScoutedPotential(5, 2)
                                             Else
                                                 .SetScoutedPotential(4, 2)
                                             End If
                                         ElseIf ipt < 2340 And ipt >= 1950 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma + 20 Then
+                                            If iRand <= iPotScouting + 20 Then
                                                 .SetScoutedPotential(4, 2)
                                             Else
                                                 .SetScoutedPotential(5, 2)
                                             End If
                                         ElseIf ipt < 1950 And ipt >= 1250 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma + 10 Then
+                                            If iRand <= iPotScouting + 10 Then
                                                 .SetScoutedPotential(3, 2)
                                             Else
                                                 .SetScoutedPotential(4, 2)
                                             End If
                                         ElseIf ipt < 1250 And ipt >= 630 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma Then
+                                            If iRand <= iPotScouting Then
                                                 .SetScoutedPotential(2, 2)
                                             Else
                                                 .SetScoutedPotential(3, 2)
                                             End If
                                         ElseIf ipt < 630 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma - 5 Then
+                                            If iRand <= iPotScouting - 5 Then
                                                 .SetScoutedPotential(1, 2)
                                             Else
                                                 .SetScoutedPotential(2, 2)
@@ -249,35 +249,35 @@ Partial Module modGlobal
 
                                         If ipt >= 2340 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma + 20 Then
+                                            If iRand <= iPotScouting + 20 Then
                                                 .SetScoutedPotential(5, 2)
                                             Else
                                                 .SetScoutedPotential(4, 2)
                                             End If
                                         ElseIf ipt < 2340 And ipt >= 1950 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma + 10 Then
+                                            If iRand <= iPotScouting + 10 Then
                                                 .SetScoutedPotential(4, 2)
                                             Else
                                                 .SetScoutedPotential(5, 2)
                                             End If
                                         ElseIf ipt < 1950 And ipt >= 1250 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma Then
+                                            If iRand <= iPotScouting Then
                                                 .SetScoutedPotential(3, 2)
                                             Else
                                                 .SetScoutedPotential(4, 2)
                                             End If
                                         ElseIf ipt < 1250 And ipt >= 630 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma Then
+                                            If iRand <= iPotScouting Then
                                                 .SetScoutedPotential(2, 2)
                                             Else
                                                 .SetScoutedPotential(3, 2)
                                             End If
                                         ElseIf ipt < 630 Then
                                             iRand = RollPercent()
-                                            If iRand <= gma - 5 Then
+                                            If iRand <= iPotScouting - 5 Then
                                                 .SetScoutedPotential(1, 2)
                                             Else
                                                 .SetScoutedPotential(2, 2)
@@ -327,35 +327,35 @@ Partial Module modGlobal
 
                                     If ipt >= 2340 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma + 25 Then
+                                        If iRand <= iPotScouting + 25 Then
                                             .SetScoutedPotential(5, 2)
                                         Else
                                             .SetScoutedPotential(4, 2)
                                         End If
                                     ElseIf ipt < 2340 And ipt >= 1950 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma + 25 Then
+                                        If iRand <= iPotScouting + 25 Then
                                             .SetScoutedPotential(4, 2)
                                         Else
                                             .SetScoutedPotential(5, 2)
                                         End If
                                     ElseIf ipt < 1950 And ipt >= 1250 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma + 15 Then
+                                        If iRand <= iPotScouting + 15 Then
                                             .SetScoutedPotential(3, 2)
                                         Else
                                             .SetScoutedPotential(4, 2)
                                         End If
                                     ElseIf ipt < 1250 And ipt >= 630 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma + 5 Then
+                                        If iRand <= iPotScouting + 5 Then
                                             .SetScoutedPotential(2, 2)
                                         Else
                                             .SetScoutedPotential(3, 2)
                                         End If
                                     ElseIf ipt < 630 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma Then
+                                        If iRand <= iPotScouting Then
                                             .SetScoutedPotential(1, 2)
                                         Else
                                             .SetScoutedPotential(2, 2)
@@ -404,35 +404,35 @@ Partial Module modGlobal
 
                                     If ipt >= 2340 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma + 20 Then
+                                        If iRand <= iPotScouting + 20 Then
                                             .SetScoutedPotential(5, 2)
                                         Else
                                             .SetScoutedPotential(4, 2)
                                         End If
                                     ElseIf ipt < 2340 And ipt >= 1950 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma + 20 Then
+                                        If iRand <= iPotScouting + 20 Then
                                             .SetScoutedPotential(4, 2)
                                         Else
                                             .SetScoutedPotential(5, 2)
                                         End If
                                     ElseIf ipt < 1950 And ipt >= 1250 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma + 10 Then
+                                        If iRand <= iPotScouting + 10 Then
                                             .SetScoutedPotential(3, 2)
                                         Else
                                             .SetScoutedPotential(4, 2)
                                         End If
                                     ElseIf ipt < 1250 And ipt >= 630 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma Then
+                                        If iRand <= iPotScouting Then
                                             .SetScoutedPotential(2, 2)
                                         Else
                                             .SetScoutedPotential(3, 2)
                                         End If
                                     ElseIf ipt < 630 Then
                                         iRand = RollPercent()
-                                        If iRand <= gma - 5 Then
+                                        If iRand <= iPotScouting - 5 Then
                                             .SetScoutedPotential(1, 2)
                                         Else
                                             .SetScoutedPotential(2, 2)
