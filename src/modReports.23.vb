@@ -6,67 +6,67 @@ Partial Module modReports
     Public Sub OutputMonthTeam(ByRef iMonth As Short, ByRef sPath As String, ByRef sImage As String, ByRef iTeam As Short)
         Dim i As Short
 
-        Dim ix As Short
-        Dim iy As Short
-        Dim ih As Short
-        Dim iw As Short
-        Dim iv As Short
+        Dim iLastDay As Short
+        Dim iHighAssists As Short
+        Dim iFirstDay As Short
+        Dim iHighPoints As Short
+        Dim iHighRebounds As Short
         Dim k As Short
-        Dim ia As Short
+        Dim iGameIndex As Short
         Dim sMonth As String
         Dim sMonthLabel As String
         Dim sHA As String
         Dim sHR As String
         Dim sHP As String
 
-        ' ih and ix are the first and last ScheduleList day index for the month, inclusive.
+        ' iFirstDay and iLastDay are the first and last ScheduleList day index for the month, inclusive.
         ' November, for example, is 135 to 164, which is 30 days. October covers only day 134, and
         ' June stops at 352.
         If iMonth = 1 Then
             sMonth = "october"
             sMonthLabel = "October"
-            ih = 134
-            ix = 134
+            iFirstDay = 134
+            iLastDay = 134
         ElseIf iMonth = 2 Then
             sMonth = "november"
             sMonthLabel = "November"
-            ih = 135
-            ix = 164
+            iFirstDay = 135
+            iLastDay = 164
         ElseIf iMonth = 3 Then
             sMonth = "december"
             sMonthLabel = "December"
-            ih = 165
-            ix = 195
+            iFirstDay = 165
+            iLastDay = 195
         ElseIf iMonth = 4 Then
             sMonth = "january"
             sMonthLabel = "January"
-            ih = 196
-            ix = 226
+            iFirstDay = 196
+            iLastDay = 226
         ElseIf iMonth = 5 Then
             sMonth = "february"
             sMonthLabel = "February"
-            ih = 227
-            ix = 254
+            iFirstDay = 227
+            iLastDay = 254
         ElseIf iMonth = 6 Then
             sMonth = "march"
             sMonthLabel = "March"
-            ih = 255
-            ix = 285
+            iFirstDay = 255
+            iLastDay = 285
         ElseIf iMonth = 7 Then
             sMonth = "april"
             sMonthLabel = "April"
-            ih = 286
-            ix = 315
+            iFirstDay = 286
+            iLastDay = 315
         ElseIf iMonth = 8 Then
             sMonth = "may"
             sMonthLabel = "May"
-            ih = 316
-            ix = 346
+            iFirstDay = 316
+            iLastDay = 346
         ElseIf iMonth = 9 Then
             sMonth = "june"
             sMonthLabel = "June"
-            ih = 347
-            ix = 352
+            iFirstDay = 347
+            iLastDay = 352
         End If
 
         ' The month name is written as an anchor, so other pages can link straight to this month's
@@ -108,10 +108,10 @@ Partial Module modReports
         ' Every game on every day in the range is checked, and only games where iTeam is home or
         ' visitor are printed. The rows come out in day order, then in the order the games are
         ' stored within a day.
-        For i = ih To ix
-            For ia = 1 To ScheduleList(i).Count()
+        For i = iFirstDay To iLastDay
+            For iGameIndex = 1 To ScheduleList(i).Count()
                 Dim miSchedule As clsSchedule
-                miSchedule = ScheduleList(i).Item(ia)
+                miSchedule = ScheduleList(i).Item(iGameIndex)
                 If miSchedule.Home = iTeam Or miSchedule.Visitor = iTeam Then
                     ' A home score above zero is what marks a game as played. Games without one
                     ' get a dash row with no link and no leaders.
@@ -121,30 +121,30 @@ Partial Module modReports
                         ' the Else branch picks the visitor's player. For example, 9 home assists
                         ' against 9 visitor assists shows the visitor's player with 9.
                         If miSchedule.HomeHighAssists > miSchedule.VisitorHighAssists Then
-                            iy = miSchedule.HomeHighAssists
+                            iHighAssists = miSchedule.HomeHighAssists
                             sHA = PlayerList.Item(miSchedule.HomeHighAssistsPlayer).GetFirstName & " " & PlayerList.Item(miSchedule.HomeHighAssistsPlayer).GetLastName
                         Else
-                            iy = miSchedule.VisitorHighAssists
+                            iHighAssists = miSchedule.VisitorHighAssists
                             sHA = PlayerList.Item(miSchedule.VisitorHighAssistsPlayer).GetFirstName & " " & PlayerList.Item(miSchedule.VisitorHighAssistsPlayer).GetLastName
                         End If
 
                         ' Points are chosen the same way as assists, so the visitor's player also
                         ' wins a tie here.
                         If miSchedule.HomeHighPoints > miSchedule.VisitorHighPoints Then
-                            iw = miSchedule.HomeHighPoints
+                            iHighPoints = miSchedule.HomeHighPoints
                             sHP = PlayerList.Item(miSchedule.HomeHighPointsPlayer).GetFirstName & " " & PlayerList.Item(miSchedule.HomeHighPointsPlayer).GetLastName
                         Else
-                            iw = miSchedule.VisitorHighPoints
+                            iHighPoints = miSchedule.VisitorHighPoints
                             sHP = PlayerList.Item(miSchedule.VisitorHighPointsPlayer).GetFirstName & " " & PlayerList.Item(miSchedule.VisitorHighPointsPlayer).GetLastName
                         End If
 
                         ' Rebounds follow the same rule, with ties again going to the visitor's
                         ' player.
                         If miSchedule.HomeHighRebounds > miSchedule.VisitorHighRebounds Then
-                            iv = miSchedule.HomeHighRebounds
+                            iHighRebounds = miSchedule.HomeHighRebounds
                             sHR = PlayerList.Item(miSchedule.HomeHighReboundsPlayer).GetFirstName & " " & PlayerList.Item(miSchedule.HomeHighReboundsPlayer).GetLastName
                         Else
-                            iv = miSchedule.VisitorHighRebounds
+                            iHighRebounds = miSchedule.VisitorHighRebounds
                             sHR = PlayerList.Item(miSchedule.VisitorHighReboundsPlayer).GetFirstName & " " & PlayerList.Item(miSchedule.VisitorHighReboundsPlayer).GetLastName
                         End If
 
@@ -170,11 +170,11 @@ Partial Module modReports
                             ' @ Home" order of the matchup text.
                             PrintLine(4, "          <TD width=""72"" align=""center""><font face=""Verdana"" size=""1"">" & miSchedule.VisitorScore & "-" & miSchedule.HomeScore & "</font></TD>")
                             PrintLine(4, "          <TD width=""181""><font face=""Verdana"" size=""1"">" & sHP & "</font></TD>")
-                            PrintLine(4, "          <TD width=""30""><font face=""Verdana"" size=""1"">" & iw & "</font></TD>")
+                            PrintLine(4, "          <TD width=""30""><font face=""Verdana"" size=""1"">" & iHighPoints & "</font></TD>")
                             PrintLine(4, "          <TD width=""190""><font face=""Verdana"" size=""1"">" & sHR & "</font></TD>")
-                            PrintLine(4, "          <TD width=""30""><font face=""Verdana"" size=""1"">" & iv & "</font></TD>")
+                            PrintLine(4, "          <TD width=""30""><font face=""Verdana"" size=""1"">" & iHighRebounds & "</font></TD>")
                             PrintLine(4, "          <TD width=""190""><font face=""Verdana"" size=""1"">" & sHA & "</font></TD>")
-                            PrintLine(4, "          <TD width=""30""><font face=""Verdana"" size=""1"">" & iy & "</font></TD>")
+                            PrintLine(4, "          <TD width=""30""><font face=""Verdana"" size=""1"">" & iHighAssists & "</font></TD>")
                         Else
                             ' An unplayed game still shows the date and matchup, so the row keeps
                             ' the same number of cells as a played game.
@@ -198,11 +198,11 @@ Partial Module modReports
                             End If
                             PrintLine(4, "          <TD width=""72"" align=""center"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & miSchedule.VisitorScore & "-" & miSchedule.HomeScore & "</font></TD>")
                             PrintLine(4, "          <TD width=""181"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & sHP & "</font></TD>")
-                            PrintLine(4, "          <TD width=""30"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & iw & "</font></TD>")
+                            PrintLine(4, "          <TD width=""30"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & iHighPoints & "</font></TD>")
                             PrintLine(4, "          <TD width=""190"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & sHR & "</font></TD>")
-                            PrintLine(4, "          <TD width=""30"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & iv & "</font></TD>")
+                            PrintLine(4, "          <TD width=""30"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & iHighRebounds & "</font></TD>")
                             PrintLine(4, "          <TD width=""190"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & sHA & "</font></TD>")
-                            PrintLine(4, "          <TD width=""30"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & iy & "</font></TD>")
+                            PrintLine(4, "          <TD width=""30"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & iHighAssists & "</font></TD>")
                         Else
                             PrintLine(4, "          <TD width=""274"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">" & TeamList.Item(miSchedule.Visitor).GetCityName & " @ " & TeamList.Item(miSchedule.Home).GetCityName & "</font></TD>")
                             PrintLine(4, "          <TD width=""72"" align=""center"" bgcolor=""#C0C0C0""><font face=""Verdana"" size=""1"">-</font></TD>")
@@ -220,7 +220,7 @@ Partial Module modReports
                     k = k + 1
                 End If
                 miSchedule = Nothing 'release from memory
-            Next ia
+            Next iGameIndex
         Next i
         PrintLine(4, "  </TABLE>")
         PrintLine(4, "<tr>")
