@@ -271,10 +271,10 @@ Partial Module modReports
     ''' into that variable.
     ''' </summary>
     Public Sub CreateBoxScore(ByRef GameDate As Short, ByRef GameID As String, Optional ByRef sPath As String = "", Optional ByRef sImage As String = "", Optional ByRef sLogo As String = "")
-        Dim hg As Short
-        Dim hh As Short
-        Dim vg As Short
-        Dim vh As Short
+        Dim iHomeTeam As Short
+        Dim iHomeScore As Short
+        Dim iVisitorTeam As Short
+        Dim iVisitorScore As Short
         Dim g As Short
         Dim d As String
         Dim ii As Short
@@ -306,10 +306,10 @@ Partial Module modReports
         For g = 1 To ScheduleList(GameDate).Count
             If ScheduleList(GameDate).Item(g).GameNo = GameID Then
                 ii = g
-                vh = ScheduleList(GameDate).Item(g).VisitorScore
-                hh = ScheduleList(GameDate).Item(g).HomeScore
-                hg = ScheduleList(GameDate).Item(g).Home
-                vg = ScheduleList(GameDate).Item(g).Visitor
+                iVisitorScore = ScheduleList(GameDate).Item(g).VisitorScore
+                iHomeScore = ScheduleList(GameDate).Item(g).HomeScore
+                iHomeTeam = ScheduleList(GameDate).Item(g).Home
+                iVisitorTeam = ScheduleList(GameDate).Item(g).Visitor
             End If
         Next g
         System.Windows.Forms.Application.DoEvents()
@@ -323,12 +323,12 @@ Partial Module modReports
         PrintLine(5, "<html>")
         PrintLine(5, "<head>")
         ' Team numbers of 500 and above belong to SummerTeamList, which is indexed at number -
-        ' 468. For example, 500 maps to item 32. Only hg is tested here, so both teams are read
+        ' 468. For example, 500 maps to item 32. Only iHomeTeam is tested here, so both teams are read
         ' from the same list.
-        If hg < 500 Then
-            PrintLine(5, "<title>" & TeamList.Item(vg).GetTeamAbbrev & " - " & vh & ", " & TeamList.Item(hg).GetTeamAbbrev & " - " & hh & "</title>")
+        If iHomeTeam < 500 Then
+            PrintLine(5, "<title>" & TeamList.Item(iVisitorTeam).GetTeamAbbrev & " - " & iVisitorScore & ", " & TeamList.Item(iHomeTeam).GetTeamAbbrev & " - " & iHomeScore & "</title>")
         Else
-            PrintLine(5, "<title>" & SummerTeamList.Item(vg - 468).GetTeamAbbrev & " - " & vh & ", " & SummerTeamList.Item(hg - 468).GetTeamAbbrev & " - " & hh & "</title>")
+            PrintLine(5, "<title>" & SummerTeamList.Item(iVisitorTeam - 468).GetTeamAbbrev & " - " & iVisitorScore & ", " & SummerTeamList.Item(iHomeTeam - 468).GetTeamAbbrev & " - " & iHomeScore & "</title>")
         End If
         PrintLine(5, "</head>")
         PrintLine(5, "<body>")
@@ -346,35 +346,35 @@ Partial Module modReports
         PrintLine(5, "  <tr>")
 
         PrintLine(5, "    <td width=""75"">")
-        ' The visitor logo checks vg on its own, while the title and the home logo check hg.
-        If vg < 500 Then
-            PrintLine(5, "      <div align=""center""><img src=""" & sLogo & TeamList.Item(vg).GetLogoPath & """ width=""125"" height=""125""></div>")
+        ' The visitor logo checks iVisitorTeam on its own, while the title and the home logo check iHomeTeam.
+        If iVisitorTeam < 500 Then
+            PrintLine(5, "      <div align=""center""><img src=""" & sLogo & TeamList.Item(iVisitorTeam).GetLogoPath & """ width=""125"" height=""125""></div>")
         Else
-            PrintLine(5, "      <div align=""center""><img src=""" & sLogo & SummerTeamList.Item(vg - 468).GetLogoPath & """ width=""125"" height=""125""></div>")
+            PrintLine(5, "      <div align=""center""><img src=""" & sLogo & SummerTeamList.Item(iVisitorTeam - 468).GetLogoPath & """ width=""125"" height=""125""></div>")
         End If
         PrintLine(5, "    </td>")
 
         PrintLine(5, "    <td width=""645"">")
-        If hg < 500 Then
-            If vh > hh Then
-                PrintLine(5, "<div align=""center""><font face=""Slicker"" size=""4"">" & TeamList.Item(vg).GetCityName & " " & TeamList.Item(vg).GetTeamName & " - " & vh & ", " & TeamList.Item(hg).GetCityName & " " & TeamList.Item(hg).GetTeamName & " - " & hh & "</font></div>")
+        If iHomeTeam < 500 Then
+            If iVisitorScore > iHomeScore Then
+                PrintLine(5, "<div align=""center""><font face=""Slicker"" size=""4"">" & TeamList.Item(iVisitorTeam).GetCityName & " " & TeamList.Item(iVisitorTeam).GetTeamName & " - " & iVisitorScore & ", " & TeamList.Item(iHomeTeam).GetCityName & " " & TeamList.Item(iHomeTeam).GetTeamName & " - " & iHomeScore & "</font></div>")
             Else
-                PrintLine(5, "<div align=""center""><font face=""Slicker"" size=""4"">" & TeamList.Item(vg).GetCityName & " " & TeamList.Item(vg).GetTeamName & " - " & vh & ", " & TeamList.Item(hg).GetCityName & " " & TeamList.Item(hg).GetTeamName & " - " & hh & "</font></div>")
+                PrintLine(5, "<div align=""center""><font face=""Slicker"" size=""4"">" & TeamList.Item(iVisitorTeam).GetCityName & " " & TeamList.Item(iVisitorTeam).GetTeamName & " - " & iVisitorScore & ", " & TeamList.Item(iHomeTeam).GetCityName & " " & TeamList.Item(iHomeTeam).GetTeamName & " - " & iHomeScore & "</font></div>")
             End If
         Else
-            If vh > hh Then
-                PrintLine(5, "<div align=""center""><font face=""Slicker"" size=""4"">" & SummerTeamList.Item(vg - 468).GetCityName & " " & SummerTeamList.Item(vg - 468).GetTeamName & " - " & vh & ", " & SummerTeamList.Item(hg - 468).GetCityName & " " & SummerTeamList.Item(hg - 468).GetTeamName & " - " & hh & "</font></div>")
+            If iVisitorScore > iHomeScore Then
+                PrintLine(5, "<div align=""center""><font face=""Slicker"" size=""4"">" & SummerTeamList.Item(iVisitorTeam - 468).GetCityName & " " & SummerTeamList.Item(iVisitorTeam - 468).GetTeamName & " - " & iVisitorScore & ", " & SummerTeamList.Item(iHomeTeam - 468).GetCityName & " " & SummerTeamList.Item(iHomeTeam - 468).GetTeamName & " - " & iHomeScore & "</font></div>")
             Else
-                PrintLine(5, "<div align=""center""><font face=""Slicker"" size=""4"">" & SummerTeamList.Item(vg - 468).GetCityName & " " & SummerTeamList.Item(vg - 468).GetTeamName & " - " & vh & ", " & SummerTeamList.Item(hg - 468).GetCityName & " " & SummerTeamList.Item(hg - 468).GetTeamName & " - " & hh & "</font></div>")
+                PrintLine(5, "<div align=""center""><font face=""Slicker"" size=""4"">" & SummerTeamList.Item(iVisitorTeam - 468).GetCityName & " " & SummerTeamList.Item(iVisitorTeam - 468).GetTeamName & " - " & iVisitorScore & ", " & SummerTeamList.Item(iHomeTeam - 468).GetCityName & " " & SummerTeamList.Item(iHomeTeam - 468).GetTeamName & " - " & iHomeScore & "</font></div>")
             End If
         End If
         PrintLine(5, "    </td>")
 
         PrintLine(5, "    <td width=""75"">")
-        If hg < 500 Then
-            PrintLine(5, "      <div align=""center""><img src=""" & sLogo & TeamList.Item(hg).GetLogoPath & """ width=""125"" height=""125""></div>")
+        If iHomeTeam < 500 Then
+            PrintLine(5, "      <div align=""center""><img src=""" & sLogo & TeamList.Item(iHomeTeam).GetLogoPath & """ width=""125"" height=""125""></div>")
         Else
-            PrintLine(5, "      <div align=""center""><img src=""" & sLogo & SummerTeamList.Item(hg - 468).GetLogoPath & """ width=""125"" height=""125""></div>")
+            PrintLine(5, "      <div align=""center""><img src=""" & sLogo & SummerTeamList.Item(iHomeTeam - 468).GetLogoPath & """ width=""125"" height=""125""></div>")
         End If
         PrintLine(5, "    </td>")
 
