@@ -1,16 +1,16 @@
 Partial Module modProcesses
     Public Sub ContractDecisions()
-        Dim bx As Boolean
-        Dim cm As Boolean
+        Dim bRenounce As Boolean
+        Dim bSalaryDump As Boolean
         Dim w As Short
         Dim t As Short
         Dim q As Integer
         Dim u As Short
         Dim v As Short
-        Dim bn As Short
+        Dim iContractYears As Short
         Dim r As Short
-        Dim bp As Integer
-        Dim bq As Integer
+        Dim lPlayerValue As Integer
+        Dim lOffer As Integer
         Dim st As String
         Dim CurTrans As New clsTransaction
 
@@ -28,23 +28,23 @@ Partial Module modProcesses
                             ' BPG, 4 APG and 1 SPG give 7,900,000 + 1,000,000 + 200,000 + 540,000
                             ' + 135,000 = 9,775,000, so an offer up to 11,730,000 (1.2 times) is
                             ' tendered.
-                            bp = (CurrentStatsList.Item(.PlayerID).PPG * 395000) + (CurrentStatsList.Item(.PlayerID).RPG * 200000) + (CurrentStatsList.Item(.PlayerID).BPG * 200000) + (CurrentStatsList.Item(.PlayerID).APG * 135000) + (CurrentStatsList.Item(.PlayerID).SPG * 135000)
+                            lPlayerValue = (CurrentStatsList.Item(.PlayerID).PPG * 395000) + (CurrentStatsList.Item(.PlayerID).RPG * 200000) + (CurrentStatsList.Item(.PlayerID).BPG * 200000) + (CurrentStatsList.Item(.PlayerID).APG * 135000) + (CurrentStatsList.Item(.PlayerID).SPG * 135000)
                             ' Exactly 630 POT credits gets no offer.
                             If q > 630 Then
                                 If .BirdYears = 4 Then
-                                    bq = CInt(GetQualifyingOffer(.PlayerID))
-                                    If bq <= (bp * 1.2) Then
+                                    lOffer = CInt(GetQualifyingOffer(.PlayerID))
+                                    If lOffer <= (lPlayerValue * 1.2) Then
                                         .IsRFA = True
                                         .SetContractYear(Int(.GetContractYear(1) / 2.5), 1)
-                                        .SetContractYear(bq, 1)
+                                        .SetContractYear(lOffer, 1)
                                     End If
                                 ElseIf .BirdYears = 2 Then
                                     ' A second-rounder's qualifying offer is 96% of his last
                                     ' salary.
-                                    bq = Int(.GetContractYear(1) * 0.96)
-                                    If bq <= (bp * 1.2) Then
+                                    lOffer = Int(.GetContractYear(1) * 0.96)
+                                    If lOffer <= (lPlayerValue * 1.2) Then
                                         .IsRFA = True
-                                        .SetContractYear(bq, 1)
+                                        .SetContractYear(lOffer, 1)
                                     End If
                                 End If
 
@@ -76,24 +76,24 @@ Partial Module modProcesses
                                 q = CalcCredits(u)
                             End If
 
-                            bx = False
+                            bRenounce = False
                             If .IsRFA = False Then
                                 ' DraftRank above 60% of the league renounces only weak or old
                                 ' players. Above 30% is the middle band, and the rest renounce up
                                 ' to 1250 credits. With 30 teams the bands are 19 to 30, 10 to 18
                                 ' and 1 to 9.
                                 If TeamList.Item(.LastTeamID).DraftRank > (League.NumTeams * 0.6) Then
-                                    If (q < 630 Or (q < 930 And .Age >= 32)) Then bx = True
+                                    If (q < 630 Or (q < 930 And .Age >= 32)) Then bRenounce = True
                                 ElseIf TeamList.Item(.LastTeamID).DraftRank > (League.NumTeams * 0.3) Then
                                     ' q * 7500 scales credits to salary; at q = 1000 the player
                                     ' counts as overpaid above 7,500,000.
-                                    If (q < 930 Or (q < 1085 And .Age >= 30) Or (q < 1250 And .Age > 30 And .GetContractYear(1) > (q * 7500)) Or (q < 1770 And .Age >= 33)) Then bx = True
+                                    If (q < 930 Or (q < 1085 And .Age >= 30) Or (q < 1250 And .Age > 30 And .GetContractYear(1) > (q * 7500)) Or (q < 1770 And .Age >= 33)) Then bRenounce = True
                                 Else
-                                    If (q < 1250 Or (q < 1420 And .Age >= 30) Or (q < 1600 And .Age > 30 And .GetContractYear(1) > (q * 7500)) Or (q < 1950 And .Age >= 33)) Then bx = True
+                                    If (q < 1250 Or (q < 1420 And .Age >= 30) Or (q < 1600 And .Age > 30 And .GetContractYear(1) > (q * 7500)) Or (q < 1950 And .Age >= 33)) Then bRenounce = True
                                 End If
                             End If
 
-                            If bx = True Then
+                            If bRenounce = True Then
                                 st = "The " & TeamList.Item(.LastTeamID).GetTeamName() & " have renounced their rights to " & .GetFirstName() & " " & .GetLastName()
                                 CurTrans = New clsTransaction
                                 CurTrans.GameDate = League.GameDate
@@ -131,11 +131,11 @@ Partial Module modProcesses
                     If .TeamID > 0 And .TeamID <= 32 And .GetOptionType(1) > 0 Then
                         If .GetOptionType(1) = 2 Then
                             If NonPlayerList.Item(TeamList.Item(.TeamID).GMID).IsHuman = False Or League.AutoManage = True Then
-                                bp = (CurrentStatsList.Item(.PlayerID).PPG * 395000) + (CurrentStatsList.Item(.PlayerID).RPG * 200000) + (CurrentStatsList.Item(.PlayerID).BPG * 200000) + (CurrentStatsList.Item(.PlayerID).APG * 135000) + (CurrentStatsList.Item(.PlayerID).SPG * 135000)
+                                lPlayerValue = (CurrentStatsList.Item(.PlayerID).PPG * 395000) + (CurrentStatsList.Item(.PlayerID).RPG * 200000) + (CurrentStatsList.Item(.PlayerID).BPG * 200000) + (CurrentStatsList.Item(.PlayerID).APG * 135000) + (CurrentStatsList.Item(.PlayerID).SPG * 135000)
                                 ' The team keeps him if production is at least 90% of salary, or
                                 ' if he has 1250+ credits and production is at least half his
                                 ' salary.
-                                If bp >= (.GetContractYear(1) * 0.9) Or (.Credits >= 1250 And bp >= (.GetContractYear(1) * 0.5)) Then
+                                If lPlayerValue >= (.GetContractYear(1) * 0.9) Or (.Credits >= 1250 And lPlayerValue >= (.GetContractYear(1) * 0.5)) Then
                                     st = "The " & TeamList.Item(.TeamID).GetTeamName() & " have picked up the option on " & .GetFirstName() & " " & .GetLastName() & " for the final year of his contract"
                                     CurTrans = New clsTransaction
                                     CurTrans.GameDate = League.GameDate
@@ -256,18 +256,18 @@ Partial Module modProcesses
                                 q = CalcCredits(u)
                             End If
 
-                            bx = False
+                            bRenounce = False
                             If .IsRFA = False Then
                                 If TeamList.Item(.LastTeamID).DraftRank > (League.NumTeams * 0.6) Then
-                                    If (q < 630 Or (q < 930 And .Age >= 32)) Then bx = True
+                                    If (q < 630 Or (q < 930 And .Age >= 32)) Then bRenounce = True
                                 ElseIf TeamList.Item(.LastTeamID).DraftRank > (League.NumTeams * 0.3) Then
-                                    If (q < 930 Or (q < 1085 And .Age >= 30) Or (q < 1250 And .Age > 30 And .GetContractYear(1) > (q * 7500)) Or (q < 1770 And .Age >= 33)) Then bx = True
+                                    If (q < 930 Or (q < 1085 And .Age >= 30) Or (q < 1250 And .Age > 30 And .GetContractYear(1) > (q * 7500)) Or (q < 1770 And .Age >= 33)) Then bRenounce = True
                                 Else
-                                    If (q < 1250 Or (q < 1420 And .Age >= 30) Or (q < 1600 And .Age > 30 And .GetContractYear(1) > (q * 7500)) Or (q < 1950 And .Age >= 33)) Then bx = True
+                                    If (q < 1250 Or (q < 1420 And .Age >= 30) Or (q < 1600 And .Age > 30 And .GetContractYear(1) > (q * 7500)) Or (q < 1950 And .Age >= 33)) Then bRenounce = True
                                 End If
                             End If
 
-                            If bx = True Then
+                            If bRenounce = True Then
                                 st = "The " & TeamList.Item(.LastTeamID).GetTeamName() & " have renounced their rights to " & .GetFirstName() & " " & .GetLastName()
                                 CurTrans = New clsTransaction
                                 CurTrans.GameDate = League.GameDate
@@ -319,34 +319,34 @@ Partial Module modProcesses
                         r = r + 1
                         For v = 1 To TeamList.Item(u).NumPlayers
                             With PlayerList.Item(TeamList.Item(u).GetCurrentPlayers(v))
-                                cm = False
+                                bSalaryDump = False
                                 q = CalcPOTCredits(TeamList.Item(u).GetCurrentPlayers(v))
 
-                                bp = 0
+                                lPlayerValue = 0
                                 ' Ratings are scaled so 30 counts as zero and 100 as full. A
                                 ' scoring rating of 65 adds (35/70) * 30 * 395000 = 5,925,000.
-                                bp = bp + ((.GetScoring(2) - 30) / 70) * 30 * 395000
-                                bp = bp + ((.GetPassing(2) - 30) / 70) * 11 * 135000
-                                bp = bp + ((((.GetOReb(2) - 30) / 70) * 4.5) + ((.GetDReb(2) - 30) / 70) * 11) * 200000
-                                bp = bp + ((.GetBlock(2) - 30) / 70) * 3.5 * 200000
-                                bp = bp + ((.GetSteal(2) - 30) / 70) * 2.5 * 135000
+                                lPlayerValue = lPlayerValue + ((.GetScoring(2) - 30) / 70) * 30 * 395000
+                                lPlayerValue = lPlayerValue + ((.GetPassing(2) - 30) / 70) * 11 * 135000
+                                lPlayerValue = lPlayerValue + ((((.GetOReb(2) - 30) / 70) * 4.5) + ((.GetDReb(2) - 30) / 70) * 11) * 200000
+                                lPlayerValue = lPlayerValue + ((.GetBlock(2) - 30) / 70) * 3.5 * 200000
+                                lPlayerValue = lPlayerValue + ((.GetSteal(2) - 30) / 70) * 2.5 * 135000
 
                                 ' Players with 1420 or more POT credits are never dumped in this
                                 ' pass.
                                 If q < 930 Then
-                                    If (bp * 1.5) < .GetContractYear(1) Then
-                                        cm = True
+                                    If (lPlayerValue * 1.5) < .GetContractYear(1) Then
+                                        bSalaryDump = True
                                     End If
                                 ElseIf q < 1420 Then
-                                    If (bp * 2.5) < .GetContractYear(1) Then
-                                        cm = True
+                                    If (lPlayerValue * 2.5) < .GetContractYear(1) Then
+                                        bSalaryDump = True
                                     End If
                                 End If
 
                                 ' Players drafted this season are never picked as salary dumps.
-                                If .DraftYear = League.SeasonID Then cm = False
+                                If .DraftYear = League.SeasonID Then bSalaryDump = False
 
-                                If cm = True Then
+                                If bSalaryDump = True Then
                                     ' Setting v to the roster size ends this scan after one
                                     ' release, because the roster it indexes has just changed; the
                                     ' outer Do loop then re-scans, at most 20 times.
@@ -392,29 +392,29 @@ Partial Module modProcesses
                             If .GetExperience(2) = 0 And .GetContractYear(1) = 0 Then
                                 ' Salary is 3000 per credit with a 50,000 floor; 800 credits give
                                 ' 2,400,000.
-                                bq = Int(.Credits * 3000)
-                                If bq < 50000 Then bq = 50000 'imagine that! something less than the minimum!
+                                lOffer = Int(.Credits * 3000)
+                                If lOffer < 50000 Then lOffer = 50000 'imagine that! something less than the minimum!
                                 q = CalcPOTCredits(TeamList.Item(u).GetCurrentPlayers(v))
                                 ' Length depends on how POT value compares with the salary. With
-                                ' bq of 2,400,000, q * 3000 under 1,920,000 gets 1 year, under
+                                ' lOffer of 2,400,000, q * 3000 under 1,920,000 gets 1 year, under
                                 ' 2,160,000 gets 2, else 3.
-                                If (q * 3000) < (bq * 0.8) Then
-                                    bn = 1
-                                ElseIf (q * 3000) < (bq * 0.9) Then
-                                    bn = 2
+                                If (q * 3000) < (lOffer * 0.8) Then
+                                    iContractYears = 1
+                                ElseIf (q * 3000) < (lOffer * 0.9) Then
+                                    iContractYears = 2
                                 Else
-                                    bn = 3
+                                    iContractYears = 3
                                 End If
 
-                                .ContractYears = bn
-                                .ContractYearsLeft = bn
-                                .SetContractYear(bq, 1)
+                                .ContractYears = iContractYears
+                                .ContractYearsLeft = iContractYears
+                                .SetContractYear(lOffer, 1)
 
                                 ' Only the years inside the contract length get a salary set.
-                                If bn > 1 Then
-                                    .SetContractYear(bq, 2)
-                                    If bn > 2 Then
-                                        .SetContractYear(bq, 3)
+                                If iContractYears > 1 Then
+                                    .SetContractYear(lOffer, 2)
+                                    If iContractYears > 2 Then
+                                        .SetContractYear(lOffer, 3)
                                     End If
                                 End If
 
