@@ -22,7 +22,7 @@ Partial Public Class CEndSeason
         Dim temp2, temp3 As Short
         Dim g, p, a, reb, bk, s As Integer
         Dim c As clsNonPlayer
-        Dim rb As Boolean
+        Dim bRetire As Boolean
         Dim db As DAO.Database
         Dim rs As DAO.Recordset
         tr = New clsTransaction
@@ -30,88 +30,88 @@ Partial Public Class CEndSeason
         Dim TempNum(32) As Short
 
         For X = 1 To PlayerList.Count
-            rb = False
+            bRetire = False
             If PlayerList.Item(X).Age >= 40 Then
                 If PlayerList.Item(X).Credits < 1950 Then
-                    rb = True
+                    bRetire = True
                 Else
                     ' Num is between 1 and 10. At age 40 he retires when Num >= 5, a 6 in 10
                     ' chance. From age 44 on, the test always passes.
                     Num = VB.Int(10 * VBMath.Rnd) + 1
                     If Num >= 45 - PlayerList.Item(X).Age Then
-                        rb = True
+                        bRetire = True
                     End If
                 End If
             ElseIf PlayerList.Item(X).Age < 40 And PlayerList.Item(X).Age >= 36 Then
                 If PlayerList.Item(X).Credits < 630 Then
-                    rb = True
+                    bRetire = True
                 ElseIf PlayerList.Item(X).Credits >= 630 And PlayerList.Item(X).Credits < 930 Then
                     ' At age 36 he retires when Num >= 7, a 4 in 10 chance. At age 39 the
                     ' threshold is Num >= 4, a 7 in 10 chance.
                     Num = VB.Int(10 * VBMath.Rnd) + 1
                     If Num >= 43 - PlayerList.Item(X).Age Then
-                        rb = True
+                        bRetire = True
                     End If
                 End If
                 ' A loyal player with salary still owed in contract year 2 is never retired in
                 ' this band.
                 If PlayerList.Item(X).Loyalty >= 80 And PlayerList.Item(X).GetContractYear(2) > 0 Then
-                    rb = False
+                    bRetire = False
                 End If
             ElseIf PlayerList.Item(X).Age < 36 And PlayerList.Item(X).Age >= 30 Then
                 If PlayerList.Item(X).Credits < 450 Then
-                    rb = True
+                    bRetire = True
                 ElseIf PlayerList.Item(X).Credits >= 450 And PlayerList.Item(X).Credits < 630 Then
                     ' At age 30 he retires only when Num = 10, a 1 in 10 chance. At age 35 he
                     ' retires when Num >= 5, a 6 in 10 chance.
                     Num = VB.Int(10 * VBMath.Rnd) + 1
                     If Num >= 40 - PlayerList.Item(X).Age Then
-                        rb = True
+                        bRetire = True
                     End If
                 End If
                 ' Here a player at TeamID above 48 is also kept if he has salary owed in year
                 ' 2, whatever his loyalty.
                 If (PlayerList.Item(X).Loyalty >= 60 Or PlayerList.Item(X).TeamID > 48) And PlayerList.Item(X).GetContractYear(2) > 0 Then
-                    rb = False
+                    bRetire = False
                 End If
             ElseIf PlayerList.Item(X).Age < 30 And PlayerList.Item(X).Age >= 27 Then
                 If PlayerList.Item(X).Credits < 370 Then
-                    rb = True
+                    bRetire = True
                 ElseIf PlayerList.Item(X).Credits >= 370 And PlayerList.Item(X).Credits < 450 Then
                     ' At age 27 the chance is 1 in 10 (Num = 10). At age 29 he retires when
                     ' Num >= 8, a 3 in 10 chance.
                     Num = VB.Int(10 * VBMath.Rnd) + 1
                     If Num >= 37 - PlayerList.Item(X).Age Then
-                        rb = True
+                        bRetire = True
                     End If
                 End If
                 If (PlayerList.Item(X).Loyalty >= 60 Or PlayerList.Item(X).TeamID > 48) And PlayerList.Item(X).GetContractYear(2) > 0 Then
-                    rb = False
+                    bRetire = False
                 End If
             ElseIf PlayerList.Item(X).Age = 26 Then
                 ' At 26, only a player with low credits who has never had a team is retired.
                 If PlayerList.Item(X).Credits <= 150 And PlayerList.Item(X).TeamID = 0 And PlayerList.Item(X).LastTeamID = 0 Then
-                    rb = True
+                    bRetire = True
                 End If
             End If
             ' This veto runs after the age bands. A player marked to retire is kept if he is
             ' 30 or younger, or under 40 with 5 or fewer years in experience slot 1, and he is
             ' also on team 1 to 44 or has a LastTeamID. And binds tighter than Or, so the last
             ' clause reads as (TeamID 1..44) Or (LastTeamID > 0).
-            If rb = True And (PlayerList.Item(X).Age <= 30 Or (PlayerList.Item(X).GetExperience(1) <= 5 And PlayerList.Item(X).Age < 40)) And (PlayerList.Item(X).TeamID > 0 And PlayerList.Item(X).TeamID <= 44 Or PlayerList.Item(X).LastTeamID > 0) Then
-                rb = False
+            If bRetire = True And (PlayerList.Item(X).Age <= 30 Or (PlayerList.Item(X).GetExperience(1) <= 5 And PlayerList.Item(X).Age < 40)) And (PlayerList.Item(X).TeamID > 0 And PlayerList.Item(X).TeamID <= 44 Or PlayerList.Item(X).LastTeamID > 0) Then
+                bRetire = False
             End If
             ' This rule overrides every veto above. A Country 1 player with no experience and
             ' low scoring ratings is always retired.
             If PlayerList.Item(X).GetExperience(1) = 0 And PlayerList.Item(X).GetScoring(1) <= 30 And PlayerList.Item(X).GetScoring(2) <= 37 And PlayerList.Item(X).Country = 1 Then
-                rb = True
+                bRetire = True
             End If
             ' Slots marked "rookie"/"rookie" were freed in an earlier pass. This check stops
             ' them from ever being processed again.
             If PlayerList.Item(X).GetFirstName = "rookie" And PlayerList.Item(X).GetLastName = "rookie" Then
-                rb = False
+                bRetire = False
             End If
-            If rb = True Then
+            If bRetire = True Then
                 ' A retiring player becomes a coaching candidate only if he passes all four
                 ' checks: experience, BballIQ(2), Personality and WorkEthic.
                 If PlayerList.Item(X).GetExperience(1) > 5 Or PlayerList.Item(X).GetExperience(2) > 5 Then
@@ -606,18 +606,18 @@ Partial Public Class CEndSeason
         For X = 1 To NonPlayerList.Count
             If NonPlayerList.Item(X).IsHuman = False Then
                 With NonPlayerList.Item(X)
-                    rb = False
+                    bRetire = False
                     ' Unemployed coaches retire at 70, or above 60 with less than 5 years in
                     ' experience slot 1. Everyone retires at 75, even while employed.
                     If .Age >= 70 And .TeamID = 0 Then
-                        rb = True
+                        bRetire = True
                     ElseIf .Age > 60 And .TeamID = 0 And .GetExperience(1) < 5 Then
-                        rb = True
+                        bRetire = True
                     ElseIf .Age >= 75 Then
-                        rb = True
+                        bRetire = True
                     End If
 
-                    If rb = True Then
+                    If bRetire = True Then
                         ' Only coaches with some recorded experience are written to
                         ' RetiredCoaches. This table lives in setup\default.dat, not in the
                         ' save file.
