@@ -2,10 +2,10 @@ Partial Public Class CPlayoffScheduleMaker
 
     ''' <summary>
     ''' Orders one group of tied teams that starts at position i. When iConf = 1 it works on
-    ''' TempAFCRank and TempAFCPodID; any other iConf uses TempNFCRank and TempNFCPodID. j chooses the
-    ''' scope and the tiebreakers that follow. Any j other than 1, 2 or 3 changes nothing, not even a.
+    ''' TempAFCRank and TempAFCPodID; any other iConf uses TempNFCRank and TempNFCPodID. iLeague chooses the
+    ''' scope and the tiebreakers that follow. Any iLeague other than 1, 2 or 3 changes nothing, not even a.
     ''' </summary>
-    Private Sub AFLTieBreaker(ByVal iConf As Short, ByVal i As Short, ByVal j As Short)
+    Private Sub AFLTieBreaker(ByVal iConf As Short, ByVal i As Short, ByVal iLeague As Short)
 
         Dim h As Short
         Dim f As Short
@@ -37,7 +37,7 @@ Partial Public Class CPlayoffScheduleMaker
         g = 0
 
         'Check to see whether there are teams still tied
-        If j = 1 Then
+        If iLeague = 1 Then
             k = League.NumTeams
             If iConf = 1 Then
 
@@ -413,7 +413,7 @@ Partial Public Class CPlayoffScheduleMaker
             ' a grows by f - 1. It is unchanged when there is no tie and grows by 2 for a
             ' three-team tie.
             a = a + f - 1
-        ElseIf j = 2 Then
+        ElseIf iLeague = 2 Then
 
 
             ' This scope always scans 16 entries. Only iConf = 1 is handled: head-to-head, then
@@ -555,7 +555,7 @@ Partial Public Class CPlayoffScheduleMaker
             End If
             ' a grows by f - 1, so it is unchanged when there is no tie.
             a = a + f - 1
-        ElseIf j = 3 Then
+        ElseIf iLeague = 3 Then
             ' This scope scans 8 entries. For iConf = 1 it uses only head-to-head and then points
             ' scored.
             k = 8
