@@ -92,7 +92,7 @@ Public Class frmBackground
         ' FormHandle stays 0 and the icon message below goes to handle 0.
         Do While (TempHandle <> 0)
             FormHandle = TempHandle
-            TempHandle = GetWindowLong(FormHandle, -8)
+            TempHandle = GetWindowLong(FormHandle, GWL_HWNDPARENT)
         Loop
 
         ' The icon file must sit beside the executable, or the Icon constructor throws and Load
@@ -100,9 +100,9 @@ Public Class frmBackground
         Me.Icon = New System.Drawing.Icon(My.Application.Info.DirectoryPath & "/tormetix.ico")
 
         ' hand the form's big icon (WM_GETICON, ICON_BIG) to the owner window (WM_SETICON, ICON_BIG)
-        i = SendMessage(Me.Handle.ToInt32, &H7F, 1, 0)
+        i = SendMessage(Me.Handle.ToInt32, WM_GETICON, ICON_BIG, 0)
 
-        SendMessage(FormHandle, &H80, 1, i)
+        SendMessage(FormHandle, WM_SETICON, ICON_BIG, i)
 
         LoadPhotoLimits()
 
