@@ -506,7 +506,7 @@ Partial Public Class frmFreeAgentsOffseason
             If txtContract(x).Name = sender.name Then
                 ' Check bounds
                 If txtContract(x).Text = "" Or txtContract(x).Text = " " Then
-                    txtContract(x).Text = CStr(0)
+                    txtContract(x).Text = "0"
                 End If
                 SetOfferLimits()
             End If

@@ -48,7 +48,7 @@ Partial Public Class frmOtherDraft
                         If League.GameDate = 0 Then
                             tDraftPool(j).CoachCredits = SCOUTPlayer(tDraftPool(j).PID, iPickOrder(iPickInRound))
                         Else
-                            tDraftPool(j).CoachCredits = SCOUTPlayer(tDraftPool(j).PID, CShort(iPickOrder(iPickInRound) + iTeamIDOffset))
+                            tDraftPool(j).CoachCredits = SCOUTPlayer(tDraftPool(j).PID, iPickOrder(iPickInRound) + iTeamIDOffset)
                         End If
 
                         dtAvailable.Rows.Add(tDraftPool(j).Position, tDraftPool(j).FirstName & " " & tDraftPool(j).LastName, tDraftPool(j).College, tDraftPool(j).Age, tDraftPool(j).Experience, tDraftPool(j).DisplayHeight, tDraftPool(j).Weight, tDraftPool(j).FGI, tDraftPool(j).FGJ, tDraftPool(j).FT, tDraftPool(j).Scoring, tDraftPool(j).Passing, tDraftPool(j).Handling, tDraftPool(j).OReb, tDraftPool(j).DReb, tDraftPool(j).Defender, tDraftPool(j).Block, tDraftPool(j).Steal, tDraftPool(j).DrawFoul, tDraftPool(j).Discipline, tDraftPool(j).IQ, tDraftPool(j).PositionNumber, tDraftPool(j).PID, tDraftPool(j).CoachCredits, tDraftPool(j).LastName, tDraftPool(j).Height)
@@ -66,7 +66,7 @@ Partial Public Class frmOtherDraft
                         If League.GameDate = 0 Then
                             tDraftPool(k).CoachCredits = SCOUTPlayer(tDraftPool(k).PID, iPickOrder(iPickInRound))
                         Else
-                            tDraftPool(k).CoachCredits = SCOUTPlayer(tDraftPool(k).PID, CShort(iPickOrder(iPickInRound) + iTeamIDOffset))
+                            tDraftPool(k).CoachCredits = SCOUTPlayer(tDraftPool(k).PID, iPickOrder(iPickInRound) + iTeamIDOffset)
                         End If
 
                         ' Patience tiers are rounds 1-4, 5-8, and 9 and later, and only players
