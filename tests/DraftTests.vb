@@ -46,7 +46,7 @@ Public Class DraftTests
                          oUI.Press(F.frmOtherDraft.butDraftControl)
                          oUI.WaitFor(Function() Not F.frmOtherDraft.Visible)
                          For t As Short = 1 To League.NumTeams
-                             Dim oRoster = oUI.DraftTeamPlayers(t)
+                             Dim oRoster = oUI.PlayerIdsOfTeam(t)
                              Assert.Equal(12, oRoster.Count)
                              Assert.Equal(12, CInt(TL.Item(t).NumPlayers))
                              Assert.Equal(oRoster.OrderBy(Function(x) x), Enumerable.Range(1, 12).Select(Function(s) CInt(TL.Item(t).GetCurrentPlayers(s))).OrderBy(Function(x) x))
@@ -81,7 +81,7 @@ Public Class DLeagueDraftTests
                          Assert.Equal("d-league draft", F.frmTopBar.butAction.Text)
                          Dim oBefore As New Dictionary(Of Integer, List(Of Integer))
                          For t As Integer = 33 To 48
-                             oBefore(t) = oUI.DraftTeamPlayers(t)
+                             oBefore(t) = oUI.PlayerIdsOfTeam(t)
                          Next
                          Dim oFree As New List(Of Integer)
                          For i As Integer = 1 To TORMETIX.modGlobal.FAList.Count
@@ -99,7 +99,7 @@ Public Class DLeagueDraftTests
 
                          Assert.Equal(133, CInt(League.GameDate))
                          For t As Integer = 33 To 48
-                             Dim oRoster = oUI.DraftTeamPlayers(t)
+                             Dim oRoster = oUI.PlayerIdsOfTeam(t)
                              Assert.Equal(Math.Min(15, oBefore(t).Count + 10), oRoster.Count)
                              Assert.Equal(oRoster.Count, CInt(TL.Item(t).NumPlayers))
                              Dim oTeam = TL.Item(t)
@@ -131,7 +131,7 @@ Public Class CollegeDraftTests
                          Dim League = TORMETIX.modGlobal.League
                          Dim PL = TORMETIX.modGlobal.PlayerList
                          Dim TL = TORMETIX.modGlobal.TeamList
-                         Dim oPool = oUI.DraftTeamPlayers(500)
+                         Dim oPool = oUI.PlayerIdsOfTeam(500)
                          Assert.True(oPool.Count >= 2 * League.NumTeams)
                          Assert.Equal("start draft", F.frmTopBar.butAction.Text)
                          oUI.Press(F.frmTopBar.butAction)
@@ -164,7 +164,7 @@ Public Class CollegeDraftTests
                          oUI.WaitFor(Function() Not D.Visible)
 
                          Assert.Equal(11, CInt(League.GameDate))
-                         Assert.Empty(oUI.DraftTeamPlayers(500))
+                         Assert.Empty(oUI.PlayerIdsOfTeam(500))
                          Dim oDrafted = oPool.Where(Function(x) PL.Item(x).DraftYear = League.SeasonID).ToList()
                          Assert.Equal(2 * League.NumTeams, oDrafted.Count)
                          Assert.All(oPool.Except(oDrafted), Sub(x) Assert.Equal(0, CInt(PL.Item(x).TeamID)))
@@ -201,7 +201,7 @@ Public Class CollegeDraftTests
                          Assert.Equal(Enumerable.Range(1, League.NumTeams), oRank.Keys.OrderBy(Function(x) x))
                          ' The first pick's team traded its first-rounder to the last pick's team.
                          TL.Item(oRank(1)).SetDraftPicks(oRank(League.NumTeams), 1)
-                         Dim oPool = oUI.DraftTeamPlayers(500)
+                         Dim oPool = oUI.PlayerIdsOfTeam(500)
                          oUI.Press(F.frmTopBar.butAction)
                          oUI.WaitFor(Function() F.frmCollegeDraft.Visible)
                          oUI.Press(F.frmCollegeDraft.butDraftControl)

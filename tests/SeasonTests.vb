@@ -56,7 +56,7 @@ Public Class SeasonTests
                          Assert.Equal(0, CInt(oFired.GetContractYear(1)))
                          Assert.Equal(iTransactions + 1, TORMETIX.modGlobal.TransactionList.Count)
                          Assert.Equal("", F.frmStaff.labName1.Text)
-                         Assert.Equal(1, UiDriver.SeasonRows("MediaNews", "Title = '" & oTeam.GetTeamName & " axe " & oFired.GetLastName & "'"))
+                         Assert.Equal(1, UiDriver.CountWorkingRows("MediaNews", "Title = '" & oTeam.GetTeamName & " axe " & oFired.GetLastName & "'"))
 
                          ' The head coach's hire button opens the out-of-work coaches for the empty slot.
                          oUI.Press(F.frmStaff.butHireExtend0)
@@ -412,7 +412,7 @@ Public Class SeasonTests
                              oUI.Press(.butContinue)
                          End With
                          Assert.Equal(364, CInt(League.GameDate))
-                         Assert.Equal(1, UiDriver.SeasonRows("Awards", "Season = " & League.SeasonID & " AND AwardName = '" & League.GetSaveName(1) & " Most Valuable Player' AND PlayerName = '" & sMVP.Replace("'", "''") & "'"))
+                         Assert.Equal(1, UiDriver.CountWorkingRows("Awards", "Season = " & League.SeasonID & " AND AwardName = '" & League.GetSaveName(1) & " Most Valuable Player' AND PlayerName = '" & sMVP.Replace("'", "''") & "'"))
                      End Sub)
     End Sub
 

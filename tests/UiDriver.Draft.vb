@@ -115,7 +115,7 @@ Partial Public Class UiDriver
     End Function
 
     ' The player ids on a team's roster (PlayerList TeamID).
-    Public Function DraftTeamPlayers(ByVal iTeam As Integer) As List(Of Integer)
+    Public Function PlayerIdsOfTeam(ByVal iTeam As Integer) As List(Of Integer)
         Dim oIds As New List(Of Integer)
         For p As Integer = 1 To TORMETIX.modGlobal.PlayerList.Count
             If TORMETIX.modGlobal.PlayerList.Item(p).TeamID = iTeam Then oIds.Add(TORMETIX.modGlobal.PlayerList.Item(p).PlayerID)

@@ -130,8 +130,8 @@ Partial Public Class UiDriver
         Application.DoEvents()
     End Sub
 
-    ' The rows of a table of the league's working database (saves/working.pbb) that meet sWhere.
-    Public Shared Function SeasonRows(ByVal sTable As String, ByVal sWhere As String) As Integer
+    ' The number of rows of a table of the league's working database (saves/working.pbb) that meet sWhere.
+    Public Shared Function CountWorkingRows(ByVal sTable As String, ByVal sWhere As String) As Integer
         Dim oDB As DAO.Database = TORMETIX.modGlobal.DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", False, True)
         Dim oRS As DAO.Recordset = oDB.OpenRecordset("SELECT * FROM " & sTable & " WHERE " & sWhere)
         Dim iRows As Integer = 0
