@@ -44,7 +44,7 @@ Partial Public Class CGameEngine
             Return m_GameStatus
         End Get
     End Property
-    Private ReadOnly Property OnTheBoardWhat As g_UGame
+    Private ReadOnly Property PlayInProgress As g_UGame
         Get
             Return m_Play
         End Get
@@ -461,15 +461,15 @@ Partial Public Class CGameEngine
         ' Shooting foul?
         '********************************************************************************
         If Current.FoulOnPlay = True Then
-            OnTheBoardWhat.IsShootingFoul = True
+            PlayInProgress.IsShootingFoul = True
             ' A missed or blocked three earns 3 foul shots, any other miss or block earns 2, and a
             ' made fouled shot earns 1.
             If Current.BallPosition <= 5 And (ShotResult = "Miss" Or ShotResult = "Block" Or ShotResult = "Block2") Then
-                OnTheBoardWhat.FoulShotsLeft = 3
+                PlayInProgress.FoulShotsLeft = 3
             ElseIf Current.BallPosition > 5 And (ShotResult = "Miss" Or ShotResult = "Block" Or ShotResult = "Block2") Then
-                OnTheBoardWhat.FoulShotsLeft = 2
+                PlayInProgress.FoulShotsLeft = 2
             Else
-                OnTheBoardWhat.FoulShotsLeft = 1
+                PlayInProgress.FoulShotsLeft = 1
             End If
 
             ' The fouled shooter and team are kept for the foul shots.

@@ -25,7 +25,7 @@ Partial Public Class CGameEngine
             Return m_RosterStats
         End Get
     End Property
-    Private ReadOnly Property RebTmp As g_UGame
+    Private ReadOnly Property PlayTracking As g_UGame
         Get
             Return m_Play
         End Get
@@ -428,7 +428,7 @@ Partial Public Class CGameEngine
         If GameStatus.BallPosition >= 12 And PointsScored = 2 Then TeamTmpStats(GameStatus.Possession).PointsInPaint = TeamTmpStats(GameStatus.Possession).PointsInPaint + PointsScored
         ' When SecondChance is set, every point scored on the possession is added, whatever the
         ' shot type.
-        If RebTmp.SecondChance Then TeamTmpStats(GameStatus.Possession).SecondChancePoints = TeamTmpStats(GameStatus.Possession).SecondChancePoints + PointsScored
+        If PlayTracking.SecondChance Then TeamTmpStats(GameStatus.Possession).SecondChancePoints = TeamTmpStats(GameStatus.Possession).SecondChancePoints + PointsScored
 
         'MODEL Check Lead Biggest & Changes & TEAM TIES
         If GameStatus.Possession = 0 Then

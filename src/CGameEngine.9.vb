@@ -1,6 +1,6 @@
 Partial Public Class CGameEngine
 
-    Private Property TempString As Short
+    Private Property BallHandlerDefender As Short
         Get
             Return m_BallDefender
         End Get
@@ -248,7 +248,7 @@ Partial Public Class CGameEngine
                 frmGameScreenMod.txtPBP.Select(frmGameScreenMod.txtPBP.Text.Length, 0)
                 frmGameScreenMod.txtPBP.ScrollToCaret()
                 frmGameScreen.labPBP.Text = "Shot Clock violation"
-                TempString = PlayerCard(Game.Possession, Game.PlayerWithBall).DefendedBy
+                BallHandlerDefender = PlayerCard(Game.Possession, Game.PlayerWithBall).DefendedBy
                 Play.PlayerDecision = "Dribble"
                 HandleTurnOver()
                 StatusEndPlay()
