@@ -18,7 +18,7 @@ Partial Public Class CSimEngine
             Return m_Teams
         End Get
     End Property
-    Private ReadOnly Property DOEOffensiveAdvanced As CoachBasic()
+    Private ReadOnly Property TeamCoaches As CoachBasic()
         Get
             Return m_Coaches
         End Get
@@ -204,12 +204,12 @@ Partial Public Class CSimEngine
                 ' A matched play stays on script only when the roll is at most Strategy - 5, and
                 ' other plays when it is at most Strategy. For example, Strategy 80 keeps a
                 ' matched play 75% of the time. Otherwise play drops back to freelance.
-                If SliceThree > DOEOffensiveAdvanced(GameState.Possession).Strategy - 5 Then
+                If SliceThree > TeamCoaches(GameState.Possession).Strategy - 5 Then
                     PlayState.SpecificPlay = False
                     PlayState.OffenseSet = 0
                 End If
             Else
-                If SliceThree > DOEOffensiveAdvanced(GameState.Possession).Strategy Then
+                If SliceThree > TeamCoaches(GameState.Possession).Strategy Then
                     PlayState.SpecificPlay = False
                     PlayState.OffenseSet = 0
                 End If

@@ -38,12 +38,12 @@ Partial Public Class CSimEngine
         End Get
     End Property
 
-    Private ReadOnly Property maybes As BoxscoreStats(,)
+    Private ReadOnly Property SimBoxScores As BoxscoreStats(,)
         Get
             Return m_RosterStats
         End Get
     End Property
-    Private ReadOnly Property potentials As Controls
+    Private ReadOnly Property PlayProgress As Controls
         Get
             Return m_Play
         End Get
@@ -176,7 +176,7 @@ Partial Public Class CSimEngine
                         If TeamPlayers(GameInfo.Possession, Loopie).PlayerID = Players(GameInfo.Possession, actionz).PlayerID Then FoundIt = True
                         actionz += 1
                     Loop Until actionz = 6
-                    If FoundIt = False Then maybes(GameInfo.Possession, Loopie).OffFloor += TotalPoints
+                    If FoundIt = False Then SimBoxScores(GameInfo.Possession, Loopie).OffFloor += TotalPoints
 
                     'defensive player
                     FoundIt = False
@@ -185,7 +185,7 @@ Partial Public Class CSimEngine
                         If TeamPlayers(GameInfo.Defenders, Loopie).PlayerID = Players(GameInfo.Defenders, actionz).PlayerID Then FoundIt = True
                         actionz += 1
                     Loop Until actionz = 6
-                    If FoundIt = False Then maybes(GameInfo.Defenders, Loopie).OffFloor -= TotalPoints
+                    If FoundIt = False Then SimBoxScores(GameInfo.Defenders, Loopie).OffFloor -= TotalPoints
                 Next Loopie
             End If
 
@@ -199,7 +199,7 @@ Partial Public Class CSimEngine
             End If
 
             ' PlayResult is set before WaitAFew so the recorded outcome matches this shot.
-            potentials.PlayResult = ar
+            PlayProgress.PlayResult = ar
 
             If ar = "2 Points" Then
                 WaitAFew("Made2")
@@ -214,22 +214,22 @@ Partial Public Class CSimEngine
             End If
 
             'increment PlayStage
-            potentials.PlayStage += 1
+            PlayProgress.PlayStage += 1
 
             'Branch the play based on what the result was
             If (ar = "Block" Or ar = "Block2" Or ar = "Miss") And GameInfo.FoulOnPlay = False Then
-                potentials.PlayFlag = "ReboundBall"
+                PlayProgress.PlayFlag = "ReboundBall"
             Else
                 ' A fouled play goes to free throws, even when the basket also counted.
                 If GameInfo.FoulOnPlay = True Then
                     'A score could still have occured.
                     CheckForSubs()
-                    potentials.PlayFlag = "ShootFreeThrow"
+                    PlayProgress.PlayFlag = "ShootFreeThrow"
                 Else
                     ' BasketScored is set before MoveToNewBasket runs.
                     GameInfo.BasketScored = True
                     Call MoveToNewBasket()
-                    potentials.PlayFlag = "ContinuePossession"
+                    PlayProgress.PlayFlag = "ContinuePossession"
                 End If
             End If
         Else
@@ -243,7 +243,7 @@ Partial Public Class CSimEngine
             GameInfo.BallPosition = 0
 
             CheckForSubs()
-            potentials.PlayFlag = "ContinuePossession"
+            PlayProgress.PlayFlag = "ContinuePossession"
 
         End If
 
