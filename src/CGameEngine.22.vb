@@ -1,22 +1,22 @@
 Imports System.Runtime.InteropServices
 
 Partial Public Class CGameEngine
-    Private ReadOnly Property DSeed As g_UTeamGameInfo()
+    Private ReadOnly Property TeamsInGame As g_UTeamGameInfo()
         Get
             Return m_Teams
         End Get
     End Property
-    Private ReadOnly Property MinDefID As g_UPlayerBox(,)
+    Private ReadOnly Property SlotPlayers As g_UPlayerBox(,)
         Get
             Return m_Roster
         End Get
     End Property
-    Private ReadOnly Property GameStats As g_UGameStatus
+    Private ReadOnly Property EndOfGameStatus As g_UGameStatus
         Get
             Return m_GameStatus
         End Get
     End Property
-    Private ReadOnly Property MinPlayed As g_UPlayerGameLog(,)
+    Private ReadOnly Property SlotBoxScores As g_UPlayerGameLog(,)
         Get
             Return m_RosterStats
         End Get
@@ -39,7 +39,7 @@ Partial Public Class CGameEngine
             For y = 1 To 12
 
                 'quick reads
-                With PlayerList(MinDefID(x, y).PlayerID)
+                With PlayerList(SlotPlayers(x, y).PlayerID)
                     'get the minutes the players needed to play
                     'majors
                     If .Credits >= 930 Then
@@ -77,18 +77,18 @@ Partial Public Class CGameEngine
                             'home team
 
                             'first check if the team won to exclude them from a buggy possibility
-                            If GameStats.ScoreHome < GameStats.ScoreAway Then
+                            If EndOfGameStatus.ScoreHome < EndOfGameStatus.ScoreAway Then
                                 'team lost, was his playing time short?
-                                If MinPlayed(x, y).SecondsPlayed < MinReq Then
+                                If SlotBoxScores(x, y).SecondsPlayed < MinReq Then
                                     'bad for the room
                                     CleanText = True
                                 End If
                             End If
                         Else
                             'away team
-                            If GameStats.ScoreAway < GameStats.ScoreHome Then
+                            If EndOfGameStatus.ScoreAway < EndOfGameStatus.ScoreHome Then
                                 'team lost, was his playing time short?
-                                If MinPlayed(x, y).SecondsPlayed < MinReq Then
+                                If SlotBoxScores(x, y).SecondsPlayed < MinReq Then
                                     'bad for the room
                                     CleanText = True
                                 End If
@@ -99,33 +99,33 @@ Partial Public Class CGameEngine
                             RandHappy = CShort(Int(Rnd() * 100) + 1)
                             ' The chance is Int((100 - Personality) / 4) percent against a roll of
                             ' 1 to 100. For example, Personality 20 gives 20, about a 20% chance.
-                            If RandHappy <= Int((100 - PlayerList(MinDefID(x, y).PlayerID).Personality) / 4) Then
+                            If RandHappy <= Int((100 - PlayerList(SlotPlayers(x, y).PlayerID).Personality) / 4) Then
                                 'might be, for my game i'll keep it -1/4, a loyal guy probably wont cry around... but depends
                                 'lets make the app and log it
-                                GenMedia(MinDefID(x, y).PlayerID, 7)
+                                GenMedia(SlotPlayers(x, y).PlayerID, 7)
                             End If
 
                             ' Runs only when this player is not the one held in slot 1 of the
                             ' team's sub matrix for his position. That slot holder is the other
                             ' party below.
-                            If MinDefID(x, y).PlayerID <> TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1) Then
+                            If SlotPlayers(x, y).PlayerID <> TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1) Then
                                 'now follows the dirty text, if the player is coached, don't bother doing it here ! 
-                                If .Destiny = PlayerList(TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1)).Destiny Then
+                                If .Destiny = PlayerList(TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1)).Destiny Then
                                     'both guys of same destiny stick together in crime, first the guy that lost the spot - getting madder
                                     .AttitudeT = Int(.AttitudeT * 0.97) - 3
                                     'now the guy that got the spot unjustly - dont share the rage, myabe even do a private talk, to give back
                                     'the position.
-                                    PlayerList(TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1)).AttitudeT = Int(PlayerList(TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1)).AttitudeT * 0.97)
+                                    PlayerList(TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1)).AttitudeT = Int(PlayerList(TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1)).AttitudeT * 0.97)
                                     ' Emails are written only for human-owned teams. The save file
                                     ' is the GM's if the GM is human, otherwise coach 1's, named
                                     ' FirstName_LastName.coa under saves.
-                                    If TeamList(DSeed(x).TeamID).HumanOwned = True Then
+                                    If TeamList(TeamsInGame(x).TeamID).HumanOwned = True Then
                                         'take care that the player doesnt handle it himself AND his team is human owned, then you get an email
                                         Dim DBadress As String = ""
-                                        If NonPlayerList(TeamList(DSeed(x).TeamID).GMID).IsHuman = True Then
-                                            DBadress = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList(TeamList(DSeed(x).TeamID).GMID).GetFirstName() & "_" & NonPlayerList(TeamList(DSeed(x).TeamID).GMID).GetLastName() & ".coa"
-                                        ElseIf NonPlayerList(TeamList(DSeed(x).TeamID).GetCoachID(1)).IsHuman = True Then
-                                            DBadress = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList(TeamList(DSeed(x).TeamID).GetCoachID(1)).GetFirstName() & "_" & NonPlayerList(TeamList(DSeed(x).TeamID).GetCoachID(1)).GetLastName() & ".coa"
+                                        If NonPlayerList(TeamList(TeamsInGame(x).TeamID).GMID).IsHuman = True Then
+                                            DBadress = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GMID).GetFirstName() & "_" & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GMID).GetLastName() & ".coa"
+                                        ElseIf NonPlayerList(TeamList(TeamsInGame(x).TeamID).GetCoachID(1)).IsHuman = True Then
+                                            DBadress = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GetCoachID(1)).GetFirstName() & "_" & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GetCoachID(1)).GetLastName() & ".coa"
                                         End If
 
                                         ' Option 62 is DAO's dbMaxLocksPerFile. It is raised to
@@ -142,18 +142,18 @@ Partial Public Class CGameEngine
                                         rs.AddNew()
                                         ' The sender is always coach 2, whichever person owns the
                                         ' save file.
-                                        rs.Fields("From").Value = "Coach " & NonPlayerList(TeamList(DSeed(x).TeamID).GetCoachID(2)).GetLastName()
+                                        rs.Fields("From").Value = "Coach " & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GetCoachID(2)).GetLastName()
                                         rs.Fields("Subject").Value = "Post Game Incident Report"
-                                        rs.Fields("Message").Value = "I think you need to know about something that happened after you left the locker room. Apparently " & .GetFirstName() & " " & .GetLastName() & " started yelling at " & PlayerList(TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1)).GetFirstName() & " " & PlayerList(TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1)).GetLastName() & ". He accused him of costing us this game and claimed he could do a far better job if given the chance. I'll leave it up to you to handle this one but be careful, this probably won't be the only instance like this."
+                                        rs.Fields("Message").Value = "I think you need to know about something that happened after you left the locker room. Apparently " & .GetFirstName() & " " & .GetLastName() & " started yelling at " & PlayerList(TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1)).GetFirstName() & " " & PlayerList(TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1)).GetLastName() & ". He accused him of costing us this game and claimed he could do a far better job if given the chance. I'll leave it up to you to handle this one but be careful, this probably won't be the only instance like this."
                                         rs.Fields("Day").Value = League.GameDate
-                                        rs.Fields("UserID").Value = TeamList(DSeed(x).TeamID).GMID
+                                        rs.Fields("UserID").Value = TeamList(TeamsInGame(x).TeamID).GMID
                                         ' The mail is flagged as unread and needing action. Both
                                         ' incident mails share Type "incident3".
                                         rs.Fields("ActionNeeded").Value = 1
                                         rs.Fields("ActionTaken").Value = 0
                                         rs.Fields("Read").Value = 0
                                         rs.Fields("Player").Value = 0
-                                        rs.Fields("TeamID").Value = NonPlayerList(TeamList(DSeed(x).TeamID).GMID).TeamID
+                                        rs.Fields("TeamID").Value = NonPlayerList(TeamList(TeamsInGame(x).TeamID).GMID).TeamID
                                         rs.Fields("Type").Value = "incident3"
                                         rs.Update()
                                         rs.Close()
@@ -175,7 +175,7 @@ Partial Public Class CGameEngine
                                     ' of 100 or more never fires.
                                     Dim SpeakOut As Short
                                     'adds the personality of both players
-                                    PerSum = .Personality + PlayerList(TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1)).Personality
+                                    PerSum = .Personality + PlayerList(TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1)).Personality
                                     'the spit rolls
                                     SpeakOut = CShort(Int(Rnd() * 200) + 1)
                                     'lets see if he says what he thinks (rages up)
@@ -184,13 +184,13 @@ Partial Public Class CGameEngine
                                         .AttitudeT = Int(.AttitudeT * 0.97)
                                         ' Same email path as above: human-owned team only, GM file
                                         ' first, then coach 1.
-                                        If TeamList(DSeed(x).TeamID).HumanOwned = True Then
+                                        If TeamList(TeamsInGame(x).TeamID).HumanOwned = True Then
                                             'take care that the player doesnt handle it himself AND his team is human owned, then you get an email
                                             Dim DBadress As String = ""
-                                            If NonPlayerList(TeamList(DSeed(x).TeamID).GMID).IsHuman = True Then
-                                                DBadress = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList(TeamList(DSeed(x).TeamID).GMID).GetFirstName() & "_" & NonPlayerList(TeamList(DSeed(x).TeamID).GMID).GetLastName() & ".coa"
-                                            ElseIf NonPlayerList(TeamList(DSeed(x).TeamID).GetCoachID(1)).IsHuman = True Then
-                                                DBadress = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList(TeamList(DSeed(x).TeamID).GetCoachID(1)).GetFirstName() & "_" & NonPlayerList(TeamList(DSeed(x).TeamID).GetCoachID(1)).GetLastName() & ".coa"
+                                            If NonPlayerList(TeamList(TeamsInGame(x).TeamID).GMID).IsHuman = True Then
+                                                DBadress = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GMID).GetFirstName() & "_" & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GMID).GetLastName() & ".coa"
+                                            ElseIf NonPlayerList(TeamList(TeamsInGame(x).TeamID).GetCoachID(1)).IsHuman = True Then
+                                                DBadress = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GetCoachID(1)).GetFirstName() & "_" & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GetCoachID(1)).GetLastName() & ".coa"
                                             End If
 
                                             ' Same lock limit and exclusive writable open as the
@@ -202,16 +202,16 @@ Partial Public Class CGameEngine
                                             'when finished call the update method to write the data into the table
                                             'don't forget to close everything again
                                             rs.AddNew()
-                                            rs.Fields("From").Value = "Coach " & NonPlayerList(TeamList(DSeed(x).TeamID).GetCoachID(2)).GetLastName()
+                                            rs.Fields("From").Value = "Coach " & NonPlayerList(TeamList(TeamsInGame(x).TeamID).GetCoachID(2)).GetLastName()
                                             rs.Fields("Subject").Value = "Post Game Incident Report"
-                                            rs.Fields("Message").Value = "I think you need to know about something that happened after you left the locker room. A couple of the guys came to me and said that " & .GetFirstName() & " " & .GetLastName() & " was mouthing off about " & PlayerList(TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1)).GetFirstName() & " " & PlayerList(TeamList(DSeed(x).TeamID).GetSubMatrix(MinDefID(x, y).Position, 1)).GetLastName() & ". He was saying the usual stuff about how you don't like him and we would be so much better if you played him instead. I'll leave it up to you to handle this one but be careful, this probably won't be the only instance like this."
+                                            rs.Fields("Message").Value = "I think you need to know about something that happened after you left the locker room. A couple of the guys came to me and said that " & .GetFirstName() & " " & .GetLastName() & " was mouthing off about " & PlayerList(TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1)).GetFirstName() & " " & PlayerList(TeamList(TeamsInGame(x).TeamID).GetSubMatrix(SlotPlayers(x, y).Position, 1)).GetLastName() & ". He was saying the usual stuff about how you don't like him and we would be so much better if you played him instead. I'll leave it up to you to handle this one but be careful, this probably won't be the only instance like this."
                                             rs.Fields("Day").Value = League.GameDate
-                                            rs.Fields("UserID").Value = TeamList(DSeed(x).TeamID).GMID
+                                            rs.Fields("UserID").Value = TeamList(TeamsInGame(x).TeamID).GMID
                                             rs.Fields("ActionNeeded").Value = 1
                                             rs.Fields("ActionTaken").Value = 0
                                             rs.Fields("Read").Value = 0
                                             rs.Fields("Player").Value = 0
-                                            rs.Fields("TeamID").Value = NonPlayerList(TeamList(DSeed(x).TeamID).GMID).TeamID
+                                            rs.Fields("TeamID").Value = NonPlayerList(TeamList(TeamsInGame(x).TeamID).GMID).TeamID
                                             rs.Fields("Type").Value = "incident3"
                                             rs.Update()
                                             rs.Close()
@@ -231,24 +231,24 @@ Partial Public Class CGameEngine
                             'for healthy players
                             If x = 0 Then
                                 'home team
-                                If GameStats.ScoreHome > GameStats.ScoreAway Then
+                                If EndOfGameStatus.ScoreHome > EndOfGameStatus.ScoreAway Then
                                     'home won
-                                    If MinPlayed(x, y).SecondsPlayed >= MinReq And .AttitudeC < 100 Then
+                                    If SlotBoxScores(x, y).SecondsPlayed >= MinReq And .AttitudeC < 100 Then
                                         ' Gives +1 or +2. It needs enough minutes and AttitudeC
                                         ' under 100.
                                         RoomWon = CShort(Int(Rnd() * 2) + 1)
-                                    ElseIf MinPlayed(x, y).SecondsPlayed < MinReq Then
+                                    ElseIf SlotBoxScores(x, y).SecondsPlayed < MinReq Then
                                         ' Gives -1 or 0 for a short-minutes player on a winning
                                         ' team.
                                         RoomWon = CShort(Int(Rnd() * 2) - 1)
                                     End If
                                 Else
                                     'home lost
-                                    If MinPlayed(x, y).SecondsPlayed < MinReq And .AttitudeC > 0 Then
+                                    If SlotBoxScores(x, y).SecondsPlayed < MinReq And .AttitudeC > 0 Then
                                         ' Gives -2 or -1. This branch also covers a tie, because
                                         ' only a higher home score counts as a win.
                                         RoomWon = CShort(Int(Rnd() * 2) - 2)
-                                    ElseIf MinPlayed(x, y).SecondsPlayed >= MinReq And .AttitudeC > 0 Then
+                                    ElseIf SlotBoxScores(x, y).SecondsPlayed >= MinReq And .AttitudeC > 0 Then
                                         ' Gives -1 or 0 even with enough minutes when the team did
                                         ' not win.
                                         RoomWon = CShort(Int(Rnd() * 2) - 1)
@@ -256,21 +256,21 @@ Partial Public Class CGameEngine
                                 End If
                             Else
                                 'away team
-                                If GameStats.ScoreAway > GameStats.ScoreHome Then
+                                If EndOfGameStatus.ScoreAway > EndOfGameStatus.ScoreHome Then
                                     'away won
-                                    If MinPlayed(x, y).SecondsPlayed >= MinReq And .AttitudeC < 100 Then
+                                    If SlotBoxScores(x, y).SecondsPlayed >= MinReq And .AttitudeC < 100 Then
                                         ' Same values as the home branch: +1 or +2.
                                         RoomWon = CShort(Int(Rnd() * 2) + 1)
-                                    ElseIf MinPlayed(x, y).SecondsPlayed < MinReq Then
+                                    ElseIf SlotBoxScores(x, y).SecondsPlayed < MinReq Then
                                         ' Gives -1 or 0.
                                         RoomWon = CShort(Int(Rnd() * 2) - 1)
                                     End If
                                 Else
                                     'away lost
-                                    If MinPlayed(x, y).SecondsPlayed < MinReq And .AttitudeC > 0 Then
+                                    If SlotBoxScores(x, y).SecondsPlayed < MinReq And .AttitudeC > 0 Then
                                         ' Gives -2 or -1. A tie counts as a loss here too.
                                         RoomWon = CShort(Int(Rnd() * 2) - 2)
-                                    ElseIf MinPlayed(x, y).SecondsPlayed >= MinReq And .AttitudeC > 0 Then
+                                    ElseIf SlotBoxScores(x, y).SecondsPlayed >= MinReq And .AttitudeC > 0 Then
                                         ' Gives -1 or 0.
                                         RoomWon = CShort(Int(Rnd() * 2) - 1)
                                     End If
@@ -310,40 +310,40 @@ Partial Public Class CGameEngine
         For x = 0 To 1
             For y = 1 To 12
                 'make sure we dont exceed the limits
-                If PlayerList(MinDefID(x, y).PlayerID).AttitudeT > 100 Then
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeT = 100
-                ElseIf PlayerList(MinDefID(x, y).PlayerID).AttitudeT <= 0 Then
+                If PlayerList(SlotPlayers(x, y).PlayerID).AttitudeT > 100 Then
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeT = 100
+                ElseIf PlayerList(SlotPlayers(x, y).PlayerID).AttitudeT <= 0 Then
                     ' For example, AttitudeT -2 becomes 1. With Credits <= 1230 and AttitudeT 10,
                     ' the next branch raises it to 25.
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeT = 1
-                ElseIf PlayerList(MinDefID(x, y).PlayerID).AttitudeT <= 25 And PlayerList(MinDefID(x, y).PlayerID).Credits <= 1230 Then
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeT = 1
+                ElseIf PlayerList(SlotPlayers(x, y).PlayerID).AttitudeT <= 25 And PlayerList(SlotPlayers(x, y).PlayerID).Credits <= 1230 Then
                     'be a bit kind with the utility players
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeT = 25
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeT = 25
                 End If
-                If PlayerList(MinDefID(x, y).PlayerID).AttitudeC > 100 Then
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeC = 100
-                ElseIf PlayerList(MinDefID(x, y).PlayerID).AttitudeC <= 0 Then
+                If PlayerList(SlotPlayers(x, y).PlayerID).AttitudeC > 100 Then
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeC = 100
+                ElseIf PlayerList(SlotPlayers(x, y).PlayerID).AttitudeC <= 0 Then
                     ' AttitudeC uses a floor of 30 for Credits <= 1230.
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeC = 1
-                ElseIf PlayerList(MinDefID(x, y).PlayerID).AttitudeC <= 30 And PlayerList(MinDefID(x, y).PlayerID).Credits <= 1230 Then
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeC = 1
+                ElseIf PlayerList(SlotPlayers(x, y).PlayerID).AttitudeC <= 30 And PlayerList(SlotPlayers(x, y).PlayerID).Credits <= 1230 Then
                     'be a bit kind with the utility players
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeC = 30
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeC = 30
                 End If
                 ' AttitudeO uses the lower Credits limit of 930. A player floored to 25 can never
                 ' reach the AttitudeO <= 20 check below, so that media event only hits players
                 ' with Credits above 930.
-                If PlayerList(MinDefID(x, y).PlayerID).AttitudeO > 100 Then
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeO = 100
-                ElseIf PlayerList(MinDefID(x, y).PlayerID).AttitudeO <= 0 Then
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeO = 1
-                ElseIf PlayerList(MinDefID(x, y).PlayerID).AttitudeO <= 25 And PlayerList(MinDefID(x, y).PlayerID).Credits <= 930 Then
+                If PlayerList(SlotPlayers(x, y).PlayerID).AttitudeO > 100 Then
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeO = 100
+                ElseIf PlayerList(SlotPlayers(x, y).PlayerID).AttitudeO <= 0 Then
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeO = 1
+                ElseIf PlayerList(SlotPlayers(x, y).PlayerID).AttitudeO <= 25 And PlayerList(SlotPlayers(x, y).PlayerID).Credits <= 930 Then
                     'be a bit kind with the utility players
-                    PlayerList(MinDefID(x, y).PlayerID).AttitudeO = 25
+                    PlayerList(SlotPlayers(x, y).PlayerID).AttitudeO = 25
                 End If
                 'check for the money hungry and worthless guys to change clubs.
-                If PlayerList(MinDefID(x, y).PlayerID).AttitudeO <= 20 Then
+                If PlayerList(SlotPlayers(x, y).PlayerID).AttitudeO <= 20 Then
                     'lets make the guy unhappy
-                    GenMedia(MinDefID(x, y).PlayerID, 1)
+                    GenMedia(SlotPlayers(x, y).PlayerID, 1)
                 End If
             Next
         Next
