@@ -12,7 +12,7 @@ Partial Public Class CSimEngine
     ''' </summary>
     Private ActiveDefender As Short
 
-    Private ReadOnly Property HomePlayers As PlayerInfo(,)
+    Private ReadOnly Property CourtPlayers As PlayerInfo(,)
         Get
             Return m_OnCourt
         End Get
@@ -37,12 +37,12 @@ Partial Public Class CSimEngine
             Return m_Referee
         End Get
     End Property
-    Private ReadOnly Property HomeTeam As CoreInfo
+    Private ReadOnly Property SimGameStatus As CoreInfo
         Get
             Return m_GameStatus
         End Get
     End Property
-    Private ReadOnly Property HomeTeamStats As BoxscoreStats(,)
+    Private ReadOnly Property RosterStatLines As BoxscoreStats(,)
         Get
             Return m_RosterStats
         End Get
@@ -65,61 +65,61 @@ Partial Public Class CSimEngine
         If True Then
             ' Each row's five weights sum to 100. Pace 5 takes whatever the first four leave,
             ' which equals none. OffPace values below 1 use row 1 and values above 10 use row 10.
-            If Strategy(HomeTeam.Possession).OffPace <= 1 Then
+            If Strategy(SimGameStatus.Possession).OffPace <= 1 Then
                 superslow = 60
                 slow = 35
                 med = 5
                 fast = 0
                 none = 0
-            ElseIf Strategy(HomeTeam.Possession).OffPace = 2 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace = 2 Then
                 superslow = 50
                 slow = 35
                 med = 10
                 fast = 5
                 none = 0
-            ElseIf Strategy(HomeTeam.Possession).OffPace = 3 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace = 3 Then
                 superslow = 40
                 slow = 35
                 med = 15
                 fast = 5
                 none = 5
-            ElseIf Strategy(HomeTeam.Possession).OffPace = 4 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace = 4 Then
                 superslow = 35
                 slow = 30
                 med = 20
                 fast = 10
                 none = 5
-            ElseIf Strategy(HomeTeam.Possession).OffPace = 5 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace = 5 Then
                 superslow = 30
                 slow = 30
                 med = 20
                 fast = 10
                 none = 10
-            ElseIf Strategy(HomeTeam.Possession).OffPace = 6 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace = 6 Then
                 superslow = 25
                 slow = 25
                 med = 20
                 fast = 15
                 none = 15
-            ElseIf Strategy(HomeTeam.Possession).OffPace = 7 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace = 7 Then
                 superslow = 20
                 slow = 25
                 med = 15
                 fast = 15
                 none = 25
-            ElseIf Strategy(HomeTeam.Possession).OffPace = 8 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace = 8 Then
                 superslow = 15
                 slow = 20
                 med = 15
                 fast = 15
                 none = 35
-            ElseIf Strategy(HomeTeam.Possession).OffPace = 9 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace = 9 Then
                 superslow = 10
                 slow = 15
                 med = 15
                 fast = 20
                 none = 40
-            ElseIf Strategy(HomeTeam.Possession).OffPace >= 10 Then
+            ElseIf Strategy(SimGameStatus.Possession).OffPace >= 10 Then
                 superslow = 5
                 slow = 10
                 med = 15
@@ -158,12 +158,12 @@ Partial Public Class CSimEngine
                 ' A random play is drawn only when the team with the ball has a playbook and its
                 ' control flag is 0. It happens on 15 percent of possessions and returns play
                 ' number + 4.
-                If PlayBook(HomeTeam.Possession).NumPlays > 0 And ((HomeTeam.Possession = 0 And HomeControl = 0) Or (HomeTeam.Possession = 1 And VisitorControl = 0)) Then
+                If PlayBook(SimGameStatus.Possession).NumPlays > 0 And ((SimGameStatus.Possession = 0 And HomeControl = 0) Or (SimGameStatus.Possession = 1 And VisitorControl = 0)) Then
                     check = CShort(Int(Rnd() * 100) + 1)
                     If check <= 15 Then
-                        check = CShort(Int(Rnd() * PlayBook(HomeTeam.Possession).NumPlays) + 1)
+                        check = CShort(Int(Rnd() * PlayBook(SimGameStatus.Possession).NumPlays) + 1)
                         GetOffenseSet = check + 4
-                        PlayBook(HomeTeam.Possession).PlaybookUse(check) = PlayBook(HomeTeam.Possession).PlaybookUse(check) + 1
+                        PlayBook(SimGameStatus.Possession).PlaybookUse(check) = PlayBook(SimGameStatus.Possession).PlaybookUse(check) + 1
                     Else
                         GetOffenseSet = 0
                     End If
@@ -175,19 +175,19 @@ Partial Public Class CSimEngine
             End If
         End If
         ' On an inbound with the ball not at player 1, sets 0 and 1 fall back to set 0.
-        If HomeTeam.PlayerWithBall > 1 And HomeTeam.IsInbounds Then
+        If SimGameStatus.PlayerWithBall > 1 And SimGameStatus.IsInbounds Then
             If GetOffenseSet <= 1 Then GetOffenseSet = 0
         End If
 
         ' SpecificPlay and MatchedPlay must be read before PlayCalled is cleared below.
-        If PlayBook(HomeTeam.Possession).PlayCalled > 0 Then
+        If PlayBook(SimGameStatus.Possession).PlayCalled > 0 Then
             GameAction.SpecificPlay = True
         Else
             GameAction.SpecificPlay = False
         End If
 
-        If PlayBook(HomeTeam.Possession).PlayCalled = PlayBook(HomeTeam.Defenders).PlayCalled And _
-                PlayBook(HomeTeam.Possession).PlayerCalled(2) = PlayBook(HomeTeam.Defenders).PlayerCalled(2) Then
+        If PlayBook(SimGameStatus.Possession).PlayCalled = PlayBook(SimGameStatus.Defenders).PlayCalled And _
+                PlayBook(SimGameStatus.Possession).PlayerCalled(2) = PlayBook(SimGameStatus.Defenders).PlayerCalled(2) Then
             GameAction.MatchedPlay = True
         Else
             GameAction.MatchedPlay = False
@@ -195,13 +195,13 @@ Partial Public Class CSimEngine
 
         ' A called play overrides both the random pick and the inbound fallback, returning
         ' PlayCalled + 1.
-        If PlayBook(HomeTeam.Possession).PlayCalled > 0 Then
-            GetOffenseSet = PlayBook(HomeTeam.Possession).PlayCalled + 1
+        If PlayBook(SimGameStatus.Possession).PlayCalled > 0 Then
+            GetOffenseSet = PlayBook(SimGameStatus.Possession).PlayCalled + 1
         End If
 
         ' Clearing both calls means a called play is used for one possession only.
-        PlayBook(HomeTeam.Possession).PlayCalled = 0
-        PlayBook(HomeTeam.Defenders).PlayCalled = 0
+        PlayBook(SimGameStatus.Possession).PlayCalled = 0
+        PlayBook(SimGameStatus.Defenders).PlayCalled = 0
 
         GameAction.PlayStage = 1
 
@@ -222,11 +222,11 @@ Partial Public Class CSimEngine
         ' defender rating plus 1..45. Example: handling 80 against steal 70 and defender 60 gives
         ' 81..90 against 66..110 before pressure.
         intChoice = CShort(Int(10 * Rnd()) + 1)
-        intOffense = HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Handling + intChoice
+        intOffense = CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Handling + intChoice
 
         intChoice = CShort(Int(45 * Rnd()) + 1)
-        intDefense = CShort(Int(HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_Steal / 2) + _
-            Int(HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_Defender / 2) + intChoice)
+        intDefense = CShort(Int(CourtPlayers(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).Rating_Steal / 2) + _
+            Int(CourtPlayers(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).Rating_Defender / 2) + intChoice)
 
         If GameAction.DefensePressure = 5 Then
             intDefense = intDefense + 15
@@ -240,22 +240,22 @@ Partial Public Class CSimEngine
 
         ' A defender more than 40 pounds heavier than the ball handler loses 60, which almost
         ' always lets the drive through.
-        If (HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Weight _
-                - HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Weight) > 40 Then
+        If (CourtPlayers(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).Weight _
+                - CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Weight) > 40 Then
             intDefense = intDefense - 60
         End If
 
         ' Every call counts as a drive faced, but only a defensive win counts as stopped. Ties go
         ' to the offense.
-        Statistics(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).DrivesFaced _
-            = Statistics(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).DrivesFaced + 1
+        Statistics(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).DrivesFaced _
+            = Statistics(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).DrivesFaced + 1
 
         If intOffense >= intDefense Then
             CheckOneonOne = "Offense"
         Else
             CheckOneonOne = "Defense"
-            Statistics(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).DrivesStopped _
-                = Statistics(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).DrivesStopped + 1
+            Statistics(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).DrivesStopped _
+                = Statistics(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).DrivesStopped + 1
         End If
     End Function
 
@@ -267,19 +267,19 @@ Partial Public Class CSimEngine
         Dim weight As Short
         Dim Number As Short
 
-        If HomeTeam.BallPosition = 0 Then
-            intDefense = HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_Steal
-            ActiveDefender = HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy
-        ElseIf HomeTeam.DefenseLocation(HomeTeam.BallPosition) > 0 Then
-            intDefense = HomePlayers(HomeTeam.Defenders, HomeTeam.DefenseLocation(HomeTeam.BallPosition)).Rating_Steal
-            ActiveDefender = HomeTeam.DefenseLocation(HomeTeam.BallPosition)
+        If SimGameStatus.BallPosition = 0 Then
+            intDefense = CourtPlayers(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).Rating_Steal
+            ActiveDefender = CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy
+        ElseIf SimGameStatus.DefenseLocation(SimGameStatus.BallPosition) > 0 Then
+            intDefense = CourtPlayers(SimGameStatus.Defenders, SimGameStatus.DefenseLocation(SimGameStatus.BallPosition)).Rating_Steal
+            ActiveDefender = SimGameStatus.DefenseLocation(SimGameStatus.BallPosition)
         Else
             ' With no defender at the ball's spot, -1000 means the dribble cannot be stolen.
             intDefense = -1000
             ActiveDefender = 0
         End If
 
-        intOffense = HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Handling
+        intOffense = CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Handling
 
         ' Worked example: steal 80 gives 44, high pressure makes it 49, and the 1..60 roll brings
         ' it to 50..109. The offense adds a 1..180 roll to its handling, so a steal needs the
@@ -292,9 +292,9 @@ Partial Public Class CSimEngine
             intDefense = intDefense + (5)
         End If
 
-        weight = CShort(Int((100 - HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10))
+        weight = CShort(Int((100 - CourtPlayers(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10))
         intDefense = intDefense - weight
-        weight = CShort(Int((100 - HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_CurrentEnergy) / 10))
+        weight = CShort(Int((100 - CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10))
         intOffense = intOffense - weight
 
         Number = CShort(Int(60 * Rnd()) + 1)
@@ -316,18 +316,18 @@ Partial Public Class CSimEngine
         End If
 
         If GameAction.DefenseSet = 2 Then
-            HomeTeam.FoulOnPlay = False
+            SimGameStatus.FoulOnPlay = False
         Else
-            HomeTeam.FoulOnPlay = CheckForFoul()
+            SimGameStatus.FoulOnPlay = CheckForFoul()
         End If
 
         ' The foul is checked after the steal is decided, and a foul cancels the steal. During
         ' DefenseSet 2 no foul is checked at all.
-        If HomeTeam.FoulOnPlay Then
+        If SimGameStatus.FoulOnPlay Then
             CheckForStolenDribble = False
-        ElseIf CheckForStolenDribble = True And HomeTeam.FoulOnPlay = False Then
-            Statistics(HomeTeam.Defenders, ActiveDefender).Steals = Statistics(HomeTeam.Defenders, ActiveDefender).Steals + 1
-            HomeTeam.BasketScored = False
+        ElseIf CheckForStolenDribble = True And SimGameStatus.FoulOnPlay = False Then
+            Statistics(SimGameStatus.Defenders, ActiveDefender).Steals = Statistics(SimGameStatus.Defenders, ActiveDefender).Steals + 1
+            SimGameStatus.BasketScored = False
 
 
             Call WaitAFew("DribbleStolen")
@@ -342,27 +342,27 @@ Partial Public Class CSimEngine
         Dim weight As Short
 
         If GameAction.DefenseSet <> 2 Then
-            intDefense = HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_Steal
+            intDefense = CourtPlayers(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).Rating_Steal
             ' CShort rounds to the nearest value (ties to even) rather than truncating. Steal 80
             ' gives 63, and at BallPosition 5 or below that scales to Int(63 * 0.61) = 38.
             intDefense = CShort(intDefense * 0.3 + 39)
-            ActiveDefender = HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy
+            ActiveDefender = CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy
         Else
-            ActiveDefender = HomeTeam.DefenseLocation(HomeTeam.BallPosition)
+            ActiveDefender = SimGameStatus.DefenseLocation(SimGameStatus.BallPosition)
             If ActiveDefender > 0 Then
-                intDefense = CShort(HomePlayers(HomeTeam.Defenders, ActiveDefender).Rating_Steal * 0.25 + 39)
+                intDefense = CShort(CourtPlayers(SimGameStatus.Defenders, ActiveDefender).Rating_Steal * 0.25 + 39)
             Else
                 intDefense = -100
                 ActiveDefender = 0
             End If
         End If
-        intOffense = CShort(40 + Int(0.25 * HomePlayers(HomeTeam.Possession, HomeTeam.PotentialAssistBy).Rating_Handling))
+        intOffense = CShort(40 + Int(0.25 * CourtPlayers(SimGameStatus.Possession, SimGameStatus.PotentialAssistBy).Rating_Handling))
 
         If True Then
 
-            If HomeTeam.BallPosition <= 5 Then
+            If SimGameStatus.BallPosition <= 5 Then
                 intDefense = CShort(Int(intDefense * 0.61))
-            ElseIf HomeTeam.BallPosition <= 9 Then
+            ElseIf SimGameStatus.BallPosition <= 9 Then
                 intDefense = CShort(Int(intDefense * 0.63))
             Else
                 intDefense = CShort(Int(intDefense * 0.65))
@@ -382,15 +382,15 @@ Partial Public Class CSimEngine
             ' When Defenders is 0 and ScoreHome leads ScoreAway by 20 or more, the steal score is
             ' halved, and likewise for Defenders 1 with ScoreAway ahead. The halving comes before
             ' the energy and random terms are added.
-            If HomeTeam.Defenders = 0 And HomeTeam.ScoreHome - HomeTeam.ScoreAway >= 20 Then
+            If SimGameStatus.Defenders = 0 And SimGameStatus.ScoreHome - SimGameStatus.ScoreAway >= 20 Then
                 intDefense = CShort(Int(intDefense * 0.5))
-            ElseIf HomeTeam.Defenders = 1 And HomeTeam.ScoreAway - HomeTeam.ScoreHome >= 20 Then
+            ElseIf SimGameStatus.Defenders = 1 And SimGameStatus.ScoreAway - SimGameStatus.ScoreHome >= 20 Then
                 intDefense = CShort(Int(intDefense * 0.5))
             End If
 
-            weight = CShort(Int((100 - HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10))
+            weight = CShort(Int((100 - CourtPlayers(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).Rating_CurrentEnergy) / 10))
             intDefense = intDefense - weight
-            weight = CShort(Int((100 - HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_CurrentEnergy) / 10))
+            weight = CShort(Int((100 - CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10))
             intOffense = intOffense - weight
 
             intCheck = CShort(Int(60 * Rnd()) + 1)
@@ -408,12 +408,12 @@ Partial Public Class CSimEngine
         End If
 
         If CheckForStolenPass Then
-            Statistics(HomeTeam.Defenders, ActiveDefender).Steals = Statistics(HomeTeam.Defenders, ActiveDefender).Steals + 1
-            HomeTeam.BasketScored = False
+            Statistics(SimGameStatus.Defenders, ActiveDefender).Steals = Statistics(SimGameStatus.Defenders, ActiveDefender).Steals + 1
+            SimGameStatus.BasketScored = False
 
-            intCheck = HomeTeam.PlayerWithBall
+            intCheck = SimGameStatus.PlayerWithBall
             ' The ball is handed to ActiveDefender's lineup slot. Possession is not switched here.
-            HomeTeam.PlayerWithBall = ActiveDefender
+            SimGameStatus.PlayerWithBall = ActiveDefender
 
             Call WaitAFew("PassStolen")
         End If
@@ -427,7 +427,7 @@ Partial Public Class CSimEngine
         Number = 0
 
         Number = CShort(Int(100 * Rnd()) + 1)
-        If HomePlayers(HomeTeam.Defenders, HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy).Rating_Defender >= 90 Then
+        If CourtPlayers(SimGameStatus.Defenders, CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy).Rating_Defender >= 90 Then
             Number = Number + 10
         End If
 
@@ -454,13 +454,13 @@ Partial Public Class CSimEngine
         badpass = CShort(Int(1000 * Rnd()) + 1)
 
         If GameAction.PlayerDecision = "Shot" Then
-            mistake = CShort(Int((100 - HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Handling) * 0.5))
+            mistake = CShort(Int((100 - CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Handling) * 0.5))
         ElseIf GameAction.PlayerDecision = "Pass" Then
             ' On a pass, the passer's handling sets the base, but the tiredness term below uses
             ' the player with the ball.
-            mistake = CShort(Int((100 - HomePlayers(HomeTeam.Possession, HomeTeam.PotentialAssistBy).Rating_Handling) * 0.4))
+            mistake = CShort(Int((100 - CourtPlayers(SimGameStatus.Possession, SimGameStatus.PotentialAssistBy).Rating_Handling) * 0.4))
         Else
-            mistake = CShort(Int((100 - HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Handling) * 0.45))
+            mistake = CShort(Int((100 - CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Handling) * 0.45))
         End If
 
         If GameAction.DefensePressure <= 2 Then
@@ -469,15 +469,15 @@ Partial Public Class CSimEngine
             mistake = mistake + 2
         End If
 
-        check = CShort(Int((100 - HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_CurrentEnergy) / 10))
+        check = CShort(Int((100 - CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_CurrentEnergy) / 10))
         mistake = mistake + check
 
         If mistake >= badpass Then
 
             CheckForOffenseMistake = True
-            HomeTeam.IsDeadball = True
-            HomeTeam.IsInbounds = False
-            HomeTeam.IsTimeout = False
+            SimGameStatus.IsDeadball = True
+            SimGameStatus.IsInbounds = False
+            SimGameStatus.IsTimeout = False
 
             Call RestartShotClock()
 
@@ -489,7 +489,7 @@ Partial Public Class CSimEngine
                 Call WaitAFew("BadDribble")
             End If
 
-            ActiveDefender = HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy
+            ActiveDefender = CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy
         Else
             CheckForOffenseMistake = False
 
@@ -507,33 +507,33 @@ Partial Public Class CSimEngine
 
         ' Every path below sets FoulOnPlay again. v1 carries the result into the shared
         ' bookkeeping at the end.
-        HomeTeam.FoulOnPlay = False
+        SimGameStatus.FoulOnPlay = False
 
         If GameAction.PlayerDecision = "Pass" Then
             NumberofFouls = 5
 
-            DefenderNum = HomeTeam.DefenseLocation(HomeTeam.BallPosition)
-            If HomeTeam.DefenseLocation(HomeTeam.BallPosition) = 0 Then DefenderNum = 0
+            DefenderNum = SimGameStatus.DefenseLocation(SimGameStatus.BallPosition)
+            If SimGameStatus.DefenseLocation(SimGameStatus.BallPosition) = 0 Then DefenderNum = 0
 
             ' A pass foul starts at 5 percent, and the defender's discipline moves it by -3 to +3,
             ' giving 2 to 8 percent. When no defender covers the ball's spot, no foul is possible.
             If DefenderNum > 0 Then
-                If HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 90 Then
+                If CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 90 Then
                     NumberofFouls = NumberofFouls - 3
-                ElseIf HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 80 And _
-                    HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline < 90 Then
+                ElseIf CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 80 And _
+                    CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline < 90 Then
                     NumberofFouls = NumberofFouls - 2
-                ElseIf HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 70 And _
-                    HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline < 80 Then
+                ElseIf CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 70 And _
+                    CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline < 80 Then
                     NumberofFouls = NumberofFouls - 1
-                ElseIf HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 60 And _
-                    HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline < 70 Then
+                ElseIf CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 60 And _
+                    CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline < 70 Then
                     NumberofFouls = NumberofFouls - 0
-                ElseIf HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 50 And _
-                    HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline < 60 Then
+                ElseIf CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 50 And _
+                    CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline < 60 Then
                     NumberofFouls = NumberofFouls + 1
-                ElseIf HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 40 And _
-                    HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline < 50 Then
+                ElseIf CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 40 And _
+                    CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline < 50 Then
                     NumberofFouls = NumberofFouls + 2
                 Else
                     NumberofFouls = NumberofFouls + 3
@@ -546,59 +546,59 @@ Partial Public Class CSimEngine
                 ' In the pass branch the intentional-foul value of 100 can still lose up to 2 from
                 ' the foul-trouble and position steps. It also drops to 0 in the last five
                 ' seconds.
-                If PlayBook(HomeTeam.Defenders).IntFoul = 1 Then NumberofFouls = 100
+                If PlayBook(SimGameStatus.Defenders).IntFoul = 1 Then NumberofFouls = 100
                 ' Only disciplined defenders (65 or higher) ease off when in foul trouble. The
                 ' threshold rises by quarter: 1, 2, 3, then 5 fouls from the fourth quarter on.
-                If HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 65 Then
-                    If HomeTeam.Quarter = 1 Then
-                        If Statistics(HomeTeam.Defenders, DefenderNum).Fouls >= 1 Then
+                If CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 65 Then
+                    If SimGameStatus.Quarter = 1 Then
+                        If Statistics(SimGameStatus.Defenders, DefenderNum).Fouls >= 1 Then
                             NumberofFouls = NumberofFouls - 1
                         End If
-                    ElseIf HomeTeam.Quarter = 2 Then
-                        If Statistics(HomeTeam.Defenders, DefenderNum).Fouls >= 2 Then
+                    ElseIf SimGameStatus.Quarter = 2 Then
+                        If Statistics(SimGameStatus.Defenders, DefenderNum).Fouls >= 2 Then
                             NumberofFouls = NumberofFouls - 1
                         End If
-                    ElseIf HomeTeam.Quarter = 3 Then
-                        If Statistics(HomeTeam.Defenders, DefenderNum).Fouls >= 3 Then
+                    ElseIf SimGameStatus.Quarter = 3 Then
+                        If Statistics(SimGameStatus.Defenders, DefenderNum).Fouls >= 3 Then
                             NumberofFouls = NumberofFouls - 1
                         End If
-                    ElseIf HomeTeam.Quarter >= 4 Then
-                        If Statistics(HomeTeam.Defenders, DefenderNum).Fouls >= 5 Then
+                    ElseIf SimGameStatus.Quarter >= 4 Then
+                        If Statistics(SimGameStatus.Defenders, DefenderNum).Fouls >= 5 Then
                             NumberofFouls = NumberofFouls - 1
                         End If
                     End If
                 End If
 
-                If HomeTeam.BallPosition <= 5 Then
+                If SimGameStatus.BallPosition <= 5 Then
                     NumberofFouls = NumberofFouls - 1
-                ElseIf HomeTeam.BallPosition >= 12 And HomeTeam.BallPosition <> 14 Then
+                ElseIf SimGameStatus.BallPosition >= 12 And SimGameStatus.BallPosition <> 14 Then
                     NumberofFouls = NumberofFouls + 2
                 Else
                     NumberofFouls = NumberofFouls + 1
                 End If
 
                 ' No foul is called with under five seconds left in a period.
-                If HomeTeam.Minutes = 0 And HomeTeam.Seconds < 5 Then NumberofFouls = 0
+                If SimGameStatus.Minutes = 0 And SimGameStatus.Seconds < 5 Then NumberofFouls = 0
 
                 i_Check = CShort(Int(Rnd() * 100) + 1)
 
                 If i_Check <= NumberofFouls Then
                     v1 = True
-                    HomeTeam.FoulOnPlay = True
+                    SimGameStatus.FoulOnPlay = True
                     Call RestartShotClock()
-                    HomeTeam.IsDeadball = True
-                    HomeTeam.IsInbounds = False
-                    HomeTeam.IsTimeout = False
-                    HomeTeam.IsNewPossession = True
+                    SimGameStatus.IsDeadball = True
+                    SimGameStatus.IsInbounds = False
+                    SimGameStatus.IsTimeout = False
+                    SimGameStatus.IsNewPossession = True
                     GameAction.NewPlayStarted = True
                 Else
                     v1 = False
-                    HomeTeam.FoulOnPlay = False
+                    SimGameStatus.FoulOnPlay = False
 
                 End If
             Else
                 v1 = False
-                HomeTeam.FoulOnPlay = False
+                SimGameStatus.FoulOnPlay = False
             End If
         Else
             ' The base for a non-pass foul is a roll from 1 to 102. Everything below scales or
@@ -612,19 +612,19 @@ Partial Public Class CSimEngine
             Dim Player As Boolean
 
             ' Each of the 12 roster slots contributes its attempts once. For the five players on
-            ' the floor the count comes from Statistics, and for everyone else from HomeTeamStats.
+            ' the floor the count comes from Statistics, and for everyone else from RosterStatLines.
             For bnCheck = 1 To 12
                 Player = False
 
                 For i = 1 To 5
-                    If TeamLineups(0, bnCheck).PlayerID = HomePlayers(0, i).PlayerID Then
+                    If TeamLineups(0, bnCheck).PlayerID = CourtPlayers(0, i).PlayerID Then
                         Player = True
                         intDefenseFTs = intDefenseFTs + Statistics(0, i).FTA
                     End If
                 Next
 
                 If Player = False Then
-                    intDefenseFTs = intDefenseFTs + HomeTeamStats(0, bnCheck).FTA
+                    intDefenseFTs = intDefenseFTs + RosterStatLines(0, bnCheck).FTA
                 End If
 
             Next
@@ -633,14 +633,14 @@ Partial Public Class CSimEngine
                 Player = False
 
                 For i = 1 To 5
-                    If TeamLineups(1, bnCheck).PlayerID = HomePlayers(1, i).PlayerID Then
+                    If TeamLineups(1, bnCheck).PlayerID = CourtPlayers(1, i).PlayerID Then
                         Player = True
                         intOffenseFTs = intOffenseFTs + Statistics(1, i).FTA
                     End If
                 Next
 
                 If Player = False Then
-                    intOffenseFTs = intOffenseFTs + HomeTeamStats(1, bnCheck).FTA
+                    intOffenseFTs = intOffenseFTs + RosterStatLines(1, bnCheck).FTA
                 End If
 
             Next
@@ -650,7 +650,7 @@ Partial Public Class CSimEngine
             ' attempts and team 1 has 4. With Possession 0 the base is cut to a tenth, and with
             ' Possession 1 it is raised by a quarter.
             If intDefenseFTs + intOffenseFTs >= 10 Then
-                If HomeTeam.Possession = 0 Then
+                If SimGameStatus.Possession = 0 Then
                     If intDefenseFTs >= (intOffenseFTs * 2) Then
                         NumberofFouls = CShort(Int(NumberofFouls * 0.1))
                     ElseIf intOffenseFTs >= (intDefenseFTs * 2) Then
@@ -665,28 +665,28 @@ Partial Public Class CSimEngine
                 End If
             End If
 
-            If HomeTeam.BallPosition > 0 Then
-                DefenderNum = HomeTeam.DefenseLocation(HomeTeam.BallPosition)
-                If HomeTeam.DefenseLocation(HomeTeam.BallPosition) = 0 Then DefenderNum = 0
+            If SimGameStatus.BallPosition > 0 Then
+                DefenderNum = SimGameStatus.DefenseLocation(SimGameStatus.BallPosition)
+                If SimGameStatus.DefenseLocation(SimGameStatus.BallPosition) = 0 Then DefenderNum = 0
             Else
                 If GameAction.DefenseSet = 3 Then
-                    DefenderNum = HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).DefendedBy
+                    DefenderNum = CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).DefendedBy
                 Else
                     DefenderNum = 0
                 End If
             End If
 
             If DefenderNum > 0 Then
-                If HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 85 Then
+                If CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 85 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 0.95))
-                ElseIf HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 70 And _
-                    HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline < 85 Then
+                ElseIf CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 70 And _
+                    CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline < 85 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 0.975))
-                ElseIf HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 60 And _
-                    HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline < 70 Then
+                ElseIf CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 60 And _
+                    CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline < 70 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 1))
-                ElseIf HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline >= 45 And _
-                    HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Discipline < 60 Then
+                ElseIf CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline >= 45 And _
+                    CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Discipline < 60 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 1.025))
                 Else
                     NumberofFouls = CShort(Int(NumberofFouls * 1.05))
@@ -706,11 +706,11 @@ Partial Public Class CSimEngine
                     NumberofFouls = NumberofFouls - 3
                 End If
 
-                If GameAction.DefenseSet = 2 And HomeTeam.BallPosition <= 12 Then NumberofFouls = NumberofFouls - 20
+                If GameAction.DefenseSet = 2 And SimGameStatus.BallPosition <= 12 Then NumberofFouls = NumberofFouls - 20
 
-                If HomeTeam.BallPosition <= 5 Then
+                If SimGameStatus.BallPosition <= 5 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 0.3))
-                ElseIf HomeTeam.BallPosition >= 12 And HomeTeam.BallPosition <> 14 Then
+                ElseIf SimGameStatus.BallPosition >= 12 And SimGameStatus.BallPosition <> 14 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 1.08))
                 Else
                     NumberofFouls = CShort(Int(NumberofFouls * 1.03))
@@ -718,7 +718,7 @@ Partial Public Class CSimEngine
 
                 ' Tiredness term: (100 - energy) * 5 / 50, rounded by CShort. For energy 70 that
                 ' is 150 / 50 = 3.
-                i_Check = CShort(Int(100 - HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_CurrentEnergy) * 5)
+                i_Check = CShort(Int(100 - CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_CurrentEnergy) * 5)
                 i_Check = CShort(i_Check / 50)
                 NumberofFouls = NumberofFouls + i_Check
 
@@ -726,7 +726,7 @@ Partial Public Class CSimEngine
                 ' before truncation, so a FoulRate of 20 adds 3.
                 NumberofFouls = CShort(Int(NumberofFouls + ((Referees.FoulRate - 10) * 0.35)))
 
-                If HomeTeam.Possession = 0 Then
+                If SimGameStatus.Possession = 0 Then
                     If Referees.HomeFavor - Referees.VisitorFavor > 5 Then
                         NumberofFouls = NumberofFouls + 5
                     Else
@@ -745,88 +745,88 @@ Partial Public Class CSimEngine
                 ' A called intentional foul resets the value to 100 here. This comes after the
                 ' pressure, position, energy and referee steps, so only the later multipliers and
                 ' the last-five-seconds rule can still change it.
-                If PlayBook(HomeTeam.Defenders).IntFoul = 1 Then NumberofFouls = 100
+                If PlayBook(SimGameStatus.Defenders).IntFoul = 1 Then NumberofFouls = 100
 
-                If Statistics(HomeTeam.Defenders, DefenderNum).Fouls >= 5 Then
+                If Statistics(SimGameStatus.Defenders, DefenderNum).Fouls >= 5 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 0.9))
                 End If
 
-                If HomePlayers(HomeTeam.Defenders, DefenderNum).Rating_Scoring >= 85 Then
+                If CourtPlayers(SimGameStatus.Defenders, DefenderNum).Rating_Scoring >= 85 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 0.9))
                 End If
 
-                If HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Scoring >= 95 Then
+                If CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Scoring >= 95 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 1.25))
-                ElseIf HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Scoring >= 90 Then
+                ElseIf CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Scoring >= 90 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 1.2))
-                ElseIf HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Scoring >= 85 Then
+                ElseIf CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Scoring >= 85 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 1.15))
-                ElseIf HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Scoring >= 80 Then
+                ElseIf CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Scoring >= 80 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 1.1))
-                ElseIf HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Scoring < 50 Then
+                ElseIf CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Scoring < 50 Then
                     NumberofFouls = CShort(Int(NumberofFouls * 0.85))
                 End If
 
-                If HomeTeam.Minutes = 0 And HomeTeam.Seconds < 5 Then NumberofFouls = 0
+                If SimGameStatus.Minutes = 0 And SimGameStatus.Seconds < 5 Then NumberofFouls = 0
 
                 ' The foul threshold depends on the ball handler's DrawFoul rating. With DrawFoul
                 ' 60, the adjusted value must reach 41. With DrawFoul 90, only 11 is needed.
-                If NumberofFouls >= (101 - HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_DrawFoul) Then
+                If NumberofFouls >= (101 - CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_DrawFoul) Then
                     v1 = True
                     ' A drawn foul can also injure the ball handler. An injured player's energy
                     ' and endurance are zeroed.
-                    HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).IsOutOfGame = CheckForInjury()
-                    If HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).IsOutOfGame Then
-                        HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_CurrentEnergy = 0
-                        HomePlayers(HomeTeam.Possession, HomeTeam.PlayerWithBall).Rating_Endurance = 0
+                    CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).IsOutOfGame = CheckForInjury()
+                    If CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).IsOutOfGame Then
+                        CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_CurrentEnergy = 0
+                        CourtPlayers(SimGameStatus.Possession, SimGameStatus.PlayerWithBall).Rating_Endurance = 0
                     End If
-                    HomeTeam.FoulOnPlay = True
+                    SimGameStatus.FoulOnPlay = True
                     Call RestartShotClock()
-                    HomeTeam.IsDeadball = True
-                    HomeTeam.IsInbounds = False
-                    HomeTeam.IsTimeout = False
-                    HomeTeam.IsNewPossession = True
+                    SimGameStatus.IsDeadball = True
+                    SimGameStatus.IsInbounds = False
+                    SimGameStatus.IsTimeout = False
+                    SimGameStatus.IsNewPossession = True
                     GameAction.NewPlayStarted = True
                 Else
                     v1 = False
-                    HomeTeam.FoulOnPlay = False
+                    SimGameStatus.FoulOnPlay = False
 
                 End If
             Else
                 v1 = False
-                HomeTeam.FoulOnPlay = False
+                SimGameStatus.FoulOnPlay = False
             End If
         End If
 
         If v1 = True Then
             If GameType = 5 Then
-                If Statistics(HomeTeam.Defenders, DefenderNum).Fouls < 5 Then
+                If Statistics(SimGameStatus.Defenders, DefenderNum).Fouls < 5 Then
                     ' Under GameType 5 a player's personal fouls stop counting at 5. Under every
                     ' other type they keep climbing, which is what the 5-foul checks earlier in
                     ' this method look at.
-                    Statistics(HomeTeam.Defenders, DefenderNum).Fouls = Statistics(HomeTeam.Defenders, DefenderNum).Fouls + 1
+                    Statistics(SimGameStatus.Defenders, DefenderNum).Fouls = Statistics(SimGameStatus.Defenders, DefenderNum).Fouls + 1
                 End If
             Else
-                Statistics(HomeTeam.Defenders, DefenderNum).Fouls = Statistics(HomeTeam.Defenders, DefenderNum).Fouls + 1
+                Statistics(SimGameStatus.Defenders, DefenderNum).Fouls = Statistics(SimGameStatus.Defenders, DefenderNum).Fouls + 1
             End If
-            If HomeTeam.Defenders = 0 Then
-                HomeTeam.TeamFoulsHome = HomeTeam.TeamFoulsHome + 1
+            If SimGameStatus.Defenders = 0 Then
+                SimGameStatus.TeamFoulsHome = SimGameStatus.TeamFoulsHome + 1
                 ' Team fouls are clamped at 5, so this counter never exceeds 5. Once it reaches 5,
                 ' every later foul by team 0 sets BonusAway again and makes the player with the
                 ' ball the shooter.
-                If HomeTeam.TeamFoulsHome > 5 Then HomeTeam.TeamFoulsHome = 5
-                If HomeTeam.TeamFoulsHome >= 5 Then
-                    HomeTeam.BonusAway = True
-                    ShootingPlayer = HomeTeam.PlayerWithBall
-                    ShootingTeam = HomeTeam.Possession
+                If SimGameStatus.TeamFoulsHome > 5 Then SimGameStatus.TeamFoulsHome = 5
+                If SimGameStatus.TeamFoulsHome >= 5 Then
+                    SimGameStatus.BonusAway = True
+                    ShootingPlayer = SimGameStatus.PlayerWithBall
+                    ShootingTeam = SimGameStatus.Possession
                 End If
             Else
-                HomeTeam.TeamFoulsAway = HomeTeam.TeamFoulsAway + 1
-                If HomeTeam.TeamFoulsAway > 5 Then HomeTeam.TeamFoulsAway = 5
-                If HomeTeam.TeamFoulsAway >= 5 Then
-                    HomeTeam.BonusHome = True
-                    ShootingPlayer = HomeTeam.PlayerWithBall
-                    ShootingTeam = HomeTeam.Possession
+                SimGameStatus.TeamFoulsAway = SimGameStatus.TeamFoulsAway + 1
+                If SimGameStatus.TeamFoulsAway > 5 Then SimGameStatus.TeamFoulsAway = 5
+                If SimGameStatus.TeamFoulsAway >= 5 Then
+                    SimGameStatus.BonusHome = True
+                    ShootingPlayer = SimGameStatus.PlayerWithBall
+                    ShootingTeam = SimGameStatus.Possession
                 End If
             End If
             ActiveDefender = DefenderNum
