@@ -4,7 +4,7 @@ Partial Public Class frmAlmanac
     Private Sub frmAlmanac_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim x As Short
         Dim SeasonIDCounter As Integer
-        Dim SeasonYear As Short
+        Dim FirstSeason As Short
         Dim LastSeason As Short
         Dim StandingsYears As New ArrayList
         Dim AwardsYears As New ArrayList
@@ -122,10 +122,10 @@ Partial Public Class frmAlmanac
         ' Seasons run from the earliest season in SeasonStats; standings and awards exist for the
         ' finished seasons (the current one too after day 363), the draft for every season up to
         ' the current one.
-        SeasonYear = League.SeasonID
+        FirstSeason = League.SeasonID
         db = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True) : rs = db.OpenRecordset("SELECT SeasonID FROM SeasonStats ORDER BY SeasonID")
         While Not rs.EOF
-            If rs.Fields("SeasonID").Value < SeasonYear Then SeasonYear = CShort(rs.Fields("SeasonID").Value)
+            If rs.Fields("SeasonID").Value < FirstSeason Then FirstSeason = CShort(rs.Fields("SeasonID").Value)
             rs.MoveNext()
         End While
         rs.Close() : System.Runtime.InteropServices.Marshal.ReleaseComObject(rs)
@@ -136,8 +136,8 @@ Partial Public Class frmAlmanac
         Else
             LastSeason = League.SeasonID
         End If
-        If LastSeason >= SeasonYear Then
-            For SeasonIDCounter = LastSeason To SeasonYear Step -1
+        If LastSeason >= FirstSeason Then
+            For SeasonIDCounter = LastSeason To FirstSeason Step -1
                 StandingsYears.Add(New ValueDescriptionPair(SeasonIDCounter, CStr(SeasonIDCounter)))
                 AwardsYears.Add(New ValueDescriptionPair(SeasonIDCounter, CStr(SeasonIDCounter)))
             Next SeasonIDCounter
@@ -145,7 +145,7 @@ Partial Public Class frmAlmanac
             StandingsYears.Add(New ValueDescriptionPair(0, "N/A"))
             AwardsYears.Add(New ValueDescriptionPair(0, "N/A"))
         End If
-        For SeasonIDCounter = League.SeasonID To SeasonYear Step -1
+        For SeasonIDCounter = League.SeasonID To FirstSeason Step -1
             DraftYears.Add(New ValueDescriptionPair(SeasonIDCounter, CStr(SeasonIDCounter)))
         Next SeasonIDCounter
 
