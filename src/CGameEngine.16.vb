@@ -4,7 +4,7 @@ Partial Public Class CGameEngine
             Return m_GameStatus
         End Get
     End Property
-    Private ReadOnly Property DrawStyle As g_UGame
+    Private ReadOnly Property RunningPlay As g_UGame
         Get
             Return m_Play
         End Get
@@ -16,29 +16,29 @@ Partial Public Class CGameEngine
         Dim j As Short
         Dim tf As Boolean
         Dim t1, v, x, y, z As Short
-        If DrawStyle.OffenseSet > 4 Then
+        If RunningPlay.OffenseSet > 4 Then
             ' A custom play that has run all its stages falls back to free motion (set 0) for this
             ' placement.
-            If DrawStyle.PlayStage >= PlayList.Item(Teams(GameState.Possession).PlayIDs(DrawStyle.OffenseSet - 4)).TotalStages Then
-                DrawStyle.OffenseSet = 0
+            If RunningPlay.PlayStage >= PlayList.Item(Teams(GameState.Possession).PlayIDs(RunningPlay.OffenseSet - 4)).TotalStages Then
+                RunningPlay.OffenseSet = 0
             Else
                 ' Otherwise the team may still drop the play. x is drawn from 2 to 16, and the
                 ' play is dropped when x is below PlaybookUse. With PlaybookUse 10 it is dropped
                 ' on 8 of 15 draws (2 to 9). A PlaybookUse of 2 or less never drops it, and 17 or
                 ' more always does.
                 x = Int(Rnd() * 15) + 2
-                If x < Teams(GameState.Possession).PlaybookUse(DrawStyle.OffenseSet - 4) Then DrawStyle.OffenseSet = 0
+                If x < Teams(GameState.Possession).PlaybookUse(RunningPlay.OffenseSet - 4) Then RunningPlay.OffenseSet = 0
             End If
         End If
         For x = 1 To 16
             tmpLocationData(x) = GameState.DefenseLocation(x)
             ' Sets 2 to 4 at stage 2 keep the positions from the previous stage. Nothing is
             ' cleared here, and their placement below is skipped when PlayStage is 2.
-            If DrawStyle.OffenseSet > 1 And DrawStyle.OffenseSet <= 4 And DrawStyle.PlayStage = 2 Then
+            If RunningPlay.OffenseSet > 1 And RunningPlay.OffenseSet <= 4 And RunningPlay.PlayStage = 2 Then
                 GameState.OffenseLocation(x) = GameState.OffenseLocation(x)
                 GameState.DefenseLocation(x) = GameState.DefenseLocation(x)
                 GameState.DefenseLocation2(x) = GameState.DefenseLocation2(x)
-            ElseIf DrawStyle.OffenseSet = 0 And DrawStyle.PlayStage >= 2 Then
+            ElseIf RunningPlay.OffenseSet = 0 And RunningPlay.PlayStage >= 2 Then
                 ' BeenHere keeps, per court spot, the lineup slot that stood there in the previous
                 ' stage, with zero meaning empty. It is filled only on this branch (free motion at
                 ' stage 2 or later), and only that branch reads it.
@@ -54,8 +54,8 @@ Partial Public Class CGameEngine
                 GameState.DefenseLocation2(x) = 0
             End If
         Next
-        If DrawStyle.OffenseSet = 0 Then
-            If DrawStyle.PlayStage = 1 Then
+        If RunningPlay.OffenseSet = 0 Then
+            If RunningPlay.PlayStage = 1 Then
                 ' Stage 1 of free motion always starts the ball handler on spot 1.
                 GameState.OffenseLocation(1) = GameState.PlayerWithBall
                 For x = 1 To 5
@@ -290,12 +290,12 @@ Partial Public Class CGameEngine
                     End If
                 Next
             End If
-        ElseIf DrawStyle.OffenseSet = 1 Then
+        ElseIf RunningPlay.OffenseSet = 1 Then
             t1 = Int(Rnd() * 100) + 1
 
             ' Set 1 uses fixed tables keyed by the ball's spot. The single roll t1 only decides
             ' whether player 4 sits on the perimeter.
-            If DrawStyle.PlayVersion = 1 Or DrawStyle.PlayVersion = 2 Then
+            If RunningPlay.PlayVersion = 1 Or RunningPlay.PlayVersion = 2 Then
                 If GameState.BallPosition = 1 Then
                     GameState.OffenseLocation(1) = 1
                     GameState.OffenseLocation(2) = 2
@@ -408,7 +408,7 @@ Partial Public Class CGameEngine
                         End If
                     Next
                 End If
-            ElseIf DrawStyle.PlayVersion = 3 Or DrawStyle.PlayVersion = 4 Then
+            ElseIf RunningPlay.PlayVersion = 3 Or RunningPlay.PlayVersion = 4 Then
                 If GameState.BallPosition = 1 Or GameState.BallPosition = 12 Or GameState.BallPosition = 13 Then
                     GameState.OffenseLocation(1) = 1
                     GameState.OffenseLocation(2) = 2
@@ -465,10 +465,10 @@ Partial Public Class CGameEngine
                     Next
                 End If
             End If
-        ElseIf DrawStyle.OffenseSet = 2 Then
+        ElseIf RunningPlay.OffenseSet = 2 Then
             ' The called players are placed before everyone else, so the free-spot tests steer the
             ' others around them.
-            If DrawStyle.PlayStage <> 2 Then
+            If RunningPlay.PlayStage <> 2 Then
                 For x = 1 To 5
                     If Players(GameState.Possession, x).PlayerID = Teams(GameState.Possession).PlayerCalled(1) Then GameState.OffenseLocation(1) = x
                 Next
@@ -566,8 +566,8 @@ Partial Public Class CGameEngine
                     End If
                 Next
             End If
-        ElseIf DrawStyle.OffenseSet = 3 Then
-            If DrawStyle.PlayStage <> 2 Then
+        ElseIf RunningPlay.OffenseSet = 3 Then
+            If RunningPlay.PlayStage <> 2 Then
                 For x = 1 To 5
                     If Players(GameState.Possession, x).PlayerID = Teams(GameState.Possession).PlayerCalled(1) Then
                         ' The first called player starts with the ball on spot 6, the second on
@@ -597,8 +597,8 @@ Partial Public Class CGameEngine
                     End If
                 Next
             End If
-        ElseIf DrawStyle.OffenseSet = 4 Then
-            If DrawStyle.PlayStage <> 2 Then
+        ElseIf RunningPlay.OffenseSet = 4 Then
+            If RunningPlay.PlayStage <> 2 Then
                 For x = 1 To 5
                     If Players(GameState.Possession, x).PlayerID = Teams(GameState.Possession).PlayerCalled(1) Then GameState.OffenseLocation(1) = x
                     If Players(GameState.Possession, x).PlayerID = Teams(GameState.Possession).PlayerCalled(2) Then
@@ -626,11 +626,11 @@ Partial Public Class CGameEngine
                     End If
                 Next
             End If
-        ElseIf DrawStyle.OffenseSet > 4 Then
+        ElseIf RunningPlay.OffenseSet > 4 Then
             For x = 1 To 5
                 ' A custom play gives each lineup slot its spot for the current stage through
                 ' GetLocation.
-                GameState.OffenseLocation(PlayList.Item(Teams(GameState.Possession).PlayIDs(DrawStyle.OffenseSet - 4)).GetLocation(x, DrawStyle.PlayStage)) = x
+                GameState.OffenseLocation(PlayList.Item(Teams(GameState.Possession).PlayIDs(RunningPlay.OffenseSet - 4)).GetLocation(x, RunningPlay.PlayStage)) = x
             Next
         End If
 
@@ -641,10 +641,10 @@ Partial Public Class CGameEngine
             If GameState.PlayerWithBall = GameState.OffenseLocation(x) Then GameState.BallPosition = x
         Next
 
-        If DrawStyle.DefenseSet = 1 Then
+        If RunningPlay.DefenseSet = 1 Then
             ' Man-to-man defenders are reassigned only when the offense was placed in this call.
             ' For sets 2 to 4 at stage 2, offense and defense both stay as they were.
-            If DrawStyle.OffenseSet <= 1 Or DrawStyle.OffenseSet > 4 Or (DrawStyle.OffenseSet > 1 And DrawStyle.PlayStage <> 2) Then
+            If RunningPlay.OffenseSet <= 1 Or RunningPlay.OffenseSet > 4 Or (RunningPlay.OffenseSet > 1 And RunningPlay.PlayStage <> 2) Then
                 For x = 1 To 16
                     ' Each defender goes to the spot of the attacker he guards, found through
                     ' DefendedBy of the lineup slot standing there.
@@ -652,7 +652,7 @@ Partial Public Class CGameEngine
                 Next
                 ApplyDoubleTeam()
             End If
-        ElseIf DrawStyle.DefenseSet = 2 Then
+        ElseIf RunningPlay.DefenseSet = 2 Then
             ' The zone is laid out on cleared arrays, so DefenseLocation2 stays empty while in
             ' zone.
             For x = 1 To 16

@@ -1,9 +1,9 @@
 Partial Public Class CGameEngine
     ''' <summary>
-    ''' TeamData and BoxScore are indexed by team first (0 home, 1 visitor), then by roster slot
+    ''' FloorPlayers and BoxScore are indexed by team first (0 home, 1 visitor), then by roster slot
     ''' starting at 1.
     ''' </summary>
-    Private ReadOnly Property TeamData As g_UPlayerBox(,)
+    Private ReadOnly Property FloorPlayers As g_UPlayerBox(,)
         Get
             Return m_OnCourt
         End Get
@@ -256,24 +256,24 @@ Partial Public Class CGameEngine
             cmbHomeInteriorDef(x).Items.Clear()
         Next
 
-        'Fill DefenseSelectionCombo() names and values arrays with names and playerids from TeamData() (1 to 5)
+        'Fill DefenseSelectionCombo() names and values arrays with names and playerids from FloorPlayers() (1 to 5)
         For x = 1 To 5
-            cmbHomePerimDefCollection.Add(New ValueDescriptionPair(TeamData(0, x).PlayerID, TeamData(0, x).PlayerName))
-            cmbHomeInteriorDefCollection.Add(New ValueDescriptionPair(TeamData(1, x).PlayerID, TeamData(1, x).PlayerName))
+            cmbHomePerimDefCollection.Add(New ValueDescriptionPair(FloorPlayers(0, x).PlayerID, FloorPlayers(0, x).PlayerName))
+            cmbHomeInteriorDefCollection.Add(New ValueDescriptionPair(FloorPlayers(1, x).PlayerID, FloorPlayers(1, x).PlayerName))
         Next x
 
-        'Fill comboboxes (1 to 5) with names from TeamData() (1 to 5) for each boxscore
+        'Fill comboboxes (1 to 5) with names from FloorPlayers() (1 to 5) for each boxscore
         For x = 1 To 5
             cmbHomePerimDef(x).DisplayMember = "Description"
             cmbHomePerimDef(x).ValueMember = "Value"
             For y = 1 To 5
-                cmbHomePerimDef(x).Items.Add(TeamData(0, y).PlayerName)
+                cmbHomePerimDef(x).Items.Add(FloorPlayers(0, y).PlayerName)
             Next y
 
             cmbHomeInteriorDef(x).DisplayMember = "Description"
             cmbHomeInteriorDef(x).ValueMember = "Value"
             For y = 1 To 5
-                cmbHomeInteriorDef(x).Items.Add(TeamData(1, y).PlayerName)
+                cmbHomeInteriorDef(x).Items.Add(FloorPlayers(1, y).PlayerName)
             Next y
         Next x
 
@@ -283,11 +283,11 @@ Partial Public Class CGameEngine
                 ' The perimeter combo for visitor slot x lists the home starters, so the visitor's
                 ' DefendedBy is a home roster slot. The collection holds those players in slot
                 ' order, so index y - 1 stands for slot y.
-                If (cmbHomePerimDefCollection.Item(y - 1).value = TeamData(0, TeamData(1, x).DefendedBy).PlayerID) Then
+                If (cmbHomePerimDefCollection.Item(y - 1).value = FloorPlayers(0, FloorPlayers(1, x).DefendedBy).PlayerID) Then
                     cmbHomePerimDef(x).SelectedIndex = y - 1
                     ' CheckState has Unchecked = 0, Checked = 1 and Indeterminate = 2, so Doubled
                     ' is shown here and read back through those numbers.
-                    chkHomePerimDouble(x).CheckState = TeamData(1, x).Doubled
+                    chkHomePerimDouble(x).CheckState = FloorPlayers(1, x).Doubled
                     ' Setting y to 5 ends the search after the first match, because Next then
                     ' steps it to 6. With no match, the combo selection and the double-team box
                     ' keep whatever they showed before.
@@ -298,9 +298,9 @@ Partial Public Class CGameEngine
             For y = 1 To 5
                 ' This mirrors the loop above. The interior combo for home slot x lists the
                 ' visitor starters, and the home player's DefendedBy is a visitor roster slot.
-                If (cmbHomeInteriorDefCollection.Item(y - 1).value = TeamData(1, TeamData(0, x).DefendedBy).PlayerID) Then
+                If (cmbHomeInteriorDefCollection.Item(y - 1).value = FloorPlayers(1, FloorPlayers(0, x).DefendedBy).PlayerID) Then
                     cmbHomeInteriorDef(x).SelectedIndex = y - 1
-                    chkHomeInteriorDouble(x).CheckState = TeamData(0, x).Doubled
+                    chkHomeInteriorDouble(x).CheckState = FloorPlayers(0, x).Doubled
                     y = 5
                 End If
             Next y
@@ -334,8 +334,8 @@ Partial Public Class CGameEngine
 
         'label combo boxes as Defensive Strategy
         For y = 1 To 5
-            lblHomeGuard(y).Text = TeamData(1, y).PlayerName
-            lblHomeGuard(y + 5).Text = TeamData(0, y).PlayerName
+            lblHomeGuard(y).Text = FloorPlayers(1, y).PlayerName
+            lblHomeGuard(y + 5).Text = FloorPlayers(0, y).PlayerName
         Next y
 
         'refresh Player labels on Offensive Strategy page
@@ -355,10 +355,10 @@ Partial Public Class CGameEngine
         gameScreen.cmbPlayer21.Items.Clear()
 
         For x = 1 To 5
-            cmbPlayer10Collection.Add(New ValueDescriptionPair(TeamData(0, x).PlayerID, TeamData(0, x).PlayerName))
-            cmbPlayer20Collection.Add(New ValueDescriptionPair(TeamData(0, x).PlayerID, TeamData(0, x).PlayerName))
-            cmbPlayer11Collection.Add(New ValueDescriptionPair(TeamData(1, x).PlayerID, TeamData(1, x).PlayerName))
-            cmbPlayer21Collection.Add(New ValueDescriptionPair(TeamData(1, x).PlayerID, TeamData(1, x).PlayerName))
+            cmbPlayer10Collection.Add(New ValueDescriptionPair(FloorPlayers(0, x).PlayerID, FloorPlayers(0, x).PlayerName))
+            cmbPlayer20Collection.Add(New ValueDescriptionPair(FloorPlayers(0, x).PlayerID, FloorPlayers(0, x).PlayerName))
+            cmbPlayer11Collection.Add(New ValueDescriptionPair(FloorPlayers(1, x).PlayerID, FloorPlayers(1, x).PlayerName))
+            cmbPlayer21Collection.Add(New ValueDescriptionPair(FloorPlayers(1, x).PlayerID, FloorPlayers(1, x).PlayerName))
         Next x
 
         'team 1 cmbPlayers
@@ -458,12 +458,12 @@ Partial Public Class CGameEngine
         For x = 1 To 5
             ' Stored as SelectedIndex + 1 so the roster slot matches what UpdateToStrategyPage
             ' reads back. With nothing selected, SelectedIndex is -1 and DefendedBy becomes 0.
-            TeamData(0, x).DefendedBy = cmbHomeInteriorDef(x).SelectedIndex + 1
+            FloorPlayers(0, x).DefendedBy = cmbHomeInteriorDef(x).SelectedIndex + 1
 
-            TeamData(0, x).Doubled = chkHomeInteriorDouble(x).CheckState
-            TeamData(1, x).DefendedBy = cmbHomePerimDef(x).SelectedIndex + 1
+            FloorPlayers(0, x).Doubled = chkHomeInteriorDouble(x).CheckState
+            FloorPlayers(1, x).DefendedBy = cmbHomePerimDef(x).SelectedIndex + 1
 
-            TeamData(1, x).Doubled = chkHomePerimDouble(x).CheckState
+            FloorPlayers(1, x).Doubled = chkHomePerimDouble(x).CheckState
         Next x
 
         'team tendencies
