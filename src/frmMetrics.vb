@@ -137,26 +137,26 @@ Public Class frmMetrics
     ''' Fills the five slots of the current page and hides the button of the list already shown.
     ''' </summary>
     Private Sub DisplayPlayers()
-        Dim i, oPos As Short
+        Dim i, iSlot As Short
         Dim player As clsPlayer
         butOffense.Visible = PagePosition <> 0
         butDefense.Visible = PagePosition <> 1
         labTitle.Text = If(PagePosition = 0, "Offense - ranked by the MVP score", "Defense - ranked by the Defensive Player of the Year score")
         butPrevPlayer.Enabled = currentpage > 1
         butNextPlayer.Enabled = currentpage * 5 < NumRanked
-        For oPos = 1 To 5
-            i = (currentpage - 1) * 5 + oPos
+        For iSlot = 1 To 5
+            i = (currentpage - 1) * 5 + iSlot
             If Ranked(i) > 0 Then
                 player = PlayerList.Item(Ranked(i))
-                labPlayerName(oPos).Text = i & ". " & player.GetFirstName & " " & player.GetLastName
-                labPos(oPos).Text = ConvertPosition(player.Position) & " - " & TeamList.Item(player.TeamID).GetCityName & " " & TeamList.Item(player.TeamID).GetTeamName
+                labPlayerName(iSlot).Text = i & ". " & player.GetFirstName & " " & player.GetLastName
+                labPos(iSlot).Text = ConvertPosition(player.Position) & " - " & TeamList.Item(player.TeamID).GetCityName & " " & TeamList.Item(player.TeamID).GetTeamName
                 With CurrentStatsList.Item(Ranked(i))
-                    labStats(oPos).Text = "G " & .G & "   MPG " & Format(.MPG, "0.0") & "   PPG " & Format(.PPG, "0.0") & "   RPG " & Format(.RPG, "0.0") & "   APG " & Format(.APG, "0.0") & "   SPG " & Format(.SPG, "0.0") & "   BPG " & Format(.BPG, "0.0") & "   TOPG " & Format(.TOPG, "0.0")
+                    labStats(iSlot).Text = "G " & .G & "   MPG " & Format(.MPG, "0.0") & "   PPG " & Format(.PPG, "0.0") & "   RPG " & Format(.RPG, "0.0") & "   APG " & Format(.APG, "0.0") & "   SPG " & Format(.SPG, "0.0") & "   BPG " & Format(.BPG, "0.0") & "   TOPG " & Format(.TOPG, "0.0")
                 End With
             Else
-                labPlayerName(oPos).Text = ""
-                labPos(oPos).Text = ""
-                labStats(oPos).Text = ""
+                labPlayerName(iSlot).Text = ""
+                labPos(iSlot).Text = ""
+                labStats(iSlot).Text = ""
             End If
         Next
     End Sub
