@@ -340,7 +340,7 @@ Namespace Global.DAO
             bAdding = False
         End Sub
 
-        Public Sub Update(Optional ByVal UpdateType As Integer = 1, Optional ByVal Force As Boolean = False)
+        Public Sub Update(Optional ByVal UpdateType As Integer = UpdateTypeEnum.dbUpdateRegular, Optional ByVal Force As Boolean = False)
             If colBuffer Is Nothing Then Throw New InvalidOperationException("Update or CancelUpdate without AddNew or Edit.")
             Dim colParameters As New Dictionary(Of String, Object)
             Dim colNames As New List(Of String)
