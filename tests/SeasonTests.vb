@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-' The season's jobs from the start (demo): league creation's variants, staff, season preview,
+' A season from the start (demo): league creation's variants, staff, season preview,
 ' awards, almanac and off-season free agency.
 Public Class SeasonTests
 

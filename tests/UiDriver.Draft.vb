@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-' The draft jobs' steps: a league made with a human manager (and, as asked, frmCreate2's initial draft),
+' Steps for the drafts: a league made with a human manager (and, as asked, frmCreate2's initial draft),
 ' loaded as that manager; the drafts reached from the top bar's action button.
 Partial Public Class UiDriver
 

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 
-' Steps of the season's jobs: league creation with its options, a human manager, and the screens
+' Steps for a season: league creation with its options, a human manager, and the screens
 ' a manager opens from the top bar and the calendar.
 Partial Public Class UiDriver
 
