@@ -1,14 +1,14 @@
 Partial Public Class frmOffice
     Inherits System.Windows.Forms.Form
 
-    Private dcg As Short
+    Private iEmailID As Short
     Private dco As Short
     Private BE0AA As Short
     Private CE0A1 As Short
     Private dcp As Short
     Private dcq(7) As Short 'Stores mapping from DV-DL positions to position on schedule page
     Private CF0A1 As Short
-    Private ddh As DataTable = New DataTable 'Email table
+    Private TableEmails As DataTable = New DataTable 'Email table
     Private ddi As DataTable = New DataTable 'Injury table
     Private BG0AA As DataTable = New DataTable 'Award table
     Private CG0A1 As DataTable = New DataTable 'Transaction table
@@ -114,14 +114,14 @@ Partial Public Class frmOffice
         ' therefore come after the calendar control arrays are gathered.
         FillDayList()
 
-        dcg = 0
+        iEmailID = 0
 
-        ddh.Columns.Add("", GetType(System.String))
-        ddh.Columns.Add("", GetType(System.String))
-        ddh.Columns.Add("", GetType(System.String))
-        ddh.Columns.Add("", GetType(System.String))
-        ddh.Columns.Add("", GetType(System.Int16))
-        EmailGridSource.DataSource = ddh
+        TableEmails.Columns.Add("", GetType(System.String))
+        TableEmails.Columns.Add("", GetType(System.String))
+        TableEmails.Columns.Add("", GetType(System.String))
+        TableEmails.Columns.Add("", GetType(System.String))
+        TableEmails.Columns.Add("", GetType(System.Int16))
+        EmailGridSource.DataSource = TableEmails
         EmailGrid.DataSource = EmailGridSource
         EmailGrid.Columns(0).Width = 75
         EmailGrid.Columns(1).Width = 410

@@ -424,7 +424,7 @@ Partial Public Class frmOffice
         butDelete.Enabled = False
     End Sub
     ''' <summary>
-    ''' Rebuilds ddh from the user's coach database. It also updates the unread count and the
+    ''' Rebuilds TableEmails from the user's coach database. It also updates the unread count and the
     ''' new-mail icon.
     ''' </summary>
     Public Sub CheckEmail()
@@ -456,7 +456,7 @@ Partial Public Class frmOffice
 
 
         ' The table is cleared before reloading, so repeat calls never duplicate rows.
-        ddh.Clear()
+        TableEmails.Clear()
 
         db = DAODBEngine_definst.OpenDatabase(CoachPath, True, True, ";pwd=YOUR_DB_PASSWORD")
 
@@ -467,7 +467,7 @@ Partial Public Class frmOffice
         Do Until rs.EOF
             If rs.Fields("UserID").Value = UserLoaded Then
                 ' Col counts only this user's rows. Row Col - 1 of EmailGrid must be the row just
-                ' added to ddh, so the grid has to list ddh in the same order.
+                ' added to TableEmails, so the grid has to list TableEmails in the same order.
                 Col = Col + 1
                 'check for required action.
                 If rs.Fields("ActionNeeded").Value = 1 And rs.Fields("ActionTaken").Value = 0 _
@@ -481,7 +481,7 @@ Partial Public Class frmOffice
                 Else
                     ActionToTake = " "
                 End If
-                With ddh.Rows
+                With TableEmails.Rows
 
 
                     ' The ID goes in column 4, which the next, previous and delete buttons read
@@ -544,23 +544,23 @@ Partial Public Class frmOffice
 
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        ' dcf is a zero-based grid row index. The ID from column 4 of that row selects the
+        ' iEmailRow is a zero-based grid row index. The ID from column 4 of that row selects the
         ' email to read.
-        dcf = dcf + 1
-        dcg = CShort(EmailGrid.Item(4, dcf).Value)
+        iEmailRow = iEmailRow + 1
+        iEmailID = CShort(EmailGrid.Item(4, iEmailRow).Value)
 
-        dew()
+        ReadEmail()
     End Sub
     Private Sub butLast_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butLast.Click
 
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        dcf = dcf - 1
+        iEmailRow = iEmailRow - 1
 
-        dcg = CShort(EmailGrid.Item(4, dcf).Value)
+        iEmailID = CShort(EmailGrid.Item(4, iEmailRow).Value)
 
 
-        dew()
+        ReadEmail()
 
     End Sub
 
@@ -569,7 +569,7 @@ Partial Public Class frmOffice
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         If chkDeleteAll.CheckState = CheckState.Unchecked Then
-            dcg = CShort(EmailGrid.Item(4, dcf).Value)
+            iEmailID = CShort(EmailGrid.Item(4, iEmailRow).Value)
 
             ' And binds tighter than Or. Deletion is blocked when answer 1 is enabled with any
             ' text but "View Report", or when answer 2 or 3 is enabled. A lone "View Report"
@@ -577,23 +577,23 @@ Partial Public Class frmOffice
             If ddr(1).Enabled = True And ddr(1).Text <> "View Report" Or ddr(2).Enabled = True Or ddr(3).Enabled = True Then
                 MsgBox("You cannot delete this email until you perform an action!")
             Else
-                dev()
+                EmailDelete()
             End If
         Else
-            dcx = False
-            ' Delete-all always takes row 0. The loop only ends when dev removes that row,
-            ' so RowCount reaches 0, or when an email that needs action sets dcx.
-            Do Until EmailGrid.RowCount = 0 Or dcx
+            bDeleteBlocked = False
+            ' Delete-all always takes row 0. The loop only ends when EmailDelete removes that row,
+            ' so RowCount reaches 0, or when an email that needs action sets bDeleteBlocked.
+            Do Until EmailGrid.RowCount = 0 Or bDeleteBlocked
 
-                dcf = 0
+                iEmailRow = 0
 
-                dcg = CShort(EmailGrid.Item(4, dcf).Value)
+                iEmailID = CShort(EmailGrid.Item(4, iEmailRow).Value)
 
                 If ddr(1).Enabled = True And ddr(1).Text <> "View Report" Or ddr(2).Enabled = True Or ddr(3).Enabled = True Then
                     MsgBox("You cannot delete this email until you perform an action!")
-                    dcx = True
+                    bDeleteBlocked = True
                 Else
-                    dev()
+                    EmailDelete()
                 End If
 
             Loop

@@ -4,186 +4,186 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Partial Public Class frmOffice
 	Inherits System.Windows.Forms.Form
-	Dim dcf As Short
+	Dim iEmailRow As Short
 	Dim dch As Short
-	Dim dcj As String
+	Dim sEmailType As String
 	Dim dcm As Short
-	Dim dcx As Boolean
-	Dim dcy(5) As Short
-	Dim BF0AA(5) As Short
+	Dim bDeleteBlocked As Boolean
+	Dim iYouTrade(5) As Short
+	Dim iWeTrade(5) As Short
 	''' <summary>
 	''' Deletes the selected email unless column 3 marks it as still needing an action. In that case
-	''' it warns and sets dcx instead. Either way the grid is rebuilt afterwards.
+	''' it warns and sets bDeleteBlocked instead. Either way the grid is rebuilt afterwards.
 	''' </summary>
-	Private Sub dev()
+	Private Sub EmailDelete()
 		''UPGRADE_WARNING: Couldn't resolve default property of object EmailGrid(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-		If EmailGrid.Item(3, dcf).Value = "Y" Then
+		If EmailGrid.Item(3, iEmailRow).Value = "Y" Then
 			MsgBox("You cannot delete this email until you perform an action!")
-			dcx = True
+			bDeleteBlocked = True
 		Else
-			Dim dcz As DAO.Database
-			Dim dda As DAO.Recordset
-			Dim ddb As String
+			Dim dbCoachSave As DAO.Database
+			Dim rsEmail As DAO.Recordset
+			Dim sCoachFile As String
 
 			'This section deletes the email in question
-			ddb = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(UserLoaded).GetFirstName & "_" & NonPlayerList.Item(UserLoaded).GetLastName & ".coa"
+			sCoachFile = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(UserLoaded).GetFirstName & "_" & NonPlayerList.Item(UserLoaded).GetLastName & ".coa"
 			DAODBEngine_definst.SetOption(62, 15000)
-			dcz = DAODBEngine_definst.OpenDatabase(ddb, True, False, ";pwd=YOUR_DB_PASSWORD")
-			' dcg is the ID taken from grid column 4. Only the first record this query returns is
+			dbCoachSave = DAODBEngine_definst.OpenDatabase(sCoachFile, True, False, ";pwd=YOUR_DB_PASSWORD")
+			' iEmailID is the ID taken from grid column 4. Only the first record this query returns is
 			' deleted.
-			dda = dcz.OpenRecordset("SELECT * FROM Emails WHERE ID = " & dcg)
-			dda.Delete()
-			dda.Close()
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(dda)
-			dcz.Close()
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(dcz)
+			rsEmail = dbCoachSave.OpenRecordset("SELECT * FROM Emails WHERE ID = " & iEmailID)
+			rsEmail.Delete()
+			rsEmail.Close()
+			System.Runtime.InteropServices.Marshal.ReleaseComObject(rsEmail)
+			dbCoachSave.Close()
+			System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCoachSave)
 		End If
 
 		' No row counts as current until ClearEmail and CheckEmail pick the next email.
-		dcf = -1
+		iEmailRow = -1
 		'This updates the grid and shows the first email
 		ClearEmail()
 		' SelectionChanged only opens an email while the grid is visible, so hiding it here keeps
-		' dey from calling dew.
+		' EmailGrid_SelectionChanged from calling ReadEmail.
 		EmailGrid.Visible = False
 		CheckEmail()
 	End Sub
 	''' <summary>
-	''' Shows email dcg in the panel, marks it read, and sets the navigation and action buttons for
-	''' row dcf.
+	''' Shows email iEmailID in the panel, marks it read, and sets the navigation and action buttons for
+	''' row iEmailRow.
 	''' </summary>
-	Private Sub dew()
+	Private Sub ReadEmail()
 
-		Dim dcz As DAO.Database
+		Dim dbCoachSave As DAO.Database
 		Dim ded As Short
-		Dim dda As DAO.Recordset
-		Dim ddb As String
+		Dim rsEmail As DAO.Recordset
+		Dim sCoachFile As String
 		'This section opens the email in question
-		ddb = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(UserLoaded).GetFirstName & "_" & NonPlayerList.Item(UserLoaded).GetLastName & ".coa"
+		sCoachFile = My.Application.Info.DirectoryPath & "\saves\" & NonPlayerList.Item(UserLoaded).GetFirstName & "_" & NonPlayerList.Item(UserLoaded).GetLastName & ".coa"
 		DAODBEngine_definst.SetOption(62, 15000)
-		dcz = DAODBEngine_definst.OpenDatabase(ddb, True, False, ";pwd=YOUR_DB_PASSWORD")
-		dda = dcz.OpenRecordset("SELECT * FROM Emails WHERE ID = " & dcg)
-		labFrom.Text = dda.Fields("From").Value
-		labDate.Text = ConvertDate(CShort(dda.Fields("Day").Value))
-		ded = dda.Fields("Day").Value
-		labSubject.Text = dda.Fields("Subject").Value
-		txtEmail.Text = dda.Fields("Message").Value
-		dcm = dda.Fields("Player").Value
-		dcj = dda.Fields("Type").Value
+		dbCoachSave = DAODBEngine_definst.OpenDatabase(sCoachFile, True, False, ";pwd=YOUR_DB_PASSWORD")
+		rsEmail = dbCoachSave.OpenRecordset("SELECT * FROM Emails WHERE ID = " & iEmailID)
+		labFrom.Text = rsEmail.Fields("From").Value
+		labDate.Text = ConvertDate(CShort(rsEmail.Fields("Day").Value))
+		ded = rsEmail.Fields("Day").Value
+		labSubject.Text = rsEmail.Fields("Subject").Value
+		txtEmail.Text = rsEmail.Fields("Message").Value
+		dcm = rsEmail.Fields("Player").Value
+		sEmailType = rsEmail.Fields("Type").Value
 		'These next variable store information about the player
-		If dcj = "trade offer" Then
-			' Slot 0 holds the team ID and slots 1 to 5 the players. dcy and BF0AA must already
+		If sEmailType = "trade offer" Then
+			' Slot 0 holds the team ID and slots 1 to 5 the players. iYouTrade and iWeTrade must already
 			' have indexes 0 to 5.
-			dcy(0) = dda.Fields("TeamID").Value
-			dcy(1) = dda.Fields("YouTrade1").Value
-			dcy(2) = dda.Fields("YouTrade2").Value
-			dcy(3) = dda.Fields("YouTrade3").Value
-			dcy(4) = dda.Fields("YouTrade4").Value
-			dcy(5) = dda.Fields("YouTrade5").Value
-			BF0AA(0) = dda.Fields("OtherTeamID").Value
-			BF0AA(1) = dda.Fields("WeTrade1").Value
-			BF0AA(2) = dda.Fields("WeTrade2").Value
-			BF0AA(3) = dda.Fields("WeTrade3").Value
-			BF0AA(4) = dda.Fields("WeTrade4").Value
-			BF0AA(5) = dda.Fields("WeTrade5").Value
+			iYouTrade(0) = rsEmail.Fields("TeamID").Value
+			iYouTrade(1) = rsEmail.Fields("YouTrade1").Value
+			iYouTrade(2) = rsEmail.Fields("YouTrade2").Value
+			iYouTrade(3) = rsEmail.Fields("YouTrade3").Value
+			iYouTrade(4) = rsEmail.Fields("YouTrade4").Value
+			iYouTrade(5) = rsEmail.Fields("YouTrade5").Value
+			iWeTrade(0) = rsEmail.Fields("OtherTeamID").Value
+			iWeTrade(1) = rsEmail.Fields("WeTrade1").Value
+			iWeTrade(2) = rsEmail.Fields("WeTrade2").Value
+			iWeTrade(3) = rsEmail.Fields("WeTrade3").Value
+			iWeTrade(4) = rsEmail.Fields("WeTrade4").Value
+			iWeTrade(5) = rsEmail.Fields("WeTrade5").Value
 		Else
-			dch = dda.Fields("Player").Value
+			dch = rsEmail.Fields("Player").Value
 		End If
 		' Read is set to 1 every time the email is opened, even if it was already read.
-		dda.Edit()
-		dda.Fields("Read").Value = 1
-		dda.Update()
-		dda.Close()
-		System.Runtime.InteropServices.Marshal.ReleaseComObject(dda)
-		dcz.Close()
-		System.Runtime.InteropServices.Marshal.ReleaseComObject(dcz)
+		rsEmail.Edit()
+		rsEmail.Fields("Read").Value = 1
+		rsEmail.Update()
+		rsEmail.Close()
+		System.Runtime.InteropServices.Marshal.ReleaseComObject(rsEmail)
+		dbCoachSave.Close()
+		System.Runtime.InteropServices.Marshal.ReleaseComObject(dbCoachSave)
 
-		' At row 0 there is nothing before, and at the last row nothing after. With 5 rows, dcf =
+		' At row 0 there is nothing before, and at the last row nothing after. With 5 rows, iEmailRow =
 		' 4 disables Next.
-		If dcf = 0 Then
+		If iEmailRow = 0 Then
 			butLast.Enabled = False
 		Else
 			butLast.Enabled = True
 		End If
-		If dcf = EmailGrid.RowCount - 1 Then
+		If iEmailRow = EmailGrid.RowCount - 1 Then
 			butNext.Enabled = False
 		Else
 			butNext.Enabled = True
 		End If
 		butDelete.Enabled = True
 		''UPGRADE_WARNING: Couldn't resolve default property of object EmailGrid(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-		If EmailGrid.Item(3, dcf).Value = "Y" Then
-			If dcj = "scheduling" Then
+		If EmailGrid.Item(3, iEmailRow).Value = "Y" Then
+			If sEmailType = "scheduling" Then
 				ddr(1).Text = "default"
 				ddr(2).Text = ""
 				ddr(3).Text = "import"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = False
 				ddr(3).Enabled = True
-			ElseIf dcj = "rookies" Then
+			ElseIf sEmailType = "rookies" Then
 				ddr(1).Text = "default"
 				ddr(2).Text = ""
 				ddr(3).Text = "import"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = False
 				ddr(3).Enabled = True
-			ElseIf dcj = "matchoffer" Then
+			ElseIf sEmailType = "matchoffer" Then
 				ddr(1).Text = "match"
 				ddr(2).Text = ""
 				ddr(3).Text = "decline"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = False
 				ddr(3).Enabled = True
-			ElseIf dcj = "ddscbrookies" Then
+			ElseIf sEmailType = "ddscbrookies" Then
 				ddr(1).Text = "continue"
 				ddr(2).Text = ""
 				ddr(3).Text = ""
 				ddr(1).Enabled = True
 				ddr(2).Enabled = False
 				ddr(3).Enabled = False
-			ElseIf dcj = "trade offer" Then
+			ElseIf sEmailType = "trade offer" Then
 				ddr(1).Text = "view trade"
 				ddr(2).Text = ""
 				ddr(3).Text = "reject trade"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = False
 				ddr(3).Enabled = True
-			ElseIf dcj = "rightsheld" Then
+			ElseIf sEmailType = "rightsheld" Then
 				ddr(1).Text = "exercise rights"
 				ddr(2).Text = "ignore rights"
 				ddr(3).Text = "give up rights"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = True
 				ddr(3).Enabled = True
-			ElseIf dcj = "media_trade" Then
+			ElseIf sEmailType = "media_trade" Then
 				ddr(1).Text = "make peace"
 				ddr(2).Text = "no comment"
 				ddr(3).Text = "rip player"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = True
 				ddr(3).Enabled = True
-			ElseIf dcj = "media_hot" Then
+			ElseIf sEmailType = "media_hot" Then
 				ddr(1).Text = "downplay player"
 				ddr(2).Text = "no comment"
 				ddr(3).Text = "praise player"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = True
 				ddr(3).Enabled = True
-			ElseIf dcj = "media_cold" Then
+			ElseIf sEmailType = "media_cold" Then
 				ddr(1).Text = "be encouraging"
 				ddr(2).Text = "no comment"
 				ddr(3).Text = "be critical"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = True
 				ddr(3).Enabled = True
-			ElseIf dcj = "media_pt" Then
+			ElseIf sEmailType = "media_pt" Then
 				ddr(1).Text = "acknowledge"
 				ddr(2).Text = "no comment"
 				ddr(3).Text = "blast player"
 				ddr(1).Enabled = True
 				ddr(2).Enabled = True
 				ddr(3).Enabled = True
-			ElseIf dcj = "media_rumor" Then
+			ElseIf sEmailType = "media_rumor" Then
 				ddr(1).Text = "deny"
 				ddr(2).Text = "no comment"
 				ddr(3).Text = "admit"
@@ -205,23 +205,23 @@ Partial Public Class frmOffice
 	''' <summary>
 	''' CShort throws an overflow error if grid column 4 holds an ID above 32767.
 	''' </summary>
-	Private Sub dex(ByVal e As System.Object, ByVal i As System.Windows.Forms.DataGridViewCellEventArgs) Handles EmailGrid.CellClick
+	Private Sub EmailGrid_CellClick(ByVal e As System.Object, ByVal i As System.Windows.Forms.DataGridViewCellEventArgs) Handles EmailGrid.CellClick
 		If fraEmail.Visible And EmailGrid.RowCount > 0 Then
-			dcf = CShort(EmailGrid.CurrentRow.Index)
-			dcg = CShort(EmailGrid.Item(4, dcf).Value)
-			dew()
+			iEmailRow = CShort(EmailGrid.CurrentRow.Index)
+			iEmailID = CShort(EmailGrid.Item(4, iEmailRow).Value)
+			ReadEmail()
 		End If
 	End Sub
 
-	Private Sub dey(ByVal e As System.Object, ByVal i As System.EventArgs) Handles EmailGrid.SelectionChanged
+	Private Sub EmailGrid_SelectionChanged(ByVal e As System.Object, ByVal i As System.EventArgs) Handles EmailGrid.SelectionChanged
 
 		' Unlike a cell click, this also requires a visible grid, so changes made while the grid
 		' is rebuilt are ignored.
 		' Mono raises this while CheckEmail refills the shown grid, before any row is current.
 		If fraEmail.Visible And EmailGrid.Visible And EmailGrid.RowCount > 0 And EmailGrid.CurrentRow IsNot Nothing Then
-			dcf = CShort(EmailGrid.CurrentRow.Index)
-			dcg = CShort(EmailGrid.Item(4, dcf).Value)
-			dew()
+			iEmailRow = CShort(EmailGrid.CurrentRow.Index)
+			iEmailID = CShort(EmailGrid.Item(4, iEmailRow).Value)
+			ReadEmail()
 		End If
 	End Sub
 End Class

@@ -58,7 +58,7 @@ Partial Public Class frmOffice
 		If (ddr(replyidx).Text = "view trade") Then
 			' The trade screen is opened and defaultresult stays False, so the email is not marked
 			' handled here.
-			TradeVisitor(dcy, BF0AA)
+			TradeVisitor(iYouTrade, iWeTrade)
 			frmTrades.Visible = True
 			defaultresult = False
 		ElseIf (ddr(replyidx).Text = "reject trade") Then 
@@ -191,22 +191,22 @@ Partial Public Class frmOffice
             temp2 = 7
 			negotiate = True
 		ElseIf (ddr(replyidx).Text = "no comment") Then 
-			' The reply text is shared by several media events, so dcj picks the story and
+			' The reply text is shared by several media events, so sEmailType picks the story and
 			' the StoryValue. If none of these match, no stats change and s stays "none", so no
 			' feedback is shown.
-			If dcj = "media_trade" Then 
+			If sEmailType = "media_trade" Then 
 				WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " says little regarding " & PlayerList.Item(StatusUpdate).GetLastName & "'s demand to be traded"
 				PlayerList.Item(StatusUpdate).Rhythm = PlayerList.Item(StatusUpdate).Rhythm - 1
 				PlayerList.Item(StatusUpdate).AttitudeO = PlayerList.Item(StatusUpdate).AttitudeO
 				s = PlayerList.Item(StatusUpdate).GetFirstName & " " & PlayerList.Item(StatusUpdate).GetLastName & " seems less than enthused you did not comment and his play could suffer as another sign of protest"
                 temp2 = 16
-			ElseIf dcj = "media_hot" Then 
+			ElseIf sEmailType = "media_hot" Then 
 				WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " reserved over " & PlayerList.Item(StatusUpdate).GetLastName & "'s hot play"
 				PlayerList.Item(StatusUpdate).Rhythm = PlayerList.Item(StatusUpdate).Rhythm - 1
 				PlayerList.Item(StatusUpdate).AttitudeO = PlayerList.Item(StatusUpdate).AttitudeO
 				s = PlayerList.Item(StatusUpdate).GetFirstName & " " & PlayerList.Item(StatusUpdate).GetLastName & " was really hoping you would be impressed and is dissapointed you were not"
                 temp2 = 8
-			ElseIf dcj = "media_cold" Then 
+			ElseIf sEmailType = "media_cold" Then 
 				WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " says " & PlayerList.Item(StatusUpdate).GetLastName & "'s slump is no big deal"
 				
 				InfleuencedTeam = Int(Rnd() * 100) + 1
@@ -222,7 +222,7 @@ Partial Public Class frmOffice
 				End If
 				PlayerList.Item(StatusUpdate).AttitudeO = PlayerList.Item(StatusUpdate).AttitudeO
                 temp2 = 7
-			ElseIf dcj = "media_pt" Then 
+			ElseIf sEmailType = "media_pt" Then 
 				WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " sidesteps " & PlayerList.Item(StatusUpdate).GetLastName & "'s playing time remarks"
 				
 				InfleuencedTeam = Int(Rnd() * 100) + 1
@@ -233,7 +233,7 @@ Partial Public Class frmOffice
 					s = PlayerList.Item(StatusUpdate).GetFirstName & " " & PlayerList.Item(StatusUpdate).GetLastName & " seems fine that you did not discuss his complaints with the media"
 				End If
                 temp2 = 11
-			ElseIf dcj = "media_rumor" Then 
+			ElseIf sEmailType = "media_rumor" Then 
 				WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " quiet regarding " & PlayerList.Item(StatusUpdate).GetLastName & " trade rumors"
 				PlayerList.Item(StatusUpdate).Rhythm = PlayerList.Item(StatusUpdate).Rhythm
 				PlayerList.Item(StatusUpdate).AttitudeO = PlayerList.Item(StatusUpdate).AttitudeO - 1
@@ -399,8 +399,8 @@ Partial Public Class frmOffice
 			' still holds it.
 			db2 = DAODBEngine_definst.OpenDatabase(OfficeTransaction, True, False, ";pwd=YOUR_DB_PASSWORD")
 			
-			' dcg must be the ID of the email being answered. Edit fails if no row matches.
-			rs2 = db2.OpenRecordset("SELECT * FROM Emails WHERE ID = " & dcg)
+			' iEmailID must be the ID of the email being answered. Edit fails if no row matches.
+			rs2 = db2.OpenRecordset("SELECT * FROM Emails WHERE ID = " & iEmailID)
 			
 			rs2.Edit()
             rs2.Fields("ActionTaken").Value = 1

@@ -86,8 +86,8 @@ Partial Public Class frmOffice
     End Sub
 
     Private Sub ResetEmailArrays()
-        ReDim dcy(5)
-        ReDim BF0AA(5)
+        ReDim iYouTrade(5)
+        ReDim iWeTrade(5)
     End Sub
 
 #End Region
