@@ -508,7 +508,7 @@ Partial Public Class frmOffice
 
 
     Private Sub EmptyTransaction()
-        CG0A1.Clear()
+        TableTransactions.Clear()
     End Sub
 
     Private Sub butNextWeek_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butNextWeek.Click

@@ -29,15 +29,15 @@ Partial Public Class frmOffice
         Dim j As Short
         Dim m_TID As Short
 		
-		ddj.Clear()
+		TableRankings.Clear()
 		' 10000 in the second column marks a row that is not a player. The double-click handlers
 		' skip such rows.
 		If CF0A1 <= 2 Then
-			ddj.Rows.Add(League.GetLeagueName(CF0A1) & " Power Rankings", 10000)
+			TableRankings.Rows.Add(League.GetLeagueName(CF0A1) & " Power Rankings", 10000)
 		Else
-			ddj.Rows.Add(League.GetConfName(CF0A1) & " Power Rankings", 10000)
+			TableRankings.Rows.Add(League.GetConfName(CF0A1) & " Power Rankings", 10000)
 		End If
-		ddj.Rows.Add(" ", 10000)
+		TableRankings.Rows.Add(" ", 10000)
 		
 		' CF0A1 picks the team-ID range. 1 or less covers every team, 2 covers 33 to 48, and
 		' higher values cover blocks of 8. For example, 3 gives 49 to 56 and 4 gives 57 to 64.
@@ -113,7 +113,7 @@ Partial Public Class frmOffice
 		i = 0
 		For j = LgStartRank To LgStopRank
 			i = i + 1
-            ddj.Rows.Add(i & ". " & TeamList.Item(CPUTeam(j)).GetCityName & " " & TeamList.Item(CPUTeam(j)).GetTeamName & " (" & Format(PMRating(j), "0.0") & ")", 10000)
+            TableRankings.Rows.Add(i & ". " & TeamList.Item(CPUTeam(j)).GetCityName & " " & TeamList.Item(CPUTeam(j)).GetTeamName & " (" & Format(PMRating(j), "0.0") & ")", 10000)
 		Next j
 		
 		fraRankings.Visible = True
@@ -128,15 +128,15 @@ Partial Public Class frmOffice
         Dim LgStartRank, LgStopRank As Short
         Dim X, Counter As Short
 
-        CG0A1.Clear()
+        TableTransactions.Clear()
 		
 		' Values 1 and 2 take a league name in the title; higher values take a conference name.
 		If CF0A1 <= 2 Then
-			CG0A1.Rows.Add(League.GetLeagueName(CF0A1) & " Transactions", 10000)
+			TableTransactions.Rows.Add(League.GetLeagueName(CF0A1) & " Transactions", 10000)
 		Else
-			CG0A1.Rows.Add(League.GetConfName(CF0A1) & " Transactions", 10000)
+			TableTransactions.Rows.Add(League.GetConfName(CF0A1) & " Transactions", 10000)
 		End If
-		CG0A1.Rows.Add(" ", 10000)
+		TableTransactions.Rows.Add(" ", 10000)
 		
 		If CF0A1 <= 1 Then
             LgStartRank = 1
@@ -155,20 +155,20 @@ Partial Public Class frmOffice
 			
 			For ThisDate = League.GameDate To 1 Step -1
 				Counter = 0
-				CG0A1.Rows.Add(ConvertFullDate(ThisDate), 10000)
-				CG0A1.Rows.Add("------------------------------------------------", 10000)
+				TableTransactions.Rows.Add(ConvertFullDate(ThisDate), 10000)
+				TableTransactions.Rows.Add("------------------------------------------------", 10000)
 				For X = TransactionList.Count To 1 Step -1
 					' The scan runs from the newest entry back. Setting X to 1 at the first older
 					' entry ends it early, so this relies on TransactionList being ordered by
 					' ascending GameDate.
 					If TransactionList.Item(X).GameDate = ThisDate And TransactionList.Item(X).TeamID >= LgStartRank And TransactionList.Item(X).TeamID <= LgStopRank Then
 						Counter = Counter + 1
-                        CG0A1.Rows.Add(TransactionList.Item(X).GetAction, 10000)
+                        TableTransactions.Rows.Add(TransactionList.Item(X).GetAction, 10000)
 					ElseIf TransactionList.Item(X).GameDate < ThisDate Then 
 						X = 1
 					End If
 				Next X
-				CG0A1.Rows.Add(" ", 10000)
+				TableTransactions.Rows.Add(" ", 10000)
 			Next ThisDate
 			
 			' SeasonID is lowered by one only while days 365 and 364 are listed, and it must be
@@ -176,19 +176,19 @@ Partial Public Class frmOffice
 			League.SeasonID = League.SeasonID - 1
 			
 			For ThisDate = 365 To 364 Step -1
-				CG0A1.Rows.Add(ConvertFullDate(ThisDate), 10000)
-				CG0A1.Rows.Add("------------------------------------------------", 10000)
+				TableTransactions.Rows.Add(ConvertFullDate(ThisDate), 10000)
+				TableTransactions.Rows.Add("------------------------------------------------", 10000)
 				For X = TransactionList.Count To 1 Step -1
 					If TransactionList.Item(X).GameDate = ThisDate And TransactionList.Item(X).TeamID >= LgStartRank And TransactionList.Item(X).TeamID <= LgStopRank Then
 						Counter = Counter + 1
-                        CG0A1.Rows.Add(TransactionList.Item(X).GetAction, 10000)
+                        TableTransactions.Rows.Add(TransactionList.Item(X).GetAction, 10000)
 					ElseIf TransactionList.Item(X).GameDate < ThisDate Then 
 						X = 1
 					End If
 				Next X
 				' No blank row follows day 364, because it is the last block of the list.
 				If ThisDate <> 364 Then
-					CG0A1.Rows.Add(" ", 10000)
+					TableTransactions.Rows.Add(" ", 10000)
 				End If
 			Next ThisDate
 			
@@ -199,23 +199,23 @@ Partial Public Class frmOffice
                 ' Days 364 and 365 get fixed June headings in the following year, not
                 ' ConvertFullDate.
                 If ThisDate = 364 Then
-                    CG0A1.Rows.Add("June 18, " & CStr(League.SeasonID + 1), 10000)
-                    CG0A1.Rows.Add("------------------------------------------------", 10000)
+                    TableTransactions.Rows.Add("June 18, " & CStr(League.SeasonID + 1), 10000)
+                    TableTransactions.Rows.Add("------------------------------------------------", 10000)
                 ElseIf ThisDate = 365 Then
-                    CG0A1.Rows.Add("June 19, " & CStr(League.SeasonID + 1), 10000)
-                    CG0A1.Rows.Add("------------------------------------------------", 10000)
+                    TableTransactions.Rows.Add("June 19, " & CStr(League.SeasonID + 1), 10000)
+                    TableTransactions.Rows.Add("------------------------------------------------", 10000)
                 End If
                 
                 For X = TransactionList.Count To 1 Step -1
                     If TransactionList.Item(X).GameDate = ThisDate And TransactionList.Item(X).TeamID >= LgStartRank And TransactionList.Item(X).TeamID <= LgStopRank Then
                         Counter = Counter + 1
-                        CG0A1.Rows.Add(TransactionList.Item(X).GetAction, 10000)
+                        TableTransactions.Rows.Add(TransactionList.Item(X).GetAction, 10000)
                     ElseIf TransactionList.Item(X).GameDate < ThisDate Then 
                         X = 1
                     End If
                 Next X
                 
-                CG0A1.Rows.Add(" ", 10000)
+                TableTransactions.Rows.Add(" ", 10000)
             Next ThisDate
 		End If
 		

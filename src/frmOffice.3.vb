@@ -11,24 +11,24 @@ Partial Public Class frmOffice
     Private TableEmails As DataTable = New DataTable 'Email table
     Private ddi As DataTable = New DataTable 'Injury table
     Private BG0AA As DataTable = New DataTable 'Award table
-    Private CG0A1 As DataTable = New DataTable 'Transaction table
-    Private ddj As DataTable = New DataTable 'Rankings table
-    Private ddk As ArrayList = New ArrayList 'List of dropdown choices for combobox Injury
-    Private ddl As ArrayList = New ArrayList 'List of dropdown choices for combobox Awards
-    Private ddm As ArrayList = New ArrayList 'List of dropdown choices for combobox Transactions
-    Private ddn As ArrayList = New ArrayList 'List of dropdown choices for combobox Rankings
-    Private ddo As ArrayList = New ArrayList 'List of dropdown choices for combobox Day Selection
-    Private ddr() As Button 'Button for each button initially visible; used for handling the click event
-    Private dds() As Label 'Label for each critique rating initially visible
+    Private TableTransactions As DataTable = New DataTable 'Transaction table
+    Private TableRankings As DataTable = New DataTable 'Rankings table
+    Private InjuryLeaguePairs As ArrayList = New ArrayList 'List of dropdown choices for combobox Injury
+    Private AwardLeaguePairs As ArrayList = New ArrayList 'List of dropdown choices for combobox Awards
+    Private TransactionLeaguePairs As ArrayList = New ArrayList 'List of dropdown choices for combobox Transactions
+    Private RankingLeaguePairs As ArrayList = New ArrayList 'List of dropdown choices for combobox Rankings
+    Private DayPairs As ArrayList = New ArrayList 'List of dropdown choices for combobox Day Selection
+    Private butEmailAction() As Button 'Button for each button initially visible; used for handling the click event
+    Private labRating() As Label 'Label for each critique rating initially visible
     Private BH0AA() As PictureBox 'Used to draw stars for each critique rating initially visible; must be global because of the paint event
     Private CH0A1() As Label
     Private ddt() As Label
-    Private ddu() As PictureBox 'Used to draw magazine logo
-    Private ddv() As Label 'Label for magazine name
-    Private ddw() As Label 'Label for magazine description
+    Private imgMag() As PictureBox 'Used to draw magazine logo
+    Private labMagName() As Label 'Label for magazine name
+    Private labMagDesc() As Label 'Label for magazine description
     Private ddx() As PictureBox 'Used to draw game box scores in calendar
-    Private ddy() As Label 'Label for game description
-    Private ddz() As Label 'Label for Day of Month
+    Private labGame() As Label 'Label for game description
+    Private labDay() As Label 'Label for Day of Month
     Private dea() As Label 'Label for phone call response
     Private deb() As Button 'Button for responding to phone calls
 
@@ -45,18 +45,18 @@ Partial Public Class frmOffice
         fraTransactions.Left = 0
         fraTransactions.Top = 79
 
-        ddr = ControlArrayUtils.getControlArrayPanel(Me, fraEmail, "butAction", "")
-        dds = ControlArrayUtils.getControlArrayPanel(Me, fraBasic, "labRating", "")
+        butEmailAction = ControlArrayUtils.getControlArrayPanel(Me, fraEmail, "butAction", "")
+        labRating = ControlArrayUtils.getControlArrayPanel(Me, fraBasic, "labRating", "")
         BH0AA = ControlArrayUtils.getControlArrayPanel(Me, fraBasic, "imgRating", "")
         ddt = ControlArrayUtils.getControlArrayPanel(Me, fraNews, "labHeadlineD", "")
         CH0A1 = ControlArrayUtils.getControlArrayPanel(Me, fraNews, "labHeadlineL", "")
-        ddu = ControlArrayUtils.getControlArrayPanel(Me, fraMagazine, "imgMag", "")
-        ddv = ControlArrayUtils.getControlArrayPanel(Me, fraMagazine, "labMagName", "")
-        ddw = ControlArrayUtils.getControlArrayPanel(Me, fraMagazine, "labMagDesc", "")
+        imgMag = ControlArrayUtils.getControlArrayPanel(Me, fraMagazine, "imgMag", "")
+        labMagName = ControlArrayUtils.getControlArrayPanel(Me, fraMagazine, "labMagName", "")
+        labMagDesc = ControlArrayUtils.getControlArrayPanel(Me, fraMagazine, "labMagDesc", "")
 
         ddx = ControlArrayUtils.getControlArrayPanel(Me, fraCalendar, "imgBoxScore", "")
-        ddy = ControlArrayUtils.getControlArrayPanel(Me, fraCalendar, "labGame", "")
-        ddz = ControlArrayUtils.getControlArrayPanel(Me, fraCalendar, "labDay", "")
+        labGame = ControlArrayUtils.getControlArrayPanel(Me, fraCalendar, "labGame", "")
+        labDay = ControlArrayUtils.getControlArrayPanel(Me, fraCalendar, "labDay", "")
         dea = ControlArrayUtils.getControlArrayPanel(Me, fraPhone, "labResponse", "")
         deb = ControlArrayUtils.getControlArrayPanel(Me, fraPhone, "butResponse", "")
 
@@ -64,7 +64,7 @@ Partial Public Class frmOffice
         ' 1 to 3, phone buttons 0 to 5, magazines 1 to 5, calendar slots 1 to 7 and headlines 1 to
         ' 21.
         For ii As Short = 1 To 3
-            AddHandler ddr(ii).Click, AddressOf ReplyToEmail
+            AddHandler butEmailAction(ii).Click, AddressOf ReplyToEmail
         Next
 
         For ii As Short = 0 To 5
@@ -72,7 +72,7 @@ Partial Public Class frmOffice
         Next
 
         For ii As Short = 1 To 5
-            AddHandler ddu(ii).Click, AddressOf Guide_Click
+            AddHandler imgMag(ii).Click, AddressOf Guide_Click
         Next
 
         ' The seven box-score pictures match the seven day slots filled by SetupWeek.
@@ -148,17 +148,17 @@ Partial Public Class frmOffice
         AwardsGrid.Columns(1).Visible = False
         AwardsGrid.Columns(1).Visible = False
 
-        CG0A1.Columns.Add("", GetType(System.String))
-        CG0A1.Columns.Add("", GetType(System.Int16))
-        TransactionsGridSource.DataSource = CG0A1
+        TableTransactions.Columns.Add("", GetType(System.String))
+        TableTransactions.Columns.Add("", GetType(System.Int16))
+        TransactionsGridSource.DataSource = TableTransactions
         TransactionsGrid.DataSource = TransactionsGridSource
         TransactionsGrid.Columns(0).Width = 815
         TransactionsGrid.Columns(1).Visible = False
         TransactionsGrid.Columns(1).Visible = False
 
-        ddj.Columns.Add("", GetType(System.String))
-        ddj.Columns.Add("", GetType(System.Int16))
-        RankingsGridSource.DataSource = ddj
+        TableRankings.Columns.Add("", GetType(System.String))
+        TableRankings.Columns.Add("", GetType(System.Int16))
+        RankingsGridSource.DataSource = TableRankings
         RankingsGrid.DataSource = RankingsGridSource
         RankingsGrid.Columns(0).Width = 815
         RankingsGrid.Columns(1).Visible = False
@@ -166,60 +166,60 @@ Partial Public Class frmOffice
 
         'Dropdowns to choose which league we want to do stuff on
 
-        ddk.Clear()
+        InjuryLeaguePairs.Clear()
         cmbInjuryLg.DataSource = Nothing
         cmbInjuryLg.Items.Clear()
 
-        ddl.Clear()
+        AwardLeaguePairs.Clear()
         cmbAwardsLg.DataSource = Nothing
         cmbAwardsLg.Items.Clear()
 
-        ddm.Clear()
+        TransactionLeaguePairs.Clear()
         cmbTransactionsLg.DataSource = Nothing
         cmbTransactionsLg.Items.Clear()
 
-        ddn.Clear()
+        RankingLeaguePairs.Clear()
         cmbRankingsLg.DataSource = Nothing
         cmbRankingsLg.Items.Clear()
 
         For ii As Short = 1 To 2
-            ddk.Add(New ValueDescriptionPair(ii, League.GetLeagueName(ii)))
-            ddl.Add(New ValueDescriptionPair(ii, League.GetLeagueName(ii)))
-            ddm.Add(New ValueDescriptionPair(ii, League.GetLeagueName(ii)))
-            ddn.Add(New ValueDescriptionPair(ii, League.GetLeagueName(ii)))
+            InjuryLeaguePairs.Add(New ValueDescriptionPair(ii, League.GetLeagueName(ii)))
+            AwardLeaguePairs.Add(New ValueDescriptionPair(ii, League.GetLeagueName(ii)))
+            TransactionLeaguePairs.Add(New ValueDescriptionPair(ii, League.GetLeagueName(ii)))
+            RankingLeaguePairs.Add(New ValueDescriptionPair(ii, League.GetLeagueName(ii)))
         Next
         ' Conference entries 3 to 11 are added only when IgnoreForeign is False. The four lists
         ' must stay in step because the same SelectedIndex is set on all four combos.
         If League.IgnoreForeign = False Then
             For ii As Short = 3 To 11
-                ddk.Add(New ValueDescriptionPair(ii, League.GetConfName(ii)))
-                ddl.Add(New ValueDescriptionPair(ii, League.GetConfName(ii)))
-                ddm.Add(New ValueDescriptionPair(ii, League.GetConfName(ii)))
-                ddn.Add(New ValueDescriptionPair(ii, League.GetConfName(ii)))
+                InjuryLeaguePairs.Add(New ValueDescriptionPair(ii, League.GetConfName(ii)))
+                AwardLeaguePairs.Add(New ValueDescriptionPair(ii, League.GetConfName(ii)))
+                TransactionLeaguePairs.Add(New ValueDescriptionPair(ii, League.GetConfName(ii)))
+                RankingLeaguePairs.Add(New ValueDescriptionPair(ii, League.GetConfName(ii)))
             Next
         End If
         With cmbInjuryLg
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ddk
+            .DataSource = InjuryLeaguePairs
         End With
 
         With cmbAwardsLg
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ddl
+            .DataSource = AwardLeaguePairs
         End With
 
         With cmbTransactionsLg
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ddm
+            .DataSource = TransactionLeaguePairs
         End With
 
         With cmbRankingsLg
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ddn
+            .DataSource = RankingLeaguePairs
         End With
 
         ' TeamLoaded 1 to 32 selects the first league entry and 33 to 48 the second. A TeamLoaded
@@ -272,7 +272,7 @@ Partial Public Class frmOffice
         labAge.Visible = True
 
         For ii As Short = 1 To 5
-            dds(ii).Visible = True
+            labRating(ii).Visible = True
         Next
 
         imgJobSecurity.Visible = True
@@ -283,7 +283,7 @@ Partial Public Class frmOffice
         'Sets up the day stuff
 
         DaysToSim = 0
-        ddo.Clear()
+        DayPairs.Clear()
         ' Items.Clear throws while a DataSource is set, so the binding is dropped first. The
         ' league combos follow the same order.
         cmbPickDay.DataSource = Nothing
@@ -292,7 +292,7 @@ Partial Public Class frmOffice
         cmbNewsDay.Items.Clear()
 
         For ii As Integer = 1 To 365
-            ddo.Add(New ValueDescriptionPair(ii, ConvertFullDate(ii)))
+            DayPairs.Add(New ValueDescriptionPair(ii, ConvertFullDate(ii)))
         Next
 
         ' DisplayMember and ValueMember are set before DataSource because binding raises
@@ -301,7 +301,7 @@ Partial Public Class frmOffice
         With cmbPickDay
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ddo
+            .DataSource = DayPairs
         End With
 
         ' Both combos bind the same list, so under the form's BindingContext they share one
@@ -309,7 +309,7 @@ Partial Public Class frmOffice
         With cmbNewsDay
             .DisplayMember = "Description"
             .ValueMember = "Value"
-            .DataSource = ddo
+            .DataSource = DayPairs
         End With
 
         cmbPickDay.Visible = True
@@ -444,11 +444,11 @@ Partial Public Class frmOffice
             ' slot has nothing to open.
             dcq(dd) = 0
             If ii > 0 And ii <= 365 Then
-                ddz(dd).Text = ConvertShortDate(ii)
+                labDay(dd).Text = ConvertShortDate(ii)
             Else
-                ddz(dd).Text = ""
+                labDay(dd).Text = ""
             End If
-            ddy(dd).Text = ""
+            labGame(dd).Text = ""
             ddx(dd).Visible = False
             If ii > 0 And ii <= 365 Then
                 For jj = 1 To ScheduleList(ii).Count
@@ -460,32 +460,32 @@ Partial Public Class frmOffice
                             ' L (92-85)".
                             If TORMETIX.League.GameDate > ii Then
                                 If .Home = we Then
-                                    ddy(dd).Text = "vs. " & TeamList.Item(.Visitor).GetCityName
+                                    labGame(dd).Text = "vs. " & TeamList.Item(.Visitor).GetCityName
                                     If .HomeScore > .VisitorScore Then
-                                        ddy(dd).Text = ddy(dd).Text & " W (" & .HomeScore & "-" & .VisitorScore & ")"
+                                        labGame(dd).Text = labGame(dd).Text & " W (" & .HomeScore & "-" & .VisitorScore & ")"
                                     Else
-                                        ddy(dd).Text = ddy(dd).Text & " L (" & .VisitorScore & "-" & .HomeScore & ")"
+                                        labGame(dd).Text = labGame(dd).Text & " L (" & .VisitorScore & "-" & .HomeScore & ")"
                                     End If
                                 Else
-                                    ddy(dd).Text = "@ " & TeamList.Item(.Home).GetCityName
+                                    labGame(dd).Text = "@ " & TeamList.Item(.Home).GetCityName
                                     If .HomeScore > .VisitorScore Then
-                                        ddy(dd).Text = ddy(dd).Text & " L (" & .HomeScore & "-" & .VisitorScore & ")"
+                                        labGame(dd).Text = labGame(dd).Text & " L (" & .HomeScore & "-" & .VisitorScore & ")"
                                     Else
-                                        ddy(dd).Text = ddy(dd).Text & " W (" & .VisitorScore & "-" & .HomeScore & ")"
+                                        labGame(dd).Text = labGame(dd).Text & " W (" & .VisitorScore & "-" & .HomeScore & ")"
                                     End If
                                 End If
                                 ddx(dd).Visible = True
                             Else
                                 If .Home = we Then
-                                    ddy(dd).Text = "vs. " & TeamList.Item(.Visitor).GetCityName
+                                    labGame(dd).Text = "vs. " & TeamList.Item(.Visitor).GetCityName
                                 Else
-                                    ddy(dd).Text = "@ " & TeamList.Item(.Home).GetCityName
+                                    labGame(dd).Text = "@ " & TeamList.Item(.Home).GetCityName
                                 End If
                                 ddx(dd).Visible = False
                             End If
                         ElseIf ii = 242 And TORMETIX.League.LeagueLoaded = 1 Then
                             ddx(dd).Visible = False
-                            ddy(dd).Text = "ASW Contests"
+                            labGame(dd).Text = "ASW Contests"
                         ElseIf ii = 243 And TORMETIX.League.LeagueLoaded = 1 And TORMETIX.League.NumTeams >= 20 Then
                             dcq(dd) = jj
                             If TORMETIX.League.GameDate > ii Then
@@ -493,7 +493,7 @@ Partial Public Class frmOffice
                             Else
                                 ddx(dd).Visible = False
                             End If
-                            ddy(dd).Text = TORMETIX.League.GetSaveName(1) & " Rookie/Soph Game"
+                            labGame(dd).Text = TORMETIX.League.GetSaveName(1) & " Rookie/Soph Game"
                         ElseIf ii = 244 And TORMETIX.League.LeagueLoaded = 1 Then
                             dcq(dd) = jj
                             If TORMETIX.League.GameDate > ii Then
@@ -501,12 +501,12 @@ Partial Public Class frmOffice
                             Else
                                 ddx(dd).Visible = False
                             End If
-                            ddy(dd).Text = TORMETIX.League.GetSaveName(1) & " All Star Game"
+                            labGame(dd).Text = TORMETIX.League.GetSaveName(1) & " All Star Game"
                         End If
                     End With
                 Next
             Else
-                ddz(dd).Text = ""
+                labDay(dd).Text = ""
             End If
             dd = dd + 1
         Next

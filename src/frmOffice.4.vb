@@ -416,8 +416,8 @@ Partial Public Class frmOffice
         labDate.Text = ""
 
         For Loopc = 1 To 3
-            ddr(Loopc).Text = ""
-            ddr(Loopc).Enabled = False
+            butEmailAction(Loopc).Text = ""
+            butEmailAction(Loopc).Enabled = False
         Next Loopc
         butLast.Enabled = False
         butNext.Enabled = False
@@ -574,7 +574,7 @@ Partial Public Class frmOffice
             ' And binds tighter than Or. Deletion is blocked when answer 1 is enabled with any
             ' text but "View Report", or when answer 2 or 3 is enabled. A lone "View Report"
             ' option does not block deletion.
-            If ddr(1).Enabled = True And ddr(1).Text <> "View Report" Or ddr(2).Enabled = True Or ddr(3).Enabled = True Then
+            If butEmailAction(1).Enabled = True And butEmailAction(1).Text <> "View Report" Or butEmailAction(2).Enabled = True Or butEmailAction(3).Enabled = True Then
                 MsgBox("You cannot delete this email until you perform an action!")
             Else
                 EmailDelete()
@@ -589,7 +589,7 @@ Partial Public Class frmOffice
 
                 iEmailID = CShort(EmailGrid.Item(4, iEmailRow).Value)
 
-                If ddr(1).Enabled = True And ddr(1).Text <> "View Report" Or ddr(2).Enabled = True Or ddr(3).Enabled = True Then
+                If butEmailAction(1).Enabled = True And butEmailAction(1).Text <> "View Report" Or butEmailAction(2).Enabled = True Or butEmailAction(3).Enabled = True Then
                     MsgBox("You cannot delete this email until you perform an action!")
                     bDeleteBlocked = True
                 Else

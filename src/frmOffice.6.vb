@@ -35,10 +35,10 @@ Partial Public Class frmOffice
 		
 		'Determines which email we are responding to
 		For i = 1 To 3
-			If ddr(i).Name = eventSender.name Then replyidx = i
+			If butEmailAction(i).Name = eventSender.name Then replyidx = i
 			' All three reply buttons are disabled, so a message can be answered only once from
 			' this panel.
-			ddr(i).Enabled = False
+			butEmailAction(i).Enabled = False
 		Next i
 		
 		'Hides email panel
@@ -55,31 +55,31 @@ Partial Public Class frmOffice
 		
 		'Determines how to handle trade dispute
 		
-		If (ddr(replyidx).Text = "view trade") Then
+		If (butEmailAction(replyidx).Text = "view trade") Then
 			' The trade screen is opened and defaultresult stays False, so the email is not marked
 			' handled here.
 			TradeVisitor(iYouTrade, iWeTrade)
 			frmTrades.Visible = True
 			defaultresult = False
-		ElseIf (ddr(replyidx).Text = "reject trade") Then 
+		ElseIf (butEmailAction(replyidx).Text = "reject trade") Then 
 			defaultresult = True
-		ElseIf (ddr(replyidx).Text = "match") Then 
+		ElseIf (butEmailAction(replyidx).Text = "match") Then 
 			SignFreeAgent(True, StatusUpdate)
 			defaultresult = True
-		ElseIf (ddr(replyidx).Text = "decline") Then 
+		ElseIf (butEmailAction(replyidx).Text = "decline") Then 
 			SignFreeAgent(False, StatusUpdate)
 			defaultresult = True
-		ElseIf (ddr(replyidx).Text = "exercise rights") Then 
+		ElseIf (butEmailAction(replyidx).Text = "exercise rights") Then 
 			' The answer is recorded like the others, so the rights e-mail is answered only once (a
 			' second "exercise" found no rights left) and can then be deleted.
 			ExerciseDraftRights(StatusUpdate)
 			defaultresult = True
-		ElseIf (ddr(replyidx).Text = "ignore rights") Then 
+		ElseIf (butEmailAction(replyidx).Text = "ignore rights") Then 
 			defaultresult = True
-		ElseIf (ddr(replyidx).Text = "give up rights") Then 
+		ElseIf (butEmailAction(replyidx).Text = "give up rights") Then 
 			PlayerList.Item(StatusUpdate).RightsHeld = 0
 			defaultresult = True
-		ElseIf (ddr(replyidx).Text = "make peace") Then 
+		ElseIf (butEmailAction(replyidx).Text = "make peace") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " tries to mend fence with " & PlayerList.Item(StatusUpdate).GetLastName & " despite his trade demand"
 			
 			' Int(Rnd() * 100) + 1 gives 1 to 100. The bands are 1-5 (5%), 6-25 (20%), 95-100
@@ -106,7 +106,7 @@ Partial Public Class frmOffice
             ' 14 for rumors.
             temp2 = 16
 			negotiate = True
-		ElseIf (ddr(replyidx).Text = "rip player") Then 
+		ElseIf (butEmailAction(replyidx).Text = "rip player") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " rips into " & PlayerList.Item(StatusUpdate).GetLastName & " for his public trade demand"
 			
 			' Bands: 1-5 (5%), 6-25 (20%), 26-95 (70%), and 96-100 (5%) resets attitude to 40.
@@ -133,7 +133,7 @@ Partial Public Class frmOffice
 			defaultresult = True
             temp2 = 16
 			negotiate = True
-		ElseIf (ddr(replyidx).Text = "downplay player") Then 
+		ElseIf (butEmailAction(replyidx).Text = "downplay player") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " downplays " & PlayerList.Item(StatusUpdate).GetLastName & "'s recent surge"
 			
 			PlayerList.Item(StatusUpdate).Rhythm = PlayerList.Item(StatusUpdate).Rhythm
@@ -142,7 +142,7 @@ Partial Public Class frmOffice
             temp2 = 8
 			negotiate = True
 			s = PlayerList.Item(StatusUpdate).GetFirstName & " " & PlayerList.Item(StatusUpdate).GetLastName & " did not appreciate that and has lost some favor towards your organization"
-		ElseIf (ddr(replyidx).Text = "praise player") Then 
+		ElseIf (butEmailAction(replyidx).Text = "praise player") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " offers high praise for " & PlayerList.Item(StatusUpdate).GetLastName & "'s recent play"
 			
 			' Praise always costs the player 1 to 3 points of Rhythm, even though attitude rises
@@ -154,7 +154,7 @@ Partial Public Class frmOffice
             temp2 = 8
 			negotiate = True
 			s = PlayerList.Item(StatusUpdate).GetFirstName & " " & PlayerList.Item(StatusUpdate).GetLastName & " appreciated your comments but this may cause him to get a bit of a swelled head"
-		ElseIf (ddr(replyidx).Text = "be encouraging") Then 
+		ElseIf (butEmailAction(replyidx).Text = "be encouraging") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " supportive of " & PlayerList.Item(StatusUpdate).GetLastName & "'s struggles"
 			
 			InfleuencedTeam = Int(Rnd() * 100) + 1
@@ -172,7 +172,7 @@ Partial Public Class frmOffice
 			defaultresult = True
             temp2 = 7
 			negotiate = True
-		ElseIf (ddr(replyidx).Text = "be critical") Then 
+		ElseIf (butEmailAction(replyidx).Text = "be critical") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " critical of " & PlayerList.Item(StatusUpdate).GetLastName & "'s bad play"
 			
 			InfleuencedTeam = Int(Rnd() * 100) + 1
@@ -190,7 +190,7 @@ Partial Public Class frmOffice
 			defaultresult = True
             temp2 = 7
 			negotiate = True
-		ElseIf (ddr(replyidx).Text = "no comment") Then 
+		ElseIf (butEmailAction(replyidx).Text = "no comment") Then 
 			' The reply text is shared by several media events, so sEmailType picks the story and
 			' the StoryValue. If none of these match, no stats change and s stays "none", so no
 			' feedback is shown.
@@ -242,7 +242,7 @@ Partial Public Class frmOffice
 			End If
 			defaultresult = True
 			negotiate = True
-		ElseIf (ddr(replyidx).Text = "acknowledge") Then 
+		ElseIf (butEmailAction(replyidx).Text = "acknowledge") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " acknowledges " & PlayerList.Item(StatusUpdate).GetLastName & "'s playing time complaints"
 			
 			InfleuencedTeam = Int(Rnd() * 100) + 1
@@ -260,7 +260,7 @@ Partial Public Class frmOffice
 			defaultresult = True
             temp2 = 11
 			negotiate = True
-		ElseIf (ddr(replyidx).Text = "blast player") Then 
+		ElseIf (butEmailAction(replyidx).Text = "blast player") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " critical of " & PlayerList.Item(StatusUpdate).GetLastName & "'s bad play"
 			
 			' Roll bands: 1-25 costs 1 (25%), 26-95 costs 2 (70%), 96-98 costs 5 (3%), 99-100
@@ -300,7 +300,7 @@ Partial Public Class frmOffice
 			defaultresult = True
             temp2 = 11
 			negotiate = True
-		ElseIf (ddr(replyidx).Text = "deny") Then 
+		ElseIf (butEmailAction(replyidx).Text = "deny") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " says no truth to " & PlayerList.Item(StatusUpdate).GetLastName & " trade rumors"
 			
 			' Deny forces Rhythm to at most -1, whatever the attitude roll gives.
@@ -317,7 +317,7 @@ Partial Public Class frmOffice
 			defaultresult = True
             temp2 = 14
 			negotiate = True
-		ElseIf (ddr(replyidx).Text = "admit") Then 
+		ElseIf (butEmailAction(replyidx).Text = "admit") Then 
 			WorldSeriesReplace = NonPlayerList.Item(TeamList.Item(temp).GMID).GetLastName & " (" & TeamList.Item(temp).GetTeamAbbrev & ")" & " admits he has shopped " & PlayerList.Item(StatusUpdate).GetLastName
 			
 			' Admit forces Rhythm to at least 1.
@@ -357,10 +357,10 @@ Partial Public Class frmOffice
 		' Day 12 answers build the schedule and day 133 answers build the rookie pool. On other
 		' days "default", "import" and "continue" do nothing.
 		If League.GameDate = 12 Then
-			If ddr(replyidx).Text = "default" Then
+			If butEmailAction(replyidx).Text = "default" Then
 				ScheduleMaker.Initialize(False, False)
 				defaultresult = True
-            ElseIf ddr(replyidx).Text = "import" Then
+            ElseIf butEmailAction(replyidx).Text = "import" Then
                 ' When the import file is absent, only a message box is shown. defaultresult stays
                 ' False, so the email stays unmarked.
                 If fileExists(My.Application.Info.DirectoryPath & "\imports\schedule.mdb") Then
@@ -371,17 +371,17 @@ Partial Public Class frmOffice
                 End If
             End If
         ElseIf League.GameDate = 133 Then
-            If ddr(replyidx).Text = "default" Then
+            If butEmailAction(replyidx).Text = "default" Then
                 rookiegen.Initialize(False)
                 defaultresult = True
-            ElseIf ddr(replyidx).Text = "import" Then
+            ElseIf butEmailAction(replyidx).Text = "import" Then
                 If fileExists(My.Application.Info.DirectoryPath & "\saves\" & League.GetSaveName(0) & "\DraftPool.rkf") Then
                     rookiegen.Initialize(True)
                     defaultresult = True
                 Else
                     MsgBox("The draftpool.rkf file is missing from your league folder!")
                 End If
-            ElseIf ddr(replyidx).Text = "continue" Then
+            ElseIf butEmailAction(replyidx).Text = "continue" Then
                 rookiegen.InitDDSCB()
                 defaultresult = True
             End If

@@ -13,12 +13,12 @@ Partial Public Class frmOffice
 
         ' Every guide is hidden first so that only the date checks below can show one. A guide
         ' therefore disappears again if GameDate is lower than before. Slots 1 to 5 are used and
-        ' slot 0 is never touched, so ddu, ddw and ddv each need an upper bound of at least 5.
+        ' slot 0 is never touched, so imgMag, labMagDesc and labMagName each need an upper bound of at least 5.
         For ctr As Int16 = 1 To 5 'HARDCODE
 
-            ddu(ctr).Visible = False
-            ddw(ctr).Visible = False
-            ddv(ctr).Visible = False
+            imgMag(ctr).Visible = False
+            labMagDesc(ctr).Visible = False
+            labMagName(ctr).Visible = False
 
         Next
 
@@ -26,31 +26,31 @@ Partial Public Class frmOffice
         ' from 107, and guides 3 and 4 from 134. Each one stays visible for every later date.
         If League.GameDate >= 6 Then 'HARDCODE
 
-            ddu(1).Visible = True
-            ddw(1).Visible = True
-            ddv(1).Visible = True
+            imgMag(1).Visible = True
+            labMagDesc(1).Visible = True
+            labMagName(1).Visible = True
 
         End If
 
         If League.GameDate >= 107 Then 'HARDCODE
 
-            ddu(2).Visible = True
-            ddw(2).Visible = True
-            ddv(2).Visible = True
+            imgMag(2).Visible = True
+            labMagDesc(2).Visible = True
+            labMagName(2).Visible = True
 
             ' Guide 5 also needs IgnoreForeign to be False. It is checked only inside the 107
             ' branch, so before that date guide 5 stays hidden whatever the setting.
             If League.IgnoreForeign = False Then 'HARDCODE
 
-                ddu(5).Visible = True
-                ddw(5).Visible = True
-                ddv(5).Visible = True
+                imgMag(5).Visible = True
+                labMagDesc(5).Visible = True
+                labMagName(5).Visible = True
 
             Else
 
-                ddu(5).Visible = False
-                ddw(5).Visible = False
-                ddv(5).Visible = False
+                imgMag(5).Visible = False
+                labMagDesc(5).Visible = False
+                labMagName(5).Visible = False
 
             End If
 
@@ -58,13 +58,13 @@ Partial Public Class frmOffice
 
         If League.GameDate >= 134 Then 'HARDCODE
 
-            ddu(3).Visible = True
-            ddw(3).Visible = True
-            ddv(3).Visible = True
+            imgMag(3).Visible = True
+            labMagDesc(3).Visible = True
+            labMagName(3).Visible = True
 
-            ddu(4).Visible = True
-            ddw(4).Visible = True
-            ddv(4).Visible = True
+            imgMag(4).Visible = True
+            labMagDesc(4).Visible = True
+            labMagName(4).Visible = True
 
         End If
 
@@ -118,7 +118,7 @@ Partial Public Class frmOffice
         ' panel stays 0 and no guide opens. If two names match, the higher slot wins.
         For ctr = 1 To 5 'HARDCODE
 
-            If ddu(ctr).Name = sender.name Then panel = ctr
+            If imgMag(ctr).Name = sender.name Then panel = ctr
 
         Next
 
