@@ -6,8 +6,8 @@ Imports DAO
 Partial Public Class frmOffice
     Inherits System.Windows.Forms.Form
 	
-	Private dci As Short
-	Private dck As Short
+	Private iNextOpponent As Short
+	Private iAnswerTicks As Short
 	Private dcn As Short
 	Private dcr As Short
 	
@@ -447,7 +447,7 @@ Partial Public Class frmOffice
         End If
 
 
-        dci = 0
+        iNextOpponent = 0
         d = 0
         h = False
 
@@ -456,32 +456,32 @@ Partial Public Class frmOffice
         For x = League.GameDate To 365
             For i = 1 To ScheduleList(x).Count
                 If ScheduleList(x).Item(i).Home = League.TeamLoaded Then
-                    dci = ScheduleList(x).Item(i).Visitor
+                    iNextOpponent = ScheduleList(x).Item(i).Visitor
                     h = True
                     d = x
                 ElseIf ScheduleList(x).Item(i).Visitor = League.TeamLoaded Then
-                    dci = ScheduleList(x).Item(i).Home
+                    iNextOpponent = ScheduleList(x).Item(i).Home
                     h = False
                     d = x
                 End If
 
             Next i
-            If dci > 0 Then x = 365
+            If iNextOpponent > 0 Then x = 365
         Next x
 
-        ' dci of 0 means no game remains through day 365.
-        If dci > 0 Then
-            If modGlobal.fileExists(League.GetLogoPath() & TeamList.Item(dci).GetLogoPath()) Then
-                imgOpponent.Image = Bitmap.FromFile(League.GetLogoPath() & TeamList.Item(dci).GetLogoPath())
+        ' iNextOpponent of 0 means no game remains through day 365.
+        If iNextOpponent > 0 Then
+            If modGlobal.fileExists(League.GetLogoPath() & TeamList.Item(iNextOpponent).GetLogoPath()) Then
+                imgOpponent.Image = Bitmap.FromFile(League.GetLogoPath() & TeamList.Item(iNextOpponent).GetLogoPath())
             Else
                 imgOpponent.Image = Nothing
             End If
 
             ' h is True when the loaded team is home, giving "vs."; otherwise the line uses "@".
             If h = True Then
-                labNextGame.Text = "Next Game : " & ConvertShortDate(d) & vbNewLine & "           vs. " & TeamList.Item(dci).GetCityName
+                labNextGame.Text = "Next Game : " & ConvertShortDate(d) & vbNewLine & "           vs. " & TeamList.Item(iNextOpponent).GetCityName
             Else
-                labNextGame.Text = "Next Game : " & ConvertShortDate(d) & vbNewLine & "           @ " & TeamList.Item(dci).GetCityName
+                labNextGame.Text = "Next Game : " & ConvertShortDate(d) & vbNewLine & "           @ " & TeamList.Item(iNextOpponent).GetCityName
             End If
         Else
             imgOpponent.Image = Nothing
@@ -524,8 +524,8 @@ Partial Public Class frmOffice
 	Private Sub AnswerTimer_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AnswerTimer.Tick
 		
 		' The pickup sound plays on the second tick after dialing, and then the timer stops.
-		dck = dck + 1
-		If dck = 2 Then
+		iAnswerTicks = iAnswerTicks + 1
+		If iAnswerTicks = 2 Then
 			StopGameSounds()
 			PlayNonLoopSound(True, "\audio\interface\pickup.wav")
 			AnswerTimer.Enabled = False
@@ -536,8 +536,8 @@ Partial Public Class frmOffice
 	Private Sub butDial_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butDial.Click
 		
 		If cmbCallList.SelectedIndex >= 0 Then
-			' dck is reset so every call waits the same two ticks.
-			dck = 0
+			' iAnswerTicks is reset so every call waits the same two ticks.
+			iAnswerTicks = 0
 			PlayNonLoopSound(True, "\audio\interface\tone.wav")
 			AnswerTimer.Enabled = True
 			DialCall()

@@ -12,10 +12,10 @@ Partial Public Class frmOffice
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         'Load up the opponent's roster
-        If dci > 0 Then
+        If iNextOpponent > 0 Then
             ' TeamLoaded is set before the roster form is shown, so the value is already in place
             ' when that form opens.
-            League.TeamLoaded = dci
+            League.TeamLoaded = iNextOpponent
             frmRoster.Show()
             UnloadActiveForms("frmRoster")
         End If

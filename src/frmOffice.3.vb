@@ -4,7 +4,7 @@ Partial Public Class frmOffice
     Private iEmailID As Short
     Private dco As Short
     Private BE0AA As Short
-    Private CE0A1 As Short
+    Private mintPickedDay As Short
     Private dcp As Short
     Private dcq(7) As Short 'Stores mapping from DV-DL positions to position on schedule page
     Private CF0A1 As Short
@@ -319,8 +319,8 @@ Partial Public Class frmOffice
     End Sub
 
     Public Sub SetupDay()
-        CE0A1 = TORMETIX.League.GameDate
-        dcp = CE0A1
+        mintPickedDay = TORMETIX.League.GameDate
+        dcp = mintPickedDay
         ' Weeks are fixed 7-day blocks starting on days 6, 13, 20 and so on. Example: GameDate 12
         ' gives Int(13 / 7) + 1 = 2 and BE0AA = 6, so days 6 to 12 show. GameDate 13 gives 3 and
         ' BE0AA = 13. Day 1 gives BE0AA = -1, so the first block runs from -1 to 5.
@@ -342,10 +342,10 @@ Partial Public Class frmOffice
         ' Setting SelectedIndex to the value it already has raises no SelectedIndexChanged, so
         ' SelectDay is called directly here. Otherwise the change event calls it. The index is the
         ' day minus 1 because the list starts at day 1.
-        If cmbPickDay.SelectedIndex = CE0A1 - 1 Then
+        If cmbPickDay.SelectedIndex = mintPickedDay - 1 Then
             SelectDay()
         Else
-            cmbPickDay.SelectedIndex = CE0A1 - 1
+            cmbPickDay.SelectedIndex = mintPickedDay - 1
         End If
 
     End Sub
@@ -355,10 +355,10 @@ Partial Public Class frmOffice
     End Sub
 
     Private Sub SelectDay()
-        CE0A1 = cmbPickDay.SelectedValue
+        mintPickedDay = cmbPickDay.SelectedValue
         ' This is the same block arithmetic as SetupDay, but it uses the picked day. The calendar
         ' can therefore show another week while the matchup still follows League.GameDate.
-        dco = Int((CE0A1 + 1) / 7) + 1
+        dco = Int((mintPickedDay + 1) / 7) + 1
         BE0AA = (7 * (dco - 1)) - 1
         SetupWeek()
     End Sub
