@@ -40,27 +40,27 @@ Partial Public Class frmGameScreen
         fraStrategy1.Left = 7
         fraStrategy1.Top = 23
 
-        cea = getControlArrayPanel(Me, fraStrategy1, "cmbAwayDefender", "")
-        ceb = getControlArrayPanel(Me, fraStrategy0, "cmbHomeDefender", "")
+        cmbAwayDefender = getControlArrayPanel(Me, fraStrategy1, "cmbAwayDefender", "")
+        cmbHomeDefender = getControlArrayPanel(Me, fraStrategy0, "cmbHomeDefender", "")
 
-        cec = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "imgPlayer", "")
-        ced = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "labPlayerName", "")
+        imgPlayer = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "imgPlayer", "")
+        labPlayerName = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "labPlayerName", "")
 
-        cef = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "imgEN", "")
-        cee = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "labPFs", "")
+        imgEN = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "imgEN", "")
+        labPFs = getControlArrayTwoPanel(Me, fraStrategy0, fraStrategy1, "labPFs", "")
 
         ' The defender combo arrays are used from index 1 to 5, and the player image and name
         ' arrays from 1 to 10 across both strategy panels.
         For j As Integer = 1 To 5
 
-            AddHandler cea(j).SelectedIndexChanged, AddressOf Handles_cboAssign1a_SelectedIndexChanged
-            AddHandler ceb(j).SelectedIndexChanged, AddressOf Handles_cboAssign0a_SelectedIndexChanged
+            AddHandler cmbAwayDefender(j).SelectedIndexChanged, AddressOf Handles_cboAssign1a_SelectedIndexChanged
+            AddHandler cmbHomeDefender(j).SelectedIndexChanged, AddressOf Handles_cboAssign0a_SelectedIndexChanged
         Next j
 
         For h As Integer = 1 To 10
 
-            AddHandler cec(h).Click, AddressOf Handles_cboSub0Out_Click
-            AddHandler ced(h).Click, AddressOf Handles_cboSub0Out_Click
+            AddHandler imgPlayer(h).Click, AddressOf Handles_cboSub0Out_Click
+            AddHandler labPlayerName(h).Click, AddressOf Handles_cboSub0Out_Click
         Next h
 
         m_bEndGame = "No"

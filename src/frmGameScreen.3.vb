@@ -230,7 +230,7 @@ Partial Public Class frmGameScreen
 
         ' Clears the chosen player so a pick made on one team's panel does not carry over to the
         ' other.
-        cdz.PlayerChosen = 0
+        ChosenStar.PlayerChosen = 0
 
         fraStrategy0.Visible = False
         fraStrategy1.Visible = True
@@ -250,7 +250,7 @@ Partial Public Class frmGameScreen
             picStratCover0.Visible = False
         End If
 
-        cdz.PlayerChosen = 0
+        ChosenStar.PlayerChosen = 0
 
         fraStrategy1.Visible = False
         fraStrategy0.Visible = True
@@ -292,7 +292,7 @@ Partial Public Class frmGameScreen
         PlayGame.UpdateToStrategyPage()
         PlayGame.UpdateToSubPage()
 
-        cdz.PlayerChosen = 0
+        ChosenStar.PlayerChosen = 0
         fraStrategy0.Visible = True
     End Sub
 
@@ -327,7 +327,7 @@ Partial Public Class frmGameScreen
         PlayGame.UpdateToStrategyPage()
         PlayGame.UpdateToSubPage()
 
-        cdz.PlayerChosen = 0
+        ChosenStar.PlayerChosen = 0
         fraStrategy1.Visible = True
 
 
@@ -540,7 +540,7 @@ Partial Public Class frmGameScreen
         ' The box that raised the event is found by matching its Name. If nothing matches, Found
         ' stays 0 and nothing is changed.
         For N = 1 To 5
-            If ceb(N).Name = eventSender.name Then
+            If cmbHomeDefender(N).Name = eventSender.name Then
                 Found = N
             End If
         Next N
@@ -554,7 +554,7 @@ Partial Public Class frmGameScreen
             ' nothing. Index 0 of Good is never used.
             For N = 1 To 5
                 For J = 1 To 5
-                    If ceb(J).SelectedIndex = N - 1 Then
+                    If cmbHomeDefender(J).SelectedIndex = N - 1 Then
                         Good(N) = True
                     End If
                 Next J
@@ -573,8 +573,8 @@ Partial Public Class frmGameScreen
             ' again, but by then there are no duplicates, so nothing more changes.
             For N = 1 To 5
                 If N <> Found Then
-                    If ceb(N).SelectedIndex = ceb(Found).SelectedIndex Then
-                        ceb(N).SelectedIndex = NewPos
+                    If cmbHomeDefender(N).SelectedIndex = cmbHomeDefender(Found).SelectedIndex Then
+                        cmbHomeDefender(N).SelectedIndex = NewPos
                     End If
                 End If
             Next N
@@ -595,7 +595,7 @@ Partial Public Class frmGameScreen
 
         Found = 0
         For N = 1 To 5
-            If cea(N).Name = eventSender.name Then
+            If cmbAwayDefender(N).Name = eventSender.name Then
                 Found = N
             End If
         Next N
@@ -607,7 +607,7 @@ Partial Public Class frmGameScreen
 
             For N = 1 To 5
                 For J = 1 To 5
-                    If cea(J).SelectedIndex = N - 1 Then
+                    If cmbAwayDefender(J).SelectedIndex = N - 1 Then
                         Good(N) = True
                     End If
                 Next J
@@ -621,8 +621,8 @@ Partial Public Class frmGameScreen
 
             For N = 1 To 5
                 If N <> Found Then
-                    If cea(N).SelectedIndex = cea(Found).SelectedIndex Then
-                        cea(N).SelectedIndex = NewPos
+                    If cmbAwayDefender(N).SelectedIndex = cmbAwayDefender(Found).SelectedIndex Then
+                        cmbAwayDefender(N).SelectedIndex = NewPos
                     End If
                 End If
             Next N
@@ -633,25 +633,25 @@ Partial Public Class frmGameScreen
         ' Row -1 is the header row and is ignored. Column 1 of the clicked row supplies the chosen
         ' player value.
         If eventArgs.RowIndex > -1 Then
-            cdz.PlayerChosen = HomeRosterGrid.Item(1, eventArgs.RowIndex).Value
+            ChosenStar.PlayerChosen = HomeRosterGrid.Item(1, eventArgs.RowIndex).Value
         End If
     End Sub
 
     Private Sub Handles_HomeStatsGrid_CellClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DataGridViewCellEventArgs) Handles HomeStatsGrid.CellClick
         If eventArgs.RowIndex > -1 Then
-            cdz.PlayerChosen = HomeStatsGrid.Item(1, eventArgs.RowIndex).Value
+            ChosenStar.PlayerChosen = HomeStatsGrid.Item(1, eventArgs.RowIndex).Value
         End If
     End Sub
 
     Private Sub Handles_VisitorRosterGrid_CellClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DataGridViewCellEventArgs) Handles VisitorRosterGrid.CellClick
         If eventArgs.RowIndex > -1 Then
-            cdz.PlayerChosen = VisitorRosterGrid.Item(1, eventArgs.RowIndex).Value
+            ChosenStar.PlayerChosen = VisitorRosterGrid.Item(1, eventArgs.RowIndex).Value
         End If
     End Sub
 
     Private Sub Handles_VisitorStatsGrid_CellClick(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DataGridViewCellEventArgs) Handles VisitorStatsGrid.CellClick
         If eventArgs.RowIndex > -1 Then
-            cdz.PlayerChosen = VisitorStatsGrid.Item(1, eventArgs.RowIndex).Value
+            ChosenStar.PlayerChosen = VisitorStatsGrid.Item(1, eventArgs.RowIndex).Value
         End If
     End Sub
 
@@ -665,13 +665,13 @@ Partial Public Class frmGameScreen
 
         Found = 0
         For N = 1 To 10
-            If cec(N).Name = eventSender.name Or ced(N).Name = eventSender.name Then
+            If imgPlayer(N).Name = eventSender.name Or labPlayerName(N).Name = eventSender.name Then
                 Found = N
             End If
         Next N
 
         ' The sub page is refreshed only after a player has been picked from one of the grids.
-        If cdz.PlayerChosen > 0 Then
+        If ChosenStar.PlayerChosen > 0 Then
             ReplacePlayer(Found)
         End If
     End Sub

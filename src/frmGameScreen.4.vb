@@ -20,115 +20,115 @@ Partial Public Class frmGameScreen
         ' Finds whether the star already holds a slot in the target side's lineup, and which one.
         For x As Short = 1 To 5
             If Position <= 5 Then
-                If cdz.PlayerChosen = GetHomeLineup(x) Then selectedstar = True : oldlocation = x
-            ElseIf cdz.PlayerChosen = GetAwayLineup(x) Then
+                If ChosenStar.PlayerChosen = GetHomeLineup(x) Then selectedstar = True : oldlocation = x
+            ElseIf ChosenStar.PlayerChosen = GetAwayLineup(x) Then
                 selectedstar = True : oldlocation = x
             End If
         Next
         If selectedstar Then 'if other player is on board
             If Position <= 5 Then 'home lineup
                 ' If either name label is disabled, nothing is swapped or changed.
-                If ced(oldlocation).Enabled = False Or ced(Position).Enabled = False Then 'name on button must be enabled in order to swap players
+                If labPlayerName(oldlocation).Enabled = False Or labPlayerName(Position).Enabled = False Then 'name on button must be enabled in order to swap players
                     Exit Sub
                 Else
-                    ced(oldlocation).Text = ced(Position).Text
+                    labPlayerName(oldlocation).Text = labPlayerName(Position).Text
                     ' The target's current player moves to the star's old slot before the star
                     ' overwrites the target at the next step. Reversing this order loses that
                     ' player.
                     SetHomeLineup(GetHomeLineup(Position), oldlocation)
-                    Dim starimage As Image = cec(oldlocation).Image
-                    cec(oldlocation).Image = cec(Position).Image
+                    Dim starimage As Image = imgPlayer(oldlocation).Image
+                    imgPlayer(oldlocation).Image = imgPlayer(Position).Image
                     If oldlocation <> Position AndAlso starimage IsNot Nothing Then starimage.Dispose()
-                    cee(oldlocation).Text = cee(Position).Text
-                    cef(oldlocation).Width = cef(Position).Width
+                    labPFs(oldlocation).Text = labPFs(Position).Text
+                    imgEN(oldlocation).Width = imgEN(Position).Width
                 End If
             Else 'away lineup
-                If ced(oldlocation + 5).Enabled = False Or ced(Position).Enabled = False Then Exit Sub
-                ced(oldlocation + 5).Text = ced(Position).Text
+                If labPlayerName(oldlocation + 5).Enabled = False Or labPlayerName(Position).Enabled = False Then Exit Sub
+                labPlayerName(oldlocation + 5).Text = labPlayerName(Position).Text
                 SetAwayLineup(GetAwayLineup(Position - 5), oldlocation)
-                Dim starimage As Image = cec(oldlocation + 5).Image
-                cec(oldlocation + 5).Image = cec(Position).Image
+                Dim starimage As Image = imgPlayer(oldlocation + 5).Image
+                imgPlayer(oldlocation + 5).Image = imgPlayer(Position).Image
                 If oldlocation + 5 <> Position AndAlso starimage IsNot Nothing Then starimage.Dispose()
-                cee(oldlocation + 5).Text = cee(Position).Text
-                cef(oldlocation + 5).Width = cef(Position).Width
+                labPFs(oldlocation + 5).Text = labPFs(Position).Text
+                imgEN(oldlocation + 5).Width = imgEN(Position).Width
             End If
         End If
         If Position <= 5 Then
             ' The star takes the target slot even when it was not on the board before.
-            SetHomeLineup(cdz.PlayerChosen, Position)
+            SetHomeLineup(ChosenStar.PlayerChosen, Position)
         Else
-            SetAwayLineup(cdz.PlayerChosen, Position - 5)
+            SetAwayLineup(ChosenStar.PlayerChosen, Position - 5)
         End If
         'replaces first player with star
         If Position <= 5 Then
             For x As Short = 0 To HomeStatsGrid.RowCount - 1
-                If cdz.PlayerChosen = HomeStatsGrid.Item(1, x).Value Then 'player number
-                    cdz.Fouls = HomeStatsGrid.Item(17, x).Value
+                If ChosenStar.PlayerChosen = HomeStatsGrid.Item(1, x).Value Then 'player number
+                    ChosenStar.Fouls = HomeStatsGrid.Item(17, x).Value
                     ' Setting the counter to the last row ends the loop after the first match.
                     x = HomeStatsGrid.RowCount - 1
                 End If
             Next
 
             For x As Short = 0 To HomeRosterGrid.RowCount - 1
-                If cdz.PlayerChosen = HomeRosterGrid.Item(1, x).Value Then
-                    cdz.EN = HomeRosterGrid.Item(22, x).Value
-                    cdz.PlayerName = HomeRosterGrid.Item(3, x).Value
+                If ChosenStar.PlayerChosen = HomeRosterGrid.Item(1, x).Value Then
+                    ChosenStar.EN = HomeRosterGrid.Item(22, x).Value
+                    ChosenStar.PlayerName = HomeRosterGrid.Item(3, x).Value
                     x = HomeRosterGrid.RowCount - 1
                 End If
             Next
 
             ' As on the starting lineups, a missing photo file leaves the picture box empty.
-            Dim oldimage As Image = cec(Position).Image
-            If fileExists(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto) Then
-                cec(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto)
+            Dim oldimage As Image = imgPlayer(Position).Image
+            If fileExists(League.GetPhotoPath & PlayerList.Item(CObj(ChosenStar.PlayerChosen)).GetPhoto) Then
+                imgPlayer(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(ChosenStar.PlayerChosen)).GetPhoto)
             Else
-                cec(Position).Image = Nothing
+                imgPlayer(Position).Image = Nothing
             End If
             If oldimage IsNot Nothing AndAlso (Not selectedstar OrElse oldlocation = Position) Then oldimage.Dispose()
-            ced(Position).Text = cdz.PlayerName
-            cee(Position).Text = cdz.Fouls
-            If cdz.EN > 0 Then
+            labPlayerName(Position).Text = ChosenStar.PlayerName
+            labPFs(Position).Text = ChosenStar.Fouls
+            If ChosenStar.EN > 0 Then
                 ' Energy maps one for one to pixels, so EN 60 gives a bar about 60 wide.
-                cef(Position).Width = Int(cdz.EN / 100 * 100)
+                imgEN(Position).Width = Int(ChosenStar.EN / 100 * 100)
             Else
-                cef(Position).Width = 0
+                imgEN(Position).Width = 0
             End If
             ' Training selections are saved here because the PlayGame refresh below changes them.
             ' They are restored afterwards.
             For x As Short = 1 To 5
-                strtidxx(x) = ceb(x).SelectedIndex
+                strtidxx(x) = cmbHomeDefender(x).SelectedIndex
             Next x
 
         Else
             For x As Short = 0 To VisitorStatsGrid.RowCount - 1
-                If cdz.PlayerChosen = VisitorStatsGrid.Item(1, x).Value Then
-                    cdz.Fouls = VisitorStatsGrid.Item(17, x).Value
+                If ChosenStar.PlayerChosen = VisitorStatsGrid.Item(1, x).Value Then
+                    ChosenStar.Fouls = VisitorStatsGrid.Item(17, x).Value
                     x = VisitorStatsGrid.RowCount - 1
                 End If
             Next
             For x As Short = 0 To VisitorRosterGrid.RowCount - 1
-                If cdz.PlayerChosen = VisitorRosterGrid.Item(1, x).Value Then
-                    cdz.EN = VisitorRosterGrid.Item(22, x).Value
-                    cdz.PlayerName = VisitorRosterGrid.Item(3, x).Value
+                If ChosenStar.PlayerChosen = VisitorRosterGrid.Item(1, x).Value Then
+                    ChosenStar.EN = VisitorRosterGrid.Item(22, x).Value
+                    ChosenStar.PlayerName = VisitorRosterGrid.Item(3, x).Value
                     x = VisitorRosterGrid.RowCount - 1
                 End If
             Next
-            Dim oldimage As Image = cec(Position).Image
-            If fileExists(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto) Then
-                cec(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(cdz.PlayerChosen)).GetPhoto)
+            Dim oldimage As Image = imgPlayer(Position).Image
+            If fileExists(League.GetPhotoPath & PlayerList.Item(CObj(ChosenStar.PlayerChosen)).GetPhoto) Then
+                imgPlayer(Position).Image = Image.FromFile(League.GetPhotoPath & PlayerList.Item(CObj(ChosenStar.PlayerChosen)).GetPhoto)
             Else
-                cec(Position).Image = Nothing
+                imgPlayer(Position).Image = Nothing
             End If
             If oldimage IsNot Nothing AndAlso (Not selectedstar OrElse oldlocation + 5 = Position) Then oldimage.Dispose()
-            ced(Position).Text = cdz.PlayerName
-            cee(Position).Text = cdz.Fouls
-            If cdz.EN > 0 Then
-                cef(Position).Width = Int(cdz.EN / 100 * 100)
+            labPlayerName(Position).Text = ChosenStar.PlayerName
+            labPFs(Position).Text = ChosenStar.Fouls
+            If ChosenStar.EN > 0 Then
+                imgEN(Position).Width = Int(ChosenStar.EN / 100 * 100)
             Else
-                cef(Position).Width = 0
+                imgEN(Position).Width = 0
             End If
             For x As Short = 1 To 5
-                strtidxx(x) = cea(x).SelectedIndex
+                strtidxx(x) = cmbAwayDefender(x).SelectedIndex
             Next x
 
         End If
@@ -143,11 +143,11 @@ Partial Public Class frmGameScreen
         If Position <= 5 Then
             ' Only the training combos are restored, never the lineup values.
             For x As Short = 1 To 5
-                ceb(x).SelectedIndex = strtidxx(x)
+                cmbHomeDefender(x).SelectedIndex = strtidxx(x)
             Next x
         Else
             For x As Short = 1 To 5
-                cea(x).SelectedIndex = strtidxx(x)
+                cmbAwayDefender(x).SelectedIndex = strtidxx(x)
             Next x
         End If
 

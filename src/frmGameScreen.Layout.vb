@@ -11,17 +11,17 @@ Partial Public Class frmGameScreen
     ''' Creates the form's controls (called by New). Each control is named as declared, given a plain
     ''' position and size, and put in its container; the strategy panels hold their own controls.
     ''' </summary>
-    Private Sub cej()
-        bvv = New System.ComponentModel.Container()
-        PopupTimer = New System.Windows.Forms.Timer(bvv)
-        TickerTimer = New System.Windows.Forms.Timer(bvv)
-        MoveTimer = New System.Windows.Forms.Timer(bvv)
-        HalfTimer = New System.Windows.Forms.Timer(bvv)
-        Timer1 = New System.Windows.Forms.Timer(bvv)
-        HomeRosterSource = New System.Windows.Forms.BindingSource(bvv)
-        AwayRosterSource = New System.Windows.Forms.BindingSource(bvv)
-        HomeStatsSource = New System.Windows.Forms.BindingSource(bvv)
-        AwayStatsSource = New System.Windows.Forms.BindingSource(bvv)
+    Private Sub InitializeComponent()
+        components = New System.ComponentModel.Container()
+        PopupTimer = New System.Windows.Forms.Timer(components)
+        TickerTimer = New System.Windows.Forms.Timer(components)
+        MoveTimer = New System.Windows.Forms.Timer(components)
+        HalfTimer = New System.Windows.Forms.Timer(components)
+        Timer1 = New System.Windows.Forms.Timer(components)
+        HomeRosterSource = New System.Windows.Forms.BindingSource(components)
+        AwayRosterSource = New System.Windows.Forms.BindingSource(components)
+        HomeStatsSource = New System.Windows.Forms.BindingSource(components)
+        AwayStatsSource = New System.Windows.Forms.BindingSource(components)
         Timer1.Interval = 760
         MoveTimer.Interval = 76
         HalfTimer.Interval = 1000

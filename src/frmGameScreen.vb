@@ -7,16 +7,16 @@ Partial Public Class frmGameScreen
 #Region "Windows Form Designer generated code "
 
     ''' <summary>
-    ''' Runs once per instance. Any setup that reads the control fields belongs after the cej()
+    ''' Runs once per instance. Any setup that reads the control fields belongs after the InitializeComponent()
     ''' call, never before it.
     ''' </summary>
     Public Sub New()
         ' Visual Basic requires the base constructor call to be the first statement, so the Form
-        ' base is fully built before cej() runs.
+        ' base is fully built before InitializeComponent() runs.
         MyBase.New()
 
         'This call is required by the Windows Form Designer.
-        cej()
+        InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call
 
@@ -25,19 +25,19 @@ Partial Public Class frmGameScreen
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()>
     Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
-        ' The Finally block makes the base Dispose run even if disposing bvv throws. Otherwise the
+        ' The Finally block makes the base Dispose run even if disposing components throws. Otherwise the
         ' form's window handle and child controls would not be released.
         Try
             ' Disposing is False when the call comes from the finalizer. Other managed objects may
-            ' already be finalized then, so bvv is only touched on an explicit Dispose.
+            ' already be finalized then, so components is only touched on an explicit Dispose.
             If Disposing Then
-                ' bvv stays Nothing unless something assigned it, so the check avoids a
+                ' components stays Nothing unless something assigned it, so the check avoids a
                 ' NullReferenceException on close.
-                If Not bvv Is Nothing Then
+                If Not components Is Nothing Then
                     ' This releases whatever was registered in the container. Child controls are
                     ' not handled here; the base Dispose releases them through the Controls
                     ' collection.
-                    bvv.Dispose()
+                    components.Dispose()
                 End If
             End If
         Finally
@@ -48,7 +48,7 @@ Partial Public Class frmGameScreen
     End Sub
 
     'Required by the Windows Form Designer
-    Private bvv As System.ComponentModel.IContainer
+    Private components As System.ComponentModel.IContainer
 
     ''' <summary>
     ''' Timers are components, not child controls, so the form's Controls collection never disposes
@@ -329,7 +329,7 @@ Partial Public Class frmGameScreen
     ''' </summary>
     Private HomeLineups(5) As Short
     ''' <summary>
-    ''' This array has the same six-slot shape as cdx, indices 0 to 5, so the two can be walked with
+    ''' This array has the same six-slot shape as HomeLineups, indices 0 to 5, so the two can be walked with
     ''' the same index.
     ''' </summary>
     Private AwayLineups(5) As Short
@@ -338,17 +338,17 @@ Partial Public Class frmGameScreen
     ''' </summary>
     Private B60AA As Short
     Private C60A1 As Short
-    Private cdz As Star
+    Private ChosenStar As Star
     ''' <summary>
     ''' These control arrays have no size and stay Nothing until assigned. Indexing them, or calling
     ''' UBound on them, before that throws.
     ''' </summary>
-    Private cea() As System.Windows.Forms.ComboBox
-    Private ceb() As System.Windows.Forms.ComboBox
-    Private cec() As System.Windows.Forms.PictureBox
-    Private ced() As System.Windows.Forms.Label
-    Private cee() As System.Windows.Forms.Label
-    Private cef() As System.Windows.Forms.PictureBox
+    Private cmbAwayDefender() As System.Windows.Forms.ComboBox
+    Private cmbHomeDefender() As System.Windows.Forms.ComboBox
+    Private imgPlayer() As System.Windows.Forms.PictureBox
+    Private labPlayerName() As System.Windows.Forms.Label
+    Private labPFs() As System.Windows.Forms.Label
+    Private imgEN() As System.Windows.Forms.PictureBox
     ''' <summary>
     ''' These lists are created with the form, so they start empty rather than Nothing. Count is 0
     ''' and For Each runs zero times.
