@@ -94,7 +94,7 @@ Partial Public Class frmPlayerCard
         ' A value of 1 selects post-season figures and must be set before RefreshStatsGrid runs.
         bStatRefresh = 1
 
-        Call dyn()
+        Call RefreshStatsGrid()
 
     End Sub
 
@@ -176,7 +176,7 @@ Partial Public Class frmPlayerCard
         ' A value of 0 selects regular-season figures and must be set before RefreshStatsGrid
         ' runs.
         bStatRefresh = 0
-        Call dyn()
+        Call RefreshStatsGrid()
     End Sub
 
     Private Sub frmPlayerCard_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -483,16 +483,16 @@ Partial Public Class frmPlayerCard
         End With
 
         'now, update the stats grid
-        dyn()
+        RefreshStatsGrid()
 
         'now, update the game log grid
-        C0AA1()
+        RefreshGameLogGrid()
 
         UpdateRatLabel()
-        dyo()
-        dyp()
-        dyq()
-        B0AAA()
+        RefreshProfile()
+        RefreshContract()
+        RefreshDevelopment()
+        RefreshAchievements()
 
         ' The card is shown only after every label, image and grid has been filled.
         Me.Visible = True

@@ -11,7 +11,7 @@ Partial Public Class frmPlayerCard
     ''' (CurrentStatsList, SeasonStats), bStatRefresh 1 reads playoff data (PlayoffStatsList, PlayoffStats),
     ''' and any other value leaves the grid empty.
     ''' </summary>
-    Private Sub dyn()
+    Private Sub RefreshStatsGrid()
         Dim i As Int16
 
         ' reg and dleague are indexed by grid column, with index 0 unused, but the match is not
@@ -104,67 +104,67 @@ Partial Public Class frmPlayerCard
 
             ' The second argument asks DAO for exclusive access, the third opens the file
             ' read-only.
-            dxk = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
+            dbCardSave = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
             ' Newest season first; within a season, rows follow Key in descending order.
-            dxl = dxk.OpenRecordset("SELECT LeagueID, SeasonID, Team, G, GS, Minutes, MPG, PPG, Points, FGA, FGM, FGPct, FTA, FTM, FTPct, FG3PA, FG3PM, FG3PPCt, APG, Assists, RPG, DRPG, DRebs, ORPG, ORebs, SPG, Steals, BPG, Blocks, TOPG, Turnovers, DQ FROM SeasonStats Where PlayerID = " & PlayerList.Item(txtPID.Text).UniqueID & " ORDER BY SeasonID Desc, Key Desc")
-            Do While dxl.EOF = False
+            rsCardSave = dbCardSave.OpenRecordset("SELECT LeagueID, SeasonID, Team, G, GS, Minutes, MPG, PPG, Points, FGA, FGM, FGPct, FTA, FTM, FTPct, FG3PA, FG3PM, FG3PPCt, APG, Assists, RPG, DRPG, DRebs, ORPG, ORebs, SPG, Steals, BPG, Blocks, TOPG, Turnovers, DQ FROM SeasonStats Where PlayerID = " & PlayerList.Item(txtPID.Text).UniqueID & " ORDER BY SeasonID Desc, Key Desc")
+            Do While rsCardSave.EOF = False
                 ' Rows with team FA are neither shown nor summed.
-                If dxl.Fields!Team.Value <> "FA" Then
-                    rsSimStats.Rows.Add(dxl.Fields!SeasonID.Value, dxl.Fields!Team.Value, dxl.Fields!G.Value, dxl.Fields!GS.Value, Format(dxl.Fields!MPG.Value, "0.0"), Format(dxl.Fields!PPG.Value, "0.0"), dxl.Fields!Points.Value, dxl.Fields!FGM.Value, dxl.Fields!FGA.Value, Format(dxl.Fields!FGPct.Value, ".000"), dxl.Fields!FTM.Value, dxl.Fields!FTA.Value, Format(dxl.Fields!FTPct.Value, ".000"), dxl.Fields!FG3PM.Value, dxl.Fields!FG3PA.Value, Format(dxl.Fields!FG3PPct.Value, ".000"), Format(dxl.Fields!APG.Value, "0.0"), dxl.Fields!Assists.Value, Format(dxl.Fields!RPG.Value, "0.0"), Format(dxl.Fields!DRPG.Value, "0.0"), dxl.Fields!DRebs.Value, Format(dxl.Fields!ORPG.Value, "0.0"), dxl.Fields!ORebs.Value, Format(dxl.Fields!SPG.Value, "0.0"), dxl.Fields!Steals.Value, Format(dxl.Fields!BPG.Value, "0.0"), dxl.Fields!Blocks.Value, Format(dxl.Fields!TOPG.Value, "0.0"), dxl.Fields!Turnovers.Value, dxl.Fields!DQ.Value)
+                If rsCardSave.Fields!Team.Value <> "FA" Then
+                    rsSimStats.Rows.Add(rsCardSave.Fields!SeasonID.Value, rsCardSave.Fields!Team.Value, rsCardSave.Fields!G.Value, rsCardSave.Fields!GS.Value, Format(rsCardSave.Fields!MPG.Value, "0.0"), Format(rsCardSave.Fields!PPG.Value, "0.0"), rsCardSave.Fields!Points.Value, rsCardSave.Fields!FGM.Value, rsCardSave.Fields!FGA.Value, Format(rsCardSave.Fields!FGPct.Value, ".000"), rsCardSave.Fields!FTM.Value, rsCardSave.Fields!FTA.Value, Format(rsCardSave.Fields!FTPct.Value, ".000"), rsCardSave.Fields!FG3PM.Value, rsCardSave.Fields!FG3PA.Value, Format(rsCardSave.Fields!FG3PPct.Value, ".000"), Format(rsCardSave.Fields!APG.Value, "0.0"), rsCardSave.Fields!Assists.Value, Format(rsCardSave.Fields!RPG.Value, "0.0"), Format(rsCardSave.Fields!DRPG.Value, "0.0"), rsCardSave.Fields!DRebs.Value, Format(rsCardSave.Fields!ORPG.Value, "0.0"), rsCardSave.Fields!ORebs.Value, Format(rsCardSave.Fields!SPG.Value, "0.0"), rsCardSave.Fields!Steals.Value, Format(rsCardSave.Fields!BPG.Value, "0.0"), rsCardSave.Fields!Blocks.Value, Format(rsCardSave.Fields!TOPG.Value, "0.0"), rsCardSave.Fields!Turnovers.Value, rsCardSave.Fields!DQ.Value)
 
                     ' Current-season rows are listed but left out of the totals, because the block
                     ' above already summed the in-memory figures for that season.
-                    If dxl.Fields!SeasonID.Value <> League.SeasonID Then
+                    If rsCardSave.Fields!SeasonID.Value <> League.SeasonID Then
                         ' LeagueID 2 goes to the DL totals; every other league ID counts as PRO.
-                        If dxl.Fields!LeagueID.Value <> 2 Then
-                            reg(2) += dxl.Fields!G.Value
-                            reg(3) += dxl.Fields!GS.Value
-                            reg(4) += dxl.Fields!Minutes.Value
-                            reg(6) += dxl.Fields!Points.Value
-                            reg(7) += dxl.Fields!FGA.Value
-                            reg(8) += dxl.Fields!FGM.Value
-                            reg(10) += dxl.Fields!FTA.Value
-                            reg(11) += dxl.Fields!FTM.Value
-                            reg(13) += dxl.Fields!FG3PA.Value
-                            reg(14) += dxl.Fields!FG3PM.Value
-                            reg(17) += dxl.Fields!Assists.Value
-                            reg(20) += dxl.Fields!DRebs.Value
-                            reg(22) += dxl.Fields!ORebs.Value
-                            reg(24) += dxl.Fields!Steals.Value
-                            reg(26) += dxl.Fields!Blocks.Value
-                            reg(28) += dxl.Fields!Turnovers.Value
-                            reg(29) += dxl.Fields!DQ.Value
+                        If rsCardSave.Fields!LeagueID.Value <> 2 Then
+                            reg(2) += rsCardSave.Fields!G.Value
+                            reg(3) += rsCardSave.Fields!GS.Value
+                            reg(4) += rsCardSave.Fields!Minutes.Value
+                            reg(6) += rsCardSave.Fields!Points.Value
+                            reg(7) += rsCardSave.Fields!FGA.Value
+                            reg(8) += rsCardSave.Fields!FGM.Value
+                            reg(10) += rsCardSave.Fields!FTA.Value
+                            reg(11) += rsCardSave.Fields!FTM.Value
+                            reg(13) += rsCardSave.Fields!FG3PA.Value
+                            reg(14) += rsCardSave.Fields!FG3PM.Value
+                            reg(17) += rsCardSave.Fields!Assists.Value
+                            reg(20) += rsCardSave.Fields!DRebs.Value
+                            reg(22) += rsCardSave.Fields!ORebs.Value
+                            reg(24) += rsCardSave.Fields!Steals.Value
+                            reg(26) += rsCardSave.Fields!Blocks.Value
+                            reg(28) += rsCardSave.Fields!Turnovers.Value
+                            reg(29) += rsCardSave.Fields!DQ.Value
                         Else
-                            dleague(2) += dxl.Fields!G.Value
-                            dleague(3) += dxl.Fields!GS.Value
-                            dleague(4) += dxl.Fields!Minutes.Value
-                            dleague(6) += dxl.Fields!Points.Value
-                            dleague(7) += dxl.Fields!FGA.Value
-                            dleague(8) += dxl.Fields!FGM.Value
-                            dleague(10) += dxl.Fields!FTA.Value
-                            dleague(11) += dxl.Fields!FTM.Value
-                            dleague(13) += dxl.Fields!FG3PA.Value
-                            dleague(14) += dxl.Fields!FG3PM.Value
-                            dleague(17) += dxl.Fields!Assists.Value
-                            dleague(20) += dxl.Fields!DRebs.Value
-                            dleague(22) += dxl.Fields!ORebs.Value
-                            dleague(24) += dxl.Fields!Steals.Value
-                            dleague(26) += dxl.Fields!Blocks.Value
-                            dleague(28) += dxl.Fields!Turnovers.Value
-                            dleague(29) += dxl.Fields!DQ.Value
+                            dleague(2) += rsCardSave.Fields!G.Value
+                            dleague(3) += rsCardSave.Fields!GS.Value
+                            dleague(4) += rsCardSave.Fields!Minutes.Value
+                            dleague(6) += rsCardSave.Fields!Points.Value
+                            dleague(7) += rsCardSave.Fields!FGA.Value
+                            dleague(8) += rsCardSave.Fields!FGM.Value
+                            dleague(10) += rsCardSave.Fields!FTA.Value
+                            dleague(11) += rsCardSave.Fields!FTM.Value
+                            dleague(13) += rsCardSave.Fields!FG3PA.Value
+                            dleague(14) += rsCardSave.Fields!FG3PM.Value
+                            dleague(17) += rsCardSave.Fields!Assists.Value
+                            dleague(20) += rsCardSave.Fields!DRebs.Value
+                            dleague(22) += rsCardSave.Fields!ORebs.Value
+                            dleague(24) += rsCardSave.Fields!Steals.Value
+                            dleague(26) += rsCardSave.Fields!Blocks.Value
+                            dleague(28) += rsCardSave.Fields!Turnovers.Value
+                            dleague(29) += rsCardSave.Fields!DQ.Value
                         End If
                     End If
                 End If
 
 
-                dxl.MoveNext()
+                rsCardSave.MoveNext()
             Loop
-            dxl.Close()
+            rsCardSave.Close()
             ' Releases the DAO COM objects now rather than at garbage collection. The recordset is
             ' closed before the database that owns it.
-            Marshal.ReleaseComObject(dxl)
-            dxk.Close()
-            Marshal.ReleaseComObject(dxk)
+            Marshal.ReleaseComObject(rsCardSave)
+            dbCardSave.Close()
+            Marshal.ReleaseComObject(dbCardSave)
 
             ' Averages are recomputed from summed totals, so they are weighted by games. 10 games
             ' at 20.0 PPG and 70 at 10.0 PPG give 900 / 80 = 11.3, not 15.0. With zero games every
@@ -330,63 +330,63 @@ Partial Public Class frmPlayerCard
                 End With
             End If
 
-            dxk = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
+            dbCardSave = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
             ' Same ordering as the regular-season query: newest season first, then Key descending.
-            dxl = dxk.OpenRecordset("SELECT LeagueID, SeasonID, Team, G, GS, Minutes, MPG, PPG, Points, FGA, FGM, FGPct, FTA, FTM, FTPct, FG3PA, FG3PM, FG3PPCt, APG, Assists, RPG, DRPG, DRebs, ORPG, ORebs, SPG, Steals, BPG, Blocks, TOPG, Turnovers, DQ FROM PlayoffStats Where PlayerID = " & PlayerList.Item(txtPID.Text).UniqueID & " ORDER BY SeasonID Desc, Key Desc")
-            Do While dxl.EOF = False
-                If dxl.Fields!Team.Value <> "FA" Then
-                    rsSimStats.Rows.Add(dxl.Fields!SeasonID.Value, dxl.Fields!Team.Value, dxl.Fields!G.Value, dxl.Fields!GS.Value, Format(dxl.Fields!MPG.Value, "0.0"), Format(dxl.Fields!PPG.Value, "0.0"), dxl.Fields!Points.Value, dxl.Fields!FGM.Value, dxl.Fields!FGA.Value, Format(dxl.Fields!FGPct.Value, ".000"), dxl.Fields!FTM.Value, dxl.Fields!FTA.Value, Format(dxl.Fields!FTPct.Value, ".000"), dxl.Fields!FG3PM.Value, dxl.Fields!FG3PA.Value, Format(dxl.Fields!FG3PPct.Value, ".000"), Format(dxl.Fields!APG.Value, "0.0"), dxl.Fields!Assists.Value, Format(dxl.Fields!RPG.Value, "0.0"), Format(dxl.Fields!DRPG.Value, "0.0"), dxl.Fields!DRebs.Value, Format(dxl.Fields!ORPG.Value, "0.0"), dxl.Fields!ORebs.Value, Format(dxl.Fields!SPG.Value, "0.0"), dxl.Fields!Steals.Value, Format(dxl.Fields!BPG.Value, "0.0"), dxl.Fields!Blocks.Value, Format(dxl.Fields!TOPG.Value, "0.0"), dxl.Fields!Turnovers.Value, dxl.Fields!DQ.Value)
+            rsCardSave = dbCardSave.OpenRecordset("SELECT LeagueID, SeasonID, Team, G, GS, Minutes, MPG, PPG, Points, FGA, FGM, FGPct, FTA, FTM, FTPct, FG3PA, FG3PM, FG3PPCt, APG, Assists, RPG, DRPG, DRebs, ORPG, ORebs, SPG, Steals, BPG, Blocks, TOPG, Turnovers, DQ FROM PlayoffStats Where PlayerID = " & PlayerList.Item(txtPID.Text).UniqueID & " ORDER BY SeasonID Desc, Key Desc")
+            Do While rsCardSave.EOF = False
+                If rsCardSave.Fields!Team.Value <> "FA" Then
+                    rsSimStats.Rows.Add(rsCardSave.Fields!SeasonID.Value, rsCardSave.Fields!Team.Value, rsCardSave.Fields!G.Value, rsCardSave.Fields!GS.Value, Format(rsCardSave.Fields!MPG.Value, "0.0"), Format(rsCardSave.Fields!PPG.Value, "0.0"), rsCardSave.Fields!Points.Value, rsCardSave.Fields!FGM.Value, rsCardSave.Fields!FGA.Value, Format(rsCardSave.Fields!FGPct.Value, ".000"), rsCardSave.Fields!FTM.Value, rsCardSave.Fields!FTA.Value, Format(rsCardSave.Fields!FTPct.Value, ".000"), rsCardSave.Fields!FG3PM.Value, rsCardSave.Fields!FG3PA.Value, Format(rsCardSave.Fields!FG3PPct.Value, ".000"), Format(rsCardSave.Fields!APG.Value, "0.0"), rsCardSave.Fields!Assists.Value, Format(rsCardSave.Fields!RPG.Value, "0.0"), Format(rsCardSave.Fields!DRPG.Value, "0.0"), rsCardSave.Fields!DRebs.Value, Format(rsCardSave.Fields!ORPG.Value, "0.0"), rsCardSave.Fields!ORebs.Value, Format(rsCardSave.Fields!SPG.Value, "0.0"), rsCardSave.Fields!Steals.Value, Format(rsCardSave.Fields!BPG.Value, "0.0"), rsCardSave.Fields!Blocks.Value, Format(rsCardSave.Fields!TOPG.Value, "0.0"), rsCardSave.Fields!Turnovers.Value, rsCardSave.Fields!DQ.Value)
 
                     ' Same rule as the regular season: current-season database rows are shown but
                     ' not summed.
-                    If dxl.Fields!SeasonID.Value <> League.SeasonID Then
-                        If dxl.Fields!LeagueID.Value <> 2 Then
-                            reg(2) += dxl.Fields!G.Value
-                            reg(3) += dxl.Fields!GS.Value
-                            reg(4) += dxl.Fields!Minutes.Value
-                            reg(6) += dxl.Fields!Points.Value
-                            reg(7) += dxl.Fields!FGA.Value
-                            reg(8) += dxl.Fields!FGM.Value
-                            reg(10) += dxl.Fields!FTA.Value
-                            reg(11) += dxl.Fields!FTM.Value
-                            reg(13) += dxl.Fields!FG3PA.Value
-                            reg(14) += dxl.Fields!FG3PM.Value
-                            reg(17) += dxl.Fields!Assists.Value
-                            reg(20) += dxl.Fields!DRebs.Value
-                            reg(22) += dxl.Fields!ORebs.Value
-                            reg(24) += dxl.Fields!Steals.Value
-                            reg(26) += dxl.Fields!Blocks.Value
-                            reg(28) += dxl.Fields!Turnovers.Value
-                            reg(29) += dxl.Fields!DQ.Value
+                    If rsCardSave.Fields!SeasonID.Value <> League.SeasonID Then
+                        If rsCardSave.Fields!LeagueID.Value <> 2 Then
+                            reg(2) += rsCardSave.Fields!G.Value
+                            reg(3) += rsCardSave.Fields!GS.Value
+                            reg(4) += rsCardSave.Fields!Minutes.Value
+                            reg(6) += rsCardSave.Fields!Points.Value
+                            reg(7) += rsCardSave.Fields!FGA.Value
+                            reg(8) += rsCardSave.Fields!FGM.Value
+                            reg(10) += rsCardSave.Fields!FTA.Value
+                            reg(11) += rsCardSave.Fields!FTM.Value
+                            reg(13) += rsCardSave.Fields!FG3PA.Value
+                            reg(14) += rsCardSave.Fields!FG3PM.Value
+                            reg(17) += rsCardSave.Fields!Assists.Value
+                            reg(20) += rsCardSave.Fields!DRebs.Value
+                            reg(22) += rsCardSave.Fields!ORebs.Value
+                            reg(24) += rsCardSave.Fields!Steals.Value
+                            reg(26) += rsCardSave.Fields!Blocks.Value
+                            reg(28) += rsCardSave.Fields!Turnovers.Value
+                            reg(29) += rsCardSave.Fields!DQ.Value
                         Else
-                            dleague(2) += dxl.Fields!G.Value
-                            dleague(3) += dxl.Fields!GS.Value
-                            dleague(4) += dxl.Fields!Minutes.Value
-                            dleague(6) += dxl.Fields!Points.Value
-                            dleague(7) += dxl.Fields!FGA.Value
-                            dleague(8) += dxl.Fields!FGM.Value
-                            dleague(10) += dxl.Fields!FTA.Value
-                            dleague(11) += dxl.Fields!FTM.Value
-                            dleague(13) += dxl.Fields!FG3PA.Value
-                            dleague(14) += dxl.Fields!FG3PM.Value
-                            dleague(17) += dxl.Fields!Assists.Value
-                            dleague(20) += dxl.Fields!DRebs.Value
-                            dleague(22) += dxl.Fields!ORebs.Value
-                            dleague(24) += dxl.Fields!Steals.Value
-                            dleague(26) += dxl.Fields!Blocks.Value
-                            dleague(28) += dxl.Fields!Turnovers.Value
-                            dleague(29) += dxl.Fields!DQ.Value
+                            dleague(2) += rsCardSave.Fields!G.Value
+                            dleague(3) += rsCardSave.Fields!GS.Value
+                            dleague(4) += rsCardSave.Fields!Minutes.Value
+                            dleague(6) += rsCardSave.Fields!Points.Value
+                            dleague(7) += rsCardSave.Fields!FGA.Value
+                            dleague(8) += rsCardSave.Fields!FGM.Value
+                            dleague(10) += rsCardSave.Fields!FTA.Value
+                            dleague(11) += rsCardSave.Fields!FTM.Value
+                            dleague(13) += rsCardSave.Fields!FG3PA.Value
+                            dleague(14) += rsCardSave.Fields!FG3PM.Value
+                            dleague(17) += rsCardSave.Fields!Assists.Value
+                            dleague(20) += rsCardSave.Fields!DRebs.Value
+                            dleague(22) += rsCardSave.Fields!ORebs.Value
+                            dleague(24) += rsCardSave.Fields!Steals.Value
+                            dleague(26) += rsCardSave.Fields!Blocks.Value
+                            dleague(28) += rsCardSave.Fields!Turnovers.Value
+                            dleague(29) += rsCardSave.Fields!DQ.Value
                         End If
                     End If
                 End If
 
 
-                dxl.MoveNext()
+                rsCardSave.MoveNext()
             Loop
-            dxl.Close()
-            Marshal.ReleaseComObject(dxl)
-            dxk.Close()
-            Marshal.ReleaseComObject(dxk)
+            rsCardSave.Close()
+            Marshal.ReleaseComObject(rsCardSave)
+            dbCardSave.Close()
+            Marshal.ReleaseComObject(dbCardSave)
 
             ' Same weighting and zero guards as the regular-season career row.
             If reg(2) > 0 Then

@@ -7,21 +7,21 @@ Partial Public Class frmPlayerCard
     Inherits System.Windows.Forms.Form
 
     ' VARIABLE DECLARATION
-    Dim dxk As DAO.Database
+    Dim dbCardSave As DAO.Database
     ''' <summary>
-    ''' dxk and dxl are reused by each method that reads a save file; each method closes and
+    ''' dbCardSave and rsCardSave are reused by each method that reads a save file; each method closes and
     ''' releases both before it returns.
     ''' </summary>
-    Dim dxl As DAO.Recordset
+    Dim rsCardSave As DAO.Recordset
     ''' <summary>
-    ''' Current credits after being capped at dxn.
+    ''' Current credits after being capped at iPotentialCredits.
     ''' </summary>
-    Dim dxm As Integer
+    Dim iCurrentCredits As Integer
     ''' <summary>
     ''' Potential credits, taken from commish.coa when the player has a row there, otherwise from
     ''' the player's own Credits.
     ''' </summary>
-    Dim dxn As Integer
+    Dim iPotentialCredits As Integer
     ''' <summary>
     ''' Player ID used to filter the Transactions query.
     ''' </summary>
@@ -48,7 +48,7 @@ Partial Public Class frmPlayerCard
     End Property
 
     ' CODE TO OPEN PLAYER STATISTICS
-    Private Sub dyo()
+    Private Sub RefreshProfile()
         ' VARIABLE DECLARATION
         Dim intIndex As Integer
 
@@ -106,23 +106,23 @@ Partial Public Class frmPlayerCard
         txtTransactions.Text = ""
         ' DAO opens working.pbb exclusive and read-only, so the handle must be closed before
         ' another method opens the file.
-        dxk = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
+        dbCardSave = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
         ' Season then Day descending puts the newest transaction on the first line of the box.
-        dxl = dxk.OpenRecordset("SELECT Transaction FROM Transactions Where PlayerID = " & dxo & " ORDER BY Season DESC, Day DESC")
-        While dxl.EOF = False
-            txtTransactions.Text = txtTransactions.Text & dxl.Fields("Transaction").Value & vbNewLine
-            dxl.MoveNext()
+        rsCardSave = dbCardSave.OpenRecordset("SELECT Transaction FROM Transactions Where PlayerID = " & dxo & " ORDER BY Season DESC, Day DESC")
+        While rsCardSave.EOF = False
+            txtTransactions.Text = txtTransactions.Text & rsCardSave.Fields("Transaction").Value & vbNewLine
+            rsCardSave.MoveNext()
         End While
         ' The recordset is closed before its database and both COM objects are released, so the
         ' file is not left open for the next method.
-        dxl.Close()
-        ReleaseComObject(dxl)
-        dxk.Close()
-        ReleaseComObject(dxk)
+        rsCardSave.Close()
+        ReleaseComObject(rsCardSave)
+        dbCardSave.Close()
+        ReleaseComObject(dbCardSave)
     End Sub
 
     ' CODE TO OPEN PLAYER CONTRACT
-    Private Sub dyp()
+    Private Sub RefreshContract()
         ' VARIABLE DECLARATION
         Dim objPlayer As clsPlayer
 
@@ -229,7 +229,7 @@ Partial Public Class frmPlayerCard
     End Sub
 
     ' CODE TO OPEN PLAYER DEVELOPMENT
-    Private Sub dyq()
+    Private Sub RefreshDevelopment()
         ' VARIABLE DECLARATION
         Dim strPath As String
         Dim objPlayer As clsPlayer
@@ -237,77 +237,77 @@ Partial Public Class frmPlayerCard
         ' SHOW PLAYER PERSONNEL FILE INFO
         strPath = My.Application.Info.DirectoryPath & "\saves\commish.coa"
         ' Opened exclusive and read-only, like the other save file.
-        dxk = DAODBEngine_definst.OpenDatabase(strPath, True, True, ";pwd=DB_PASSWORD_PLACEHOLDER")
+        dbCardSave = DAODBEngine_definst.OpenDatabase(strPath, True, True, ";pwd=DB_PASSWORD_PLACEHOLDER")
         ' The ID passes through Val, so non-numeric text becomes 0.
-        dxl = dxk.OpenRecordset("SELECT * FROM Players WHERE RookieID = " & Val(txtPID.Text))
+        rsCardSave = dbCardSave.OpenRecordset("SELECT * FROM Players WHERE RookieID = " & Val(txtPID.Text))
         ' Only the first matching row is read; with no match the label is blanked and credits fall
         ' back to the player object.
-        If dxl.RecordCount > 0 Then
+        If rsCardSave.RecordCount > 0 Then
             ' When strengths are empty but weaknesses are not, the label starts with the " ......
             ' " separator.
-            If Not IsDBNull(dxl.Fields("Strengths").Value) AndAlso dxl.Fields("Strengths").Value <> "" Then labStrengths.Text = dxl.Fields("Strengths").Value Else labStrengths.Text = ""
-            If Not IsDBNull(dxl.Fields("Weaknesses").Value) AndAlso dxl.Fields("Weaknesses").Value <> "" Then labStrengths.Text = labStrengths.Text & " ...... " & dxl.Fields("Weaknesses").Value
-            dxn = dxl.Fields("Credits").Value
+            If Not IsDBNull(rsCardSave.Fields("Strengths").Value) AndAlso rsCardSave.Fields("Strengths").Value <> "" Then labStrengths.Text = rsCardSave.Fields("Strengths").Value Else labStrengths.Text = ""
+            If Not IsDBNull(rsCardSave.Fields("Weaknesses").Value) AndAlso rsCardSave.Fields("Weaknesses").Value <> "" Then labStrengths.Text = labStrengths.Text & " ...... " & rsCardSave.Fields("Weaknesses").Value
+            iPotentialCredits = rsCardSave.Fields("Credits").Value
         Else
             labStrengths.Text = ""
-            dxn = PlayerList.Item(txtPID.Text).Credits
+            iPotentialCredits = PlayerList.Item(txtPID.Text).Credits
         End If
-        dxl.Close()
-        ReleaseComObject(dxl)
-        dxk.Close()
-        ReleaseComObject(dxk)
+        rsCardSave.Close()
+        ReleaseComObject(rsCardSave)
+        dbCardSave.Close()
+        ReleaseComObject(dbCardSave)
 
         ' UPDATE CREDITS
         objPlayer = PlayerList.Item(txtPID.Text)
         ' Current credits are capped at potential so the current bar never outranks the potential
         ' bar: 1400 against a potential of 1300 becomes 1300.
-        dxm = CalcCredits(Val(txtPID.Text))
+        iCurrentCredits = CalcCredits(Val(txtPID.Text))
         objPlayer = Nothing
-        If dxm > dxn Then dxm = dxn
+        If iCurrentCredits > iPotentialCredits Then iCurrentCredits = iPotentialCredits
         ' Team IDs 49 to 120 use a lower scale that fills the bar at 1600 credits; every other
         ' team ID needs 2340 for a full bar.
         If PlayerList.Item(txtPID.Text).TeamID > 48 And PlayerList.Item(txtPID.Text).TeamID <= 120 Then
             ' Ten steps of the 88 px bar, checked from the top down so the first threshold met
             ' wins; thresholds must stay in descending order. 1000 credits lands on the 930 step,
             ' Int(88 * 0.8) = 70. Negative credits get the smallest step, 8 px.
-            If dxm >= 1600 Then
+            If iCurrentCredits >= 1600 Then
                 imgCurrent.Width = 88
-            ElseIf dxm >= 1250 Then
+            ElseIf iCurrentCredits >= 1250 Then
                 imgCurrent.Width = Int(88 * 0.9)
-            ElseIf dxm >= 930 Then
+            ElseIf iCurrentCredits >= 930 Then
                 imgCurrent.Width = Int(88 * 0.8)
-            ElseIf dxm >= 630 Then
+            ElseIf iCurrentCredits >= 630 Then
                 imgCurrent.Width = Int(88 * 0.7)
-            ElseIf dxm >= 370 Then
+            ElseIf iCurrentCredits >= 370 Then
                 imgCurrent.Width = Int(88 * 0.6)
-            ElseIf dxm >= 270 Then
+            ElseIf iCurrentCredits >= 270 Then
                 imgCurrent.Width = Int(88 * 0.5)
-            ElseIf dxm >= 170 Then
+            ElseIf iCurrentCredits >= 170 Then
                 imgCurrent.Width = Int(88 * 0.4)
-            ElseIf dxm >= 70 Then
+            ElseIf iCurrentCredits >= 70 Then
                 imgCurrent.Width = Int(88 * 0.3)
-            ElseIf dxm >= 0 Then
+            ElseIf iCurrentCredits >= 0 Then
                 imgCurrent.Width = Int(88 * 0.2)
             Else
                 imgCurrent.Width = Int(88 * 0.1)
             End If
-            If dxn >= 1600 Then
+            If iPotentialCredits >= 1600 Then
                 imgPotential.Width = 88
-            ElseIf dxn >= 1250 Then
+            ElseIf iPotentialCredits >= 1250 Then
                 imgPotential.Width = Int(88 * 0.9)
-            ElseIf dxn >= 930 Then
+            ElseIf iPotentialCredits >= 930 Then
                 imgPotential.Width = Int(88 * 0.8)
-            ElseIf dxn >= 630 Then
+            ElseIf iPotentialCredits >= 630 Then
                 imgPotential.Width = Int(88 * 0.7)
-            ElseIf dxn >= 370 Then
+            ElseIf iPotentialCredits >= 370 Then
                 imgPotential.Width = Int(88 * 0.6)
-            ElseIf dxn >= 270 Then
+            ElseIf iPotentialCredits >= 270 Then
                 imgPotential.Width = Int(88 * 0.5)
-            ElseIf dxn >= 170 Then
+            ElseIf iPotentialCredits >= 170 Then
                 imgPotential.Width = Int(88 * 0.4)
-            ElseIf dxn >= 70 Then
+            ElseIf iPotentialCredits >= 70 Then
                 imgPotential.Width = Int(88 * 0.3)
-            ElseIf dxn >= 0 Then
+            ElseIf iPotentialCredits >= 0 Then
                 imgPotential.Width = Int(88 * 0.2)
             Else
                 imgPotential.Width = Int(88 * 0.1)
@@ -315,44 +315,44 @@ Partial Public Class frmPlayerCard
         Else
             ' Same ten steps on the higher scale: 1000 credits now lands on the 930 step at Int(88
             ' * 0.5) = 44.
-            If dxm >= 2340 Then
+            If iCurrentCredits >= 2340 Then
                 imgCurrent.Width = 88
-            ElseIf dxm >= 2140 Then
+            ElseIf iCurrentCredits >= 2140 Then
                 imgCurrent.Width = Int(88 * 0.9)
-            ElseIf dxm >= 1950 Then
+            ElseIf iCurrentCredits >= 1950 Then
                 imgCurrent.Width = Int(88 * 0.8)
-            ElseIf dxm >= 1600 Then
+            ElseIf iCurrentCredits >= 1600 Then
                 imgCurrent.Width = Int(88 * 0.7)
-            ElseIf dxm >= 1250 Then
+            ElseIf iCurrentCredits >= 1250 Then
                 imgCurrent.Width = Int(88 * 0.6)
-            ElseIf dxm >= 930 Then
+            ElseIf iCurrentCredits >= 930 Then
                 imgCurrent.Width = Int(88 * 0.5)
-            ElseIf dxm >= 630 Then
+            ElseIf iCurrentCredits >= 630 Then
                 imgCurrent.Width = Int(88 * 0.4)
-            ElseIf dxm >= 370 Then
+            ElseIf iCurrentCredits >= 370 Then
                 imgCurrent.Width = Int(88 * 0.3)
-            ElseIf dxm >= 0 Then
+            ElseIf iCurrentCredits >= 0 Then
                 imgCurrent.Width = Int(88 * 0.2)
             Else
                 imgCurrent.Width = Int(88 * 0.1)
             End If
-            If dxn >= 2340 Then
+            If iPotentialCredits >= 2340 Then
                 imgPotential.Width = 88
-            ElseIf dxn >= 2140 Then
+            ElseIf iPotentialCredits >= 2140 Then
                 imgPotential.Width = Int(88 * 0.9)
-            ElseIf dxn >= 1950 Then
+            ElseIf iPotentialCredits >= 1950 Then
                 imgPotential.Width = Int(88 * 0.8)
-            ElseIf dxn >= 1600 Then
+            ElseIf iPotentialCredits >= 1600 Then
                 imgPotential.Width = Int(88 * 0.7)
-            ElseIf dxn >= 1250 Then
+            ElseIf iPotentialCredits >= 1250 Then
                 imgPotential.Width = Int(88 * 0.6)
-            ElseIf dxn >= 930 Then
+            ElseIf iPotentialCredits >= 930 Then
                 imgPotential.Width = Int(88 * 0.5)
-            ElseIf dxn >= 630 Then
+            ElseIf iPotentialCredits >= 630 Then
                 imgPotential.Width = Int(88 * 0.4)
-            ElseIf dxn >= 370 Then
+            ElseIf iPotentialCredits >= 370 Then
                 imgPotential.Width = Int(88 * 0.3)
-            ElseIf dxn >= 0 Then
+            ElseIf iPotentialCredits >= 0 Then
                 imgPotential.Width = Int(88 * 0.2)
             Else
                 imgPotential.Width = Int(88 * 0.1)
@@ -361,7 +361,7 @@ Partial Public Class frmPlayerCard
     End Sub
 
     ' CODE TO OPEN PLAYER STATUS
-    Private Sub B0AAA()
+    Private Sub RefreshAchievements()
         ' VARIABLE DECLARATION
         Dim blnMatch As Boolean
         Dim intASGCount As Short
@@ -387,26 +387,26 @@ Partial Public Class frmPlayerCard
 
         ' CODE TO FORM AWARDS LIST
         txtAwards.Text = ""
-        dxk = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
+        dbCardSave = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\saves\working.pbb", True, True)
         ' Awards come back in table order, since the query has no ORDER BY.
-        dxl = dxk.OpenRecordset("SELECT Season, PlayerName, AwardName FROM Awards Where PlayerID = " & objPlayer.UniqueID)
-        While dxl.EOF = False
+        rsCardSave = dbCardSave.OpenRecordset("SELECT Season, PlayerName, AwardName FROM Awards Where PlayerID = " & objPlayer.UniqueID)
+        While rsCardSave.EOF = False
             blnMatch = True
             ' A row is skipped unless its stored name equals the player's current first and last
             ' name joined by one space, even when the PlayerID matches.
-            If dxl.Fields("PlayerName").Value <> (objPlayer.GetFirstName & " " & objPlayer.GetLastName) Then blnMatch = False
+            If rsCardSave.Fields("PlayerName").Value <> (objPlayer.GetFirstName & " " & objPlayer.GetLastName) Then blnMatch = False
             If blnMatch = True Then
-                txtAwards.Text = txtAwards.Text & dxl.Fields("Season").Value & " - " & dxl.Fields("AwardName").Value & vbNewLine
+                txtAwards.Text = txtAwards.Text & rsCardSave.Fields("Season").Value & " - " & rsCardSave.Fields("AwardName").Value & vbNewLine
                 ' Only these two exact award names count toward the All-Star total, and only on
                 ' rows that passed the name check.
-                If dxl.Fields("AwardName").Value = "All-Star Game Starter" Or dxl.Fields("AwardName").Value = "All-Star Game Reserve" Then intASGCount += 1
+                If rsCardSave.Fields("AwardName").Value = "All-Star Game Starter" Or rsCardSave.Fields("AwardName").Value = "All-Star Game Reserve" Then intASGCount += 1
             End If
-            dxl.MoveNext()
+            rsCardSave.MoveNext()
         End While
-        dxl.Close()
-        ReleaseComObject(dxl)
-        dxk.Close()
-        ReleaseComObject(dxk)
+        rsCardSave.Close()
+        ReleaseComObject(rsCardSave)
+        dbCardSave.Close()
+        ReleaseComObject(dbCardSave)
         ' Set after the loop so the count covers every listed award.
         labASG.Text = CStr(intASGCount)
 
@@ -415,7 +415,7 @@ Partial Public Class frmPlayerCard
     End Sub
 
     ' CODE TO CREATE GAME LOG
-    Private Sub C0AA1()
+    Private Sub RefreshGameLogGrid()
         ' VARIABLE DECLARATION
         Dim intGame As Short
         Dim strMinutes As String
