@@ -56,7 +56,7 @@ Partial Public Class frmDaySchedule
                     sGame = sLoop
                 Else
                     sGame = -1
-                    MsgBox(avy)
+                    MsgBox(sRosterError)
                     ' Forcing sLoop to Count ends the loop after the message. With sGame = -1 on
                     ' the last index, the branch below then calls NullDisplay.
                     sLoop = ScheduleList(avs).Count()
@@ -200,10 +200,10 @@ Partial Public Class frmDaySchedule
                     sGame = sLoop
                 Else
                     sGame = -1
-                    MsgBox(avy)
+                    MsgBox(sRosterError)
                 End If
                 ' Only the first unplayed PlayWatch game is handled on each call, because the form
-                ' hands control to frmLeagueGame. Setting sLoop to Count ends the loop, and axd
+                ' hands control to frmLeagueGame. Setting sLoop to Count ends the loop, and FinishSimDay
                 ' then holds the date until all of them are played.
                 sLoop = ScheduleList(avs).Count()
             Else
@@ -281,11 +281,11 @@ Partial Public Class frmDaySchedule
             gotoThreesResults()
             PSDoevents()
         End If
-        axd()
+        FinishSimDay()
     End Sub
     '8-8-05
-    Private Sub axd()
-        Dim sLoop, sLoop2, rr, tt, x, dd, A0A1, ub, lb As Short
+    Private Sub FinishSimDay()
+        Dim sLoop, sLoop2, rr, tt, x, dd, sDayPlayed, ub, lb As Short
         Dim MyDB As DAO.Database
         Dim MyRS As DAO.Recordset
         Dim bCheck, bCompleted, [continue] As Boolean
@@ -297,15 +297,15 @@ Partial Public Class frmDaySchedule
         Dim avd(120) As Double
         ' Keep the date from before any change. The later day checks, ProcessAging, and the day picker all
         ' rely on this value, not on the shifting GameDate.
-        A0A1 = League.GameDate
+        sDayPlayed = League.GameDate
         dSalaryCap = League.SalaryCap / 58680000.0#
         ' The day advances only when every game on it has a nonzero VisitorScore. Otherwise CA0A1
         ' is set and the date stays put, so a day with watched games still unplayed is not left
         ' behind.
         bCompleted = True
         PSDoevents()
-        For sLoop = 1 To ScheduleList(A0A1).Count()
-            If ScheduleList(A0A1).Item(sLoop).VisitorScore = 0 Then
+        For sLoop = 1 To ScheduleList(sDayPlayed).Count()
+            If ScheduleList(sDayPlayed).Item(sLoop).VisitorScore = 0 Then
                 bCompleted = False
             End If
         Next
@@ -318,9 +318,9 @@ Partial Public Class frmDaySchedule
             League.GameDate = League.GameDate - 1
             If League.GameDate >= 134 Then
                 If League.GameDate <= 303 Then
-                    axi()
+                    UpdateAttitudes()
                 End If
-                axf()
+                RollDailyInjuries()
                 tt = CShort(Int(League.GameDate / 7))
                 x = CShort(League.GameDate - (7 * tt))
                 ' Weekday 5 (GameDate mod 7 = 5) up to day 299.
@@ -328,9 +328,9 @@ Partial Public Class frmDaySchedule
                     SetPOY()
                 End If
                 If League.GameDate = 164 Or League.GameDate = 195 Or League.GameDate = 226 Or League.GameDate = 254 Or League.GameDate = 285 Or League.GameDate = 303 Then SetROY()
-                If A0A1 <= 248 Then
+                If sDayPlayed <= 248 Then
                     DoTradeAI()
-                ElseIf A0A1 = 250 Then
+                ElseIf sDayPlayed = 250 Then
                     For sLoop = 1 To PlayerList.Count()
                         PlayerList.Item(sLoop).TradeBlock = False
                     Next
@@ -390,7 +390,7 @@ Partial Public Class frmDaySchedule
                     Next
                 End If
             End If
-            If A0A1 = 203 Or A0A1 = 273 Then
+            If sDayPlayed = 203 Or sDayPlayed = 273 Then
                 ProcessAging()
             End If
             Dim names As Short
@@ -406,12 +406,12 @@ Partial Public Class frmDaySchedule
                 ' A team counts as computer-run when its GM is not human, or its head coach is not
                 ' human in LocalMode. AutoDepth reorders every roster regardless.
                 If (League.LocalMode = False And NonPlayerList.Item(TeamList.Item(sLoop).GMID).IsHuman = False) Or (League.LocalMode = True And NonPlayerList.Item((TeamList.Item(sLoop).GetCoachID(1))).IsHuman = False) Or League.AutoDepth = True Then
-                    axe(TeamList.Item(sLoop).TeamID)
+                    RunRosterSetup(TeamList.Item(sLoop).TeamID)
                 End If
             Next
             For sLoop = 33 To names
                 If (League.LocalMode = False And NonPlayerList.Item(TeamList.Item(sLoop).GMID).IsHuman = False) Or (League.LocalMode = True And NonPlayerList.Item((TeamList.Item(sLoop).GetCoachID(1))).IsHuman = False) Or League.AutoDepth = True Then
-                    axe(TeamList.Item(sLoop).TeamID)
+                    RunRosterSetup(TeamList.Item(sLoop).TeamID)
                 End If
             Next
             ' From day 305 on, playoff brackets 1 and 2 are rebuilt every day. Bracket 3 is added
@@ -456,7 +456,7 @@ Partial Public Class frmDaySchedule
                 ' Resetting this makes the next run recompute its progress total.
                 g_iStartSim = 0 'its not running any more :(
                 NullDisplay()
-                cmbPickDay.SelectedIndex = A0A1 - 1
+                cmbPickDay.SelectedIndex = sDayPlayed - 1
             Else
                 NullDisplay()
             End If
@@ -468,12 +468,12 @@ Partial Public Class frmDaySchedule
     ''' <summary>
     ''' A new CRosterSetup is made for each team, so no lineup state carries over between teams.
     ''' </summary>
-    Private Sub axe(ByRef tt As Short)
+    Private Sub RunRosterSetup(ByRef tt As Short)
         Dim lineupExpert As New CRosterSetup
         lineupExpert.Initialize(tt, False)
         lineupExpert = Nothing
     End Sub
-    Private Sub axf()
+    Private Sub RollDailyInjuries()
         Dim sLoop, lb, rr, tt, ub As Short
         Dim canInjure As Boolean
         For sLoop = 1 To PlayerList.Count

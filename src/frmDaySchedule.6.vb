@@ -10,7 +10,7 @@ Partial Public Class frmDaySchedule
 	''' and AttitudeC (with the head coach), and writes incident e-mails into a human's save file.
 	''' It then rolls trade-block news leaks for league teams.
 	''' </summary>
-	Private Sub axi()
+	Private Sub UpdateAttitudes()
 
         ' Flag and Val are indexed by roster position 1 to 15, so a roster must not hold more than
         ' 15 players. Slot 0 is never used.

@@ -322,7 +322,7 @@ Partial Public Class frmDaySchedule
 	
 	''' <summary>
 	''' Returns True when both teams pass, or when the visitor ID is above 500. A failing human team
-	''' adds a reason to avy. A failing computer team is filled and the checks run again.
+	''' adds a reason to sRosterError. A failing computer team is filled and the checks run again.
 	''' </summary>
 	Private Function HasValidRosters(ByVal vwGameIndex As Short) As Boolean
 		
@@ -343,9 +343,9 @@ Partial Public Class frmDaySchedule
 		' The current game date picks which day's schedule list vwGameIndex refers to.
 		lwCurrentGame = League.GameDate
 		
-		' avy is reset on every call, including the repeated call after a fill, so it only holds
+		' sRosterError is reset on every call, including the repeated call after a fill, so it only holds
 		' reasons from the latest run.
-		avy = "Invalid Roster Settings - "
+		sRosterError = "Invalid Roster Settings - "
 		lwErrCode = 0
 		llFreeAgentsAvailable = False
 		
@@ -432,7 +432,7 @@ Partial Public Class frmDaySchedule
 			' home sub matrix, home roster size, visitor roster size.
 			If lwErrCode = 1 Then
 				If TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).HumanOwned Then
-					avy = avy & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).GetCityName & " is missing a player on their depth chart."
+					sRosterError = sRosterError & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).GetCityName & " is missing a player on their depth chart."
 				Else
 					' A computer team is filled instead of reported, and the flag makes the checks
 					' run again afterwards.
@@ -441,35 +441,35 @@ Partial Public Class frmDaySchedule
 				End If
 			ElseIf lwErrCode = 2 Then 
 				If TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).HumanOwned Then
-					avy = avy & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).GetCityName & " is missing a player in their sub matrix."
+					sRosterError = sRosterError & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).GetCityName & " is missing a player in their sub matrix."
 				Else
 					FillDepthAndSubMatrix(TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).TeamID)
 					llFreeAgentsAvailable = True
 				End If
 			ElseIf lwErrCode = 3 Then 
 				If TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).HumanOwned Then
-					avy = avy & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).GetCityName & " is missing a player on their depth chart."
+					sRosterError = sRosterError & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).GetCityName & " is missing a player on their depth chart."
 				Else
 					FillDepthAndSubMatrix(TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).TeamID)
 					llFreeAgentsAvailable = True
 				End If
 			ElseIf lwErrCode = 4 Then 
 				If TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).HumanOwned Then
-					avy = avy & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).GetCityName & " is missing a player in their sub matrix."
+					sRosterError = sRosterError & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).GetCityName & " is missing a player in their sub matrix."
 				Else
 					FillDepthAndSubMatrix(TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).TeamID)
 					llFreeAgentsAvailable = True
 				End If
 			ElseIf lwErrCode = 5 Then 
 				If TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).HumanOwned Then
-					avy = avy & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).GetCityName & " has more than 15 players on their roster."
+					sRosterError = sRosterError & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).GetCityName & " has more than 15 players on their roster."
 				Else
 					FillDepthAndSubMatrix(TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Visitor).TeamID)
 					llFreeAgentsAvailable = True
 				End If
 			ElseIf lwErrCode = 6 Then 
 				If TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).HumanOwned Then
-					avy = avy & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).GetCityName & " has more than 15 players on their roster."
+					sRosterError = sRosterError & " " & TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).GetCityName & " has more than 15 players on their roster."
 				Else
 					FillDepthAndSubMatrix(TeamList.Item(ScheduleList(lwCurrentGame).Item(vwGameIndex).Home).TeamID)
 					llFreeAgentsAvailable = True
@@ -488,7 +488,7 @@ Partial Public Class frmDaySchedule
 	
 	Private Sub FillDepthAndSubMatrix(ByVal vwTeamID As Short)
 		
-		axe(vwTeamID)
+		RunRosterSetup(vwTeamID)
 		
 	End Sub
 	

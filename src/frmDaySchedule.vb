@@ -15,17 +15,17 @@ Partial Public Class frmDaySchedule
 		' the container throws.
 		Try
 			' Disposing is False when the finalizer calls this, and other managed objects must not
-			' be touched then, so the container is released only on an explicit Dispose. C1AA1 is
+			' be touched then, so the container is released only on an explicit Dispose. components is
 			' Nothing until assigned, hence the check.
-			If Disposing AndAlso C1AA1 IsNot Nothing Then
-				C1AA1.Dispose()
+			If Disposing AndAlso components IsNot Nothing Then
+				components.Dispose()
 			End If
 		Finally
 			MyBase.Dispose(Disposing)
 		End Try
 	End Sub
 	'Required by the Windows Form Designer
-	Private C1AA1 As System.ComponentModel.IContainer
+	Private components As System.ComponentModel.IContainer
 	''' <summary>
 	''' None of these controls is declared WithEvents, so a Handles clause cannot bind to them and
 	''' event handlers have to be attached with AddHandler. Being Private, they can be reached only
@@ -241,10 +241,10 @@ Partial Public Class frmDaySchedule
 	    End Get
 	End Property
 	''' <summary>
-	''' This starts as False, and avy below starts as Nothing, until code assigns them.
+	''' This starts as False, and sRosterError below starts as Nothing, until code assigns them.
 	''' </summary>
 	Private avx As Boolean
-	Private avy As String
+	Private sRosterError As String
 	''' <summary>
 	''' This holds 33 strings at indexes 0 to 32, and each starts as Nothing.
 	''' </summary>
