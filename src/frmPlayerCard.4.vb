@@ -14,11 +14,11 @@ Partial Public Class frmPlayerCard
     Private Sub RefreshStatsGrid()
         Dim i As Int16
 
-        ' reg and dleague are indexed by grid column, with index 0 unused, but the match is not
+        ' pro and dleague are indexed by grid column, with index 0 unused, but the match is not
         ' one to one. Slot 4 holds total minutes and slot 6 total points so columns 4 and 5 can
         ' show per-game averages. Slots 7/8, 10/11 and 13/14 hold attempts before makes, while the
         ' grid shows makes first.
-        Dim reg(29) As Int32
+        Dim pro(29) As Int32
         Dim dleague(29) As Int32
 
         ' car holds formatted averages and percentages at the grid's column numbers. It is reused
@@ -26,7 +26,7 @@ Partial Public Class frmPlayerCard
         Dim car(29) As String
 
         For i = 1 To 29
-            reg(i) = 0
+            pro(i) = 0
             dleague(i) = 0
         Next i
 
@@ -55,23 +55,23 @@ Partial Public Class frmPlayerCard
                         rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(3) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
                     End If
 
-                    reg(2) += .G
-                    reg(3) += .GS
-                    reg(4) += .Minutes
-                    reg(6) += .Points
-                    reg(7) += .FGA
-                    reg(8) += .FGM
-                    reg(10) += .FTA
-                    reg(11) += .FTM
-                    reg(13) += .FG3PA
-                    reg(14) += .FG3PM
-                    reg(17) += .Assists
-                    reg(20) += .DRebs
-                    reg(22) += .ORebs
-                    reg(24) += .Steals
-                    reg(26) += .Blocks
-                    reg(28) += .Turnovers
-                    reg(29) += .DQ
+                    pro(2) += .G
+                    pro(3) += .GS
+                    pro(4) += .Minutes
+                    pro(6) += .Points
+                    pro(7) += .FGA
+                    pro(8) += .FGM
+                    pro(10) += .FTA
+                    pro(11) += .FTM
+                    pro(13) += .FG3PA
+                    pro(14) += .FG3PM
+                    pro(17) += .Assists
+                    pro(20) += .DRebs
+                    pro(22) += .ORebs
+                    pro(24) += .Steals
+                    pro(26) += .Blocks
+                    pro(28) += .Turnovers
+                    pro(29) += .DQ
                 End With
 
                 ' The current development-league row is shown and counted only when it has games.
@@ -117,23 +117,23 @@ Partial Public Class frmPlayerCard
                     If rsCardSave.Fields!SeasonID.Value <> League.SeasonID Then
                         ' LeagueID 2 goes to the DL totals; every other league ID counts as PRO.
                         If rsCardSave.Fields!LeagueID.Value <> 2 Then
-                            reg(2) += rsCardSave.Fields!G.Value
-                            reg(3) += rsCardSave.Fields!GS.Value
-                            reg(4) += rsCardSave.Fields!Minutes.Value
-                            reg(6) += rsCardSave.Fields!Points.Value
-                            reg(7) += rsCardSave.Fields!FGA.Value
-                            reg(8) += rsCardSave.Fields!FGM.Value
-                            reg(10) += rsCardSave.Fields!FTA.Value
-                            reg(11) += rsCardSave.Fields!FTM.Value
-                            reg(13) += rsCardSave.Fields!FG3PA.Value
-                            reg(14) += rsCardSave.Fields!FG3PM.Value
-                            reg(17) += rsCardSave.Fields!Assists.Value
-                            reg(20) += rsCardSave.Fields!DRebs.Value
-                            reg(22) += rsCardSave.Fields!ORebs.Value
-                            reg(24) += rsCardSave.Fields!Steals.Value
-                            reg(26) += rsCardSave.Fields!Blocks.Value
-                            reg(28) += rsCardSave.Fields!Turnovers.Value
-                            reg(29) += rsCardSave.Fields!DQ.Value
+                            pro(2) += rsCardSave.Fields!G.Value
+                            pro(3) += rsCardSave.Fields!GS.Value
+                            pro(4) += rsCardSave.Fields!Minutes.Value
+                            pro(6) += rsCardSave.Fields!Points.Value
+                            pro(7) += rsCardSave.Fields!FGA.Value
+                            pro(8) += rsCardSave.Fields!FGM.Value
+                            pro(10) += rsCardSave.Fields!FTA.Value
+                            pro(11) += rsCardSave.Fields!FTM.Value
+                            pro(13) += rsCardSave.Fields!FG3PA.Value
+                            pro(14) += rsCardSave.Fields!FG3PM.Value
+                            pro(17) += rsCardSave.Fields!Assists.Value
+                            pro(20) += rsCardSave.Fields!DRebs.Value
+                            pro(22) += rsCardSave.Fields!ORebs.Value
+                            pro(24) += rsCardSave.Fields!Steals.Value
+                            pro(26) += rsCardSave.Fields!Blocks.Value
+                            pro(28) += rsCardSave.Fields!Turnovers.Value
+                            pro(29) += rsCardSave.Fields!DQ.Value
                         Else
                             dleague(2) += rsCardSave.Fields!G.Value
                             dleague(3) += rsCardSave.Fields!GS.Value
@@ -169,38 +169,38 @@ Partial Public Class frmPlayerCard
             ' Averages are recomputed from summed totals, so they are weighted by games. 10 games
             ' at 20.0 PPG and 70 at 10.0 PPG give 900 / 80 = 11.3, not 15.0. With zero games every
             ' average shows as zero instead of dividing by zero.
-            If reg(2) > 0 Then
+            If pro(2) > 0 Then
                 ' / on two Int32 values yields a Double, so nothing is truncated: 2050 minutes
                 ' over 82 games formats as 25.0.
-                car(4) = Format(reg(4) / reg(2), "0.0")
-                car(5) = Format(reg(6) / reg(2), "0.0")
+                car(4) = Format(pro(4) / pro(2), "0.0")
+                car(5) = Format(pro(6) / pro(2), "0.0")
                 ' Percentages need their own guard, since a player can have games but no attempts.
                 ' 410 makes on 900 attempts give 0.4556, shown as .456 with no leading zero.
-                If reg(7) > 0 Then
-                    car(9) = Format(reg(8) / reg(7), ".000")
+                If pro(7) > 0 Then
+                    car(9) = Format(pro(8) / pro(7), ".000")
                 Else
                     car(9) = ".000"
                 End If
-                If reg(10) > 0 Then
-                    car(12) = Format(reg(11) / reg(10), ".000")
+                If pro(10) > 0 Then
+                    car(12) = Format(pro(11) / pro(10), ".000")
                 Else
                     car(12) = ".000"
                 End If
-                If reg(13) > 0 Then
-                    car(15) = Format(reg(14) / reg(13), ".000")
+                If pro(13) > 0 Then
+                    car(15) = Format(pro(14) / pro(13), ".000")
                 Else
                     car(15) = ".000"
                 End If
 
-                car(16) = Format(reg(17) / reg(2), "0.0")
+                car(16) = Format(pro(17) / pro(2), "0.0")
                 ' Rebounds per game add both kinds: 300 defensive plus 100 offensive over 80 games
                 ' is 5.0.
-                car(18) = Format((reg(20) + reg(22)) / reg(2), "0.0")
-                car(19) = Format(reg(20) / reg(2), "0.0")
-                car(21) = Format(reg(22) / reg(2), "0.0")
-                car(23) = Format(reg(24) / reg(2), "0.0")
-                car(25) = Format(reg(26) / reg(2), "0.0")
-                car(27) = Format(reg(28) / reg(2), "0.0")
+                car(18) = Format((pro(20) + pro(22)) / pro(2), "0.0")
+                car(19) = Format(pro(20) / pro(2), "0.0")
+                car(21) = Format(pro(22) / pro(2), "0.0")
+                car(23) = Format(pro(24) / pro(2), "0.0")
+                car(25) = Format(pro(26) / pro(2), "0.0")
+                car(27) = Format(pro(28) / pro(2), "0.0")
             Else
                 car(4) = "0.0"
                 car(5) = "0.0"
@@ -217,9 +217,9 @@ Partial Public Class frmPlayerCard
             End If
 
 
-            ' Argument order follows the grid columns, which is why reg(8) (makes) comes before
-            ' reg(7) (attempts), and car(4)/car(5) fill the slots whose reg values hold totals.
-            rsSimStats.Rows.Add("CAREER", "PRO", reg(2), reg(3), car(4), car(5), reg(6), reg(8), reg(7), car(9), reg(11), reg(10), car(12), reg(14), reg(13), car(15), car(16), reg(17), car(18), car(19), reg(20), car(21), reg(22), car(23), reg(24), car(25), reg(26), car(27), reg(28), reg(29))
+            ' Argument order follows the grid columns, which is why pro(8) (makes) comes before
+            ' pro(7) (attempts), and car(4)/car(5) fill the slots whose pro values hold totals.
+            rsSimStats.Rows.Add("CAREER", "PRO", pro(2), pro(3), car(4), car(5), pro(6), pro(8), pro(7), car(9), pro(11), pro(10), car(12), pro(14), pro(13), car(15), car(16), pro(17), car(18), car(19), pro(20), car(21), pro(22), car(23), pro(24), car(25), pro(26), car(27), pro(28), pro(29))
 
             ' The DL career row appears only when the DL totals include games.
             If dleague(2) > 0 Then
@@ -290,23 +290,23 @@ Partial Public Class frmPlayerCard
                     ' Not Inactive). TeamID 33 to 48, or an inactive player at 32 or below, counts
                     ' toward the DL totals instead.
                     If PlayerList.Item(txtPID.Text).TeamID >= 49 Or PlayerList.Item(txtPID.Text).TeamID <= 32 And Not PlayerList.Item(txtPID.Text).Inactive Then
-                        reg(2) += .G
-                        reg(3) += .GS
-                        reg(4) += .Minutes
-                        reg(6) += .Points
-                        reg(7) += .FGA
-                        reg(8) += .FGM
-                        reg(10) += .FTA
-                        reg(11) += .FTM
-                        reg(13) += .FG3PA
-                        reg(14) += .FG3PM
-                        reg(17) += .Assists
-                        reg(20) += .DRebs
-                        reg(22) += .ORebs
-                        reg(24) += .Steals
-                        reg(26) += .Blocks
-                        reg(28) += .Turnovers
-                        reg(29) += .DQ
+                        pro(2) += .G
+                        pro(3) += .GS
+                        pro(4) += .Minutes
+                        pro(6) += .Points
+                        pro(7) += .FGA
+                        pro(8) += .FGM
+                        pro(10) += .FTA
+                        pro(11) += .FTM
+                        pro(13) += .FG3PA
+                        pro(14) += .FG3PM
+                        pro(17) += .Assists
+                        pro(20) += .DRebs
+                        pro(22) += .ORebs
+                        pro(24) += .Steals
+                        pro(26) += .Blocks
+                        pro(28) += .Turnovers
+                        pro(29) += .DQ
                     Else
                         dleague(2) += .G
                         dleague(3) += .GS
@@ -341,23 +341,23 @@ Partial Public Class frmPlayerCard
                     ' not summed.
                     If rsCardSave.Fields!SeasonID.Value <> League.SeasonID Then
                         If rsCardSave.Fields!LeagueID.Value <> 2 Then
-                            reg(2) += rsCardSave.Fields!G.Value
-                            reg(3) += rsCardSave.Fields!GS.Value
-                            reg(4) += rsCardSave.Fields!Minutes.Value
-                            reg(6) += rsCardSave.Fields!Points.Value
-                            reg(7) += rsCardSave.Fields!FGA.Value
-                            reg(8) += rsCardSave.Fields!FGM.Value
-                            reg(10) += rsCardSave.Fields!FTA.Value
-                            reg(11) += rsCardSave.Fields!FTM.Value
-                            reg(13) += rsCardSave.Fields!FG3PA.Value
-                            reg(14) += rsCardSave.Fields!FG3PM.Value
-                            reg(17) += rsCardSave.Fields!Assists.Value
-                            reg(20) += rsCardSave.Fields!DRebs.Value
-                            reg(22) += rsCardSave.Fields!ORebs.Value
-                            reg(24) += rsCardSave.Fields!Steals.Value
-                            reg(26) += rsCardSave.Fields!Blocks.Value
-                            reg(28) += rsCardSave.Fields!Turnovers.Value
-                            reg(29) += rsCardSave.Fields!DQ.Value
+                            pro(2) += rsCardSave.Fields!G.Value
+                            pro(3) += rsCardSave.Fields!GS.Value
+                            pro(4) += rsCardSave.Fields!Minutes.Value
+                            pro(6) += rsCardSave.Fields!Points.Value
+                            pro(7) += rsCardSave.Fields!FGA.Value
+                            pro(8) += rsCardSave.Fields!FGM.Value
+                            pro(10) += rsCardSave.Fields!FTA.Value
+                            pro(11) += rsCardSave.Fields!FTM.Value
+                            pro(13) += rsCardSave.Fields!FG3PA.Value
+                            pro(14) += rsCardSave.Fields!FG3PM.Value
+                            pro(17) += rsCardSave.Fields!Assists.Value
+                            pro(20) += rsCardSave.Fields!DRebs.Value
+                            pro(22) += rsCardSave.Fields!ORebs.Value
+                            pro(24) += rsCardSave.Fields!Steals.Value
+                            pro(26) += rsCardSave.Fields!Blocks.Value
+                            pro(28) += rsCardSave.Fields!Turnovers.Value
+                            pro(29) += rsCardSave.Fields!DQ.Value
                         Else
                             dleague(2) += rsCardSave.Fields!G.Value
                             dleague(3) += rsCardSave.Fields!GS.Value
@@ -389,32 +389,32 @@ Partial Public Class frmPlayerCard
             Marshal.ReleaseComObject(dbCardSave)
 
             ' Same weighting and zero guards as the regular-season career row.
-            If reg(2) > 0 Then
-                car(4) = Format(reg(4) / reg(2), "0.0")
-                car(5) = Format(reg(6) / reg(2), "0.0")
-                If reg(7) > 0 Then
-                    car(9) = Format(reg(8) / reg(7), ".000")
+            If pro(2) > 0 Then
+                car(4) = Format(pro(4) / pro(2), "0.0")
+                car(5) = Format(pro(6) / pro(2), "0.0")
+                If pro(7) > 0 Then
+                    car(9) = Format(pro(8) / pro(7), ".000")
                 Else
                     car(9) = ".000"
                 End If
-                If reg(10) > 0 Then
-                    car(12) = Format(reg(11) / reg(10), ".000")
+                If pro(10) > 0 Then
+                    car(12) = Format(pro(11) / pro(10), ".000")
                 Else
                     car(12) = ".000"
                 End If
-                If reg(13) > 0 Then
-                    car(15) = Format(reg(14) / reg(13), ".000")
+                If pro(13) > 0 Then
+                    car(15) = Format(pro(14) / pro(13), ".000")
                 Else
                     car(15) = ".000"
                 End If
 
-                car(16) = Format(reg(17) / reg(2), "0.0")
-                car(18) = Format((reg(20) + reg(22)) / reg(2), "0.0")
-                car(19) = Format(reg(20) / reg(2), "0.0")
-                car(21) = Format(reg(22) / reg(2), "0.0")
-                car(23) = Format(reg(24) / reg(2), "0.0")
-                car(25) = Format(reg(26) / reg(2), "0.0")
-                car(27) = Format(reg(28) / reg(2), "0.0")
+                car(16) = Format(pro(17) / pro(2), "0.0")
+                car(18) = Format((pro(20) + pro(22)) / pro(2), "0.0")
+                car(19) = Format(pro(20) / pro(2), "0.0")
+                car(21) = Format(pro(22) / pro(2), "0.0")
+                car(23) = Format(pro(24) / pro(2), "0.0")
+                car(25) = Format(pro(26) / pro(2), "0.0")
+                car(27) = Format(pro(28) / pro(2), "0.0")
             Else
                 car(4) = "0.0"
                 car(5) = "0.0"
@@ -431,7 +431,7 @@ Partial Public Class frmPlayerCard
             End If
 
 
-            rsSimStats.Rows.Add("CAREER", "PRO", reg(2), reg(3), car(4), car(5), reg(6), reg(8), reg(7), car(9), reg(11), reg(10), car(12), reg(14), reg(13), car(15), car(16), reg(17), car(18), car(19), reg(20), car(21), reg(22), car(23), reg(24), car(25), reg(26), car(27), reg(28), reg(29))
+            rsSimStats.Rows.Add("CAREER", "PRO", pro(2), pro(3), car(4), car(5), pro(6), pro(8), pro(7), car(9), pro(11), pro(10), car(12), pro(14), pro(13), car(15), car(16), pro(17), car(18), car(19), pro(20), car(21), pro(22), car(23), pro(24), car(25), pro(26), car(27), pro(28), pro(29))
 
             If dleague(2) > 0 Then
                 If dleague(2) > 0 Then
