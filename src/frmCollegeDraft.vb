@@ -10,7 +10,7 @@ Partial Public Class frmCollegeDraft
     Friend WithEvents butClose As System.Windows.Forms.Button
     Friend WithEvents DraftGrid As System.Windows.Forms.DataGridView
     Friend WithEvents GeneralGrid As System.Windows.Forms.DataGridView
-    ' The handlers' names of the draft state kept in the fields of frmCollegeDraft.3.tTeamNeeds/.5.tTeamNeeds.
+    ' The handlers' names of the draft state kept in the fields of frmCollegeDraft.Picks.vb/.Timers.vb.
     Private Property ShowStep As Short
         Get
             Return iShowStep

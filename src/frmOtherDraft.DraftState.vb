@@ -1,7 +1,7 @@
 Partial Public Class frmOtherDraft
     Inherits Form
 
-    ' The readable names of the draft state that Load (frmOtherDraft.2.vb) fills.
+    ' The readable names of the draft state that Load (frmOtherDraft.Load.vb) fills.
     Private ReadOnly Property RoundNumber As Short
         Get
             Return iCurrentRound

@@ -4,7 +4,7 @@ Partial Public Class frmOtherDraft
     'to run prior years and other leagues draft to fill in the rosters, so that
     'your players won't have to roster dump as many players
 
-    ' The readable names of the draft state that Load (frmOtherDraft.2.vb) fills.
+    ' The readable names of the draft state that Load (frmOtherDraft.Load.vb) fills.
     Private Property DPick As Short
         Get
             Return iPickInRound

@@ -28,7 +28,7 @@ Partial Public Class frmCollegeDraft
     Dim intHoldNum As Int16
 
     'ChangeVersion 2.16.03
-    ' The Load names of the draft state kept in the fields of frmCollegeDraft.3.tTeamNeeds/.5.tTeamNeeds/.9.tTeamNeeds.
+    ' The Load names of the draft state kept in the fields of frmCollegeDraft.Picks.vb/.Timers.vb/.Trades.vb.
     Private Property currRound As Int16
         Get
             Return iCurrentDraftRound
