@@ -41,7 +41,7 @@ Partial Public Class CEndSeason
                     ' can set both a team high and a league high in the same pass.
                     v = .FGA
                     If v > TeamSeasonRecordList.Item(TeamList.Item(i).TeamID)(30).GetRecordValue("FGA") Then EndPlayerSeasonRecord("FGA", k, TeamList.Item(i).TeamID, CDbl(v), "season", "team")
-                    If v > LeagueSeasonRecordList.Item(TeamList.Item(i).ConferenceID)(30).GetRecordValue("FGA") Then EndPlayerSeasonRecord("FGA", k, 1, CDbl(v), "season", "league")
+                    If v > LeagueSeasonRecordList.Item(1)(30).GetRecordValue("FGA") Then EndPlayerSeasonRecord("FGA", k, 1, CDbl(v), "season", "league")
                     v = .FTM
                     If v > TeamSeasonRecordList.Item(TeamList.Item(i).TeamID)(30).GetRecordValue("FTM") Then EndPlayerSeasonRecord("FTM", k, TeamList.Item(i).TeamID, CDbl(v), "season", "team")
                     If v > LeagueSeasonRecordList.Item(1)(30).GetRecordValue("FTM") Then EndPlayerSeasonRecord("FTM", k, 1, CDbl(v), "season", "league")
@@ -99,15 +99,15 @@ Partial Public Class CEndSeason
                     ' the stats record. They are not computed from the game totals here.
                     v = .DoubleDoubles
                     If v > TeamSeasonRecordList.Item(TeamList.Item(i).TeamID)(30).GetRecordValue("DoubleDoubles") Then EndPlayerSeasonRecord("DoubleDoubles", k, TeamList.Item(i).TeamID, CDbl(v), "season", "team")
-                    If v > LeagueSeasonRecordList.Item(TeamList.Item(i).ConferenceID)(30).GetRecordValue("DoubleDoubles") Then EndPlayerSeasonRecord("DoubleDoubles", k, 1, CDbl(v), "season", "league")
+                    If v > LeagueSeasonRecordList.Item(1)(30).GetRecordValue("DoubleDoubles") Then EndPlayerSeasonRecord("DoubleDoubles", k, 1, CDbl(v), "season", "league")
                     v = .TripleDoubles
                     If v > TeamSeasonRecordList.Item(TeamList.Item(i).TeamID)(30).GetRecordValue("TripleDoubles") Then EndPlayerSeasonRecord("TripleDoubles", k, TeamList.Item(i).TeamID, CDbl(v), "season", "team")
-                    If v > LeagueSeasonRecordList.Item(TeamList.Item(i).ConferenceID)(30).GetRecordValue("TripleDoubles") Then EndPlayerSeasonRecord("TripleDoubles", k, 1, CDbl(v), "season", "league")
+                    If v > LeagueSeasonRecordList.Item(1)(30).GetRecordValue("TripleDoubles") Then EndPlayerSeasonRecord("TripleDoubles", k, 1, CDbl(v), "season", "league")
                     ' Games played is treated as a record like any other total, so a player who
                     ' appears in more games than anyone before sets a new high.
                     v = .G
                     If v > TeamSeasonRecordList.Item(TeamList.Item(i).TeamID)(30).GetRecordValue("Games") Then EndPlayerSeasonRecord("Games", k, TeamList.Item(i).TeamID, CDbl(v), "season", "team")
-                    If v > LeagueSeasonRecordList.Item(TeamList.Item(i).ConferenceID)(30).GetRecordValue("Games") Then EndPlayerSeasonRecord("Games", k, 1, CDbl(v), "season", "league")
+                    If v > LeagueSeasonRecordList.Item(1)(30).GetRecordValue("Games") Then EndPlayerSeasonRecord("Games", k, 1, CDbl(v), "season", "league")
                 End With
             Next
         Next

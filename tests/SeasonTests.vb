@@ -588,4 +588,31 @@ Public Class SeasonTests
                      End Sub)
     End Sub
 
+    ' The season's end checks a pro-league total against the pro league's own record book (set 1),
+    ' whatever the conference of the player's team, and records it there.
+    <Fact>
+    Public Sub SeasonHighsOfAConference2PlayerGoToTheProLeaguesRecords()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         Dim oTeam = Enumerable.Range(1, TORMETIX.modGlobal.League.NumTeams).Select(Function(t) TORMETIX.modGlobal.TeamList.Item(CShort(t))).First(Function(t) t.ConferenceID = 2)
+                         Dim iPlayer As Short = oTeam.GetCurrentPlayers(1)
+                         Dim oHighs As New Dictionary(Of String, Integer) From {{"FGA", 5000}, {"DoubleDoubles", 70}, {"TripleDoubles", 40}, {"Games", 200}}
+                         With TORMETIX.modGlobal.CurrentStatsList.Item(iPlayer)
+                             .FGA = oHighs("FGA")
+                             .DoubleDoubles = oHighs("DoubleDoubles")
+                             .TripleDoubles = oHighs("TripleDoubles")
+                             .G = oHighs("Games")
+                         End With
+                         ' The development league's book (set 2) holds higher marks.
+                         For Each sKey As String In oHighs.Keys
+                             TORMETIX.modGlobal.LeagueSeasonRecordList.Item(2)(30).SetRecordValue(sKey, 100000)
+                         Next
+                         GetType(TORMETIX.CEndSeason).GetMethod("sbEndSeasonStats", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New TORMETIX.CEndSeason, Nothing)
+                         For Each sKey As String In oHighs.Keys
+                             Assert.True(oHighs(sKey) = TORMETIX.modGlobal.LeagueSeasonRecordList.Item(1)(1).GetRecordValue(sKey), sKey & " record " & TORMETIX.modGlobal.LeagueSeasonRecordList.Item(1)(1).GetRecordValue(sKey))
+                         Next
+                     End Sub)
+    End Sub
+
 End Class
