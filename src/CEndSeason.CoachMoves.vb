@@ -82,9 +82,10 @@ Partial Public Class CEndSeason
 						SldMod = 1
 					End If
 				ElseIf TeamList.Item(TeamIndex).OwnerWin = 5 Then
-					' A team without a top-three seed and under .650 scores 1. A top-three seed at
-					' .650 or better meets the goal.
-					If ((TeamList.Item(TeamIndex).PlayoffSeed = 0) Or (TeamList.Item(TeamIndex).PlayoffSeed > 3)) And (TeamList.Item(TeamIndex).WinPct / 1000 < 0.65) Then
+					' A playoff team without a top-three seed and under .650 scores 1; missing the
+					' playoffs scores 2 to 5 as the win pct falls. A top-three seed at .650 or better
+					' meets the goal.
+					If (TeamList.Item(TeamIndex).PlayoffSeed > 3) And (TeamList.Item(TeamIndex).WinPct / 1000 < 0.65) Then
 						ImpWinScore = 1
 					ElseIf (TeamList.Item(TeamIndex).PlayoffSeed = 0) And ((TeamList.Item(TeamIndex).WinPct / 1000 < 0.65) And (TeamList.Item(TeamIndex).WinPct / 1000 >= 0.4)) Then
 						ImpWinScore = 2

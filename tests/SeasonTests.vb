@@ -615,4 +615,28 @@ Public Class SeasonTests
                      End Sub)
     End Sub
 
+    ' An owner who wants a top-three seed (win level 5) and sees his team miss the playoffs at a
+    ' .050 win percentage holds the worst grievance against the GM, enough to fire him.
+    <Fact>
+    Public Sub OwnerFiresTheGMOfATeamFarFromItsTopSeedGoal()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(2)
+                         Dim oGM = TORMETIX.modGlobal.NonPlayerList.Item(oTeam.GMID)
+                         Assert.False(oGM.IsHuman)
+                         oTeam.SetCoachID(0, 1)
+                         oTeam.OwnerWin = 5
+                         oTeam.OwnerSpend = 5
+                         oTeam.OwnerPatience = 1
+                         oTeam.TeamSalary = 0
+                         oTeam.PlayoffSeed = 0
+                         oTeam.WinPct = 50
+                         oGM.FireRating = 3
+                         GetType(TORMETIX.CEndSeason).GetMethod("Mgr_Coach_moves", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(New TORMETIX.CEndSeason, Nothing)
+                         Assert.Equal(0, CInt(oTeam.GMID))
+                         Assert.Equal(0, CInt(oGM.TeamID))
+                     End Sub)
+    End Sub
+
 End Class
