@@ -93,12 +93,23 @@ Public Class CAllStarSetup
                             BestValue = CurrentRating
                             ' The stored PlayerID is used below as the PlayerList index. This
                             ' finds the same player again only when each PlayerID equals its place
-                            ' in PlayerList. If no one passes the filter, BestInConf stays 0 and
-                            ' index 0 is flagged and recorded.
+                            ' in PlayerList. If no one passes the filter, the fallback below
+                            ' drops the team range test, as it does for the reserves.
                             BestInConf = PlayerList(CurrentTeam).PlayerID
                         End If
                     End If
                 Next CurrentTeam
+                If BestInConf = 0 Then
+                    For CurrentTeam = 1 To PlayerList.Count
+                        If PlayerList(CurrentTeam).GetExperience(1) = 0 And PlayerList(CurrentTeam).Position = tempShort And PlayerList(CurrentTeam).TimeInjured = 0 Then
+                            CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
+                            If CurrentRating > BestValue Then
+                                BestValue = CurrentRating
+                                BestInConf = PlayerList(CurrentTeam).PlayerID
+                            End If
+                        End If
+                    Next CurrentTeam
+                End If
                 iRookieGamePicks(tempShort) = BestInConf
                 ' Starter and reserve flags are set as a pair, so a player carries only one of
                 ' them for this game.
@@ -212,6 +223,17 @@ Public Class CAllStarSetup
                         End If
                     End If
                 Next CurrentTeam
+                If BestInConf = 0 Then
+                    For CurrentTeam = 1 To PlayerList.Count
+                        If PlayerList(CurrentTeam).GetExperience(1) = 1 And PlayerList(CurrentTeam).Position = tempShort And PlayerList(CurrentTeam).TimeInjured = 0 Then
+                            CurrentRating = CInt((CurrentStatsList(CurrentTeam).PPG + CurrentStatsList(CurrentTeam).APG + CurrentStatsList(CurrentTeam).RPG + CurrentStatsList(CurrentTeam).BPG + CurrentStatsList(CurrentTeam).SPG - CurrentStatsList(CurrentTeam).TOPG) * 82)
+                            If CurrentRating > BestValue Then
+                                BestValue = CurrentRating
+                                BestInConf = PlayerList(CurrentTeam).PlayerID
+                            End If
+                        End If
+                    Next CurrentTeam
+                End If
                 iSophomoreGamePicks(tempShort) = BestInConf
                 PlayerList(BestInConf).SophStarter = True
                 PlayerList(BestInConf).SophReserve = False

@@ -639,4 +639,39 @@ Public Class SeasonTests
                      End Sub)
     End Sub
 
+    ' The all-star break's picks with no healthy rookie point guard on a pro team: the rookie game's
+    ' point guard starter is the rookie point guard off the pro teams, as for the reserves.
+    <Fact>
+    Public Sub RookieGameStarterComesFromOffTheProTeamsWhenNoneFits()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeague("30", False, True)
+                         oUI.LoadUser()
+                         UiDriver.PlaySeasonStats()
+                         Dim League = TORMETIX.modGlobal.League
+                         Dim oRookies = Enumerable.Range(1, TORMETIX.modGlobal.PlayerList.Count).Select(Function(p) TORMETIX.modGlobal.PlayerList.Item(p)).Where(Function(p) p.GetExperience(1) = 0 And p.Position = 1).ToList()
+                         Assert.NotEmpty(oRookies)
+                         For Each oRookie In oRookies
+                             If oRookie.TeamID > 0 And oRookie.TeamID <= League.NumTeams Then oRookie.TimeInjured = 10
+                         Next
+                         ' One of them was let go and is healthy.
+                         Dim oFree = oRookies(0)
+                         oFree.TeamID = 0
+                         oFree.TimeInjured = 0
+                         For Each oRookie In oRookies
+                             If oRookie.TeamID = 0 And oRookie IsNot oFree Then oRookie.TimeInjured = 10
+                         Next
+                         ' The long-distance field takes the players with 45 or more threes made.
+                         For p As Short = 1 To TORMETIX.modGlobal.PlayerList.Count
+                             TORMETIX.modGlobal.CurrentStatsList.Item(p).FG3PM = 50
+                             TORMETIX.modGlobal.CurrentStatsList.Item(p).FG3PPct = 0.4
+                         Next
+                         League.GameDate = 241
+                         Dim oSetup As New TORMETIX.CAllStarSetup
+                         oSetup.Initialize()
+                         Assert.Equal(oFree.PlayerID, TORMETIX.modGlobal.SummerTeamList.Item(35).GetCurrentPlayers(1))
+                         Assert.True(oFree.RookieStarter)
+                         Assert.Equal(1, UiDriver.CountWorkingRows("Awards", "Season = " & League.SeasonID & " AND AwardName = 'Rookie Game Starter' AND PlayerID = " & oFree.UniqueID))
+                     End Sub)
+    End Sub
+
 End Class
