@@ -153,6 +153,9 @@ Partial Public Class CPlayoffScheduleMaker
                     ' Each pass p picks the highest s among teams not yet in tt and stores that
                     ' team in tt(p), giving a descending order. A value has to beat the running
                     ' best h, which starts at 0, so a zero value is never picked.
+                    ' Each stage starts as a break of the tie, and an equal value below sets switch
+                    ' back to False.
+                    switch = True
                     For p = 1 To f
                         h = 0
                         g = 0
@@ -197,6 +200,10 @@ Partial Public Class CPlayoffScheduleMaker
                             s(b + 1) = TeamList.Item(TempAFCPodID(i + b)).DivWins
                         Next b
 
+                        ' tt still holds the teams that the stage before placed until its tie, so it
+                        ' is emptied first.
+                        ReDim tt(10)
+                        switch = True
                         For p = 1 To f
                             h = 0
                             g = 0
@@ -248,6 +255,8 @@ Partial Public Class CPlayoffScheduleMaker
                             Next b
 
 
+                            ReDim tt(10)
+                            switch = True
                             For p = 1 To f
                                 h = 0
                                 g = 0
@@ -292,6 +301,7 @@ Partial Public Class CPlayoffScheduleMaker
                     Next b
 
 
+                    switch = True
                     For p = 1 To f
                         h = 0
                         g = 0
@@ -328,6 +338,8 @@ Partial Public Class CPlayoffScheduleMaker
                             s(b + 1) = TeamList.Item(TempNFCPodID(i + b)).DivWins
                         Next b
 
+                        ReDim tt(10)
+                        switch = True
                         For p = 1 To f
                             h = 0
                             g = 0
@@ -375,6 +387,8 @@ Partial Public Class CPlayoffScheduleMaker
                             Next b
 
 
+                            ReDim tt(10)
+                            switch = True
                             For p = 1 To f
                                 h = 0
                                 g = 0
@@ -471,6 +485,7 @@ Partial Public Class CPlayoffScheduleMaker
                         ' In this scope division wins are the first key after head-to-head.
                         s(b + 1) = TeamList.Item(TempAFCPodID(i + b)).DivWins
                     Next b
+                    switch = True
                     For p = 1 To f
                         h = 0
                         g = 0
@@ -520,6 +535,8 @@ Partial Public Class CPlayoffScheduleMaker
                         Next b
 
 
+                        ReDim tt(10)
+                        switch = True
                         For p = 1 To f
                             h = 0
                             g = 0
@@ -626,6 +643,7 @@ Partial Public Class CPlayoffScheduleMaker
                     Next b
 
 
+                    switch = True
                     For p = 1 To f
                         h = 0
                         g = 0

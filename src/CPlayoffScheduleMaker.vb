@@ -196,13 +196,23 @@ Partial Public Class CPlayoffScheduleMaker
                 ' ID 0 marks an empty slot, so no tie-break runs for it. Each check compares seed
                 ' i with seed i+1, so seed 8 is compared with seed 9.
                 If TempAFCPodID(i) <> 0 Then
-                    If TempAFCRank(i) = TempAFCRank(i + 1) Then Call AFLTieBreaker(1, i, iLg)
+                    If TempAFCRank(i) = TempAFCRank(i + 1) Then
+                        ' AFLTieBreaker moves a past the tied group, so the loop goes on after its
+                        ' last team and does not break the same tie again from the next one.
+                        a = i
+                        Call AFLTieBreaker(1, i, iLg)
+                        i = a
+                    End If
                 End If
             Next
 
             For i = 1 To 8
                 If TempNFCPodID(i) <> 0 Then
-                    If TempNFCRank(i) = TempNFCRank(i + 1) Then Call AFLTieBreaker(2, i, iLg)
+                    If TempNFCRank(i) = TempNFCRank(i + 1) Then
+                        a = i
+                        Call AFLTieBreaker(2, i, iLg)
+                        i = a
+                    End If
                 End If
             Next
 
@@ -424,7 +434,11 @@ Partial Public Class CPlayoffScheduleMaker
             ' check for ties in all byes/top-seeds
             For i = 1 To 6
                 If (TempAFCPodID(i) <> 0) Then
-                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call AFLTieBreaker(1, i, iLg)
+                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then
+                        a = i
+                        Call AFLTieBreaker(1, i, iLg)
+                        i = a
+                    End If
                 End If
             Next
 
@@ -529,7 +543,11 @@ Partial Public Class CPlayoffScheduleMaker
             ' check for ties in all byes/top-seeds
             For i = 1 To 4
                 If (TempAFCPodID(i) <> 0) Then
-                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then Call AFLTieBreaker(1, i, iLg)
+                    If (TempAFCRank(i) = TempAFCRank(i + 1)) Then
+                        a = i
+                        Call AFLTieBreaker(1, i, iLg)
+                        i = a
+                    End If
                 End If
             Next
 

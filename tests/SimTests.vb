@@ -334,4 +334,32 @@ Public Class SimTests
                      End Sub)
     End Sub
 
+    ' The day-305 seeding directly, on the standings set: the seeds of teams 1-30 as given.
+    Private Shared Sub AssertSeeds(ByVal oExpected1 As Short(), ByVal oExpected2 As Short())
+        Dim iLg As Short = 1
+        TORMETIX.modGlobal.League.GameDate = 305
+        Call New TORMETIX.CPlayoffScheduleMaker().Initialize(iLg)
+        For t As Short = 1 To 30
+            Dim iSeed As Integer = Array.IndexOf(If(t <= 15, oExpected1, oExpected2), t) + 1
+            Assert.True(iSeed = TORMETIX.modGlobal.TeamList.Item(t).PlayoffSeed, "team " & t & " seeded " & TORMETIX.modGlobal.TeamList.Item(t).PlayoffSeed & ", expected " & iSeed)
+        Next
+    End Sub
+
+    ' Teams tied on wins are ordered by conference wins (three-team ties in both conferences); the team
+    ' after a tied group, with fewer wins, stays behind it whatever its conference wins.
+    <Fact>
+    Public Sub PlayoffTiesAreBrokenByConferenceWins()
+        UiDriver.Run(Sub(oUI)
+                         oUI.SeasonLeague()
+                         SetStandings()
+                         For Each t As Short In New Short() {2, 3, 4, 5, 26, 27, 28}
+                             With TORMETIX.modGlobal.TeamList.Item(t)
+                                 If t <> 5 Then .Wins = 67
+                                 .ConfWins = If(t <= 5, 10 * t, t - 20)
+                             End With
+                         Next
+                         AssertSeeds(New Short() {1, 4, 6, 11, 3, 2, 5, 7}, New Short() {30, 29, 25, 20, 28, 27, 26, 24})
+                     End Sub)
+    End Sub
+
 End Class
