@@ -3,8 +3,9 @@ Imports System.Math
 Partial Public Class CPlayoffScheduleMaker
 
     ''' <summary>
-    ''' PodID and Rank arrays are parallel, and the same index is the same seed. The AFC pair also
-    ''' serves as the only list for leagues 2 and up.
+    ''' PodID and Rank arrays are parallel, and the same index is the same seed, except after the
+    ''' four-division reorder, which moves only the PodID arrays. The AFC pair also serves as the
+    ''' only list for leagues 2 and up.
     ''' </summary>
     Private TempAFCPodID() As Short
     Private TempNFCPodID() As Short
@@ -363,6 +364,11 @@ Partial Public Class CPlayoffScheduleMaker
                         For i = 3 To j
                             Top6(i) = TempAFCPodID(i - 1)
                         Next
+                        ' The copy after the branches reads TempAFCPodID, so the new order is put back
+                        ' there.
+                        For i = 2 To j
+                            TempAFCPodID(i) = Top6(i)
+                        Next
                     End If
 
                     j = j + 1
@@ -387,6 +393,9 @@ Partial Public Class CPlayoffScheduleMaker
                         For i = 3 To j
                             Bottom6(i) = TempNFCPodID(i - 1)
                         Next
+                        For i = 2 To j
+                            TempNFCPodID(i) = Bottom6(i)
+                        Next
                     End If
 
                     j = j + 1
@@ -394,8 +403,8 @@ Partial Public Class CPlayoffScheduleMaker
 
             End If
 
-            ' This copy runs after either division branch and replaces what both pod arrays held,
-            ' leaving them with the top eight of each conference in final order.
+            ' This copy runs after either division branch, which both leave their order in the Temp
+            ' arrays, and fills both pod arrays with the top eight of each conference in final order.
             For i = 1 To 8
                 Top6(i) = TempAFCPodID(i)
                 Bottom6(i) = TempNFCPodID(i)

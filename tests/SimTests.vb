@@ -362,4 +362,19 @@ Public Class SimTests
                      End Sub)
     End Sub
 
+    ' With four divisions the best team outside the first seed's division is seeded second, the
+    ' others follow in wins order.
+    <Fact>
+    Public Sub FourDivisionsSeedAnotherDivisionSecond()
+        UiDriver.Run(Sub(oUI)
+                         oUI.SeasonLeague()
+                         SetStandings()
+                         TORMETIX.modGlobal.League.NumDivisions = 4
+                         For t As Short = 1 To 30
+                             TORMETIX.modGlobal.TeamList.Item(t).DivisionID = If(t <= 5, 1, If(t <= 15, 2, If(t <= 25, 3, 4)))
+                         Next
+                         AssertSeeds(New Short() {1, 6, 2, 3, 4, 5, 7, 8}, New Short() {30, 25, 29, 28, 27, 26, 24, 23})
+                     End Sub)
+    End Sub
+
 End Class
