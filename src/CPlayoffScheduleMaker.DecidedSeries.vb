@@ -28,10 +28,10 @@ Partial Public Class CPlayoffScheduleMaker
         ElseIf Round = 2 Then
             If Cgd <= 307 Then TempMatchup = 1 _
             Else If Cgd <= 309 Then TempMatchup = 2 _
-            Else If Cgd > 310 Then TempMatchup = 3
+            Else If Cgd > 309 Then TempMatchup = 3
         Else
             If Cgd <= 340 Then TempMatchup = 1 _
-            Else If Cgd > 341 Then TempMatchup = 2
+            Else If Cgd > 340 Then TempMatchup = 2
         End If
 
         ' "7-7": TempMatchup 1 clears the seed 1 against seed 2 series inside each conference.
