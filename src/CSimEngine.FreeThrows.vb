@@ -117,9 +117,6 @@ Partial Public Class CSimEngine
             End If
         End If
 
-        'COMMENTS: Use this block of code for the function for testing purposes only
-        LabelSide = ""
-
         If LabelSide = "Home" Then
             ' Cumulative ranges. Weights (0,0,0,30,25) give 1-30 to slot 4 and 31-55 to slot 5.
             ' The Else also takes any roll past the sum of slots 1 to 4.
@@ -150,7 +147,6 @@ Partial Public Class CSimEngine
                 m_GameStatus.PlayerWithBall = 5
             End If
         End If
-        LabelSide2 = ""
         tempInt0 = 1
         ' Scans all 16 spots, so if the rebounder is listed in more than one spot, the highest
         ' numbered spot wins. A defensive rebounder is searched in both defense arrays.

@@ -377,4 +377,21 @@ Public Class SimTests
                      End Sub)
     End Sub
 
+    ' A missed last free throw goes to a rebounder: with every rating 0 the home shooter's miss is
+    ' taken by the visitors' fifth man, who is credited with a defensive rebound and gets the ball.
+    <Fact>
+    Public Sub AMissedFreeThrowIsReboundedByTheDefence()
+        Dim oFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim oSim As New TORMETIX.CSimEngine
+        Dim oStatus As Object = GetType(TORMETIX.CSimEngine).GetField("m_GameStatus", oFlags).GetValue(oSim)
+        oStatus.Initialize()
+        oStatus.Defenders = 1
+        oStatus.PlayerWithBall = 1
+        GetType(TORMETIX.CSimEngine).GetMethod("ReboundDefense", oFlags).Invoke(oSim, Nothing)
+        Dim oStats As Array = GetType(TORMETIX.CSimEngine).GetField("m_OnCourtStats", oFlags).GetValue(oSim)
+        Assert.Equal(1, CInt(oStats.GetValue(1, 5).DRebs))
+        Assert.Equal(1, CInt(oStatus.Possession))
+        Assert.Equal(5, CInt(oStatus.PlayerWithBall))
+    End Sub
+
 End Class
