@@ -635,6 +635,9 @@ Partial Public Class CGameEngine
 			
 			'Report the play'
 			ThePoints = 1
+			' The move is drawn for TempP: on a make, as after any made basket, for the other side
+			' (ShotMake mirrors ShotMiss); on a miss, for the shooter's side.
+			TempP = MyState.Defenders
 			frmGameScreen.labPopUp1.Text = MyPlayers((MyState.Possession), (MyState.PlayerWithBall)).PlayerName & " (" & MyTeams(MyState.Possession).TeamAbbrev & ") - " & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).Points & " PTS - " & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).FTM & "/" & MyPlayerStats(MyState.Possession, (MyState.PlayerWithBall)).FTA & " FT"
 			SetLogos(League.GetLogoPath() & MyTeams(MyState.Possession).LogoPath, frmGameScreen.imgPopupLogo)
 			
@@ -653,6 +656,7 @@ Partial Public Class CGameEngine
 			
 			frmGameScreen.labPBP.Text = MyPlayers(MyState.Possession, (MyState.PlayerWithBall)).LastName & " makes the free throw"
 		Else
+			TempP = MyState.Possession
 			SetSoundFile("miss")
 			If MyState.Possession = 1 Then
 				SetSoundFile("ftmiss")
