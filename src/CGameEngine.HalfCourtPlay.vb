@@ -417,8 +417,12 @@ Partial Public Class CGameEngine
                     Play.PlayFlag = "DetermineAction"
                     m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches = m_OnCourtStats(Game.Possession, Game.PlayerWithBall).Touches + 1
                 End If
-                tmAction = "Pass"
-                frmGameScreen.MoveTimer.Enabled = True
+                ' The fouled pass and the passes off a drive or a double are drawn as a pass here; an
+                ' ordinary pass keeps its own move (HC when it arrives, PassOB when it is stopped).
+                If Game.FoulOnPlay Or Play.PassedOffDrive Or Play.PassedOffDouble Then
+                    tmAction = "Pass"
+                    frmGameScreen.MoveTimer.Enabled = True
+                End If
             ElseIf Play.PassedOffDrive = False And Play.PassedOffDouble = False Then
                 'IF DEFENSE IS NOT CHECKING FOR FOULS ON OFF DRIVES OR DOUBLES...THE DRIVE OR DOUBLE STILL CAN GET STEALS, AND
                 '                                                                                 OFFENSIVELY DRIVING FOULS WHICH ARE
