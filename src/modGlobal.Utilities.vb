@@ -81,7 +81,6 @@ Partial Module modGlobal
 				End If
 			End If
 		End If
-        CheckCountry = True
 
 
     End Function

@@ -178,6 +178,13 @@ Public Class CollegeDraftTests
                              Assert.Contains(CShort(x), Enumerable.Range(1, oTeam.NumPlayers).Select(Function(s) oTeam.GetCurrentPlayers(s)))
                              Assert.Single(oRows.Where(Function(r) CInt(r("PlayerID")) = oPlayer.UniqueID AndAlso CInt(r("TeamID")) = oPlayer.TeamID AndAlso CInt(r("Round")) = oPlayer.DraftRound AndAlso CInt(r("Pick")) = oPlayer.DraftPick))
                          Next
+                         ' The manager's scouting after the draft leaves out the foreign free agents his country rule
+                         ' hides (fewer than five years in): their ratings in his file are all 0.
+                         Dim oForeign = Enumerable.Range(1, PL.Count).Where(Function(p) PL.Item(p).TeamID = 0 And PL.Item(p).Country > 1 And PL.Item(p).GetExperience(1) < 5).Select(Function(p) CInt(PL.Item(p).PlayerID)).ToList()
+                         Dim oScouted = UiDriver.ReadRows(UiDriver.SavesFile("Test_Manager.coa"), "SELECT * FROM Ratings", "PlayerID", "Scoring", "Passing").Where(Function(r) oForeign.Contains(CInt(r("PlayerID")))).ToList()
+                         Assert.NotEmpty(oForeign)
+                         Assert.Equal(oForeign.Count, oScouted.Count)
+                         Assert.All(oScouted, Sub(r) Assert.Equal(0, CInt(r("Scoring")) + CInt(r("Passing"))))
                          Assert.Empty(oUI.DraftOtherLoopFaults)
                      End Sub)
     End Sub
