@@ -362,7 +362,8 @@ Partial Module modProcesses
                     Do While TeamList.Item(u).CapStatus < 0
                         ' w starts at 20000, so only a player whose POT credits are below it and
                         ' who was not drafted this season can be chosen. Each pass releases the
-                        ' lowest such player until CapStatus is no longer negative.
+                        ' lowest such player until CapStatus is no longer negative or no such
+                        ' player is left.
                         w = 20000
                         t = 0
 
@@ -376,6 +377,7 @@ Partial Module modProcesses
                             End With
                         Next
 
+                        If t = 0 Then Exit Do
                         ArchiveRelease(t)
                     Loop
                 End If

@@ -321,4 +321,23 @@ Public Class RosterTests
                      End Sub)
     End Sub
 
+    ' Contract decisions under the cash model, for a team short of cash whose every player was drafted
+    ' this season: none of them may be dumped, so the day ends with the roster as it was.
+    <Fact>
+    Public Sub ContractDecisionsKeepATeamOfThisSeasonsDraftees()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         Dim League = TORMETIX.modGlobal.League
+                         Dim oTeam = TORMETIX.modGlobal.TeamList.Item(2)
+                         League.FinanceModel = 1
+                         oTeam.CapStatus = -1
+                         For s As Short = 1 To oTeam.NumPlayers
+                             TORMETIX.modGlobal.PlayerList.Item(oTeam.GetCurrentPlayers(s)).DraftYear = League.SeasonID
+                         Next
+                         Dim iPlayers As Integer = oTeam.NumPlayers
+                         TORMETIX.modProcesses.ContractDecisions()
+                         Assert.Equal(iPlayers, CInt(oTeam.NumPlayers))
+                     End Sub)
+    End Sub
+
 End Class
