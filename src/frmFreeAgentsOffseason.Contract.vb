@@ -86,7 +86,7 @@ Partial Public Class frmFreeAgentsOffseason
                         IsValid = False
                     End If
                 Else
-                    If Val(txtContract(1).Text) > MaxSalary(1) Then
+                    If Val(txtContract(i).Text) > MaxSalary(i) Then
                         MsgBox("You cannot offer a salary above the maximum amount.")
                         txtContract(i).Text = MaxSalary(i)
                         IsValid = False

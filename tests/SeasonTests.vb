@@ -279,6 +279,21 @@ Public Class SeasonTests
                          Assert.True(F.frmFreeAgentsOffseason.fraOffer.Visible)
                          Assert.Equal(0, oTaker.GetSalaryOffer(1, 1))
                          oUI.Press(F.frmFreeAgentsOffseason.butCancel)
+                         ' The mid-level exception chosen, cancelled and the panel opened again: typed over six
+                         ' years, its sixth year is above that year's maximum (it has five) and is refused.
+                         With F.frmFreeAgentsOffseason
+                             oUI.Press(.butOffer)
+                             oUI.Press(.butMid)
+                             oUI.Press(.butCancel)
+                             oUI.Press(.butOffer)
+                             For y As Integer = 1 To 6
+                                 .Controls.Find("txtContract" & y, True)(0).Text = CStr(iMid)
+                             Next
+                             oUI.Press(.butMakeOffer)
+                             Assert.True(.fraOffer.Visible)
+                             Assert.Equal(0, oTaker.GetSalaryOffer(1, 1))
+                             oUI.Press(.butCancel)
+                         End With
                          ' The mid-level exception for the years he asks.
                          MakeOffer(oUI, oTaker.PlayerID, "mid", iMid, oTaker.YearsDemand)
                          Assert.False(F.frmFreeAgentsOffseason.fraOffer.Visible)
