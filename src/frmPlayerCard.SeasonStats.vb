@@ -282,7 +282,7 @@ Partial Public Class frmPlayerCard
                         Else
                             rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(2) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
                         End If
-
+                    Else
                         rsSimStats.Rows.Add(League.SeasonID, League.GetSaveName(3) & " Season", .G, .GS, Format(.MPG, "0.0"), Format(.PPG, "0.0"), .Points, .FGM, .FGA, Format(.FGPct, ".000"), .FTM, .FTA, Format(.FTPct, ".000"), .FG3PM, .FG3PA, Format(.FG3PPct, ".000"), Format(.APG, "0.0"), .Assists, Format(.RPG, "0.0"), Format(.dRPG, "0.0"), .DRebs, Format(.ORPG, "0.0"), .ORebs, Format(.SPG, "0.0"), .Steals, Format(.BPG, "0.0"), .Blocks, Format(.TOPG, "0.0"), .Turnovers, .DQ)
                     End If
 

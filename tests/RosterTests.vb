@@ -191,6 +191,11 @@ Public Class RosterTests
                          For i As Integer = 0 To iRatings.Length - 1
                              Assert.Equal(CStr(iRatings(i)), C.Controls.Find("labCurrentRating" & i, True)(0).Text)
                          Next
+                         ' The playoff view late in the season holds one row of this season's playoffs, his league's.
+                         TORMETIX.modGlobal.League.GameDate = 134
+                         oUI.Press(C.butPostSeason)
+                         Dim sSeason = C.StatsGrid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) CStr(r.Cells(0).Value) = CStr(TORMETIX.modGlobal.League.SeasonID)).Select(Function(r) CStr(r.Cells(1).Value)).ToArray()
+                         Assert.Equal(New String() {TORMETIX.modGlobal.League.GetSaveName(1) & " Season"}, sSeason)
                      End Sub)
     End Sub
 
