@@ -310,12 +310,13 @@ Public Class frmSchedule
         Dim indx As Short
         Dim index As Short
 
-        ' This first pass only counts the team's games in the day range. A count of zero sends
-        ' control to the branch that blanks every panel.
+        ' This first pass only counts the team's games in the day range that have an opponent,
+        ' the rows the grid gets below. A count of zero sends control to the branch that blanks
+        ' every panel.
         gameCount = 0
         For indx = StartDay To EndDay
             For index = 1 To ScheduleList(indx).Count
-                If (ScheduleList(indx).Item(index).Home = League.TeamLoaded) Or (ScheduleList(indx).Item(index).Visitor = League.TeamLoaded) Then
+                If (ScheduleList(indx).Item(index).Home = League.TeamLoaded And ScheduleList(indx).Item(index).Visitor > 0) Or (ScheduleList(indx).Item(index).Visitor = League.TeamLoaded And ScheduleList(indx).Item(index).Home > 0) Then
                     gameCount = gameCount + 1
                 End If
             Next index
@@ -495,12 +496,12 @@ Public Class frmSchedule
             ' Worked cases: nextGame 5 reads rows 4 down to 2, and nextGame 3 reads rows 2 and 1.
             ' With nextGame 1, upto is 0 and startat is 1, so the Step -1 loop does not run and
             ' the three slots stay blank. nextGame 0 means no unplayed row was found, and the last
-            ' three counted rows are used.
+            ' three counted rows (or all of them, when fewer) are used.
             If nextGame = 0 Then
                 'Then no next game, find the last 3 played
                 nextGame = gameCount
                 upto = nextGame
-                startat = nextGame - 2
+                If nextGame > 2 Then startat = nextGame - 2 Else startat = 1
             ElseIf nextGame > 3 Then
                 'else find games before first unplayed game
                 upto = nextGame - 1

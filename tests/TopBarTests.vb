@@ -334,4 +334,29 @@ Public Class TopBarTests
                      End Sub)
     End Sub
 
+    ' A team whose one game in the schedule is played (its other entry a bye, with no opponent) gets
+    ' one row, and that game shows as its last one.
+    <Fact>
+    Public Sub ScheduleShowsTheOnlyPlayedGameAsTheLast()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeague()
+                         oUI.LoadUser()
+                         Dim L = TORMETIX.modGlobal.ScheduleList
+                         Dim iTeam As Short = TORMETIX.modGlobal.League.TeamLoaded
+                         For d As Integer = 14 To 365
+                             For g As Integer = L(d).Count To 1 Step -1
+                                 If L(d).Item(g).Home = iTeam Or L(d).Item(g).Visitor = iTeam Then L(d).Delete(g)
+                             Next
+                         Next
+                         L(200).Add(New TORMETIX.clsSchedule With {.GameDate = 200, .GameNo = 30001, .Home = iTeam, .Visitor = iTeam Mod 32 + 1, .HomeScore = 101, .VisitorScore = 99})
+                         L(308).Add(New TORMETIX.clsSchedule With {.GameDate = 308, .GameNo = 30002, .Home = iTeam, .Visitor = 0})
+                         oUI.Press(F.frmTopBar.butSchedule)
+                         oUI.WaitFor(Function() F.frmSchedule.Visible, 10)
+                         Assert.Equal(1, F.frmSchedule.ScheduleGrid.RowCount)
+                         Assert.Equal("W 101-99", F.frmSchedule.labLastResult1.Text)
+                         oUI.Press(F.frmTopBar.butOffice)
+                     End Sub)
+    End Sub
+
 End Class
