@@ -58,7 +58,9 @@ Partial Public Class frmCommishOffice
         intDialogResult = FileDialog.ShowDialog
 
         ' OpenFileDialog returns OK or Cancel, so any result but Cancel means a file was chosen.
-        If Not intDialogResult = DialogResult.Cancel Then
+        ' As in the expansion defaults, the name and the image are set only when the file is in
+        ' graphics\logos; a file chosen elsewhere with no namesake there leaves both as they were.
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/logos/" & FileDialog.SafeFileName) Then
             ' SafeFileName drops the directory, so only the bare name is stored. The image is
             ' expected to live in graphics\logos, and a file chosen elsewhere is looked up there
             ' by name.
@@ -89,7 +91,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/logos/" & FileDialog.SafeFileName) Then
             txtLogo2.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgTeamLogo2.Image
             imgTeamLogo2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/logos/" & txtLogo2.Text)
@@ -113,7 +115,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/courts/" & FileDialog.SafeFileName) Then
             txtCourt1.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgCourt1.Image
             imgCourt1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/courts/" & txtCourt1.Text)
@@ -134,7 +136,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/courts/" & FileDialog.SafeFileName) Then
             txtCourt2.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgCourt2.Image
             imgCourt2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/courts/" & txtCourt2.Text)
@@ -159,7 +161,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & FileDialog.SafeFileName) Then
             txtHomeJersey1.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgHomeJersey1.Image
             imgHomeJersey1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtHomeJersey1.Text)
@@ -180,7 +182,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & FileDialog.SafeFileName) Then
             txtHomeJersey2.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgHomeJersey2.Image
             imgHomeJersey2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtHomeJersey2.Text)
@@ -201,7 +203,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & FileDialog.SafeFileName) Then
             txtAwayJersey1.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgAwayJersey1.Image
             imgAwayJersey1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtAwayJersey1.Text)
@@ -222,7 +224,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & FileDialog.SafeFileName) Then
             txtAwayJersey2.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgAwayJersey2.Image
             imgAwayJersey2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtAwayJersey2.Text)
@@ -243,7 +245,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & FileDialog.SafeFileName) Then
             txtAltJersey1.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgAltJersey1.Image
             imgAltJersey1.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtAltJersey1.Text)
@@ -264,7 +266,7 @@ Partial Public Class frmCommishOffice
         FileDialog.Title = "Available Files"
         intDialogResult = FileDialog.ShowDialog
 
-        If Not intDialogResult = DialogResult.Cancel Then
+        If Not intDialogResult = DialogResult.Cancel AndAlso fileExists(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & FileDialog.SafeFileName) Then
             txtAltJersey2.Text = FileDialog.SafeFileName
             Dim imgOld As Image = imgAltJersey2.Image
             imgAltJersey2.Image = Image.FromFile(My.Application.Info.DirectoryPath & "/graphics/jerseys/" & txtAltJersey2.Text)

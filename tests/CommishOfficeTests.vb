@@ -44,6 +44,10 @@ Public Class CommishOfficeTests
                          Dim C = TORMETIX.My.MyProject.Forms.frmCommishOffice
                          oUI.Press(C.butNewGM)
                          Assert.True(C.fraNewGM.Visible)
+                         ' The photo dialog lists the pictures of the photo folder, not its other files.
+                         Dim oNames As List(Of String) = oUI.PressAndListPhotoFiles(C.butBrowse)
+                         Assert.Contains("face.jpg", oNames)
+                         Assert.DoesNotContain("notes.txt", oNames)
                          C.txtFirstName.Text = "Nora"
                          C.txtLastName.Text = "Newgm"
                          C.cmbTeams.SelectedIndex = 1
@@ -256,6 +260,10 @@ Public Class CommishOfficeTests
                          Dim iOldTeams As Short = TORMETIX.modGlobal.League.NumTeams
                          Dim iKept As Short = Teams.Item(iTeam).GetCurrentPlayers(1)
                          oUI.Press(F.frmCommishOffice.butExpansion)
+                         ' A logo picked in another folder, with no namesake among the logos, leaves the logo as it was.
+                         Dim sLogo As String = F.frmCommishOffice.txtLogo1.Text
+                         oUI.PressAndChooseFile(F.frmCommishOffice.butSelectLogo1, IO.Path.Combine(My.Application.Info.DirectoryPath, "graphics", "nonplayers", "default.jpg"))
+                         Assert.Equal(sLogo, F.frmCommishOffice.txtLogo1.Text)
                          oUI.Press(F.frmCommishOffice.butAddTeams)
                          Dim X = F.frmExpansionDraft
                          oUI.WaitFor(Function() X.Visible)
