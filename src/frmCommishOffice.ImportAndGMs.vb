@@ -300,6 +300,7 @@ Partial Public Class frmCommishOffice
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         tmpImportPicture.InitialDirectory = My.Application.Info.DirectoryPath & "\graphics\nonplayers\fac\"
         tmpImportPicture.Title = "Available Files"
+        tmpImportPicture.Filter = "DDS:PB2 Photo Files|*.jpg;*.gif"
         tmpFileResult = tmpImportPicture.ShowDialog()
         If tmpFileResult <> DialogResult.Cancel Then
             ' Only the bare file name is stored, while the preview loads from the full chosen

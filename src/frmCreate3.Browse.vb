@@ -19,6 +19,7 @@ Partial Public Class frmCreate3
         With CheckForFiles
             .InitialDirectory = My.Application.Info.DirectoryPath + "\graphics\nonplayers\fac\"
             .Title = "Available Files"
+            .Filter = "DDS:PB2 Photo Files|*.jpg;*.gif"
         End With
 
         RetVal = CheckForFiles.ShowDialog

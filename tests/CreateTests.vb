@@ -44,4 +44,24 @@ Public Class CreateTests
                      End Sub)
     End Sub
 
+    ' The staff photo's dialog of the third step lists the pictures of the photo folder, not the
+    ' other files there (a picked text file would be stored as the photo and throw).
+    <Fact>
+    Public Sub PhotoDialogListsOnlyPictures()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.StartDemo()
+                         oUI.OpenCreation()
+                         oUI.Press(F.frmCreate.butNext)
+                         oUI.WaitFor(Function() F.frmCreate2.Visible)
+                         oUI.Press(F.frmCreate2.butNext)
+                         oUI.WaitFor(Function() F.frmCreate3.Visible)
+                         Dim oNames As List(Of String) = oUI.PressAndListPhotoFiles(F.frmCreate3.butBrowse)
+                         Assert.Contains("face.jpg", oNames)
+                         Assert.DoesNotContain("notes.txt", oNames)
+                         oUI.Press(F.frmCreate3.butNext)
+                         oUI.WaitFor(Function() F.frmLoadLeague.Visible, 600)
+                     End Sub)
+    End Sub
+
 End Class

@@ -117,14 +117,18 @@ Partial Public Class UiDriver
 
     ' Presses a control that opens a file dialog (Save, Load) and answers the dialog with sFile, as
     ' the user typing the name and pressing its Open/Save button. Replacing an existing file is
-    ' answered yes.
+    ' answered yes. The dialog is answered a second after it shows, when it has drawn the pictures
+    ' of a folder of images (Mono's dialog hangs if closed while it draws them).
     Public Sub PressAndChooseFile(ByVal oControl As Control, ByVal sFile As String)
         Dim oTimer As New Timer With {.Interval = 100}
         Dim bAnswered As Boolean = False
+        Dim dShown As Date = Date.MaxValue
         AddHandler oTimer.Tick, Sub()
                                     For Each oForm As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
                                         Dim oOwner = oForm.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                         If oOwner IsNot Nothing AndAlso TypeOf oOwner.GetValue(oForm) Is FileDialog AndAlso oForm.Visible Then
+                                            If dShown = Date.MaxValue Then dShown = Now
+                                            If Now < dShown.AddSeconds(1) Then Exit Sub
                                             oTimer.Stop()
                                             Dim oDialog As FileDialog = oOwner.GetValue(oForm)
                                             If TypeOf oDialog Is SaveFileDialog Then CType(oDialog, SaveFileDialog).OverwritePrompt = False
@@ -143,6 +147,56 @@ Partial Public Class UiDriver
         End Try
         If Not bAnswered Then Throw New InvalidOperationException(oControl.Name & " showed no file dialog")
     End Sub
+
+    ' Presses a control that opens a file dialog and hands back the names the dialog lists in the
+    ' folder it opens on, as the user sees them to pick from; the dialog is then cancelled (a second
+    ' after it listed them, as PressAndChooseFile).
+    Public Function PressAndListFiles(ByVal oControl As Control) As List(Of String)
+        Dim oNames As List(Of String) = Nothing
+        Dim dShown As Date = Date.MaxValue
+        Dim oTimer As New Timer With {.Interval = 100}
+        Dim oFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        AddHandler oTimer.Tick, Sub()
+                                    For Each oForm As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+                                        Dim oOwner = oForm.GetType().GetField("owner", oFlags)
+                                        If oOwner IsNot Nothing AndAlso TypeOf oOwner.GetValue(oForm) Is FileDialog AndAlso oForm.Visible Then
+                                            Dim oDialog As FileDialog = oOwner.GetValue(oForm)
+                                            Dim oView As ListView = GetType(FileDialog).GetField("mwfFileView", oFlags).GetValue(oDialog)
+                                            If oView.Items.Count = 0 Then Exit Sub
+                                            If dShown = Date.MaxValue Then dShown = Now
+                                            If Now < dShown.AddSeconds(1) Then Exit Sub
+                                            oTimer.Stop()
+                                            oNames = (From oItem As ListViewItem In oView.Items Select oItem.Text).ToList()
+                                            CType(GetType(FileDialog).GetField("cancelButton", oFlags).GetValue(oDialog), Button).PerformClick()
+                                        End If
+                                    Next
+                                End Sub
+        oTimer.Start()
+        Try
+            Press(oControl)
+        Finally
+            oTimer.Stop()
+        End Try
+        If oNames Is Nothing Then Throw New InvalidOperationException(oControl.Name & " showed no file dialog with files")
+        Return oNames
+    End Function
+
+    ' PressAndListFiles on a staff photo's Browse button, with a picture (face.jpg) and a text file
+    ' (notes.txt) put in the staff photo folder for the time of the press.
+    Public Function PressAndListPhotoFiles(ByVal oControl As Control) As List(Of String)
+        Dim sFolder As String = IO.Path.Combine(My.Application.Info.DirectoryPath, "graphics", "nonplayers", "fac")
+        Dim bMade As Boolean = Not IO.Directory.Exists(sFolder)
+        IO.Directory.CreateDirectory(sFolder)
+        IO.File.Copy(IO.Path.Combine(sFolder, "..", "default.jpg"), IO.Path.Combine(sFolder, "face.jpg"), True)
+        IO.File.WriteAllText(IO.Path.Combine(sFolder, "notes.txt"), "not a picture")
+        Try
+            Return PressAndListFiles(oControl)
+        Finally
+            IO.File.Delete(IO.Path.Combine(sFolder, "face.jpg"))
+            IO.File.Delete(IO.Path.Combine(sFolder, "notes.txt"))
+            If bMade Then IO.Directory.Delete(sFolder)
+        End Try
+    End Function
 
     ' The league's save folder, as the program names it (beside the exe).
     Public Shared Function SavesPath(ByVal sName As String) As String
