@@ -197,6 +197,8 @@ Partial Public Class frmGameScreen
 
     Private Sub Handles_butExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butExit.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        ' Remembers whether the clock ran, so answering No can start it again.
+        Dim bRunning As Boolean = Timer1.Enabled
         If g_iSound = 1 Then
             StopLoopSound()
         End If
@@ -205,7 +207,13 @@ Partial Public Class frmGameScreen
         b_MessageChoice = False
         If MsgBox("ATTENTION : Are you sure you want to abort this game?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Call KillGame()
-
+        ElseIf bRunning = True Then
+            ' No goes back to the running game: the loop sound and the clock start again, as Play
+            ' starts them.
+            If g_iSound = 1 Then
+                PlayLoopSound(True, "\audio\ingame\ambience.wav")
+            End If
+            Timer1.Enabled = True
         End If
 
 

@@ -49,6 +49,15 @@ Public Class GameTests
                          Assert.False(G.fraStrategy0.Visible)
                          Assert.Equal(sJersey, G.labHomeNumber1.Text)
 
+                         ' Exit, then No at the abort prompt: the clock runs on
+                         oUI.Press(G.butOptions)
+                         oUI.WaitFor(Function() G.Timer1.Enabled And Not G.MoveTimer.Enabled)
+                         oUI.Answer = "No"
+                         oUI.Press(G.butExit)
+                         oUI.Answer = ""
+                         Assert.True(G.Timer1.Enabled)
+                         oUI.Press(G.butClose)
+
                          ' half-time report, then the second half
                          oUI.WaitFor(Function() F.frmPostGame.Visible, 300)
                          Assert.Equal(G.labScore0.Text, F.frmPostGame.labHomeScore.Text)

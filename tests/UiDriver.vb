@@ -10,6 +10,8 @@ Partial Public Class UiDriver
     Private Shared ReadOnly oJobs As New Concurrent.BlockingCollection(Of Action)
     Private WithEvents oAnswer As Timer
     Public ReadOnly Messages As New List(Of String)
+    ' When set, the message boxes are answered with the button of this text (e.g. "No") instead.
+    Public Answer As String = ""
 
     ' Runs a test's steps on the program's thread and hands back what they threw.
     Public Shared Sub Run(ByVal oSteps As Action(Of UiDriver))
@@ -52,7 +54,13 @@ Partial Public Class UiDriver
             If oForm.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(oForm.Text & ": " & CStr(oForm.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(oForm)))
                 ' The box's accept button (OK, or Yes) is pressed, so OK/Cancel boxes read OK.
-                If oForm.AcceptButton IsNot Nothing Then oForm.AcceptButton.PerformClick() Else oForm.Close()
+                If Answer <> "" Then
+                    oForm.Controls.OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = Answer).PerformClick()
+                ElseIf oForm.AcceptButton IsNot Nothing Then
+                    oForm.AcceptButton.PerformClick()
+                Else
+                    oForm.Close()
+                End If
             End If
         Next
     End Sub
