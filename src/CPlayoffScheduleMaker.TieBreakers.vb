@@ -152,12 +152,12 @@ Partial Public Class CPlayoffScheduleMaker
 
                     ' Each pass p picks the highest s among teams not yet in tt and stores that
                     ' team in tt(p), giving a descending order. A value has to beat the running
-                    ' best h, which starts at 0, so a zero value is never picked.
+                    ' best h, which starts at -1, so a zero value can still be picked.
                     ' Each stage starts as a break of the tie, and an equal value below sets switch
                     ' back to False.
                     switch = True
                     For p = 1 To f
-                        h = 0
+                        h = -1
                         g = 0
                         For y = 1 To f
                             Dim tie As Boolean = True
@@ -205,7 +205,7 @@ Partial Public Class CPlayoffScheduleMaker
                         ReDim tt(10)
                         switch = True
                         For p = 1 To f
-                            h = 0
+                            h = -1
                             g = 0
                             For y = 1 To f
                                 Dim tie As Boolean = True
@@ -258,7 +258,7 @@ Partial Public Class CPlayoffScheduleMaker
                             ReDim tt(10)
                             switch = True
                             For p = 1 To f
-                                h = 0
+                                h = -1
                                 g = 0
                                 For y = 1 To f
                                     Dim tie As Boolean = True
@@ -303,7 +303,7 @@ Partial Public Class CPlayoffScheduleMaker
 
                     switch = True
                     For p = 1 To f
-                        h = 0
+                        h = -1
                         g = 0
                         For y = 1 To f
                             Dim tie As Boolean = True
@@ -341,7 +341,7 @@ Partial Public Class CPlayoffScheduleMaker
                         ReDim tt(10)
                         switch = True
                         For p = 1 To f
-                            h = 0
+                            h = -1
                             g = 0
                             For y = 1 To f
                                 Dim tie As Boolean = True
@@ -390,7 +390,7 @@ Partial Public Class CPlayoffScheduleMaker
                             ReDim tt(10)
                             switch = True
                             For p = 1 To f
-                                h = 0
+                                h = -1
                                 g = 0
                                 For y = 1 To f
                                     Dim tie As Boolean = True
@@ -487,7 +487,7 @@ Partial Public Class CPlayoffScheduleMaker
                     Next b
                     switch = True
                     For p = 1 To f
-                        h = 0
+                        h = -1
                         g = 0
                         For y = 1 To f
                             Dim tie As Boolean = True
@@ -538,7 +538,7 @@ Partial Public Class CPlayoffScheduleMaker
                         ReDim tt(10)
                         switch = True
                         For p = 1 To f
-                            h = 0
+                            h = -1
                             g = 0
                             For y = 1 To f
                                 Dim tie As Boolean = True
@@ -645,7 +645,7 @@ Partial Public Class CPlayoffScheduleMaker
 
                     switch = True
                     For p = 1 To f
-                        h = 0
+                        h = -1
                         g = 0
                         For y = 1 To f
                             Dim tie As Boolean = True

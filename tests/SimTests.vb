@@ -394,4 +394,21 @@ Public Class SimTests
         Assert.Equal(5, CInt(oStatus.PlayerWithBall))
     End Sub
 
+    ' A tied team with no conference wins is still placed by them, behind the tied teams that have
+    ' some (in both conferences).
+    <Fact>
+    Public Sub PlayoffTiesPlaceATeamWithNoConferenceWins()
+        UiDriver.Run(Sub(oUI)
+                         oUI.SeasonLeague()
+                         SetStandings()
+                         For Each t As Short In New Short() {2, 3, 4, 26, 27, 28}
+                             With TORMETIX.modGlobal.TeamList.Item(t)
+                                 .Wins = 67
+                                 .ConfWins = If(t = 4 Or t = 26, 0, If(t <= 4, 10 * t, t - 20))
+                             End With
+                         Next
+                         AssertSeeds(New Short() {1, 3, 6, 11, 2, 4, 5, 7}, New Short() {30, 29, 25, 20, 28, 27, 26, 24})
+                     End Sub)
+    End Sub
+
 End Class
