@@ -490,8 +490,9 @@ Public Class frmExpansionDraft
                         bGivePick = False
                     Else
                         ' The value is year-1 salary per credit. For example, 4,200,000 / 700 =
-                        ' 6000, so this player is protected while fewer than eight are.
-                        iValue = CInt(Int(CurPlayer.GetContractYear(1) / CurPlayer.Credits))
+                        ' 6000, so this player is protected while fewer than eight are. Credits
+                        ' below 1 count as 1, their floor elsewhere.
+                        iValue = CInt(Int(CurPlayer.GetContractYear(1) / Math.Max(CurPlayer.Credits, 1)))
                         If iValue <= 6000 And NumProtected < 8 Then
                             bProtect = True
                         ElseIf iValue <= 7000 And NumProtected < 8 And CurPlayer.ContractYearsLeft <= 2 Then

@@ -317,4 +317,34 @@ Public Class CommishOfficeTests
                      End Sub)
     End Sub
 
+    ' A computer team's player with no credits yet (a rookie from an imported draft pool keeps 0
+    ' until the season's end) is weighed for protection like the others, and the board is built.
+    <Fact>
+    Public Sub ExpansionProtectionWeighsAPlayerWithNoCredits()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         Dim iTeam As Short = oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Commissioner)
+                         Dim Teams = TORMETIX.modGlobal.TeamList
+                         Dim iOther As Short = If(iTeam = 1, 2, 1)
+                         Assert.False(Teams.Item(iOther).HumanOwned)
+                         Dim oRookie = TORMETIX.modGlobal.PlayerList.Item(Teams.Item(iOther).GetCurrentPlayers(1))
+                         oRookie.Credits = 0
+                         oRookie.SetExperience(0, 1)
+                         oRookie.ContractYearsLeft = 3
+                         oUI.Press(F.frmCommishOffice.butExpansion)
+                         oUI.Press(F.frmCommishOffice.butAddTeams)
+                         Dim X = F.frmExpansionDraft
+                         oUI.WaitFor(Function() X.Visible)
+                         X.chkPlayer1.Checked = True
+                         oUI.Press(X.butFinalize)
+
+                         Assert.False(X.fraProtect.Visible)
+                         Assert.True(X.DraftGrid.RowCount > 0)
+                         oUI.Press(X.butDraftControl)
+                         oUI.WaitFor(Function() X.labRoundsToGo.Text = "Draft Complete", 120)
+                         oUI.Press(X.butDraftControl)
+                     End Sub)
+    End Sub
+
 End Class
