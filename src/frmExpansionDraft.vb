@@ -820,7 +820,8 @@ Public Class frmExpansionDraft
         Next
 
         ' True only when every position still has a candidate with credits above zero. The
-        ' two-per-position cap in rounds 7 to 10 applies only then.
+        ' positions-needed rule in rounds 2 to 5 and the two-per-position cap in rounds 7 to 10
+        ' apply only then, so a pick always finds a player.
         bAllPositions = True
         For i = 1 To 5
             If BestCredits(i) = 0 Then
@@ -838,10 +839,12 @@ Public Class frmExpansionDraft
                     iPick = BestPID(i)
                 End If
             Next
-        ElseIf CurrentRound > 1 And CurrentRound < 6 Then
+        ElseIf CurrentRound > 1 And CurrentRound < 6 And bAllPositions Then
             iBest = 0
+            ' A player the drafting team has kept carries its TeamID, while myBoard(i).Team still
+            ' names the team that exposed him.
             For i = 1 To NumOnBoard
-                If myBoard(i).Team = DraftingOrder(CurrentPick) Then
+                If PlayerList.Item(myBoard(i).PID).TeamID = DraftingOrder(CurrentPick) Then
                     If myBoard(i).PositionNumber = 1 Then
                         BestCredits(1) = 0
                     ElseIf myBoard(i).PositionNumber = 2 Then
@@ -872,7 +875,7 @@ Public Class frmExpansionDraft
         ElseIf CurrentRound > 6 And CurrentRound < 11 And bAllPositions Then
             iBest = 0
             For i = 1 To NumOnBoard
-                If myBoard(i).Team = DraftingOrder(CurrentPick) Then
+                If PlayerList.Item(myBoard(i).PID).TeamID = DraftingOrder(CurrentPick) Then
                     If myBoard(i).PositionNumber = 1 Then
                         PosCount(1) = PosCount(1) + 1
                     ElseIf myBoard(i).PositionNumber = 2 Then

@@ -347,4 +347,64 @@ Public Class CommishOfficeTests
                      End Sub)
     End Sub
 
+    ' The computer drafts for a new team by need, while every position is on the board: in rounds 2
+    ' to 5 only at a position the team has not filled, so after five rounds no two of its players
+    ' share one; in rounds 7 to 10 at none where it has two already. (Here the five weakest
+    ' players of each computer team play the five positions on two-year deals at 9,000 a credit,
+    ' too dear for it to protect, so no position runs out.)
+    <Fact>
+    Public Sub ExpansionDraftPicksForTheNewTeamsNeeds()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.CreateLeagueWithManager()
+                         oUI.ContinueAs(Commissioner)
+                         Dim Teams = TORMETIX.modGlobal.TeamList
+                         Dim iOldTeams As Short = TORMETIX.modGlobal.League.NumTeams
+                         For t As Short = 1 To iOldTeams
+                             Dim oTeam = Teams.Item(t)
+                             If oTeam.HumanOwned Then Continue For
+                             Dim oRoster = Enumerable.Range(1, oTeam.NumPlayers).Select(Function(p) TORMETIX.modGlobal.PlayerList.Item(oTeam.GetCurrentPlayers(p)))
+                             Dim iPos As Short = 0
+                             For Each oPlayer In oRoster.OrderBy(Function(o) o.Credits).Take(5).ToList()
+                                 iPos += 1
+                                 oPlayer.Position = iPos
+                                 oPlayer.ContractYearsLeft = 2
+                                 oPlayer.SetContractYear(oPlayer.Credits * 9000, 1)
+                             Next
+                         Next
+                         oUI.Press(F.frmCommishOffice.butExpansion)
+                         oUI.Press(F.frmCommishOffice.butAddTeams)
+                         Dim X = F.frmExpansionDraft
+                         oUI.WaitFor(Function() X.Visible)
+                         X.chkPlayer1.Checked = True
+                         oUI.Press(X.butFinalize)
+                         Dim iRounds As Integer = CInt(X.labRoundsToGo.Text.Split(" "c)(0))
+                         Assert.True(iRounds > 10)
+                         ' Most players at one position on a new team, when the given number of rounds is done.
+                         Dim iMost As New Dictionary(Of Integer, Integer)
+                         AddHandler X.labRoundsToGo.TextChanged,
+                             Sub()
+                                 For Each iDone As Integer In New Integer() {5, 10}
+                                     If X.labRoundsToGo.Text = CStr(iRounds - iDone) & " rounds left" Then
+                                         iMost(iDone) = 0
+                                         For t As Short = iOldTeams + 1 To TORMETIX.modGlobal.League.NumTeams
+                                             Dim iCount(5) As Integer
+                                             For p As Short = 1 To Teams.Item(t).NumPlayers
+                                                 Dim iPos As Short = TORMETIX.modGlobal.PlayerList.Item(Teams.Item(t).GetCurrentPlayers(p)).Position
+                                                 iCount(iPos) += 1
+                                                 iMost(iDone) = Math.Max(iMost(iDone), iCount(iPos))
+                                             Next
+                                         Next
+                                     End If
+                                 Next
+                             End Sub
+                         oUI.Press(X.butDraftControl)
+                         oUI.WaitFor(Function() X.labRoundsToGo.Text = "Draft Complete", 120)
+                         oUI.Press(X.butDraftControl)
+
+                         Assert.Equal(1, iMost(5))
+                         Assert.True(iMost(10) <= 2, iMost(10) & " at one position")
+                     End Sub)
+    End Sub
+
 End Class
