@@ -354,7 +354,7 @@ Module modCPUTradeAI
                     ' TeamID means it still holds its own slot-2 pick.
                     If TeamList.Item(iTeam1).GetDraftPicks(2) = TeamList.Item(iTeam1).TeamID Then
                         lValue1 = GetPickValue(iTeam1, 2, 0, 0)
-                        If lValue1 >= 10 Then
+                        If iValueCheck - lValue1 <= 10 And iValueCheck - lValue1 >= -10 Then
                             i = i + 1
                             Trade1(i) = 10002
                             ' Setting iValueCheck to 1 marks the gap as closed. The deal must
@@ -378,7 +378,7 @@ Module modCPUTradeAI
                 If iValueCheck >= -35 Then
                     If TeamList.Item(iTeam2).GetDraftPicks(2) = TeamList.Item(iTeam2).TeamID Then
                         lValue1 = GetPickValue(iTeam2, 2, 0, 0)
-                        If lValue1 >= 10 Then
+                        If iValueCheck + lValue1 >= -10 And iValueCheck + lValue1 <= 10 Then
                             t = t + 1
                             Trade2(t) = 10002
                             iValueCheck = 1

@@ -109,4 +109,64 @@ Public Class TradeTests
                      End Sub)
     End Sub
 
+    ' Two computer teams a and b and a player of each that the computer may trade, ours on a and
+    ' theirs on b (whom a would take), whose salaries fit and whose trade values leave a short by
+    ' iLow to iHigh (negative: a gives more). The team that would add its second-round pick (a when
+    ' short, else b) still holds it. Returns {a, b, ours, theirs}.
+    Private Shared Function FindComputerDeal(ByVal iLow As Short, ByVal iHigh As Short) As Short()
+        Dim Teams = TORMETIX.modGlobal.TeamList
+        Dim Players = TORMETIX.modGlobal.PlayerList
+        For a As Short = 1 To TORMETIX.modGlobal.League.NumTeams
+            For b As Short = 1 To TORMETIX.modGlobal.League.NumTeams
+                Dim iGiver As Short = If(iLow > 0, a, b)
+                If a = b OrElse Teams.Item(a).HumanOwned OrElse Teams.Item(b).HumanOwned OrElse Teams.Item(iGiver).GetDraftPicks(2) <> iGiver Then Continue For
+                For i As Short = 1 To Teams.Item(a).NumPlayers
+                    For k As Short = 1 To Teams.Item(b).NumPlayers
+                        Dim x() As Short = {0, Teams.Item(a).GetCurrentPlayers(i), 0, 0, 0, 0}
+                        Dim y() As Short = {0, Teams.Item(b).GetCurrentPlayers(k), 0, 0, 0, 0}
+                        Dim oA = Players.Item(x(1)), oB = Players.Item(y(1))
+                        Dim iGap As Short = TORMETIX.modCPUTradeAI.ValueCheckTrade(x, y)
+                        If iGap < iLow OrElse iGap > iHigh Then Continue For
+                        If TORMETIX.modCPUTradeAI.GetEligible(x(1)) <> 1 OrElse TORMETIX.modCPUTradeAI.AuditContract(x(1)) <> 1 Then Continue For
+                        If TORMETIX.modCPUTradeAI.GetEligible(y(1)) <> 1 OrElse TORMETIX.modCPUTradeAI.AuditContract(y(1)) <> 1 Then Continue For
+                        If Teams.Item(b).GetDepthChart(7) > 0 AndAlso oA.Credits <= Players.Item(Teams.Item(b).GetDepthChart(7)).Credits Then Continue For
+                        If Teams.Item(a).GetDepthChart(oB.Position) > 0 AndAlso oB.Credits <= Players.Item(Teams.Item(a).GetDepthChart(oB.Position)).Credits Then Continue For
+                        If TORMETIX.modCPUTradeAI.SalaryCheckTrade(oA.GetContractYear(1), oB.GetContractYear(1), Teams.Item(a).CapStatus, Teams.Item(b).CapStatus) <> 1 Then Continue For
+                        Return New Short() {a, b, x(1), y(1)}
+                    Next
+                Next
+            Next
+        Next
+        Throw New Exception("no such deal between computer teams")
+    End Function
+
+    ' Between two computer teams, the one that wants a player and offers one worth a little less
+    ' (by 2 to 10) adds its own second-round pick, and the deal is made; when it offers a little
+    ' more, the other team adds its pick.
+    <Fact>
+    Public Sub AComputerTeamCloseToEvenInADealAddsASecondRoundPick()
+        UiDriver.Run(Sub(oUI)
+                         oUI.CreateLeagueWithManager(1)
+                         TORMETIX.modGlobal.League.GameDate = 134
+                         Dim Teams = TORMETIX.modGlobal.TeamList
+                         Dim Players = TORMETIX.modGlobal.PlayerList
+                         For Each iGap As Short() In New Short()() {New Short() {2, 10}, New Short() {-10, -2}}
+                             Dim iDeal() As Short = FindComputerDeal(iGap(0), iGap(1))
+                             ' Only these two are on the trade block.
+                             For p As Short = 1 To Players.Count
+                                 Players.Item(p).TradeBlock = (p = iDeal(2) Or p = iDeal(3))
+                             Next
+                             TORMETIX.modCPUTradeAI.DoCPUTrades(iDeal(0), False)
+
+                             Assert.Equal(iDeal(0), Players.Item(iDeal(3)).TeamID)
+                             Assert.Equal(iDeal(1), Players.Item(iDeal(2)).TeamID)
+                             If iGap(0) > 0 Then
+                                 Assert.Equal(iDeal(1), Teams.Item(iDeal(0)).GetDraftPicks(2))
+                             Else
+                                 Assert.Equal(iDeal(0), Teams.Item(iDeal(1)).GetDraftPicks(2))
+                             End If
+                         Next
+                     End Sub)
+    End Sub
+
 End Class
