@@ -66,7 +66,8 @@ Partial Public Class frmStaff
 		action = "The " & TeamList.Item((League.TeamLoaded)).GetTeamName & " have fired " & NonPlayerList.Item(SelectedCoachID).GetFirstName & " " & NonPlayerList.Item(SelectedCoachID).GetLastName & " from their coaching staff!"
 		
 		' When the coach is also the team's general manager, he keeps his contract and team and
-		' only loses coach status.
+		' only loses coach status. Otherwise the buyout shown in the dialog is charged to the
+		' team's cash.
 		If TeamList.Item((League.TeamLoaded)).GMID <> NonPlayerList.Item(SelectedCoachID).NonPlayerID Then
 			NonPlayerList.Item(SelectedCoachID).TeamID = 0
 			NonPlayerList.Item(SelectedCoachID).FireRating = 0
@@ -79,6 +80,7 @@ Partial Public Class frmStaff
 			For i = 1 To 7
 				NonPlayerList.Item(SelectedCoachID).SetContractYear(0, (i))
 			Next i
+			TeamList.Item((League.TeamLoaded)).Cash = TeamList.Item((League.TeamLoaded)).Cash - ContractDemand
 		Else
 			NonPlayerList.Item(SelectedCoachID).IsCoach = False
 		End If

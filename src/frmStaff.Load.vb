@@ -361,7 +361,8 @@ Partial Public Class frmStaff
 
                 ' Quitting clears the new slot as well, so the team has no coach in either
                 ' position. It also ends his ties to the team: no team, no chances left, and all
-                ' seven contract years zeroed.
+                ' seven contract years zeroed, with 75% of their total charged to the team's cash
+                ' as the buyout the dialog warned of.
                 TeamList.Item(League.TeamLoaded).SetCoachID(0, DemoteSlot + 1)
 
                 NonPlayerList.Item(SelectedCoachID).TeamID = 0
@@ -377,6 +378,7 @@ Partial Public Class frmStaff
                     TotalYears = TotalYears + NonPlayerList.Item(SelectedCoachID).GetContractYear(x)
                     NonPlayerList.Item(SelectedCoachID).SetContractYear(0, x)
                 Next x
+                TeamList.Item(League.TeamLoaded).Cash = TeamList.Item(League.TeamLoaded).Cash - Int(TotalYears * 0.75)
 
                 ' The quit message is written only when the team's GM is the loaded user. It goes
                 ' into that user's .coa save file as a new, not yet taken call.

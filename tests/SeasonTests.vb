@@ -35,7 +35,8 @@ Public Class SeasonTests
                      End Sub)
     End Sub
 
-    ' Firing the head coach empties his slot and frees him (no team, no contract) with a news story;
+    ' Firing the head coach empties his slot, charges the buyout the dialog names to the team's cash
+    ' and frees him (no team, no contract) with a news story;
     ' hiring an out-of-work coach into the empty slot gives him the team, the slot's level and the
     ' contract he asked for.
     <Fact>
@@ -47,9 +48,14 @@ Public Class SeasonTests
                          Dim oTeam = TORMETIX.modGlobal.TeamList.Item(1)
                          Dim oFired = TORMETIX.modGlobal.NonPlayerList.Item(oTeam.GetCoachID(1))
                          Dim iTransactions As Integer = TORMETIX.modGlobal.TransactionList.Count
+                         Dim iCash As Integer = oTeam.Cash
                          oUI.Press(F.frmStaff.butFire0)
                          Assert.True(F.frmStaff.fraFire.Visible)
+                         ' The buyout the dialog names is charged to the team's cash.
+                         Dim iBuyout As Integer = CInt(System.Text.RegularExpressions.Regex.Match(F.frmStaff.labFire.Text, "\$([0-9,]+)").Groups(1).Value.Replace(",", ""))
+                         Assert.True(iBuyout > 0)
                          oUI.Press(F.frmStaff.butFireOK)
+                         Assert.Equal(iCash - iBuyout, oTeam.Cash)
                          Assert.Equal(0, CInt(oTeam.GetCoachID(1)))
                          Assert.Equal(0, CInt(oFired.TeamID))
                          Assert.Equal(0, CInt(oFired.ContractYears))
@@ -155,7 +161,8 @@ Public Class SeasonTests
     End Sub
 
     ' With the head coach's slot empty, the 1st assistant is promoted into it; a coach demoted into
-    ' an empty slot below leaves his own slot empty (or quits, by his attitude).
+    ' an empty slot below leaves his own slot empty (or quits, by his attitude, and the team pays
+    ' the buyout).
     <Fact>
     Public Sub PromotingAndDemotingMoveACoachBetweenSlots()
         UiDriver.Run(Sub(oUI)
@@ -186,6 +193,27 @@ Public Class SeasonTests
                          Else
                              Assert.Equal(0, CInt(oTeam.GetCoachID(2)))
                          End If
+
+                         ' A veteran (75 wins) with a poor attitude refuses a demotion into the empty
+                         ' 3rd assistant's slot and quits: both slots are left empty and 75% of his
+                         ' whole contract is charged to the team's cash.
+                         oUI.Press(F.frmStaff.butFire3)
+                         oUI.Press(F.frmStaff.butFireOK)
+                         Dim oQuit = TORMETIX.modGlobal.NonPlayerList.Item(oTeam.GetCoachID(3))
+                         oQuit.SetWins(75, 1)
+                         oQuit.Attitude = 40
+                         Dim iContract As Integer = 0
+                         For y As Short = 1 To 7
+                             iContract += oQuit.GetContractYear(y)
+                         Next
+                         Assert.True(iContract > 0)
+                         Dim iCash As Integer = oTeam.Cash
+                         oUI.Press(F.frmStaff.butDemote2)
+                         oUI.Press(F.frmStaff.butDemoteOK)
+                         Assert.Equal(0, CInt(oTeam.GetCoachID(3)))
+                         Assert.Equal(0, CInt(oTeam.GetCoachID(4)))
+                         Assert.Equal(0, CInt(oQuit.TeamID))
+                         Assert.Equal(CInt(iCash - Int(iContract * 0.75)), oTeam.Cash)
                      End Sub)
     End Sub
 
