@@ -278,7 +278,7 @@ Public Class frmTeamHistory
         ElseIf League.TeamLoaded <= 48 Then
             Me.cmbLeagues.SelectedIndex = 1
         Else
-            Me.cmbLeagues.SelectedIndex = GetEuroDivision(League.TeamLoaded) - 1 'Due to zero-based nature of combobox
+            Me.cmbLeagues.SelectedIndex = GetEuroDivision(League.TeamLoaded) - 10 'Conferences 12 to 20 are at combo indexes 2 to 10
         End If
 
         'Update comboboxes
@@ -440,8 +440,8 @@ Public Class frmTeamHistory
             'EUROLEAGUE TEAMS
             y = 0
             ' 16 * 2 + 17 is 49, the first entry after the two blocks that end at 48. Each step in
-            ' the league value moves the start by 8 entries.
-            z = (League.LeagueLoaded - 3) * 8 + (16 * 2 + 17) 'Start order is first team listed in the database
+            ' the conference value from 12 moves the start by 8 entries.
+            z = (League.LeagueLoaded - 12) * 8 + (16 * 2 + 17) 'Start order is first team listed in the database
             For I = z To (z + 7) 'Displays teams in database order
                 y = y + 1
                 TestArray(y) = TeamList.Item(I).GetCityName & " " & TeamList.Item(I).GetTeamName

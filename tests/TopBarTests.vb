@@ -359,4 +359,36 @@ Public Class TopBarTests
                      End Sub)
     End Sub
 
+    ' In a league with the foreign conferences, Team History lists the eight teams of the conference
+    ' chosen (the second: teams 57 to 64), and with one of them loaded it opens at that conference.
+    <Fact>
+    Public Sub TeamHistoryListsTheChosenConferencesTeams()
+        UiDriver.Run(Sub(oUI)
+                         Dim F = TORMETIX.My.MyProject.Forms
+                         oUI.StartDemo()
+                         oUI.OpenCreation()
+                         F.frmCreate.chkIgnoreForeign.Checked = False
+                         oUI.Press(F.frmCreate.butNext)
+                         oUI.WaitFor(Function() F.frmCreate2.Visible)
+                         oUI.Press(F.frmCreate2.butNext)
+                         oUI.WaitFor(Function() F.frmCreate3.Visible)
+                         oUI.Press(F.frmCreate3.butNext)
+                         oUI.WaitFor(Function() F.frmLoadLeague.Visible, 600)
+                         oUI.LoadUser()
+                         oUI.Press(F.frmTopBar.butTeamHistory)
+                         oUI.WaitFor(Function() F.frmTeamHistory.Visible, 10)
+                         F.frmTeamHistory.cmbLeagues.SelectedIndex = 3
+                         Dim iTeams = F.frmTeamHistory.cmbTeams.Items.Cast(Of TORMETIX.ValueDescriptionPair)().Select(Function(p) CInt(p.Value)).OrderBy(Function(t) t).ToArray()
+                         Assert.Equal(Enumerable.Range(57, 8).ToArray(), iTeams)
+                         F.frmTeamHistory.cmbTeams.SelectedIndex = 0
+                         Dim H As Form = F.frmTeamHistory
+                         oUI.Press(F.frmTopBar.butOffice)
+                         oUI.WaitFor(Function() H.IsDisposed AndAlso F.frmCommishOffice.Visible, 10)
+                         oUI.Press(F.frmTopBar.butTeamHistory)
+                         oUI.WaitFor(Function() F.frmTeamHistory.Visible, 10)
+                         Assert.Equal(3, F.frmTeamHistory.cmbLeagues.SelectedIndex)
+                         oUI.Press(F.frmTopBar.butOffice)
+                     End Sub)
+    End Sub
+
 End Class
