@@ -858,6 +858,12 @@ Public Class frmPlayEditor
                 nLeft(q) = GetLeftCord(PlayReceipt(CurrentStage))
                 nTop(q) = GetTopCord(PlayReceipt(CurrentStage))
             End If
+            ' Spot 0 (an unplaced player, or a dribble with no target) has no place on the court,
+            ' so that player stays where he is, as MoveStatics leaves him.
+            If nLeft(q) = 0 Then
+                nLeft(q) = Me.imgArray(q).Left
+                nTop(q) = Me.imgArray(q).Top
+            End If
             '------- Start Moving
             If nLeft(q) > Me.imgArray(q).Left Then
                 ' Each tick closes the fraction TotalSteps/10 of the gap that is left, so the

@@ -277,6 +277,14 @@ Public Class OfficeTests
                              oUI.WaitFor(Function() Not E.MoveTimer.Enabled, 10)
                              Assert.Equal(oStage2, E.picPlayer1.Location)
                              Assert.Equal("Right Short Corner", E.cmbTarget.Text)
+                             ' A new play with only the point guard placed: the four unplaced stay where they are as it runs.
+                             oUI.Press(E.butNewPlay)
+                             oUI.Press(E.picPlayer1)
+                             oUI.Press(E.imgSpot1)
+                             Dim oUnplaced As Drawing.Point = E.picPlayer2.Location
+                             oUI.Press(E.butRunPlay)
+                             oUI.WaitFor(Function() Not E.MoveTimer.Enabled, 10)
+                             Assert.Equal(oUnplaced, E.picPlayer2.Location)
                              oUI.Press(E.butClose)
                          Finally
                              IO.File.Delete(sFile)
