@@ -20,7 +20,7 @@ Partial Public Class frmFreeAgentsOffseason
                 If txtContract(i).Text = "" Or txtContract(i).Text = " " Then
                     txtContract(i).Text = 0
                 End If
-                If CDbl(txtContract(i).Text) > 0 Then
+                If Val(txtContract(i).Text) > 0 Then
                     txtContract(i).Text = Format(Val(txtContract(i).Text), "0")
                 Else
                     txtContract(i).Text = "0"

@@ -426,11 +426,11 @@ Partial Public Class frmFreeAgentsOffseason
             labDemand.Text = ""
             labBestTeam.Text = " "
 
-            imgGreed = Nothing
-            imgLoyalty = Nothing
-            imgPlayForWinner = Nothing
-            imgPlayingTime = Nothing
-            imgInterest = Nothing
+            imgGreed.Width = 0
+            imgLoyalty.Width = 0
+            imgPlayForWinner.Width = 0
+            imgPlayingTime.Width = 0
+            imgInterest.Width = 0
 
             ' Market marks are fixed here: 35,000 for year one, blank and 0 for the rest.
             labLow(1).Text = "35,000"

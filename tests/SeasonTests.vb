@@ -301,6 +301,26 @@ Public Class SeasonTests
                          Assert.NotNull(oTaker)
                          Assert.NotNull(oRefuser)
 
+                         ' The offer panel opened from a development-league team (33 to 48) empties the bars, and
+                         ' opened again from team 1 it fills them; a salary typed as text is read as 0.
+                         With F.frmFreeAgentsOffseason
+                             .cmbLeagues.SelectedIndex = 1
+                             .cmbTeams.SelectedIndex = 0
+                             For r As Integer = 0 To .PlayersGrid.RowCount - 1
+                                 If CShort(.PlayersGrid.Item(33, r).Value) = oTaker.PlayerID Then oUI.ClickRow(.PlayersGrid, r)
+                             Next
+                             oUI.Press(.butOffer)
+                             oUI.Press(.butCancel)
+                             .cmbLeagues.SelectedIndex = 0
+                             .cmbTeams.SelectedValue = CShort(1)
+                             oUI.Press(.butOffer)
+                             Assert.Equal(Int(75 * (Players.Item(oTaker.PlayerID).Greed / 100)), .imgGreed.Width)
+                             Dim oBox As TextBox = .Controls.Find("txtContract1", True)(0)
+                             oBox.Text = "ten"
+                             GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oBox, New Object() {EventArgs.Empty})
+                             Assert.Equal("0", oBox.Text)
+                             oUI.Press(.butCancel)
+                         End With
                          ' His demand as a plain offer: over the cap, above the maximum the screen allows.
                          MakeOffer(oUI, oTaker.PlayerID, "typed", oTaker.SalaryDemand, oTaker.YearsDemand)
                          Assert.Contains(oUI.Messages, Function(m) m.Contains("You cannot offer a salary above the maximum amount."))
