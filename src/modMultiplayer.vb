@@ -448,6 +448,11 @@ Module modMultiplayer
                                 FAList.Item(CStr(PlayerId)).SetOptionOffer(FreeAgent.OptionOffer(player2), iTeamId, player2)
                             Next player2
                         Next player
+                    Else
+                        ' The file holds the free agents' records all the same: they are read and left unused.
+                        For player = 1 To Cap.iFAPlayers
+                            FileGet(7, FreeAgent)
+                        Next player
                     End If
                     'Read Team Commm
 

@@ -135,7 +135,9 @@ Public Class CommishOfficeTests
 
     ' A multiplayer league (behind the demo check) whose FTP site is a local server: two managers, each
     ' in his copy of the saved league, upload their team files (a depth chart, a philosophy); the
-    ' commissioner, in his copy with no team file folder, downloads and imports them.
+    ' commissioner, in his copy with no team file folder, downloads and imports them. In the off-season's
+    ' free agency Pat's file, with the free agents' offers, is imported after the commissioner raised
+    ' the cap.
     <Fact>
     Public Sub TeamFilesOfTwoManagersAreDownloadedAndImported()
         UiDriver.Run(Sub(oUI)
@@ -207,6 +209,27 @@ Public Class CommishOfficeTests
                              Assert.Equal(iBench, TORMETIX.modGlobal.TeamList.Item(iTeamA).GetDepthChart(1))
                              Assert.Equal(iStarter, TORMETIX.modGlobal.TeamList.Item(iTeamA).GetDepthChart(8))
                              Assert.Equal(iRotation, TORMETIX.modGlobal.NonPlayerList.Item(iNora).Rotation)
+
+                             ' In the off-season's free agency (the list the college draft's end makes) Pat's team
+                             ' file carries the free agents' offers.
+                             TORMETIX.modGlobal.League.GameDate = 26
+                             GetType(TORMETIX.frmCollegeDraft).GetMethod("BuildFreeAgentList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.frmCollegeDraft, Nothing)
+                             Assert.NotEqual(0, TORMETIX.modGlobal.FAList.Count)
+                             oUI.PressAndChooseFile(F.frmTopBar.butSave, sLeague)
+                             oUI.PressAndChooseFile(F.frmTopBar.butLoad, sLeague)
+                             oUI.ContinueAs("Pat Office", "pw")
+                             oUI.Press(F.frmOffice.butUpload)
+                             ' The commissioner has raised the cap since, so the team's cap status is no longer the
+                             ' file's; the file is still read to its end.
+                             oUI.PressAndChooseFile(F.frmTopBar.butLoad, sLeague)
+                             oUI.ContinueAs(Commissioner, "pw")
+                             F.frmCommishOffice.txtSalCap.Text = "70000000"
+                             oUI.Press(F.frmCommishOffice.butUpdateCap)
+                             Dim oTeamA = TORMETIX.modGlobal.TeamList.Item(iTeamA)
+                             Dim sTeamTalk As String = String.Join(",", oTeamA.TC_Team_Strategy, oTeamA.TC_Team_Film, oTeamA.TC_Team_DefSet, oTeamA.GetTC_Pos_Def(1), oTeamA.GetTC_Pos_Off(5))
+                             oUI.Press(F.frmCommishOffice.butDownload)
+                             oUI.Press(F.frmCommishOffice.butTeams)
+                             Assert.Equal(sTeamTalk, String.Join(",", oTeamA.TC_Team_Strategy, oTeamA.TC_Team_Film, oTeamA.TC_Team_DefSet, oTeamA.GetTC_Pos_Def(1), oTeamA.GetTC_Pos_Off(5)))
                          Finally
                              TORMETIX.modGlobal.IsDemo = True
                              oServer.Kill()
