@@ -528,26 +528,27 @@ Module modMultiplayer
             Dim read As Integer 'here we keep track of how many bytes we just read.
 
             ' Let's open the file we want to upload for reading now.
-            Dim uploadFileStream As FileStream = File.OpenRead(Location)
+            Using uploadFileStream As FileStream = File.OpenRead(Location)
 
-            ' Get the stream to the FTP server so we can write our file to it.
-            Using writeStream As Stream = myUploadRequest.GetRequestStream()
+                ' Get the stream to the FTP server so we can write our file to it.
+                Using writeStream As Stream = myUploadRequest.GetRequestStream()
 
-                ' We need to keep reading the file until we run out of bytes.
-                ' The read function returns 0 if we are at the end.
-                read = uploadFileStream.Read(buffer, 0, buffer.Length)
-                While read <> 0
-                    ' For every package we read, we need to write it
-                    writeStream.Write(buffer, 0, read)
-                    ' to our FTP request stream.
+                    ' We need to keep reading the file until we run out of bytes.
+                    ' The read function returns 0 if we are at the end.
                     read = uploadFileStream.Read(buffer, 0, buffer.Length)
-                End While
+                    While read <> 0
+                        ' For every package we read, we need to write it
+                        writeStream.Write(buffer, 0, read)
+                        ' to our FTP request stream.
+                        read = uploadFileStream.Read(buffer, 0, buffer.Length)
+                    End While
 
-                ' Cleanup
-                writeStream.Close()
+                    ' Cleanup
+                    writeStream.Close()
+                End Using
+
+                uploadFileStream.Close()
             End Using
-
-            uploadFileStream.Close()
             MsgBox("Your file has been successfully uploaded!")
 
         Catch ex As WebException

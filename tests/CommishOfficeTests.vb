@@ -136,8 +136,8 @@ Public Class CommishOfficeTests
     ' A multiplayer league (behind the demo check) whose FTP site is a local server: two managers, each
     ' in his copy of the saved league, upload their team files (a depth chart, a philosophy); the
     ' commissioner, in his copy with no team file folder, downloads and imports them. In the off-season's
-    ' free agency Pat's file, with the free agents' offers, is imported after the commissioner raised
-    ' the cap.
+    ' free agency an upload the server refuses leaves Pat's file closed, and his file, with the free
+    ' agents' offers, is imported after the commissioner raised the cap.
     <Fact>
     Public Sub TeamFilesOfTwoManagersAreDownloadedAndImported()
         UiDriver.Run(Sub(oUI)
@@ -218,6 +218,14 @@ Public Class CommishOfficeTests
                              oUI.PressAndChooseFile(F.frmTopBar.butSave, sLeague)
                              oUI.PressAndChooseFile(F.frmTopBar.butLoad, sLeague)
                              oUI.ContinueAs("Pat Office", "pw")
+                             ' The server refuses his first upload (a folder of the file's name is in the way); the
+                             ' team file is still closed: none of the program's open files is it.
+                             Dim sInTheWay As String = IO.Path.Combine(sServer, "Team" & iTeamA & ".tem")
+                             IO.Directory.CreateDirectory(sInTheWay)
+                             oUI.Press(F.frmOffice.butUpload)
+                             Dim oFiles As Process = Process.Start(New ProcessStartInfo("/bin/ls", "-l /proc/" & Process.GetCurrentProcess().Id & "/fd") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                             Assert.DoesNotContain("Team" & iTeamA & ".tem", oFiles.StandardOutput.ReadToEnd())
+                             IO.Directory.Delete(sInTheWay)
                              oUI.Press(F.frmOffice.butUpload)
                              ' The commissioner has raised the cap since, so the team's cap status is no longer the
                              ' file's; the file is still read to its end.
