@@ -588,7 +588,7 @@ Module modMultiplayer
             Using ftpResponse As FtpWebResponse = CType(myDownloadRequest.GetResponse(), FtpWebResponse)
                 Using responseStream As Stream = ftpResponse.GetResponseStream()
                     ' This is where the file we download is saved
-                    Using fileStream As FileStream = New FileStream(strCheck, FileMode.Append)
+                    Using fileStream As FileStream = New FileStream(strCheck, FileMode.Create)
                         Dim buffer(2047) As Byte
                         Dim read As Integer = 0
                         Do
