@@ -115,11 +115,10 @@ Partial Public Class UiDriver
         Press(oSchedule.butPlaySimButton)
     End Sub
 
-    ' Presses a control that opens a file dialog (Save, Load) and answers the dialog with sFile, as
-    ' the user typing the name and pressing its Open/Save button. Replacing an existing file is
-    ' answered yes. The dialog is answered a second after it shows, when it has drawn the pictures
-    ' of a folder of images (Mono's dialog hangs if closed while it draws them).
-    Public Sub PressAndChooseFile(ByVal oControl As Control, ByVal sFile As String)
+    ' Presses a control that opens a file dialog and hands the dialog to oAnswer once bReady finds it
+    ' ready and a second has passed since (Mono's dialog hangs if closed while it draws the pictures
+    ' of a folder of images).
+    Private Sub PressAndAnswerFileDialog(ByVal oControl As Control, ByVal bReady As Func(Of FileDialog, Boolean), ByVal oAnswer As Action(Of FileDialog))
         Dim oTimer As New Timer With {.Interval = 100}
         Dim bAnswered As Boolean = False
         Dim dShown As Date = Date.MaxValue
@@ -127,14 +126,12 @@ Partial Public Class UiDriver
                                     For Each oForm As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
                                         Dim oOwner = oForm.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                         If oOwner IsNot Nothing AndAlso TypeOf oOwner.GetValue(oForm) Is FileDialog AndAlso oForm.Visible Then
+                                            Dim oDialog As FileDialog = oOwner.GetValue(oForm)
+                                            If Not bReady(oDialog) Then Exit Sub
                                             If dShown = Date.MaxValue Then dShown = Now
                                             If Now < dShown.AddSeconds(1) Then Exit Sub
                                             oTimer.Stop()
-                                            Dim oDialog As FileDialog = oOwner.GetValue(oForm)
-                                            If TypeOf oDialog Is SaveFileDialog Then CType(oDialog, SaveFileDialog).OverwritePrompt = False
-                                            Dim oFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                                            CType(GetType(FileDialog).GetField("fileNameComboBox", oFlags).GetValue(oDialog), ComboBox).Text = sFile
-                                            CType(GetType(FileDialog).GetField("openSaveButton", oFlags).GetValue(oDialog), Button).PerformClick()
+                                            oAnswer(oDialog)
                                             bAnswered = True
                                         End If
                                     Next
@@ -148,36 +145,30 @@ Partial Public Class UiDriver
         If Not bAnswered Then Throw New InvalidOperationException(oControl.Name & " showed no file dialog")
     End Sub
 
+    ' Presses a control that opens a file dialog (Save, Load) and answers the dialog with sFile, as
+    ' the user typing the name and pressing its Open/Save button. Replacing an existing file is
+    ' answered yes.
+    Public Sub PressAndChooseFile(ByVal oControl As Control, ByVal sFile As String)
+        Dim oFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        PressAndAnswerFileDialog(oControl, Function(oDialog) True,
+                                 Sub(oDialog)
+                                     If TypeOf oDialog Is SaveFileDialog Then CType(oDialog, SaveFileDialog).OverwritePrompt = False
+                                     CType(GetType(FileDialog).GetField("fileNameComboBox", oFlags).GetValue(oDialog), ComboBox).Text = sFile
+                                     CType(GetType(FileDialog).GetField("openSaveButton", oFlags).GetValue(oDialog), Button).PerformClick()
+                                 End Sub)
+    End Sub
+
     ' Presses a control that opens a file dialog and hands back the names the dialog lists in the
-    ' folder it opens on, as the user sees them to pick from; the dialog is then cancelled (a second
-    ' after it listed them, as PressAndChooseFile).
+    ' folder it opens on, as the user sees them to pick from; the dialog is then cancelled.
     Public Function PressAndListFiles(ByVal oControl As Control) As List(Of String)
         Dim oNames As List(Of String) = Nothing
-        Dim dShown As Date = Date.MaxValue
-        Dim oTimer As New Timer With {.Interval = 100}
         Dim oFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        AddHandler oTimer.Tick, Sub()
-                                    For Each oForm As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-                                        Dim oOwner = oForm.GetType().GetField("owner", oFlags)
-                                        If oOwner IsNot Nothing AndAlso TypeOf oOwner.GetValue(oForm) Is FileDialog AndAlso oForm.Visible Then
-                                            Dim oDialog As FileDialog = oOwner.GetValue(oForm)
-                                            Dim oView As ListView = GetType(FileDialog).GetField("mwfFileView", oFlags).GetValue(oDialog)
-                                            If oView.Items.Count = 0 Then Exit Sub
-                                            If dShown = Date.MaxValue Then dShown = Now
-                                            If Now < dShown.AddSeconds(1) Then Exit Sub
-                                            oTimer.Stop()
-                                            oNames = (From oItem As ListViewItem In oView.Items Select oItem.Text).ToList()
-                                            CType(GetType(FileDialog).GetField("cancelButton", oFlags).GetValue(oDialog), Button).PerformClick()
-                                        End If
-                                    Next
-                                End Sub
-        oTimer.Start()
-        Try
-            Press(oControl)
-        Finally
-            oTimer.Stop()
-        End Try
-        If oNames Is Nothing Then Throw New InvalidOperationException(oControl.Name & " showed no file dialog with files")
+        Dim oView As Func(Of FileDialog, ListView) = Function(oDialog) GetType(FileDialog).GetField("mwfFileView", oFlags).GetValue(oDialog)
+        PressAndAnswerFileDialog(oControl, Function(oDialog) oView(oDialog).Items.Count > 0,
+                                 Sub(oDialog)
+                                     oNames = (From oItem As ListViewItem In oView(oDialog).Items Select oItem.Text).ToList()
+                                     CType(GetType(FileDialog).GetField("cancelButton", oFlags).GetValue(oDialog), Button).PerformClick()
+                                 End Sub)
         Return oNames
     End Function
 
